@@ -1,0 +1,323 @@
+Namespace ZENNENO
+Partial Public Class frm_카드접수_KS_NET_CALL25
+    Inherits Form
+
+    ''' <summary>
+    ''' Empty handlers do nothing when raised.
+    ''' </summary>
+    Private Sub EmptyHandler1(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub ReceiptTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        ' Moves focus on once the box holds 4 or more characters. Focus order is Receipt, Address,
+        ' Installment, Memo, Phone, Search.
+        If Len(GetReceiptTextBox().Text) > 3 Then GetAddressTextBox().Focus()
+    End Sub
+
+    Private Sub AddressTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        If Len(GetAddressTextBox().Text) > 3 Then GetInstallmentTextBox().Focus()
+    End Sub
+
+    Private Sub InstallmentTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        ' The installment box advances at 3 characters, one fewer than its neighbours.
+        If Len(GetInstallmentTextBox().Text) > 2 Then GetMemoTextBox().Focus()
+    End Sub
+
+    Private Sub MemoTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        If Len(GetMemoTextBox().Text) > 3 Then GetPhoneTextBox().Focus()
+    End Sub
+
+    Private Sub PhoneTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        If Len(GetPhoneTextBox().Text) > 3 Then GetSearchTextBox().Focus()
+    End Sub
+
+    Private Sub SubmitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        AppGlobals.GlobalState.WorkMode = 4
+        자료변수입력점검_KSNET()
+    End Sub
+
+    Private Sub EmptyHandler2(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub LinkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        System.Diagnostics.Process.Start(StringTable.StringTable.GetResourceString(1444060))
+    End Sub
+
+    Private Sub EmptyHandler3(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub EmptyHandler4(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub EmptyHandler5(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub EmptyHandler6(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub EmptyHandler7(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Any of the sixteen listed characters is refused with a beep. Setting KeyChar to ChrW(0)
+    ''' stops the TextBox from inserting it.
+    ''' </summary>
+    Private Sub TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If e.KeyChar = StringTable.StringTable.GetResourceString(1444208) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444214) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444220) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444226) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444232) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444238) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444244) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444250) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444256) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444262) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444268) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444274) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444280) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444286) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444292) Or
+           e.KeyChar = StringTable.StringTable.GetResourceString(1444298) Then
+            Beep()
+            e.KeyChar = ChrW(0)
+        End If
+    End Sub
+
+    Private Sub MainTabControl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        Select Case GetMainTabControl().SelectedIndex
+            Case 0
+                GetInputPanel().Visible = True
+                GetFieldLabel10().Text = StringTable.StringTable.GetResourceString(1444304)
+            Case 1
+                ' Setting SelectedIndex back to 0 raises this event again, so choosing tab 1 ends
+                ' up running the Case 0 branch.
+                GetMainTabControl().SelectedIndex = 0
+        End Select
+    End Sub
+
+    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Every field is cleared first, so a session value of an unexpected length leaves its fields
+    ''' empty rather than stale.
+    ''' </summary>
+    Private Sub RefreshButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        GetCardField3().Text = AppGlobals.GlobalState.AgentCode
+        GetPaymentAmountTextBox().Text = ""
+        GetReceiptTextBox().Text = ""
+        GetAddressTextBox().Text = ""
+        GetInstallmentTextBox().Text = ""
+        GetMemoTextBox().Text = ""
+        GetPhoneTextBox().Text = ""
+
+        ' PhoneNumber1 is split by total length, assuming a one-character separator between
+        ' groups. 11 chars use positions 1-2, 4-6, 8-11. 12 use 1-3, 5-7, 9-12. 13 use 1-3, 5-8,
+        ' 10-13.
+        If AppGlobals.GlobalState.PhoneNumber1 <> "" Then
+            Select Case AppGlobals.GlobalState.PhoneNumber1.Length - 11
+                Case 0
+                    GetPaymentAmountTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 1, 2)
+                    GetReceiptTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 4, 3)
+                    GetAddressTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 8, 4)
+                    Exit Select
+
+                Case 1
+                    GetPaymentAmountTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 1, 3)
+                    GetReceiptTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 5, 3)
+                    GetAddressTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 9, 4)
+                    Exit Select
+
+                Case 2
+                    GetPaymentAmountTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 1, 3)
+                    GetReceiptTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 5, 4)
+                    GetAddressTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 10, 4)
+                    Exit Select
+
+                Case 3
+            End Select
+        End If
+
+        ' PhoneNumber2 follows the same length-based split as PhoneNumber1, filling the
+        ' Installment, Memo and Phone boxes.
+        If AppGlobals.GlobalState.PhoneNumber2 <> "" Then
+            Select Case AppGlobals.GlobalState.PhoneNumber2.Length - 11
+                Case 0
+                    GetInstallmentTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 1, 2)
+                    GetMemoTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 4, 3)
+                    GetPhoneTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 8, 4)
+                    Exit Select
+
+                Case 1
+                    GetInstallmentTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 1, 3)
+                    GetMemoTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 5, 3)
+                    GetPhoneTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 9, 4)
+                    Exit Select
+
+                Case 2
+                    GetInstallmentTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 1, 3)
+                    GetMemoTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 5, 4)
+                    GetPhoneTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 10, 4)
+                    Exit Select
+
+                Case 3
+            End Select
+        End If
+
+        ' Only a 10-character business number is split, as 3-2-5 at positions 1-3, 4-5 and 6-10.
+        ' Any other length clears the three boxes.
+        If AppGlobals.GlobalState.BusinessRegistrationNumber.Length = 10 Then
+            GetDateTextBox().Text = Mid(AppGlobals.GlobalState.BusinessRegistrationNumber, 1, 3)
+            GetCustomerNameTextBox().Text = Mid(AppGlobals.GlobalState.BusinessRegistrationNumber, 4, 2)
+            GetCardNumberTextBox().Text = Mid(AppGlobals.GlobalState.BusinessRegistrationNumber, 6, 5)
+        Else
+            GetDateTextBox().Text = ""
+            GetCustomerNameTextBox().Text = ""
+            GetCardNumberTextBox().Text = ""
+        End If
+
+        GetSearchTextBox().Text = ""
+        GetApprovalTextBox().Text = ""
+        GetNameTextBox().Text = ""
+
+        ' Script in the page shown by the preview browser reaches this object through
+        ' window.external.
+        GetPreviewBrowser().ObjectForScripting = New ScriptInterface
+
+        AppGlobals.GlobalState.FeeType = 1
+
+        GetTotalLabel().Text = AppGlobals.GlobalState.RequestAmount
+        GetCardFieldLabel2().Text = AppGlobals.GlobalState.RequestAmountText
+
+        GetCardField2().Text = AppGlobals.GlobalState.RequestAmount
+
+
+        GetApprovalTextBox().Text = ""
+        GetNameTextBox().Text = ""
+
+
+        _residentNumber = AppGlobals.GlobalState.ResidentNumber
+        _businessNumber = AppGlobals.GlobalState.BusinessNumber
+        Memo = AppGlobals.GlobalState.MemoText
+        CardType = AppGlobals.GlobalState.ResidentNumber
+        _businessNumber = AppGlobals.GlobalState.BusinessNumber
+
+        GetNotesBox().Text = StringTable.StringTable.GetResourceString(1444344)
+        GetSummaryBox().Text = StringTable.StringTable.GetResourceString(1445144)
+        GetNoteRichTextBox().Text = StringTable.StringTable.GetResourceString(1445322)
+        GetLogRichTextBox().Text = StringTable.StringTable.GetResourceString(1446122)
+
+        If AppGlobals.GlobalState.CalculationMode = 2 Then
+            GetMainTabControl().SelectedIndex = 0
+        Else
+            GetMainTabControl().SelectedIndex = 0
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sets DuplicateCount from a lookup of ShopName on Server06. ShopName must not be Nothing,
+    ''' since Trim is called on it. A blank name exits without touching DuplicateCount.
+    ''' </summary>
+    Public Sub 계좌번호_중복여부_확인하기()
+
+        If ShopName.Trim = "" Then
+            Exit Sub
+        End If
+        AppGlobals.GlobalState.strSQL = StringTable.StringTable.GetResourceString(1447056)
+        ' Single quotes are doubled so the name stays inside the quoted SQL literal.
+        AppGlobals.GlobalState.strSQL = AppGlobals.GlobalState.strSQL + StringTable.StringTable.GetResourceString(1447112) + Replace(Replace(ShopName, StringTable.StringTable.GetResourceString(1447194), ""), "'", "''") + StringTable.StringTable.GetResourceString(1447200)
+        ' Reset first so DuplicateCount holds 0 if Long.Parse throws on a non-numeric result.
+        DuplicateCount = 0
+        DuplicateCount = Long.Parse(StringTable.StringTable.GetResourceString(1447210) + DataAccess2.ServerRegistry.Server06.GetOneValue(AppGlobals.GlobalState.strSQL))
+    End Sub
+
+    ''' <summary>
+    ''' The three outputs are cleared before any check, so callers always get empty strings when no
+    ''' pattern matches. That covers inputs under 11 characters, over 13, or an 11-character value
+    ''' without the expected prefix.
+    ''' </summary>
+    Public Sub 전화번호분리(ByRef TEL1 As String, ByRef TEL2 As String, ByRef TEL3 As String, ByVal Stel As String)
+
+        TEL1 = ""
+        TEL2 = ""
+        TEL3 = ""
+
+        If Len(Stel.Trim()) < 11 Then
+            Exit Sub
+        End If
+
+        Select Case Len(Stel.Trim()) - 11
+            Case 0
+                ' An 11-character value is split 2-3-4 only when its first two characters match
+                ' the configured prefix.
+                If Mid(Stel, 1, 2) = StringTable.StringTable.GetResourceString(1447216) Then
+                    TEL1 = Mid(Stel, 1, 2)
+                    TEL2 = Mid(Stel, 4, 3)
+                    TEL3 = Mid(Stel, 8, 4)
+                Else
+
+                End If
+                Exit Select
+
+            Case 1
+
+                ' With the matching prefix, 12 characters split 2-4-4 (positions 1-2, 4-7, 9-12).
+                ' Otherwise they split 3-3-4 (1-3, 5-7, 9-12).
+                If Mid(Stel, 1, 2) = StringTable.StringTable.GetResourceString(1447224) Then
+                    TEL1 = Mid(Stel, 1, 2)
+                    TEL2 = Mid(Stel, 4, 4)
+                    TEL3 = Mid(Stel, 9, 4)
+                Else
+                    TEL1 = Mid(Stel, 1, 3)
+                    TEL2 = Mid(Stel, 5, 3)
+                    TEL3 = Mid(Stel, 9, 4)
+                End If
+                Exit Select
+
+            Case 2
+                TEL1 = Mid(Stel, 1, 3)
+                TEL2 = Mid(Stel, 5, 4)
+                TEL3 = Mid(Stel, 10, 4)
+                Exit Select
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Points Server06 at the server and database held in GlobalState. Server06 is the same data
+    ''' object the duplicate check queries, so this must run before that check.
+    ''' </summary>
+    Public Sub DBconnection4_KSNET서버()
+        Dim keyA, keyB, serverPart1, serverPart2, serverPart3, databasePart1, databasePart2, databasePart3, databasePart4 As Object
+        Dim port As Integer
+        Dim userId As String = ""
+        ' 1433 is the default SQL Server port.
+        port = 1433
+        Dim password As String
+        Dim serverName As String = StringTable.StringTable.GetResourceString(1447232)
+        keyA = StringTable.StringTable.GetResourceString(1447240)
+        keyB = StringTable.StringTable.GetResourceString(1447268)
+        Dim databaseName As String = StringTable.StringTable.GetResourceString(1447288) + Mid(keyB, 7, 4)
+        userId = StringTable.StringTable.GetResourceString(1447300)
+        databaseName = Mid(keyA, 5, 4) + Mid(keyB, 1, 4)
+        password = StringTable.StringTable.GetResourceString(1447328)
+        AppGlobals.GlobalState.DbPort = 1433
+        AppGlobals.GlobalState.DbServer = ""
+        serverPart1 = StringTable.StringTable.GetResourceString(1447362)
+        serverPart2 = StringTable.StringTable.GetResourceString(1447370)
+        serverPart3 = StringTable.StringTable.GetResourceString(1447378)
+        AppGlobals.GlobalState.DbServer = serverPart1 & serverPart2 & serverPart3
+        databasePart1 = StringTable.StringTable.GetResourceString(1447388)
+        databasePart2 = StringTable.StringTable.GetResourceString(1447400)
+        databasePart3 = StringTable.StringTable.GetResourceString(1447416)
+        databasePart4 = StringTable.StringTable.GetResourceString(1447430)
+        AppGlobals.GlobalState.DbName = databasePart1 & databasePart2 & databasePart3 & databasePart4
+        ' The values passed to SetServer are the ones assembled into GlobalState just above.
+        databaseName = AppGlobals.GlobalState.DbName
+        serverName = AppGlobals.GlobalState.DbServer
+        DataAccess2.ServerRegistry.Server06.SetServer(serverName, databaseName, userId, password, port)
+    End Sub
+End Class
+End Namespace
