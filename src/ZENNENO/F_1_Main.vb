@@ -21,19 +21,19 @@ Partial Public Class frm_0_0대리점관리자용
         ' Empty text selects mode 0. Text matching none of the cases leaves the previous mode
         ' unchanged, and mode 2 is never set here.
         Select Case GetComboBox12().Text
-            Case "", ResText.GetResourceString(670406)
+            Case "", StringTable.StringTable.GetResourceString(670406)
                 GlobalState.Set_기사_지명수신_자동전환_Insert_조건 = 0
-            Case ResText.GetResourceString(670426)
+            Case StringTable.StringTable.GetResourceString(670426)
                 GlobalState.Set_기사_지명수신_자동전환_Insert_조건 = 1
-            Case ResText.GetResourceString(670442)
+            Case StringTable.StringTable.GetResourceString(670442)
                 GlobalState.Set_기사_지명수신_자동전환_Insert_조건 = 3
         End Select
 
         ' Modes 1 and 3 need a nonzero number in this box. Val gives 0 for empty or non-numeric
         ' text, so such input is rejected and nothing is saved, logged or pushed.
         If GlobalState.Set_기사_지명수신_자동전환_Insert_조건 > 0 And Val(GetNumberInput22().TextNoComma) = 0 Then
-            MsgBox(ResText.GetResourceString(670460), MsgBoxStyle.Critical)
-            CType(GetNumberInput22(), TextBox).Text = ResText.GetResourceString(670492)
+            MsgBox(StringTable.StringTable.GetResourceString(670460), MsgBoxStyle.Critical)
+            CType(GetNumberInput22(), TextBox).Text = StringTable.StringTable.GetResourceString(670492)
         Else
             GlobalState.기사_강제캡쳐기사번호 = CInt(Val(GetNumberInput22().TextNoComma))
 
@@ -44,22 +44,22 @@ Partial Public Class frm_0_0대리점관리자용
             End If
 
             sSQL = ""
-            sSQL = sSQL & ResText.GetResourceString(670498)
-            sSQL = sSQL & ResText.GetResourceString(670534)
-            sSQL = sSQL & ResText.GetResourceString(670548) & GlobalState.Set_기사_지명수신_자동전환_Insert_조건 & ResText.GetResourceString(670578)
-            sSQL = sSQL & ResText.GetResourceString(670590) & GlobalState.기사_강제캡쳐기사번호 & ResText.GetResourceString(670614)
-            sSQL = sSQL & ResText.GetResourceString(670626) & GlobalState.Is차지기사접수인경우_화물접수가우선콜을먹게 & ResText.GetResourceString(670658)
-            sSQL = sSQL & ResText.GetResourceString(670666)
-            sSQL = sSQL & ResText.GetResourceString(670684) & GlobalState.DatabaseName & ResText.GetResourceString(670706)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(670498)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(670534)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(670548) & GlobalState.Set_기사_지명수신_자동전환_Insert_조건 & StringTable.StringTable.GetResourceString(670578)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(670590) & GlobalState.기사_강제캡쳐기사번호 & StringTable.StringTable.GetResourceString(670614)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(670626) & GlobalState.Is차지기사접수인경우_화물접수가우선콜을먹게 & StringTable.StringTable.GetResourceString(670658)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(670666)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(670684) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(670706)
 
             ' A -1 result only shows a message; the log entry, push and redisplay below still run.
             If ServerRegistry.Server01.ExecuteSQL(sSQL) = -1 Then
-                MsgBox(ResText.GetResourceString(670716), MsgBoxStyle.Critical)
+                MsgBox(StringTable.StringTable.GetResourceString(670716), MsgBoxStyle.Critical)
             End If
 
-            GS_로그내용 = GetComboBox12().Text & ResText.GetResourceString(670756) & GlobalState.Set_기사_지명수신_자동전환_Insert_조건 & ResText.GetResourceString(670762) & GlobalState.기사_강제캡쳐기사번호 & ResText.GetResourceString(670770) & GlobalState.Is차지기사접수인경우_화물접수가우선콜을먹게 & ResText.GetResourceString(670778)
+            GS_로그내용 = GetComboBox12().Text & StringTable.StringTable.GetResourceString(670756) & GlobalState.Set_기사_지명수신_자동전환_Insert_조건 & StringTable.StringTable.GetResourceString(670762) & GlobalState.기사_강제캡쳐기사번호 & StringTable.StringTable.GetResourceString(670770) & GlobalState.Is차지기사접수인경우_화물접수가우선콜을먹게 & StringTable.StringTable.GetResourceString(670778)
 
-            RecordLoader.InsertLogEntry(ResText.GetResourceString(670784), ResText.GetResourceString(670802), GS_로그내용, ResText.GetResourceString(670814) & GlobalState.OperatorName, 0, ResText.GetResourceString(670832) & GlobalState.DatabaseName)
+            RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(670784), StringTable.StringTable.GetResourceString(670802), GS_로그내용, StringTable.StringTable.GetResourceString(670814) & GlobalState.OperatorName, 0, StringTable.StringTable.GetResourceString(670832) & GlobalState.DatabaseName)
 
             지사전체_기사_거리설정_PUSH()
             기사우선콜지정_표시하기_일괄()
@@ -153,15 +153,15 @@ Partial Public Class frm_0_0대리점관리자용
             해당_가상계좌번호_사용_삭제하기()
 
             GlobalState.strSQL_Log = ""
-            sSQL = ResText.GetResourceString(671198)
-            sSQL = sSQL & ResText.GetResourceString(671242) & Format(Now, "yyyy-MM-dd HH:mm:ss") & ResText.GetResourceString(671294)
+            sSQL = StringTable.StringTable.GetResourceString(671198)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(671242) & Format(Now, "yyyy-MM-dd HH:mm:ss") & StringTable.StringTable.GetResourceString(671294)
             ' Single quotes are doubled so a value containing an apostrophe stays inside its SQL
             ' literal.
-            sSQL = sSQL & ResText.GetResourceString(671312) & Replace(_driverCode, "'", "''") & ResText.GetResourceString(671336)
-            sSQL = sSQL & ResText.GetResourceString(671348) & GlobalState.DatabaseName & ResText.GetResourceString(671378)
-            sSQL = sSQL & ResText.GetResourceString(671390) & Replace(OriginalFields(8), "'", "''") & ResText.GetResourceString(671418)
-            sSQL = sSQL & ResText.GetResourceString(671430)
-            GlobalState.strSQL_Log = sSQL & ResText.GetResourceString(671458) & 기사번호
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(671312) & Replace(_driverCode, "'", "''") & StringTable.StringTable.GetResourceString(671336)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(671348) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(671378)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(671390) & Replace(OriginalFields(8), "'", "''") & StringTable.StringTable.GetResourceString(671418)
+            sSQL = sSQL & StringTable.StringTable.GetResourceString(671430)
+            GlobalState.strSQL_Log = sSQL & StringTable.StringTable.GetResourceString(671458) & 기사번호
 
             ' Charge amounts are cleared only after the update succeeds. The reload and the
             ' selection reset below run whether or not it succeeded.
@@ -190,7 +190,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim 상태 As Integer = CInt(Val(_rowValues(24)))
         ' Only rows whose index 24 holds 5 are processed; other rows switch monitoring back off.
         If 상태 <> 5 Then
-            MsgBox(ResText.GetResourceString(671552), MsgBoxStyle.Critical)
+            MsgBox(StringTable.StringTable.GetResourceString(671552), MsgBoxStyle.Critical)
             _isMonitoring = False
             감시상태변경()
             Exit Sub
@@ -208,15 +208,15 @@ Partial Public Class frm_0_0대리점관리자용
         ' Index 13 was just copied from index 12, so this block runs whenever the assignments
         ' above complete.
         If _rowValues(13) = _rowValues(12) Then
-            _statusMessage = ResText.GetResourceString(671612)
-            _rowValues(10) = _rowValues(10) & ResText.GetResourceString(671636)
+            _statusMessage = StringTable.StringTable.GetResourceString(671612)
+            _rowValues(10) = _rowValues(10) & StringTable.StringTable.GetResourceString(671636)
             _cancelReference = GlobalState.originalSlipNo
             _balanceUpdatePending = True
         End If
         ' A zero slip number stops processing before any server query, but the row fields above
         ' have already been overwritten.
         If _slipNumber = 0 Then
-            MsgBox(ResText.GetResourceString(671656), MsgBoxStyle.Critical)
+            MsgBox(StringTable.StringTable.GetResourceString(671656), MsgBoxStyle.Critical)
             _isMonitoring = False
             감시상태변경()
             Exit Sub
@@ -225,15 +225,15 @@ Partial Public Class frm_0_0대리점관리자용
         Dim sSQL As String
         Dim 현재시각 As String = ServerRegistry.Server01.GetSqlDateTime2()
         FilterGroupBox.Visible = False
-        _rowValues(1) = ResText.GetResourceString(671718)
+        _rowValues(1) = StringTable.StringTable.GetResourceString(671718)
         _rowValues(4) = 현재시각
-        _rowValues(18) = _rowValues(18) & ResText.GetResourceString(671724)
+        _rowValues(18) = _rowValues(18) & StringTable.StringTable.GetResourceString(671724)
         _rowValues(20) = 현재시각
-        _rowValues(21) = _rowValues(21) & ResText.GetResourceString(671740)
-        _rowValues(22) = ResText.GetResourceString(671750)
-        _rowValues(24) = ResText.GetResourceString(671756)
+        _rowValues(21) = _rowValues(21) & StringTable.StringTable.GetResourceString(671740)
+        _rowValues(22) = StringTable.StringTable.GetResourceString(671750)
+        _rowValues(24) = StringTable.StringTable.GetResourceString(671756)
         GlobalState.retryCount = 0
-        sSQL = ResText.GetResourceString(671762) & _slipNumber
+        sSQL = StringTable.StringTable.GetResourceString(671762) & _slipNumber
         ' The server value for this slip is compared as trimmed text with the status read from the
         ' row, which is 5 here. Any difference sets the partial-slip flag and hands off to that
         ' handler.
@@ -243,11 +243,11 @@ Partial Public Class frm_0_0대리점관리자용
             Exit Sub
         End If
         If _rowValues(6) = "" Then
-            MsgBox(ResText.GetResourceString(671834), MsgBoxStyle.Critical)
+            MsgBox(StringTable.StringTable.GetResourceString(671834), MsgBoxStyle.Critical)
             Exit Sub
         End If
-        If 전표내용변경20191010(ResText.GetResourceString(671914)) Then
-            ServerRegistry.Server01.ExecuteSQL(ResText.GetResourceString(671924))
+        If 전표내용변경20191010(StringTable.StringTable.GetResourceString(671914)) Then
+            ServerRegistry.Server01.ExecuteSQL(StringTable.StringTable.GetResourceString(671924))
             ItemNotifier.NotifyItems(현재시각)
         End If
         부분전표가들어왔을경우처리()
@@ -261,11 +261,11 @@ Partial Public Class frm_0_0대리점관리자용
         ReportBuilder.LoadCounters(_agencyBalance, GlobalState.DatabaseName, GlobalState.BranchCode, _callBalance)
         If Defaults.RetryCount <> 1 Then
             If _agencyBalance < 1 Then
-                MsgBox(ResText.GetResourceString(672086), MsgBoxStyle.Critical)
+                MsgBox(StringTable.StringTable.GetResourceString(672086), MsgBoxStyle.Critical)
                 Exit Sub
             End If
             If GlobalState.UseCallDeduction And _callBalance < 1 Then
-                MsgBox(ResText.GetResourceString(672184), MsgBoxStyle.Critical)
+                MsgBox(StringTable.StringTable.GetResourceString(672184), MsgBoxStyle.Critical)
                 Exit Sub
             End If
         End If

@@ -14,19 +14,19 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     Private Sub OnConfirmClick(sender As Object, e As EventArgs)
         ' SearchKeyword is cleared before the copy calls below, so they always receive an empty
         ' keyword.
-        CurrentGridMode = GetResourceString(242120)
+        CurrentGridMode = StringTable.StringTable.GetResourceString(242120)
         NoteBox.Text = ""
         SearchKeyword = ""
-        If CategoryBox.Text = GetResourceString(242128) Then
+        If CategoryBox.Text = StringTable.StringTable.GetResourceString(242128) Then
             ' 22 marks a store copy and 21 a driver copy. OnGenerateReport uses 12 and 11 for the
             ' same cases in the other grid mode.
             EditMode = 22
-            원본상점_복사하기_2025(SearchKeyword, GetResourceString(242136))
-        ElseIf MonthComboBox.Text = GetResourceString(242144) Then
+            원본상점_복사하기_2025(SearchKeyword, StringTable.StringTable.GetResourceString(242136))
+        ElseIf MonthComboBox.Text = StringTable.StringTable.GetResourceString(242144) Then
             ' This branch tests MonthComboBox rather than CategoryBox, and is reached only when
             ' the category test fails.
             EditMode = 21
-            원본기사_복사하기_2025(SearchKeyword, GetResourceString(242152))
+            원본기사_복사하기_2025(SearchKeyword, StringTable.StringTable.GetResourceString(242152))
         End If
         ' The panel is shown even when neither branch ran.
         ButtonPanel.Visible = True
@@ -35,21 +35,21 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     Private Sub OnGenerateReport(sender As Object, e As EventArgs)
         SearchKeyword = ""
         ' Picks the 1x or 2x EditMode family depending on the grid mode set by OnConfirmClick.
-        If CurrentGridMode = GetResourceString(242160) Then
-            If MonthComboBox.Text = GetResourceString(242168) Then
+        If CurrentGridMode = StringTable.StringTable.GetResourceString(242160) Then
+            If MonthComboBox.Text = StringTable.StringTable.GetResourceString(242168) Then
                 EditMode = 12
-                원본상점_복사하기_2025(SearchKeyword, GetResourceString(242176))
-            ElseIf MonthComboBox.Text = GetResourceString(242184) Then
+                원본상점_복사하기_2025(SearchKeyword, StringTable.StringTable.GetResourceString(242176))
+            ElseIf MonthComboBox.Text = StringTable.StringTable.GetResourceString(242184) Then
                 EditMode = 11
-                원본기사_복사하기_2025(SearchKeyword, GetResourceString(242192))
+                원본기사_복사하기_2025(SearchKeyword, StringTable.StringTable.GetResourceString(242192))
             End If
         Else
-            If CategoryBox.Text = GetResourceString(242200) Then
+            If CategoryBox.Text = StringTable.StringTable.GetResourceString(242200) Then
                 EditMode = 22
-                원본상점_복사하기_2025(SearchKeyword, GetResourceString(242208))
-            ElseIf MonthComboBox.Text = GetResourceString(242216) Then
+                원본상점_복사하기_2025(SearchKeyword, StringTable.StringTable.GetResourceString(242208))
+            ElseIf MonthComboBox.Text = StringTable.StringTable.GetResourceString(242216) Then
                 EditMode = 21
-                원본기사_복사하기_2025(SearchKeyword, GetResourceString(242224))
+                원본기사_복사하기_2025(SearchKeyword, StringTable.StringTable.GetResourceString(242224))
             End If
         End If
     End Sub
@@ -78,7 +78,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                 _hasSelection = False
             Else
                 If MonthComboBox.Text = "" Then
-                    MsgBox(GetResourceString(242232), MsgBoxStyle.Critical)
+                    MsgBox(StringTable.StringTable.GetResourceString(242232), MsgBoxStyle.Critical)
                     TypeComboBox.SelectedIndex = -1
                     ' Lets pending messages, including the re-raised selection event, be processed
                     ' before focus moves to the month box.
@@ -89,15 +89,15 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                 End If
                 StatusLabel.Text = ""
                 Select Case MonthComboBox.Text
-                    Case GetResourceString(242284), GetResourceString(242292)
+                    Case StringTable.StringTable.GetResourceString(242284), StringTable.StringTable.GetResourceString(242292)
                         상점읽어오기_2025(SelectedDealer)
                         기사읽어오기_2025(SelectedDealer)
-                        If MonthComboBox.Text = GetResourceString(242300) Then
-                            원본기사_복사하기_2025("", GetResourceString(242308))
-                        ElseIf MonthComboBox.Text = GetResourceString(242316) Then
+                        If MonthComboBox.Text = StringTable.StringTable.GetResourceString(242300) Then
+                            원본기사_복사하기_2025("", StringTable.StringTable.GetResourceString(242308))
+                        ElseIf MonthComboBox.Text = StringTable.StringTable.GetResourceString(242316) Then
                             원본상점_복사하기_2025("", "")
                         End If
-                    Case GetResourceString(242324)
+                    Case StringTable.StringTable.GetResourceString(242324)
                         StatusLabel.Text = SelectedDealer
                 End Select
             End If
@@ -119,7 +119,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                 _isDirty = False
             Else
                 If CategoryBox.Text = "" Then
-                    MsgBox(GetResourceString(242334), MsgBoxStyle.Critical)
+                    MsgBox(StringTable.StringTable.GetResourceString(242334), MsgBoxStyle.Critical)
                     TypeBox.SelectedIndex = -1
                     Application.DoEvents()
                     CategoryBox.Focus()
@@ -128,29 +128,29 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                 End If
                 TotalLabel2.Text = ""
                 Select Case CategoryBox.Text
-                    Case GetResourceString(242398)
+                    Case StringTable.StringTable.GetResourceString(242398)
                         EditMode = 22
                         상점읽어오기_2025(SelectedDealer)
                         기사읽어오기_2025(SelectedDealer)
-                        원본상점_복사하기_2025(SearchKeyword, GetResourceString(242406))
+                        원본상점_복사하기_2025(SearchKeyword, StringTable.StringTable.GetResourceString(242406))
                         TotalLabel2.BackColor = Color.FromArgb(192, 255, 192)
-                    Case GetResourceString(242414)
+                    Case StringTable.StringTable.GetResourceString(242414)
                         EditMode = 21
-                        원본기사_복사하기_2025(SearchKeyword, GetResourceString(242422))
+                        원본기사_복사하기_2025(SearchKeyword, StringTable.StringTable.GetResourceString(242422))
                         상점읽어오기_2025(SelectedDealer)
                         기사읽어오기_2025(SelectedDealer)
                         TotalLabel2.BackColor = Color.FromArgb(192, 255, 255)
-                    Case GetResourceString(242430)
+                    Case StringTable.StringTable.GetResourceString(242430)
                         TotalLabel2.Text = _articleCodeInput
                         TotalLabel2.BackColor = Color.Yellow
-                    Case GetResourceString(242440)
+                    Case StringTable.StringTable.GetResourceString(242440)
                         TotalLabel2.Text = ReportBuilder.ItemName
                         TotalLabel2.BackColor = Color.White
-                    Case GetResourceString(242448)
+                    Case StringTable.StringTable.GetResourceString(242448)
                         TotalLabel2.Text = ReportBuilder.Category
                         TotalLabel2.BackColor = Color.White
-                    Case GetResourceString(242456)
-                        TotalLabel2.Text = GetResourceString(242464)
+                    Case StringTable.StringTable.GetResourceString(242456)
+                        TotalLabel2.Text = StringTable.StringTable.GetResourceString(242464)
                         TotalLabel2.BackColor = Color.White
                 End Select
             End If
@@ -167,7 +167,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     End Sub
 
     Private Sub OnDateBoxMouseClick(sender As Object, e As MouseEventArgs)
-        DatePickerHelper.PickDateIntoMaskedBoxAlternate(PhoneMaskBox, GetResourceString(242472))
+        DatePickerHelper.PickDateIntoMaskedBoxAlternate(PhoneMaskBox, StringTable.StringTable.GetResourceString(242472))
     End Sub
 
     Private Sub OnViewSettingsClick(sender As Object, e As EventArgs)
@@ -184,7 +184,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
 
         SelectedRowIndex = e.RowIndex
         ' The value of the 사원번호 cell decides which of the two row readers parses this row.
-        If ItemsGrid.Rows(e.RowIndex).Cells("사원번호").Value.ToString = GetResourceString(242496) Then
+        If ItemsGrid.Rows(e.RowIndex).Cells("사원번호").Value.ToString = StringTable.StringTable.GetResourceString(242496) Then
             선택된_자료읽기_2025_NEW(e.RowIndex)
         Else
             선택된_자료읽기_2025_OLD(e.RowIndex)
@@ -243,25 +243,25 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         CategoryBox.Text = S2
 
         Select Case S2
-            Case GetResourceString(242650)
-                TotalLabel2.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242658)).Value.ToString
-            Case GetResourceString(242670)
-                TotalLabel2.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242678)).Value.ToString
+            Case StringTable.StringTable.GetResourceString(242650)
+                TotalLabel2.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242658)).Value.ToString
+            Case StringTable.StringTable.GetResourceString(242670)
+                TotalLabel2.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242678)).Value.ToString
             Case "상점", "업체"
-                S3 = ItemsGrid.Rows(I_re).Cells(GetResourceString(242718)).Value.ToString
+                S3 = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242718)).Value.ToString
                 If S3 = "" Then
-                    TotalLabel2.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242732)).Value.ToString
-                    TypeBox.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242744)).Value.ToString
+                    TotalLabel2.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242732)).Value.ToString
+                    TypeBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242744)).Value.ToString
                 Else
-                    TotalLabel2.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242756)).Value.ToString
-                    TypeBox.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242770)).Value.ToString
+                    TotalLabel2.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242756)).Value.ToString
+                    TypeBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242770)).Value.ToString
                 End If
-            Case GetResourceString(242784)
+            Case StringTable.StringTable.GetResourceString(242784)
                 TotalLabel2.Text = SourceArticleText
-            Case GetResourceString(242792)
+            Case StringTable.StringTable.GetResourceString(242792)
                 TotalLabel2.Text = ReportBuilder.Category
-            Case GetResourceString(242800)
-                TotalLabel2.Text = GetResourceString(242810)
+            Case StringTable.StringTable.GetResourceString(242800)
+                TotalLabel2.Text = StringTable.StringTable.GetResourceString(242810)
         End Select
 
         ' This runs after the Select above, so it replaces any TypeBox text set in the 상점/업체
@@ -272,11 +272,11 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         ' would swallow the user's next real choice.
         _hasSelection = False : _isDirty = False
 
-        DateMaskBox.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242832)).Value.ToString
-        AccountMaskBox.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242844)).Value.ToString
-        PaymentComboBox.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242856)).Value.ToString
-        NameTextBox.Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242868)).Value.ToString
-        CType(RateInput, TextBox).Text = ItemsGrid.Rows(I_re).Cells(GetResourceString(242876)).Value.ToString
+        DateMaskBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242832)).Value.ToString
+        AccountMaskBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242844)).Value.ToString
+        PaymentComboBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242856)).Value.ToString
+        NameTextBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242868)).Value.ToString
+        CType(RateInput, TextBox).Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242876)).Value.ToString
         월자동차감설정확인()
         CType(LimitInput, TextBox).Text = ItemsGrid.Rows(I_re).Cells("출금메모").Value.ToString
         ' Only the exact text "적용안함" turns the option off. Any other value, including an empty

@@ -26,24 +26,24 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
             Case 추가결제방식선택_노조입금
                 Me.GetDetailPanel2().Visible = False
                 CType(Me.LimitInput, TextBox).Text = 추가결제_노조입금처리
-                Me.GetMonthComboBox().Text = GetResourceString(243182)
+                Me.GetMonthComboBox().Text = StringTable.StringTable.GetResourceString(243182)
                 Me.EnableCheckBox.Visible = True
-                Me.EnableCheckBox.Text = GetResourceString(243190)
+                Me.EnableCheckBox.Text = StringTable.StringTable.GetResourceString(243190)
                 Me.GetDetailPanel().Visible = True
-                Me.CategoryBox.Text = GetResourceString(243222)
+                Me.CategoryBox.Text = StringTable.StringTable.GetResourceString(243222)
 
             Case 추가결제방식선택_월차감후미수금처리, 추가결제방식선택_월차감후진행, 추가결제_미수금자동연결처리값, 추가결제_미수금처리필요
                 ' When the month and category already hold these two values, nothing on the screen
                 ' is changed.
-                If Me.GetMonthComboBox().Text = GetResourceString(243292) And Me.CategoryBox.Text = GetResourceString(243300) Then
+                If Me.GetMonthComboBox().Text = StringTable.StringTable.GetResourceString(243292) And Me.CategoryBox.Text = StringTable.StringTable.GetResourceString(243300) Then
                 Else
                     Me.GetDetailPanel2().Visible = False
-                    Me.StatusLabel.Text = GetResourceString(243308)
+                    Me.StatusLabel.Text = StringTable.StringTable.GetResourceString(243308)
                     Me.EnableCheckBox.Visible = False
-                    Me.EnableCheckBox.Text = Me.GetCategoryComboBox().Text & GetResourceString(243378)
+                    Me.EnableCheckBox.Text = Me.GetCategoryComboBox().Text & StringTable.StringTable.GetResourceString(243378)
                     Me.GetDetailPanel().Visible = False
                     Me.HintLabel.Text = Me.GetCategoryComboBox().Text
-                    Me.CategoryBox.Text = GetResourceString(243398)
+                    Me.CategoryBox.Text = StringTable.StringTable.GetResourceString(243398)
                 End If
 
             Case 추가결제_기사입금
@@ -51,10 +51,10 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                 Me.EnableCheckBox.Visible = False
                 Me.EnableCheckBox.Text = 추가결제_입금자적요입력할때까지비워주세요
                 Me.GetDetailPanel().Visible = False
-                Me.HintLabel.Text = GetResourceString(243452)
-                Me.StatusLabel.Text = GetResourceString(243468)
-                Me.CategoryBox.Text = GetResourceString(243538)
-                Me.CategoryBox.Text = GetResourceString(243548)
+                Me.HintLabel.Text = StringTable.StringTable.GetResourceString(243452)
+                Me.StatusLabel.Text = StringTable.StringTable.GetResourceString(243468)
+                Me.CategoryBox.Text = StringTable.StringTable.GetResourceString(243538)
+                Me.CategoryBox.Text = StringTable.StringTable.GetResourceString(243548)
             Case Else
                 Me.GetDetailPanel2().Visible = False
                 Me.EnableCheckBox.Visible = False
@@ -89,7 +89,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     ''' </summary>
     Sub 원본상점_복사하기_2025(S_검색단어 As String, S_입출 As String)
 
-        Me.DetailGrid.Columns(0).HeaderText = S_입출 & GetResourceString(243814)
+        Me.DetailGrid.Columns(0).HeaderText = S_입출 & StringTable.StringTable.GetResourceString(243814)
         ' Header visual styles must be off, or the header BackColor set below is ignored. Deposit
         ' lists get a green header and all others get cyan.
         Me.DetailGrid.EnableHeadersVisualStyles = False
@@ -142,7 +142,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     ''' </summary>
     Sub 원본기사_복사하기_2025(S_검색단어 As String, S_입출 As String)
 
-        Me.DetailGrid.Columns(0).HeaderText = S_입출 & GetResourceString(243834)
+        Me.DetailGrid.Columns(0).HeaderText = S_입출 & StringTable.StringTable.GetResourceString(243834)
         Me.DetailGrid.EnableHeadersVisualStyles = False
         If S_입출 = 공통_입금 Then
             Me.DetailGrid.ColumnHeadersDefaultCellStyle.BackColor = Color.FromArgb(192, 255, 192)

@@ -77,15 +77,15 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
         Dim l_복사하려는_콜타입_번호_btn01789 As Integer = 0
         ' Rows whose call type is not an integer get no menu and no driver details.
-        If Not Integer.TryParse(WaitingCallGrid.Rows(g.RowIndex).Cells(GetResourceString(502556)).Value.ToString, l_복사하려는_콜타입_번호_btn01789) Then Exit Sub
+        If Not Integer.TryParse(WaitingCallGrid.Rows(g.RowIndex).Cells(StringTable.StringTable.GetResourceString(502556)).Value.ToString, l_복사하려는_콜타입_번호_btn01789) Then Exit Sub
 
         If g.Button = Windows.Forms.MouseButtons.Right Then
-            DriverName = WaitingCallGrid.Rows(g.RowIndex).Cells(GetResourceString(502564)).Value.ToString.Trim
-            선택기사명 = WaitingCallGrid.Rows(g.RowIndex).Cells(GetResourceString(502572)).Value.ToString.Trim
-            ReceiptNo = WaitingCallGrid.Rows(g.RowIndex).Cells(GetResourceString(502580)).Value.ToString.Trim
+            DriverName = WaitingCallGrid.Rows(g.RowIndex).Cells(StringTable.StringTable.GetResourceString(502564)).Value.ToString.Trim
+            선택기사명 = WaitingCallGrid.Rows(g.RowIndex).Cells(StringTable.StringTable.GetResourceString(502572)).Value.ToString.Trim
+            ReceiptNo = WaitingCallGrid.Rows(g.RowIndex).Cells(StringTable.StringTable.GetResourceString(502580)).Value.ToString.Trim
             ' Val reads only the leading number, so "12abc" gives 12 and a non-numeric text gives
             ' 0.
-            Amount = CLng(Val(WaitingCallGrid.Rows(g.RowIndex).Cells(GetResourceString(502598)).Value.ToString.Trim))
+            Amount = CLng(Val(WaitingCallGrid.Rows(g.RowIndex).Cells(StringTable.StringTable.GetResourceString(502598)).Value.ToString.Trim))
 
             If l_복사하려는_콜타입_번호_btn01789 <= 0 Then
 

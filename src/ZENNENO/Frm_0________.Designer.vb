@@ -43,7 +43,7 @@ Partial Class Frm_0_대리점암호입력
         '
         Me.IdTextBox.BackColor = System.Drawing.Color.White
         Me.IdTextBox.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.IdTextBox.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(814244), 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.IdTextBox.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(814244), 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.IdTextBox.ForeColor = System.Drawing.Color.Black
         Me.IdTextBox.Location = New System.Drawing.Point(186, 187)
         Me.IdTextBox.Name = "txt아이디"
@@ -54,7 +54,7 @@ Partial Class Frm_0_대리점암호입력
         '
         Me.PasswordTextBox.BackColor = System.Drawing.Color.White
         Me.PasswordTextBox.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.PasswordTextBox.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(814268), 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.PasswordTextBox.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(814268), 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.PasswordTextBox.ForeColor = System.Drawing.Color.Black
         Me.PasswordTextBox.Location = New System.Drawing.Point(186, 242)
         Me.PasswordTextBox.Name = "txt암호"
@@ -68,7 +68,7 @@ Partial Class Frm_0_대리점암호입력
         Me.RememberCheckBox.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(247, Byte), Integer))
         Me.RememberCheckBox.Checked = True
         Me.RememberCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.RememberCheckBox.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(814290), 12.0!)
+        Me.RememberCheckBox.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(814290), 12.0!)
         Me.RememberCheckBox.ForeColor = System.Drawing.Color.Navy
         Me.RememberCheckBox.Location = New System.Drawing.Point(186, 313)
         Me.RememberCheckBox.Name = "chk암호기억"
@@ -91,7 +91,7 @@ Partial Class Frm_0_대리점암호입력
         'SizeLabel
         '
         Me.SizeLabel.BackColor = System.Drawing.Color.White
-        Me.SizeLabel.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(814350), 21.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.SizeLabel.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(814350), 21.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.SizeLabel.ForeColor = System.Drawing.Color.Navy
         Me.SizeLabel.Location = New System.Drawing.Point(13, 14)
         Me.SizeLabel.Name = "label_size"
@@ -177,7 +177,7 @@ Partial Class Frm_0_대리점암호입력
         Me.FooterLabel.BorderColor = System.Drawing.Color.Black
         Me.FooterLabel.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Solid
         Me.FooterLabel.BorderWidth = 1.0!
-        Me.FooterLabel.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(814568), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.FooterLabel.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(814568), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.FooterLabel.Image = Nothing
         Me.FooterLabel.Location = New System.Drawing.Point(353, 419)
         Me.FooterLabel.Name = "T_new_ver"

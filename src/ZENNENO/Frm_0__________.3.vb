@@ -93,7 +93,7 @@ Partial Public Class Frm_0_설정_지연시간설정
     ''' The key is looked up once per form instance, at construction, and is not refreshed while the
     ''' form is open.
     ''' </summary>
-    Private _configKey As String = ResourceStrings.StringLookup.GetResourceString(933488)
+    Private _configKey As String = StringTable.StringTable.GetResourceString(933488)
 
     ''' <summary>
     ''' Every control field below stays Nothing until InitializeComponent runs, so any setup that

@@ -22,50 +22,50 @@ Partial Public Class Frm_F_추가지출_옵션설정
         _cellValues(11) = NoteTextBox.Text
         _cellValues(12) = GetRateInput.TextNoComma
 
-        If GetModeCombo.Text = StringLookup.GetResourceString(848848) Then
+        If GetModeCombo.Text = StringTable.StringTable.GetResourceString(848848) Then
             _cellValues(13) = SortCombo.Text
         Else
             _cellValues(13) = GetModeCombo.Text
         End If
 
-        If PeriodCombo.Text = StringLookup.GetResourceString(848866) Then
-            If TypeCombo.Text = StringLookup.GetResourceString(848876) Then
+        If PeriodCombo.Text = StringTable.StringTable.GetResourceString(848866) Then
+            If TypeCombo.Text = StringTable.StringTable.GetResourceString(848876) Then
                 _cellValues(6) = ""
             End If
-            If TypeCombo.Text = StringLookup.GetResourceString(848884) Then
+            If TypeCombo.Text = StringTable.StringTable.GetResourceString(848884) Then
                 _cellValues(7) = ""
             End If
         End If
 
         Select Case CategoryCombo.Text
 
-            Case StringLookup.GetResourceString(848892)
+            Case StringTable.StringTable.GetResourceString(848892)
                 _cellValues(14) = LimitInput.TextNoComma
-                _cellValues(16) = StringLookup.GetResourceString(848906)
-                _cellValues(15) = StringLookup.GetResourceString(848920)
+                _cellValues(16) = StringTable.StringTable.GetResourceString(848906)
+                _cellValues(15) = StringTable.StringTable.GetResourceString(848920)
 
-            Case StringLookup.GetResourceString(848926)
+            Case StringTable.StringTable.GetResourceString(848926)
                 _cellValues(14) = LimitInput.TextNoComma
-                _cellValues(16) = StringLookup.GetResourceString(848940)
-                _cellValues(15) = StringLookup.GetResourceString(848954)
+                _cellValues(16) = StringTable.StringTable.GetResourceString(848940)
+                _cellValues(15) = StringTable.StringTable.GetResourceString(848954)
 
             Case Else
                 _cellValues(14) = ""
                 _cellValues(16) = ""
-                _cellValues(15) = StringLookup.GetResourceString(848960)
+                _cellValues(15) = StringTable.StringTable.GetResourceString(848960)
 
         End Select
 
-        If PeriodCombo.Text = StringLookup.GetResourceString(848966) And TypeCombo.Text = StringLookup.GetResourceString(848974) Then
+        If PeriodCombo.Text = StringTable.StringTable.GetResourceString(848966) And TypeCombo.Text = StringTable.StringTable.GetResourceString(848974) Then
             _cellValues(17) = CurrencyCombo.Text
         Else
             _cellValues(17) = ""
         End If
 
         If GetApplyCheckBox.Checked = True Then
-            _cellValues(CheckFlagIndex) = StringLookup.GetResourceString(848982)
+            _cellValues(CheckFlagIndex) = StringTable.StringTable.GetResourceString(848982)
         Else
-            _cellValues(CheckFlagIndex) = StringLookup.GetResourceString(848988)
+            _cellValues(CheckFlagIndex) = StringTable.StringTable.GetResourceString(848988)
         End If
 
     End Sub
@@ -76,13 +76,13 @@ Partial Public Class Frm_F_추가지출_옵션설정
 
         Select Case CategoryCombo.Text
 
-            Case StringLookup.GetResourceString(848994)
+            Case StringTable.StringTable.GetResourceString(848994)
                 GetBodyPanel.Visible = False
                 GetUnitLabel.Visible = True
                 OptionsPanel.Visible = False
-                LimitInput.Text = StringLookup.GetResourceString(849006)
+                LimitInput.Text = StringTable.StringTable.GetResourceString(849006)
                 GetAmountLabel.Visible = True
-                GetAmountLabel.Text = StringLookup.GetResourceString(849012)
+                GetAmountLabel.Text = StringTable.StringTable.GetResourceString(849012)
 
                 GetSummaryPanel.Visible = True
                 GetHeaderPanel.Visible = True
@@ -95,11 +95,11 @@ Partial Public Class Frm_F_추가지출_옵션설정
                 GetModeCombo.Visible = True
 
 
-            Case StringLookup.GetResourceString(849038)
+            Case StringTable.StringTable.GetResourceString(849038)
                 GetBodyPanel.Visible = True
                 GetUnitLabel.Visible = False
                 OptionsPanel.Visible = False
-                LimitInput.Text = StringLookup.GetResourceString(849048)
+                LimitInput.Text = StringTable.StringTable.GetResourceString(849048)
                 GetHeaderPanel.Visible = True
                 GetHeaderPanel.Enabled = True
                 GetAmountLabel.Visible = False
@@ -111,18 +111,18 @@ Partial Public Class Frm_F_추가지출_옵션설정
                 GetStatusLabel.Visible = True
                 GetModeCombo.Visible = True
 
-            Case StringLookup.GetResourceString(849054)
+            Case StringTable.StringTable.GetResourceString(849054)
                 GetBodyPanel.Visible = False
                 GetUnitLabel.Visible = True
                 OptionsPanel.Visible = False
-                LimitInput.Text = StringLookup.GetResourceString(849074)
-                PeriodCombo.Text = StringLookup.GetResourceString(849080)
+                LimitInput.Text = StringTable.StringTable.GetResourceString(849074)
+                PeriodCombo.Text = StringTable.StringTable.GetResourceString(849080)
                 PeriodCombo.Enabled = False
                 GetAmountLabel.Visible = True
-                GetAmountLabel.Text = StringLookup.GetResourceString(849088)
+                GetAmountLabel.Text = StringTable.StringTable.GetResourceString(849088)
                 GetSummaryPanel.Visible = True
-                TypeCombo.Text = StringLookup.GetResourceString(849120)
-                GetModeCombo.Text = StringLookup.GetResourceString(849130)
+                TypeCombo.Text = StringTable.StringTable.GetResourceString(849120)
+                GetModeCombo.Text = StringTable.StringTable.GetResourceString(849130)
                 GetHeaderPanel.Visible = True
                 GetHeaderPanel.Enabled = True
                 TypeCombo.Enabled = True
@@ -130,22 +130,22 @@ Partial Public Class Frm_F_추가지출_옵션설정
                 GetStatusLabel.Visible = True
                 GetModeCombo.Visible = True
 
-            Case StringLookup.GetResourceString(849148), StringLookup.GetResourceString(849158), StringLookup.GetResourceString(849174), StringLookup.GetResourceString(849190)
+            Case StringTable.StringTable.GetResourceString(849148), StringTable.StringTable.GetResourceString(849158), StringTable.StringTable.GetResourceString(849174), StringTable.StringTable.GetResourceString(849190)
 
-                If PeriodCombo.Text = StringLookup.GetResourceString(849208) And TypeCombo.Text = StringLookup.GetResourceString(849216) Then
+                If PeriodCombo.Text = StringTable.StringTable.GetResourceString(849208) And TypeCombo.Text = StringTable.StringTable.GetResourceString(849216) Then
                 Else
                     GetBodyPanel.Visible = False
                     GetUnitLabel.Visible = True
                     OptionsPanel.Visible = True
-                    StatusLabel.Text = StringLookup.GetResourceString(849224)
+                    StatusLabel.Text = StringTable.StringTable.GetResourceString(849224)
                     GetAmountLabel.Visible = False
-                    GetAmountLabel.Text = CategoryCombo.Text & StringLookup.GetResourceString(849294)
+                    GetAmountLabel.Text = CategoryCombo.Text & StringTable.StringTable.GetResourceString(849294)
                     GetSummaryPanel.Visible = False
 
                     HintLabel.Text = CategoryCombo.Text
-                    TypeCombo.Text = StringLookup.GetResourceString(849314)
+                    TypeCombo.Text = StringTable.StringTable.GetResourceString(849314)
                     GetHeaderPanel.Visible = True
-                    GetModeCombo.Text = StringLookup.GetResourceString(849324)
+                    GetModeCombo.Text = StringTable.StringTable.GetResourceString(849324)
                     TypeCombo.Enabled = True
 
                     If GetFixedAmountRadio.Checked Then
@@ -162,20 +162,20 @@ Partial Public Class Frm_F_추가지출_옵션설정
 
                 End If
 
-            Case StringLookup.GetResourceString(849342)
+            Case StringTable.StringTable.GetResourceString(849342)
                 GetBodyPanel.Visible = False
                 GetUnitLabel.Visible = True
                 OptionsPanel.Visible = True
                 GetAmountLabel.Visible = False
-                GetAmountLabel.Text = StringLookup.GetResourceString(849356)
+                GetAmountLabel.Text = StringTable.StringTable.GetResourceString(849356)
                 GetSummaryPanel.Visible = False
-                HintLabel.Text = StringLookup.GetResourceString(849386)
-                StatusLabel.Text = StringLookup.GetResourceString(849402)
-                TypeCombo.Text = StringLookup.GetResourceString(849472)
+                HintLabel.Text = StringTable.StringTable.GetResourceString(849386)
+                StatusLabel.Text = StringTable.StringTable.GetResourceString(849402)
+                TypeCombo.Text = StringTable.StringTable.GetResourceString(849472)
                 GetHeaderPanel.Visible = True
-                GetModeCombo.Text = StringLookup.GetResourceString(849482)
+                GetModeCombo.Text = StringTable.StringTable.GetResourceString(849482)
                 TypeCombo.Enabled = True
-                TypeCombo.Text = StringLookup.GetResourceString(849500)
+                TypeCombo.Text = StringTable.StringTable.GetResourceString(849500)
 
                 If GetFixedAmountRadio.Checked Then
                     GetHeaderPanel.Enabled = True
@@ -223,18 +223,18 @@ Partial Public Class Frm_F_추가지출_옵션설정
                 Me.Close()
 
             Case 1
-                Gita_Con = StringLookup.GetResourceString(849508) & _clickedValue & StringLookup.GetResourceString(849540)
+                Gita_Con = StringTable.StringTable.GetResourceString(849508) & _clickedValue & StringTable.StringTable.GetResourceString(849540)
             Case 2
-                Gita_Con = StringLookup.GetResourceString(849548) & _clickedValue & StringLookup.GetResourceString(849578)
+                Gita_Con = StringTable.StringTable.GetResourceString(849548) & _clickedValue & StringTable.StringTable.GetResourceString(849578)
             Case 3
-                Gita_Con = StringLookup.GetResourceString(849586) & _clickedValue & StringLookup.GetResourceString(849616)
+                Gita_Con = StringTable.StringTable.GetResourceString(849586) & _clickedValue & StringTable.StringTable.GetResourceString(849616)
 
         End Select
 
-        If SessionState.ConnectionSettings.CompanyCode = StringLookup.GetResourceString(849626) Then
-            Gita_Con = Gita_Con & StringLookup.GetResourceString(849636) & SessionState.ConnectionSettings.DatabaseName & StringLookup.GetResourceString(849672)
+        If SessionState.ConnectionSettings.CompanyCode = StringTable.StringTable.GetResourceString(849626) Then
+            Gita_Con = Gita_Con & StringTable.StringTable.GetResourceString(849636) & SessionState.ConnectionSettings.DatabaseName & StringTable.StringTable.GetResourceString(849672)
         End If
-        Gita_Con = Gita_Con & StringLookup.GetResourceString(849682)
+        Gita_Con = Gita_Con & StringTable.StringTable.GetResourceString(849682)
 
         Dim iColumnHeader As Integer
         Dim iColumnIndex As Integer
@@ -246,25 +246,25 @@ Partial Public Class Frm_F_추가지출_옵션설정
 
         Dim SQL As String
 
-        SQL = StringLookup.GetResourceString(849752)
-        SQL = SQL + StringLookup.GetResourceString(849770)
-        SQL = SQL + StringLookup.GetResourceString(849846)
-        SQL = SQL + StringLookup.GetResourceString(849928)
-        SQL = SQL + StringLookup.GetResourceString(850226)
-        SQL = SQL + StringLookup.GetResourceString(850474)
-        SQL = SQL + StringLookup.GetResourceString(850544)
-        SQL = SQL + StringLookup.GetResourceString(850570)
-        SQL = SQL + StringLookup.GetResourceString(850654)
-        SQL = SQL + StringLookup.GetResourceString(850738)
-        SQL = SQL + StringLookup.GetResourceString(850810)
-        SQL = SQL + StringLookup.GetResourceString(850894)
-        SQL = SQL + StringLookup.GetResourceString(851038)
-        SQL = SQL + StringLookup.GetResourceString(851096)
+        SQL = StringTable.StringTable.GetResourceString(849752)
+        SQL = SQL + StringTable.StringTable.GetResourceString(849770)
+        SQL = SQL + StringTable.StringTable.GetResourceString(849846)
+        SQL = SQL + StringTable.StringTable.GetResourceString(849928)
+        SQL = SQL + StringTable.StringTable.GetResourceString(850226)
+        SQL = SQL + StringTable.StringTable.GetResourceString(850474)
+        SQL = SQL + StringTable.StringTable.GetResourceString(850544)
+        SQL = SQL + StringTable.StringTable.GetResourceString(850570)
+        SQL = SQL + StringTable.StringTable.GetResourceString(850654)
+        SQL = SQL + StringTable.StringTable.GetResourceString(850738)
+        SQL = SQL + StringTable.StringTable.GetResourceString(850810)
+        SQL = SQL + StringTable.StringTable.GetResourceString(850894)
+        SQL = SQL + StringTable.StringTable.GetResourceString(851038)
+        SQL = SQL + StringTable.StringTable.GetResourceString(851096)
         SQL = SQL + Gita_Con
-        SQL = SQL + StringLookup.GetResourceString(851138)
+        SQL = SQL + StringTable.StringTable.GetResourceString(851138)
 
         If DataLayer.DataAccess3.SqlHelper.GetDatatable(SQL, _dataAdapter2, _itemTable) = False Then
-            Call MessageBox.Show(StringLookup.GetResourceString(851182))
+            Call MessageBox.Show(StringTable.StringTable.GetResourceString(851182))
             Exit Sub
         End If
 
@@ -282,19 +282,19 @@ Partial Public Class Frm_F_추가지출_옵션설정
 
             For iRowIndex = 0 To GetExpenseGrid2.RowCount - 1
 
-                If GetExpenseGrid2.Rows(iRowIndex).Cells(StringLookup.GetResourceString(851236)).Value.ToString.Trim.Length > 1 Then
-                    Val2 = Mid(GetExpenseGrid2.Rows(iRowIndex).Cells(StringLookup.GetResourceString(851248)).Value.ToString.Trim, 1, 1)
-                    Val1 = Mid(GetExpenseGrid2.Rows(iRowIndex).Cells(StringLookup.GetResourceString(851260)).Value.ToString.Trim, 2, 1)
+                If GetExpenseGrid2.Rows(iRowIndex).Cells(StringTable.StringTable.GetResourceString(851236)).Value.ToString.Trim.Length > 1 Then
+                    Val2 = Mid(GetExpenseGrid2.Rows(iRowIndex).Cells(StringTable.StringTable.GetResourceString(851248)).Value.ToString.Trim, 1, 1)
+                    Val1 = Mid(GetExpenseGrid2.Rows(iRowIndex).Cells(StringTable.StringTable.GetResourceString(851260)).Value.ToString.Trim, 2, 1)
                     Val3 = ""
                     Val_chul = ""
 
-                    출금처_내용만들기(GetExpenseGrid2.Rows(iRowIndex).Cells(StringLookup.GetResourceString(851272)).Value.ToString.Trim, Val3, Val_chul)
+                    출금처_내용만들기(GetExpenseGrid2.Rows(iRowIndex).Cells(StringTable.StringTable.GetResourceString(851272)).Value.ToString.Trim, Val3, Val_chul)
 
-                    GetExpenseGrid2.Rows(iRowIndex).Cells(StringLookup.GetResourceString(851284)).Value = Val3 & StringLookup.GetResourceString(851294) & Val_chul
+                    GetExpenseGrid2.Rows(iRowIndex).Cells(StringTable.StringTable.GetResourceString(851284)).Value = Val3 & StringTable.StringTable.GetResourceString(851294) & Val_chul
 
                 End If
 
-                If GetExpenseGrid2.Rows(iRowIndex).Cells(StringLookup.GetResourceString(851302)).Value.ToString.Trim = StringLookup.GetResourceString(851314) Then
+                If GetExpenseGrid2.Rows(iRowIndex).Cells(StringTable.StringTable.GetResourceString(851302)).Value.ToString.Trim = StringTable.StringTable.GetResourceString(851314) Then
 
                     For KK = 0 To GetExpenseGrid2.ColumnCount - 1
                         GetExpenseGrid2.Rows(iRowIndex).Cells(KK).Style.BackColor = Color.FromArgb(255, 192, 192)
@@ -318,20 +318,20 @@ Partial Public Class Frm_F_추가지출_옵션설정
 
         End Select
 
-        GetExpenseGrid2.Columns(StringLookup.GetResourceString(851320)).Visible = False
-        GetExpenseGrid2.Columns(StringLookup.GetResourceString(851332)).DefaultCellStyle.Format = StringLookup.GetResourceString(851344)
-        GetExpenseGrid2.Columns(StringLookup.GetResourceString(851370)).DefaultCellStyle.Format = StringLookup.GetResourceString(851382)
-        GetExpenseGrid2.Columns(StringLookup.GetResourceString(851404)).Width = 80
-        GetExpenseGrid2.Columns(StringLookup.GetResourceString(851416)).Width = 80
-        GetExpenseGrid2.Columns(StringLookup.GetResourceString(851428)).Width = 80
-        GetExpenseGrid2.Columns(StringLookup.GetResourceString(851438)).Visible = False
-        GetExpenseGrid2.Columns(StringLookup.GetResourceString(851452)).Visible = False
+        GetExpenseGrid2.Columns(StringTable.StringTable.GetResourceString(851320)).Visible = False
+        GetExpenseGrid2.Columns(StringTable.StringTable.GetResourceString(851332)).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(851344)
+        GetExpenseGrid2.Columns(StringTable.StringTable.GetResourceString(851370)).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(851382)
+        GetExpenseGrid2.Columns(StringTable.StringTable.GetResourceString(851404)).Width = 80
+        GetExpenseGrid2.Columns(StringTable.StringTable.GetResourceString(851416)).Width = 80
+        GetExpenseGrid2.Columns(StringTable.StringTable.GetResourceString(851428)).Width = 80
+        GetExpenseGrid2.Columns(StringTable.StringTable.GetResourceString(851438)).Visible = False
+        GetExpenseGrid2.Columns(StringTable.StringTable.GetResourceString(851452)).Visible = False
 
     End Sub
 
     Private Sub UpdateDealerNoticeVisibility(sender As Object, e As EventArgs)
 
-        If TypeCombo.Text = StringLookup.GetResourceString(851464) And PeriodCombo.Text = StringLookup.GetResourceString(851472) And GetPercentRadio.Checked = True And CategoryCombo.Text = StringLookup.GetResourceString(851480) Then
+        If TypeCombo.Text = StringTable.StringTable.GetResourceString(851464) And PeriodCombo.Text = StringTable.StringTable.GetResourceString(851472) And GetPercentRadio.Checked = True And CategoryCombo.Text = StringTable.StringTable.GetResourceString(851480) Then
             FooterPanel.Visible = True
         Else
             FooterPanel.Visible = False

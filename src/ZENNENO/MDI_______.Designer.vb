@@ -81,330 +81,330 @@ Partial Class MDI_카드결제선택
         '
         'ContentsMenuItem
         '
-        Me.ContentsMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457040)
+        Me.ContentsMenuItem.Name = StringTable.StringTable.GetResourceString(1457040)
         Me.ContentsMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F1
-        Me.ContentsMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1457094)
+        Me.ContentsMenuItem.Text = StringTable.StringTable.GetResourceString(1457094)
         '
         'HelpMenu
         '
         Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContentsMenuItem, Me.IndexMenuItem, Me.SearchMenuItem, Me.HelpSeparator, Me.AboutMenuItem})
-        Me.HelpMenu.Name = Global.StringTable.StringTable.GetResourceString(1457116)
-        Me.HelpMenu.Text = Global.StringTable.StringTable.GetResourceString(1457136)
+        Me.HelpMenu.Name = StringTable.StringTable.GetResourceString(1457116)
+        Me.HelpMenu.Text = StringTable.StringTable.GetResourceString(1457136)
         '
         'IndexMenuItem
         '
-        Me.IndexMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1457154)), System.Drawing.Image)
+        Me.IndexMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1457154)), System.Drawing.Image)
         Me.IndexMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.IndexMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457214)
-        Me.IndexMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1457262)
+        Me.IndexMenuItem.Name = StringTable.StringTable.GetResourceString(1457214)
+        Me.IndexMenuItem.Text = StringTable.StringTable.GetResourceString(1457262)
         '
         'SearchMenuItem
         '
-        Me.SearchMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1457278)), System.Drawing.Image)
+        Me.SearchMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1457278)), System.Drawing.Image)
         Me.SearchMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.SearchMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457340)
-        Me.SearchMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1457390)
+        Me.SearchMenuItem.Name = StringTable.StringTable.GetResourceString(1457340)
+        Me.SearchMenuItem.Text = StringTable.StringTable.GetResourceString(1457390)
         '
         'HelpSeparator
         '
-        Me.HelpSeparator.Name = Global.StringTable.StringTable.GetResourceString(1457406)
+        Me.HelpSeparator.Name = StringTable.StringTable.GetResourceString(1457406)
         '
         'AboutMenuItem
         '
-        Me.AboutMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457448)
-        Me.AboutMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1457496)
+        Me.AboutMenuItem.Name = StringTable.StringTable.GetResourceString(1457448)
+        Me.AboutMenuItem.Text = StringTable.StringTable.GetResourceString(1457496)
         '
         'ArrangeIconsMenuItem
         '
-        Me.ArrangeIconsMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457518)
-        Me.ArrangeIconsMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1457580)
+        Me.ArrangeIconsMenuItem.Name = StringTable.StringTable.GetResourceString(1457518)
+        Me.ArrangeIconsMenuItem.Text = StringTable.StringTable.GetResourceString(1457580)
         '
         'CloseAllMenuItem
         '
-        Me.CloseAllMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457604)
-        Me.CloseAllMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1457658)
+        Me.CloseAllMenuItem.Name = StringTable.StringTable.GetResourceString(1457604)
+        Me.CloseAllMenuItem.Text = StringTable.StringTable.GetResourceString(1457658)
         '
         'NewWindowMenuItem
         '
-        Me.NewWindowMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457680)
-        Me.NewWindowMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1457736)
+        Me.NewWindowMenuItem.Name = StringTable.StringTable.GetResourceString(1457680)
+        Me.NewWindowMenuItem.Text = StringTable.StringTable.GetResourceString(1457736)
         '
         'WindowsMenu
         '
         Me.WindowsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewWindowMenuItem, Me.CascadeMenuItem, Me.TileVerticalMenuItem, Me.TileHorizontalMenuItem, Me.CloseAllMenuItem, Me.ArrangeIconsMenuItem})
-        Me.WindowsMenu.Name = Global.StringTable.StringTable.GetResourceString(1457754)
-        Me.WindowsMenu.Text = Global.StringTable.StringTable.GetResourceString(1457780)
+        Me.WindowsMenu.Name = StringTable.StringTable.GetResourceString(1457754)
+        Me.WindowsMenu.Text = StringTable.StringTable.GetResourceString(1457780)
         '
         'CascadeMenuItem
         '
-        Me.CascadeMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457794)
-        Me.CascadeMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1457846)
+        Me.CascadeMenuItem.Name = StringTable.StringTable.GetResourceString(1457794)
+        Me.CascadeMenuItem.Text = StringTable.StringTable.GetResourceString(1457846)
         '
         'TileVerticalMenuItem
         '
-        Me.TileVerticalMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457870)
-        Me.TileVerticalMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1457932)
+        Me.TileVerticalMenuItem.Name = StringTable.StringTable.GetResourceString(1457870)
+        Me.TileVerticalMenuItem.Text = StringTable.StringTable.GetResourceString(1457932)
         '
         'TileHorizontalMenuItem
         '
-        Me.TileHorizontalMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1457964)
-        Me.TileHorizontalMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1458030)
+        Me.TileHorizontalMenuItem.Name = StringTable.StringTable.GetResourceString(1457964)
+        Me.TileHorizontalMenuItem.Text = StringTable.StringTable.GetResourceString(1458030)
         '
         'OptionsMenuItem
         '
-        Me.OptionsMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1458062)
-        Me.OptionsMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1458114)
+        Me.OptionsMenuItem.Name = StringTable.StringTable.GetResourceString(1458062)
+        Me.OptionsMenuItem.Text = StringTable.StringTable.GetResourceString(1458114)
         '
         'HelpToolStripButton
         '
         Me.HelpToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.HelpToolStripButton.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1458130)), System.Drawing.Image)
+        Me.HelpToolStripButton.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1458130)), System.Drawing.Image)
         Me.HelpToolStripButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.HelpToolStripButton.Name = Global.StringTable.StringTable.GetResourceString(1458184)
-        Me.HelpToolStripButton.Text = Global.StringTable.StringTable.GetResourceString(1458226)
+        Me.HelpToolStripButton.Name = StringTable.StringTable.GetResourceString(1458184)
+        Me.HelpToolStripButton.Text = StringTable.StringTable.GetResourceString(1458226)
         '
         'Separator2
         '
-        Me.Separator2.Name = Global.StringTable.StringTable.GetResourceString(1458236)
+        Me.Separator2.Name = StringTable.StringTable.GetResourceString(1458236)
         '
         'PrintPreviewButton
         '
         Me.PrintPreviewButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.PrintPreviewButton.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1458278)), System.Drawing.Image)
+        Me.PrintPreviewButton.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1458278)), System.Drawing.Image)
         Me.PrintPreviewButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.PrintPreviewButton.Name = Global.StringTable.StringTable.GetResourceString(1458348)
-        Me.PrintPreviewButton.Text = Global.StringTable.StringTable.GetResourceString(1458406)
+        Me.PrintPreviewButton.Name = StringTable.StringTable.GetResourceString(1458348)
+        Me.PrintPreviewButton.Text = StringTable.StringTable.GetResourceString(1458406)
         '
         'StatusLabel
         '
-        Me.StatusLabel.Name = Global.StringTable.StringTable.GetResourceString(1458426)
-        Me.StatusLabel.Text = Global.StringTable.StringTable.GetResourceString(1458470)
+        Me.StatusLabel.Name = StringTable.StringTable.GetResourceString(1458426)
+        Me.StatusLabel.Text = StringTable.StringTable.GetResourceString(1458470)
         '
         'StatusStrip
         '
         Me.StatusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatusLabel})
         Me.StatusStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.Table
         Me.StatusStrip.Location = New System.Drawing.Point(0, 433)
-        Me.StatusStrip.Name = Global.StringTable.StringTable.GetResourceString(1458478)
+        Me.StatusStrip.Name = StringTable.StringTable.GetResourceString(1458478)
         Me.StatusStrip.Size = New System.Drawing.Size(632, 20)
         Me.StatusStrip.TabIndex = 7
-        Me.StatusStrip.Text = Global.StringTable.StringTable.GetResourceString(1458504)
+        Me.StatusStrip.Text = StringTable.StringTable.GetResourceString(1458504)
         '
         'PrintButton
         '
         Me.PrintButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.PrintButton.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1458530)), System.Drawing.Image)
+        Me.PrintButton.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1458530)), System.Drawing.Image)
         Me.PrintButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.PrintButton.Name = Global.StringTable.StringTable.GetResourceString(1458586)
-        Me.PrintButton.Text = Global.StringTable.StringTable.GetResourceString(1458630)
+        Me.PrintButton.Name = StringTable.StringTable.GetResourceString(1458586)
+        Me.PrintButton.Text = StringTable.StringTable.GetResourceString(1458630)
         '
         'NewButton
         '
         Me.NewButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.NewButton.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1458638)), System.Drawing.Image)
+        Me.NewButton.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1458638)), System.Drawing.Image)
         Me.NewButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.NewButton.Name = Global.StringTable.StringTable.GetResourceString(1458690)
-        Me.NewButton.Text = Global.StringTable.StringTable.GetResourceString(1458730)
+        Me.NewButton.Name = StringTable.StringTable.GetResourceString(1458690)
+        Me.NewButton.Text = StringTable.StringTable.GetResourceString(1458730)
         '
         'ToolStrip
         '
         Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewButton, Me.OpenButton, Me.SaveButton, Me.Separator1, Me.PrintButton, Me.PrintPreviewButton, Me.Separator2, Me.HelpToolStripButton})
         Me.ToolStrip.Location = New System.Drawing.Point(0, 24)
-        Me.ToolStrip.Name = Global.StringTable.StringTable.GetResourceString(1458746)
+        Me.ToolStrip.Name = StringTable.StringTable.GetResourceString(1458746)
         Me.ToolStrip.Size = New System.Drawing.Size(632, 25)
         Me.ToolStrip.TabIndex = 6
-        Me.ToolStrip.Text = Global.StringTable.StringTable.GetResourceString(1458768)
+        Me.ToolStrip.Text = StringTable.StringTable.GetResourceString(1458768)
         '
         'OpenButton
         '
         Me.OpenButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.OpenButton.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1458790)), System.Drawing.Image)
+        Me.OpenButton.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1458790)), System.Drawing.Image)
         Me.OpenButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.OpenButton.Name = Global.StringTable.StringTable.GetResourceString(1458844)
-        Me.OpenButton.Text = Global.StringTable.StringTable.GetResourceString(1458886)
+        Me.OpenButton.Name = StringTable.StringTable.GetResourceString(1458844)
+        Me.OpenButton.Text = StringTable.StringTable.GetResourceString(1458886)
         '
         'SaveButton
         '
         Me.SaveButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.SaveButton.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1458894)), System.Drawing.Image)
+        Me.SaveButton.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1458894)), System.Drawing.Image)
         Me.SaveButton.ImageTransparentColor = System.Drawing.Color.Black
-        Me.SaveButton.Name = Global.StringTable.StringTable.GetResourceString(1458948)
-        Me.SaveButton.Text = Global.StringTable.StringTable.GetResourceString(1458990)
+        Me.SaveButton.Name = StringTable.StringTable.GetResourceString(1458948)
+        Me.SaveButton.Text = StringTable.StringTable.GetResourceString(1458990)
         '
         'Separator1
         '
-        Me.Separator1.Name = Global.StringTable.StringTable.GetResourceString(1458998)
+        Me.Separator1.Name = StringTable.StringTable.GetResourceString(1458998)
         '
         'PrintPreviewMenuItem
         '
-        Me.PrintPreviewMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1459040)), System.Drawing.Image)
+        Me.PrintPreviewMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1459040)), System.Drawing.Image)
         Me.PrintPreviewMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.PrintPreviewMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1459114)
-        Me.PrintPreviewMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1459176)
+        Me.PrintPreviewMenuItem.Name = StringTable.StringTable.GetResourceString(1459114)
+        Me.PrintPreviewMenuItem.Text = StringTable.StringTable.GetResourceString(1459176)
         '
         'PrintMenuItem
         '
-        Me.PrintMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1459204)), System.Drawing.Image)
+        Me.PrintMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1459204)), System.Drawing.Image)
         Me.PrintMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.PrintMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1459264)
+        Me.PrintMenuItem.Name = StringTable.StringTable.GetResourceString(1459264)
         Me.PrintMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P
-        Me.PrintMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1459312)
+        Me.PrintMenuItem.Text = StringTable.StringTable.GetResourceString(1459312)
         '
         'Separator4
         '
-        Me.Separator4.Name = Global.StringTable.StringTable.GetResourceString(1459328)
+        Me.Separator4.Name = StringTable.StringTable.GetResourceString(1459328)
         '
         'ExitMenuItem
         '
-        Me.ExitMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1459370)
-        Me.ExitMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1459416)
+        Me.ExitMenuItem.Name = StringTable.StringTable.GetResourceString(1459370)
+        Me.ExitMenuItem.Text = StringTable.StringTable.GetResourceString(1459416)
         '
         'Separator5
         '
-        Me.Separator5.Name = Global.StringTable.StringTable.GetResourceString(1459434)
+        Me.Separator5.Name = StringTable.StringTable.GetResourceString(1459434)
         '
         'PrintSetupMenuItem
         '
-        Me.PrintSetupMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1459476)
-        Me.PrintSetupMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1459534)
+        Me.PrintSetupMenuItem.Name = StringTable.StringTable.GetResourceString(1459476)
+        Me.PrintSetupMenuItem.Text = StringTable.StringTable.GetResourceString(1459534)
         '
         'SaveAsMenuItem
         '
-        Me.SaveAsMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1459548)
-        Me.SaveAsMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1459598)
+        Me.SaveAsMenuItem.Name = StringTable.StringTable.GetResourceString(1459548)
+        Me.SaveAsMenuItem.Text = StringTable.StringTable.GetResourceString(1459598)
         '
         'NewMenuItem
         '
-        Me.NewMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1459630)), System.Drawing.Image)
+        Me.NewMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1459630)), System.Drawing.Image)
         Me.NewMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.NewMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1459686)
+        Me.NewMenuItem.Name = StringTable.StringTable.GetResourceString(1459686)
         Me.NewMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N
-        Me.NewMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1459730)
+        Me.NewMenuItem.Text = StringTable.StringTable.GetResourceString(1459730)
         '
         'FileMenu
         '
         Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewMenuItem, Me.OpenMenuItem, Me.Separator3, Me.SaveMenuItem, Me.SaveAsMenuItem, Me.Separator4, Me.PrintMenuItem, Me.PrintPreviewMenuItem, Me.PrintSetupMenuItem, Me.Separator5, Me.ExitMenuItem})
         Me.FileMenu.ImageTransparentColor = System.Drawing.SystemColors.ActiveBorder
-        Me.FileMenu.Name = Global.StringTable.StringTable.GetResourceString(1459754)
-        Me.FileMenu.Text = Global.StringTable.StringTable.GetResourceString(1459774)
+        Me.FileMenu.Name = StringTable.StringTable.GetResourceString(1459754)
+        Me.FileMenu.Text = StringTable.StringTable.GetResourceString(1459774)
         '
         'OpenMenuItem
         '
-        Me.OpenMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1459790)), System.Drawing.Image)
+        Me.OpenMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1459790)), System.Drawing.Image)
         Me.OpenMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.OpenMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1459848)
+        Me.OpenMenuItem.Name = StringTable.StringTable.GetResourceString(1459848)
         Me.OpenMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O
-        Me.OpenMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1459894)
+        Me.OpenMenuItem.Text = StringTable.StringTable.GetResourceString(1459894)
         '
         'Separator3
         '
-        Me.Separator3.Name = Global.StringTable.StringTable.GetResourceString(1459910)
+        Me.Separator3.Name = StringTable.StringTable.GetResourceString(1459910)
         '
         'SaveMenuItem
         '
-        Me.SaveMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1459952)), System.Drawing.Image)
+        Me.SaveMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1459952)), System.Drawing.Image)
         Me.SaveMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.SaveMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1460010)
+        Me.SaveMenuItem.Name = StringTable.StringTable.GetResourceString(1460010)
         Me.SaveMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S
-        Me.SaveMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1460056)
+        Me.SaveMenuItem.Text = StringTable.StringTable.GetResourceString(1460056)
         '
         'MenuStrip
         '
         Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenu, Me.EditMenu, Me.ViewMenu, Me.ToolsMenu, Me.WindowsMenu, Me.HelpMenu})
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip.MdiWindowListItem = Me.WindowsMenu
-        Me.MenuStrip.Name = Global.StringTable.StringTable.GetResourceString(1460072)
+        Me.MenuStrip.Name = StringTable.StringTable.GetResourceString(1460072)
         Me.MenuStrip.Size = New System.Drawing.Size(632, 24)
         Me.MenuStrip.TabIndex = 5
-        Me.MenuStrip.Text = Global.StringTable.StringTable.GetResourceString(1460094)
+        Me.MenuStrip.Text = StringTable.StringTable.GetResourceString(1460094)
         '
         'EditMenu
         '
         Me.EditMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UndoMenuItem, Me.RedoMenuItem, Me.Separator6, Me.CutMenuItem, Me.CopyMenuItem, Me.PasteMenuItem, Me.Separator7, Me.SelectAllMenuItem})
-        Me.EditMenu.Name = Global.StringTable.StringTable.GetResourceString(1460116)
-        Me.EditMenu.Text = Global.StringTable.StringTable.GetResourceString(1460136)
+        Me.EditMenu.Name = StringTable.StringTable.GetResourceString(1460116)
+        Me.EditMenu.Text = StringTable.StringTable.GetResourceString(1460136)
         '
         'UndoMenuItem
         '
-        Me.UndoMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1460152)), System.Drawing.Image)
+        Me.UndoMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1460152)), System.Drawing.Image)
         Me.UndoMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.UndoMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1460210)
+        Me.UndoMenuItem.Name = StringTable.StringTable.GetResourceString(1460210)
         Me.UndoMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Z
-        Me.UndoMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1460256)
+        Me.UndoMenuItem.Text = StringTable.StringTable.GetResourceString(1460256)
         '
         'RedoMenuItem
         '
-        Me.RedoMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1460278)), System.Drawing.Image)
+        Me.RedoMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1460278)), System.Drawing.Image)
         Me.RedoMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.RedoMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1460336)
+        Me.RedoMenuItem.Name = StringTable.StringTable.GetResourceString(1460336)
         Me.RedoMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Y
-        Me.RedoMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1460382)
+        Me.RedoMenuItem.Text = StringTable.StringTable.GetResourceString(1460382)
         '
         'Separator6
         '
-        Me.Separator6.Name = Global.StringTable.StringTable.GetResourceString(1460404)
+        Me.Separator6.Name = StringTable.StringTable.GetResourceString(1460404)
         '
         'CutMenuItem
         '
-        Me.CutMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1460446)), System.Drawing.Image)
+        Me.CutMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1460446)), System.Drawing.Image)
         Me.CutMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.CutMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1460502)
+        Me.CutMenuItem.Name = StringTable.StringTable.GetResourceString(1460502)
         Me.CutMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X
-        Me.CutMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1460546)
+        Me.CutMenuItem.Text = StringTable.StringTable.GetResourceString(1460546)
         '
         'CopyMenuItem
         '
-        Me.CopyMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1460566)), System.Drawing.Image)
+        Me.CopyMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1460566)), System.Drawing.Image)
         Me.CopyMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.CopyMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1460624)
+        Me.CopyMenuItem.Name = StringTable.StringTable.GetResourceString(1460624)
         Me.CopyMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C
-        Me.CopyMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1460670)
+        Me.CopyMenuItem.Text = StringTable.StringTable.GetResourceString(1460670)
         '
         'PasteMenuItem
         '
-        Me.PasteMenuItem.Image = CType(resources.GetObject(Global.StringTable.StringTable.GetResourceString(1460686)), System.Drawing.Image)
+        Me.PasteMenuItem.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1460686)), System.Drawing.Image)
         Me.PasteMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.PasteMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1460746)
+        Me.PasteMenuItem.Name = StringTable.StringTable.GetResourceString(1460746)
         Me.PasteMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V
-        Me.PasteMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1460794)
+        Me.PasteMenuItem.Text = StringTable.StringTable.GetResourceString(1460794)
         '
         'Separator7
         '
-        Me.Separator7.Name = Global.StringTable.StringTable.GetResourceString(1460814)
+        Me.Separator7.Name = StringTable.StringTable.GetResourceString(1460814)
         '
         'SelectAllMenuItem
         '
-        Me.SelectAllMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1460856)
+        Me.SelectAllMenuItem.Name = StringTable.StringTable.GetResourceString(1460856)
         Me.SelectAllMenuItem.ShortcutKeys = System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A
-        Me.SelectAllMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1460912)
+        Me.SelectAllMenuItem.Text = StringTable.StringTable.GetResourceString(1460912)
         '
         'ViewMenu
         '
         Me.ViewMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolBarMenuItem, Me.StatusBarMenuItem})
-        Me.ViewMenu.Name = Global.StringTable.StringTable.GetResourceString(1460934)
-        Me.ViewMenu.Text = Global.StringTable.StringTable.GetResourceString(1460954)
+        Me.ViewMenu.Name = StringTable.StringTable.GetResourceString(1460934)
+        Me.ViewMenu.Text = StringTable.StringTable.GetResourceString(1460954)
         '
         'ToolBarMenuItem
         '
         Me.ToolBarMenuItem.Checked = True
         Me.ToolBarMenuItem.CheckOnClick = True
         Me.ToolBarMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ToolBarMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1460970)
-        Me.ToolBarMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1461022)
+        Me.ToolBarMenuItem.Name = StringTable.StringTable.GetResourceString(1460970)
+        Me.ToolBarMenuItem.Text = StringTable.StringTable.GetResourceString(1461022)
         '
         'StatusBarMenuItem
         '
         Me.StatusBarMenuItem.Checked = True
         Me.StatusBarMenuItem.CheckOnClick = True
         Me.StatusBarMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.StatusBarMenuItem.Name = Global.StringTable.StringTable.GetResourceString(1461044)
-        Me.StatusBarMenuItem.Text = Global.StringTable.StringTable.GetResourceString(1461100)
+        Me.StatusBarMenuItem.Name = StringTable.StringTable.GetResourceString(1461044)
+        Me.StatusBarMenuItem.Text = StringTable.StringTable.GetResourceString(1461100)
         '
         'ToolsMenu
         '
         Me.ToolsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OptionsMenuItem})
-        Me.ToolsMenu.Name = Global.StringTable.StringTable.GetResourceString(1461124)
-        Me.ToolsMenu.Text = Global.StringTable.StringTable.GetResourceString(1461146)
+        Me.ToolsMenu.Name = StringTable.StringTable.GetResourceString(1461124)
+        Me.ToolsMenu.Text = StringTable.StringTable.GetResourceString(1461146)
         '
         'MDI_카드결제선택
         '
@@ -416,8 +416,8 @@ Partial Class MDI_카드결제선택
         Me.Controls.Add(Me.StatusStrip)
         Me.IsMdiContainer = True
         Me.MainMenuStrip = Me.MenuStrip
-        Me.Name = Global.StringTable.StringTable.GetResourceString(1461162)
-        Me.Text = Global.StringTable.StringTable.GetResourceString(1461186)
+        Me.Name = StringTable.StringTable.GetResourceString(1461162)
+        Me.Text = StringTable.StringTable.GetResourceString(1461186)
         Me.StatusStrip.ResumeLayout(False)
         Me.ToolStrip.ResumeLayout(False)
         Me.MenuStrip.ResumeLayout(False)

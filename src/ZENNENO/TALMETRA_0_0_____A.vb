@@ -23,19 +23,19 @@ Namespace ZENNENO
             ' From here on, any runtime error moves on to the next statement instead of raising,
             ' so a failed query or publish ends or skips work without a message.
             On Error Resume Next
-            GlobalState.SqlText = GetResourceString(411314)
+            GlobalState.SqlText = StringTable.StringTable.GetResourceString(411314)
             ' Single quotes in the store code are doubled so the value stays inside one SQL string
             ' literal.
-            GlobalState.SqlText = GlobalState.SqlText & GetResourceString(411366) & Replace(StoreCode, "'", "''") & GetResourceString(411398)
+            GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(411366) & Replace(StoreCode, "'", "''") & StringTable.StringTable.GetResourceString(411398)
             ServerRegistry.Server01.GetReader(conn, GlobalState.SqlText, reader)
             Dim target As String
             ' The time is taken once before the loop, so every notice sent in one run carries the
             ' same timestamp.
-            Dim sentAt As String = Format(Now, GetResourceString(411406))
+            Dim sentAt As String = Format(Now, StringTable.StringTable.GetResourceString(411406))
             While reader.Read()
                 ' Prefixing "" turns a DBNull into an empty string, and Trim removes the leading
                 ' space Str puts before a non-negative number.
-                target = Trim(Str("" & reader(GetResourceString(411448))))
+                target = Trim(Str("" & reader(StringTable.StringTable.GetResourceString(411448))))
                 Dim message, topic As String
                 ' This checks the connection up to 6 times with a 1-second sleep between checks,
                 ' then publishes whether or not it connected. The wait repeats for every row, so
@@ -46,8 +46,8 @@ Namespace ZENNENO
                     End If
                     System.Threading.Thread.Sleep(1000)
                 Next
-                topic = GetResourceString(411458) & target
-                message = GetResourceString(411480) & target & GetResourceString(411500) & sentAt & GetResourceString(411512)
+                topic = StringTable.StringTable.GetResourceString(411458) & target
+                message = StringTable.StringTable.GetResourceString(411480) & target & StringTable.StringTable.GetResourceString(411500) & sentAt & StringTable.StringTable.GetResourceString(411512)
                 MqttService.Publish(topic, message)
             End While
             ' The reader stays open for the whole loop and is closed only after the last row.
@@ -66,7 +66,7 @@ Namespace ZENNENO
             Dim selected As String = GetFilterCombo.Text
             ' The panel is shown only when the combo text exactly matches this resource string.
             ' Any other text, including empty, hides it.
-            If selected = GetResourceString(411524) Then
+            If selected = StringTable.StringTable.GetResourceString(411524) Then
                 FooterPanel2.Visible = True
             Else
                 FooterPanel2.Visible = False
@@ -75,7 +75,7 @@ Namespace ZENNENO
 
         Public Sub 상점_일자동차감설정확인()
             Dim selected As String = GetCategoryCombo.Text
-            If selected = GetResourceString(411538) Then
+            If selected = StringTable.StringTable.GetResourceString(411538) Then
                 GetItemPanel.Visible = True
             Else
                 GetItemPanel.Visible = False
@@ -92,7 +92,7 @@ Namespace ZENNENO
 
         Public Sub 상점_월자동차감설정확인_A()
             Dim selected As String = GetFilterBox.Text
-            If selected = GetResourceString(411552) Then
+            If selected = StringTable.StringTable.GetResourceString(411552) Then
                 GetActionPanel.Visible = True
             Else
                 GetActionPanel.Visible = False
@@ -101,7 +101,7 @@ Namespace ZENNENO
 
         Public Sub 상점_일자동차감설정확인_A()
             Dim selected As String = GetTypeBox.Text
-            If selected = GetResourceString(411566) Then
+            If selected = StringTable.StringTable.GetResourceString(411566) Then
                 GetDetailPanel2.Visible = True
             Else
                 GetDetailPanel2.Visible = False
@@ -113,7 +113,7 @@ Namespace ZENNENO
             ' By the time this runs, the box already shows the new state. Yes keeps it and saves
             ' it; No puts the box and the global flag back, and nothing is saved.
             If TaxCheckBox.Checked Then
-                If MsgBox(GetResourceString(411580), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                If MsgBox(StringTable.StringTable.GetResourceString(411580), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     TaxCheckBox.Checked = True
                     GlobalState.UseNewAddress = 1
                     상점_신주소_사용여부_저장하기20160211()
@@ -122,7 +122,7 @@ Namespace ZENNENO
                     GlobalState.UseNewAddress = 0
                 End If
             Else
-                If MsgBox(GetResourceString(411736), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                If MsgBox(StringTable.StringTable.GetResourceString(411736), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     TaxCheckBox.Checked = False
                     GlobalState.UseNewAddress = 0
                     상점_신주소_사용여부_저장하기20160211()
@@ -140,20 +140,20 @@ Namespace ZENNENO
         End Sub
 
         Public Sub 상점_신주소_사용여부_저장하기20160211()
-            GlobalState.SqlText = GetResourceString(411894)
+            GlobalState.SqlText = StringTable.StringTable.GetResourceString(411894)
             Dim changeText As String
             If GlobalState.UseNewAddress = 1 Then
-                GlobalState.SqlText &= GetResourceString(411936)
-                changeText = GetResourceString(411970)
+                GlobalState.SqlText &= StringTable.StringTable.GetResourceString(411936)
+                changeText = StringTable.StringTable.GetResourceString(411970)
             Else
-                GlobalState.SqlText &= GetResourceString(411976)
-                changeText = GetResourceString(412010)
+                GlobalState.SqlText &= StringTable.StringTable.GetResourceString(411976)
+                changeText = StringTable.StringTable.GetResourceString(412010)
             End If
             ' The update targets the current store code. The log entry records the same code with
             ' the text for the chosen state.
-            GlobalState.SqlText = GlobalState.SqlText & GetResourceString(412016) & Replace(StoreCode, "'", "''") & GetResourceString(412052)
+            GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(412016) & Replace(StoreCode, "'", "''") & StringTable.StringTable.GetResourceString(412052)
             ServerRegistry.Server01.ExecuteSQL(GlobalState.SqlText)
-            RecordLoader.InsertLogEntry(GetResourceString(412062), changeText, GetResourceString(412082), StoreCode, 0, GetResourceString(412096))
+            RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(412062), changeText, StringTable.StringTable.GetResourceString(412082), StoreCode, 0, StringTable.StringTable.GetResourceString(412096))
         End Sub
 
         Private Sub OnDataGridMouseDown(sender As Object, e As MouseEventArgs)
@@ -163,7 +163,7 @@ Namespace ZENNENO
         End Sub
 
         Private Sub OnServiceTypeChanged(sender As Object, e As EventArgs)
-            If SupplierCombo.Text = GetResourceString(412116) Then
+            If SupplierCombo.Text = StringTable.StringTable.GetResourceString(412116) Then
                 상점_심부름_화면세팅20160811()
             Else
                 상점_배달_화면세팅20160811()
@@ -175,23 +175,23 @@ Namespace ZENNENO
             ' 1433 is the default SQL Server port. The server and database name set here are
             ' replaced a few lines below before anything uses them.
             GlobalState.DbPort = 1433
-            GlobalState.DbServer = GetResourceString(412130)
-            Dim namePart1 As Object = GetResourceString(412138)
-            Dim namePart2 As Object = GetResourceString(412166)
+            GlobalState.DbServer = StringTable.StringTable.GetResourceString(412130)
+            Dim namePart1 As Object = StringTable.StringTable.GetResourceString(412138)
+            Dim namePart2 As Object = StringTable.StringTable.GetResourceString(412166)
             GlobalState.DbName = Mid(namePart1, 5, 4) & Mid(namePart2, 1, 4)
             GlobalState.DbPort = 1433
             GlobalState.DbServer = ""
-            Dim serverPart1 As Object = GetResourceString(412186)
-            Dim serverPart2 As Object = GetResourceString(412194)
-            Dim serverPart3 As Object = GetResourceString(412202)
+            Dim serverPart1 As Object = StringTable.StringTable.GetResourceString(412186)
+            Dim serverPart2 As Object = StringTable.StringTable.GetResourceString(412194)
+            Dim serverPart3 As Object = StringTable.StringTable.GetResourceString(412202)
             GlobalState.DbServer = serverPart1 & serverPart2 & serverPart3
-            Dim dbPart1 As Object = GetResourceString(412212)
-            Dim dbPart2 As Object = GetResourceString(412224)
-            Dim dbPart3 As Object = GetResourceString(412240)
-            Dim dbPart4 As Object = GetResourceString(412254)
+            Dim dbPart1 As Object = StringTable.StringTable.GetResourceString(412212)
+            Dim dbPart2 As Object = StringTable.StringTable.GetResourceString(412224)
+            Dim dbPart3 As Object = StringTable.StringTable.GetResourceString(412240)
+            Dim dbPart4 As Object = StringTable.StringTable.GetResourceString(412254)
             GlobalState.DbName = dbPart1 & dbPart2 & dbPart3 & dbPart4
-            GlobalState.DbUser = GetResourceString(412264)
-            GlobalState.DbPassword = GetResourceString(412286)
+            GlobalState.DbUser = StringTable.StringTable.GetResourceString(412264)
+            GlobalState.DbPassword = StringTable.StringTable.GetResourceString(412286)
             ServerRegistry.Server11.SetServer(GlobalState.DbServer, GlobalState.DbName, GlobalState.DbUser, GlobalState.DbPassword, GlobalState.DbPort)
         End Sub
 
@@ -218,8 +218,8 @@ Namespace ZENNENO
                 If Not (e.Button = MouseButtons.Right) Then
                     Exit Sub
                 End If
-                Dim row As Object = CallByName(sender, GetResourceString(412320), CallType.Get, e.RowIndex)
-                cell = CallByName(row, GetResourceString(412332), CallType.Get, e.ColumnIndex)
+                Dim row As Object = CallByName(sender, StringTable.StringTable.GetResourceString(412320), CallType.Get, e.RowIndex)
+                cell = CallByName(row, StringTable.StringTable.GetResourceString(412332), CallType.Get, e.ColumnIndex)
                 ' A right click moves the current cell to the clicked one, so later actions apply
                 ' to that row.
                 GetProductGrid.CurrentCell = cell
@@ -271,8 +271,8 @@ Namespace ZENNENO
             CodeBox.Text = ""
             SecondaryPhoneInput.Text = ""
             PhoneInput.Text = ""
-            GetSearchBox2.Text = Format(Now, GetResourceString(412346))
-            UnitCombo.Text = GetResourceString(412370)
+            GetSearchBox2.Text = Format(Now, StringTable.StringTable.GetResourceString(412346))
+            UnitCombo.Text = StringTable.StringTable.GetResourceString(412370)
             BarcodeBox.Text = ""
             GetSearchBox3.Text = ""
             OptionCheckBox.Checked = False
@@ -352,8 +352,8 @@ Namespace ZENNENO
             Else
                 sql = ""
                 상점_SQL_항목_20170424(sql)
-                sql = GetResourceString(412382) & sql
-                sql &= GetResourceString(412412)
+                sql = StringTable.StringTable.GetResourceString(412382) & sql
+                sql &= StringTable.StringTable.GetResourceString(412412)
                 If Not ServerRegistry.Server01.GetDatatable(sql, _dataAdapter, _deliveryDataTable) Then
                     Exit Sub
                 End If
@@ -372,8 +372,8 @@ Namespace ZENNENO
             End Try
             ' This replaces only the stored label for column 53. The combo item added for that
             ' column keeps the grid column name.
-            _fieldLabels(52) = GetResourceString(412456)
-            CategoryComboBox.Text = GetResourceString(412468)
+            _fieldLabels(52) = StringTable.StringTable.GetResourceString(412456)
+            CategoryComboBox.Text = StringTable.StringTable.GetResourceString(412468)
         End Sub
 
         Private Sub OnMapMouseClick(sender As Object, e As MouseEventArgs)

@@ -164,7 +164,7 @@ Public Class frmAutoUpgrade1
 
     Private Function m_pvt_HttpDownloadFile_CallIE(ByVal sURL As String, ByVal sFileName As String) As Boolean
         Try
-            System.Diagnostics.Process.Start(Global.StringTable.StringTable.GetResourceString(1318160), Global.StringTable.StringTable.GetResourceString(1318188))
+            System.Diagnostics.Process.Start(StringTable.StringTable.GetResourceString(1318160), StringTable.StringTable.GetResourceString(1318188))
             DeleteUrlCacheEntry(sURL)
         Catch ex As Exception
         End Try
@@ -432,18 +432,18 @@ Public Class frmAutoUpgrade1
 
             sVersionBakFileName = sLocalExeFilePath.Replace("\\AutoUpgrade.exe", "\AutoUpgrade_Ver.LST")
 
-            m_sServerNmaeInLastInfo = Global.StringTable.StringTable.GetResourceString(1319340)
+            m_sServerNmaeInLastInfo = StringTable.StringTable.GetResourceString(1319340)
 
             Dim url As String = ""
 
             url = "http://update.example/TALMETRA/TALMETRA_webPro.asp?flag=update1&serv=" + HttpUtility.UrlEncode(m_sServerNmaeInLastInfo) + "&exefile=" + HttpUtility.UrlEncode(sLocalExeFilePath) + "&agency=" + HttpUtility.UrlEncode(m_sSiteNmaeInLastInfo) + "&store=" + HttpUtility.UrlEncode(m_sStoreNmaeInLastInfo)
             sIniFileData = CStr(ScriptTools.Helpers.DownloadText(url))
-            sVerTemp = CStr(ScriptTools.Helpers.ExtractBetween(sIniFileData, Global.StringTable.StringTable.GetResourceString(1319534)))
+            sVerTemp = CStr(ScriptTools.Helpers.ExtractBetween(sIniFileData, StringTable.StringTable.GetResourceString(1319534)))
             If (sVerTemp.Equals("")) Then
                 Return False
             End If
 
-            sRemoteNewVersion = CStr(ScriptTools.Helpers.ExtractBetween(sIniFileData, Global.StringTable.StringTable.GetResourceString(1319546)))
+            sRemoteNewVersion = CStr(ScriptTools.Helpers.ExtractBetween(sIniFileData, StringTable.StringTable.GetResourceString(1319546)))
             If (sRemoteNewVersion.Equals("")) Then
                 Return False
             End If

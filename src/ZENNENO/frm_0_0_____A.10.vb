@@ -16,7 +16,7 @@ Partial Public Class frm_0_0_상점관리A
 
         ' The log text is rebuilt from scratch on every call. Each block below appends one piece,
         ' so the order of the blocks sets the order of entries in the log.
-        _exportFilePath = GetResourceString(419258)
+        _exportFilePath = StringTable.StringTable.GetResourceString(419258)
 
         ' The loop bound is inclusive, so it writes slots 0 through ColumnCount (55 slots).
         ' _fieldValues must hold at least ColumnCount + 1 items before this runs. Each call clears
@@ -26,89 +26,89 @@ Partial Public Class frm_0_0_상점관리A
         Next
 
         If OptionCheckBox().Checked = True Then
-            _fieldValues(10) = GetResourceString(419266)
-            _exportFilePath = _exportFilePath & GetResourceString(419272)
+            _fieldValues(10) = StringTable.StringTable.GetResourceString(419266)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419272)
         Else
-            _fieldValues(10) = GetResourceString(419304)
-            _exportFilePath = _exportFilePath & GetResourceString(419310)
+            _fieldValues(10) = StringTable.StringTable.GetResourceString(419304)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419310)
         End If
 
 
         If _borderWidth = 1 Then
-            _fieldValues(17) = GetResourceString(419342)
-            _exportFilePath = _exportFilePath & GetResourceString(419348)
+            _fieldValues(17) = StringTable.StringTable.GetResourceString(419342)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419348)
         Else
-            _fieldValues(17) = GetResourceString(419380)
-            _exportFilePath = _exportFilePath & GetResourceString(419386)
+            _fieldValues(17) = StringTable.StringTable.GetResourceString(419380)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419386)
         End If
 
         If GetActiveCheck3().Checked = True Then
-            _fieldValues(19) = GetResourceString(419420)
-            _exportFilePath = _exportFilePath & GetResourceString(419426) & GetBarcodeBox4().Text & GetResourceString(419456)
+            _fieldValues(19) = StringTable.StringTable.GetResourceString(419420)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419426) & GetBarcodeBox4().Text & StringTable.StringTable.GetResourceString(419456)
         Else
-            _fieldValues(19) = GetResourceString(419464)
-            _exportFilePath = _exportFilePath & GetResourceString(419470)
+            _fieldValues(19) = StringTable.StringTable.GetResourceString(419464)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419470)
         End If
         _fieldValues(20) = GetBarcodeBox4().Text
 
         If GetActiveCheck2().Checked = Me.Enabled Then
-            _fieldValues(31) = GetResourceString(419504)
-            _exportFilePath = _exportFilePath & GetResourceString(419510)
+            _fieldValues(31) = StringTable.StringTable.GetResourceString(419504)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419510)
         Else
-            _fieldValues(31) = GetResourceString(419544)
-            _exportFilePath = _exportFilePath & GetResourceString(419550)
+            _fieldValues(31) = StringTable.StringTable.GetResourceString(419544)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419550)
         End If
 
-        If GetSettleModeTextBox().Text = GetResourceString(419584) Then
+        If GetSettleModeTextBox().Text = StringTable.StringTable.GetResourceString(419584) Then
             _fieldValues(32) = 0
-            _exportFilePath = _exportFilePath & GetResourceString(419596)
-        ElseIf GetSettleModeTextBox().Text = GetResourceString(419630) Then
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419596)
+        ElseIf GetSettleModeTextBox().Text = StringTable.StringTable.GetResourceString(419630) Then
             _fieldValues(32) = 1
-            _exportFilePath = _exportFilePath & GetResourceString(419638)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419638)
         Else
             _fieldValues(32) = GetSettleModeTextBox().Text
-            _exportFilePath = _exportFilePath & GetResourceString(419672) & GetSettleModeTextBox().Text & GetResourceString(419694)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419672) & GetSettleModeTextBox().Text & StringTable.StringTable.GetResourceString(419694)
         End If
 
         ' Val reads blank or non-numeric text as 0, which takes the Else branch. That branch also
         ' resets the quantity box and hides the info label.
         If Val(GetQuantityInput().TextNoComma) > 0 Then
 
-            GetShopSelector().Text = GetResourceString(419702)
-            _exportFilePath = _exportFilePath & GetResourceString(419714) & GetQuantityInput().Text & GetResourceString(419744)
+            GetShopSelector().Text = StringTable.StringTable.GetResourceString(419702)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419714) & GetQuantityInput().Text & StringTable.StringTable.GetResourceString(419744)
             ' The field stores the comma-free text, while the log above uses the displayed text
             ' with its commas.
             _fieldValues(36) = GetQuantityInput().TextNoComma
         Else
-            GetShopSelector().Text = GetResourceString(419752)
-            _fieldValues(36) = GetResourceString(419764)
-            _exportFilePath = _exportFilePath & GetResourceString(419770)
-            GetQuantityInput().Text = GetResourceString(419804)
+            GetShopSelector().Text = StringTable.StringTable.GetResourceString(419752)
+            _fieldValues(36) = StringTable.StringTable.GetResourceString(419764)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419770)
+            GetQuantityInput().Text = StringTable.StringTable.GetResourceString(419804)
             GetInfoLabel2().Visible = False
         End If
 
         If ActiveCheckBox2().Checked = True Then
-            _exportFilePath = _exportFilePath & GetResourceString(419810) & MinimumUpDown().Value & GetResourceString(419842) & PriceUpDown().Value & GetResourceString(419848) & MaximumUpDown().Value & GetResourceString(419856) & QuantityUpDown().Value & GetResourceString(419862)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419810) & MinimumUpDown().Value & StringTable.StringTable.GetResourceString(419842) & PriceUpDown().Value & StringTable.StringTable.GetResourceString(419848) & MaximumUpDown().Value & StringTable.StringTable.GetResourceString(419856) & QuantityUpDown().Value & StringTable.StringTable.GetResourceString(419862)
         Else
-            _exportFilePath = _exportFilePath & GetResourceString(419874)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419874)
         End If
 
         If ActiveCheckBox2().Checked = True Then
-            _exportFilePath = _exportFilePath & GetResourceString(419930) & MinimumUpDown().Value & GetResourceString(419962) & PriceUpDown().Value & GetResourceString(419968) & MaximumUpDown().Value & GetResourceString(419976) & QuantityUpDown().Value & GetResourceString(419982)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419930) & MinimumUpDown().Value & StringTable.StringTable.GetResourceString(419962) & PriceUpDown().Value & StringTable.StringTable.GetResourceString(419968) & MaximumUpDown().Value & StringTable.StringTable.GetResourceString(419976) & QuantityUpDown().Value & StringTable.StringTable.GetResourceString(419982)
         Else
-            _exportFilePath = _exportFilePath & GetResourceString(419994)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419994)
         End If
 
         If _cardUseFlag = 1 Then
-            _exportFilePath = _exportFilePath & GetResourceString(420050)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420050)
         Else
-            _exportFilePath = _exportFilePath & GetResourceString(420102)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420102)
         End If
 
         If N_fran_able_use_not = 1 Then
-            _exportFilePath = _exportFilePath & GetResourceString(420154)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420154)
         Else
-            _exportFilePath = _exportFilePath & GetResourceString(420184)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420184)
         End If
 
 
@@ -125,10 +125,10 @@ Partial Public Class frm_0_0_상점관리A
 
         If AutoSaveCheckBox.Checked Then
             _bundleFee = 1
-            _exportFilePath = _exportFilePath & GetResourceString(420214) & PriceInput2.Text & GetResourceString(420252)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420214) & PriceInput2.Text & StringTable.StringTable.GetResourceString(420252)
         Else
             _bundleFee = 0
-            _exportFilePath = _exportFilePath & GetResourceString(420260)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420260)
         End If
 
         If FeaturedCheckBox().Checked Then
@@ -139,10 +139,10 @@ Partial Public Class frm_0_0_상점관리A
 
         If FeaturedCheckBox().Checked Then
             _evidenceFlag = 1
-            _exportFilePath = _exportFilePath & GetResourceString(420294)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420294)
         Else
             _evidenceFlag = 0
-            _exportFilePath = _exportFilePath & GetResourceString(420326)
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420326)
         End If
 
         ' Val turns empty or non-numeric text into 0 rather than raising an error.
@@ -154,7 +154,7 @@ Partial Public Class frm_0_0_상점관리A
         If S_삭제할_동이름.Trim() = "" Then
             Exit Sub
         Else
-            If StoreCode.IndexOf(GetResourceString(420362)) >= 0 Then
+            If StoreCode.IndexOf(StringTable.StringTable.GetResourceString(420362)) >= 0 Then
                 Exit Sub
             End If
         End If
@@ -240,16 +240,16 @@ Partial Public Class frm_0_0_상점관리A
 
         카드충전_화면초기화()
 
-        Dim sQry As String = GetResourceString(420372)
+        Dim sQry As String = StringTable.StringTable.GetResourceString(420372)
 
-        sQry = sQry & GetResourceString(420470)
-        sQry = sQry & GetResourceString(420662)
-        sQry = sQry & GetResourceString(420794)
-        sQry = sQry & GetResourceString(420878)
+        sQry = sQry & StringTable.StringTable.GetResourceString(420470)
+        sQry = sQry & StringTable.StringTable.GetResourceString(420662)
+        sQry = sQry & StringTable.StringTable.GetResourceString(420794)
+        sQry = sQry & StringTable.StringTable.GetResourceString(420878)
         ' Single quotes in StoreCode and the trimmed name are doubled so each value stays inside
         ' its SQL string literal.
-        sQry = sQry & GetResourceString(420924) & Replace(StoreCode, "'", "''") & GetResourceString(420956) & Replace(NameBox.Text.Trim, "'", "''") & GetResourceString(420988)
-        sQry = sQry & GetResourceString(421000)
+        sQry = sQry & StringTable.StringTable.GetResourceString(420924) & Replace(StoreCode, "'", "''") & StringTable.StringTable.GetResourceString(420956) & Replace(NameBox.Text.Trim, "'", "''") & StringTable.StringTable.GetResourceString(420988)
+        sQry = sQry & StringTable.StringTable.GetResourceString(421000)
 
         Try
 
@@ -262,20 +262,20 @@ Partial Public Class frm_0_0_상점관리A
 
                 ' CStr of a NULL column throws. Control then goes to the Catch, and fields read
                 ' before that column keep their new values.
-                CardNumber1 = CStr(objReader(GetResourceString(421034)))
-                CardNumber2 = CStr(objReader(GetResourceString(421042)))
-                BusinessNumber2 = CStr(objReader(GetResourceString(421052)))
-                CardNumber4 = CStr(objReader(GetResourceString(421066)))
-                City = CStr(objReader(GetResourceString(421080)))
-                District = CStr(objReader(GetResourceString(421088)))
-                CardNumberJoined = CStr(objReader(GetResourceString(421096)))
-                DetailAddress = CStr(objReader(GetResourceString(421108)))
+                CardNumber1 = CStr(objReader(StringTable.StringTable.GetResourceString(421034)))
+                CardNumber2 = CStr(objReader(StringTable.StringTable.GetResourceString(421042)))
+                BusinessNumber2 = CStr(objReader(StringTable.StringTable.GetResourceString(421052)))
+                CardNumber4 = CStr(objReader(StringTable.StringTable.GetResourceString(421066)))
+                City = CStr(objReader(StringTable.StringTable.GetResourceString(421080)))
+                District = CStr(objReader(StringTable.StringTable.GetResourceString(421088)))
+                CardNumberJoined = CStr(objReader(StringTable.StringTable.GetResourceString(421096)))
+                DetailAddress = CStr(objReader(StringTable.StringTable.GetResourceString(421108)))
 
-                PayRingPassword = CStr(objReader(GetResourceString(421124)))
+                PayRingPassword = CStr(objReader(StringTable.StringTable.GetResourceString(421124)))
 
-                ChargeAmount = Val(objReader(GetResourceString(421140)))
-                ChargeCount = Val(objReader(GetResourceString(421156)))
-                ChargeLimit = Val(objReader(GetResourceString(421168)))
+                ChargeAmount = Val(objReader(StringTable.StringTable.GetResourceString(421140)))
+                ChargeCount = Val(objReader(StringTable.StringTable.GetResourceString(421156)))
+                ChargeLimit = Val(objReader(StringTable.StringTable.GetResourceString(421168)))
 
             Loop
 
@@ -297,7 +297,7 @@ Partial Public Class frm_0_0_상점관리A
             ' On failure the checkbox enabling step is skipped, and the event is logged against
             ' StoreCode.
             CloseReader(cn, objReader)
-            InsertLogEntry(GetResourceString(421182), GetResourceString(421198), StoreCode, GetResourceString(421230), 0, GetResourceString(421246))
+            InsertLogEntry(StringTable.StringTable.GetResourceString(421182), StringTable.StringTable.GetResourceString(421198), StoreCode, StringTable.StringTable.GetResourceString(421230), 0, StringTable.StringTable.GetResourceString(421246))
         End Try
 
     End Sub
@@ -308,22 +308,22 @@ Partial Public Class frm_0_0_상점관리A
         ' so the label keeps its cleared text and colour, but the fields below are still filled.
         Select Case ChargeCount
             Case 0
-                GetCodeLabel5().Text = GetResourceString(421262)
+                GetCodeLabel5().Text = StringTable.StringTable.GetResourceString(421262)
                 GetCodeLabel5().BackColor = Color.White
                 GetActiveCheckBox3().Checked = False
                 ActiveCheckBox.Checked = False
                 Exit Sub
             Case 2
                 GetActiveCheckBox3().Checked = True
-                GetCodeLabel5().Text = GetResourceString(421274) & ChargeCount
+                GetCodeLabel5().Text = StringTable.StringTable.GetResourceString(421274) & ChargeCount
                 GetCodeLabel5().BackColor = Color.FromArgb(255, 255, 192)
             Case Is > 2
                 GetActiveCheckBox3().Checked = True
-                GetCodeLabel5().Text = GetResourceString(421286) & ChargeCount
+                GetCodeLabel5().Text = StringTable.StringTable.GetResourceString(421286) & ChargeCount
                 GetCodeLabel5().BackColor = Color.FromArgb(255, 235, 235)
             Case 1
                 GetActiveCheckBox3().Checked = True
-                GetCodeLabel5().Text = GetResourceString(421302) & ChargeCount
+                GetCodeLabel5().Text = StringTable.StringTable.GetResourceString(421302) & ChargeCount
                 GetCodeLabel5().BackColor = Color.FromArgb(192, 255, 255)
         End Select
 
@@ -345,7 +345,7 @@ Partial Public Class frm_0_0_상점관리A
             ' returns whatever is left, so "1234567812345678" gives "1234", "5678", "1234",
             ' "5678".
             If CardNumberJoined.Trim.Length = 15 Or CardNumberJoined.Trim.Length = 16 Then
-                CardNumberJoined = CardNumberJoined & GetResourceString(421318)
+                CardNumberJoined = CardNumberJoined & StringTable.StringTable.GetResourceString(421318)
                 GetNameTextBox2().Text = Mid(CardNumberJoined, 1, 4)
                 DescriptionTextBox.Text = Mid(CardNumberJoined, 5, 4)
                 StockTextBox.Text = Mid(CardNumberJoined, 9, 4)

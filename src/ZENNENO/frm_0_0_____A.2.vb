@@ -167,7 +167,7 @@ Partial Public Class frm_0_0_상점관리A
     ''' Thirteen entries (indexes 0 to 12) are looked up from the string table once per form
     ''' instance, before InitializeComponent runs.
     ''' </summary>
-    Dim _buttonKeys() As String = {Global.StringTable.StringTable.GetResourceString(385874), Global.StringTable.StringTable.GetResourceString(385890), Global.StringTable.StringTable.GetResourceString(385916), Global.StringTable.StringTable.GetResourceString(385934), Global.StringTable.StringTable.GetResourceString(385950), Global.StringTable.StringTable.GetResourceString(385982), Global.StringTable.StringTable.GetResourceString(386012), Global.StringTable.StringTable.GetResourceString(386036), Global.StringTable.StringTable.GetResourceString(386070), Global.StringTable.StringTable.GetResourceString(386094), Global.StringTable.StringTable.GetResourceString(386122), Global.StringTable.StringTable.GetResourceString(386150), Global.StringTable.StringTable.GetResourceString(386170)}
+    Dim _buttonKeys() As String = {StringTable.StringTable.GetResourceString(385874), StringTable.StringTable.GetResourceString(385890), StringTable.StringTable.GetResourceString(385916), StringTable.StringTable.GetResourceString(385934), StringTable.StringTable.GetResourceString(385950), StringTable.StringTable.GetResourceString(385982), StringTable.StringTable.GetResourceString(386012), StringTable.StringTable.GetResourceString(386036), StringTable.StringTable.GetResourceString(386070), StringTable.StringTable.GetResourceString(386094), StringTable.StringTable.GetResourceString(386122), StringTable.StringTable.GetResourceString(386150), StringTable.StringTable.GetResourceString(386170)}
     Dim _menuIndex As Integer = 0
     Dim _hasOptionA As Integer = 0
     Dim _filterMode As Integer = 0
@@ -203,8 +203,8 @@ Partial Public Class frm_0_0_상점관리A
     ''' Read from the string table at construction, like _buttonKeys, so a failing lookup stops the
     ''' form from being created.
     ''' </summary>
-    Dim _businessId As String = Global.StringTable.StringTable.GetResourceString(386196)
-    Dim _reportFooter As String = Global.StringTable.StringTable.GetResourceString(386202)
+    Dim _businessId As String = StringTable.StringTable.GetResourceString(386196)
+    Dim _reportFooter As String = StringTable.StringTable.GetResourceString(386202)
     Dim _reportPath As String = ""
     Dim _connectionTimeout As Integer = 0
     Dim RegistrationType As Integer = 0

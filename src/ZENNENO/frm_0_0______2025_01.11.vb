@@ -37,11 +37,11 @@ Partial Public Class frm_0_0_기사관리_2025_01
         GetStatusComboBox2().Text = "중복대리 가능"
         GetCheckBox1().Checked = False
         IsWeekendMode = 0
-        GetYearComboBox().Text = StringTable.GetResourceString(364570)
+        GetYearComboBox().Text = StringTable.StringTable.GetResourceString(364570)
         GetRemarksTextBox().Text = ""
-        GetTeamComboBox().Text = StringTable.GetResourceString(364598)
+        GetTeamComboBox().Text = StringTable.StringTable.GetResourceString(364598)
         GetPhoneTextBox().Text = ""
-        GetMonthComboBox().Text = StringTable.GetResourceString(364626)
+        GetMonthComboBox().Text = StringTable.StringTable.GetResourceString(364626)
         GetNameTextBox().Text = ""
 
         ' A registered account shows its name and locks the box.
@@ -273,7 +273,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' These three come from module variables, not CellValues, so they must be set before this
         ' method runs.
         GetAgeInput().Text = CStr(ChargeAmount)
-        GetKeywordTextBox().Text = Format(BranchCode, StringTable.GetResourceString(365058))
+        GetKeywordTextBox().Text = Format(BranchCode, StringTable.StringTable.GetResourceString(365058))
         GetGradeComboBox2().Text = CourierName
 
         Call 기사인증_기사_변수내용을text로옮기기()

@@ -30,7 +30,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ''선택된 상태가 있음 
         If ResultsGrid.SelectedRows.Count > 0 And HasSelectedRow = True Then
 
-            Dim mbs = MsgBox(StringTable.GetResourceString(337238), vbYesNo)
+            Dim mbs = MsgBox(StringTable.StringTable.GetResourceString(337238), vbYesNo)
 
             If mbs = MsgBoxResult.Yes Then
                 IsUpdating = True
@@ -47,21 +47,21 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
                         ' Val takes the leading number of the cell text, for example "12ab" gives
                         ' 12 and "" gives 0.
-                        DriverId = Val(ResultsGrid.Rows(i1).Cells(StringTable.GetResourceString(337292)).Value.ToString)
+                        DriverId = Val(ResultsGrid.Rows(i1).Cells(StringTable.StringTable.GetResourceString(337292)).Value.ToString)
 
                         Dim I_리턴 As Integer = 0
                         AppGlobals.GlobalState.S_SQL = ""
                         ' Single quotes are doubled so the text stays inside the SQL string
                         ' literal, for example a'b becomes a''b.
-                        AppGlobals.GlobalState.S_SQL = StringTable.GetResourceString(337302) & Replace(GetGradeComboBox2().Text, "'", "''") & StringTable.GetResourceString(337358)
+                        AppGlobals.GlobalState.S_SQL = StringTable.StringTable.GetResourceString(337302) & Replace(GetGradeComboBox2().Text, "'", "''") & StringTable.StringTable.GetResourceString(337358)
 
                         AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL &
-                            StringTable.GetResourceString(337368) & DriverId
+                            StringTable.StringTable.GetResourceString(337368) & DriverId
                         ' Only a result of -1 counts as failure, and each failing row shows its
                         ' own message.
                         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.S_SQL) <> -1 Then
                         Else
-                            MsgBox(StringTable.GetResourceString(337398), vbCritical)
+                            MsgBox(StringTable.StringTable.GetResourceString(337398), vbCritical)
                         End If
                     End If
                 Next i1
@@ -82,7 +82,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         If D_기사픽업강제여부.Checked = True Then
 
-            If MsgBox(StringTable.GetResourceString(337438), vbYesNo) = vbYes Then
+            If MsgBox(StringTable.StringTable.GetResourceString(337438), vbYesNo) = vbYes Then
 
                 D_기사픽업강제여부.Checked = True
                 AppGlobals.GlobalState.I_배달픽업강제여부 = 1
@@ -94,7 +94,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 AppGlobals.GlobalState.I_배달픽업강제여부 = 0
             End If
         Else
-            If MsgBox(StringTable.GetResourceString(337554), vbYesNo) = vbYes Then
+            If MsgBox(StringTable.StringTable.GetResourceString(337554), vbYesNo) = vbYes Then
 
                 D_기사픽업강제여부.Checked = False
                 AppGlobals.GlobalState.I_배달픽업강제여부 = 0
@@ -110,24 +110,24 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
     Public Sub 기사_픽업강제여부_저장하기(ByVal I_배달기사_픽업강제여부 As Integer)
 
-        AppGlobals.GlobalState.S_SQL = StringTable.GetResourceString(337686)
+        AppGlobals.GlobalState.S_SQL = StringTable.StringTable.GetResourceString(337686)
 
         Dim S_변경내용 As String
 
         ' Any value other than 1 is saved as off.
         If I_배달기사_픽업강제여부 = 1 Then
-            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(337728)
-            S_변경내용 = StringTable.GetResourceString(337764)
+            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(337728)
+            S_변경내용 = StringTable.StringTable.GetResourceString(337764)
         Else
-            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(337770)
-            S_변경내용 = StringTable.GetResourceString(337804)
+            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(337770)
+            S_변경내용 = StringTable.StringTable.GetResourceString(337804)
         End If
 
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(337810) & Replace(_driverCode, "'", "''") & StringTable.GetResourceString(337846)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(337810) & Replace(_driverCode, "'", "''") & StringTable.StringTable.GetResourceString(337846)
 
         DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.S_SQL)
 
-        App.Configuration.RecordLoader.InsertLogEntry(StringTable.GetResourceString(337856), S_변경내용, StringTable.GetResourceString(337876), _driverCode, 0, StringTable.GetResourceString(337890))
+        App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(337856), S_변경내용, StringTable.StringTable.GetResourceString(337876), _driverCode, 0, StringTable.StringTable.GetResourceString(337890))
 
         기사_픽업강제여부_PUSH(I_배달기사_픽업강제여부)
     End Sub
@@ -156,11 +156,11 @@ Partial Public Class frm_0_0_기사관리_2025_01
             i1 = i1 + 1
         Loop While i1 <= 5
 
-        S_시간 = Format(Now, StringTable.GetResourceString(337910))
+        S_시간 = Format(Now, StringTable.StringTable.GetResourceString(337910))
         S_토픽 = ""
         S_메시지 = ""
-        S_토픽 = StringTable.GetResourceString(337952) & S_기사번호
-        S_메시지 = StringTable.GetResourceString(337974) & S_기사번호 & StringTable.GetResourceString(337994) & S_시간 & StringTable.GetResourceString(338006) & I_설정 & StringTable.GetResourceString(338016)
+        S_토픽 = StringTable.StringTable.GetResourceString(337952) & S_기사번호
+        S_메시지 = StringTable.StringTable.GetResourceString(337974) & S_기사번호 & StringTable.StringTable.GetResourceString(337994) & S_시간 & StringTable.StringTable.GetResourceString(338006) & I_설정 & StringTable.StringTable.GetResourceString(338016)
         Mqtt.Bridge.MqttService.Publish(S_토픽, S_메시지)
 
         DataAccess2.ServerRegistry.Server01.CloseReader(mySqlConn, mySqlReader)
@@ -171,23 +171,23 @@ Partial Public Class frm_0_0_기사관리_2025_01
     ''' </summary>
     Public Sub 기사_상점충전여부_저장하기(ByVal I_배달기사_상점충전여부 As Integer)
 
-        AppGlobals.GlobalState.S_SQL = StringTable.GetResourceString(338028)
+        AppGlobals.GlobalState.S_SQL = StringTable.StringTable.GetResourceString(338028)
 
         Dim S_변경내용 As String
 
         If I_배달기사_상점충전여부 = 1 Then
-            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338070)
-            S_변경내용 = StringTable.GetResourceString(338106)
+            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338070)
+            S_변경내용 = StringTable.StringTable.GetResourceString(338106)
         Else
-            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338112)
-            S_변경내용 = StringTable.GetResourceString(338146)
+            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338112)
+            S_변경내용 = StringTable.StringTable.GetResourceString(338146)
         End If
 
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338152) & Replace(_driverCode, "'", "''") & StringTable.GetResourceString(338188)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338152) & Replace(_driverCode, "'", "''") & StringTable.StringTable.GetResourceString(338188)
 
         DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.S_SQL)
 
-        App.Configuration.RecordLoader.InsertLogEntry(StringTable.GetResourceString(338198), S_변경내용, StringTable.GetResourceString(338218), _driverCode, 0, StringTable.GetResourceString(338232))
+        App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(338198), S_변경내용, StringTable.StringTable.GetResourceString(338218), _driverCode, 0, StringTable.StringTable.GetResourceString(338232))
     End Sub
 
     Public Sub 기사_일괄선택내용변경하기20160530()
@@ -200,15 +200,15 @@ Partial Public Class frm_0_0_기사관리_2025_01
         For i1 = 0 To i3 - 1
             If ResultsGrid.Rows(i1).Selected = True Then
 
-                DriverId = Val(ResultsGrid.Rows(i1).Cells(StringTable.GetResourceString(338252)).Value.ToString)
+                DriverId = Val(ResultsGrid.Rows(i1).Cells(StringTable.StringTable.GetResourceString(338252)).Value.ToString)
 
-                AppGlobals.GlobalState.S_SQL = StringTable.GetResourceString(338262)
+                AppGlobals.GlobalState.S_SQL = StringTable.StringTable.GetResourceString(338262)
 
                 ' BulkMode 1 picks the first SQL fragment, and any other value picks the second.
                 If BulkMode = 1 Then
-                    AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338304)
+                    AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338304)
                 Else
-                    AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338332)
+                    AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338332)
                 End If
 
                 ' Read again for every row, so all selected rows get the same amount. Val returns
@@ -216,12 +216,12 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 ' 4. Non-numeric text gives 0.
                 ChargeAmount = Val(GetAgeInput().TextNoComma)
 
-                AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338360) & ChargeAmount & StringTable.GetResourceString(338390)
-                AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338398) & DriverId
+                AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338360) & ChargeAmount & StringTable.StringTable.GetResourceString(338390)
+                AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338398) & DriverId
 
                 If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.S_SQL) <> -1 Then
                 Else
-                    MsgBox(StringTable.GetResourceString(338428), vbCritical)
+                    MsgBox(StringTable.StringTable.GetResourceString(338428), vbCritical)
                 End If
             End If
         Next i1
@@ -234,7 +234,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         기사_콜지연시간_내용기록하기_2023()
 
         ' This message is shown after the call whatever the call did.
-        MsgBox(StringTable.GetResourceString(339166), vbCritical)
+        MsgBox(StringTable.StringTable.GetResourceString(339166), vbCritical)
     End Sub
 
     Private Sub OnRiderKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
@@ -325,29 +325,29 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         AppGlobals.GlobalState.S_SQL = ""
 
-        AppGlobals.GlobalState.S_SQL = StringTable.GetResourceString(338468)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338518)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338610)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338636) & Replace(S_삭제배달원명, "'", "''") & StringTable.GetResourceString(338642)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338650) & S_현재 & StringTable.GetResourceString(338656)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338664)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338676)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338688)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338706)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338718) & Replace(_driverCode, "'", "''") & StringTable.GetResourceString(338724)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338732) & Replace(AppGlobals.GlobalState.CurrentUser, "'", "''") & StringTable.GetResourceString(338738)
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338746)
+        AppGlobals.GlobalState.S_SQL = StringTable.StringTable.GetResourceString(338468)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338518)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338610)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338636) & Replace(S_삭제배달원명, "'", "''") & StringTable.StringTable.GetResourceString(338642)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338650) & S_현재 & StringTable.StringTable.GetResourceString(338656)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338664)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338676)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338688)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338706)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338718) & Replace(_driverCode, "'", "''") & StringTable.StringTable.GetResourceString(338724)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338732) & Replace(AppGlobals.GlobalState.CurrentUser, "'", "''") & StringTable.StringTable.GetResourceString(338738)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338746)
 
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.S_SQL) <> -1 Then
         Else
 
-            MsgBox(StringTable.GetResourceString(338760), vbCritical)
+            MsgBox(StringTable.StringTable.GetResourceString(338760), vbCritical)
         End If
     End Sub
 
     Public Sub 기사_기사와이파이사용여부_저장하기(ByVal I_기사와이파이허용여부 As Integer)
 
-        AppGlobals.GlobalState.S_SQL = StringTable.GetResourceString(338818)
+        AppGlobals.GlobalState.S_SQL = StringTable.StringTable.GetResourceString(338818)
 
         Dim S_메시지 As String
         Dim S_토픽 As String
@@ -356,28 +356,28 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Dim S_시간 As String
 
         If I_기사와이파이허용여부 = 1 Then
-            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338860)
-            S_변경내용 = StringTable.GetResourceString(338900)
+            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338860)
+            S_변경내용 = StringTable.StringTable.GetResourceString(338900)
         Else
-            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338906)
-            S_변경내용 = StringTable.GetResourceString(338944)
+            AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338906)
+            S_변경내용 = StringTable.StringTable.GetResourceString(338944)
         End If
 
-        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.GetResourceString(338950) & Replace(_driverCode, "'", "''") & StringTable.GetResourceString(338986)
+        AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL & StringTable.StringTable.GetResourceString(338950) & Replace(_driverCode, "'", "''") & StringTable.StringTable.GetResourceString(338986)
 
         DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.S_SQL)
 
         ' This log entry passes the setting itself where the other saves pass 0.
-        App.Configuration.RecordLoader.InsertLogEntry(StringTable.GetResourceString(338996), S_변경내용, StringTable.GetResourceString(339020), _driverCode, I_기사와이파이허용여부, StringTable.GetResourceString(339034))
+        App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(338996), S_변경내용, StringTable.StringTable.GetResourceString(339020), _driverCode, I_기사와이파이허용여부, StringTable.StringTable.GetResourceString(339034))
 
-        S_시간 = Format(Now, StringTable.GetResourceString(339058))
+        S_시간 = Format(Now, StringTable.StringTable.GetResourceString(339058))
         I_기사번호 = AppGlobals.GlobalState.N_기사번호
         S_토픽 = ""
         S_메시지 = ""
-        S_토픽 = StringTable.GetResourceString(339100) & I_기사번호
+        S_토픽 = StringTable.StringTable.GetResourceString(339100) & I_기사번호
         ' The message carries the rider number and the time but not the setting, and no connection
         ' wait is done first.
-        S_메시지 = StringTable.GetResourceString(339122) & I_기사번호 & StringTable.GetResourceString(339142) & S_시간 & StringTable.GetResourceString(339154)
+        S_메시지 = StringTable.StringTable.GetResourceString(339122) & I_기사번호 & StringTable.StringTable.GetResourceString(339142) & S_시간 & StringTable.StringTable.GetResourceString(339154)
         Mqtt.Bridge.MqttService.Publish(S_토픽, S_메시지)
     End Sub
 

@@ -25,15 +25,15 @@ Partial Public Class frm_0_0대리점관리자용
             k = 0
             sSql = ""
             sSql = "select 대리점 "
-            If GlobalState.G_OFFICEKIND = ResourceStrings.StringLookup.GetResourceString(602762) Or GlobalState.G_OFFICEKIND = ResourceStrings.StringLookup.GetResourceString(602774) Then
-                sSql = sSql & ResourceStrings.StringLookup.GetResourceString(602794)
+            If GlobalState.G_OFFICEKIND = StringTable.StringTable.GetResourceString(602762) Or GlobalState.G_OFFICEKIND = StringTable.StringTable.GetResourceString(602774) Then
+                sSql = sSql & StringTable.StringTable.GetResourceString(602794)
             Else
                 ' Quotes are doubled so the value stays inside its SQL string literal.
-                sSql = sSql & ResourceStrings.StringLookup.GetResourceString(602890) & Replace(GlobalState.G_OFFICEKIND, "'", "''") & ResourceStrings.StringLookup.GetResourceString(602922)
+                sSql = sSql & StringTable.StringTable.GetResourceString(602890) & Replace(GlobalState.G_OFFICEKIND, "'", "''") & StringTable.StringTable.GetResourceString(602922)
             End If
-            sSql = sSql & ResourceStrings.StringLookup.GetResourceString(602930)
-            If GlobalState.G_OFFICECODE = ResourceStrings.StringLookup.GetResourceString(602974) Then
-                sSql = sSql & ResourceStrings.StringLookup.GetResourceString(602982) & Replace(GlobalState.CurrentUser, "'", "''") & ResourceStrings.StringLookup.GetResourceString(603008)
+            sSql = sSql & StringTable.StringTable.GetResourceString(602930)
+            If GlobalState.G_OFFICECODE = StringTable.StringTable.GetResourceString(602974) Then
+                sSql = sSql & StringTable.StringTable.GetResourceString(602982) & Replace(GlobalState.CurrentUser, "'", "''") & StringTable.StringTable.GetResourceString(603008)
             End If
             sSql = sSql & " order by 대리점 "
             Try
@@ -130,11 +130,11 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
 
     Private Sub OnMaskedTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        DatePickerHelper.PickDateIntoMaskedBox(maskedTextBoxDate, ResourceStrings.StringLookup.GetResourceString(603150))
+        DatePickerHelper.PickDateIntoMaskedBox(maskedTextBoxDate, StringTable.StringTable.GetResourceString(603150))
     End Sub
 
     Private Sub OnRemapKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
-        If e.KeyChar = ResourceStrings.StringLookup.GetResourceString(603162) Then e.KeyChar = "}"c
+        If e.KeyChar = StringTable.StringTable.GetResourceString(603162) Then e.KeyChar = "}"c
     End Sub
 
     Private Sub OnShowSettingsClick2(sender As Object, e As EventArgs)
@@ -147,8 +147,8 @@ Partial Public Class frm_0_0대리점관리자용
 
         ' This loop only ever sets pink; rows that no longer match keep their old color.
         For k = 0 To gridResults.RowCount - 1
-            If Val(ResourceStrings.StringLookup.GetResourceString(603168) + gridResults.Rows(k).Cells(ResourceStrings.StringLookup.GetResourceString(603174)).Value.ToString) = 1 Then
-                gridResults.Rows(k).Cells(ResourceStrings.StringLookup.GetResourceString(603186)).Style.BackColor = Color.LightPink
+            If Val(StringTable.StringTable.GetResourceString(603168) + gridResults.Rows(k).Cells(StringTable.StringTable.GetResourceString(603174)).Value.ToString) = 1 Then
+                gridResults.Rows(k).Cells(StringTable.StringTable.GetResourceString(603186)).Style.BackColor = Color.LightPink
             End If
         Next k
         gridResults.ClearSelection()
@@ -275,14 +275,14 @@ Partial Public Class frm_0_0대리점관리자용
 
         STR_RDNAME_1 = ""
 
-        SQL = ResourceStrings.StringLookup.GetResourceString(603726)
-        SQL = SQL & ResourceStrings.StringLookup.GetResourceString(603940)
-        SQL = SQL & ResourceStrings.StringLookup.GetResourceString(604120)
-        SQL = SQL & ResourceStrings.StringLookup.GetResourceString(604174)
-        SQL = SQL & ResourceStrings.StringLookup.GetResourceString(604198)
-        SQL = SQL & ResourceStrings.StringLookup.GetResourceString(604218)
-        SQL = SQL & ResourceStrings.StringLookup.GetResourceString(604236)
-        SQL = SQL & ResourceStrings.StringLookup.GetResourceString(604252)
+        SQL = StringTable.StringTable.GetResourceString(603726)
+        SQL = SQL & StringTable.StringTable.GetResourceString(603940)
+        SQL = SQL & StringTable.StringTable.GetResourceString(604120)
+        SQL = SQL & StringTable.StringTable.GetResourceString(604174)
+        SQL = SQL & StringTable.StringTable.GetResourceString(604198)
+        SQL = SQL & StringTable.StringTable.GetResourceString(604218)
+        SQL = SQL & StringTable.StringTable.GetResourceString(604236)
+        SQL = SQL & StringTable.StringTable.GetResourceString(604252)
 
         ' On load failure the grid and combo keep their previous contents.
         If ServerRegistry.Server01.GetDatatable(SQL, _dataAdapter5, _dealerTable) = False Then
@@ -374,7 +374,7 @@ Partial Public Class frm_0_0대리점관리자용
                     If gridResults.Rows(k).Selected = True Then
 
                         tempBKItem1 = 0
-                        _selectedDriverId2 = Val(gridResults.Rows(k).Cells(ResourceStrings.StringLookup.GetResourceString(604358)).Value.ToString)
+                        _selectedDriverId2 = Val(gridResults.Rows(k).Cells(StringTable.StringTable.GetResourceString(604358)).Value.ToString)
 
                         ' Only codes above 1 are touched, so rows already negated by an earlier
                         ' run are skipped.
@@ -383,7 +383,7 @@ Partial Public Class frm_0_0대리점관리자용
                             ' Deactivation flags the rider and stores the negated code, so code 57
                             ' becomes -57; the WHERE clause still matches on the original positive
                             ' value held in _selectedDriverId2.
-                            GlobalState.IT_STR_SQL = GlobalState.IT_STR_SQL & "배달원코드=" & Val(gridResults.Rows(k).Cells(ResourceStrings.StringLookup.GetResourceString(604358)).Value.ToString) * -1
+                            GlobalState.IT_STR_SQL = GlobalState.IT_STR_SQL & "배달원코드=" & Val(gridResults.Rows(k).Cells(StringTable.StringTable.GetResourceString(604358)).Value.ToString) * -1
                             GlobalState.IT_STR_SQL = GlobalState.IT_STR_SQL & " where 배달원코드=" & _selectedDriverId2
 
                             If ServerRegistry.Server01.ExecuteSQL(GlobalState.IT_STR_SQL) = -1 Then

@@ -144,32 +144,32 @@ Partial Public Class frm_0_0대리점관리자용
             If GlobalState.G_기사_변경옵션 = 1 Then
                 GlobalState.G_SQL문 = ""
 
-                GlobalState.G_SQL문 = StringTable.GetResourceString(608884) + CStr(myID)
+                GlobalState.G_SQL문 = StringTable.StringTable.GetResourceString(608884) + CStr(myID)
 
                 ' A return of -1 means failure, and the failing statement is shown in the message.
                 If Not ServerRegistry.Server01.ExecuteSQL(GlobalState.G_SQL문) = -1 Then
 
-                    ApplyButton.Text = StringTable.GetResourceString(608986)
+                    ApplyButton.Text = StringTable.StringTable.GetResourceString(608986)
                     ApplyButton.BackColor = Color.SkyBlue
                 Else
 
                     ApplyButton.BackColor = Color.Yellow
-                    ApplyButton.Text = StringTable.GetResourceString(609000)
-                    MsgBox(StringTable.GetResourceString(609008) + GlobalState.G_SQL문 + StringTable.GetResourceString(609038), vbCritical)
+                    ApplyButton.Text = StringTable.StringTable.GetResourceString(609000)
+                    MsgBox(StringTable.StringTable.GetResourceString(609008) + GlobalState.G_SQL문 + StringTable.StringTable.GetResourceString(609038), vbCritical)
                 End If
             Else
 
                 GlobalState.G_SQL문 = ""
-                GlobalState.G_SQL문 = StringTable.GetResourceString(609114) + CStr(myID)
+                GlobalState.G_SQL문 = StringTable.StringTable.GetResourceString(609114) + CStr(myID)
 
                 If Not ServerRegistry.Server01.ExecuteSQL(GlobalState.G_SQL문) = -1 Then
 
                 Else
-                    MsgBox(StringTable.GetResourceString(609218) + GlobalState.G_SQL문 + StringTable.GetResourceString(609248), vbCritical)
+                    MsgBox(StringTable.StringTable.GetResourceString(609218) + GlobalState.G_SQL문 + StringTable.StringTable.GetResourceString(609248), vbCritical)
                 End If
                 ' In this branch the button turns yellow whether or not the statement succeeded.
                 ApplyButton.BackColor = Color.Yellow
-                ApplyButton.Text = StringTable.GetResourceString(609324)
+                ApplyButton.Text = StringTable.StringTable.GetResourceString(609324)
             End If
             기사_기본자료읽기()
         End If
@@ -182,8 +182,8 @@ Partial Public Class frm_0_0대리점관리자용
 
     Private Sub UpdateSaveButtonState(sender As Object, e As EventArgs)
         ' When the combo shows this text, TextBox2 gets fixed text and is locked.
-        If ComboBox6.Text = StringTable.GetResourceString(609332) Then
-            TextBox2.Text = StringTable.GetResourceString(609366)
+        If ComboBox6.Text = StringTable.StringTable.GetResourceString(609332) Then
+            TextBox2.Text = StringTable.StringTable.GetResourceString(609366)
             TextBox2.Enabled = False
             TextBox2.BackColor = Color.Gainsboro
 
@@ -193,11 +193,11 @@ Partial Public Class frm_0_0대리점관리자용
         End If
     End Sub
     Private Sub OnOpenHomepageClick(sender As Object, e As EventArgs)
-        Process.Start(StringTable.GetResourceString(609372))
+        Process.Start(StringTable.StringTable.GetResourceString(609372))
     End Sub
 
     Private Sub OnApplyMaskClick(sender As Object, e As EventArgs)
-        DatePickerHelper.PickDateIntoMaskedBox(CodeMaskBox, StringTable.GetResourceString(609680))
+        DatePickerHelper.PickDateIntoMaskedBox(CodeMaskBox, StringTable.StringTable.GetResourceString(609680))
     End Sub
 
     Public Sub 기사_자료저장하기_2017()
@@ -216,7 +216,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' With exactly one unchecked row selected, a blank name stops the save.
         If Selected_Y = 1 And Not isChecked Then
             If GetTextBoxName.Text.Trim = "" Then
-                MsgBox(StringTable.GetResourceString(609710), vbCritical)
+                MsgBox(StringTable.StringTable.GetResourceString(609710), vbCritical)
                 Exit Sub
             End If
         End If
@@ -230,7 +230,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' With several rows or a checked row, the bulk change runs only after confirmation, and
         ' the single-row save is skipped either way.
         If Selected_Y > 1 Or isChecked Then
-            If MsgBox(StringTable.GetResourceString(609776), vbYesNo) = MsgBoxResult.Yes Then
+            If MsgBox(StringTable.StringTable.GetResourceString(609776), vbYesNo) = MsgBoxResult.Yes Then
                 기사_일괄선택내용변경하기20160530()
                 Exit Sub
             End If
@@ -261,46 +261,46 @@ Partial Public Class frm_0_0대리점관리자용
         Next
         ' Slots 7, 11 and 17 are overwritten with whole numbers, and the copy array is set to
         ' match. Int rounds down, so 2.7 gives 2 and -2.3 gives -3.
-        _rowValues(7) = Int(GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(609894)).Value)
-        _commissionRate = Int(GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(609904)).Value)
+        _rowValues(7) = Int(GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(609894)).Value)
+        _commissionRate = Int(GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(609904)).Value)
         RowCopyValues(7) = _rowValues(7)
-        _rowValues(11) = Int(GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(609914)).Value)
+        _rowValues(11) = Int(GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(609914)).Value)
         RowCopyValues(11) = _rowValues(11)
-        _rowValues(17) = Int(GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(609926)).Value)
+        _rowValues(17) = Int(GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(609926)).Value)
         RowCopyValues(17) = _rowValues(17)
         ' Val gives 0 for text that does not start with a number.
-        _slipNumber = CLng(Val(GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(609942)).Value.ToString))
+        _slipNumber = CLng(Val(GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(609942)).Value.ToString))
         ' The expected receipt number starts equal to the slip number, so both labels show the
         ' same value.
         ExpectedReceiptNo = _slipNumber
-        GlobalState.SlipDate = Replace(GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(609956)).Value.ToString, StringTable.GetResourceString(609970), "")
-        RowLongValue = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(609980)).Value
+        GlobalState.SlipDate = Replace(GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(609956)).Value.ToString, StringTable.StringTable.GetResourceString(609970), "")
+        RowLongValue = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(609980)).Value
         RowLongCopy = RowLongValue
-        RowIntValueFive = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(609996)).Value
-        GlobalState.branchName = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610010)).Value.ToString
-        GlobalState.G_부가통신_거래처번호 = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610024)).Value.ToString
-        GlobalState.originalSlipNo = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610038)).Value.ToString
-        _lastCheckDate = Format(GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610054)).Value, StringTable.GetResourceString(610068))
-        RowIntValueThree = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610110)).Value
-        RowIntValueTwo = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610124)).Value
-        RowIntValueOne = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610138)).Value
-        PaymentType = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610154)).Value
-        DriverCount = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610170)).Value
+        RowIntValueFive = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(609996)).Value
+        GlobalState.branchName = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610010)).Value.ToString
+        GlobalState.G_부가통신_거래처번호 = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610024)).Value.ToString
+        GlobalState.originalSlipNo = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610038)).Value.ToString
+        _lastCheckDate = Format(GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610054)).Value, StringTable.StringTable.GetResourceString(610068))
+        RowIntValueThree = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610110)).Value
+        RowIntValueTwo = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610124)).Value
+        RowIntValueOne = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610138)).Value
+        PaymentType = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610154)).Value
+        DriverCount = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610170)).Value
         ' The value is stored scaled by 1000, so "1.5" becomes 1500.
-        GlobalState.G_환산수량 = CLng(Val(GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610184)).Value.ToString) * 1000)
-        RowGuidText = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610198)).Value.ToString
+        GlobalState.G_환산수량 = CLng(Val(GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610184)).Value.ToString) * 1000)
+        RowGuidText = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610198)).Value.ToString
         GetRegionLabel.Text = CStr(_slipNumber)
         GetAmountLabel5.Text = CStr(ExpectedReceiptNo)
-        GlobalState.G_기사명 = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610212)).Value.ToString
-        GlobalState.G_매출처 = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610226)).Value.ToString
-        GlobalState.G_출고지 = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610240)).Value.ToString
-        GlobalState.G_손실구분 = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610254)).Value
-        RowRemarkText = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610276)).Value.ToString
-        GlobalState.G_시작_날짜 = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610288)).Value
-        RowCodeText = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610302)).Value.ToString
-        GlobalState.currentSlipNo = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610316)).Value.ToString
-        RowNoteText = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610332)).Value.ToString
-        RowMemoText = GetAccountGrid.Rows(I_line).Cells(StringTable.GetResourceString(610346)).Value.ToString
+        GlobalState.G_기사명 = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610212)).Value.ToString
+        GlobalState.G_매출처 = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610226)).Value.ToString
+        GlobalState.G_출고지 = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610240)).Value.ToString
+        GlobalState.G_손실구분 = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610254)).Value
+        RowRemarkText = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610276)).Value.ToString
+        GlobalState.G_시작_날짜 = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610288)).Value
+        RowCodeText = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610302)).Value.ToString
+        GlobalState.currentSlipNo = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610316)).Value.ToString
+        RowNoteText = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610332)).Value.ToString
+        RowMemoText = GetAccountGrid.Rows(I_line).Cells(StringTable.StringTable.GetResourceString(610346)).Value.ToString
     End Sub
 
     Public Sub 대리점엑셀_전송여부_변경_20171122(L_해당_상점ID As Long)
@@ -325,8 +325,8 @@ Partial Public Class frm_0_0대리점관리자용
                 System.Threading.Thread.Sleep(1000)
             End If
         Next
-        strCon = StringTable.GetResourceString(610360) & strUpdate_ID
-        strSQL = StringTable.GetResourceString(610382) & Str_해당_상점ID & StringTable.GetResourceString(610398) & strTime & StringTable.GetResourceString(610412)
+        strCon = StringTable.StringTable.GetResourceString(610360) & strUpdate_ID
+        strSQL = StringTable.StringTable.GetResourceString(610382) & Str_해당_상점ID & StringTable.StringTable.GetResourceString(610398) & strTime & StringTable.StringTable.GetResourceString(610412)
         MqttService.m_excel전송_네트워크_전송(strCon, strSQL)
         ' The connection and reader passed here were never opened in this method.
         ServerRegistry.Server01.CloseReader(adoMTcl_또CN, adoMRs_또RS)

@@ -47,7 +47,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim st_Sql As String = "select Int_Kil_Monitoring_gi_sahng from Tbl_기사별_거래_감시용 " & _
                 " WHERE Kil_Monitoring_Batch_update_number = '" & _slipNumber & "'"
 
-        Dim Int_t_sang_hu_gubun As Integer = Long.Parse(StringTable.GetResourceString(638446) & ServerRegistry.Server01.GetOneValue(st_Sql))
+        Dim Int_t_sang_hu_gubun As Integer = Long.Parse(StringTable.StringTable.GetResourceString(638446) & ServerRegistry.Server01.GetOneValue(st_Sql))
 
         ' Values above 3 mark a slip mixed with others, and such slips are refused.
         If Int_t_sang_hu_gubun > 3 Then
@@ -124,7 +124,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' The fee logged and recorded from here on is the slip's own value, taken from the row,
         ' not the one just computed.
         _commissionAmount = Val(_rowValues(11))
-        GlobalState.SlipDate = Replace(_rowValues(6), StringTable.GetResourceString(638740), "")
+        GlobalState.SlipDate = Replace(_rowValues(6), StringTable.StringTable.GetResourceString(638740), "")
         RowLongValue = Val(_rowValues(17))
 
         GlobalState.In_Kil_Monitoring_Ha_Sayong_kil_RESERVED_1 = _rowValues(5)
@@ -154,25 +154,25 @@ Partial Public Class frm_0_0대리점관리자용
             conn = New SqlConnection()
             rec_No = 0
             sql = ""
-            sql = StringTable.GetResourceString(638816)
-            sql = sql & StringTable.GetResourceString(638930) & Replace(GlobalState.In_Kil_Monitoring_Sang_Sayong_kil_RESERVED_1, "'", "''") & StringTable.GetResourceString(638962)
+            sql = StringTable.StringTable.GetResourceString(638816)
+            sql = sql & StringTable.StringTable.GetResourceString(638930) & Replace(GlobalState.In_Kil_Monitoring_Sang_Sayong_kil_RESERVED_1, "'", "''") & StringTable.StringTable.GetResourceString(638962)
             Call ServerRegistry.Server01.GetReader(conn, sql, reader)
             If reader.Read() Then
-                rec_No = CLng(reader(StringTable.GetResourceString(638970)))
+                rec_No = CLng(reader(StringTable.StringTable.GetResourceString(638970)))
             Else
                 rec_No = 0
             End If
             Call ServerRegistry.Server01.CloseReader(conn, reader)
-            Call RecordLoader.SaveRecordWithCode(rec_No, GlobalState.In_Kil_Monitoring_Sang_Sayong_kil_RESERVED_1, _slipNumber, GlobalState.In_Kil_Monitoring_Ha_Sayong_kil_RESERVED_1, StringTable.GetResourceString(638982), prg_list, GlobalState.St_Work_User_Id, GlobalState.St_Work_User_Name)
+            Call RecordLoader.SaveRecordWithCode(rec_No, GlobalState.In_Kil_Monitoring_Sang_Sayong_kil_RESERVED_1, _slipNumber, GlobalState.In_Kil_Monitoring_Ha_Sayong_kil_RESERVED_1, StringTable.StringTable.GetResourceString(638982), prg_list, GlobalState.St_Work_User_Id, GlobalState.St_Work_User_Name)
 
             sql = ""
-            sql = StringTable.GetResourceString(638988)
-            sql = sql & StringTable.GetResourceString(639102) & Replace(GlobalState.St_GLOBAL_ADMIN_GRADE_008, "'", "''") & StringTable.GetResourceString(639134)
+            sql = StringTable.StringTable.GetResourceString(638988)
+            sql = sql & StringTable.StringTable.GetResourceString(639102) & Replace(GlobalState.St_GLOBAL_ADMIN_GRADE_008, "'", "''") & StringTable.StringTable.GetResourceString(639134)
             ' The same connection object is reused for the second read after the first reader is
             ' closed.
             Call ServerRegistry.Server01.GetReader(conn, sql, reader)
             If reader.Read() Then
-                rec_No = CLng(reader(StringTable.GetResourceString(639142)))
+                rec_No = CLng(reader(StringTable.StringTable.GetResourceString(639142)))
             Else
                 rec_No = 0
             End If
@@ -235,7 +235,7 @@ Partial Public Class frm_0_0대리점관리자용
             End If
         End If
 
-        _rowValues(11) = StringTable.GetResourceString(639232)
+        _rowValues(11) = StringTable.StringTable.GetResourceString(639232)
 
         GlobalState.Kil_Monitoring_Kil_DRundriver_yn = 1
         GlobalState.retryCount = 2
@@ -245,7 +245,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' are sent.
         If 전표내용변경20191010("접수") = True Then
 
-            Call ServerRegistry.Server01.ExecuteSQL(StringTable.GetResourceString(639268))
+            Call ServerRegistry.Server01.ExecuteSQL(StringTable.StringTable.GetResourceString(639268))
 
             Dim t_01 As String
 

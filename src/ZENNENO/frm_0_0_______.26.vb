@@ -21,16 +21,16 @@ Partial Public Class frm_0_0대리점관리자용
         _currentDateTime = currentTime
         GlobalState.SqlText = ""
 
-        Dim S_CRT As String = GetResourceString(639740)
+        Dim S_CRT As String = StringTable.StringTable.GetResourceString(639740)
 
         For k = 0 To 21 Step 1
-            If k = 2 And S_변경_종류 = GetResourceString(639778) Then _rowValues(2) = _currentDateTime
+            If k = 2 And S_변경_종류 = StringTable.StringTable.GetResourceString(639778) Then _rowValues(2) = _currentDateTime
             If (_rowValues(k) <> RowCopyValues(k)) Then
-                RecordLoader.InsertLogEntry(_fieldLabels(k), RowCopyValues(k), _rowValues(k), GetResourceString(639788), _slipNumber, GetResourceString(639800))
+                RecordLoader.InsertLogEntry(_fieldLabels(k), RowCopyValues(k), _rowValues(k), StringTable.StringTable.GetResourceString(639788), _slipNumber, StringTable.StringTable.GetResourceString(639800))
                 If gn1 > 0 Then
-                    S_CRT = S_CRT & GetResourceString(639812) & _fieldLabels(k) & GetResourceString(639822) & Trim(_rowValues(k)) & GetResourceString(639832)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(639812) & _fieldLabels(k) & StringTable.StringTable.GetResourceString(639822) & Trim(_rowValues(k)) & StringTable.StringTable.GetResourceString(639832)
                 Else
-                    S_CRT = S_CRT & _fieldLabels(k) & GetResourceString(639840) & Trim(_rowValues(k)) & GetResourceString(639850)
+                    S_CRT = S_CRT & _fieldLabels(k) & StringTable.StringTable.GetResourceString(639840) & Trim(_rowValues(k)) & StringTable.StringTable.GetResourceString(639850)
                 End If
                 gn1 = gn1 + 1
             End If
@@ -38,112 +38,112 @@ Partial Public Class frm_0_0대리점관리자용
 
         For k = 25 To 26 Step 1
             If (_rowValues(k) <> RowCopyValues(k)) Then
-                RecordLoader.InsertLogEntry(_fieldLabels(k), RowCopyValues(k), _rowValues(k), GetResourceString(639858), _slipNumber, GetResourceString(639870))
+                RecordLoader.InsertLogEntry(_fieldLabels(k), RowCopyValues(k), _rowValues(k), StringTable.StringTable.GetResourceString(639858), _slipNumber, StringTable.StringTable.GetResourceString(639870))
                 If gn1 > 0 Then
-                    S_CRT = S_CRT & GetResourceString(639882) & _fieldLabels(k) & GetResourceString(639892) & Trim(_rowValues(k)) & GetResourceString(639902)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(639882) & _fieldLabels(k) & StringTable.StringTable.GetResourceString(639892) & Trim(_rowValues(k)) & StringTable.StringTable.GetResourceString(639902)
                 Else
-                    S_CRT = S_CRT & _fieldLabels(k) & GetResourceString(639910) & Trim(_rowValues(k)) & GetResourceString(639920)
+                    S_CRT = S_CRT & _fieldLabels(k) & StringTable.StringTable.GetResourceString(639910) & Trim(_rowValues(k)) & StringTable.StringTable.GetResourceString(639920)
                 End If
                 gn1 = gn1 + 1
             End If
         Next
 
-        _fieldLabels(30) = GetResourceString(639928)
-        _fieldLabels(31) = GetResourceString(639942)
+        _fieldLabels(30) = StringTable.StringTable.GetResourceString(639928)
+        _fieldLabels(31) = StringTable.StringTable.GetResourceString(639942)
         For k = 30 To 31 Step 1
             If (_rowValues(k) <> RowCopyValues(k)) Then
-                RecordLoader.InsertLogEntry(_fieldLabels(k), RowCopyValues(k), _rowValues(k), GetResourceString(639956), _slipNumber, GetResourceString(639968))
+                RecordLoader.InsertLogEntry(_fieldLabels(k), RowCopyValues(k), _rowValues(k), StringTable.StringTable.GetResourceString(639956), _slipNumber, StringTable.StringTable.GetResourceString(639968))
                 If gn1 > 0 Then
-                    S_CRT = S_CRT & GetResourceString(639980) & _fieldLabels(k) & GetResourceString(639990) & Trim(_rowValues(k)) & GetResourceString(640000)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(639980) & _fieldLabels(k) & StringTable.StringTable.GetResourceString(639990) & Trim(_rowValues(k)) & StringTable.StringTable.GetResourceString(640000)
                 Else
-                    S_CRT = S_CRT & _fieldLabels(k) & GetResourceString(640008) & Trim(_rowValues(k)) & GetResourceString(640018)
+                    S_CRT = S_CRT & _fieldLabels(k) & StringTable.StringTable.GetResourceString(640008) & Trim(_rowValues(k)) & StringTable.StringTable.GetResourceString(640018)
                 End If
                 gn1 = gn1 + 1
             End If
         Next
 
         Select Case S_변경_종류
-            Case GetResourceString(640026), GetResourceString(640038), GetResourceString(640054)
+            Case StringTable.StringTable.GetResourceString(640026), StringTable.StringTable.GetResourceString(640038), StringTable.StringTable.GetResourceString(640054)
                 '거래처 변경
                 If GlobalState.OriginalCustomerId <> GlobalState.ChangedCustomerId And GlobalState.ChangedCustomerId <> 0 Then
-                    S_CRT = S_CRT & GetResourceString(640070) & CStr(GlobalState.ChangedCustomerId) & GetResourceString(640104)
-                    RecordLoader.InsertLogEntry(GetResourceString(640114), CStr(GlobalState.OriginalCustomerId), CStr(GlobalState.ChangedCustomerId), GetResourceString(640134), _slipNumber, GetResourceString(640154))
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640070) & CStr(GlobalState.ChangedCustomerId) & StringTable.StringTable.GetResourceString(640104)
+                    RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(640114), CStr(GlobalState.OriginalCustomerId), CStr(GlobalState.ChangedCustomerId), StringTable.StringTable.GetResourceString(640134), _slipNumber, StringTable.StringTable.GetResourceString(640154))
                 End If
             Case Else
         End Select
 
         If GlobalState.ChangeFlag = 1 Then
-            S_CRT = S_CRT & GetResourceString(640166)
-            RecordLoader.InsertLogEntry(_fieldLabels(22), RowCopyValues(22), GetResourceString(640198), GetResourceString(640204), _slipNumber, GetResourceString(640220))
+            S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640166)
+            RecordLoader.InsertLogEntry(_fieldLabels(22), RowCopyValues(22), StringTable.StringTable.GetResourceString(640198), StringTable.StringTable.GetResourceString(640204), _slipNumber, StringTable.StringTable.GetResourceString(640220))
         End If
 
-        If _hasExtraFields Then RecordLoader.InsertLogEntry(GetResourceString(640232), GlobalState.branchName, GlobalState.DatabaseName, GetResourceString(640244), _slipNumber, GetResourceString(640256))
+        If _hasExtraFields Then RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(640232), GlobalState.branchName, GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(640244), _slipNumber, StringTable.StringTable.GetResourceString(640256))
 
         If _dayDifference >= 0 Then
-            S_CRT = S_CRT & GetResourceString(640268) & _dayDifference & GetResourceString(640286)
+            S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640268) & _dayDifference & StringTable.StringTable.GetResourceString(640286)
             _dayDifference = 0
         End If
 
         If gn1 = 0 Then
             GlobalState.ChangeFlag = 0
         Else
-            S_CRT = S_CRT & GetResourceString(640294) & currentTime & GetResourceString(640322)
+            S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640294) & currentTime & StringTable.StringTable.GetResourceString(640322)
 
-            S_CRT = S_CRT & GetResourceString(640332) & CStr(GlobalState.CurrentUserId) & GetResourceString(640356)
+            S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640332) & CStr(GlobalState.CurrentUserId) & StringTable.StringTable.GetResourceString(640356)
 
-            If S_변경_종류 = GetResourceString(640366) Or S_변경_종류 = GetResourceString(640376) Then
-                S_CRT = S_CRT & GetResourceString(640392)
+            If S_변경_종류 = StringTable.StringTable.GetResourceString(640366) Or S_변경_종류 = StringTable.StringTable.GetResourceString(640376) Then
+                S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640392)
             ElseIf _hasExtraFields Then
-                S_CRT = S_CRT & GetResourceString(640426) & currentTime & GetResourceString(640450)
+                S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640426) & currentTime & StringTable.StringTable.GetResourceString(640450)
             End If
 
             If GlobalState.MemoCheck Then
                 If RowMemoText <> GlobalState.MemoText Then
-                    S_CRT = S_CRT & GetResourceString(640460) & RowNoteText & GetResourceString(640484)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640460) & RowNoteText & StringTable.StringTable.GetResourceString(640484)
                 End If
             End If
 
             If GlobalState.ItemChanged Then
-                S_CRT = S_CRT & GetResourceString(640494) & GlobalState.ItemCode & GetResourceString(640520)
-                S_CRT = S_CRT & GetResourceString(640528) & GlobalState.ItemQuantity & GetResourceString(640552)
-                S_CRT = S_CRT & GetResourceString(640560) & GlobalState.ItemAmount & GetResourceString(640584)
-                S_CRT = S_CRT & GetResourceString(640592) & GlobalState.ItemDiscount & GetResourceString(640620)
-                S_CRT = S_CRT & GetResourceString(640628) & GlobalState.ItemTotal & GetResourceString(640648)
-                S_CRT = S_CRT & GetResourceString(640656) & CStr(GlobalState.ItemExtra) & GetResourceString(640684)
+                S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640494) & GlobalState.ItemCode & StringTable.StringTable.GetResourceString(640520)
+                S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640528) & GlobalState.ItemQuantity & StringTable.StringTable.GetResourceString(640552)
+                S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640560) & GlobalState.ItemAmount & StringTable.StringTable.GetResourceString(640584)
+                S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640592) & GlobalState.ItemDiscount & StringTable.StringTable.GetResourceString(640620)
+                S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640628) & GlobalState.ItemTotal & StringTable.StringTable.GetResourceString(640648)
+                S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640656) & CStr(GlobalState.ItemExtra) & StringTable.StringTable.GetResourceString(640684)
                 GlobalState.ItemChanged = False
             End If
 
-            S_CRT = S_CRT & GetResourceString(640692) & CStr(GlobalState.SerialNumber) & GetResourceString(640718)
+            S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640692) & CStr(GlobalState.SerialNumber) & StringTable.StringTable.GetResourceString(640718)
 
-            If GlobalState.PointNumber <> 0 Then S_CRT = S_CRT & GetResourceString(640726) & CStr(GlobalState.PointNumber) & GetResourceString(640752)
+            If GlobalState.PointNumber <> 0 Then S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640726) & CStr(GlobalState.PointNumber) & StringTable.StringTable.GetResourceString(640752)
 
             Select Case S_변경_종류
-                Case GetResourceString(640760), GetResourceString(640772)
-                    S_CRT = S_CRT & GetResourceString(640784)
-                    S_CRT = S_CRT & GetResourceString(640810)
-                    S_CRT = S_CRT & GetResourceString(640844)
-                Case GetResourceString(640874), GetResourceString(640886)
-                    S_CRT = S_CRT & GetResourceString(640898) & CStr(ItemNotifier.SecondaryValue) & GetResourceString(640924)
-                Case GetResourceString(640932)
-                    S_CRT = S_CRT & GetResourceString(640944)
-                    S_CRT = S_CRT & GetResourceString(640988) & GlobalState.SqlKeyword & GetResourceString(641084)
+                Case StringTable.StringTable.GetResourceString(640760), StringTable.StringTable.GetResourceString(640772)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640784)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640810)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640844)
+                Case StringTable.StringTable.GetResourceString(640874), StringTable.StringTable.GetResourceString(640886)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640898) & CStr(ItemNotifier.SecondaryValue) & StringTable.StringTable.GetResourceString(640924)
+                Case StringTable.StringTable.GetResourceString(640932)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640944)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(640988) & GlobalState.SqlKeyword & StringTable.StringTable.GetResourceString(641084)
                 Case Else
             End Select
-            GlobalState.SqlText = S_CRT & GetResourceString(641094) & CStr(_slipNumber)
+            GlobalState.SqlText = S_CRT & StringTable.StringTable.GetResourceString(641094) & CStr(_slipNumber)
 
             If GlobalState.retryCount = 1 Then
-                If S_변경_종류 = GetResourceString(641126) Then
+                If S_변경_종류 = StringTable.StringTable.GetResourceString(641126) Then
                 Else
-                    GlobalState.SqlText = GlobalState.SqlText & GetResourceString(641138)
+                    GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(641138)
                     GlobalState.ChangeFlag = 0
                 End If
             End If
 
             Select Case S_변경_종류
-                Case GetResourceString(641172)
-                    S_CRT = S_CRT & GetResourceString(641180)
-                Case GetResourceString(641216)
-                    S_CRT = S_CRT & GetResourceString(641228)
+                Case StringTable.StringTable.GetResourceString(641172)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(641180)
+                Case StringTable.StringTable.GetResourceString(641216)
+                    S_CRT = S_CRT & StringTable.StringTable.GetResourceString(641228)
                 Case Else
             End Select
 
@@ -152,10 +152,10 @@ Partial Public Class frm_0_0대리점관리자용
             If Database.ExecuteSQL(GlobalState.SqlText) > 0 Then
                 GlobalState.PointNumber = 0
                 전표내용변경20191010 = True
-                Database.ExecuteSQL(GetResourceString(641264))
+                Database.ExecuteSQL(StringTable.StringTable.GetResourceString(641264))
             Else
-                MsgBox(GetResourceString(641426), MsgBoxStyle.Critical)
-                RecordLoader.InsertLogEntry(GlobalState.DatabaseName, GlobalState.SlipDate, GlobalState.branchName, GetResourceString(641494) & GlobalState.SqlText)
+                MsgBox(StringTable.StringTable.GetResourceString(641426), MsgBoxStyle.Critical)
+                RecordLoader.InsertLogEntry(GlobalState.DatabaseName, GlobalState.SlipDate, GlobalState.branchName, StringTable.StringTable.GetResourceString(641494) & GlobalState.SqlText)
                 전표내용변경20191010 = False
             End If
         End If

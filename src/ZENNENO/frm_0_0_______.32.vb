@@ -59,7 +59,7 @@ Partial Public Class frm_0_0대리점관리자용
             ' Cleared before the lookup, so a True left from an earlier call cannot block this
             ' check.
             GlobalState.RecordExists = False
-            RecordLoader.CheckRecordExistsByMode(GetTextBoxPhone().Text, StringTable.GetResourceString(660022))
+            RecordLoader.CheckRecordExistsByMode(GetTextBoxPhone().Text, StringTable.StringTable.GetResourceString(660022))
             If GlobalState.RecordExists Then
                 MsgBox("사용할 수 없는 비밀번호입니다. 다른번호로 설정해주십시요.", vbCritical)
                 Exit Sub
@@ -157,8 +157,8 @@ Partial Public Class frm_0_0대리점관리자용
                     ' Nothing is recorded for a zero or negative balance.
                     If _balanceAmount3 > 0 Then
                         ReportBuilder.RunSqlUpdate(_balanceAmount3 * -1, "배달원이고 최초금액 신규등록", 0, StrNew & "앱으로 신규가입기사로  초기금액 기사에게 지급함", StrNew,
-                                   GlobalState.DatabaseName, Format(Now, "yyyy-MM-dd") & StringTable.GetResourceString(660528),
-                                   _balanceAmount3 * -1, 0, _balanceAmount3 * -1, StringTable.GetResourceString(660540), 0)
+                                   GlobalState.DatabaseName, Format(Now, "yyyy-MM-dd") & StringTable.StringTable.GetResourceString(660528),
+                                   _balanceAmount3 * -1, 0, _balanceAmount3 * -1, StringTable.StringTable.GetResourceString(660540), 0)
                     End If
                 Else
                 End If
@@ -199,14 +199,14 @@ Partial Public Class frm_0_0대리점관리자용
                 ' and 125 otherwise.
                 If MonthlyCallsBeforeToday + TodayCallCount >= GlobalState.CallLimitMin And MonthlyCallsBeforeToday + TodayCallCount <= GlobalState.CallLimitMax Then
                     If I_차감종류 < 0 Then
-                        StrTmp = StringTable.GetResourceString(660622) & GlobalState.CallLimitMin & "콜 이상 " & GlobalState.CallLimitMax &
+                        StrTmp = StringTable.StringTable.GetResourceString(660622) & GlobalState.CallLimitMin & "콜 이상 " & GlobalState.CallLimitMax &
                                  "콜 이하로 계약되있음. " & (MonthlyCallsBeforeToday + TodayCallCount + 1) &
                                 "콜이므로 휴무조정금을(없으면 전날조정금에서) 지급함."
-                        ReportBuilder.SaveRecord(GlobalState.CallLimitAmount, StringTable.GetResourceString(660668), 0, StrTmp, OperatorId, GlobalState.DatabaseName, StringTable.GetResourceString(660674))
+                        ReportBuilder.SaveRecord(GlobalState.CallLimitAmount, StringTable.StringTable.GetResourceString(660668), 0, StrTmp, OperatorId, GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(660674))
                     Else
-                        StrTmp = StringTable.GetResourceString(660682) & GlobalState.CallLimitMin & "콜 이상 " & GlobalState.CallLimitMax &
+                        StrTmp = StringTable.StringTable.GetResourceString(660682) & GlobalState.CallLimitMin & "콜 이상 " & GlobalState.CallLimitMax &
                                  "콜 이하로 계약되있음. " & (MonthlyCallsBeforeToday + TodayCallCount) & "콜이므로 코드"
-                        ReportBuilder.SaveRecord(GlobalState.CallLimitAmount, StringTable.GetResourceString(660728), 0, StrTmp, OperatorId, GlobalState.DatabaseName, StringTable.GetResourceString(660734))
+                        ReportBuilder.SaveRecord(GlobalState.CallLimitAmount, StringTable.StringTable.GetResourceString(660728), 0, StrTmp, OperatorId, GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(660734))
                     End If
                 End If
             End If
@@ -229,7 +229,7 @@ Partial Public Class frm_0_0대리점관리자용
             If GlobalState.PaymentMode = 3 Then '콜당 후불
                 If GlobalState.PerCallAmount > 0 Then
                     StrTmp_지사메모 = " 콜당+입금 금액(( " & GlobalState.PerCallNote
-                    ReportBuilder.SaveRecord(GlobalState.PerCallAmount, StringTable.GetResourceString(660758), 0, StrTmp_지사메모, OperatorId, GlobalState.DatabaseName, " ")
+                    ReportBuilder.SaveRecord(GlobalState.PerCallAmount, StringTable.StringTable.GetResourceString(660758), 0, StrTmp_지사메모, OperatorId, GlobalState.DatabaseName, " ")
 
                 End If
             Else
@@ -251,14 +251,14 @@ Partial Public Class frm_0_0대리점관리자용
                 당일_콜수_검사하기()
                 If MonthlyCallsBeforeToday + TodayCallCount >= GlobalState.CallLimitMin And MonthlyCallsBeforeToday + TodayCallCount <= GlobalState.CallLimitMax Then
                     If I_차감종류 < 0 Then
-                        StrTmp = StringTable.GetResourceString(660774) & GlobalState.CallLimitMin & "콜 이상 " & GlobalState.CallLimitMax &
+                        StrTmp = StringTable.StringTable.GetResourceString(660774) & GlobalState.CallLimitMin & "콜 이상 " & GlobalState.CallLimitMax &
                                  "콜 이하로 계약되있음. " & (MonthlyCallsBeforeToday + TodayCallCount + 1) &
                                 "콜이므로 휴무조정금을(없으면 전날조정금에서) 지급함."
-                        ReportBuilder.SaveRecord(GlobalState.CallLimitAmount, StringTable.GetResourceString(660820), 0, StrTmp, OperatorId, GlobalState.DatabaseName, StringTable.GetResourceString(660826))
+                        ReportBuilder.SaveRecord(GlobalState.CallLimitAmount, StringTable.StringTable.GetResourceString(660820), 0, StrTmp, OperatorId, GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(660826))
                     Else
-                        StrTmp = StringTable.GetResourceString(660834) & GlobalState.CallLimitMin & "콜 이상 " & GlobalState.CallLimitMax &
+                        StrTmp = StringTable.StringTable.GetResourceString(660834) & GlobalState.CallLimitMin & "콜 이상 " & GlobalState.CallLimitMax &
                                  "콜 이하로 계약되있음. " & (MonthlyCallsBeforeToday + TodayCallCount) & "콜이므로 코드"
-                        ReportBuilder.SaveRecord(GlobalState.CallLimitAmount, StringTable.GetResourceString(660880), 0, StrTmp, OperatorId, GlobalState.DatabaseName, StringTable.GetResourceString(660886))
+                        ReportBuilder.SaveRecord(GlobalState.CallLimitAmount, StringTable.StringTable.GetResourceString(660880), 0, StrTmp, OperatorId, GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(660886))
                     End If
                 End If
             End If

@@ -13,19 +13,19 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
         strSql = "" : strSql2 = "" : SqlStr_Loz = "" : strName = ""
 
-        strSql = GetResourceString(1470432)
-        strSql = strSql & GetResourceString(1470488) & AppGlobals.GlobalState.DatabaseName
-        strSql = strSql & GetResourceString(1470528) & Me._selectedShopCode
-        strSql = strSql & GetResourceString(1470560)
+        strSql = StringTable.StringTable.GetResourceString(1470432)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1470488) & AppGlobals.GlobalState.DatabaseName
+        strSql = strSql & StringTable.StringTable.GetResourceString(1470528) & Me._selectedShopCode
+        strSql = strSql & StringTable.StringTable.GetResourceString(1470560)
 
         If DataAccess2.ServerRegistry.Database.ExecuteSQL(strSql) <> -1 Then
 
         Else
-            MsgBox(GetResourceString(1470568), MsgBoxStyle.Critical)
+            MsgBox(StringTable.StringTable.GetResourceString(1470568), MsgBoxStyle.Critical)
         End If
 
-        strSql_Reg = GetResourceString(1470650)
-        SqlStr_Loz = GetResourceString(1470712)
+        strSql_Reg = StringTable.StringTable.GetResourceString(1470650)
+        SqlStr_Loz = StringTable.StringTable.GetResourceString(1470712)
         해당상점ID = ""
 
         Dim strSql1 As String = ""
@@ -34,33 +34,33 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         strSql1 = ""
 
         For i = 1 To 45
-            strSql1 = strSql1 & Me._captions(i) & GetResourceString(1470770)
+            strSql1 = strSql1 & Me._captions(i) & StringTable.StringTable.GetResourceString(1470770)
         Next
-        strSql1 = strSql1 & GetResourceString(1470780)
+        strSql1 = strSql1 & StringTable.StringTable.GetResourceString(1470780)
 
         strSql2 = ""
 
         For i = 1 To 45
-            strSql2 = strSql2 & GetResourceString(1470844) & Trim(Me._surchargeValues(i)) & GetResourceString(1470852)
+            strSql2 = strSql2 & StringTable.StringTable.GetResourceString(1470844) & Trim(Me._surchargeValues(i)) & StringTable.StringTable.GetResourceString(1470852)
         Next
 
-        strSql2 = strSql2 & GetResourceString(1470862) & AppGlobals.GlobalState.CurrentUser & GetResourceString(1470870)
-        strSql2 = strSql2 & GetResourceString(1470882) & Me._selectedShopCode & GetResourceString(1470890)
+        strSql2 = strSql2 & StringTable.StringTable.GetResourceString(1470862) & AppGlobals.GlobalState.CurrentUser & StringTable.StringTable.GetResourceString(1470870)
+        strSql2 = strSql2 & StringTable.StringTable.GetResourceString(1470882) & Me._selectedShopCode & StringTable.StringTable.GetResourceString(1470890)
 
-        strSql2 = strSql2 & GetResourceString(1470902) & AppGlobals.GlobalState.DatabaseName & GetResourceString(1470910)
+        strSql2 = strSql2 & StringTable.StringTable.GetResourceString(1470902) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1470910)
         AppGlobals.GlobalState.SqlText = SqlStr_Loz & strSql1 + strSql2
         strSql_Reg = strSql_Reg & strSql1 + strSql2
 
         If DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
             If DataAccess2.ServerRegistry.Database.ExecuteSQL(strSql_Reg) <> -1 Then
             Else
-                MsgBox(GetResourceString(1470924), MsgBoxStyle.Critical)
+                MsgBox(StringTable.StringTable.GetResourceString(1470924), MsgBoxStyle.Critical)
                 Exit Sub
             End If
             상점설정_변경_PUSH(Me._selectedShopId)
 
         Else
-            MsgBox(GetResourceString(1470998), MsgBoxStyle.Critical)
+            MsgBox(StringTable.StringTable.GetResourceString(1470998), MsgBoxStyle.Critical)
         End If
 
     End Sub
@@ -91,8 +91,8 @@ Partial Public Class frm_0_설정_할증설정하기_2020
                 Threading.Thread.Sleep(1000)
             End If
         Next
-        strSql2 = GetResourceString(1471056) & str숫자
-        strPayload = GetResourceString(1471078) & S_해당_상점ID & GetResourceString(1471094) & t_time & GetResourceString(1471108)
+        strSql2 = StringTable.StringTable.GetResourceString(1471056) & str숫자
+        strPayload = StringTable.StringTable.GetResourceString(1471078) & S_해당_상점ID & StringTable.StringTable.GetResourceString(1471094) & t_time & StringTable.StringTable.GetResourceString(1471108)
         Mqtt.Bridge.MqttService.Publish(strSql2, strPayload)
 
         DataAccess2.ServerRegistry.Database.CloseReader(objConn, objRs)
@@ -106,26 +106,26 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         AppGlobals.GlobalState.SqlText = ""
         Me._surchargeValues(0) = CStr(AppGlobals.GlobalState.AgencyId)
 
-        strSql = GetResourceString(1471120)
+        strSql = StringTable.StringTable.GetResourceString(1471120)
 
         For i As Integer = 0 To 15
-            strSql = strSql & Me._captions(i) & GetResourceString(1471172)
+            strSql = strSql & Me._captions(i) & StringTable.StringTable.GetResourceString(1471172)
         Next
-        strSql = strSql & GetResourceString(1471182)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1471182)
 
         strSql2 = ""
 
         For i As Integer = 0 To 15
-            strSql2 = strSql2 & GetResourceString(1471230) & Trim(Me._surchargeValues(i)) & GetResourceString(1471238)
+            strSql2 = strSql2 & StringTable.StringTable.GetResourceString(1471230) & Trim(Me._surchargeValues(i)) & StringTable.StringTable.GetResourceString(1471238)
         Next
 
-        strSql2 = strSql2 & GetResourceString(1471248) & AppGlobals.GlobalState.CurrentUser & GetResourceString(1471256)
-        strSql2 = strSql2 & GetResourceString(1471266) & strDate2 & GetResourceString(1471274)
+        strSql2 = strSql2 & StringTable.StringTable.GetResourceString(1471248) & AppGlobals.GlobalState.CurrentUser & StringTable.StringTable.GetResourceString(1471256)
+        strSql2 = strSql2 & StringTable.StringTable.GetResourceString(1471266) & strDate2 & StringTable.StringTable.GetResourceString(1471274)
         AppGlobals.GlobalState.SqlText = strSql + strSql2
 
         If DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
         Else
-            MsgBox(GetResourceString(1471282), MsgBoxStyle.Critical)
+            MsgBox(StringTable.StringTable.GetResourceString(1471282), MsgBoxStyle.Critical)
         End If
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
     End Sub
 
     Private Sub OnResetShopSettingClick(sender As System.Object, e As System.EventArgs)
-        If MsgBox(GetResourceString(1471332), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If MsgBox(StringTable.StringTable.GetResourceString(1471332), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
         End If
         Dim strSql As String = ""
@@ -157,14 +157,14 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
         상점_읽은내용_변수에저장()
 
-        Me._selectedShopCode = GetResourceString(1471576)
+        Me._selectedShopCode = StringTable.StringTable.GetResourceString(1471576)
         Me._selectedShopId = 0
 
         선택상점_내용저장하기()
         상점자료읽기()
         Me.GetSurchargeGrid().ClearSelection()
 
-        MsgBox(GetResourceString(1471594))
+        MsgBox(StringTable.StringTable.GetResourceString(1471594))
 
     End Sub
 
@@ -195,32 +195,32 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
         If B_할증적용 = True Then
             Me.GetRatePanel().Visible = True
-            Me.GetValueLabel().Text = GetResourceString(1471624)
-            Me.GetTypeLabel().Text = GetResourceString(1471630)
-            Me.GetTargetLabel().Text = GetResourceString(1471636)
-            Me.GetDescriptionLabel2().Text = GetResourceString(1471642)
-            Me.GetAmountCaptionLabel().Text = GetResourceString(1471648)
-            Me.GetPercentCaptionLabel().Text = GetResourceString(1471654)
-            Me.GetNoteLabel3().Text = GetResourceString(1471660)
-            Me.GetMinimumAmountLabel().Text = GetResourceString(1471666)
-            Me.GetMaximumAmountLabel().Text = GetResourceString(1471672)
-            Me.GetUnitLabel().Text = GetResourceString(1471678)
-            Me.GetGridTitleLabel().Text = GetResourceString(1471684)
+            Me.GetValueLabel().Text = StringTable.StringTable.GetResourceString(1471624)
+            Me.GetTypeLabel().Text = StringTable.StringTable.GetResourceString(1471630)
+            Me.GetTargetLabel().Text = StringTable.StringTable.GetResourceString(1471636)
+            Me.GetDescriptionLabel2().Text = StringTable.StringTable.GetResourceString(1471642)
+            Me.GetAmountCaptionLabel().Text = StringTable.StringTable.GetResourceString(1471648)
+            Me.GetPercentCaptionLabel().Text = StringTable.StringTable.GetResourceString(1471654)
+            Me.GetNoteLabel3().Text = StringTable.StringTable.GetResourceString(1471660)
+            Me.GetMinimumAmountLabel().Text = StringTable.StringTable.GetResourceString(1471666)
+            Me.GetMaximumAmountLabel().Text = StringTable.StringTable.GetResourceString(1471672)
+            Me.GetUnitLabel().Text = StringTable.StringTable.GetResourceString(1471678)
+            Me.GetGridTitleLabel().Text = StringTable.StringTable.GetResourceString(1471684)
 
         Else
             Me.GetRatePanel().Visible = False
-            Me.GetSurchargeAmountInput().Text = GetResourceString(1471690)
-            Me.GetValueLabel().Text = GetResourceString(1471696)
-            Me.GetTypeLabel().Text = GetResourceString(1471702)
-            Me.GetTargetLabel().Text = GetResourceString(1471708)
-            Me.GetDescriptionLabel2().Text = GetResourceString(1471714)
-            Me.GetAmountCaptionLabel().Text = GetResourceString(1471720)
-            Me.GetPercentCaptionLabel().Text = GetResourceString(1471726)
-            Me.GetNoteLabel3().Text = GetResourceString(1471732)
-            Me.GetMinimumAmountLabel().Text = GetResourceString(1471738)
-            Me.GetMaximumAmountLabel().Text = GetResourceString(1471744)
-            Me.GetUnitLabel().Text = GetResourceString(1471750)
-            Me.GetGridTitleLabel().Text = GetResourceString(1471756)
+            Me.GetSurchargeAmountInput().Text = StringTable.StringTable.GetResourceString(1471690)
+            Me.GetValueLabel().Text = StringTable.StringTable.GetResourceString(1471696)
+            Me.GetTypeLabel().Text = StringTable.StringTable.GetResourceString(1471702)
+            Me.GetTargetLabel().Text = StringTable.StringTable.GetResourceString(1471708)
+            Me.GetDescriptionLabel2().Text = StringTable.StringTable.GetResourceString(1471714)
+            Me.GetAmountCaptionLabel().Text = StringTable.StringTable.GetResourceString(1471720)
+            Me.GetPercentCaptionLabel().Text = StringTable.StringTable.GetResourceString(1471726)
+            Me.GetNoteLabel3().Text = StringTable.StringTable.GetResourceString(1471732)
+            Me.GetMinimumAmountLabel().Text = StringTable.StringTable.GetResourceString(1471738)
+            Me.GetMaximumAmountLabel().Text = StringTable.StringTable.GetResourceString(1471744)
+            Me.GetUnitLabel().Text = StringTable.StringTable.GetResourceString(1471750)
+            Me.GetGridTitleLabel().Text = StringTable.StringTable.GetResourceString(1471756)
 
         End If
 
@@ -231,39 +231,39 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         Dim strSql01, strSql02 As String
         Dim bHasRows As Boolean
 
-        Dim strSql0 As String = GetResourceString(1471762)
-        strSql0 = strSql0 & GetResourceString(1471930)
-        strSql0 = strSql0 & GetResourceString(1472154)
-        strSql0 = strSql0 & GetResourceString(1472370)
-        strSql0 = strSql0 & GetResourceString(1472588)
-        strSql0 = strSql0 & GetResourceString(1472830)
-        strSql0 = strSql0 & GetResourceString(1473068)
-        strSql0 = strSql0 & GetResourceString(1473306)
-        strSql0 = strSql0 & GetResourceString(1473544)
-        strSql0 = strSql0 & GetResourceString(1473780)
-        strSql0 = strSql0 & GetResourceString(1474016)
-        strSql0 = strSql0 & GetResourceString(1474254)
-        strSql0 = strSql0 & GetResourceString(1474328)
-        strSql0 = strSql0 & GetResourceString(1474594)
-        strSql0 = strSql0 & GetResourceString(1474728)
-        strSql0 = strSql0 & GetResourceString(1474802)
-        strSql0 = strSql0 & GetResourceString(1474880)
-        strSql0 = strSql0 & GetResourceString(1475012)
+        Dim strSql0 As String = StringTable.StringTable.GetResourceString(1471762)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1471930)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1472154)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1472370)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1472588)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1472830)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1473068)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1473306)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1473544)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1473780)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1474016)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1474254)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1474328)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1474594)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1474728)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1474802)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1474880)
+        strSql0 = strSql0 & StringTable.StringTable.GetResourceString(1475012)
 
         strSql02 = ""
-        strSql02 = strSql0 & GetResourceString(1475034)
-        strSql02 = strSql02 & GetResourceString(1475074)
-        strSql02 = strSql02 & GetResourceString(1475134) & Me._agencyCode & GetResourceString(1475206)
-        strSql02 = strSql02 & GetResourceString(1475216) & Me._agencyCode & GetResourceString(1475252)
-        strSql02 = strSql02 & GetResourceString(1475346)
+        strSql02 = strSql0 & StringTable.StringTable.GetResourceString(1475034)
+        strSql02 = strSql02 & StringTable.StringTable.GetResourceString(1475074)
+        strSql02 = strSql02 & StringTable.StringTable.GetResourceString(1475134) & Me._agencyCode & StringTable.StringTable.GetResourceString(1475206)
+        strSql02 = strSql02 & StringTable.StringTable.GetResourceString(1475216) & Me._agencyCode & StringTable.StringTable.GetResourceString(1475252)
+        strSql02 = strSql02 & StringTable.StringTable.GetResourceString(1475346)
 
 
         strSql01 = ""
-        strSql01 = strSql0 & GetResourceString(1475382)
-        strSql01 = strSql01 & GetResourceString(1475422)
-        strSql01 = strSql01 & GetResourceString(1475484)
-        strSql01 = strSql01 & GetResourceString(1475534) & Me._agencyCode & GetResourceString(1475568)
-        strSql01 = strSql01 & GetResourceString(1475730)
+        strSql01 = strSql0 & StringTable.StringTable.GetResourceString(1475382)
+        strSql01 = strSql01 & StringTable.StringTable.GetResourceString(1475422)
+        strSql01 = strSql01 & StringTable.StringTable.GetResourceString(1475484)
+        strSql01 = strSql01 & StringTable.StringTable.GetResourceString(1475534) & Me._agencyCode & StringTable.StringTable.GetResourceString(1475568)
+        strSql01 = strSql01 & StringTable.StringTable.GetResourceString(1475730)
 
         If DataAccess2.ServerRegistry.Database.GetDatatable(strSql01, Me._settingsAdapter, Me._settingsTable) = False Then
         End If
@@ -272,7 +272,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         If Me.GetRulesGrid2().RowCount = 0 Then bHasRows = False
 
         If DataAccess2.ServerRegistry.Database.GetDatatable(strSql02, Me._agencyDataAdapter, Me._agencyDataTable) = False Then
-            MessageBox.Show(GetResourceString(1475762))
+            MessageBox.Show(StringTable.StringTable.GetResourceString(1475762))
             Exit Sub
         End If
         Me.GetSurchargeGrid2().DataSource = Me._agencyDataTable
@@ -287,7 +287,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         If bHasRows = False Then
             strSql_Loz = ""
             상점_읽은내용_변수에저장()
-            Me._selectedShopCode = GetResourceString(1475800)
+            Me._selectedShopCode = StringTable.StringTable.GetResourceString(1475800)
             Me._selectedShopId = 0
             선택상점_내용저장하기()
             상점자료읽기()
@@ -301,27 +301,27 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
         On Error Resume Next
 
-        strSql = GetResourceString(1475818)
-        strSql = strSql & GetResourceString(1475942)
-        strSql = strSql & GetResourceString(1476154)
-        strSql = strSql & GetResourceString(1476358)
-        strSql = strSql & GetResourceString(1476564)
-        strSql = strSql & GetResourceString(1476794)
-        strSql = strSql & GetResourceString(1477020)
-        strSql = strSql & GetResourceString(1477246)
-        strSql = strSql & GetResourceString(1477472)
-        strSql = strSql & GetResourceString(1477696)
-        strSql = strSql & GetResourceString(1477920)
-        strSql = strSql & GetResourceString(1478146)
-        strSql = strSql & GetResourceString(1478216)
-        strSql = strSql & GetResourceString(1478466)
-        strSql = strSql & GetResourceString(1478592)
-        strSql = strSql & GetResourceString(1478662)
-        strSql = strSql & GetResourceString(1478736)
-        strSql = strSql & GetResourceString(1478860)
-        strSql = strSql & GetResourceString(1478886)
+        strSql = StringTable.StringTable.GetResourceString(1475818)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1475942)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1476154)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1476358)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1476564)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1476794)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1477020)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1477246)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1477472)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1477696)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1477920)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1478146)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1478216)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1478466)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1478592)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1478662)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1478736)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1478860)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1478886)
 
-        strSql = strSql & GetResourceString(1478932) & Me._agencyCode & GetResourceString(1478962)
+        strSql = strSql & StringTable.StringTable.GetResourceString(1478932) & Me._agencyCode & StringTable.StringTable.GetResourceString(1478962)
         If DataAccess2.ServerRegistry.Database.GetDatatable(strSql, Me._agencyAdapter, Me._agencyTable) = False Then
         End If
 

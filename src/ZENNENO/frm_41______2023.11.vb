@@ -18,8 +18,8 @@ Namespace ZENNENO
             Ls_SQL = Ls_SQL & " 의뢰자전화 = '" & Replace(get_QuantityTextBox.Text, "'", "''") & "', "
             Ls_SQL = Ls_SQL & " 도착지상호 = '" & Replace(DeliveryPhone, "'", "''") & "', "
             Ls_SQL = Ls_SQL & " 도착지전화 = '" & Replace(DeliveryName, "'", "''") & "', "
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1170500) & AppGlobals.GlobalState.CurrentUser & ResourceText.GetResourceString(1170522)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1170534)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1170500) & AppGlobals.GlobalState.CurrentUser & StringTable.StringTable.GetResourceString(1170522)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1170534)
             Ls_SQL = Ls_SQL & " 대표주소팔이여부 = '" & Replace(get_NameTextBox.Text, "'", "''") & "' "
 
             Ls_SQL = Ls_SQL & " WHERE 레코드키 = " & SelectedCustomerId & " "
@@ -109,18 +109,18 @@ Namespace ZENNENO
             End If
 
             Ls_SQL = ""
-            Ls_SQL = ResourceText.GetResourceString(1170844)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1170976)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171008)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171046) & Replace(GetInputTextBox01.Text, "'", "''") & ResourceText.GetResourceString(1171054)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171064) & Replace(GetInputTextBox03.Text, "'", "''") & ResourceText.GetResourceString(1171072)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171084) & Replace(SearchTextBox.Text, "'", "''") & ResourceText.GetResourceString(1171092)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171104) & Replace(DetailBox.Text, "'", "''") & ResourceText.GetResourceString(1171112)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171124) & AppGlobals.GlobalState.DatabaseName & ResourceText.GetResourceString(1171132)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171144) & L_REC & ResourceText.GetResourceString(1171152)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171164) & AppGlobals.GlobalState.CurrentUser & ResourceText.GetResourceString(1171172)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171184)
-            Ls_SQL = Ls_SQL & ResourceText.GetResourceString(1171214)
+            Ls_SQL = StringTable.StringTable.GetResourceString(1170844)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1170976)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171008)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171046) & Replace(GetInputTextBox01.Text, "'", "''") & StringTable.StringTable.GetResourceString(1171054)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171064) & Replace(GetInputTextBox03.Text, "'", "''") & StringTable.StringTable.GetResourceString(1171072)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171084) & Replace(SearchTextBox.Text, "'", "''") & StringTable.StringTable.GetResourceString(1171092)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171104) & Replace(DetailBox.Text, "'", "''") & StringTable.StringTable.GetResourceString(1171112)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171124) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1171132)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171144) & L_REC & StringTable.StringTable.GetResourceString(1171152)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171164) & AppGlobals.GlobalState.CurrentUser & StringTable.StringTable.GetResourceString(1171172)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171184)
+            Ls_SQL = Ls_SQL & StringTable.StringTable.GetResourceString(1171214)
 
             If Not DataAccess2.ServerRegistry.Database.ExecuteSQL(Ls_SQL) <> -1 Then
                 MsgBox("심부름 접수 중 퀵코드 조건에 대한 추가정보 업데이트 오류...", MsgBoxStyle.Critical)
@@ -148,19 +148,19 @@ Namespace ZENNENO
             Dim existingOffice As String = ""
             Dim sql As String = ""
 
-            sql = ResourceText.GetResourceString(1171266)
-            sql = sql & ResourceText.GetResourceString(1171296)
+            sql = StringTable.StringTable.GetResourceString(1171266)
+            sql = sql & StringTable.StringTable.GetResourceString(1171296)
 
             Dim officeText As String, logResult As String, mqttMessage As String, mqttTopic As String, serverTime As String
 
-            sql = sql & ResourceText.GetResourceString(1171326) & AppGlobals.GlobalState.DatabaseName & ResourceText.GetResourceString(1171362) & AppGlobals.GlobalState.DatabaseName & ResourceText.GetResourceString(1171392)
+            sql = sql & StringTable.StringTable.GetResourceString(1171326) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1171362) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1171392)
             existingOffice = DataAccess2.ServerRegistry.Database.GetOneValue(sql)
 
             Dim logId As Long
             If existingOffice = AppGlobals.GlobalState.DatabaseName Then
-                sql = ResourceText.GetResourceString(1171430)
-                sql = sql & ResourceText.GetResourceString(1171472)
-                sql = sql & ResourceText.GetResourceString(1171496) & AppGlobals.GlobalState.DatabaseName & ResourceText.GetResourceString(1171532) & AppGlobals.GlobalState.DatabaseName & ResourceText.GetResourceString(1171562)
+                sql = StringTable.StringTable.GetResourceString(1171430)
+                sql = sql & StringTable.StringTable.GetResourceString(1171472)
+                sql = sql & StringTable.StringTable.GetResourceString(1171496) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1171532) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1171562)
 
                 If DataAccess2.ServerRegistry.Database.ExecuteSQL(sql) <> -1 Then
 
@@ -168,33 +168,33 @@ Namespace ZENNENO
 
                 End If
 
-                logResult = ResourceText.GetResourceString(1171570)
-                Dim logTable As String = ResourceText.GetResourceString(1171592)
-                Dim logAction As String = ResourceText.GetResourceString(1171610)
+                logResult = StringTable.StringTable.GetResourceString(1171570)
+                Dim logTable As String = StringTable.StringTable.GetResourceString(1171592)
+                Dim logAction As String = StringTable.StringTable.GetResourceString(1171610)
                 Dim logKey As String = AppGlobals.GlobalState.DatabaseName
-                Dim logMemo As String = ResourceText.GetResourceString(1171628)
+                Dim logMemo As String = StringTable.StringTable.GetResourceString(1171628)
                 logId = 0
                 App.Configuration.RecordLoader.InsertLogEntry(logTable, logAction, logKey, logMemo, logId, logResult)
             End If
 
-            sql = ResourceText.GetResourceString(1171642)
-            sql = sql & ResourceText.GetResourceString(1171770)
-            sql = sql & ResourceText.GetResourceString(1171854)
-            sql = sql & ResourceText.GetResourceString(1171884)
-            sql = sql & ResourceText.GetResourceString(1171910) & AppGlobals.GlobalState.OfficeNumber & ResourceText.GetResourceString(1171916)
-            sql = sql & ResourceText.GetResourceString(1171926) & AppGlobals.GlobalState.DatabaseName & ResourceText.GetResourceString(1171932)
-            sql = sql & ResourceText.GetResourceString(1171942) & AppGlobals.GlobalState.DatabaseName & ResourceText.GetResourceString(1171948)
-            sql = sql & ResourceText.GetResourceString(1171956) & baseDistanceValue & ResourceText.GetResourceString(1171962)
-            sql = sql & ResourceText.GetResourceString(1171970) & baseFareValue & ResourceText.GetResourceString(1171976)
-            sql = sql & ResourceText.GetResourceString(1171986) & reservedValue & ResourceText.GetResourceString(1171992)
-            sql = sql & ResourceText.GetResourceString(1172002) & amountValue & ResourceText.GetResourceString(1172008)
-            sql = sql & ResourceText.GetResourceString(1172016) & weightValue & ResourceText.GetResourceString(1172022)
-            sql = sql & ResourceText.GetResourceString(1172032)
-            sql = sql & ResourceText.GetResourceString(1172046)
-            sql = sql & ResourceText.GetResourceString(1172060)
-            sql = sql & ResourceText.GetResourceString(1172072)
-            sql = sql & ResourceText.GetResourceString(1172088)
-            sql = sql & ResourceText.GetResourceString(1172118) & AppGlobals.GlobalState.CurrentUser & ResourceText.GetResourceString(1172124)
+            sql = StringTable.StringTable.GetResourceString(1171642)
+            sql = sql & StringTable.StringTable.GetResourceString(1171770)
+            sql = sql & StringTable.StringTable.GetResourceString(1171854)
+            sql = sql & StringTable.StringTable.GetResourceString(1171884)
+            sql = sql & StringTable.StringTable.GetResourceString(1171910) & AppGlobals.GlobalState.OfficeNumber & StringTable.StringTable.GetResourceString(1171916)
+            sql = sql & StringTable.StringTable.GetResourceString(1171926) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1171932)
+            sql = sql & StringTable.StringTable.GetResourceString(1171942) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1171948)
+            sql = sql & StringTable.StringTable.GetResourceString(1171956) & baseDistanceValue & StringTable.StringTable.GetResourceString(1171962)
+            sql = sql & StringTable.StringTable.GetResourceString(1171970) & baseFareValue & StringTable.StringTable.GetResourceString(1171976)
+            sql = sql & StringTable.StringTable.GetResourceString(1171986) & reservedValue & StringTable.StringTable.GetResourceString(1171992)
+            sql = sql & StringTable.StringTable.GetResourceString(1172002) & amountValue & StringTable.StringTable.GetResourceString(1172008)
+            sql = sql & StringTable.StringTable.GetResourceString(1172016) & weightValue & StringTable.StringTable.GetResourceString(1172022)
+            sql = sql & StringTable.StringTable.GetResourceString(1172032)
+            sql = sql & StringTable.StringTable.GetResourceString(1172046)
+            sql = sql & StringTable.StringTable.GetResourceString(1172060)
+            sql = sql & StringTable.StringTable.GetResourceString(1172072)
+            sql = sql & StringTable.StringTable.GetResourceString(1172088)
+            sql = sql & StringTable.StringTable.GetResourceString(1172118) & AppGlobals.GlobalState.CurrentUser & StringTable.StringTable.GetResourceString(1172124)
 
             If DataAccess2.ServerRegistry.Database.ExecuteSQL(sql) <> -1 Then
 
@@ -205,12 +205,12 @@ Namespace ZENNENO
             officeText = Trim(Str(AppGlobals.GlobalState.OfficeNumber))
             If AppGlobals.GlobalState.OfficeNumber <> 0 Then
                 serverTime = DataAccess2.ServerRegistry.Database.GetSqlDateTime()
-                mqttTopic = ResourceText.GetResourceString(1172132) & officeText
-                mqttMessage = ResourceText.GetResourceString(1172154) & officeText & ResourceText.GetResourceString(1172174) & serverTime
+                mqttTopic = StringTable.StringTable.GetResourceString(1172132) & officeText
+                mqttMessage = StringTable.StringTable.GetResourceString(1172154) & officeText & StringTable.StringTable.GetResourceString(1172174) & serverTime
                 Mqtt.Bridge.MqttService.Publish(mqttTopic, mqttMessage)
             End If
 
-            MsgBox(ResourceText.GetResourceString(1172186))
+            MsgBox(StringTable.StringTable.GetResourceString(1172186))
         End Sub
 
         Public Sub 거리요금설정_읽어오기()
@@ -228,8 +228,8 @@ Namespace ZENNENO
 
             LS_SQL = " select 사무실우선,공휴일우선,인수지보상금,최종변경자ID "
             LS_SQL = LS_SQL & " from 사무실설정DB "
-            LS_SQL = LS_SQL & ResourceText.GetResourceString(1172456)
-            LS_SQL = LS_SQL & ResourceText.GetResourceString(1172488) & AppGlobals.GlobalState.DatabaseName & ResourceText.GetResourceString(1172524) & AppGlobals.GlobalState.DatabaseName & ResourceText.GetResourceString(1172554)
+            LS_SQL = LS_SQL & StringTable.StringTable.GetResourceString(1172456)
+            LS_SQL = LS_SQL & StringTable.StringTable.GetResourceString(1172488) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1172524) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1172554)
 
             DataAccess2.ServerRegistry.Database.GetReader(Read_Cmd, LS_SQL, readerPrimary)
 

@@ -69,7 +69,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
                     ' again on the next attempt.
                     If GlobalState.b_CP_콜제한유무 = True Then
                         ResultCount = 0
-                        MsgBox(GetResourceString(1121808), MsgBoxStyle.Critical)
+                        MsgBox(StringTable.StringTable.GetResourceString(1121808), MsgBoxStyle.Critical)
                         Exit Sub
                     Else
                         ResultCount = GlobalState.I_CP_콜수제한
@@ -197,12 +197,12 @@ Partial Public Class frm_4_대리점주문_201803_통합
         ' A row whose column 1 equals this resource string is a dealer row. The first combo item
         ' matching column 0, once the resource suffix is removed, is selected; with no match the
         ' combo is left unchanged.
-        If GetOrderGrid2().CurrentRow.Cells.Item(1).Value.ToString = GetResourceString(1121832) Then
+        If GetOrderGrid2().CurrentRow.Cells.Item(1).Value.ToString = StringTable.StringTable.GetResourceString(1121832) Then
             IsSearchMatched = False
             GetCustomerGrid().ClearSelection()
 
             For i As Integer = 0 To GetDealerComboBox().Items.Count - 1
-                If GetDealerComboBox().Items(i).ToString.Replace(GetResourceString(1121844), "") = GetOrderGrid2().CurrentRow.Cells.Item(0).Value.ToString Then
+                If GetDealerComboBox().Items(i).ToString.Replace(StringTable.StringTable.GetResourceString(1121844), "") = GetOrderGrid2().CurrentRow.Cells.Item(0).Value.ToString Then
                     '같다면
                     GetDealerComboBox().Text = GetDealerComboBox().Items(i).ToString
                     Exit For
@@ -269,7 +269,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
                 GlobalState.I_선결제금액 = CInt(_creditLimit)
                 ' A zero or negative rate only warns; the selection still goes ahead.
                 If GlobalState.I_선택지역요금 <= 0 Then
-                    MsgBox(GetResourceString(1121850), MsgBoxStyle.Critical)
+                    MsgBox(StringTable.StringTable.GetResourceString(1121850), MsgBoxStyle.Critical)
                 End If
                 StatusLabel().Text = ""
                 GetPreviewBrowser2().Visible = True
@@ -375,7 +375,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
         Call 선택된_동이름에_별표_추가할증이_있는지검사한다()
 
-        NameLabel().Text = Format(GlobalState.I_상점콜요금, GetResourceString(1121930))
+        NameLabel().Text = Format(GlobalState.I_상점콜요금, StringTable.StringTable.GetResourceString(1121930))
         GlobalState.I_거리요금 = 0 '거리요금 이기에
 
         '거리요금 초기화
@@ -399,10 +399,10 @@ Partial Public Class frm_4_대리점주문_201803_통합
         ' fee, shown as 9000 in red.
         If AppSession.CommissionState.SettlementRound * AppSession.CommissionState.SettlementLimit > 0 Then
             CodeLabel().ForeColor = Color.Red
-            CodeLabel().Text = Format(GlobalState.I_거리요금 + (AppSession.CommissionState.SettlementRound * AppSession.CommissionState.SettlementLimit), GetResourceString(1121956))
+            CodeLabel().Text = Format(GlobalState.I_거리요금 + (AppSession.CommissionState.SettlementRound * AppSession.CommissionState.SettlementLimit), StringTable.StringTable.GetResourceString(1121956))
         Else
             CodeLabel().ForeColor = Color.Black
-            CodeLabel().Text = Format(GlobalState.I_거리요금, GetResourceString(1121978))
+            CodeLabel().Text = Format(GlobalState.I_거리요금, StringTable.StringTable.GetResourceString(1121978))
         End If
 
     End Sub
@@ -429,10 +429,10 @@ Partial Public Class frm_4_대리점주문_201803_통합
                 If GlobalState.I_목적지설정모드 = 1 Then
                     '목적지 설정 모드일 경우 지역 번호 추가
                     If _contactEmail = "" Or _contactPhone = "" Then
-                        MsgBox(GetResourceString(1122000), MsgBoxStyle.Critical)
+                        MsgBox(StringTable.StringTable.GetResourceString(1122000), MsgBoxStyle.Critical)
                     End If
                 Else
-                    MsgBox(GetResourceString(1122076), MsgBoxStyle.Critical)
+                    MsgBox(StringTable.StringTable.GetResourceString(1122076), MsgBoxStyle.Critical)
                 End If
             Else
 
@@ -444,7 +444,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
         ' In destination mode, this dealer text forces a fixed-fee call even when coordinates
         ' exist.
-        If GlobalState.I_목적지설정모드 = 1 And GetDealerComboBox().Text.Trim = GetResourceString(1122152) Then
+        If GlobalState.I_목적지설정모드 = 1 And GetDealerComboBox().Text.Trim = StringTable.StringTable.GetResourceString(1122152) Then
             '목적지 설정 모드이며
             ' 또한 아이디가 문자열 일경우에는 일반콜로 검사하기
             _addressMode = 1
@@ -487,11 +487,11 @@ Partial Public Class frm_4_대리점주문_201803_통합
                 ' A negative I_차감종류 reports the count plus one, the call about to be placed (103
                 ' in the example above). Otherwise it reports the count already reached (102).
                 If I_차감종류 < 0 Then
-                    Dim zzzz As String = GetResourceString(1122164) & GlobalState.CP_콜리스트포함인 & GetResourceString(1122174) & GlobalState.CP_콜리스트포함몇번째 & GetResourceString(1122180) & (_monthCallCount + _todayCallCount + 1) & GetResourceString(1122192)
-                    App.DataAccess.ReportBuilder.SaveRecord(GlobalState.CP_일일콜수, GetResourceString(1122210), 0, zzzz, _agencyCode, GlobalState.DatabaseName, GetResourceString(1122216))
+                    Dim zzzz As String = StringTable.StringTable.GetResourceString(1122164) & GlobalState.CP_콜리스트포함인 & StringTable.StringTable.GetResourceString(1122174) & GlobalState.CP_콜리스트포함몇번째 & StringTable.StringTable.GetResourceString(1122180) & (_monthCallCount + _todayCallCount + 1) & StringTable.StringTable.GetResourceString(1122192)
+                    App.DataAccess.ReportBuilder.SaveRecord(GlobalState.CP_일일콜수, StringTable.StringTable.GetResourceString(1122210), 0, zzzz, _agencyCode, GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(1122216))
                 Else
-                    Dim zzz As String = GetResourceString(1122224) & GlobalState.CP_콜리스트포함인 & GetResourceString(1122234) & GlobalState.CP_콜리스트포함몇번째 & GetResourceString(1122240) & (_monthCallCount + _todayCallCount) & GetResourceString(1122252)
-                    App.DataAccess.ReportBuilder.SaveRecord(GlobalState.CP_일일콜수, GetResourceString(1122270), 0, zzz, _agencyCode, GlobalState.DatabaseName, GetResourceString(1122276))
+                    Dim zzz As String = StringTable.StringTable.GetResourceString(1122224) & GlobalState.CP_콜리스트포함인 & StringTable.StringTable.GetResourceString(1122234) & GlobalState.CP_콜리스트포함몇번째 & StringTable.StringTable.GetResourceString(1122240) & (_monthCallCount + _todayCallCount) & StringTable.StringTable.GetResourceString(1122252)
+                    App.DataAccess.ReportBuilder.SaveRecord(GlobalState.CP_일일콜수, StringTable.StringTable.GetResourceString(1122270), 0, zzz, _agencyCode, GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(1122276))
                 End If
 
             End If

@@ -305,8 +305,8 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         '
         'GroupColumn
         '
-        Me.GroupColumn.HeaderText = Global.StringTable.StringTable.GetResourceString(1179676)
-        Me.GroupColumn.Name = Global.StringTable.StringTable.GetResourceString(1179690)
+        Me.GroupColumn.HeaderText = StringTable.StringTable.GetResourceString(1179676)
+        Me.GroupColumn.Name = StringTable.StringTable.GetResourceString(1179690)
         Me.GroupColumn.ReadOnly = True
         Me.GroupColumn.Visible = False
         '
@@ -619,12 +619,12 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         'ExitButton
         '
         Me.ExitButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ExitButton.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(1180678), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.ExitButton.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(1180678), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.ExitButton.Location = New System.Drawing.Point(1143, 611)
-        Me.ExitButton.Name = Global.StringTable.StringTable.GetResourceString(1180686)
+        Me.ExitButton.Name = StringTable.StringTable.GetResourceString(1180686)
         Me.ExitButton.Size = New System.Drawing.Size(117, 48)
         Me.ExitButton.TabIndex = 117
-        Me.ExitButton.Text = Global.StringTable.StringTable.GetResourceString(1180702)
+        Me.ExitButton.Text = StringTable.StringTable.GetResourceString(1180702)
         Me.ExitButton.UseVisualStyleBackColor = True
         '
         'MainTabs
@@ -738,7 +738,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         Me.MainPanel.Controls.Add(Me.btnSave_Distance)
         Me.MainPanel.Controls.Add(Me.btnDelete_Distance)
         Me.MainPanel.Location = New System.Drawing.Point(3, 3)
-        Me.MainPanel.Name = Global.StringTable.StringTable.GetResourceString(1181016)
+        Me.MainPanel.Name = StringTable.StringTable.GetResourceString(1181016)
         Me.MainPanel.Size = New System.Drawing.Size(674, 451)
         Me.MainPanel.TabIndex = 119
         '
@@ -759,13 +759,13 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         '
         Me.DistanceViewButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.DistanceViewButton.BackColor = System.Drawing.Color.DarkSeaGreen
-        Me.DistanceViewButton.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(1181080), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.DistanceViewButton.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(1181080), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.DistanceViewButton.ForeColor = System.Drawing.Color.White
         Me.DistanceViewButton.Location = New System.Drawing.Point(400, 5)
-        Me.DistanceViewButton.Name = Global.StringTable.StringTable.GetResourceString(1181088)
+        Me.DistanceViewButton.Name = StringTable.StringTable.GetResourceString(1181088)
         Me.DistanceViewButton.Size = New System.Drawing.Size(83, FlagFixedAmount)
         Me.DistanceViewButton.TabIndex = 161
-        Me.DistanceViewButton.Text = Global.StringTable.StringTable.GetResourceString(1181112)
+        Me.DistanceViewButton.Text = StringTable.StringTable.GetResourceString(1181112)
         Me.DistanceViewButton.UseVisualStyleBackColor = False
         '
         'PreviewBrowser
@@ -777,7 +777,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         Me.PreviewBrowser.IsWebBrowserContextMenuEnabled = False
         Me.PreviewBrowser.Location = New System.Drawing.Point(3, 5)
         Me.PreviewBrowser.MinimumSize = New System.Drawing.Size(20, 20)
-        Me.PreviewBrowser.Name = Global.StringTable.StringTable.GetResourceString(1181120)
+        Me.PreviewBrowser.Name = StringTable.StringTable.GetResourceString(1181120)
         Me.PreviewBrowser.ScriptErrorsSuppressed = True
         Me.PreviewBrowser.ScrollBarsEnabled = False
         Me.PreviewBrowser.Size = New System.Drawing.Size(391, 436)
@@ -840,7 +840,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         '
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle6.Format = "N1"
-        DataGridViewCellStyle6.NullValue = Global.StringTable.StringTable.GetResourceString(1181288)
+        DataGridViewCellStyle6.NullValue = StringTable.StringTable.GetResourceString(1181288)
         Me.SectionRangeColumn.DefaultCellStyle = DataGridViewCellStyle6
         Me.SectionRangeColumn.HeaderText = "거리" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "종료"
         Me.SectionRangeColumn.Name = "CustTO"
@@ -993,10 +993,10 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         Me.HistoryGrid.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle11.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle11.BackColor = System.Drawing.SystemColors.Control
-        DataGridViewCellStyle11.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(1181760), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        DataGridViewCellStyle11.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(1181760), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         DataGridViewCellStyle11.ForeColor = System.Drawing.SystemColors.WindowText
-        DataGridViewCellStyle11.Format = Global.StringTable.StringTable.GetResourceString(1181768)
-        DataGridViewCellStyle11.NullValue = Global.StringTable.StringTable.GetResourceString(1181776)
+        DataGridViewCellStyle11.Format = StringTable.StringTable.GetResourceString(1181768)
+        DataGridViewCellStyle11.NullValue = StringTable.StringTable.GetResourceString(1181776)
         DataGridViewCellStyle11.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle11.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle11.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
@@ -1004,7 +1004,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         Me.HistoryGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.HistoryGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.HistoryDistanceColumn, Me.HistoryFeeColumn, Me.HistoryLimitColumn, Me.HistoryNameColumn})
         Me.HistoryGrid.Location = New System.Drawing.Point(392, 42)
-        Me.HistoryGrid.Name = Global.StringTable.StringTable.GetResourceString(1181788)
+        Me.HistoryGrid.Name = StringTable.StringTable.GetResourceString(1181788)
         Me.HistoryGrid.ReadOnly = True
         Me.HistoryGrid.RowHeadersVisible = False
         Me.HistoryGrid.RowTemplate.DefaultCellStyle.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
@@ -1015,33 +1015,33 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         '
         'HistoryDistanceColumn
         '
-        Me.HistoryDistanceColumn.HeaderText = Global.StringTable.StringTable.GetResourceString(1181816)
-        Me.HistoryDistanceColumn.Name = Global.StringTable.StringTable.GetResourceString(1181824)
+        Me.HistoryDistanceColumn.HeaderText = StringTable.StringTable.GetResourceString(1181816)
+        Me.HistoryDistanceColumn.Name = StringTable.StringTable.GetResourceString(1181824)
         Me.HistoryDistanceColumn.ReadOnly = True
         Me.HistoryDistanceColumn.Width = 75
         '
         'HistoryFeeColumn
         '
         DataGridViewCellStyle12.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        DataGridViewCellStyle12.Format = Global.StringTable.StringTable.GetResourceString(1181842)
-        DataGridViewCellStyle12.NullValue = Global.StringTable.StringTable.GetResourceString(1181850)
+        DataGridViewCellStyle12.Format = StringTable.StringTable.GetResourceString(1181842)
+        DataGridViewCellStyle12.NullValue = StringTable.StringTable.GetResourceString(1181850)
         Me.HistoryFeeColumn.DefaultCellStyle = DataGridViewCellStyle12
-        Me.HistoryFeeColumn.HeaderText = Global.StringTable.StringTable.GetResourceString(1181862)
-        Me.HistoryFeeColumn.Name = Global.StringTable.StringTable.GetResourceString(1181870)
+        Me.HistoryFeeColumn.HeaderText = StringTable.StringTable.GetResourceString(1181862)
+        Me.HistoryFeeColumn.Name = StringTable.StringTable.GetResourceString(1181870)
         Me.HistoryFeeColumn.ReadOnly = True
         Me.HistoryFeeColumn.Width = 79
         '
         'HistoryLimitColumn
         '
-        Me.HistoryLimitColumn.HeaderText = Global.StringTable.StringTable.GetResourceString(1181888)
-        Me.HistoryLimitColumn.Name = Global.StringTable.StringTable.GetResourceString(1181900)
+        Me.HistoryLimitColumn.HeaderText = StringTable.StringTable.GetResourceString(1181888)
+        Me.HistoryLimitColumn.Name = StringTable.StringTable.GetResourceString(1181900)
         Me.HistoryLimitColumn.ReadOnly = True
         Me.HistoryLimitColumn.Visible = False
         '
         'HistoryNameColumn
         '
-        Me.HistoryNameColumn.HeaderText = Global.StringTable.StringTable.GetResourceString(1181920)
-        Me.HistoryNameColumn.Name = Global.StringTable.StringTable.GetResourceString(1181932)
+        Me.HistoryNameColumn.HeaderText = StringTable.StringTable.GetResourceString(1181920)
+        Me.HistoryNameColumn.Name = StringTable.StringTable.GetResourceString(1181932)
         Me.HistoryNameColumn.ReadOnly = True
         Me.HistoryNameColumn.Visible = False
         '
@@ -1049,39 +1049,39 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         '
         Me.HistoryDeleteButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.HistoryDeleteButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(104, Byte), Integer), CType(CType(104, Byte), Integer))
-        Me.HistoryDeleteButton.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(1181954), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.HistoryDeleteButton.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(1181954), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.HistoryDeleteButton.ForeColor = System.Drawing.Color.White
         Me.HistoryDeleteButton.Location = New System.Drawing.Point(497, 7)
-        Me.HistoryDeleteButton.Name = Global.StringTable.StringTable.GetResourceString(1181962)
+        Me.HistoryDeleteButton.Name = StringTable.StringTable.GetResourceString(1181962)
         Me.HistoryDeleteButton.Size = New System.Drawing.Size(53, FlagFixedAmount)
         Me.HistoryDeleteButton.TabIndex = 161
-        Me.HistoryDeleteButton.Text = Global.StringTable.StringTable.GetResourceString(1181986)
+        Me.HistoryDeleteButton.Text = StringTable.StringTable.GetResourceString(1181986)
         Me.HistoryDeleteButton.UseVisualStyleBackColor = False
         '
         'HistorySaveButton
         '
         Me.HistorySaveButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.HistorySaveButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(176, Byte), Integer), CType(CType(240, Byte), Integer))
-        Me.HistorySaveButton.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(1181994), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.HistorySaveButton.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(1181994), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.HistorySaveButton.ForeColor = System.Drawing.Color.White
         Me.HistorySaveButton.Location = New System.Drawing.Point(445, 7)
-        Me.HistorySaveButton.Name = Global.StringTable.StringTable.GetResourceString(1182002)
+        Me.HistorySaveButton.Name = StringTable.StringTable.GetResourceString(1182002)
         Me.HistorySaveButton.Size = New System.Drawing.Size(53, FlagFixedAmount)
         Me.HistorySaveButton.TabIndex = 161
-        Me.HistorySaveButton.Text = Global.StringTable.StringTable.GetResourceString(1182026)
+        Me.HistorySaveButton.Text = StringTable.StringTable.GetResourceString(1182026)
         Me.HistorySaveButton.UseVisualStyleBackColor = False
         '
         'HistoryAddButton
         '
         Me.HistoryAddButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.HistoryAddButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(176, Byte), Integer), CType(CType(240, Byte), Integer))
-        Me.HistoryAddButton.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(1182034), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.HistoryAddButton.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(1182034), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.HistoryAddButton.ForeColor = System.Drawing.Color.White
         Me.HistoryAddButton.Location = New System.Drawing.Point(392, 7)
-        Me.HistoryAddButton.Name = Global.StringTable.StringTable.GetResourceString(1182042)
+        Me.HistoryAddButton.Name = StringTable.StringTable.GetResourceString(1182042)
         Me.HistoryAddButton.Size = New System.Drawing.Size(53, FlagFixedAmount)
         Me.HistoryAddButton.TabIndex = 161
-        Me.HistoryAddButton.Text = Global.StringTable.StringTable.GetResourceString(1182066)
+        Me.HistoryAddButton.Text = StringTable.StringTable.GetResourceString(1182066)
         Me.HistoryAddButton.UseVisualStyleBackColor = False
         '
         'money
@@ -1278,31 +1278,31 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         '
         DataGridViewCellStyle14.BackColor = System.Drawing.Color.FromArgb(CType(CType(210, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.DistanceColumn.DefaultCellStyle = DataGridViewCellStyle14
-        Me.DistanceColumn.HeaderText = Global.StringTable.StringTable.GetResourceString(1182430)
-        Me.DistanceColumn.Name = Global.StringTable.StringTable.GetResourceString(1182454)
+        Me.DistanceColumn.HeaderText = StringTable.StringTable.GetResourceString(1182430)
+        Me.DistanceColumn.Name = StringTable.StringTable.GetResourceString(1182454)
         Me.DistanceColumn.Width = 110
         '
         'FeeColumn
         '
         DataGridViewCellStyle15.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         DataGridViewCellStyle15.BackColor = System.Drawing.Color.FromArgb(CType(CType(210, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        DataGridViewCellStyle15.Format = Global.StringTable.StringTable.GetResourceString(1182472)
+        DataGridViewCellStyle15.Format = StringTable.StringTable.GetResourceString(1182472)
         DataGridViewCellStyle15.NullValue = Nothing
         Me.FeeColumn.DefaultCellStyle = DataGridViewCellStyle15
-        Me.FeeColumn.HeaderText = Global.StringTable.StringTable.GetResourceString(1182480)
-        Me.FeeColumn.Name = Global.StringTable.StringTable.GetResourceString(1182492)
+        Me.FeeColumn.HeaderText = StringTable.StringTable.GetResourceString(1182480)
+        Me.FeeColumn.Name = StringTable.StringTable.GetResourceString(1182492)
         Me.FeeColumn.Width = 60
         '
         'RangeColumn
         '
-        Me.RangeColumn.HeaderText = Global.StringTable.StringTable.GetResourceString(1182508)
-        Me.RangeColumn.Name = Global.StringTable.StringTable.GetResourceString(1182520)
+        Me.RangeColumn.HeaderText = StringTable.StringTable.GetResourceString(1182508)
+        Me.RangeColumn.Name = StringTable.StringTable.GetResourceString(1182520)
         Me.RangeColumn.Width = 60
         '
         'NameColumn
         '
-        Me.NameColumn.HeaderText = Global.StringTable.StringTable.GetResourceString(1182536)
-        Me.NameColumn.Name = Global.StringTable.StringTable.GetResourceString(1182544)
+        Me.NameColumn.HeaderText = StringTable.StringTable.GetResourceString(1182536)
+        Me.NameColumn.Name = StringTable.StringTable.GetResourceString(1182544)
         Me.NameColumn.Width = 40
         '
         'Label26
@@ -1480,7 +1480,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         Me.RatePanel.Controls.Add(Me.lb_gochange_opt_Name1)
         Me.RatePanel.Controls.Add(Me.srviewS_Cust_Distance)
         Me.RatePanel.Location = New System.Drawing.Point(284, 41)
-        Me.RatePanel.Name = Global.StringTable.StringTable.GetResourceString(1183266)
+        Me.RatePanel.Name = StringTable.StringTable.GetResourceString(1183266)
         Me.RatePanel.Size = New System.Drawing.Size(293, 562)
         Me.RatePanel.TabIndex = 168
         '
@@ -1513,7 +1513,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         Me.RateListGrid.ReadOnly = True
         DataGridViewCellStyle19.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle19.BackColor = System.Drawing.SystemColors.Control
-        DataGridViewCellStyle19.Font = New System.Drawing.Font(Global.StringTable.StringTable.GetResourceString(1183330), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        DataGridViewCellStyle19.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(1183330), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         DataGridViewCellStyle19.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle19.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle19.SelectionForeColor = System.Drawing.SystemColors.HighlightText

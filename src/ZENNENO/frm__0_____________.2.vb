@@ -17,33 +17,33 @@ Namespace ZENNENO
             ' The confirmation is asked only for MethodType 0 or 2. Any other value saves without
             ' asking.
             If MethodType = 2 Or MethodType = 0 Then
-                aaa = MsgBox(ResourceStrings.StringLookup.GetResourceString(892084), vbYesNo) = vbYes
+                aaa = MsgBox(StringTable.StringTable.GetResourceString(892084), vbYesNo) = vbYes
                 If aaa = False Then Exit Sub
             End If
 
-            Me.GetSuffixLabel2().Text = ResourceStrings.StringLookup.GetResourceString(892152)
+            Me.GetSuffixLabel2().Text = StringTable.StringTable.GetResourceString(892152)
 
             CommissionState.ProcessMode = 1
 
             Dim name_main, name_sub, name_search, code_search As String
             Dim last_id_main As Long
             Dim last_id_search As String
-            name_main = ResourceStrings.StringLookup.GetResourceString(892170) : name_sub = ResourceStrings.StringLookup.GetResourceString(892182)
-            name_search = ResourceStrings.StringLookup.GetResourceString(892198) : code_search = ResourceStrings.StringLookup.GetResourceString(892210)
-            last_id_main = 0 : last_id_search = ResourceStrings.StringLookup.GetResourceString(892226)
+            name_main = StringTable.StringTable.GetResourceString(892170) : name_sub = StringTable.StringTable.GetResourceString(892182)
+            name_search = StringTable.StringTable.GetResourceString(892198) : code_search = StringTable.StringTable.GetResourceString(892210)
+            last_id_main = 0 : last_id_search = StringTable.StringTable.GetResourceString(892226)
             ' The log entry is written before any statement, so it is recorded even if the later
             ' statements fail.
             Call RecordLoader.InsertLogEntry(name_main, name_sub, name_search, code_search, last_id_main, last_id_search)
 
             GlobalState.strCmd = ""
-            GlobalState.strCmd = ResourceStrings.StringLookup.GetResourceString(892244)
+            GlobalState.strCmd = StringTable.StringTable.GetResourceString(892244)
             ' Single quotes are doubled so a quote in the store code cannot end the SQL literal:
             ' O'K becomes O''K.
-            GlobalState.strCmd = GlobalState.strCmd & ResourceStrings.StringLookup.GetResourceString(892308) & Replace(_storeCode, "'", "''") & ResourceStrings.StringLookup.GetResourceString(892342)
+            GlobalState.strCmd = GlobalState.strCmd & StringTable.StringTable.GetResourceString(892308) & Replace(_storeCode, "'", "''") & StringTable.StringTable.GetResourceString(892342)
 
             ' ExecuteSQL returning -1 only shows a message. The row updates below still run.
             If ServerRegistry.Server01.ExecuteSQL(GlobalState.strCmd) = -1 Then
-                MsgBox(ResourceStrings.StringLookup.GetResourceString(892354), vbCritical)
+                MsgBox(StringTable.StringTable.GetResourceString(892354), vbCritical)
             End If
 
             Dim pp As Integer = 0
@@ -55,11 +55,11 @@ Namespace ZENNENO
             pp = GetSurchargeGrid().RowCount - 1 '전체 추가수
             If pp < 1 Then Exit Sub
             For mm = 0 To pp '파악된 추가수만큼 입력
-                tempstring = GetSurchargeGrid().Rows(mm).Cells(ResourceStrings.StringLookup.GetResourceString(892422)).Value.ToString
+                tempstring = GetSurchargeGrid().Rows(mm).Cells(StringTable.StringTable.GetResourceString(892422)).Value.ToString
 
                 ' Only selected rows are updated. Unselected rows keep their stored fees.
                 If GetSurchargeGrid().Rows(mm).Selected = True Then
-                    tempstring = GetSurchargeGrid().Rows(mm).Cells(ResourceStrings.StringLookup.GetResourceString(892430)).Value.ToString
+                    tempstring = GetSurchargeGrid().Rows(mm).Cells(StringTable.StringTable.GetResourceString(892430)).Value.ToString
 
                     ' From here to the end of this routine every runtime error is skipped, so a
                     ' failing row, ExportAllRows or the reload runs on without a message.
@@ -73,16 +73,16 @@ Namespace ZENNENO
                         Dim F상점기본활주로요금 As Long = Val(GetAmountInput().TextNoComma)
                         Dim F상점기본예약시요금 As Long = Val(GetRateInput().TextNoComma)
 
-                        GlobalState.strCmd = ResourceStrings.StringLookup.GetResourceString(892438)
+                        GlobalState.strCmd = StringTable.StringTable.GetResourceString(892438)
                         ' The fees are Long values, so they go into the statement unquoted. The
                         ' text values are the ones that get quote doubling.
-                        GlobalState.strCmd = GlobalState.strCmd & ResourceStrings.StringLookup.GetResourceString(892480) & F상점기본추가요금 & ResourceStrings.StringLookup.GetResourceString(892504)
-                        GlobalState.strCmd = GlobalState.strCmd & ResourceStrings.StringLookup.GetResourceString(892514) & F상점기본예약시요금 & ResourceStrings.StringLookup.GetResourceString(892536)
-                        GlobalState.strCmd = GlobalState.strCmd & ResourceStrings.StringLookup.GetResourceString(892546) & F상점기본활주로요금 & ResourceStrings.StringLookup.GetResourceString(892568)
-                        GlobalState.strCmd = GlobalState.strCmd & ResourceStrings.StringLookup.GetResourceString(892576) & Replace(tempstring, "'", "''") & ResourceStrings.StringLookup.GetResourceString(892606) & Replace(_storeCode, "'", "''") & ResourceStrings.StringLookup.GetResourceString(892642)
+                        GlobalState.strCmd = GlobalState.strCmd & StringTable.StringTable.GetResourceString(892480) & F상점기본추가요금 & StringTable.StringTable.GetResourceString(892504)
+                        GlobalState.strCmd = GlobalState.strCmd & StringTable.StringTable.GetResourceString(892514) & F상점기본예약시요금 & StringTable.StringTable.GetResourceString(892536)
+                        GlobalState.strCmd = GlobalState.strCmd & StringTable.StringTable.GetResourceString(892546) & F상점기본활주로요금 & StringTable.StringTable.GetResourceString(892568)
+                        GlobalState.strCmd = GlobalState.strCmd & StringTable.StringTable.GetResourceString(892576) & Replace(tempstring, "'", "''") & StringTable.StringTable.GetResourceString(892606) & Replace(_storeCode, "'", "''") & StringTable.StringTable.GetResourceString(892642)
 
                         If ServerRegistry.Server01.ExecuteSQL(GlobalState.strCmd) = -1 Then
-                            MsgBox(ResourceStrings.StringLookup.GetResourceString(892650), vbCritical)
+                            MsgBox(StringTable.StringTable.GetResourceString(892650), vbCritical)
                         End If
 
                     End If
@@ -109,26 +109,26 @@ Namespace ZENNENO
 
             ' Slot 0 is always replaced with the current company code, whatever was loaded.
             _newValues(0) = GlobalState.CompanyCode
-            Dim leftstring As String = ResourceStrings.StringLookup.GetResourceString(892696)
+            Dim leftstring As String = StringTable.StringTable.GetResourceString(892696)
             ' Only slots 0 to 16 are inserted. Slots 17 and 18, filled by text자료를변수로옮기기, are not
             ' part of this statement.
             For i = 0 To 16
-                leftstring = leftstring & _itemNames(i) & ResourceStrings.StringLookup.GetResourceString(892744)
+                leftstring = leftstring & _itemNames(i) & StringTable.StringTable.GetResourceString(892744)
             Next
-            leftstring = leftstring & ResourceStrings.StringLookup.GetResourceString(892754)
+            leftstring = leftstring & StringTable.StringTable.GetResourceString(892754)
             Dim rightstring As String = ""
             For ii = 0 To 16
                 ' Each value is trimmed and quote-doubled before it is wrapped.
-                rightstring = rightstring & ResourceStrings.StringLookup.GetResourceString(892802) & Replace(Trim(_newValues(ii)), "'", "''") & ResourceStrings.StringLookup.GetResourceString(892810)
+                rightstring = rightstring & StringTable.StringTable.GetResourceString(892802) & Replace(Trim(_newValues(ii)), "'", "''") & StringTable.StringTable.GetResourceString(892810)
             Next
 
-            rightstring = rightstring & ResourceStrings.StringLookup.GetResourceString(892820) & Replace(GlobalState.CurrentUser, "'", "''") & ResourceStrings.StringLookup.GetResourceString(892828)
-            rightstring = rightstring & ResourceStrings.StringLookup.GetResourceString(892838) & passtime & ResourceStrings.StringLookup.GetResourceString(892846)
+            rightstring = rightstring & StringTable.StringTable.GetResourceString(892820) & Replace(GlobalState.CurrentUser, "'", "''") & StringTable.StringTable.GetResourceString(892828)
+            rightstring = rightstring & StringTable.StringTable.GetResourceString(892838) & passtime & StringTable.StringTable.GetResourceString(892846)
 
             GlobalState.strCmd = leftstring & rightstring
 
             If ServerRegistry.Server01.ExecuteSQL(GlobalState.strCmd) = -1 Then
-                MsgBox(ResourceStrings.StringLookup.GetResourceString(892854), vbCritical)
+                MsgBox(StringTable.StringTable.GetResourceString(892854), vbCritical)
             End If
 
         End Sub
@@ -137,7 +137,7 @@ Namespace ZENNENO
             Dim ab As Boolean = Me.GetCheckBox3().Checked
 
             Dim aaa As Boolean
-            aaa = MsgBox(ResourceStrings.StringLookup.GetResourceString(892904), vbYesNo) = vbYes
+            aaa = MsgBox(StringTable.StringTable.GetResourceString(892904), vbYesNo) = vbYes
             ' Yes falls through. No calls 취소check하기 and returns before anything is changed or
             ' sent.
             If aaa = True Then
@@ -163,12 +163,12 @@ Namespace ZENNENO
                 Me.GetRoundCheckBox().Checked = False
 
                 ' Here passtime carries the resource text passed to 상점전체설정변경하기, not a time.
-                passtime = ResourceStrings.StringLookup.GetResourceString(892960)
+                passtime = StringTable.StringTable.GetResourceString(892960)
             Else
                 Me.GetMinimumCheckBox().Checked = False
                 Me.GetMaximumCheckBox().Checked = False
                 Me.GetRoundCheckBox().Checked = False
-                passtime = ResourceStrings.StringLookup.GetResourceString(893048)
+                passtime = StringTable.StringTable.GetResourceString(893048)
             End If
             상점전체설정변경하기(passtime)
             변경표시하기()
@@ -179,7 +179,7 @@ Namespace ZENNENO
 
             Dim aaa As Boolean
 
-            aaa = MsgBox(ResourceStrings.StringLookup.GetResourceString(893258), vbYesNo) = vbYes
+            aaa = MsgBox(StringTable.StringTable.GetResourceString(893258), vbYesNo) = vbYes
             If aaa = True Then
 
             Else
@@ -201,12 +201,12 @@ Namespace ZENNENO
 
                 Me.GetRoundCheckBox().Checked = False
 
-                passtime = ResourceStrings.StringLookup.GetResourceString(893314)
+                passtime = StringTable.StringTable.GetResourceString(893314)
             Else
                 Me.GetMinimumCheckBox().Checked = False
                 Me.GetMaximumCheckBox().Checked = False
                 Me.GetRoundCheckBox().Checked = False
-                passtime = ResourceStrings.StringLookup.GetResourceString(893402)
+                passtime = StringTable.StringTable.GetResourceString(893402)
             End If
             상점전체설정변경하기(passtime)
             변경표시하기()
@@ -217,7 +217,7 @@ Namespace ZENNENO
 
             Dim aaa As Boolean
 
-            aaa = MsgBox(ResourceStrings.StringLookup.GetResourceString(893082), vbYesNo) = vbYes
+            aaa = MsgBox(StringTable.StringTable.GetResourceString(893082), vbYesNo) = vbYes
             If aaa = True Then
 
             Else
@@ -237,12 +237,12 @@ Namespace ZENNENO
 
                 Me.GetRoundCheckBox().Checked = False
 
-                passtime = ResourceStrings.StringLookup.GetResourceString(893138)
+                passtime = StringTable.StringTable.GetResourceString(893138)
             Else
                 Me.GetMinimumCheckBox().Checked = False
                 Me.GetMaximumCheckBox().Checked = False
                 Me.GetRoundCheckBox().Checked = False
-                passtime = ResourceStrings.StringLookup.GetResourceString(893226)
+                passtime = StringTable.StringTable.GetResourceString(893226)
             End If
             상점전체설정변경하기(passtime)
             변경표시하기()
@@ -251,20 +251,20 @@ Namespace ZENNENO
 
         Public Sub 해당상점읽어표시하기()
             ' A current row must exist. CurrentRow is read with no check.
-            GetLimitInput().Text = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893432)).Value
-            GetAmountInput().Text = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893448)).Value
-            GetRateInput().Text = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893464)).Value
+            GetLimitInput().Text = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893432)).Value
+            GetAmountInput().Text = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893448)).Value
+            GetRateInput().Text = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893464)).Value
 
             ' Assigning a NumericUpDown value outside its Minimum and Maximum throws
             ' ArgumentOutOfRangeException.
-            GetNumericUpDown9().Value = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893480)).Value
-            GetNumericUpDown7().Value = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893498)).Value
-            GetNumericUpDown8().Value = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893516)).Value
-            GetNumericUpDown6().Value = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893534)).Value
+            GetNumericUpDown9().Value = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893480)).Value
+            GetNumericUpDown7().Value = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893498)).Value
+            GetNumericUpDown8().Value = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893516)).Value
+            GetNumericUpDown6().Value = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893534)).Value
 
-            Surcharge1Value = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893552)).Value
-            Surcharge2Value = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893572)).Value
-            Surcharge3Value = GetSurchargeGrid().CurrentRow.Cells(ResourceStrings.StringLookup.GetResourceString(893592)).Value
+            Surcharge1Value = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893552)).Value
+            Surcharge2Value = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893572)).Value
+            Surcharge3Value = GetSurchargeGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(893592)).Value
 
             ' Any positive stored value checks the box. Zero or a negative value clears it.
             If Surcharge1Value > 0 Then
@@ -291,43 +291,43 @@ Namespace ZENNENO
 
         Public Sub text자료를변수로옮기기()
 
-            _newValues(1) = ResourceStrings.StringLookup.GetResourceString(893612)
+            _newValues(1) = StringTable.StringTable.GetResourceString(893612)
 
             Select Case GetModeComboBox().SelectedIndex
                 Case 1
-                    _newValues(2) = ResourceStrings.StringLookup.GetResourceString(893620)
+                    _newValues(2) = StringTable.StringTable.GetResourceString(893620)
                 Case 2
-                    _newValues(2) = ResourceStrings.StringLookup.GetResourceString(893626)
+                    _newValues(2) = StringTable.StringTable.GetResourceString(893626)
                 Case Else
-                    _newValues(2) = ResourceStrings.StringLookup.GetResourceString(893632)
+                    _newValues(2) = StringTable.StringTable.GetResourceString(893632)
             End Select
 
 
             ' Adding 100 and taking two characters from position 2 zero-pads: 7 gives " 107", then
             ' "107", then "07". This holds only for values 0 to 99.
-            _newValues(4) = Mid(Trim(Str$(100 + GetNumericUpDown1().Value)), 2, 2) + ResourceStrings.StringLookup.GetResourceString(893638) + Mid(Trim(Str$(100 + GetNumericUpDown3().Value)), 2, 2)
+            _newValues(4) = Mid(Trim(Str$(100 + GetNumericUpDown1().Value)), 2, 2) + StringTable.StringTable.GetResourceString(893638) + Mid(Trim(Str$(100 + GetNumericUpDown3().Value)), 2, 2)
             ' Slot 5 is cleared. Slots 3, 10 to 13 and 15 are not set here.
             _newValues(5) = ""
-            _newValues(6) = Mid(Trim(Str$(100 + GetNumericUpDown4().Value)), 2, 2) + ResourceStrings.StringLookup.GetResourceString(893644) + Mid(Trim(Str$(100 + GetNumericUpDown2().Value)), 2, 2)
+            _newValues(6) = Mid(Trim(Str$(100 + GetNumericUpDown4().Value)), 2, 2) + StringTable.StringTable.GetResourceString(893644) + Mid(Trim(Str$(100 + GetNumericUpDown2().Value)), 2, 2)
 
             _newValues(7) = GetNumberInput1().TextNoComma
             _newValues(8) = GetComboBox1().Text
 
             Select Case GetTypeComboBox().SelectedIndex
                 Case 1
-                    _newValues(9) = ResourceStrings.StringLookup.GetResourceString(893650)
+                    _newValues(9) = StringTable.StringTable.GetResourceString(893650)
                 Case 2
-                    _newValues(9) = ResourceStrings.StringLookup.GetResourceString(893656)
+                    _newValues(9) = StringTable.StringTable.GetResourceString(893656)
                 Case Else
-                    _newValues(9) = ResourceStrings.StringLookup.GetResourceString(893662)
+                    _newValues(9) = StringTable.StringTable.GetResourceString(893662)
             End Select
 
             _newValues(14) = GetNumberInput2().TextNoComma
             _newValues(16) = GetNumericUpDown5().Value
             If GetEnableCheckBox().Checked = True Then
-                _newValues(17) = ResourceStrings.StringLookup.GetResourceString(893668)
+                _newValues(17) = StringTable.StringTable.GetResourceString(893668)
             Else
-                _newValues(17) = ResourceStrings.StringLookup.GetResourceString(893674)
+                _newValues(17) = StringTable.StringTable.GetResourceString(893674)
             End If
             _newValues(18) = GetMinimumInput().TextNoComma
 
@@ -340,7 +340,7 @@ Namespace ZENNENO
             On Error Resume Next
 
 
-            Dim passtime As String = Format(Now(), ResourceStrings.StringLookup.GetResourceString(893680))
+            Dim passtime As String = Format(Now(), StringTable.StringTable.GetResourceString(893680))
 
             Select Case Val(_newValues(2))
                 Case 1
@@ -392,10 +392,10 @@ Namespace ZENNENO
 
             GetNumberInput2().Text = _newValues(14)
 
-            If Mid(_newValues(10) + ResourceStrings.StringLookup.GetResourceString(893704), 2) <> ResourceStrings.StringLookup.GetResourceString(893718) Then
+            If Mid(_newValues(10) + StringTable.StringTable.GetResourceString(893704), 2) <> StringTable.StringTable.GetResourceString(893718) Then
                 _newValues(10) = passtime
             End If
-            If Mid(_newValues(12) + ResourceStrings.StringLookup.GetResourceString(893726), 2) <> ResourceStrings.StringLookup.GetResourceString(893740) Then
+            If Mid(_newValues(12) + StringTable.StringTable.GetResourceString(893726), 2) <> StringTable.StringTable.GetResourceString(893740) Then
                 _newValues(12) = passtime
             End If
 

@@ -26,12 +26,12 @@ Partial Public Class frm_카드접수_KICC
     Private Sub HandleKeyPressSendKeys(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ' The queued keys go to whichever control has focus. The pressed key is still inserted
         ' unless it also matches the check below.
-        If e.KeyChar = GetResourceString(1426596) Then
-            Call SendKeys.Send(GetResourceString(1426602))
+        If e.KeyChar = StringTable.StringTable.GetResourceString(1426596) Then
+            Call SendKeys.Send(StringTable.StringTable.GetResourceString(1426602))
         End If
 
         ' Handled stops the TextBox from inserting this character.
-        If e.KeyChar = GetResourceString(1426616) Then
+        If e.KeyChar = StringTable.StringTable.GetResourceString(1426616) Then
             e.Handled = True
         End If
 
@@ -137,7 +137,7 @@ Partial Public Class frm_카드접수_KICC
     End Sub
     Private Sub HandleOpenLink(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' If the target cannot be opened, Process.Start throws, and nothing here catches it.
-        System.Diagnostics.Process.Start(GetResourceString(1426622))
+        System.Diagnostics.Process.Start(StringTable.StringTable.GetResourceString(1426622))
     End Sub
 
     Private Sub HandleNoopSeven(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -158,7 +158,7 @@ Partial Public Class frm_카드접수_KICC
     Private Sub HandleKeyPressBeepFilter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ' Or does not short-circuit, so all sixteen lookups run on every keypress. The rejected
         ' keys live only in the string table, so changing the set means editing those entries.
-        If e.KeyChar = GetResourceString(1426770) Or e.KeyChar = GetResourceString(1426776) Or e.KeyChar = GetResourceString(1426782) Or e.KeyChar = GetResourceString(1426788) Or e.KeyChar = GetResourceString(1426794) Or e.KeyChar = GetResourceString(1426800) Or e.KeyChar = GetResourceString(1426806) Or e.KeyChar = GetResourceString(1426812) Or e.KeyChar = GetResourceString(1426818) Or e.KeyChar = GetResourceString(1426824) Or e.KeyChar = GetResourceString(1426830) Or e.KeyChar = GetResourceString(1426836) Or e.KeyChar = GetResourceString(1426842) Or e.KeyChar = GetResourceString(1426848) Or e.KeyChar = GetResourceString(1426854) Or e.KeyChar = GetResourceString(1426860) Then
+        If e.KeyChar = StringTable.StringTable.GetResourceString(1426770) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426776) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426782) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426788) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426794) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426800) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426806) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426812) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426818) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426824) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426830) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426836) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426842) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426848) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426854) Or e.KeyChar = StringTable.StringTable.GetResourceString(1426860) Then
             Beep()
             e.KeyChar = ""
         End If
@@ -177,7 +177,7 @@ Partial Public Class frm_카드접수_KICC
         Select Case mainTabs.SelectedIndex
             Case 0
                 cardRegistrationPanel.Visible = True
-                cardRegistrationCountLabel.Text = GetResourceString(1426866)
+                cardRegistrationCountLabel.Text = StringTable.StringTable.GetResourceString(1426866)
             Case 1
                 mainTabs.SelectedIndex = 0
         End Select

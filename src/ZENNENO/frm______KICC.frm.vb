@@ -23,7 +23,7 @@ Partial Public Class frm_카드접수_KICC
 
     Dim mobileNumber As String = AppGlobals.GlobalState.DriverMobile
     If mobileNumber.Trim <> "" Then
-      mobileNumber = mobileNumber.Replace(StringTable.GetResourceString(1426906), "").Trim
+      mobileNumber = mobileNumber.Replace(StringTable.StringTable.GetResourceString(1426906), "").Trim
     End If
 
     If mobileNumber <> "" Then
@@ -53,7 +53,7 @@ Partial Public Class frm_카드접수_KICC
     Dim mobileNumber02 As String = AppGlobals.GlobalState.EmergencyMobile
 
     If mobileNumber02.Trim <> "" Then
-      mobileNumber02 = mobileNumber02.Replace(StringTable.GetResourceString(1426912), "").Trim
+      mobileNumber02 = mobileNumber02.Replace(StringTable.StringTable.GetResourceString(1426912), "").Trim
     End If
 
     If mobileNumber02 <> "" Then
@@ -81,7 +81,7 @@ Partial Public Class frm_카드접수_KICC
     End If
 
     If AppGlobals.GlobalState.BusinessNumber.Trim <> "" Then
-      AppGlobals.GlobalState.BusinessNumber = AppGlobals.GlobalState.BusinessNumber.Replace(StringTable.GetResourceString(1426918), "").Trim
+      AppGlobals.GlobalState.BusinessNumber = AppGlobals.GlobalState.BusinessNumber.Replace(StringTable.StringTable.GetResourceString(1426918), "").Trim
     End If
 
 
@@ -139,8 +139,8 @@ Partial Public Class frm_카드접수_KICC
 
     GetTextBoxFour().Text = AppGlobals.GlobalState.Amount
 
-    GetSignatureText().Text = StringTable.GetResourceString(1426924)
-    GetReceiptText().Text = StringTable.GetResourceString(1427724)
+    GetSignatureText().Text = StringTable.StringTable.GetResourceString(1426924)
+    GetReceiptText().Text = StringTable.StringTable.GetResourceString(1427724)
 
     If AppGlobals.GlobalState.PaymentType = 2 Then
       GetMainTabs().SelectedIndex = 0
@@ -156,16 +156,16 @@ Partial Public Class frm_카드접수_KICC
     If _formValue17.Trim = "" Then
 
     Else
-      AppGlobals.GlobalState.QueryText = StringTable.GetResourceString(1428646)
+      AppGlobals.GlobalState.QueryText = StringTable.StringTable.GetResourceString(1428646)
       AppGlobals.GlobalState.QueryText = AppGlobals.GlobalState.QueryText _
-                                                & StringTable.GetResourceString(1428700) _
-                                                & Replace(_formValue17, StringTable.GetResourceString(1428782), "").Replace("'", "''") _
-                                                       & StringTable.GetResourceString(1428788)
+                                                & StringTable.StringTable.GetResourceString(1428700) _
+                                                & Replace(_formValue17, StringTable.StringTable.GetResourceString(1428782), "").Replace("'", "''") _
+                                                       & StringTable.StringTable.GetResourceString(1428788)
 
 
 
       _duplicateCount = 0
-      _duplicateCount = Long.Parse(StringTable.GetResourceString(1428798) & DataAccess2.ServerRegistry.SqlExecutor.GetOneValue(AppGlobals.GlobalState.QueryText))
+      _duplicateCount = Long.Parse(StringTable.StringTable.GetResourceString(1428798) & DataAccess2.ServerRegistry.SqlExecutor.GetOneValue(AppGlobals.GlobalState.QueryText))
 
     End If
 
@@ -190,7 +190,7 @@ Partial Public Class frm_카드접수_KICC
 
     Select Case Len(Stel.Trim)
       Case 11
-        If Mid(Stel, 1, 2) = StringTable.GetResourceString(1428804) Then
+        If Mid(Stel, 1, 2) = StringTable.StringTable.GetResourceString(1428804) Then
           TEL1 = Mid(Stel, 1, 2)
           TEL2 = Mid(Stel, 4, 3)
           TEL3 = Mid(Stel, 8, 4)
@@ -199,7 +199,7 @@ Partial Public Class frm_카드접수_KICC
         End If
 
       Case 12
-        If Mid(Stel, 1, 2) = StringTable.GetResourceString(1428812) Then
+        If Mid(Stel, 1, 2) = StringTable.StringTable.GetResourceString(1428812) Then
           TEL1 = Mid(Stel, 1, 2)
           TEL2 = Mid(Stel, 4, 4)
           TEL3 = Mid(Stel, 9, 4)
@@ -225,10 +225,10 @@ Partial Public Class frm_카드접수_KICC
     Dim nStringport As Integer = 1433
     Dim strServerName As String
 
-    Dim strdatabaseName As String = StringTable.GetResourceString(1428820)
-    Dim strUsename = StringTable.GetResourceString(1428828)
-    Dim strpwd = StringTable.GetResourceString(1428856)
-    Dim strDBName As String = StringTable.GetResourceString(1428876) & Mid(strpwd, 7, 4)
+    Dim strdatabaseName As String = StringTable.StringTable.GetResourceString(1428820)
+    Dim strUsename = StringTable.StringTable.GetResourceString(1428828)
+    Dim strpwd = StringTable.StringTable.GetResourceString(1428856)
+    Dim strDBName As String = StringTable.StringTable.GetResourceString(1428876) & Mid(strpwd, 7, 4)
 
     '---------------------------------------------------------
     ' 원격 DB 연결
@@ -237,23 +237,23 @@ Partial Public Class frm_카드접수_KICC
     AppGlobals.GlobalState.ServerPort = 1433
     AppGlobals.GlobalState.RemoteDbName = ""
 
-    Dim sip01 = StringTable.GetResourceString(1428888)
-    Dim sip02 = StringTable.GetResourceString(1428896)
-    Dim sip03 = StringTable.GetResourceString(1428904)
+    Dim sip01 = StringTable.StringTable.GetResourceString(1428888)
+    Dim sip02 = StringTable.StringTable.GetResourceString(1428896)
+    Dim sip03 = StringTable.StringTable.GetResourceString(1428904)
     AppGlobals.GlobalState.RemoteDbName = sip01 & sip02 & sip03
     strdatabaseName = AppGlobals.GlobalState.RemoteDbName
 
-    Dim strUse01 = StringTable.GetResourceString(1428914)
-    Dim strUse02 = StringTable.GetResourceString(1428926)
-    Dim strUse03 = StringTable.GetResourceString(1428942)
-    Dim strUse04 = StringTable.GetResourceString(1428956)
+    Dim strUse01 = StringTable.StringTable.GetResourceString(1428914)
+    Dim strUse02 = StringTable.StringTable.GetResourceString(1428926)
+    Dim strUse03 = StringTable.StringTable.GetResourceString(1428942)
+    Dim strUse04 = StringTable.StringTable.GetResourceString(1428956)
     AppGlobals.GlobalState.RemoteDbLogin = strUse01 & strUse02 & strUse03 & strUse04
 
     strDBName = AppGlobals.GlobalState.RemoteDbLogin
     strdatabaseName = AppGlobals.GlobalState.RemoteDbName
 
-    ip = StringTable.GetResourceString(1428966)
-    strServerName = StringTable.GetResourceString(1428978)
+    ip = StringTable.StringTable.GetResourceString(1428966)
+    strServerName = StringTable.StringTable.GetResourceString(1428978)
     DataAccess2.ServerRegistry.SqlExecutor.SetServer(strdatabaseName, strDBName, ip, strServerName, nStringport)
 
   End Sub
@@ -270,9 +270,9 @@ Partial Public Class frm_카드접수_KICC
     ''비회원 확인
     ServerCheck = 0
     Dim vstSql2 As String = ""
-    vstSql2 = StringTable.GetResourceString(1429012)
-    vstSql2 = vstSql2 & StringTable.GetResourceString(1429102) & AppGlobals.GlobalState.DatabaseName.Replace("'", "''") & StringTable.GetResourceString(1429134)
-    ServerCheck = Long.Parse(StringTable.GetResourceString(1429168) & DataAccess2.ServerRegistry.SqlExecutor.GetOneValue(vstSql2))
+    vstSql2 = StringTable.StringTable.GetResourceString(1429012)
+    vstSql2 = vstSql2 & StringTable.StringTable.GetResourceString(1429102) & AppGlobals.GlobalState.DatabaseName.Replace("'", "''") & StringTable.StringTable.GetResourceString(1429134)
+    ServerCheck = Long.Parse(StringTable.StringTable.GetResourceString(1429168) & DataAccess2.ServerRegistry.SqlExecutor.GetOneValue(vstSql2))
 
     LCheck_Flag = 0
     If ServerCheck > 0 Then
@@ -285,47 +285,47 @@ Partial Public Class frm_카드접수_KICC
     Dim sendtime As String = DataAccess2.ServerRegistry.SqlExecutor.GetSqlDateTime()
 
     vstSql2 = ""
-    Dim vstSQL As String = StringTable.GetResourceString(1429174)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429336)
+    Dim vstSQL As String = StringTable.StringTable.GetResourceString(1429174)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429336)
 
 
-    vstSQL = vstSQL & StringTable.GetResourceString(1429378)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429438)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429460)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429482)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429378)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429438)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429460)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429482)
 
 
-    vstSQL = vstSQL & StringTable.GetResourceString(1429542) & sendtime & StringTable.GetResourceString(1429552)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429542) & sendtime & StringTable.StringTable.GetResourceString(1429552)
 
-    vstSQL = vstSQL & StringTable.GetResourceString(1429562) & _cardNumberFirst.Replace(StringTable.GetResourceString(1429568), "").Replace("'", "''") & StringTable.GetResourceString(1429574)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429562) & _cardNumberFirst.Replace(StringTable.StringTable.GetResourceString(1429568), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429574)
 
-    vstSQL = vstSQL & StringTable.GetResourceString(1429584) & AppGlobals.GlobalState.DatabaseName.Replace(StringTable.GetResourceString(1429590), "").Replace("'", "''") & StringTable.GetResourceString(1429596)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429606) & _approvalUser.Replace(StringTable.GetResourceString(1429612), "").Replace("'", "''") & StringTable.GetResourceString(1429618)
-
-
-    vstSQL = vstSQL & StringTable.GetResourceString(1429628) & _accountInput.Replace(StringTable.GetResourceString(1429634), "").Replace("'", "''") & StringTable.GetResourceString(1429640)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429584) & AppGlobals.GlobalState.DatabaseName.Replace(StringTable.StringTable.GetResourceString(1429590), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429596)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429606) & _approvalUser.Replace(StringTable.StringTable.GetResourceString(1429612), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429618)
 
 
-    vstSQL = vstSQL & StringTable.GetResourceString(1429650) & _businessNumber.Replace(StringTable.GetResourceString(1429656), "").Replace("'", "''") & StringTable.GetResourceString(1429662)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429628) & _accountInput.Replace(StringTable.StringTable.GetResourceString(1429634), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429640)
 
-    vstSQL = vstSQL & StringTable.GetResourceString(1429672) & _accountNumber.Replace(StringTable.GetResourceString(1429678), "").Replace("'", "''") & StringTable.GetResourceString(1429684)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429694) & _cardHolderName.Replace(StringTable.GetResourceString(1429700), "").Replace("'", "''") & StringTable.GetResourceString(1429706)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429716) & _formValue09.Replace(StringTable.GetResourceString(1429722), "").Replace("'", "''") & StringTable.GetResourceString(1429728)
 
-    vstSQL = vstSQL & StringTable.GetResourceString(1429738) & _formValue11.Replace(StringTable.GetResourceString(1429744), "").Replace("'", "''") & StringTable.GetResourceString(1429750)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429760) & _contactName.Replace(StringTable.GetResourceString(1429766), "").Replace("'", "''") & StringTable.GetResourceString(1429772)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429782) & _formValue14.Replace(StringTable.GetResourceString(1429788), "").Replace("'", "''") & StringTable.GetResourceString(1429794)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429650) & _businessNumber.Replace(StringTable.StringTable.GetResourceString(1429656), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429662)
 
-    vstSQL = vstSQL & StringTable.GetResourceString(1429804) & _formValue16.Replace(StringTable.GetResourceString(1429810), "").Replace("'", "''") & StringTable.GetResourceString(1429816)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429672) & _accountNumber.Replace(StringTable.StringTable.GetResourceString(1429678), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429684)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429694) & _cardHolderName.Replace(StringTable.StringTable.GetResourceString(1429700), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429706)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429716) & _formValue09.Replace(StringTable.StringTable.GetResourceString(1429722), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429728)
 
-    vstSQL = vstSQL & StringTable.GetResourceString(1429826) & _formValue17.Replace(StringTable.GetResourceString(1429832), "").Replace("'", "''") & StringTable.GetResourceString(1429838)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429848) & _formValue18.Replace(StringTable.GetResourceString(1429854), "").Replace("'", "''") & StringTable.GetResourceString(1429860)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429870) & _cardPassword.Replace(StringTable.GetResourceString(1429876), "").Replace("'", "''") & StringTable.GetResourceString(1429882)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429892) & _duplicateCount & StringTable.GetResourceString(1429898)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429908) & LCheck_Flag & StringTable.GetResourceString(1429914)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429924) & _formValue21.Replace(StringTable.GetResourceString(1429930), "").Replace("'", "''") & StringTable.GetResourceString(1429936)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429946) & AppGlobals.GlobalState.MemberNumber & StringTable.GetResourceString(1429952)
-    vstSQL = vstSQL & StringTable.GetResourceString(1429962) & _formNumber01 & StringTable.GetResourceString(1429968)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429738) & _formValue11.Replace(StringTable.StringTable.GetResourceString(1429744), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429750)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429760) & _contactName.Replace(StringTable.StringTable.GetResourceString(1429766), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429772)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429782) & _formValue14.Replace(StringTable.StringTable.GetResourceString(1429788), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429794)
+
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429804) & _formValue16.Replace(StringTable.StringTable.GetResourceString(1429810), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429816)
+
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429826) & _formValue17.Replace(StringTable.StringTable.GetResourceString(1429832), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429838)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429848) & _formValue18.Replace(StringTable.StringTable.GetResourceString(1429854), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429860)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429870) & _cardPassword.Replace(StringTable.StringTable.GetResourceString(1429876), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429882)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429892) & _duplicateCount & StringTable.StringTable.GetResourceString(1429898)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429908) & LCheck_Flag & StringTable.StringTable.GetResourceString(1429914)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429924) & _formValue21.Replace(StringTable.StringTable.GetResourceString(1429930), "").Replace("'", "''") & StringTable.StringTable.GetResourceString(1429936)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429946) & AppGlobals.GlobalState.MemberNumber & StringTable.StringTable.GetResourceString(1429952)
+    vstSQL = vstSQL & StringTable.StringTable.GetResourceString(1429962) & _formNumber01 & StringTable.StringTable.GetResourceString(1429968)
 
 
     If DataAccess2.ServerRegistry.SqlExecutor.ExecuteSQL(vstSQL) > 0 Then
@@ -335,7 +335,7 @@ Partial Public Class frm_카드접수_KICC
       Me.Close()
     Else
       AppGlobals.GlobalState.SaveResult = 0
-      MsgBox(StringTable.GetResourceString(1429978), MsgBoxStyle.Critical)
+      MsgBox(StringTable.StringTable.GetResourceString(1429978), MsgBoxStyle.Critical)
     End If
 
   End Sub

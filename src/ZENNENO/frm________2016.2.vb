@@ -39,7 +39,7 @@ Partial Public Class frm_기사충전하기_2016
         TotalLabel2.Text = _lastFilterText
 
         NameLabel.Text = AppGlobals.GlobalState.DatabaseName
-        PeriodComboBox.Text = ResourceStrings.StringLookup.GetResourceString(1246774)
+        PeriodComboBox.Text = StringTable.StringTable.GetResourceString(1246774)
 
         AmountInput.Text = ""
         AmountInput.BackColor = Color.White
@@ -264,19 +264,19 @@ Partial Public Class frm_기사충전하기_2016
 
         rowCount = 0
 
-        Dim sql As String = ResourceStrings.StringLookup.GetResourceString(1246948)
+        Dim sql As String = StringTable.StringTable.GetResourceString(1246948)
 
         If AppSettings.Defaults.RetryCount = 1 Then
-            sql &= ResourceStrings.StringLookup.GetResourceString(1247002)
+            sql &= StringTable.StringTable.GetResourceString(1247002)
         Else
-            sql &= ResourceStrings.StringLookup.GetResourceString(1247076)
+            sql &= StringTable.StringTable.GetResourceString(1247076)
         End If
 
         ' Single quotes are doubled so names containing an apostrophe stay inside their SQL string
         ' literal.
-        sql = sql & ResourceStrings.StringLookup.GetResourceString(1247142) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1247176)
-        sql = sql & Replace(_lastFilterText, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1247204)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1247212)
+        sql = sql & StringTable.StringTable.GetResourceString(1247142) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1247176)
+        sql = sql & Replace(_lastFilterText, "'", "''") & StringTable.StringTable.GetResourceString(1247204)
+        sql &= StringTable.StringTable.GetResourceString(1247212)
 
 
         DateLabel.Text = ""
@@ -317,9 +317,9 @@ Partial Public Class frm_기사충전하기_2016
 
 
         Dim sql As String = ""
-        sql = ResourceStrings.StringLookup.GetResourceString(1247318)
-        sql = sql & ResourceStrings.StringLookup.GetResourceString(1247468) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1247506) & Replace(_lastFilterText, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1247538)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1247548)
+        sql = StringTable.StringTable.GetResourceString(1247318)
+        sql = sql & StringTable.StringTable.GetResourceString(1247468) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1247506) & Replace(_lastFilterText, "'", "''") & StringTable.StringTable.GetResourceString(1247538)
+        sql &= StringTable.StringTable.GetResourceString(1247548)
 
         If DataAccess2.ServerRegistry.Database.GetDatatable(sql, _advanceAdapter, _advanceDataTable) = False Then
 
@@ -412,34 +412,34 @@ Partial Public Class frm_기사충전하기_2016
 
         End If
 
-        sql = ResourceStrings.StringLookup.GetResourceString(1247704)
-        sql = sql & ResourceStrings.StringLookup.GetResourceString(1247788) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1247914) & partnerFilter & ResourceStrings.StringLookup.GetResourceString(1247922)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1247936)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1247960)
+        sql = StringTable.StringTable.GetResourceString(1247704)
+        sql = sql & StringTable.StringTable.GetResourceString(1247788) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1247914) & partnerFilter & StringTable.StringTable.GetResourceString(1247922)
+        sql &= StringTable.StringTable.GetResourceString(1247936)
+        sql &= StringTable.StringTable.GetResourceString(1247960)
 
         ' Two points in this query branch on the same setting and must stay in step.
         If AppSettings.Defaults.RetryCount = 1 Then
-            sql &= ResourceStrings.StringLookup.GetResourceString(1248020)
+            sql &= StringTable.StringTable.GetResourceString(1248020)
         Else
-            sql &= ResourceStrings.StringLookup.GetResourceString(1248098)
+            sql &= StringTable.StringTable.GetResourceString(1248098)
         End If
 
-        sql &= ResourceStrings.StringLookup.GetResourceString(1248168)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1248184)
+        sql &= StringTable.StringTable.GetResourceString(1248168)
+        sql &= StringTable.StringTable.GetResourceString(1248184)
 
         If AppSettings.Defaults.RetryCount = 1 Then
-            sql &= ResourceStrings.StringLookup.GetResourceString(1248268)
+            sql &= StringTable.StringTable.GetResourceString(1248268)
         Else
-            sql &= ResourceStrings.StringLookup.GetResourceString(1248342)
+            sql &= StringTable.StringTable.GetResourceString(1248342)
         End If
 
-        sql = sql & ResourceStrings.StringLookup.GetResourceString(1248408) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1248444)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1248452)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1248498)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1248544)
-        sql = sql & ResourceStrings.StringLookup.GetResourceString(1248604) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1248646)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1248666)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1248706)
+        sql = sql & StringTable.StringTable.GetResourceString(1248408) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1248444)
+        sql &= StringTable.StringTable.GetResourceString(1248452)
+        sql &= StringTable.StringTable.GetResourceString(1248498)
+        sql &= StringTable.StringTable.GetResourceString(1248544)
+        sql = sql & StringTable.StringTable.GetResourceString(1248604) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1248646)
+        sql &= StringTable.StringTable.GetResourceString(1248666)
+        sql &= StringTable.StringTable.GetResourceString(1248706)
 
         If DataAccess2.ServerRegistry.Database.GetDatatable(sql, _advanceFinalAdapter, _advanceFinalTable) = False Then
 
@@ -470,19 +470,19 @@ Partial Public Class frm_기사충전하기_2016
 
         rowCount = 0
 
-        sql = ResourceStrings.StringLookup.GetResourceString(1248776)
-        sql = sql & ResourceStrings.StringLookup.GetResourceString(1248860) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1248986) & partnerFilter & ResourceStrings.StringLookup.GetResourceString(1248994)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1249010)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1249034)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1249164)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1249180)
-        sql = sql & ResourceStrings.StringLookup.GetResourceString(1249326) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1249362)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1249370)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1249416)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1249462)
-        sql = sql & ResourceStrings.StringLookup.GetResourceString(1249522) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & ResourceStrings.StringLookup.GetResourceString(1249564)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1249582)
-        sql &= ResourceStrings.StringLookup.GetResourceString(1249622)
+        sql = StringTable.StringTable.GetResourceString(1248776)
+        sql = sql & StringTable.StringTable.GetResourceString(1248860) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1248986) & partnerFilter & StringTable.StringTable.GetResourceString(1248994)
+        sql &= StringTable.StringTable.GetResourceString(1249010)
+        sql &= StringTable.StringTable.GetResourceString(1249034)
+        sql &= StringTable.StringTable.GetResourceString(1249164)
+        sql &= StringTable.StringTable.GetResourceString(1249180)
+        sql = sql & StringTable.StringTable.GetResourceString(1249326) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1249362)
+        sql &= StringTable.StringTable.GetResourceString(1249370)
+        sql &= StringTable.StringTable.GetResourceString(1249416)
+        sql &= StringTable.StringTable.GetResourceString(1249462)
+        sql = sql & StringTable.StringTable.GetResourceString(1249522) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1249564)
+        sql &= StringTable.StringTable.GetResourceString(1249582)
+        sql &= StringTable.StringTable.GetResourceString(1249622)
 
         If DataAccess2.ServerRegistry.Database.GetDatatable(sql, _advanceBalanceAdapter, _advanceBalanceTable) = False Then
 

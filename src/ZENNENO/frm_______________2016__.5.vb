@@ -73,7 +73,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
                     If GlobalState.AmountInputCancelled = True Then
                         _calculatedFee = 0
-                        MsgBox(GetResourceString(1262342), vbCritical)
+                        MsgBox(StringTable.StringTable.GetResourceString(1262342), vbCritical)
                         Exit Sub
                     Else
                         _calculatedFee = GlobalState.EnteredAmount
@@ -148,7 +148,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
 
             For i As Integer = 0 To cmb_지역선택.Items.Count - 1
-                If cmb_지역선택.Items(i).ToString.Replace(GetResourceString(1262366), "") = DestinationGrid.CurrentRow.Cells(0).Value.ToString Then
+                If cmb_지역선택.Items(i).ToString.Replace(StringTable.StringTable.GetResourceString(1262366), "") = DestinationGrid.CurrentRow.Cells(0).Value.ToString Then
                     cmb_지역선택.Text = cmb_지역선택.Items(i).ToString
                     Exit For
                 End If
@@ -200,7 +200,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             GlobalState.목적지상점_아이디 = CInt(_cacheTimestamp)
 
             If GlobalState.도착지아이디 <= 0 Then
-                MsgBox(GetResourceString(1262372), vbCritical)
+                MsgBox(StringTable.StringTable.GetResourceString(1262372), vbCritical)
             End If
             StatusLabel.Text = ""
             '지도에 위치 표시 버턴 이 전채....
@@ -388,7 +388,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         If GlobalState.A_2대리점 = 1 Then
 
             ScreenMode = 3
-            MainTabControl.TabPages(0).Text = GetResourceString(1262452)
+            MainTabControl.TabPages(0).Text = StringTable.StringTable.GetResourceString(1262452)
 
             DestinationGrid.Visible = False
             FixedFarePanel.Visible = False  '고정요금제에 금액입력
@@ -435,24 +435,24 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Dim sArr() As String = s해당지역.Split(",")
         Dim iArrCount As Integer = sArr.Length
 
-        s쿼리 = GetResourceString(1262476)
+        s쿼리 = StringTable.StringTable.GetResourceString(1262476)
         If iArrCount = 1 Then
-            s쿼리 = s쿼리 & GetResourceString(1262608) & GlobalState.RegionCodes & GetResourceString(1262654)
-            s쿼리 = s쿼리 & GetResourceString(1262664) & GlobalState.RegionCodes & GetResourceString(1262700)
+            s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262608) & GlobalState.RegionCodes & StringTable.StringTable.GetResourceString(1262654)
+            s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262664) & GlobalState.RegionCodes & StringTable.StringTable.GetResourceString(1262700)
         Else
-            s쿼리 = s쿼리 & GetResourceString(1262714) & sArr(0) & GetResourceString(1262758)
-            s쿼리 = s쿼리 & GetResourceString(1262768) & sArr(0) & GetResourceString(1262802)
+            s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262714) & sArr(0) & StringTable.StringTable.GetResourceString(1262758)
+            s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262768) & sArr(0) & StringTable.StringTable.GetResourceString(1262802)
 
             For i3 As Integer = 1 To iArrCount - 1
-                s쿼리 = s쿼리 & GetResourceString(1262812) & sArr(i3) & GetResourceString(1262846)
-                s쿼리 = s쿼리 & GetResourceString(1262856) & sArr(i3) & GetResourceString(1262890)
+                s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262812) & sArr(i3) & StringTable.StringTable.GetResourceString(1262846)
+                s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262856) & sArr(i3) & StringTable.StringTable.GetResourceString(1262890)
             Next
-            s쿼리 = s쿼리 & GetResourceString(1262900)
+            s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262900)
         End If
         s쿼리 = s쿼리 & s동명
 
-        s쿼리 = s쿼리 & GetResourceString(1262910) & GlobalState.StoreId & GetResourceString(1262968)
-        s쿼리 = s쿼리 & GetResourceString(1262978)
+        s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262910) & GlobalState.StoreId & StringTable.StringTable.GetResourceString(1262968)
+        s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262978)
 
         If Database.GetDatatable(s쿼리, _dataAdapter, _apartmentTable) = False Then
 
@@ -460,13 +460,13 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             GetLocationGrid.DataSource = _apartmentTable   'datareader
         End If
 
-        GetLocationGrid.Columns(GetResourceString(1263024)).Visible = False
-        GetLocationGrid.Columns(GetResourceString(1263034)).Visible = False
-        GetLocationGrid.Columns(GetResourceString(1263046)).Visible = False
-        GetLocationGrid.Columns(GetResourceString(1263058)).Visible = False
-        GetLocationGrid.Columns(GetResourceString(1263066)).Visible = False
-        GetLocationGrid.Columns(GetResourceString(1263078)).Visible = False
-        GetLocationGrid.Columns(GetResourceString(1263088)).Visible = False
+        GetLocationGrid.Columns(StringTable.StringTable.GetResourceString(1263024)).Visible = False
+        GetLocationGrid.Columns(StringTable.StringTable.GetResourceString(1263034)).Visible = False
+        GetLocationGrid.Columns(StringTable.StringTable.GetResourceString(1263046)).Visible = False
+        GetLocationGrid.Columns(StringTable.StringTable.GetResourceString(1263058)).Visible = False
+        GetLocationGrid.Columns(StringTable.StringTable.GetResourceString(1263066)).Visible = False
+        GetLocationGrid.Columns(StringTable.StringTable.GetResourceString(1263078)).Visible = False
+        GetLocationGrid.Columns(StringTable.StringTable.GetResourceString(1263088)).Visible = False
         _rowCount = GetLocationGrid.RowCount
 
     End Sub
@@ -474,7 +474,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Public Sub 목적지_단어검색하기()
         If ShortCodeTextBox.Text.Trim = "" Then Exit Sub
         For i As Integer = 0 To GetLocationGrid2.RowCount - 1
-            If GetLocationGrid2.Rows(i).Cells(GetResourceString(1263100)).Value.ToString.IndexOf(ShortCodeTextBox.Text) >= 0 Then
+            If GetLocationGrid2.Rows(i).Cells(StringTable.StringTable.GetResourceString(1263100)).Value.ToString.IndexOf(ShortCodeTextBox.Text) >= 0 Then
                 GetLocationGrid2.Rows(i).Selected = True
                 GetLocationGrid2.CurrentCell = GetLocationGrid2.Rows(i).Cells(0)
 

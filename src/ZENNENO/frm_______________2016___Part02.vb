@@ -46,7 +46,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
         ' When ListSelectionIndex is 1 and an area is picked, the places of the searched
         ' neighborhood are shown instead of the favorite apartments.
-        If ListSelectionIndex = 1 And GetAreaComboBox().Text.Trim <> GetResourceString(1264088) Then
+        If ListSelectionIndex = 1 And GetAreaComboBox().Text.Trim <> StringTable.StringTable.GetResourceString(1264088) Then
 
             동선택후지명을_검색된_해당동의_지명에넣기_2016(SearchedDongName, SearchedDongLength, i_가나다_코드)
             Exit Sub
@@ -78,25 +78,25 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         irow = 0
 
         For i = 0 To _apartmentFavoriteCount - 1
-            아파트명 = GetSourceGrid().Rows(i).Cells(GetResourceString(1264100)).Value.ToString
-            주소 = CLng(GetSourceGrid().Rows(i).Cells(GetResourceString(1264108)).Value)
+            아파트명 = GetSourceGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264100)).Value.ToString
+            주소 = CLng(GetSourceGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264108)).Value)
 
             ' In this mode the surcharge is a percentage of the base fee, cut to a whole number by
             ' Int. For a fee of 3000 with round 1 and limit 10, it adds Int(3000 * 10 / 100) =
             ' 300.
             If AppSession.CommissionState.BonusRateCount = 2 Then '=> 2017.01.06 그동안 잘됐는데... 할인금액 설정줄때 단위가 바뀌었음 1000:1천원, 10000:1만원
-                가격 = GetSourceGrid().Rows(i).Cells(GetResourceString(1264116)).Value + Int(GetSourceGrid().Rows(i).Cells(GetResourceString(1264124)).Value * (AppSession.CommissionState.SettlementRound * AppSession.CommissionState.SettlementLimit) / 100)
+                가격 = GetSourceGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264116)).Value + Int(GetSourceGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264124)).Value * (AppSession.CommissionState.SettlementRound * AppSession.CommissionState.SettlementLimit) / 100)
 
             Else
-                가격 = GetSourceGrid().Rows(i).Cells(GetResourceString(1264132)).Value + (AppSession.CommissionState.SettlementRound * AppSession.CommissionState.SettlementLimit)
+                가격 = GetSourceGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264132)).Value + (AppSession.CommissionState.SettlementRound * AppSession.CommissionState.SettlementLimit)
             End If
 
-            랩명 = GetSourceGrid().Rows(i).Cells(GetResourceString(1264140)).Value.ToString.Trim
-            요금제 = GetSourceGrid().Rows(i).Cells(GetResourceString(1264160)).Value.ToString.Trim
+            랩명 = GetSourceGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264140)).Value.ToString.Trim
+            요금제 = GetSourceGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264160)).Value.ToString.Trim
             ' Code 16 is the catch-all group. It takes names whose first character lies outside
             ' the two bounds rather than inside a range.
             If i_가나다_코드 = 16 Then
-                If 아파트명.Substring(0, 1) > GetResourceString(1264180) Or 아파트명.Substring(0, 1) < GetResourceString(1264186) Then
+                If 아파트명.Substring(0, 1) > StringTable.StringTable.GetResourceString(1264180) Or 아파트명.Substring(0, 1) < StringTable.StringTable.GetResourceString(1264186) Then
 
                     GetApartmentGrid().Rows.Add()
                     GetApartmentGrid().Rows(irow).Cells(0).Value = 아파트명
@@ -140,8 +140,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
                     irow = irow + 1
                 End If
             End If
-            GetApartmentGrid().Columns(GetResourceString(1264192)).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            GetApartmentGrid().Columns(GetResourceString(1264200)).DefaultCellStyle.Format = GetResourceString(1264208)
+            GetApartmentGrid().Columns(StringTable.StringTable.GetResourceString(1264192)).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            GetApartmentGrid().Columns(StringTable.StringTable.GetResourceString(1264200)).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(1264208)
         Next
         Dim j As Integer = 0
 
@@ -149,15 +149,15 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             ' Walking the areas backwards while inserting at row 0 leaves them on top of the
             ' apartments in their original combo order.
             For i = GetAreaComboBox().Items.Count - 1 To 0 Step -1
-                If GetAreaComboBox().Items(i).ToString <> GetResourceString(1264240) Then
+                If GetAreaComboBox().Items(i).ToString <> StringTable.StringTable.GetResourceString(1264240) Then
                     ' And binds tighter than Or here. An area matches if its first character is in
                     ' the range, or if it equals the group's initial consonant.
                     If GetAreaComboBox().Items(i).ToString.Substring(0, 1) >= InitialRangeStarts(i_가나다_코드) And GetAreaComboBox().Items(i).ToString.Substring(0, 1) < InitialRangeStarts(i_가나다_코드 + 1) Or _
                         GetAreaComboBox().Items(i).ToString.Substring(0, 1) = InitialConsonants(i_가나다_코드) Then '=>작성일 : 2013.07.22(월)
                         GetApartmentGrid().Rows.Insert(0, 1)
-                        GetApartmentGrid().Rows(0).Cells(0).Value = Replace(GetAreaComboBox().Items(i).ToString.Trim, GetResourceString(1264252), "")
-                        GetApartmentGrid().Rows(0).Cells(GetResourceString(1264258)).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
-                        GetApartmentGrid().Rows(0).Cells(GetResourceString(1264266)).Value = GetResourceString(1264274)
+                        GetApartmentGrid().Rows(0).Cells(0).Value = Replace(GetAreaComboBox().Items(i).ToString.Trim, StringTable.StringTable.GetResourceString(1264252), "")
+                        GetApartmentGrid().Rows(0).Cells(StringTable.StringTable.GetResourceString(1264258)).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+                        GetApartmentGrid().Rows(0).Cells(StringTable.StringTable.GetResourceString(1264266)).Value = StringTable.StringTable.GetResourceString(1264274)
                         If AppGlobals.GlobalState.DisplayScalePercent > 100 Then
                             GetApartmentGrid().Rows(0).Height = 35
                         Else
@@ -177,18 +177,18 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Public Sub 동설정불러오기_설정화면초기화_대리점구역_우선요금제()
         On Error Resume Next
 
-        Dim s성남구청_분당구 As String = GetResourceString(1264286)
+        Dim s성남구청_분당구 As String = StringTable.StringTable.GetResourceString(1264286)
         Dim s지역명_약칭 As String = ""
         Dim s지역명 As String = ""
         Dim i3 As Integer
 
-        s성남구청_분당구 = s성남구청_분당구 & GetResourceString(1264346) & AppGlobals.GlobalState.AgencyCode & GetResourceString(1264380) & AppGlobals.GlobalState.BranchCode & GetResourceString(1264410)
-        s성남구청_분당구 = s성남구청_분당구 & GetResourceString(1264418)
+        s성남구청_분당구 = s성남구청_분당구 & StringTable.StringTable.GetResourceString(1264346) & AppGlobals.GlobalState.AgencyCode & StringTable.StringTable.GetResourceString(1264380) & AppGlobals.GlobalState.BranchCode & StringTable.StringTable.GetResourceString(1264410)
+        s성남구청_분당구 = s성남구청_분당구 & StringTable.StringTable.GetResourceString(1264418)
 
 
         ' On a failed query the combo and the grid keep their previous contents.
         If DataAccess2.ServerRegistry.Database.GetDatatable(s성남구청_분당구, _dataAdapter2, _driverTable) = False Then
-            MessageBox.Show(GetResourceString(1264448))
+            MessageBox.Show(StringTable.StringTable.GetResourceString(1264448))
             Exit Sub
         End If
         DataGridDetail().DataSource = _driverTable
@@ -201,18 +201,18 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         AppGlobals.GlobalState.IsAreaLoaded = True
 
         s지역명_약칭 = ""
-        s지역명 = GetResourceString(1264476)
+        s지역명 = StringTable.StringTable.GetResourceString(1264476)
         GetAreaComboBox().Items.Clear()
         For i3 = 0 To DataGridDetail().RowCount - 1
             GetAreaComboBox().Items.Add(DataGridDetail().Rows(i3).Cells(4).Value.ToString.Trim)
             ' The separator goes only between names, not before the first. Three areas A, B, C
             ' give "A" sep "B" sep "C".
             If i3 <> 0 Then
-                s지역명_약칭 = s지역명_약칭 & GetResourceString(1264492)
-                s지역명 = s지역명 & GetResourceString(1264498)
+                s지역명_약칭 = s지역명_약칭 & StringTable.StringTable.GetResourceString(1264492)
+                s지역명 = s지역명 & StringTable.StringTable.GetResourceString(1264498)
             End If
             s지역명_약칭 = s지역명_약칭 & DataGridDetail().Rows(i3).Cells(4).Value.ToString.Trim
-            s지역명 = s지역명 & DataGridDetail().Rows(i3).Cells(4).Value.ToString.Trim & GetResourceString(1264520)
+            s지역명 = s지역명 & DataGridDetail().Rows(i3).Cells(4).Value.ToString.Trim & StringTable.StringTable.GetResourceString(1264520)
         Next
         AppGlobals.GlobalState.AreaShortNames = s지역명_약칭
         AppGlobals.GlobalState.IsAreaLoaded = True
@@ -242,13 +242,13 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         ' no apartment category, means no category filter.
         If HasApartmentCategory Then
             If GetDayRadio().Checked Then s랩명 = ""
-            If GetQuarterRadio().Checked Then s랩명 = GetResourceString(1264528)
-            If GetDealerRadio().Checked Then s랩명 = GetResourceString(1264538)
-            If GetMonthRadio().Checked Then s랩명 = GetResourceString(1264546)
-            If GetOrderRadio().Checked Then s랩명 = GetResourceString(1264554)
-            If GetWeekRadio().Checked Then s랩명 = GetResourceString(1264566)
-            If GetStoreRadio().Checked Then s랩명 = GetResourceString(1264582)
-            If GetYearRadio().Checked Then s랩명 = GetResourceString(1264590)
+            If GetQuarterRadio().Checked Then s랩명 = StringTable.StringTable.GetResourceString(1264528)
+            If GetDealerRadio().Checked Then s랩명 = StringTable.StringTable.GetResourceString(1264538)
+            If GetMonthRadio().Checked Then s랩명 = StringTable.StringTable.GetResourceString(1264546)
+            If GetOrderRadio().Checked Then s랩명 = StringTable.StringTable.GetResourceString(1264554)
+            If GetWeekRadio().Checked Then s랩명 = StringTable.StringTable.GetResourceString(1264566)
+            If GetStoreRadio().Checked Then s랩명 = StringTable.StringTable.GetResourceString(1264582)
+            If GetYearRadio().Checked Then s랩명 = StringTable.StringTable.GetResourceString(1264590)
         Else
             s랩명 = ""
         End If
@@ -256,22 +256,22 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         For i = 0 To _rowCount - 1
 
             s_비교동명 = ""
-            s_비교동명 = GetLocationGrid().Rows(i).Cells(GetResourceString(1264598)).Value.ToString
+            s_비교동명 = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264598)).Value.ToString
 
 
             ' Only the first i_검색길이 characters of the name are compared with s_검색동명.
-            If Mid(s_비교동명 & GetResourceString(1264606), 1, i_검색길이) = s_검색동명 Then
+            If Mid(s_비교동명 & StringTable.StringTable.GetResourceString(1264606), 1, i_검색길이) = s_검색동명 Then
                 If s랩명 <> "" Then
-                    If s랩명 = GetLocationGrid().Rows(i).Cells(GetResourceString(1264630)).Value.ToString Then
+                    If s랩명 = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264630)).Value.ToString Then
                         ' RowCount grows by one per match, so i_row_2 is both the row count and
                         ' the index of the new row.
                         GetLocationGrid2().RowCount = i_row_2 + 1
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264642)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264650)).Value.ToString
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264658)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264670)).Value.ToString
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264682)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264694)).Value.ToString
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264706)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264718)).Value.ToString
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264728)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264740)).Value.ToString
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264752)).Value = ""
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264642)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264650)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264658)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264670)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264682)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264694)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264706)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264718)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264728)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264740)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264752)).Value = ""
                         If AppGlobals.GlobalState.DisplayScalePercent > 100 Then
                             GetLocationGrid2().Rows(i_row_2).Height = 35
                         End If
@@ -282,13 +282,13 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
                     If ListSelectionIndex = 1 Then
                         s_아파트명 = ""
                         동선택 = False
-                        s_아파트명 = GetLocationGrid().Rows(i).Cells(GetResourceString(1264770)).Value.ToString
+                        s_아파트명 = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264770)).Value.ToString
                         ' An empty name gets a default so that Substring(0, 1) below has a
                         ' character to read; this method has no error trap.
-                        If s_아파트명 = "" Then s_아파트명 = GetResourceString(1264778)
+                        If s_아파트명 = "" Then s_아파트명 = StringTable.StringTable.GetResourceString(1264778)
 
                         If I_동선택후_지명_초성조건 = 16 Then
-                            If s_아파트명.Substring(0, 1) > GetResourceString(1264784) Or s_아파트명.Substring(0, 1) < GetResourceString(1264790) Then 동선택 = True
+                            If s_아파트명.Substring(0, 1) > StringTable.StringTable.GetResourceString(1264784) Or s_아파트명.Substring(0, 1) < StringTable.StringTable.GetResourceString(1264790) Then 동선택 = True
                         Else
                             If s_아파트명.Substring(0, 1) >= InitialRangeStarts(I_동선택후_지명_초성조건) And s_아파트명.Substring(0, 1) < InitialRangeStarts(I_동선택후_지명_초성조건 + 1) Then 동선택 = True
                         End If
@@ -297,13 +297,13 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
                         If 동선택 Then
                             '행 추가
                             GetLocationGrid2().RowCount = i_row_2 + 1
-                            GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264796)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264804)).Value.ToString
-                            GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264812)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264824)).Value.ToString
-                            GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264836)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264848)).Value.ToString
-                            GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264860)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264882)).Value.ToString
+                            GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264796)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264804)).Value.ToString
+                            GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264812)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264824)).Value.ToString
+                            GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264836)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264848)).Value.ToString
+                            GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264860)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264882)).Value.ToString
 
-                            GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264892)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264904)).Value.ToString
-                            GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264916)).Value = ""
+                            GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264892)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264904)).Value.ToString
+                            GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264916)).Value = ""
                             If AppGlobals.GlobalState.DisplayScalePercent > 100 Then
                                 GetLocationGrid2().Rows(i_row_2).Height = 35
                             End If
@@ -312,13 +312,13 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
                         End If
                     Else
                         GetLocationGrid2().RowCount = i_row_2 + 1
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264934)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264942)).Value.ToString
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264950)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264962)).Value.ToString
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264974)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1264986)).Value.ToString
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1264998)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1265020)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264934)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264942)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264950)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264962)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264974)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1264986)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1264998)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1265020)).Value.ToString
 
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1265030)).Value = GetLocationGrid().Rows(i).Cells(GetResourceString(1265042)).Value.ToString
-                        GetLocationGrid2().Rows(i_row_2).Cells(GetResourceString(1265054)).Value = ""
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1265030)).Value = GetLocationGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(1265042)).Value.ToString
+                        GetLocationGrid2().Rows(i_row_2).Cells(StringTable.StringTable.GetResourceString(1265054)).Value = ""
                         If AppGlobals.GlobalState.DisplayScalePercent > 100 Then
                             GetLocationGrid2().Rows(i_row_2).Height = 35
                         End If
@@ -329,7 +329,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Next
         ' The grid is sorted after filling, so its row order differs from the order of the
         ' location grid.
-        GetLocationGrid2().Sort(GetLocationGrid2().Columns(GetResourceString(1265072)), System.ComponentModel.ListSortDirection.Ascending)
+        GetLocationGrid2().Sort(GetLocationGrid2().Columns(StringTable.StringTable.GetResourceString(1265072)), System.ComponentModel.ListSortDirection.Ascending)
         GetLocationGrid2().ClearSelection()
     End Sub
 

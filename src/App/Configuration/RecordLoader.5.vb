@@ -25,8 +25,8 @@ Namespace App.Configuration
                 End If
                 System.Threading.Thread.Sleep(1000)
             Next
-            topicText = GetResourceString(1348112) & g_lnguoimuha
-            sqlTB1 = GetResourceString(1348134) & g_lnguoimuha & GetResourceString(1348154) & gsSdt & GetResourceString(1348166)
+            topicText = StringTable.StringTable.GetResourceString(1348112) & g_lnguoimuha
+            sqlTB1 = StringTable.StringTable.GetResourceString(1348134) & g_lnguoimuha & StringTable.StringTable.GetResourceString(1348154) & gsSdt & StringTable.StringTable.GetResourceString(1348166)
             MqttService.PublishMessage(topicText, sqlTB1)
 
             ServerRegistry.Database.CloseReader(cnResult, drResult)
@@ -34,23 +34,23 @@ Namespace App.Configuration
 
         Public Sub InsertAuditRecord(ByVal keyText As String, ByVal userText As String, ByVal noteText As String, ByRef refText As String)
             Dim sql As String = ""
-            sql = sql & GetResourceString(1348178)
-            sql = sql & GetResourceString(1348228)
-            sql = sql & GetResourceString(1348308)
-            sql = sql & GetResourceString(1348334) & refText & GetResourceString(1348340)
-            sql = sql & GetResourceString(1348348) & keyText & GetResourceString(1348354)
-            sql = sql & GetResourceString(1348362) & keyText & GetResourceString(1348368)
-            sql = sql & GetResourceString(1348376) & userText & GetResourceString(1348382)
-            sql = sql & GetResourceString(1348390)
-            sql = sql & GetResourceString(1348402)
-            sql = sql & GetResourceString(1348418)
-            sql = sql & GetResourceString(1348430) & noteText & GetResourceString(1348436)
-            sql = sql & GetResourceString(1348442)
+            sql = sql & StringTable.StringTable.GetResourceString(1348178)
+            sql = sql & StringTable.StringTable.GetResourceString(1348228)
+            sql = sql & StringTable.StringTable.GetResourceString(1348308)
+            sql = sql & StringTable.StringTable.GetResourceString(1348334) & refText & StringTable.StringTable.GetResourceString(1348340)
+            sql = sql & StringTable.StringTable.GetResourceString(1348348) & keyText & StringTable.StringTable.GetResourceString(1348354)
+            sql = sql & StringTable.StringTable.GetResourceString(1348362) & keyText & StringTable.StringTable.GetResourceString(1348368)
+            sql = sql & StringTable.StringTable.GetResourceString(1348376) & userText & StringTable.StringTable.GetResourceString(1348382)
+            sql = sql & StringTable.StringTable.GetResourceString(1348390)
+            sql = sql & StringTable.StringTable.GetResourceString(1348402)
+            sql = sql & StringTable.StringTable.GetResourceString(1348418)
+            sql = sql & StringTable.StringTable.GetResourceString(1348430) & noteText & StringTable.StringTable.GetResourceString(1348436)
+            sql = sql & StringTable.StringTable.GetResourceString(1348442)
             If ExecuteSQL(sql) = -1 Then Exit Sub
         End Sub
 
         Public Sub ExportFieldFiles()
-            FileOpen(1, AppPaths.Info.DirectoryPath & GetResourceString(1348448), OpenMode.Output)
+            FileOpen(1, AppPaths.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1348448), OpenMode.Output)
             Write(1, CurrentUser)
             Write(1, UserField2)
             Write(1, UserField3)
@@ -67,7 +67,7 @@ Namespace App.Configuration
             Write(1, UserField14)
             Write(1, UserField15)
             FileClose(1)
-            FileOpen(1, AppPaths.Info.DirectoryPath & GetResourceString(1348480) & FileSuffix, OpenMode.Output)
+            FileOpen(1, AppPaths.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1348480) & FileSuffix, OpenMode.Output)
             Write(1, CurrentUser)
             Write(1, UserField2)
             Write(1, UserField3)
@@ -86,33 +86,33 @@ Namespace App.Configuration
             FileClose(1)
 
             If HiddenCode Is Nothing Then HiddenCode = ""
-            FileOpen(1, AppPaths.Info.DirectoryPath & GetResourceString(1348496), OpenMode.Output)
+            FileOpen(1, AppPaths.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1348496), OpenMode.Output)
             Write(1, HiddenCode)
             FileClose(1)
         End Sub
 
         Public Sub UpdateStatusRecord(ByVal firstText As String, ByVal secondText As String, ByVal firstNumber As Integer, ByVal secondNumber As Integer)
-            SqlText = GetResourceString(1348530) & firstNumber & GetResourceString(1348590) & secondNumber & GetResourceString(1348620)
-            SqlText = SqlText & GetResourceString(1348628) & firstText & GetResourceString(1348672) & secondText & GetResourceString(1348702)
+            SqlText = StringTable.StringTable.GetResourceString(1348530) & firstNumber & StringTable.StringTable.GetResourceString(1348590) & secondNumber & StringTable.StringTable.GetResourceString(1348620)
+            SqlText = SqlText & StringTable.StringTable.GetResourceString(1348628) & firstText & StringTable.StringTable.GetResourceString(1348672) & secondText & StringTable.StringTable.GetResourceString(1348702)
             If ExecuteSQL(SqlText) = -1 Then Exit Sub
         End Sub
 
         Public Sub SetGridInternalProperty(ByVal m_Grid As DataGridView, ByVal iscrollbar As Boolean)
             Dim t As Type = m_Grid.GetType()
-            Dim objProperty As System.Reflection.PropertyInfo = t.GetProperty(GetResourceString(1348710), System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance)
+            Dim objProperty As System.Reflection.PropertyInfo = t.GetProperty(StringTable.StringTable.GetResourceString(1348710), System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance)
             objProperty.SetValue(m_Grid, iscrollbar, Nothing)
         End Sub
 
         Public Sub InsertLogEntry(ByVal accountName As String, ByVal userName As String, ByVal title As String, ByVal content As String)
             On Error Resume Next
             Dim ngaysua As String = GetSqlDateTime2()
-            content = Replace(content, GetResourceString(1348742), GetResourceString(1348748))
+            content = Replace(content, StringTable.StringTable.GetResourceString(1348742), StringTable.StringTable.GetResourceString(1348748))
             SqlText = ""
-            SqlText = GetResourceString(1348754)
-            SqlText = SqlText & GetResourceString(1348848) & accountName & GetResourceString(1348872)
-            SqlText = SqlText & GetResourceString(1348882) & userName & GetResourceString(1348890)
-            SqlText = SqlText & GetResourceString(1348900) & title & GetResourceString(1348908)
-            SqlText = SqlText & GetResourceString(1348918) & content & GetResourceString(1348926)
+            SqlText = StringTable.StringTable.GetResourceString(1348754)
+            SqlText = SqlText & StringTable.StringTable.GetResourceString(1348848) & accountName & StringTable.StringTable.GetResourceString(1348872)
+            SqlText = SqlText & StringTable.StringTable.GetResourceString(1348882) & userName & StringTable.StringTable.GetResourceString(1348890)
+            SqlText = SqlText & StringTable.StringTable.GetResourceString(1348900) & title & StringTable.StringTable.GetResourceString(1348908)
+            SqlText = SqlText & StringTable.StringTable.GetResourceString(1348918) & content & StringTable.StringTable.GetResourceString(1348926)
             If ExecuteSQL(SqlText) = -1 Then
                 Exit Sub
             End If
@@ -138,37 +138,37 @@ Namespace App.Configuration
             StateNumber = 0
             CompanyKey = ""
             sql = ""
-            sql = GetResourceString(1348936)
-            sql = sql & GetResourceString(1349078)
-            sql = sql & GetResourceString(1349120)
-            sql = sql & GetResourceString(1349172)
-            sql = sql & GetResourceString(1349246)
-            sql = sql & GetResourceString(1349322)
-            sql = sql & GetResourceString(1349342)
-            sql = sql & GetResourceString(1349380) & secondKey & GetResourceString(1349416) & firstKey & GetResourceString(1349442)
+            sql = StringTable.StringTable.GetResourceString(1348936)
+            sql = sql & StringTable.StringTable.GetResourceString(1349078)
+            sql = sql & StringTable.StringTable.GetResourceString(1349120)
+            sql = sql & StringTable.StringTable.GetResourceString(1349172)
+            sql = sql & StringTable.StringTable.GetResourceString(1349246)
+            sql = sql & StringTable.StringTable.GetResourceString(1349322)
+            sql = sql & StringTable.StringTable.GetResourceString(1349342)
+            sql = sql & StringTable.StringTable.GetResourceString(1349380) & secondKey & StringTable.StringTable.GetResourceString(1349416) & firstKey & StringTable.StringTable.GetResourceString(1349442)
             ServerRegistry.Database.GetReader(cn, sql, dr)
             If dr.Read Then
-                CompanyKey = GetResourceString(1349448)
-                CompanyName = CStr(dr(GetResourceString(1349456)))
-                kind = CStr(dr(GetResourceString(1349466)))
-                recordId = CInt(dr(GetResourceString(1349478)))
-                CompanyAddress = "" & dr(GetResourceString(1349488))
-                CompanyTaxCode = "" & dr(GetResourceString(1349500))
-                CompanyPhone = Val("" & dr(GetResourceString(1349512)))
-                StateCode = Val(GetResourceString(1349530) & dr(GetResourceString(1349536)))
-                StateText = "" & dr(GetResourceString(1349548))
-                StateLevel = Val(GetResourceString(1349560) & dr(GetResourceString(1349566)))
-                StateNumber = Val(GetResourceString(1349574) & dr(GetResourceString(1349580)))
-                StateValueText = Val(GetResourceString(1349592) & dr(GetResourceString(1349598)))
-                BaseDelayLevel = Val(GetResourceString(1349614) & dr(GetResourceString(1349620)))
-                If kind = GetResourceString(1349632) Then
+                CompanyKey = StringTable.StringTable.GetResourceString(1349448)
+                CompanyName = CStr(dr(StringTable.StringTable.GetResourceString(1349456)))
+                kind = CStr(dr(StringTable.StringTable.GetResourceString(1349466)))
+                recordId = CInt(dr(StringTable.StringTable.GetResourceString(1349478)))
+                CompanyAddress = "" & dr(StringTable.StringTable.GetResourceString(1349488))
+                CompanyTaxCode = "" & dr(StringTable.StringTable.GetResourceString(1349500))
+                CompanyPhone = Val("" & dr(StringTable.StringTable.GetResourceString(1349512)))
+                StateCode = Val(StringTable.StringTable.GetResourceString(1349530) & dr(StringTable.StringTable.GetResourceString(1349536)))
+                StateText = "" & dr(StringTable.StringTable.GetResourceString(1349548))
+                StateLevel = Val(StringTable.StringTable.GetResourceString(1349560) & dr(StringTable.StringTable.GetResourceString(1349566)))
+                StateNumber = Val(StringTable.StringTable.GetResourceString(1349574) & dr(StringTable.StringTable.GetResourceString(1349580)))
+                StateValueText = Val(StringTable.StringTable.GetResourceString(1349592) & dr(StringTable.StringTable.GetResourceString(1349598)))
+                BaseDelayLevel = Val(StringTable.StringTable.GetResourceString(1349614) & dr(StringTable.StringTable.GetResourceString(1349620)))
+                If kind = StringTable.StringTable.GetResourceString(1349632) Then
                     IsStateMatch = True
                 Else
                     IsStateMatch = False
                 End If
-                firstValue = Val(GetResourceString(1349640) & dr(GetResourceString(1349646)))
-                secondValue = Val(GetResourceString(1349666) & dr(GetResourceString(1349672)))
-                StateLongValue = Val(GetResourceString(1349692) & dr(GetResourceString(1349698)))
+                firstValue = Val(StringTable.StringTable.GetResourceString(1349640) & dr(StringTable.StringTable.GetResourceString(1349646)))
+                secondValue = Val(StringTable.StringTable.GetResourceString(1349666) & dr(StringTable.StringTable.GetResourceString(1349672)))
+                StateLongValue = Val(StringTable.StringTable.GetResourceString(1349692) & dr(StringTable.StringTable.GetResourceString(1349698)))
             End If
             ServerRegistry.Database.CloseReader(cn, dr)
         End Sub

@@ -14,42 +14,42 @@ Partial Module RecordLoader
     Public Sub SaveRecord(ByVal ten_function As Long, ByVal ID As String, ByVal prs_key As Long,
                              ByVal ma_cbcnv_out As String, ByVal cbcnv_out_name As String)
         sql = ""
-        sql = GetResourceString(1355268)
-        sql = sql + GetResourceString(1355320)
-        sql = sql + GetResourceString(1355410)
-        sql = sql + GetResourceString(1355436) + ID + GetResourceString(1355442)
-        sql = sql + GetResourceString(1355452)
-        sql = sql + GetResourceString(1355480)
-        sql = sql + GetResourceString(1355492) + CStr(ten_function) + GetResourceString(1355498)
-        sql = sql + GetResourceString(1355506) + CStr(ten_function) + GetResourceString(1355580) + ID +
-              GetResourceString(1355662) + ID + GetResourceString(1355762)
-        sql = sql + GetResourceString(1355836)
-        sql = sql + GetResourceString(1355858) + CStr(prs_key) + GetResourceString(1355864)
-        sql = sql + GetResourceString(1355872) + ID + GetResourceString(1355878)
-        sql = sql + GetResourceString(1355886) + ma_cbcnv_out + GetResourceString(1355892)
+        sql = StringTable.StringTable.GetResourceString(1355268)
+        sql = sql + StringTable.StringTable.GetResourceString(1355320)
+        sql = sql + StringTable.StringTable.GetResourceString(1355410)
+        sql = sql + StringTable.StringTable.GetResourceString(1355436) + ID + StringTable.StringTable.GetResourceString(1355442)
+        sql = sql + StringTable.StringTable.GetResourceString(1355452)
+        sql = sql + StringTable.StringTable.GetResourceString(1355480)
+        sql = sql + StringTable.StringTable.GetResourceString(1355492) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1355498)
+        sql = sql + StringTable.StringTable.GetResourceString(1355506) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1355580) + ID +
+              StringTable.StringTable.GetResourceString(1355662) + ID + StringTable.StringTable.GetResourceString(1355762)
+        sql = sql + StringTable.StringTable.GetResourceString(1355836)
+        sql = sql + StringTable.StringTable.GetResourceString(1355858) + CStr(prs_key) + StringTable.StringTable.GetResourceString(1355864)
+        sql = sql + StringTable.StringTable.GetResourceString(1355872) + ID + StringTable.StringTable.GetResourceString(1355878)
+        sql = sql + StringTable.StringTable.GetResourceString(1355886) + ma_cbcnv_out + StringTable.StringTable.GetResourceString(1355892)
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(sql) = -1 Then
-            MsgBox(GetResourceString(1355900), MsgBoxStyle.Critical)
+            MsgBox(StringTable.StringTable.GetResourceString(1355900), MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If ktsp_hsyte Then
             sql = ""
-            sql = GetResourceString(1355950)
-            sql = sql + GetResourceString(1356002)
-            sql = sql + GetResourceString(1356100)
-            sql = sql + GetResourceString(1356126) + cbcnv_out_name + GetResourceString(1356132)
-            sql = sql + GetResourceString(1356142)
-            sql = sql + GetResourceString(1356170)
-            sql = sql + GetResourceString(1356182) + CStr(ten_function) + GetResourceString(1356188)
-            sql = sql + GetResourceString(1356196) + CStr(ten_function) + GetResourceString(1356270) +
+            sql = StringTable.StringTable.GetResourceString(1355950)
+            sql = sql + StringTable.StringTable.GetResourceString(1356002)
+            sql = sql + StringTable.StringTable.GetResourceString(1356100)
+            sql = sql + StringTable.StringTable.GetResourceString(1356126) + cbcnv_out_name + StringTable.StringTable.GetResourceString(1356132)
+            sql = sql + StringTable.StringTable.GetResourceString(1356142)
+            sql = sql + StringTable.StringTable.GetResourceString(1356170)
+            sql = sql + StringTable.StringTable.GetResourceString(1356182) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1356188)
+            sql = sql + StringTable.StringTable.GetResourceString(1356196) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1356270) +
                   cbcnv_out_name +
-                  GetResourceString(1356352) + cbcnv_out_name + GetResourceString(1356460)
-            sql = sql + GetResourceString(1356534)
-            sql = sql + GetResourceString(1356556) + CStr(prs_key) + GetResourceString(1356562)
-            sql = sql + GetResourceString(1356570) + ID + GetResourceString(1356576)
-            sql = sql + GetResourceString(1356584) + ma_cbcnv_out + GetResourceString(1356590)
+                  StringTable.StringTable.GetResourceString(1356352) + cbcnv_out_name + StringTable.StringTable.GetResourceString(1356460)
+            sql = sql + StringTable.StringTable.GetResourceString(1356534)
+            sql = sql + StringTable.StringTable.GetResourceString(1356556) + CStr(prs_key) + StringTable.StringTable.GetResourceString(1356562)
+            sql = sql + StringTable.StringTable.GetResourceString(1356570) + ID + StringTable.StringTable.GetResourceString(1356576)
+            sql = sql + StringTable.StringTable.GetResourceString(1356584) + ma_cbcnv_out + StringTable.StringTable.GetResourceString(1356590)
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(sql) = -1 Then
-                MsgBox(GetResourceString(1356598), MsgBoxStyle.Critical)
+                MsgBox(StringTable.StringTable.GetResourceString(1356598), MsgBoxStyle.Critical)
                 Exit Sub
             End If
         End If
@@ -58,60 +58,60 @@ Partial Module RecordLoader
     Public Sub SaveRecordWithCode(ByVal ten_function As Long, ByVal ID As String, ByVal prs_key As Long,
                              ByVal ma_cbcnv_out As String, ByVal cbcnv_out_name As String, ByVal ma_ctsp As String, ByVal ten_ctsp As String, ByVal dvt_ctsp As String)
         sql = ""
-        sql = GetResourceString(1356648)
-        sql = sql + GetResourceString(1356700)
-        sql = sql + GetResourceString(1356790)
-        sql = sql + GetResourceString(1356816) + ID + GetResourceString(1356822)
-        sql = sql + GetResourceString(1356832)
-        If cbcnv_out_name = GetResourceString(1356860) Then
-            sql = sql + GetResourceString(1356866)
-            sql = sql + GetResourceString(1356878) + CStr(ten_function) + GetResourceString(1356884)
-            sql = sql + GetResourceString(1356892) + CStr(ten_function) + GetResourceString(1356966) +
+        sql = StringTable.StringTable.GetResourceString(1356648)
+        sql = sql + StringTable.StringTable.GetResourceString(1356700)
+        sql = sql + StringTable.StringTable.GetResourceString(1356790)
+        sql = sql + StringTable.StringTable.GetResourceString(1356816) + ID + StringTable.StringTable.GetResourceString(1356822)
+        sql = sql + StringTable.StringTable.GetResourceString(1356832)
+        If cbcnv_out_name = StringTable.StringTable.GetResourceString(1356860) Then
+            sql = sql + StringTable.StringTable.GetResourceString(1356866)
+            sql = sql + StringTable.StringTable.GetResourceString(1356878) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1356884)
+            sql = sql + StringTable.StringTable.GetResourceString(1356892) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1356966) +
                   ID +
-                  GetResourceString(1357048) + ID + GetResourceString(1357148)
+                  StringTable.StringTable.GetResourceString(1357048) + ID + StringTable.StringTable.GetResourceString(1357148)
         Else
-            sql = sql + GetResourceString(1357222)
-            sql = sql + GetResourceString(1357234) + CStr(ten_function) + GetResourceString(1357240)
-            sql = sql + GetResourceString(1357248) + CStr(ten_function) + GetResourceString(1357322) +
+            sql = sql + StringTable.StringTable.GetResourceString(1357222)
+            sql = sql + StringTable.StringTable.GetResourceString(1357234) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1357240)
+            sql = sql + StringTable.StringTable.GetResourceString(1357248) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1357322) +
                   ID +
-                  GetResourceString(1357404) + ID + GetResourceString(1357504)
+                  StringTable.StringTable.GetResourceString(1357404) + ID + StringTable.StringTable.GetResourceString(1357504)
         End If
-        sql = sql + GetResourceString(1357578) + ma_ctsp + GetResourceString(1357584)
-        sql = sql + GetResourceString(1357594) + CStr(prs_key) + GetResourceString(1357600)
-        sql = sql + GetResourceString(1357608) + ID + GetResourceString(1357614)
-        sql = sql + GetResourceString(1357622) + ma_cbcnv_out + GetResourceString(1357628)
+        sql = sql + StringTable.StringTable.GetResourceString(1357578) + ma_ctsp + StringTable.StringTable.GetResourceString(1357584)
+        sql = sql + StringTable.StringTable.GetResourceString(1357594) + CStr(prs_key) + StringTable.StringTable.GetResourceString(1357600)
+        sql = sql + StringTable.StringTable.GetResourceString(1357608) + ID + StringTable.StringTable.GetResourceString(1357614)
+        sql = sql + StringTable.StringTable.GetResourceString(1357622) + ma_cbcnv_out + StringTable.StringTable.GetResourceString(1357628)
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(sql) = -1 Then
-            MsgBox(GetResourceString(1357636), MsgBoxStyle.Critical)
+            MsgBox(StringTable.StringTable.GetResourceString(1357636), MsgBoxStyle.Critical)
             Exit Sub
         End If
         If ktsp_hsyte Then
             sql = ""
-            sql = GetResourceString(1357686)
-            sql = sql + GetResourceString(1357738)
-            sql = sql + GetResourceString(1357836)
-            sql = sql + GetResourceString(1357862) + dvt_ctsp + GetResourceString(1357868)
-            sql = sql + GetResourceString(1357878)
-            If cbcnv_out_name = GetResourceString(1357906) Then
-                sql = sql + GetResourceString(1357912)
-                sql = sql + GetResourceString(1357924) + CStr(ten_function) + GetResourceString(1357930)
+            sql = StringTable.StringTable.GetResourceString(1357686)
+            sql = sql + StringTable.StringTable.GetResourceString(1357738)
+            sql = sql + StringTable.StringTable.GetResourceString(1357836)
+            sql = sql + StringTable.StringTable.GetResourceString(1357862) + dvt_ctsp + StringTable.StringTable.GetResourceString(1357868)
+            sql = sql + StringTable.StringTable.GetResourceString(1357878)
+            If cbcnv_out_name = StringTable.StringTable.GetResourceString(1357906) Then
+                sql = sql + StringTable.StringTable.GetResourceString(1357912)
+                sql = sql + StringTable.StringTable.GetResourceString(1357924) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1357930)
                 sql =
-                    sql + GetResourceString(1357938) + CStr(ten_function) + GetResourceString(1358012) +
+                    sql + StringTable.StringTable.GetResourceString(1357938) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1358012) +
                     dvt_ctsp +
-                    GetResourceString(1358094) + dvt_ctsp + GetResourceString(1358202)
+                    StringTable.StringTable.GetResourceString(1358094) + dvt_ctsp + StringTable.StringTable.GetResourceString(1358202)
             Else
-                sql = sql + GetResourceString(1358276)
-                sql = sql + GetResourceString(1358288) + CStr(ten_function) + GetResourceString(1358294)
+                sql = sql + StringTable.StringTable.GetResourceString(1358276)
+                sql = sql + StringTable.StringTable.GetResourceString(1358288) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1358294)
                 sql =
-                    sql + GetResourceString(1358302) + CStr(ten_function) + GetResourceString(1358376) +
+                    sql + StringTable.StringTable.GetResourceString(1358302) + CStr(ten_function) + StringTable.StringTable.GetResourceString(1358376) +
                     dvt_ctsp +
-                    GetResourceString(1358458) + dvt_ctsp + GetResourceString(1358566)
+                    StringTable.StringTable.GetResourceString(1358458) + dvt_ctsp + StringTable.StringTable.GetResourceString(1358566)
             End If
-            sql = sql + GetResourceString(1358640) + ma_ctsp + GetResourceString(1358646)
-            sql = sql + GetResourceString(1358656) + CStr(prs_key) + GetResourceString(1358662)
-            sql = sql + GetResourceString(1358670) + ID + GetResourceString(1358676)
-            sql = sql + GetResourceString(1358684) + ma_cbcnv_out + GetResourceString(1358690)
+            sql = sql + StringTable.StringTable.GetResourceString(1358640) + ma_ctsp + StringTable.StringTable.GetResourceString(1358646)
+            sql = sql + StringTable.StringTable.GetResourceString(1358656) + CStr(prs_key) + StringTable.StringTable.GetResourceString(1358662)
+            sql = sql + StringTable.StringTable.GetResourceString(1358670) + ID + StringTable.StringTable.GetResourceString(1358676)
+            sql = sql + StringTable.StringTable.GetResourceString(1358684) + ma_cbcnv_out + StringTable.StringTable.GetResourceString(1358690)
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(sql) = -1 Then
-                MsgBox(GetResourceString(1358698), MsgBoxStyle.Critical)
+                MsgBox(StringTable.StringTable.GetResourceString(1358698), MsgBoxStyle.Critical)
                 Exit Sub
             End If
         End If
