@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -10,7 +10,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents ApprovedCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents DetailPanel3 As System.Windows.Forms.Panel
     Friend WithEvents SaveButton6 As System.Windows.Forms.Button
-    Friend WithEvents SearchPanel As System.Windows.Forms.Panel
     Friend WithEvents NoteLabel7 As System.Windows.Forms.Label
     Friend WithEvents EnabledCheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents VisibleCheckBox As System.Windows.Forms.CheckBox
@@ -28,13 +27,8 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents ShippingCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ReportCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents TotalLabel12 As System.Windows.Forms.Label
-    Friend WithEvents CloseButton6 As System.Windows.Forms.Button
-    Friend WithEvents AddButton As System.Windows.Forms.Button
-    Friend WithEvents DeleteButton As System.Windows.Forms.Button
     Friend WithEvents EditButton2 As System.Windows.Forms.Button
-    Friend WithEvents MessageLabel As System.Windows.Forms.Label
     Friend WithEvents SearchButton8 As System.Windows.Forms.Button
-    Friend WithEvents ResetButton2 As System.Windows.Forms.Button
     Friend WithEvents PrintButton6 As System.Windows.Forms.Button
     Friend WithEvents RefreshButton3 As System.Windows.Forms.Button
     Friend WithEvents FooterPanel6 As System.Windows.Forms.Panel

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -22,7 +22,6 @@ Partial Public Class frm_0_0대리점관리자용
     Friend WithEvents ActionButton12 As System.Windows.Forms.Button
     Friend WithEvents ActionButton13 As System.Windows.Forms.Button
     Friend WithEvents ActionButton14 As System.Windows.Forms.Button
-    Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents OptionCheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CaptionLabel3 As System.Windows.Forms.Label
     Friend WithEvents SelectionComboBox2 As System.Windows.Forms.ComboBox

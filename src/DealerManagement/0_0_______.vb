@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
     Partial Public Class frm_0_0대리점관리자용
         Inherits System.Windows.Forms.Form
 

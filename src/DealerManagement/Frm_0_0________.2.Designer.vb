@@ -1,13 +1,11 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents DataGridViewCheckBoxColumn12 As DataGridViewCheckBoxColumn
-    Friend WithEvents Label7 As Label
     Friend WithEvents TabControl5 As TabControl
     Friend WithEvents TabPage_Function5_0 As TabPage
     Friend WithEvents Label43 As Label
-    Friend WithEvents Button1 As Button
     Friend WithEvents Panel338 As Panel
     Friend WithEvents Panel02 As Panel
     Friend WithEvents CheckBox46 As CheckBox
@@ -25,7 +23,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents Panel452 As Panel
     Friend WithEvents CheckBox298 As CheckBox
     Friend WithEvents Button15 As Button
-    Friend WithEvents NumberInput8 As NumberInputControl.NumberInput
     Friend WithEvents Label228 As Label
     Friend WithEvents Panel458 As Panel
     Friend WithEvents CheckBox299 As CheckBox
@@ -37,9 +34,7 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents Panel08 As Panel
     Friend WithEvents CheckBox56 As CheckBox
     Friend WithEvents Panel09 As Panel
-    Friend WithEvents Button13 As Button
     Friend WithEvents Label267 As Label
     Friend WithEvents CheckBox60 As CheckBox
-    Friend WithEvents CheckBox12 As CheckBox
 End Class
 End Namespace

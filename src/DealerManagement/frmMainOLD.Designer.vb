@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -21,8 +21,6 @@ Partial Public Class frm_0_0대리점관리자용
     Friend WithEvents TabPage6 As TabPage
     Friend WithEvents dgvTOPUP_SOLD As DataGridView
     Friend WithEvents dgv관리자로그 As DataGridView
-    Friend WithEvents Panel10 As Panel
-    Friend WithEvents Label1 As Label
     Friend WithEvents Button20 As Button
     Friend WithEvents rtb_보증금액 As NumberInputControl.NumberInput
     Friend WithEvents Labe1 As Label
@@ -31,7 +29,6 @@ Partial Public Class frm_0_0대리점관리자용
     Friend WithEvents Button6 As Button
     Friend WithEvents mnuReport As ToolStripMenuItem
     Friend WithEvents dgvDealer As DataGridView
-    Friend WithEvents Button5 As Button
     Friend WithEvents btnBack As Button
 End Class
 End Namespace

@@ -5,35 +5,12 @@ Imports ItemNotification
 Imports Localization
 Imports Mqtt.Bridge
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
-    Dim _isMonitoring As Boolean
-    Dim _rowValues() As String
-    Dim _columnOrderChanged As Boolean
-    Dim _callWaitState As Integer
-    Dim RowRemarkText As String
-    Dim _amount As Long
-    Dim _selectedRowIndex2 As Integer
-    Dim _selectedColumnIndex As Integer
-    Dim _selectedStatusCode As Integer
-    Dim _driverStatus As String
-    Dim _branchCode As String
-    Dim _agentName As String
-    Dim _accountLevel As Integer
     Dim _agentCode As String
-    Dim _pendingUpdateCount As Integer
-    Dim _slipNumber2 As Long
-    Dim _detailRowIndex As Integer
-    Dim _detailColumnIndex As Integer
     Dim _detailStatusCode As Integer
-    Dim _detailItemCode As String
-    Dim _dealerCode As String
-    Dim _selectedRowName As String
-    Dim _assignMode As Integer
-    Dim _partnerCode As String
-    Const LastLabelIndex As Integer = 23
 
 #Region "HandleSaveClick"
     Private Sub HandleSaveClick(sender As Object, e As System.EventArgs)

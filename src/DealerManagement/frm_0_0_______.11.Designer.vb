@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -18,17 +18,10 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents GridColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GridColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents MenuItem12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents NumberInput1 As NumberInputControl.NumberInput
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents NumberInput2 As NumberInputControl.NumberInput
     Friend WithEvents ComboBox12 As System.Windows.Forms.ComboBox
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents Panel22 As System.Windows.Forms.Panel
-    Friend WithEvents CheckBox23 As System.Windows.Forms.CheckBox
     Friend WithEvents Label34 As System.Windows.Forms.Label
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label42 As System.Windows.Forms.Label
 End Class
 End Namespace

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -13,7 +13,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents 번호 As System.Windows.Forms.Label
     Friend WithEvents 만료 As System.Windows.Forms.Label
     Friend WithEvents Label그룹9 As System.Windows.Forms.Label
-    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents 시리얼복사ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents handmade다중실행ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents handmade폴더열기ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

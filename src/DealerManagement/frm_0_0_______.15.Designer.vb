@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -12,21 +12,11 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents SeventhTextColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DragPanel As System.Windows.Forms.Panel
     Friend WithEvents HandlePanel As System.Windows.Forms.Panel
-    Friend WithEvents SearchButton As System.Windows.Forms.Button
     Friend WithEvents FilterTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents TitleLabel2 As System.Windows.Forms.Label
     Friend WithEvents CodeLabel2 As System.Windows.Forms.Label
-    Friend WithEvents NameLabel As System.Windows.Forms.Label
-    Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents ActiveCheckBox2 As System.Windows.Forms.CheckBox
-    Friend WithEvents DefaultCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents AddressLabel As System.Windows.Forms.Label
-    Friend WithEvents PhoneLabel As System.Windows.Forms.Label
     Friend WithEvents KeywordTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents RegionLabel As System.Windows.Forms.Label
     Friend WithEvents ManagerLabel As System.Windows.Forms.Label
-    Friend WithEvents DealerGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents ExportButton As System.Windows.Forms.Button
     Friend WithEvents ScrollPanel As System.Windows.Forms.Panel
 End Class
 End Namespace

@@ -1,11 +1,10 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents ConfirmButton4 As System.Windows.Forms.Button
     Friend WithEvents CancelButton10 As System.Windows.Forms.Button
     Friend WithEvents DealerComboBox2 As System.Windows.Forms.ComboBox
-    Friend WithEvents StatusLabel6 As System.Windows.Forms.Label
     Friend WithEvents LogoPictureBox5 As System.Windows.Forms.PictureBox
     Friend WithEvents MainTabPage As System.Windows.Forms.TabPage
     Friend WithEvents TitleLabel8 As System.Windows.Forms.Label

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -17,20 +17,15 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents MainTab As System.Windows.Forms.TabPage
     Friend WithEvents TopPanel As System.Windows.Forms.Panel
     Friend WithEvents PriceLabel3 As System.Windows.Forms.Label
-    Friend WithEvents NameLabel2 As System.Windows.Forms.Label
-    Friend WithEvents PhoneLabel2 As System.Windows.Forms.Label
     Friend WithEvents LevelCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents FaxLabel As System.Windows.Forms.Label
     Friend WithEvents BranchCombo As System.Windows.Forms.ComboBox
     Friend WithEvents AddressBox As System.Windows.Forms.TextBox
-    Friend WithEvents EmailLabel As System.Windows.Forms.Label
     Friend WithEvents YearCombo As System.Windows.Forms.ComboBox
     Friend WithEvents MemoBox As System.Windows.Forms.TextBox
     Friend WithEvents LogoPicture5 As System.Windows.Forms.PictureBox
     Friend WithEvents StampPicture As System.Windows.Forms.PictureBox
     Friend WithEvents SignaturePicture As System.Windows.Forms.PictureBox
     Friend WithEvents PhotoPicture As System.Windows.Forms.PictureBox
-    Friend WithEvents IconPicture As System.Windows.Forms.PictureBox
     Friend WithEvents DetailTab3 As System.Windows.Forms.TabPage
     Friend WithEvents BottomPanel As System.Windows.Forms.Panel
     Friend WithEvents ActiveCheck2 As System.Windows.Forms.CheckBox

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -25,10 +25,7 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents UnitLabel As System.Windows.Forms.Label
     Friend WithEvents PriceLabel2 As System.Windows.Forms.Label
     Friend WithEvents MemoLabel As System.Windows.Forms.Label
-    Friend WithEvents StatusLabel7 As System.Windows.Forms.Label
     Friend WithEvents ModifiedLabel As System.Windows.Forms.Label
-    Friend WithEvents ExitButton As System.Windows.Forms.Button
     Friend WithEvents CountLabel8 As System.Windows.Forms.Label
-    Friend WithEvents HintLabel As System.Windows.Forms.Label
 End Class
 End Namespace

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -7,7 +7,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents CheckBoxTwo As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxThree As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxFour As System.Windows.Forms.CheckBox
-    Friend WithEvents AmountInput As NumberInputControl.NumberInput
     Friend WithEvents CheckBoxFive As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxSix As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxSeven As System.Windows.Forms.CheckBox
@@ -17,10 +16,7 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents CheckBoxEleven As System.Windows.Forms.CheckBox
     Friend WithEvents NoteLabel4 As System.Windows.Forms.Label
     Friend WithEvents CheckBoxTwelve As System.Windows.Forms.CheckBox
-    Friend WithEvents QuantityInput As NumberInputControl.NumberInput
-    Friend WithEvents RegionComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents CloseButton4 As System.Windows.Forms.Button
-    Friend WithEvents CodeLabel As System.Windows.Forms.Label
     Friend WithEvents CheckBoxThirteen As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxFourteen As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxFifteen As System.Windows.Forms.CheckBox

@@ -1,30 +1,21 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents dealerGrid4 As System.Windows.Forms.DataGridView
     Friend WithEvents refreshTimer2 As System.Windows.Forms.Timer
     Friend WithEvents statusTimer As System.Windows.Forms.Timer
-    Friend WithEvents detailGrid As System.Windows.Forms.DataGridView
     Friend WithEvents mainPanel2 As System.Windows.Forms.Panel
-    Friend WithEvents titleLabel3 As System.Windows.Forms.Label
     Friend WithEvents filterCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents cancelButton As System.Windows.Forms.Button
     Friend WithEvents okButton As System.Windows.Forms.Button
     Friend WithEvents iconList As System.Windows.Forms.ImageList
     Friend WithEvents listGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents exportMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents statusLabel As System.Windows.Forms.Label
     Friend WithEvents summaryGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents historyGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents totalLabel As System.Windows.Forms.Label
     Friend WithEvents accountGrid As System.Windows.Forms.DataGridView
     Friend WithEvents loadWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents saveWorker As System.ComponentModel.BackgroundWorker
-    Friend WithEvents dateLabel2 As System.Windows.Forms.Label
     Friend WithEvents dealerLabel As System.Windows.Forms.Label
     Friend WithEvents amountLabel3 As System.Windows.Forms.Label
-    Friend WithEvents clockTimer As System.Windows.Forms.Timer
     Friend WithEvents reloadTimer As System.Windows.Forms.Timer
     Friend WithEvents footerPanel2 As System.Windows.Forms.Panel
 End Class

@@ -1,10 +1,7 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
-    Dim _isLoaded As Boolean
-    Dim _agentFilterName As String
-    Dim _agentFilterCode As String
 
 
     '***********************************************************************************************************************

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -13,8 +13,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents ActionButton09 As System.Windows.Forms.Button
     Friend WithEvents ActionButton11 As System.Windows.Forms.Button
     Friend WithEvents ActionButton122 As System.Windows.Forms.Button
-    Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents FooterPanel As System.Windows.Forms.Panel
     Friend WithEvents ActionButton132 As System.Windows.Forms.Button
     Friend WithEvents ActionButton16 As System.Windows.Forms.Button
     Friend WithEvents ActionButton17 As System.Windows.Forms.Button

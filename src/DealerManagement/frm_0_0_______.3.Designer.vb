@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -14,7 +14,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents dateLabel5 As System.Windows.Forms.Label
     Friend WithEvents codeLabel7 As System.Windows.Forms.Label
     Friend WithEvents nameLabel7 As System.Windows.Forms.Label
-    Friend WithEvents addressLabel2 As System.Windows.Forms.Label
     Friend WithEvents phoneLabel4 As System.Windows.Forms.Label
     Friend WithEvents regionLabel2 As System.Windows.Forms.Label
     Friend WithEvents resetButton5 As System.Windows.Forms.Button

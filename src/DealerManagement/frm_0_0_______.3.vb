@@ -3,22 +3,10 @@ Imports AppGlobals
 Imports AppSettings
 Imports DataAccess2
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits Form
 
-    Dim _driverCode As String
-    Dim _previousRowIndex As Integer
-    Dim _targetRowIndex As Integer
-    Dim ResponseCode As String
-    Dim ResponseDetail As String
-    Dim ErrorCode As String
-    Dim TransactionId As Long
-    Dim _selectedRowIndex3 As Integer
-    Dim _hasPromotion As Boolean
-    Dim _sortColumnName As String
-    Dim _customerNameFilter As String
-    Dim _customerAddressFilter As String
 
     Private Sub OnCellMouseDown(e As Object, g As DataGridViewCellMouseEventArgs)
 
@@ -273,9 +261,6 @@ Partial Public Class frm_0_0대리점관리자용
 
     End Sub
 
-    Private Sub OnNoOpClick(e As Object, g As EventArgs)
-
-    End Sub
 
     Private Sub OnSaveDepositBalanceClicked(e As Object, g As EventArgs)
         If MsgBox("대리점 금액유지 잔액을 수정하시겠습니까?" + vbNewLine, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -14,7 +14,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents ninthPicture As System.Windows.Forms.PictureBox
     Friend WithEvents titleTLabel As TLabel
     Friend WithEvents confirmPicture As System.Windows.Forms.PictureBox
-    Friend WithEvents regionComboBox4 As System.Windows.Forms.ComboBox
     Friend WithEvents nameLabel3 As System.Windows.Forms.Label
     Friend WithEvents saveButton7 As System.Windows.Forms.Button
     Friend WithEvents addressLabel4 As System.Windows.Forms.Label
@@ -25,7 +24,5 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents codeLabel5 As System.Windows.Forms.Label
     Friend WithEvents remarksTextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents discountInput As NumberInputControl.NumberInput
-    Friend WithEvents ownerLabel As System.Windows.Forms.Label
-    Friend WithEvents statusLabel4 As System.Windows.Forms.Label
 End Class
 End Namespace

@@ -4,24 +4,10 @@ Imports AppGlobals
 Imports DataAccess2
 Imports ItemNotification
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits Form
 
-    Dim _isTimerPaused As Boolean
-    Dim _balanceAmount3 As Long
-    Dim _commissionRate As Long
-    Dim _commissionAmount As Long
-    Dim _baseAmount As Long
-    Dim CallCount As Long
-    Dim _secondaryAmount As Long
-    Dim _secondaryCount As Long
-    Dim RowIntValueThree As Integer
-    Dim PaymentType As Integer
-    Dim _branchLoaded As Boolean
-    Dim _isLocked As Boolean
-    Dim _isReloading As Boolean
-    Dim _assignmentCount As Integer
 
     Private Sub OnDispatchConfirmClick(sender As Object, e As EventArgs)
         Dim 항목값 As Integer

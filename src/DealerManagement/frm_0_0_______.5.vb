@@ -5,18 +5,13 @@ Imports CefSharp
 Imports System.Drawing.Printing
 
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
 
 
-    Private _agencyBalance As Long
-    Private _callBalance As Long
-    Private _dayDifference As Integer
-    Private _slipNumber As Long
 
-    Private _defaultAgentCode As String
 
 
     ''' <summary>

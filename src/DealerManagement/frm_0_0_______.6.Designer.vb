@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -11,8 +11,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents thirdCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents outerPanel As System.Windows.Forms.Panel
     Friend WithEvents firstTabPage As System.Windows.Forms.TabPage
-    Friend WithEvents secondTabPage As System.Windows.Forms.TabPage
-    Friend WithEvents thirdTabPage As System.Windows.Forms.TabPage
     Friend WithEvents firstComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents virtualAccountHistoryButton As System.Windows.Forms.Button
     Friend WithEvents showPanelCheckBox As System.Windows.Forms.CheckBox

@@ -1,16 +1,7 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits Form
 
-    Dim _rowCount As Long
-    Dim _hasHighlightedRow As Boolean
-    Dim _includeHidden As Boolean
-    Dim _selectedRowIndex4 As Long
-    Dim ExpectedReceiptNo As Long
-    Dim _keyColumnIndexes() As Integer
-    Dim _hasMultipleSelection As Boolean
-    Dim _currentSortColumn As String
-    Dim _sortAscending As Boolean
 
     Private Sub OnColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         _columnOrderChanged = True

@@ -1,56 +1,8 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
-    Private Address2 As String
-    Private City As String
-    Private Branch As String
-    Private Address As String
-    Private Email As String
-    Private BankAccount As String
-    Private AreaCode As String
-    Private AccountNumber As String
-    Private AccountHolder As String
-    Private Category As String
-    Private VehicleNumber As String
-    Private Memo As String
-    Private BankName As String
-    Private AccountType As Integer
-    Private ValueRight18 As String
-    Private CountRight19 As Integer
-    Private CompletedCount As Integer
-    Private CountRight20 As Integer
     Private CountLeft21 As Integer
-    Private CountRight21 As Integer
-    Private CountLeft24 As Integer
-    Private CountRight24 As Integer
-    Private ApprovedCount As Integer
-    Private CountRight22 As Integer
-    Private CountLeft23 As Integer
-    Private CountRight23 As Integer
-    Private ValueRight1 As String
-    Private PreviousDepartment As String
-    Private PreviousBranch As String
-    Private PreviousAddress As String
-    Private PreviousEmail As String
-    Private PreviousBankAccount As String
-    Private PreviousAreaCode As String
-    Private PreviousNickname As String
-    Private PreviousGrade As String
-    Private PreviousCategory As String
-    Private PreviousVehicleNumber As String
-    Private PreviousMemo As String
-    Private LastNote As String
-    Private PreviousNote As String
-    Private ContactPerson As String
-    Private PreviousStatus As String
-    Private Department As String
-    Private ValueRight17 As String
-    Private OfficePhone As String
-    Private LastRemarks As String
-    Private CountLeft7 As Integer
-    Private CountRight7 As Integer
-    Private ChangeLog As String
 
     ''' <summary>
     ''' Rebuilds ChangeLog from scratch by comparing each pair of fields loaded on this form. Both

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -15,7 +15,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents nameHintBox As TextBoxHint
     Friend WithEvents activeCheckBox5 As System.Windows.Forms.CheckBox
     Friend WithEvents refreshTimer4 As System.Windows.Forms.Timer
-    Friend WithEvents exportMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents printMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents footerPanel3 As System.Windows.Forms.Panel
     Friend WithEvents autoSaveCheckBox As System.Windows.Forms.CheckBox
@@ -26,7 +25,5 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents quantityInput2 As NumberInputControl.NumberInput
     Friend WithEvents searchHintBox As TextBoxHint
     Friend WithEvents applyButton2 As System.Windows.Forms.Button
-    Friend WithEvents detailLabel As System.Windows.Forms.Label
-    Friend WithEvents sortComboBox As System.Windows.Forms.ComboBox
 End Class
 End Namespace

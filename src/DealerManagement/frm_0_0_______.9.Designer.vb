@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -20,10 +20,8 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents CountLabel9 As System.Windows.Forms.Label
     Friend WithEvents PhoneMaskBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ActiveCheckBox9 As System.Windows.Forms.CheckBox
-    Friend WithEvents ContactLabel As System.Windows.Forms.Label
     Friend WithEvents ResetButton8 As System.Windows.Forms.Button
     Friend WithEvents TotalLabel6 As System.Windows.Forms.Label
-    Friend WithEvents DetailTabPage As System.Windows.Forms.TabPage
     Friend WithEvents DetailPanel6 As System.Windows.Forms.Panel
     Friend WithEvents StatusLabel13 As System.Windows.Forms.Label
     Friend WithEvents ReadOnlyCheckBox3 As System.Windows.Forms.CheckBox

@@ -1,23 +1,19 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Set before a full reload is requested.
     ''' </summary>
-    Private _isInitialDataLoaded As Boolean
     ''' <summary>
     ''' The latest read date seen so far.
     ''' </summary>
-    Private _selectedDate As Date
     ''' <summary>
     ''' The latest call time seen so far. It decides which rows count as new.
     ''' </summary>
-    Private _cutoffDate As Date
     ''' <summary>
     ''' A running count of inserted slips.
     ''' </summary>
-    Private _currentRow As Long
 
     ''' <summary>
     ''' Copies the changed slips from the full slip grid into the shown slip grid in one pass. It

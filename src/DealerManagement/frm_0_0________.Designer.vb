@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
@@ -36,7 +36,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents lb_마지막정보 As System.Windows.Forms.Label
     Friend WithEvents lb_내차량 As System.Windows.Forms.Label
     Friend WithEvents lb_마커정보 As System.Windows.Forms.Label
-    Friend WithEvents lb_합계 As System.Windows.Forms.Label
     Friend WithEvents lb_건수 As System.Windows.Forms.Label
     Friend WithEvents lb_안내 As System.Windows.Forms.Label
 End Class

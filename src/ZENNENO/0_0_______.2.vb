@@ -58,18 +58,18 @@ Partial Public Class frm_0_0대리점관리자용
         ' While the stored hour differs from the current hour, only the stored hour and the date
         ' are shown. The clock, seconds and title update only within the same hour.
         If Me.MS현재시간.Text <> Format(r_Now, "yyyy-MM-dd HH") Then
-            Me.get_ErrorLabel.ForeColor = Color.LightSeaGreen
-            Me.get_ErrorLabel.Text = Me.MS현재시간.Text
-            Me.get_NoteLabel2.Text = Format(r_Now, "MM월dd일ddd요일")
+            Me.ErrorLabel.ForeColor = Color.LightSeaGreen
+            Me.ErrorLabel.Text = Me.MS현재시간.Text
+            Me.NoteLabel2.Text = Format(r_Now, "MM월dd일ddd요일")
         Else
-            Me.get_ErrorLabel.ForeColor = Color.Gray
+            Me.ErrorLabel.ForeColor = Color.Gray
 
-            Me.get_ErrorLabel.Text = Format(r_Now, "HH시mm분")
-            Me.get_DateLabel2.Text = Format(r_Now, "mm분ss초")
-            Me.get_NoteLabel2.ForeColor = Color.FromArgb(217, 217, 217)
-            Me.get_NoteLabel2.Text = Format(r_Now, "MM월dd일ddd요일")
+            Me.ErrorLabel.Text = Format(r_Now, "HH시mm분")
+            Me.DateLabel2.Text = Format(r_Now, "mm분ss초")
+            Me.NoteLabel2.ForeColor = Color.FromArgb(217, 217, 217)
+            Me.NoteLabel2.Text = Format(r_Now, "MM월dd일ddd요일")
             ' Shows the first digit of the seconds, so at 37 seconds the title reads "숫3자제외!".
-            Me.get_TitleLabel.Text = "숫" & Mid(Format(r_Now, "ss"), 1, 1) & "자제외!"
+            Me.TitleLabel.Text = "숫" & Mid(Format(r_Now, "ss"), 1, 1) & "자제외!"
         End If
 
         If Format(r_Now, "HH") > "09" And Format(r_Now, "HH") < "22" Then
@@ -80,9 +80,9 @@ Partial Public Class frm_0_0대리점관리자용
         ' branch.
         _blinkPhase = _blinkPhase * -1
         If _blinkPhase > 0 Then
-            Me.get_HintLabel.Text = Format(r_Now, "")
+            Me.HintLabel.Text = Format(r_Now, "")
         Else
-            Me.get_HintLabel.Text = Format(r_Now, "")
+            Me.HintLabel.Text = Format(r_Now, "")
         End If
 
         If Format(r_Now, "") >= "" And Format(r_Now, "") < "" Then
@@ -156,8 +156,8 @@ Partial Public Class frm_0_0대리점관리자용
             If m_공유_위치보기 Then ' 공유버전 
                 Dim r_상점_목적지_높이요금계산_DB_주소 As String
                 ' Asterisks are stripped from the voucher number before the store lookup.
-                SlipDate = Replace(get_SummaryGrid3.CurrentRow.Cells("전표번호_0").Value.ToString, "*", "")
-                r_상점_목적지_높이요금계산_DB_주소 = get_SummaryGrid3.CurrentRow.Cells("출발지_1").Value.ToString
+                SlipDate = Replace(SummaryGrid3.CurrentRow.Cells("전표번호_0").Value.ToString, "*", "")
+                r_상점_목적지_높이요금계산_DB_주소 = SummaryGrid3.CurrentRow.Cells("출발지_1").Value.ToString
                 Call frm_01_0콜대기_20160808에서복사.상점위치확인하기(SlipDate, r_상점_목적지_높이요금계산_DB_주소)
             End If
         ElseIf e.ColumnIndex = 2 Then
@@ -168,14 +168,14 @@ Partial Public Class frm_0_0대리점관리자용
                 Dim r_Sang_dong As String = ""
                 Dim r_sang_ho As String = ""
 
-                r_Sang_dong = get_SummaryGrid3.CurrentRow.Cells("상점_동_3").Value.ToString
-                r_sang_ho = get_SummaryGrid3.CurrentRow.Cells("상점_호수_4").Value.ToString
+                r_Sang_dong = SummaryGrid3.CurrentRow.Cells("상점_동_3").Value.ToString
+                r_sang_ho = SummaryGrid3.CurrentRow.Cells("상점_호수_4").Value.ToString
 
 
                 ' The destination is looked up only when both the dong and the ho are non-blank.
                 If Trim(r_Sang_dong) = "" Or Trim(r_sang_ho) = "" Then
                 Else
-                    r_Gobun = get_SummaryGrid3.CurrentRow.Cells("목적지_주소_5").Value.ToString
+                    r_Gobun = SummaryGrid3.CurrentRow.Cells("목적지_주소_5").Value.ToString
 
                     Call frm_01_0콜대기_20160808에서복사.목적지위치확인하기(r_Gobun, r_Sang_dong, r_sang_ho)
                 End If
@@ -187,7 +187,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim r_Gubon As Long
         ' The cell value is converted implicitly to Long, so a non-numeric value raises an error
         ' here.
-        r_Gubon = get_SummaryGrid3.CurrentRow.Cells(3).Value
+        r_Gubon = SummaryGrid3.CurrentRow.Cells(3).Value
 
         If GetAccountGrid.RowCount >= 0 Then
             GetAccountGrid.ClearSelection()
@@ -227,11 +227,11 @@ Partial Public Class frm_0_0대리점관리자용
 
         r_평균시간 = 0
 
-        For i As Integer = 0 To Me.get_SummaryGrid3.RowCount - 1
+        For i As Integer = 0 To Me.SummaryGrid3.RowCount - 1
 
 
-            r_평균시간 = Me.get_SummaryGrid3.Rows(i).Cells(6).Value '예상 이동 시간평균 
-            r_콜일시 = Me.get_SummaryGrid3.Rows(i).Cells(7).Value '콜 일시 
+            r_평균시간 = Me.SummaryGrid3.Rows(i).Cells(6).Value '예상 이동 시간평균 
+            r_콜일시 = Me.SummaryGrid3.Rows(i).Cells(7).Value '콜 일시 
 
             ' With an average of 15 minutes and a call at 10:20, this gives 10:35.
             r_변경일시 = DateAdd(DateInterval.Minute, r_평균시간, r_콜일시)
@@ -241,7 +241,7 @@ Partial Public Class frm_0_0대리점관리자용
 
             Dim r_초 As Date
             '기사에서는 이시간을 그대로 계산 하는것 
-            r_초 = Me.get_SummaryGrid3.Rows(i).Cells(7).Value
+            r_초 = Me.SummaryGrid3.Rows(i).Cells(7).Value
             r_예상거리 = DateDiff("n", r_초, r_현재시간)
 
             Dim r_분 As Integer
@@ -251,7 +251,7 @@ Partial Public Class frm_0_0대리점관리자용
             r_분 = Int(r_예상거리 / 60)
 
             ' Three-digit padding, so 2 and 10:35 display as "002:10:35".
-            Me.get_SummaryGrid3.Rows(i).Cells(0).Value = Format(r_분, "000") & ":" & Format(r_변경일시, "HH:mm") & ""
+            Me.SummaryGrid3.Rows(i).Cells(0).Value = Format(r_분, "000") & ":" & Format(r_변경일시, "HH:mm") & ""
         Next i
     End Sub
 

@@ -36,11 +36,11 @@ Partial Public Class frm_0_0대리점관리자용
                 GetGridPanel2().Enabled = False
                 GetSaveButton7().Enabled = False
                 GetAccountGrid().Enabled = False
-                get_DealerGrid3().Enabled = False
-                get_SummaryGrid3().Enabled = False
+                DealerGrid3.Enabled = False
+                SummaryGrid3.Enabled = False
                 IconPicture().Enabled = False
                 GetSaveButton10().Enabled = False
-                get_RefreshButton().Enabled = False
+                RefreshButton.Enabled = False
                 LogoPicture().Enabled = False
                 GetBannerPictureBox2().Enabled = False
                 ActiveCheck().Enabled = False
@@ -50,18 +50,18 @@ Partial Public Class frm_0_0대리점관리자용
                 OptionBoxC().Enabled = False
                 GetShowInactiveCheckBox().Enabled = False
                 GetConfirmPicture().Enabled = False
-                get_ErrorLabel().Enabled = False
-                get_TitleLabel().Enabled = False
+                ErrorLabel.Enabled = False
+                TitleLabel.Enabled = False
 
 
-                get_HintLabel().Enabled = False
-                get_NoteLabel2().Enabled = False
+                HintLabel.Enabled = False
+                NoteLabel2.Enabled = False
             Else
                 GetMainPanel2().Enabled = True
                 GetExitPictureBox().Enabled = True
                 GetGridPanel2().Enabled = True
                 GetSaveButton7().Enabled = True
-                get_SummaryGrid3().Enabled = True
+                SummaryGrid3.Enabled = True
                 IconPicture().Enabled = True
             End If
 
@@ -72,26 +72,26 @@ Partial Public Class frm_0_0대리점관리자용
 
 
             GetAccountGrid().Enabled = True
-            get_DealerGrid3().Enabled = True
-            get_SummaryGrid3().Enabled = True
+            DealerGrid3.Enabled = True
+            SummaryGrid3.Enabled = True
             IconPicture().Enabled = True
             GetSaveButton10().Enabled = True
-            get_RefreshButton().Enabled = True
+            RefreshButton.Enabled = True
             LogoPicture().Enabled = True
             GetBannerPictureBox2().Enabled = True
             GetGridPanel2().Enabled = True
             GetMainPanel2().Enabled = True
             HelpPicture().Enabled = True
             GetAccountGrid().Enabled = True
-            get_DealerGrid3().Enabled = True
-            get_SummaryGrid3().Enabled = True
+            DealerGrid3.Enabled = True
+            SummaryGrid3.Enabled = True
 
-            get_StockGrid().Enabled = True
+            StockGrid.Enabled = True
             GetConfirmPicture().Enabled = True
-            get_ErrorLabel().Enabled = True
-            get_TitleLabel().Enabled = True
-            get_HintLabel().Enabled = True
-            get_NoteLabel2().Enabled = True
+            ErrorLabel.Enabled = True
+            TitleLabel.Enabled = True
+            HintLabel.Enabled = True
+            NoteLabel2.Enabled = True
             ActiveCheck().Enabled = True
             OptionBoxD().Enabled = True
             OptionBoxB().Enabled = True

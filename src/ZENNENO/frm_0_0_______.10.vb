@@ -147,15 +147,15 @@ Partial Public Class frm_0_0대리점관리자용
 
         ' This needs a current row in the detail grid. The call date is read before the driver
         ' name is checked.
-        Dim 콜일자 As String = get_DetailGrid().CurrentRow.Cells("콜일자").Value.ToString
+        Dim 콜일자 As String = DetailGrid.CurrentRow.Cells("콜일자").Value.ToString
         Dim 기사성명 As String
 
         ' A blank driver name means no dispatch row is chosen, so statistics are not opened.
-        If Trim(get_DetailGrid().CurrentRow.Cells("기사성명").Value.ToString) = "" Then
+        If Trim(DetailGrid.CurrentRow.Cells("기사성명").Value.ToString) = "" Then
             MsgBox("배차목록을 클릭하세요", MsgBoxStyle.Critical)
             Exit Sub
         Else
-            기사성명 = get_DetailGrid().CurrentRow.Cells("기사성명").Value.ToString
+            기사성명 = DetailGrid.CurrentRow.Cells("기사성명").Value.ToString
             Call gprog_대리점.기사콜통계내역보기(s시작일자, s종료일자, 기사성명, 콜일자)
         End If
 
@@ -194,9 +194,9 @@ Partial Public Class frm_0_0대리점관리자용
         Call ServerRegistry.Database.CloseReader(cn, rd)
 
         If GlobalState.pastCallsFirst = 1 Then
-            get_CheckBox1().Checked = True
+            CheckBox1.Checked = True
         Else
-            get_CheckBox1().Checked = False
+            CheckBox1.Checked = False
         End If
 
         '접수화면에 콜순서 적용커맨드 체크(환경설정에서 설정된 사용자 프로그램 설정값에 따라서....즉....화면 재실행시에도 설정할수 있게끔 해놓았다....
@@ -221,14 +221,14 @@ Partial Public Class frm_0_0대리점관리자용
         Else
         End If
 
-        Me.get_StockGrid().DataSource = _driverTable4
+        Me.StockGrid.DataSource = _driverTable4
         ' Columns 3 to 6 (제휴구분, 기사콜잠금기능, 대리점관리코드, 입금계좌) stay in the table but are hidden from the
         ' grid.
-        Me.get_StockGrid().Columns(3).Visible = False
-        Me.get_StockGrid().Columns(4).Visible = False
+        Me.StockGrid.Columns(3).Visible = False
+        Me.StockGrid.Columns(4).Visible = False
 
-        Me.get_StockGrid().Columns(5).Visible = False
-        Me.get_StockGrid().Columns(6).Visible = False
+        Me.StockGrid.Columns(5).Visible = False
+        Me.StockGrid.Columns(6).Visible = False
 
     End Sub
 
@@ -336,8 +336,8 @@ Partial Public Class frm_0_0대리점관리자용
                 Case 3
                     Me.GetFilterCombo().Enabled = False
                     tmp_date = ScriptTools.Helpers.FormatCurrentTimestamp().Substring(0, 10)
-                    get_PhoneTextBox().Text = tmp_date
-                    get_FaxTextBox().Text = tmp_date
+                    PhoneTextBox.Text = tmp_date
+                    FaxTextBox.Text = tmp_date
 
 
                     _isMonitoring = True

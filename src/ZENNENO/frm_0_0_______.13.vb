@@ -91,7 +91,7 @@ Partial Public Class frm_0_0대리점관리자용
             ' and re-enables the panels.
             _allDriversSelected = True
             FooterPanel.Enabled = True
-            get_Panel12.Enabled = True
+            Panel12.Enabled = True
             MainPanel.Enabled = True
             GetSecondPictureBox.Enabled = True
             기사_전체기사선택20160328()
@@ -123,7 +123,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' stay editable.
         If _hasSelectedDriver = True Then
             FooterPanel.Enabled = False
-            get_Panel12.Enabled = False
+            Panel12.Enabled = False
             MainPanel.Enabled = False
             GetSecondPictureBox.Enabled = False
             YearComboBox.Enabled = True
@@ -167,30 +167,30 @@ Partial Public Class frm_0_0대리점관리자용
 
     Private Sub OnStoreChargeCheckChanged(sender As Object, e As System.EventArgs)
         Dim YN As Boolean
-        If (get_CheckBox2.Checked = True) Then
+        If (CheckBox2.Checked = True) Then
             ' Only a Yes answer saves. A No puts the checkbox and g_상점충전사용 back to their previous
             ' state.
             YN = MsgBox("상점충전 사용이 체크되었습니다.  이 자료를 저장할까요?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes
 
             If YN = True Then
-                get_CheckBox2.Checked = True
+                CheckBox2.Checked = True
                 g_상점충전사용 = 1
                 기사_상점충전여부_저장하기(1)
 
             Else
-                get_CheckBox2.Checked = False
+                CheckBox2.Checked = False
                 g_상점충전사용 = 0
             End If
         Else
             YN = MsgBox("상점충전 사용이 체크되지않았습니다.  이 자료를 저장할까요?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes
 
             If YN = True Then
-                get_CheckBox2.Checked = False
+                CheckBox2.Checked = False
                 g_상점충전사용 = 0
                 기사_상점충전여부_저장하기(0)
 
             Else
-                get_CheckBox2.Checked = True
+                CheckBox2.Checked = True
                 g_상점충전사용 = 1
             End If
 
@@ -222,14 +222,14 @@ Partial Public Class frm_0_0대리점관리자용
         ' 변경불가 applies.
         If _allDriversSelected = True Then
             FooterPanel.Enabled = False
-            get_Panel12.Enabled = False
+            Panel12.Enabled = False
             MainPanel.Enabled = False
             GetSecondPictureBox.Enabled = False
             StoreComboBox.Enabled = True
             _hasSelectedDriver = True
         Else
             FooterPanel.Enabled = True
-            get_Panel12.Enabled = True
+            Panel12.Enabled = True
             MainPanel.Enabled = True
             GetSecondPictureBox.Enabled = True
             StoreComboBox.Enabled = True

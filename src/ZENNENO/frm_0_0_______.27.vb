@@ -97,9 +97,9 @@ Partial Class frm_0_0대리점관리자용
                 ' Each time this tab opens, GetMainTabControl goes back to its first page.
                 GetMainTabControl.SelectedIndex = 0
                 If AppSettings.Defaults.RetryCount = 1 Then
-                    get_Button12().Text = "입금등록"
+                    Button12.Text = "입금등록"
                 Else
-                    get_Button12().Text = "대리점선택"
+                    Button12.Text = "대리점선택"
                 End If
 
                 If AppSettings.Defaults.AutoStart Then
@@ -115,22 +115,22 @@ Partial Class frm_0_0대리점관리자용
                     GetTotalInput.Text = CStr(AppGlobals.GlobalState.SettlementTotal)
                     GetDiscountInput2.Text = CStr(AppGlobals.GlobalState.SettlementExtra)
 
-                    get_ActiveCheckBox().Visible = True
+                    ActiveCheckBox.Visible = True
                 Else
                     SettlementPanel.Visible = False
-                    get_ActiveCheckBox().Visible = False
+                    ActiveCheckBox.Visible = False
                 End If
 
                 If AppSettings.Defaults.IsDebugMode Then
-                    get_ActiveCheckBox().Visible = True
+                    ActiveCheckBox.Visible = True
                 Else
-                    get_ActiveCheckBox().Visible = False
+                    ActiveCheckBox.Visible = False
                 End If
 
                 SurchargePanel.Visible = False
                 GetSecondCheckBox.Visible = False
                 GetAutoRefreshCheckBox.Visible = False
-                get_ActiveCheckBox().Visible = False
+                ActiveCheckBox.Visible = False
                 GetEnabledCheckBox.Visible = False
                 GetSelectAllCheckBox2.Visible = False
                 GetQuantityInput7.Text = CStr(AppGlobals.GlobalState.AgencyCode)
@@ -144,8 +144,8 @@ Partial Class frm_0_0대리점관리자용
                 ContentPanel4.Visible = False
                 GetSearchPictureBox2.Visible = False
                 today = ScriptTools.Helpers.FormatCurrentTimestamp().Substring(0, 10)
-                get_PhoneTextBox().Text = today
-                get_FaxTextBox().Text = today
+                PhoneTextBox.Text = today
+                FaxTextBox.Text = today
                 _isMonitoring = True : 감시상태변경()
                 BaseDateTextBox.Enabled = False
                 GetFifthPicture.Enabled = False
@@ -329,7 +329,7 @@ Partial Class frm_0_0대리점관리자용
         ssql = ssql & StringTable.StringTable.GetResourceString(642312)
         ' The labels and balance are cleared first. If no row is returned, the balance shows as 0
         ' instead of the previous agency's value.
-        GetNameLabel7.Text = "" : get_HeaderLabel2().Text = "" : _agencyBalance = 0
+        GetNameLabel7.Text = "" : HeaderLabel2.Text = "" : _agencyBalance = 0
         DataAccess2.ServerRegistry.Server01.GetReader(conn1, ssql, rdr1)
         If rdr1.Read = True Then
             _agencyBalance = CLng(rdr1(StringTable.StringTable.GetResourceString(642360)))

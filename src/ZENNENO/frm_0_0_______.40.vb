@@ -65,9 +65,9 @@ Partial Public Class frm_0_0대리점관리자용
         _zone6Rate = ""
 
         CType(GetNumberInput02(), TextBox).Text = _zone1Rate
-        CType(get_QuantityInput(), TextBox).Text = _zone2Rate
+        CType(quantityInput, TextBox).Text = _zone2Rate
         CType(GetNumberInput04(), TextBox).Text = _zone3Rate
-        CType(get_AmountInput(), TextBox).Text = _zone4Rate
+        CType(AmountInput, TextBox).Text = _zone4Rate
         CType(GetNumberInput01(), TextBox).Text = _zone5Rate
         CType(GetNumberInput03(), TextBox).Text = _zone6Rate
 
@@ -82,9 +82,9 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
         CType(GetNumberInput02(), TextBox).Text = _zone1Rate
-        CType(get_QuantityInput(), TextBox).Text = _zone2Rate
+        CType(quantityInput, TextBox).Text = _zone2Rate
         CType(GetNumberInput04(), TextBox).Text = _zone3Rate
-        CType(get_AmountInput(), TextBox).Text = _zone4Rate
+        CType(AmountInput, TextBox).Text = _zone4Rate
         CType(GetNumberInput01(), TextBox).Text = _zone5Rate
         CType(GetNumberInput03(), TextBox).Text = _zone6Rate
 
@@ -92,10 +92,10 @@ Partial Public Class frm_0_0대리점관리자용
         ' reopening and saving unchanged values counts as no change. Example: boxes 1000 to 6000
         ' give "|1000|2000|3000|,4000,5000,6000,", and a blank box gives 0.
         _savedZoneFareText = "|" & Val(GetNumberInput02().TextNoComma) & "|" & _
-        Val(get_QuantityInput().TextNoComma) & "|" & _
+        Val(quantityInput.TextNoComma) & "|" & _
         Val(GetNumberInput04().TextNoComma) & "|"
 
-        _savedZoneFareText = _savedZoneFareText & "," & Val(get_AmountInput().TextNoComma) & "," & _
+        _savedZoneFareText = _savedZoneFareText & "," & Val(AmountInput.TextNoComma) & "," & _
         Val(GetNumberInput01().TextNoComma) & "," & _
         Val(GetNumberInput03().TextNoComma) & ","
 
@@ -105,10 +105,10 @@ Partial Public Class frm_0_0대리점관리자용
 
         Dim sSQL As String = ""
         _zoneFareText = "|" & Val(GetNumberInput02().TextNoComma) & "|" & _
-        Val(get_QuantityInput().TextNoComma) & "|" & _
+        Val(quantityInput.TextNoComma) & "|" & _
         Val(GetNumberInput04().TextNoComma) & "|"
 
-        _zoneFareText = _zoneFareText & "," & Val(get_AmountInput().TextNoComma) & "," & _
+        _zoneFareText = _zoneFareText & "," & Val(AmountInput.TextNoComma) & "," & _
         Val(GetNumberInput01().TextNoComma) & "," & _
         Val(GetNumberInput03().TextNoComma) & ","
 

@@ -149,7 +149,7 @@ Partial Public Class frm_0_0대리점관리자용
             GetCustomerGrid().Columns.Item(3).Visible = False
             GetButton01().Visible = False
             GetCustomerGrid().Columns.Item(4).Visible = False
-            get_SearchButton().Visible = False
+            SearchButton.Visible = False
             GetSaveButton().Visible = False
             Application.DoEvents()
         End If

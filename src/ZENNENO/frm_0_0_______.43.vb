@@ -154,10 +154,10 @@ Partial Public Class frm_0_0대리점관리자용
             Case StringTable.StringTable.GetResourceString(695942)
                 If Not AppGlobals.GlobalState.간편배차모드 Then
                     AppGlobals.GlobalState.간편배차모드 = True
-                    get_DealerGrid3().Columns(2).HeaderText = StringTable.StringTable.GetResourceString(695962)
+                    DealerGrid3.Columns(2).HeaderText = StringTable.StringTable.GetResourceString(695962)
                 Else
                     AppGlobals.GlobalState.간편배차모드 = False
-                    get_DealerGrid3().Columns(2).HeaderText = StringTable.StringTable.GetResourceString(695982)
+                    DealerGrid3.Columns(2).HeaderText = StringTable.StringTable.GetResourceString(695982)
                 End If
                 DealerPanelImages.ImageSwitcher.UpdateFlagImage()
                 ' Assignments are re-read only when switching into this mode, the A variant first.

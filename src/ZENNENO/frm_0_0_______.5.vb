@@ -237,7 +237,7 @@ Partial Public Class frm_0_0대리점관리자용
     Private Sub OnGridCellMouseDown3(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.RowIndex < 0 Then Exit Sub
 
-        get_DetailGrid().CurrentCell = get_DetailGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
+        DetailGrid.CurrentCell = DetailGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
 
         기사내용보기()
     End Sub
@@ -245,15 +245,15 @@ Partial Public Class frm_0_0대리점관리자용
     Sub 기사내용보기()
         On Error Resume Next
         Dim ssql As String
-        If Trim(get_DetailGrid().CurrentRow.Cells(0).Value.ToString) = "" Then
-            ssql = "AND users.susercode = '" & Replace(get_DetailGrid().CurrentRow.Cells(1).Value.ToString, "'", "''") & "'"
+        If Trim(DetailGrid.CurrentRow.Cells(0).Value.ToString) = "" Then
+            ssql = "AND users.susercode = '" & Replace(DetailGrid.CurrentRow.Cells(1).Value.ToString, "'", "''") & "'"
         Else
-            ssql = "AND users.sgup1 = '" & Replace(get_DetailGrid().CurrentRow.Cells(1).Value.ToString, "'", "''") & "'"
+            ssql = "AND users.sgup1 = '" & Replace(DetailGrid.CurrentRow.Cells(1).Value.ToString, "'", "''") & "'"
         End If
 
         통계쿼리 = ssql
 
-        기사상점통계내역보기_20160426(get_DetailGrid().CurrentRow.Cells(11).Value.ToString, "")
+        기사상점통계내역보기_20160426(DetailGrid.CurrentRow.Cells(11).Value.ToString, "")
 
     End Sub
 

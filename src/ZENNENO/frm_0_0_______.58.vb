@@ -89,8 +89,8 @@ Partial Public Class frm_0_0대리점관리자용
 
         Dim selectedText As String = ""
         Dim rowIndex As Integer = 0
-        For rowIndex = 0 To Me.get_AccountGrid().RowCount - 1
-            If Me.get_AccountGrid().Rows(rowIndex).Cells(0).Value = True Then selectedText += Me.get_AccountGrid().Rows(rowIndex).Cells(1).Value.ToString.Trim
+        For rowIndex = 0 To Me.accountGrid.RowCount - 1
+            If Me.accountGrid.Rows(rowIndex).Cells(0).Value = True Then selectedText += Me.accountGrid.Rows(rowIndex).Cells(1).Value.ToString.Trim
         Next
 
         If _lastSelectionA <> selectedText Then
@@ -103,13 +103,13 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
 
     Private Sub CollectCheckedItemsB(sender As Object, e As EventArgs)
-        Me.get_FilterPanel().Visible = False
+        Me.FilterPanel.Visible = False
         _isShopSelectionActive = False
 
         Dim selectedText As String = ""
         Dim rowIndex As Integer = 0
-        For rowIndex = 0 To Me.get_DealerGrid2().RowCount - 1
-            If Me.get_DealerGrid2().Rows(rowIndex).Cells(0).Value = True Then selectedText += Me.get_DealerGrid2().Rows(rowIndex).Cells(1).Value.ToString.Trim
+        For rowIndex = 0 To Me.DealerGrid2.RowCount - 1
+            If Me.DealerGrid2.Rows(rowIndex).Cells(0).Value = True Then selectedText += Me.DealerGrid2.Rows(rowIndex).Cells(1).Value.ToString.Trim
         Next
 
         If _lastSelectionB <> selectedText Then
@@ -127,8 +127,8 @@ Partial Public Class frm_0_0대리점관리자용
 
         Dim selectedText As String = ""
         Dim rowIndex As Integer = 0
-        For rowIndex = 0 To Me.get_ShopGrid().RowCount - 1
-            If Me.get_ShopGrid().Rows(rowIndex).Cells(0).Value = True Then selectedText += Me.get_ShopGrid().Rows(rowIndex).Cells(1).Value.ToString.Trim
+        For rowIndex = 0 To Me.shopGrid.RowCount - 1
+            If Me.shopGrid.Rows(rowIndex).Cells(0).Value = True Then selectedText += Me.shopGrid.Rows(rowIndex).Cells(1).Value.ToString.Trim
         Next
 
         If _lastSelectionC <> selectedText Then
@@ -190,11 +190,11 @@ Partial Public Class frm_0_0대리점관리자용
                     End If
                 End If
             Case StringTable.StringTable.GetResourceString(754292)
-                If Me.get_SearchTextBox().Text.Length > 1 Then
+                If Me.searchTextBox.Text.Length > 1 Then
                     기사_통계보기_선택_20241114()
                 End If
             Case StringTable.StringTable.GetResourceString(754318)
-                If Me.get_FilterTextBox().Text.Length > 1 Then
+                If Me.FilterTextBox.Text.Length > 1 Then
                     상점통계_20160426()
                 End If
             Case StringTable.StringTable.GetResourceString(754344)
@@ -355,7 +355,7 @@ Partial Public Class frm_0_0대리점관리자용
             상점통계_20160426()
 
         Else
-            If Me.get_FilterTextBox().Text.Length > 1 Then
+            If Me.FilterTextBox.Text.Length > 1 Then
                 If _isSearchPending Or e.KeyCode = Keys.Enter Then
                     상점통계_20160426()
                 End If
@@ -369,7 +369,7 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
 
     Private Sub OnStoreSearchCleared(sender As Object, e As EventArgs)
-        Me.get_FilterTextBox().Text = ""
+        Me.FilterTextBox.Text = ""
         상점통계_20160426()
     End Sub
 
@@ -378,7 +378,7 @@ Partial Public Class frm_0_0대리점관리자용
         If e.KeyCode = Keys.Enter Then
             기사충전_검색내역_옮기기()
         Else
-            If Me.get_SearchTextBox().Text.Length > 1 Then
+            If Me.searchTextBox.Text.Length > 1 Then
                 If _isSearchPending Or e.KeyCode = Keys.Enter Then
                     기사충전_검색내역_옮기기()
                 End If

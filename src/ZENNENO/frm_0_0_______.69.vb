@@ -8,12 +8,6 @@ Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
-    Private Shared Function SqlText(value As String) As String
-        ' Doubles single quotes so the value can sit inside a quoted SQL literal, e.g. O'Neil
-        ' becomes O''Neil.
-        Return Replace(value, "'", "''")
-    End Function
-
     ''' <summary>
     ''' Saves the one-touch call pickup value for the scope picked on screen, writes a log entry,
     ''' then pushes the change to drivers.

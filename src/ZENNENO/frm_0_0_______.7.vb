@@ -362,10 +362,10 @@ Partial Public Class frm_0_0대리점관리자용
             ' The panel is toggled only while g_강제배차버튼표출 is set. The Visible check keeps the grid
             ' from being narrowed or widened twice.
             If GlobalState.g_강제배차버튼표출 = True Then
-                If Me.get_ContentPanel2().Visible = True Then
+                If Me.ContentPanel2.Visible = True Then
                 Else
 
-                    Me.get_ContentPanel2().Visible = True
+                    Me.ContentPanel2.Visible = True
                     Me.picMaengjam().Visible = True
                     GetAccountGrid().Width = nW - 570
                 End If
@@ -378,9 +378,9 @@ Partial Public Class frm_0_0대리점관리자용
 
             If GlobalState.g_강제배차버튼표출 = False Then
             Else
-                If Me.get_ContentPanel2().Visible = True Then
+                If Me.ContentPanel2.Visible = True Then
 
-                    Me.get_ContentPanel2().Visible = False
+                    Me.ContentPanel2.Visible = False
                     Me.picMaengjam().Visible = False
                     GetAccountGrid().Width = nW
                 End If

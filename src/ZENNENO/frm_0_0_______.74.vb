@@ -47,7 +47,7 @@ Partial Class frm_0_0대리점관리자용
 
         GetNameLabel7().Text = _displayText
         GetDetailLabel2().Text = _displayText
-        get_ClockTimer().Start()
+        ClockTimer.Start()
         GetSearchPictureBox2().BringToFront()
 
         ' Stays True through setup and is cleared only after column widths are read and applied
@@ -271,7 +271,7 @@ Partial Class frm_0_0대리점관리자용
         DealerPanelImages.ImageSwitcher.UpdateOrderTypeImage()
 
         If AppGlobals.GlobalState.PermissionLevel = 2 Then
-            get_Panel6().Enabled = False
+            Panel6.Enabled = False
         Else
 
         End If
@@ -282,7 +282,7 @@ Partial Class frm_0_0대리점관리자용
 
         SkipColumnResize = False
 
-        _labelItems = {GetErrorLabel2(), GetDealerCodeLabel(), GetDealerNameLabel(), GetFooterLabel3(), GetHeaderLabel5(), GetSubtitleLabel3(), get_FooterLabel(), GetNoticeLabel2(), GetViewLabel()}
+        _labelItems = {GetErrorLabel2(), GetDealerCodeLabel(), GetDealerNameLabel(), GetFooterLabel3(), GetHeaderLabel5(), GetSubtitleLabel3(), FooterLabel, GetNoticeLabel2(), GetViewLabel()}
 
         ' Only designer-defined columns show when a data source is bound.
         GetColumnGrid().AutoGenerateColumns = False
@@ -371,7 +371,7 @@ Partial Class frm_0_0대리점관리자용
 
     Private Sub OnNoticeTimerTick(sender As Object, e As EventArgs)
         ' The refresh timer is stopped before the notice read and is not restarted here.
-        get_RefreshTimer().Stop()
+        RefreshTimer.Stop()
 
         공지읽어오기()
 

@@ -137,8 +137,6 @@ Partial Public Class frm_0_0대리점관리자용
 
     End Sub
 
-    Private Sub OnMaskInputRejected(ByVal sender As Object, ByVal e As MaskInputRejectedEventArgs)
-    End Sub
 
     Private Sub OnEndDateButtonClick(ByVal sender As Object, ByVal e As EventArgs)
         Call DatePickerHelper.PickDateIntoMaskedBox(FifthMaskedTextBox, StringTable.StringTable.GetResourceString(595802))

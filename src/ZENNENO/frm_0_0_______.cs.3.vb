@@ -7,10 +7,6 @@ Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits Form
 
-    Private Shared Function SqlText(value As String) As String
-        Return Replace(value, "'", "''")
-    End Function
-
     Private Sub AssignVirtualAccount(sender As Object, e As EventArgs)
 
         GlobalState.사용자암호 = ""

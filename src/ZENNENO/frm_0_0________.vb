@@ -15,7 +15,7 @@ Namespace ZENNENO
             S_조건 = ""
 
             FooterPanel().Enabled = True
-            get_Panel12().Enabled = True
+            Panel12.Enabled = True
             MainPanel().Enabled = True
 
             Dim S_검색조건 As String
@@ -318,13 +318,13 @@ Namespace ZENNENO
                     Exit Sub
                 End If
 
-                get_DealerGrid3().ClearSelection()
+                DealerGrid3.ClearSelection()
 
-                get_DealerGrid3().Rows(e.RowIndex).Selected = True
+                DealerGrid3.Rows(e.RowIndex).Selected = True
 
                 _previousRowIndex = e.RowIndex
 
-                If (_previousRowIndex < 0) Or (_previousRowIndex > get_DealerGrid3().RowCount + 1) Then
+                If (_previousRowIndex < 0) Or (_previousRowIndex > DealerGrid3.RowCount + 1) Then
                     Exit Sub
                 End If
 

@@ -134,7 +134,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' numeric rank.
         If GetAccountGrid().Rows(e.RowIndex).Cells("차량번호").Value = 1 And
        GetAccountGrid().Rows(e.RowIndex).Cells("직책").Value.ToString() < "간부" Then
-            get_FileMenuItem().Visible = True
+            FileMenuItem.Visible = True
             SearchMenuItem().Visible = False
             GetExportMenuItem().Visible = False
 
@@ -143,7 +143,7 @@ Partial Public Class frm_0_0대리점관리자용
             GetHelpMenuItem2().Visible = False
             GetExitMenuItem().Visible = False
         Else
-            get_FileMenuItem().Visible = False
+            FileMenuItem.Visible = False
         End If
 
         ' These two items are set the same way for every row.
@@ -299,30 +299,30 @@ Partial Public Class frm_0_0대리점관리자용
 
         GetTextBoxPhone().Text = ""
         GetTextBoxAddress().Text = ""
-        get_TextBox1().Text = ""
+        TextBox1.Text = ""
         GetTextBoxOwner().Text = ""
-        get_Label52().Text = ""
+        Label52.Text = ""
         GetNoteTextBox().Text = ""
 
         YearComboBox().Text = StringTable.StringTable.GetResourceString(767730)
-        get_ComboBox1().Text = StringTable.StringTable.GetResourceString(767740)
+        ComboBox1.Text = StringTable.StringTable.GetResourceString(767740)
 
-        get_ComboBox22().Text = StringTable.StringTable.GetResourceString(767750)
+        ComboBox22.Text = StringTable.StringTable.GetResourceString(767750)
         get_ComboBox32().Text = StringTable.StringTable.GetResourceString(767762)
 
         GetAutoCheckBox().Checked = False
 
-        get_ComboBox4().Text = StringTable.StringTable.GetResourceString(767776)
+        ComboBox4.Text = StringTable.StringTable.GetResourceString(767776)
 
         get_ComboBox5().Text = StringTable.StringTable.GetResourceString(767808)
-        get_TextBox1().Text = ""
+        TextBox1.Text = ""
 
         get_ComboBox7().Text = StringTable.StringTable.GetResourceString(767836)
-        get_TextBox3().Text = ""
+        TextBox3.Text = ""
 
 
         get_ComboBox6().Text = StringTable.StringTable.GetResourceString(767864)
-        get_TextBox2().Text = ""
+        TextBox2.Text = ""
 
         ' When the store is locked, the combo is fixed to the locked name and disabled so it
         ' cannot be changed.
@@ -350,7 +350,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         ' The check box is set only when RetryCount is 1. Otherwise it keeps its current state.
         If AppSettings.Defaults.RetryCount = 1 Then
-            get_CheckBox4().Checked = True
+            CheckBox4.Checked = True
 
         End If
 

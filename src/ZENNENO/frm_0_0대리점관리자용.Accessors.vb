@@ -1,0 +1,652 @@
+' The accessors that the files of this form call (GetXxx(), get_Xxx()) for its controls:
+' each returns the control that it stands for.
+Namespace ZENNENO
+Partial Public Class frm_0_0대리점관리자용
+
+    Friend Function GetAccountGrid() As DataGridView
+        Return accountGrid
+    End Function
+    Friend Function GetActionButton4() As Button
+        Return ActionButton4
+    End Function
+    Friend Function GetActiveCheck() As CheckBox
+        Return ActiveCheck
+    End Function
+    Friend Function GetActiveCheckBox12() As CheckBox
+        Return ActiveCheckBox12
+    End Function
+    Friend Function GetActiveCheckBox3() As CheckBox
+        Return activeCheckBox3
+    End Function
+    Friend Function GetActiveCheckBox4() As CheckBox
+        Return activeCheckBox4
+    End Function
+    Friend Function GetActiveCheckBox5() As CheckBox
+        Return activeCheckBox5
+    End Function
+    Friend Function GetActiveCheckBox6() As CheckBox
+        Return ActiveCheckBox6
+    End Function
+    Friend Function GetActiveCheckBox9() As CheckBox
+        Return ActiveCheckBox9
+    End Function
+    Friend Function GetAmountInput() As NumberInputControl.NumberInput
+        Return AmountInput
+    End Function
+    Friend Function GetAmountInput2() As NumberInputControl.NumberInput
+        Return AmountInput2
+    End Function
+    Friend Function GetAmountInput3() As NumberInputControl.NumberInput
+        Return AmountInput3
+    End Function
+    Friend Function GetAmountLabel() As Label
+        Return AmountLabel
+    End Function
+    Friend Function GetApprovedCheckBox() As CheckBox
+        Return ApprovedCheckBox
+    End Function
+    Friend Function GetApprovedCheckBox2() As CheckBox
+        Return ApprovedCheckBox2
+    End Function
+    Friend Function GetAutoCheckBox() As CheckBox
+        Return autoCheckBox
+    End Function
+    Friend Function GetAutoRefreshCheckBox() As CheckBox
+        Return autoRefreshCheckBox
+    End Function
+    Friend Function GetAutoSaveCheckBox() As CheckBox
+        Return autoSaveCheckBox
+    End Function
+    Friend Function GetBalanceInput() As NumberInputControl.NumberInput
+        Return BalanceInput
+    End Function
+    Friend Function GetBarcodePicture() As PictureBox
+        Return barcodePicture
+    End Function
+    Friend Function GetButton01() As Button
+        Return Button01
+    End Function
+    Friend Function GetCancelButton11() As Button
+        Return CancelButton11
+    End Function
+    Friend Function GetCaptionLabel2() As Label
+        Return CaptionLabel2
+    End Function
+    Friend Function GetCategoryComboBox() As ComboBox
+        Return categoryComboBox
+    End Function
+    Friend Function GetCheckBox1() As CheckBox
+        Return CheckBox1
+    End Function
+    Friend Function GetCheckBox22() As CheckBox
+        Return CheckBox22
+    End Function
+    Friend Function GetCheckBox23() As CheckBox
+        Return CheckBox23
+    End Function
+    Friend Function GetCheckBox42() As CheckBox
+        Return CheckBox42
+    End Function
+    Friend Function GetCheckBoxActive() As CheckBox
+        Return checkBoxActive
+    End Function
+    Friend Function GetCheckBoxAll() As CheckBox
+        Return checkBoxAll
+    End Function
+    Friend Function GetCheckBoxOne() As CheckBox
+        Return CheckBoxOne
+    End Function
+    Friend Function GetCheckBoxTwelve() As CheckBox
+        Return CheckBoxTwelve
+    End Function
+    Friend Function GetCheckBoxTwo() As CheckBox
+        Return CheckBoxTwo
+    End Function
+    Friend Function GetClockTimer() As Timer
+        Return ClockTimer
+    End Function
+    Friend Function GetClosePictureBox() As PictureBox
+        Return closePictureBox
+    End Function
+    Friend Function GetComboBox12() As ComboBox
+        Return ComboBox12
+    End Function
+    Friend Function GetComboBoxAgency() As ComboBox
+        Return comboBoxAgency
+    End Function
+    Friend Function GetComboBoxRegion() As ComboBox
+        Return comboBoxRegion
+    End Function
+    Friend Function GetConfirmPicture() As PictureBox
+        Return confirmPicture
+    End Function
+    Friend Function GetContentPanel() As Panel
+        Return ContentPanel
+    End Function
+    Friend Function GetContractCheckBox() As CheckBox
+        Return ContractCheckBox
+    End Function
+    Friend Function GetDataGrid() As DataGridView
+        Return dataGrid
+    End Function
+    Friend Function GetDateLabel3() As Label
+        Return DateLabel3
+    End Function
+    Friend Function GetDateLabel5() As Label
+        Return dateLabel5
+    End Function
+    Friend Function GetDealerCodeLabel() As Label
+        Return dealerCodeLabel
+    End Function
+    Friend Function GetDealerComboBox() As ComboBox
+        Return dealerComboBox
+    End Function
+    Friend Function GetDealerComboBox2() As ComboBox
+        Return DealerComboBox2
+    End Function
+    Friend Function GetDealerComboBox4() As ComboBox
+        Return DealerComboBox4
+    End Function
+    Friend Function GetDealerGrid() As DataGridView
+        Return dealerGrid
+    End Function
+    Friend Function GetDealerGrid2() As DataGridView
+        Return DealerGrid2
+    End Function
+    Friend Function GetDealerGrid3() As DataGridView
+        Return DealerGrid3
+    End Function
+    Friend Function GetDealerGrid4() As DataGridView
+        Return dealerGrid4
+    End Function
+    Friend Function GetDealerNameLabel() As Label
+        Return dealerNameLabel
+    End Function
+    Friend Function GetDefaultCheckBox() As CheckBox
+        Return defaultCheckBox
+    End Function
+    Friend Function GetDeleteButton2() As Button
+        Return deleteButton2
+    End Function
+    Friend Function GetDetailPanel() As Panel
+        Return DetailPanel
+    End Function
+    Friend Function GetDiscountCheckBox() As CheckBox
+        Return DiscountCheckBox
+    End Function
+    Friend Function GetDiscountInput2() As NumberInputControl.NumberInput
+        Return DiscountInput2
+    End Function
+    Friend Function GetEditMenuItem() As ToolStripMenuItem
+        Return EditMenuItem
+    End Function
+    Friend Function GetEmptyLabel() As Label
+        Return emptyLabel
+    End Function
+    Friend Function GetEnableAlertCheckBox() As CheckBox
+        Return EnableAlertCheckBox
+    End Function
+    Friend Function GetEnableCheckBox() As CheckBox
+        Return enableCheckBox
+    End Function
+    Friend Function GetEnabledCheckBox() As CheckBox
+        Return EnabledCheckBox
+    End Function
+    Friend Function GetEnabledCheckBox2() As CheckBox
+        Return EnabledCheckBox2
+    End Function
+    Friend Function GetErrorLabel2() As Label
+        Return errorLabel2
+    End Function
+    Friend Function GetExitMenuItem() As ToolStripMenuItem
+        Return ExitMenuItem
+    End Function
+    Friend Function GetExportCheckBox2() As CheckBox
+        Return ExportCheckBox2
+    End Function
+    Friend Function GetExportCheckBox3() As CheckBox
+        Return ExportCheckBox3
+    End Function
+    Friend Function GetExportMenuItem() As ToolStripMenuItem
+        Return ExportMenuItem
+    End Function
+    Friend Function GetFifthCheckBox() As CheckBox
+        Return fifthCheckBox
+    End Function
+    Friend Function GetFifthPicture() As PictureBox
+        Return fifthPicture
+    End Function
+    Friend Function GetFifthTextBox() As TextBox
+        Return fifthTextBox
+    End Function
+    Friend Function GetFileMenuItem() As ToolStripMenuItem
+        Return FileMenuItem
+    End Function
+    Friend Function GetFilterCombo() As ComboBox
+        Return filterCombo
+    End Function
+    Friend Function GetFilterPanel3() As Panel
+        Return filterPanel3
+    End Function
+    Friend Function GetFilterTextBox() As TextBox
+        Return FilterTextBox
+    End Function
+    Friend Function GetFirstComboBox() As ComboBox
+        Return firstComboBox
+    End Function
+    Friend Function GetFirstPicture() As PictureBox
+        Return firstPicture
+    End Function
+    Friend Function GetFirstTextBox() As TextBox
+        Return firstTextBox
+    End Function
+    Friend Function GetFooterLabel() As Label
+        Return FooterLabel
+    End Function
+    Friend Function GetFooterLabel2() As Label
+        Return FooterLabel2
+    End Function
+    Friend Function GetFooterLabel3() As Label
+        Return footerLabel3
+    End Function
+    Friend Function GetFooterPanel3() As Panel
+        Return footerPanel3
+    End Function
+    Friend Function GetFooterPanel6() As Panel
+        Return FooterPanel6
+    End Function
+    Friend Function GetFourthPanel() As Panel
+        Return fourthPanel
+    End Function
+    Friend Function GetFourthPicture() As PictureBox
+        Return fourthPicture
+    End Function
+    Friend Function GetFourthTextBox() As TextBox
+        Return fourthTextBox
+    End Function
+    Friend Function GetGridContextMenu() As ContextMenuStrip
+        Return gridContextMenu
+    End Function
+    Friend Function GetGridPanel2() As Panel
+        Return GridPanel2
+    End Function
+    Friend Function GetGridResults() As DataGridView
+        Return gridResults
+    End Function
+    Friend Function GetHeaderLabel() As Label
+        Return HeaderLabel
+    End Function
+    Friend Function GetHeaderLabel2() As Label
+        Return HeaderLabel2
+    End Function
+    Friend Function GetHeaderLabel5() As Label
+        Return HeaderLabel5
+    End Function
+    Friend Function GetHelpMenuItem() As ToolStripMenuItem
+        Return HelpMenuItem
+    End Function
+    Friend Function GetHelpPictureBox() As PictureBox
+        Return helpPictureBox
+    End Function
+    Friend Function GetHistoryGrid2() As DataGridView
+        Return HistoryGrid2
+    End Function
+    Friend Function GetInactiveCheckBox() As CheckBox
+        Return InactiveCheckBox
+    End Function
+    Friend Function GetItemGrid() As DataGridView
+        Return ItemGrid
+    End Function
+    Friend Function GetLabelTotal() As Label
+        Return labelTotal
+    End Function
+    Friend Function GetLoadWorker() As System.ComponentModel.BackgroundWorker
+        Return loadWorker
+    End Function
+    Friend Function GetLogoPictureBox() As PictureBox
+        Return logoPictureBox
+    End Function
+    Friend Function GetLogoPictureBox2() As PictureBox
+        Return logoPictureBox2
+    End Function
+    Friend Function GetMainGroupBox() As GroupBox
+        Return mainGroupBox
+    End Function
+    Friend Function GetMainPanel2() As Panel
+        Return mainPanel2
+    End Function
+    Friend Function GetMainPanel3() As Panel
+        Return mainPanel3
+    End Function
+    Friend Function GetMainTabControl() As TabControl
+        Return MainTabControl
+    End Function
+    Friend Function GetMarkCheckBox() As CheckBox
+        Return markCheckBox
+    End Function
+    Friend Function GetMaskedTextBoxAccount() As MaskedTextBox
+        Return maskedTextBoxAccount
+    End Function
+    Friend Function GetMaskedTextBoxDate() As MaskedTextBox
+        Return maskedTextBoxDate
+    End Function
+    Friend Function GetMemoTextBox() As RichTextBox
+        Return memoTextBox
+    End Function
+    Friend Function GetMenuItem12() As ToolStripMenuItem
+        Return MenuItem12
+    End Function
+    Friend Function GetMonthComboBox() As ComboBox
+        Return monthComboBox
+    End Function
+    Friend Function GetMonthlyCheckBox() As CheckBox
+        Return MonthlyCheckBox
+    End Function
+    Friend Function GetNameHintBox() As TextBoxHint
+        Return nameHintBox
+    End Function
+    Friend Function GetNameLabel7() As Label
+        Return nameLabel7
+    End Function
+    Friend Function GetNameTextBox2() As TextBox
+        Return nameTextBox2
+    End Function
+    Friend Function GetNoteLabel() As Label
+        Return NoteLabel
+    End Function
+    Friend Function GetNoteTextBox() As TextBox
+        Return NoteTextBox
+    End Function
+    Friend Function GetNoticeLabel2() As Label
+        Return noticeLabel2
+    End Function
+    Friend Function GetNoticeLabel3() As Label
+        Return NoticeLabel3
+    End Function
+    Friend Function GetNumberInput01() As NumberInputControl.NumberInput
+        Return NumberInput01
+    End Function
+    Friend Function GetNumberInput02() As NumberInputControl.NumberInput
+        Return NumberInput02
+    End Function
+    Friend Function GetNumberInput03() As NumberInputControl.NumberInput
+        Return NumberInput03
+    End Function
+    Friend Function GetNumberInput04() As NumberInputControl.NumberInput
+        Return NumberInput04
+    End Function
+    Friend Function GetNumberInput1() As NumberInputControl.NumberInput
+        Return NumberInput1
+    End Function
+    Friend Function GetNumberInputAmount() As NumberInputControl.NumberInput
+        Return numberInputAmount
+    End Function
+    Friend Function GetPanel01() As Panel
+        Return Panel01
+    End Function
+    Friend Function GetPanel12() As Panel
+        Return Panel12
+    End Function
+    Friend Function GetPanelContent() As Panel
+        Return panelContent
+    End Function
+    Friend Function GetPhoneMaskBox() As MaskedTextBox
+        Return PhoneMaskBox
+    End Function
+    Friend Function GetPrintCheckBox() As CheckBox
+        Return printCheckBox
+    End Function
+    Friend Function GetPrintCheckBox2() As CheckBox
+        Return PrintCheckBox2
+    End Function
+    Friend Function GetPrintMenuItem2() As ToolStripMenuItem
+        Return printMenuItem2
+    End Function
+    Friend Function GetPrintPictureBox() As PictureBox
+        Return printPictureBox
+    End Function
+    Friend Function GetQuantityInput() As NumberInputControl.NumberInput
+        Return quantityInput
+    End Function
+    Friend Function GetQuantityInput5() As NumberInputControl.NumberInput
+        Return QuantityInput5
+    End Function
+    Friend Function GetQuantityInput9() As NumberInputControl.NumberInput
+        Return quantityInput9
+    End Function
+    Friend Function GetRateInput() As NumberInputControl.NumberInput
+        Return RateInput
+    End Function
+    Friend Function GetReadOnlyCheckBox3() As CheckBox
+        Return ReadOnlyCheckBox3
+    End Function
+    Friend Function GetRefreshTimer() As Timer
+        Return RefreshTimer
+    End Function
+    Friend Function GetRefreshTimer2() As Timer
+        Return refreshTimer2
+    End Function
+    Friend Function GetRefreshTimer4() As Timer
+        Return refreshTimer4
+    End Function
+    Friend Function GetRefreshTimer6() As Timer
+        Return refreshTimer6
+    End Function
+    Friend Function GetRegionComboBox() As ComboBox
+        Return regionComboBox
+    End Function
+    Friend Function GetRegionComboBox5() As ComboBox
+        Return regionComboBox5
+    End Function
+    Friend Function GetRegionLabel() As Label
+        Return regionLabel
+    End Function
+    Friend Function GetReloadTimer() As Timer
+        Return reloadTimer
+    End Function
+    Friend Function GetRemarksHint() As TextBoxHint
+        Return remarksHint
+    End Function
+    Friend Function GetRemarksTextBox2() As TextBox
+        Return remarksTextBox2
+    End Function
+    Friend Function GetReportCheckBox() As CheckBox
+        Return ReportCheckBox
+    End Function
+    Friend Function GetResultsGrid() As DataGridView
+        Return resultsGrid
+    End Function
+    Friend Function GetReturnCheckBox() As CheckBox
+        Return ReturnCheckBox
+    End Function
+    Friend Function GetSaveButton() As Button
+        Return SaveButton
+    End Function
+    Friend Function GetSaveButton7() As Button
+        Return saveButton7
+    End Function
+    Friend Function GetSaveWorker() As System.ComponentModel.BackgroundWorker
+        Return saveWorker
+    End Function
+    Friend Function GetSearchButton() As Button
+        Return SearchButton
+    End Function
+    Friend Function GetSearchHintBox() As TextBoxHint
+        Return searchHintBox
+    End Function
+    Friend Function GetSearchMenuItem() As ToolStripMenuItem
+        Return SearchMenuItem
+    End Function
+    Friend Function GetSearchPictureBox2() As PictureBox
+        Return searchPictureBox2
+    End Function
+    Friend Function GetSearchTextBox() As TextBox
+        Return searchTextBox
+    End Function
+    Friend Function GetSearchTextBox2() As TextBox
+        Return searchTextBox2
+    End Function
+    Friend Function GetSearchTextBox3() As TextBox
+        Return searchTextBox3
+    End Function
+    Friend Function GetSecondCheckBox() As CheckBox
+        Return secondCheckBox
+    End Function
+    Friend Function GetSecondComboBox() As ComboBox
+        Return secondComboBox
+    End Function
+    Friend Function GetSecondPicture() As PictureBox
+        Return secondPicture
+    End Function
+    Friend Function GetSelectAllCheckBox() As CheckBox
+        Return selectAllCheckBox
+    End Function
+    Friend Function GetSeventhPicture() As PictureBox
+        Return seventhPicture
+    End Function
+    Friend Function GetShippingCheckBox() As CheckBox
+        Return ShippingCheckBox
+    End Function
+    Friend Function GetShowAllCheckBox() As CheckBox
+        Return ShowAllCheckBox
+    End Function
+    Friend Function GetShowHiddenCheckBox() As CheckBox
+        Return showHiddenCheckBox
+    End Function
+    Friend Function GetShowInactiveCheckBox() As CheckBox
+        Return showInactiveCheckBox
+    End Function
+    Friend Function GetSidePanel() As Panel
+        Return sidePanel
+    End Function
+    Friend Function GetSidePanel3() As Panel
+        Return SidePanel3
+    End Function
+    Friend Function GetSixthCheckBox() As CheckBox
+        Return sixthCheckBox
+    End Function
+    Friend Function GetSixthPicture() As PictureBox
+        Return sixthPicture
+    End Function
+    Friend Function GetSortComboBox() As ComboBox
+        Return SortComboBox
+    End Function
+    Friend Function GetStatusComboBox() As ComboBox
+        Return statusComboBox
+    End Function
+    Friend Function GetStatusComboBox3() As ComboBox
+        Return StatusComboBox3
+    End Function
+    Friend Function GetStatusLabel10() As Label
+        Return statusLabel10
+    End Function
+    Friend Function GetStatusLabel5() As Label
+        Return statusLabel5
+    End Function
+    Friend Function GetStatusTimer() As Timer
+        Return statusTimer
+    End Function
+    Friend Function GetSubtitleLabel() As Label
+        Return subtitleLabel
+    End Function
+    Friend Function GetSummaryGrid() As DataGridView
+        Return summaryGrid
+    End Function
+    Friend Function GetTaxCheckBox2() As CheckBox
+        Return TaxCheckBox2
+    End Function
+    Friend Function GetTaxCheckBox3() As CheckBox
+        Return TaxCheckBox3
+    End Function
+    Friend Function GetTaxCheckBox4() As CheckBox
+        Return TaxCheckBox4
+    End Function
+    Friend Function GetTextBoxAddress() As TextBox
+        Return textBoxAddress
+    End Function
+    Friend Function GetTextBoxCode() As TextBox
+        Return textBoxCode
+    End Function
+    Friend Function GetTextBoxEmail() As TextBox
+        Return textBoxEmail
+    End Function
+    Friend Function GetTextBoxName() As TextBox
+        Return textBoxName
+    End Function
+    Friend Function GetTextBoxOwner() As TextBox
+        Return textBoxOwner
+    End Function
+    Friend Function GetTextBoxPhone() As TextBox
+        Return textBoxPhone
+    End Function
+    Friend Function GetTextBoxRemark() As TextBox
+        Return textBoxRemark
+    End Function
+    Friend Function GetTextBoxSearch() As TextBox
+        Return textBoxSearch
+    End Function
+    Friend Function GetThirdTextBox() As TextBox
+        Return thirdTextBox
+    End Function
+    Friend Function GetTitleLabel2() As Label
+        Return titleLabel2
+    End Function
+    Friend Function GetTitleLabel4() As Label
+        Return titleLabel4
+    End Function
+    Friend Function GetToolbarPanel() As Panel
+        Return ToolbarPanel
+    End Function
+    Friend Function GetToolbarPanel2() As Panel
+        Return toolbarPanel2
+    End Function
+    Friend Function GetToolbarPanel4() As Panel
+        Return ToolbarPanel4
+    End Function
+    Friend Function GetTotalInput() As NumberInputControl.NumberInput
+        Return TotalInput
+    End Function
+    Friend Function GetTotalLabel() As Label
+        Return TotalLabel
+    End Function
+    Friend Function GetTotalLabel3() As Label
+        Return TotalLabel3
+    End Function
+    Friend Function GetTotalLabel6() As Label
+        Return TotalLabel6
+    End Function
+    Friend Function GetTypeComboBox() As ComboBox
+        Return typeComboBox
+    End Function
+    Friend Function GetTypeComboBox2() As ComboBox
+        Return TypeComboBox2
+    End Function
+    Friend Function GetUserLabel() As Label
+        Return userLabel
+    End Function
+    Friend Function GetValueLabel() As Label
+        Return ValueLabel
+    End Function
+    Friend Function GetValueLabel3() As Label
+        Return valueLabel3
+    End Function
+    Friend Function GetViewComboBox() As ComboBox
+        Return viewComboBox
+    End Function
+    Friend Function GetViewLabel() As Label
+        Return viewLabel
+    End Function
+    Friend Function GetViewMenuItem() As ToolStripMenuItem
+        Return ViewMenuItem
+    End Function
+    Friend Function GetVisibleCheckBox() As CheckBox
+        Return VisibleCheckBox
+    End Function
+    Friend Function GetWeeklyCheckBox() As CheckBox
+        Return WeeklyCheckBox
+    End Function
+    Friend Function GetYearComboBox() As ComboBox
+        Return YearComboBox
+    End Function
+End Class
+End Namespace
