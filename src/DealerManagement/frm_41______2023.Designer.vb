@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_41_퀵심부름_2023
     Inherits System.Windows.Forms.Form
 

@@ -1,51 +1,21 @@
 Imports System.Data.SqlClient
 Imports DealerManagement.ResourceStrings.StringLookup
 
-Namespace DealerManagement
+Namespace ZENNENO
     Partial Public Class frm_41_퀵심부름_2023
         Inherits Form
 
-        Private _lastSearchText As String
-        Private CustomerListIndex As Integer
-        Private IndexValue12 As Integer
-        Private IndexValue13 As Integer
         Private DataTable6 As DataTable
         Private SqlAdapter6 As SqlDataAdapter
-        Private IndexValue14 As Integer
-        Private DepartureAddress As String
-        Private DeliveryPhone As String
         Private DepartureMapX As String
-        Private ClientName As String
-        Private CargoWeight As String
-        Private CargoSize As String
-        Private AreaFilter As String
-        Private DestinationLatitude As String
-        Private DestinationLongitude As String
-        Private CountValue8 As Long
         Private SavedClientName As String
-        Private SavedCargoWeight As String
         Private SavedCargoSize As String
-        Private SavedScheduledTime As String
-        Private SavedPickupTime As String
         Private SavedDestinationLongitude As String
         Private SavedCustomerNumber As Long
-        Private DeliveryTime As String
-        Private DeliveryLocation As String
         Private DestinationOffice As String
-        Private ContactName As String
-        Private DestinationLongitude2 As String
-        Private ContactPhone As String
-        Private CountValue11 As Long
-        Private SavedPromoCode As String
-        Private SavedInsuranceOption As String
-        Private SavedCouponCode As String
         Private SavedContactName As String
-        Private SavedRiderRequest As String
-        Private SavedContactPhone As String
-        Private CountValue12 As Long
         Private DataTable7 As DataTable
         Private SqlAdapter7 As SqlDataAdapter
-        Private FlagValue19 As Boolean
 
         ''' <summary>
         ''' 콜 조회시 검색 어두 출발 /도착 기사전체 다른 기사 포함 검색

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
 

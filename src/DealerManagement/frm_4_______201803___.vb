@@ -11,7 +11,7 @@ Imports System.ComponentModel
 Imports System.Drawing.Text
 Imports System.Runtime.InteropServices
 
-Namespace DealerManagement
+Namespace ZENNENO
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
@@ -266,7 +266,6 @@ Partial Public Class frm_4_대리점주문_201803_통합
     ''' Shared, so all instances of this form read and write the same text. It keeps its value after
     ''' a form closes until something assigns it again.
     ''' </summary>
-    Public Shared sPolygonXmlStore As String
 
     ''' <summary>
     ''' String fields start as Nothing. Len and VB string comparison treat Nothing as zero length,

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_대리점_상점_주문위치변경_2016통합
     Inherits System.Windows.Forms.Form
 

@@ -1,24 +1,12 @@
 Imports AppGlobals
 Imports App.Configuration
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Inherits System.Windows.Forms.Form
 
-    Private IsSearchSuppressed As Boolean
-    Private IsComboUpdating As Boolean
-    Private _lastSearchText As String
-    Private _destinationCode As String
-    Private _isArchived As Boolean
     Private _mapBrowser As System.Windows.Forms.WebBrowser
-    Private LastSearchAddress As String
-    Private ResolvedAddress As String
-    Private _inputMode As Integer
     Private OriginCoordinate As String
-    Private CityCode As String
-    Private DetailAddress As String
-    Private DestinationCoordinate As String
-    Private _isAddressValid As Boolean
 
 
     Public Sub 초기지도그리기준비()

@@ -4,15 +4,6 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
 
-    Private _dongDataTable As DataTable
-    Private _dongDataAdapter As System.Data.SqlClient.SqlDataAdapter
-    Private GridRowCount As Integer
-    Private _isCancelled As Boolean
-    Private _browser As WebBrowser
-    Private StoreMode As Integer
-    Private _exceptionRowCount As Integer
-    Private _exceptionTable As DataTable
-    Private _exceptionAdapter As System.Data.SqlClient.SqlDataAdapter
 
     Public Sub 해당동_예외지역_DB_읽기()
         '-----------------------------------------------------------------

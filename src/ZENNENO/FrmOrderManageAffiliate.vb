@@ -3,7 +3,6 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Inherits System.Windows.Forms.Form
 
     'Windows Form 디자이너에 필요합니다.
-    Dim _components As System.ComponentModel.IContainer
 
     ''' <summary>
     ''' VB array bounds are upper indexes, so each "MaskAll - 1" array holds 21 slots, indexes 0 to

@@ -6,9 +6,6 @@ Namespace ZENNENO
     Partial Public Class frm_4_대리점주문_201803_통합
         Inherits Form
 
-        Dim _agencyCode As String
-        Dim _monthCallCount As Integer
-        Dim _todayCallCount As Integer
 
         Public Sub 요금제_대리점_지정요금제인경우_거리계산_요금표시()
 

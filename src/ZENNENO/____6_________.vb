@@ -6,19 +6,7 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
 
-    Dim Latitude As String
-    Dim Longitude As String
-    Dim _distanceText As String
-    Dim _cardSelectionCancelled As Boolean
-    Dim ResultCount As Long
-    Dim _mapLatitude As String
-    Dim _mapLongitude As String
     Dim _distanceFlag As Boolean
-    Dim _isClosing As Boolean
-    Dim IsSearchMatched As Boolean
-    Dim _contactPhone As String
-    Dim _contactEmail As String
-    Dim IsItemSelected As Boolean
 
     ''' <summary>
     ''' COM-visible so the embedded map page's script can call these methods by name. Renaming or

@@ -11,11 +11,7 @@ Partial Public Class frm_41_퀵심부름_2023
     Private DeliveryAddress As String
     Private SavedDeliveryAddress As String
     Private SavedFeeSummary As String
-    Private SavedClientName As String
-    Private SavedCargoSize As String
-    Private SavedDestinationLongitude As String
     Private CouponCode As String
-    Private SavedContactName As String
 
     ''' <summary>
     ''' Snapshots the current order into the Saved* fields. Strings are immutable, so later button

@@ -393,8 +393,6 @@ Partial Class frm_41_퀵심부름_2023
 #Region "*** 심부름 고객 검색로직 ***"
     Private DataTable5 As System.Data.DataTable
 
-    Private DataTable6 As System.Data.DataTable
-    Private SqlAdapter6 As System.Data.SqlClient.SqlDataAdapter
 #End Region
 
 #Region "*** 변수 AREA *** "
@@ -405,8 +403,6 @@ Partial Class frm_41_퀵심부름_2023
     Private TextValue26 As String
     Private TextValue27 As String
 
-    Private DataTable7 As System.Data.DataTable                          '// 도착지 고객명 콤보박스 바인딩용 
-    Private SqlAdapter7 As System.Data.SqlClient.SqlDataAdapter
 
     Private DataTable8 As System.Data.DataTable                    '// 도착지 고객명 콤보박스 바인딩용 (03.36)
     Private SqlAdapter8 As System.Data.SqlClient.SqlDataAdapter

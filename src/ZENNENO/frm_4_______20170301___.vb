@@ -2,7 +2,6 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits Form
 
-    Private _isDirectEntryAllowed As Boolean
 
     Private Sub OnStoreGridCellClick(sender As Object, e As DataGridViewCellEventArgs)
     End Sub

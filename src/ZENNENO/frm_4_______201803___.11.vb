@@ -8,9 +8,6 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
 
-    Private Const ExtraButtonIndex As Integer = 32
-    Private _menuButtons As Button()
-    Private Const ReservedButtonIndex As Integer = 22
     Private _distanceMode As Boolean
     Private 효력발생지역이름 As String
     Private 지역구분 As String

@@ -4,12 +4,6 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
 
-    Dim PreviousIndex As Integer
-    Dim IsInitialized As Boolean
-    Dim SortMode As Integer
-    Dim DeliveryDelay As Integer
-    Dim AreaTable As System.Data.DataTable
-    Dim AreaAdapter As System.Data.SqlClient.SqlDataAdapter
     Dim DestinationAddress As String
 
     Public Sub 배달가능지역넣기_거리요금제()

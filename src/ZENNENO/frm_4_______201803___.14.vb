@@ -3,10 +3,6 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits Form
 
-    Dim _agentTable As DataTable
-    Dim _agentAdapter As SqlDataAdapter
-    Dim _dongTable As DataTable
-    Dim _dongAdapter As SqlDataAdapter
 
     Sub 할증상태점검하기상점방식(ByVal S_현재시간 As String, ByVal I_금액계산 As Integer, ByRef PB_동읽기 As Boolean)
         Dim I_원금액 As Long

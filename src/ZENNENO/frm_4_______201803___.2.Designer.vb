@@ -2,18 +2,10 @@ Namespace ZENNENO
 Partial Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents saveButton As System.Windows.Forms.Button
     Friend WithEvents cancelButton As System.Windows.Forms.Button
-    Friend WithEvents printButton As System.Windows.Forms.Button
-    Friend WithEvents exportButton As System.Windows.Forms.Button
-    Friend WithEvents addButton As System.Windows.Forms.Button
-    Friend WithEvents deleteButton As System.Windows.Forms.Button
-    Friend WithEvents confirmButton As System.Windows.Forms.Button
     Friend WithEvents closeButton As System.Windows.Forms.Button
-    Friend WithEvents refreshButton As System.Windows.Forms.Button
     Friend WithEvents allowDiscountCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents includeTaxCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents resetButton As System.Windows.Forms.Button
     Friend WithEvents orderGrid As System.Windows.Forms.DataGridView
     Friend WithEvents mainPanel As System.Windows.Forms.Panel
     Friend WithEvents statusAllRadio As System.Windows.Forms.RadioButton

@@ -35,7 +35,6 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
     Shared sPolygonXmlStore As String = ""
 
-    Shared dbg_주소직접검색2019_2020 As dbg_주소직접검색2019_2020 = Nothing
 
     ''' <summary>
     ''' Builds a fixed 25-character code from "address：coordinate", split on the full-width colon.

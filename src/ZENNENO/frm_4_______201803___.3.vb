@@ -8,11 +8,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
     '--------------------------------------------------------------
     '대리점 정산을 위한것
 
-    Private _dealerRowCount As Integer
-    Private _orderTable As DataTable
     Private G_전체_DataAdapter As SqlDataAdapter
-    Private _currentTimeText As String
-    Private _currentDate As String
 
     '시작금액, 종료금액, 콜당금액
 

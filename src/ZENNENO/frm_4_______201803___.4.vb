@@ -4,12 +4,6 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
 
-    Dim _favoriteAddressTable As DataTable
-    Dim _favoriteAddressAdapter As SqlClient.SqlDataAdapter
-    Dim _businessStartMinute As Integer
-    Dim _businessEndHour As Integer
-    Dim _businessEndMinute As Integer
-    Dim _businessCloseFlag As Integer
 
     Public Sub 충전금액환불()
         If AppSettings.Defaults.RetryCount = 1 Then

@@ -2,7 +2,6 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
 
-    Private _favoriteAddressId As Integer
 
     ''' <summary>
     ''' Takes the district text from the dealer combo and strips one trailing marker and one

@@ -4,8 +4,6 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits Form
 
-    Dim _areaTable As DataTable
-    Dim _dataAdapter As SqlDataAdapter
 
     Sub 동선택_후_배달가능지역선택표시하기2015()
         '▶ 상위에 이미 정확한 동을 클릭하였고, 하위주소에서 다시검색할 경우 여기 로직에 들어 온다.

@@ -30,6 +30,5 @@ Partial Class frm_4_대리점주문_201803_통합
     Friend WithEvents DealerButton26 As System.Windows.Forms.Button
     Friend WithEvents DealerButton27 As System.Windows.Forms.Button
     Friend WithEvents DealerButton28 As System.Windows.Forms.Button
-    Friend WithEvents searchButton As System.Windows.Forms.Button
 End Class
 End Namespace

@@ -6,141 +6,14 @@ Partial Public Class frm_4_대리점주문_201803_통합
 	Inherits System.Windows.Forms.Form
 
 	'Windows Form 디자이너에 필요합니다.
-	Private _components As System.ComponentModel.IContainer
 
-	Private Const OilButtonIndex As Integer = 21
 
-	Private InitialConsonants() As String
-	Private _koreanGroupLabels() As String
-	Private _isLoadingData As Boolean
-	Private _searchText As String
-	Private _receiptNumber As String
-	Private ZoneFare As Long
-	Private _taxAmount As Long
-	Private _deliveryAddress As String
-	Private PreviousDistance As Long
-	Private _isConfirmed As Boolean
-	Private _isReadOnly As Boolean
-	Private _rowIndex As Integer
-	Private _columnIndex As Integer
-	Private _pageNumber As Integer
-	Private _pageCount As Integer
-	Private SearchPageIndex As Integer
-	Private _destinationConfirmed As Boolean
 	Private _originConfirmed As Boolean
-	Private _elapsedTicks As Long
-	Private _columnHeaders() As String
-	Private _columnFormats() As String
-	Private _categoryLabels() As String
-	Private _currentRecord As Global.AppSession.CommissionState.PayoutRecord
-	Private _agentCodeMain As Integer
-	Private _agentCodeSub As Integer
-	Private _isTaxIncluded As Boolean
-	Private _discountRate As Integer
-	Private _isPrinting As Boolean
-	Private ZoneRateCount As Integer
-	Private _businessStartHour As Integer
-	Private CurrentIndex As Integer
-	Private _cardOptionEnabled As Boolean
 	Private _cardOptionChanged As Boolean
-	Private _callStep As Integer
-	Private _quantityBuffer() As Integer
-	Private _priceBuffer() As Integer
-	Private _amountBuffer() As Integer
-	Private _isGridReady As Boolean
 	Private _isGridLoading As Boolean
-	Private _headerGrid(,) As String
-	Private _cardPaymentDone As Boolean
-	Private _delayMinutesSaved As Integer
-	Private IsSearchMode As Boolean
-	Private _isDeleting As Boolean
-	Private _shipmentCount As Integer
-	Private _acceptedCount As Integer
-	Private _warehouseCode As Integer
-	Private ScreenMode As Integer
-	Private _addressMode As Integer
-	Private _isCardCall As Boolean
-	Private _hasCredit As Boolean
-	Private _isRegistered As Boolean
-	Private _creditLimit As Long
-	Private _balance As Long
-	Private IsCancelRequested As Boolean
-	Private _deliveryAreaPending As Boolean
-	Private _isInvoiced As Boolean
-	Private _isEnabled As Boolean
-	Private _priority As Integer
-	Private _isPosted As Boolean
-	Private LastAddressText As String
 	Private _lastMemoText As String
-	Private _remarks As String
-	Private _carrier As String
-	Private _zipCode As String
-	Private _cashAmount As Long
-	Private _grossAmount As Long
-	Private _creditAmount As Long
-	Private _lineCount As Integer
-	Private _isDraft As Boolean
-	Private _isReserved As Boolean
-	Private _exceptionListLoaded As Boolean
-	Private _isUrgent As Boolean
-	Private _isGift As Boolean
-	Private _isExported As Boolean
-	Private _exportFormat As Integer
-	Private IsMapInitialized As Boolean
-	Private _splitQuantities() As Integer
-	Private _isMailSent As Boolean
-	Private _mailSubject As String
-	Private _mailBody As String
-	Private _isQuoteIssued As Boolean
-	Private _quoteNumber As Integer
-	Private _quoteTotal As Long
-	Private _additionalInputMode As Integer
-	Private _isRevised As Boolean
-	Private _lastSavedTicks As Long
-	Private _lastSavedBy As String
-	Private _hasCustomerSelection As Boolean
-	Private _approvalNote As String
-	Private _isFocusSuppressed As Boolean
-	Private _isNewCustomer As Boolean
-	Private _dueTicks As Long
-	Private _lastSearchText As String
-	Private _lastSearchLength As Integer
-	Private _isEnterPressed As Boolean
-	Private _isKeyProcessing As Boolean
-	Private _bankAccount As String
-	Private _searchMode As Integer
-	Private _boxCount As Integer
-	Private SelectedOrderNo As Long
-	Private AvailableAmount As Long
-	Private _favoritesLocked As Boolean
-	Private _favoritesReloadPending As Boolean
-	Private _labelTicks As Long
-	Private _callSummary As String
-	Private _shipToName As String
-	Private _shipToAddress As String
-	Private _selectedFareName As String
-	Private _fareMode As Integer
-	Private _pickCount As Integer
-	Private _customerCode As String
-	Private _salesRepName As String
 	Private _roadAddress As String
-	Private JibunAddress As String
-	Private _previousStatusText As String
-	Private LookupDong As String
-	Private LookupJibunAddress As String
-	Private LookupLatitude As String
-	Private LookupLongitude As String
 	Private _currentStatusText As String
-	Private TrimmedSearchAddress As String
-	Private MatchedGu As String
-	Private SearchMode As Integer
-	Private RegionPrefix As String
-	Private RoadName As String
-	Private BuildingName As String
-	Private BuildingCode As String
-	Private _driverName As String
-	Private _vehicleNumber As String
-	Private _dispatchNote As String
 
 #Region " Windows Form Designer generated code "
 	

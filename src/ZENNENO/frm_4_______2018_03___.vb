@@ -4,7 +4,6 @@ Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
     Inherits System.Windows.Forms.Form
 
-    Dim DefaultDeliveryTime As Integer
 
 
     ''' <summary>
