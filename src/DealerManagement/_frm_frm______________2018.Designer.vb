@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_통합가상계좌_입출내역보기2018
     Inherits System.Windows.Forms.Form
 

@@ -6,7 +6,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
     Friend WithEvents _balanceMemoColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _balanceAccountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _agencyAmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AgencyAmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _balanceDriverAmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _balanceTransactionColumn As System.Windows.Forms.DataGridViewTextBoxColumn
 

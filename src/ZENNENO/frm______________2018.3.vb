@@ -30,7 +30,7 @@ Namespace ZENNENO
 
             변수_기본날짜 = AccountCombo().Text & "-01"
             Dim S_일자 As String = Format(DateAdd(DateInterval.Day, 1, 변수_기본날짜), "YYYY-MM-DD")
-            변수_종료날짜 = Format(DateAdd(DateInterval.Day, -1, S_일자), "YYYY-MM-DD")
+            변수_종료날짜 = Format(DateAdd(DateInterval.Day, -1, CDate(S_일자)), "YYYY-MM-DD")
 
             START_YMD = Format(변수_기본날짜, "YYYY-MM-DD") & " 00:00:00"
             END_YMD = Format(변수_종료날짜, "YYYY-MM-DD") & " 23:59:59"

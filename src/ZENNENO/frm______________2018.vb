@@ -126,7 +126,6 @@ Partial Class frm_통합가상계좌_입출내역보기2018
     Friend WithEvents cmb_정렬3 As System.Windows.Forms.ComboBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents Btn_통계시작 As System.Windows.Forms.Button
-    Friend WithEvents IconLIST As System.Windows.Forms.ImageList
     Friend WithEvents 항목_선택 As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents 항목_항목 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents 항목_입출 As System.Windows.Forms.DataGridViewTextBoxColumn
