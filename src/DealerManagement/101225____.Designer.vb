@@ -1,11 +1,10 @@
 Imports System.Data.SqlClient
 
-Namespace DealerManagement
+Namespace ZENNENO
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class frm_0_0_기사관리_2025_01
     Inherits System.Windows.Forms.Form
 
-    Private _components As System.ComponentModel.IContainer
     Friend WithEvents tlab__기사_공지전달갯수 As TLabel
     Friend WithEvents btn_기사_사용유무 As Label
     Friend WithEvents cmb_기사_조회항목 As ComboBox
@@ -430,19 +429,7 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend WithEvents Button1 As Button
     Friend WithEvents CMB_지사선택 As ComboBox
     Friend WithEvents Btn_출금계좌등록_저장 As Button
-    Private _selectedArticleKey As String
-    Private _searchKeyword As String
-    Private _sortColumnName As String
-    Private _flag1 As Boolean
-    Private _flag2 As Boolean
-    Private _flag3 As Boolean
-    Private _flag4 As Boolean
-    Private _flag5 As Boolean
-    Private _currentStatusText As String
-    Private _flag6 As Boolean
-    Private _flag7 As Boolean
     Private _colorValue1 As Color
-    Private _flag8 As Boolean
     Private _longValue1 As Long
     Private _longValue2 As Long
     Private _longValue3 As Long
@@ -450,7 +437,6 @@ Partial Class frm_0_0_기사관리_2025_01
     Private _longValue5 As Long
     Private _longValue6 As Long
     Private _longValue7 As Long
-    Private _lastErrorMessage As String
     Private _longValue8 As Long
     Private _dataTable1 As DataTable
     Private _dataAdapter1 As SqlDataAdapter
@@ -497,204 +483,43 @@ Partial Class frm_0_0_기사관리_2025_01
     Private _textValue7 As String
     Private _longValue9 As Long
     Private _longValue10 As Long
-    Private _flag10 As Boolean
-    Private _flag11 As Boolean
     Private _longValue11 As Long
     Private _textValue8 As String
     Private _textValue9 As String
-    Private _intValue1 As Integer
-    Private _flag12 As Boolean
     Private _flag13 As Boolean
     Private Const _constantValue1 As Integer = 9
-    Private _columnWidths2 As Integer()
     Private Const _constantValue2 As Integer = 34
-    Private _columnOrder As Integer()
     Private Const _constantValue3 As Integer = 34
     Private _dataTable21 As DataTable
     Private _dataAdapter21 As SqlDataAdapter
-    Private _columnHeaders As String()
-    Private _columnFormats As String()
-    Private _columnNames As String()
-    Private _currentPageNumber As Integer
-    Private _flag14 As Boolean
-    Private ChargeAmount2 As Long
     Private _longValue13 As Long
-    Private _longValue14 As Long
-    Private _longValue15 As Long
     Private _longValue16 As Long
     Private _longValue17 As Long
-    Private CommissionAmount As Long
-    Private SequenceNumber As Long
-    Private BatchNumber As Long
-    Private RevisionNumber As Long
     Private _longValue22 As Long
     Private _longValue23 As Long
     Private _intValue3 As Integer
     Private _longValue24 As Long
     Private _intValue4 As Integer
     Private _intValue5 As Integer
-    Private _intValue6 As Integer
     Private _dateTimeValue1 As DateTime
-    Private _flag15 As Boolean
-    Private _intValue7 As Integer
-    Private _exportFilePath As String
-    Private AgencyCode As Integer
-    Private _elapsedMilliseconds As Long
-    Private _flag16 As Boolean
-    Private _intValue9 As Integer
-    Private _flag17 As Boolean
-    Private _flag18 As Boolean
-    Private _headerTitle As String
-    Private _driverTable As DataTable
-    Private _dataAdapter As SqlDataAdapter
-    Private DriverId As Long
-    Private BranchCode As Long
-    Private CourierName As String
-    Private FieldLabels As String()
-    Private CellValues As String()
-    Private CellValueCopies As String()
-    Private IsInitialized As Boolean
-    Private DriverCode As String
-    Private ChargeAmount As Integer
-    Private DriverStatusCopy As Integer
-    Private AllSelected As Boolean
-    Private IsSaved As Boolean
-    Private HasSelectedRow As Boolean
-    Private _flag23 As Boolean
-    Private _columnWidths As Integer()
-    Private DriverMemo As String
-    Private IsUpdating As Boolean
-    Private CurrentCode As Integer
-    Private _intValue13 As Integer
     Private _intValue14 As Integer
-    Private WithdrawalFee As Long
-    Private _cancelReason As String
-    Private _cancelDate As String
-    Private _cancelAllowed As Boolean
-    Private OwnerMemo As String
-    Private AccountOwner As String
-    Private HasLinkedAccount As Boolean
-    Private BankName As String
     Private _textValue10 As String
-    Private AccountNumber As String
-    Private Amount As Long
-    Private _intValue15 As Integer
-    Private _headerRowIndex As Integer
-    Private _footerRowIndex As Integer
-    Private _groupLevel As Integer
-    Private _intValue19 As Integer
-    Private _intValue20 As Integer
-    Private _intValue21 As Integer
-    Private _intValue22 As Integer
-    Private _intValue23 As Integer
-    Private _intValue24 As Integer
-    Private _exportFormat As String
-    Private _intValue25 As Integer
-    Private _intValue26 As Integer
-    Private _statusBarText As String
-    Private _intValue27 As Integer
-    Private _flag27 As Boolean
-    Private _checkState As Integer
-    Private _flag28 As Boolean
-    Private _remainingTimeSortText As String
-    Private _currentStayCode As String
-    Private _pageLabel As String
-    Private _searchPlaceholder As String
-    Private _emptyMessage As String
-    Private PreviousCheckedState As Boolean
-    Private BlockedFlag As Integer
-    Private BlockedFlagCopy As Integer
-    Private ContactPhone As String
-    Private PhoneNumberCopy As String
-    Private DriverId2 As String
-    Private AreaCodePart As String
-    Private Email As String
-    Private _articleNote As String
-    Private Phone As String
-    Private Grade As Integer
-    Private _articleMonth As Integer
-    Private IsSuspended2 As Integer
     Private _intValue28 As Integer
     Private _textValue11 As String
-    Private IssueDate As String
-    Private Memo As String
-    Private _articleBody As String
     Private _textValue12 As String
-    Private _articleLink As String
-    Private CombinedDate As String
-    Private Affiliation As String
-    Private Department As String
-    Private Address As String
     Private _textValue13 As String
     Private _textValue14 As String
-    Private AccountNo As String
-    Private Rating As String
-    Private Guarantor As String
     Private _textValue15 As String
-    Private CertificationStep As Integer
     Private _textValue16 As String
-    Private _articleRating As Integer
-    Private HasLicense As Integer
-    Private _articleLikes As Integer
-    Private HasRenewal As Integer
-    Private _articleComments As Integer
-    Private IsRetired As Integer
-    Private _articleAttachments As Integer
-    Private IsSuspended As Integer
-    Private _articlePriority As Integer
-    Private IsVerified As Integer
-    Private _articleLimit As Integer
-    Private _articleFilterName As String
-    Private SavedEmergencyContact As String
     Private _textValue17 As String
-    Private SavedRegisterDate As String
-    Private SavedAffiliation As String
-    Private SavedLicenseNo As String
-    Private SavedVehicleNo As String
-    Private SavedZone As String
-    Private SavedBank As String
-    Private SavedAccountNo As String
-    Private SavedRating As String
-    Private SavedRemark As String
-    Private SavedStatus As String
-    Private Category As String
     Private _textValue18 As String
-    Private SavedAddress As String
-    Private DriverName As String
     Private _textValue19 As String
-    Private MobileNumber As String
     Private _textValue20 As String
     Private _intValue29 As Integer
-    Private SavedSequence As Integer
     Private _textValue21 As String
-    Private PreviousRemark As String
     Private _intValue30 As Integer
     Private _intValue31 As Integer
-    Private IsInsured As Integer
-    Private LoginLimitCopy As Integer
-    Private FeeTableValue As String
     Private _textValue22 As String
-    Private SectionFeeOne As String
-    Private SectionFeeTwo As String
-    Private SectionFeeThree As String
-    Private SectionFeeFour As String
-    Private SectionFeeFive As String
-    Private SectionFeeSix As String
-    Private Age As Integer
-    Private StatusLabels As Label()
-    Private OriginalId As String
-    Private _driverCode As String
-    Private LoginId As String
-    Private _intValue54 As Integer
-    Private ServiceCode As String
-    Private ServiceGroup As String
-    Private _articleBindingSource As BindingSource
-    Private _bindingSource2 As BindingSource
-    Private _billingBindingSource As BindingSource
-    Private _bindingSource4 As BindingSource
-    Private _bindingSource5 As BindingSource
-    Private _bindingSource6 As BindingSource
-    Private _bindingSource7 As BindingSource
     Private _dataTable23 As DataTable
     Private _dataAdapter23 As SqlDataAdapter
     Private _dataTable24 As DataTable
@@ -707,55 +532,7 @@ Partial Class frm_0_0_기사관리_2025_01
     Private _dataAdapter27 As SqlDataAdapter
     Private _dataTable28 As DataTable
     Private _dataAdapter28 As SqlDataAdapter
-    Private _flag30 As Boolean
-    Private _flag31 As Boolean
-    Private BulkMode As Integer
-    Private _editedRank As Integer
-    Private _editedRegion As Integer
-    Private _editedBranch As Integer
-    Private _editedStartDay As Integer
-    Private _editedEndDay As Integer
-    Private _editedOvertime As Integer
-    Private _editedNightShift As Integer
-    Private _dispatchRejectState As Integer
-    Private _editedLevel As Integer
-    Private _distanceLimitState As Integer
     Private _intValue69 As Integer
-    Private _articleFilterIndex As Integer
-    Private IsNightMode As Integer
-    Private IsWeekendMode As Integer
-    Private _intValue70 As Integer
-    Private _intValue71 As Integer
-    Private _intValue72 As Integer
-    Private _intValue73 As Integer
-    Private _articleSortIndex As Integer
-    Private _contractSortIndex As Integer
-    Private _billingSortIndex As Integer
-    Private _intValue77 As Integer
-    Private _intValue78 As Integer
-    Private _intValue79 As Integer
-    Private _intValue80 As Integer
-    Private _articleGroupIndex As Integer
-    Private _contractGroupIndex As Integer
-    Private _intValue83 As Integer
-    Private _intValue84 As Integer
     Private _textArray1 As String()
-    Private _intValue85 As Integer
-    Private CurrentGroup As String
-    Private Capacity As Integer
-    Private ExtraOption1 As Integer
-    Private ExtraOption2 As Integer
-    Private ExtraOption3 As Integer
-    Private ExtraAmount As Long
-    Private DeliveryCount As Integer
-    Private Const CellCount As Integer = 23
-    Private IsPrepaid As Integer
-    Private OldSeniority As Integer
-    Private BankNameCopy As String
-    Private AccountNumberCopy As String
-    Private OwnerName As String
-    Private CertificationInput As String
-    Private DealerName As String
-    Private _flag32 As Boolean
 End Class
 End Namespace

@@ -4,7 +4,7 @@ Imports DataAccess2
 Imports DatePicking
 Imports Mqtt.Bridge
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0_기사관리_2025_01
     Inherits Form
 

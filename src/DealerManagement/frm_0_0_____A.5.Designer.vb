@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0_상점관리A
     Inherits System.Windows.Forms.Form
 

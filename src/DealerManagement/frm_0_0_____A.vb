@@ -1,36 +1,11 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0_상점관리A
     Inherits Form
 
 #Region "공용변수-form"
-    Dim _fieldValues() As String
-    Dim _allSelected2 As Boolean
-    Dim LabelText As String
-    Dim _callLimit As Integer
-    Dim _borderWidth As Integer
-    Dim _marginTop As Integer
     Dim m_int_날라리쿠폰2 As Integer
-    Dim _checkTwoState As Integer
-    Dim _menuIndex As Integer
-    Dim _hasOptionA As Integer
-    Dim _filterMode As Integer
     Dim m_int_주간쿠폰비율 As Integer
-    Dim _itemCount As Integer
-    Dim _bundleCount As Integer
-    Dim _bundleLimit As Integer
-    Dim UsePointFlag As Integer
-    Dim _evidenceFlag As Integer
-    Dim _contactPhone As String
-    Dim _categoryCode2 As Integer
     Dim m_str_로그인문자 As String
-    Dim CardType As Integer
-    Dim _batchSize As Integer
-    Dim _agencyName As String
-    Dim _agencyCodeValue As Integer
-    Dim _businessId As String
-    Dim _addressText As String
-    Dim _businessType As String
-    Dim _changeMode As Integer
 #End Region
 
 

@@ -6,7 +6,7 @@ Imports System.Reflection
 Imports System.Web.Script.Serialization
 Imports CefSharp.WinForms
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0_기사관리_2025_01
     Inherits System.Windows.Forms.Form
 

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
     Partial Public Class frm_0_0_기사관리_2025_01
         Inherits System.Windows.Forms.Form
 

@@ -1,11 +1,10 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_0_기사관리_2025_01
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents CaptionLabel As Label
     Friend WithEvents SubtitleLabel As Label
     Friend WithEvents NoteLabel As Label
-    Friend WithEvents HintLabel As Label
     Friend WithEvents NameTextBox As TextBox
     Friend WithEvents CodeTextBox As TextBox
     Friend WithEvents RegionComboBox3 As ComboBox
@@ -13,23 +12,16 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend WithEvents StatusComboBox As ComboBox
     Friend WithEvents AmountInput As NumberInputControl.NumberInput
     Friend WithEvents AmountLabel As Label
-    Friend WithEvents DateLabel As Label
     Friend WithEvents TypeComboBox As ComboBox
-    Friend WithEvents GradeComboBox As ComboBox
     Friend WithEvents BranchComboBox As ComboBox
     Friend WithEvents BranchLabel As Label
-    Friend WithEvents SaveButton As Button
     Friend WithEvents DeleteButton2 As Button
     Friend WithEvents SearchButton2 As Button
     Friend WithEvents SearchLabel As Label
     Friend WithEvents SearchTextBox2 As TextBox
     Friend WithEvents SearchHintBox As TextBoxHint
-    Friend WithEvents PhoneLabel As Label
-    Friend WithEvents AddressLabel As Label
-    Friend WithEvents EmailLabel As Label
     Friend WithEvents SortComboBox As ComboBox
     Friend WithEvents SortLabel As Label
-    Friend WithEvents TotalLabel As Label
     Friend WithEvents ActiveCheckBox2 As CheckBox
     Friend WithEvents RetiredCheckBox As CheckBox
     Friend WithEvents LicenseCheckBox As CheckBox

@@ -2,7 +2,7 @@ Imports Microsoft.Office.Interop.Excel
 Imports System.Web.HttpUtility
 Imports System.Net.Mail
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0_기사관리_2025_01
     Inherits System.Windows.Forms.Form
 

@@ -1,15 +1,12 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_0_0_기사관리_2025_01
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents SubtitleLabel2 As System.Windows.Forms.Label
-    Friend WithEvents NameLabel As System.Windows.Forms.Label
     Friend WithEvents PhoneLabel2 As System.Windows.Forms.Label
     Friend WithEvents AddressLabel2 As System.Windows.Forms.Label
     Friend WithEvents DriverComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents SearchTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents StatusLabel As System.Windows.Forms.Label
     Friend WithEvents RegionLabel As System.Windows.Forms.Label
     Friend WithEvents AllDriverCallViewDelayInput As NumberInputControl.NumberInput
     Friend WithEvents CodeLabel As System.Windows.Forms.Label
@@ -28,9 +25,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents SearchButton As System.Windows.Forms.Button
     Friend WithEvents ExitButton As System.Windows.Forms.Button
-    Friend WithEvents ActiveCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents PrintButton As System.Windows.Forms.Button
-    Friend WithEvents RegionComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents RegisterButton As System.Windows.Forms.Button
 
     ''' <summary>

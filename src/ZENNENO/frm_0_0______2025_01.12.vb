@@ -3,38 +3,19 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Inherits System.Windows.Forms.Form
 
     Private DriverId&
-    Private BranchCode&
 
-    Private CourierName$
 
-    Private ChargeAmount%
-    Private DriverStatusCopy%
 
-    Private BlockedFlag%
-    Private BlockedFlagCopy%
 
-    Private ContactPhone$
-    Private PhoneNumberCopy$
 
     Private OtherCompanyDriver$
-    Private PreviousRemark$
 
-    Private Grade%
     Private PreviousGrade%
 
-    Private IsInsured%
-    Private LoginLimitCopy%
 
-    Private _driverCode$
-    Private CurrentGroup$
 
-    Private Capacity%
-    Private DeliveryCount%
 
-    Private IsPrepaid%
-    Private OldSeniority%
 
-    Private CertificationInput$
 
 
     Public Function 기사_배달원내용변경() As Boolean
