@@ -268,7 +268,7 @@ Partial Public Class frm_0_0대리점관리자용
 
             If GlobalState.상점지도표시관리 = True Then
                 Dim S_C_기사명 As String = GetAccountGrid.CurrentRow.Cells("S_T_기사명").Value.ToString
-                Frm_0_0대리점관리자용.기사위치그리기_202506(S_N_호출기사, S_C_기사명)
+                frm_7_기사위치확인.기사위치그리기_202506(S_N_호출기사, S_C_기사명)
             End If
 
             If GlobalState.기사명으로검색 = True Then
@@ -301,7 +301,7 @@ Partial Public Class frm_0_0대리점관리자용
                 상점전화 = GetAccountGrid.CurrentRow.Cells("S_N_상점전화").Value.ToString
                 상점이름 = Replace(GetAccountGrid.CurrentRow.Cells("S_C_상점").Value.ToString, "Pick-up", "")
 
-                Frm_0_0대리점관리자용.상점위치확인하기(상점이름, 상점전화)
+                frm_7_기사위치확인.상점위치확인하기(상점이름, 상점전화)
             End If
         End If
 
@@ -318,7 +318,7 @@ Partial Public Class frm_0_0대리점관리자용
                 If Trim(목적주소지이름) = "" Or _
                     Trim(목적전화번호) = "" Then
                 Else
-                    Frm_0_0대리점관리자용.목적지위치확인하기(목적주소지, 목적주소지이름, 목적전화번호)
+                    frm_7_기사위치확인.목적지위치확인하기(목적주소지, 목적주소지이름, 목적전화번호)
                 End If
 
             End If

@@ -28,7 +28,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim intState As Integer
 
 
-        s월종료 = DateAdd(DateInterval.Day, 1, SecondMaskedTextBox().Text) & "24:00"
+        s월종료 = DateAdd(DateInterval.Day, 1, CDate(SecondMaskedTextBox().Text)) & "24:00"
         AppGlobals.GlobalState.SqlQuery = "SELECT allsale.suser , allsale.state, users.sgup1, " & _
              "sum(hold) as hold, " & _
              "sum(substitute) as substitute, " & _
@@ -152,7 +152,7 @@ Partial Public Class frm_0_0대리점관리자용
         Else
             m월시작 = FirstMaskedTextBox().Text & ":00"
         End If
-        m월종료 = DateAdd(DateInterval.Day, 1, SecondMaskedTextBox().Text)
+        m월종료 = DateAdd(DateInterval.Day, 1, CDate(SecondMaskedTextBox().Text))
         s1 = ""
         s1 = " AND date >= '" & Replace(m월시작, "'", "''") & "' AND date <= '" & m월종료 & "' "
 

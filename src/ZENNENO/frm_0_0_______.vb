@@ -255,41 +255,41 @@ Partial Public Class frm_0_0대리점관리자용
     ''' entries each. An index that is valid in one is valid in all of them only while the bounds
     ''' stay equal.
     ''' </summary>
-    Private _slotInt1(3) As Integer
-    Private _slotLong1(3) As Long
-    Private _slotText1(3) As String
-    Private _slotInt2(3) As Integer
-    Private _slotText2(3) As String
-    Private _slotInt3(3) As Integer
-    Private _slotLong2(3) As Long
-    Private _slotText3(3) As String
-    Private _slotLong3(3) As Long
-    Private _slotInt4(3) As Integer
-    Private _slotFlag1(3) As Boolean
+    Private SlipStartCodes(3) As Integer
+    Private SlipCharges(3) As Long
+    Private SlipCustomerIds(3) As String
+    Private SlipPrepaidFlags(3) As Integer
+    Private SlipMemberKeys(3) As String
+    Private SlipEndCodes(3) As Integer
+    Private SlipNumbers(3) As Long
+    Private SlipStartAddresses(3) As String
+    Private SlipStartPositions(3) As Long
+    Private SlipEndSubCodes(3) As Integer
+    Private PrepaidCallFlags(3) As Boolean
     Private _slotInt5(3) As Integer
     Private _slotFlag2(3) As Boolean
-    Private _slotLong4(3) As Long
-    Private _slotText4(3) As String
-    Private _slotText5(3) As String
+    Private SlipEndPositions(3) As Long
+    Private SlipStartDetails(3) As String
+    Private SlipReferenceKeys(3) As String
     Private _slotInt6(3) As Integer
     Private _slotInt7(3) As Integer
     Private _queryParams(3) As Long
-    Private _slotLong5(3) As Long
-    Private _slotInt8(3) As Integer
-    Private _slotText6(3) As String
-    Private _slotText7(3) As String
-    Private _slotLong6(3) As Long
-    Private _slotText8(3) As String
-    Private _slotInt9(3) As Integer
+    Private SlipGisNumbers(3) As Long
+    Private SlipRegionCodes(3) As Integer
+    Private SlipDestinations(3) As String
+    Private SlipDestinationDetails(3) As String
+    Private SlipDistances(3) As Long
+    Private SlipCarNumbers(3) As String
+    Private SlipCarKinds(3) As Integer
     Private _slotInt10(3) As Integer
-    Private _slotText9(3) As String
-    Private _slotText10(3) As String
-    Private _slotText11(3) As String
-    Private _slotInt11(3) As Integer
+    Private SlipDriverNames(3) As String
+    Private SlipDriverPhones(3) As String
+    Private SlipMemos(3) As String
+    Private SlipOptions(3) As Integer
     Private _slotInt12(3) As Integer
     Private _slotText12(3) As String
-    Private _slotLong7(3) As Long
-    Private _slotLong8(3) As Long
+    Private PrepaidCharges(3) As Long
+    Private ExtraPayments(3) As Long
     Private _slotLong9(3) As Long
     Private _slotText13(3) As String
     Private _slotLong10(3) As Long

@@ -3,6 +3,21 @@
 Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
 
+    Friend Function AgencySelectPanel() As Panel
+        Return AgencySelectPanelControl
+    End Function
+    Friend Function ContentPanel5() As Panel
+        Return ContentPanel3
+    End Function
+    Friend Function dtp화면변환날짜() As DateTimePicker
+        Return dtp화면변환날짜Control
+    End Function
+    Friend Function get_PriceGrid() As DataGridView
+        Return ProductGrid
+    End Function
+    Friend Function get_StockGrid2() As DataGridView
+        Return dgvDealer
+    End Function
     Friend Function GetAccountGrid() As DataGridView
         Return accountGrid
     End Function
@@ -11,6 +26,12 @@ Partial Public Class frm_0_0대리점관리자용
     End Function
     Friend Function GetActiveCheck() As CheckBox
         Return ActiveCheck
+    End Function
+    Friend Function GetActiveCheckBox10() As CheckBox
+        Return ActiveCheckBox10
+    End Function
+    Friend Function GetActiveCheckBox11() As CheckBox
+        Return ActiveCheckBox11
     End Function
     Friend Function GetActiveCheckBox12() As CheckBox
         Return ActiveCheckBox12
@@ -27,6 +48,12 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetActiveCheckBox6() As CheckBox
         Return ActiveCheckBox6
     End Function
+    Friend Function GetActiveCheckBox7() As CheckBox
+        Return ActiveCheckBox7
+    End Function
+    Friend Function GetActiveCheckBox8() As CheckBox
+        Return ActiveCheckBox8
+    End Function
     Friend Function GetActiveCheckBox9() As CheckBox
         Return ActiveCheckBox9
     End Function
@@ -42,6 +69,12 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetAmountLabel() As Label
         Return AmountLabel
     End Function
+    Friend Function GetAmountLabel5() As Label
+        Return amountLabel4
+    End Function
+    Friend Function GetAmountLabel6() As Label
+        Return amountLabel3
+    End Function
     Friend Function GetApprovedCheckBox() As CheckBox
         Return ApprovedCheckBox
     End Function
@@ -51,17 +84,32 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetAutoCheckBox() As CheckBox
         Return autoCheckBox
     End Function
+    Friend Function GetAutoCheckBox3() As CheckBox
+        Return AutoCheckBox3
+    End Function
     Friend Function GetAutoRefreshCheckBox() As CheckBox
         Return autoRefreshCheckBox
     End Function
     Friend Function GetAutoSaveCheckBox() As CheckBox
         Return autoSaveCheckBox
     End Function
+    Friend Function GetAutoSaveCheckBox2() As CheckBox
+        Return AutoSaveCheckBox2
+    End Function
     Friend Function GetBalanceInput() As NumberInputControl.NumberInput
         Return BalanceInput
     End Function
+    Friend Function GetBannerPictureBox() As PictureBox
+        Return BannerPictureBox
+    End Function
+    Friend Function GetBannerPictureBox2() As PictureBox
+        Return BannerPictureBox2
+    End Function
     Friend Function GetBarcodePicture() As PictureBox
         Return barcodePicture
+    End Function
+    Friend Function GetBaseDateTextBox() As TextBox
+        Return BaseDateTextBox
     End Function
     Friend Function GetButton01() As Button
         Return Button01
@@ -75,6 +123,9 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetCategoryComboBox() As ComboBox
         Return categoryComboBox
     End Function
+    Friend Function GetCenterPanel() As Panel
+        Return CenterPanel
+    End Function
     Friend Function GetCheckBox1() As CheckBox
         Return CheckBox1
     End Function
@@ -83,6 +134,9 @@ Partial Public Class frm_0_0대리점관리자용
     End Function
     Friend Function GetCheckBox23() As CheckBox
         Return CheckBox23
+    End Function
+    Friend Function GetCheckBox32() As CheckBox
+        Return CheckBox32
     End Function
     Friend Function GetCheckBox42() As CheckBox
         Return CheckBox42
@@ -108,8 +162,20 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetClosePictureBox() As PictureBox
         Return closePictureBox
     End Function
+    Friend Function GetCodeLabel6() As Label
+        Return codeLabel7
+    End Function
+    Friend Function GetColumnGrid() As DataGridView
+        Return dgv_마커조회
+    End Function
     Friend Function GetComboBox12() As ComboBox
         Return ComboBox12
+    End Function
+    Friend Function GetComboBox14() As ComboBox
+        Return ComboBox14
+    End Function
+    Friend Function GetComboBox23() As ComboBox
+        Return ComboBox23
     End Function
     Friend Function GetComboBoxAgency() As ComboBox
         Return comboBoxAgency
@@ -120,20 +186,44 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetConfirmPicture() As PictureBox
         Return confirmPicture
     End Function
+    Friend Function GetContentGrid() As DataGridView
+        Return dgv_통계
+    End Function
     Friend Function GetContentPanel() As Panel
         Return ContentPanel
+    End Function
+    Friend Function GetContextAddMenuItem() As ToolStripMenuItem
+        Return ContextAddMenuItem
+    End Function
+    Friend Function GetContextRemoveMenuItem() As ToolStripMenuItem
+        Return ContextRemoveMenuItem
     End Function
     Friend Function GetContractCheckBox() As CheckBox
         Return ContractCheckBox
     End Function
+    Friend Function GetCountLabel10() As Label
+        Return CountLabel9
+    End Function
+    Friend Function GetCustomerGrid() As DataGridView
+        Return dgvCustomer
+    End Function
     Friend Function GetDataGrid() As DataGridView
         Return dataGrid
+    End Function
+    Friend Function GetDataGrid1() As DataGridView
+        Return DataGridViewA
     End Function
     Friend Function GetDateLabel3() As Label
         Return DateLabel3
     End Function
     Friend Function GetDateLabel5() As Label
         Return dateLabel5
+    End Function
+    Friend Function GetDateLabel7() As Label
+        Return DateLabel6
+    End Function
+    Friend Function GetDateTextBox() As TextBox
+        Return DateTextBox
     End Function
     Friend Function GetDealerCodeLabel() As Label
         Return dealerCodeLabel
@@ -159,8 +249,14 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetDealerGrid4() As DataGridView
         Return dealerGrid4
     End Function
+    Friend Function GetDealerGrid6() As DataGridView
+        Return dgvTOPUP_SOLD
+    End Function
     Friend Function GetDealerNameLabel() As Label
         Return dealerNameLabel
+    End Function
+    Friend Function GetDealerReadGrid() As DataGridView
+        Return dbg_대리점_읽어두기_2025
     End Function
     Friend Function GetDefaultCheckBox() As CheckBox
         Return defaultCheckBox
@@ -168,8 +264,17 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetDeleteButton2() As Button
         Return deleteButton2
     End Function
+    Friend Function GetDeleteMenuItem() As ToolStripMenuItem
+        Return DeleteMenuItem
+    End Function
+    Friend Function GetDetailLabel2() As Label
+        Return detailLabel3
+    End Function
     Friend Function GetDetailPanel() As Panel
         Return DetailPanel
+    End Function
+    Friend Function GetDetailPanel7() As Panel
+        Return DetailPanel6
     End Function
     Friend Function GetDiscountCheckBox() As CheckBox
         Return DiscountCheckBox
@@ -177,8 +282,17 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetDiscountInput2() As NumberInputControl.NumberInput
         Return DiscountInput2
     End Function
+    Friend Function GetDiscountInput4() As NumberInputControl.NumberInput
+        Return discountInput
+    End Function
+    Friend Function GetDriverGrid() As DataGridView
+        Return ItemsGrid
+    End Function
     Friend Function GetEditMenuItem() As ToolStripMenuItem
         Return EditMenuItem
+    End Function
+    Friend Function GetEmailLabel2() As Label
+        Return emailLabel
     End Function
     Friend Function GetEmptyLabel() As Label
         Return emptyLabel
@@ -198,8 +312,17 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetErrorLabel2() As Label
         Return errorLabel2
     End Function
+    Friend Function GetEventedTextBox() As TextBox
+        Return EventedTextBox
+    End Function
     Friend Function GetExitMenuItem() As ToolStripMenuItem
         Return ExitMenuItem
+    End Function
+    Friend Function GetExitMenuItem2() As ToolStripMenuItem
+        Return ExitMenuItem2
+    End Function
+    Friend Function GetExitPictureBox() As PictureBox
+        Return ExitPictureBox
     End Function
     Friend Function GetExportCheckBox2() As CheckBox
         Return ExportCheckBox2
@@ -207,8 +330,17 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetExportCheckBox3() As CheckBox
         Return ExportCheckBox3
     End Function
+    Friend Function GetExportCheckBox4() As CheckBox
+        Return ExportCheckBox4
+    End Function
     Friend Function GetExportMenuItem() As ToolStripMenuItem
         Return ExportMenuItem
+    End Function
+    Friend Function GetExportMenuItem3() As ToolStripMenuItem
+        Return ExportMenuItem3
+    End Function
+    Friend Function GetExportMenuItem4() As ToolStripMenuItem
+        Return exportMenuItem2
     End Function
     Friend Function GetFifthCheckBox() As CheckBox
         Return fifthCheckBox
@@ -222,6 +354,9 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetFileMenuItem() As ToolStripMenuItem
         Return FileMenuItem
     End Function
+    Friend Function GetFilterCheckBox() As CheckBox
+        Return FilterCheckBox
+    End Function
     Friend Function GetFilterCombo() As ComboBox
         Return filterCombo
     End Function
@@ -230,6 +365,9 @@ Partial Public Class frm_0_0대리점관리자용
     End Function
     Friend Function GetFilterTextBox() As TextBox
         Return FilterTextBox
+    End Function
+    Friend Function GetFirstCheckBox() As CheckBox
+        Return FirstCheckBox
     End Function
     Friend Function GetFirstComboBox() As ComboBox
         Return firstComboBox
@@ -255,6 +393,9 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetFooterPanel6() As Panel
         Return FooterPanel6
     End Function
+    Friend Function GetFourthCheckBox() As CheckBox
+        Return FourthCheckBox
+    End Function
     Friend Function GetFourthPanel() As Panel
         Return fourthPanel
     End Function
@@ -279,26 +420,53 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetHeaderLabel2() As Label
         Return HeaderLabel2
     End Function
+    Friend Function GetHeaderLabel3() As Label
+        Return HeaderLabel4
+    End Function
     Friend Function GetHeaderLabel5() As Label
         Return HeaderLabel5
     End Function
     Friend Function GetHelpMenuItem() As ToolStripMenuItem
         Return HelpMenuItem
     End Function
+    Friend Function GetHelpMenuItem2() As ToolStripMenuItem
+        Return HelpMenuItem2
+    End Function
     Friend Function GetHelpPictureBox() As PictureBox
         Return helpPictureBox
+    End Function
+    Friend Function GetHighlightCheckBox() As CheckBox
+        Return HighlightCheckBox
+    End Function
+    Friend Function GetHintLabel2() As Label
+        Return HintLabel2
     End Function
     Friend Function GetHistoryGrid2() As DataGridView
         Return HistoryGrid2
     End Function
+    Friend Function GetIconPictureBox() As PictureBox
+        Return IconPictureBox
+    End Function
     Friend Function GetInactiveCheckBox() As CheckBox
         Return InactiveCheckBox
+    End Function
+    Friend Function GetInputTextBox() As TextBox
+        Return InputTextBox
     End Function
     Friend Function GetItemGrid() As DataGridView
         Return ItemGrid
     End Function
+    Friend Function GetItemsGrid2() As DataGridView
+        Return listGrid
+    End Function
+    Friend Function GetLabel5() As Label
+        Return Label5
+    End Function
     Friend Function GetLabelTotal() As Label
         Return labelTotal
+    End Function
+    Friend Function GetLimitAmountInput() As NumberInputControl.NumberInput
+        Return LimitAmountInput
     End Function
     Friend Function GetLoadWorker() As System.ComponentModel.BackgroundWorker
         Return loadWorker
@@ -330,11 +498,23 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetMaskedTextBoxDate() As MaskedTextBox
         Return maskedTextBoxDate
     End Function
+    Friend Function GetMemberLabel() As Label
+        Return MemberLabel
+    End Function
     Friend Function GetMemoTextBox() As RichTextBox
         Return memoTextBox
     End Function
+    Friend Function GetMenuItem1() As ToolStripMenuItem
+        Return MenuItem1
+    End Function
     Friend Function GetMenuItem12() As ToolStripMenuItem
         Return MenuItem12
+    End Function
+    Friend Function GetMessageTimer() As Timer
+        Return MessageTimer
+    End Function
+    Friend Function GetModeComboBox() As ComboBox
+        Return ModeComboBox
     End Function
     Friend Function GetMonthComboBox() As ComboBox
         Return monthComboBox
@@ -378,8 +558,14 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetNumberInput1() As NumberInputControl.NumberInput
         Return NumberInput1
     End Function
+    Friend Function GetNumberInput22() As NumberInputControl.NumberInput
+        Return NumberInput22
+    End Function
     Friend Function GetNumberInputAmount() As NumberInputControl.NumberInput
         Return numberInputAmount
+    End Function
+    Friend Function GetOptionOneCheckBox() As CheckBox
+        Return OptionOneCheckBox
     End Function
     Friend Function GetPanel01() As Panel
         Return Panel01
@@ -387,11 +573,26 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetPanel12() As Panel
         Return Panel12
     End Function
+    Friend Function GetPanel15() As Panel
+        Return Panel15
+    End Function
     Friend Function GetPanelContent() As Panel
         Return panelContent
     End Function
+    Friend Function GetPanelThree() As Panel
+        Return PanelThree
+    End Function
+    Friend Function GetPenaltyPanel() As Panel
+        Return PenaltyPanel
+    End Function
     Friend Function GetPhoneMaskBox() As MaskedTextBox
         Return PhoneMaskBox
+    End Function
+    Friend Function GetPhotoPictureBox() As PictureBox
+        Return PhotoPictureBox
+    End Function
+    Friend Function GetPrintButton5() As Button
+        Return PrintButton6
     End Function
     Friend Function GetPrintCheckBox() As CheckBox
         Return printCheckBox
@@ -399,8 +600,17 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetPrintCheckBox2() As CheckBox
         Return PrintCheckBox2
     End Function
+    Friend Function GetPrintCheckBox4() As CheckBox
+        Return PrintCheckBox5
+    End Function
     Friend Function GetPrintMenuItem2() As ToolStripMenuItem
         Return printMenuItem2
+    End Function
+    Friend Function GetPrintMenuItem3() As ToolStripMenuItem
+        Return PrintMenuItem3
+    End Function
+    Friend Function GetPrintMenuItem4() As ToolStripMenuItem
+        Return PrintMenuItem4
     End Function
     Friend Function GetPrintPictureBox() As PictureBox
         Return printPictureBox
@@ -408,8 +618,17 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetQuantityInput() As NumberInputControl.NumberInput
         Return quantityInput
     End Function
+    Friend Function GetQuantityInput3() As NumberInputControl.NumberInput
+        Return QuantityInput4
+    End Function
     Friend Function GetQuantityInput5() As NumberInputControl.NumberInput
         Return QuantityInput5
+    End Function
+    Friend Function GetQuantityInput6() As NumberInputControl.NumberInput
+        Return quantityInput2
+    End Function
+    Friend Function GetQuantityInput7() As NumberInputControl.NumberInput
+        Return QuantityInput8
     End Function
     Friend Function GetQuantityInput9() As NumberInputControl.NumberInput
         Return quantityInput9
@@ -417,8 +636,14 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetRateInput() As NumberInputControl.NumberInput
         Return RateInput
     End Function
+    Friend Function GetReadOnlyCheckBox2() As CheckBox
+        Return ReadOnlyCheckBox
+    End Function
     Friend Function GetReadOnlyCheckBox3() As CheckBox
         Return ReadOnlyCheckBox3
+    End Function
+    Friend Function GetRefreshCheckBox() As CheckBox
+        Return RefreshCheckBox
     End Function
     Friend Function GetRefreshTimer() As Timer
         Return RefreshTimer
@@ -428,6 +653,9 @@ Partial Public Class frm_0_0대리점관리자용
     End Function
     Friend Function GetRefreshTimer4() As Timer
         Return refreshTimer4
+    End Function
+    Friend Function GetRefreshTimer5() As Timer
+        Return refreshTimer3
     End Function
     Friend Function GetRefreshTimer6() As Timer
         Return refreshTimer6
@@ -453,14 +681,23 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetReportCheckBox() As CheckBox
         Return ReportCheckBox
     End Function
+    Friend Function GetReportMenuItem() As ToolStripMenuItem
+        Return ReportMenuItem
+    End Function
     Friend Function GetResultsGrid() As DataGridView
         Return resultsGrid
     End Function
     Friend Function GetReturnCheckBox() As CheckBox
         Return ReturnCheckBox
     End Function
+    Friend Function GetReverseSettlementGrid() As DataGridView
+        Return dgv_1_부동자금금액반영내역
+    End Function
     Friend Function GetSaveButton() As Button
         Return SaveButton
+    End Function
+    Friend Function GetSaveButton10() As Button
+        Return GetSaveButton9
     End Function
     Friend Function GetSaveButton7() As Button
         Return saveButton7
@@ -476,6 +713,9 @@ Partial Public Class frm_0_0대리점관리자용
     End Function
     Friend Function GetSearchMenuItem() As ToolStripMenuItem
         Return SearchMenuItem
+    End Function
+    Friend Function GetSearchModeButton() As Button
+        Return SearchModeButton
     End Function
     Friend Function GetSearchPictureBox2() As PictureBox
         Return searchPictureBox2
@@ -498,8 +738,17 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetSecondPicture() As PictureBox
         Return secondPicture
     End Function
+    Friend Function GetSecondPictureBox() As PictureBox
+        Return SecondPictureBox
+    End Function
     Friend Function GetSelectAllCheckBox() As CheckBox
         Return selectAllCheckBox
+    End Function
+    Friend Function GetSelectAllCheckBox2() As CheckBox
+        Return SelectAllCheckBox2
+    End Function
+    Friend Function GetSelectionLabel() As Label
+        Return SelectionLabel
     End Function
     Friend Function GetSeventhPicture() As PictureBox
         Return seventhPicture
@@ -519,8 +768,14 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetSidePanel() As Panel
         Return sidePanel
     End Function
+    Friend Function GetSidePanel2() As Panel
+        Return SidePanel2
+    End Function
     Friend Function GetSidePanel3() As Panel
         Return SidePanel3
+    End Function
+    Friend Function GetSidePanel4() As Panel
+        Return SidePanel4
     End Function
     Friend Function GetSixthCheckBox() As CheckBox
         Return sixthCheckBox
@@ -530,6 +785,9 @@ Partial Public Class frm_0_0대리점관리자용
     End Function
     Friend Function GetSortComboBox() As ComboBox
         Return SortComboBox
+    End Function
+    Friend Function GetStatusCheckBox() As CheckBox
+        Return StatusCheckBox
     End Function
     Friend Function GetStatusComboBox() As ComboBox
         Return statusComboBox
@@ -549,6 +807,9 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetSubtitleLabel() As Label
         Return subtitleLabel
     End Function
+    Friend Function GetSubtitleLabel3() As Label
+        Return SubtitleLabel4
+    End Function
     Friend Function GetSummaryGrid() As DataGridView
         Return summaryGrid
     End Function
@@ -560,6 +821,12 @@ Partial Public Class frm_0_0대리점관리자용
     End Function
     Friend Function GetTaxCheckBox4() As CheckBox
         Return TaxCheckBox4
+    End Function
+    Friend Function GetTaxCheckBox5() As CheckBox
+        Return TaxCheckBox
+    End Function
+    Friend Function GetTextBox13() As TextBox
+        Return TextBox13
     End Function
     Friend Function GetTextBoxAddress() As TextBox
         Return textBoxAddress
@@ -587,6 +854,9 @@ Partial Public Class frm_0_0대리점관리자용
     End Function
     Friend Function GetThirdTextBox() As TextBox
         Return thirdTextBox
+    End Function
+    Friend Function GetThumbPictureBox() As PictureBox
+        Return ThumbPictureBox
     End Function
     Friend Function GetTitleLabel2() As Label
         Return titleLabel2
@@ -627,6 +897,9 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetValueLabel() As Label
         Return ValueLabel
     End Function
+    Friend Function GetValueLabel2() As Label
+        Return ValueLabel2
+    End Function
     Friend Function GetValueLabel3() As Label
         Return valueLabel3
     End Function
@@ -645,8 +918,68 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetWeeklyCheckBox() As CheckBox
         Return WeeklyCheckBox
     End Function
+    Friend Function GetWorkerGrid() As DataGridView
+        Return ItemsGrid
+    End Function
     Friend Function GetYearComboBox() As ComboBox
         Return YearComboBox
     End Function
+    Friend Function GetYearMonthTextBox() As TextBox
+        Return YearMonthTextBox
+    End Function
+    Friend Function picMaengjam() As PictureBox
+        Return picMaengjamControl
+    End Function
+    Friend Function pnl검색_통계많이늦게팝업() As CheckBox
+        Return pnl검색_통계많이늦게팝업Control
+    End Function
+    Friend Function PriceGrid() As DataGridView
+        Return ProductGrid
+    End Function
+    Friend Function ProfitGrid() As DataGridView
+        Return AgencyGrid
+    End Function
+    Friend Function StartDateTextBox() As TextBox
+        Return StartDateTextBoxControl
+    End Function
+    Friend Function StockGrid2() As DataGridView
+        Return dgvDealer
+    End Function
+    Friend Function totalLabel7() As Label
+        Return TotalLabel8
+    End Function
+    Friend Function 라벨_용량초과() As Label
+        Return 라벨_용량초과Control
+    End Function
+    Friend Function 회원가입날자() As Label
+        Return 회원가입날자Control
+    End Function
+
+    ' Setters that the files call to put a control back in its field (SetXxx(box)).
+    Friend Sub SetFirstMaskedTextBox(value As System.Windows.Forms.MaskedTextBox)
+        FirstMaskedTextBox = value
+    End Sub
+
+    Friend Sub SetSecondMaskedTextBox(value As System.Windows.Forms.MaskedTextBox)
+        SecondMaskedTextBox = value
+    End Sub
+
+    Friend Sub SetThirdMaskedTextBox(value As System.Windows.Forms.MaskedTextBox)
+        ThirdMaskedTextBox = value
+    End Sub
+
+    Friend Sub SetPhoneMaskBox(value As System.Windows.Forms.MaskedTextBox)
+        PhoneMaskBox = value
+    End Sub
+
+    ' Values that the files use and that no file declares.
+    Public PreviousDriverId As String = ""
+    Public PreviousDriverAddress As String = ""
+    Public PreviousDriverPhone As String = ""
+    Public PreviousDriverMobile As String = ""
+    Public PreviousLicenseType As Integer = 0
+    Public PreviousLicenseRegion As Integer = 0
+    Private _surchargeAmount As Long = 0L
+
 End Class
 End Namespace

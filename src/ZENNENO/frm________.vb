@@ -308,20 +308,20 @@ Partial Public Class frm_0_0대리점관리자용
         ComboBox1.Text = StringTable.StringTable.GetResourceString(767740)
 
         ComboBox22.Text = StringTable.StringTable.GetResourceString(767750)
-        get_ComboBox32().Text = StringTable.StringTable.GetResourceString(767762)
+        ComboBox32.Text = StringTable.StringTable.GetResourceString(767762)
 
         GetAutoCheckBox().Checked = False
 
         ComboBox4.Text = StringTable.StringTable.GetResourceString(767776)
 
-        get_ComboBox5().Text = StringTable.StringTable.GetResourceString(767808)
+        ComboBox5.Text = StringTable.StringTable.GetResourceString(767808)
         TextBox1.Text = ""
 
-        get_ComboBox7().Text = StringTable.StringTable.GetResourceString(767836)
+        ComboBox7.Text = StringTable.StringTable.GetResourceString(767836)
         TextBox3.Text = ""
 
 
-        get_ComboBox6().Text = StringTable.StringTable.GetResourceString(767864)
+        ComboBox6.Text = StringTable.StringTable.GetResourceString(767864)
         TextBox2.Text = ""
 
         ' When the store is locked, the combo is fixed to the locked name and disabled so it
@@ -335,7 +335,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         AmountInput5().Text = CStr(0)
 
-        get_HintTextBox().Text = ""
+        HintTextBox.Text = ""
         GetSearchTextBox2().Text = ""
         GetFifthTextBox().Text = ""
         GetSecondComboBox().Text = ""
