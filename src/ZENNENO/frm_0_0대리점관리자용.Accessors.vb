@@ -3,11 +3,35 @@
 Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
 
+    Friend Function AgencyListGrid() As DataGridView
+        Return dbg_대리점_읽어두기_2025
+    End Function
     Friend Function AgencySelectPanel() As Panel
         Return AgencySelectPanelControl
     End Function
     Friend Function ContentPanel5() As Panel
         Return ContentPanel3
+    End Function
+    Friend Function DBG_대리점검색() As DataGridView
+        Return dbg_대리점_읽어두기_2025
+    End Function
+    Friend Function dbg_대리점리스트() As DataGridView
+        Return dbg_대리점_읽어두기_2025
+    End Function
+    Friend Function DBG_대리점명() As DataGridView
+        Return dbg_대리점_읽어두기_2025
+    End Function
+    Friend Function dbg_대리점목록() As DataGridView
+        Return dbg_대리점_읽어두기_2025
+    End Function
+    Friend Function dbg대리점목록() As DataGridView
+        Return dbg_대리점_읽어두기_2025
+    End Function
+    Friend Function DriverGrid() As DataGridView
+        Return DealerGrid3
+    End Function
+    Friend Function DriverInfoGrid() As DataGridView
+        Return accountGrid
     End Function
     Friend Function dtp화면변환날짜() As DateTimePicker
         Return dtp화면변환날짜Control
@@ -927,8 +951,17 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetYearMonthTextBox() As TextBox
         Return YearMonthTextBox
     End Function
+    Friend Function P_상점_가상계좌할당하기() As Panel
+        Return SidePanel2
+    End Function
+    Friend Function PanelMapBox() As Panel
+        Return PanelMapBoxControl
+    End Function
     Friend Function picMaengjam() As PictureBox
         Return picMaengjamControl
+    End Function
+    Friend Function pic상점별거리설정() As PictureBox
+        Return pic상점별거리설정Control
     End Function
     Friend Function pnl검색_통계많이늦게팝업() As CheckBox
         Return pnl검색_통계많이늦게팝업Control
@@ -945,11 +978,26 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function StockGrid2() As DataGridView
         Return dgvDealer
     End Function
+    Friend Function StoreGrid() As DataGridView
+        Return ProductGrid
+    End Function
+    Friend Function SubFormPanel() As Panel
+        Return DetailPanel
+    End Function
     Friend Function totalLabel7() As Label
         Return TotalLabel8
     End Function
     Friend Function 라벨_용량초과() As Label
         Return 라벨_용량초과Control
+    End Function
+    Friend Function 업체명() As DataGridView
+        Return dbg_대리점_읽어두기_2025
+    End Function
+    Friend Function 콤보_대리점명() As DataGridView
+        Return dbg_대리점_읽어두기_2025
+    End Function
+    Friend Function 프로기사목록조회DataGridView1() As DataGridView
+        Return DealerGrid3
     End Function
     Friend Function 회원가입날자() As Label
         Return 회원가입날자Control
