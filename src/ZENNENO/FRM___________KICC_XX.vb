@@ -20,6 +20,7 @@ Public Class FRM_가상계좌_은행별할당KICC_XX
     Dim gs_해당은행명 As String = ""
     Dim gs_가상계좌사용자ID As String = ""
     Dim gi_은행할당종류 As Integer = 0
+    Dim SQL_NUM As String = ""
 
     Private Sub FRM_가상계좌_은행별할당KICC_XX_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
     End Sub

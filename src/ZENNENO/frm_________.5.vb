@@ -75,7 +75,7 @@ Public Class frm_카드결제금액입력
         화면원래대로돌리기()
         Me.Close()
     End Sub
-    Private Sub CancelAmount(sender As Object, e As EventArgs)
+    Private Sub CancelAmount(sender As Object, e As EventArgs) Handles HelperButton.Click
         AppGlobals.GlobalState.IsConfirmed = False
         AppGlobals.GlobalState.PaymentAmount = 0
         화면원래대로돌리기()
