@@ -96,6 +96,27 @@ Partial Public Class frm_0_0대리점관리자용
     Friend WithEvents PanelMapBoxControl As System.Windows.Forms.Panel
     Friend WithEvents pic상점별거리설정Control As System.Windows.Forms.PictureBox
     Friend WithEvents CheckedListBox_대리점CODE_리스트 As System.Windows.Forms.CheckedListBox
+    Friend WithEvents picTab01 As System.Windows.Forms.PictureBox
+    Friend WithEvents picTab02 As System.Windows.Forms.PictureBox
+    Friend WithEvents picTab03 As System.Windows.Forms.PictureBox
+    Friend WithEvents picTab04 As System.Windows.Forms.PictureBox
+    Friend WithEvents picTab05 As System.Windows.Forms.PictureBox
+    Friend WithEvents picTab06 As System.Windows.Forms.PictureBox
+    Friend WithEvents picRotation1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picRotation2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picToggleOption As System.Windows.Forms.PictureBox
+    Friend WithEvents picLcd As System.Windows.Forms.PictureBox
+    Friend WithEvents picCounter As System.Windows.Forms.PictureBox
+    Friend WithEvents picOrderType As System.Windows.Forms.PictureBox
+    Friend WithEvents picSoldOut As System.Windows.Forms.PictureBox
+    Friend WithEvents picNewProduct As System.Windows.Forms.PictureBox
+    Friend WithEvents picLogin As System.Windows.Forms.PictureBox
+    Friend WithEvents picLabelHighlight As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlStatus1 As System.Windows.Forms.Panel
+    Friend WithEvents pnlStatus2 As System.Windows.Forms.Panel
+    Friend WithEvents pnlStatus3 As System.Windows.Forms.Panel
+    Friend WithEvents pnlStatus4 As System.Windows.Forms.Panel
+    Friend WithEvents pnlDelaySetting As System.Windows.Forms.Panel
 
     ''' <summary>
     ''' Creates the controls that the files of this form declare and lays them out plainly: the
@@ -1475,6 +1496,27 @@ Partial Public Class frm_0_0대리점관리자용
         Me.PanelMapBoxControl = New System.Windows.Forms.Panel()
         Me.pic상점별거리설정Control = New System.Windows.Forms.PictureBox()
         Me.CheckedListBox_대리점CODE_리스트 = New System.Windows.Forms.CheckedListBox()
+        Me.picTab01 = New System.Windows.Forms.PictureBox()
+        Me.picTab02 = New System.Windows.Forms.PictureBox()
+        Me.picTab03 = New System.Windows.Forms.PictureBox()
+        Me.picTab04 = New System.Windows.Forms.PictureBox()
+        Me.picTab05 = New System.Windows.Forms.PictureBox()
+        Me.picTab06 = New System.Windows.Forms.PictureBox()
+        Me.picRotation1 = New System.Windows.Forms.PictureBox()
+        Me.picRotation2 = New System.Windows.Forms.PictureBox()
+        Me.picToggleOption = New System.Windows.Forms.PictureBox()
+        Me.picLcd = New System.Windows.Forms.PictureBox()
+        Me.picCounter = New System.Windows.Forms.PictureBox()
+        Me.picOrderType = New System.Windows.Forms.PictureBox()
+        Me.picSoldOut = New System.Windows.Forms.PictureBox()
+        Me.picNewProduct = New System.Windows.Forms.PictureBox()
+        Me.picLogin = New System.Windows.Forms.PictureBox()
+        Me.picLabelHighlight = New System.Windows.Forms.PictureBox()
+        Me.pnlStatus1 = New System.Windows.Forms.Panel()
+        Me.pnlStatus2 = New System.Windows.Forms.Panel()
+        Me.pnlStatus3 = New System.Windows.Forms.Panel()
+        Me.pnlStatus4 = New System.Windows.Forms.Panel()
+        Me.pnlDelaySetting = New System.Windows.Forms.Panel()
         Me.SuspendLayout()
         Dim menuBar As New System.Windows.Forms.MenuStrip()
         menuBar.Name = "menuBar"
@@ -2826,6 +2868,27 @@ Partial Public Class frm_0_0대리점관리자용
         Me.PanelMapBoxControl.Name = "PanelMapBoxControl"
         Me.pic상점별거리설정Control.Name = "pic상점별거리설정Control"
         Me.CheckedListBox_대리점CODE_리스트.Name = "CheckedListBox_대리점CODE_리스트"
+        Me.picTab01.Name = "picTab01"
+        Me.picTab02.Name = "picTab02"
+        Me.picTab03.Name = "picTab03"
+        Me.picTab04.Name = "picTab04"
+        Me.picTab05.Name = "picTab05"
+        Me.picTab06.Name = "picTab06"
+        Me.picRotation1.Name = "picRotation1"
+        Me.picRotation2.Name = "picRotation2"
+        Me.picToggleOption.Name = "picToggleOption"
+        Me.picLcd.Name = "picLcd"
+        Me.picCounter.Name = "picCounter"
+        Me.picOrderType.Name = "picOrderType"
+        Me.picSoldOut.Name = "picSoldOut"
+        Me.picNewProduct.Name = "picNewProduct"
+        Me.picLogin.Name = "picLogin"
+        Me.picLabelHighlight.Name = "picLabelHighlight"
+        Me.pnlStatus1.Name = "pnlStatus1"
+        Me.pnlStatus2.Name = "pnlStatus2"
+        Me.pnlStatus3.Name = "pnlStatus3"
+        Me.pnlStatus4.Name = "pnlStatus4"
+        Me.pnlDelaySetting.Name = "pnlDelaySetting"
         Me.MainTabControl.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainTabControl.Multiline = True
         ' DealerManagement/0_0_______.2.Designer.vb
@@ -2833,108 +2896,108 @@ Partial Public Class frm_0_0대리점관리자용
         page1.Name = "page1"
         page1.Text = "DetailPanel3"
         Me.MainTabControl.TabPages.Add(page1)
-        Dim flow1_2830 As New System.Windows.Forms.FlowLayoutPanel()
-        flow1_2830.Dock = System.Windows.Forms.DockStyle.Fill
-        flow1_2830.AutoScroll = True
+        Dim flow1_2893 As New System.Windows.Forms.FlowLayoutPanel()
+        flow1_2893.Dock = System.Windows.Forms.DockStyle.Fill
+        flow1_2893.AutoScroll = True
         Me.DetailPanel3.Size = New System.Drawing.Size(1180, 640)
         Me.DetailPanel3.AutoScroll = True
-        Me.DetailPanel3.Controls.Add(flow1_2830)
+        Me.DetailPanel3.Controls.Add(flow1_2893)
         page1.Controls.Add(Me.DetailPanel3)
         Me.HeaderLabel4.AutoSize = True
-        flow1_2830.Controls.Add(Me.HeaderLabel4)
+        flow1_2893.Controls.Add(Me.HeaderLabel4)
         Me.DealerLabel3.AutoSize = True
-        flow1_2830.Controls.Add(Me.DealerLabel3)
-        flow1_2830.Controls.Add(Me.AmountInput6)
+        flow1_2893.Controls.Add(Me.DealerLabel3)
+        flow1_2893.Controls.Add(Me.AmountInput6)
         Me.ActiveCheckBox6.AutoSize = True
-        flow1_2830.Controls.Add(Me.ActiveCheckBox6)
+        flow1_2893.Controls.Add(Me.ActiveCheckBox6)
         Me.InactiveCheckBox.AutoSize = True
-        flow1_2830.Controls.Add(Me.InactiveCheckBox)
+        flow1_2893.Controls.Add(Me.InactiveCheckBox)
         Me.ApprovedCheckBox.AutoSize = True
-        flow1_2830.Controls.Add(Me.ApprovedCheckBox)
-        flow1_2830.Controls.Add(Me.SaveButton6)
+        flow1_2893.Controls.Add(Me.ApprovedCheckBox)
+        flow1_2893.Controls.Add(Me.SaveButton6)
         Me.NoteLabel7.AutoSize = True
-        flow1_2830.Controls.Add(Me.NoteLabel7)
+        flow1_2893.Controls.Add(Me.NoteLabel7)
         Me.EnabledCheckBox2.AutoSize = True
-        flow1_2830.Controls.Add(Me.EnabledCheckBox2)
+        flow1_2893.Controls.Add(Me.EnabledCheckBox2)
         Me.VisibleCheckBox.AutoSize = True
-        flow1_2830.Controls.Add(Me.VisibleCheckBox)
-        flow1_2830.Controls.Add(Me.DealerComboBox4)
+        flow1_2893.Controls.Add(Me.VisibleCheckBox)
+        flow1_2893.Controls.Add(Me.DealerComboBox4)
         Me.CountLabel7.AutoSize = True
-        flow1_2830.Controls.Add(Me.CountLabel7)
+        flow1_2893.Controls.Add(Me.CountLabel7)
         Me.ListPanel2.Size = New System.Drawing.Size(300, 150)
-        flow1_2830.Controls.Add(Me.ListPanel2)
-        flow1_2830.Controls.Add(Me.CancelButton12)
+        flow1_2893.Controls.Add(Me.ListPanel2)
+        flow1_2893.Controls.Add(Me.CancelButton12)
         Me.RememberCheckBox.AutoSize = True
-        flow1_2830.Controls.Add(Me.RememberCheckBox)
+        flow1_2893.Controls.Add(Me.RememberCheckBox)
         Me.PrintCheckBox5.AutoSize = True
-        flow1_2830.Controls.Add(Me.PrintCheckBox5)
+        flow1_2893.Controls.Add(Me.PrintCheckBox5)
         Me.ExportCheckBox3.AutoSize = True
-        flow1_2830.Controls.Add(Me.ExportCheckBox3)
+        flow1_2893.Controls.Add(Me.ExportCheckBox3)
         Me.DiscountCheckBox3.AutoSize = True
-        flow1_2830.Controls.Add(Me.DiscountCheckBox3)
+        flow1_2893.Controls.Add(Me.DiscountCheckBox3)
         Me.TaxCheckBox2.AutoSize = True
-        flow1_2830.Controls.Add(Me.TaxCheckBox2)
+        flow1_2893.Controls.Add(Me.TaxCheckBox2)
         Me.ReturnCheckBox.AutoSize = True
-        flow1_2830.Controls.Add(Me.ReturnCheckBox)
+        flow1_2893.Controls.Add(Me.ReturnCheckBox)
         Me.ContractCheckBox.AutoSize = True
-        flow1_2830.Controls.Add(Me.ContractCheckBox)
+        flow1_2893.Controls.Add(Me.ContractCheckBox)
         Me.ShippingCheckBox.AutoSize = True
-        flow1_2830.Controls.Add(Me.ShippingCheckBox)
+        flow1_2893.Controls.Add(Me.ShippingCheckBox)
         Me.ReportCheckBox.AutoSize = True
-        flow1_2830.Controls.Add(Me.ReportCheckBox)
+        flow1_2893.Controls.Add(Me.ReportCheckBox)
         Me.TotalLabel12.AutoSize = True
-        flow1_2830.Controls.Add(Me.TotalLabel12)
-        flow1_2830.Controls.Add(Me.EditButton2)
-        flow1_2830.Controls.Add(Me.SearchButton8)
-        flow1_2830.Controls.Add(Me.PrintButton6)
-        flow1_2830.Controls.Add(Me.RefreshButton3)
+        flow1_2893.Controls.Add(Me.TotalLabel12)
+        flow1_2893.Controls.Add(Me.EditButton2)
+        flow1_2893.Controls.Add(Me.SearchButton8)
+        flow1_2893.Controls.Add(Me.PrintButton6)
+        flow1_2893.Controls.Add(Me.RefreshButton3)
         Me.FooterPanel6.Size = New System.Drawing.Size(300, 150)
-        flow1_2830.Controls.Add(Me.FooterPanel6)
+        flow1_2893.Controls.Add(Me.FooterPanel6)
         ' DealerManagement/0_0_______.Designer.vb
         Dim page2 As New System.Windows.Forms.TabPage()
         page2.Name = "page2"
         page2.Text = "AmountInput1"
         Me.MainTabControl.TabPages.Add(page2)
-        Dim flow2_2892 As New System.Windows.Forms.FlowLayoutPanel()
-        flow2_2892.Dock = System.Windows.Forms.DockStyle.Fill
-        flow2_2892.AutoScroll = True
-        page2.Controls.Add(flow2_2892)
-        flow2_2892.Controls.Add(Me.AmountInput1)
-        flow2_2892.Controls.Add(Me.AmountInput2)
+        Dim flow2_2955 As New System.Windows.Forms.FlowLayoutPanel()
+        flow2_2955.Dock = System.Windows.Forms.DockStyle.Fill
+        flow2_2955.AutoScroll = True
+        page2.Controls.Add(flow2_2955)
+        flow2_2955.Controls.Add(Me.AmountInput1)
+        flow2_2955.Controls.Add(Me.AmountInput2)
         Me.CaptionLabel1.AutoSize = True
-        flow2_2892.Controls.Add(Me.CaptionLabel1)
-        flow2_2892.Controls.Add(Me.AmountInput3)
-        flow2_2892.Controls.Add(Me.ActionButton1)
-        flow2_2892.Controls.Add(Me.ActionButton2)
-        flow2_2892.Controls.Add(Me.ActionButton3)
-        flow2_2892.Controls.Add(Me.ActionButton4)
-        flow2_2892.Controls.Add(Me.SelectionComboBox1)
-        flow2_2892.Controls.Add(Me.ActionButton5)
-        flow2_2892.Controls.Add(Me.ActionButton6)
-        flow2_2892.Controls.Add(Me.ActionButton7)
-        flow2_2892.Controls.Add(Me.ActionButton8)
+        flow2_2955.Controls.Add(Me.CaptionLabel1)
+        flow2_2955.Controls.Add(Me.AmountInput3)
+        flow2_2955.Controls.Add(Me.ActionButton1)
+        flow2_2955.Controls.Add(Me.ActionButton2)
+        flow2_2955.Controls.Add(Me.ActionButton3)
+        flow2_2955.Controls.Add(Me.ActionButton4)
+        flow2_2955.Controls.Add(Me.SelectionComboBox1)
+        flow2_2955.Controls.Add(Me.ActionButton5)
+        flow2_2955.Controls.Add(Me.ActionButton6)
+        flow2_2955.Controls.Add(Me.ActionButton7)
+        flow2_2955.Controls.Add(Me.ActionButton8)
         Me.CaptionLabel2.AutoSize = True
-        flow2_2892.Controls.Add(Me.CaptionLabel2)
-        flow2_2892.Controls.Add(Me.ActionButton9)
-        flow2_2892.Controls.Add(Me.ActionButton10)
-        flow2_2892.Controls.Add(Me.ActionButton112)
-        flow2_2892.Controls.Add(Me.ActionButton12)
-        flow2_2892.Controls.Add(Me.ActionButton13)
-        flow2_2892.Controls.Add(Me.ActionButton14)
+        flow2_2955.Controls.Add(Me.CaptionLabel2)
+        flow2_2955.Controls.Add(Me.ActionButton9)
+        flow2_2955.Controls.Add(Me.ActionButton10)
+        flow2_2955.Controls.Add(Me.ActionButton112)
+        flow2_2955.Controls.Add(Me.ActionButton12)
+        flow2_2955.Controls.Add(Me.ActionButton13)
+        flow2_2955.Controls.Add(Me.ActionButton14)
         Me.OptionCheckBox1.AutoSize = True
-        flow2_2892.Controls.Add(Me.OptionCheckBox1)
+        flow2_2955.Controls.Add(Me.OptionCheckBox1)
         Me.CaptionLabel3.AutoSize = True
-        flow2_2892.Controls.Add(Me.CaptionLabel3)
-        flow2_2892.Controls.Add(Me.SelectionComboBox2)
-        flow2_2892.Controls.Add(Me.AmountInput4)
+        flow2_2955.Controls.Add(Me.CaptionLabel3)
+        flow2_2955.Controls.Add(Me.SelectionComboBox2)
+        flow2_2955.Controls.Add(Me.AmountInput4)
         Me.OptionCheckBox2.AutoSize = True
-        flow2_2892.Controls.Add(Me.OptionCheckBox2)
-        flow2_2892.Controls.Add(Me.ActionButton15)
-        flow2_2892.Controls.Add(Me.ActionButton162)
-        flow2_2892.Controls.Add(Me.ActionButton172)
-        flow2_2892.Controls.Add(Me.ActionButton182)
-        flow2_2892.Controls.Add(Me.ActionButton19)
-        flow2_2892.Controls.Add(Me.ActionButton20)
+        flow2_2955.Controls.Add(Me.OptionCheckBox2)
+        flow2_2955.Controls.Add(Me.ActionButton15)
+        flow2_2955.Controls.Add(Me.ActionButton162)
+        flow2_2955.Controls.Add(Me.ActionButton172)
+        flow2_2955.Controls.Add(Me.ActionButton182)
+        flow2_2955.Controls.Add(Me.ActionButton19)
+        flow2_2955.Controls.Add(Me.ActionButton20)
         ' DealerManagement/Form1.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.DetailsTabPage)
         menuBar.Items.Add(Me.ExitMenuItem)
@@ -2943,24 +3006,24 @@ Partial Public Class frm_0_0대리점관리자용
         menuBar.Items.Add(Me.RefreshMenuItem)
         menuBar.Items.Add(Me.SettingsMenuItem)
         menuBar.Items.Add(Me.ToolbarMenuItem)
-        Dim flow2_2940 As New System.Windows.Forms.FlowLayoutPanel()
-        flow2_2940.Dock = System.Windows.Forms.DockStyle.Fill
-        flow2_2940.AutoScroll = True
+        Dim flow2_3003 As New System.Windows.Forms.FlowLayoutPanel()
+        flow2_3003.Dock = System.Windows.Forms.DockStyle.Fill
+        flow2_3003.AutoScroll = True
         Me.FilterGroupBox.Size = New System.Drawing.Size(1180, 640)
-        Me.FilterGroupBox.Controls.Add(flow2_2940)
+        Me.FilterGroupBox.Controls.Add(flow2_3003)
         Me.DetailsTabPage.Controls.Add(Me.FilterGroupBox)
         Me.InfoLabel3.AutoSize = True
-        flow2_2940.Controls.Add(Me.InfoLabel3)
+        flow2_3003.Controls.Add(Me.InfoLabel3)
         Me.NoticeLabel.AutoSize = True
-        flow2_2940.Controls.Add(Me.NoticeLabel)
-        flow2_2940.Controls.Add(Me.NameTextBox4)
-        flow2_2940.Controls.Add(Me.CodeTextBox3)
-        flow2_2940.Controls.Add(Me.AddressTextBox2)
-        flow2_2940.Controls.Add(Me.RegionComboBox3)
-        flow2_2940.Controls.Add(Me.GradeComboBox)
-        flow2_2940.Controls.Add(Me.TypeComboBox2)
+        flow2_3003.Controls.Add(Me.NoticeLabel)
+        flow2_3003.Controls.Add(Me.NameTextBox4)
+        flow2_3003.Controls.Add(Me.CodeTextBox3)
+        flow2_3003.Controls.Add(Me.AddressTextBox2)
+        flow2_3003.Controls.Add(Me.RegionComboBox3)
+        flow2_3003.Controls.Add(Me.GradeComboBox)
+        flow2_3003.Controls.Add(Me.TypeComboBox2)
         Me.ValueLabel.AutoSize = True
-        flow2_2940.Controls.Add(Me.ValueLabel)
+        flow2_3003.Controls.Add(Me.ValueLabel)
         ' DealerManagement/Frm_0_0________.2.Designer.vb
         Me.TabControl5.TabPages.Add(Me.TabPage_Function5_0)
         Dim page3 As New System.Windows.Forms.TabPage()
@@ -2969,119 +3032,119 @@ Partial Public Class frm_0_0대리점관리자용
         Me.MainTabControl.TabPages.Add(page3)
         Me.TabControl5.Dock = System.Windows.Forms.DockStyle.Fill
         page3.Controls.Add(Me.TabControl5)
-        Dim flow3_2966 As New System.Windows.Forms.FlowLayoutPanel()
-        flow3_2966.Dock = System.Windows.Forms.DockStyle.Fill
-        flow3_2966.AutoScroll = True
+        Dim flow3_3029 As New System.Windows.Forms.FlowLayoutPanel()
+        flow3_3029.Dock = System.Windows.Forms.DockStyle.Fill
+        flow3_3029.AutoScroll = True
         Me.Panel338.Size = New System.Drawing.Size(1180, 640)
         Me.Panel338.AutoScroll = True
-        Me.Panel338.Controls.Add(flow3_2966)
+        Me.Panel338.Controls.Add(flow3_3029)
         Me.TabPage_Function5_0.Controls.Add(Me.Panel338)
         Me.Label43.AutoSize = True
-        flow3_2966.Controls.Add(Me.Label43)
+        flow3_3029.Controls.Add(Me.Label43)
         Me.Panel02.Size = New System.Drawing.Size(300, 150)
-        flow3_2966.Controls.Add(Me.Panel02)
+        flow3_3029.Controls.Add(Me.Panel02)
         Me.CheckBox46.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox46)
+        flow3_3029.Controls.Add(Me.CheckBox46)
         Me.CheckBox45.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox45)
+        flow3_3029.Controls.Add(Me.CheckBox45)
         Me.CheckBox42.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox42)
-        flow3_2966.Controls.Add(Me.Button11)
+        flow3_3029.Controls.Add(Me.CheckBox42)
+        flow3_3029.Controls.Add(Me.Button11)
         Me.CheckBox297.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox297)
+        flow3_3029.Controls.Add(Me.CheckBox297)
         Me.Panel341.Size = New System.Drawing.Size(300, 150)
-        flow3_2966.Controls.Add(Me.Panel341)
+        flow3_3029.Controls.Add(Me.Panel341)
         Me.Label269.AutoSize = True
-        flow3_2966.Controls.Add(Me.Label269)
-        flow3_2966.Controls.Add(Me.Button18)
-        flow3_2966.Controls.Add(Me.NumberInput16)
+        flow3_3029.Controls.Add(Me.Label269)
+        flow3_3029.Controls.Add(Me.Button18)
+        flow3_3029.Controls.Add(Me.NumberInput16)
         Me.Label270.AutoSize = True
-        flow3_2966.Controls.Add(Me.Label270)
+        flow3_3029.Controls.Add(Me.Label270)
         Me.CheckBox301.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox301)
-        flow3_2966.Controls.Add(Me.ComboBox59)
+        flow3_3029.Controls.Add(Me.CheckBox301)
+        flow3_3029.Controls.Add(Me.ComboBox59)
         Me.Panel452.Size = New System.Drawing.Size(300, 150)
-        flow3_2966.Controls.Add(Me.Panel452)
+        flow3_3029.Controls.Add(Me.Panel452)
         Me.CheckBox298.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox298)
-        flow3_2966.Controls.Add(Me.Button15)
+        flow3_3029.Controls.Add(Me.CheckBox298)
+        flow3_3029.Controls.Add(Me.Button15)
         Me.Label228.AutoSize = True
-        flow3_2966.Controls.Add(Me.Label228)
+        flow3_3029.Controls.Add(Me.Label228)
         Me.Panel458.Size = New System.Drawing.Size(300, 150)
-        flow3_2966.Controls.Add(Me.Panel458)
+        flow3_3029.Controls.Add(Me.Panel458)
         Me.CheckBox299.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox299)
+        flow3_3029.Controls.Add(Me.CheckBox299)
         Me.Panel339.Size = New System.Drawing.Size(300, 150)
-        flow3_2966.Controls.Add(Me.Panel339)
+        flow3_3029.Controls.Add(Me.Panel339)
         Me.CheckBox47.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox47)
+        flow3_3029.Controls.Add(Me.CheckBox47)
         Me.Label268.AutoSize = True
-        flow3_2966.Controls.Add(Me.Label268)
+        flow3_3029.Controls.Add(Me.Label268)
         Me.Panel461.Size = New System.Drawing.Size(300, 150)
-        flow3_2966.Controls.Add(Me.Panel461)
+        flow3_3029.Controls.Add(Me.Panel461)
         Me.CheckBox48.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox48)
+        flow3_3029.Controls.Add(Me.CheckBox48)
         Me.Panel08.Size = New System.Drawing.Size(300, 150)
-        flow3_2966.Controls.Add(Me.Panel08)
+        flow3_3029.Controls.Add(Me.Panel08)
         Me.CheckBox56.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox56)
+        flow3_3029.Controls.Add(Me.CheckBox56)
         Me.Panel09.Size = New System.Drawing.Size(300, 150)
-        flow3_2966.Controls.Add(Me.Panel09)
+        flow3_3029.Controls.Add(Me.Panel09)
         Me.Label267.AutoSize = True
-        flow3_2966.Controls.Add(Me.Label267)
+        flow3_3029.Controls.Add(Me.Label267)
         Me.CheckBox60.AutoSize = True
-        flow3_2966.Controls.Add(Me.CheckBox60)
+        flow3_3029.Controls.Add(Me.CheckBox60)
         ' DealerManagement/frmMainOLD.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.TabPage6)
         menuBar.Items.Add(Me.mnuReport)
-        Dim flow3_3031 As New System.Windows.Forms.FlowLayoutPanel()
-        flow3_3031.Dock = System.Windows.Forms.DockStyle.Fill
-        flow3_3031.AutoScroll = True
+        Dim flow3_3094 As New System.Windows.Forms.FlowLayoutPanel()
+        flow3_3094.Dock = System.Windows.Forms.DockStyle.Fill
+        flow3_3094.AutoScroll = True
         Me.Panel16.Size = New System.Drawing.Size(1180, 640)
         Me.Panel16.AutoScroll = True
-        Me.Panel16.Controls.Add(flow3_3031)
+        Me.Panel16.Controls.Add(flow3_3094)
         Me.TabPage6.Controls.Add(Me.Panel16)
         Me.lbl구분.AutoSize = True
-        flow3_3031.Controls.Add(Me.lbl구분)
-        flow3_3031.Controls.Add(Me.btn자료삭제)
+        flow3_3094.Controls.Add(Me.lbl구분)
+        flow3_3094.Controls.Add(Me.btn자료삭제)
         Me.chk_총누적.AutoSize = True
-        flow3_3031.Controls.Add(Me.chk_총누적)
+        flow3_3094.Controls.Add(Me.chk_총누적)
         Me.chk_일간.AutoSize = True
-        flow3_3031.Controls.Add(Me.chk_일간)
+        flow3_3094.Controls.Add(Me.chk_일간)
         Me.chk_년간.AutoSize = True
-        flow3_3031.Controls.Add(Me.chk_년간)
+        flow3_3094.Controls.Add(Me.chk_년간)
         Me.chk_목록.AutoSize = True
-        flow3_3031.Controls.Add(Me.chk_목록)
+        flow3_3094.Controls.Add(Me.chk_목록)
         Me.chk_월간.AutoSize = True
-        flow3_3031.Controls.Add(Me.chk_월간)
+        flow3_3094.Controls.Add(Me.chk_월간)
         Me.chk삭제전화번호표시.AutoSize = True
-        flow3_3031.Controls.Add(Me.chk삭제전화번호표시)
+        flow3_3094.Controls.Add(Me.chk삭제전화번호표시)
         Me.lbl교환권집계.AutoSize = True
-        flow3_3031.Controls.Add(Me.lbl교환권집계)
+        flow3_3094.Controls.Add(Me.lbl교환권집계)
         Me.chkHighlight.AutoSize = True
-        flow3_3031.Controls.Add(Me.chkHighlight)
+        flow3_3094.Controls.Add(Me.chkHighlight)
         Me.chk업체정부요금.AutoSize = True
-        flow3_3031.Controls.Add(Me.chk업체정부요금)
-        flow3_3031.Controls.Add(Me.btn재발행)
-        flow3_3031.Controls.Add(Me.nin여신한도)
+        flow3_3094.Controls.Add(Me.chk업체정부요금)
+        flow3_3094.Controls.Add(Me.btn재발행)
+        flow3_3094.Controls.Add(Me.nin여신한도)
         Me.lbl여신한도.AutoSize = True
-        flow3_3031.Controls.Add(Me.lbl여신한도)
-        flow3_3031.Controls.Add(Me.btn대출조회)
+        flow3_3094.Controls.Add(Me.lbl여신한도)
+        flow3_3094.Controls.Add(Me.btn대출조회)
         Me.dgvTOPUP_SOLD.Size = New System.Drawing.Size(640, 300)
-        flow3_3031.Controls.Add(Me.dgvTOPUP_SOLD)
+        flow3_3094.Controls.Add(Me.dgvTOPUP_SOLD)
         Me.dgv관리자로그.Size = New System.Drawing.Size(640, 300)
-        flow3_3031.Controls.Add(Me.dgv관리자로그)
-        flow3_3031.Controls.Add(Me.Button20)
-        flow3_3031.Controls.Add(Me.rtb_보증금액)
+        flow3_3094.Controls.Add(Me.dgv관리자로그)
+        flow3_3094.Controls.Add(Me.Button20)
+        flow3_3094.Controls.Add(Me.rtb_보증금액)
         Me.Labe1.AutoSize = True
-        flow3_3031.Controls.Add(Me.Labe1)
+        flow3_3094.Controls.Add(Me.Labe1)
         Me.dgvCustomer.Size = New System.Drawing.Size(640, 300)
-        flow3_3031.Controls.Add(Me.dgvCustomer)
-        flow3_3031.Controls.Add(Me.Button19)
-        flow3_3031.Controls.Add(Me.Button6)
+        flow3_3094.Controls.Add(Me.dgvCustomer)
+        flow3_3094.Controls.Add(Me.Button19)
+        flow3_3094.Controls.Add(Me.Button6)
         Me.dgvDealer.Size = New System.Drawing.Size(640, 300)
-        flow3_3031.Controls.Add(Me.dgvDealer)
-        flow3_3031.Controls.Add(Me.btnBack)
+        flow3_3094.Controls.Add(Me.dgvDealer)
+        flow3_3094.Controls.Add(Me.btnBack)
         ' DealerManagement/frm_0_0_______.10.Designer.vb
         Me.dgv_1_부동자금금액반영내역.Columns.Add(Me.Col_IndexNo)
         Me.dgv_1_부동자금금액반영내역.Columns.Add(Me.Col_대리점아이디)
@@ -3103,92 +3166,92 @@ Partial Public Class frm_0_0대리점관리자용
         page4.Name = "page4"
         page4.Text = "Panel_Commands"
         Me.MainTabControl.TabPages.Add(page4)
-        Dim flow4_3100 As New System.Windows.Forms.FlowLayoutPanel()
-        flow4_3100.Dock = System.Windows.Forms.DockStyle.Fill
-        flow4_3100.AutoScroll = True
+        Dim flow4_3163 As New System.Windows.Forms.FlowLayoutPanel()
+        flow4_3163.Dock = System.Windows.Forms.DockStyle.Fill
+        flow4_3163.AutoScroll = True
         Me.Panel_Commands.Size = New System.Drawing.Size(1180, 640)
         Me.Panel_Commands.AutoScroll = True
-        Me.Panel_Commands.Controls.Add(flow4_3100)
+        Me.Panel_Commands.Controls.Add(flow4_3163)
         page4.Controls.Add(Me.Panel_Commands)
-        flow4_3100.Controls.Add(Me.btn_OnLine_Commands_Close)
+        flow4_3163.Controls.Add(Me.btn_OnLine_Commands_Close)
         Me.ckb_1_부동자금금액차량출자금반영_승인요청.AutoSize = True
-        flow4_3100.Controls.Add(Me.ckb_1_부동자금금액차량출자금반영_승인요청)
+        flow4_3163.Controls.Add(Me.ckb_1_부동자금금액차량출자금반영_승인요청)
         Me.Label_PROC_TC_Text.AutoSize = True
-        flow4_3100.Controls.Add(Me.Label_PROC_TC_Text)
-        flow4_3100.Controls.Add(Me.txt_PROC_TC_Value)
-        flow4_3100.Controls.Add(Me.btn_PROC_TC_Cancel_exe)
+        flow4_3163.Controls.Add(Me.Label_PROC_TC_Text)
+        flow4_3163.Controls.Add(Me.txt_PROC_TC_Value)
+        flow4_3163.Controls.Add(Me.btn_PROC_TC_Cancel_exe)
         Me.ckb_2_부동자금금액개인반영_승인요청.AutoSize = True
-        flow4_3100.Controls.Add(Me.ckb_2_부동자금금액개인반영_승인요청)
+        flow4_3163.Controls.Add(Me.ckb_2_부동자금금액개인반영_승인요청)
         Me.Label_PROC_TC_Head.AutoSize = True
-        flow4_3100.Controls.Add(Me.Label_PROC_TC_Head)
-        flow4_3100.Controls.Add(Me.cmb_Commands__White_Black)
+        flow4_3163.Controls.Add(Me.Label_PROC_TC_Head)
+        flow4_3163.Controls.Add(Me.cmb_Commands__White_Black)
         Me.Label_Commands__White_Black.AutoSize = True
-        flow4_3100.Controls.Add(Me.Label_Commands__White_Black)
+        flow4_3163.Controls.Add(Me.Label_Commands__White_Black)
         Me.Label_AppVersion.AutoSize = True
-        flow4_3100.Controls.Add(Me.Label_AppVersion)
-        flow4_3100.Controls.Add(Me.cmb_관리대리점)
+        flow4_3163.Controls.Add(Me.Label_AppVersion)
+        flow4_3163.Controls.Add(Me.cmb_관리대리점)
         Me.Label0_대리점관리자_단말기번호.AutoSize = True
-        flow4_3100.Controls.Add(Me.Label0_대리점관리자_단말기번호)
+        flow4_3163.Controls.Add(Me.Label0_대리점관리자_단말기번호)
         Me.dgv_1_부동자금금액반영내역.Size = New System.Drawing.Size(640, 300)
-        flow4_3100.Controls.Add(Me.dgv_1_부동자금금액반영내역)
-        flow4_3100.Controls.Add(Me.btn_OnLine_Commands_Send)
+        flow4_3163.Controls.Add(Me.dgv_1_부동자금금액반영내역)
+        flow4_3163.Controls.Add(Me.btn_OnLine_Commands_Send)
         Me.ckb_PermitReadMode_1_부동자금금액반영내역.AutoSize = True
-        flow4_3100.Controls.Add(Me.ckb_PermitReadMode_1_부동자금금액반영내역)
-        flow4_3100.Controls.Add(Me.btn_PROC_클립보드_전체복사)
+        flow4_3163.Controls.Add(Me.ckb_PermitReadMode_1_부동자금금액반영내역)
+        flow4_3163.Controls.Add(Me.btn_PROC_클립보드_전체복사)
         Me.ckb_PermitReadMode_2_부동자금금액반영내역.AutoSize = True
-        flow4_3100.Controls.Add(Me.ckb_PermitReadMode_2_부동자금금액반영내역)
+        flow4_3163.Controls.Add(Me.ckb_PermitReadMode_2_부동자금금액반영내역)
         ' DealerManagement/frm_0_0_______.11.Designer.vb
         menuBar.Items.Add(Me.MenuItem12)
         Dim page5 As New System.Windows.Forms.TabPage()
         page5.Name = "page5"
         page5.Text = "Panel22"
         Me.MainTabControl.TabPages.Add(page5)
-        Dim flow5_3140 As New System.Windows.Forms.FlowLayoutPanel()
-        flow5_3140.Dock = System.Windows.Forms.DockStyle.Fill
-        flow5_3140.AutoScroll = True
+        Dim flow5_3203 As New System.Windows.Forms.FlowLayoutPanel()
+        flow5_3203.Dock = System.Windows.Forms.DockStyle.Fill
+        flow5_3203.AutoScroll = True
         Me.Panel22.Size = New System.Drawing.Size(1180, 640)
         Me.Panel22.AutoScroll = True
-        Me.Panel22.Controls.Add(flow5_3140)
+        Me.Panel22.Controls.Add(flow5_3203)
         page5.Controls.Add(Me.Panel22)
-        flow5_3140.Controls.Add(Me.NumberInput1)
-        flow5_3140.Controls.Add(Me.ComboBox12)
+        flow5_3203.Controls.Add(Me.NumberInput1)
+        flow5_3203.Controls.Add(Me.ComboBox12)
         Me.Label34.AutoSize = True
-        flow5_3140.Controls.Add(Me.Label34)
+        flow5_3203.Controls.Add(Me.Label34)
         Me.Label42.AutoSize = True
-        flow5_3140.Controls.Add(Me.Label42)
+        flow5_3203.Controls.Add(Me.Label42)
         ' DealerManagement/frm_0_0_______.12.Designer.vb
         Dim page6 As New System.Windows.Forms.TabPage()
         page6.Name = "page6"
         page6.Text = "Panel01"
         Me.MainTabControl.TabPages.Add(page6)
-        Dim flow6_3158 As New System.Windows.Forms.FlowLayoutPanel()
-        flow6_3158.Dock = System.Windows.Forms.DockStyle.Fill
-        flow6_3158.AutoScroll = True
+        Dim flow6_3221 As New System.Windows.Forms.FlowLayoutPanel()
+        flow6_3221.Dock = System.Windows.Forms.DockStyle.Fill
+        flow6_3221.AutoScroll = True
         Me.Panel01.Size = New System.Drawing.Size(1180, 640)
         Me.Panel01.AutoScroll = True
-        Me.Panel01.Controls.Add(flow6_3158)
+        Me.Panel01.Controls.Add(flow6_3221)
         page6.Controls.Add(Me.Panel01)
-        flow6_3158.Controls.Add(Me.Button01)
-        flow6_3158.Controls.Add(Me.Button02)
+        flow6_3221.Controls.Add(Me.Button01)
+        flow6_3221.Controls.Add(Me.Button02)
         Me.Label01.AutoSize = True
-        flow6_3158.Controls.Add(Me.Label01)
+        flow6_3221.Controls.Add(Me.Label01)
         Me.Label02.AutoSize = True
-        flow6_3158.Controls.Add(Me.Label02)
-        flow6_3158.Controls.Add(Me.Button03)
+        flow6_3221.Controls.Add(Me.Label02)
+        flow6_3221.Controls.Add(Me.Button03)
         Me.Label03.AutoSize = True
-        flow6_3158.Controls.Add(Me.Label03)
+        flow6_3221.Controls.Add(Me.Label03)
         Me.Label04.AutoSize = True
-        flow6_3158.Controls.Add(Me.Label04)
+        flow6_3221.Controls.Add(Me.Label04)
         Me.Label05.AutoSize = True
-        flow6_3158.Controls.Add(Me.Label05)
+        flow6_3221.Controls.Add(Me.Label05)
         Me.Label06.AutoSize = True
-        flow6_3158.Controls.Add(Me.Label06)
+        flow6_3221.Controls.Add(Me.Label06)
         Me.Label07.AutoSize = True
-        flow6_3158.Controls.Add(Me.Label07)
-        flow6_3158.Controls.Add(Me.NumberInput01)
-        flow6_3158.Controls.Add(Me.NumberInput02)
-        flow6_3158.Controls.Add(Me.NumberInput03)
-        flow6_3158.Controls.Add(Me.NumberInput04)
+        flow6_3221.Controls.Add(Me.Label07)
+        flow6_3221.Controls.Add(Me.NumberInput01)
+        flow6_3221.Controls.Add(Me.NumberInput02)
+        flow6_3221.Controls.Add(Me.NumberInput03)
+        flow6_3221.Controls.Add(Me.NumberInput04)
         ' DealerManagement/frm_0_0_______.13.Designer.vb
         Me.ContextMenuStrip2.Items.Add(Me.시리얼복사ToolStripMenuItem)
         Me.ContextMenuStrip2.Items.Add(Me.handmade다중실행ToolStripMenuItem)
@@ -3201,296 +3264,296 @@ Partial Public Class frm_0_0대리점관리자용
         page7.Name = "page7"
         page7.Text = "ListaddPanel"
         Me.MainTabControl.TabPages.Add(page7)
-        Dim flow7_3198 As New System.Windows.Forms.FlowLayoutPanel()
-        flow7_3198.Dock = System.Windows.Forms.DockStyle.Fill
-        flow7_3198.AutoScroll = True
+        Dim flow7_3261 As New System.Windows.Forms.FlowLayoutPanel()
+        flow7_3261.Dock = System.Windows.Forms.DockStyle.Fill
+        flow7_3261.AutoScroll = True
         Me.ListaddPanel.Size = New System.Drawing.Size(1180, 640)
         Me.ListaddPanel.AutoScroll = True
-        Me.ListaddPanel.Controls.Add(flow7_3198)
+        Me.ListaddPanel.Controls.Add(flow7_3261)
         page7.Controls.Add(Me.ListaddPanel)
-        flow7_3198.Controls.Add(Me.선택)
-        flow7_3198.Controls.Add(Me.Button잠금)
-        flow7_3198.Controls.Add(Me.Button트래커구입)
+        flow7_3261.Controls.Add(Me.선택)
+        flow7_3261.Controls.Add(Me.Button잠금)
+        flow7_3261.Controls.Add(Me.Button트래커구입)
         Me.Label코드.AutoSize = True
-        flow7_3198.Controls.Add(Me.Label코드)
+        flow7_3261.Controls.Add(Me.Label코드)
         Me.Button코드.AutoSize = True
-        flow7_3198.Controls.Add(Me.Button코드)
+        flow7_3261.Controls.Add(Me.Button코드)
         Me.Label정보.AutoSize = True
-        flow7_3198.Controls.Add(Me.Label정보)
-        flow7_3198.Controls.Add(Me.Button정보)
+        flow7_3261.Controls.Add(Me.Label정보)
+        flow7_3261.Controls.Add(Me.Button정보)
         Me.번호.AutoSize = True
-        flow7_3198.Controls.Add(Me.번호)
+        flow7_3261.Controls.Add(Me.번호)
         Me.만료.AutoSize = True
-        flow7_3198.Controls.Add(Me.만료)
+        flow7_3261.Controls.Add(Me.만료)
         Me.Label그룹9.AutoSize = True
-        flow7_3198.Controls.Add(Me.Label그룹9)
+        flow7_3261.Controls.Add(Me.Label그룹9)
         ' DealerManagement/frm_0_0_______.14.Designer.vb
         ' DealerManagement/frm_0_0_______.15.Designer.vb
         Dim page8 As New System.Windows.Forms.TabPage()
         page8.Name = "page8"
         page8.Text = "DragPanel"
         Me.MainTabControl.TabPages.Add(page8)
-        Dim flow8_3227 As New System.Windows.Forms.FlowLayoutPanel()
-        flow8_3227.Dock = System.Windows.Forms.DockStyle.Fill
-        flow8_3227.AutoScroll = True
+        Dim flow8_3290 As New System.Windows.Forms.FlowLayoutPanel()
+        flow8_3290.Dock = System.Windows.Forms.DockStyle.Fill
+        flow8_3290.AutoScroll = True
         Me.DragPanel.Size = New System.Drawing.Size(1180, 640)
         Me.DragPanel.AutoScroll = True
-        Me.DragPanel.Controls.Add(flow8_3227)
+        Me.DragPanel.Controls.Add(flow8_3290)
         page8.Controls.Add(Me.DragPanel)
         Me.HandlePanel.Size = New System.Drawing.Size(300, 150)
-        flow8_3227.Controls.Add(Me.HandlePanel)
-        flow8_3227.Controls.Add(Me.FilterTextBox)
+        flow8_3290.Controls.Add(Me.HandlePanel)
+        flow8_3290.Controls.Add(Me.FilterTextBox)
         Me.CodeLabel2.AutoSize = True
-        flow8_3227.Controls.Add(Me.CodeLabel2)
+        flow8_3290.Controls.Add(Me.CodeLabel2)
         Me.AddressLabel.AutoSize = True
-        flow8_3227.Controls.Add(Me.AddressLabel)
-        flow8_3227.Controls.Add(Me.KeywordTextBox)
+        flow8_3290.Controls.Add(Me.AddressLabel)
+        flow8_3290.Controls.Add(Me.KeywordTextBox)
         Me.ManagerLabel.AutoSize = True
-        flow8_3227.Controls.Add(Me.ManagerLabel)
+        flow8_3290.Controls.Add(Me.ManagerLabel)
         Me.ScrollPanel.Size = New System.Drawing.Size(300, 150)
-        flow8_3227.Controls.Add(Me.ScrollPanel)
+        flow8_3290.Controls.Add(Me.ScrollPanel)
         ' DealerManagement/frm_0_0_______.16.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.MainTabPage)
         Me.ItemsGrid.Columns.Add(Me.SelectColumn2)
-        Dim flow8_3249 As New System.Windows.Forms.FlowLayoutPanel()
-        flow8_3249.Dock = System.Windows.Forms.DockStyle.Fill
-        flow8_3249.AutoScroll = True
+        Dim flow8_3312 As New System.Windows.Forms.FlowLayoutPanel()
+        flow8_3312.Dock = System.Windows.Forms.DockStyle.Fill
+        flow8_3312.AutoScroll = True
         Me.ToolbarPanel4.Size = New System.Drawing.Size(1180, 640)
         Me.ToolbarPanel4.AutoScroll = True
-        Me.ToolbarPanel4.Controls.Add(flow8_3249)
+        Me.ToolbarPanel4.Controls.Add(flow8_3312)
         Me.MainTabPage.Controls.Add(Me.ToolbarPanel4)
-        flow8_3249.Controls.Add(Me.ConfirmButton4)
-        flow8_3249.Controls.Add(Me.CancelButton10)
-        flow8_3249.Controls.Add(Me.DealerComboBox2)
-        flow8_3249.Controls.Add(Me.LogoPictureBox5)
+        flow8_3312.Controls.Add(Me.ConfirmButton4)
+        flow8_3312.Controls.Add(Me.CancelButton10)
+        flow8_3312.Controls.Add(Me.DealerComboBox2)
+        flow8_3312.Controls.Add(Me.LogoPictureBox5)
         Me.TitleLabel8.AutoSize = True
-        flow8_3249.Controls.Add(Me.TitleLabel8)
-        flow8_3249.Controls.Add(Me.QuantityInput4)
-        flow8_3249.Controls.Add(Me.SearchButton7)
-        flow8_3249.Controls.Add(Me.PrintButton7)
+        flow8_3312.Controls.Add(Me.TitleLabel8)
+        flow8_3312.Controls.Add(Me.QuantityInput4)
+        flow8_3312.Controls.Add(Me.SearchButton7)
+        flow8_3312.Controls.Add(Me.PrintButton7)
         Me.HeaderPanel.Size = New System.Drawing.Size(300, 150)
-        flow8_3249.Controls.Add(Me.HeaderPanel)
+        flow8_3312.Controls.Add(Me.HeaderPanel)
         Me.TaxCheckBox.AutoSize = True
-        flow8_3249.Controls.Add(Me.TaxCheckBox)
+        flow8_3312.Controls.Add(Me.TaxCheckBox)
         Me.DiscountCheckBox2.AutoSize = True
-        flow8_3249.Controls.Add(Me.DiscountCheckBox2)
+        flow8_3312.Controls.Add(Me.DiscountCheckBox2)
         Me.CodeLabel4.AutoSize = True
-        flow8_3249.Controls.Add(Me.CodeLabel4)
+        flow8_3312.Controls.Add(Me.CodeLabel4)
         Me.FooterPanel4.Size = New System.Drawing.Size(300, 150)
-        flow8_3249.Controls.Add(Me.FooterPanel4)
+        flow8_3312.Controls.Add(Me.FooterPanel4)
         Me.NameLabel5.AutoSize = True
-        flow8_3249.Controls.Add(Me.NameLabel5)
-        flow8_3249.Controls.Add(Me.PriceInput)
+        flow8_3312.Controls.Add(Me.NameLabel5)
+        flow8_3312.Controls.Add(Me.PriceInput)
         Me.TotalLabel10.AutoSize = True
-        flow8_3249.Controls.Add(Me.TotalLabel10)
+        flow8_3312.Controls.Add(Me.TotalLabel10)
         Me.ButtonPanel3.Size = New System.Drawing.Size(300, 150)
-        flow8_3249.Controls.Add(Me.ButtonPanel3)
-        flow8_3249.Controls.Add(Me.ResetButton4)
+        flow8_3312.Controls.Add(Me.ButtonPanel3)
+        flow8_3312.Controls.Add(Me.ResetButton4)
         Me.DateLabel6.AutoSize = True
-        flow8_3249.Controls.Add(Me.DateLabel6)
-        flow8_3249.Controls.Add(Me.CloseButton10)
+        flow8_3312.Controls.Add(Me.DateLabel6)
+        flow8_3312.Controls.Add(Me.CloseButton10)
         Me.ShowAllCheckBox.AutoSize = True
-        flow8_3249.Controls.Add(Me.ShowAllCheckBox)
+        flow8_3312.Controls.Add(Me.ShowAllCheckBox)
         Me.ReadOnlyCheckBox.AutoSize = True
-        flow8_3249.Controls.Add(Me.ReadOnlyCheckBox)
+        flow8_3312.Controls.Add(Me.ReadOnlyCheckBox)
         Me.SubtitleLabel4.AutoSize = True
-        flow8_3249.Controls.Add(Me.SubtitleLabel4)
-        flow8_3249.Controls.Add(Me.NoteTextBox)
+        flow8_3312.Controls.Add(Me.SubtitleLabel4)
+        flow8_3312.Controls.Add(Me.NoteTextBox)
         Me.RemarkLabel.AutoSize = True
-        flow8_3249.Controls.Add(Me.RemarkLabel)
+        flow8_3312.Controls.Add(Me.RemarkLabel)
         Me.ItemsGrid.Size = New System.Drawing.Size(640, 300)
-        flow8_3249.Controls.Add(Me.ItemsGrid)
+        flow8_3312.Controls.Add(Me.ItemsGrid)
         ' DealerManagement/frm_0_0_______.17.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.MainTab)
         Me.MainTabControl.TabPages.Add(Me.DetailTab3)
-        Dim flow8_3300 As New System.Windows.Forms.FlowLayoutPanel()
-        flow8_3300.Dock = System.Windows.Forms.DockStyle.Fill
-        flow8_3300.AutoScroll = True
+        Dim flow8_3363 As New System.Windows.Forms.FlowLayoutPanel()
+        flow8_3363.Dock = System.Windows.Forms.DockStyle.Fill
+        flow8_3363.AutoScroll = True
         Me.TopPanel.Size = New System.Drawing.Size(1180, 640)
         Me.TopPanel.AutoScroll = True
-        Me.TopPanel.Controls.Add(flow8_3300)
+        Me.TopPanel.Controls.Add(flow8_3363)
         Me.MainTab.Controls.Add(Me.TopPanel)
         Me.HeaderLabel5.AutoSize = True
-        flow8_3300.Controls.Add(Me.HeaderLabel5)
+        flow8_3363.Controls.Add(Me.HeaderLabel5)
         Me.NoteLabel9.AutoSize = True
-        flow8_3300.Controls.Add(Me.NoteLabel9)
-        flow8_3300.Controls.Add(Me.CodeBox)
-        flow8_3300.Controls.Add(Me.NameBox)
-        flow8_3300.Controls.Add(Me.RegionCombo)
-        flow8_3300.Controls.Add(Me.TypeCombo)
-        flow8_3300.Controls.Add(Me.QuantityInput8)
+        flow8_3363.Controls.Add(Me.NoteLabel9)
+        flow8_3363.Controls.Add(Me.CodeBox)
+        flow8_3363.Controls.Add(Me.NameBox)
+        flow8_3363.Controls.Add(Me.RegionCombo)
+        flow8_3363.Controls.Add(Me.TypeCombo)
+        flow8_3363.Controls.Add(Me.QuantityInput8)
         Me.TotalLabel11.AutoSize = True
-        flow8_3300.Controls.Add(Me.TotalLabel11)
-        flow8_3300.Controls.Add(Me.GradeCombo)
-        flow8_3300.Controls.Add(Me.StatusCombo)
-        flow8_3300.Controls.Add(Me.SortCombo)
-        flow8_3300.Controls.Add(Me.HintBox)
+        flow8_3363.Controls.Add(Me.TotalLabel11)
+        flow8_3363.Controls.Add(Me.GradeCombo)
+        flow8_3363.Controls.Add(Me.StatusCombo)
+        flow8_3363.Controls.Add(Me.SortCombo)
+        flow8_3363.Controls.Add(Me.HintBox)
         Me.PriceLabel3.AutoSize = True
-        flow8_3300.Controls.Add(Me.PriceLabel3)
-        flow8_3300.Controls.Add(Me.LevelCombo)
-        flow8_3300.Controls.Add(Me.BranchCombo)
-        flow8_3300.Controls.Add(Me.AddressBox)
-        flow8_3300.Controls.Add(Me.YearCombo)
-        flow8_3300.Controls.Add(Me.MemoBox)
-        flow8_3300.Controls.Add(Me.LogoPicture5)
-        flow8_3300.Controls.Add(Me.StampPicture)
-        flow8_3300.Controls.Add(Me.SignaturePicture)
-        flow8_3300.Controls.Add(Me.PhotoPicture)
+        flow8_3363.Controls.Add(Me.PriceLabel3)
+        flow8_3363.Controls.Add(Me.LevelCombo)
+        flow8_3363.Controls.Add(Me.BranchCombo)
+        flow8_3363.Controls.Add(Me.AddressBox)
+        flow8_3363.Controls.Add(Me.YearCombo)
+        flow8_3363.Controls.Add(Me.MemoBox)
+        flow8_3363.Controls.Add(Me.LogoPicture5)
+        flow8_3363.Controls.Add(Me.StampPicture)
+        flow8_3363.Controls.Add(Me.SignaturePicture)
+        flow8_3363.Controls.Add(Me.PhotoPicture)
         Me.BottomPanel.Size = New System.Drawing.Size(300, 150)
-        flow8_3300.Controls.Add(Me.BottomPanel)
+        flow8_3363.Controls.Add(Me.BottomPanel)
         Me.ActiveCheck2.AutoSize = True
-        flow8_3300.Controls.Add(Me.ActiveCheck2)
+        flow8_3363.Controls.Add(Me.ActiveCheck2)
         Me.StatusLabel8.AutoSize = True
-        flow8_3300.Controls.Add(Me.StatusLabel8)
+        flow8_3363.Controls.Add(Me.StatusLabel8)
         Me.SidePanel3.Size = New System.Drawing.Size(300, 150)
-        flow8_3300.Controls.Add(Me.SidePanel3)
+        flow8_3363.Controls.Add(Me.SidePanel3)
         ' DealerManagement/frm_0_0_______.18.Designer.vb
         Dim page9 As New System.Windows.Forms.TabPage()
         page9.Name = "page9"
         page9.Text = "DetailPanel5"
         Me.MainTabControl.TabPages.Add(page9)
-        Dim flow9_3346 As New System.Windows.Forms.FlowLayoutPanel()
-        flow9_3346.Dock = System.Windows.Forms.DockStyle.Fill
-        flow9_3346.AutoScroll = True
+        Dim flow9_3409 As New System.Windows.Forms.FlowLayoutPanel()
+        flow9_3409.Dock = System.Windows.Forms.DockStyle.Fill
+        flow9_3409.AutoScroll = True
         Me.DetailPanel5.Size = New System.Drawing.Size(1180, 640)
         Me.DetailPanel5.AutoScroll = True
-        Me.DetailPanel5.Controls.Add(flow9_3346)
+        Me.DetailPanel5.Controls.Add(flow9_3409)
         page9.Controls.Add(Me.DetailPanel5)
-        flow9_3346.Controls.Add(Me.ConfirmButton2)
+        flow9_3409.Controls.Add(Me.ConfirmButton2)
         Me.ActiveCheckBox12.AutoSize = True
-        flow9_3346.Controls.Add(Me.ActiveCheckBox12)
-        flow9_3346.Controls.Add(Me.CancelButton7)
-        flow9_3346.Controls.Add(Me.AmountNumberInput)
+        flow9_3409.Controls.Add(Me.ActiveCheckBox12)
+        flow9_3409.Controls.Add(Me.CancelButton7)
+        flow9_3409.Controls.Add(Me.AmountNumberInput)
         Me.NoteLabel5.AutoSize = True
-        flow9_3346.Controls.Add(Me.NoteLabel5)
+        flow9_3409.Controls.Add(Me.NoteLabel5)
         Me.TaxCheckBox3.AutoSize = True
-        flow9_3346.Controls.Add(Me.TaxCheckBox3)
-        flow9_3346.Controls.Add(Me.ResetButton3)
-        flow9_3346.Controls.Add(Me.RateInput)
-        flow9_3346.Controls.Add(Me.QuantityInput5)
-        flow9_3346.Controls.Add(Me.SearchButton10)
-        flow9_3346.Controls.Add(Me.StatusComboBox3)
-        flow9_3346.Controls.Add(Me.TypeSelectComboBox)
-        flow9_3346.Controls.Add(Me.RegionSelectComboBox)
+        flow9_3409.Controls.Add(Me.TaxCheckBox3)
+        flow9_3409.Controls.Add(Me.ResetButton3)
+        flow9_3409.Controls.Add(Me.RateInput)
+        flow9_3409.Controls.Add(Me.QuantityInput5)
+        flow9_3409.Controls.Add(Me.SearchButton10)
+        flow9_3409.Controls.Add(Me.StatusComboBox3)
+        flow9_3409.Controls.Add(Me.TypeSelectComboBox)
+        flow9_3409.Controls.Add(Me.RegionSelectComboBox)
         Me.NameLabel4.AutoSize = True
-        flow9_3346.Controls.Add(Me.NameLabel4)
+        flow9_3409.Controls.Add(Me.NameLabel4)
         Me.OptionsGroup.Size = New System.Drawing.Size(300, 150)
-        flow9_3346.Controls.Add(Me.OptionsGroup)
-        flow9_3346.Controls.Add(Me.AddButton2)
-        flow9_3346.Controls.Add(Me.DiscountInput2)
-        flow9_3346.Controls.Add(Me.TotalInput)
-        flow9_3346.Controls.Add(Me.BalanceInput)
+        flow9_3409.Controls.Add(Me.OptionsGroup)
+        flow9_3409.Controls.Add(Me.AddButton2)
+        flow9_3409.Controls.Add(Me.DiscountInput2)
+        flow9_3409.Controls.Add(Me.TotalInput)
+        flow9_3409.Controls.Add(Me.BalanceInput)
         Me.UnitLabel.AutoSize = True
-        flow9_3346.Controls.Add(Me.UnitLabel)
+        flow9_3409.Controls.Add(Me.UnitLabel)
         Me.PriceLabel2.AutoSize = True
-        flow9_3346.Controls.Add(Me.PriceLabel2)
+        flow9_3409.Controls.Add(Me.PriceLabel2)
         Me.MemoLabel.AutoSize = True
-        flow9_3346.Controls.Add(Me.MemoLabel)
+        flow9_3409.Controls.Add(Me.MemoLabel)
         Me.ModifiedLabel.AutoSize = True
-        flow9_3346.Controls.Add(Me.ModifiedLabel)
+        flow9_3409.Controls.Add(Me.ModifiedLabel)
         Me.CountLabel8.AutoSize = True
-        flow9_3346.Controls.Add(Me.CountLabel8)
+        flow9_3409.Controls.Add(Me.CountLabel8)
         ' DealerManagement/frm_0_0_______.19.Designer.vb
         Dim page10 As New System.Windows.Forms.TabPage()
         page10.Name = "page10"
         page10.Text = "ContentPanel3"
         Me.MainTabControl.TabPages.Add(page10)
-        Dim flow10_3392 As New System.Windows.Forms.FlowLayoutPanel()
-        flow10_3392.Dock = System.Windows.Forms.DockStyle.Fill
-        flow10_3392.AutoScroll = True
+        Dim flow10_3455 As New System.Windows.Forms.FlowLayoutPanel()
+        flow10_3455.Dock = System.Windows.Forms.DockStyle.Fill
+        flow10_3455.AutoScroll = True
         Me.ContentPanel3.Size = New System.Drawing.Size(1180, 640)
         Me.ContentPanel3.AutoScroll = True
-        Me.ContentPanel3.Controls.Add(flow10_3392)
+        Me.ContentPanel3.Controls.Add(flow10_3455)
         page10.Controls.Add(Me.ContentPanel3)
         Me.CheckBoxOne.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxOne)
+        flow10_3455.Controls.Add(Me.CheckBoxOne)
         Me.CheckBoxTwo.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxTwo)
+        flow10_3455.Controls.Add(Me.CheckBoxTwo)
         Me.CheckBoxThree.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxThree)
+        flow10_3455.Controls.Add(Me.CheckBoxThree)
         Me.CheckBoxFour.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxFour)
+        flow10_3455.Controls.Add(Me.CheckBoxFour)
         Me.CheckBoxFive.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxFive)
+        flow10_3455.Controls.Add(Me.CheckBoxFive)
         Me.CheckBoxSix.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxSix)
+        flow10_3455.Controls.Add(Me.CheckBoxSix)
         Me.CheckBoxSeven.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxSeven)
+        flow10_3455.Controls.Add(Me.CheckBoxSeven)
         Me.CheckBoxEight.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxEight)
+        flow10_3455.Controls.Add(Me.CheckBoxEight)
         Me.CheckBoxNine.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxNine)
+        flow10_3455.Controls.Add(Me.CheckBoxNine)
         Me.CheckBoxTen.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxTen)
+        flow10_3455.Controls.Add(Me.CheckBoxTen)
         Me.CheckBoxEleven.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxEleven)
+        flow10_3455.Controls.Add(Me.CheckBoxEleven)
         Me.NoteLabel4.AutoSize = True
-        flow10_3392.Controls.Add(Me.NoteLabel4)
+        flow10_3455.Controls.Add(Me.NoteLabel4)
         Me.CheckBoxTwelve.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxTwelve)
-        flow10_3392.Controls.Add(Me.CloseButton4)
+        flow10_3455.Controls.Add(Me.CheckBoxTwelve)
+        flow10_3455.Controls.Add(Me.CloseButton4)
         Me.CheckBoxThirteen.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxThirteen)
+        flow10_3455.Controls.Add(Me.CheckBoxThirteen)
         Me.CheckBoxFourteen.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxFourteen)
+        flow10_3455.Controls.Add(Me.CheckBoxFourteen)
         Me.CheckBoxFifteen.AutoSize = True
-        flow10_3392.Controls.Add(Me.CheckBoxFifteen)
+        flow10_3455.Controls.Add(Me.CheckBoxFifteen)
         ' DealerManagement/frm_0_0_______.2.designer.vb
         Dim page11 As New System.Windows.Forms.TabPage()
         page11.Name = "page11"
         page11.Text = "mainPanel2"
         Me.MainTabControl.TabPages.Add(page11)
-        Dim flow11_3437 As New System.Windows.Forms.FlowLayoutPanel()
-        flow11_3437.Dock = System.Windows.Forms.DockStyle.Fill
-        flow11_3437.AutoScroll = True
+        Dim flow11_3500 As New System.Windows.Forms.FlowLayoutPanel()
+        flow11_3500.Dock = System.Windows.Forms.DockStyle.Fill
+        flow11_3500.AutoScroll = True
         Me.mainPanel2.Size = New System.Drawing.Size(1180, 640)
         Me.mainPanel2.AutoScroll = True
-        Me.mainPanel2.Controls.Add(flow11_3437)
+        Me.mainPanel2.Controls.Add(flow11_3500)
         page11.Controls.Add(Me.mainPanel2)
         Me.dealerGrid4.Size = New System.Drawing.Size(640, 300)
-        flow11_3437.Controls.Add(Me.dealerGrid4)
-        flow11_3437.Controls.Add(Me.filterCombo)
-        flow11_3437.Controls.Add(Me.okButton)
+        flow11_3500.Controls.Add(Me.dealerGrid4)
+        flow11_3500.Controls.Add(Me.filterCombo)
+        flow11_3500.Controls.Add(Me.okButton)
         Me.listGrid.Size = New System.Drawing.Size(640, 300)
-        flow11_3437.Controls.Add(Me.listGrid)
+        flow11_3500.Controls.Add(Me.listGrid)
         Me.summaryGrid.Size = New System.Drawing.Size(640, 300)
-        flow11_3437.Controls.Add(Me.summaryGrid)
+        flow11_3500.Controls.Add(Me.summaryGrid)
         Me.accountGrid.Size = New System.Drawing.Size(640, 300)
-        flow11_3437.Controls.Add(Me.accountGrid)
+        flow11_3500.Controls.Add(Me.accountGrid)
         Me.dealerLabel.AutoSize = True
-        flow11_3437.Controls.Add(Me.dealerLabel)
+        flow11_3500.Controls.Add(Me.dealerLabel)
         Me.amountLabel3.AutoSize = True
-        flow11_3437.Controls.Add(Me.amountLabel3)
+        flow11_3500.Controls.Add(Me.amountLabel3)
         Me.footerPanel2.Size = New System.Drawing.Size(300, 150)
-        flow11_3437.Controls.Add(Me.footerPanel2)
+        flow11_3500.Controls.Add(Me.footerPanel2)
         ' DealerManagement/frm_0_0_______.20.Designer.vb
         Dim page12 As New System.Windows.Forms.TabPage()
         page12.Name = "page12"
         page12.Text = "ActionButton01"
         Me.MainTabControl.TabPages.Add(page12)
-        Dim flow12_3465 As New System.Windows.Forms.FlowLayoutPanel()
-        flow12_3465.Dock = System.Windows.Forms.DockStyle.Fill
-        flow12_3465.AutoScroll = True
-        page12.Controls.Add(flow12_3465)
-        flow12_3465.Controls.Add(Me.ActionButton01)
-        flow12_3465.Controls.Add(Me.ActionButton02)
-        flow12_3465.Controls.Add(Me.ActionButton03)
-        flow12_3465.Controls.Add(Me.ActionButton04)
-        flow12_3465.Controls.Add(Me.ActionButton05)
-        flow12_3465.Controls.Add(Me.ActionButton06)
-        flow12_3465.Controls.Add(Me.ActionButton07)
-        flow12_3465.Controls.Add(Me.ActionButton08)
-        flow12_3465.Controls.Add(Me.ActionButton09)
-        flow12_3465.Controls.Add(Me.ActionButton11)
-        flow12_3465.Controls.Add(Me.ActionButton122)
-        flow12_3465.Controls.Add(Me.ActionButton132)
-        flow12_3465.Controls.Add(Me.ActionButton16)
-        flow12_3465.Controls.Add(Me.ActionButton17)
-        flow12_3465.Controls.Add(Me.ActionButton18)
-        flow12_3465.Controls.Add(Me.ActionButton192)
-        flow12_3465.Controls.Add(Me.ActionButton21)
-        flow12_3465.Controls.Add(Me.ActionButton22)
-        flow12_3465.Controls.Add(Me.ActionButton23)
+        Dim flow12_3528 As New System.Windows.Forms.FlowLayoutPanel()
+        flow12_3528.Dock = System.Windows.Forms.DockStyle.Fill
+        flow12_3528.AutoScroll = True
+        page12.Controls.Add(flow12_3528)
+        flow12_3528.Controls.Add(Me.ActionButton01)
+        flow12_3528.Controls.Add(Me.ActionButton02)
+        flow12_3528.Controls.Add(Me.ActionButton03)
+        flow12_3528.Controls.Add(Me.ActionButton04)
+        flow12_3528.Controls.Add(Me.ActionButton05)
+        flow12_3528.Controls.Add(Me.ActionButton06)
+        flow12_3528.Controls.Add(Me.ActionButton07)
+        flow12_3528.Controls.Add(Me.ActionButton08)
+        flow12_3528.Controls.Add(Me.ActionButton09)
+        flow12_3528.Controls.Add(Me.ActionButton11)
+        flow12_3528.Controls.Add(Me.ActionButton122)
+        flow12_3528.Controls.Add(Me.ActionButton132)
+        flow12_3528.Controls.Add(Me.ActionButton16)
+        flow12_3528.Controls.Add(Me.ActionButton17)
+        flow12_3528.Controls.Add(Me.ActionButton18)
+        flow12_3528.Controls.Add(Me.ActionButton192)
+        flow12_3528.Controls.Add(Me.ActionButton21)
+        flow12_3528.Controls.Add(Me.ActionButton22)
+        flow12_3528.Controls.Add(Me.ActionButton23)
         ' DealerManagement/frm_0_0_______.3.Designer.vb
         Me.mainGrid.Columns.Add(Me.nameColumn7)
         Me.mainGrid.Columns.Add(Me.codeColumn3)
@@ -3504,344 +3567,344 @@ Partial Public Class frm_0_0대리점관리자용
         page13.Name = "page13"
         page13.Text = "subtitleLabel5"
         Me.MainTabControl.TabPages.Add(page13)
-        Dim flow13_3501 As New System.Windows.Forms.FlowLayoutPanel()
-        flow13_3501.Dock = System.Windows.Forms.DockStyle.Fill
-        flow13_3501.AutoScroll = True
-        page13.Controls.Add(flow13_3501)
+        Dim flow13_3564 As New System.Windows.Forms.FlowLayoutPanel()
+        flow13_3564.Dock = System.Windows.Forms.DockStyle.Fill
+        flow13_3564.AutoScroll = True
+        page13.Controls.Add(flow13_3564)
         Me.subtitleLabel5.AutoSize = True
-        flow13_3501.Controls.Add(Me.subtitleLabel5)
+        flow13_3564.Controls.Add(Me.subtitleLabel5)
         Me.footerLabel3.AutoSize = True
-        flow13_3501.Controls.Add(Me.footerLabel3)
+        flow13_3564.Controls.Add(Me.footerLabel3)
         Me.detailLabel3.AutoSize = True
-        flow13_3501.Controls.Add(Me.detailLabel3)
+        flow13_3564.Controls.Add(Me.detailLabel3)
         Me.noteLabel8.AutoSize = True
-        flow13_3501.Controls.Add(Me.noteLabel8)
+        flow13_3564.Controls.Add(Me.noteLabel8)
         Me.statusLabel17.AutoSize = True
-        flow13_3501.Controls.Add(Me.statusLabel17)
+        flow13_3564.Controls.Add(Me.statusLabel17)
         Me.valueLabel3.AutoSize = True
-        flow13_3501.Controls.Add(Me.valueLabel3)
+        flow13_3564.Controls.Add(Me.valueLabel3)
         Me.amountLabel4.AutoSize = True
-        flow13_3501.Controls.Add(Me.amountLabel4)
-        flow13_3501.Controls.Add(Me.saveButton17)
-        flow13_3501.Controls.Add(Me.deleteButton2)
+        flow13_3564.Controls.Add(Me.amountLabel4)
+        flow13_3564.Controls.Add(Me.saveButton17)
+        flow13_3564.Controls.Add(Me.deleteButton2)
         Me.dateLabel5.AutoSize = True
-        flow13_3501.Controls.Add(Me.dateLabel5)
+        flow13_3564.Controls.Add(Me.dateLabel5)
         Me.codeLabel7.AutoSize = True
-        flow13_3501.Controls.Add(Me.codeLabel7)
+        flow13_3564.Controls.Add(Me.codeLabel7)
         Me.nameLabel7.AutoSize = True
-        flow13_3501.Controls.Add(Me.nameLabel7)
+        flow13_3564.Controls.Add(Me.nameLabel7)
         Me.phoneLabel4.AutoSize = True
-        flow13_3501.Controls.Add(Me.phoneLabel4)
+        flow13_3564.Controls.Add(Me.phoneLabel4)
         Me.regionLabel2.AutoSize = True
-        flow13_3501.Controls.Add(Me.regionLabel2)
-        flow13_3501.Controls.Add(Me.resetButton5)
+        flow13_3564.Controls.Add(Me.regionLabel2)
+        flow13_3564.Controls.Add(Me.resetButton5)
         Me.countLabel4.AutoSize = True
-        flow13_3501.Controls.Add(Me.countLabel4)
-        flow13_3501.Controls.Add(Me.legacyLabel)
-        flow13_3501.Controls.Add(Me.searchButton12)
-        flow13_3501.Controls.Add(Me.closeButton8)
-        flow13_3501.Controls.Add(Me.exportButton3)
+        flow13_3564.Controls.Add(Me.countLabel4)
+        flow13_3564.Controls.Add(Me.legacyLabel)
+        flow13_3564.Controls.Add(Me.searchButton12)
+        flow13_3564.Controls.Add(Me.closeButton8)
+        flow13_3564.Controls.Add(Me.exportButton3)
         Me.mainGrid.Size = New System.Drawing.Size(640, 300)
-        flow13_3501.Controls.Add(Me.mainGrid)
+        flow13_3564.Controls.Add(Me.mainGrid)
         ' DealerManagement/frm_0_0_______.4.Designer.vb
         Dim page14 As New System.Windows.Forms.TabPage()
         page14.Name = "page14"
         page14.Text = "firstPicture"
         Me.MainTabControl.TabPages.Add(page14)
-        Dim flow14_3545 As New System.Windows.Forms.FlowLayoutPanel()
-        flow14_3545.Dock = System.Windows.Forms.DockStyle.Fill
-        flow14_3545.AutoScroll = True
-        page14.Controls.Add(flow14_3545)
-        flow14_3545.Controls.Add(Me.firstPicture)
-        flow14_3545.Controls.Add(Me.secondPicture)
-        flow14_3545.Controls.Add(Me.thirdPicture)
-        flow14_3545.Controls.Add(Me.fourthPicture)
-        flow14_3545.Controls.Add(Me.fifthPicture)
-        flow14_3545.Controls.Add(Me.sixthPicture)
-        flow14_3545.Controls.Add(Me.seventhPicture)
+        Dim flow14_3608 As New System.Windows.Forms.FlowLayoutPanel()
+        flow14_3608.Dock = System.Windows.Forms.DockStyle.Fill
+        flow14_3608.AutoScroll = True
+        page14.Controls.Add(flow14_3608)
+        flow14_3608.Controls.Add(Me.firstPicture)
+        flow14_3608.Controls.Add(Me.secondPicture)
+        flow14_3608.Controls.Add(Me.thirdPicture)
+        flow14_3608.Controls.Add(Me.fourthPicture)
+        flow14_3608.Controls.Add(Me.fifthPicture)
+        flow14_3608.Controls.Add(Me.sixthPicture)
+        flow14_3608.Controls.Add(Me.seventhPicture)
         Me.statusLabel10.AutoSize = True
-        flow14_3545.Controls.Add(Me.statusLabel10)
-        flow14_3545.Controls.Add(Me.eighthPicture)
-        flow14_3545.Controls.Add(Me.ninthPicture)
-        flow14_3545.Controls.Add(Me.titleTLabel)
-        flow14_3545.Controls.Add(Me.confirmPicture)
+        flow14_3608.Controls.Add(Me.statusLabel10)
+        flow14_3608.Controls.Add(Me.eighthPicture)
+        flow14_3608.Controls.Add(Me.ninthPicture)
+        flow14_3608.Controls.Add(Me.titleTLabel)
+        flow14_3608.Controls.Add(Me.confirmPicture)
         Me.nameLabel3.AutoSize = True
-        flow14_3545.Controls.Add(Me.nameLabel3)
-        flow14_3545.Controls.Add(Me.saveButton7)
+        flow14_3608.Controls.Add(Me.nameLabel3)
+        flow14_3608.Controls.Add(Me.saveButton7)
         Me.addressLabel4.AutoSize = True
-        flow14_3545.Controls.Add(Me.addressLabel4)
-        flow14_3545.Controls.Add(Me.categoryComboBox)
-        flow14_3545.Controls.Add(Me.quantityInput9)
-        flow14_3545.Controls.Add(Me.priceInput3)
-        flow14_3545.Controls.Add(Me.statusComboBox2)
+        flow14_3608.Controls.Add(Me.addressLabel4)
+        flow14_3608.Controls.Add(Me.categoryComboBox)
+        flow14_3608.Controls.Add(Me.quantityInput9)
+        flow14_3608.Controls.Add(Me.priceInput3)
+        flow14_3608.Controls.Add(Me.statusComboBox2)
         Me.codeLabel5.AutoSize = True
-        flow14_3545.Controls.Add(Me.codeLabel5)
-        flow14_3545.Controls.Add(Me.remarksTextBox2)
-        flow14_3545.Controls.Add(Me.discountInput)
+        flow14_3608.Controls.Add(Me.codeLabel5)
+        flow14_3608.Controls.Add(Me.remarksTextBox2)
+        flow14_3608.Controls.Add(Me.discountInput)
         ' DealerManagement/frm_0_0_______.5.Designer.vb
         Me.gridResults.Columns.Add(Me.columnSelect)
         Dim page15 As New System.Windows.Forms.TabPage()
         page15.Name = "page15"
         page15.Text = "panelHeader"
         Me.MainTabControl.TabPages.Add(page15)
-        Dim flow15_3581 As New System.Windows.Forms.FlowLayoutPanel()
-        flow15_3581.Dock = System.Windows.Forms.DockStyle.Fill
-        flow15_3581.AutoScroll = True
+        Dim flow15_3644 As New System.Windows.Forms.FlowLayoutPanel()
+        flow15_3644.Dock = System.Windows.Forms.DockStyle.Fill
+        flow15_3644.AutoScroll = True
         Me.panelHeader.Size = New System.Drawing.Size(1180, 640)
         Me.panelHeader.AutoScroll = True
-        Me.panelHeader.Controls.Add(flow15_3581)
+        Me.panelHeader.Controls.Add(flow15_3644)
         page15.Controls.Add(Me.panelHeader)
         Me.checkBoxActive.AutoSize = True
-        flow15_3581.Controls.Add(Me.checkBoxActive)
+        flow15_3644.Controls.Add(Me.checkBoxActive)
         Me.panelContent.Size = New System.Drawing.Size(300, 150)
-        flow15_3581.Controls.Add(Me.panelContent)
-        flow15_3581.Controls.Add(Me.comboBoxAgency)
-        flow15_3581.Controls.Add(Me.buttonSearch)
+        flow15_3644.Controls.Add(Me.panelContent)
+        flow15_3644.Controls.Add(Me.comboBoxAgency)
+        flow15_3644.Controls.Add(Me.buttonSearch)
         Me.checkBoxAll.AutoSize = True
-        flow15_3581.Controls.Add(Me.checkBoxAll)
+        flow15_3644.Controls.Add(Me.checkBoxAll)
         Me.labelTitle.AutoSize = True
-        flow15_3581.Controls.Add(Me.labelTitle)
-        flow15_3581.Controls.Add(Me.numberInputAmount)
-        flow15_3581.Controls.Add(Me.textBoxName)
-        flow15_3581.Controls.Add(Me.textBoxCode)
-        flow15_3581.Controls.Add(Me.textBoxPhone)
-        flow15_3581.Controls.Add(Me.textBoxAddress)
-        flow15_3581.Controls.Add(Me.textBoxEmail)
-        flow15_3581.Controls.Add(Me.textBoxRemark)
-        flow15_3581.Controls.Add(Me.textBoxOwner)
-        flow15_3581.Controls.Add(Me.maskedTextBoxDate)
-        flow15_3581.Controls.Add(Me.maskedTextBoxAccount)
-        flow15_3581.Controls.Add(Me.buttonCancel)
-        flow15_3581.Controls.Add(Me.comboBoxRegion)
+        flow15_3644.Controls.Add(Me.labelTitle)
+        flow15_3644.Controls.Add(Me.numberInputAmount)
+        flow15_3644.Controls.Add(Me.textBoxName)
+        flow15_3644.Controls.Add(Me.textBoxCode)
+        flow15_3644.Controls.Add(Me.textBoxPhone)
+        flow15_3644.Controls.Add(Me.textBoxAddress)
+        flow15_3644.Controls.Add(Me.textBoxEmail)
+        flow15_3644.Controls.Add(Me.textBoxRemark)
+        flow15_3644.Controls.Add(Me.textBoxOwner)
+        flow15_3644.Controls.Add(Me.maskedTextBoxDate)
+        flow15_3644.Controls.Add(Me.maskedTextBoxAccount)
+        flow15_3644.Controls.Add(Me.buttonCancel)
+        flow15_3644.Controls.Add(Me.comboBoxRegion)
         Me.labelStatus.AutoSize = True
-        flow15_3581.Controls.Add(Me.labelStatus)
+        flow15_3644.Controls.Add(Me.labelStatus)
         Me.labelCaption.AutoSize = True
-        flow15_3581.Controls.Add(Me.labelCaption)
+        flow15_3644.Controls.Add(Me.labelCaption)
         Me.labelCount.AutoSize = True
-        flow15_3581.Controls.Add(Me.labelCount)
+        flow15_3644.Controls.Add(Me.labelCount)
         Me.labelDate.AutoSize = True
-        flow15_3581.Controls.Add(Me.labelDate)
+        flow15_3644.Controls.Add(Me.labelDate)
         Me.checkBoxVisible.AutoSize = True
-        flow15_3581.Controls.Add(Me.checkBoxVisible)
+        flow15_3644.Controls.Add(Me.checkBoxVisible)
         Me.labelHint.AutoSize = True
-        flow15_3581.Controls.Add(Me.labelHint)
+        flow15_3644.Controls.Add(Me.labelHint)
         Me.labelError.AutoSize = True
-        flow15_3581.Controls.Add(Me.labelError)
+        flow15_3644.Controls.Add(Me.labelError)
         Me.labelTotal.AutoSize = True
-        flow15_3581.Controls.Add(Me.labelTotal)
+        flow15_3644.Controls.Add(Me.labelTotal)
         Me.labelSummary.AutoSize = True
-        flow15_3581.Controls.Add(Me.labelSummary)
+        flow15_3644.Controls.Add(Me.labelSummary)
         Me.gridResults.Size = New System.Drawing.Size(640, 300)
-        flow15_3581.Controls.Add(Me.gridResults)
-        flow15_3581.Controls.Add(Me.textBoxSearch)
-        flow15_3581.Controls.Add(Me.pictureBoxLogo)
-        flow15_3581.Controls.Add(Me.pictureBoxPreview)
+        flow15_3644.Controls.Add(Me.gridResults)
+        flow15_3644.Controls.Add(Me.textBoxSearch)
+        flow15_3644.Controls.Add(Me.pictureBoxLogo)
+        flow15_3644.Controls.Add(Me.pictureBoxPreview)
         ' DealerManagement/frm_0_0_______.6.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.firstTabPage)
-        Dim flow15_3635 As New System.Windows.Forms.FlowLayoutPanel()
-        flow15_3635.Dock = System.Windows.Forms.DockStyle.Fill
-        flow15_3635.AutoScroll = True
+        Dim flow15_3698 As New System.Windows.Forms.FlowLayoutPanel()
+        flow15_3698.Dock = System.Windows.Forms.DockStyle.Fill
+        flow15_3698.AutoScroll = True
         Me.mainGroupBox.Size = New System.Drawing.Size(1180, 640)
-        Me.mainGroupBox.Controls.Add(flow15_3635)
+        Me.mainGroupBox.Controls.Add(flow15_3698)
         Me.firstTabPage.Controls.Add(Me.mainGroupBox)
-        flow15_3635.Controls.Add(Me.firstTextBox)
-        flow15_3635.Controls.Add(Me.residentNumberTextBox)
-        flow15_3635.Controls.Add(Me.thirdTextBox)
+        flow15_3698.Controls.Add(Me.firstTextBox)
+        flow15_3698.Controls.Add(Me.residentNumberTextBox)
+        flow15_3698.Controls.Add(Me.thirdTextBox)
         Me.confirmCheckBox.AutoSize = True
-        flow15_3635.Controls.Add(Me.confirmCheckBox)
+        flow15_3698.Controls.Add(Me.confirmCheckBox)
         Me.secondCheckBox.AutoSize = True
-        flow15_3635.Controls.Add(Me.secondCheckBox)
+        flow15_3698.Controls.Add(Me.secondCheckBox)
         Me.thirdCheckBox.AutoSize = True
-        flow15_3635.Controls.Add(Me.thirdCheckBox)
+        flow15_3698.Controls.Add(Me.thirdCheckBox)
         Me.outerPanel.Size = New System.Drawing.Size(300, 150)
-        flow15_3635.Controls.Add(Me.outerPanel)
-        flow15_3635.Controls.Add(Me.firstComboBox)
-        flow15_3635.Controls.Add(Me.virtualAccountHistoryButton)
+        flow15_3698.Controls.Add(Me.outerPanel)
+        flow15_3698.Controls.Add(Me.firstComboBox)
+        flow15_3698.Controls.Add(Me.virtualAccountHistoryButton)
         Me.showPanelCheckBox.AutoSize = True
-        flow15_3635.Controls.Add(Me.showPanelCheckBox)
-        flow15_3635.Controls.Add(Me.fourthTextBox)
-        flow15_3635.Controls.Add(Me.fifthTextBox)
+        flow15_3698.Controls.Add(Me.showPanelCheckBox)
+        flow15_3698.Controls.Add(Me.fourthTextBox)
+        flow15_3698.Controls.Add(Me.fifthTextBox)
         Me.fifthCheckBox.AutoSize = True
-        flow15_3635.Controls.Add(Me.fifthCheckBox)
-        flow15_3635.Controls.Add(Me.secondComboBox)
+        flow15_3698.Controls.Add(Me.fifthCheckBox)
+        flow15_3698.Controls.Add(Me.secondComboBox)
         Me.sixthCheckBox.AutoSize = True
-        flow15_3635.Controls.Add(Me.sixthCheckBox)
+        flow15_3698.Controls.Add(Me.sixthCheckBox)
         Me.fourthPanel.Size = New System.Drawing.Size(300, 150)
-        flow15_3635.Controls.Add(Me.fourthPanel)
+        flow15_3698.Controls.Add(Me.fourthPanel)
         Me.titleLabel6.AutoSize = True
-        flow15_3635.Controls.Add(Me.titleLabel6)
+        flow15_3698.Controls.Add(Me.titleLabel6)
         ' DealerManagement/frm_0_0_______.7.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.settingsTab)
-        Dim flow15_3669 As New System.Windows.Forms.FlowLayoutPanel()
-        flow15_3669.Dock = System.Windows.Forms.DockStyle.Fill
-        flow15_3669.AutoScroll = True
+        Dim flow15_3732 As New System.Windows.Forms.FlowLayoutPanel()
+        flow15_3732.Dock = System.Windows.Forms.DockStyle.Fill
+        flow15_3732.AutoScroll = True
         Me.settingsPanel.Size = New System.Drawing.Size(1180, 640)
         Me.settingsPanel.AutoScroll = True
-        Me.settingsPanel.Controls.Add(flow15_3669)
+        Me.settingsPanel.Controls.Add(flow15_3732)
         Me.settingsTab.Controls.Add(Me.settingsPanel)
-        flow15_3669.Controls.Add(Me.closeButton5)
+        flow15_3732.Controls.Add(Me.closeButton5)
         Me.activeCheckBox4.AutoSize = True
-        flow15_3669.Controls.Add(Me.activeCheckBox4)
+        flow15_3732.Controls.Add(Me.activeCheckBox4)
         Me.memoTextBox.Size = New System.Drawing.Size(300, 120)
-        flow15_3669.Controls.Add(Me.memoTextBox)
+        flow15_3732.Controls.Add(Me.memoTextBox)
         ' DealerManagement/frm_0_0_______.8.Designer.vb
         menuBar.Items.Add(Me.printMenuItem2)
         Dim page16 As New System.Windows.Forms.TabPage()
         page16.Name = "page16"
         page16.Text = "mainPanel3"
         Me.MainTabControl.TabPages.Add(page16)
-        Dim flow16_3687 As New System.Windows.Forms.FlowLayoutPanel()
-        flow16_3687.Dock = System.Windows.Forms.DockStyle.Fill
-        flow16_3687.AutoScroll = True
+        Dim flow16_3750 As New System.Windows.Forms.FlowLayoutPanel()
+        flow16_3750.Dock = System.Windows.Forms.DockStyle.Fill
+        flow16_3750.AutoScroll = True
         Me.mainPanel3.Size = New System.Drawing.Size(1180, 640)
         Me.mainPanel3.AutoScroll = True
-        Me.mainPanel3.Controls.Add(flow16_3687)
+        Me.mainPanel3.Controls.Add(flow16_3750)
         page16.Controls.Add(Me.mainPanel3)
-        flow16_3687.Controls.Add(Me.primaryButton)
+        flow16_3750.Controls.Add(Me.primaryButton)
         Me.titleLabel7.AutoSize = True
-        flow16_3687.Controls.Add(Me.titleLabel7)
-        flow16_3687.Controls.Add(Me.secondaryButton)
-        flow16_3687.Controls.Add(Me.searchTextBox3)
+        flow16_3750.Controls.Add(Me.titleLabel7)
+        flow16_3750.Controls.Add(Me.secondaryButton)
+        flow16_3750.Controls.Add(Me.searchTextBox3)
         Me.sidePanel.Size = New System.Drawing.Size(300, 150)
-        flow16_3687.Controls.Add(Me.sidePanel)
-        flow16_3687.Controls.Add(Me.cancelButton5)
+        flow16_3750.Controls.Add(Me.sidePanel)
+        flow16_3750.Controls.Add(Me.cancelButton5)
         Me.dataGrid.Size = New System.Drawing.Size(640, 300)
-        flow16_3687.Controls.Add(Me.dataGrid)
-        flow16_3687.Controls.Add(Me.saveButton5)
+        flow16_3750.Controls.Add(Me.dataGrid)
+        flow16_3750.Controls.Add(Me.saveButton5)
         Me.statusLabel5.AutoSize = True
-        flow16_3687.Controls.Add(Me.statusLabel5)
-        flow16_3687.Controls.Add(Me.nameHintBox)
+        flow16_3750.Controls.Add(Me.statusLabel5)
+        flow16_3750.Controls.Add(Me.nameHintBox)
         Me.activeCheckBox5.AutoSize = True
-        flow16_3687.Controls.Add(Me.activeCheckBox5)
+        flow16_3750.Controls.Add(Me.activeCheckBox5)
         Me.footerPanel3.Size = New System.Drawing.Size(300, 150)
-        flow16_3687.Controls.Add(Me.footerPanel3)
+        flow16_3750.Controls.Add(Me.footerPanel3)
         Me.autoSaveCheckBox.AutoSize = True
-        flow16_3687.Controls.Add(Me.autoSaveCheckBox)
+        flow16_3750.Controls.Add(Me.autoSaveCheckBox)
         Me.filterPanel3.Size = New System.Drawing.Size(300, 150)
-        flow16_3687.Controls.Add(Me.filterPanel3)
+        flow16_3750.Controls.Add(Me.filterPanel3)
         Me.optionAllRadio.AutoSize = True
-        flow16_3687.Controls.Add(Me.optionAllRadio)
+        flow16_3750.Controls.Add(Me.optionAllRadio)
         Me.optionActiveRadio.AutoSize = True
-        flow16_3687.Controls.Add(Me.optionActiveRadio)
+        flow16_3750.Controls.Add(Me.optionActiveRadio)
         Me.chartPanel.Size = New System.Drawing.Size(300, 150)
-        flow16_3687.Controls.Add(Me.chartPanel)
-        flow16_3687.Controls.Add(Me.quantityInput2)
-        flow16_3687.Controls.Add(Me.searchHintBox)
-        flow16_3687.Controls.Add(Me.applyButton2)
+        flow16_3750.Controls.Add(Me.chartPanel)
+        flow16_3750.Controls.Add(Me.quantityInput2)
+        flow16_3750.Controls.Add(Me.searchHintBox)
+        flow16_3750.Controls.Add(Me.applyButton2)
         ' DealerManagement/frm_0_0_______.9.Designer.vb
         Dim page17 As New System.Windows.Forms.TabPage()
         page17.Name = "page17"
         page17.Text = "GridPanel2"
         Me.MainTabControl.TabPages.Add(page17)
-        Dim flow17_3730 As New System.Windows.Forms.FlowLayoutPanel()
-        flow17_3730.Dock = System.Windows.Forms.DockStyle.Fill
-        flow17_3730.AutoScroll = True
+        Dim flow17_3793 As New System.Windows.Forms.FlowLayoutPanel()
+        flow17_3793.Dock = System.Windows.Forms.DockStyle.Fill
+        flow17_3793.AutoScroll = True
         Me.GridPanel2.Size = New System.Drawing.Size(1180, 640)
         Me.GridPanel2.AutoScroll = True
-        Me.GridPanel2.Controls.Add(flow17_3730)
+        Me.GridPanel2.Controls.Add(flow17_3793)
         page17.Controls.Add(Me.GridPanel2)
         Me.TitleLabel9.AutoSize = True
-        flow17_3730.Controls.Add(Me.TitleLabel9)
+        flow17_3793.Controls.Add(Me.TitleLabel9)
         Me.SubtitleLabel2.AutoSize = True
-        flow17_3730.Controls.Add(Me.SubtitleLabel2)
-        flow17_3730.Controls.Add(Me.LogoPictureBox3)
+        flow17_3793.Controls.Add(Me.SubtitleLabel2)
+        flow17_3793.Controls.Add(Me.LogoPictureBox3)
         Me.NoticeLabel3.AutoSize = True
-        flow17_3730.Controls.Add(Me.NoticeLabel3)
-        flow17_3730.Controls.Add(Me.SaveButton15)
-        flow17_3730.Controls.Add(Me.CancelButton11)
+        flow17_3793.Controls.Add(Me.NoticeLabel3)
+        flow17_3793.Controls.Add(Me.SaveButton15)
+        flow17_3793.Controls.Add(Me.CancelButton11)
         Me.EnableAlertCheckBox.AutoSize = True
-        flow17_3730.Controls.Add(Me.EnableAlertCheckBox)
+        flow17_3793.Controls.Add(Me.EnableAlertCheckBox)
         Me.DateLabel4.AutoSize = True
-        flow17_3730.Controls.Add(Me.DateLabel4)
-        flow17_3730.Controls.Add(Me.SearchTextBox5)
+        flow17_3793.Controls.Add(Me.DateLabel4)
+        flow17_3793.Controls.Add(Me.SearchTextBox5)
         Me.CountLabel9.AutoSize = True
-        flow17_3730.Controls.Add(Me.CountLabel9)
-        flow17_3730.Controls.Add(Me.PhoneMaskBox)
+        flow17_3793.Controls.Add(Me.CountLabel9)
+        flow17_3793.Controls.Add(Me.PhoneMaskBox)
         Me.ActiveCheckBox9.AutoSize = True
-        flow17_3730.Controls.Add(Me.ActiveCheckBox9)
-        flow17_3730.Controls.Add(Me.ResetButton8)
+        flow17_3793.Controls.Add(Me.ActiveCheckBox9)
+        flow17_3793.Controls.Add(Me.ResetButton8)
         Me.TotalLabel6.AutoSize = True
-        flow17_3730.Controls.Add(Me.TotalLabel6)
+        flow17_3793.Controls.Add(Me.TotalLabel6)
         Me.DetailPanel6.Size = New System.Drawing.Size(300, 150)
-        flow17_3730.Controls.Add(Me.DetailPanel6)
+        flow17_3793.Controls.Add(Me.DetailPanel6)
         Me.StatusLabel13.AutoSize = True
-        flow17_3730.Controls.Add(Me.StatusLabel13)
+        flow17_3793.Controls.Add(Me.StatusLabel13)
         Me.ReadOnlyCheckBox3.AutoSize = True
-        flow17_3730.Controls.Add(Me.ReadOnlyCheckBox3)
+        flow17_3793.Controls.Add(Me.ReadOnlyCheckBox3)
         Me.ExportCheckBox2.AutoSize = True
-        flow17_3730.Controls.Add(Me.ExportCheckBox2)
+        flow17_3793.Controls.Add(Me.ExportCheckBox2)
         Me.PrintCheckBox2.AutoSize = True
-        flow17_3730.Controls.Add(Me.PrintCheckBox2)
+        flow17_3793.Controls.Add(Me.PrintCheckBox2)
         Me.MonthlyCheckBox.AutoSize = True
-        flow17_3730.Controls.Add(Me.MonthlyCheckBox)
+        flow17_3793.Controls.Add(Me.MonthlyCheckBox)
         Me.WeeklyCheckBox.AutoSize = True
-        flow17_3730.Controls.Add(Me.WeeklyCheckBox)
+        flow17_3793.Controls.Add(Me.WeeklyCheckBox)
         Me.TaxCheckBox4.AutoSize = True
-        flow17_3730.Controls.Add(Me.TaxCheckBox4)
+        flow17_3793.Controls.Add(Me.TaxCheckBox4)
         Me.DiscountCheckBox.AutoSize = True
-        flow17_3730.Controls.Add(Me.DiscountCheckBox)
+        flow17_3793.Controls.Add(Me.DiscountCheckBox)
         Me.ApprovedCheckBox2.AutoSize = True
-        flow17_3730.Controls.Add(Me.ApprovedCheckBox2)
+        flow17_3793.Controls.Add(Me.ApprovedCheckBox2)
         ' DealerManagement/frm_0_0_______.Designer.vb
         Dim page18 As New System.Windows.Forms.TabPage()
         page18.Name = "page18"
         page18.Text = "FirstPanel"
         Me.MainTabControl.TabPages.Add(page18)
-        Dim flow18_3784 As New System.Windows.Forms.FlowLayoutPanel()
-        flow18_3784.Dock = System.Windows.Forms.DockStyle.Fill
-        flow18_3784.AutoScroll = True
+        Dim flow18_3847 As New System.Windows.Forms.FlowLayoutPanel()
+        flow18_3847.Dock = System.Windows.Forms.DockStyle.Fill
+        flow18_3847.AutoScroll = True
         Me.FirstPanel.Size = New System.Drawing.Size(1180, 640)
         Me.FirstPanel.AutoScroll = True
-        Me.FirstPanel.Controls.Add(flow18_3784)
+        Me.FirstPanel.Controls.Add(flow18_3847)
         page18.Controls.Add(Me.FirstPanel)
-        flow18_3784.Controls.Add(Me.FirstButton)
+        flow18_3847.Controls.Add(Me.FirstButton)
         Me.FirstLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.FirstLabel)
+        flow18_3847.Controls.Add(Me.FirstLabel)
         Me.OptionCheckBox.AutoSize = True
-        flow18_3784.Controls.Add(Me.OptionCheckBox)
-        flow18_3784.Controls.Add(Me.SecondButton)
-        flow18_3784.Controls.Add(Me.FirstMaskedTextBox)
-        flow18_3784.Controls.Add(Me.ItemComboBox)
-        flow18_3784.Controls.Add(Me.SecondMaskedTextBox)
+        flow18_3847.Controls.Add(Me.OptionCheckBox)
+        flow18_3847.Controls.Add(Me.SecondButton)
+        flow18_3847.Controls.Add(Me.FirstMaskedTextBox)
+        flow18_3847.Controls.Add(Me.ItemComboBox)
+        flow18_3847.Controls.Add(Me.SecondMaskedTextBox)
         Me.SecondLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.SecondLabel)
+        flow18_3847.Controls.Add(Me.SecondLabel)
         Me.ThirdLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.ThirdLabel)
-        flow18_3784.Controls.Add(Me.ThirdMaskedTextBox)
+        flow18_3847.Controls.Add(Me.ThirdLabel)
+        flow18_3847.Controls.Add(Me.ThirdMaskedTextBox)
         Me.FourthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.FourthLabel)
-        flow18_3784.Controls.Add(Me.ThirdButton)
-        flow18_3784.Controls.Add(Me.FourthMaskedTextBox)
-        flow18_3784.Controls.Add(Me.FifthMaskedTextBox)
+        flow18_3847.Controls.Add(Me.FourthLabel)
+        flow18_3847.Controls.Add(Me.ThirdButton)
+        flow18_3847.Controls.Add(Me.FourthMaskedTextBox)
+        flow18_3847.Controls.Add(Me.FifthMaskedTextBox)
         Me.FifthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.FifthLabel)
+        flow18_3847.Controls.Add(Me.FifthLabel)
         Me.SixthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.SixthLabel)
+        flow18_3847.Controls.Add(Me.SixthLabel)
         Me.SeventhLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.SeventhLabel)
+        flow18_3847.Controls.Add(Me.SeventhLabel)
         Me.EighthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.EighthLabel)
+        flow18_3847.Controls.Add(Me.EighthLabel)
         Me.NinthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.NinthLabel)
+        flow18_3847.Controls.Add(Me.NinthLabel)
         Me.TenthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.TenthLabel)
+        flow18_3847.Controls.Add(Me.TenthLabel)
         Me.EleventhLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.EleventhLabel)
+        flow18_3847.Controls.Add(Me.EleventhLabel)
         Me.TwelfthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.TwelfthLabel)
+        flow18_3847.Controls.Add(Me.TwelfthLabel)
         Me.ThirteenthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.ThirteenthLabel)
+        flow18_3847.Controls.Add(Me.ThirteenthLabel)
         Me.FourteenthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.FourteenthLabel)
+        flow18_3847.Controls.Add(Me.FourteenthLabel)
         Me.SecondPanel.Size = New System.Drawing.Size(300, 150)
-        flow18_3784.Controls.Add(Me.SecondPanel)
+        flow18_3847.Controls.Add(Me.SecondPanel)
         Me.ThirdPanel.Size = New System.Drawing.Size(300, 150)
-        flow18_3784.Controls.Add(Me.ThirdPanel)
+        flow18_3847.Controls.Add(Me.ThirdPanel)
         Me.MainRichTextBox.Size = New System.Drawing.Size(300, 120)
-        flow18_3784.Controls.Add(Me.MainRichTextBox)
+        flow18_3847.Controls.Add(Me.MainRichTextBox)
         Me.FifteenthLabel.AutoSize = True
-        flow18_3784.Controls.Add(Me.FifteenthLabel)
-        flow18_3784.Controls.Add(Me.FourthButton)
+        flow18_3847.Controls.Add(Me.FifteenthLabel)
+        flow18_3847.Controls.Add(Me.FourthButton)
         ' DealerManagement/frm_0_0_______.vb
         Me.MainTabControl.TabPages.Add(Me.detailTab2)
         Me.shopGrid.Columns.Add(Me.nameColumn2)
@@ -3851,139 +3914,139 @@ Partial Public Class frm_0_0대리점관리자용
         Me.shopGrid.Columns.Add(Me.checkColumn)
         Me.shopGrid.Columns.Add(Me.codeColumn2)
         Me.shopGrid.Columns.Add(Me.quantityColumn)
-        Dim flow18_3848 As New System.Windows.Forms.FlowLayoutPanel()
-        flow18_3848.Dock = System.Windows.Forms.DockStyle.Fill
-        flow18_3848.AutoScroll = True
-        Me.detailTab2.Controls.Add(flow18_3848)
-        flow18_3848.Controls.Add(Me.saveFeeLimitButton)
+        Dim flow18_3911 As New System.Windows.Forms.FlowLayoutPanel()
+        flow18_3911.Dock = System.Windows.Forms.DockStyle.Fill
+        flow18_3911.AutoScroll = True
+        Me.detailTab2.Controls.Add(flow18_3911)
+        flow18_3911.Controls.Add(Me.saveFeeLimitButton)
         Me.quantityLabel2.AutoSize = True
-        flow18_3848.Controls.Add(Me.quantityLabel2)
+        flow18_3911.Controls.Add(Me.quantityLabel2)
         Me.autoCheckBox.AutoSize = True
-        flow18_3848.Controls.Add(Me.autoCheckBox)
+        flow18_3911.Controls.Add(Me.autoCheckBox)
         Me.printCheckBox.AutoSize = True
-        flow18_3848.Controls.Add(Me.printCheckBox)
-        flow18_3848.Controls.Add(Me.bannerAdSettingsButton)
+        flow18_3911.Controls.Add(Me.printCheckBox)
+        flow18_3911.Controls.Add(Me.bannerAdSettingsButton)
         Me.shopGrid.Size = New System.Drawing.Size(640, 300)
-        flow18_3848.Controls.Add(Me.shopGrid)
-        flow18_3848.Controls.Add(Me.environmentSettingsButton)
+        flow18_3911.Controls.Add(Me.shopGrid)
+        flow18_3911.Controls.Add(Me.environmentSettingsButton)
         Me.markCheckBox.AutoSize = True
-        flow18_3848.Controls.Add(Me.markCheckBox)
+        flow18_3911.Controls.Add(Me.markCheckBox)
         Me.stockLabel.AutoSize = True
-        flow18_3848.Controls.Add(Me.stockLabel)
+        flow18_3911.Controls.Add(Me.stockLabel)
         Me.totalLabel4.AutoSize = True
-        flow18_3848.Controls.Add(Me.totalLabel4)
-        flow18_3848.Controls.Add(Me.statisticsButton)
-        flow18_3848.Controls.Add(Me.barcodePicture)
+        flow18_3911.Controls.Add(Me.totalLabel4)
+        flow18_3911.Controls.Add(Me.statisticsButton)
+        flow18_3911.Controls.Add(Me.barcodePicture)
         ' DealerManagement/frm_0_0________.Designer.vb
         Dim page19 As New System.Windows.Forms.TabPage()
         page19.Name = "page19"
         page19.Text = "dgv_휴대폰검색"
         Me.MainTabControl.TabPages.Add(page19)
-        Dim flow19_3876 As New System.Windows.Forms.FlowLayoutPanel()
-        flow19_3876.Dock = System.Windows.Forms.DockStyle.Fill
-        flow19_3876.AutoScroll = True
-        page19.Controls.Add(flow19_3876)
+        Dim flow19_3939 As New System.Windows.Forms.FlowLayoutPanel()
+        flow19_3939.Dock = System.Windows.Forms.DockStyle.Fill
+        flow19_3939.AutoScroll = True
+        page19.Controls.Add(flow19_3939)
         Me.dgv_휴대폰검색.Size = New System.Drawing.Size(640, 300)
-        flow19_3876.Controls.Add(Me.dgv_휴대폰검색)
+        flow19_3939.Controls.Add(Me.dgv_휴대폰검색)
         Me.lb_휴대폰검색settingBtn.AutoSize = True
-        flow19_3876.Controls.Add(Me.lb_휴대폰검색settingBtn)
+        flow19_3939.Controls.Add(Me.lb_휴대폰검색settingBtn)
         Me.lb_휴대폰검색setting.AutoSize = True
-        flow19_3876.Controls.Add(Me.lb_휴대폰검색setting)
-        flow19_3876.Controls.Add(Me.btn_좌표열기)
-        flow19_3876.Controls.Add(Me.btn_좌표입력)
+        flow19_3939.Controls.Add(Me.lb_휴대폰검색setting)
+        flow19_3939.Controls.Add(Me.btn_좌표열기)
+        flow19_3939.Controls.Add(Me.btn_좌표입력)
         Me.dgv_마커조회.Size = New System.Drawing.Size(640, 300)
-        flow19_3876.Controls.Add(Me.dgv_마커조회)
+        flow19_3939.Controls.Add(Me.dgv_마커조회)
         Me.dgv_통계.Size = New System.Drawing.Size(640, 300)
-        flow19_3876.Controls.Add(Me.dgv_통계)
+        flow19_3939.Controls.Add(Me.dgv_통계)
         Me.dgv_내용.Size = New System.Drawing.Size(640, 300)
-        flow19_3876.Controls.Add(Me.dgv_내용)
+        flow19_3939.Controls.Add(Me.dgv_내용)
         Me.lb_마지막정보.AutoSize = True
-        flow19_3876.Controls.Add(Me.lb_마지막정보)
+        flow19_3939.Controls.Add(Me.lb_마지막정보)
         Me.lb_내차량.AutoSize = True
-        flow19_3876.Controls.Add(Me.lb_내차량)
+        flow19_3939.Controls.Add(Me.lb_내차량)
         Me.lb_마커정보.AutoSize = True
-        flow19_3876.Controls.Add(Me.lb_마커정보)
+        flow19_3939.Controls.Add(Me.lb_마커정보)
         Me.lb_건수.AutoSize = True
-        flow19_3876.Controls.Add(Me.lb_건수)
+        flow19_3939.Controls.Add(Me.lb_건수)
         Me.lb_안내.AutoSize = True
-        flow19_3876.Controls.Add(Me.lb_안내)
+        flow19_3939.Controls.Add(Me.lb_안내)
         ' DealerManagement/frm_0________.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.TabPageA)
         Me.MainTabControl.TabPages.Add(Me.TabPageB)
-        Dim flow19_3907 As New System.Windows.Forms.FlowLayoutPanel()
-        flow19_3907.Dock = System.Windows.Forms.DockStyle.Fill
-        flow19_3907.AutoScroll = True
+        Dim flow19_3970 As New System.Windows.Forms.FlowLayoutPanel()
+        flow19_3970.Dock = System.Windows.Forms.DockStyle.Fill
+        flow19_3970.AutoScroll = True
         Me.PanelA.Size = New System.Drawing.Size(1180, 640)
         Me.PanelA.AutoScroll = True
-        Me.PanelA.Controls.Add(flow19_3907)
+        Me.PanelA.Controls.Add(flow19_3970)
         Me.TabPageA.Controls.Add(Me.PanelA)
         Me.CheckBoxA.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxA)
+        flow19_3970.Controls.Add(Me.CheckBoxA)
         Me.CheckBoxB.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxB)
-        flow19_3907.Controls.Add(Me.ButtonA)
+        flow19_3970.Controls.Add(Me.CheckBoxB)
+        flow19_3970.Controls.Add(Me.ButtonA)
         Me.DataGridViewA.Size = New System.Drawing.Size(640, 300)
-        flow19_3907.Controls.Add(Me.DataGridViewA)
+        flow19_3970.Controls.Add(Me.DataGridViewA)
         Me.LabelA.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelA)
+        flow19_3970.Controls.Add(Me.LabelA)
         Me.PanelB.Size = New System.Drawing.Size(300, 150)
-        flow19_3907.Controls.Add(Me.PanelB)
+        flow19_3970.Controls.Add(Me.PanelB)
         Me.CheckBoxC.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxC)
-        flow19_3907.Controls.Add(Me.ButtonB)
+        flow19_3970.Controls.Add(Me.CheckBoxC)
+        flow19_3970.Controls.Add(Me.ButtonB)
         Me.CheckBoxD.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxD)
+        flow19_3970.Controls.Add(Me.CheckBoxD)
         Me.CheckBoxE.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxE)
+        flow19_3970.Controls.Add(Me.CheckBoxE)
         Me.CheckBoxF.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxF)
+        flow19_3970.Controls.Add(Me.CheckBoxF)
         Me.CheckBoxG.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxG)
+        flow19_3970.Controls.Add(Me.CheckBoxG)
         Me.CheckBoxH.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxH)
+        flow19_3970.Controls.Add(Me.CheckBoxH)
         Me.CheckBoxI.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxI)
+        flow19_3970.Controls.Add(Me.CheckBoxI)
         Me.CheckBoxJ.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxJ)
+        flow19_3970.Controls.Add(Me.CheckBoxJ)
         Me.CheckBoxK.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxK)
+        flow19_3970.Controls.Add(Me.CheckBoxK)
         Me.CheckBoxL.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxL)
+        flow19_3970.Controls.Add(Me.CheckBoxL)
         Me.LabelB.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelB)
+        flow19_3970.Controls.Add(Me.LabelB)
         Me.LabelC.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelC)
+        flow19_3970.Controls.Add(Me.LabelC)
         Me.LabelD.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelD)
+        flow19_3970.Controls.Add(Me.LabelD)
         Me.CheckBoxM.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxM)
+        flow19_3970.Controls.Add(Me.CheckBoxM)
         Me.CheckBoxN.AutoSize = True
-        flow19_3907.Controls.Add(Me.CheckBoxN)
+        flow19_3970.Controls.Add(Me.CheckBoxN)
         Me.LabelE.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelE)
-        flow19_3907.Controls.Add(Me.TextBoxA)
+        flow19_3970.Controls.Add(Me.LabelE)
+        flow19_3970.Controls.Add(Me.TextBoxA)
         Me.LabelF.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelF)
+        flow19_3970.Controls.Add(Me.LabelF)
         Me.LabelG.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelG)
+        flow19_3970.Controls.Add(Me.LabelG)
         Me.LabelH.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelH)
-        flow19_3907.Controls.Add(Me.ComboBoxA)
+        flow19_3970.Controls.Add(Me.LabelH)
+        flow19_3970.Controls.Add(Me.ComboBoxA)
         Me.LabelI.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelI)
-        flow19_3907.Controls.Add(Me.ButtonC)
-        flow19_3907.Controls.Add(Me.ButtonD)
-        flow19_3907.Controls.Add(Me.ButtonE)
+        flow19_3970.Controls.Add(Me.LabelI)
+        flow19_3970.Controls.Add(Me.ButtonC)
+        flow19_3970.Controls.Add(Me.ButtonD)
+        flow19_3970.Controls.Add(Me.ButtonE)
         Me.LabelJ.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelJ)
+        flow19_3970.Controls.Add(Me.LabelJ)
         Me.LabelK.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelK)
+        flow19_3970.Controls.Add(Me.LabelK)
         Me.LabelL.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelL)
+        flow19_3970.Controls.Add(Me.LabelL)
         Me.LabelM.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelM)
+        flow19_3970.Controls.Add(Me.LabelM)
         Me.LabelN.AutoSize = True
-        flow19_3907.Controls.Add(Me.LabelN)
+        flow19_3970.Controls.Add(Me.LabelN)
         ' ZENNENO/0._______.Designer.vb
         Me.gridContextMenu.Items.Add(Me.exportMenuItem2)
         Me.gridContextMenu.Items.Add(Me.printMenuItem)
@@ -3991,599 +4054,599 @@ Partial Public Class frm_0_0대리점관리자용
         page20.Name = "page20"
         page20.Text = "toolbarPanel2"
         Me.MainTabControl.TabPages.Add(page20)
-        Dim flow20_3988 As New System.Windows.Forms.FlowLayoutPanel()
-        flow20_3988.Dock = System.Windows.Forms.DockStyle.Fill
-        flow20_3988.AutoScroll = True
+        Dim flow20_4051 As New System.Windows.Forms.FlowLayoutPanel()
+        flow20_4051.Dock = System.Windows.Forms.DockStyle.Fill
+        flow20_4051.AutoScroll = True
         Me.toolbarPanel2.Size = New System.Drawing.Size(1180, 640)
         Me.toolbarPanel2.AutoScroll = True
-        Me.toolbarPanel2.Controls.Add(flow20_3988)
+        Me.toolbarPanel2.Controls.Add(flow20_4051)
         page20.Controls.Add(Me.toolbarPanel2)
         Me.statusLabel4.AutoSize = True
-        flow20_3988.Controls.Add(Me.statusLabel4)
+        flow20_4051.Controls.Add(Me.statusLabel4)
         Me.titleLabel4.AutoSize = True
-        flow20_3988.Controls.Add(Me.titleLabel4)
-        flow20_3988.Controls.Add(Me.searchTextBox)
-        flow20_3988.Controls.Add(Me.saveButton2)
+        flow20_4051.Controls.Add(Me.titleLabel4)
+        flow20_4051.Controls.Add(Me.searchTextBox)
+        flow20_4051.Controls.Add(Me.saveButton2)
         Me.activeCheckBox2.AutoSize = True
-        flow20_3988.Controls.Add(Me.activeCheckBox2)
-        flow20_3988.Controls.Add(Me.quantityUpDown)
-        flow20_3988.Controls.Add(Me.dealerComboBox)
-        flow20_3988.Controls.Add(Me.nameTextBox2)
+        flow20_4051.Controls.Add(Me.activeCheckBox2)
+        flow20_4051.Controls.Add(Me.quantityUpDown)
+        flow20_4051.Controls.Add(Me.dealerComboBox)
+        flow20_4051.Controls.Add(Me.nameTextBox2)
         Me.nameLabel.AutoSize = True
-        flow20_3988.Controls.Add(Me.nameLabel)
+        flow20_4051.Controls.Add(Me.nameLabel)
         Me.codeLabel.AutoSize = True
-        flow20_3988.Controls.Add(Me.codeLabel)
-        flow20_3988.Controls.Add(Me.cancelButton3)
-        flow20_3988.Controls.Add(Me.codeTextBox)
-        flow20_3988.Controls.Add(Me.regionComboBox2)
-        flow20_3988.Controls.Add(Me.searchButton4)
-        flow20_3988.Controls.Add(Me.closeButton)
+        flow20_4051.Controls.Add(Me.codeLabel)
+        flow20_4051.Controls.Add(Me.cancelButton3)
+        flow20_4051.Controls.Add(Me.codeTextBox)
+        flow20_4051.Controls.Add(Me.regionComboBox2)
+        flow20_4051.Controls.Add(Me.searchButton4)
+        flow20_4051.Controls.Add(Me.closeButton)
         Me.descriptionLabel.AutoSize = True
-        flow20_3988.Controls.Add(Me.descriptionLabel)
-        flow20_3988.Controls.Add(Me.logoPictureBox)
+        flow20_4051.Controls.Add(Me.descriptionLabel)
+        flow20_4051.Controls.Add(Me.logoPictureBox)
         Me.footerPanel.Size = New System.Drawing.Size(300, 150)
-        flow20_3988.Controls.Add(Me.footerPanel)
-        flow20_3988.Controls.Add(Me.helpPictureBox)
-        flow20_3988.Controls.Add(Me.refreshPictureBox)
-        flow20_3988.Controls.Add(Me.printPictureBox)
-        flow20_3988.Controls.Add(Me.closePictureBox)
-        flow20_3988.Controls.Add(Me.searchPictureBox2)
+        flow20_4051.Controls.Add(Me.footerPanel)
+        flow20_4051.Controls.Add(Me.helpPictureBox)
+        flow20_4051.Controls.Add(Me.refreshPictureBox)
+        flow20_4051.Controls.Add(Me.printPictureBox)
+        flow20_4051.Controls.Add(Me.closePictureBox)
+        flow20_4051.Controls.Add(Me.searchPictureBox2)
         Me.gridPanel.Size = New System.Drawing.Size(300, 150)
-        flow20_3988.Controls.Add(Me.gridPanel)
+        flow20_4051.Controls.Add(Me.gridPanel)
         Me.dealerGrid.Size = New System.Drawing.Size(640, 300)
-        flow20_3988.Controls.Add(Me.dealerGrid)
+        flow20_4051.Controls.Add(Me.dealerGrid)
         Me.emptyLabel.AutoSize = True
-        flow20_3988.Controls.Add(Me.emptyLabel)
+        flow20_4051.Controls.Add(Me.emptyLabel)
         Me.showInactiveCheckBox.AutoSize = True
-        flow20_3988.Controls.Add(Me.showInactiveCheckBox)
+        flow20_4051.Controls.Add(Me.showInactiveCheckBox)
         ' ZENNENO/CompanyManage.Designer.vb
         Dim page21 As New System.Windows.Forms.TabPage()
         page21.Name = "page21"
         page21.Text = "Panel3"
         Me.MainTabControl.TabPages.Add(page21)
-        Dim flow21_4038 As New System.Windows.Forms.FlowLayoutPanel()
-        flow21_4038.Dock = System.Windows.Forms.DockStyle.Fill
-        flow21_4038.AutoScroll = True
+        Dim flow21_4101 As New System.Windows.Forms.FlowLayoutPanel()
+        flow21_4101.Dock = System.Windows.Forms.DockStyle.Fill
+        flow21_4101.AutoScroll = True
         Me.Panel3.Size = New System.Drawing.Size(1180, 640)
         Me.Panel3.AutoScroll = True
-        Me.Panel3.Controls.Add(flow21_4038)
+        Me.Panel3.Controls.Add(flow21_4101)
         page21.Controls.Add(Me.Panel3)
-        flow21_4038.Controls.Add(Me.PictureBox1)
-        flow21_4038.Controls.Add(Me.PictureBox3)
-        flow21_4038.Controls.Add(Me.PictureBox2)
-        flow21_4038.Controls.Add(Me.PictureBox10)
+        flow21_4101.Controls.Add(Me.PictureBox1)
+        flow21_4101.Controls.Add(Me.PictureBox3)
+        flow21_4101.Controls.Add(Me.PictureBox2)
+        flow21_4101.Controls.Add(Me.PictureBox10)
         Me.CheckBox4.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox4)
+        flow21_4101.Controls.Add(Me.CheckBox4)
         Me.Panel17.Size = New System.Drawing.Size(300, 150)
-        flow21_4038.Controls.Add(Me.Panel17)
+        flow21_4101.Controls.Add(Me.Panel17)
         Me.Panel18.Size = New System.Drawing.Size(300, 150)
-        flow21_4038.Controls.Add(Me.Panel18)
-        flow21_4038.Controls.Add(Me.Button1)
+        flow21_4101.Controls.Add(Me.Panel18)
+        flow21_4101.Controls.Add(Me.Button1)
         Me.GroupBox1.Size = New System.Drawing.Size(300, 150)
-        flow21_4038.Controls.Add(Me.GroupBox1)
+        flow21_4101.Controls.Add(Me.GroupBox1)
         Me.CheckBox2.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox2)
+        flow21_4101.Controls.Add(Me.CheckBox2)
         Me.Panel28.Size = New System.Drawing.Size(300, 150)
-        flow21_4038.Controls.Add(Me.Panel28)
+        flow21_4101.Controls.Add(Me.Panel28)
         Me.GroupBox10.Size = New System.Drawing.Size(300, 150)
-        flow21_4038.Controls.Add(Me.GroupBox10)
+        flow21_4101.Controls.Add(Me.GroupBox10)
         Me.CheckBox23.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox23)
+        flow21_4101.Controls.Add(Me.CheckBox23)
         Me.CheckBox5.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox5)
+        flow21_4101.Controls.Add(Me.CheckBox5)
         Me.CheckBox8.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox8)
+        flow21_4101.Controls.Add(Me.CheckBox8)
         Me.CheckBox9.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox9)
+        flow21_4101.Controls.Add(Me.CheckBox9)
         Me.CheckBox10.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox10)
+        flow21_4101.Controls.Add(Me.CheckBox10)
         Me.CheckBox11.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox11)
+        flow21_4101.Controls.Add(Me.CheckBox11)
         Me.CheckBox12.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox12)
-        flow21_4038.Controls.Add(Me.Button8)
-        flow21_4038.Controls.Add(Me.Button10)
+        flow21_4101.Controls.Add(Me.CheckBox12)
+        flow21_4101.Controls.Add(Me.Button8)
+        flow21_4101.Controls.Add(Me.Button10)
         Me.GroupBox13.Size = New System.Drawing.Size(300, 150)
-        flow21_4038.Controls.Add(Me.GroupBox13)
-        flow21_4038.Controls.Add(Me.TextBox3)
-        flow21_4038.Controls.Add(Me.TextBox8)
+        flow21_4101.Controls.Add(Me.GroupBox13)
+        flow21_4101.Controls.Add(Me.TextBox3)
+        flow21_4101.Controls.Add(Me.TextBox8)
         Me.Label10.AutoSize = True
-        flow21_4038.Controls.Add(Me.Label10)
+        flow21_4101.Controls.Add(Me.Label10)
         Me.Label14.AutoSize = True
-        flow21_4038.Controls.Add(Me.Label14)
+        flow21_4101.Controls.Add(Me.Label14)
         Me.Panel4.Size = New System.Drawing.Size(300, 150)
-        flow21_4038.Controls.Add(Me.Panel4)
-        flow21_4038.Controls.Add(Me.Button13)
+        flow21_4101.Controls.Add(Me.Panel4)
+        flow21_4101.Controls.Add(Me.Button13)
         Me.GroupBox9.Size = New System.Drawing.Size(300, 150)
-        flow21_4038.Controls.Add(Me.GroupBox9)
+        flow21_4101.Controls.Add(Me.GroupBox9)
         Me.CheckBox22.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox22)
+        flow21_4101.Controls.Add(Me.CheckBox22)
         Me.CheckBox1.AutoSize = True
-        flow21_4038.Controls.Add(Me.CheckBox1)
+        flow21_4101.Controls.Add(Me.CheckBox1)
         Me.agreeCheck.AutoSize = True
-        flow21_4038.Controls.Add(Me.agreeCheck)
+        flow21_4101.Controls.Add(Me.agreeCheck)
         ' ZENNENO/_frm_0_0_______.vb
         Dim page22 As New System.Windows.Forms.TabPage()
         page22.Name = "page22"
         page22.Text = "Panel2"
         Me.MainTabControl.TabPages.Add(page22)
-        Dim flow22_4104 As New System.Windows.Forms.FlowLayoutPanel()
-        flow22_4104.Dock = System.Windows.Forms.DockStyle.Fill
-        flow22_4104.AutoScroll = True
+        Dim flow22_4167 As New System.Windows.Forms.FlowLayoutPanel()
+        flow22_4167.Dock = System.Windows.Forms.DockStyle.Fill
+        flow22_4167.AutoScroll = True
         Me.Panel2.Size = New System.Drawing.Size(1180, 640)
         Me.Panel2.AutoScroll = True
-        Me.Panel2.Controls.Add(flow22_4104)
+        Me.Panel2.Controls.Add(flow22_4167)
         page22.Controls.Add(Me.Panel2)
-        flow22_4104.Controls.Add(Me.NumberInput13)
-        flow22_4104.Controls.Add(Me.Button12)
+        flow22_4167.Controls.Add(Me.NumberInput13)
+        flow22_4167.Controls.Add(Me.Button12)
         Me.Label111.AutoSize = True
-        flow22_4104.Controls.Add(Me.Label111)
-        flow22_4104.Controls.Add(Me.NumberInput2)
+        flow22_4167.Controls.Add(Me.Label111)
+        flow22_4167.Controls.Add(Me.NumberInput2)
         Me.CheckBox3.AutoSize = True
-        flow22_4104.Controls.Add(Me.CheckBox3)
-        flow22_4104.Controls.Add(Me.ComboBox15)
-        flow22_4104.Controls.Add(Me.Button22)
+        flow22_4167.Controls.Add(Me.CheckBox3)
+        flow22_4167.Controls.Add(Me.ComboBox15)
+        flow22_4167.Controls.Add(Me.Button22)
         Me.Label25.AutoSize = True
-        flow22_4104.Controls.Add(Me.Label25)
-        flow22_4104.Controls.Add(Me.NumberInput32)
+        flow22_4167.Controls.Add(Me.Label25)
+        flow22_4167.Controls.Add(Me.NumberInput32)
         Me.Panel5.Size = New System.Drawing.Size(300, 150)
-        flow22_4104.Controls.Add(Me.Panel5)
+        flow22_4167.Controls.Add(Me.Panel5)
         Me.CheckBox6.AutoSize = True
-        flow22_4104.Controls.Add(Me.CheckBox6)
+        flow22_4167.Controls.Add(Me.CheckBox6)
         Me.Label3.AutoSize = True
-        flow22_4104.Controls.Add(Me.Label3)
+        flow22_4167.Controls.Add(Me.Label3)
         Me.Label4.AutoSize = True
-        flow22_4104.Controls.Add(Me.Label4)
-        flow22_4104.Controls.Add(Me.Button32)
+        flow22_4167.Controls.Add(Me.Label4)
+        flow22_4167.Controls.Add(Me.Button32)
         Me.Panel6.Size = New System.Drawing.Size(300, 150)
-        flow22_4104.Controls.Add(Me.Panel6)
+        flow22_4167.Controls.Add(Me.Panel6)
         Me.CheckBox102.AutoSize = True
-        flow22_4104.Controls.Add(Me.CheckBox102)
+        flow22_4167.Controls.Add(Me.CheckBox102)
         Me.RichTextBox1.Size = New System.Drawing.Size(300, 120)
-        flow22_4104.Controls.Add(Me.RichTextBox1)
-        flow22_4104.Controls.Add(Me.Button4)
-        flow22_4104.Controls.Add(Me.ComboBox22)
-        flow22_4104.Controls.Add(Me.Button5)
+        flow22_4167.Controls.Add(Me.RichTextBox1)
+        flow22_4167.Controls.Add(Me.Button4)
+        flow22_4167.Controls.Add(Me.ComboBox22)
+        flow22_4167.Controls.Add(Me.Button5)
         Me.Label53.AutoSize = True
-        flow22_4104.Controls.Add(Me.Label53)
-        flow22_4104.Controls.Add(Me.TextBox12)
-        flow22_4104.Controls.Add(Me.TextBox2)
-        flow22_4104.Controls.Add(Me.TextBox4)
-        flow22_4104.Controls.Add(Me.TextBox52)
-        flow22_4104.Controls.Add(Me.TextBox6)
+        flow22_4167.Controls.Add(Me.Label53)
+        flow22_4167.Controls.Add(Me.TextBox12)
+        flow22_4167.Controls.Add(Me.TextBox2)
+        flow22_4167.Controls.Add(Me.TextBox4)
+        flow22_4167.Controls.Add(Me.TextBox52)
+        flow22_4167.Controls.Add(Me.TextBox6)
         ' ZENNENO/frm_0_0_______.10.Designer.vb
         Dim page23 As New System.Windows.Forms.TabPage()
         page23.Name = "page23"
         page23.Text = "SearchPanel"
         Me.MainTabControl.TabPages.Add(page23)
-        Dim flow23_4153 As New System.Windows.Forms.FlowLayoutPanel()
-        flow23_4153.Dock = System.Windows.Forms.DockStyle.Fill
-        flow23_4153.AutoScroll = True
+        Dim flow23_4216 As New System.Windows.Forms.FlowLayoutPanel()
+        flow23_4216.Dock = System.Windows.Forms.DockStyle.Fill
+        flow23_4216.AutoScroll = True
         Me.SearchPanel.Size = New System.Drawing.Size(1180, 640)
         Me.SearchPanel.AutoScroll = True
-        Me.SearchPanel.Controls.Add(flow23_4153)
+        Me.SearchPanel.Controls.Add(flow23_4216)
         page23.Controls.Add(Me.SearchPanel)
         Me.ProductGrid.Size = New System.Drawing.Size(640, 300)
-        flow23_4153.Controls.Add(Me.ProductGrid)
+        flow23_4216.Controls.Add(Me.ProductGrid)
         Me.ButtonPanel2.Size = New System.Drawing.Size(300, 150)
-        flow23_4153.Controls.Add(Me.ButtonPanel2)
+        flow23_4216.Controls.Add(Me.ButtonPanel2)
         Me.HistoryGrid.Size = New System.Drawing.Size(640, 300)
-        flow23_4153.Controls.Add(Me.HistoryGrid)
+        flow23_4216.Controls.Add(Me.HistoryGrid)
         Me.DetailPanel.Size = New System.Drawing.Size(300, 150)
-        flow23_4153.Controls.Add(Me.DetailPanel)
-        flow23_4153.Controls.Add(Me.NameTextBox5)
-        flow23_4153.Controls.Add(Me.CodeTextBox2)
-        flow23_4153.Controls.Add(Me.AddressTextBox)
-        flow23_4153.Controls.Add(Me.EmailTextBox)
+        flow23_4216.Controls.Add(Me.DetailPanel)
+        flow23_4216.Controls.Add(Me.NameTextBox5)
+        flow23_4216.Controls.Add(Me.CodeTextBox2)
+        flow23_4216.Controls.Add(Me.AddressTextBox)
+        flow23_4216.Controls.Add(Me.EmailTextBox)
         Me.AgencyGrid.Size = New System.Drawing.Size(640, 300)
-        flow23_4153.Controls.Add(Me.AgencyGrid)
+        flow23_4216.Controls.Add(Me.AgencyGrid)
         Me.SummaryLabel.AutoSize = True
-        flow23_4153.Controls.Add(Me.SummaryLabel)
+        flow23_4216.Controls.Add(Me.SummaryLabel)
         ' ZENNENO/frm_0_0_______.11.Designer.vb
         Dim page24 As New System.Windows.Forms.TabPage()
         page24.Name = "page24"
         page24.Text = "GetButtonPanel4"
         Me.MainTabControl.TabPages.Add(page24)
-        Dim flow24_4181 As New System.Windows.Forms.FlowLayoutPanel()
-        flow24_4181.Dock = System.Windows.Forms.DockStyle.Fill
-        flow24_4181.AutoScroll = True
+        Dim flow24_4244 As New System.Windows.Forms.FlowLayoutPanel()
+        flow24_4244.Dock = System.Windows.Forms.DockStyle.Fill
+        flow24_4244.AutoScroll = True
         Me.GetButtonPanel4.Size = New System.Drawing.Size(1180, 640)
         Me.GetButtonPanel4.AutoScroll = True
-        Me.GetButtonPanel4.Controls.Add(flow24_4181)
+        Me.GetButtonPanel4.Controls.Add(flow24_4244)
         page24.Controls.Add(Me.GetButtonPanel4)
-        flow24_4181.Controls.Add(Me.SetLogoPicture4)
+        flow24_4244.Controls.Add(Me.SetLogoPicture4)
         Me.GetCaptionLabel.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetCaptionLabel)
-        flow24_4181.Controls.Add(Me.GetSearchButton11)
-        flow24_4181.Controls.Add(Me.GetSaveButton9)
+        flow24_4244.Controls.Add(Me.GetCaptionLabel)
+        flow24_4244.Controls.Add(Me.GetSearchButton11)
+        flow24_4244.Controls.Add(Me.GetSaveButton9)
         Me.GetDealerGrid5.Size = New System.Drawing.Size(640, 300)
-        flow24_4181.Controls.Add(Me.GetDealerGrid5)
+        flow24_4244.Controls.Add(Me.GetDealerGrid5)
         Me.GetDetailGrid.Size = New System.Drawing.Size(640, 300)
-        flow24_4181.Controls.Add(Me.GetDetailGrid)
-        flow24_4181.Controls.Add(Me.GetAddButton3)
-        flow24_4181.Controls.Add(Me.SetDeleteButton)
-        flow24_4181.Controls.Add(Me.GetEditButton)
-        flow24_4181.Controls.Add(Me.GetRefreshButton4)
+        flow24_4244.Controls.Add(Me.GetDetailGrid)
+        flow24_4244.Controls.Add(Me.GetAddButton3)
+        flow24_4244.Controls.Add(Me.SetDeleteButton)
+        flow24_4244.Controls.Add(Me.GetEditButton)
+        flow24_4244.Controls.Add(Me.GetRefreshButton4)
         Me.GetActiveCheckBox2.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetActiveCheckBox2)
+        flow24_4244.Controls.Add(Me.GetActiveCheckBox2)
         Me.GetAutoCheckBox2.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetAutoCheckBox2)
+        flow24_4244.Controls.Add(Me.GetAutoCheckBox2)
         Me.GetPrintCheckBox3.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetPrintCheckBox3)
+        flow24_4244.Controls.Add(Me.GetPrintCheckBox3)
         Me.GetExportCheckBox.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetExportCheckBox)
+        flow24_4244.Controls.Add(Me.GetExportCheckBox)
         Me.GetFilterCheckBox2.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetFilterCheckBox2)
+        flow24_4244.Controls.Add(Me.GetFilterCheckBox2)
         Me.GetSelectAllCheckBox3.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetSelectAllCheckBox3)
-        flow24_4181.Controls.Add(Me.GetCloseButton7)
-        flow24_4181.Controls.Add(Me.GetSubmitButton)
-        flow24_4181.Controls.Add(Me.GetCancelButton5)
+        flow24_4244.Controls.Add(Me.GetSelectAllCheckBox3)
+        flow24_4244.Controls.Add(Me.GetCloseButton7)
+        flow24_4244.Controls.Add(Me.GetSubmitButton)
+        flow24_4244.Controls.Add(Me.GetCancelButton5)
         Me.GetLockCheckBox.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetLockCheckBox)
+        flow24_4244.Controls.Add(Me.GetLockCheckBox)
         Me.GetStatusLabel2.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetStatusLabel2)
-        flow24_4181.Controls.Add(Me.GetSearchTextBox4)
+        flow24_4244.Controls.Add(Me.GetStatusLabel2)
+        flow24_4244.Controls.Add(Me.GetSearchTextBox4)
         Me.GetCountLabel4.AutoSize = True
-        flow24_4181.Controls.Add(Me.GetCountLabel4)
-        flow24_4181.Controls.Add(Me.GetNewButton)
-        flow24_4181.Controls.Add(Me.GetPrintButton3)
-        flow24_4181.Controls.Add(Me.GetHelpButton)
+        flow24_4244.Controls.Add(Me.GetCountLabel4)
+        flow24_4244.Controls.Add(Me.GetNewButton)
+        flow24_4244.Controls.Add(Me.GetPrintButton3)
+        flow24_4244.Controls.Add(Me.GetHelpButton)
         Me.GetChartPanel.Size = New System.Drawing.Size(300, 150)
-        flow24_4181.Controls.Add(Me.GetChartPanel)
+        flow24_4244.Controls.Add(Me.GetChartPanel)
         ' ZENNENO/frm_0_0_______.12.Designer.vb
         Dim page25 As New System.Windows.Forms.TabPage()
         page25.Name = "page25"
         page25.Text = "Panel1"
         Me.MainTabControl.TabPages.Add(page25)
-        Dim flow25_4233 As New System.Windows.Forms.FlowLayoutPanel()
-        flow25_4233.Dock = System.Windows.Forms.DockStyle.Fill
-        flow25_4233.AutoScroll = True
+        Dim flow25_4296 As New System.Windows.Forms.FlowLayoutPanel()
+        flow25_4296.Dock = System.Windows.Forms.DockStyle.Fill
+        flow25_4296.AutoScroll = True
         Me.Panel1.Size = New System.Drawing.Size(1180, 640)
         Me.Panel1.AutoScroll = True
-        Me.Panel1.Controls.Add(flow25_4233)
+        Me.Panel1.Controls.Add(flow25_4296)
         page25.Controls.Add(Me.Panel1)
-        flow25_4233.Controls.Add(Me.MaskedTextBox1)
-        flow25_4233.Controls.Add(Me.MaskedTextBox2)
-        flow25_4233.Controls.Add(Me.ComboBox1)
+        flow25_4296.Controls.Add(Me.MaskedTextBox1)
+        flow25_4296.Controls.Add(Me.MaskedTextBox2)
+        flow25_4296.Controls.Add(Me.ComboBox1)
         Me.Label15.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label15)
+        flow25_4296.Controls.Add(Me.Label15)
         Me.Label24.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label24)
+        flow25_4296.Controls.Add(Me.Label24)
         Me.Label35.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label35)
+        flow25_4296.Controls.Add(Me.Label35)
         Me.Label45.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label45)
+        flow25_4296.Controls.Add(Me.Label45)
         Me.Label54.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label54)
+        flow25_4296.Controls.Add(Me.Label54)
         Me.Label6.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label6)
+        flow25_4296.Controls.Add(Me.Label6)
         Me.Label7.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label7)
-        flow25_4233.Controls.Add(Me.Button2)
+        flow25_4296.Controls.Add(Me.Label7)
+        flow25_4296.Controls.Add(Me.Button2)
         Me.Panel23.Size = New System.Drawing.Size(300, 150)
-        flow25_4233.Controls.Add(Me.Panel23)
-        flow25_4233.Controls.Add(Me.NumberInput12)
-        flow25_4233.Controls.Add(Me.NumberInput23)
-        flow25_4233.Controls.Add(Me.NumberInput3)
-        flow25_4233.Controls.Add(Me.NumberInput4)
-        flow25_4233.Controls.Add(Me.NumberInput5)
-        flow25_4233.Controls.Add(Me.NumberInput6)
-        flow25_4233.Controls.Add(Me.Button3)
+        flow25_4296.Controls.Add(Me.Panel23)
+        flow25_4296.Controls.Add(Me.NumberInput12)
+        flow25_4296.Controls.Add(Me.NumberInput23)
+        flow25_4296.Controls.Add(Me.NumberInput3)
+        flow25_4296.Controls.Add(Me.NumberInput4)
+        flow25_4296.Controls.Add(Me.NumberInput5)
+        flow25_4296.Controls.Add(Me.NumberInput6)
+        flow25_4296.Controls.Add(Me.Button3)
         Me.Label8.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label8)
+        flow25_4296.Controls.Add(Me.Label8)
         Me.Label9.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label9)
+        flow25_4296.Controls.Add(Me.Label9)
         Me.Label112.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label112)
+        flow25_4296.Controls.Add(Me.Label112)
         Me.Label122.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label122)
+        flow25_4296.Controls.Add(Me.Label122)
         Me.Label132.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label132)
+        flow25_4296.Controls.Add(Me.Label132)
         Me.Label142.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label142)
+        flow25_4296.Controls.Add(Me.Label142)
         Me.Panel32.Size = New System.Drawing.Size(300, 150)
-        flow25_4233.Controls.Add(Me.Panel32)
-        flow25_4233.Controls.Add(Me.NumberInput7)
-        flow25_4233.Controls.Add(Me.NumberInput8)
-        flow25_4233.Controls.Add(Me.NumberInput9)
+        flow25_4296.Controls.Add(Me.Panel32)
+        flow25_4296.Controls.Add(Me.NumberInput7)
+        flow25_4296.Controls.Add(Me.NumberInput8)
+        flow25_4296.Controls.Add(Me.NumberInput9)
         Me.Label153.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label153)
+        flow25_4296.Controls.Add(Me.Label153)
         Me.Label16.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label16)
+        flow25_4296.Controls.Add(Me.Label16)
         Me.Label17.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label17)
+        flow25_4296.Controls.Add(Me.Label17)
         Me.Label18.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label18)
+        flow25_4296.Controls.Add(Me.Label18)
         Me.Label20.AutoSize = True
-        flow25_4233.Controls.Add(Me.Label20)
-        flow25_4233.Controls.Add(Me.Button42)
+        flow25_4296.Controls.Add(Me.Label20)
+        flow25_4296.Controls.Add(Me.Button42)
         ' ZENNENO/frm_0_0_______.13.Designer.vb
         Dim page26 As New System.Windows.Forms.TabPage()
         page26.Name = "page26"
         page26.Text = "Panel13"
         Me.MainTabControl.TabPages.Add(page26)
-        Dim flow26_4300 As New System.Windows.Forms.FlowLayoutPanel()
-        flow26_4300.Dock = System.Windows.Forms.DockStyle.Fill
-        flow26_4300.AutoScroll = True
+        Dim flow26_4363 As New System.Windows.Forms.FlowLayoutPanel()
+        flow26_4363.Dock = System.Windows.Forms.DockStyle.Fill
+        flow26_4363.AutoScroll = True
         Me.Panel13.Size = New System.Drawing.Size(1180, 640)
         Me.Panel13.AutoScroll = True
-        Me.Panel13.Controls.Add(flow26_4300)
+        Me.Panel13.Controls.Add(flow26_4363)
         page26.Controls.Add(Me.Panel13)
         Me.CheckBox24.AutoSize = True
-        flow26_4300.Controls.Add(Me.CheckBox24)
+        flow26_4363.Controls.Add(Me.CheckBox24)
         Me.CheckBox13.AutoSize = True
-        flow26_4300.Controls.Add(Me.CheckBox13)
+        flow26_4363.Controls.Add(Me.CheckBox13)
         Me.Label12.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label12)
+        flow26_4363.Controls.Add(Me.Label12)
         Me.Label22.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label22)
-        flow26_4300.Controls.Add(Me.ComboBox13)
+        flow26_4363.Controls.Add(Me.Label22)
+        flow26_4363.Controls.Add(Me.ComboBox13)
         Me.Label33.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label33)
+        flow26_4363.Controls.Add(Me.Label33)
         Me.Label44.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label44)
-        flow26_4300.Controls.Add(Me.ComboBox2)
+        flow26_4363.Controls.Add(Me.Label44)
+        flow26_4363.Controls.Add(Me.ComboBox2)
         Me.Label52.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label52)
+        flow26_4363.Controls.Add(Me.Label52)
         Me.Label62.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label62)
-        flow26_4300.Controls.Add(Me.TextBox22)
-        flow26_4300.Controls.Add(Me.TextBox32)
-        flow26_4300.Controls.Add(Me.TextBox42)
-        flow26_4300.Controls.Add(Me.TextBox5)
-        flow26_4300.Controls.Add(Me.TextBox62)
+        flow26_4363.Controls.Add(Me.Label62)
+        flow26_4363.Controls.Add(Me.TextBox22)
+        flow26_4363.Controls.Add(Me.TextBox32)
+        flow26_4363.Controls.Add(Me.TextBox42)
+        flow26_4363.Controls.Add(Me.TextBox5)
+        flow26_4363.Controls.Add(Me.TextBox62)
         Me.Label72.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label72)
+        flow26_4363.Controls.Add(Me.Label72)
         Me.Label82.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label82)
+        flow26_4363.Controls.Add(Me.Label82)
         Me.Label11.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label11)
+        flow26_4363.Controls.Add(Me.Label11)
         Me.Label123.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label123)
+        flow26_4363.Controls.Add(Me.Label123)
         Me.Label13.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label13)
-        flow26_4300.Controls.Add(Me.NumericUpDown1)
-        flow26_4300.Controls.Add(Me.NumericUpDown2)
+        flow26_4363.Controls.Add(Me.Label13)
+        flow26_4363.Controls.Add(Me.NumericUpDown1)
+        flow26_4363.Controls.Add(Me.NumericUpDown2)
         Me.Label152.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label152)
-        flow26_4300.Controls.Add(Me.NumericUpDown3)
-        flow26_4300.Controls.Add(Me.NumericUpDown4)
-        flow26_4300.Controls.Add(Me.MaskedTextBox12)
-        flow26_4300.Controls.Add(Me.ComboBox3)
-        flow26_4300.Controls.Add(Me.ComboBox4)
+        flow26_4363.Controls.Add(Me.Label152)
+        flow26_4363.Controls.Add(Me.NumericUpDown3)
+        flow26_4363.Controls.Add(Me.NumericUpDown4)
+        flow26_4363.Controls.Add(Me.MaskedTextBox12)
+        flow26_4363.Controls.Add(Me.ComboBox3)
+        flow26_4363.Controls.Add(Me.ComboBox4)
         Me.Label172.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label172)
+        flow26_4363.Controls.Add(Me.Label172)
         Me.Label182.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label182)
+        flow26_4363.Controls.Add(Me.Label182)
         Me.Label192.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label192)
+        flow26_4363.Controls.Add(Me.Label192)
         Me.Label202.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label202)
-        flow26_4300.Controls.Add(Me.TextBox7)
+        flow26_4363.Controls.Add(Me.Label202)
+        flow26_4363.Controls.Add(Me.TextBox7)
         Me.Label21.AutoSize = True
-        flow26_4300.Controls.Add(Me.Label21)
+        flow26_4363.Controls.Add(Me.Label21)
         ' ZENNENO/frm_0_0_______.14.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.tabPage_spi)
-        Dim flow26_4362 As New System.Windows.Forms.FlowLayoutPanel()
-        flow26_4362.Dock = System.Windows.Forms.DockStyle.Fill
-        flow26_4362.AutoScroll = True
+        Dim flow26_4425 As New System.Windows.Forms.FlowLayoutPanel()
+        flow26_4425.Dock = System.Windows.Forms.DockStyle.Fill
+        flow26_4425.AutoScroll = True
         Me.pnl_search_address_name.Size = New System.Drawing.Size(1180, 640)
         Me.pnl_search_address_name.AutoScroll = True
-        Me.pnl_search_address_name.Controls.Add(flow26_4362)
+        Me.pnl_search_address_name.Controls.Add(flow26_4425)
         Me.tabPage_spi.Controls.Add(Me.pnl_search_address_name)
         Me.lbl_listview_worker_name.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_listview_worker_name)
-        flow26_4362.Controls.Add(Me.txt_listview_worker_depth3_regcode)
+        flow26_4425.Controls.Add(Me.lbl_listview_worker_name)
+        flow26_4425.Controls.Add(Me.txt_listview_worker_depth3_regcode)
         Me.lbl_search_field_sampleid_1.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_search_field_sampleid_1)
+        flow26_4425.Controls.Add(Me.lbl_search_field_sampleid_1)
         Me.lbl_search_field_dealer_sampleid.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_search_field_dealer_sampleid)
-        flow26_4362.Controls.Add(Me.txt_sampleid_field)
+        flow26_4425.Controls.Add(Me.lbl_search_field_dealer_sampleid)
+        flow26_4425.Controls.Add(Me.txt_sampleid_field)
         Me.lbl_dealer_sampleid_field.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_dealer_sampleid_field)
-        flow26_4362.Controls.Add(Me.txt_dealer_sampleid_field)
-        flow26_4362.Controls.Add(Me.txt_search_address_name)
-        flow26_4362.Controls.Add(Me.btn_search_address_name)
+        flow26_4425.Controls.Add(Me.lbl_dealer_sampleid_field)
+        flow26_4425.Controls.Add(Me.txt_dealer_sampleid_field)
+        flow26_4425.Controls.Add(Me.txt_search_address_name)
+        flow26_4425.Controls.Add(Me.btn_search_address_name)
         Me.lbl_call_info.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_call_info)
-        flow26_4362.Controls.Add(Me.cmb_search_add_name)
-        flow26_4362.Controls.Add(Me.btn_report_reg_id)
+        flow26_4425.Controls.Add(Me.lbl_call_info)
+        flow26_4425.Controls.Add(Me.cmb_search_add_name)
+        flow26_4425.Controls.Add(Me.btn_report_reg_id)
         Me.lbl_report_reg_id.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_report_reg_id)
+        flow26_4425.Controls.Add(Me.lbl_report_reg_id)
         Me.pnl_report_reg_id.Size = New System.Drawing.Size(300, 150)
-        flow26_4362.Controls.Add(Me.pnl_report_reg_id)
+        flow26_4425.Controls.Add(Me.pnl_report_reg_id)
         Me.lbl_xray_save_date.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_xray_save_date)
+        flow26_4425.Controls.Add(Me.lbl_xray_save_date)
         Me.lbl_xray_save_date_value.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_xray_save_date_value)
-        flow26_4362.Controls.Add(Me.btn_xray_pre_save)
+        flow26_4425.Controls.Add(Me.lbl_xray_save_date_value)
+        flow26_4425.Controls.Add(Me.btn_xray_pre_save)
         Me.lbl_cell_mem_5.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_cell_mem_5)
+        flow26_4425.Controls.Add(Me.lbl_cell_mem_5)
         Me.lbl_dealer_direct_pay.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_dealer_direct_pay)
+        flow26_4425.Controls.Add(Me.lbl_dealer_direct_pay)
         Me.lbl_dealer_inout.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_dealer_inout)
-        flow26_4362.Controls.Add(Me.btn_dealer_direct_pay_show)
+        flow26_4425.Controls.Add(Me.lbl_dealer_inout)
+        flow26_4425.Controls.Add(Me.btn_dealer_direct_pay_show)
         Me.lbl_x_sample_summary.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_x_sample_summary)
-        flow26_4362.Controls.Add(Me.btn_dealer_inout_show)
+        flow26_4425.Controls.Add(Me.lbl_x_sample_summary)
+        flow26_4425.Controls.Add(Me.btn_dealer_inout_show)
         Me.pnl_xray_date_search.Size = New System.Drawing.Size(300, 150)
-        flow26_4362.Controls.Add(Me.pnl_xray_date_search)
+        flow26_4425.Controls.Add(Me.pnl_xray_date_search)
         Me.lbl_sample_summary.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_sample_summary)
+        flow26_4425.Controls.Add(Me.lbl_sample_summary)
         Me.pnl_sample_summary.Size = New System.Drawing.Size(300, 150)
-        flow26_4362.Controls.Add(Me.pnl_sample_summary)
+        flow26_4425.Controls.Add(Me.pnl_sample_summary)
         Me.lbl_sample_search.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_sample_search)
-        flow26_4362.Controls.Add(Me.num_sample_count)
-        flow26_4362.Controls.Add(Me.btn_sample_summary)
+        flow26_4425.Controls.Add(Me.lbl_sample_search)
+        flow26_4425.Controls.Add(Me.num_sample_count)
+        flow26_4425.Controls.Add(Me.btn_sample_summary)
         Me.lbl_x_total_sample_cnt.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_x_total_sample_cnt)
-        flow26_4362.Controls.Add(Me.cmb_sample_search)
+        flow26_4425.Controls.Add(Me.lbl_x_total_sample_cnt)
+        flow26_4425.Controls.Add(Me.cmb_sample_search)
         Me.lbl_x_sample_show_id.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_x_sample_show_id)
-        flow26_4362.Controls.Add(Me.btn_sample_search)
-        flow26_4362.Controls.Add(Me.txt_cost_month_add)
+        flow26_4425.Controls.Add(Me.lbl_x_sample_show_id)
+        flow26_4425.Controls.Add(Me.btn_sample_search)
+        flow26_4425.Controls.Add(Me.txt_cost_month_add)
         Me.lbl_cost_month_add.AutoSize = True
-        flow26_4362.Controls.Add(Me.lbl_cost_month_add)
-        flow26_4362.Controls.Add(Me.txt_cost_deposit_discount)
+        flow26_4425.Controls.Add(Me.lbl_cost_month_add)
+        flow26_4425.Controls.Add(Me.txt_cost_deposit_discount)
         Me.label_cost_deposit_discount.AutoSize = True
-        flow26_4362.Controls.Add(Me.label_cost_deposit_discount)
+        flow26_4425.Controls.Add(Me.label_cost_deposit_discount)
         Me.checkBox_receipt.AutoSize = True
-        flow26_4362.Controls.Add(Me.checkBox_receipt)
+        flow26_4425.Controls.Add(Me.checkBox_receipt)
         ' ZENNENO/frm_0_0_______.2.Designer.vb
         Dim page27 As New System.Windows.Forms.TabPage()
         page27.Name = "page27"
         page27.Text = "ContentPanel2"
         Me.MainTabControl.TabPages.Add(page27)
-        Dim flow27_4434 As New System.Windows.Forms.FlowLayoutPanel()
-        flow27_4434.Dock = System.Windows.Forms.DockStyle.Fill
-        flow27_4434.AutoScroll = True
+        Dim flow27_4497 As New System.Windows.Forms.FlowLayoutPanel()
+        flow27_4497.Dock = System.Windows.Forms.DockStyle.Fill
+        flow27_4497.AutoScroll = True
         Me.ContentPanel2.Size = New System.Drawing.Size(1180, 640)
         Me.ContentPanel2.AutoScroll = True
-        Me.ContentPanel2.Controls.Add(flow27_4434)
+        Me.ContentPanel2.Controls.Add(flow27_4497)
         page27.Controls.Add(Me.ContentPanel2)
-        flow27_4434.Controls.Add(Me.SubmitButton)
-        flow27_4434.Controls.Add(Me.PhoneTextBox)
-        flow27_4434.Controls.Add(Me.FaxTextBox)
+        flow27_4497.Controls.Add(Me.SubmitButton)
+        flow27_4497.Controls.Add(Me.PhoneTextBox)
+        flow27_4497.Controls.Add(Me.FaxTextBox)
         Me.StatusLabel3.AutoSize = True
-        flow27_4434.Controls.Add(Me.StatusLabel3)
+        flow27_4497.Controls.Add(Me.StatusLabel3)
         Me.HintLabel.AutoSize = True
-        flow27_4434.Controls.Add(Me.HintLabel)
+        flow27_4497.Controls.Add(Me.HintLabel)
         Me.NoteLabel2.AutoSize = True
-        flow27_4434.Controls.Add(Me.NoteLabel2)
+        flow27_4497.Controls.Add(Me.NoteLabel2)
         Me.DateLabel2.AutoSize = True
-        flow27_4434.Controls.Add(Me.DateLabel2)
+        flow27_4497.Controls.Add(Me.DateLabel2)
         Me.ErrorLabel.AutoSize = True
-        flow27_4434.Controls.Add(Me.ErrorLabel)
+        flow27_4497.Controls.Add(Me.ErrorLabel)
         Me.CountLabel3.AutoSize = True
-        flow27_4434.Controls.Add(Me.CountLabel3)
+        flow27_4497.Controls.Add(Me.CountLabel3)
         Me.DealerGrid3.Size = New System.Drawing.Size(640, 300)
-        flow27_4434.Controls.Add(Me.DealerGrid3)
+        flow27_4497.Controls.Add(Me.DealerGrid3)
         Me.StockGrid.Size = New System.Drawing.Size(640, 300)
-        flow27_4434.Controls.Add(Me.StockGrid)
+        flow27_4497.Controls.Add(Me.StockGrid)
         Me.OrderGrid.Size = New System.Drawing.Size(640, 300)
-        flow27_4434.Controls.Add(Me.OrderGrid)
+        flow27_4497.Controls.Add(Me.OrderGrid)
         Me.HistoryGrid2.Size = New System.Drawing.Size(640, 300)
-        flow27_4434.Controls.Add(Me.HistoryGrid2)
+        flow27_4497.Controls.Add(Me.HistoryGrid2)
         Me.SummaryGrid3.Size = New System.Drawing.Size(640, 300)
-        flow27_4434.Controls.Add(Me.SummaryGrid3)
+        flow27_4497.Controls.Add(Me.SummaryGrid3)
         ' ZENNENO/frm_0_0_______.2.vb
         Dim page28 As New System.Windows.Forms.TabPage()
         page28.Name = "page28"
         page28.Text = "StatusLabel6"
         Me.MainTabControl.TabPages.Add(page28)
-        Dim flow28_4471 As New System.Windows.Forms.FlowLayoutPanel()
-        flow28_4471.Dock = System.Windows.Forms.DockStyle.Fill
-        flow28_4471.AutoScroll = True
-        page28.Controls.Add(flow28_4471)
+        Dim flow28_4534 As New System.Windows.Forms.FlowLayoutPanel()
+        flow28_4534.Dock = System.Windows.Forms.DockStyle.Fill
+        flow28_4534.AutoScroll = True
+        page28.Controls.Add(flow28_4534)
         Me.StatusLabel6.AutoSize = True
-        flow28_4471.Controls.Add(Me.StatusLabel6)
+        flow28_4534.Controls.Add(Me.StatusLabel6)
         Me.DetailLabel.AutoSize = True
-        flow28_4471.Controls.Add(Me.DetailLabel)
+        flow28_4534.Controls.Add(Me.DetailLabel)
         Me.TotalLabel3.AutoSize = True
-        flow28_4471.Controls.Add(Me.TotalLabel3)
-        flow28_4471.Controls.Add(Me.DiscountUpDown)
-        flow28_4471.Controls.Add(Me.CodeMaskBox)
+        flow28_4534.Controls.Add(Me.TotalLabel3)
+        flow28_4534.Controls.Add(Me.DiscountUpDown)
+        flow28_4534.Controls.Add(Me.CodeMaskBox)
         Me.ManagerLabel2.AutoSize = True
-        flow28_4471.Controls.Add(Me.ManagerLabel2)
+        flow28_4534.Controls.Add(Me.ManagerLabel2)
         Me.AddressLabel2.AutoSize = True
-        flow28_4471.Controls.Add(Me.AddressLabel2)
+        flow28_4534.Controls.Add(Me.AddressLabel2)
         Me.PhoneLabel2.AutoSize = True
-        flow28_4471.Controls.Add(Me.PhoneLabel2)
+        flow28_4534.Controls.Add(Me.PhoneLabel2)
         Me.NameLabel2.AutoSize = True
-        flow28_4471.Controls.Add(Me.NameLabel2)
-        flow28_4471.Controls.Add(Me.NameTextBox3)
+        flow28_4534.Controls.Add(Me.NameLabel2)
+        flow28_4534.Controls.Add(Me.NameTextBox3)
         Me.CodeLabel3.AutoSize = True
-        flow28_4471.Controls.Add(Me.CodeLabel3)
+        flow28_4534.Controls.Add(Me.CodeLabel3)
         Me.OwnerLabel.AutoSize = True
-        flow28_4471.Controls.Add(Me.OwnerLabel)
+        flow28_4534.Controls.Add(Me.OwnerLabel)
         Me.CommentLabel.AutoSize = True
-        flow28_4471.Controls.Add(Me.CommentLabel)
-        flow28_4471.Controls.Add(Me.CommentTextBox)
+        flow28_4534.Controls.Add(Me.CommentLabel)
+        flow28_4534.Controls.Add(Me.CommentTextBox)
         Me.ContactLabel.AutoSize = True
-        flow28_4471.Controls.Add(Me.ContactLabel)
-        flow28_4471.Controls.Add(Me.ContactTextBox)
+        flow28_4534.Controls.Add(Me.ContactLabel)
+        flow28_4534.Controls.Add(Me.ContactTextBox)
         Me.FaxLabel.AutoSize = True
-        flow28_4471.Controls.Add(Me.FaxLabel)
-        flow28_4471.Controls.Add(Me.SortComboBox)
+        flow28_4534.Controls.Add(Me.FaxLabel)
+        flow28_4534.Controls.Add(Me.SortComboBox)
         Me.ClosedCheckBox.AutoSize = True
-        flow28_4471.Controls.Add(Me.ClosedCheckBox)
+        flow28_4534.Controls.Add(Me.ClosedCheckBox)
         Me.DefaultCheckBox2.AutoSize = True
-        flow28_4471.Controls.Add(Me.DefaultCheckBox2)
+        flow28_4534.Controls.Add(Me.DefaultCheckBox2)
         Me.SearchLabel.AutoSize = True
-        flow28_4471.Controls.Add(Me.SearchLabel)
+        flow28_4534.Controls.Add(Me.SearchLabel)
         Me.ResultLabel.AutoSize = True
-        flow28_4471.Controls.Add(Me.ResultLabel)
+        flow28_4534.Controls.Add(Me.ResultLabel)
         ' ZENNENO/frm_0_0_______.3.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.tp_명령어)
         Me.MainTabControl.TabPages.Add(Me.tp_상세)
         Me.MainTabControl.TabPages.Add(Me.tp_설정)
-        Dim flow28_4517 As New System.Windows.Forms.FlowLayoutPanel()
-        flow28_4517.Dock = System.Windows.Forms.DockStyle.Fill
-        flow28_4517.AutoScroll = True
+        Dim flow28_4580 As New System.Windows.Forms.FlowLayoutPanel()
+        flow28_4580.Dock = System.Windows.Forms.DockStyle.Fill
+        flow28_4580.AutoScroll = True
         Me.Panel14.Size = New System.Drawing.Size(1180, 640)
         Me.Panel14.AutoScroll = True
-        Me.Panel14.Controls.Add(flow28_4517)
+        Me.Panel14.Controls.Add(flow28_4580)
         Me.tp_명령어.Controls.Add(Me.Panel14)
         Me.lb_포지션버튼설명.AutoSize = True
-        flow28_4517.Controls.Add(Me.lb_포지션버튼설명)
+        flow28_4580.Controls.Add(Me.lb_포지션버튼설명)
         Me.Panel12.Size = New System.Drawing.Size(300, 150)
-        flow28_4517.Controls.Add(Me.Panel12)
+        flow28_4580.Controls.Add(Me.Panel12)
         Me.lb_a샤프닝.AutoSize = True
-        flow28_4517.Controls.Add(Me.lb_a샤프닝)
+        flow28_4580.Controls.Add(Me.lb_a샤프닝)
         Me.Label209.AutoSize = True
-        flow28_4517.Controls.Add(Me.Label209)
+        flow28_4580.Controls.Add(Me.Label209)
         Me.cb_우측수열.AutoSize = True
-        flow28_4517.Controls.Add(Me.cb_우측수열)
+        flow28_4580.Controls.Add(Me.cb_우측수열)
         Me.dg_예약수정.Size = New System.Drawing.Size(640, 300)
-        flow28_4517.Controls.Add(Me.dg_예약수정)
+        flow28_4580.Controls.Add(Me.dg_예약수정)
         Me.Label108.AutoSize = True
-        flow28_4517.Controls.Add(Me.Label108)
+        flow28_4580.Controls.Add(Me.Label108)
         Me.lb_합계.AutoSize = True
-        flow28_4517.Controls.Add(Me.lb_합계)
-        flow28_4517.Controls.Add(Me.btn_명령어실행)
+        flow28_4580.Controls.Add(Me.lb_합계)
+        flow28_4580.Controls.Add(Me.btn_명령어실행)
         Me.Label2.AutoSize = True
-        flow28_4517.Controls.Add(Me.Label2)
-        flow28_4517.Controls.Add(Me.pic_명령어)
-        flow28_4517.Controls.Add(Me.btn_초기화)
-        flow28_4517.Controls.Add(Me.pic_fla_문구설정)
-        flow28_4517.Controls.Add(Me.btn_cancel_cell경보)
-        flow28_4517.Controls.Add(Me.btn_cancel_tray경보)
+        flow28_4580.Controls.Add(Me.Label2)
+        flow28_4580.Controls.Add(Me.pic_명령어)
+        flow28_4580.Controls.Add(Me.btn_초기화)
+        flow28_4580.Controls.Add(Me.pic_fla_문구설정)
+        flow28_4580.Controls.Add(Me.btn_cancel_cell경보)
+        flow28_4580.Controls.Add(Me.btn_cancel_tray경보)
         Me.차이.Size = New System.Drawing.Size(300, 150)
-        flow28_4517.Controls.Add(Me.차이)
-        flow28_4517.Controls.Add(Me.btn_device_상세보기)
-        flow28_4517.Controls.Add(Me.pic_출력)
-        flow28_4517.Controls.Add(Me.pic_도움말)
-        flow28_4517.Controls.Add(Me.pic_종료)
+        flow28_4580.Controls.Add(Me.차이)
+        flow28_4580.Controls.Add(Me.btn_device_상세보기)
+        flow28_4580.Controls.Add(Me.pic_출력)
+        flow28_4580.Controls.Add(Me.pic_도움말)
+        flow28_4580.Controls.Add(Me.pic_종료)
         ' ZENNENO/frm_0_0_______.3.vb
         Dim page29 As New System.Windows.Forms.TabPage()
         page29.Name = "page29"
         page29.Text = "Btn_상점충전"
         Me.MainTabControl.TabPages.Add(page29)
-        Dim flow29_4559 As New System.Windows.Forms.FlowLayoutPanel()
-        flow29_4559.Dock = System.Windows.Forms.DockStyle.Fill
-        flow29_4559.AutoScroll = True
-        page29.Controls.Add(flow29_4559)
-        flow29_4559.Controls.Add(Me.Btn_상점충전)
-        flow29_4559.Controls.Add(Me.Btn_기사충전)
-        flow29_4559.Controls.Add(Me.Btn_이동정산등록)
-        flow29_4559.Controls.Add(Me.Btn_사용자관리)
-        flow29_4559.Controls.Add(Me.Btn_부가세_일괄설정)
-        flow29_4559.Controls.Add(Me.Btn_기사거부콜설정_2025)
-        flow29_4559.Controls.Add(Me.Btn_도착시간설정_2025)
-        flow29_4559.Controls.Add(Me.Btn_배달지역설정_2025)
-        flow29_4559.Controls.Add(Me.Btn_거리요금설정_2025)
-        flow29_4559.Controls.Add(Me.Btn_상점관리2025)
-        flow29_4559.Controls.Add(Me.Btn_상점_광고배너설정_2025)
-        flow29_4559.Controls.Add(Me.Button28)
-        flow29_4559.Controls.Add(Me.Btn_상점설정복사)
-        flow29_4559.Controls.Add(Me.Btn_페널티설정)
-        flow29_4559.Controls.Add(Me.Btn_기사콜거부설정)
-        flow29_4559.Controls.Add(Me.Btn_기사관리_2025)
+        Dim flow29_4622 As New System.Windows.Forms.FlowLayoutPanel()
+        flow29_4622.Dock = System.Windows.Forms.DockStyle.Fill
+        flow29_4622.AutoScroll = True
+        page29.Controls.Add(flow29_4622)
+        flow29_4622.Controls.Add(Me.Btn_상점충전)
+        flow29_4622.Controls.Add(Me.Btn_기사충전)
+        flow29_4622.Controls.Add(Me.Btn_이동정산등록)
+        flow29_4622.Controls.Add(Me.Btn_사용자관리)
+        flow29_4622.Controls.Add(Me.Btn_부가세_일괄설정)
+        flow29_4622.Controls.Add(Me.Btn_기사거부콜설정_2025)
+        flow29_4622.Controls.Add(Me.Btn_도착시간설정_2025)
+        flow29_4622.Controls.Add(Me.Btn_배달지역설정_2025)
+        flow29_4622.Controls.Add(Me.Btn_거리요금설정_2025)
+        flow29_4622.Controls.Add(Me.Btn_상점관리2025)
+        flow29_4622.Controls.Add(Me.Btn_상점_광고배너설정_2025)
+        flow29_4622.Controls.Add(Me.Button28)
+        flow29_4622.Controls.Add(Me.Btn_상점설정복사)
+        flow29_4622.Controls.Add(Me.Btn_페널티설정)
+        flow29_4622.Controls.Add(Me.Btn_기사콜거부설정)
+        flow29_4622.Controls.Add(Me.Btn_기사관리_2025)
         Me.dbg_대리점_읽어두기_2025.Size = New System.Drawing.Size(640, 300)
-        flow29_4559.Controls.Add(Me.dbg_대리점_읽어두기_2025)
+        flow29_4622.Controls.Add(Me.dbg_대리점_읽어두기_2025)
         ' ZENNENO/frm_0_0_______.4.Designer.vb
         Me.MainTabs.TabPages.Add(Me.FirstTabPage2)
         Me.MainTabs.TabPages.Add(Me.SecondTabPage)
@@ -4595,136 +4658,136 @@ Partial Public Class frm_0_0대리점관리자용
         Me.MainTabControl.TabPages.Add(page30)
         Me.MainTabs.Dock = System.Windows.Forms.DockStyle.Fill
         page30.Controls.Add(Me.MainTabs)
-        Dim flow30_4592 As New System.Windows.Forms.FlowLayoutPanel()
-        flow30_4592.Dock = System.Windows.Forms.DockStyle.Fill
-        flow30_4592.AutoScroll = True
+        Dim flow30_4655 As New System.Windows.Forms.FlowLayoutPanel()
+        flow30_4655.Dock = System.Windows.Forms.DockStyle.Fill
+        flow30_4655.AutoScroll = True
         Me.ContentPanel4.Size = New System.Drawing.Size(1180, 640)
         Me.ContentPanel4.AutoScroll = True
-        Me.ContentPanel4.Controls.Add(flow30_4592)
+        Me.ContentPanel4.Controls.Add(flow30_4655)
         Me.FirstTabPage2.Controls.Add(Me.ContentPanel4)
         Me.OptionBoxA.AutoSize = True
-        flow30_4592.Controls.Add(Me.OptionBoxA)
+        flow30_4655.Controls.Add(Me.OptionBoxA)
         Me.OptionBoxB.AutoSize = True
-        flow30_4592.Controls.Add(Me.OptionBoxB)
+        flow30_4655.Controls.Add(Me.OptionBoxB)
         Me.OptionBoxC.AutoSize = True
-        flow30_4592.Controls.Add(Me.OptionBoxC)
+        flow30_4655.Controls.Add(Me.OptionBoxC)
         Me.OptionBoxD.AutoSize = True
-        flow30_4592.Controls.Add(Me.OptionBoxD)
+        flow30_4655.Controls.Add(Me.OptionBoxD)
         Me.OptionBoxE.AutoSize = True
-        flow30_4592.Controls.Add(Me.OptionBoxE)
+        flow30_4655.Controls.Add(Me.OptionBoxE)
         Me.SecondPanel2.Size = New System.Drawing.Size(300, 150)
-        flow30_4592.Controls.Add(Me.SecondPanel2)
+        flow30_4655.Controls.Add(Me.SecondPanel2)
         Me.ThirdPanel2.Size = New System.Drawing.Size(300, 150)
-        flow30_4592.Controls.Add(Me.ThirdPanel2)
-        flow30_4592.Controls.Add(Me.CancelButton2)
-        flow30_4592.Controls.Add(Me.LogoPicture)
-        flow30_4592.Controls.Add(Me.HelpPicture)
+        flow30_4655.Controls.Add(Me.ThirdPanel2)
+        flow30_4655.Controls.Add(Me.CancelButton2)
+        flow30_4655.Controls.Add(Me.LogoPicture)
+        flow30_4655.Controls.Add(Me.HelpPicture)
         Me.TitleLabel3.AutoSize = True
-        flow30_4592.Controls.Add(Me.TitleLabel3)
-        flow30_4592.Controls.Add(Me.RegionComboBox4)
+        flow30_4655.Controls.Add(Me.TitleLabel3)
+        flow30_4655.Controls.Add(Me.RegionComboBox4)
         Me.StatusLabel7.AutoSize = True
-        flow30_4592.Controls.Add(Me.StatusLabel7)
+        flow30_4655.Controls.Add(Me.StatusLabel7)
         Me.InfoLabel2.AutoSize = True
-        flow30_4592.Controls.Add(Me.InfoLabel2)
-        flow30_4592.Controls.Add(Me.CloseButton6)
-        flow30_4592.Controls.Add(Me.TypeComboBox3)
-        flow30_4592.Controls.Add(Me.AmountInput5)
-        flow30_4592.Controls.Add(Me.StoreComboBox)
-        flow30_4592.Controls.Add(Me.YearComboBox)
+        flow30_4655.Controls.Add(Me.InfoLabel2)
+        flow30_4655.Controls.Add(Me.CloseButton6)
+        flow30_4655.Controls.Add(Me.TypeComboBox3)
+        flow30_4655.Controls.Add(Me.AmountInput5)
+        flow30_4655.Controls.Add(Me.StoreComboBox)
+        flow30_4655.Controls.Add(Me.YearComboBox)
         Me.TotalLabel8.AutoSize = True
-        flow30_4592.Controls.Add(Me.TotalLabel8)
+        flow30_4655.Controls.Add(Me.TotalLabel8)
         Me.NoteLabel.AutoSize = True
-        flow30_4592.Controls.Add(Me.NoteLabel)
+        flow30_4655.Controls.Add(Me.NoteLabel)
         Me.VersionLabel.AutoSize = True
-        flow30_4592.Controls.Add(Me.VersionLabel)
+        flow30_4655.Controls.Add(Me.VersionLabel)
         ' ZENNENO/frm_0_0_______.5.Designer.vb
         Dim page31 As New System.Windows.Forms.TabPage()
         page31.Name = "page31"
         page31.Text = "ButtonPanel"
         Me.MainTabControl.TabPages.Add(page31)
-        Dim flow31_4639 As New System.Windows.Forms.FlowLayoutPanel()
-        flow31_4639.Dock = System.Windows.Forms.DockStyle.Fill
-        flow31_4639.AutoScroll = True
+        Dim flow31_4702 As New System.Windows.Forms.FlowLayoutPanel()
+        flow31_4702.Dock = System.Windows.Forms.DockStyle.Fill
+        flow31_4702.AutoScroll = True
         Me.ButtonPanel.Size = New System.Drawing.Size(1180, 640)
         Me.ButtonPanel.AutoScroll = True
-        Me.ButtonPanel.Controls.Add(flow31_4639)
+        Me.ButtonPanel.Controls.Add(flow31_4702)
         page31.Controls.Add(Me.ButtonPanel)
-        flow31_4639.Controls.Add(Me.SaveButton3)
+        flow31_4702.Controls.Add(Me.SaveButton3)
         Me.StatusLabel2.AutoSize = True
-        flow31_4639.Controls.Add(Me.StatusLabel2)
+        flow31_4702.Controls.Add(Me.StatusLabel2)
         Me.InfoLabel.AutoSize = True
-        flow31_4639.Controls.Add(Me.InfoLabel)
-        flow31_4639.Controls.Add(Me.CloseButton3)
+        flow31_4702.Controls.Add(Me.InfoLabel)
+        flow31_4702.Controls.Add(Me.CloseButton3)
         Me.ActiveCheck.AutoSize = True
-        flow31_4639.Controls.Add(Me.ActiveCheck)
-        flow31_4639.Controls.Add(Me.LogoPicture2)
-        flow31_4639.Controls.Add(Me.ThumbnailPicture)
-        flow31_4639.Controls.Add(Me.BannerPicture)
-        flow31_4639.Controls.Add(Me.IconPicture)
+        flow31_4702.Controls.Add(Me.ActiveCheck)
+        flow31_4702.Controls.Add(Me.LogoPicture2)
+        flow31_4702.Controls.Add(Me.ThumbnailPicture)
+        flow31_4702.Controls.Add(Me.BannerPicture)
+        flow31_4702.Controls.Add(Me.IconPicture)
         Me.ShowDetailsCheck.AutoSize = True
-        flow31_4639.Controls.Add(Me.ShowDetailsCheck)
+        flow31_4702.Controls.Add(Me.ShowDetailsCheck)
         Me.DealerGrid2.Size = New System.Drawing.Size(640, 300)
-        flow31_4639.Controls.Add(Me.DealerGrid2)
+        flow31_4702.Controls.Add(Me.DealerGrid2)
         Me.ProductGrid2.Size = New System.Drawing.Size(640, 300)
-        flow31_4639.Controls.Add(Me.ProductGrid2)
+        flow31_4702.Controls.Add(Me.ProductGrid2)
         Me.TotalLabel.AutoSize = True
-        flow31_4639.Controls.Add(Me.TotalLabel)
+        flow31_4702.Controls.Add(Me.TotalLabel)
         Me.FilterPanel.Size = New System.Drawing.Size(300, 150)
-        flow31_4639.Controls.Add(Me.FilterPanel)
+        flow31_4702.Controls.Add(Me.FilterPanel)
         Me.ExportCheck.AutoSize = True
-        flow31_4639.Controls.Add(Me.ExportCheck)
+        flow31_4702.Controls.Add(Me.ExportCheck)
         Me.ToolbarPanel.Size = New System.Drawing.Size(300, 150)
-        flow31_4639.Controls.Add(Me.ToolbarPanel)
+        flow31_4702.Controls.Add(Me.ToolbarPanel)
         Me.PrintCheck.AutoSize = True
-        flow31_4639.Controls.Add(Me.PrintCheck)
+        flow31_4702.Controls.Add(Me.PrintCheck)
         Me.SelectAllCheck.AutoSize = True
-        flow31_4639.Controls.Add(Me.SelectAllCheck)
-        flow31_4639.Controls.Add(Me.SearchButton3)
-        flow31_4639.Controls.Add(Me.ResetButton)
+        flow31_4702.Controls.Add(Me.SelectAllCheck)
+        flow31_4702.Controls.Add(Me.SearchButton3)
+        flow31_4702.Controls.Add(Me.ResetButton)
         Me.RememberCheck.AutoSize = True
-        flow31_4639.Controls.Add(Me.RememberCheck)
-        flow31_4639.Controls.Add(Me.ApplyButton)
+        flow31_4702.Controls.Add(Me.RememberCheck)
+        flow31_4702.Controls.Add(Me.ApplyButton)
         ' ZENNENO/frm_0_0_______.6.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.detailTab)
-        Dim flow31_4683 As New System.Windows.Forms.FlowLayoutPanel()
-        flow31_4683.Dock = System.Windows.Forms.DockStyle.Fill
-        flow31_4683.AutoScroll = True
+        Dim flow31_4746 As New System.Windows.Forms.FlowLayoutPanel()
+        flow31_4746.Dock = System.Windows.Forms.DockStyle.Fill
+        flow31_4746.AutoScroll = True
         Me.detailPanel2.Size = New System.Drawing.Size(1180, 640)
         Me.detailPanel2.AutoScroll = True
-        Me.detailPanel2.Controls.Add(flow31_4683)
+        Me.detailPanel2.Controls.Add(flow31_4746)
         Me.detailTab.Controls.Add(Me.detailPanel2)
-        flow31_4683.Controls.Add(Me.regionComboBox5)
+        flow31_4746.Controls.Add(Me.regionComboBox5)
         Me.titleLabel2.AutoSize = True
-        flow31_4683.Controls.Add(Me.titleLabel2)
+        flow31_4746.Controls.Add(Me.titleLabel2)
         Me.resultsGrid.Size = New System.Drawing.Size(640, 300)
-        flow31_4683.Controls.Add(Me.resultsGrid)
-        flow31_4683.Controls.Add(Me.logoPictureBox2)
-        flow31_4683.Controls.Add(Me.headerPictureBox)
-        flow31_4683.Controls.Add(Me.footerPictureBox)
-        flow31_4683.Controls.Add(Me.arrowPictureBox)
-        flow31_4683.Controls.Add(Me.searchPictureBox)
-        flow31_4683.Controls.Add(Me.printPictureBox2)
-        flow31_4683.Controls.Add(Me.sealPictureBox)
-        flow31_4683.Controls.Add(Me.checkPictureBox)
-        flow31_4683.Controls.Add(Me.itemLabel)
+        flow31_4746.Controls.Add(Me.resultsGrid)
+        flow31_4746.Controls.Add(Me.logoPictureBox2)
+        flow31_4746.Controls.Add(Me.headerPictureBox)
+        flow31_4746.Controls.Add(Me.footerPictureBox)
+        flow31_4746.Controls.Add(Me.arrowPictureBox)
+        flow31_4746.Controls.Add(Me.searchPictureBox)
+        flow31_4746.Controls.Add(Me.printPictureBox2)
+        flow31_4746.Controls.Add(Me.sealPictureBox)
+        flow31_4746.Controls.Add(Me.checkPictureBox)
+        flow31_4746.Controls.Add(Me.itemLabel)
         Me.listPanel.Size = New System.Drawing.Size(300, 150)
-        flow31_4683.Controls.Add(Me.listPanel)
+        flow31_4746.Controls.Add(Me.listPanel)
         Me.enableCheckBox.AutoSize = True
-        flow31_4683.Controls.Add(Me.enableCheckBox)
+        flow31_4746.Controls.Add(Me.enableCheckBox)
         Me.optionsPanel.Size = New System.Drawing.Size(300, 150)
-        flow31_4683.Controls.Add(Me.optionsPanel)
+        flow31_4746.Controls.Add(Me.optionsPanel)
         Me.activeCheckBox3.AutoSize = True
-        flow31_4683.Controls.Add(Me.activeCheckBox3)
+        flow31_4746.Controls.Add(Me.activeCheckBox3)
         Me.userLabel.AutoSize = True
-        flow31_4683.Controls.Add(Me.userLabel)
+        flow31_4746.Controls.Add(Me.userLabel)
         Me.defaultCheckBox.AutoSize = True
-        flow31_4683.Controls.Add(Me.defaultCheckBox)
-        flow31_4683.Controls.Add(Me.saveButton4)
+        flow31_4746.Controls.Add(Me.defaultCheckBox)
+        flow31_4746.Controls.Add(Me.saveButton4)
         Me.quantityLabel.AutoSize = True
-        flow31_4683.Controls.Add(Me.quantityLabel)
-        flow31_4683.Controls.Add(Me.quantityInput)
+        flow31_4746.Controls.Add(Me.quantityLabel)
+        flow31_4746.Controls.Add(Me.quantityInput)
         Me.priceLabel.AutoSize = True
-        flow31_4683.Controls.Add(Me.priceLabel)
+        flow31_4746.Controls.Add(Me.priceLabel)
         ' ZENNENO/frm_0_0_______.7.Designer.vb
         menuBar.Items.Add(Me.oneCoolStripMenuItem)
         menuBar.Items.Add(Me.separator1ToolStripMenuItem)
@@ -4736,38 +4799,38 @@ Partial Public Class frm_0_0대리점관리자용
         page32.Name = "page32"
         page32.Text = "Panel10"
         Me.MainTabControl.TabPages.Add(page32)
-        Dim flow32_4733 As New System.Windows.Forms.FlowLayoutPanel()
-        flow32_4733.Dock = System.Windows.Forms.DockStyle.Fill
-        flow32_4733.AutoScroll = True
+        Dim flow32_4796 As New System.Windows.Forms.FlowLayoutPanel()
+        flow32_4796.Dock = System.Windows.Forms.DockStyle.Fill
+        flow32_4796.AutoScroll = True
         Me.Panel10.Size = New System.Drawing.Size(1180, 640)
         Me.Panel10.AutoScroll = True
-        Me.Panel10.Controls.Add(flow32_4733)
+        Me.Panel10.Controls.Add(flow32_4796)
         page32.Controls.Add(Me.Panel10)
         Me.CheckBox7.AutoSize = True
-        flow32_4733.Controls.Add(Me.CheckBox7)
-        flow32_4733.Controls.Add(Me.TextBox1)
+        flow32_4796.Controls.Add(Me.CheckBox7)
+        flow32_4796.Controls.Add(Me.TextBox1)
         Me.Label1.AutoSize = True
-        flow32_4733.Controls.Add(Me.Label1)
+        flow32_4796.Controls.Add(Me.Label1)
         Me.Label68.AutoSize = True
-        flow32_4733.Controls.Add(Me.Label68)
+        flow32_4796.Controls.Add(Me.Label68)
         Me.Label179.AutoSize = True
-        flow32_4733.Controls.Add(Me.Label179)
+        flow32_4796.Controls.Add(Me.Label179)
         Me.Label19.AutoSize = True
-        flow32_4733.Controls.Add(Me.Label19)
-        flow32_4733.Controls.Add(Me.CoolPanel3)
+        flow32_4796.Controls.Add(Me.Label19)
+        flow32_4796.Controls.Add(Me.CoolPanel3)
         Me.CoolPanel1.AutoSize = True
-        flow32_4733.Controls.Add(Me.CoolPanel1)
-        flow32_4733.Controls.Add(Me.CoolPanel2)
-        flow32_4733.Controls.Add(Me.OkPictureBox)
-        flow32_4733.Controls.Add(Me.Btn_Search)
+        flow32_4796.Controls.Add(Me.CoolPanel1)
+        flow32_4796.Controls.Add(Me.CoolPanel2)
+        flow32_4796.Controls.Add(Me.OkPictureBox)
+        flow32_4796.Controls.Add(Me.Btn_Search)
         Me.cool_Label1.AutoSize = True
-        flow32_4733.Controls.Add(Me.cool_Label1)
-        flow32_4733.Controls.Add(Me.cool_Label2)
-        flow32_4733.Controls.Add(Me.cool_Label3)
-        flow32_4733.Controls.Add(Me.cool_Label4)
-        flow32_4733.Controls.Add(Me.ImagePictureBox)
-        flow32_4733.Controls.Add(Me.SpacerButton)
-        flow32_4733.Controls.Add(Me.cool_Label5)
+        flow32_4796.Controls.Add(Me.cool_Label1)
+        flow32_4796.Controls.Add(Me.cool_Label2)
+        flow32_4796.Controls.Add(Me.cool_Label3)
+        flow32_4796.Controls.Add(Me.cool_Label4)
+        flow32_4796.Controls.Add(Me.ImagePictureBox)
+        flow32_4796.Controls.Add(Me.SpacerButton)
+        flow32_4796.Controls.Add(Me.cool_Label5)
         ' ZENNENO/frm_0_0_______.8.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.DetailTabPage)
         menuBar.Items.Add(Me.FileMenuItem)
@@ -4776,141 +4839,141 @@ Partial Public Class frm_0_0대리점관리자용
         menuBar.Items.Add(Me.ToolsMenuItem)
         menuBar.Items.Add(Me.HelpMenuItem)
         menuBar.Items.Add(Me.ExportMenuItem)
-        Dim flow32_4773 As New System.Windows.Forms.FlowLayoutPanel()
-        flow32_4773.Dock = System.Windows.Forms.DockStyle.Fill
-        flow32_4773.AutoScroll = True
+        Dim flow32_4836 As New System.Windows.Forms.FlowLayoutPanel()
+        flow32_4836.Dock = System.Windows.Forms.DockStyle.Fill
+        flow32_4836.AutoScroll = True
         Me.FilterPanel2.Size = New System.Drawing.Size(1180, 640)
         Me.FilterPanel2.AutoScroll = True
-        Me.FilterPanel2.Controls.Add(flow32_4773)
+        Me.FilterPanel2.Controls.Add(flow32_4836)
         Me.DetailTabPage.Controls.Add(Me.FilterPanel2)
-        flow32_4773.Controls.Add(Me.AmountInput)
+        flow32_4836.Controls.Add(Me.AmountInput)
         Me.ActiveCheckBox.AutoSize = True
-        flow32_4773.Controls.Add(Me.ActiveCheckBox)
-        flow32_4773.Controls.Add(Me.SearchButton)
-        flow32_4773.Controls.Add(Me.ClearButton)
+        flow32_4836.Controls.Add(Me.ActiveCheckBox)
+        flow32_4836.Controls.Add(Me.SearchButton)
+        flow32_4836.Controls.Add(Me.ClearButton)
         Me.StatusLabel.AutoSize = True
-        flow32_4773.Controls.Add(Me.StatusLabel)
+        flow32_4836.Controls.Add(Me.StatusLabel)
         Me.EnabledCheckBox.AutoSize = True
-        flow32_4773.Controls.Add(Me.EnabledCheckBox)
-        flow32_4773.Controls.Add(Me.LimitUpDown)
-        flow32_4773.Controls.Add(Me.OffsetUpDown)
-        flow32_4773.Controls.Add(Me.PageSizeUpDown)
+        flow32_4836.Controls.Add(Me.EnabledCheckBox)
+        flow32_4836.Controls.Add(Me.LimitUpDown)
+        flow32_4836.Controls.Add(Me.OffsetUpDown)
+        flow32_4836.Controls.Add(Me.PageSizeUpDown)
         Me.CountLabel.AutoSize = True
-        flow32_4773.Controls.Add(Me.CountLabel)
-        flow32_4773.Controls.Add(Me.RateUpDown)
+        flow32_4836.Controls.Add(Me.CountLabel)
+        flow32_4836.Controls.Add(Me.RateUpDown)
         Me.DateLabel.AutoSize = True
-        flow32_4773.Controls.Add(Me.DateLabel)
+        flow32_4836.Controls.Add(Me.DateLabel)
         Me.ShowDetailCheckBox.AutoSize = True
-        flow32_4773.Controls.Add(Me.ShowDetailCheckBox)
-        flow32_4773.Controls.Add(Me.PrintButton)
+        flow32_4836.Controls.Add(Me.ShowDetailCheckBox)
+        flow32_4836.Controls.Add(Me.PrintButton)
         Me.ContentPanel.Size = New System.Drawing.Size(300, 150)
-        flow32_4773.Controls.Add(Me.ContentPanel)
+        flow32_4836.Controls.Add(Me.ContentPanel)
         Me.HeaderLabel.AutoSize = True
-        flow32_4773.Controls.Add(Me.HeaderLabel)
-        flow32_4773.Controls.Add(Me.RefreshButton)
+        flow32_4836.Controls.Add(Me.HeaderLabel)
+        flow32_4836.Controls.Add(Me.RefreshButton)
         Me.FooterLabel.AutoSize = True
-        flow32_4773.Controls.Add(Me.FooterLabel)
+        flow32_4836.Controls.Add(Me.FooterLabel)
         ' ZENNENO/frm_0_0_______.9.Designer.vb
         Dim page33 As New System.Windows.Forms.TabPage()
         page33.Name = "page33"
         page33.Text = "mainPanel"
         Me.MainTabControl.TabPages.Add(page33)
-        Dim flow33_4812 As New System.Windows.Forms.FlowLayoutPanel()
-        flow33_4812.Dock = System.Windows.Forms.DockStyle.Fill
-        flow33_4812.AutoScroll = True
+        Dim flow33_4875 As New System.Windows.Forms.FlowLayoutPanel()
+        flow33_4875.Dock = System.Windows.Forms.DockStyle.Fill
+        flow33_4875.AutoScroll = True
         Me.mainPanel.Size = New System.Drawing.Size(1180, 640)
         Me.mainPanel.AutoScroll = True
-        Me.mainPanel.Controls.Add(flow33_4812)
+        Me.mainPanel.Controls.Add(flow33_4875)
         page33.Controls.Add(Me.mainPanel)
         Me.titleLabel5.AutoSize = True
-        flow33_4812.Controls.Add(Me.titleLabel5)
+        flow33_4875.Controls.Add(Me.titleLabel5)
         Me.subtitleLabel.AutoSize = True
-        flow33_4812.Controls.Add(Me.subtitleLabel)
+        flow33_4875.Controls.Add(Me.subtitleLabel)
         Me.dealerNameLabel.AutoSize = True
-        flow33_4812.Controls.Add(Me.dealerNameLabel)
+        flow33_4875.Controls.Add(Me.dealerNameLabel)
         Me.dealerCodeLabel.AutoSize = True
-        flow33_4812.Controls.Add(Me.dealerCodeLabel)
-        flow33_4812.Controls.Add(Me.searchTextBox2)
-        flow33_4812.Controls.Add(Me.nameTextBox)
-        flow33_4812.Controls.Add(Me.regionComboBox)
+        flow33_4875.Controls.Add(Me.dealerCodeLabel)
+        flow33_4875.Controls.Add(Me.searchTextBox2)
+        flow33_4875.Controls.Add(Me.nameTextBox)
+        flow33_4875.Controls.Add(Me.regionComboBox)
         Me.regionLabel.AutoSize = True
-        flow33_4812.Controls.Add(Me.regionLabel)
-        flow33_4812.Controls.Add(Me.statusComboBox)
-        flow33_4812.Controls.Add(Me.monthComboBox)
-        flow33_4812.Controls.Add(Me.typeComboBox)
+        flow33_4875.Controls.Add(Me.regionLabel)
+        flow33_4875.Controls.Add(Me.statusComboBox)
+        flow33_4875.Controls.Add(Me.monthComboBox)
+        flow33_4875.Controls.Add(Me.typeComboBox)
         Me.typeLabel.AutoSize = True
-        flow33_4812.Controls.Add(Me.typeLabel)
-        flow33_4812.Controls.Add(Me.exportButton)
+        flow33_4875.Controls.Add(Me.typeLabel)
+        flow33_4875.Controls.Add(Me.exportButton)
         Me.errorLabel2.AutoSize = True
-        flow33_4812.Controls.Add(Me.errorLabel2)
-        flow33_4812.Controls.Add(Me.remarksTextBox)
-        flow33_4812.Controls.Add(Me.remarksHint)
+        flow33_4875.Controls.Add(Me.errorLabel2)
+        flow33_4875.Controls.Add(Me.remarksTextBox)
+        flow33_4875.Controls.Add(Me.remarksHint)
         Me.remarksLabel.AutoSize = True
-        flow33_4812.Controls.Add(Me.remarksLabel)
+        flow33_4875.Controls.Add(Me.remarksLabel)
         Me.phoneLabel.AutoSize = True
-        flow33_4812.Controls.Add(Me.phoneLabel)
+        flow33_4875.Controls.Add(Me.phoneLabel)
         Me.emailLabel.AutoSize = True
-        flow33_4812.Controls.Add(Me.emailLabel)
-        flow33_4812.Controls.Add(Me.viewComboBox)
+        flow33_4875.Controls.Add(Me.emailLabel)
+        flow33_4875.Controls.Add(Me.viewComboBox)
         Me.viewLabel.AutoSize = True
-        flow33_4812.Controls.Add(Me.viewLabel)
+        flow33_4875.Controls.Add(Me.viewLabel)
         Me.noticeLabel2.AutoSize = True
-        flow33_4812.Controls.Add(Me.noticeLabel2)
+        flow33_4875.Controls.Add(Me.noticeLabel2)
         Me.showHiddenCheckBox.AutoSize = True
-        flow33_4812.Controls.Add(Me.showHiddenCheckBox)
+        flow33_4875.Controls.Add(Me.showHiddenCheckBox)
         Me.autoRefreshCheckBox.AutoSize = True
-        flow33_4812.Controls.Add(Me.autoRefreshCheckBox)
+        flow33_4875.Controls.Add(Me.autoRefreshCheckBox)
         Me.selectAllCheckBox.AutoSize = True
-        flow33_4812.Controls.Add(Me.selectAllCheckBox)
+        flow33_4875.Controls.Add(Me.selectAllCheckBox)
         ' ZENNENO/frm_0_0_______.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.GeneralTab)
         Me.MainTabControl.TabPages.Add(Me.DetailsTab)
         Me.MainTabControl.TabPages.Add(Me.HistoryTab)
-        Dim flow33_4863 As New System.Windows.Forms.FlowLayoutPanel()
-        flow33_4863.Dock = System.Windows.Forms.DockStyle.Fill
-        flow33_4863.AutoScroll = True
-        Me.GeneralTab.Controls.Add(flow33_4863)
-        flow33_4863.Controls.Add(Me.SearchButton2)
-        flow33_4863.Controls.Add(Me.AddButton)
-        flow33_4863.Controls.Add(Me.EditButton)
-        flow33_4863.Controls.Add(Me.DeleteButton)
-        flow33_4863.Controls.Add(Me.SaveButton)
-        flow33_4863.Controls.Add(Me.CancelButton)
-        flow33_4863.Controls.Add(Me.RefreshButton2)
-        flow33_4863.Controls.Add(Me.PrintButton2)
-        flow33_4863.Controls.Add(Me.ExportButton2)
-        flow33_4863.Controls.Add(Me.CloseButton2)
-        flow33_4863.Controls.Add(Me.NextButton)
-        flow33_4863.Controls.Add(Me.PreviousButton)
-        flow33_4863.Controls.Add(Me.ConfirmButton)
-        flow33_4863.Controls.Add(Me.ResetButton2)
+        Dim flow33_4926 As New System.Windows.Forms.FlowLayoutPanel()
+        flow33_4926.Dock = System.Windows.Forms.DockStyle.Fill
+        flow33_4926.AutoScroll = True
+        Me.GeneralTab.Controls.Add(flow33_4926)
+        flow33_4926.Controls.Add(Me.SearchButton2)
+        flow33_4926.Controls.Add(Me.AddButton)
+        flow33_4926.Controls.Add(Me.EditButton)
+        flow33_4926.Controls.Add(Me.DeleteButton)
+        flow33_4926.Controls.Add(Me.SaveButton)
+        flow33_4926.Controls.Add(Me.CancelButton)
+        flow33_4926.Controls.Add(Me.RefreshButton2)
+        flow33_4926.Controls.Add(Me.PrintButton2)
+        flow33_4926.Controls.Add(Me.ExportButton2)
+        flow33_4926.Controls.Add(Me.CloseButton2)
+        flow33_4926.Controls.Add(Me.NextButton)
+        flow33_4926.Controls.Add(Me.PreviousButton)
+        flow33_4926.Controls.Add(Me.ConfirmButton)
+        flow33_4926.Controls.Add(Me.ResetButton2)
         Me.TitleLabel.AutoSize = True
-        flow33_4863.Controls.Add(Me.TitleLabel)
+        flow33_4926.Controls.Add(Me.TitleLabel)
         Me.MessageLabel.AutoSize = True
-        flow33_4863.Controls.Add(Me.MessageLabel)
+        flow33_4926.Controls.Add(Me.MessageLabel)
         Me.ItemGrid.Size = New System.Drawing.Size(640, 300)
-        flow33_4863.Controls.Add(Me.ItemGrid)
+        flow33_4926.Controls.Add(Me.ItemGrid)
         Me.DetailGrid.Size = New System.Drawing.Size(640, 300)
-        flow33_4863.Controls.Add(Me.DetailGrid)
-        flow33_4863.Controls.Add(Me.BackButton)
+        flow33_4926.Controls.Add(Me.DetailGrid)
+        flow33_4926.Controls.Add(Me.BackButton)
         Me.HeaderLabel2.AutoSize = True
-        flow33_4863.Controls.Add(Me.HeaderLabel2)
+        flow33_4926.Controls.Add(Me.HeaderLabel2)
         Me.FooterLabel2.AutoSize = True
-        flow33_4863.Controls.Add(Me.FooterLabel2)
-        flow33_4863.Controls.Add(Me.HelpButton)
+        flow33_4926.Controls.Add(Me.FooterLabel2)
+        flow33_4926.Controls.Add(Me.HelpButton)
         Me.CountLabel2.AutoSize = True
-        flow33_4863.Controls.Add(Me.CountLabel2)
+        flow33_4926.Controls.Add(Me.CountLabel2)
         Me.DateLabel3.AutoSize = True
-        flow33_4863.Controls.Add(Me.DateLabel3)
+        flow33_4926.Controls.Add(Me.DateLabel3)
         Me.AmountLabel.AutoSize = True
-        flow33_4863.Controls.Add(Me.AmountLabel)
+        flow33_4926.Controls.Add(Me.AmountLabel)
         Me.TotalLabel2.AutoSize = True
-        flow33_4863.Controls.Add(Me.TotalLabel2)
+        flow33_4926.Controls.Add(Me.TotalLabel2)
         Me.NoteLabel3.AutoSize = True
-        flow33_4863.Controls.Add(Me.NoteLabel3)
+        flow33_4926.Controls.Add(Me.NoteLabel3)
         Me.SummaryGrid2.Size = New System.Drawing.Size(640, 300)
-        flow33_4863.Controls.Add(Me.SummaryGrid2)
-        flow33_4863.Controls.Add(Me.ExitButton)
+        flow33_4926.Controls.Add(Me.SummaryGrid2)
+        flow33_4926.Controls.Add(Me.ExitButton)
         ' EXTRA
         menuBar.Items.Add(Me.MenuItem1)
         menuBar.Items.Add(Me.HelpMenuItem2)
@@ -4926,136 +4989,162 @@ Partial Public Class frm_0_0대리점관리자용
         page34.Name = "page34"
         page34.Text = "PanelThree"
         Me.MainTabControl.TabPages.Add(page34)
-        Dim flow34_4923 As New System.Windows.Forms.FlowLayoutPanel()
-        flow34_4923.Dock = System.Windows.Forms.DockStyle.Fill
-        flow34_4923.AutoScroll = True
+        Dim flow34_4986 As New System.Windows.Forms.FlowLayoutPanel()
+        flow34_4986.Dock = System.Windows.Forms.DockStyle.Fill
+        flow34_4986.AutoScroll = True
         Me.PanelThree.Size = New System.Drawing.Size(1180, 640)
         Me.PanelThree.AutoScroll = True
-        Me.PanelThree.Controls.Add(flow34_4923)
+        Me.PanelThree.Controls.Add(flow34_4986)
         page34.Controls.Add(Me.PanelThree)
-        flow34_4923.Controls.Add(Me.ComboBox14)
-        flow34_4923.Controls.Add(Me.TextBox13)
-        flow34_4923.Controls.Add(Me.ComboBox23)
+        flow34_4986.Controls.Add(Me.ComboBox14)
+        flow34_4986.Controls.Add(Me.TextBox13)
+        flow34_4986.Controls.Add(Me.ComboBox23)
         Me.SelectAllCheckBox2.AutoSize = True
-        flow34_4923.Controls.Add(Me.SelectAllCheckBox2)
-        flow34_4923.Controls.Add(Me.IconPictureBox)
+        flow34_4986.Controls.Add(Me.SelectAllCheckBox2)
+        flow34_4986.Controls.Add(Me.IconPictureBox)
         Me.FirstCheckBox.AutoSize = True
-        flow34_4923.Controls.Add(Me.FirstCheckBox)
+        flow34_4986.Controls.Add(Me.FirstCheckBox)
         Me.Label92.AutoSize = True
-        flow34_4923.Controls.Add(Me.Label92)
-        flow34_4923.Controls.Add(Me.PhotoPictureBox)
-        flow34_4923.Controls.Add(Me.BannerPictureBox)
+        flow34_4986.Controls.Add(Me.Label92)
+        flow34_4986.Controls.Add(Me.PhotoPictureBox)
+        flow34_4986.Controls.Add(Me.BannerPictureBox)
         Me.AutoSaveCheckBox2.AutoSize = True
-        flow34_4923.Controls.Add(Me.AutoSaveCheckBox2)
+        flow34_4986.Controls.Add(Me.AutoSaveCheckBox2)
         Me.HighlightCheckBox.AutoSize = True
-        flow34_4923.Controls.Add(Me.HighlightCheckBox)
-        flow34_4923.Controls.Add(Me.EventedTextBox)
-        flow34_4923.Controls.Add(Me.HintTextBox)
+        flow34_4986.Controls.Add(Me.HighlightCheckBox)
+        flow34_4986.Controls.Add(Me.EventedTextBox)
+        flow34_4986.Controls.Add(Me.HintTextBox)
         Me.SidePanel4.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.SidePanel4)
+        flow34_4986.Controls.Add(Me.SidePanel4)
         Me.AutoCheckBox3.AutoSize = True
-        flow34_4923.Controls.Add(Me.AutoCheckBox3)
+        flow34_4986.Controls.Add(Me.AutoCheckBox3)
         Me.CheckBox32.AutoSize = True
-        flow34_4923.Controls.Add(Me.CheckBox32)
-        flow34_4923.Controls.Add(Me.ComboBox6)
+        flow34_4986.Controls.Add(Me.CheckBox32)
+        flow34_4986.Controls.Add(Me.ComboBox6)
         Me.rdo_wifi자동로그인사용.AutoSize = True
-        flow34_4923.Controls.Add(Me.rdo_wifi자동로그인사용)
+        flow34_4986.Controls.Add(Me.rdo_wifi자동로그인사용)
         Me.StatusCheckBox.AutoSize = True
-        flow34_4923.Controls.Add(Me.StatusCheckBox)
+        flow34_4986.Controls.Add(Me.StatusCheckBox)
         Me.SelectionLabel.AutoSize = True
-        flow34_4923.Controls.Add(Me.SelectionLabel)
-        flow34_4923.Controls.Add(Me.SecondPictureBox)
+        flow34_4986.Controls.Add(Me.SelectionLabel)
+        flow34_4986.Controls.Add(Me.SecondPictureBox)
         Me.OptionOneCheckBox.AutoSize = True
-        flow34_4923.Controls.Add(Me.OptionOneCheckBox)
-        flow34_4923.Controls.Add(Me.InputTextBox)
+        flow34_4986.Controls.Add(Me.OptionOneCheckBox)
+        flow34_4986.Controls.Add(Me.InputTextBox)
         Me.ActiveCheckBox10.AutoSize = True
-        flow34_4923.Controls.Add(Me.ActiveCheckBox10)
-        flow34_4923.Controls.Add(Me.ComboBox7)
-        flow34_4923.Controls.Add(Me.ComboBox5)
-        flow34_4923.Controls.Add(Me.ComboBox32)
-        flow34_4923.Controls.Add(Me.BaseDateTextBox)
+        flow34_4986.Controls.Add(Me.ActiveCheckBox10)
+        flow34_4986.Controls.Add(Me.ComboBox7)
+        flow34_4986.Controls.Add(Me.ComboBox5)
+        flow34_4986.Controls.Add(Me.ComboBox32)
+        flow34_4986.Controls.Add(Me.BaseDateTextBox)
         Me.ValueLabel2.AutoSize = True
-        flow34_4923.Controls.Add(Me.ValueLabel2)
+        flow34_4986.Controls.Add(Me.ValueLabel2)
         Me.RefreshCheckBox.AutoSize = True
-        flow34_4923.Controls.Add(Me.RefreshCheckBox)
+        flow34_4986.Controls.Add(Me.RefreshCheckBox)
         Me.FourthCheckBox.AutoSize = True
-        flow34_4923.Controls.Add(Me.FourthCheckBox)
+        flow34_4986.Controls.Add(Me.FourthCheckBox)
         Me.FilterCheckBox.AutoSize = True
-        flow34_4923.Controls.Add(Me.FilterCheckBox)
+        flow34_4986.Controls.Add(Me.FilterCheckBox)
         Me.ExportCheckBox4.AutoSize = True
-        flow34_4923.Controls.Add(Me.ExportCheckBox4)
+        flow34_4986.Controls.Add(Me.ExportCheckBox4)
         Me.ActiveCheckBox8.AutoSize = True
-        flow34_4923.Controls.Add(Me.ActiveCheckBox8)
+        flow34_4986.Controls.Add(Me.ActiveCheckBox8)
         Me.ActiveCheckBox7.AutoSize = True
-        flow34_4923.Controls.Add(Me.ActiveCheckBox7)
+        flow34_4986.Controls.Add(Me.ActiveCheckBox7)
         Me.pnl도움말보기.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.pnl도움말보기)
+        flow34_4986.Controls.Add(Me.pnl도움말보기)
         Me.SidePanel2.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.SidePanel2)
+        flow34_4986.Controls.Add(Me.SidePanel2)
         Me.Panel15.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.Panel15)
-        flow34_4923.Controls.Add(Me.NumberInput22)
-        flow34_4923.Controls.Add(Me.ExitPictureBox)
-        flow34_4923.Controls.Add(Me.DateTextBox)
-        flow34_4923.Controls.Add(Me.txt대리점잔액보기)
+        flow34_4986.Controls.Add(Me.Panel15)
+        flow34_4986.Controls.Add(Me.NumberInput22)
+        flow34_4986.Controls.Add(Me.ExitPictureBox)
+        flow34_4986.Controls.Add(Me.DateTextBox)
+        flow34_4986.Controls.Add(Me.txt대리점잔액보기)
         Me.rdoCallConnectActionTime_second.AutoSize = True
-        flow34_4923.Controls.Add(Me.rdoCallConnectActionTime_second)
-        flow34_4923.Controls.Add(Me.picMaengjamControl)
+        flow34_4986.Controls.Add(Me.rdoCallConnectActionTime_second)
+        flow34_4986.Controls.Add(Me.picMaengjamControl)
         Me.SettlementPanel.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.SettlementPanel)
+        flow34_4986.Controls.Add(Me.SettlementPanel)
         Me.PenaltyPanel.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.PenaltyPanel)
+        flow34_4986.Controls.Add(Me.PenaltyPanel)
         Me.HintLabel2.AutoSize = True
-        flow34_4923.Controls.Add(Me.HintLabel2)
-        flow34_4923.Controls.Add(Me.BannerPictureBox2)
-        flow34_4923.Controls.Add(Me.DistanceModeComboBox)
-        flow34_4923.Controls.Add(Me.txt대출관리_금액)
-        flow34_4923.Controls.Add(Me.txt대출관리_CVC)
+        flow34_4986.Controls.Add(Me.HintLabel2)
+        flow34_4986.Controls.Add(Me.BannerPictureBox2)
+        flow34_4986.Controls.Add(Me.DistanceModeComboBox)
+        flow34_4986.Controls.Add(Me.txt대출관리_금액)
+        flow34_4986.Controls.Add(Me.txt대출관리_CVC)
         Me.SurchargePanel.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.SurchargePanel)
-        flow34_4923.Controls.Add(Me.StartDateTextBoxControl)
-        flow34_4923.Controls.Add(Me.YearMonthTextBox)
-        flow34_4923.Controls.Add(Me.ThumbPictureBox)
-        flow34_4923.Controls.Add(Me.SearchModeButton)
-        flow34_4923.Controls.Add(Me.ModeComboBox)
+        flow34_4986.Controls.Add(Me.SurchargePanel)
+        flow34_4986.Controls.Add(Me.StartDateTextBoxControl)
+        flow34_4986.Controls.Add(Me.YearMonthTextBox)
+        flow34_4986.Controls.Add(Me.ThumbPictureBox)
+        flow34_4986.Controls.Add(Me.SearchModeButton)
+        flow34_4986.Controls.Add(Me.ModeComboBox)
         Me.MemberLabel.AutoSize = True
-        flow34_4923.Controls.Add(Me.MemberLabel)
-        flow34_4923.Controls.Add(Me.LimitAmountInput)
+        flow34_4986.Controls.Add(Me.MemberLabel)
+        flow34_4986.Controls.Add(Me.LimitAmountInput)
         Me.Label5.AutoSize = True
-        flow34_4923.Controls.Add(Me.Label5)
+        flow34_4986.Controls.Add(Me.Label5)
         Me.CenterPanel.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.CenterPanel)
+        flow34_4986.Controls.Add(Me.CenterPanel)
         Me.ActiveCheckBox11.AutoSize = True
-        flow34_4923.Controls.Add(Me.ActiveCheckBox11)
+        flow34_4986.Controls.Add(Me.ActiveCheckBox11)
         Me.ConditionCheckBox.AutoSize = True
-        flow34_4923.Controls.Add(Me.ConditionCheckBox)
+        flow34_4986.Controls.Add(Me.ConditionCheckBox)
         Me.AgencySelectPanelControl.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.AgencySelectPanelControl)
+        flow34_4986.Controls.Add(Me.AgencySelectPanelControl)
         Me.LB지연시간_상태.AutoSize = True
-        flow34_4923.Controls.Add(Me.LB지연시간_상태)
+        flow34_4986.Controls.Add(Me.LB지연시간_상태)
         Me.gb_대리점관리_통계정보.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.gb_대리점관리_통계정보)
+        flow34_4986.Controls.Add(Me.gb_대리점관리_통계정보)
         Me.Opt_PushGet_NO.AutoSize = True
-        flow34_4923.Controls.Add(Me.Opt_PushGet_NO)
+        flow34_4986.Controls.Add(Me.Opt_PushGet_NO)
         Me.OneTouchOffOption.AutoSize = True
-        flow34_4923.Controls.Add(Me.OneTouchOffOption)
-        flow34_4923.Controls.Add(Me.MS현재시간)
+        flow34_4986.Controls.Add(Me.OneTouchOffOption)
+        flow34_4986.Controls.Add(Me.MS현재시간)
         Me.lsp_간편배차.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.lsp_간편배차)
-        flow34_4923.Controls.Add(Me.dtp_검색일자_시작_GRP_전표별)
-        flow34_4923.Controls.Add(Me.dtp화면변환날짜Control)
+        flow34_4986.Controls.Add(Me.lsp_간편배차)
+        flow34_4986.Controls.Add(Me.dtp_검색일자_시작_GRP_전표별)
+        flow34_4986.Controls.Add(Me.dtp화면변환날짜Control)
         Me.회원가입날자Control.AutoSize = True
-        flow34_4923.Controls.Add(Me.회원가입날자Control)
+        flow34_4986.Controls.Add(Me.회원가입날자Control)
         Me.콜정보기사등급_배송정보_혹은보여주기.AutoSize = True
-        flow34_4923.Controls.Add(Me.콜정보기사등급_배송정보_혹은보여주기)
+        flow34_4986.Controls.Add(Me.콜정보기사등급_배송정보_혹은보여주기)
         Me.라벨_용량초과Control.AutoSize = True
-        flow34_4923.Controls.Add(Me.라벨_용량초과Control)
+        flow34_4986.Controls.Add(Me.라벨_용량초과Control)
         Me.pnl검색_통계많이늦게팝업Control.AutoSize = True
-        flow34_4923.Controls.Add(Me.pnl검색_통계많이늦게팝업Control)
+        flow34_4986.Controls.Add(Me.pnl검색_통계많이늦게팝업Control)
         Me.PanelMapBoxControl.Size = New System.Drawing.Size(300, 150)
-        flow34_4923.Controls.Add(Me.PanelMapBoxControl)
-        flow34_4923.Controls.Add(Me.pic상점별거리설정Control)
-        flow34_4923.Controls.Add(Me.CheckedListBox_대리점CODE_리스트)
+        flow34_4986.Controls.Add(Me.PanelMapBoxControl)
+        flow34_4986.Controls.Add(Me.pic상점별거리설정Control)
+        flow34_4986.Controls.Add(Me.CheckedListBox_대리점CODE_리스트)
+        flow34_4986.Controls.Add(Me.picTab01)
+        flow34_4986.Controls.Add(Me.picTab02)
+        flow34_4986.Controls.Add(Me.picTab03)
+        flow34_4986.Controls.Add(Me.picTab04)
+        flow34_4986.Controls.Add(Me.picTab05)
+        flow34_4986.Controls.Add(Me.picTab06)
+        flow34_4986.Controls.Add(Me.picRotation1)
+        flow34_4986.Controls.Add(Me.picRotation2)
+        flow34_4986.Controls.Add(Me.picToggleOption)
+        flow34_4986.Controls.Add(Me.picLcd)
+        flow34_4986.Controls.Add(Me.picCounter)
+        flow34_4986.Controls.Add(Me.picOrderType)
+        flow34_4986.Controls.Add(Me.picSoldOut)
+        flow34_4986.Controls.Add(Me.picNewProduct)
+        flow34_4986.Controls.Add(Me.picLogin)
+        flow34_4986.Controls.Add(Me.picLabelHighlight)
+        Me.pnlStatus1.Size = New System.Drawing.Size(300, 150)
+        flow34_4986.Controls.Add(Me.pnlStatus1)
+        Me.pnlStatus2.Size = New System.Drawing.Size(300, 150)
+        flow34_4986.Controls.Add(Me.pnlStatus2)
+        Me.pnlStatus3.Size = New System.Drawing.Size(300, 150)
+        flow34_4986.Controls.Add(Me.pnlStatus3)
+        Me.pnlStatus4.Size = New System.Drawing.Size(300, 150)
+        flow34_4986.Controls.Add(Me.pnlStatus4)
+        Me.pnlDelaySetting.Size = New System.Drawing.Size(300, 150)
+        flow34_4986.Controls.Add(Me.pnlDelaySetting)
         ' event handlers that nothing else wires
         Me.Controls.Add(Me.MainTabControl)
         Me.Controls.Add(menuBar)
