@@ -4,7 +4,7 @@ Namespace ZENNENO
 Partial Public Class frm_카드접수_KICC
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents businessAddressBox As System.Windows.Forms.TextBox
+    Friend WithEvents textBoxOne As System.Windows.Forms.TextBox
     Friend WithEvents businessNameBox As System.Windows.Forms.TextBox
     Friend WithEvents merchantIdLabel As System.Windows.Forms.Label
     Friend WithEvents label5 As System.Windows.Forms.Label
@@ -51,7 +51,7 @@ Partial Public Class frm_카드접수_KICC
 
     End Sub
 
-    Private Sub HandleCloseClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleCloseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles cancelButton.Click
         Me.Close()
     End Sub
 
@@ -59,7 +59,7 @@ Partial Public Class frm_카드접수_KICC
     ''' Focus chain: txt_BOX1 to expiryBox to cardNumberBox to businessAddressBox. Each step's
     ''' threshold is the field's length minus one.
     ''' </summary>
-    Private Sub HandleFieldOneKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleFieldOneKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles emailBox2.KeyUp
         ' KeyUp fires after the character is already in Text, so "> 2" moves focus once the field
         ' holds 3 characters. Any key released while the field is full also moves focus, including
         ' arrows and Backspace that leave at least 3.
@@ -67,7 +67,7 @@ Partial Public Class frm_카드접수_KICC
             expiryBox.Focus()
         End If
     End Sub
-    Private Sub HandleFieldTwoKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleFieldTwoKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles expiryBox.KeyUp
         If Len(expiryBox.Text) > 1 Then
             cardNumberBox.Focus()
         End If
@@ -76,7 +76,7 @@ Partial Public Class frm_카드접수_KICC
     Private Sub HandleNoopThree(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub HandleFieldThreeKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleFieldThreeKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cardNumberBox.KeyUp
         ' "> 4" means focus leaves after the fifth character.
         If Len(cardNumberBox.Text) > 4 Then
             businessAddressBox.Focus()
@@ -90,7 +90,7 @@ Partial Public Class frm_카드접수_KICC
     ''' Second focus chain: phoneBox, nameBox, pinBox, m_txtbox8, amountBox, cvcBox, then
     ''' m_txtbox11.
     ''' </summary>
-    Private Sub HandleFieldFourKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleFieldFourKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles phoneBox.KeyUp
         If Len(phoneBox.Text) > 2 Then
             nameBox.Focus()
         End If
@@ -99,36 +99,36 @@ Partial Public Class frm_카드접수_KICC
     Private Sub HandleNoopFive(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub HandleFieldFiveKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleFieldFiveKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nameBox.KeyUp
         If Len(nameBox.Text) > 3 Then
             pinBox.Focus()
         End If
     End Sub
-    Private Sub HandleFieldSixKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleFieldSixKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles pinBox.KeyUp
         If Len(pinBox.Text) > 3 Then
             m_txtbox8.Focus()
         End If
     End Sub
 
-    Private Sub HandleFieldSevenKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleFieldSevenKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles installmentBox.KeyUp
         If Len(m_txtbox8.Text) > 2 Then
             amountBox.Focus()
         End If
     End Sub
 
-    Private Sub HandleFieldEightKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleFieldEightKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles amountBox.KeyUp
         If Len(amountBox.Text) > 3 Then
             cvcBox.Focus()
         End If
     End Sub
 
-    Private Sub HandleFieldNineKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleFieldNineKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cvcBox.KeyUp
         If Len(cvcBox.Text) > 3 Then
             m_txtbox11.Focus()
         End If
     End Sub
 
-    Private Sub HandleValidateInput(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleValidateInput(ByVal sender As Object, ByVal e As System.EventArgs) Handles submitButton.Click
         ' nDisplay is set before the check is called, so the check sees 5.
         AppGlobals.GlobalState.nDisplay = 5
         Call 자료변수입력점검_KICC()

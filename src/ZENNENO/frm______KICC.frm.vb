@@ -5,7 +5,7 @@ Partial Public Class frm_카드접수_KICC
 
 #Region "변수 선언"
 
-    Private Sub LoadFormValues(sender As Object, e As EventArgs)
+    Private Sub LoadFormValues(sender As Object, e As EventArgs) Handles Me.Load
 
     ''''변수 초기화
     ''''변수 초기화
