@@ -5146,6 +5146,64 @@ Partial Public Class frm_0_0대리점관리자용
         Me.pnlDelaySetting.Size = New System.Drawing.Size(300, 150)
         flow34_4986.Controls.Add(Me.pnlDelaySetting)
         ' event handlers that nothing else wires
+        AddHandler Me.accountGrid.CellMouseClick, AddressOf HandleMainGridCellClick
+        AddHandler Me.DealerGrid3.CellMouseDown, AddressOf OnCellMouseDown
+        AddHandler Me.statusTimer.Tick, AddressOf OnIdleTimerTick
+        AddHandler Me.AutoSaveTimer.Tick, AddressOf OnPollTimerTick
+        AddHandler Me.refreshTimer2.Tick, AddressOf OnRemainingCallsTimerTick
+        AddHandler Me.accountGrid.ColumnHeaderMouseClick, AddressOf OnColumnHeaderMouseClick
+        AddHandler Me.DetailGrid.ColumnHeaderMouseClick, AddressOf OnGridHeaderClick
+        AddHandler Me.ItemGrid.ColumnHeaderMouseClick, AddressOf OnSecondGridHeaderClick
+        AddHandler Me.ItemGrid.CellMouseClick, AddressOf OnSecondGridCellClick
+        AddHandler Me.DetailGrid.CellClick, AddressOf OnDriverGridCellClick2
+        AddHandler Me.gridResults.ColumnWidthChanged, AddressOf OnGridColumnResized
+        AddHandler Me.gridResults.CellMouseClick, AddressOf OnGridCellMouseHighlight
+        AddHandler Me.accountGrid.CellFormatting, AddressOf OnGridCellFormatting
+        AddHandler Me.DealerGrid3.CellClick, AddressOf OnResultCellClick
+        AddHandler Me.DealerGrid3.CellEnter, AddressOf OnResultCellEnter
+        AddHandler Me.reloadTimer.Tick, AddressOf OnRefreshTimerTick2
+        AddHandler Me.MessageTimer.Tick, AddressOf OnMessageTimerTick
+        AddHandler Me.refreshTimer3.Tick, AddressOf OnCallOrderTimerTick
+        AddHandler Me.refreshTimer6.Tick, AddressOf OnStartupTimerTick
+        AddHandler Me.DealerGrid3.ColumnWidthChanged, AddressOf OnColumnWidthChanged
+        AddHandler Me.DealerGrid2.ColumnWidthChanged, AddressOf OnGridColumnWidthChanged
+        AddHandler Me.DetailGrid.CellMouseDown, AddressOf OnGridCellMouseDown3
+        AddHandler Me.accountGrid.CellClick, AddressOf OnGridCellClick6
+        AddHandler Me.SummaryGrid3.CellMouseDown, AddressOf OnGridCellMouseDown2
+        AddHandler Me.accountGrid.SortCompare, AddressOf GridSortCompare
+        AddHandler Me.SummaryGrid2.ColumnWidthChanged, AddressOf OnPointGridColumnResized
+        AddHandler Me.dgv_마커조회.ColumnWidthChanged, AddressOf OnStatsGridColumnResized
+        AddHandler Me.accountGrid.ColumnWidthChanged, AddressOf OnOtherGridColumnResized
+        AddHandler Me.accountGrid.CellMouseDown, AddressOf HandleGridMouseDown
+        AddHandler Me.BlinkTimer.Tick, AddressOf OnRefreshTimerTick
+        AddHandler Me.dgvCustomer.CellMouseClick, AddressOf CheckColumnForAllRows
+        AddHandler Me.DealerGrid3.CellMouseClick, AddressOf 기사배달콜_오른쪽클릭화면_DataGridView
+        AddHandler Me.Load, AddressOf OnFormLoad2
+        AddHandler Me.Load, AddressOf OnFormLoad5
+        AddHandler Me.Load, AddressOf OnFormLoad8
+        AddHandler Me.Load, AddressOf OnLoadCheckBalance
+        AddHandler Me.Shown, AddressOf OnNoticeFormShown
+        AddHandler Me.Activated, AddressOf OnFormActivated
+        AddHandler Me.Activated, AddressOf HandleActivated
+        AddHandler Me.FormClosing, AddressOf OnFormClosing
+        AddHandler Me.FormClosed, AddressOf OnFormClosed
+        AddHandler Me.Resize, AddressOf OnResizeAdjustGridHeight
+        AddHandler Me.virtualAccountHistoryButton.Click, AddressOf OnVirtualAccountHistoryClick
+        AddHandler Me.bannerAdSettingsButton.Click, AddressOf OnBannerAdSettingsClick
+        AddHandler Me.environmentSettingsButton.Click, AddressOf OnEnvironmentSettingsClick
+        AddHandler Me.statisticsButton.Click, AddressOf OnStatisticsClick2
+        AddHandler Me.selectAllCheckBox.Click, AddressOf OnSelectAllClick
+        AddHandler Me.ExitMenuItem.Click, AddressOf OnExitClick
+        AddHandler Me.closePictureBox.Click, AddressOf OnCloseWindowClick
+        AddHandler Me.noticeLabel2.Click, AddressOf OnNoticeAlertClick
+        AddHandler Me.noticeLabel2.MouseDown, AddressOf HandleNoticeMouseDown
+        AddHandler Me.noticeLabel2.MouseLeave, AddressOf HandleNoticeMouseLeave
+        AddHandler Me.arrowPictureBox.Click, AddressOf OnArrowImageClick
+        AddHandler Me.arrowPictureBox.MouseDown, AddressOf OnDriverArrowMouseDown
+        AddHandler Me.arrowPictureBox.MouseUp, AddressOf OnDriverArrowMouseUp
+        AddHandler Me.checkBoxAll.CheckedChanged, AddressOf OnAllCallsCheckedChanged
+        AddHandler Me.SpacerButton.Click, AddressOf OnSpacerClick
+        AddHandler Me.secondaryButton.Click, AddressOf OnSecondaryPrepaidToggleClick
         Me.Controls.Add(Me.MainTabControl)
         Me.Controls.Add(menuBar)
         Me.MainMenuStrip = menuBar
