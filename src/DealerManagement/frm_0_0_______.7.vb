@@ -2,7 +2,7 @@ Namespace ZENNENO
 Partial Public Class frm_0_0대리점관리자용
     Inherits System.Windows.Forms.Form
 
-    Private CountLeft21 As Integer
+    Private 기사인증_마스터앱설치대상 As Integer
 
     ''' <summary>
     ''' Rebuilds ChangeLog from scratch by comparing each pair of fields loaded on this form. Both
@@ -45,7 +45,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' not as a label.
         If AccountType <> CountRight19 Then ChangeLog = ChangeLog + StringTable.StringTable.GetResourceString(773310) + CStr(CountRight19) + StringTable.StringTable.GetResourceString(773322) + CStr(AccountType) + StringTable.StringTable.GetResourceString(773328)
         If CompletedCount <> CountRight20 Then ChangeLog = ChangeLog + StringTable.StringTable.GetResourceString(773334) + CStr(CountRight20) + StringTable.StringTable.GetResourceString(773354) + CStr(CompletedCount) + StringTable.StringTable.GetResourceString(773360)
-        If CountLeft21 <> CountRight21 Then ChangeLog = ChangeLog + StringTable.StringTable.GetResourceString(773366) + CStr(CountRight21) + StringTable.StringTable.GetResourceString(773386) + CStr(CountLeft21) + StringTable.StringTable.GetResourceString(773392)
+        If 기사인증_마스터앱설치대상 <> CountRight21 Then ChangeLog = ChangeLog + StringTable.StringTable.GetResourceString(773366) + CStr(CountRight21) + StringTable.StringTable.GetResourceString(773386) + CStr(기사인증_마스터앱설치대상) + StringTable.StringTable.GetResourceString(773392)
         If ApprovedCount <> CountRight22 Then ChangeLog = ChangeLog + StringTable.StringTable.GetResourceString(773398) + CStr(CountRight22) + StringTable.StringTable.GetResourceString(773414) + CStr(ApprovedCount) + StringTable.StringTable.GetResourceString(773420)
         If CountLeft23 <> CountRight23 Then ChangeLog = ChangeLog + StringTable.StringTable.GetResourceString(773426) + CStr(CountRight23) + StringTable.StringTable.GetResourceString(773442) + CStr(CountLeft23) + StringTable.StringTable.GetResourceString(773448)
         ' This is the last check. Any new field pair must be added above with its own three

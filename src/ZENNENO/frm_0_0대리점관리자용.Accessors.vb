@@ -1028,6 +1028,7 @@ Partial Public Class frm_0_0대리점관리자용
     Public PreviousLicenseType As Integer = 0
     Public PreviousLicenseRegion As Integer = 0
     Private _surchargeAmount As Long = 0L
+    Private 통계쿼리 As String = ""
 
 End Class
 End Namespace
