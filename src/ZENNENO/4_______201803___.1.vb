@@ -295,27 +295,6 @@ Partial Public Class frm_4_대리점주문_201803_통합
         NavigateAndWait(GetPreviewBrowser2(), html_FinalOrigin_e)
     End Sub
 
-    Private Sub NavigateAndWait(ByVal wb As WebBrowser, ByVal url As String)
-
-        _browser = wb
-
-        _isCancelled = False
-
-        AddHandler _browser.DocumentCompleted, AddressOf OnMapDocumentCompleted
-
-        _browser.Navigate(url)
-
-        Dim count As Integer = 0
-        While _isCancelled = False
-            count += 1
-            Thread.Sleep(10)
-            Application.DoEvents()
-            If count > 500 Then Exit While
-        End While
-        _isCancelled = False
-
-    End Sub
-
     Private Sub OnMapDocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs)
         If _browser.ReadyState = WebBrowserReadyState.Complete Then
             _isCancelled = True
