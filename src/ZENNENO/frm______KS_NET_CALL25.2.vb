@@ -9,12 +9,6 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
     Friend WithEvents _businessAddressBox As TextBox
     Friend WithEvents _businessNameBox As TextBox
     Friend WithEvents _cardFieldLabel2 As Label
-    Friend WithEvents _label38 As Label
-    Friend WithEvents _label39 As Label
-    Friend WithEvents _label40 As Label
-    Friend WithEvents _label41 As Label
-    Friend WithEvents _label42 As Label
-    Friend WithEvents _label43 As Label
     Friend WithEvents _label5 As Label
     Friend WithEvents _cardRegistrationPanel As Panel
     Friend WithEvents _cardRegistrationCountLabel As Label
@@ -23,12 +17,8 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
     Friend WithEvents _corporateNumberSuffixBox As TextBox
     Friend WithEvents _corporateLineLabel As Label
     Friend WithEvents _notesBox As RichTextBox
-    Friend WithEvents _label2 As Label
     Friend WithEvents _requiredDocumentsTextBox As RichTextBox
-    Friend WithEvents _label3 As Label
     Friend WithEvents _requiredDocumentsLabel As Label
-    Friend WithEvents _label44 As Label
-    Friend WithEvents _label45 As Label
     Friend WithEvents _lookupButton As Button
     Friend WithEvents _postalCodeBox As TextBox
     Friend WithEvents _customerMapBrowser As WebBrowser
@@ -113,21 +103,21 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         Me.Close()
     End Sub
 
-    Private Sub HandleCardNoKeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub HandleCardNoKeyUp(sender As Object, e As KeyEventArgs) Handles DateTextBox.KeyUp
         ' This runs on KeyUp, so the length already includes the key just typed: a third character
         ' moves focus. Any later key in a field that still holds 3 or more characters moves focus
         ' again.
         If Len(GetDateTextBox.Text) > 2 Then GetCustomerNameTextBox.Focus()
     End Sub
 
-    Private Sub HandleField2KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub HandleField2KeyUp(sender As Object, e As KeyEventArgs) Handles CustomerNameTextBox.KeyUp
         If Len(GetCustomerNameTextBox.Text) > 1 Then GetCardNumberTextBox.Focus()
     End Sub
 
     Private Sub HandleEmptyClick(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub HandleField3KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub HandleField3KeyUp(sender As Object, e As KeyEventArgs) Handles CardNumberTextBox.KeyUp
         ' Focus moves once the card number has 5 or more characters.
         If Len(GetCardNumberTextBox.Text) > 4 Then _businessAddressBox.Focus()
     End Sub
@@ -136,7 +126,7 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
 
     End Sub
 
-    Private Sub HandleField4KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub HandleField4KeyUp(sender As Object, e As KeyEventArgs) Handles PaymentAmountTextBox.KeyUp
         If Len(GetPaymentAmountTextBox.Text) > 2 Then GetReceiptTextBox.Focus()
     End Sub
 

@@ -8,30 +8,30 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
     Private Sub EmptyHandler1(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub ReceiptTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ReceiptTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ReceiptTextBox.KeyUp
         ' Moves focus on once the box holds 4 or more characters. Focus order is Receipt, Address,
         ' Installment, Memo, Phone, Search.
         If Len(GetReceiptTextBox().Text) > 3 Then GetAddressTextBox().Focus()
     End Sub
 
-    Private Sub AddressTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub AddressTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AddressTextBox.KeyUp
         If Len(GetAddressTextBox().Text) > 3 Then GetInstallmentTextBox().Focus()
     End Sub
 
-    Private Sub InstallmentTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub InstallmentTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles InstallmentTextBox.KeyUp
         ' The installment box advances at 3 characters, one fewer than its neighbours.
         If Len(GetInstallmentTextBox().Text) > 2 Then GetMemoTextBox().Focus()
     End Sub
 
-    Private Sub MemoTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub MemoTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MemoTextBox.KeyUp
         If Len(GetMemoTextBox().Text) > 3 Then GetPhoneTextBox().Focus()
     End Sub
 
-    Private Sub PhoneTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PhoneTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PhoneTextBox.KeyUp
         If Len(GetPhoneTextBox().Text) > 3 Then GetSearchTextBox().Focus()
     End Sub
 
-    Private Sub SubmitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SubmitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         AppGlobals.GlobalState.WorkMode = 4
         자료변수입력점검_KSNET()
     End Sub
@@ -84,7 +84,7 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         End If
     End Sub
 
-    Private Sub MainTabControl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MainTabControl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MainTabControl.SelectedIndexChanged
         Select Case GetMainTabControl().SelectedIndex
             Case 0
                 GetInputPanel().Visible = True
@@ -96,7 +96,7 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         End Select
     End Sub
 
-    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         Me.Close()
     End Sub
 
@@ -104,7 +104,7 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
     ''' Every field is cleared first, so a session value of an unexpected length leaves its fields
     ''' empty rather than stale.
     ''' </summary>
-    Private Sub RefreshButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RefreshButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SubmitButton.Click
 
         GetCardField3().Text = AppGlobals.GlobalState.AgentCode
         GetPaymentAmountTextBox().Text = ""

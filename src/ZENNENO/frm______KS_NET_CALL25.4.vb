@@ -193,7 +193,7 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
 
     End Sub
 
-    Private Sub OnFirstOptionMouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnFirstOptionMouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ConfirmCheckBox.MouseUp
         ' The two mouse-up handlers keep the boxes mutually exclusive. Checking one clears the
         ' other and swaps which terminal-ID fields are shown. A click that leaves the box
         ' unchecked changes nothing.
@@ -203,7 +203,7 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         End If
     End Sub
 
-    Private Sub OnSecondOptionMouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnSecondOptionMouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles AgreeCheckBox.MouseUp
         If GetAgreeCheckBox().Checked = True Then
             GetConfirmCheckBox().Checked = False
             GetNameTextBox().Visible = False : GetSecondTerminalTextBox().Visible = True : GetStatusLabel().Visible = False
