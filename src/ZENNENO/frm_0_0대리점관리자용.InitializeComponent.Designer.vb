@@ -5454,9 +5454,13 @@ Partial Public Class frm_0_0대리점관리자용
         AddHandler Me.SpacerButton.Click, AddressOf OnSpacerClick
         AddHandler Me.secondaryButton.Click, AddressOf OnSecondaryPrepaidToggleClick
         AddHandler Me.saveButton4.Click, AddressOf OnSaveDepositBalanceClicked
+        AddHandler Me.KeyDown, AddressOf frm_0_0대리점관리자용_KeyDown
+        AddHandler Me.KeyDown, AddressOf OnKeyActivity
+        AddHandler Me.MouseMove, AddressOf OnMouseActivity
         Me.Controls.Add(Me.MainTabControl)
         Me.Controls.Add(menuBar)
         Me.MainMenuStrip = menuBar
+        Me.KeyPreview = True
         Me.Name = "frm_0_0대리점관리자용"
         Me.ClientSize = New System.Drawing.Size(1280, 800)
         Me.ResumeLayout(False)
