@@ -5457,6 +5457,12 @@ Partial Public Class frm_0_0대리점관리자용
         AddHandler Me.KeyDown, AddressOf frm_0_0대리점관리자용_KeyDown
         AddHandler Me.KeyDown, AddressOf OnKeyActivity
         AddHandler Me.MouseMove, AddressOf OnMouseActivity
+        AddHandler Me.saveWorker.DoWork, AddressOf LoadDealerDataInBackground
+        AddHandler Me.saveWorker.RunWorkerCompleted, AddressOf OnDealerDataLoaded
+        AddHandler Me.ExportWorker.DoWork, AddressOf LoadStoreDataInBackground
+        AddHandler Me.ExportWorker.RunWorkerCompleted, AddressOf BindResultGrid
+        AddHandler Me.loadWorker.DoWork, AddressOf LoadDataInBackground
+        AddHandler Me.loadWorker.RunWorkerCompleted, AddressOf BindDetailGrid
         Me.Controls.Add(Me.MainTabControl)
         Me.Controls.Add(menuBar)
         Me.MainMenuStrip = menuBar
