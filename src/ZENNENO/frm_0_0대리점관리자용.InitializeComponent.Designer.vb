@@ -5463,6 +5463,7 @@ Partial Public Class frm_0_0대리점관리자용
         AddHandler Me.ExportWorker.RunWorkerCompleted, AddressOf BindResultGrid
         AddHandler Me.loadWorker.DoWork, AddressOf LoadDataInBackground
         AddHandler Me.loadWorker.RunWorkerCompleted, AddressOf BindDetailGrid
+        AddHandler Me.RefreshTimer.Tick, AddressOf OnSearchTimerTick
         Me.Controls.Add(Me.MainTabControl)
         Me.Controls.Add(menuBar)
         Me.MainMenuStrip = menuBar
