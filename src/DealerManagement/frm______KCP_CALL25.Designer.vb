@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_카드접수_KCP_CALL25
     Inherits System.Windows.Forms.Form
 

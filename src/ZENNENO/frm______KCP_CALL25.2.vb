@@ -27,7 +27,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub OnValidateInputClick(sender As Object, e As EventArgs)
+    Private Sub OnValidateInputClick(sender As Object, e As EventArgs) Handles ActionButton2.Click
         자료변수입력점검()
     End Sub
 
@@ -102,37 +102,37 @@ Partial Public Class frm_카드접수_KCP_CALL25
     ''' Each field advances once it holds more than its limit. Here "&gt; 2" moves focus as the
     ''' third character is counted.
     ''' </summary>
-    Private Sub AdvanceFromInputBox(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromInputBox(sender As Object, e As KeyEventArgs) Handles KeyInputBox1.KeyUp
         If Len(GetKeyInputBox1.Text) > 2 Then
             GetKeyInputBox2.Focus()
         End If
     End Sub
 
-    Private Sub AdvanceFromEntryBox1(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox1(sender As Object, e As KeyEventArgs) Handles KeyInputBox2.KeyUp
         If Len(GetKeyInputBox2.Text) > 1 Then
             GetSecondPartInput.Focus()
         End If
     End Sub
 
-    Private Sub AdvanceFromEntryBox2(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox2(sender As Object, e As KeyEventArgs) Handles EntryTextBox2.KeyUp
         If Len(GetSecondPartInput.Text) > 4 Then
             GetKeyInputBox5.Focus()
         End If
     End Sub
 
-    Private Sub AdvanceFromEntryBox3(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox3(sender As Object, e As KeyEventArgs) Handles KeyInputBox3.KeyUp
         If Len(GetKeyInputBox3.Text) > 2 Then
             GetKeyInputBox4.Focus()
         End If
     End Sub
-    Private Sub AdvanceFromEntryBox4(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox4(sender As Object, e As KeyEventArgs) Handles KeyInputBox4.KeyUp
         If Len(GetKeyInputBox4.Text) > 3 Then
             GetFifthPartInput.Focus()
         End If
     End Sub
 
 
-    Private Sub AdvanceFromEntryBox5(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox5(sender As Object, e As KeyEventArgs) Handles EntryTextBox3.KeyUp
         If Len(GetFifthPartInput.Text) > 3 Then
             GetCardNumberInput.Focus()
         End If
@@ -143,17 +143,17 @@ Partial Public Class frm_카드접수_KCP_CALL25
     ''' card number, then entry box 1. It differs from the names' numbering, so keep it whole when
     ''' changing one handler.
     ''' </summary>
-    Private Sub AdvanceFromEntryBox6(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox6(sender As Object, e As KeyEventArgs) Handles KeyInputBox5.KeyUp
         If Len(GetKeyInputBox5.Text) > 2 Then
             GetPlainTextBox2.Focus()
         End If
     End Sub
-    Private Sub AdvanceFromEntryBox7(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox7(sender As Object, e As KeyEventArgs) Handles PlainTextBox2.KeyUp
         If Len(GetPlainTextBox2.Text) > 3 Then
             GetAmountInput.Focus()
         End If
     End Sub
-    Private Sub AdvanceFromEntryBox8(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox8(sender As Object, e As KeyEventArgs) Handles AmountInput.KeyUp
         If Len(GetAmountInput.Text) > 3 Then
             GetKeyInputBox3.Focus()
         End If
@@ -164,13 +164,13 @@ Partial Public Class frm_카드접수_KCP_CALL25
     ''' KeyPress runs before the typed character is added, so the count here leaves out the key
     ''' being pressed. AdvanceFromEntryBox10 sends focus to the same box after six characters.
     ''' </summary>
-    Private Sub AdvanceFromEntryBox9(sender As Object, e As KeyPressEventArgs)
+    Private Sub AdvanceFromEntryBox9(sender As Object, e As KeyPressEventArgs) Handles CardNumberInput.KeyPress
         If Len(GetCardNumberInput.Text) = 6 Then
             GetEntryTextBox1.Focus()
         End If
 
     End Sub
-    Private Sub AdvanceFromEntryBox10(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox10(sender As Object, e As KeyEventArgs) Handles CardNumberInput.KeyUp
         If Len(GetCardNumberInput.Text) > 5 Then
             GetEntryTextBox1.Focus()
         End If
@@ -179,7 +179,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
     ''' The copy runs on every key event, so the target always matches the entry box after the last
     ''' key and loses anything typed into it directly.
     ''' </summary>
-    Private Sub CopyEntryBox10ToRemark(sender As Object, e As KeyEventArgs)
+    Private Sub CopyEntryBox10ToRemark(sender As Object, e As KeyEventArgs) Handles EntryTextBox1.KeyUp
         GetCopyTargetTextBox.Text = GetEntryTextBox1.Text
     End Sub
     Private Sub OnRemarkLoad(sender As Object, e As EventArgs)
@@ -190,17 +190,17 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub OnCloseClick(sender As Object, e As EventArgs)
+    Private Sub OnCloseClick(sender As Object, e As EventArgs) Handles ActionButton1.Click
         Me.Close()
     End Sub
 
-    Private Sub AdvanceFromEntryBox11(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox11(sender As Object, e As KeyEventArgs) Handles TextBox8.KeyUp
         If Len(GetTextBox8.Text) > 2 Then
             GetReferenceInput.Focus()
         End If
     End Sub
 
-    Private Sub AdvanceFromEntryBox12(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox12(sender As Object, e As KeyEventArgs) Handles ReferenceInput.KeyUp
         If Len(GetReferenceInput.Text) > 1 Then
             GetTerminalInput.Focus()
         End If
@@ -210,7 +210,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub AdvanceFromEntryBox13(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox13(sender As Object, e As KeyEventArgs) Handles TerminalInput.KeyUp
         If Len(GetTerminalInput.Text) > 4 Then
             GetTextBox10.Focus()
         End If
@@ -220,7 +220,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub AdvanceFromEntryBox14(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox14(sender As Object, e As KeyEventArgs) Handles TextBox7.KeyUp
         If Len(GetTextBox7.Text) > 2 Then
             GetTextBox4.Focus()
         End If
@@ -230,28 +230,28 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub AdvanceFromEntryBox15(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox15(sender As Object, e As KeyEventArgs) Handles TextBox4.KeyUp
         If Len(GetTextBox4.Text) > 3 Then
             GetTextBox2.Focus()
         End If
     End Sub
-    Private Sub AdvanceFromEntryBox16(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox16(sender As Object, e As KeyEventArgs) Handles TextBox2.KeyUp
         If Len(GetTextBox2.Text) > 3 Then
             GetTextBox6.Focus()
         End If
     End Sub
-    Private Sub AdvanceFromEntryBox17(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox17(sender As Object, e As KeyEventArgs) Handles TextBox6.KeyUp
         If Len(GetTextBox6.Text) > 2 Then
             GetTextBox3.Focus()
         End If
     End Sub
-    Private Sub AdvanceFromEntryBox18(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox18(sender As Object, e As KeyEventArgs) Handles TextBox3.KeyUp
         If Len(GetTextBox3.Text) > 3 Then
             GetTextBox1.Focus()
         End If
     End Sub
 
-    Private Sub AdvanceFromEntryBox19(sender As Object, e As KeyEventArgs)
+    Private Sub AdvanceFromEntryBox19(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyUp
         If Len(GetTextBox1.Text) > 3 Then
             GetTextBox9.Focus()
         End If
@@ -261,7 +261,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
     ''' The reservation type is set to 5 before the check is called, so the shared state already
     ''' holds it when the check starts.
     ''' </summary>
-    Private Sub OnSubmitClick(sender As Object, e As EventArgs)
+    Private Sub OnSubmitClick(sender As Object, e As EventArgs) Handles Button1.Click
         AppGlobals.GlobalState._lstr예약구분 = 5
         자료변수입력점검_KCP()
     End Sub

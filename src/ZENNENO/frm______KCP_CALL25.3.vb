@@ -65,7 +65,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
         End If
     End Sub
 
-    Private Sub ShowAddressSearchPage(e As Object, g As EventArgs)
+    Private Sub ShowAddressSearchPage(e As Object, g As EventArgs) Handles CancelButton.Click
         ' The footer panel stays visible while the search page is shown. The result handler hides
         ' it again.
         GetFooterPanel().Visible = True
@@ -82,7 +82,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
     ''' <summary>
     ''' Only the first tab is usable. Index 1 is sent back to 0.
     ''' </summary>
-    Private Sub OnModeSelectionChanged(e As Object, g As EventArgs)
+    Private Sub OnModeSelectionChanged(e As Object, g As EventArgs) Handles MainTabs.SelectedIndexChanged
         Select Case GetMainTabs().SelectedIndex
             Case 0
                 GetMainPanel().Visible = True
@@ -93,7 +93,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
         End Select
     End Sub
 
-    Private Sub OnCancelClick(e As Object, g As EventArgs)
+    Private Sub OnCancelClick(e As Object, g As EventArgs) Handles Button2.Click
         Me.Close()
     End Sub
 
@@ -101,7 +101,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
         GetApprovalPasswordBox().Text = GetEntryTextBox1().Text
     End Sub
 
-    Private Sub PopulateFormFromRecord(e As Object, g As EventArgs)
+    Private Sub PopulateFormFromRecord(e As Object, g As EventArgs) Handles Me.Load
         ' Every split box is cleared first, so a number with an unmatched length leaves them empty
         ' instead of holding stale values.
         GetTextBox10().Text = GlobalState.c_RecordName

@@ -110,7 +110,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub OnPersonalTypeClick(sender As Object, e As MouseEventArgs)
+    Private Sub OnPersonalTypeClick(sender As Object, e As MouseEventArgs) Handles AgreeCheckBox.MouseClick
         If Me.GetAgreeCheckBox().Checked = True Then
 
             Me.GetPrintCheckBox().Checked = False
@@ -121,7 +121,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
         End If
     End Sub
 
-    Private Sub OnCorporateTypeClick(sender As Object, e As MouseEventArgs)
+    Private Sub OnCorporateTypeClick(sender As Object, e As MouseEventArgs) Handles PrintCheckBox.MouseClick
         If Me.GetPrintCheckBox().Checked = True Then
 
             Me.GetAgreeCheckBox().Checked = False
