@@ -1,0 +1,70 @@
+' SQL Server replacement (stand-in for the SQL Server that DBClass and System.Data.SqlClient talk to).
+' A TDS listener on 127.0.0.1 that takes any login and runs each T-SQL statement, translated by
+' SqlTranslator, on PostgreSQL through Npgsql. Started by stubs/start-services.
+'   SqlServer [--port N] [--pg "Npgsql connection string"] [--schema path/to/schema.sql]
+' The port also comes from SQLSERVER_PORT (default 1433), the PostgreSQL connection from SQLSERVER_PG.
+
+Module Program
+
+    Public PgConnectString As String
+
+    Function Main(args As String()) As Integer
+        Dim port As Integer = 1433
+        Dim schemaPath As String = Nothing
+        If Environment.GetEnvironmentVariable("SQLSERVER_PORT") <> "" Then port = CInt(Environment.GetEnvironmentVariable("SQLSERVER_PORT"))
+        PgConnectString = Environment.GetEnvironmentVariable("SQLSERVER_PG")
+        For i As Integer = 0 To args.Length - 2
+            Select Case args(i)
+                Case "--port" : port = CInt(args(i + 1))
+                Case "--pg" : PgConnectString = args(i + 1)
+                Case "--schema" : schemaPath = args(i + 1)
+            End Select
+        Next
+        If String.IsNullOrEmpty(PgConnectString) Then PgConnectString = "Host=127.0.0.1;Port=55432;Username=postgres;Database=postgres"
+
+        PrepareDatabase(schemaPath)
+
+        Dim listener As New TcpListener(IPAddress.Loopback, port)
+        listener.Start()
+        Console.WriteLine("SQL Server replacement listening on 127.0.0.1:" & port)
+        Dim spid As Integer = 50
+        Do
+            Dim client As TcpClient = listener.AcceptTcpClient()
+            spid += 1
+            Dim session As New TdsSession(client, spid)
+            Dim t As New Threading.Thread(AddressOf session.Run)
+            t.IsBackground = True
+            t.Start()
+        Loop
+    End Function
+
+    ' The functions and operators that the translated T-SQL relies on, then the tables of schema.sql.
+    ' A table that exists already keeps its rows.
+    Private Sub PrepareDatabase(schemaPath As String)
+        Using conn As New NpgsqlConnection(PgConnectString)
+            conn.Open()
+            Dim setup As String() = {
+                "CREATE OR REPLACE FUNCTION public.tsql_textcat(text, text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1 || $2'",
+                "DO $$ BEGIN CREATE OPERATOR public.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = public.tsql_textcat); EXCEPTION WHEN duplicate_function THEN NULL; END $$",
+                "UPDATE pg_cast SET castcontext = 'i' WHERE castsource = 'int4'::regtype AND casttarget = 'bool'::regtype"}
+            For Each s As String In setup
+                Using cmd As New NpgsqlCommand(s, conn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+            If schemaPath Is Nothing Then Return
+            Dim translator As New SqlTranslator()
+            For Each stmt As String In translator.Translate(File.ReadAllText(schemaPath))
+                Using cmd As New NpgsqlCommand(stmt, conn)
+                    Try
+                        cmd.ExecuteNonQuery()
+                    Catch ex As PostgresException When ex.SqlState = "42P07"
+                        ' The table is there from an earlier start.
+                    End Try
+                End Using
+            Next
+            SqlTranslator.LearnNames(File.ReadAllText(schemaPath))
+        End Using
+    End Sub
+
+End Module

@@ -1,0 +1,554 @@
+' SQL Server replacement: turns a T-SQL batch into PostgreSQL statements, one per statement of the batch.
+' Only the forms the program's visible SQL uses: TOP n, ISNULL, GETDATE() and dbo.GetDate(), CONVERT,
+' CAST types, DATEDIFF, DATEADD, WITH(NOLOCK), [bracketed names], db.dbo. and dbo. prefixes, N'..',
+' DELETE without FROM, INSERT without INTO, statements split at ';' and CREATE TABLE column types.
+' '+' on strings is left as it is: PostgreSQL gets a text + text operator at start (Program.vb).
+
+Public Class SqlTranslator
+
+    Private Enum TK
+        Space
+        Word
+        Quoted
+        Str
+        Num
+        Var
+        Sym
+        Raw
+    End Enum
+
+    Private Class Tok
+        Public Kind As TK
+        Public Text As String
+        Public Sub New(kind As TK, text As String)
+            Me.Kind = kind
+            Me.Text = text
+        End Sub
+    End Class
+
+    ' Lower-case name -> the spelling in schema.sql (shared) and in the current batch (per session).
+    Private Shared ReadOnly s_schemaNames As New Concurrent.ConcurrentDictionary(Of String, String)()
+    Private ReadOnly m_batchNames As New Dictionary(Of String, String)()
+
+    Public Shared Sub LearnNames(schemaSql As String)
+        For Each t As Tok In Tokenize(schemaSql)
+            If t.Kind = TK.Word OrElse t.Kind = TK.Quoted Then s_schemaNames.TryAdd(FoldName(IdentName(t)), IdentName(t))
+        Next
+    End Sub
+
+    ' The spelling of a result column's name as the batch or the schema wrote it.
+    Public Function OriginalName(pgName As String) As String
+        Dim found As String = Nothing
+        If m_batchNames.TryGetValue(pgName, found) Then Return found
+        If s_schemaNames.TryGetValue(pgName, found) Then Return found
+        Return pgName
+    End Function
+
+    Public Function Translate(sql As String) As List(Of String)
+        m_batchNames.Clear()
+        Dim result As New List(Of String)()
+        Dim current As New List(Of Tok)()
+        Dim depth As Integer = 0
+        Dim tokens As List(Of Tok) = Tokenize(sql)
+        For Each t As Tok In tokens
+            If t.Kind = TK.Word OrElse t.Kind = TK.Quoted Then
+                Dim key As String = FoldName(IdentName(t))
+                If Not m_batchNames.ContainsKey(key) Then m_batchNames(key) = IdentName(t)
+            End If
+            If t.Kind = TK.Sym AndAlso t.Text = "(" Then depth += 1
+            If t.Kind = TK.Sym AndAlso t.Text = ")" Then depth -= 1
+            If t.Kind = TK.Sym AndAlso t.Text = ";" AndAlso depth <= 0 Then
+                AddStatement(result, current)
+                current = New List(Of Tok)()
+            Else
+                current.Add(t)
+            End If
+        Next
+        AddStatement(result, current)
+        Return result
+    End Function
+
+    Private Sub AddStatement(result As List(Of String), tokens As List(Of Tok))
+        If Not tokens.Any(Function(t) t.Kind <> TK.Space) Then Return
+        result.Add(TranslateTokens(tokens).Trim())
+    End Sub
+
+    ' ---------------------------------------------------------------- tokens
+
+    Private Shared Function IsWordChar(c As Char) As Boolean
+        Return Char.IsLetterOrDigit(c) OrElse c = "_"c OrElse c = "#"c OrElse c = "$"c OrElse c = "@"c
+    End Function
+
+    Private Shared Function Tokenize(sql As String) As List(Of Tok)
+        Dim list As New List(Of Tok)()
+        Dim i As Integer = 0
+        While i < sql.Length
+            Dim c As Char = sql(i)
+            Dim j As Integer = i + 1
+            If Char.IsWhiteSpace(c) Then
+                While j < sql.Length AndAlso Char.IsWhiteSpace(sql(j)) : j += 1 : End While
+                list.Add(New Tok(TK.Space, sql.Substring(i, j - i)))
+            ElseIf c = "-"c AndAlso j < sql.Length AndAlso sql(j) = "-"c Then
+                While j < sql.Length AndAlso sql(j) <> ControlChars.Lf : j += 1 : End While
+                list.Add(New Tok(TK.Space, " "))
+            ElseIf c = "/"c AndAlso j < sql.Length AndAlso sql(j) = "*"c Then
+                Dim e As Integer = sql.IndexOf("*/", j + 1, StringComparison.Ordinal)
+                j = If(e < 0, sql.Length, e + 2)
+                list.Add(New Tok(TK.Space, " "))
+            ElseIf c = "'"c OrElse ((c = "N"c OrElse c = "n"c) AndAlso j < sql.Length AndAlso sql(j) = "'"c) Then
+                Dim start As Integer = If(c = "'"c, i, i + 1)
+                j = start + 1
+                Do While j < sql.Length
+                    If sql(j) = "'"c Then
+                        If j + 1 < sql.Length AndAlso sql(j + 1) = "'"c Then
+                            j += 2
+                            Continue Do
+                        End If
+                        Exit Do
+                    End If
+                    j += 1
+                Loop
+                j = Math.Min(j + 1, sql.Length)
+                list.Add(New Tok(TK.Str, sql.Substring(start, j - start)))
+            ElseIf c = "["c OrElse c = """"c Then
+                Dim close As Char = If(c = "["c, "]"c, """"c)
+                Do While j < sql.Length
+                    If sql(j) = close Then
+                        If j + 1 < sql.Length AndAlso sql(j + 1) = close Then
+                            j += 2
+                            Continue Do
+                        End If
+                        Exit Do
+                    End If
+                    j += 1
+                Loop
+                j = Math.Min(j + 1, sql.Length)
+                list.Add(New Tok(TK.Quoted, sql.Substring(i, j - i)))
+            ElseIf c = "@"c Then
+                While j < sql.Length AndAlso IsWordChar(sql(j)) : j += 1 : End While
+                list.Add(New Tok(TK.Var, sql.Substring(i, j - i)))
+            ElseIf Char.IsDigit(c) Then
+                While j < sql.Length AndAlso (Char.IsDigit(sql(j)) OrElse sql(j) = "."c) : j += 1 : End While
+                If j < sql.Length AndAlso IsWordChar(sql(j)) Then
+                    While j < sql.Length AndAlso IsWordChar(sql(j)) : j += 1 : End While
+                    list.Add(New Tok(TK.Word, sql.Substring(i, j - i)))
+                Else
+                    list.Add(New Tok(TK.Num, sql.Substring(i, j - i)))
+                End If
+            ElseIf IsWordChar(c) Then
+                While j < sql.Length AndAlso IsWordChar(sql(j)) : j += 1 : End While
+                list.Add(New Tok(TK.Word, sql.Substring(i, j - i)))
+            Else
+                If j < sql.Length AndAlso "<>!".Contains(c) AndAlso "=<>".Contains(sql(j)) Then j += 1
+                list.Add(New Tok(TK.Sym, sql.Substring(i, j - i)))
+            End If
+            i = j
+        End While
+        Return list
+    End Function
+
+    ' The name a Word or Quoted token stands for.
+    Private Shared Function IdentName(t As Tok) As String
+        If t.Kind <> TK.Quoted Then Return t.Text
+        Dim close As String = If(t.Text(0) = "["c, "]", """")
+        Dim inner As String = t.Text.Substring(1, Math.Max(0, t.Text.Length - 2))
+        Return inner.Replace(close & close, close)
+    End Function
+
+    ' PostgreSQL folds unquoted names to lower case in ASCII only; bracketed names get the same folding.
+    Private Shared Function FoldName(name As String) As String
+        Dim sb As New StringBuilder(name.Length)
+        For Each c As Char In name
+            sb.Append(If(c >= "A"c AndAlso c <= "Z"c, Char.ToLowerInvariant(c), c))
+        Next
+        Return sb.ToString()
+    End Function
+
+    Private Shared Function IsWord(t As Tok, ParamArray words As String()) As Boolean
+        If t Is Nothing OrElse t.Kind <> TK.Word Then Return False
+        For Each w As String In words
+            If String.Equals(t.Text, w, StringComparison.OrdinalIgnoreCase) Then Return True
+        Next
+        Return False
+    End Function
+
+    Private Shared Function IsName(t As Tok, name As String) As Boolean
+        Return t IsNot Nothing AndAlso (t.Kind = TK.Word OrElse t.Kind = TK.Quoted) AndAlso String.Equals(IdentName(t), name, StringComparison.OrdinalIgnoreCase)
+    End Function
+
+    Private Shared Function IsSym(t As Tok, s As String) As Boolean
+        Return t IsNot Nothing AndAlso t.Kind = TK.Sym AndAlso t.Text = s
+    End Function
+
+    ' Index of the next token that is not space, from i on; -1 at the end.
+    Private Shared Function NextSig(list As List(Of Tok), i As Integer) As Integer
+        While i < list.Count
+            If list(i).Kind <> TK.Space Then Return i
+            i += 1
+        End While
+        Return -1
+    End Function
+
+    Private Shared Function At(list As List(Of Tok), i As Integer) As Tok
+        Return If(i >= 0 AndAlso i < list.Count, list(i), Nothing)
+    End Function
+
+    ' Index of the ")" that closes the "(" at open, or -1.
+    Private Shared Function MatchParen(list As List(Of Tok), open As Integer) As Integer
+        Dim depth As Integer = 0
+        For i As Integer = open To list.Count - 1
+            If IsSym(list(i), "(") Then depth += 1
+            If IsSym(list(i), ")") Then
+                depth -= 1
+                If depth = 0 Then Return i
+            End If
+        Next
+        Return -1
+    End Function
+
+    ' The tokens between "(" at open and its ")" at close, split at top-level commas.
+    Private Shared Function SplitArgs(list As List(Of Tok), open As Integer, close As Integer) As List(Of List(Of Tok))
+        Dim args As New List(Of List(Of Tok))()
+        Dim cur As New List(Of Tok)()
+        Dim depth As Integer = 0
+        For i As Integer = open + 1 To close - 1
+            Dim t As Tok = list(i)
+            If IsSym(t, "(") Then depth += 1
+            If IsSym(t, ")") Then depth -= 1
+            If depth = 0 AndAlso IsSym(t, ",") Then
+                args.Add(cur)
+                cur = New List(Of Tok)()
+            Else
+                cur.Add(t)
+            End If
+        Next
+        args.Add(cur)
+        Return args
+    End Function
+
+    ' ---------------------------------------------------------------- passes
+
+    Private Function TranslateTokens(source As List(Of Tok)) As String
+        Dim list As New List(Of Tok)(source)
+        StripPrefixesAndHints(list)
+        If IsWord(At(list, NextSig(list, 0)), "CREATE") AndAlso IsWord(At(list, NextSig(list, NextSig(list, 0) + 1)), "TABLE") Then
+            CreateTable(list)
+        End If
+        RewriteFunctions(list)
+        RewriteTop(list)
+        Dim sb As New StringBuilder()
+        For Each t As Tok In list
+            If t.Kind = TK.Quoted Then
+                sb.Append(""""c).Append(FoldName(IdentName(t)).Replace("""", """""")).Append(""""c)
+            Else
+                sb.Append(t.Text)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
+
+    ' db.dbo.x, db..x and dbo.x lose their prefixes; WITH (NOLOCK) and (NOLOCK) go; GETDATE() and ISNULL
+    ' become PostgreSQL's; DELETE gets its FROM and INSERT its INTO.
+    Private Shared Sub StripPrefixesAndHints(list As List(Of Tok))
+        Dim i As Integer = 0
+        While i < list.Count
+            Dim t As Tok = list(i)
+            Dim named As Boolean = t.Kind = TK.Word OrElse t.Kind = TK.Quoted
+            Dim prevIsDot As Boolean = i > 0 AndAlso IsSym(list(i - 1), ".")
+            If named AndAlso Not prevIsDot AndAlso IsSym(At(list, i + 1), ".") AndAlso IsName(At(list, i + 2), "dbo") AndAlso IsSym(At(list, i + 3), ".") Then
+                list.RemoveRange(i, 4)
+                Continue While
+            End If
+            If named AndAlso Not prevIsDot AndAlso IsSym(At(list, i + 1), ".") AndAlso IsSym(At(list, i + 2), ".") Then
+                list.RemoveRange(i, 3)
+                Continue While
+            End If
+            If Not prevIsDot AndAlso IsName(t, "dbo") AndAlso IsSym(At(list, i + 1), ".") Then
+                list.RemoveRange(i, 2)
+                Continue While
+            End If
+            If IsWord(t, "WITH") OrElse IsSym(t, "(") Then
+                Dim open As Integer = If(IsSym(t, "("), i, NextSig(list, i + 1))
+                Dim hint As Integer = NextSig(list, open + 1)
+                Dim close As Integer = NextSig(list, hint + 1)
+                If open > 0 AndAlso IsSym(At(list, open), "(") AndAlso IsWord(At(list, hint), "NOLOCK") AndAlso IsSym(At(list, close), ")") Then
+                    list.RemoveRange(i, close - i + 1)
+                    list.Insert(i, New Tok(TK.Space, " "))
+                    Continue While
+                End If
+            End If
+            If IsWord(t, "GETDATE") AndAlso Not prevIsDot Then
+                Dim open As Integer = NextSig(list, i + 1)
+                Dim close As Integer = NextSig(list, open + 1)
+                If IsSym(At(list, open), "(") AndAlso IsSym(At(list, close), ")") Then
+                    list.RemoveRange(i, close - i + 1)
+                    list.Insert(i, New Tok(TK.Raw, "LOCALTIMESTAMP(3)"))
+                End If
+            ElseIf IsWord(t, "ISNULL") AndAlso IsSym(At(list, NextSig(list, i + 1)), "(") Then
+                list(i) = New Tok(TK.Word, "COALESCE")
+            ElseIf IsWord(t, "DELETE") AndAlso Not IsWord(At(list, NextSig(list, i + 1)), "FROM", "TOP") Then
+                list.Insert(i + 1, New Tok(TK.Raw, " FROM"))
+            ElseIf IsWord(t, "INSERT") AndAlso Not IsWord(At(list, NextSig(list, i + 1)), "INTO") Then
+                list.Insert(i + 1, New Tok(TK.Raw, " INTO"))
+            End If
+            i += 1
+        End While
+    End Sub
+
+    Private Function Render(tokens As List(Of Tok)) As String
+        Return "(" & TranslateTokens(tokens).Trim() & ")"
+    End Function
+
+    ' CONVERT, CAST, DATEDIFF and DATEADD, with their arguments translated first.
+    Private Sub RewriteFunctions(list As List(Of Tok))
+        Dim i As Integer = 0
+        While i < list.Count
+            Dim t As Tok = list(i)
+            Dim open As Integer = NextSig(list, i + 1)
+            If IsWord(t, "CONVERT", "CAST", "DATEDIFF", "DATEADD") AndAlso IsSym(At(list, open), "(") AndAlso Not (i > 0 AndAlso IsSym(list(i - 1), ".")) Then
+                Dim close As Integer = MatchParen(list, open)
+                If close < 0 Then Exit While
+                Dim args As List(Of List(Of Tok)) = SplitArgs(list, open, close)
+                Dim text As String = Nothing
+                Select Case t.Text.ToUpperInvariant()
+                    Case "CONVERT" : If args.Count >= 2 Then text = ConvertCall(args)
+                    Case "CAST" : text = CastCall(list, open, close)
+                    Case "DATEDIFF" : If args.Count = 3 Then text = DateDiffCall(TypeText(args(0)).ToLowerInvariant(), Render(args(1)), Render(args(2)))
+                    Case "DATEADD" : If args.Count = 3 Then text = DateAddCall(TypeText(args(0)).ToLowerInvariant(), Render(args(1)), Render(args(2)))
+                End Select
+                If text IsNot Nothing Then
+                    list.RemoveRange(i, close - i + 1)
+                    list.Insert(i, New Tok(TK.Raw, text))
+                End If
+            End If
+            i += 1
+        End While
+    End Sub
+
+    Private Shared Function TypeText(tokens As List(Of Tok)) As String
+        Dim sb As New StringBuilder()
+        For Each t As Tok In tokens
+            If t.Kind <> TK.Space Then sb.Append(If(t.Kind = TK.Quoted, IdentName(t), t.Text))
+        Next
+        Return sb.ToString()
+    End Function
+
+    ' A T-SQL type name as PostgreSQL's.
+    Public Shared Function MapType(tsqlType As String) As String
+        Dim s As String = tsqlType.Trim().ToLowerInvariant()
+        Dim baseName As String = s
+        Dim args As String = ""
+        Dim p As Integer = s.IndexOf("("c)
+        If p >= 0 Then
+            baseName = s.Substring(0, p).Trim()
+            args = s.Substring(p)
+        End If
+        Select Case baseName
+            Case "int", "integer" : Return "integer"
+            Case "bigint" : Return "bigint"
+            Case "smallint", "tinyint" : Return "smallint"
+            Case "bit" : Return "boolean"
+            Case "decimal", "numeric" : Return "numeric" & args
+            Case "money" : Return "numeric(19,4)"
+            Case "smallmoney" : Return "numeric(10,4)"
+            Case "float" : Return "double precision"
+            Case "real" : Return "real"
+            Case "datetime", "datetime2", "smalldatetime" : Return "timestamp(3)"
+            Case "date" : Return "date"
+            Case "time" : Return "time"
+            Case "char", "nchar" : Return "char" & args
+            Case "varchar", "nvarchar", "sysname"
+                Return If(args = "" OrElse args.Contains("max"), "varchar", "varchar" & args)
+            Case "text", "ntext" : Return "text"
+            Case "image", "varbinary", "binary" : Return "bytea"
+            Case "uniqueidentifier" : Return "uuid"
+            Case Else : Return tsqlType
+        End Select
+    End Function
+
+    ' The to_char pattern of a CONVERT style for dates.
+    Private Shared Function DateStyle(style As Integer) As String
+        Select Case style
+            Case 120, 20 : Return "YYYY-MM-DD HH24:MI:SS"
+            Case 121, 21 : Return "YYYY-MM-DD HH24:MI:SS.MS"
+            Case 126 : Return "YYYY-MM-DD""T""HH24:MI:SS.MS"
+            Case 23 : Return "YYYY-MM-DD"
+            Case 112 : Return "YYYYMMDD"
+            Case 111 : Return "YYYY/MM/DD"
+            Case 102 : Return "YYYY.MM.DD"
+            Case 101 : Return "MM/DD/YYYY"
+            Case 103 : Return "DD/MM/YYYY"
+            Case 108, 8, 24 : Return "HH24:MI:SS"
+            Case 114 : Return "HH24:MI:SS:MS"
+            Case Else : Return Nothing
+        End Select
+    End Function
+
+    Private Function ConvertCall(args As List(Of List(Of Tok))) As String
+        Dim tsqlType As String = TypeText(args(0))
+        Dim value As String = Render(args(1))
+        Dim pgType As String = MapType(tsqlType)
+        If args.Count >= 3 AndAlso pgType.StartsWith("varchar") OrElse args.Count >= 3 AndAlso pgType.StartsWith("char") Then
+            Dim style As Integer
+            If Integer.TryParse(TypeText(args(2)), style) AndAlso DateStyle(style) IsNot Nothing Then
+                Dim text As String = "to_char(" & value & "::timestamp, '" & DateStyle(style).Replace("'", "''") & "')"
+                Dim p As Integer = pgType.IndexOf("("c)
+                If p > 0 Then text = "left(" & text & ", " & pgType.Substring(p + 1).TrimEnd(")"c) & ")"
+                Return text
+            End If
+        End If
+        Return "CAST(" & value & " AS " & pgType & ")"
+    End Function
+
+    ' CAST(x AS type): the type after the last top-level AS is mapped.
+    Private Function CastCall(list As List(Of Tok), open As Integer, close As Integer) As String
+        Dim depth As Integer = 0
+        Dim asAt As Integer = -1
+        For i As Integer = open + 1 To close - 1
+            If IsSym(list(i), "(") Then depth += 1
+            If IsSym(list(i), ")") Then depth -= 1
+            If depth = 0 AndAlso IsWord(list(i), "AS") Then asAt = i
+        Next
+        If asAt < 0 Then Return Nothing
+        Dim value As List(Of Tok) = list.GetRange(open + 1, asAt - open - 1)
+        Dim tsqlType As List(Of Tok) = list.GetRange(asAt + 1, close - asAt - 1)
+        Return "CAST(" & Render(value) & " AS " & MapType(TypeText(tsqlType)) & ")"
+    End Function
+
+    Private Shared Function DatePart(part As String) As String
+        Select Case part
+            Case "year", "yy", "yyyy" : Return "year"
+            Case "quarter", "qq", "q" : Return "quarter"
+            Case "month", "mm", "m" : Return "month"
+            Case "week", "wk", "ww" : Return "week"
+            Case "day", "dd", "d", "dayofyear", "dy", "y", "weekday", "dw", "w" : Return "day"
+            Case "hour", "hh" : Return "hour"
+            Case "minute", "mi", "n" : Return "minute"
+            Case "second", "ss", "s" : Return "second"
+            Case "millisecond", "ms" : Return "millisecond"
+            Case Else : Throw New FormatException("'" & part & "' is not a recognized datediff/dateadd option.")
+        End Select
+    End Function
+
+    ' DATEDIFF counts the boundaries of the part crossed between the two values, as T-SQL does.
+    Private Shared Function DateDiffCall(part As String, a As String, b As String) As String
+        Dim ta As String = a & "::timestamp"
+        Dim tb As String = b & "::timestamp"
+        Select Case DatePart(part)
+            Case "year" : Return "CAST(extract(year from " & tb & ") - extract(year from " & ta & ") AS integer)"
+            Case "quarter" : Return "CAST((extract(year from " & tb & ") - extract(year from " & ta & ")) * 4 + extract(quarter from " & tb & ") - extract(quarter from " & ta & ") AS integer)"
+            Case "month" : Return "CAST((extract(year from " & tb & ") - extract(year from " & ta & ")) * 12 + extract(month from " & tb & ") - extract(month from " & ta & ") AS integer)"
+            Case "week" : Return "CAST(floor((" & b & "::date - date '1899-12-31') / 7.0) - floor((" & a & "::date - date '1899-12-31') / 7.0) AS integer)"
+            Case "day" : Return "(" & b & "::date - " & a & "::date)"
+            Case "hour" : Return "CAST(floor(extract(epoch from " & tb & ") / 3600) - floor(extract(epoch from " & ta & ") / 3600) AS integer)"
+            Case "minute" : Return "CAST(floor(extract(epoch from " & tb & ") / 60) - floor(extract(epoch from " & ta & ") / 60) AS integer)"
+            Case "second" : Return "CAST(floor(extract(epoch from " & tb & ")) - floor(extract(epoch from " & ta & ")) AS integer)"
+            Case Else : Return "CAST(floor(extract(epoch from " & tb & ") * 1000) - floor(extract(epoch from " & ta & ") * 1000) AS integer)"
+        End Select
+    End Function
+
+    Private Shared Function DateAddCall(part As String, n As String, d As String) As String
+        Dim unit As String
+        Select Case DatePart(part)
+            Case "year" : unit = "1 year"
+            Case "quarter" : unit = "3 month"
+            Case "month" : unit = "1 month"
+            Case "week" : unit = "7 day"
+            Case "day" : unit = "1 day"
+            Case "hour" : unit = "1 hour"
+            Case "minute" : unit = "1 minute"
+            Case "second" : unit = "1 second"
+            Case Else : unit = "1 millisecond"
+        End Select
+        Return "(" & d & "::timestamp + " & n & " * interval '" & unit & "')"
+    End Function
+
+    ' SELECT [DISTINCT] TOP n ... becomes SELECT [DISTINCT] ... LIMIT n at the end of that SELECT; a
+    ' SELECT that is one part of a UNION is put in parentheses with its LIMIT.
+    Private Shared Sub RewriteTop(list As List(Of Tok))
+        For i As Integer = list.Count - 1 To 0 Step -1
+            If Not IsWord(list(i), "SELECT") Then Continue For
+            Dim topAt As Integer = NextSig(list, i + 1)
+            If IsWord(At(list, topAt), "DISTINCT", "ALL") Then topAt = NextSig(list, topAt + 1)
+            If Not IsWord(At(list, topAt), "TOP") Then Continue For
+            Dim countAt As Integer = NextSig(list, topAt + 1)
+            Dim countEnd As Integer
+            Dim count As String
+            If IsSym(At(list, countAt), "(") Then
+                countEnd = MatchParen(list, countAt)
+                If countEnd < 0 Then Continue For
+                count = TypeText(list.GetRange(countAt, countEnd - countAt + 1))
+            ElseIf At(list, countAt) IsNot Nothing AndAlso list(countAt).Kind = TK.Num Then
+                countEnd = countAt
+                count = list(countAt).Text
+            Else
+                Continue For
+            End If
+            list.RemoveRange(topAt, countEnd - topAt + 1)
+            Dim depth As Integer = 0
+            Dim e As Integer = topAt
+            Dim inUnion As Boolean = False
+            While e < list.Count
+                If IsSym(list(e), "(") Then depth += 1
+                If IsSym(list(e), ")") Then
+                    If depth = 0 Then Exit While
+                    depth -= 1
+                End If
+                If depth = 0 AndAlso IsWord(list(e), "UNION", "EXCEPT", "INTERSECT") Then
+                    inUnion = True
+                    Exit While
+                End If
+                e += 1
+            End While
+            Dim before As Integer = i - 1
+            While before >= 0 AndAlso list(before).Kind = TK.Space : before -= 1 : End While
+            If before >= 0 AndAlso IsWord(list(before), "UNION", "ALL", "EXCEPT", "INTERSECT") Then inUnion = True
+            list.Insert(e, New Tok(TK.Raw, " LIMIT " & count & If(inUnion, ") ", " ")))
+            If inUnion Then list.Insert(i, New Tok(TK.Raw, "("))
+        Next
+    End Sub
+
+    ' CREATE TABLE: each column's T-SQL type becomes PostgreSQL's, IDENTITY(1,1) an identity column,
+    ' CLUSTERED/NONCLUSTERED and ON [PRIMARY] go.
+    Private Shared Sub CreateTable(list As List(Of Tok))
+        Dim open As Integer = -1
+        For k As Integer = 0 To list.Count - 1
+            If IsSym(list(k), "(") Then open = k : Exit For
+        Next
+        If open < 0 Then Return
+        Dim close As Integer = MatchParen(list, open)
+        If close < 0 Then Return
+        list.RemoveRange(close + 1, list.Count - close - 1)
+        Dim defs As List(Of List(Of Tok)) = SplitArgs(list, open, close)
+        Dim out As New List(Of Tok)()
+        For d As Integer = 0 To defs.Count - 1
+            Dim def As List(Of Tok) = defs(d).Where(Function(t) Not IsWord(t, "CLUSTERED", "NONCLUSTERED")).ToList()
+            If d > 0 Then out.Add(New Tok(TK.Sym, ","))
+            Dim nameAt As Integer = NextSig(def, 0)
+            If IsWord(At(def, nameAt), "CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK") Then
+                out.AddRange(def)
+                Continue For
+            End If
+            Dim typeAt As Integer = NextSig(def, nameAt + 1)
+            Dim typeEnd As Integer = typeAt
+            Dim argsAt As Integer = NextSig(def, typeAt + 1)
+            If IsSym(At(def, argsAt), "(") Then typeEnd = MatchParen(def, argsAt)
+            out.AddRange(def.GetRange(0, typeAt))
+            out.Add(New Tok(TK.Raw, MapType(TypeText(def.GetRange(typeAt, typeEnd - typeAt + 1)))))
+            Dim k2 As Integer = typeEnd + 1
+            While k2 < def.Count
+                If IsWord(def(k2), "IDENTITY") Then
+                    Dim p As Integer = NextSig(def, k2 + 1)
+                    If IsSym(At(def, p), "(") Then k2 = MatchParen(def, p)
+                    out.Add(New Tok(TK.Raw, "GENERATED BY DEFAULT AS IDENTITY"))
+                Else
+                    out.Add(def(k2))
+                End If
+                k2 += 1
+            End While
+        Next
+        list.RemoveRange(open + 1, close - open - 1)
+        list.InsertRange(open + 1, out)
+    End Sub
+
+End Class
