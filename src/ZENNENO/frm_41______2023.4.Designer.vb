@@ -18,7 +18,7 @@ Partial Class frm_41_퀵심부름_2023
     Friend WithEvents DeliveryRadio As RadioButton
     Friend WithEvents UrgentRadio As RadioButton
     Friend WithEvents HistoryGrid As DataGridView
-    Friend WithEvents OrderGrid As DataGridView
+    Friend OrderGrid As DataGridView
     Friend WithEvents NameColumn3 As DataGridViewTextBoxColumn
     Friend WithEvents QuantityColumn As DataGridViewTextBoxColumn
     Friend WithEvents PriceColumn As DataGridViewTextBoxColumn

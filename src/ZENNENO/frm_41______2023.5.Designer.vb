@@ -7,7 +7,7 @@ Partial Class frm_41_퀵심부름_2023
     Friend WithEvents DropoffAddressBox As TextBoxHint
     Friend WithEvents DropoffPhoneBox As TextBoxHint
     Friend WithEvents PickupPhoneBox As TextBoxHint
-    Friend WithEvents CanvasPanel As System.Windows.Forms.Panel
+    Friend CanvasPanel As System.Windows.Forms.Panel
     Friend WithEvents StoreSelectCloseButton As System.Windows.Forms.Button
     Friend WithEvents Caption2 As System.Windows.Forms.Label
     Friend WithEvents StoreSearchBox As System.Windows.Forms.TextBox

@@ -1,0 +1,671 @@
+' Members that the code of frm_41_퀵심부름_2023 uses under other names: each one-line-purpose accessor
+' below points a name at the control or field it stands for, and the fields below are the ones that stand nowhere else.
+Namespace ZENNENO
+Partial Public Class frm_41_퀵심부름_2023
+
+    Friend Function get_OrderGrid() As DataGridView
+        Return OrderGrid
+    End Function
+
+    Friend Property GetNoteBox As TextBoxHint
+        Get
+            Return NoteBox
+        End Get
+        Set(value As TextBoxHint)
+            NoteBox = value
+        End Set
+    End Property
+
+    Friend Property GetCanvasPanel As System.Windows.Forms.Panel
+        Get
+            Return CanvasPanel
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            CanvasPanel = value
+        End Set
+    End Property
+
+    Friend Property GetPreviewBrowser As WebBrowser
+        Get
+            Return PreviewBrowser
+        End Get
+        Set(value As WebBrowser)
+            PreviewBrowser = value
+        End Set
+    End Property
+
+    Friend Property GetSearchBox As TextBoxHint
+        Get
+            Return SearchBox
+        End Get
+        Set(value As TextBoxHint)
+            SearchBox = value
+        End Set
+    End Property
+
+    Friend Function get_CanvasPanel() As System.Windows.Forms.Panel
+        Return CanvasPanel
+    End Function
+
+    Friend Property GetHeaderPanel2 As Panel
+        Get
+            Return HeaderPanel2
+        End Get
+        Set(value As Panel)
+            HeaderPanel2 = value
+        End Set
+    End Property
+
+    Friend Property GetContentPanel As Panel
+        Get
+            Return ContentPanel
+        End Get
+        Set(value As Panel)
+            ContentPanel = value
+        End Set
+    End Property
+
+    Friend Property GetSidePanel As Panel
+        Get
+            Return SidePanel
+        End Get
+        Set(value As Panel)
+            SidePanel = value
+        End Set
+    End Property
+
+    Friend Property GetFooterPanel As Panel
+        Get
+            Return FooterPanel
+        End Get
+        Set(value As Panel)
+            FooterPanel = value
+        End Set
+    End Property
+
+    Friend Property GetCloseButton2 As System.Windows.Forms.Button
+        Get
+            Return CloseButton2
+        End Get
+        Set(value As System.Windows.Forms.Button)
+            CloseButton2 = value
+        End Set
+    End Property
+
+    Friend Property GetItemsGrid2 As System.Windows.Forms.DataGridView
+        Get
+            Return PickupDropoffAllGrid
+        End Get
+        Set(value As System.Windows.Forms.DataGridView)
+            PickupDropoffAllGrid = value
+        End Set
+    End Property
+
+    Friend Property GetResultsGrid As System.Windows.Forms.DataGridView
+        Get
+            Return PickupDropoffGrid
+        End Get
+        Set(value As System.Windows.Forms.DataGridView)
+            PickupDropoffGrid = value
+        End Set
+    End Property
+
+    Friend Property GetInputTextBox01 As System.Windows.Forms.TextBox
+        Get
+            Return CustomerMobileTextBox
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            CustomerMobileTextBox = value
+        End Set
+    End Property
+
+    Friend Property GetInputTextBox02 As System.Windows.Forms.TextBox
+        Get
+            Return CustomerLandlineBox
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            CustomerLandlineBox = value
+        End Set
+    End Property
+
+    Friend Property GetInputTextBox03 As System.Windows.Forms.TextBox
+        Get
+            Return CustomerAddressTextBox
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            CustomerAddressTextBox = value
+        End Set
+    End Property
+
+    Friend Property GetInputTextBox As System.Windows.Forms.TextBox
+        Get
+            Return ExistingCustomerSearchBox
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            ExistingCustomerSearchBox = value
+        End Set
+    End Property
+
+    Friend Function get_SearchTextBox() As System.Windows.Forms.TextBox
+        Return StoreSearchBox
+    End Function
+
+    Friend Property InputTextBox As System.Windows.Forms.TextBox
+        Get
+            Return StoreMobileBox
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            StoreMobileBox = value
+        End Set
+    End Property
+
+    Friend Function get_ContactTextBox() As System.Windows.Forms.TextBox
+        Return StoreLandlineBox
+    End Function
+
+    Friend Property get_DetailTextBox As System.Windows.Forms.TextBox
+        Get
+            Return StoreAddressBox
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            StoreAddressBox = value
+        End Set
+    End Property
+
+    Friend Property get_QuantityTextBox As System.Windows.Forms.TextBox
+        Get
+            Return StoreDetailAddressBox
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            StoreDetailAddressBox = value
+        End Set
+    End Property
+
+    Friend Property get_NameTextBox As System.Windows.Forms.TextBox
+        Get
+            Return StoreCustomerNameBox
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            StoreCustomerNameBox = value
+        End Set
+    End Property
+
+    Friend Property ResultBox As System.Windows.Forms.RichTextBox
+        Get
+            Return StoreAdditionalInfoBox
+        End Get
+        Set(value As System.Windows.Forms.RichTextBox)
+            StoreAdditionalInfoBox = value
+        End Set
+    End Property
+
+    Friend Property DetailBox As System.Windows.Forms.RichTextBox
+        Get
+            Return AdditionalInfoBox
+        End Get
+        Set(value As System.Windows.Forms.RichTextBox)
+            AdditionalInfoBox = value
+        End Set
+    End Property
+
+    Friend Function ContactTextBox() As TextBoxHint
+        Return CustomerDetailAddressBox
+    End Function
+
+    Friend Function get_NoteInput() As TextBoxHint
+        Return txt_Q_출발지_고객명
+    End Function
+
+    Friend Function NoteInput() As TextBoxHint
+        Return txt_Q_출발지_고객명
+    End Function
+
+    Friend Property GetPhoneBox As TextBoxHint
+        Get
+            Return PickupPhoneBox
+        End Get
+        Set(value As TextBoxHint)
+            PickupPhoneBox = value
+        End Set
+    End Property
+
+    Friend Property GetAddressBox As TextBoxHint
+        Get
+            Return PickupAddressBox
+        End Get
+        Set(value As TextBoxHint)
+            PickupAddressBox = value
+        End Set
+    End Property
+
+    Friend Function get_PickupInput() As TextBoxHint
+        Return DropoffCustomerNameBox
+    End Function
+
+    Friend Function PickupInput() As TextBoxHint
+        Return DropoffCustomerNameBox
+    End Function
+
+    Friend Property GetCommentBox As TextBoxHint
+        Get
+            Return DropoffPhoneBox
+        End Get
+        Set(value As TextBoxHint)
+            DropoffPhoneBox = value
+        End Set
+    End Property
+
+    Friend Function get_AddressInput() As TextBoxHint
+        Return DropoffAddressBox
+    End Function
+
+    Friend Function AddressInput() As TextBoxHint
+        Return DropoffAddressBox
+    End Function
+
+    Friend Property GetPreviewBrowser2 As System.Windows.Forms.WebBrowser
+        Get
+            Return SenderMapBrowser
+        End Get
+        Set(value As System.Windows.Forms.WebBrowser)
+            SenderMapBrowser = value
+        End Set
+    End Property
+
+    Friend Property GetDocumentBrowser As System.Windows.Forms.WebBrowser
+        Get
+            Return PickupLocationBrowser
+        End Get
+        Set(value As System.Windows.Forms.WebBrowser)
+            PickupLocationBrowser = value
+        End Set
+    End Property
+
+    Friend Property GetReportBrowser As System.Windows.Forms.WebBrowser
+        Get
+            Return DestinationLocationBrowser
+        End Get
+        Set(value As System.Windows.Forms.WebBrowser)
+            DestinationLocationBrowser = value
+        End Set
+    End Property
+
+    Friend Property CountInput As NumberInputControl.NumberInput
+        Get
+            Return OrderAmountInput
+        End Get
+        Set(value As NumberInputControl.NumberInput)
+            OrderAmountInput = value
+        End Set
+    End Property
+
+    Friend Property QuantityInput2 As NumberInputControl.NumberInput
+        Get
+            Return DeliveryChargeInput
+        End Get
+        Set(value As NumberInputControl.NumberInput)
+            DeliveryChargeInput = value
+        End Set
+    End Property
+
+    Friend Property WeightInput2 As NumberInputControl.NumberInput
+        Get
+            Return CommissionInput
+        End Get
+        Set(value As NumberInputControl.NumberInput)
+            CommissionInput = value
+        End Set
+    End Property
+
+    Friend Property DistanceInput As NumberInputControl.NumberInput
+        Get
+            Return DeliveryFeeInput
+        End Get
+        Set(value As NumberInputControl.NumberInput)
+            DeliveryFeeInput = value
+        End Set
+    End Property
+
+    Friend Property QuantityInput As NumberInputControl.NumberInput
+        Get
+            Return BaseDistanceInput
+        End Get
+        Set(value As NumberInputControl.NumberInput)
+            BaseDistanceInput = value
+        End Set
+    End Property
+
+    Friend Property CountInput2 As NumberInputControl.NumberInput
+        Get
+            Return BaseFeeInput
+        End Get
+        Set(value As NumberInputControl.NumberInput)
+            BaseFeeInput = value
+        End Set
+    End Property
+
+    Friend Property AmountInput As NumberInputControl.NumberInput
+        Get
+            Return ExtraDistanceInput
+        End Get
+        Set(value As NumberInputControl.NumberInput)
+            ExtraDistanceInput = value
+        End Set
+    End Property
+
+    Friend Property WeightInput As NumberInputControl.NumberInput
+        Get
+            Return ExtraFeeInput
+        End Get
+        Set(value As NumberInputControl.NumberInput)
+            ExtraFeeInput = value
+        End Set
+    End Property
+
+    Friend Property GetHintBox As TextBoxHint
+        Get
+            Return AddressSearchBox
+        End Get
+        Set(value As TextBoxHint)
+            AddressSearchBox = value
+        End Set
+    End Property
+
+    Friend Property GetMainTabControl As System.Windows.Forms.TabControl
+        Get
+            Return OrderHistoryTabs
+        End Get
+        Set(value As System.Windows.Forms.TabControl)
+            OrderHistoryTabs = value
+        End Set
+    End Property
+
+    Friend Property GetHeaderPanel As System.Windows.Forms.Panel
+        Get
+            Return ErrandPanel
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            ErrandPanel = value
+        End Set
+    End Property
+
+    Friend Property TitleLabel As System.Windows.Forms.Label
+        Get
+            Return CoordinatesCaption
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            CoordinatesCaption = value
+        End Set
+    End Property
+
+    Friend Property GetNotesRichTextBox As System.Windows.Forms.RichTextBox
+        Get
+            Return RequestNotesBox
+        End Get
+        Set(value As System.Windows.Forms.RichTextBox)
+            RequestNotesBox = value
+        End Set
+    End Property
+
+    Friend Property GetClearButton2 As Button
+        Get
+            Return ClearButton
+        End Get
+        Set(value As Button)
+            ClearButton = value
+        End Set
+    End Property
+
+    Friend Property GetStandardRadio As System.Windows.Forms.RadioButton
+        Get
+            Return PickupCustomerRadio
+        End Get
+        Set(value As System.Windows.Forms.RadioButton)
+            PickupCustomerRadio = value
+        End Set
+    End Property
+
+    Friend Property GetExpressRadio As System.Windows.Forms.RadioButton
+        Get
+            Return DropoffCustomerRadio
+        End Get
+        Set(value As System.Windows.Forms.RadioButton)
+            DropoffCustomerRadio = value
+        End Set
+    End Property
+
+    Friend Property GetPhonePanel As System.Windows.Forms.Panel
+        Get
+            Return PickupCustomerPanel
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            PickupCustomerPanel = value
+        End Set
+    End Property
+
+    Friend Property GetFormPanel As System.Windows.Forms.Panel
+        Get
+            Return DropoffCustomerPanel
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            DropoffCustomerPanel = value
+        End Set
+    End Property
+
+    Friend Property GetListPanel As System.Windows.Forms.Panel
+        Get
+            Return P_심부름_도착_전화번호
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            P_심부름_도착_전화번호 = value
+        End Set
+    End Property
+
+    Friend Property MainPanel As System.Windows.Forms.Panel
+        Get
+            Return DropoffAddressPanel
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            DropoffAddressPanel = value
+        End Set
+    End Property
+
+    Friend Property CloseButton As Button
+        Get
+            Return QuickErrandButton01
+        End Get
+        Set(value As Button)
+            QuickErrandButton01 = value
+        End Set
+    End Property
+
+    Friend Property PrintButton As Button
+        Get
+            Return QuickErrandButton16
+        End Get
+        Set(value As Button)
+            QuickErrandButton16 = value
+        End Set
+    End Property
+
+    Friend Property BackButton2 As Button
+        Get
+            Return QuickErrandButton17
+        End Get
+        Set(value As Button)
+            QuickErrandButton17 = value
+        End Set
+    End Property
+
+    Friend Property ResetButton2 As Button
+        Get
+            Return QuickErrandButton18
+        End Get
+        Set(value As Button)
+            QuickErrandButton18 = value
+        End Set
+    End Property
+
+    Friend Property SubmitButton As Button
+        Get
+            Return QuickErrandButton19
+        End Get
+        Set(value As Button)
+            QuickErrandButton19 = value
+        End Set
+    End Property
+
+    Private GS_GOOGLE_ADD_URL As String = ""
+    Private Const GL_DBServer_NowDateTimeString As String = "GETDATE()"
+    Friend Property GetActionButton02 As Button
+        Get
+            Return QuickErrandButton02
+        End Get
+        Set(value As Button)
+            QuickErrandButton02 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton03 As Button
+        Get
+            Return QuickErrandButton03
+        End Get
+        Set(value As Button)
+            QuickErrandButton03 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton04 As Button
+        Get
+            Return QuickErrandButton04
+        End Get
+        Set(value As Button)
+            QuickErrandButton04 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton05 As Button
+        Get
+            Return QuickErrandButton05
+        End Get
+        Set(value As Button)
+            QuickErrandButton05 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton06 As Button
+        Get
+            Return QuickErrandButton06
+        End Get
+        Set(value As Button)
+            QuickErrandButton06 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton07 As Button
+        Get
+            Return QuickErrandButton07
+        End Get
+        Set(value As Button)
+            QuickErrandButton07 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton08 As Button
+        Get
+            Return QuickErrandButton08
+        End Get
+        Set(value As Button)
+            QuickErrandButton08 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton09 As Button
+        Get
+            Return QuickErrandButton09
+        End Get
+        Set(value As Button)
+            QuickErrandButton09 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton10 As Button
+        Get
+            Return QuickErrandButton10
+        End Get
+        Set(value As Button)
+            QuickErrandButton10 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton11 As Button
+        Get
+            Return QuickErrandButton11
+        End Get
+        Set(value As Button)
+            QuickErrandButton11 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton12 As Button
+        Get
+            Return QuickErrandButton12
+        End Get
+        Set(value As Button)
+            QuickErrandButton12 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton13 As Button
+        Get
+            Return QuickErrandButton13
+        End Get
+        Set(value As Button)
+            QuickErrandButton13 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton14 As Button
+        Get
+            Return QuickErrandButton14
+        End Get
+        Set(value As Button)
+            QuickErrandButton14 = value
+        End Set
+    End Property
+
+    Friend Property GetActionButton15 As Button
+        Get
+            Return QuickErrandButton15
+        End Get
+        Set(value As Button)
+            QuickErrandButton15 = value
+        End Set
+    End Property
+
+    Friend Property GetSearchTextBox As System.Windows.Forms.TextBox
+        Get
+            Return PickupDropoffSearchBox
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            PickupDropoffSearchBox = value
+        End Set
+    End Property
+
+    Friend WithEvents get_ResultGrid As DataGridView
+    Friend WithEvents GetContentPanel2 As Panel
+    Friend WithEvents CancelButton3 As Button
+    Friend SearchTextBox As TextBox
+
+    ''' <summary>The fifth confirmation-target button; it hides the form's HelpButton flag, which this form does not use.</summary>
+    Friend Shadows Property HelpButton As Button
+        Get
+            Return QuickErrandButton20
+        End Get
+        Set(value As Button)
+            QuickErrandButton20 = value
+        End Set
+    End Property
+
+End Class
+End Namespace
