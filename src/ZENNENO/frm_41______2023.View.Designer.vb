@@ -477,103 +477,103 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.OrderGrid = New DataGridView()
         Me.CanvasPanel = New System.Windows.Forms.Panel()
         Me.SuspendLayout()
-        Me.QuickErrandButton01.Name = "QuickErrandButton01"
-        Me.QuickErrandButton01.Text = "QuickErrand"
+        Me.QuickErrandButton01.Name = "소화물_버튼"
+        Me.QuickErrandButton01.Text = "소화물"
         Me.QuickErrandButton01.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton01.Location = New System.Drawing.Point(4, 4)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton01)
-        Me.QuickErrandButton02.Name = "QuickErrandButton02"
-        Me.QuickErrandButton02.Text = "QuickErrand"
+        Me.QuickErrandButton02.Name = "자유경쟁_버튼"
+        Me.QuickErrandButton02.Text = "자유경쟁"
         Me.QuickErrandButton02.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton02.Location = New System.Drawing.Point(83, 4)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton02)
-        Me.QuickErrandButton03.Name = "QuickErrandButton03"
-        Me.QuickErrandButton03.Text = "QuickErrand"
+        Me.QuickErrandButton03.Name = "중화물_버튼"
+        Me.QuickErrandButton03.Text = "중화물"
         Me.QuickErrandButton03.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton03.Location = New System.Drawing.Point(162, 4)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton03)
-        Me.QuickErrandButton04.Name = "QuickErrandButton04"
-        Me.QuickErrandButton04.Text = "QuickErrand"
+        Me.QuickErrandButton04.Name = "담당자_버튼"
+        Me.QuickErrandButton04.Text = "담당자"
         Me.QuickErrandButton04.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton04.Location = New System.Drawing.Point(241, 4)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton04)
-        Me.QuickErrandButton05.Name = "QuickErrandButton05"
-        Me.QuickErrandButton05.Text = "QuickErrand"
+        Me.QuickErrandButton05.Name = "합짐_버튼"
+        Me.QuickErrandButton05.Text = "합짐"
         Me.QuickErrandButton05.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton05.Location = New System.Drawing.Point(320, 4)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton05)
-        Me.QuickErrandButton06.Name = "QuickErrandButton06"
-        Me.QuickErrandButton06.Text = "QuickErrand"
+        Me.QuickErrandButton06.Name = "당일배차_버튼"
+        Me.QuickErrandButton06.Text = "당일배차"
         Me.QuickErrandButton06.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton06.Location = New System.Drawing.Point(4, 38)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton06)
-        Me.QuickErrandButton07.Name = "QuickErrandButton07"
-        Me.QuickErrandButton07.Text = "QuickErrand"
+        Me.QuickErrandButton07.Name = "손화물_버튼"
+        Me.QuickErrandButton07.Text = "손화물"
         Me.QuickErrandButton07.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton07.Location = New System.Drawing.Point(83, 38)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton07)
-        Me.QuickErrandButton08.Name = "QuickErrandButton08"
-        Me.QuickErrandButton08.Text = "QuickErrand"
+        Me.QuickErrandButton08.Name = "출발지상호_버튼"
+        Me.QuickErrandButton08.Text = "출발지상호"
         Me.QuickErrandButton08.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton08.Location = New System.Drawing.Point(162, 38)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton08)
-        Me.QuickErrandButton09.Name = "QuickErrandButton09"
-        Me.QuickErrandButton09.Text = "QuickErrand"
+        Me.QuickErrandButton09.Name = "편도_버튼"
+        Me.QuickErrandButton09.Text = "편도"
         Me.QuickErrandButton09.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton09.Location = New System.Drawing.Point(241, 38)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton09)
-        Me.QuickErrandButton10.Name = "QuickErrandButton10"
-        Me.QuickErrandButton10.Text = "QuickErrand"
+        Me.QuickErrandButton10.Name = "지정배차_버튼"
+        Me.QuickErrandButton10.Text = "지정배차"
         Me.QuickErrandButton10.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton10.Location = New System.Drawing.Point(320, 38)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton10)
-        Me.QuickErrandButton11.Name = "QuickErrandButton11"
-        Me.QuickErrandButton11.Text = "QuickErrand"
+        Me.QuickErrandButton11.Name = "대형화물_버튼"
+        Me.QuickErrandButton11.Text = "대형화물"
         Me.QuickErrandButton11.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton11.Location = New System.Drawing.Point(4, 72)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton11)
-        Me.QuickErrandButton12.Name = "QuickErrandButton12"
-        Me.QuickErrandButton12.Text = "QuickErrand"
+        Me.QuickErrandButton12.Name = "인수자_버튼"
+        Me.QuickErrandButton12.Text = "인수자"
         Me.QuickErrandButton12.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton12.Location = New System.Drawing.Point(83, 72)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton12)
-        Me.QuickErrandButton13.Name = "QuickErrandButton13"
-        Me.QuickErrandButton13.Text = "QuickErrand"
+        Me.QuickErrandButton13.Name = "왕복_버튼"
+        Me.QuickErrandButton13.Text = "왕복"
         Me.QuickErrandButton13.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton13.Location = New System.Drawing.Point(162, 72)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton13)
-        Me.QuickErrandButton14.Name = "QuickErrandButton14"
-        Me.QuickErrandButton14.Text = "QuickErrand"
+        Me.QuickErrandButton14.Name = "직접배차_버튼"
+        Me.QuickErrandButton14.Text = "직접배차"
         Me.QuickErrandButton14.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton14.Location = New System.Drawing.Point(241, 72)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton14)
-        Me.QuickErrandButton15.Name = "QuickErrandButton15"
-        Me.QuickErrandButton15.Text = "QuickErrand"
+        Me.QuickErrandButton15.Name = "화물전달_버튼"
+        Me.QuickErrandButton15.Text = "화물전달"
         Me.QuickErrandButton15.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton15.Location = New System.Drawing.Point(320, 72)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton15)
-        Me.QuickErrandButton16.Name = "QuickErrandButton16"
-        Me.QuickErrandButton16.Text = "QuickErrand"
+        Me.QuickErrandButton16.Name = "지입차사용_버튼"
+        Me.QuickErrandButton16.Text = "지입차사용"
         Me.QuickErrandButton16.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton16.Location = New System.Drawing.Point(4, 106)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton16)
-        Me.QuickErrandButton17.Name = "QuickErrandButton17"
-        Me.QuickErrandButton17.Text = "QuickErrand"
+        Me.QuickErrandButton17.Name = "경유_버튼"
+        Me.QuickErrandButton17.Text = "경유"
         Me.QuickErrandButton17.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton17.Location = New System.Drawing.Point(83, 106)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton17)
-        Me.QuickErrandButton18.Name = "QuickErrandButton18"
-        Me.QuickErrandButton18.Text = "QuickErrand"
+        Me.QuickErrandButton18.Name = "순회배송_버튼"
+        Me.QuickErrandButton18.Text = "순회배송"
         Me.QuickErrandButton18.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton18.Location = New System.Drawing.Point(162, 106)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton18)
-        Me.QuickErrandButton19.Name = "QuickErrandButton19"
-        Me.QuickErrandButton19.Text = "QuickErrand"
+        Me.QuickErrandButton19.Name = "통화_버튼"
+        Me.QuickErrandButton19.Text = "통화"
         Me.QuickErrandButton19.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton19.Location = New System.Drawing.Point(241, 106)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton19)
-        Me.QuickErrandButton20.Name = "QuickErrandButton20"
-        Me.QuickErrandButton20.Text = "QuickErrand"
+        Me.QuickErrandButton20.Name = "출발지전화_버튼"
+        Me.QuickErrandButton20.Text = "출발지전화"
         Me.QuickErrandButton20.Size = New System.Drawing.Size(75, 30)
         Me.QuickErrandButton20.Location = New System.Drawing.Point(320, 106)
         Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton20)
@@ -1452,7 +1452,7 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.OrderHistoryTabs.Location = New System.Drawing.Point(4, 4)
         Me.OrderHistoryTabs.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Controls.Add(Me.OrderHistoryTabs)
-        Me.ErrandTab.Name = "ErrandTab"
+        Me.ErrandTab.Name = "tb_39"
         Me.ErrandTab.Text = "ErrandTab"
         Me.ErrandPanel.Name = "ErrandPanel"
         Me.ErrandPanel.Size = New System.Drawing.Size(1220, 8058)
@@ -2591,6 +2591,80 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.OrderHistoryTabs.TabPages.Add(Me.ErrandTab)
         Me.OrderHistoryTabs.TabPages.Add(Me.TabPage1)
         Me.OrderHistoryTabs.TabPages.Add(Me.TabPage2)
+        AddHandler Me.QuickErrandButton15.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.QuickErrandButton01.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.QuickErrandButton03.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.QuickErrandButton07.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.QuickErrandButton11.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.QuickErrandButton14.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.QuickErrandButton10.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.QuickErrandButton02.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.QuickErrandButton16.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.QuickErrandButton06.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.QuickErrandButton13.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.QuickErrandButton09.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.QuickErrandButton17.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.QuickErrandButton05.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.QuickErrandButton18.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.QuickErrandButton12.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.QuickErrandButton08.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.QuickErrandButton04.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.QuickErrandButton20.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.QuickErrandButton19.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.CustomerMobileTextBox.LostFocus, AddressOf Q_검색단어_LostFocus
+        AddHandler Me.CustomerMobileTextBox.KeyUp, AddressOf OnCustomerKeyUp
+        AddHandler Me.ExistingCustomerSearchBox.KeyPress, AddressOf OnStartAddressKeyPress
+        AddHandler Me.ExistingCustomerSearchBox.KeyUp, AddressOf OnStartAddressKeyUp
+        AddHandler Me.PickupDropoffAllGrid.CellMouseUp, AddressOf OnRouteCellMouseUp
+        AddHandler Me.PickupDropoffAllGrid.CellMouseDown, AddressOf OnRouteCellMouseDown
+        AddHandler Me.CustomerLandlineBox.KeyPress, AddressOf OnDestinationKeyPress
+        AddHandler Me.PickupAddressBox.KeyPress, AddressOf OnPickupKeyPress
+        AddHandler Me.DropoffAddressBox.KeyPress, AddressOf DepartureKeyPress
+        AddHandler Me.OrderAmountInput.KeyUp, AddressOf RecalculateTotal
+        AddHandler Me.DeliveryChargeInput.KeyUp, AddressOf RecalculateTotal
+        AddHandler Me.CommissionInput.KeyUp, AddressOf RecalculateTotal
+        AddHandler Me.SearchBox.KeyPress, AddressOf ArrivalKeyPress
+        AddHandler Me.PickupCustomerRadio.CheckedChanged, AddressOf OnDepartureTabChecked
+        AddHandler Me.DropoffCustomerRadio.CheckedChanged, AddressOf OnArrivalTabChecked
+        AddHandler Me.PickupDropoffAllRadio.CheckedChanged, AddressOf OnAllTabChecked
+        AddHandler Me.PickupExistingCustomerSearchButton.Click, AddressOf OnDepartureTabLoad
+        AddHandler Me.DropoffExistingCustomerSearchButton.Click, AddressOf OnArrivalTabLoad
+        AddHandler Me.SelectConfirmButton.Click, AddressOf CopySelectedAndHide
+        AddHandler Me.CustomerInfoSaveButton.Click, AddressOf OnSaveCustomerClick
+        AddHandler Me.OrderGrid.CellMouseDoubleClick, AddressOf 퀵심부름_Q_자료선택_고객검색_CellContentDoubleClick
+        AddHandler Me.SwapPickupDropoffButton.Click, AddressOf SwapRoutePoints
+        AddHandler Me.StoreMobileBox.KeyUp, AddressOf OnSearchKeyUp
+        AddHandler Me.NewInputButton.Click, AddressOf OnClearInputClick
+        AddHandler Me.SameAsPickupButton.Click, AddressOf SyncAddressLabels
+        AddHandler Me.SaveDistanceFeeButton.Click, AddressOf OnSaveRateClick
+        AddHandler Me.FormClosed, AddressOf HideOnFormClosed
+        AddHandler Me.FormClosing, AddressOf CancelCloseAndHide
+        AddHandler Me.Load, AddressOf InitializeOnLoad
+        AddHandler Me.txt_Q_출발지_고객명.KeyPress, AddressOf OnPhoneKeyPress
+        AddHandler Me.PickupPhoneBox.Enter, AddressOf HighlightInputsOnEnter
+        AddHandler Me.PickupPhoneBox.Leave, AddressOf ClearPhoneHighlights
+        AddHandler Me.txt_Q_출발지_고객명.Enter, AddressOf HighlightPhoneOnEnter
+        AddHandler Me.DropoffCustomerNameBox.Enter, AddressOf HighlightAddressOnEnter
+        AddHandler Me.DropoffPhoneBox.Enter, AddressOf HighlightTimeOnEnter
+        AddHandler Me.DropoffPhoneBox.Leave, AddressOf ClearWaypointHighlights
+        AddHandler Me.PickupAddressBox.Enter, AddressOf HighlightPriceOnEnter
+        AddHandler Me.PickupAddressBox.Leave, AddressOf ClearHighlightPrice
+        AddHandler Me.DropoffAddressBox.Enter, AddressOf HighlightMemoOnEnter
+        AddHandler Me.DropoffAddressBox.Leave, AddressOf ClearHighlightMemo
+        AddHandler Me.NoteBox.Enter, AddressOf HighlightNoteOnEnter
+        AddHandler Me.NoteBox.Leave, AddressOf ClearHighlightName
+        AddHandler Me.SearchBox.Enter, AddressOf HighlightFieldsOnEnter
+        AddHandler Me.SearchBox.Leave, AddressOf ResetFieldHighlights
+        AddHandler Me.OrderHistoryTabs.SelectedIndexChanged, AddressOf OnSearchModeChanged
+        AddHandler Me.UpButton.Click, AddressOf MoveBoxUp
+        AddHandler Me.DownButton.Click, AddressOf MoveBoxDown
+        AddHandler Me.SearchCloseButton.Click, AddressOf HideSearchPanel
+        AddHandler Me.SelectCloseButton.Click, AddressOf HideDetailPanel
+        AddHandler Me.get_ResultGrid.CellMouseClick, AddressOf OnSearchGridCellClick
+        AddHandler Me.RegisterCallButton.Click, AddressOf OnRegisterCallClick
+        AddHandler Me.PlaceOrderButton.Click, AddressOf OnRegisterOrderClick
+        AddHandler Me.Btn_신규고객등록.Click, AddressOf OnNewRegistrationClick
+        AddHandler Me.AddCustomerButton.Click, AddressOf OnAddCustomerClick
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1280, 900)
