@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_06_이동정산_입출내역
     Inherits System.Windows.Forms.Form
 
@@ -888,7 +888,6 @@ Partial Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private _components As System.ComponentModel.IContainer
     Friend WithEvents SearchButton As System.Windows.Forms.Button
     Friend WithEvents StartMaskBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents EndMaskBox As System.Windows.Forms.MaskedTextBox

@@ -5,27 +5,6 @@ Namespace ZENNENO
 Partial Public Class Frm_06_이동정산_입출내역
     Inherits Form
 
-    Friend WithEvents DealerNameColumn As DataGridViewTextBoxColumn
-    Friend WithEvents DriverNameColumn As DataGridViewTextBoxColumn
-    Friend WithEvents ShopNameColumn As DataGridViewTextBoxColumn
-    Friend WithEvents WithdrawalTypeColumn As DataGridViewTextBoxColumn
-    Friend WithEvents WithdrawalDirectionColumn As DataGridViewTextBoxColumn
-    Friend WithEvents StartDateColumn As DataGridViewTextBoxColumn
-    Friend WithEvents EndDateColumn As DataGridViewTextBoxColumn
-    Friend WithEvents WithdrawalAmountColumn As DataGridViewTextBoxColumn
-    Friend WithEvents CumulativeAmountColumn As DataGridViewTextBoxColumn
-    Friend WithEvents SettingVersionColumn As DataGridViewTextBoxColumn
-    Friend WithEvents RecNoColumn As DataGridViewTextBoxColumn
-    Friend WithEvents DealerSearchPanel As Panel
-    Friend WithEvents FirstLabel As Label
-    Friend WithEvents SummaryLabel As Label
-    Friend WithEvents BranchDealerPanel As Panel
-    Friend WithEvents ShopBranchButton As Button
-    Friend WithEvents ShopDefaultDealerComboBox As ComboBox
-    Friend WithEvents UnsettledGrid As DataGridView
-    Friend WithEvents SecondLabel As Label
-    Friend WithEvents ReceivableContextMenu As ContextMenuStrip
-    Friend WithEvents DepositMenuItem As ToolStripMenuItem
 
     Dim _dataAdapter As SqlClient.SqlDataAdapter
 
@@ -64,7 +43,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
 #Region "대리점정보검색"
 
-    Private Sub WaitForServerReady(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub WaitForServerReady(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles LoadWorker.DoWork
         Call DBconnection_대리점()
 
         Dim GetValue As String = ""
@@ -94,7 +73,7 @@ Partial Public Class Frm_06_이동정산_입출내역
     End Sub
 
     'GUI처리
-    Private Sub BindResultToGrid(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub BindResultToGrid(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles LoadWorker.RunWorkerCompleted
         ' This runs on RunWorkerCompleted, after the worker's query. Clearing Filter shows every
         ' row.
         _bindingSource.DataSource = _resultTable
@@ -111,11 +90,11 @@ Partial Public Class Frm_06_이동정산_입출내역
 
 #End Region
 
-    Private Sub OnStartDateButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnStartDateButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles StartMaskBox.Click
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(GetStartMaskBox, "숫자만")
     End Sub
 
-    Private Sub OnEndDateButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnEndDateButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles EndMaskBox.Click
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(GetEndMaskBox, "숫자만")
     End Sub
 
@@ -129,7 +108,7 @@ Partial Public Class Frm_06_이동정산_입출내역
     End Sub
 
 
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         ' This keeps the first ten characters of the timestamp and throws if it is shorter.
         Dim Today_Date As String = ScriptTools.Helpers.FormatCurrentTimestamp().Substring(0, 10)
 
@@ -148,18 +127,18 @@ Partial Public Class Frm_06_이동정산_입출내역
         End If
     End Sub
 
-    Private Sub OnOpenReceiptFolderClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnOpenReceiptFolderClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExportButton.Click
         ' The file name is fixed, so each export targets the same path in the program folder.
         App.Configuration.RecordLoader.ExportGridToExcel(GetSummaryGrid, My.Application.Info.DirectoryPath & "\미차감내역.xls", True)
     End Sub
 
-    Private Sub OnOpenGridFolderClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnOpenGridFolderClick(ByVal sender As Object, ByVal e As EventArgs) Handles SearchButton.Click
         App.Configuration.RecordLoader.ExportGridToExcel(GetSelectionGrid, My.Application.Info.DirectoryPath & "\당일출금.xls", True)
     End Sub
 
 #End Region
 
-    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As EventArgs) Handles CloseButton.Click
         Me.Close()
     End Sub
 End Class

@@ -75,7 +75,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private Sub OnNameSearchKeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub OnNameSearchKeyDown(sender As Object, e As KeyEventArgs) Handles MemoBox.KeyDown
         If e.KeyCode = Keys.ProcessKey Then
             Return
         End If
@@ -99,7 +99,7 @@ Partial Public Class Frm_06_이동정산_입출내역
     End Sub
 
 
-    Private Sub OnSearchTextKeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub OnSearchTextKeyUp(sender As Object, e As KeyEventArgs) Handles CodeBox.KeyUp
 
         _lastKeyName = CStr(sender.Name)
 
@@ -117,7 +117,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private Sub OnSearchTimerTick(sender As Object, e As EventArgs)
+    Private Sub OnSearchTimerTick(sender As Object, e As EventArgs) Handles RefreshTimer.Tick
 
 
         _isExporting = True
@@ -139,7 +139,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
 
     End Sub
-    Private Sub OnSecondSearchKeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub OnSecondSearchKeyDown(sender As Object, e As KeyEventArgs) Handles CodeBox.KeyDown
         If e.KeyCode = Keys.ProcessKey Then
             Return
         End If
@@ -171,7 +171,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private Sub OnClearFiltersClick(sender As Object, e As EventArgs)
+    Private Sub OnClearFiltersClick(sender As Object, e As EventArgs) Handles CancelButton.Click
         GetDateBox().Text = ""
         GetMemoBox().Text = ""
         GetAmountBox().Text = ""
@@ -186,7 +186,7 @@ Partial Public Class Frm_06_이동정산_입출내역
     End Sub
 
 
-    Private Sub OnGridCellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnGridCellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles SelectionGrid.CellMouseClick
 
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
 
@@ -460,7 +460,7 @@ Partial Public Class Frm_06_이동정산_입출내역
         Grid.ResumeLayout()
     End Sub
 
-    Private Sub OnPrimaryFilterKeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub OnPrimaryFilterKeyDown(sender As Object, e As KeyEventArgs) Handles DateBox.KeyDown
 
         Dim 조건목록 As New Dictionary(Of TextBox, String)
         조건목록.Add(GetCodeBox(), "[DH_단품코드]")

@@ -207,7 +207,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private Sub OnRefreshClick(sender As Object, e As EventArgs)
+    Private Sub OnRefreshClick(sender As Object, e As EventArgs) Handles ConfirmButton.Click
 
         ' DoEvents lets the label and panel paint before the loads block the UI thread.
         SummaryLabel.Text = "Waiting..."
@@ -225,7 +225,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private Sub OnGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles UnsettledGrid.CellMouseDown
         ' Clicks on header cells have index -1 and are ignored.
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
 
@@ -295,7 +295,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
 
 
-    Private Sub OnGridMouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub OnGridMouseUp(sender As Object, e As MouseEventArgs) Handles UnsettledGrid.MouseUp
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
 
             Dim HTI As DataGridView.HitTestInfo = UnsettledGrid.HitTest(e.X, e.Y)
@@ -319,7 +319,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private Sub OnDeleteClick(sender As Object, e As EventArgs)
+    Private Sub OnDeleteClick(sender As Object, e As EventArgs) Handles DepositMenuItem.Click
 
 
         Dim S_메세지 As String
