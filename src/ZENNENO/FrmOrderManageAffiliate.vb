@@ -154,6 +154,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        InitializeAddedControls()
     End Sub
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.

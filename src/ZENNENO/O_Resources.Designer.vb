@@ -30,6 +30,5 @@ Partial Class frm_대리점_상점_주문위치변경_2016통합
     Friend WithEvents _keySharpButton As System.Windows.Forms.Button
     Friend WithEvents _keyStarButton As System.Windows.Forms.Button
     Friend WithEvents _couponPayCheck As System.Windows.Forms.CheckBox
-    Friend WithEvents _prepaidCheck As System.Windows.Forms.CheckBox
 End Class
 End Namespace

@@ -16,8 +16,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         ' The key's mode is the text after the first separator in the sender's property. With no
         ' separator InStr gives 0, so the whole text is taken, and Mid stops at the end of the
         ' string.
-        nCurPos = InStr(CStr(CallByName(sender, StringTable.StringTable.GetResourceString(1261698), CallType.Get)), StringTable.StringTable.GetResourceString(1261710))
-        sMode = Mid(CStr(CallByName(sender, StringTable.StringTable.GetResourceString(1261716), CallType.Get)), nCurPos + 1, Len(CallByName(sender, StringTable.StringTable.GetResourceString(1261728), CallType.Get)) - nCurPos + 1)
+        nCurPos = InStr(CStr(CallByName(sender, StringTable.StringTable.GetResourceString(1261698), Microsoft.VisualBasic.CallType.Get)), StringTable.StringTable.GetResourceString(1261710))
+        sMode = Mid(CStr(CallByName(sender, StringTable.StringTable.GetResourceString(1261716), Microsoft.VisualBasic.CallType.Get)), nCurPos + 1, Len(CallByName(sender, StringTable.StringTable.GetResourceString(1261728), Microsoft.VisualBasic.CallType.Get)) - nCurPos + 1)
 
         Dim strTemp As String
 

@@ -20,7 +20,6 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Friend WithEvents _previousFareLabel As Label
     Friend WithEvents _cashCallButton2020 As Button
     Friend WithEvents _prepaidCallButton2020 As Button
-    Friend WithEvents _cancelButton As Button
     Friend WithEvents _label3 As Label
     Friend WithEvents _paymentAmountInput As NumberInputControl.NumberInput
     Friend WithEvents _label5 As Label
