@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_가상계좌_상점기사충전하기
     Inherits System.Windows.Forms.Form
 

@@ -29,14 +29,14 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         가상계좌_포인트내역보기()
     End Sub
 
-    Private Sub HandleReloadClick(sender As System.Object, e As System.EventArgs)
+    Private Sub HandleReloadClick(sender As System.Object, e As System.EventArgs) Handles btnInset.Click
         기본내용읽기()
     End Sub
 
     Private Sub HandleRefreshTick(sender As System.Object, e As System.EventArgs)
         기본내용읽기()
     End Sub
-    Private Sub gv_결재_목록_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs)
+    Private Sub gv_결재_목록_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles dgr_SaleHistory.ColumnWidthChanged
         ' The column index is used directly as the slot index, and the file is rewritten on every
         ' width change.
         _monthSlots(e.Column.Index) = HistoryGrid.Columns(e.Column.Index).Width
@@ -143,7 +143,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
     End Sub
 
-    Private Sub HandleAccountCommitClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleAccountCommitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdate2_KeyNo.Click
         Call DatePicking.DatePickerHelper.PickDateIntoMaskedBox(AccountNumberBox, StringTable.StringTable.GetResourceString(45100))
         기본내용읽기()
     End Sub
@@ -156,7 +156,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
     End Sub
 
-    Private Sub HandleAmountCommitClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleAmountCommitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtComCompanyTax_RS.Click
         Call DatePicking.DatePickerHelper.PickDateIntoMaskedBox(PhoneNumberBox, StringTable.StringTable.GetResourceString(45114))
         기본내용읽기()
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
     End Sub
 
-    Private Sub HandleGridCellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub HandleGridCellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgr_CenterHistory.CellMouseDown
 
         ' Clicks on the column header arrive with RowIndex -1 and are ignored.
         If e.RowIndex < 0 Then
@@ -196,12 +196,12 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
     Private Sub HandleGridCellSelected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
 
     End Sub
-    Private Sub HandleOpenFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleOpenFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_late_move_e.Click
         ' The viewer works under the Data folder of the application directory.
         App.Configuration.RecordLoader.grid_포인트내역_뷰어(HistoryGrid, My.Application.Info.DirectoryPath & "\Data\", True)
     End Sub
 
-    Private Sub HandleAccountTextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleAccountTextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxMiddleCat.TextChanged
         ' This is an exact match that includes the two spaces. Any other text tints the amount box
         ' peach (255, 234, 212).
         If BankComboBox.Text <> "정  산" Then
@@ -211,7 +211,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         End If
     End Sub
 
-    Private Sub HandleAmountTextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleAmountTextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mebChargeMoneyVol_Ed.TextChanged
         If BankComboBox.Text <> "정  산" Then
             AmountInput.BackColor = Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(212, Byte), Integer))
         Else

@@ -209,7 +209,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         DataAccess2.ServerRegistry.Server01.CloseReader(SqlConn, SqlReader)
     End Sub
 
-    Private Sub OnOpenFolderClick(sender As Object, e As EventArgs)
+    Private Sub OnOpenFolderClick(sender As Object, e As EventArgs) Handles btnUp.Click
         App.Configuration.RecordLoader.ExportGrid(GetChargeGrid(), My.Application.Info.DirectoryPath + StringTable.StringTable.GetResourceString(47642), True)
     End Sub
 
@@ -238,7 +238,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
     End Sub
 
-    Private Sub OnReloadDealerSettings(sender As Object, e As EventArgs)
+    Private Sub OnReloadDealerSettings(sender As Object, e As EventArgs) Handles Label17.Click
         대리점_기본설정_읽어오기_20190110()
     End Sub
 End Class

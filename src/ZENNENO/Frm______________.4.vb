@@ -106,7 +106,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
     End Sub
 
-    Private Sub HandleFormLoad(sender As Object, e As EventArgs)
+    Private Sub HandleFormLoad(sender As Object, e As EventArgs) Handles Me.Load
 
         If WindowWidth = 1 Then
 
@@ -179,7 +179,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
     End Sub
 
-    Private Sub HandleChargeClick(sender As Object, e As EventArgs)
+    Private Sub HandleChargeClick(sender As Object, e As EventArgs) Handles btnsendMoneyVol_Ed.Click
 
         Dim txNUM As Long
 
@@ -300,7 +300,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
     End Sub
 
 
-    Private Sub HandleTimerTick(sender As Object, e As EventArgs)
+    Private Sub HandleTimerTick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         If 식별코드 > 0 Then
 

@@ -214,7 +214,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         End If
     End Sub
 
-    Private Sub OnRefreshTick(sender As Object, e As EventArgs)
+    Private Sub OnRefreshTick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         Dim now_f As DateTime = Now()
         If _draftMemo <> "" Then

@@ -53,7 +53,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
     End Sub
 #End Region
 #Region "이밴트 모음"
-    Private Sub OnSearchKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnSearchKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Label18.KeyUp
         ' ProcessKey arrives while the IME is still composing Korean text, so it is skipped to
         ' avoid refiltering on a half-built syllable.
         If e.KeyCode = Keys.ProcessKey Then
@@ -63,7 +63,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         DBG명단에_자료넣기()
     End Sub
 
-    Private Sub ResetSearchOnClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ResetSearchOnClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         GetAccountTextBox().Text = ""
         _draftAmount = ""
     End Sub
@@ -146,7 +146,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
 #End Region
 
-    Private Sub ResetSearchAndRefresh(sender As System.Object, e As System.EventArgs)
+    Private Sub ResetSearchAndRefresh(sender As System.Object, e As System.EventArgs) Handles TextBox6.Click
         GetAccountTextBox().Text = ""
         _draftAmount = ""
         DBG명단에_자료넣기()

@@ -36,7 +36,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
     Friend WithEvents txt금액 As NumberInputControl.NumberInput
     Friend WithEvents btn_상점_기사_충전하기 As System.Windows.Forms.Button
     Friend WithEvents dbg명단 As System.Windows.Forms.DataGridView
-    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Label
     Friend WithEvents dbg충전내역 As System.Windows.Forms.DataGridView
     Friend WithEvents lab대리점명 As System.Windows.Forms.Label
     Friend WithEvents Button4 As System.Windows.Forms.Button
