@@ -1070,6 +1070,66 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Me.Controls.Add(Me.CheckBox30)
         Me._fareTabControl.TabPages.Add(Me._designatedFareTab)
         Me._fareTabControl.TabPages.Add(Me._deliveryAgentTab)
+        AddHandler Me.ShowAllCheckBox.CheckedChanged, AddressOf OnFirstOptionCheckedChanged
+        AddHandler Me.DefaultCheckBox.CheckedChanged, AddressOf OnSecondOptionCheckedChanged
+        AddHandler Me.dgv_상점List.CellMouseClick, AddressOf OnStoreGridCellClick
+        AddHandler Me.Shown, AddressOf OnFormShownInitMap
+        AddHandler Me.Load, AddressOf OnFormLoad
+        AddHandler Me._cashCallRadio.Click, AddressOf OnCallTypeChanged
+        AddHandler Me._cardCallRadio.Click, AddressOf OnCallTypeChanged
+        AddHandler Me._prepaidCallRadio.Click, AddressOf OnCallTypeChanged
+        AddHandler Me.gaButton.Click, AddressOf OnFavorite1Click
+        AddHandler Me._keyDaButton.Click, AddressOf OnFavorite3Click
+        AddHandler Me._keyRaButton.Click, AddressOf OnFavorite4Click
+        AddHandler Me._keyMaButton.Click, AddressOf OnFavorite5Click
+        AddHandler Me._keyBaButton.Click, AddressOf OnFavorite6Click
+        AddHandler Me.aButton.Click, AddressOf OnFavorite8Click
+        AddHandler Me._mapSearchButton2.Click, AddressOf OnSearchMapClick
+        AddHandler Me.GetCheckBox02.MouseUp, AddressOf OnCheckboxMouseDown1
+        AddHandler Me.GetCheckBox01.MouseUp, AddressOf OnCheckboxMouseDown2
+        AddHandler Me.cmb_Eup_myun.Leave, AddressOf OnSearchBoxLeave
+        AddHandler Me._num0Button.Click, AddressOf AppendKeypadKey1
+        AddHandler Me._num1Button.Click, AddressOf AppendKeypadKey2
+        AddHandler Me._num2Button.Click, AddressOf AppendKeypadKey3
+        AddHandler Me._num3Button.Click, AddressOf AppendKeypadKey4
+        AddHandler Me._num4Button.Click, AddressOf AppendKeypadKey5
+        AddHandler Me._num5Button.Click, AddressOf AppendKeypadKey6
+        AddHandler Me._num6Button.Click, AddressOf AppendKeypadKey7
+        AddHandler Me._num7Button.Click, AddressOf AppendKeypadKey8
+        AddHandler Me._num8Button.Click, AddressOf AppendKeypadKey9
+        AddHandler Me._num9Button.Click, AddressOf AppendKeypadKey10
+        AddHandler Me._numBkButton.Click, AddressOf BackspaceKeypad
+        AddHandler Me._numMButton.Click, AddressOf AppendKeypadKey11
+        AddHandler Me._backToPanelButton.Click, AddressOf OnResetDefaultScreenClick
+        AddHandler Me._keyAButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyBButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyCButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyDButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyEButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyFButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyGButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keySingleButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyHouseButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyFrontButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyLeftButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyCenterButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyRightButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyRearButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyLastHouseButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyOutsideButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keySecondButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keySpaceButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyCircleButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keySharpButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me._keyStarButton.Click, AddressOf OnKeypadButtonClick
+        AddHandler Me.AddressDetailTextBox.KeyPress, AddressOf OnEnterKeyPressed
+        AddHandler Me.RegionComboBox.DropDown, AddressOf OnDropDownAutoSize
+        AddHandler Me.RegionComboBox.Leave, AddressOf OnDefaultItemFill
+        AddHandler Me.Resize, AddressOf HandleLayoutChanged
+        AddHandler Me.FormClosing, AddressOf HandleFormClosing
+        AddHandler Me.TextBox_지번위치검색.TextChanged, AddressOf LotNumberTextChanged
+        AddHandler Me.TextBox_지번위치검색.KeyDown, AddressOf LotNumberKeyDown
+        AddHandler Me.TextBox_동선택.KeyUp, AddressOf SearchTextKeyUp
         Me.AutoScroll = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
