@@ -176,7 +176,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
 
     End Sub
-    Private Sub OnSelectKeyUp(ByVal e As Object, ByVal g As KeyEventArgs)
+    Private Sub OnSelectKeyUp(ByVal e As Object, ByVal g As KeyEventArgs) Handles GetAccountNumberTextBox.KeyUp
         ' ProcessKey arrives while an IME such as Hangul input is still composing, so filtering
         ' waits for a completed key.
         If g.KeyCode = Keys.ProcessKey Then
@@ -192,7 +192,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         End If
 
     End Sub
-    Private Sub OnDetailKeyUp(ByVal e As Object, ByVal g As KeyEventArgs)
+    Private Sub OnDetailKeyUp(ByVal e As Object, ByVal g As KeyEventArgs) Handles SearchTextBox.KeyUp
 
         If g.KeyCode = Keys.ProcessKey Then
             Exit Sub
@@ -206,7 +206,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         End If
 
     End Sub
-    Private Sub OnDetailTextKeyUp(ByVal e As Object, ByVal g As KeyEventArgs)
+    Private Sub OnDetailTextKeyUp(ByVal e As Object, ByVal g As KeyEventArgs) Handles GetAmountTextBox.KeyUp
 
         If g.KeyCode = Keys.ProcessKey Then
             Exit Sub
@@ -400,7 +400,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
     End Sub
 
-    Private Sub OnApplyClick(sender As Object, e As EventArgs)
+    Private Sub OnApplyClick(sender As Object, e As EventArgs) Handles GetPrintButton.Click
 
         GetResultPanel.Visible = False
         ' The reference-code filter is on only while at least one code is ticked.
@@ -420,7 +420,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
     End Sub
 
-    Private Sub OnTogglePanelClick(sender As Object, e As EventArgs)
+    Private Sub OnTogglePanelClick(sender As Object, e As EventArgs) Handles GetRefreshButton.Click
         If GetResultPanel.Visible Then
             GetResultPanel.Visible = False
         Else

@@ -235,7 +235,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     ''' The file is written to the application folder, named from the current time plus a suffix.
     ''' Tab 5 exports nothing.
     ''' </summary>
-    Private Sub OnExportButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnExportButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton2.Click
         Dim g_print_name As String
         Dim i_sel_index As Integer
         i_sel_index = MainTabs.SelectedIndex
@@ -281,7 +281,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     Private Sub OnSelectionIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         가상계좌_통계_일별통계_한달일자_기본세팅하기()
     End Sub
 

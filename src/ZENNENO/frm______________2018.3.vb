@@ -79,13 +79,13 @@ Namespace ZENNENO
             검색하기()
 
         End Sub
-        Private Sub OnStartDateValidated(sender As Object, e As EventArgs)
+        Private Sub OnStartDateValidated(sender As Object, e As EventArgs) Handles AccountMaskBox.Validated
             Dim 날짜_입력칸 As MaskedTextBox = AccountMaskBox()
             DatePicking.DatePickerHelper.PickDateIntoMaskedBox(날짜_입력칸, StringTable.StringTable.GetResourceString(972732))
             SetAccountMaskBox(날짜_입력칸)
         End Sub
 
-        Private Sub OnEndDateValidated(sender As Object, e As EventArgs)
+        Private Sub OnEndDateValidated(sender As Object, e As EventArgs) Handles SecondMaskBox.Validated
             Dim 날짜_입력칸 As MaskedTextBox = SecondMaskBox()
             DatePicking.DatePickerHelper.PickDateIntoMaskedBox(날짜_입력칸, StringTable.StringTable.GetResourceString(972746))
             SetSecondMaskBox(날짜_입력칸)
@@ -156,14 +156,14 @@ Namespace ZENNENO
 
         End Sub
 
-        Private Sub OnSearchClick(sender As Object, e As EventArgs)
+        Private Sub OnSearchClick(sender As Object, e As EventArgs) Handles ExportButton2.Click
 
             검색하기()
 
         End Sub
 
 
-        Private Sub OnShopGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+        Private Sub OnShopGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DetailGrid.CellMouseDown
 
             ' A header click reports row -1, which has no data row to read.
             If e.RowIndex < 0 Then Exit Sub
@@ -188,12 +188,12 @@ Namespace ZENNENO
 
         End Sub
 
-        Private Sub OnDailyDepositButtonClick(sender As Object, e As EventArgs)
+        Private Sub OnDailyDepositButtonClick(sender As Object, e As EventArgs) Handles CloseButton.Click
             가상계좌_대리점일별_입금내역보기()
 
         End Sub
 
-        Private Sub OnDailyGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+        Private Sub OnDailyGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles PendingGrid.CellMouseDown
 
             If e.RowIndex < 0 Then Exit Sub
             PendingGrid().CurrentCell = PendingGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
@@ -203,7 +203,7 @@ Namespace ZENNENO
 
             가상계좌_일자별_기사상점_상세내역보기_20181010(s_기준_날짜)
         End Sub
-        Private Sub OnItemGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+        Private Sub OnItemGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles RowGrid.CellMouseDown
 
             If e.RowIndex < 0 Then Exit Sub
             RowGrid().CurrentCell = RowGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
@@ -228,7 +228,7 @@ Namespace ZENNENO
 
         End Sub
 
-        Private Sub OnFormLoad2(sender As Object, e As EventArgs)
+        Private Sub OnFormLoad2(sender As Object, e As EventArgs) Handles Me.Load
             ' Only the columns defined on the grid are shown, not ones generated from the bound
             ' data.
             PageGrid().AutoGenerateColumns = False
@@ -362,7 +362,7 @@ Namespace ZENNENO
             GetHistoryGrid().ClearSelection()
         End Sub
 
-        Private Sub OnStatisticsButtonClick(sender As Object, e As EventArgs)
+        Private Sub OnStatisticsButtonClick(sender As Object, e As EventArgs) Handles PrintButton.Click
 
             가상계좌_통계_일별통계_한달일자_작성하기()
 

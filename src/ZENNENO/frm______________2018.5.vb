@@ -161,7 +161,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     '   가상계좌 날자별 항목 체크박스 클릭하면 전부 체크된거 해제 
     '
     '===================================================================
-    Private Sub OnClearAllChecks(sender As Object, e As EventArgs)
+    Private Sub OnClearAllChecks(sender As Object, e As EventArgs) Handles GetPrintButton2.Click
         If GetAccountGrid2.RowCount > 0 Then
             For i As Integer = 0 To GetAccountGrid2.RowCount - 1
                 GetAccountGrid2.Rows(i).Cells(0).Value = False
@@ -174,7 +174,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     '   가상계좌 날자별 항목 check한것 초기화하기 
     '
     '===================================================================
-    Private Sub OnItemViewRefresh(sender As Object, e As EventArgs)
+    Private Sub OnItemViewRefresh(sender As Object, e As EventArgs) Handles GetCloseButton2.Click
         항목보기_설정()
     End Sub
     Public Sub 항목보기_설정()
@@ -248,7 +248,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         ClassGrid.DataSource = ClassTable
 
     End Sub
-    Private Sub OnViewModeChanged(sender As Object, e As EventArgs)
+    Private Sub OnViewModeChanged(sender As Object, e As EventArgs) Handles GetDetailTabControl.SelectedIndexChanged
         Dim s_selected_index As Integer
         s_selected_index = Me.GetDetailTabControl.SelectedIndex
 
@@ -364,7 +364,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         End If
         DetailGrid2.ClearSelection()
     End Sub
-    Private Sub OnClearDetailChecks(sender As Object, e As EventArgs)
+    Private Sub OnClearDetailChecks(sender As Object, e As EventArgs) Handles CloseButton2.Click
         If DetailGrid2.RowCount > 0 Then
             For i As Integer = 0 To DetailGrid2.RowCount - 1
                 DetailGrid2.Rows(i).Cells(0).Value = False
@@ -372,7 +372,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         Else
         End If
     End Sub
-    Private Sub OnClearPendingChecks(sender As Object, e As EventArgs)
+    Private Sub OnClearPendingChecks(sender As Object, e As EventArgs) Handles ExportButton.Click
         If PendingGrid2.RowCount > 0 Then
             For i As Integer = 0 To PendingGrid2.RowCount - 1
                 PendingGrid2.Rows(i).Cells(0).Value = False

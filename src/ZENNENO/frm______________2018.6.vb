@@ -2,7 +2,7 @@ Namespace ZENNENO
 Partial Public Class frm_통합가상계좌_입출내역보기2018
     Inherits System.Windows.Forms.Form
 
-    Private Sub UncheckAllRows(sender As Object, e As EventArgs)
+    Private Sub UncheckAllRows(sender As Object, e As EventArgs) Handles SearchButton.Click
         If SummaryGrid.RowCount > 0 Then
             For rowIndex As Integer = 0 To SummaryGrid.RowCount - 1
                 ' Column 0 holds each row's check mark; setting False clears it.

@@ -9,7 +9,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
     Dim DT_검색항목 As DataTable
 
-    Private Sub ResetSearchType(sender As Object, e As EventArgs)
+    Private Sub ResetSearchType(sender As Object, e As EventArgs) Handles ClearButton.Click
         GetMainTabControl().SelectedIndex = 0
 
     End Sub
@@ -18,7 +18,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     ''' The selected tab decides the action. Tab 0 reloads or refilters the detail history, tab 1
     ''' does nothing, and tab 2 only warns when the deposit grid is empty.
     ''' </summary>
-    Private Sub RunSearchByMode(sender As Object, e As EventArgs)
+    Private Sub RunSearchByMode(sender As Object, e As EventArgs) Handles GetSearchButton.Click
         Select Case GetMainTabControl().SelectedIndex
             Case 0
                 Cursor.Current = Cursors.WaitCursor
@@ -371,7 +371,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
     End Sub
 
-    Private Sub OnSummaryCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnSummaryCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles TotalGrid.CellMouseDown
         ' Header clicks give a negative index and are ignored.
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
         Dim S_출력항목 As String

@@ -374,7 +374,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     End Sub
 
 
-    Private Sub OnResetSearchClick(sender As Object, e As EventArgs)
+    Private Sub OnResetSearchClick(sender As Object, e As EventArgs) Handles GetSearchButton2.Click
         GetAccountNumberTextBox.Text = ""
         GetDetailCheckBox.Checked = False
         GetSummaryCheckBox.Checked = False
@@ -388,12 +388,12 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     End Sub
 
 
-    Private Sub OnFilterOptionChanged(sender As Object, e As EventArgs)
+    Private Sub OnFilterOptionChanged(sender As Object, e As EventArgs) Handles GetDetailCheckBox.CheckedChanged, GetSummaryCheckBox.CheckedChanged
         상점내역_선별하기_20241114()
     End Sub
 
 
-    Private Sub OnRefreshTimerTick(sender As Object, e As EventArgs)
+    Private Sub OnRefreshTimerTick(sender As Object, e As EventArgs) Handles GetRefreshTimer.Tick
         종료조건 = True
         ' The timer is stopped first so each start gives one refresh. The search runs only when
         ' the text is longer than one character.
@@ -417,7 +417,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
     End Sub
 
-    Private Sub OnGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GetHistoryGrid2.CellMouseDown
 
         ' Header clicks report -1 and are ignored.
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
