@@ -2343,43 +2343,43 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.ErrandPanel.Controls.Add(Me.CallTableGrid)
         Me.PickupDropoffCustomerColumn.Name = "PickupDropoffCustomerColumn"
         Me.PickupDropoffCustomerColumn.HeaderText = "PickupDropoffCustomerColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffCustomerColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffCustomerColumn)
         Me.PickupDropoffDestinationColumn.Name = "PickupDropoffDestinationColumn"
         Me.PickupDropoffDestinationColumn.HeaderText = "PickupDropoffDestinationColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffDestinationColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffDestinationColumn)
         Me.PickupDropoffDirectionColumn.Name = "PickupDropoffDirectionColumn"
         Me.PickupDropoffDirectionColumn.HeaderText = "PickupDropoffDirectionColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffDirectionColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffDirectionColumn)
         Me.PickupDropoffPhoneColumn.Name = "PickupDropoffPhoneColumn"
         Me.PickupDropoffPhoneColumn.HeaderText = "PickupDropoffPhoneColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffPhoneColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffPhoneColumn)
         Me.PickupDropoffAddressColumn.Name = "PickupDropoffAddressColumn"
         Me.PickupDropoffAddressColumn.HeaderText = "PickupDropoffAddressColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffAddressColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffAddressColumn)
         Me.PickupDropoffDetailColumn.Name = "PickupDropoffDetailColumn"
         Me.PickupDropoffDetailColumn.HeaderText = "PickupDropoffDetailColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffDetailColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffDetailColumn)
         Me.PickupDropoffContentColumn.Name = "PickupDropoffContentColumn"
         Me.PickupDropoffContentColumn.HeaderText = "PickupDropoffContentColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffContentColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffContentColumn)
         Me.PickupDropoffLatitudeColumn.Name = "PickupDropoffLatitudeColumn"
         Me.PickupDropoffLatitudeColumn.HeaderText = "PickupDropoffLatitudeColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffLatitudeColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffLatitudeColumn)
         Me.PickupDropoffLongitudeColumn.Name = "PickupDropoffLongitudeColumn"
         Me.PickupDropoffLongitudeColumn.HeaderText = "PickupDropoffLongitudeColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffLongitudeColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffLongitudeColumn)
         Me.PickupDropoffFeeColumn.Name = "PickupDropoffFeeColumn"
         Me.PickupDropoffFeeColumn.HeaderText = "PickupDropoffFeeColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffFeeColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffFeeColumn)
         Me.PickupDropoffDateColumn.Name = "PickupDropoffDateColumn"
         Me.PickupDropoffDateColumn.HeaderText = "PickupDropoffDateColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffDateColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffDateColumn)
         Me.PickupDropoffStoreColumn.Name = "PickupDropoffStoreColumn"
         Me.PickupDropoffStoreColumn.HeaderText = "PickupDropoffStoreColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffStoreColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffStoreColumn)
         Me.PickupDropoffRecordColumn.Name = "PickupDropoffRecordColumn"
         Me.PickupDropoffRecordColumn.HeaderText = "PickupDropoffRecordColumn"
-        Me.CallTableGrid.Columns.Add(Me.PickupDropoffRecordColumn)
+        Me.PickupDropoffGrid.Columns.Add(Me.PickupDropoffRecordColumn)
         Me.DriverSearchButton.Name = "DriverSearchButton"
         Me.DriverSearchButton.Text = "DriverSearch"
         Me.DriverSearchButton.Size = New System.Drawing.Size(75, 30)
@@ -2588,6 +2588,19 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.CanvasPanel.Size = New System.Drawing.Size(320, 40)
         Me.CanvasPanel.Location = New System.Drawing.Point(4, 8010)
         Me.ErrandPanel.Controls.Add(Me.CanvasPanel)
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn13", "PickupDropoffGridColumn13")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn14", "PickupDropoffGridColumn14")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn15", "PickupDropoffGridColumn15")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn16", "PickupDropoffGridColumn16")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn17", "PickupDropoffGridColumn17")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn18", "PickupDropoffGridColumn18")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn19", "PickupDropoffGridColumn19")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn20", "PickupDropoffGridColumn20")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn21", "PickupDropoffGridColumn21")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn22", "PickupDropoffGridColumn22")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn23", "PickupDropoffGridColumn23")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn24", "PickupDropoffGridColumn24")
+        Me.PickupDropoffGrid.Columns.Add("PickupDropoffGridColumn25", "PickupDropoffGridColumn25")
         Me.OrderHistoryTabs.TabPages.Add(Me.ErrandTab)
         Me.OrderHistoryTabs.TabPages.Add(Me.TabPage1)
         Me.OrderHistoryTabs.TabPages.Add(Me.TabPage2)
@@ -2666,10 +2679,10 @@ Partial Public Class frm_41_퀵심부름_2023
         AddHandler Me.Btn_신규고객등록.Click, AddressOf OnNewRegistrationClick
         AddHandler Me.AddCustomerButton.Click, AddressOf OnAddCustomerClick
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1280, 900)
         Me.Name = "frm_41_퀵심부름_2023"
         Me.Text = "frm_41_퀵심부름_2023"
+        Me.AutoScroll = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub

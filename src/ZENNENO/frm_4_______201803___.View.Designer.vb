@@ -874,7 +874,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         Me.OrderTabPage.Controls.Add(Me.GetSearchBox)
         Me.GetItemColumn.Name = "GetItemColumn"
         Me.GetItemColumn.HeaderText = "GetItemColumn"
-        Me.GetOrderGrid3.Columns.Add(Me.GetItemColumn)
+        Me.GetItemGrid.Columns.Add(Me.GetItemColumn)
         Me.GetMainTabs.Name = "GetMainTabs"
         Me.GetMainTabs.Size = New System.Drawing.Size(640, 420)
         Me.GetMainTabs.Location = New System.Drawing.Point(4, 1806)
@@ -2203,6 +2203,19 @@ Partial Public Class frm_4_대리점주문_201803_통합
         Me.GetSuggestionList.Size = New System.Drawing.Size(150, 100)
         Me.GetSuggestionList.Location = New System.Drawing.Point(158, 9258)
         Me.OrderTabPage.Controls.Add(Me.GetSuggestionList)
+        Me.GetCustomerGrid.Columns.Add("배차콜번호", "배차콜번호")
+        Me.GetCustomerGrid.Columns.Add("상호", "상호")
+        Me.GetCustomerGrid.Columns.Add("지역", "지역")
+        Me.GetCustomerGrid.Columns.Add("주소", "주소")
+        Me.GetCustomerGrid.Columns.Add("전화", "전화")
+        Me.GetCustomerGrid.Columns.Add("법인콜사용", "법인콜사용")
+        Me.GetCustomerGrid.Columns.Add("적요", "적요")
+        Me.GetCustomerGrid.Columns.Add("횟수", "횟수")
+        Me.GetCustomerGrid.Columns.Add("상점아이디", "상점아이디")
+        Me.GetCustomerGrid.Columns.Add("상세주소", "상세주소")
+        Me.GetCustomerGrid.Columns.Add("대리점동네", "대리점동네")
+        Me.GetCustomerGrid.Columns.Add("GetCustomerGridColumn11", "GetCustomerGridColumn11")
+        Me.GetCustomerGrid.Columns.Add("GetCustomerGridColumn12", "GetCustomerGridColumn12")
         Me.MainTabControl.TabPages.Add(Me.OrderTabPage)
         Me.MainTabControl.TabPages.Add(Me.GetDetailTab)
         Me.MainTabControl.TabPages.Add(Me.배달대행)
@@ -2337,10 +2350,10 @@ Partial Public Class frm_4_대리점주문_201803_통합
         AddHandler Me.btnA_세번째.Click, AddressOf OnKeyPadButtonClick
         AddHandler Me.btnA.Click, AddressOf OnKeyPadButtonClick
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1280, 900)
         Me.Name = "frm_4_대리점주문_201803_통합"
         Me.Text = "frm_4_대리점주문_201803_통합"
+        Me.AutoScroll = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
