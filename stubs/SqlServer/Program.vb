@@ -21,6 +21,8 @@ Module Program
             End Select
         Next
         If String.IsNullOrEmpty(PgConnectString) Then PgConnectString = "Host=127.0.0.1;Port=55432;Username=postgres;Database=postgres"
+        ' GETDATE() answers in this machine's local time, as SQL Server's does.
+        If PgConnectString.IndexOf("Timezone", StringComparison.OrdinalIgnoreCase) < 0 Then PgConnectString &= ";Timezone=" & TimeZoneInfo.Local.Id
 
         PrepareDatabase(schemaPath)
 

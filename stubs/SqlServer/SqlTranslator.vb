@@ -1,6 +1,6 @@
 ' SQL Server replacement: turns a T-SQL batch into PostgreSQL statements, one per statement of the batch.
 ' Only the forms the program's visible SQL uses: TOP n, ISNULL, GETDATE() and dbo.GetDate(), CONVERT,
-' CAST types, DATEDIFF, DATEADD, WITH(NOLOCK), [bracketed names], db.dbo. and dbo. prefixes, N'..',
+' CAST types, DATEDIFF, DATEADD, COUNT (int as in T-SQL, not bigint), WITH(NOLOCK), [bracketed names], db.dbo. and dbo. prefixes, N'..',
 ' DELETE without FROM, INSERT without INTO, statements split at ';' and CREATE TABLE column types.
 ' '+' on strings is left as it is: PostgreSQL gets a text + text operator at start (Program.vb).
 
@@ -299,13 +299,13 @@ Public Class SqlTranslator
         Return "(" & TranslateTokens(tokens).Trim() & ")"
     End Function
 
-    ' CONVERT, CAST, DATEDIFF and DATEADD, with their arguments translated first.
+    ' CONVERT, CAST, DATEDIFF, DATEADD and COUNT, with their arguments translated first.
     Private Sub RewriteFunctions(list As List(Of Tok))
         Dim i As Integer = 0
         While i < list.Count
             Dim t As Tok = list(i)
             Dim open As Integer = NextSig(list, i + 1)
-            If IsWord(t, "CONVERT", "CAST", "DATEDIFF", "DATEADD") AndAlso IsSym(At(list, open), "(") AndAlso Not (i > 0 AndAlso IsSym(list(i - 1), ".")) Then
+            If IsWord(t, "CONVERT", "CAST", "DATEDIFF", "DATEADD", "COUNT") AndAlso IsSym(At(list, open), "(") AndAlso Not (i > 0 AndAlso IsSym(list(i - 1), ".")) Then
                 Dim close As Integer = MatchParen(list, open)
                 If close < 0 Then Exit While
                 Dim args As List(Of List(Of Tok)) = SplitArgs(list, open, close)
@@ -313,6 +313,8 @@ Public Class SqlTranslator
                 Select Case t.Text.ToUpperInvariant()
                     Case "CONVERT" : If args.Count >= 2 Then text = ConvertCall(args)
                     Case "CAST" : text = CastCall(list, open, close)
+                    Case "COUNT"
+                        If Not IsWord(At(list, NextSig(list, close + 1)), "OVER") Then text = "CAST(count" & Render(list.GetRange(open + 1, close - open - 1)) & " AS integer)"
                     Case "DATEDIFF" : If args.Count = 3 Then text = DateDiffCall(TypeText(args(0)).ToLowerInvariant(), Render(args(1)), Render(args(2)))
                     Case "DATEADD" : If args.Count = 3 Then text = DateAddCall(TypeText(args(0)).ToLowerInvariant(), Render(args(1)), Render(args(2)))
                 End Select

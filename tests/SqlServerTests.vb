@@ -1,0 +1,80 @@
+' DBClass against the SQL Server replacement, driven as ServerRegistry's servers drive it.
+' Needs stubs/start-services running (PostgreSQL and the TDS listener on 127.0.0.1:1433).
+
+Public Class SqlServerTests
+
+    Private Shared Function NewServer() As Global.ZENNENO.DBClass
+        Dim db As New Global.ZENNENO.DBClass
+        db.SetServer("sa", "", "<database>", "127.0.0.1", 1433)
+        Return db
+    End Function
+
+    ' A work-record time no other test writes.
+    Private Shared Function UniqueStamp() As DateTime
+        Return New DateTime(1990, 1, 1).AddSeconds(New Random().Next(1, 300000000))
+    End Function
+
+    <Xunit.Fact>
+    Public Sub ExecuteSQL_WritesRows_AndGetDatatableAndGetReaderReadThemBack()
+        Dim db As Global.ZENNENO.DBClass = NewServer()
+        Dim stamp As DateTime = UniqueStamp()
+        Dim literal As String = "'" & stamp.ToString("yyyy-MM-dd HH:mm:ss") & "'"
+
+        Xunit.Assert.Equal(2L, db.ExecuteSQL("insert into Tbl_WorkRecord (ComputerDateTime) values (" & literal & ");insert into Tbl_WorkRecord (ComputerDateTime) values (" & literal & ")"))
+
+        Dim adapter As System.Data.SqlClient.SqlDataAdapter = Nothing
+        Dim table As System.Data.DataTable = Nothing
+        Xunit.Assert.True(db.GetDatatable("select ComputerDateTime from dbo.Tbl_WorkRecord WITH (NOLOCK) where ComputerDateTime = " & literal, adapter, table))
+        Xunit.Assert.Equal(2, table.Rows.Count)
+        Xunit.Assert.Equal(stamp, CDate(table.Rows(0)("ComputerDateTime")))
+
+        Dim conn As New System.Data.SqlClient.SqlConnection
+        Dim reader As System.Data.SqlClient.SqlDataReader = Nothing
+        Xunit.Assert.True(db.GetReader(conn, "select top 1 ComputerDateTime from Tbl_WorkRecord where ComputerDateTime = " & literal, reader))
+        Xunit.Assert.True(reader.Read())
+        Xunit.Assert.Equal(stamp, reader.GetDateTime(0))
+        Xunit.Assert.False(reader.Read())
+        db.CloseReader(conn, reader)
+
+        Xunit.Assert.Equal(2L, db.ExecuteSQL("delete from Tbl_WorkRecord where ComputerDateTime = " & literal))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub GetOneValue_AndGetSqlDateTime_Answer()
+        Dim db As Global.ZENNENO.DBClass = NewServer()
+        Xunit.Assert.Equal(1L, db.ExecuteSQL("insert into Tbl_WorkRecord (ComputerDateTime) values (getdate())"))
+
+        Xunit.Assert.Equal("1", db.GetOneValue("select count(*) from Tbl_WorkRecord where ComputerDateTime = (select max(ComputerDateTime) from Tbl_WorkRecord)"))
+        Dim serverTime As DateTime = CDate(db.GetSqlDateTime())
+        Xunit.Assert.InRange(serverTime, Now.AddMinutes(-5), Now.AddMinutes(5))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LockRequest_HoldsTheKeywordUntilLockFree()
+        Dim db As Global.ZENNENO.DBClass = NewServer()
+        Dim keyword As String = "order-" & Guid.NewGuid().ToString()
+
+        Dim first As String = db.LockRequest(1, keyword, "")
+        Xunit.Assert.NotEqual("", first)
+        Xunit.Assert.Equal("", NewServer().LockRequest(1, keyword, ""))
+
+        Xunit.Assert.True(db.LockFree(first))
+        Dim again As String = NewServer().LockRequest(1, keyword, "")
+        Xunit.Assert.NotEqual("", again)
+        db.LockFree(again)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub FailingStatement_ComesBackAsDBClassFailure()
+        Dim db As Global.ZENNENO.DBClass = NewServer()
+
+        Xunit.Assert.Equal(-1L, db.ExecuteSQL("update Tbl_NoSuchTable set Name = 'x'"))
+        Xunit.Assert.Contains("tbl_nosuchtable", db.GetLastErrorString())
+
+        Dim adapter As System.Data.SqlClient.SqlDataAdapter = Nothing
+        Dim table As System.Data.DataTable = Nothing
+        Xunit.Assert.False(db.GetDatatable("select Name from Tbl_NoSuchTable", adapter, table))
+        Xunit.Assert.Equal("", db.GetOneValue("select Name from Tbl_NoSuchTable"))
+    End Sub
+
+End Class
