@@ -2678,6 +2678,8 @@ Partial Public Class frm_41_퀵심부름_2023
         AddHandler Me.PlaceOrderButton.Click, AddressOf OnRegisterOrderClick
         AddHandler Me.Btn_신규고객등록.Click, AddressOf OnNewRegistrationClick
         AddHandler Me.AddCustomerButton.Click, AddressOf OnAddCustomerClick
+        AddHandler Me.PickupMapSearchButton.MouseClick, AddressOf DepartureSearchClicked
+        AddHandler Me.DropoffMapSearchButton.MouseClick, AddressOf ArrivalSearchClicked
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1280, 900)
         Me.Name = "frm_41_퀵심부름_2023"
