@@ -8,8 +8,8 @@ Partial Public Class frm_카드접수_KICC
     Friend WithEvents businessNameBox As System.Windows.Forms.TextBox
     Friend WithEvents merchantIdLabel As System.Windows.Forms.Label
     Friend WithEvents label5 As System.Windows.Forms.Label
-    Friend WithEvents cardRegistrationPanel As System.Windows.Forms.Panel
-    Friend WithEvents cardRegistrationCountLabel As System.Windows.Forms.Label
+    Friend WithEvents panelOne As System.Windows.Forms.Panel
+    Friend WithEvents labelNine As System.Windows.Forms.Label
     Friend WithEvents corporateNumberCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents residentNumberCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents corporateNumberSuffixBox As System.Windows.Forms.TextBox
@@ -170,7 +170,7 @@ Partial Public Class frm_카드접수_KICC
     Private Sub HandleNoopTwelve(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub HandleSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mainTabs.SelectedIndexChanged
         ' Picking tab 1 resets the index to 0. That change raises this event again, so Case 0 runs
         ' and shows the panel. The user therefore never stays on tab 1, and any other index leaves
         ' the panel as it is.

@@ -49,8 +49,6 @@ Partial Class frm_카드접수_KICC
     Friend WithEvents labelSeven As System.Windows.Forms.Label
     Friend WithEvents labelEight As System.Windows.Forms.Label
     Friend WithEvents icons As System.Windows.Forms.ImageList
-    Friend WithEvents panelOne As System.Windows.Forms.Panel
-    Friend WithEvents labelNine As System.Windows.Forms.Label
     Friend WithEvents labelTwelve As System.Windows.Forms.Label
     ' Accessors under which the code reads the boxes: the business number row (emailBox2, expiryBox,
     ' cardNumberBox), the mobile row (phoneBox, nameBox, pinBox) and the emergency row (installmentBox,
@@ -187,6 +185,17 @@ Partial Class frm_카드접수_KICC
         Set(ByVal value As String)
             AppGlobals.GlobalState.gH_주소_검색_주소 = value
         End Set
+    End Property
+    ' The notice panel at the top and its label, which the tab selection shows.
+    Friend ReadOnly Property cardRegistrationPanel As System.Windows.Forms.Panel
+        Get
+            Return panelOne
+        End Get
+    End Property
+    Friend ReadOnly Property cardRegistrationCountLabel As System.Windows.Forms.Label
+        Get
+            Return labelNine
+        End Get
     End Property
 End Class
 End Namespace
