@@ -33,7 +33,7 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend WithEvents NoteRichTextBox As System.Windows.Forms.RichTextBox
     Friend WithEvents TotalLabel As System.Windows.Forms.Label
     Friend WithEvents SaveButton As System.Windows.Forms.Button
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
     Friend WithEvents BalanceLabel As System.Windows.Forms.Label
     Friend WithEvents FeeLabel As System.Windows.Forms.Label
     Friend WithEvents ReceiptDateLabel As System.Windows.Forms.Label
