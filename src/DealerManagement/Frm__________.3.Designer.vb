@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_지연시간_전체설정
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Imports excel = Microsoft.Office.Interop.Excel 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_지연시간_전체설정
     Inherits System.Windows.Forms.Form
 

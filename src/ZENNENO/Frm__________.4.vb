@@ -147,6 +147,7 @@ Partial Public Class Frm_지연시간_전체설정
     Sub New()
         ' 이 호출은 디자이너에 필요합니다.
         InitializeComponent()
+        WireHandlers()
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> _
