@@ -52,6 +52,16 @@ Public Class MovablePanel
         End If
     End Sub
 
+    ' The press starts a drag: it keeps the press point and the size that a resize grows from.
+    Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
+        MyBase.OnMouseDown(e)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            isMouseDown = True
+            mouseDownLocation = e.Location
+            orgSzie = Me.Size
+        End If
+    End Sub
+
     Protected Overrides Sub OnMouseUp(ByVal e As System.Windows.Forms.MouseEventArgs)
         MyBase.OnMouseUp(e)
         isMouseDown = False

@@ -1,0 +1,87 @@
+' Tests of the leaf classes: the classes that use no class of the core. The form tests open their
+' forms, so they run under Xvfb.
+Imports System.Drawing
+Imports System.Windows.Forms
+
+Public Class RouteDistanceTests
+    <Fact>
+    Public Sub AirLineDistanceOfOneDegreeOfLatitudeIsAnArcOfTheEarthRadiusInMetres()
+        Dim metres As Double = RouteDistance.DistanceCalculator.HaversineDistance(37.0, 127.0, 38.0, 127.0)
+        Assert.Equal(6376.5 * Math.PI / 180 * 1000, metres, 3)
+        Assert.Equal(0.0, RouteDistance.DistanceCalculator.HaversineDistance(37.5, 127.0, 37.5, 127.0), 6)
+    End Sub
+End Class
+
+Public Class ResidentNumberTests
+    <Fact>
+    Public Sub EveryNumberIsRejectedWhileTheDigitTableIsHidden()
+        ' The ten allowed characters come from the hidden string table (empty), so no character
+        ' survives the filter and the length check fails without throwing.
+        Assert.False(S3KX5SyF17hiZ4s990q.ResidentNumberChecker.IsValidIdNumber("800101-1234560"))
+    End Sub
+End Class
+
+Public Class MovablePanelTests
+    Private Class DraggedPanel
+        Inherits ZENNENO.MovablePanel
+        Public Sub Drag(fromPoint As Point, toPoint As Point)
+            OnMouseMove(New MouseEventArgs(MouseButtons.None, 0, fromPoint.X, fromPoint.Y, 0))
+            OnMouseDown(New MouseEventArgs(MouseButtons.Left, 1, fromPoint.X, fromPoint.Y, 0))
+            OnMouseMove(New MouseEventArgs(MouseButtons.Left, 0, toPoint.X, toPoint.Y, 0))
+            OnMouseUp(New MouseEventArgs(MouseButtons.Left, 1, toPoint.X, toPoint.Y, 0))
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub DraggingTheBodyMovesThePanelAndDraggingTheCornerResizesIt()
+        Using panel As New DraggedPanel With {.Location = New Point(100, 50), .Size = New Size(200, 100)}
+            Dim moved As Integer, resized As Integer
+            AddHandler panel.PanelMoved, Sub(s, e) moved += 1
+            AddHandler panel.PanelResized, Sub(s, e) resized += 1
+
+            panel.Drag(New Point(10, 10), New Point(25, 12))
+            Assert.Equal(New Point(115, 52), panel.Location)
+            Assert.Equal(1, moved)
+
+            panel.Drag(New Point(195, 95), New Point(215, 105))
+            Assert.Equal(New Size(220, 110), panel.Size)
+            Assert.Equal(1, resized)
+
+            ' Neither side shrinks below 50 pixels.
+            panel.Drag(New Point(215, 105), New Point(0, 0))
+            Assert.Equal(New Size(50, 50), panel.Size)
+        End Using
+    End Sub
+End Class
+
+Public Class LeafFormTests
+    <Fact>
+    Public Sub TheTestFormPutsTheGridIntoTheFirstPanel()
+        Using form As New ZENNENO.FRM__00_test01
+            form.Show()
+            Assert.Same(form.MovablePanel1, form.DataGridView1.Parent)
+            Assert.Equal(New Size(190, 140), form.DataGridView1.Size)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewWindowOpensNumberedChildWindows()
+        Using form As New ZENNENO.MDI_카드결제선택
+            form.Show()
+            form.NewWindowMenuItem.PerformClick()
+            form.NewWindowMenuItem.PerformClick()
+            Assert.Equal(2, form.MdiChildren.Length)
+            Assert.Equal("Window 2", form.MdiChildren(1).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheBatchSettingsFormBuildsItsViewWithEveryControlInPlace()
+        Using form As New ZENNENO.Frm_0_설정_대리점_상점관리_일괄설정
+            Assert.Same(form, form.GetRejectShopButton().FindForm())
+            Assert.Same(form, form.GetDailyDeductionTextBox().FindForm())
+            Assert.Same(form, form.Label1.FindForm())
+            Assert.Same(form, form.GetLabel6().FindForm())
+        End Using
+    End Sub
+End Class
