@@ -85,3 +85,14 @@ Public Class LeafFormTests
         End Using
     End Sub
 End Class
+
+Public Class ButtonImageStoreTests
+    <Fact>
+    Public Sub TheButtonStoreHoldsADistinctImageForEachStateTheScreensCopy()
+        Using store As New ZENNENO.frm_버턴모음
+            Assert.NotNull(store.imgTab01.Image)
+            Assert.NotSame(store.imgTab01.Image, store.imgTab01Selected.Image)
+            Assert.Same(store.tab디자인모음, store.Pic_기사관리MO.Parent.Parent)
+        End Using
+    End Sub
+End Class
