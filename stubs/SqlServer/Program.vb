@@ -23,6 +23,8 @@ Module Program
         If String.IsNullOrEmpty(PgConnectString) Then PgConnectString = "Host=127.0.0.1;Port=55432;Username=postgres;Database=postgres"
         ' GETDATE() answers in this machine's local time, as SQL Server's does.
         If PgConnectString.IndexOf("Timezone", StringComparison.OrdinalIgnoreCase) < 0 Then PgConnectString &= ";Timezone=" & TimeZoneInfo.Local.Id
+        ' Each TDS session keeps one PostgreSQL connection for its life, so there is nothing to pool.
+        If PgConnectString.IndexOf("Pooling", StringComparison.OrdinalIgnoreCase) < 0 Then PgConnectString &= ";Pooling=false"
 
         PrepareDatabase(schemaPath)
 

@@ -18,6 +18,7 @@ Public Class TdsSession
 
     Public Sub Run()
         Try
+            m_client.NoDelay = True
             m_stream = m_client.GetStream()
             Do
                 Dim type As Integer

@@ -116,10 +116,16 @@ Public Class TdsWriter
         Do
             Dim n As Integer = Math.Min(chunk, data.Length - offset)
             Dim last As Boolean = (offset + n >= data.Length)
-            Dim header As Byte() = {4, CByte(If(last, 1, 0)), CByte((n + 8) >> 8), CByte((n + 8) And &HFF),
-                                    CByte((spid >> 8) And &HFF), CByte(spid And &HFF), CByte(packetId And &HFF), 0}
-            stream.Write(header, 0, 8)
-            stream.Write(data, offset, n)
+            Dim packet As Byte() = New Byte(n + 7) {}
+            packet(0) = 4
+            packet(1) = CByte(If(last, 1, 0))
+            packet(2) = CByte((n + 8) >> 8)
+            packet(3) = CByte((n + 8) And &HFF)
+            packet(4) = CByte((spid >> 8) And &HFF)
+            packet(5) = CByte(spid And &HFF)
+            packet(6) = CByte(packetId And &HFF)
+            Array.Copy(data, offset, packet, 8, n)
+            stream.Write(packet, 0, packet.Length)
             offset += n
             packetId += 1
             If last Then Exit Do
