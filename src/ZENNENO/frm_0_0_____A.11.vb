@@ -35,7 +35,7 @@ Partial Public Class frm_0_0_상점관리A
         ' GlobalState.정보 is a shared buffer, so each statement is rebuilt from scratch before it
         ' runs.
         GlobalState.정보 = GlobalState.정보 + StringTable.StringTable.GetResourceString(421452) & EscapeSqlQuotes(GlobalState.CurrentUser) & StringTable.StringTable.GetResourceString(421472)
-        GlobalState.정보 = GlobalState.정보 + StringTable.StringTable.GetResourceString(421480) & EscapeSqlQuotes(StoreCode) & StringTable.StringTable.GetResourceString(421512) & EscapeSqlQuotes(get_NameBox().Text.Trim) & StringTable.StringTable.GetResourceString(421544)
+        GlobalState.정보 = GlobalState.정보 + StringTable.StringTable.GetResourceString(421480) & EscapeSqlQuotes(StoreCode) & StringTable.StringTable.GetResourceString(421512) & EscapeSqlQuotes(NameBox().Text.Trim) & StringTable.StringTable.GetResourceString(421544)
         GlobalState.정보 = GlobalState.정보 + StringTable.StringTable.GetResourceString(421556)
 
         ' The result of this first statement does not change the flow; the save below runs either

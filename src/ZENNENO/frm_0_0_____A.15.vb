@@ -36,15 +36,15 @@ Partial Public Class frm_0_0_상점관리A
         _fieldValues(0) = Me.GetNameTextBox3().Text
         ' The three resource texts are removed one after another from the name. A removal can join
         ' text that a later Replace then matches.
-        _fieldValues(1) = Me.get_NameBox().Text.Replace(StringTable.StringTable.GetResourceString(429114), "")
+        _fieldValues(1) = Me.NameBox().Text.Replace(StringTable.StringTable.GetResourceString(429114), "")
         _fieldValues(1) = _fieldValues(1).Replace(StringTable.StringTable.GetResourceString(429120), "")
         _fieldValues(1) = _fieldValues(1).Replace(StringTable.StringTable.GetResourceString(429126), "")
 
-        _fieldValues(2) = Me.get_CodeBox().Text
-        _fieldValues(3) = Me.get_SecondaryPhoneInput().Text
-        _fieldValues(4) = Me.get_PhoneInput().Text
+        _fieldValues(2) = Me.CodeBox().Text
+        _fieldValues(3) = Me.SecondaryPhoneInput().Text
+        _fieldValues(4) = Me.PhoneInput().Text
         _fieldValues(5) = Me.GetSearchBox2().Text
-        _fieldValues(6) = Me.get_BarcodeBox().Text
+        _fieldValues(6) = Me.BarcodeBox().Text
         _fieldValues(8) = Me.TitleLabel().Text
         _fieldValues(9) = Me.GetSortCombo3().Text
 
@@ -64,7 +64,7 @@ Partial Public Class frm_0_0_상점관리A
         _fieldValues(13) = Me.GetPriceTextBox().Text
         _fieldValues(14) = Me.GetSortCombo().Text
         _fieldValues(15) = Me.GetAgencyNumberBox().Text
-        _fieldValues(16) = Me.get_NoteBox().Text
+        _fieldValues(16) = Me.NoteBox().Text
 
         If (_borderWidth = 1) Then
             _fieldValues(17) = StringTable.StringTable.GetResourceString(429138)
@@ -190,7 +190,7 @@ Partial Public Class frm_0_0_상점관리A
             Me.GetInfoLabel2().Visible = False
         End If
 
-        If (Me.get_UnitCombo().Text = StringTable.StringTable.GetResourceString(429486)) Then
+        If (Me.UnitCombo().Text = StringTable.StringTable.GetResourceString(429486)) Then
             _fieldValues(37) = StringTable.StringTable.GetResourceString(429498)
         Else
             _fieldValues(37) = StringTable.StringTable.GetResourceString(429504)
@@ -264,7 +264,7 @@ Partial Public Class frm_0_0_상점관리A
         _itemCount = Convert.ToInt32(Me.MaximumUpDown().Value)
         _bundleCount = Convert.ToInt32(Me.QuantityUpDown().Value)
 
-        If (Me.get_AutoSaveCheckBox().Checked = True) Then
+        If (Me.AutoSaveCheckBox().Checked = True) Then
             _bundleFee = 1
         Else
             _bundleFee = 0
@@ -273,7 +273,7 @@ Partial Public Class frm_0_0_상점관리A
         ' CInt throws on empty, non-numeric or out-of-range text, and the catch turns every such
         ' case into 0.
         Try
-            _bundleDiscount = CInt(Me.get_PriceInput2().TextNoComma)
+            _bundleDiscount = CInt(Me.PriceInput2().TextNoComma)
         Catch ex As Exception
             _bundleDiscount = 0
         End Try
@@ -294,7 +294,7 @@ Partial Public Class frm_0_0_상점관리A
                 Case 2
                     _contactPhone = StringTable.StringTable.GetResourceString(429708)
                 Case Else
-                    _contactPhone = Me.get_CategoryCombo().Text
+                    _contactPhone = Me.CategoryCombo().Text
             End Select
         Else
             _branchNumber = 0
@@ -304,7 +304,7 @@ Partial Public Class frm_0_0_상점관리A
                 Case 2
                     _contactPhone = StringTable.StringTable.GetResourceString(429732)
                 Case Else
-                    _contactPhone = Me.get_CategoryCombo().Text
+                    _contactPhone = Me.CategoryCombo().Text
             End Select
         End If
 
@@ -316,7 +316,7 @@ Partial Public Class frm_0_0_상점관리A
 
         ' Val reads only the leading number, so "12abc" gives 12 and empty text gives 0. CLng then
         ' rounds ties to even.
-        _capacityValue = CLng(Val(Me.get_PriceInput().TextNoComma))
+        _capacityValue = CLng(Val(Me.PriceInput().TextNoComma))
 
         If (Me.GetCategoryCombo().Text = StringTable.StringTable.GetResourceString(429744)) Then
             _batchSize = 1
@@ -339,8 +339,8 @@ Partial Public Class frm_0_0_상점관리A
 
         ' The Val result is always replaced. Text that parses keeps its value ("2.5" gives 2.5),
         ' and any other text ends as 1.
-        amountText = Me.get_AmountInput01().TextNoComma
-        _amountFactor = CSng(Val(Me.get_AmountInput01().TextNoComma))
+        amountText = Me.AmountInput01().TextNoComma
+        _amountFactor = CSng(Val(Me.AmountInput01().TextNoComma))
         ' Return ends the sub, so any step added later must go above this line.
         If Single.TryParse(amountText, _amountFactor) Then Return
         _amountFactor = 1

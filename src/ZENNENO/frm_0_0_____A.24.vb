@@ -75,12 +75,12 @@ Namespace ZENNENO
                 strq = strq & StringTable.StringTable.GetResourceString(456736)
             End If
 
-            If get_AutoSaveCheckBox().Checked = True Then
+            If AutoSaveCheckBox().Checked = True Then
                 strq = strq & StringTable.StringTable.GetResourceString(456776)
-                strq = strq & StringTable.StringTable.GetResourceString(456814) & get_PriceInput2().TextNoComma & StringTable.StringTable.GetResourceString(456844)
+                strq = strq & StringTable.StringTable.GetResourceString(456814) & PriceInput2().TextNoComma & StringTable.StringTable.GetResourceString(456844)
             Else
                 strq = strq & StringTable.StringTable.GetResourceString(456852)
-                strq = strq & StringTable.StringTable.GetResourceString(456890) & get_PriceInput2().TextNoComma & StringTable.StringTable.GetResourceString(456920)
+                strq = strq & StringTable.StringTable.GetResourceString(456890) & PriceInput2().TextNoComma & StringTable.StringTable.GetResourceString(456920)
             End If
             strq = strq & StringTable.StringTable.GetResourceString(456928) & _powerInfo & StringTable.StringTable.GetResourceString(456958)
             strq = strq & StringTable.StringTable.GetResourceString(456968) & _branchNumber & StringTable.StringTable.GetResourceString(457002)

@@ -253,7 +253,7 @@ Partial Public Class frm_0_0_상점관리A
             DiscountCheckBox().Enabled = True
             _allSelected = False
 
-            get_FooterPanel().Enabled = True
+            FooterPanel().Enabled = True
             GetDetailPanel3().Enabled = True
             GetFooterLabel().Enabled = True
             GetSortCombo().Enabled = True
@@ -309,11 +309,11 @@ Partial Public Class frm_0_0_상점관리A
     End Sub
 
     Public Sub 통합가상계좌_항목_초기화()
-        get_DateLabel().Text = "신한은행"
+        DateLabel().Text = "신한은행"
         통합가상계좌_예금주().Text = "가상계좌"
-        get_NameLabel().Text = "0000-0000-0000-0000"
-        get_CategoryComboBox().Text = "088"
-        get_PriceInput().Text = ""
+        NameLabel().Text = "0000-0000-0000-0000"
+        CategoryComboBox().Text = "088"
+        PriceInput().Text = ""
     End Sub
 
     ''' <summary>

@@ -18,10 +18,10 @@ Partial Public Class frm_0_0_기사관리_2025_01
         기사입력_기사아이디().Enabled = True
         기사입력_기사아이디().BackColor = Color.FromArgb(230, 255, 230)
         기사입력_가입일시().Text = Format(Now, "yyyy-MM-dd HH:mm")
-        get_SearchTextBox().Text = ""
+        SearchTextBox().Text = ""
         기사입력_기사명().Text = ""
         기사입력_입사일시().Text = Format(Now, "yyyy-MM-dd HH:mm")
-        get_PhoneMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
+        PhoneMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
         GetRegionComboBox().Text = _driverCode
         기사입력_관리센터().Text = AppGlobals.GlobalState.CenterName
         기사입력_총무확인일시().Text = ""
@@ -85,23 +85,23 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Sub 기사인증_초기화()
 
         GetBirthDateBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
-        get_PhoneMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
+        PhoneMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
         GetComboBox1().Text = ""
         GetComboBox2().Text = ""
 
-        get_QuantityNumeric().Value = 0
-        get_ExperienceNumeric().Value = 0
-        get_RateNumeric().Value = 0
-        get_AgeNumeric().Value = 0
+        QuantityNumeric().Value = 0
+        ExperienceNumeric().Value = 0
+        RateNumeric().Value = 0
+        AgeNumeric().Value = 0
 
         GetTextBox05().Text = ""
 
-        get_GradeComboBox().Text = "근무가능"
-        get_RegionComboBox().Text = "근무불가"
+        GradeComboBox().Text = "근무가능"
+        RegionComboBox().Text = "근무불가"
 
         GetTextBox04().Text = ""
         GetTextBox02().Text = ""
-        get_NotesTextBox().Text = ""
+        NotesTextBox().Text = ""
         GetTextBox03().Text = ""
         GetTextBox06().Text = ""
         GetTextBox08().Text = ""
@@ -142,7 +142,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         기사입력_기사아이디().Text = CellValues(1)
 
         기사입력_가입일시().Text = CellValues(2)
-        get_SearchTextBox().Text = CellValues(3)
+        SearchTextBox().Text = CellValues(3)
         기사입력_기사명().Text = CellValues(4)
         기사입력_입사일시().Text = CellValues(5)
         GetRegionComboBox().Text = CellValues(6)

@@ -221,7 +221,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Private Sub OpenDocumentFolder(sender As Object, e As EventArgs)
         ' The file path is the application folder joined with a resource string, so that string
         ' must supply any separator.
-        App.Configuration.RecordLoader.ExportGridToFile(get_ResultsGrid, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(372304), True)
+        App.Configuration.RecordLoader.ExportGridToFile(ResultsGrid, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(372304), True)
     End Sub
 
     Private Sub CloseForm(sender As Object, e As EventArgs)
@@ -273,20 +273,20 @@ Partial Public Class frm_0_0_기사관리_2025_01
             Memo = GetTextBox1.Text
         End If
         '20160718/////////////////////////////////////////////////////////////
-        Affiliation = get_PhoneMaskedTextBox.Text
+        Affiliation = PhoneMaskedTextBox.Text
 
         ' Each numeric becomes exactly two digits: Str(100 + 7) gives " 107", and Trim then
         ' Mid(,2,2) gives "07". So 3, 12, 45 and 9 give "03124509". Values from 0 to 99 keep their
         ' value; 123 gives "23", and a negative value yields a single character.
-        Department = Mid(Str(100 + get_QuantityNumeric.Value).Trim, 2, 2) + Mid(Str(100 + get_ExperienceNumeric.Value).Trim, 2, 2) + Mid(Str(100 + get_RateNumeric.Value).Trim, 2, 2) _
-                      + Mid(Str(100 + get_AgeNumeric.Value).Trim, 2, 2)
+        Department = Mid(Str(100 + QuantityNumeric.Value).Trim, 2, 2) + Mid(Str(100 + ExperienceNumeric.Value).Trim, 2, 2) + Mid(Str(100 + RateNumeric.Value).Trim, 2, 2) _
+                      + Mid(Str(100 + AgeNumeric.Value).Trim, 2, 2)
 
         Address = GetTextBox05.Text
-        GradeName = get_GradeComboBox.Text
-        RegionName = get_RegionComboBox.Text
+        GradeName = GradeComboBox.Text
+        RegionName = RegionComboBox.Text
         ManagementNo = GetTextBox04.Text
         AccountNo = GetTextBox02.Text
-        Rating = get_NotesTextBox.Text
+        Rating = NotesTextBox.Text
         Guarantor = GetTextBox03.Text
         ' Only the name is trimmed; the other text fields are copied as typed.
         DriverName = GetSearchTextBox.Text.Trim

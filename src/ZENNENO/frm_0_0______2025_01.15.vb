@@ -59,7 +59,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
             End If
         End If
 
-        get_PhoneMaskedTextBox().Text = Affiliation
+        PhoneMaskedTextBox().Text = Affiliation
 
 
         Dim s_생년월일 As String = ""
@@ -70,29 +70,29 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' "00850312", split into 00, 85, 03, 12. Empty or non-numeric input gives "00000000". A
         ' value of nine or more digits no longer lines up with the two-digit pairs.
         s_생년월일 = Mid(Str(100000000 + Val(Department)).Trim, 2, 8)
-        get_QuantityNumeric().Value = Mid(s_생년월일, 1, 2)
-        get_ExperienceNumeric().Value = Mid(s_생년월일, 3, 2)
-        get_RateNumeric().Value = Mid(s_생년월일, 5, 2)
-        get_AgeNumeric().Value = Mid(s_생년월일, 7, 2)
+        QuantityNumeric().Value = Mid(s_생년월일, 1, 2)
+        ExperienceNumeric().Value = Mid(s_생년월일, 3, 2)
+        RateNumeric().Value = Mid(s_생년월일, 5, 2)
+        AgeNumeric().Value = Mid(s_생년월일, 7, 2)
 
         GetTextBox05().Text = Address
 
         ' An empty number shows a placeholder instead of a blank field.
         If s_총판전화번호 = "" Then
-            get_GradeComboBox().Text = "010-0000-0000"
+            GradeComboBox().Text = "010-0000-0000"
         Else
-            get_GradeComboBox().Text = s_총판전화번호
+            GradeComboBox().Text = s_총판전화번호
         End If
 
         If s_대리점전화번호 = "" Then
-            get_RegionComboBox().Text = "010-0000-0000"
+            RegionComboBox().Text = "010-0000-0000"
         Else
-            get_RegionComboBox().Text = s_대리점전화번호
+            RegionComboBox().Text = s_대리점전화번호
         End If
         GetTextBox04().Text = s_A지사명
         GetTextBox02().Text = AccountNo
 
-        get_NotesTextBox().Text = Rating
+        NotesTextBox().Text = Rating
 
         GetTextBox03().Text = Guarantor
         GetTextBox06().Text = DriverId2
@@ -342,7 +342,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         GetDetailPanel().Enabled = True
         GetInputPanel().Enabled = True
-        get_FilterPanel().Enabled = True
+        FilterPanel().Enabled = True
         GetGradeComboBox2().Enabled = True
 
         기사_입력항목을clear하기()
@@ -438,9 +438,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
         End If
 
         If GlobalState.i_총판_0_통계_콜사용차단 = 1 Then
-            get_ExpiredCheckBox().Checked = True
+            ExpiredCheckBox().Checked = True
         Else
-            get_ExpiredCheckBox().Checked = False
+            ExpiredCheckBox().Checked = False
         End If
 
 

@@ -72,7 +72,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Private Sub InquiryGrid_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
         ' While _flag23 is True, width changes are neither recorded nor written to the file.
         If _flag23 = True Then Exit Sub
-        _columnWidths(e.Column.Index) = get_ResultsGrid().Columns(e.Column.Index).Width
+        _columnWidths(e.Column.Index) = ResultsGrid().Columns(e.Column.Index).Width
         기사_GridSize저장하기()
 
     End Sub
@@ -85,7 +85,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
             If (_columnWidths(i) < 20) Then
                 _columnWidths(i) = 100
             End If
-            get_ResultsGrid().Columns(i).Width = _columnWidths(i)
+            ResultsGrid().Columns(i).Width = _columnWidths(i)
         Next
     End Sub
 
@@ -145,14 +145,14 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Private Sub HighlightFlaggedRows(sender As Object, e As DataGridViewCellMouseEventArgs)
         Dim i As Integer
 
-        For i = 0 To get_ResultsGrid().RowCount - 1
+        For i = 0 To ResultsGrid().RowCount - 1
             ' Val("1" + value) is 1 only when the cell text adds no digits. For example, "" gives
             ' Val("1") = 1 and is painted, while "2" gives Val("12") = 12 and is not.
-            If Val("1" + get_ResultsGrid().Rows(i).Cells("배달원구분").Value.ToString) = 1 Then
-                get_ResultsGrid().Rows(i).Cells("배달원구분").Style.BackColor = Color.LightPink
+            If Val("1" + ResultsGrid().Rows(i).Cells("배달원구분").Value.ToString) = 1 Then
+                ResultsGrid().Rows(i).Cells("배달원구분").Style.BackColor = Color.LightPink
             End If
         Next
-        get_ResultsGrid().ClearSelection()
+        ResultsGrid().ClearSelection()
     End Sub
 
     Private Sub OnToggleTextClick(sender As Object, e As EventArgs)
@@ -332,14 +332,14 @@ Partial Public Class frm_0_0_기사관리_2025_01
         If Not ServerRegistry.Database.GetDatatable(sqlcmd, _dataAdapter, _driverTable) = True Then
             Exit Sub
         End If
-        get_ResultsGrid().DataSource = _driverTable
+        ResultsGrid().DataSource = _driverTable
 
         GetCategoryComboBox().Items.Clear()
         Try
             ' Grid columns 1 to 23 become the category choices, and column 0 is skipped. If the
             ' grid has fewer columns, the exception ends the loop and "전체선택" is not added.
             For i = 1 To CellCount
-                FieldLabels(i - 1) = get_ResultsGrid().Columns.Item(i).Name
+                FieldLabels(i - 1) = ResultsGrid().Columns.Item(i).Name
                 GetCategoryComboBox().Items.Add(FieldLabels(i - 1))
             Next i
             GetCategoryComboBox().Items.Add("전체선택")
@@ -356,15 +356,15 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Private Sub OnGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
         If e.RowIndex < 0 Then Exit Sub
 
-        get_ResultsGrid().CurrentCell = get_ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
+        ResultsGrid().CurrentCell = ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
 
         ' Column 0 is a check column, so a click flips its value. A click anywhere else resets the
         ' selection flags, enables the panels and loads that driver.
         If e.ColumnIndex = 0 Then
-            If get_ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True Then
-                get_ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
+            If ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True Then
+                ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
             Else
-                get_ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True
+                ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True
             End If
             기사_선택영역점검하기20141103()
         Else
@@ -372,10 +372,10 @@ Partial Public Class frm_0_0_기사관리_2025_01
             AllSelected = True
             GetDetailPanel().Enabled = True
             GetActionPanel().Enabled = True
-            get_FilterPanel().Enabled = True
+            FilterPanel().Enabled = True
             기사_전체기사선택20160328()
             기사_선택된_배달원자료_읽어오기()
-            get_ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Selected = True
+            ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Selected = True
         End If
         ' When KeySTS is set, the grade combo is disabled again after every click.
         If GlobalState.KeySTS = True Then

@@ -123,7 +123,7 @@ Partial Class frm_0_0_기사관리_2025_01
     Private Sub HandleBatchAssignClick(sender As Object, e As EventArgs)
         Dim 기사전번호 As String = ""
         Dim 기사번호 As Long
-        If get_ResultsGrid().RowCount > 0 Then
+        If ResultsGrid().RowCount > 0 Then
 
         Else
             MsgBox("변경할 기사목록이 없습니다.", MsgBoxStyle.Critical)
@@ -134,8 +134,8 @@ Partial Class frm_0_0_기사관리_2025_01
 
         Dim i As Integer = 0
         Dim j As Integer = 0
-        For i = 0 To get_ResultsGrid().RowCount - 1
-            If get_ResultsGrid().Rows(i).Cells(0).Value = True Then
+        For i = 0 To ResultsGrid().RowCount - 1
+            If ResultsGrid().Rows(i).Cells(0).Value = True Then
                 j = j + 1
             End If
             ' Counting stops at two, since only "at least two ticked" matters.
@@ -164,10 +164,10 @@ Partial Class frm_0_0_기사관리_2025_01
             Exit Sub
         End If
 
-        For i = 0 To get_ResultsGrid().RowCount - 1
-            If get_ResultsGrid().Rows(i).Cells("기사_일괄변경").Value = True Then
-                기사전번호 = get_ResultsGrid().Rows(i).Cells("기사_전화번호").Value.ToString.Trim
-                기사번호 = Val(get_ResultsGrid().Rows(i).Cells("배달기사_일련번호").Value.ToString)
+        For i = 0 To ResultsGrid().RowCount - 1
+            If ResultsGrid().Rows(i).Cells("기사_일괄변경").Value = True Then
+                기사전번호 = ResultsGrid().Rows(i).Cells("기사_전화번호").Value.ToString.Trim
+                기사번호 = Val(ResultsGrid().Rows(i).Cells("배달기사_일련번호").Value.ToString)
                 Call 기사_일괄변경_선택_기사변경하기(기사전번호, 기사번호)
             End If
         Next
