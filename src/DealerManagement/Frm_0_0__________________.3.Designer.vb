@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Inherits System.Windows.Forms.Form
 
@@ -7,8 +7,6 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Friend WithEvents _driverLocationView5SecTimer As System.Windows.Forms.Timer
     Friend WithEvents _storeLocationView5SecTimer As System.Windows.Forms.Timer
     Friend WithEvents _waitingMessagePanel As System.Windows.Forms.Panel
-    Friend WithEvents _label20 As System.Windows.Forms.Label
-    Friend WithEvents _button1 As System.Windows.Forms.Button
     Friend WithEvents _controlPanel As System.Windows.Forms.Panel
     Friend WithEvents _receiptStatusMovablePanel As MovablePanel
     Friend WithEvents _mapViewMovablePanel As MovablePanel

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Inherits Form
 

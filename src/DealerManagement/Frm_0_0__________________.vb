@@ -7,7 +7,7 @@ Imports System.Threading
 Imports System.Data.SqlClient
 Imports System.Web
 
-Namespace DealerManagement
+Namespace ZENNENO
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Inherits System.Windows.Forms.Form
@@ -18,7 +18,6 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     ''' longer exists; check IsAlive or Target before use.
     ''' </summary>
     Private Shared _formInstances As List(Of WeakReference)
-    Private _components As System.ComponentModel.IContainer
 
     Friend WithEvents dbg_대기콜설정 As System.Windows.Forms.DataGridView
     Friend WithEvents Label42 As System.Windows.Forms.Label
@@ -128,7 +127,6 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Friend WithEvents Btn_관제지도중심지정 As System.Windows.Forms.Button
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
     Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents tim_지도클릭_상점기사선택 As System.Windows.Forms.Timer
     Friend WithEvents Panel10 As System.Windows.Forms.Panel
     Friend WithEvents Panel11 As System.Windows.Forms.Panel
     Friend WithEvents NUM_상점반경표시설정1 As NumberInputControl.NumberInput
@@ -280,8 +278,6 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Friend WithEvents btn전송하기_기사상점 As System.Windows.Forms.Button
     Friend WithEvents S_메시지전송 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CHK_기사선택시_목적지주소표시 As System.Windows.Forms.CheckBox
-    Friend WithEvents CHK_신규콜_선택시_자동클릭 As System.Windows.Forms.CheckBox
-    Friend WithEvents HelpProvider1 As HelpProvider
 
     '보안경고 끄기 
     <DllImport("urlmon.dll", EntryPoint:="CoInternetSetFeatureEnabled", ExactSpelling:=True)> _
@@ -293,7 +289,6 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
     End Function
 
-    Private Const RecordFieldIndex As Integer = 21
     ''' <summary>
     ''' Each flag is a distinct power of two, so flags combine with Or and are tested with And
     ''' without overlapping. For example, 1 Or 4 Or 32 = 37, and 37 And 4 = 4 shows that the 4 flag
@@ -309,54 +304,21 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     ''' <summary>
     ''' 128 is 2^7, the next single bit after 64, so it overlaps none of the values above.
     ''' </summary>
-    Private Const _backColorBlue As Integer = 128
 
     ''' <summary>
     ''' Fields declared with Dim at class level are Private. They are visible in every partial file
     ''' of this class but not outside it.
     ''' </summary>
-    Dim _callSettingText As String
-    Dim _selectedStoreName As String
-    Dim _dispatchZoneText As String
-    Dim _regionText As String
-    Dim _driverText As String
-    Dim _lastRefreshTicks As Int64
     Dim _isUpdating As Boolean
-    Dim _lastSearchText As String
-    Dim _dispatchCount As Int32
     Const _defaultRadiusMeters As Integer = 34
-    Dim _filterText As String
-    Dim SelectedGroupName As String
-    Dim _autoAssignEnabled As Boolean
-    Dim _isFormActive As Boolean
     ''' <summary>
     ''' A DataTable supports concurrent reads only. A table that is filled on a worker thread and
     ''' read on the UI thread must not be written from both at once.
     ''' </summary>
-    Dim _callTable As DataTable
-    Dim _dataAdapter3 As System.Data.SqlClient.SqlDataAdapter
-    Dim _callBindingSource As BindingSource
 
-    Dim _sqlQuery As String
-    Dim _defaultDispatchKey As String
-    Dim _dispatchBindingSource As BindingSource
-    Dim _agencyFilter As String
-    Dim _maxDispatchRetries As Int32
-    Dim _dispatchStatusText As String
-    Dim _callerNameText As String
-    Dim _callerPhoneText As String
     Dim _callerAddressText As String
-    Dim _isAutoRefresh As Boolean
     Dim _isRefreshPending As Boolean
-    Dim _isPopupEnabled As Boolean
-    Dim _alertMessage As String
-    Dim _isEmergencyMode As Boolean
-    Dim _isDriverSelectionLocked As Boolean
-    Dim _cachedState As Object
-    Dim _isLoadingSettings As Boolean
-    Dim _isChangingSettings As Boolean
     Private Const _maxCallCount As Int32 = 9
-    Private Const DrawTypeCustom As Int32 = 99
     Const _stateNone = 0
     Const _statusCode2 = 2
     Const _statusCode3 = 3
@@ -372,123 +334,41 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Const _receiptStatusCode = "Y"
     Const _allStatusCode = "W"
     Const _blockedStatusCode = "BL"
-    Dim IsRowSelectionBusy As Boolean
-    Dim _allRowsChecked As Boolean
-    Dim _callSearchText As String
     Dim _previousSearchText As String
-    Dim _lastSelectedRowIndex As Int32
-    Dim SelectedCallNumber As String
-    Dim IsGridSelecting As Boolean
     ''' <summary>
     ''' VB names ignore case but not underscores, so this field and _autoAssignEnabled are two
     ''' separate values. Setting one leaves the other unchanged.
     ''' </summary>
-    Dim AutoAssignEnabled As Boolean
     Dim _isAutoAssignRunning As Boolean
-    Dim SuspendDispatch As Boolean
 
     ''' <summary>
     ''' This differs from the constant _maxCallCount (9) only by the underscore. This field can be
     ''' reassigned at run time; the constant cannot.
     ''' </summary>
-    Dim MaxCallCount As Integer
-    Dim SecondaryLimit As Integer
-    Dim UseRangeFilter As Boolean
-    Dim GroupingEnabled As Boolean
     Dim _groupLimit As Integer
-    Dim AutoCloseEnabled As Boolean
-    Dim AutoCloseMinutes As Integer
-    Dim PlaySound As Boolean
-    Dim ShowOnMap As Boolean
-    Dim DefaultSlipContent As String
     Dim _showDriverNames As Boolean
-    Dim ShowAllDrivers As Boolean
-    Dim _lastDriverQuery As String
-    Dim SelectedDriverRecNo As Long
-    Dim IsMapSelecting As Boolean
     Dim _mapScript As String
-    Dim IsWebReady As Boolean
-    Dim _isMapVisible As Boolean
-    Dim _mapZoomLevel As Int32
-    Dim _isBusy As Boolean
-    Dim _deferRefresh As Boolean
-    Dim _isAllDriversSelected As Boolean
-    Dim _isDataLoaded As Boolean
-    Dim _dispatchTable As System.Data.DataTable
     Dim _dataAdapter4 As System.Data.SqlClient.SqlDataAdapter
-    Dim _matchedCount As Int32
-    Dim _columnIndex As Integer
-    Dim _isEditing As Boolean
-    Dim _isAdding As Boolean
-    Dim _isDeleting As Boolean
-    Dim _searchText As String
-    Dim _minuteOffset As Integer
-    Dim _hourOffset As Int32
-    Dim _selectedCallText As String
-    Dim _driverStatusText As String
-    Dim _maxDriversPerStore As Int32
     Dim _receiptAdapter As System.Data.SqlClient.SqlDataAdapter
     Dim _receiptTable As DataTable
-    Dim IsLocked As Boolean
 
-    Dim _isMuted As Boolean
-    Dim _receiptRowLimit As Integer
-    Dim _hasPendingScript As Boolean
-    Dim _lastCallKey As String
-    Dim ProgressIconName As String
-    Dim WaitIconName As String
-    Dim _agencyCodeText As String
-    Dim _agencyRegionText As String
-    Dim _agencyPhoneText As String
-    Dim _agencyIndex As Int32
-    Dim _agencyTable As DataTable
-    Dim _agencyAdapter As System.Data.SqlClient.SqlDataAdapter
-    Dim _agencyBindingSource As BindingSource
-    Dim _groupOneEnabled As Int32
-    Dim _assignedCount As Int32
-    Dim _completedCount As Integer
-    Dim _groupFourEnabled As Integer
     Dim _resultTable As System.Data.DataTable
     Dim _dataAdapter As System.Data.SqlClient.SqlDataAdapter
-    Dim _lastPollTicks As Int64
-    Dim _pollSourceText As String
-    Dim _destinationTable As System.Data.DataTable
-    Dim _dataAdapter2 As System.Data.SqlClient.SqlDataAdapter
     ''' <summary>
     ''' This is kept apart from _agencyTable only by the leading underscore. Adding or dropping the
     ''' underscore on either name would collide with the other, because VB ignores case.
     ''' </summary>
-    Dim AgencyTable As System.Data.DataTable
     ''' <summary>
     ''' This is also a different field from _agencyAdapter, told apart by the underscore alone.
     ''' </summary>
-    Dim AgencyAdapter As System.Data.SqlClient.SqlDataAdapter
-    Dim _isDriverStateLoaded As Boolean
-    Dim _isDriverStateFiltered As Boolean
-    Dim SelectedIconKey As String
-    Dim SelectedAgencyCode As String
-    Dim SelectedCallId As String
-    Dim SelectedCallGroup As String
     Dim _selectedCallCount As Int32
     ''' <summary>
     ''' Array fields start as Nothing. Reading Length or indexing fails with NullReferenceException
     ''' until the array is created or ReDim'd.
     ''' </summary>
-    Dim CheckedCallIds() As Int64
-    Dim SelectedGroupCode As String
-    Dim SelectedGroupDisplayName As String
-    Dim AnyDriverSelected As Int32
-    Dim DriverName As String
-    Dim _driverAddressText As String
-    Dim Amount As Int64
-    Dim ReceiptNo As String
-    Dim _dispatchMode As Integer
     ''' <summary>
     ''' Like CheckedCallIds and the two arrays below, this is Nothing until assigned.
     ''' </summary>
-    Dim _driverNameList() As String
-    Dim DispatchRecordFields() As String
-    Dim SlipFields() As String
 
     Dim _slipText As String
     Dim _dispatchText As String
@@ -496,11 +376,7 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     ''' <summary>
     ''' Long and Int64 are the same type, so this compares directly with the Int64 tick fields.
     ''' </summary>
-    Dim _driverOnlineTicks As Long
 
-    Dim _driverLastUpdateTicks As Int64
-    Dim AgencyName As String
-    Dim _driverSourceIndex As Integer
 
 End Class
 End Namespace

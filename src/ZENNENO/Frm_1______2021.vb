@@ -73,7 +73,7 @@ Public Class Frm_1_암호변경_2021
             Exit Sub
         End If
 
-        GlobalState.PUB_new_UserPW = PasswordHasher.SHA256_Create(Tmp_New_Password)
+        GlobalState.PUB_new_UserPW = RecordLoader.ComputeSha256Hash(Tmp_New_Password)
         GlobalState.PUB_변경전비빈 = TXT_변경암호.Text.Trim
         GlobalState.PUB_작업프로그램 = "암호변경"
 
