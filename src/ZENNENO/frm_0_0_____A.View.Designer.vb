@@ -8,14 +8,11 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents SupplierCombo As System.Windows.Forms.ComboBox
     Friend WithEvents NameBox As System.Windows.Forms.TextBox
     Friend WithEvents QuantityInput As NumberInputControl.NumberInput
-    Friend WithEvents SearchButton As System.Windows.Forms.Button
     Friend WithEvents SupplierCombo2 As System.Windows.Forms.ComboBox
     Friend WithEvents ThirdComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents StatusBox As System.Windows.Forms.ComboBox
     Friend WithEvents AddButton As System.Windows.Forms.Button
     Friend WithEvents CodeTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents CloseButton As System.Windows.Forms.Button
-    Friend WithEvents FirstButton As System.Windows.Forms.Button
     Friend WithEvents CategoryCombo2 As System.Windows.Forms.ComboBox
     Friend WithEvents EnabledCheck As System.Windows.Forms.CheckBox
     Friend WithEvents DiscountCheckBox As System.Windows.Forms.CheckBox
@@ -138,7 +135,6 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents HeaderLabel4 As System.Windows.Forms.Label
     Friend WithEvents ShortNameBox As System.Windows.Forms.TextBox
     Friend WithEvents lab_Add_Pay_Option_Depo As System.Windows.Forms.Label
-    Friend WithEvents CommunicationCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents SurchargeSignBox As System.Windows.Forms.TextBox
     Friend WithEvents OptionCombo As System.Windows.Forms.ComboBox
     Friend WithEvents FirstComboBox As System.Windows.Forms.ComboBox
@@ -274,11 +270,26 @@ Partial Class frm_0_0_상점관리A
             Return N_상점_주문종료시간분
         End Get
     End Property
+    Friend Function GetCategoryComboBox2() As System.Windows.Forms.ComboBox
+        Return CMB_SPC브랜드
+    End Function
+    Friend Function GetSearchTextBox() As System.Windows.Forms.TextBox
+        Return TXT_SPC_상점코드
+    End Function
+    Friend Function GetCommunicationCheckBox() As System.Windows.Forms.CheckBox
+        Return CHK_SPC사용여부
+    End Function
+    Friend Function GetFirstButton() As System.Windows.Forms.Button
+        Return btn_결제정보_KIS
+    End Function
+    Friend Function GetCloseButton() As System.Windows.Forms.Button
+        Return btn_결제정보_KICC
+    End Function
+    Friend Function GetSearchButton() As System.Windows.Forms.Button
+        Return btn_결제정보_KCP
+    End Function
     Friend Function GetProductGrid() As System.Windows.Forms.DataGridView
         Return dbg_상점_상점관리
-    End Function
-    Friend Function GetCategoryComboBox2() As System.Windows.Forms.ComboBox
-        Return CategoryComboBox2
     End Function
     Friend Function GetCategoryCombo() As System.Windows.Forms.ComboBox
         Return CategoryCombo
@@ -288,9 +299,6 @@ Partial Class frm_0_0_상점관리A
     End Function
     Friend Function GetQuantityInput() As NumberInputControl.NumberInput
         Return QuantityInput
-    End Function
-    Friend Function GetSearchButton() As System.Windows.Forms.Button
-        Return SearchButton
     End Function
     Friend Function GetSupplierCombo2() As System.Windows.Forms.ComboBox
         Return SupplierCombo2
@@ -306,12 +314,6 @@ Partial Class frm_0_0_상점관리A
     End Function
     Friend Function GetCodeTextBox() As System.Windows.Forms.TextBox
         Return CodeTextBox
-    End Function
-    Friend Function GetCloseButton() As System.Windows.Forms.Button
-        Return CloseButton
-    End Function
-    Friend Function GetFirstButton() As System.Windows.Forms.Button
-        Return FirstButton
     End Function
     Friend Function GetCategoryCombo2() As System.Windows.Forms.ComboBox
         Return CategoryCombo2
@@ -619,9 +621,6 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetShortNameBox() As System.Windows.Forms.TextBox
         Return ShortNameBox
     End Function
-    Friend Function GetCommunicationCheckBox() As System.Windows.Forms.CheckBox
-        Return CommunicationCheckBox
-    End Function
     Friend Function GetOptionCombo() As System.Windows.Forms.ComboBox
         Return OptionCombo
     End Function
@@ -724,9 +723,6 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetTaxCheckBox() As System.Windows.Forms.CheckBox
         Return TaxCheckBox
     End Function
-    Friend Function GetSearchTextBox() As System.Windows.Forms.TextBox
-        Return SearchTextBox
-    End Function
     Friend Function GetInfoLabel() As System.Windows.Forms.Label
         Return InfoLabel
     End Function
@@ -790,6 +786,7 @@ Partial Class frm_0_0_상점관리A
         Me.btn_상점_지도위치지정 = New System.Windows.Forms.Button()
         Me.btn__상점_kcpIC카드등록 = New System.Windows.Forms.Button()
         Me.CHK_카카오연동코드 = New System.Windows.Forms.CheckBox()
+        Me.btn_결제정보_KCP = New System.Windows.Forms.Button()
         Me.KCP신청 = New System.Windows.Forms.Label()
         Me.chk_상점_배달시간설정 = New System.Windows.Forms.CheckBox()
         Me.N_상점_주문종료시간분 = New System.Windows.Forms.NumericUpDown()
@@ -800,10 +797,14 @@ Partial Class frm_0_0_상점관리A
         Me.cmb_상점_월자동차감 = New System.Windows.Forms.ComboBox()
         Me.Btn_가상계좌충전 = New System.Windows.Forms.Button()
         Me.btn_통합가상계좌_번호_신청 = New System.Windows.Forms.Button()
-        Me.btn_카드충전_등록하기 = New System.Windows.Forms.Button()
+        Me.CHK_SPC사용여부 = New System.Windows.Forms.CheckBox()
+        Me.TXT_SPC_상점코드 = New System.Windows.Forms.TextBox()
+        Me.CMB_SPC브랜드 = New System.Windows.Forms.ComboBox()
+        Me.Btn_SPC사용여부저장 = New System.Windows.Forms.Button()
         Me.cmb_상점_일자동차감 = New System.Windows.Forms.ComboBox()
         Me.btn_결제정보_KICC = New System.Windows.Forms.Button()
         Me.KICC신청 = New System.Windows.Forms.Label()
+        Me.btn_결제정보_KIS = New System.Windows.Forms.Button()
         Me.Btn_선택항목_일괄변경 = New System.Windows.Forms.Button()
         Me.A_cmb_상점_일자동차감 = New System.Windows.Forms.ComboBox()
         Me.A_cmb_상점_월자동차감 = New System.Windows.Forms.ComboBox()
@@ -848,14 +849,11 @@ Partial Class frm_0_0_상점관리A
         Me.SupplierCombo = New System.Windows.Forms.ComboBox()
         Me.NameBox = New System.Windows.Forms.TextBox()
         Me.QuantityInput = New NumberInputControl.NumberInput()
-        Me.SearchButton = New System.Windows.Forms.Button()
         Me.SupplierCombo2 = New System.Windows.Forms.ComboBox()
         Me.ThirdComboBox = New System.Windows.Forms.ComboBox()
         Me.StatusBox = New System.Windows.Forms.ComboBox()
         Me.AddButton = New System.Windows.Forms.Button()
         Me.CodeTextBox = New System.Windows.Forms.TextBox()
-        Me.CloseButton = New System.Windows.Forms.Button()
-        Me.FirstButton = New System.Windows.Forms.Button()
         Me.CategoryCombo2 = New System.Windows.Forms.ComboBox()
         Me.EnabledCheck = New System.Windows.Forms.CheckBox()
         Me.DiscountCheckBox = New System.Windows.Forms.CheckBox()
@@ -978,7 +976,6 @@ Partial Class frm_0_0_상점관리A
         Me.HeaderLabel4 = New System.Windows.Forms.Label()
         Me.ShortNameBox = New System.Windows.Forms.TextBox()
         Me.lab_Add_Pay_Option_Depo = New System.Windows.Forms.Label()
-        Me.CommunicationCheckBox = New System.Windows.Forms.CheckBox()
         Me.SurchargeSignBox = New System.Windows.Forms.TextBox()
         Me.OptionCombo = New System.Windows.Forms.ComboBox()
         Me.FirstComboBox = New System.Windows.Forms.ComboBox()
@@ -1175,1029 +1172,1032 @@ Partial Class frm_0_0_상점관리A
         Me.CHK_카카오연동코드.Location = New System.Drawing.Point(198, 148)
         Me.CHK_카카오연동코드.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CHK_카카오연동코드)
+        Me.btn_결제정보_KCP.Name = "btn_결제정보_KCP"
+        Me.btn_결제정보_KCP.Text = "btn_결제정보_KCP"
+        Me.btn_결제정보_KCP.Location = New System.Drawing.Point(388, 148)
+        Me.btn_결제정보_KCP.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.btn_결제정보_KCP)
         Me.KCP신청.Name = "KCP신청"
         Me.KCP신청.Text = "KCP신청"
-        Me.KCP신청.Location = New System.Drawing.Point(388, 148)
+        Me.KCP신청.Location = New System.Drawing.Point(578, 148)
         Me.KCP신청.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.KCP신청)
         Me.chk_상점_배달시간설정.Name = "chk_상점_배달시간설정"
         Me.chk_상점_배달시간설정.Text = "chk_상점_배달시간설정"
-        Me.chk_상점_배달시간설정.Location = New System.Drawing.Point(578, 148)
+        Me.chk_상점_배달시간설정.Location = New System.Drawing.Point(768, 148)
         Me.chk_상점_배달시간설정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.chk_상점_배달시간설정)
         Me.N_상점_주문종료시간분.Name = "N_상점_주문종료시간분"
-        Me.N_상점_주문종료시간분.Location = New System.Drawing.Point(768, 148)
+        Me.N_상점_주문종료시간분.Location = New System.Drawing.Point(958, 148)
         Me.N_상점_주문종료시간분.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.N_상점_주문종료시간분)
         Me.cmb_상점_일월콜제한설정.Name = "cmb_상점_일월콜제한설정"
-        Me.cmb_상점_일월콜제한설정.Location = New System.Drawing.Point(958, 148)
+        Me.cmb_상점_일월콜제한설정.Location = New System.Drawing.Point(8, 176)
         Me.cmb_상점_일월콜제한설정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.cmb_상점_일월콜제한설정)
         Me.N_상점_주문시간시작분.Name = "N_상점_주문시간시작분"
-        Me.N_상점_주문시간시작분.Location = New System.Drawing.Point(8, 176)
+        Me.N_상점_주문시간시작분.Location = New System.Drawing.Point(198, 176)
         Me.N_상점_주문시간시작분.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.N_상점_주문시간시작분)
         Me.N_상점_주문시간시작시.Name = "N_상점_주문시간시작시"
-        Me.N_상점_주문시간시작시.Location = New System.Drawing.Point(198, 176)
+        Me.N_상점_주문시간시작시.Location = New System.Drawing.Point(388, 176)
         Me.N_상점_주문시간시작시.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.N_상점_주문시간시작시)
         Me.N_상점_주문종료시간시.Name = "N_상점_주문종료시간시"
-        Me.N_상점_주문종료시간시.Location = New System.Drawing.Point(388, 176)
+        Me.N_상점_주문종료시간시.Location = New System.Drawing.Point(578, 176)
         Me.N_상점_주문종료시간시.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.N_상점_주문종료시간시)
         Me.cmb_상점_월자동차감.Name = "cmb_상점_월자동차감"
-        Me.cmb_상점_월자동차감.Location = New System.Drawing.Point(578, 176)
+        Me.cmb_상점_월자동차감.Location = New System.Drawing.Point(768, 176)
         Me.cmb_상점_월자동차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.cmb_상점_월자동차감)
         Me.Btn_가상계좌충전.Name = "Btn_가상계좌충전"
         Me.Btn_가상계좌충전.Text = "Btn_가상계좌충전"
-        Me.Btn_가상계좌충전.Location = New System.Drawing.Point(768, 176)
+        Me.Btn_가상계좌충전.Location = New System.Drawing.Point(958, 176)
         Me.Btn_가상계좌충전.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_가상계좌충전)
         Me.btn_통합가상계좌_번호_신청.Name = "btn_통합가상계좌_번호_신청"
         Me.btn_통합가상계좌_번호_신청.Text = "btn_통합가상계좌_번호_신청"
-        Me.btn_통합가상계좌_번호_신청.Location = New System.Drawing.Point(958, 176)
+        Me.btn_통합가상계좌_번호_신청.Location = New System.Drawing.Point(8, 204)
         Me.btn_통합가상계좌_번호_신청.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.btn_통합가상계좌_번호_신청)
-        Me.btn_카드충전_등록하기.Name = "btn_카드충전_등록하기"
-        Me.btn_카드충전_등록하기.Text = "btn_카드충전_등록하기"
-        Me.btn_카드충전_등록하기.Location = New System.Drawing.Point(8, 204)
-        Me.btn_카드충전_등록하기.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.btn_카드충전_등록하기)
+        Me.CHK_SPC사용여부.Name = "CHK_SPC사용여부"
+        Me.CHK_SPC사용여부.Text = "CHK_SPC사용여부"
+        Me.CHK_SPC사용여부.Location = New System.Drawing.Point(198, 204)
+        Me.CHK_SPC사용여부.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.CHK_SPC사용여부)
+        Me.TXT_SPC_상점코드.Name = "TXT_SPC_상점코드"
+        Me.TXT_SPC_상점코드.Location = New System.Drawing.Point(388, 204)
+        Me.TXT_SPC_상점코드.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.TXT_SPC_상점코드)
+        Me.CMB_SPC브랜드.Name = "CMB_SPC브랜드"
+        Me.CMB_SPC브랜드.Location = New System.Drawing.Point(578, 204)
+        Me.CMB_SPC브랜드.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.CMB_SPC브랜드)
+        Me.Btn_SPC사용여부저장.Name = "Btn_SPC사용여부저장"
+        Me.Btn_SPC사용여부저장.Text = "Btn_SPC사용여부저장"
+        Me.Btn_SPC사용여부저장.Location = New System.Drawing.Point(768, 204)
+        Me.Btn_SPC사용여부저장.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.Btn_SPC사용여부저장)
         Me.cmb_상점_일자동차감.Name = "cmb_상점_일자동차감"
-        Me.cmb_상점_일자동차감.Location = New System.Drawing.Point(198, 204)
+        Me.cmb_상점_일자동차감.Location = New System.Drawing.Point(958, 204)
         Me.cmb_상점_일자동차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.cmb_상점_일자동차감)
         Me.btn_결제정보_KICC.Name = "btn_결제정보_KICC"
         Me.btn_결제정보_KICC.Text = "btn_결제정보_KICC"
-        Me.btn_결제정보_KICC.Location = New System.Drawing.Point(388, 204)
+        Me.btn_결제정보_KICC.Location = New System.Drawing.Point(8, 232)
         Me.btn_결제정보_KICC.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.btn_결제정보_KICC)
         Me.KICC신청.Name = "KICC신청"
         Me.KICC신청.Text = "KICC신청"
-        Me.KICC신청.Location = New System.Drawing.Point(578, 204)
+        Me.KICC신청.Location = New System.Drawing.Point(198, 232)
         Me.KICC신청.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.KICC신청)
+        Me.btn_결제정보_KIS.Name = "btn_결제정보_KIS"
+        Me.btn_결제정보_KIS.Text = "btn_결제정보_KIS"
+        Me.btn_결제정보_KIS.Location = New System.Drawing.Point(388, 232)
+        Me.btn_결제정보_KIS.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.btn_결제정보_KIS)
         Me.Btn_선택항목_일괄변경.Name = "Btn_선택항목_일괄변경"
         Me.Btn_선택항목_일괄변경.Text = "Btn_선택항목_일괄변경"
-        Me.Btn_선택항목_일괄변경.Location = New System.Drawing.Point(768, 204)
+        Me.Btn_선택항목_일괄변경.Location = New System.Drawing.Point(578, 232)
         Me.Btn_선택항목_일괄변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_선택항목_일괄변경)
         Me.A_cmb_상점_일자동차감.Name = "A_cmb_상점_일자동차감"
-        Me.A_cmb_상점_일자동차감.Location = New System.Drawing.Point(958, 204)
+        Me.A_cmb_상점_일자동차감.Location = New System.Drawing.Point(768, 232)
         Me.A_cmb_상점_일자동차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.A_cmb_상점_일자동차감)
         Me.A_cmb_상점_월자동차감.Name = "A_cmb_상점_월자동차감"
-        Me.A_cmb_상점_월자동차감.Location = New System.Drawing.Point(8, 232)
+        Me.A_cmb_상점_월자동차감.Location = New System.Drawing.Point(958, 232)
         Me.A_cmb_상점_월자동차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.A_cmb_상점_월자동차감)
         Me.Btn_PGM합산표시_설정.Name = "Btn_PGM합산표시_설정"
         Me.Btn_PGM합산표시_설정.Text = "Btn_PGM합산표시_설정"
-        Me.Btn_PGM합산표시_설정.Location = New System.Drawing.Point(198, 232)
+        Me.Btn_PGM합산표시_설정.Location = New System.Drawing.Point(8, 260)
         Me.Btn_PGM합산표시_설정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_PGM합산표시_설정)
         Me.Label80.Name = "Label80"
         Me.Label80.Text = "Label80"
-        Me.Label80.Location = New System.Drawing.Point(388, 232)
+        Me.Label80.Location = New System.Drawing.Point(198, 260)
         Me.Label80.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label80)
         Me.Label79.Name = "Label79"
         Me.Label79.Text = "Label79"
-        Me.Label79.Location = New System.Drawing.Point(578, 232)
+        Me.Label79.Location = New System.Drawing.Point(388, 260)
         Me.Label79.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label79)
         Me.Label81.Name = "Label81"
         Me.Label81.Text = "Label81"
-        Me.Label81.Location = New System.Drawing.Point(768, 232)
+        Me.Label81.Location = New System.Drawing.Point(578, 260)
         Me.Label81.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label81)
         Me.Label75.Name = "Label75"
         Me.Label75.Text = "Label75"
-        Me.Label75.Location = New System.Drawing.Point(958, 232)
+        Me.Label75.Location = New System.Drawing.Point(768, 260)
         Me.Label75.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label75)
         Me.LS_사용.Name = "LS_사용"
         Me.LS_사용.Text = "LS_사용"
-        Me.LS_사용.Location = New System.Drawing.Point(8, 260)
+        Me.LS_사용.Location = New System.Drawing.Point(958, 260)
         Me.LS_사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_사용)
         Me.LS_중지.Name = "LS_중지"
         Me.LS_중지.Text = "LS_중지"
-        Me.LS_중지.Location = New System.Drawing.Point(198, 260)
+        Me.LS_중지.Location = New System.Drawing.Point(8, 288)
         Me.LS_중지.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_중지)
         Me.LS_미사용.Name = "LS_미사용"
         Me.LS_미사용.Text = "LS_미사용"
-        Me.LS_미사용.Location = New System.Drawing.Point(388, 260)
+        Me.LS_미사용.Location = New System.Drawing.Point(198, 288)
         Me.LS_미사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_미사용)
         Me.L_사용중지.Name = "L_사용중지"
         Me.L_사용중지.Text = "L_사용중지"
-        Me.L_사용중지.Location = New System.Drawing.Point(578, 260)
+        Me.L_사용중지.Location = New System.Drawing.Point(388, 288)
         Me.L_사용중지.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_사용중지)
         Me.L_기사배정후콜취소.Name = "L_기사배정후콜취소"
         Me.L_기사배정후콜취소.Text = "L_기사배정후콜취소"
-        Me.L_기사배정후콜취소.Location = New System.Drawing.Point(768, 260)
+        Me.L_기사배정후콜취소.Location = New System.Drawing.Point(578, 288)
         Me.L_기사배정후콜취소.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_기사배정후콜취소)
         Me.L_선결제금액입력의무사용.Name = "L_선결제금액입력의무사용"
         Me.L_선결제금액입력의무사용.Text = "L_선결제금액입력의무사용"
-        Me.L_선결제금액입력의무사용.Location = New System.Drawing.Point(958, 260)
+        Me.L_선결제금액입력의무사용.Location = New System.Drawing.Point(768, 288)
         Me.L_선결제금액입력의무사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_선결제금액입력의무사용)
         Me.L_상점PGM합산표기.Name = "L_상점PGM합산표기"
         Me.L_상점PGM합산표기.Text = "L_상점PGM합산표기"
-        Me.L_상점PGM합산표기.Location = New System.Drawing.Point(8, 288)
+        Me.L_상점PGM합산표기.Location = New System.Drawing.Point(958, 288)
         Me.L_상점PGM합산표기.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_상점PGM합산표기)
         Me.L_포장완료사용.Name = "L_포장완료사용"
         Me.L_포장완료사용.Text = "L_포장완료사용"
-        Me.L_포장완료사용.Location = New System.Drawing.Point(198, 288)
+        Me.L_포장완료사용.Location = New System.Drawing.Point(8, 316)
         Me.L_포장완료사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_포장완료사용)
         Me.L_할증영격상점보기설정.Name = "L_할증영격상점보기설정"
         Me.L_할증영격상점보기설정.Text = "L_할증영격상점보기설정"
-        Me.L_할증영격상점보기설정.Location = New System.Drawing.Point(388, 288)
+        Me.L_할증영격상점보기설정.Location = New System.Drawing.Point(198, 316)
         Me.L_할증영격상점보기설정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_할증영격상점보기설정)
         Me.L_배정대기전환허용여부.Name = "L_배정대기전환허용여부"
         Me.L_배정대기전환허용여부.Text = "L_배정대기전환허용여부"
-        Me.L_배정대기전환허용여부.Location = New System.Drawing.Point(578, 288)
+        Me.L_배정대기전환허용여부.Location = New System.Drawing.Point(388, 316)
         Me.L_배정대기전환허용여부.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_배정대기전환허용여부)
         Me.L_현금결제자동충전.Name = "L_현금결제자동충전"
         Me.L_현금결제자동충전.Text = "L_현금결제자동충전"
-        Me.L_현금결제자동충전.Location = New System.Drawing.Point(768, 288)
+        Me.L_현금결제자동충전.Location = New System.Drawing.Point(578, 316)
         Me.L_현금결제자동충전.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_현금결제자동충전)
         Me.L_호출시결제금액입력의무사용.Name = "L_호출시결제금액입력의무사용"
         Me.L_호출시결제금액입력의무사용.Text = "L_호출시결제금액입력의무사용"
-        Me.L_호출시결제금액입력의무사용.Location = New System.Drawing.Point(958, 288)
+        Me.L_호출시결제금액입력의무사용.Location = New System.Drawing.Point(768, 316)
         Me.L_호출시결제금액입력의무사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_호출시결제금액입력의무사용)
         Me.L_시간변경.Name = "L_시간변경"
         Me.L_시간변경.Text = "L_시간변경"
-        Me.L_시간변경.Location = New System.Drawing.Point(8, 316)
+        Me.L_시간변경.Location = New System.Drawing.Point(958, 316)
         Me.L_시간변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_시간변경)
         Me.L_목적지변경.Name = "L_목적지변경"
         Me.L_목적지변경.Text = "L_목적지변경"
-        Me.L_목적지변경.Location = New System.Drawing.Point(198, 316)
+        Me.L_목적지변경.Location = New System.Drawing.Point(8, 344)
         Me.L_목적지변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_목적지변경)
         Me.L_좌표없는목적지호출.Name = "L_좌표없는목적지호출"
         Me.L_좌표없는목적지호출.Text = "L_좌표없는목적지호출"
-        Me.L_좌표없는목적지호출.Location = New System.Drawing.Point(388, 316)
+        Me.L_좌표없는목적지호출.Location = New System.Drawing.Point(198, 344)
         Me.L_좌표없는목적지호출.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_좌표없는목적지호출)
         Me.L_고객전화번호입력의무사용.Name = "L_고객전화번호입력의무사용"
         Me.L_고객전화번호입력의무사용.Text = "L_고객전화번호입력의무사용"
-        Me.L_고객전화번호입력의무사용.Location = New System.Drawing.Point(578, 316)
+        Me.L_고객전화번호입력의무사용.Location = New System.Drawing.Point(388, 344)
         Me.L_고객전화번호입력의무사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_고객전화번호입력의무사용)
         Me.Label17.Name = "Label17"
         Me.Label17.Text = "Label17"
-        Me.Label17.Location = New System.Drawing.Point(768, 316)
+        Me.Label17.Location = New System.Drawing.Point(578, 344)
         Me.Label17.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label17)
         Me.Label65.Name = "Label65"
         Me.Label65.Text = "Label65"
-        Me.Label65.Location = New System.Drawing.Point(958, 316)
+        Me.Label65.Location = New System.Drawing.Point(768, 344)
         Me.Label65.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label65)
         Me.Btn_상점엑셀.Name = "Btn_상점엑셀"
         Me.Btn_상점엑셀.Text = "Btn_상점엑셀"
-        Me.Btn_상점엑셀.Location = New System.Drawing.Point(8, 344)
+        Me.Btn_상점엑셀.Location = New System.Drawing.Point(958, 344)
         Me.Btn_상점엑셀.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_상점엑셀)
         Me.Btn_상점신규.Name = "Btn_상점신규"
         Me.Btn_상점신규.Text = "Btn_상점신규"
-        Me.Btn_상점신규.Location = New System.Drawing.Point(198, 344)
+        Me.Btn_상점신규.Location = New System.Drawing.Point(8, 372)
         Me.Btn_상점신규.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_상점신규)
         Me.Btn_상점삭제.Name = "Btn_상점삭제"
         Me.Btn_상점삭제.Text = "Btn_상점삭제"
-        Me.Btn_상점삭제.Location = New System.Drawing.Point(388, 344)
+        Me.Btn_상점삭제.Location = New System.Drawing.Point(198, 372)
         Me.Btn_상점삭제.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_상점삭제)
         Me.Btn_상점저장.Name = "Btn_상점저장"
         Me.Btn_상점저장.Text = "Btn_상점저장"
-        Me.Btn_상점저장.Location = New System.Drawing.Point(578, 344)
+        Me.Btn_상점저장.Location = New System.Drawing.Point(388, 372)
         Me.Btn_상점저장.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_상점저장)
         Me.Num_거리요금제옵션.Name = "Num_거리요금제옵션"
-        Me.Num_거리요금제옵션.Location = New System.Drawing.Point(768, 344)
+        Me.Num_거리요금제옵션.Location = New System.Drawing.Point(578, 372)
         Me.Num_거리요금제옵션.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Num_거리요금제옵션)
         Me.Label45.Name = "Label45"
         Me.Label45.Text = "Label45"
-        Me.Label45.Location = New System.Drawing.Point(958, 344)
+        Me.Label45.Location = New System.Drawing.Point(768, 372)
         Me.Label45.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label45)
         Me.A_num_상점_거리요금제욥션.Name = "A_num_상점_거리요금제욥션"
-        Me.A_num_상점_거리요금제욥션.Location = New System.Drawing.Point(8, 372)
+        Me.A_num_상점_거리요금제욥션.Location = New System.Drawing.Point(958, 372)
         Me.A_num_상점_거리요금제욥션.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.A_num_상점_거리요금제욥션)
         Me.L18_거리요금제옵션.Name = "L18_거리요금제옵션"
         Me.L18_거리요금제옵션.Text = "L18_거리요금제옵션"
-        Me.L18_거리요금제옵션.Location = New System.Drawing.Point(198, 372)
+        Me.L18_거리요금제옵션.Location = New System.Drawing.Point(8, 400)
         Me.L18_거리요금제옵션.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L18_거리요금제옵션)
         Me.P_지사관리자_대리점선택.Name = "P_지사관리자_대리점선택"
-        Me.P_지사관리자_대리점선택.Location = New System.Drawing.Point(388, 372)
+        Me.P_지사관리자_대리점선택.Location = New System.Drawing.Point(198, 400)
         Me.P_지사관리자_대리점선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.P_지사관리자_대리점선택)
         Me.P_지사선택.Name = "P_지사선택"
-        Me.P_지사선택.Location = New System.Drawing.Point(578, 372)
+        Me.P_지사선택.Location = New System.Drawing.Point(388, 400)
         Me.P_지사선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.P_지사선택)
         Me.Button1.Name = "Button1"
         Me.Button1.Text = "Button1"
-        Me.Button1.Location = New System.Drawing.Point(768, 372)
+        Me.Button1.Location = New System.Drawing.Point(578, 400)
         Me.Button1.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Button1)
         Me.CMB_지사선택.Name = "CMB_지사선택"
-        Me.CMB_지사선택.Location = New System.Drawing.Point(958, 372)
+        Me.CMB_지사선택.Location = New System.Drawing.Point(768, 400)
         Me.CMB_지사선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CMB_지사선택)
         Me.cmb_상점_서버선택.Name = "cmb_상점_서버선택"
-        Me.cmb_상점_서버선택.Location = New System.Drawing.Point(8, 400)
+        Me.cmb_상점_서버선택.Location = New System.Drawing.Point(958, 400)
         Me.cmb_상점_서버선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.cmb_상점_서버선택)
         Me.CategoryComboBox2.Name = "CategoryComboBox2"
-        Me.CategoryComboBox2.Location = New System.Drawing.Point(198, 400)
+        Me.CategoryComboBox2.Location = New System.Drawing.Point(8, 428)
         Me.CategoryComboBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CategoryComboBox2)
         Me.CategoryCombo.Name = "CategoryCombo"
-        Me.CategoryCombo.Location = New System.Drawing.Point(388, 400)
+        Me.CategoryCombo.Location = New System.Drawing.Point(198, 428)
         Me.CategoryCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CategoryCombo)
         Me.SupplierCombo.Name = "SupplierCombo"
-        Me.SupplierCombo.Location = New System.Drawing.Point(578, 400)
+        Me.SupplierCombo.Location = New System.Drawing.Point(388, 428)
         Me.SupplierCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SupplierCombo)
         Me.NameBox.Name = "NameBox"
-        Me.NameBox.Location = New System.Drawing.Point(768, 400)
+        Me.NameBox.Location = New System.Drawing.Point(578, 428)
         Me.NameBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NameBox)
         Me.QuantityInput.Name = "QuantityInput"
-        Me.QuantityInput.Location = New System.Drawing.Point(958, 400)
+        Me.QuantityInput.Location = New System.Drawing.Point(768, 428)
         Me.QuantityInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.QuantityInput)
-        Me.SearchButton.Name = "SearchButton"
-        Me.SearchButton.Text = "SearchButton"
-        Me.SearchButton.Location = New System.Drawing.Point(8, 428)
-        Me.SearchButton.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.SearchButton)
         Me.SupplierCombo2.Name = "SupplierCombo2"
-        Me.SupplierCombo2.Location = New System.Drawing.Point(198, 428)
+        Me.SupplierCombo2.Location = New System.Drawing.Point(958, 428)
         Me.SupplierCombo2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SupplierCombo2)
         Me.ThirdComboBox.Name = "ThirdComboBox"
-        Me.ThirdComboBox.Location = New System.Drawing.Point(388, 428)
+        Me.ThirdComboBox.Location = New System.Drawing.Point(8, 456)
         Me.ThirdComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ThirdComboBox)
         Me.StatusBox.Name = "StatusBox"
-        Me.StatusBox.Location = New System.Drawing.Point(578, 428)
+        Me.StatusBox.Location = New System.Drawing.Point(198, 456)
         Me.StatusBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.StatusBox)
         Me.AddButton.Name = "AddButton"
         Me.AddButton.Text = "AddButton"
-        Me.AddButton.Location = New System.Drawing.Point(768, 428)
+        Me.AddButton.Location = New System.Drawing.Point(388, 456)
         Me.AddButton.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AddButton)
         Me.CodeTextBox.Name = "CodeTextBox"
-        Me.CodeTextBox.Location = New System.Drawing.Point(958, 428)
+        Me.CodeTextBox.Location = New System.Drawing.Point(578, 456)
         Me.CodeTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeTextBox)
-        Me.CloseButton.Name = "CloseButton"
-        Me.CloseButton.Text = "CloseButton"
-        Me.CloseButton.Location = New System.Drawing.Point(8, 456)
-        Me.CloseButton.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.CloseButton)
-        Me.FirstButton.Name = "FirstButton"
-        Me.FirstButton.Text = "FirstButton"
-        Me.FirstButton.Location = New System.Drawing.Point(198, 456)
-        Me.FirstButton.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.FirstButton)
         Me.CategoryCombo2.Name = "CategoryCombo2"
-        Me.CategoryCombo2.Location = New System.Drawing.Point(388, 456)
+        Me.CategoryCombo2.Location = New System.Drawing.Point(768, 456)
         Me.CategoryCombo2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CategoryCombo2)
         Me.EnabledCheck.Name = "EnabledCheck"
         Me.EnabledCheck.Text = "EnabledCheck"
-        Me.EnabledCheck.Location = New System.Drawing.Point(578, 456)
+        Me.EnabledCheck.Location = New System.Drawing.Point(958, 456)
         Me.EnabledCheck.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.EnabledCheck)
         Me.DiscountCheckBox.Name = "DiscountCheckBox"
         Me.DiscountCheckBox.Text = "DiscountCheckBox"
-        Me.DiscountCheckBox.Location = New System.Drawing.Point(768, 456)
+        Me.DiscountCheckBox.Location = New System.Drawing.Point(8, 484)
         Me.DiscountCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DiscountCheckBox)
         Me.NameTextBox2.Name = "NameTextBox2"
-        Me.NameTextBox2.Location = New System.Drawing.Point(958, 456)
+        Me.NameTextBox2.Location = New System.Drawing.Point(198, 484)
         Me.NameTextBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NameTextBox2)
         Me.SortCombo.Name = "SortCombo"
-        Me.SortCombo.Location = New System.Drawing.Point(8, 484)
+        Me.SortCombo.Location = New System.Drawing.Point(388, 484)
         Me.SortCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SortCombo)
         Me.FeaturedCheckBox.Name = "FeaturedCheckBox"
         Me.FeaturedCheckBox.Text = "FeaturedCheckBox"
-        Me.FeaturedCheckBox.Location = New System.Drawing.Point(198, 484)
+        Me.FeaturedCheckBox.Location = New System.Drawing.Point(578, 484)
         Me.FeaturedCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FeaturedCheckBox)
         Me.BarcodeBox.Name = "BarcodeBox"
-        Me.BarcodeBox.Location = New System.Drawing.Point(388, 484)
+        Me.BarcodeBox.Location = New System.Drawing.Point(768, 484)
         Me.BarcodeBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.BarcodeBox)
         Me.MemoTextBox.Name = "MemoTextBox"
-        Me.MemoTextBox.Location = New System.Drawing.Point(578, 484)
+        Me.MemoTextBox.Location = New System.Drawing.Point(958, 484)
         Me.MemoTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.MemoTextBox)
         Me.FooterLabel5.Name = "FooterLabel5"
-        Me.FooterLabel5.Location = New System.Drawing.Point(768, 484)
+        Me.FooterLabel5.Location = New System.Drawing.Point(8, 512)
         Me.FooterLabel5.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FooterLabel5)
         Me.QuantityTextBox.Name = "QuantityTextBox"
-        Me.QuantityTextBox.Location = New System.Drawing.Point(958, 484)
+        Me.QuantityTextBox.Location = New System.Drawing.Point(198, 512)
         Me.QuantityTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.QuantityTextBox)
         Me.PriceInput2.Name = "PriceInput2"
-        Me.PriceInput2.Location = New System.Drawing.Point(8, 512)
+        Me.PriceInput2.Location = New System.Drawing.Point(388, 512)
         Me.PriceInput2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PriceInput2)
         Me.SecondCheckBox.Name = "SecondCheckBox"
         Me.SecondCheckBox.Text = "SecondCheckBox"
-        Me.SecondCheckBox.Location = New System.Drawing.Point(198, 512)
+        Me.SecondCheckBox.Location = New System.Drawing.Point(578, 512)
         Me.SecondCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SecondCheckBox)
         Me.CommentTextBox.Name = "CommentTextBox"
-        Me.CommentTextBox.Location = New System.Drawing.Point(388, 512)
+        Me.CommentTextBox.Location = New System.Drawing.Point(768, 512)
         Me.CommentTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CommentTextBox)
         Me.BarcodeBox2.Name = "BarcodeBox2"
-        Me.BarcodeBox2.Location = New System.Drawing.Point(578, 512)
+        Me.BarcodeBox2.Location = New System.Drawing.Point(958, 512)
         Me.BarcodeBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.BarcodeBox2)
         Me.DescriptionTextBox.Name = "DescriptionTextBox"
-        Me.DescriptionTextBox.Location = New System.Drawing.Point(768, 512)
+        Me.DescriptionTextBox.Location = New System.Drawing.Point(8, 540)
         Me.DescriptionTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DescriptionTextBox)
         Me.StockTextBox.Name = "StockTextBox"
-        Me.StockTextBox.Location = New System.Drawing.Point(958, 512)
+        Me.StockTextBox.Location = New System.Drawing.Point(198, 540)
         Me.StockTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.StockTextBox)
         Me.SearchBox.Name = "SearchBox"
-        Me.SearchBox.Location = New System.Drawing.Point(8, 540)
+        Me.SearchBox.Location = New System.Drawing.Point(388, 540)
         Me.SearchBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SearchBox)
         Me.FooterLabel.Name = "FooterLabel"
         Me.FooterLabel.Text = "FooterLabel"
-        Me.FooterLabel.Location = New System.Drawing.Point(198, 540)
+        Me.FooterLabel.Location = New System.Drawing.Point(578, 540)
         Me.FooterLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FooterLabel)
         Me.QuantityInput4.Name = "QuantityInput4"
-        Me.QuantityInput4.Location = New System.Drawing.Point(388, 540)
+        Me.QuantityInput4.Location = New System.Drawing.Point(768, 540)
         Me.QuantityInput4.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.QuantityInput4)
         Me.CodeLabel5.Name = "CodeLabel5"
         Me.CodeLabel5.Text = "CodeLabel5"
-        Me.CodeLabel5.Location = New System.Drawing.Point(578, 540)
+        Me.CodeLabel5.Location = New System.Drawing.Point(958, 540)
         Me.CodeLabel5.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeLabel5)
         Me.UnitCombo.Name = "UnitCombo"
-        Me.UnitCombo.Location = New System.Drawing.Point(768, 540)
+        Me.UnitCombo.Location = New System.Drawing.Point(8, 568)
         Me.UnitCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.UnitCombo)
         Me.KeywordTextBox.Name = "KeywordTextBox"
-        Me.KeywordTextBox.Location = New System.Drawing.Point(958, 540)
+        Me.KeywordTextBox.Location = New System.Drawing.Point(198, 568)
         Me.KeywordTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.KeywordTextBox)
         Me.ActiveCheckBox3.Name = "ActiveCheckBox3"
         Me.ActiveCheckBox3.Text = "ActiveCheckBox3"
-        Me.ActiveCheckBox3.Location = New System.Drawing.Point(8, 568)
+        Me.ActiveCheckBox3.Location = New System.Drawing.Point(388, 568)
         Me.ActiveCheckBox3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ActiveCheckBox3)
         Me.OwnerBox.Name = "OwnerBox"
-        Me.OwnerBox.Location = New System.Drawing.Point(198, 568)
+        Me.OwnerBox.Location = New System.Drawing.Point(578, 568)
         Me.OwnerBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.OwnerBox)
         Me.RemarkBox.Name = "RemarkBox"
-        Me.RemarkBox.Location = New System.Drawing.Point(388, 568)
+        Me.RemarkBox.Location = New System.Drawing.Point(768, 568)
         Me.RemarkBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.RemarkBox)
         Me.DiscountInput2.Name = "DiscountInput2"
-        Me.DiscountInput2.Location = New System.Drawing.Point(578, 568)
+        Me.DiscountInput2.Location = New System.Drawing.Point(958, 568)
         Me.DiscountInput2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DiscountInput2)
         Me.InfoLabel2.Name = "InfoLabel2"
         Me.InfoLabel2.Text = "InfoLabel2"
-        Me.InfoLabel2.Location = New System.Drawing.Point(768, 568)
+        Me.InfoLabel2.Location = New System.Drawing.Point(8, 596)
         Me.InfoLabel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.InfoLabel2)
         Me.DiscountInput.Name = "DiscountInput"
-        Me.DiscountInput.Location = New System.Drawing.Point(958, 568)
+        Me.DiscountInput.Location = New System.Drawing.Point(198, 596)
         Me.DiscountInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DiscountInput)
         Me.UnitBox.Name = "UnitBox"
-        Me.UnitBox.Location = New System.Drawing.Point(8, 596)
+        Me.UnitBox.Location = New System.Drawing.Point(388, 596)
         Me.UnitBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.UnitBox)
         Me.FifthTextBox.Name = "FifthTextBox"
-        Me.FifthTextBox.Location = New System.Drawing.Point(198, 596)
+        Me.FifthTextBox.Location = New System.Drawing.Point(578, 596)
         Me.FifthTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FifthTextBox)
         Me.AutoSaveCheckBox.Name = "AutoSaveCheckBox"
         Me.AutoSaveCheckBox.Text = "AutoSaveCheckBox"
-        Me.AutoSaveCheckBox.Location = New System.Drawing.Point(388, 596)
+        Me.AutoSaveCheckBox.Location = New System.Drawing.Point(768, 596)
         Me.AutoSaveCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AutoSaveCheckBox)
         Me.P4_대리점_콜제한값입력.Name = "P4_대리점_콜제한값입력"
-        Me.P4_대리점_콜제한값입력.Location = New System.Drawing.Point(578, 596)
+        Me.P4_대리점_콜제한값입력.Location = New System.Drawing.Point(958, 596)
         Me.P4_대리점_콜제한값입력.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.P4_대리점_콜제한값입력)
         Me.ShopSelector.Name = "ShopSelector"
-        Me.ShopSelector.Location = New System.Drawing.Point(768, 596)
+        Me.ShopSelector.Location = New System.Drawing.Point(8, 624)
         Me.ShopSelector.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ShopSelector)
         Me.UnitComboBox.Name = "UnitComboBox"
-        Me.UnitComboBox.Location = New System.Drawing.Point(958, 596)
+        Me.UnitComboBox.Location = New System.Drawing.Point(198, 624)
         Me.UnitComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.UnitComboBox)
         Me.FilterCombo.Name = "FilterCombo"
-        Me.FilterCombo.Location = New System.Drawing.Point(8, 624)
+        Me.FilterCombo.Location = New System.Drawing.Point(388, 624)
         Me.FilterCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FilterCombo)
         Me.RegionComboBox.Name = "RegionComboBox"
-        Me.RegionComboBox.Location = New System.Drawing.Point(198, 624)
+        Me.RegionComboBox.Location = New System.Drawing.Point(578, 624)
         Me.RegionComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.RegionComboBox)
         Me.PriceInput.Name = "PriceInput"
-        Me.PriceInput.Location = New System.Drawing.Point(388, 624)
+        Me.PriceInput.Location = New System.Drawing.Point(768, 624)
         Me.PriceInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PriceInput)
         Me.ActiveCheckBox4.Name = "ActiveCheckBox4"
         Me.ActiveCheckBox4.Text = "ActiveCheckBox4"
-        Me.ActiveCheckBox4.Location = New System.Drawing.Point(578, 624)
+        Me.ActiveCheckBox4.Location = New System.Drawing.Point(958, 624)
         Me.ActiveCheckBox4.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ActiveCheckBox4)
         Me.StatusLabel4.Name = "StatusLabel4"
         Me.StatusLabel4.Text = "StatusLabel4"
-        Me.StatusLabel4.Location = New System.Drawing.Point(768, 624)
+        Me.StatusLabel4.Location = New System.Drawing.Point(8, 652)
         Me.StatusLabel4.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.StatusLabel4)
         Me.SixthTextBox.Name = "SixthTextBox"
-        Me.SixthTextBox.Location = New System.Drawing.Point(958, 624)
+        Me.SixthTextBox.Location = New System.Drawing.Point(198, 652)
         Me.SixthTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SixthTextBox)
         Me.BarcodeBox4.Name = "BarcodeBox4"
-        Me.BarcodeBox4.Location = New System.Drawing.Point(8, 652)
+        Me.BarcodeBox4.Location = New System.Drawing.Point(388, 652)
         Me.BarcodeBox4.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.BarcodeBox4)
         Me.NotesTextBox.Name = "NotesTextBox"
-        Me.NotesTextBox.Location = New System.Drawing.Point(198, 652)
+        Me.NotesTextBox.Location = New System.Drawing.Point(578, 652)
         Me.NotesTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NotesTextBox)
         Me.CategoryComboBox3.Name = "CategoryComboBox3"
-        Me.CategoryComboBox3.Location = New System.Drawing.Point(388, 652)
+        Me.CategoryComboBox3.Location = New System.Drawing.Point(768, 652)
         Me.CategoryComboBox3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CategoryComboBox3)
         Me.NoteBox.Name = "NoteBox"
-        Me.NoteBox.Location = New System.Drawing.Point(578, 652)
+        Me.NoteBox.Location = New System.Drawing.Point(958, 652)
         Me.NoteBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NoteBox)
         Me.CodeBox.Name = "CodeBox"
-        Me.CodeBox.Location = New System.Drawing.Point(768, 652)
+        Me.CodeBox.Location = New System.Drawing.Point(8, 680)
         Me.CodeBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeBox)
         Me.ActiveCheck2.Name = "ActiveCheck2"
         Me.ActiveCheck2.Text = "ActiveCheck2"
-        Me.ActiveCheck2.Location = New System.Drawing.Point(958, 652)
+        Me.ActiveCheck2.Location = New System.Drawing.Point(198, 680)
         Me.ActiveCheck2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ActiveCheck2)
         Me.UnitPriceTextBox.Name = "UnitPriceTextBox"
-        Me.UnitPriceTextBox.Location = New System.Drawing.Point(8, 680)
+        Me.UnitPriceTextBox.Location = New System.Drawing.Point(388, 680)
         Me.UnitPriceTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.UnitPriceTextBox)
         Me.TaxableCheckBox.Name = "TaxableCheckBox"
         Me.TaxableCheckBox.Text = "TaxableCheckBox"
-        Me.TaxableCheckBox.Location = New System.Drawing.Point(198, 680)
+        Me.TaxableCheckBox.Location = New System.Drawing.Point(578, 680)
         Me.TaxableCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TaxableCheckBox)
         Me.BannerPanel.Name = "BannerPanel"
-        Me.BannerPanel.Location = New System.Drawing.Point(388, 680)
+        Me.BannerPanel.Location = New System.Drawing.Point(768, 680)
         Me.BannerPanel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.BannerPanel)
         Me.DetailPanel.Name = "DetailPanel"
-        Me.DetailPanel.Location = New System.Drawing.Point(578, 680)
+        Me.DetailPanel.Location = New System.Drawing.Point(958, 680)
         Me.DetailPanel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DetailPanel)
         Me.CodeLabel3.Name = "CodeLabel3"
         Me.CodeLabel3.Text = "CodeLabel3"
-        Me.CodeLabel3.Location = New System.Drawing.Point(768, 680)
+        Me.CodeLabel3.Location = New System.Drawing.Point(8, 708)
         Me.CodeLabel3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeLabel3)
         Me.SearchBox2.Name = "SearchBox2"
-        Me.SearchBox2.Location = New System.Drawing.Point(958, 680)
+        Me.SearchBox2.Location = New System.Drawing.Point(198, 708)
         Me.SearchBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SearchBox2)
         Me.ActiveCheck3.Name = "ActiveCheck3"
         Me.ActiveCheck3.Text = "ActiveCheck3"
-        Me.ActiveCheck3.Location = New System.Drawing.Point(8, 708)
+        Me.ActiveCheck3.Location = New System.Drawing.Point(388, 708)
         Me.ActiveCheck3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ActiveCheck3)
         Me.BarcodeTextBox.Name = "BarcodeTextBox"
-        Me.BarcodeTextBox.Location = New System.Drawing.Point(198, 708)
+        Me.BarcodeTextBox.Location = New System.Drawing.Point(578, 708)
         Me.BarcodeTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.BarcodeTextBox)
         Me.CodeBox2.Name = "CodeBox2"
-        Me.CodeBox2.Location = New System.Drawing.Point(388, 708)
+        Me.CodeBox2.Location = New System.Drawing.Point(768, 708)
         Me.CodeBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeBox2)
         Me.NotesBox.Name = "NotesBox"
-        Me.NotesBox.Location = New System.Drawing.Point(578, 708)
+        Me.NotesBox.Location = New System.Drawing.Point(958, 708)
         Me.NotesBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NotesBox)
         Me.SortBox.Name = "SortBox"
-        Me.SortBox.Location = New System.Drawing.Point(768, 708)
+        Me.SortBox.Location = New System.Drawing.Point(8, 736)
         Me.SortBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SortBox)
         Me.DateLabel.Name = "DateLabel"
         Me.DateLabel.Text = "DateLabel"
-        Me.DateLabel.Location = New System.Drawing.Point(958, 708)
+        Me.DateLabel.Location = New System.Drawing.Point(198, 736)
         Me.DateLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DateLabel)
         Me.NameLabel.Name = "NameLabel"
         Me.NameLabel.Text = "NameLabel"
-        Me.NameLabel.Location = New System.Drawing.Point(8, 736)
+        Me.NameLabel.Location = New System.Drawing.Point(388, 736)
         Me.NameLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NameLabel)
         Me.FooterPanel2.Name = "FooterPanel2"
-        Me.FooterPanel2.Location = New System.Drawing.Point(198, 736)
+        Me.FooterPanel2.Location = New System.Drawing.Point(578, 736)
         Me.FooterPanel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FooterPanel2)
         Me.ItemPanel.Name = "ItemPanel"
-        Me.ItemPanel.Location = New System.Drawing.Point(388, 736)
+        Me.ItemPanel.Location = New System.Drawing.Point(768, 736)
         Me.ItemPanel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ItemPanel)
         Me.DetailPanel3.Name = "DetailPanel3"
-        Me.DetailPanel3.Location = New System.Drawing.Point(578, 736)
+        Me.DetailPanel3.Location = New System.Drawing.Point(958, 736)
         Me.DetailPanel3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DetailPanel3)
         Me.NameTextBox3.Name = "NameTextBox3"
-        Me.NameTextBox3.Location = New System.Drawing.Point(768, 736)
+        Me.NameTextBox3.Location = New System.Drawing.Point(8, 764)
         Me.NameTextBox3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NameTextBox3)
         Me.SortCombo3.Name = "SortCombo3"
-        Me.SortCombo3.Location = New System.Drawing.Point(958, 736)
+        Me.SortCombo3.Location = New System.Drawing.Point(198, 764)
         Me.SortCombo3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SortCombo3)
         Me.DescriptionBox.Name = "DescriptionBox"
-        Me.DescriptionBox.Location = New System.Drawing.Point(8, 764)
+        Me.DescriptionBox.Location = New System.Drawing.Point(388, 764)
         Me.DescriptionBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DescriptionBox)
         Me.PriceTextBox.Name = "PriceTextBox"
-        Me.PriceTextBox.Location = New System.Drawing.Point(198, 764)
+        Me.PriceTextBox.Location = New System.Drawing.Point(578, 764)
         Me.PriceTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PriceTextBox)
         Me.SettleModeTextBox.Name = "SettleModeTextBox"
-        Me.SettleModeTextBox.Location = New System.Drawing.Point(388, 764)
+        Me.SettleModeTextBox.Location = New System.Drawing.Point(768, 764)
         Me.SettleModeTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SettleModeTextBox)
         Me.SupplierTextBox.Name = "SupplierTextBox"
-        Me.SupplierTextBox.Location = New System.Drawing.Point(578, 764)
+        Me.SupplierTextBox.Location = New System.Drawing.Point(958, 764)
         Me.SupplierTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SupplierTextBox)
         Me.PriceTextBox2.Name = "PriceTextBox2"
-        Me.PriceTextBox2.Location = New System.Drawing.Point(768, 764)
+        Me.PriceTextBox2.Location = New System.Drawing.Point(8, 792)
         Me.PriceTextBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PriceTextBox2)
         Me.ActiveCheck.Name = "ActiveCheck"
         Me.ActiveCheck.Text = "ActiveCheck"
-        Me.ActiveCheck.Location = New System.Drawing.Point(958, 764)
+        Me.ActiveCheck.Location = New System.Drawing.Point(198, 792)
         Me.ActiveCheck.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ActiveCheck)
         Me.FilterBox.Name = "FilterBox"
-        Me.FilterBox.Location = New System.Drawing.Point(8, 792)
+        Me.FilterBox.Location = New System.Drawing.Point(388, 792)
         Me.FilterBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FilterBox)
         Me.TypeBox.Name = "TypeBox"
-        Me.TypeBox.Location = New System.Drawing.Point(198, 792)
+        Me.TypeBox.Location = New System.Drawing.Point(578, 792)
         Me.TypeBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TypeBox)
         Me.ListPanel2.Name = "ListPanel2"
-        Me.ListPanel2.Location = New System.Drawing.Point(388, 792)
+        Me.ListPanel2.Location = New System.Drawing.Point(768, 792)
         Me.ListPanel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ListPanel2)
         Me.DiscountLabel.Name = "DiscountLabel"
         Me.DiscountLabel.Text = "DiscountLabel"
-        Me.DiscountLabel.Location = New System.Drawing.Point(578, 792)
+        Me.DiscountLabel.Location = New System.Drawing.Point(958, 792)
         Me.DiscountLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DiscountLabel)
         Me.PaidCheck.Name = "PaidCheck"
         Me.PaidCheck.Text = "PaidCheck"
-        Me.PaidCheck.Location = New System.Drawing.Point(768, 792)
+        Me.PaidCheck.Location = New System.Drawing.Point(8, 820)
         Me.PaidCheck.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PaidCheck)
         Me.TaxableCheck.Name = "TaxableCheck"
         Me.TaxableCheck.Text = "TaxableCheck"
-        Me.TaxableCheck.Location = New System.Drawing.Point(958, 792)
+        Me.TaxableCheck.Location = New System.Drawing.Point(198, 820)
         Me.TaxableCheck.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TaxableCheck)
         Me.ListPanel.Name = "ListPanel"
-        Me.ListPanel.Location = New System.Drawing.Point(8, 820)
+        Me.ListPanel.Location = New System.Drawing.Point(388, 820)
         Me.ListPanel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ListPanel)
         Me.SaveButton2.Name = "SaveButton2"
         Me.SaveButton2.Text = "SaveButton2"
-        Me.SaveButton2.Location = New System.Drawing.Point(198, 820)
+        Me.SaveButton2.Location = New System.Drawing.Point(578, 820)
         Me.SaveButton2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SaveButton2)
         Me.SearchBox3.Name = "SearchBox3"
-        Me.SearchBox3.Location = New System.Drawing.Point(388, 820)
+        Me.SearchBox3.Location = New System.Drawing.Point(768, 820)
         Me.SearchBox3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SearchBox3)
         Me.ResidenceTypeCombo.Name = "ResidenceTypeCombo"
-        Me.ResidenceTypeCombo.Location = New System.Drawing.Point(578, 820)
+        Me.ResidenceTypeCombo.Location = New System.Drawing.Point(958, 820)
         Me.ResidenceTypeCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ResidenceTypeCombo)
         Me.QuantityInput3.Name = "QuantityInput3"
-        Me.QuantityInput3.Location = New System.Drawing.Point(768, 820)
+        Me.QuantityInput3.Location = New System.Drawing.Point(8, 848)
         Me.QuantityInput3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.QuantityInput3)
         Me.ErrorLabel.Name = "ErrorLabel"
         Me.ErrorLabel.Text = "ErrorLabel"
-        Me.ErrorLabel.Location = New System.Drawing.Point(958, 820)
+        Me.ErrorLabel.Location = New System.Drawing.Point(198, 848)
         Me.ErrorLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ErrorLabel)
         Me.StockInput.Name = "StockInput"
-        Me.StockInput.Location = New System.Drawing.Point(8, 848)
+        Me.StockInput.Location = New System.Drawing.Point(388, 848)
         Me.StockInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.StockInput)
         Me.VisibleCheckBox.Name = "VisibleCheckBox"
         Me.VisibleCheckBox.Text = "VisibleCheckBox"
-        Me.VisibleCheckBox.Location = New System.Drawing.Point(198, 848)
+        Me.VisibleCheckBox.Location = New System.Drawing.Point(578, 848)
         Me.VisibleCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.VisibleCheckBox)
         Me.EnabledCheckBox2.Name = "EnabledCheckBox2"
         Me.EnabledCheckBox2.Text = "EnabledCheckBox2"
-        Me.EnabledCheckBox2.Location = New System.Drawing.Point(388, 848)
+        Me.EnabledCheckBox2.Location = New System.Drawing.Point(768, 848)
         Me.EnabledCheckBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.EnabledCheckBox2)
         Me.Tbx_입금계좌.Name = "Tbx_입금계좌"
-        Me.Tbx_입금계좌.Location = New System.Drawing.Point(578, 848)
+        Me.Tbx_입금계좌.Location = New System.Drawing.Point(958, 848)
         Me.Tbx_입금계좌.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Tbx_입금계좌)
         Me.SecondComboBox.Name = "SecondComboBox"
-        Me.SecondComboBox.Location = New System.Drawing.Point(768, 848)
+        Me.SecondComboBox.Location = New System.Drawing.Point(8, 876)
         Me.SecondComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SecondComboBox)
         Me.CategoryBox.Name = "CategoryBox"
-        Me.CategoryBox.Location = New System.Drawing.Point(958, 848)
+        Me.CategoryBox.Location = New System.Drawing.Point(198, 876)
         Me.CategoryBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CategoryBox)
         Me.SupplierBox.Name = "SupplierBox"
-        Me.SupplierBox.Location = New System.Drawing.Point(8, 876)
+        Me.SupplierBox.Location = New System.Drawing.Point(388, 876)
         Me.SupplierBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SupplierBox)
         Me.CancelButton2.Name = "CancelButton2"
         Me.CancelButton2.Text = "CancelButton2"
-        Me.CancelButton2.Location = New System.Drawing.Point(198, 876)
+        Me.CancelButton2.Location = New System.Drawing.Point(578, 876)
         Me.CancelButton2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CancelButton2)
         Me.NameLabel5.Name = "NameLabel5"
         Me.NameLabel5.Text = "NameLabel5"
-        Me.NameLabel5.Location = New System.Drawing.Point(388, 876)
+        Me.NameLabel5.Location = New System.Drawing.Point(768, 876)
         Me.NameLabel5.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NameLabel5)
         Me.ck_샘연동제외.Name = "ck_샘연동제외"
         Me.ck_샘연동제외.Text = "ck_샘연동제외"
-        Me.ck_샘연동제외.Location = New System.Drawing.Point(578, 876)
+        Me.ck_샘연동제외.Location = New System.Drawing.Point(958, 876)
         Me.ck_샘연동제외.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ck_샘연동제외)
         Me.SecondLabel.Name = "SecondLabel"
         Me.SecondLabel.Text = "SecondLabel"
-        Me.SecondLabel.Location = New System.Drawing.Point(768, 876)
+        Me.SecondLabel.Location = New System.Drawing.Point(8, 904)
         Me.SecondLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SecondLabel)
         Me.ModeLabel.Name = "ModeLabel"
         Me.ModeLabel.Text = "ModeLabel"
-        Me.ModeLabel.Location = New System.Drawing.Point(958, 876)
+        Me.ModeLabel.Location = New System.Drawing.Point(198, 904)
         Me.ModeLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ModeLabel)
         Me.ImagePanel.Name = "ImagePanel"
-        Me.ImagePanel.Location = New System.Drawing.Point(8, 904)
+        Me.ImagePanel.Location = New System.Drawing.Point(388, 904)
         Me.ImagePanel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ImagePanel)
         Me.TaxCheckBox2.Name = "TaxCheckBox2"
         Me.TaxCheckBox2.Text = "TaxCheckBox2"
-        Me.TaxCheckBox2.Location = New System.Drawing.Point(198, 904)
+        Me.TaxCheckBox2.Location = New System.Drawing.Point(578, 904)
         Me.TaxCheckBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TaxCheckBox2)
         Me.HeaderLabel2.Name = "HeaderLabel2"
         Me.HeaderLabel2.Text = "HeaderLabel2"
-        Me.HeaderLabel2.Location = New System.Drawing.Point(388, 904)
+        Me.HeaderLabel2.Location = New System.Drawing.Point(768, 904)
         Me.HeaderLabel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.HeaderLabel2)
         Me.ActionPanel.Name = "ActionPanel"
-        Me.ActionPanel.Location = New System.Drawing.Point(578, 904)
+        Me.ActionPanel.Location = New System.Drawing.Point(958, 904)
         Me.ActionPanel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ActionPanel)
         Me.DetailPanel2.Name = "DetailPanel2"
-        Me.DetailPanel2.Location = New System.Drawing.Point(768, 904)
+        Me.DetailPanel2.Location = New System.Drawing.Point(8, 932)
         Me.DetailPanel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DetailPanel2)
         Me.ActionLabel2.Name = "ActionLabel2"
         Me.ActionLabel2.Text = "ActionLabel2"
-        Me.ActionLabel2.Location = New System.Drawing.Point(958, 904)
+        Me.ActionLabel2.Location = New System.Drawing.Point(198, 932)
         Me.ActionLabel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ActionLabel2)
         Me.FooterLabel2.Name = "FooterLabel2"
         Me.FooterLabel2.Text = "FooterLabel2"
-        Me.FooterLabel2.Location = New System.Drawing.Point(8, 932)
+        Me.FooterLabel2.Location = New System.Drawing.Point(388, 932)
         Me.FooterLabel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FooterLabel2)
         Me.ReasonLabel.Name = "ReasonLabel"
         Me.ReasonLabel.Text = "ReasonLabel"
-        Me.ReasonLabel.Location = New System.Drawing.Point(198, 932)
+        Me.ReasonLabel.Location = New System.Drawing.Point(578, 932)
         Me.ReasonLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ReasonLabel)
         Me.WarningLabel.Name = "WarningLabel"
         Me.WarningLabel.Text = "WarningLabel"
-        Me.WarningLabel.Location = New System.Drawing.Point(388, 932)
+        Me.WarningLabel.Location = New System.Drawing.Point(768, 932)
         Me.WarningLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.WarningLabel)
         Me.CodeHintLabel.Name = "CodeHintLabel"
         Me.CodeHintLabel.Text = "CodeHintLabel"
-        Me.CodeHintLabel.Location = New System.Drawing.Point(578, 932)
+        Me.CodeHintLabel.Location = New System.Drawing.Point(958, 932)
         Me.CodeHintLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeHintLabel)
         Me.TaxLabel2.Name = "TaxLabel2"
         Me.TaxLabel2.Text = "TaxLabel2"
-        Me.TaxLabel2.Location = New System.Drawing.Point(768, 932)
+        Me.TaxLabel2.Location = New System.Drawing.Point(8, 960)
         Me.TaxLabel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TaxLabel2)
         Me.UnitLabel.Name = "UnitLabel"
         Me.UnitLabel.Text = "UnitLabel"
-        Me.UnitLabel.Location = New System.Drawing.Point(958, 932)
+        Me.UnitLabel.Location = New System.Drawing.Point(198, 960)
         Me.UnitLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.UnitLabel)
         Me.CodeLabel2.Name = "CodeLabel2"
         Me.CodeLabel2.Text = "CodeLabel2"
-        Me.CodeLabel2.Location = New System.Drawing.Point(8, 960)
+        Me.CodeLabel2.Location = New System.Drawing.Point(388, 960)
         Me.CodeLabel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeLabel2)
         Me.StockLabel4.Name = "StockLabel4"
         Me.StockLabel4.Text = "StockLabel4"
-        Me.StockLabel4.Location = New System.Drawing.Point(198, 960)
+        Me.StockLabel4.Location = New System.Drawing.Point(578, 960)
         Me.StockLabel4.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.StockLabel4)
         Me.PriceLabel.Name = "PriceLabel"
         Me.PriceLabel.Text = "PriceLabel"
-        Me.PriceLabel.Location = New System.Drawing.Point(388, 960)
+        Me.PriceLabel.Location = New System.Drawing.Point(768, 960)
         Me.PriceLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PriceLabel)
         Me.NameLabel3.Name = "NameLabel3"
         Me.NameLabel3.Text = "NameLabel3"
-        Me.NameLabel3.Location = New System.Drawing.Point(578, 960)
+        Me.NameLabel3.Location = New System.Drawing.Point(958, 960)
         Me.NameLabel3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NameLabel3)
         Me.FifteenthLabel.Name = "FifteenthLabel"
         Me.FifteenthLabel.Text = "FifteenthLabel"
-        Me.FifteenthLabel.Location = New System.Drawing.Point(768, 960)
+        Me.FifteenthLabel.Location = New System.Drawing.Point(8, 988)
         Me.FifteenthLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FifteenthLabel)
         Me.ThirteenthLabel.Name = "ThirteenthLabel"
         Me.ThirteenthLabel.Text = "ThirteenthLabel"
-        Me.ThirteenthLabel.Location = New System.Drawing.Point(958, 960)
+        Me.ThirteenthLabel.Location = New System.Drawing.Point(198, 988)
         Me.ThirteenthLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ThirteenthLabel)
         Me.EleventhLabel.Name = "EleventhLabel"
         Me.EleventhLabel.Text = "EleventhLabel"
-        Me.EleventhLabel.Location = New System.Drawing.Point(8, 988)
+        Me.EleventhLabel.Location = New System.Drawing.Point(388, 988)
         Me.EleventhLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.EleventhLabel)
         Me.TBcode.Name = "TBcode"
-        Me.TBcode.Location = New System.Drawing.Point(198, 988)
+        Me.TBcode.Location = New System.Drawing.Point(578, 988)
         Me.TBcode.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TBcode)
         Me.AmountInput.Name = "AmountInput"
-        Me.AmountInput.Location = New System.Drawing.Point(388, 988)
+        Me.AmountInput.Location = New System.Drawing.Point(768, 988)
         Me.AmountInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AmountInput)
         Me.TaxInput.Name = "TaxInput"
-        Me.TaxInput.Location = New System.Drawing.Point(578, 988)
+        Me.TaxInput.Location = New System.Drawing.Point(958, 988)
         Me.TaxInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TaxInput)
         Me.SaveButton4.Name = "SaveButton4"
         Me.SaveButton4.Text = "SaveButton4"
-        Me.SaveButton4.Location = New System.Drawing.Point(768, 988)
+        Me.SaveButton4.Location = New System.Drawing.Point(8, 1016)
         Me.SaveButton4.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SaveButton4)
         Me.SearchLabel.Name = "SearchLabel"
         Me.SearchLabel.Text = "SearchLabel"
-        Me.SearchLabel.Location = New System.Drawing.Point(958, 988)
+        Me.SearchLabel.Location = New System.Drawing.Point(198, 1016)
         Me.SearchLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SearchLabel)
         Me.AdminButton.Name = "AdminButton"
         Me.AdminButton.Text = "AdminButton"
-        Me.AdminButton.Location = New System.Drawing.Point(8, 1016)
+        Me.AdminButton.Location = New System.Drawing.Point(388, 1016)
         Me.AdminButton.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AdminButton)
         Me.HeaderLabel4.Name = "HeaderLabel4"
         Me.HeaderLabel4.Text = "HeaderLabel4"
-        Me.HeaderLabel4.Location = New System.Drawing.Point(198, 1016)
+        Me.HeaderLabel4.Location = New System.Drawing.Point(578, 1016)
         Me.HeaderLabel4.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.HeaderLabel4)
         Me.ShortNameBox.Name = "ShortNameBox"
-        Me.ShortNameBox.Location = New System.Drawing.Point(388, 1016)
+        Me.ShortNameBox.Location = New System.Drawing.Point(768, 1016)
         Me.ShortNameBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ShortNameBox)
         Me.lab_Add_Pay_Option_Depo.Name = "lab_Add_Pay_Option_Depo"
         Me.lab_Add_Pay_Option_Depo.Text = "lab_Add_Pay_Option_Depo"
-        Me.lab_Add_Pay_Option_Depo.Location = New System.Drawing.Point(578, 1016)
+        Me.lab_Add_Pay_Option_Depo.Location = New System.Drawing.Point(958, 1016)
         Me.lab_Add_Pay_Option_Depo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.lab_Add_Pay_Option_Depo)
-        Me.CommunicationCheckBox.Name = "CommunicationCheckBox"
-        Me.CommunicationCheckBox.Text = "CommunicationCheckBox"
-        Me.CommunicationCheckBox.Location = New System.Drawing.Point(768, 1016)
-        Me.CommunicationCheckBox.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.CommunicationCheckBox)
         Me.SurchargeSignBox.Name = "SurchargeSignBox"
-        Me.SurchargeSignBox.Location = New System.Drawing.Point(958, 1016)
+        Me.SurchargeSignBox.Location = New System.Drawing.Point(8, 1044)
         Me.SurchargeSignBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SurchargeSignBox)
         Me.OptionCombo.Name = "OptionCombo"
-        Me.OptionCombo.Location = New System.Drawing.Point(8, 1044)
+        Me.OptionCombo.Location = New System.Drawing.Point(198, 1044)
         Me.OptionCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.OptionCombo)
         Me.FirstComboBox.Name = "FirstComboBox"
-        Me.FirstComboBox.Location = New System.Drawing.Point(198, 1044)
+        Me.FirstComboBox.Location = New System.Drawing.Point(388, 1044)
         Me.FirstComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FirstComboBox)
         Me.NoteLabel2.Name = "NoteLabel2"
         Me.NoteLabel2.Text = "NoteLabel2"
-        Me.NoteLabel2.Location = New System.Drawing.Point(388, 1044)
+        Me.NoteLabel2.Location = New System.Drawing.Point(578, 1044)
         Me.NoteLabel2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NoteLabel2)
         Me.MessageLabel.Name = "MessageLabel"
         Me.MessageLabel.Text = "MessageLabel"
-        Me.MessageLabel.Location = New System.Drawing.Point(578, 1044)
+        Me.MessageLabel.Location = New System.Drawing.Point(768, 1044)
         Me.MessageLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.MessageLabel)
         Me.UnitLabel4.Name = "UnitLabel4"
         Me.UnitLabel4.Text = "UnitLabel4"
-        Me.UnitLabel4.Location = New System.Drawing.Point(768, 1044)
+        Me.UnitLabel4.Location = New System.Drawing.Point(958, 1044)
         Me.UnitLabel4.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.UnitLabel4)
         Me.ExtraInfoTextBox.Name = "ExtraInfoTextBox"
-        Me.ExtraInfoTextBox.Location = New System.Drawing.Point(958, 1044)
+        Me.ExtraInfoTextBox.Location = New System.Drawing.Point(8, 1072)
         Me.ExtraInfoTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ExtraInfoTextBox)
         Me.PaymentTextBox.Name = "PaymentTextBox"
-        Me.PaymentTextBox.Location = New System.Drawing.Point(8, 1072)
+        Me.PaymentTextBox.Location = New System.Drawing.Point(198, 1072)
         Me.PaymentTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PaymentTextBox)
         Me.OptionalPanel.Name = "OptionalPanel"
-        Me.OptionalPanel.Location = New System.Drawing.Point(198, 1072)
+        Me.OptionalPanel.Location = New System.Drawing.Point(388, 1072)
         Me.OptionalPanel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.OptionalPanel)
         Me.Label08.Name = "Label08"
         Me.Label08.Text = "Label08"
-        Me.Label08.Location = New System.Drawing.Point(388, 1072)
+        Me.Label08.Location = New System.Drawing.Point(578, 1072)
         Me.Label08.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label08)
         Me.FourteenthLabel.Name = "FourteenthLabel"
         Me.FourteenthLabel.Text = "FourteenthLabel"
-        Me.FourteenthLabel.Location = New System.Drawing.Point(578, 1072)
+        Me.FourteenthLabel.Location = New System.Drawing.Point(768, 1072)
         Me.FourteenthLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FourteenthLabel)
         Me.TwelfthLabel.Name = "TwelfthLabel"
         Me.TwelfthLabel.Text = "TwelfthLabel"
-        Me.TwelfthLabel.Location = New System.Drawing.Point(768, 1072)
+        Me.TwelfthLabel.Location = New System.Drawing.Point(958, 1072)
         Me.TwelfthLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TwelfthLabel)
         Me.RefreshButton.Name = "RefreshButton"
         Me.RefreshButton.Text = "RefreshButton"
-        Me.RefreshButton.Location = New System.Drawing.Point(958, 1072)
+        Me.RefreshButton.Location = New System.Drawing.Point(8, 1100)
         Me.RefreshButton.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.RefreshButton)
         Me.FirstTextBox.Name = "FirstTextBox"
-        Me.FirstTextBox.Location = New System.Drawing.Point(8, 1100)
+        Me.FirstTextBox.Location = New System.Drawing.Point(198, 1100)
         Me.FirstTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FirstTextBox)
         Me.SecondTextBox.Name = "SecondTextBox"
-        Me.SecondTextBox.Location = New System.Drawing.Point(198, 1100)
+        Me.SecondTextBox.Location = New System.Drawing.Point(388, 1100)
         Me.SecondTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SecondTextBox)
         Me.StoreIdBox.Name = "StoreIdBox"
-        Me.StoreIdBox.Location = New System.Drawing.Point(388, 1100)
+        Me.StoreIdBox.Location = New System.Drawing.Point(578, 1100)
         Me.StoreIdBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.StoreIdBox)
         Me.AgencyNumberBox.Name = "AgencyNumberBox"
-        Me.AgencyNumberBox.Location = New System.Drawing.Point(578, 1100)
+        Me.AgencyNumberBox.Location = New System.Drawing.Point(768, 1100)
         Me.AgencyNumberBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AgencyNumberBox)
         Me.LaunchCheckBox.Name = "LaunchCheckBox"
         Me.LaunchCheckBox.Text = "LaunchCheckBox"
-        Me.LaunchCheckBox.Location = New System.Drawing.Point(768, 1100)
+        Me.LaunchCheckBox.Location = New System.Drawing.Point(958, 1100)
         Me.LaunchCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LaunchCheckBox)
         Me.EntranceSearchBox.Name = "EntranceSearchBox"
-        Me.EntranceSearchBox.Location = New System.Drawing.Point(958, 1100)
+        Me.EntranceSearchBox.Location = New System.Drawing.Point(8, 1128)
         Me.EntranceSearchBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.EntranceSearchBox)
         Me.ContractNumberBox.Name = "ContractNumberBox"
-        Me.ContractNumberBox.Location = New System.Drawing.Point(8, 1128)
+        Me.ContractNumberBox.Location = New System.Drawing.Point(198, 1128)
         Me.ContractNumberBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ContractNumberBox)
         Me.InstallAddressBox.Name = "InstallAddressBox"
-        Me.InstallAddressBox.Location = New System.Drawing.Point(198, 1128)
+        Me.InstallAddressBox.Location = New System.Drawing.Point(388, 1128)
         Me.InstallAddressBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.InstallAddressBox)
         Me.InvoiceNumberBox.Name = "InvoiceNumberBox"
-        Me.InvoiceNumberBox.Location = New System.Drawing.Point(388, 1128)
+        Me.InvoiceNumberBox.Location = New System.Drawing.Point(578, 1128)
         Me.InvoiceNumberBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.InvoiceNumberBox)
         Me.BranchCheckBox.Name = "BranchCheckBox"
         Me.BranchCheckBox.Text = "BranchCheckBox"
-        Me.BranchCheckBox.Location = New System.Drawing.Point(578, 1128)
+        Me.BranchCheckBox.Location = New System.Drawing.Point(768, 1128)
         Me.BranchCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.BranchCheckBox)
         Me.통합가상계좌_예금주.Name = "통합가상계좌_예금주"
-        Me.통합가상계좌_예금주.Location = New System.Drawing.Point(768, 1128)
+        Me.통합가상계좌_예금주.Location = New System.Drawing.Point(958, 1128)
         Me.통합가상계좌_예금주.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.통합가상계좌_예금주)
         Me.BarcodeBox3.Name = "BarcodeBox3"
-        Me.BarcodeBox3.Location = New System.Drawing.Point(958, 1128)
+        Me.BarcodeBox3.Location = New System.Drawing.Point(8, 1156)
         Me.BarcodeBox3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.BarcodeBox3)
         Me.QuantityInput2.Name = "QuantityInput2"
-        Me.QuantityInput2.Location = New System.Drawing.Point(8, 1156)
+        Me.QuantityInput2.Location = New System.Drawing.Point(198, 1156)
         Me.QuantityInput2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.QuantityInput2)
         Me.SupplierNameLabel.Name = "SupplierNameLabel"
         Me.SupplierNameLabel.Text = "SupplierNameLabel"
-        Me.SupplierNameLabel.Location = New System.Drawing.Point(198, 1156)
+        Me.SupplierNameLabel.Location = New System.Drawing.Point(388, 1156)
         Me.SupplierNameLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SupplierNameLabel)
         Me.TenthCheckBox.Name = "TenthCheckBox"
         Me.TenthCheckBox.Text = "TenthCheckBox"
-        Me.TenthCheckBox.Location = New System.Drawing.Point(388, 1156)
+        Me.TenthCheckBox.Location = New System.Drawing.Point(578, 1156)
         Me.TenthCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TenthCheckBox)
         Me.NinthCheckBox.Name = "NinthCheckBox"
         Me.NinthCheckBox.Text = "NinthCheckBox"
-        Me.NinthCheckBox.Location = New System.Drawing.Point(578, 1156)
+        Me.NinthCheckBox.Location = New System.Drawing.Point(768, 1156)
         Me.NinthCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NinthCheckBox)
         Me.ThirdCheckBox.Name = "ThirdCheckBox"
         Me.ThirdCheckBox.Text = "ThirdCheckBox"
-        Me.ThirdCheckBox.Location = New System.Drawing.Point(768, 1156)
+        Me.ThirdCheckBox.Location = New System.Drawing.Point(958, 1156)
         Me.ThirdCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ThirdCheckBox)
         Me.EighthCheckBox.Name = "EighthCheckBox"
         Me.EighthCheckBox.Text = "EighthCheckBox"
-        Me.EighthCheckBox.Location = New System.Drawing.Point(958, 1156)
+        Me.EighthCheckBox.Location = New System.Drawing.Point(8, 1184)
         Me.EighthCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.EighthCheckBox)
         Me.SixthCheckBox.Name = "SixthCheckBox"
         Me.SixthCheckBox.Text = "SixthCheckBox"
-        Me.SixthCheckBox.Location = New System.Drawing.Point(8, 1184)
+        Me.SixthCheckBox.Location = New System.Drawing.Point(198, 1184)
         Me.SixthCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SixthCheckBox)
         Me.FifthCheckBox.Name = "FifthCheckBox"
         Me.FifthCheckBox.Text = "FifthCheckBox"
-        Me.FifthCheckBox.Location = New System.Drawing.Point(198, 1184)
+        Me.FifthCheckBox.Location = New System.Drawing.Point(388, 1184)
         Me.FifthCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FifthCheckBox)
         Me.AccountLabel.Name = "AccountLabel"
         Me.AccountLabel.Text = "AccountLabel"
-        Me.AccountLabel.Location = New System.Drawing.Point(388, 1184)
+        Me.AccountLabel.Location = New System.Drawing.Point(578, 1184)
         Me.AccountLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AccountLabel)
         Me.tbx_보너스.Name = "tbx_보너스"
-        Me.tbx_보너스.Location = New System.Drawing.Point(578, 1184)
+        Me.tbx_보너스.Location = New System.Drawing.Point(768, 1184)
         Me.tbx_보너스.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.tbx_보너스)
         Me.tbx_메모.Name = "tbx_메모"
-        Me.tbx_메모.Location = New System.Drawing.Point(768, 1184)
+        Me.tbx_메모.Location = New System.Drawing.Point(958, 1184)
         Me.tbx_메모.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.tbx_메모)
         Me.MemoBox.Name = "MemoBox"
-        Me.MemoBox.Location = New System.Drawing.Point(958, 1184)
+        Me.MemoBox.Location = New System.Drawing.Point(8, 1212)
         Me.MemoBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.MemoBox)
         Me.FourthCheckBox.Name = "FourthCheckBox"
         Me.FourthCheckBox.Text = "FourthCheckBox"
-        Me.FourthCheckBox.Location = New System.Drawing.Point(8, 1212)
+        Me.FourthCheckBox.Location = New System.Drawing.Point(198, 1212)
         Me.FourthCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FourthCheckBox)
         Me.SeventhCheckBox.Name = "SeventhCheckBox"
         Me.SeventhCheckBox.Text = "SeventhCheckBox"
-        Me.SeventhCheckBox.Location = New System.Drawing.Point(198, 1212)
+        Me.SeventhCheckBox.Location = New System.Drawing.Point(388, 1212)
         Me.SeventhCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SeventhCheckBox)
         Me.tab_대리점_메뉴.Name = "tab_대리점_메뉴"
@@ -2310,8 +2310,8 @@ Partial Class frm_0_0_상점관리A
         AddHandler Me.dbg_상점_상점관리.KeyDown, AddressOf Me.OnGridKeyDown
         AddHandler Me.dbg_상점_상점관리.CellMouseDown, AddressOf Me.OnGridCellMouseDown
         AddHandler Me.btn_상점_지도위치지정.Click, AddressOf Me.OnShowShopMapClicked
-        AddHandler Me.Btn_상점저장.Click, AddressOf Me.OnSaveClick
-        AddHandler Me.btn_카드충전_등록하기.Click, AddressOf Me.OnCardApplyClick
+        AddHandler Me.Btn_SPC사용여부저장.Click, AddressOf Me.OnSaveClick
+        AddHandler Me.btn_결제정보_KCP.Click, AddressOf Me.OnCardApplyClick
         AddHandler Me.BarcodeBox.MouseClick, AddressOf Me.BarcodeBox_MouseClick
         AddHandler Me.btn_결제정보_KICC.Click, AddressOf Me.kicc_btn_Click
         AddHandler Me.KICC신청.Click, AddressOf Me.OnConfirmReceptionClick

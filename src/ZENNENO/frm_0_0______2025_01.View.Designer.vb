@@ -58,12 +58,6 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend WithEvents AgencyNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents CompanyLabel As System.Windows.Forms.Label
     Friend WithEvents PhoneTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents SecondNumberInput As NumberInputControl.NumberInput
-    Friend WithEvents FifthNumberInput As NumberInputControl.NumberInput
-    Friend WithEvents FourthNumberInput As NumberInputControl.NumberInput
-    Friend WithEvents SixthNumberInput As NumberInputControl.NumberInput
-    Friend WithEvents FirstNumberInput As NumberInputControl.NumberInput
-    Friend WithEvents ThirdNumberInput As NumberInputControl.NumberInput
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents PrintCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox11 As System.Windows.Forms.CheckBox
@@ -378,22 +372,22 @@ Partial Class frm_0_0_기사관리_2025_01
         Return PhoneTextBox
     End Function
     Friend Function GetSecondNumberInput() As NumberInputControl.NumberInput
-        Return SecondNumberInput
+        Return txt_요금시작1
     End Function
     Friend Function GetFifthNumberInput() As NumberInputControl.NumberInput
-        Return FifthNumberInput
+        Return txt_요금종료1
     End Function
     Friend Function GetFourthNumberInput() As NumberInputControl.NumberInput
-        Return FourthNumberInput
+        Return txt_요금차감1
     End Function
     Friend Function GetSixthNumberInput() As NumberInputControl.NumberInput
-        Return SixthNumberInput
+        Return txt_요금시작2
     End Function
     Friend Function GetFirstNumberInput() As NumberInputControl.NumberInput
-        Return FirstNumberInput
+        Return txt_요금종료2
     End Function
     Friend Function GetThirdNumberInput() As NumberInputControl.NumberInput
-        Return ThirdNumberInput
+        Return txt_요금차감2
     End Function
     Friend Function GetCheckBox2() As System.Windows.Forms.CheckBox
         Return CheckBox2
@@ -764,6 +758,12 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.Btn_기사배달시간일괄설정 = New System.Windows.Forms.Button()
         Me.Btn_선택기사_강제로그아웃 = New System.Windows.Forms.Button()
         Me.Btn_전체기사_강제로그아웃 = New System.Windows.Forms.Button()
+        Me.txt_요금종료2 = New NumberInputControl.NumberInput()
+        Me.txt_요금시작1 = New NumberInputControl.NumberInput()
+        Me.txt_요금차감2 = New NumberInputControl.NumberInput()
+        Me.txt_요금차감1 = New NumberInputControl.NumberInput()
+        Me.txt_요금종료1 = New NumberInputControl.NumberInput()
+        Me.txt_요금시작2 = New NumberInputControl.NumberInput()
         Me.btn_설정저장_원투터치 = New System.Windows.Forms.Button()
         Me.B04_기사시간변경 = New System.Windows.Forms.Label()
         Me.B03_비관리업소콜당차감 = New System.Windows.Forms.Label()
@@ -887,12 +887,6 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.AgencyNameTextBox = New System.Windows.Forms.TextBox()
         Me.CompanyLabel = New System.Windows.Forms.Label()
         Me.PhoneTextBox = New System.Windows.Forms.TextBox()
-        Me.SecondNumberInput = New NumberInputControl.NumberInput()
-        Me.FifthNumberInput = New NumberInputControl.NumberInput()
-        Me.FourthNumberInput = New NumberInputControl.NumberInput()
-        Me.SixthNumberInput = New NumberInputControl.NumberInput()
-        Me.FirstNumberInput = New NumberInputControl.NumberInput()
-        Me.ThirdNumberInput = New NumberInputControl.NumberInput()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.PrintCheckBox = New System.Windows.Forms.CheckBox()
         Me.CheckBox11 = New System.Windows.Forms.CheckBox()
@@ -1239,583 +1233,583 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.Btn_전체기사_강제로그아웃.Location = New System.Drawing.Point(388, 232)
         Me.Btn_전체기사_강제로그아웃.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_전체기사_강제로그아웃)
+        Me.txt_요금종료2.Name = "txt_요금종료2"
+        Me.txt_요금종료2.Location = New System.Drawing.Point(578, 232)
+        Me.txt_요금종료2.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.txt_요금종료2)
+        Me.txt_요금시작1.Name = "txt_요금시작1"
+        Me.txt_요금시작1.Location = New System.Drawing.Point(768, 232)
+        Me.txt_요금시작1.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.txt_요금시작1)
+        Me.txt_요금차감2.Name = "txt_요금차감2"
+        Me.txt_요금차감2.Location = New System.Drawing.Point(958, 232)
+        Me.txt_요금차감2.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.txt_요금차감2)
+        Me.txt_요금차감1.Name = "txt_요금차감1"
+        Me.txt_요금차감1.Location = New System.Drawing.Point(8, 260)
+        Me.txt_요금차감1.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.txt_요금차감1)
+        Me.txt_요금종료1.Name = "txt_요금종료1"
+        Me.txt_요금종료1.Location = New System.Drawing.Point(198, 260)
+        Me.txt_요금종료1.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.txt_요금종료1)
+        Me.txt_요금시작2.Name = "txt_요금시작2"
+        Me.txt_요금시작2.Location = New System.Drawing.Point(388, 260)
+        Me.txt_요금시작2.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.txt_요금시작2)
         Me.btn_설정저장_원투터치.Name = "btn_설정저장_원투터치"
         Me.btn_설정저장_원투터치.Text = "btn_설정저장_원투터치"
-        Me.btn_설정저장_원투터치.Location = New System.Drawing.Point(578, 232)
+        Me.btn_설정저장_원투터치.Location = New System.Drawing.Point(578, 260)
         Me.btn_설정저장_원투터치.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.btn_설정저장_원투터치)
         Me.B04_기사시간변경.Name = "B04_기사시간변경"
         Me.B04_기사시간변경.Text = "B04_기사시간변경"
-        Me.B04_기사시간변경.Location = New System.Drawing.Point(768, 232)
+        Me.B04_기사시간변경.Location = New System.Drawing.Point(768, 260)
         Me.B04_기사시간변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B04_기사시간변경)
         Me.B03_비관리업소콜당차감.Name = "B03_비관리업소콜당차감"
         Me.B03_비관리업소콜당차감.Text = "B03_비관리업소콜당차감"
-        Me.B03_비관리업소콜당차감.Location = New System.Drawing.Point(958, 232)
+        Me.B03_비관리업소콜당차감.Location = New System.Drawing.Point(958, 260)
         Me.B03_비관리업소콜당차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B03_비관리업소콜당차감)
         Me.B02_차감유형.Name = "B02_차감유형"
         Me.B02_차감유형.Text = "B02_차감유형"
-        Me.B02_차감유형.Location = New System.Drawing.Point(8, 260)
+        Me.B02_차감유형.Location = New System.Drawing.Point(8, 288)
         Me.B02_차감유형.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B02_차감유형)
         Me.B_txt_기사_비관리업소콜당차감.Name = "B_txt_기사_비관리업소콜당차감"
-        Me.B_txt_기사_비관리업소콜당차감.Location = New System.Drawing.Point(198, 260)
+        Me.B_txt_기사_비관리업소콜당차감.Location = New System.Drawing.Point(198, 288)
         Me.B_txt_기사_비관리업소콜당차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_txt_기사_비관리업소콜당차감)
         Me.B_txt_기사_퀵심부름차감금액.Name = "B_txt_기사_퀵심부름차감금액"
-        Me.B_txt_기사_퀵심부름차감금액.Location = New System.Drawing.Point(388, 260)
+        Me.B_txt_기사_퀵심부름차감금액.Location = New System.Drawing.Point(388, 288)
         Me.B_txt_기사_퀵심부름차감금액.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_txt_기사_퀵심부름차감금액)
         Me.B_cmb_기사_Penalty.Name = "B_cmb_기사_Penalty"
-        Me.B_cmb_기사_Penalty.Location = New System.Drawing.Point(578, 260)
+        Me.B_cmb_기사_Penalty.Location = New System.Drawing.Point(578, 288)
         Me.B_cmb_기사_Penalty.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_cmb_기사_Penalty)
         Me.B_lab_콜표시지연초.Name = "B_lab_콜표시지연초"
         Me.B_lab_콜표시지연초.Text = "B_lab_콜표시지연초"
-        Me.B_lab_콜표시지연초.Location = New System.Drawing.Point(768, 260)
+        Me.B_lab_콜표시지연초.Location = New System.Drawing.Point(768, 288)
         Me.B_lab_콜표시지연초.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_lab_콜표시지연초)
         Me.B_cmb_기사_콜갯수.Name = "B_cmb_기사_콜갯수"
-        Me.B_cmb_기사_콜갯수.Location = New System.Drawing.Point(958, 260)
+        Me.B_cmb_기사_콜갯수.Location = New System.Drawing.Point(958, 288)
         Me.B_cmb_기사_콜갯수.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_cmb_기사_콜갯수)
         Me.B_num_기사_초지연시간공유.Name = "B_num_기사_초지연시간공유"
-        Me.B_num_기사_초지연시간공유.Location = New System.Drawing.Point(8, 288)
+        Me.B_num_기사_초지연시간공유.Location = New System.Drawing.Point(8, 316)
         Me.B_num_기사_초지연시간공유.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_num_기사_초지연시간공유)
         Me.Label105.Name = "Label105"
         Me.Label105.Text = "Label105"
-        Me.Label105.Location = New System.Drawing.Point(198, 288)
+        Me.Label105.Location = New System.Drawing.Point(198, 316)
         Me.Label105.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label105)
         Me.B_cmb_기사_비관리업소콜당차감.Name = "B_cmb_기사_비관리업소콜당차감"
-        Me.B_cmb_기사_비관리업소콜당차감.Location = New System.Drawing.Point(388, 288)
+        Me.B_cmb_기사_비관리업소콜당차감.Location = New System.Drawing.Point(388, 316)
         Me.B_cmb_기사_비관리업소콜당차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_cmb_기사_비관리업소콜당차감)
         Me.B_cmb_기사_퀵심부름차감유형.Name = "B_cmb_기사_퀵심부름차감유형"
-        Me.B_cmb_기사_퀵심부름차감유형.Location = New System.Drawing.Point(578, 288)
+        Me.B_cmb_기사_퀵심부름차감유형.Location = New System.Drawing.Point(578, 316)
         Me.B_cmb_기사_퀵심부름차감유형.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_cmb_기사_퀵심부름차감유형)
         Me.Label107.Name = "Label107"
         Me.Label107.Text = "Label107"
-        Me.Label107.Location = New System.Drawing.Point(768, 288)
+        Me.Label107.Location = New System.Drawing.Point(768, 316)
         Me.Label107.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label107)
         Me.Btn_전체선택.Name = "Btn_전체선택"
         Me.Btn_전체선택.Text = "Btn_전체선택"
-        Me.Btn_전체선택.Location = New System.Drawing.Point(958, 288)
+        Me.Btn_전체선택.Location = New System.Drawing.Point(958, 316)
         Me.Btn_전체선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_전체선택)
         Me.btn_변경취소.Name = "btn_변경취소"
         Me.btn_변경취소.Text = "btn_변경취소"
-        Me.btn_변경취소.Location = New System.Drawing.Point(8, 316)
+        Me.btn_변경취소.Location = New System.Drawing.Point(8, 344)
         Me.btn_변경취소.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.btn_변경취소)
         Me.Btn_선택항목_일괄변경.Name = "Btn_선택항목_일괄변경"
         Me.Btn_선택항목_일괄변경.Text = "Btn_선택항목_일괄변경"
-        Me.Btn_선택항목_일괄변경.Location = New System.Drawing.Point(198, 316)
+        Me.Btn_선택항목_일괄변경.Location = New System.Drawing.Point(198, 344)
         Me.Btn_선택항목_일괄변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_선택항목_일괄변경)
         Me.B01_콜차감변경.Name = "B01_콜차감변경"
         Me.B01_콜차감변경.Text = "B01_콜차감변경"
-        Me.B01_콜차감변경.Location = New System.Drawing.Point(388, 316)
+        Me.B01_콜차감변경.Location = New System.Drawing.Point(388, 344)
         Me.B01_콜차감변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B01_콜차감변경)
         Me.B_txt_기사_계약금액.Name = "B_txt_기사_계약금액"
-        Me.B_txt_기사_계약금액.Location = New System.Drawing.Point(578, 316)
+        Me.B_txt_기사_계약금액.Location = New System.Drawing.Point(578, 344)
         Me.B_txt_기사_계약금액.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_txt_기사_계약금액)
         Me.B_txt_기사_일차감.Name = "B_txt_기사_일차감"
-        Me.B_txt_기사_일차감.Location = New System.Drawing.Point(768, 316)
+        Me.B_txt_기사_일차감.Location = New System.Drawing.Point(768, 344)
         Me.B_txt_기사_일차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_txt_기사_일차감)
         Me.B_cmb_기사_배달대행차감유형.Name = "B_cmb_기사_배달대행차감유형"
-        Me.B_cmb_기사_배달대행차감유형.Location = New System.Drawing.Point(958, 316)
+        Me.B_cmb_기사_배달대행차감유형.Location = New System.Drawing.Point(958, 344)
         Me.B_cmb_기사_배달대행차감유형.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_cmb_기사_배달대행차감유형)
         Me.B08_목적지변경.Name = "B08_목적지변경"
         Me.B08_목적지변경.Text = "B08_목적지변경"
-        Me.B08_목적지변경.Location = New System.Drawing.Point(8, 344)
+        Me.B08_목적지변경.Location = New System.Drawing.Point(8, 372)
         Me.B08_목적지변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B08_목적지변경)
         Me.B_CHK_기사_목적지_변경허용.Name = "B_CHK_기사_목적지_변경허용"
         Me.B_CHK_기사_목적지_변경허용.Text = "B_CHK_기사_목적지_변경허용"
-        Me.B_CHK_기사_목적지_변경허용.Location = New System.Drawing.Point(198, 344)
+        Me.B_CHK_기사_목적지_변경허용.Location = New System.Drawing.Point(198, 372)
         Me.B_CHK_기사_목적지_변경허용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_CHK_기사_목적지_변경허용)
         Me.B_CHK_기사원천징수사용여부.Name = "B_CHK_기사원천징수사용여부"
         Me.B_CHK_기사원천징수사용여부.Text = "B_CHK_기사원천징수사용여부"
-        Me.B_CHK_기사원천징수사용여부.Location = New System.Drawing.Point(388, 344)
+        Me.B_CHK_기사원천징수사용여부.Location = New System.Drawing.Point(388, 372)
         Me.B_CHK_기사원천징수사용여부.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.B_CHK_기사원천징수사용여부)
         Me.CHK_POS연동대기보기.Name = "CHK_POS연동대기보기"
         Me.CHK_POS연동대기보기.Text = "CHK_POS연동대기보기"
-        Me.CHK_POS연동대기보기.Location = New System.Drawing.Point(578, 344)
+        Me.CHK_POS연동대기보기.Location = New System.Drawing.Point(578, 372)
         Me.CHK_POS연동대기보기.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CHK_POS연동대기보기)
         Me.CHK_완료콜안보이기.Name = "CHK_완료콜안보이기"
         Me.CHK_완료콜안보이기.Text = "CHK_완료콜안보이기"
-        Me.CHK_완료콜안보이기.Location = New System.Drawing.Point(768, 344)
+        Me.CHK_완료콜안보이기.Location = New System.Drawing.Point(768, 372)
         Me.CHK_완료콜안보이기.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CHK_완료콜안보이기)
         Me.Panel19.Name = "Panel19"
-        Me.Panel19.Location = New System.Drawing.Point(958, 344)
+        Me.Panel19.Location = New System.Drawing.Point(958, 372)
         Me.Panel19.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Panel19)
         Me.Label106.Name = "Label106"
         Me.Label106.Text = "Label106"
-        Me.Label106.Location = New System.Drawing.Point(8, 372)
+        Me.Label106.Location = New System.Drawing.Point(8, 400)
         Me.Label106.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label106)
         Me.Btn_기사인증_기사신상_바로저장.Name = "Btn_기사인증_기사신상_바로저장"
         Me.Btn_기사인증_기사신상_바로저장.Text = "Btn_기사인증_기사신상_바로저장"
-        Me.Btn_기사인증_기사신상_바로저장.Location = New System.Drawing.Point(198, 372)
+        Me.Btn_기사인증_기사신상_바로저장.Location = New System.Drawing.Point(198, 400)
         Me.Btn_기사인증_기사신상_바로저장.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_기사인증_기사신상_바로저장)
         Me.cmb서버선택.Name = "cmb서버선택"
-        Me.cmb서버선택.Location = New System.Drawing.Point(388, 372)
+        Me.cmb서버선택.Location = New System.Drawing.Point(388, 400)
         Me.cmb서버선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.cmb서버선택)
         Me.L_기사사용여부.Name = "L_기사사용여부"
         Me.L_기사사용여부.Text = "L_기사사용여부"
-        Me.L_기사사용여부.Location = New System.Drawing.Point(578, 372)
+        Me.L_기사사용여부.Location = New System.Drawing.Point(578, 400)
         Me.L_기사사용여부.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_기사사용여부)
         Me.L_배차전상세주소보기.Name = "L_배차전상세주소보기"
         Me.L_배차전상세주소보기.Text = "L_배차전상세주소보기"
-        Me.L_배차전상세주소보기.Location = New System.Drawing.Point(768, 372)
+        Me.L_배차전상세주소보기.Location = New System.Drawing.Point(768, 400)
         Me.L_배차전상세주소보기.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_배차전상세주소보기)
         Me.L_배차거부허용.Name = "L_배차거부허용"
         Me.L_배차거부허용.Text = "L_배차거부허용"
-        Me.L_배차거부허용.Location = New System.Drawing.Point(958, 372)
+        Me.L_배차거부허용.Location = New System.Drawing.Point(958, 400)
         Me.L_배차거부허용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_배차거부허용)
         Me.L_카드결제여부.Name = "L_카드결제여부"
         Me.L_카드결제여부.Text = "L_카드결제여부"
-        Me.L_카드결제여부.Location = New System.Drawing.Point(8, 400)
+        Me.L_카드결제여부.Location = New System.Drawing.Point(8, 428)
         Me.L_카드결제여부.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_카드결제여부)
         Me.L_목적지변경가능.Name = "L_목적지변경가능"
         Me.L_목적지변경가능.Text = "L_목적지변경가능"
-        Me.L_목적지변경가능.Location = New System.Drawing.Point(198, 400)
+        Me.L_목적지변경가능.Location = New System.Drawing.Point(198, 428)
         Me.L_목적지변경가능.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_목적지변경가능)
         Me.L_기사반경설정.Name = "L_기사반경설정"
         Me.L_기사반경설정.Text = "L_기사반경설정"
-        Me.L_기사반경설정.Location = New System.Drawing.Point(388, 400)
+        Me.L_기사반경설정.Location = New System.Drawing.Point(388, 428)
         Me.L_기사반경설정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_기사반경설정)
         Me.L_콜잡기지연.Name = "L_콜잡기지연"
         Me.L_콜잡기지연.Text = "L_콜잡기지연"
-        Me.L_콜잡기지연.Location = New System.Drawing.Point(578, 400)
+        Me.L_콜잡기지연.Location = New System.Drawing.Point(578, 428)
         Me.L_콜잡기지연.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_콜잡기지연)
         Me.L_기사상점충전.Name = "L_기사상점충전"
         Me.L_기사상점충전.Text = "L_기사상점충전"
-        Me.L_기사상점충전.Location = New System.Drawing.Point(768, 400)
+        Me.L_기사상점충전.Location = New System.Drawing.Point(768, 428)
         Me.L_기사상점충전.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_기사상점충전)
         Me.Label6.Name = "Label6"
         Me.Label6.Text = "Label6"
-        Me.Label6.Location = New System.Drawing.Point(958, 400)
+        Me.Label6.Location = New System.Drawing.Point(958, 428)
         Me.Label6.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label6)
         Me.L_배달금액자동충전.Name = "L_배달금액자동충전"
         Me.L_배달금액자동충전.Text = "L_배달금액자동충전"
-        Me.L_배달금액자동충전.Location = New System.Drawing.Point(8, 428)
+        Me.L_배달금액자동충전.Location = New System.Drawing.Point(8, 456)
         Me.L_배달금액자동충전.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_배달금액자동충전)
         Me.Label7.Name = "Label7"
         Me.Label7.Text = "Label7"
-        Me.Label7.Location = New System.Drawing.Point(198, 428)
+        Me.Label7.Location = New System.Drawing.Point(198, 456)
         Me.Label7.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label7)
         Me.L_콜보기지연.Name = "L_콜보기지연"
         Me.L_콜보기지연.Text = "L_콜보기지연"
-        Me.L_콜보기지연.Location = New System.Drawing.Point(388, 428)
+        Me.L_콜보기지연.Location = New System.Drawing.Point(388, 456)
         Me.L_콜보기지연.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_콜보기지연)
         Me.Label10.Name = "Label10"
         Me.Label10.Text = "Label10"
-        Me.Label10.Location = New System.Drawing.Point(578, 428)
+        Me.Label10.Location = New System.Drawing.Point(578, 456)
         Me.Label10.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label10)
         Me.Lab_상점_el30.Name = "Lab_상점_el30"
         Me.Lab_상점_el30.Text = "Lab_상점_el30"
-        Me.Lab_상점_el30.Location = New System.Drawing.Point(768, 428)
+        Me.Lab_상점_el30.Location = New System.Drawing.Point(768, 456)
         Me.Lab_상점_el30.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Lab_상점_el30)
         Me.CMB_배차가능콜수.Name = "CMB_배차가능콜수"
-        Me.CMB_배차가능콜수.Location = New System.Drawing.Point(958, 428)
+        Me.CMB_배차가능콜수.Location = New System.Drawing.Point(958, 456)
         Me.CMB_배차가능콜수.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CMB_배차가능콜수)
         Me.txt_배차가능콜수.Name = "txt_배차가능콜수"
-        Me.txt_배차가능콜수.Location = New System.Drawing.Point(8, 456)
+        Me.txt_배차가능콜수.Location = New System.Drawing.Point(8, 484)
         Me.txt_배차가능콜수.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.txt_배차가능콜수)
         Me.Label12.Name = "Label12"
         Me.Label12.Text = "Label12"
-        Me.Label12.Location = New System.Drawing.Point(198, 456)
+        Me.Label12.Location = New System.Drawing.Point(198, 484)
         Me.Label12.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label12)
         Me.num_기사_전체기사_콜보기지연.Name = "num_기사_전체기사_콜보기지연"
-        Me.num_기사_전체기사_콜보기지연.Location = New System.Drawing.Point(388, 456)
+        Me.num_기사_전체기사_콜보기지연.Location = New System.Drawing.Point(388, 484)
         Me.num_기사_전체기사_콜보기지연.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.num_기사_전체기사_콜보기지연)
         Me.Label14.Name = "Label14"
         Me.Label14.Text = "Label14"
-        Me.Label14.Location = New System.Drawing.Point(578, 456)
+        Me.Label14.Location = New System.Drawing.Point(578, 484)
         Me.Label14.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label14)
         Me.Label13.Name = "Label13"
         Me.Label13.Text = "Label13"
-        Me.Label13.Location = New System.Drawing.Point(768, 456)
+        Me.Label13.Location = New System.Drawing.Point(768, 484)
         Me.Label13.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label13)
         Me.Label15.Name = "Label15"
         Me.Label15.Text = "Label15"
-        Me.Label15.Location = New System.Drawing.Point(958, 456)
+        Me.Label15.Location = New System.Drawing.Point(958, 484)
         Me.Label15.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label15)
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.Text = "TabPage3"
         Me.LS_사용.Name = "LS_사용"
         Me.LS_사용.Text = "LS_사용"
-        Me.LS_사용.Location = New System.Drawing.Point(8, 484)
+        Me.LS_사용.Location = New System.Drawing.Point(8, 512)
         Me.LS_사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_사용)
         Me.LS_가능.Name = "LS_가능"
         Me.LS_가능.Text = "LS_가능"
-        Me.LS_가능.Location = New System.Drawing.Point(198, 484)
+        Me.LS_가능.Location = New System.Drawing.Point(198, 512)
         Me.LS_가능.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_가능)
         Me.LS_중지.Name = "LS_중지"
         Me.LS_중지.Text = "LS_중지"
-        Me.LS_중지.Location = New System.Drawing.Point(388, 484)
+        Me.LS_중지.Location = New System.Drawing.Point(388, 512)
         Me.LS_중지.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_중지)
         Me.LS_미사용.Name = "LS_미사용"
         Me.LS_미사용.Text = "LS_미사용"
-        Me.LS_미사용.Location = New System.Drawing.Point(578, 484)
+        Me.LS_미사용.Location = New System.Drawing.Point(578, 512)
         Me.LS_미사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_미사용)
         Me.LS_불가.Name = "LS_불가"
         Me.LS_불가.Text = "LS_불가"
-        Me.LS_불가.Location = New System.Drawing.Point(768, 484)
+        Me.LS_불가.Location = New System.Drawing.Point(768, 512)
         Me.LS_불가.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_불가)
         Me.L_기사시간변경.Name = "L_기사시간변경"
         Me.L_기사시간변경.Text = "L_기사시간변경"
-        Me.L_기사시간변경.Location = New System.Drawing.Point(958, 484)
+        Me.L_기사시간변경.Location = New System.Drawing.Point(958, 512)
         Me.L_기사시간변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_기사시간변경)
         Me.Label4.Name = "Label4"
         Me.Label4.Text = "Label4"
-        Me.Label4.Location = New System.Drawing.Point(8, 512)
+        Me.Label4.Location = New System.Drawing.Point(8, 540)
         Me.Label4.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label4)
         Me.Btn_기사신규.Name = "Btn_기사신규"
         Me.Btn_기사신규.Text = "Btn_기사신규"
-        Me.Btn_기사신규.Location = New System.Drawing.Point(198, 512)
+        Me.Btn_기사신규.Location = New System.Drawing.Point(198, 540)
         Me.Btn_기사신규.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_기사신규)
         Me.Btn_기사엑셀.Name = "Btn_기사엑셀"
         Me.Btn_기사엑셀.Text = "Btn_기사엑셀"
-        Me.Btn_기사엑셀.Location = New System.Drawing.Point(388, 512)
+        Me.Btn_기사엑셀.Location = New System.Drawing.Point(388, 540)
         Me.Btn_기사엑셀.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_기사엑셀)
         Me.Btn_기사삭제.Name = "Btn_기사삭제"
         Me.Btn_기사삭제.Text = "Btn_기사삭제"
-        Me.Btn_기사삭제.Location = New System.Drawing.Point(578, 512)
+        Me.Btn_기사삭제.Location = New System.Drawing.Point(578, 540)
         Me.Btn_기사삭제.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_기사삭제)
         Me.Btn_기사저장.Name = "Btn_기사저장"
         Me.Btn_기사저장.Text = "Btn_기사저장"
-        Me.Btn_기사저장.Location = New System.Drawing.Point(768, 512)
+        Me.Btn_기사저장.Location = New System.Drawing.Point(768, 540)
         Me.Btn_기사저장.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_기사저장)
         Me.Btn_종료.Name = "Btn_종료"
         Me.Btn_종료.Text = "Btn_종료"
-        Me.Btn_종료.Location = New System.Drawing.Point(958, 512)
+        Me.Btn_종료.Location = New System.Drawing.Point(958, 540)
         Me.Btn_종료.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_종료)
         Me.Button1.Name = "Button1"
         Me.Button1.Text = "Button1"
-        Me.Button1.Location = New System.Drawing.Point(8, 540)
+        Me.Button1.Location = New System.Drawing.Point(8, 568)
         Me.Button1.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Button1)
         Me.Btn_출금계좌등록_저장.Name = "Btn_출금계좌등록_저장"
         Me.Btn_출금계좌등록_저장.Text = "Btn_출금계좌등록_저장"
-        Me.Btn_출금계좌등록_저장.Location = New System.Drawing.Point(198, 540)
+        Me.Btn_출금계좌등록_저장.Location = New System.Drawing.Point(198, 568)
         Me.Btn_출금계좌등록_저장.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_출금계좌등록_저장)
         Me.GradeComboBox2.Name = "GradeComboBox2"
-        Me.GradeComboBox2.Location = New System.Drawing.Point(388, 540)
+        Me.GradeComboBox2.Location = New System.Drawing.Point(388, 568)
         Me.GradeComboBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.GradeComboBox2)
         Me.CheckBox03.Name = "CheckBox03"
         Me.CheckBox03.Text = "CheckBox03"
-        Me.CheckBox03.Location = New System.Drawing.Point(578, 540)
+        Me.CheckBox03.Location = New System.Drawing.Point(578, 568)
         Me.CheckBox03.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox03)
         Me.AvailableCheckBox.Name = "AvailableCheckBox"
         Me.AvailableCheckBox.Text = "AvailableCheckBox"
-        Me.AvailableCheckBox.Location = New System.Drawing.Point(768, 540)
+        Me.AvailableCheckBox.Location = New System.Drawing.Point(768, 568)
         Me.AvailableCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AvailableCheckBox)
         Me.FirstCheckBox.Name = "FirstCheckBox"
         Me.FirstCheckBox.Text = "FirstCheckBox"
-        Me.FirstCheckBox.Location = New System.Drawing.Point(958, 540)
+        Me.FirstCheckBox.Location = New System.Drawing.Point(958, 568)
         Me.FirstCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FirstCheckBox)
         Me.CheckBox01.Name = "CheckBox01"
         Me.CheckBox01.Text = "CheckBox01"
-        Me.CheckBox01.Location = New System.Drawing.Point(8, 568)
+        Me.CheckBox01.Location = New System.Drawing.Point(8, 596)
         Me.CheckBox01.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox01)
         Me.CheckBox02.Name = "CheckBox02"
         Me.CheckBox02.Text = "CheckBox02"
-        Me.CheckBox02.Location = New System.Drawing.Point(198, 568)
+        Me.CheckBox02.Location = New System.Drawing.Point(198, 596)
         Me.CheckBox02.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox02)
         Me.FilterComboBox.Name = "FilterComboBox"
-        Me.FilterComboBox.Location = New System.Drawing.Point(388, 568)
+        Me.FilterComboBox.Location = New System.Drawing.Point(388, 596)
         Me.FilterComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FilterComboBox)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Location = New System.Drawing.Point(578, 568)
+        Me.TextBox1.Location = New System.Drawing.Point(578, 596)
         Me.TextBox1.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TextBox1)
         Me.TextBox08.Name = "TextBox08"
-        Me.TextBox08.Location = New System.Drawing.Point(768, 568)
+        Me.TextBox08.Location = New System.Drawing.Point(768, 596)
         Me.TextBox08.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TextBox08)
         Me.DriverIdTextBox.Name = "DriverIdTextBox"
-        Me.DriverIdTextBox.Location = New System.Drawing.Point(958, 568)
+        Me.DriverIdTextBox.Location = New System.Drawing.Point(958, 596)
         Me.DriverIdTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DriverIdTextBox)
         Me.DayTextBox.Name = "DayTextBox"
-        Me.DayTextBox.Location = New System.Drawing.Point(8, 596)
+        Me.DayTextBox.Location = New System.Drawing.Point(8, 624)
         Me.DayTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DayTextBox)
         Me.TechnicianComboBox.Name = "TechnicianComboBox"
-        Me.TechnicianComboBox.Location = New System.Drawing.Point(198, 596)
+        Me.TechnicianComboBox.Location = New System.Drawing.Point(198, 624)
         Me.TechnicianComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TechnicianComboBox)
         Me.ExpiredCheckBox2.Name = "ExpiredCheckBox2"
         Me.ExpiredCheckBox2.Text = "ExpiredCheckBox2"
-        Me.ExpiredCheckBox2.Location = New System.Drawing.Point(388, 596)
+        Me.ExpiredCheckBox2.Location = New System.Drawing.Point(388, 624)
         Me.ExpiredCheckBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ExpiredCheckBox2)
         Me.CheckBox10.Name = "CheckBox10"
         Me.CheckBox10.Text = "CheckBox10"
-        Me.CheckBox10.Location = New System.Drawing.Point(578, 596)
+        Me.CheckBox10.Location = New System.Drawing.Point(578, 624)
         Me.CheckBox10.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox10)
         Me.NumberInput1.Name = "NumberInput1"
-        Me.NumberInput1.Location = New System.Drawing.Point(768, 596)
+        Me.NumberInput1.Location = New System.Drawing.Point(768, 624)
         Me.NumberInput1.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NumberInput1)
         Me.ContentPanel.Name = "ContentPanel"
-        Me.ContentPanel.Location = New System.Drawing.Point(958, 596)
+        Me.ContentPanel.Location = New System.Drawing.Point(958, 624)
         Me.ContentPanel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ContentPanel)
         Me.CheckBox102.Name = "CheckBox102"
         Me.CheckBox102.Text = "CheckBox102"
-        Me.CheckBox102.Location = New System.Drawing.Point(8, 624)
+        Me.CheckBox102.Location = New System.Drawing.Point(8, 652)
         Me.CheckBox102.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox102)
         Me.CheckBox92.Name = "CheckBox92"
         Me.CheckBox92.Text = "CheckBox92"
-        Me.CheckBox92.Location = New System.Drawing.Point(198, 624)
+        Me.CheckBox92.Location = New System.Drawing.Point(198, 652)
         Me.CheckBox92.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox92)
         Me.TextBox07.Name = "TextBox07"
-        Me.TextBox07.Location = New System.Drawing.Point(388, 624)
+        Me.TextBox07.Location = New System.Drawing.Point(388, 652)
         Me.TextBox07.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TextBox07)
         Me.JobLabel.Name = "JobLabel"
         Me.JobLabel.Text = "JobLabel"
-        Me.JobLabel.Location = New System.Drawing.Point(578, 624)
+        Me.JobLabel.Location = New System.Drawing.Point(578, 652)
         Me.JobLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.JobLabel)
         Me.AltInputControl.Name = "AltInputControl"
-        Me.AltInputControl.Location = New System.Drawing.Point(768, 624)
+        Me.AltInputControl.Location = New System.Drawing.Point(768, 652)
         Me.AltInputControl.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AltInputControl)
         Me.AgeInput.Name = "AgeInput"
-        Me.AgeInput.Location = New System.Drawing.Point(958, 624)
+        Me.AgeInput.Location = New System.Drawing.Point(958, 652)
         Me.AgeInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AgeInput)
         Me.ApprovedCheckBox.Name = "ApprovedCheckBox"
         Me.ApprovedCheckBox.Text = "ApprovedCheckBox"
-        Me.ApprovedCheckBox.Location = New System.Drawing.Point(8, 652)
+        Me.ApprovedCheckBox.Location = New System.Drawing.Point(8, 680)
         Me.ApprovedCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ApprovedCheckBox)
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Text = "CheckBox8"
-        Me.CheckBox8.Location = New System.Drawing.Point(198, 652)
+        Me.CheckBox8.Location = New System.Drawing.Point(198, 680)
         Me.CheckBox8.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox8)
         Me.MonthComboBox.Name = "MonthComboBox"
-        Me.MonthComboBox.Location = New System.Drawing.Point(388, 652)
+        Me.MonthComboBox.Location = New System.Drawing.Point(388, 680)
         Me.MonthComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.MonthComboBox)
         Me.KeywordTextBox.Name = "KeywordTextBox"
-        Me.KeywordTextBox.Location = New System.Drawing.Point(578, 652)
+        Me.KeywordTextBox.Location = New System.Drawing.Point(578, 680)
         Me.KeywordTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.KeywordTextBox)
         Me.ReportCheckBox.Name = "ReportCheckBox"
         Me.ReportCheckBox.Text = "ReportCheckBox"
-        Me.ReportCheckBox.Location = New System.Drawing.Point(768, 652)
+        Me.ReportCheckBox.Location = New System.Drawing.Point(768, 680)
         Me.ReportCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ReportCheckBox)
         Me.QuantityInput.Name = "QuantityInput"
-        Me.QuantityInput.Location = New System.Drawing.Point(958, 652)
+        Me.QuantityInput.Location = New System.Drawing.Point(958, 680)
         Me.QuantityInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.QuantityInput)
         Me.StatusComboBox2.Name = "StatusComboBox2"
-        Me.StatusComboBox2.Location = New System.Drawing.Point(8, 680)
+        Me.StatusComboBox2.Location = New System.Drawing.Point(8, 708)
         Me.StatusComboBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.StatusComboBox2)
         Me.ShowAllCheckBox.Name = "ShowAllCheckBox"
         Me.ShowAllCheckBox.Text = "ShowAllCheckBox"
-        Me.ShowAllCheckBox.Location = New System.Drawing.Point(198, 680)
+        Me.ShowAllCheckBox.Location = New System.Drawing.Point(198, 708)
         Me.ShowAllCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ShowAllCheckBox)
         Me.TeamComboBox.Name = "TeamComboBox"
-        Me.TeamComboBox.Location = New System.Drawing.Point(388, 680)
+        Me.TeamComboBox.Location = New System.Drawing.Point(388, 708)
         Me.TeamComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TeamComboBox)
         Me.YearComboBox.Name = "YearComboBox"
-        Me.YearComboBox.Location = New System.Drawing.Point(578, 680)
+        Me.YearComboBox.Location = New System.Drawing.Point(578, 708)
         Me.YearComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.YearComboBox)
         Me.PageLabelControl.Name = "PageLabelControl"
-        Me.PageLabelControl.Location = New System.Drawing.Point(768, 680)
+        Me.PageLabelControl.Location = New System.Drawing.Point(768, 708)
         Me.PageLabelControl.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PageLabelControl)
         Me.MemoTextBox.Name = "MemoTextBox"
-        Me.MemoTextBox.Location = New System.Drawing.Point(958, 680)
+        Me.MemoTextBox.Location = New System.Drawing.Point(958, 708)
         Me.MemoTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.MemoTextBox)
         Me.TechnicianCombo.Name = "TechnicianCombo"
-        Me.TechnicianCombo.Location = New System.Drawing.Point(8, 708)
+        Me.TechnicianCombo.Location = New System.Drawing.Point(8, 736)
         Me.TechnicianCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TechnicianCombo)
         Me.BirthDateBox.Name = "BirthDateBox"
-        Me.BirthDateBox.Location = New System.Drawing.Point(198, 708)
+        Me.BirthDateBox.Location = New System.Drawing.Point(198, 736)
         Me.BirthDateBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.BirthDateBox)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Location = New System.Drawing.Point(388, 708)
+        Me.TextBox2.Location = New System.Drawing.Point(388, 736)
         Me.TextBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TextBox2)
         Me.CheckBox12.Name = "CheckBox12"
         Me.CheckBox12.Text = "CheckBox12"
-        Me.CheckBox12.Location = New System.Drawing.Point(578, 708)
+        Me.CheckBox12.Location = New System.Drawing.Point(578, 736)
         Me.CheckBox12.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox12)
         Me.체크전화수신.Name = "체크전화수신"
         Me.체크전화수신.Text = "체크전화수신"
-        Me.체크전화수신.Location = New System.Drawing.Point(768, 708)
+        Me.체크전화수신.Location = New System.Drawing.Point(768, 736)
         Me.체크전화수신.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.체크전화수신)
         Me.CategoryComboBox.Name = "CategoryComboBox"
-        Me.CategoryComboBox.Location = New System.Drawing.Point(958, 708)
+        Me.CategoryComboBox.Location = New System.Drawing.Point(958, 736)
         Me.CategoryComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CategoryComboBox)
         Me.ListPanel.Name = "ListPanel"
-        Me.ListPanel.Location = New System.Drawing.Point(8, 736)
+        Me.ListPanel.Location = New System.Drawing.Point(8, 764)
         Me.ListPanel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ListPanel)
         Me.NameTextBox2.Name = "NameTextBox2"
-        Me.NameTextBox2.Location = New System.Drawing.Point(198, 736)
+        Me.NameTextBox2.Location = New System.Drawing.Point(198, 764)
         Me.NameTextBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NameTextBox2)
         Me.SearchTextBox3.Name = "SearchTextBox3"
-        Me.SearchTextBox3.Location = New System.Drawing.Point(388, 736)
+        Me.SearchTextBox3.Location = New System.Drawing.Point(388, 764)
         Me.SearchTextBox3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SearchTextBox3)
         Me.SkillComboBox.Name = "SkillComboBox"
-        Me.SkillComboBox.Location = New System.Drawing.Point(578, 736)
+        Me.SkillComboBox.Location = New System.Drawing.Point(578, 764)
         Me.SkillComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SkillComboBox)
         Me.MissingCallList.Name = "MissingCallList"
-        Me.MissingCallList.Location = New System.Drawing.Point(768, 736)
+        Me.MissingCallList.Location = New System.Drawing.Point(768, 764)
         Me.MissingCallList.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.MissingCallList)
         Me.기사입력_기사아이디.Name = "기사입력_기사아이디"
-        Me.기사입력_기사아이디.Location = New System.Drawing.Point(958, 736)
+        Me.기사입력_기사아이디.Location = New System.Drawing.Point(958, 764)
         Me.기사입력_기사아이디.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.기사입력_기사아이디)
         Me.D_btn_배달원수정.Name = "D_btn_배달원수정"
         Me.D_btn_배달원수정.Text = "D_btn_배달원수정"
-        Me.D_btn_배달원수정.Location = New System.Drawing.Point(8, 764)
+        Me.D_btn_배달원수정.Location = New System.Drawing.Point(8, 792)
         Me.D_btn_배달원수정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.D_btn_배달원수정)
         Me.HoursInput.Name = "HoursInput"
-        Me.HoursInput.Location = New System.Drawing.Point(198, 764)
+        Me.HoursInput.Location = New System.Drawing.Point(198, 792)
         Me.HoursInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.HoursInput)
         Me.TextBox06.Name = "TextBox06"
-        Me.TextBox06.Location = New System.Drawing.Point(388, 764)
+        Me.TextBox06.Location = New System.Drawing.Point(388, 792)
         Me.TextBox06.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TextBox06)
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Text = "CheckBox5"
-        Me.CheckBox5.Location = New System.Drawing.Point(578, 764)
+        Me.CheckBox5.Location = New System.Drawing.Point(578, 792)
         Me.CheckBox5.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox5)
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Text = "CheckBox7"
-        Me.CheckBox7.Location = New System.Drawing.Point(768, 764)
+        Me.CheckBox7.Location = New System.Drawing.Point(768, 792)
         Me.CheckBox7.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox7)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Text = "CheckBox6"
-        Me.CheckBox6.Location = New System.Drawing.Point(958, 764)
+        Me.CheckBox6.Location = New System.Drawing.Point(958, 792)
         Me.CheckBox6.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox6)
         Me.AgencyNameTextBox.Name = "AgencyNameTextBox"
-        Me.AgencyNameTextBox.Location = New System.Drawing.Point(8, 792)
+        Me.AgencyNameTextBox.Location = New System.Drawing.Point(8, 820)
         Me.AgencyNameTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AgencyNameTextBox)
         Me.CompanyLabel.Name = "CompanyLabel"
         Me.CompanyLabel.Text = "CompanyLabel"
-        Me.CompanyLabel.Location = New System.Drawing.Point(198, 792)
+        Me.CompanyLabel.Location = New System.Drawing.Point(198, 820)
         Me.CompanyLabel.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CompanyLabel)
         Me.PhoneTextBox.Name = "PhoneTextBox"
-        Me.PhoneTextBox.Location = New System.Drawing.Point(388, 792)
+        Me.PhoneTextBox.Location = New System.Drawing.Point(388, 820)
         Me.PhoneTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PhoneTextBox)
-        Me.SecondNumberInput.Name = "SecondNumberInput"
-        Me.SecondNumberInput.Location = New System.Drawing.Point(578, 792)
-        Me.SecondNumberInput.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.SecondNumberInput)
-        Me.FifthNumberInput.Name = "FifthNumberInput"
-        Me.FifthNumberInput.Location = New System.Drawing.Point(768, 792)
-        Me.FifthNumberInput.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.FifthNumberInput)
-        Me.FourthNumberInput.Name = "FourthNumberInput"
-        Me.FourthNumberInput.Location = New System.Drawing.Point(958, 792)
-        Me.FourthNumberInput.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.FourthNumberInput)
-        Me.SixthNumberInput.Name = "SixthNumberInput"
-        Me.SixthNumberInput.Location = New System.Drawing.Point(8, 820)
-        Me.SixthNumberInput.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.SixthNumberInput)
-        Me.FirstNumberInput.Name = "FirstNumberInput"
-        Me.FirstNumberInput.Location = New System.Drawing.Point(198, 820)
-        Me.FirstNumberInput.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.FirstNumberInput)
-        Me.ThirdNumberInput.Name = "ThirdNumberInput"
-        Me.ThirdNumberInput.Location = New System.Drawing.Point(388, 820)
-        Me.ThirdNumberInput.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.ThirdNumberInput)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Text = "CheckBox2"
         Me.CheckBox2.Location = New System.Drawing.Point(578, 820)
