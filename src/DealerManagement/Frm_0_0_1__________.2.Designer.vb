@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_0_0_1_추가지출_옵션설정
     Inherits System.Windows.Forms.Form
 
@@ -10,7 +10,6 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend WithEvents GeneralTab As System.Windows.Forms.TabPage
     Friend WithEvents OptionsTab As System.Windows.Forms.TabPage
     Friend WithEvents IconList As System.Windows.Forms.ImageList
-    Friend WithEvents DetailPanel As System.Windows.Forms.Panel
     Friend WithEvents AddButton As System.Windows.Forms.Button
     Friend WithEvents InputPanel As System.Windows.Forms.Panel
     Friend WithEvents AmountTextBox As System.Windows.Forms.TextBox
@@ -21,7 +20,6 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend WithEvents NoteLabel As System.Windows.Forms.Label
     Friend WithEvents CurrencyComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents DateLabel As System.Windows.Forms.Label
-    Friend WithEvents StatusLabel As System.Windows.Forms.Label
     Friend WithEvents NoteTextBox As System.Windows.Forms.TextBox
     Friend WithEvents OptionsGrid As System.Windows.Forms.DataGridView
     Friend WithEvents SaveButton As System.Windows.Forms.Button

@@ -1,11 +1,8 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_0_0_1_추가지출_옵션설정
     Inherits Form
 
     Private _selectedId As Long
-    Private SourceArticleText As String
-    Private _hasSelection As Boolean
-    Private _isDirty As Boolean
 
     ''' <summary>
     ''' Copies row i_re of the items grid into the editing controls. i_re must be a valid row index.

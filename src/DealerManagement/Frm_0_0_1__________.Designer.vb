@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_0_0_1_추가지출_옵션설정
     Inherits System.Windows.Forms.Form
 

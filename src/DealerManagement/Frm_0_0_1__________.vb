@@ -1,37 +1,8 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_0_0_1_추가지출_옵션설정
     Inherits System.Windows.Forms.Form
 
     Private SelectedRecordNo As Long
-    Private StagedPrimaryStore As String
-    Private StagedPrimaryArticle As String
-    Private SelectedTypeLabel As String
-    Private SelectedTypeText As String
-    Private FirstDepositName As String
-    Private SecondDepositName As String
-    Private SelectedMonthText As String
-    Private SelectedCodeText As String
-    Private SelectedOptionText As String
-    Private SelectedShopName As String
-    Private FirstOptionAmount As String
-    Private SecondOptionAmount As String
-    Private OptionOneText As String
-    Private OptionTwoText As String
-    Private OptionThreeValue As String
-    Private OptionFourValue As String
-    Private OptionFiveText As String
-    Private OptionSixValue As String
-    Private OptionSevenValue As String
-    Private OptionEightText As String
-    Private SavedSelectedOptionText As String
-    Private OperatorName As String
-    Private _totalCount As Integer
-    Private EditMode As Integer
-    Private CurrentGridMode As String
-    Private SearchKeyword As String
-    Private SelectedDealer As String
-    Private _articleCodeInput As String
-    Private _calcStartText As String
 
     Sub 차감종류_신규입력_2025()
         If GetEnabledCheckBox().Checked = True Then

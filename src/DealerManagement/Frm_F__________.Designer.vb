@@ -1,8 +1,7 @@
-Namespace DealerManagement
+Namespace ZENNENO
     Partial Class Frm_F_추가지출_옵션설정
         Inherits System.Windows.Forms.Form
 
-        Private _components As System.ComponentModel.IContainer
 
         <System.Diagnostics.DebuggerStepThrough()>
         Private Sub InitializeComponent()

@@ -1,6 +1,6 @@
 Imports DatePicking
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_F_추가지출_옵션설정
     Inherits System.Windows.Forms.Form
 
@@ -17,7 +17,6 @@ Partial Public Class Frm_F_추가지출_옵션설정
     Friend WithEvents _searchWithdrawalTypeCombo As System.Windows.Forms.ComboBox
     Friend WithEvents _labelSeventeen As System.Windows.Forms.Label
     Friend WithEvents _labelEighteen As System.Windows.Forms.Label
-    Friend WithEvents _memoBox As System.Windows.Forms.TextBox
     Friend WithEvents _searchResultsGrid As System.Windows.Forms.DataGridView
     Friend WithEvents _searchButton As System.Windows.Forms.Button
     Friend WithEvents _exportSettingsExcelButton As System.Windows.Forms.Button

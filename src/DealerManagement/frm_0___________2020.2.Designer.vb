@@ -1,13 +1,9 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_설정_할증설정하기_2020
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown3 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown4 As System.Windows.Forms.NumericUpDown
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
@@ -28,18 +24,11 @@ Partial Class frm_0_설정_할증설정하기_2020
     Friend WithEvents NumericUpDown11 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown12 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumberInput5 As NumberInputControl.NumberInput
-    Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown13 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown14 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown15 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown16 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown17 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown18 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Label10 As System.Windows.Forms.Label
 End Class
 End Namespace

@@ -133,10 +133,10 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         GetDateMaskBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239570))
         GetAccountMaskBox().Text = StringTable.StringTable.GetResourceString(239594)
         GetPhoneMaskBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239618))
-        ExpenseGrid().Rows.Clear()
-        OptionGrid().Rows.Clear()
-        HistoryGrid().Rows.Clear()
-        DetailGrid().Rows.Clear()
+        ExpenseGrid.Rows.Clear()
+        OptionGrid.Rows.Clear()
+        HistoryGrid.Rows.Clear()
+        DetailGrid.Rows.Clear()
         ButtonPanel().Visible = False
         HeaderPanel().Visible = False
         FooterPanel().Visible = False
@@ -181,17 +181,17 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
             EmptyPlaceholder = GlobalState.DatabaseName
 
             CategoryComboBox().Items.Clear()
-            TypeBox().Items.Clear()
+            TypeBox.Items.Clear()
             GetTypeComboBox().Items.Clear()
             GetSourceComboBox().Items.Clear()
 
             CategoryComboBox().Items.Add(EmptyPlaceholder)
-            TypeBox().Items.Add(EmptyPlaceholder)
+            TypeBox.Items.Add(EmptyPlaceholder)
             GetTypeComboBox().Items.Add(EmptyPlaceholder)
             GetSourceComboBox().Items.Add(EmptyPlaceholder)
 
             CategoryComboBox().Text = EmptyPlaceholder
-            TypeBox().Text = EmptyPlaceholder
+            TypeBox.Text = EmptyPlaceholder
             GetTypeComboBox().Text = EmptyPlaceholder
             GetSourceComboBox().Text = EmptyPlaceholder
 
@@ -209,7 +209,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     Private Sub OnToggleInputVisibility(e As Object, g As EventArgs)
         ' The limit is cleared in both states so a hidden stale value is not kept. The input is
         ' shown only while the box is unchecked.
-        If EnableCheckBox().Checked Then
+        If EnableCheckBox.Checked Then
             GetLimitInput().Text = ""
             GetLimitInput().Visible = False
         Else
@@ -299,18 +299,18 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         GetPaymentComboBox().Text = StringTable.StringTable.GetResourceString(239742)
         GetMonthComboBox().Text = ""
         StatusLabel().Text = ""
-        CategoryBox().Text = ""
+        CategoryBox.Text = ""
         lblDepositShopDriver().Text = ""
         GetDateMaskBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239748))
         GetAccountMaskBox().Text = StringTable.StringTable.GetResourceString(239772)
         GetRateInput().Text = ""
         GetLimitInput().Text = ""
         numWithdrawPercent().Text = StringTable.StringTable.GetResourceString(239796)
-        EnableCheckBox().Checked = False
-        LimitInput().Text = ""
+        EnableCheckBox.Checked = False
+        LimitInput.Text = ""
         GetAmountInput().Text = ""
-        TaxInput().Text = ""
-        RateInput().Text = ""
+        TaxInput.Text = ""
+        RateInput.Text = ""
         GetNameTextBox().Text = ""
         StatusLabel().Text = ""
         lblDepositShopDriver().Text = ""

@@ -1,0 +1,212 @@
+' Members that the code of Frm_0_0_1_추가지출_옵션설정 uses under other names: the controls its InitializeComponent
+' creates under names no file declares, and the Get/Set accessors its code and designer reach them through.
+Namespace ZENNENO
+Partial Class Frm_0_0_1_추가지출_옵션설정
+
+    Friend WithEvents AmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AmountLabel2 As System.Windows.Forms.Label
+    Friend WithEvents ApplyButton As System.Windows.Forms.Button
+    Friend WithEvents ButtonPanel2 As System.Windows.Forms.Panel
+    Friend WithEvents CancelButton2 As System.Windows.Forms.Button
+    Friend CategoryBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CloseButton2 As System.Windows.Forms.Button
+    Friend WithEvents ContentPanel2 As System.Windows.Forms.Panel
+    Friend WithEvents CurrencyLabel As System.Windows.Forms.Label
+    Friend WithEvents DescriptionLabel As System.Windows.Forms.Label
+    Friend DetailGrid As System.Windows.Forms.DataGridView
+    Friend EnableCheckBox As System.Windows.Forms.CheckBox
+    Friend ExpenseGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents FooterPanel2 As System.Windows.Forms.Panel
+    Friend HistoryGrid As System.Windows.Forms.DataGridView
+    Friend LimitInput As NumberInputControl.NumberInput
+    Friend OptionGrid As System.Windows.Forms.DataGridView
+    Friend RateInput As NumberInputControl.NumberInput
+    Friend SummaryGrid As System.Windows.Forms.DataGridView
+    Friend TaxInput As NumberInputControl.NumberInput
+    Friend TypeBox As System.Windows.Forms.ComboBox
+    Friend Property GetAccountMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend Property GetAgencyCombo As System.Windows.Forms.ComboBox
+    Friend Property GetAmountInput As NumberInputControl.NumberInput
+    Friend Property GetAmountInput2 As NumberInputControl.NumberInput
+    Friend Property GetAmountLabel As System.Windows.Forms.Label
+    Friend Property GetButtonPanel As System.Windows.Forms.Panel
+    Friend Property GetCategoryComboBox As System.Windows.Forms.ComboBox
+    Friend Property GetCloseButton As System.Windows.Forms.Button
+    Friend Property GetCodeLabel As System.Windows.Forms.Label
+    Friend Property GetCurrencyLabel As System.Windows.Forms.Label
+    Friend Property GetDateLabel As System.Windows.Forms.Label
+    Friend Property GetDateMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend Property GetDescriptionLabel As System.Windows.Forms.Label
+    Friend Property GetDetailPanel As System.Windows.Forms.Panel
+    Friend Property GetDetailPanel2 As System.Windows.Forms.Panel
+    Friend Property GetEnabledCheckBox As System.Windows.Forms.CheckBox
+    Friend Property GetErrorLabel As System.Windows.Forms.Label
+    Friend Property GetFooterPanel As System.Windows.Forms.Panel
+    Friend Property GetHintLabel As System.Windows.Forms.Label
+    Friend Property GetHistoryGrid As System.Windows.Forms.DataGridView
+    Friend Property GetItemsGrid As System.Windows.Forms.DataGridView
+    Friend Property GetLimitInput As NumberInputControl.NumberInput
+    Friend Property GetLimitLabel As System.Windows.Forms.Label
+    Friend Property GetMemoTextBox As System.Windows.Forms.TextBox
+    Friend Property GetMonthComboBox As System.Windows.Forms.ComboBox
+    Friend Property GetNameTextBox As System.Windows.Forms.TextBox
+    Friend Property GetNoteBox As TextBoxHint
+    Friend Property GetNoteLabel As System.Windows.Forms.Label
+    Friend Property GetOkButton As System.Windows.Forms.Button
+    Friend Property GetOptionsPanel As System.Windows.Forms.Panel
+    Friend Property GetPaymentComboBox As System.Windows.Forms.ComboBox
+    Friend Property GetPeriodLabel As System.Windows.Forms.Label
+    Friend Property GetPhoneMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend Property GetRateInput As NumberInputControl.NumberInput
+    Friend Property GetRateLabel As System.Windows.Forms.Label
+    Friend Property GetRemarkLabel As System.Windows.Forms.Label
+    Friend Property GetResetButton As System.Windows.Forms.Button
+    Friend Property GetSourceComboBox As System.Windows.Forms.ComboBox
+    Friend Property GetStatusLabel As System.Windows.Forms.Label
+    Friend Property GetStatusLabel2 As System.Windows.Forms.Label
+    Friend Property GetSummaryGrid As System.Windows.Forms.DataGridView
+    Friend Property GetSummaryLabel As System.Windows.Forms.Label
+    Friend Property GetTotalLabel As System.Windows.Forms.Label
+    Friend Property GetTotalLabel2 As System.Windows.Forms.Label
+    Friend Property GetTypeCombo As System.Windows.Forms.ComboBox
+    Friend Property GetTypeComboBox As System.Windows.Forms.ComboBox
+    Friend Property GetUnitLabel As System.Windows.Forms.Label
+    Friend WithEvents HeaderPanel2 As System.Windows.Forms.Panel
+    Friend WithEvents HintLabel2 As System.Windows.Forms.Label
+    Friend WithEvents ItemGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents NameLabel As System.Windows.Forms.Label
+    Friend WithEvents NoteLabel2 As System.Windows.Forms.Label
+    Friend WithEvents PreviewPanel As System.Windows.Forms.Panel
+    Friend WithEvents PurchaseVendorButton As System.Windows.Forms.Button
+    Friend WithEvents SaveButton2 As System.Windows.Forms.Button
+    Friend WithEvents SaveExpenseListButton As System.Windows.Forms.Button
+    Friend WithEvents SidePanel As System.Windows.Forms.Panel
+    Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
+    Friend WithEvents TotalLabel As System.Windows.Forms.Label
+    Friend WithEvents UnitLabel As System.Windows.Forms.Label
+    Friend WithEvents ValueLabel As System.Windows.Forms.Label
+
+    Private ReadOnly Property AccountMaskBox As System.Windows.Forms.MaskedTextBox
+        Get
+            Return GetAccountMaskBox
+        End Get
+    End Property
+
+    Private ReadOnly Property AmountInput As NumberInputControl.NumberInput
+        Get
+            Return GetAmountInput
+        End Get
+    End Property
+
+    Private ReadOnly Property AmountInput2 As NumberInputControl.NumberInput
+        Get
+            Return GetAmountInput2
+        End Get
+    End Property
+
+    Private ReadOnly Property DateMaskBox As System.Windows.Forms.MaskedTextBox
+        Get
+            Return GetDateMaskBox
+        End Get
+    End Property
+
+    Private ReadOnly Property EnabledCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetEnabledCheckBox
+        End Get
+    End Property
+
+    Friend Function get_CategoryBox() As System.Windows.Forms.ComboBox
+        Return CategoryBox
+    End Function
+
+    Friend Function get_DetailGrid() As System.Windows.Forms.DataGridView
+        Return DetailGrid
+    End Function
+
+    Friend Function get_EnableCheckBox() As System.Windows.Forms.CheckBox
+        Return EnableCheckBox
+    End Function
+
+    Friend Function get_ExpenseGrid() As System.Windows.Forms.DataGridView
+        Return ExpenseGrid
+    End Function
+
+    Friend Function get_HistoryGrid() As System.Windows.Forms.DataGridView
+        Return HistoryGrid
+    End Function
+
+    Friend Function get_LimitInput() As NumberInputControl.NumberInput
+        Return LimitInput
+    End Function
+
+    Friend Function get_OptionGrid() As System.Windows.Forms.DataGridView
+        Return OptionGrid
+    End Function
+
+    Friend Function get_RateInput() As NumberInputControl.NumberInput
+        Return RateInput
+    End Function
+
+    Friend Function get_SummaryGrid() As System.Windows.Forms.DataGridView
+        Return SummaryGrid
+    End Function
+
+    Friend Function get_TaxInput() As NumberInputControl.NumberInput
+        Return TaxInput
+    End Function
+
+    Friend Function get_TypeBox() As System.Windows.Forms.ComboBox
+        Return TypeBox
+    End Function
+
+    Private ReadOnly Property ItemsGrid As System.Windows.Forms.DataGridView
+        Get
+            Return GetItemsGrid
+        End Get
+    End Property
+
+    Private ReadOnly Property MonthComboBox As System.Windows.Forms.ComboBox
+        Get
+            Return GetMonthComboBox
+        End Get
+    End Property
+
+    Private ReadOnly Property NameTextBox As System.Windows.Forms.TextBox
+        Get
+            Return GetNameTextBox
+        End Get
+    End Property
+
+    Private ReadOnly Property NoteBox As TextBoxHint
+        Get
+            Return GetNoteBox
+        End Get
+    End Property
+
+    Private ReadOnly Property PaymentComboBox As System.Windows.Forms.ComboBox
+        Get
+            Return GetPaymentComboBox
+        End Get
+    End Property
+
+    Private ReadOnly Property PhoneMaskBox As System.Windows.Forms.MaskedTextBox
+        Get
+            Return GetPhoneMaskBox
+        End Get
+    End Property
+
+    Private ReadOnly Property TotalLabel2 As System.Windows.Forms.Label
+        Get
+            Return GetTotalLabel2
+        End Get
+    End Property
+
+    Private ReadOnly Property TypeComboBox As System.Windows.Forms.ComboBox
+        Get
+            Return GetTypeComboBox
+        End Get
+    End Property
+
+End Class
+End Namespace

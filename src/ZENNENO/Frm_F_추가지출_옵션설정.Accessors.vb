@@ -1,0 +1,141 @@
+' Members that the code of Frm_F_추가지출_옵션설정 uses under other names: the controls its InitializeComponent
+' creates under names no file declares, and the Get/Set accessors its code and designer reach them through.
+Namespace ZENNENO
+Partial Class Frm_F_추가지출_옵션설정
+
+    Friend WithEvents HelpButton As System.Windows.Forms.Button
+
+    Friend Function GetAmountBox() As System.Windows.Forms.TextBox
+        Return AmountBox
+    End Function
+
+    Friend Function GetAmountLabel() As System.Windows.Forms.Label
+        Return AmountLabel
+    End Function
+
+    Friend Function GetAmountTextBox() As System.Windows.Forms.TextBox
+        Return AmountTextBox
+    End Function
+
+    Friend Function GetApplyCheckBox() As System.Windows.Forms.CheckBox
+        Return ApplyCheckBox
+    End Function
+
+    Friend Function GetBodyPanel() As System.Windows.Forms.Panel
+        Return BodyPanel
+    End Function
+
+    Friend Function GetCancelButton2() As System.Windows.Forms.Button
+        Return CancelButton2
+    End Function
+
+    Friend Function GetCloseButton() As System.Windows.Forms.Button
+        Return CloseButton
+    End Function
+
+    Friend Function GetConfirmButton() As System.Windows.Forms.Button
+        Return ConfirmButton
+    End Function
+
+    Friend Function GetCurrencyCombo() As System.Windows.Forms.ComboBox
+        Return CurrencyCombo
+    End Function
+
+    Friend Function GetDetailGrid() As System.Windows.Forms.DataGridView
+        Return DetailGrid
+    End Function
+
+    Friend Function GetEndDateBox() As System.Windows.Forms.MaskedTextBox
+        Return EndDateBox
+    End Function
+
+    Friend Function GetExpenseGrid() As System.Windows.Forms.DataGridView
+        Return ExpenseGrid
+    End Function
+
+    Friend Function GetExpenseGrid2() As System.Windows.Forms.DataGridView
+        Return ExpenseGrid2
+    End Function
+
+    Friend Function GetFixedAmountRadio() As System.Windows.Forms.RadioButton
+        Return FixedAmountRadio
+    End Function
+
+    Friend Function GetHeaderPanel() As System.Windows.Forms.Panel
+        Return HeaderPanel
+    End Function
+
+    Friend Function GetHelpButton() As System.Windows.Forms.Button
+        Return HelpButton
+    End Function
+
+    Friend Function GetHistoryGrid() As System.Windows.Forms.DataGridView
+        Return HistoryGrid
+    End Function
+
+    Friend Function GetMemoBox() As System.Windows.Forms.TextBox
+        Return MemoBox
+    End Function
+
+    Friend Function GetModeCombo() As System.Windows.Forms.ComboBox
+        Return ModeCombo
+    End Function
+
+    Friend Function GetNoneRadio() As System.Windows.Forms.RadioButton
+        Return NoneRadio
+    End Function
+
+    Friend Function GetPercentRadio() As System.Windows.Forms.RadioButton
+        Return PercentRadio
+    End Function
+
+    Friend Function GetPeriodCombo() As System.Windows.Forms.ComboBox
+        Return PeriodCombo
+    End Function
+
+    Friend Function GetRateInput() As NumberInputControl.NumberInput
+        Return RateInput
+    End Function
+
+    Friend Function GetReasonCombo() As System.Windows.Forms.ComboBox
+        Return ReasonCombo
+    End Function
+
+    Friend Function GetStartDateBox() As System.Windows.Forms.MaskedTextBox
+        Return StartDateBox
+    End Function
+
+    Friend Function GetStatusLabel() As System.Windows.Forms.Label
+        Return StatusLabel
+    End Function
+
+    Friend Function GetSummaryPanel() As System.Windows.Forms.Panel
+        Return SummaryPanel
+    End Function
+
+    Friend Function GetTitleLabel() As System.Windows.Forms.Label
+        Return TitleLabel
+    End Function
+
+    Friend Function GetUnitCombo() As System.Windows.Forms.ComboBox
+        Return UnitCombo
+    End Function
+
+    Friend Function GetUnitLabel() As System.Windows.Forms.Label
+        Return UnitLabel
+    End Function
+
+    Friend Sub SetEndDateBox(value As System.Windows.Forms.MaskedTextBox)
+        EndDateBox = value
+    End Sub
+
+    Friend Sub SetPeriodCombo(value As System.Windows.Forms.ComboBox)
+        PeriodCombo = value
+    End Sub
+
+    Friend Sub SetStartDateBox(value As System.Windows.Forms.MaskedTextBox)
+        StartDateBox = value
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,318 @@
+' Members that the code of frm_0_설정_할증설정하기_2020 uses under other names: the controls its InitializeComponent
+' creates under names no file declares, and the Get/Set accessors its code and designer reach them through.
+Namespace ZENNENO
+Partial Class frm_0_설정_할증설정하기_2020
+
+    Friend WithEvents AfternoonRateInput5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents AmountCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents AmountInput As NumberInputControl.NumberInput
+    Friend WithEvents AutoApplyCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents BaseFeeInput As NumberInputControl.NumberInput
+    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents CardNightBaseInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents DayCountInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents DescriptionLabel2 As System.Windows.Forms.Label
+    Friend WithEvents EnableSurchargeCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents EnableSurchargeCheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents EndHourInput2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents FeeInput24 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents GridTitleLabel As System.Windows.Forms.Label
+    Friend WithEvents HolidayNightBaseInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents HourInput15 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LimitInput2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents MaximumAmountLabel As System.Windows.Forms.Label
+    Friend WithEvents MinimumAmountInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents MinimumAmountLabel As System.Windows.Forms.Label
+    Friend WithEvents ModeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents MultiplierInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NoteLabel3 As System.Windows.Forms.Label
+    Friend WithEvents NumberInput22 As NumberInputControl.NumberInput
+    Friend WithEvents NumberInput33 As NumberInputControl.NumberInput
+    Friend WithEvents NumericUpDown02 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown19 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown21 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown23 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown25 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown29 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown34 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown35 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown39 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents OffsetInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents PercentCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents PercentInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents RatePanel As System.Windows.Forms.Panel
+    Friend WithEvents ReasonTextBox As TextBoxHint
+    Friend WithEvents RoundingCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents RoundingCheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents RoundUpCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents RulesGrid2 As System.Windows.Forms.DataGridView
+    Friend WithEvents SecondaryFeeInput As NumberInputControl.NumberInput
+    Friend WithEvents SettingsPanel As System.Windows.Forms.Panel
+    Friend WithEvents StepInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents SuffixLabel As System.Windows.Forms.Label
+    Friend WithEvents SurchargeAmountInput As NumberInputControl.NumberInput
+    Friend WithEvents SurchargeGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents SurchargeGrid2 As System.Windows.Forms.DataGridView
+    Friend WithEvents SurchargeRateInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents SurchargeRateInput2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TargetLabel As System.Windows.Forms.Label
+    Friend WithEvents TertiaryFeeInput As NumberInputControl.NumberInput
+    Friend WithEvents ThresholdInput As NumberInputControl.NumberInput
+    Friend WithEvents TypeLabel As System.Windows.Forms.Label
+    Friend WithEvents UnitLabel As System.Windows.Forms.Label
+    Friend WithEvents ValueLabel As System.Windows.Forms.Label
+
+    Friend Function GetAfternoonRateInput5() As System.Windows.Forms.NumericUpDown
+        Return AfternoonRateInput5
+    End Function
+
+    Friend Function GetAmountCaptionLabel() As System.Windows.Forms.Label
+        Return AmountCaptionLabel
+    End Function
+
+    Friend Function GetAmountInput() As NumberInputControl.NumberInput
+        Return AmountInput
+    End Function
+
+    Friend Function GetAutoApplyCheckBox() As System.Windows.Forms.CheckBox
+        Return AutoApplyCheckBox
+    End Function
+
+    Friend Function GetBaseFeeInput() As NumberInputControl.NumberInput
+        Return BaseFeeInput
+    End Function
+
+    Friend Function GetCancelButton() As System.Windows.Forms.Button
+        Return CancelButton
+    End Function
+
+    Friend Function GetCardNightBaseInput() As System.Windows.Forms.NumericUpDown
+        Return CardNightBaseInput
+    End Function
+
+    Friend Function GetDayCountInput() As System.Windows.Forms.NumericUpDown
+        Return DayCountInput
+    End Function
+
+    Friend Function GetDescriptionLabel2() As System.Windows.Forms.Label
+        Return DescriptionLabel2
+    End Function
+
+    Friend Function GetEnableSurchargeCheckBox() As System.Windows.Forms.CheckBox
+        Return EnableSurchargeCheckBox
+    End Function
+
+    Friend Function GetEnableSurchargeCheckBox2() As System.Windows.Forms.CheckBox
+        Return EnableSurchargeCheckBox2
+    End Function
+
+    Friend Function GetEndHourInput2() As System.Windows.Forms.NumericUpDown
+        Return EndHourInput2
+    End Function
+
+    Friend Function GetFeeInput24() As System.Windows.Forms.NumericUpDown
+        Return FeeInput24
+    End Function
+
+    Friend Function GetGridTitleLabel() As System.Windows.Forms.Label
+        Return GridTitleLabel
+    End Function
+
+    Friend Function GetHolidayNightBaseInput() As System.Windows.Forms.NumericUpDown
+        Return HolidayNightBaseInput
+    End Function
+
+    Friend Function GetHourInput15() As System.Windows.Forms.NumericUpDown
+        Return HourInput15
+    End Function
+
+    Friend Function GetLimitInput2() As System.Windows.Forms.NumericUpDown
+        Return LimitInput2
+    End Function
+
+    Friend Function GetMaximumAmountLabel() As System.Windows.Forms.Label
+        Return MaximumAmountLabel
+    End Function
+
+    Friend Function GetMinimumAmountInput() As System.Windows.Forms.NumericUpDown
+        Return MinimumAmountInput
+    End Function
+
+    Friend Function GetMinimumAmountLabel() As System.Windows.Forms.Label
+        Return MinimumAmountLabel
+    End Function
+
+    Friend Function GetModeComboBox() As System.Windows.Forms.ComboBox
+        Return ModeComboBox
+    End Function
+
+    Friend Function GetMultiplierInput() As System.Windows.Forms.NumericUpDown
+        Return MultiplierInput
+    End Function
+
+    Friend Function GetNoteLabel3() As System.Windows.Forms.Label
+        Return NoteLabel3
+    End Function
+
+    Friend Function GetNumberInput22() As NumberInputControl.NumberInput
+        Return NumberInput22
+    End Function
+
+    Friend Function GetNumberInput33() As NumberInputControl.NumberInput
+        Return NumberInput33
+    End Function
+
+    Friend Function GetNumericUpDown02() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown02
+    End Function
+
+    Friend Function GetNumericUpDown13() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown13
+    End Function
+
+    Friend Function GetNumericUpDown16() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown16
+    End Function
+
+    Friend Function GetNumericUpDown18() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown18
+    End Function
+
+    Friend Function GetNumericUpDown19() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown19
+    End Function
+
+    Friend Function GetNumericUpDown21() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown21
+    End Function
+
+    Friend Function GetNumericUpDown23() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown23
+    End Function
+
+    Friend Function GetNumericUpDown25() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown25
+    End Function
+
+    Friend Function GetNumericUpDown29() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown29
+    End Function
+
+    Friend Function GetNumericUpDown34() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown34
+    End Function
+
+    Friend Function GetNumericUpDown35() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown35
+    End Function
+
+    Friend Function GetNumericUpDown39() As System.Windows.Forms.NumericUpDown
+        Return NumericUpDown39
+    End Function
+
+    Friend Function GetOffsetInput() As System.Windows.Forms.NumericUpDown
+        Return OffsetInput
+    End Function
+
+    Friend Function GetPercentCaptionLabel() As System.Windows.Forms.Label
+        Return PercentCaptionLabel
+    End Function
+
+    Friend Function GetPercentInput() As System.Windows.Forms.NumericUpDown
+        Return PercentInput
+    End Function
+
+    Friend Function GetPriceGrid() As System.Windows.Forms.DataGridView
+        Return _priceGrid
+    End Function
+
+    Friend Function GetRatePanel() As System.Windows.Forms.Panel
+        Return RatePanel
+    End Function
+
+    Friend Function GetReasonTextBox() As TextBoxHint
+        Return ReasonTextBox
+    End Function
+
+    Friend Function GetRoundingCheckBox() As System.Windows.Forms.CheckBox
+        Return RoundingCheckBox
+    End Function
+
+    Friend Function GetRoundingCheckBox2() As System.Windows.Forms.CheckBox
+        Return RoundingCheckBox2
+    End Function
+
+    Friend Function GetRoundUpCheck() As System.Windows.Forms.CheckBox
+        Return RoundUpCheck
+    End Function
+
+    Friend Function GetRulesGrid2() As System.Windows.Forms.DataGridView
+        Return RulesGrid2
+    End Function
+
+    Friend Function GetSecondaryFeeInput() As NumberInputControl.NumberInput
+        Return SecondaryFeeInput
+    End Function
+
+    Friend Function GetSettingsPanel() As System.Windows.Forms.Panel
+        Return SettingsPanel
+    End Function
+
+    Friend Function GetStepInput() As System.Windows.Forms.NumericUpDown
+        Return StepInput
+    End Function
+
+    Friend Function GetSuffixLabel() As System.Windows.Forms.Label
+        Return SuffixLabel
+    End Function
+
+    Friend Function GetSurchargeAmountInput() As NumberInputControl.NumberInput
+        Return SurchargeAmountInput
+    End Function
+
+    Friend Function GetSurchargeGrid() As System.Windows.Forms.DataGridView
+        Return SurchargeGrid
+    End Function
+
+    Friend Function GetSurchargeGrid2() As System.Windows.Forms.DataGridView
+        Return SurchargeGrid2
+    End Function
+
+    Friend Function GetSurchargeRateInput() As System.Windows.Forms.NumericUpDown
+        Return SurchargeRateInput
+    End Function
+
+    Friend Function GetSurchargeRateInput2() As System.Windows.Forms.NumericUpDown
+        Return SurchargeRateInput2
+    End Function
+
+    Friend Function GetTargetLabel() As System.Windows.Forms.Label
+        Return TargetLabel
+    End Function
+
+    Friend Function GetTertiaryFeeInput() As NumberInputControl.NumberInput
+        Return TertiaryFeeInput
+    End Function
+
+    Friend Function GetThresholdInput() As NumberInputControl.NumberInput
+        Return ThresholdInput
+    End Function
+
+    Friend Function GetTypeLabel() As System.Windows.Forms.Label
+        Return TypeLabel
+    End Function
+
+    Friend Function GetUnitLabel() As System.Windows.Forms.Label
+        Return UnitLabel
+    End Function
+
+    Friend Function GetValueLabel() As System.Windows.Forms.Label
+        Return ValueLabel
+    End Function
+
+    Friend Sub SetModeComboBox(value As System.Windows.Forms.ComboBox)
+        ModeComboBox = value
+    End Sub
+
+End Class
+End Namespace
