@@ -18,7 +18,6 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents DiscountCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents NameTextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents SortCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents FeaturedCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents BarcodeBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents MemoTextBox As System.Windows.Forms.TextBox
     Friend WithEvents FooterLabel5 As System.Windows.Forms.PictureBox
@@ -233,6 +232,11 @@ Partial Class frm_0_0_상점관리A
     Friend ReadOnly Property ActiveCheckBox2 As System.Windows.Forms.CheckBox
         Get
             Return chk_상점_배달시간설정
+        End Get
+    End Property
+    Friend ReadOnly Property FeaturedCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return CHK_지출증빙
         End Get
     End Property
     Friend ReadOnly Property MainTabs As System.Windows.Forms.TabControl
@@ -789,6 +793,7 @@ Partial Class frm_0_0_상점관리A
         Me.btn_결제정보_KCP = New System.Windows.Forms.Button()
         Me.KCP신청 = New System.Windows.Forms.Label()
         Me.chk_상점_배달시간설정 = New System.Windows.Forms.CheckBox()
+        Me.CHK_지출증빙 = New System.Windows.Forms.CheckBox()
         Me.N_상점_주문종료시간분 = New System.Windows.Forms.NumericUpDown()
         Me.cmb_상점_일월콜제한설정 = New System.Windows.Forms.ComboBox()
         Me.N_상점_주문시간시작분 = New System.Windows.Forms.NumericUpDown()
@@ -859,7 +864,6 @@ Partial Class frm_0_0_상점관리A
         Me.DiscountCheckBox = New System.Windows.Forms.CheckBox()
         Me.NameTextBox2 = New System.Windows.Forms.TextBox()
         Me.SortCombo = New System.Windows.Forms.ComboBox()
-        Me.FeaturedCheckBox = New System.Windows.Forms.CheckBox()
         Me.BarcodeBox = New System.Windows.Forms.MaskedTextBox()
         Me.MemoTextBox = New System.Windows.Forms.TextBox()
         Me.FooterLabel5 = New System.Windows.Forms.PictureBox()
@@ -1187,332 +1191,332 @@ Partial Class frm_0_0_상점관리A
         Me.chk_상점_배달시간설정.Location = New System.Drawing.Point(768, 148)
         Me.chk_상점_배달시간설정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.chk_상점_배달시간설정)
+        Me.CHK_지출증빙.Name = "CHK_지출증빙"
+        Me.CHK_지출증빙.Text = "CHK_지출증빙"
+        Me.CHK_지출증빙.Location = New System.Drawing.Point(958, 148)
+        Me.CHK_지출증빙.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.CHK_지출증빙)
         Me.N_상점_주문종료시간분.Name = "N_상점_주문종료시간분"
-        Me.N_상점_주문종료시간분.Location = New System.Drawing.Point(958, 148)
+        Me.N_상점_주문종료시간분.Location = New System.Drawing.Point(8, 176)
         Me.N_상점_주문종료시간분.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.N_상점_주문종료시간분)
         Me.cmb_상점_일월콜제한설정.Name = "cmb_상점_일월콜제한설정"
-        Me.cmb_상점_일월콜제한설정.Location = New System.Drawing.Point(8, 176)
+        Me.cmb_상점_일월콜제한설정.Location = New System.Drawing.Point(198, 176)
         Me.cmb_상점_일월콜제한설정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.cmb_상점_일월콜제한설정)
         Me.N_상점_주문시간시작분.Name = "N_상점_주문시간시작분"
-        Me.N_상점_주문시간시작분.Location = New System.Drawing.Point(198, 176)
+        Me.N_상점_주문시간시작분.Location = New System.Drawing.Point(388, 176)
         Me.N_상점_주문시간시작분.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.N_상점_주문시간시작분)
         Me.N_상점_주문시간시작시.Name = "N_상점_주문시간시작시"
-        Me.N_상점_주문시간시작시.Location = New System.Drawing.Point(388, 176)
+        Me.N_상점_주문시간시작시.Location = New System.Drawing.Point(578, 176)
         Me.N_상점_주문시간시작시.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.N_상점_주문시간시작시)
         Me.N_상점_주문종료시간시.Name = "N_상점_주문종료시간시"
-        Me.N_상점_주문종료시간시.Location = New System.Drawing.Point(578, 176)
+        Me.N_상점_주문종료시간시.Location = New System.Drawing.Point(768, 176)
         Me.N_상점_주문종료시간시.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.N_상점_주문종료시간시)
         Me.cmb_상점_월자동차감.Name = "cmb_상점_월자동차감"
-        Me.cmb_상점_월자동차감.Location = New System.Drawing.Point(768, 176)
+        Me.cmb_상점_월자동차감.Location = New System.Drawing.Point(958, 176)
         Me.cmb_상점_월자동차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.cmb_상점_월자동차감)
         Me.Btn_가상계좌충전.Name = "Btn_가상계좌충전"
         Me.Btn_가상계좌충전.Text = "Btn_가상계좌충전"
-        Me.Btn_가상계좌충전.Location = New System.Drawing.Point(958, 176)
+        Me.Btn_가상계좌충전.Location = New System.Drawing.Point(8, 204)
         Me.Btn_가상계좌충전.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_가상계좌충전)
         Me.btn_통합가상계좌_번호_신청.Name = "btn_통합가상계좌_번호_신청"
         Me.btn_통합가상계좌_번호_신청.Text = "btn_통합가상계좌_번호_신청"
-        Me.btn_통합가상계좌_번호_신청.Location = New System.Drawing.Point(8, 204)
+        Me.btn_통합가상계좌_번호_신청.Location = New System.Drawing.Point(198, 204)
         Me.btn_통합가상계좌_번호_신청.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.btn_통합가상계좌_번호_신청)
         Me.CHK_SPC사용여부.Name = "CHK_SPC사용여부"
         Me.CHK_SPC사용여부.Text = "CHK_SPC사용여부"
-        Me.CHK_SPC사용여부.Location = New System.Drawing.Point(198, 204)
+        Me.CHK_SPC사용여부.Location = New System.Drawing.Point(388, 204)
         Me.CHK_SPC사용여부.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CHK_SPC사용여부)
         Me.TXT_SPC_상점코드.Name = "TXT_SPC_상점코드"
-        Me.TXT_SPC_상점코드.Location = New System.Drawing.Point(388, 204)
+        Me.TXT_SPC_상점코드.Location = New System.Drawing.Point(578, 204)
         Me.TXT_SPC_상점코드.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.TXT_SPC_상점코드)
         Me.CMB_SPC브랜드.Name = "CMB_SPC브랜드"
-        Me.CMB_SPC브랜드.Location = New System.Drawing.Point(578, 204)
+        Me.CMB_SPC브랜드.Location = New System.Drawing.Point(768, 204)
         Me.CMB_SPC브랜드.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CMB_SPC브랜드)
         Me.Btn_SPC사용여부저장.Name = "Btn_SPC사용여부저장"
         Me.Btn_SPC사용여부저장.Text = "Btn_SPC사용여부저장"
-        Me.Btn_SPC사용여부저장.Location = New System.Drawing.Point(768, 204)
+        Me.Btn_SPC사용여부저장.Location = New System.Drawing.Point(958, 204)
         Me.Btn_SPC사용여부저장.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_SPC사용여부저장)
         Me.cmb_상점_일자동차감.Name = "cmb_상점_일자동차감"
-        Me.cmb_상점_일자동차감.Location = New System.Drawing.Point(958, 204)
+        Me.cmb_상점_일자동차감.Location = New System.Drawing.Point(8, 232)
         Me.cmb_상점_일자동차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.cmb_상점_일자동차감)
         Me.btn_결제정보_KICC.Name = "btn_결제정보_KICC"
         Me.btn_결제정보_KICC.Text = "btn_결제정보_KICC"
-        Me.btn_결제정보_KICC.Location = New System.Drawing.Point(8, 232)
+        Me.btn_결제정보_KICC.Location = New System.Drawing.Point(198, 232)
         Me.btn_결제정보_KICC.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.btn_결제정보_KICC)
         Me.KICC신청.Name = "KICC신청"
         Me.KICC신청.Text = "KICC신청"
-        Me.KICC신청.Location = New System.Drawing.Point(198, 232)
+        Me.KICC신청.Location = New System.Drawing.Point(388, 232)
         Me.KICC신청.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.KICC신청)
         Me.btn_결제정보_KIS.Name = "btn_결제정보_KIS"
         Me.btn_결제정보_KIS.Text = "btn_결제정보_KIS"
-        Me.btn_결제정보_KIS.Location = New System.Drawing.Point(388, 232)
+        Me.btn_결제정보_KIS.Location = New System.Drawing.Point(578, 232)
         Me.btn_결제정보_KIS.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.btn_결제정보_KIS)
         Me.Btn_선택항목_일괄변경.Name = "Btn_선택항목_일괄변경"
         Me.Btn_선택항목_일괄변경.Text = "Btn_선택항목_일괄변경"
-        Me.Btn_선택항목_일괄변경.Location = New System.Drawing.Point(578, 232)
+        Me.Btn_선택항목_일괄변경.Location = New System.Drawing.Point(768, 232)
         Me.Btn_선택항목_일괄변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_선택항목_일괄변경)
         Me.A_cmb_상점_일자동차감.Name = "A_cmb_상점_일자동차감"
-        Me.A_cmb_상점_일자동차감.Location = New System.Drawing.Point(768, 232)
+        Me.A_cmb_상점_일자동차감.Location = New System.Drawing.Point(958, 232)
         Me.A_cmb_상점_일자동차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.A_cmb_상점_일자동차감)
         Me.A_cmb_상점_월자동차감.Name = "A_cmb_상점_월자동차감"
-        Me.A_cmb_상점_월자동차감.Location = New System.Drawing.Point(958, 232)
+        Me.A_cmb_상점_월자동차감.Location = New System.Drawing.Point(8, 260)
         Me.A_cmb_상점_월자동차감.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.A_cmb_상점_월자동차감)
         Me.Btn_PGM합산표시_설정.Name = "Btn_PGM합산표시_설정"
         Me.Btn_PGM합산표시_설정.Text = "Btn_PGM합산표시_설정"
-        Me.Btn_PGM합산표시_설정.Location = New System.Drawing.Point(8, 260)
+        Me.Btn_PGM합산표시_설정.Location = New System.Drawing.Point(198, 260)
         Me.Btn_PGM합산표시_설정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_PGM합산표시_설정)
         Me.Label80.Name = "Label80"
         Me.Label80.Text = "Label80"
-        Me.Label80.Location = New System.Drawing.Point(198, 260)
+        Me.Label80.Location = New System.Drawing.Point(388, 260)
         Me.Label80.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label80)
         Me.Label79.Name = "Label79"
         Me.Label79.Text = "Label79"
-        Me.Label79.Location = New System.Drawing.Point(388, 260)
+        Me.Label79.Location = New System.Drawing.Point(578, 260)
         Me.Label79.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label79)
         Me.Label81.Name = "Label81"
         Me.Label81.Text = "Label81"
-        Me.Label81.Location = New System.Drawing.Point(578, 260)
+        Me.Label81.Location = New System.Drawing.Point(768, 260)
         Me.Label81.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label81)
         Me.Label75.Name = "Label75"
         Me.Label75.Text = "Label75"
-        Me.Label75.Location = New System.Drawing.Point(768, 260)
+        Me.Label75.Location = New System.Drawing.Point(958, 260)
         Me.Label75.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label75)
         Me.LS_사용.Name = "LS_사용"
         Me.LS_사용.Text = "LS_사용"
-        Me.LS_사용.Location = New System.Drawing.Point(958, 260)
+        Me.LS_사용.Location = New System.Drawing.Point(8, 288)
         Me.LS_사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_사용)
         Me.LS_중지.Name = "LS_중지"
         Me.LS_중지.Text = "LS_중지"
-        Me.LS_중지.Location = New System.Drawing.Point(8, 288)
+        Me.LS_중지.Location = New System.Drawing.Point(198, 288)
         Me.LS_중지.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_중지)
         Me.LS_미사용.Name = "LS_미사용"
         Me.LS_미사용.Text = "LS_미사용"
-        Me.LS_미사용.Location = New System.Drawing.Point(198, 288)
+        Me.LS_미사용.Location = New System.Drawing.Point(388, 288)
         Me.LS_미사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_미사용)
         Me.L_사용중지.Name = "L_사용중지"
         Me.L_사용중지.Text = "L_사용중지"
-        Me.L_사용중지.Location = New System.Drawing.Point(388, 288)
+        Me.L_사용중지.Location = New System.Drawing.Point(578, 288)
         Me.L_사용중지.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_사용중지)
         Me.L_기사배정후콜취소.Name = "L_기사배정후콜취소"
         Me.L_기사배정후콜취소.Text = "L_기사배정후콜취소"
-        Me.L_기사배정후콜취소.Location = New System.Drawing.Point(578, 288)
+        Me.L_기사배정후콜취소.Location = New System.Drawing.Point(768, 288)
         Me.L_기사배정후콜취소.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_기사배정후콜취소)
         Me.L_선결제금액입력의무사용.Name = "L_선결제금액입력의무사용"
         Me.L_선결제금액입력의무사용.Text = "L_선결제금액입력의무사용"
-        Me.L_선결제금액입력의무사용.Location = New System.Drawing.Point(768, 288)
+        Me.L_선결제금액입력의무사용.Location = New System.Drawing.Point(958, 288)
         Me.L_선결제금액입력의무사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_선결제금액입력의무사용)
         Me.L_상점PGM합산표기.Name = "L_상점PGM합산표기"
         Me.L_상점PGM합산표기.Text = "L_상점PGM합산표기"
-        Me.L_상점PGM합산표기.Location = New System.Drawing.Point(958, 288)
+        Me.L_상점PGM합산표기.Location = New System.Drawing.Point(8, 316)
         Me.L_상점PGM합산표기.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_상점PGM합산표기)
         Me.L_포장완료사용.Name = "L_포장완료사용"
         Me.L_포장완료사용.Text = "L_포장완료사용"
-        Me.L_포장완료사용.Location = New System.Drawing.Point(8, 316)
+        Me.L_포장완료사용.Location = New System.Drawing.Point(198, 316)
         Me.L_포장완료사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_포장완료사용)
         Me.L_할증영격상점보기설정.Name = "L_할증영격상점보기설정"
         Me.L_할증영격상점보기설정.Text = "L_할증영격상점보기설정"
-        Me.L_할증영격상점보기설정.Location = New System.Drawing.Point(198, 316)
+        Me.L_할증영격상점보기설정.Location = New System.Drawing.Point(388, 316)
         Me.L_할증영격상점보기설정.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_할증영격상점보기설정)
         Me.L_배정대기전환허용여부.Name = "L_배정대기전환허용여부"
         Me.L_배정대기전환허용여부.Text = "L_배정대기전환허용여부"
-        Me.L_배정대기전환허용여부.Location = New System.Drawing.Point(388, 316)
+        Me.L_배정대기전환허용여부.Location = New System.Drawing.Point(578, 316)
         Me.L_배정대기전환허용여부.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_배정대기전환허용여부)
         Me.L_현금결제자동충전.Name = "L_현금결제자동충전"
         Me.L_현금결제자동충전.Text = "L_현금결제자동충전"
-        Me.L_현금결제자동충전.Location = New System.Drawing.Point(578, 316)
+        Me.L_현금결제자동충전.Location = New System.Drawing.Point(768, 316)
         Me.L_현금결제자동충전.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_현금결제자동충전)
         Me.L_호출시결제금액입력의무사용.Name = "L_호출시결제금액입력의무사용"
         Me.L_호출시결제금액입력의무사용.Text = "L_호출시결제금액입력의무사용"
-        Me.L_호출시결제금액입력의무사용.Location = New System.Drawing.Point(768, 316)
+        Me.L_호출시결제금액입력의무사용.Location = New System.Drawing.Point(958, 316)
         Me.L_호출시결제금액입력의무사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_호출시결제금액입력의무사용)
         Me.L_시간변경.Name = "L_시간변경"
         Me.L_시간변경.Text = "L_시간변경"
-        Me.L_시간변경.Location = New System.Drawing.Point(958, 316)
+        Me.L_시간변경.Location = New System.Drawing.Point(8, 344)
         Me.L_시간변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_시간변경)
         Me.L_목적지변경.Name = "L_목적지변경"
         Me.L_목적지변경.Text = "L_목적지변경"
-        Me.L_목적지변경.Location = New System.Drawing.Point(8, 344)
+        Me.L_목적지변경.Location = New System.Drawing.Point(198, 344)
         Me.L_목적지변경.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_목적지변경)
         Me.L_좌표없는목적지호출.Name = "L_좌표없는목적지호출"
         Me.L_좌표없는목적지호출.Text = "L_좌표없는목적지호출"
-        Me.L_좌표없는목적지호출.Location = New System.Drawing.Point(198, 344)
+        Me.L_좌표없는목적지호출.Location = New System.Drawing.Point(388, 344)
         Me.L_좌표없는목적지호출.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_좌표없는목적지호출)
         Me.L_고객전화번호입력의무사용.Name = "L_고객전화번호입력의무사용"
         Me.L_고객전화번호입력의무사용.Text = "L_고객전화번호입력의무사용"
-        Me.L_고객전화번호입력의무사용.Location = New System.Drawing.Point(388, 344)
+        Me.L_고객전화번호입력의무사용.Location = New System.Drawing.Point(578, 344)
         Me.L_고객전화번호입력의무사용.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L_고객전화번호입력의무사용)
         Me.Label17.Name = "Label17"
         Me.Label17.Text = "Label17"
-        Me.Label17.Location = New System.Drawing.Point(578, 344)
+        Me.Label17.Location = New System.Drawing.Point(768, 344)
         Me.Label17.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label17)
         Me.Label65.Name = "Label65"
         Me.Label65.Text = "Label65"
-        Me.Label65.Location = New System.Drawing.Point(768, 344)
+        Me.Label65.Location = New System.Drawing.Point(958, 344)
         Me.Label65.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label65)
         Me.Btn_상점엑셀.Name = "Btn_상점엑셀"
         Me.Btn_상점엑셀.Text = "Btn_상점엑셀"
-        Me.Btn_상점엑셀.Location = New System.Drawing.Point(958, 344)
+        Me.Btn_상점엑셀.Location = New System.Drawing.Point(8, 372)
         Me.Btn_상점엑셀.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_상점엑셀)
         Me.Btn_상점신규.Name = "Btn_상점신규"
         Me.Btn_상점신규.Text = "Btn_상점신규"
-        Me.Btn_상점신규.Location = New System.Drawing.Point(8, 372)
+        Me.Btn_상점신규.Location = New System.Drawing.Point(198, 372)
         Me.Btn_상점신규.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_상점신규)
         Me.Btn_상점삭제.Name = "Btn_상점삭제"
         Me.Btn_상점삭제.Text = "Btn_상점삭제"
-        Me.Btn_상점삭제.Location = New System.Drawing.Point(198, 372)
+        Me.Btn_상점삭제.Location = New System.Drawing.Point(388, 372)
         Me.Btn_상점삭제.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_상점삭제)
         Me.Btn_상점저장.Name = "Btn_상점저장"
         Me.Btn_상점저장.Text = "Btn_상점저장"
-        Me.Btn_상점저장.Location = New System.Drawing.Point(388, 372)
+        Me.Btn_상점저장.Location = New System.Drawing.Point(578, 372)
         Me.Btn_상점저장.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_상점저장)
         Me.Num_거리요금제옵션.Name = "Num_거리요금제옵션"
-        Me.Num_거리요금제옵션.Location = New System.Drawing.Point(578, 372)
+        Me.Num_거리요금제옵션.Location = New System.Drawing.Point(768, 372)
         Me.Num_거리요금제옵션.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Num_거리요금제옵션)
         Me.Label45.Name = "Label45"
         Me.Label45.Text = "Label45"
-        Me.Label45.Location = New System.Drawing.Point(768, 372)
+        Me.Label45.Location = New System.Drawing.Point(958, 372)
         Me.Label45.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Label45)
         Me.A_num_상점_거리요금제욥션.Name = "A_num_상점_거리요금제욥션"
-        Me.A_num_상점_거리요금제욥션.Location = New System.Drawing.Point(958, 372)
+        Me.A_num_상점_거리요금제욥션.Location = New System.Drawing.Point(8, 400)
         Me.A_num_상점_거리요금제욥션.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.A_num_상점_거리요금제욥션)
         Me.L18_거리요금제옵션.Name = "L18_거리요금제옵션"
         Me.L18_거리요금제옵션.Text = "L18_거리요금제옵션"
-        Me.L18_거리요금제옵션.Location = New System.Drawing.Point(8, 400)
+        Me.L18_거리요금제옵션.Location = New System.Drawing.Point(198, 400)
         Me.L18_거리요금제옵션.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.L18_거리요금제옵션)
         Me.P_지사관리자_대리점선택.Name = "P_지사관리자_대리점선택"
-        Me.P_지사관리자_대리점선택.Location = New System.Drawing.Point(198, 400)
+        Me.P_지사관리자_대리점선택.Location = New System.Drawing.Point(388, 400)
         Me.P_지사관리자_대리점선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.P_지사관리자_대리점선택)
         Me.P_지사선택.Name = "P_지사선택"
-        Me.P_지사선택.Location = New System.Drawing.Point(388, 400)
+        Me.P_지사선택.Location = New System.Drawing.Point(578, 400)
         Me.P_지사선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.P_지사선택)
         Me.Button1.Name = "Button1"
         Me.Button1.Text = "Button1"
-        Me.Button1.Location = New System.Drawing.Point(578, 400)
+        Me.Button1.Location = New System.Drawing.Point(768, 400)
         Me.Button1.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Button1)
         Me.CMB_지사선택.Name = "CMB_지사선택"
-        Me.CMB_지사선택.Location = New System.Drawing.Point(768, 400)
+        Me.CMB_지사선택.Location = New System.Drawing.Point(958, 400)
         Me.CMB_지사선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CMB_지사선택)
         Me.cmb_상점_서버선택.Name = "cmb_상점_서버선택"
-        Me.cmb_상점_서버선택.Location = New System.Drawing.Point(958, 400)
+        Me.cmb_상점_서버선택.Location = New System.Drawing.Point(8, 428)
         Me.cmb_상점_서버선택.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.cmb_상점_서버선택)
         Me.CategoryComboBox2.Name = "CategoryComboBox2"
-        Me.CategoryComboBox2.Location = New System.Drawing.Point(8, 428)
+        Me.CategoryComboBox2.Location = New System.Drawing.Point(198, 428)
         Me.CategoryComboBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CategoryComboBox2)
         Me.CategoryCombo.Name = "CategoryCombo"
-        Me.CategoryCombo.Location = New System.Drawing.Point(198, 428)
+        Me.CategoryCombo.Location = New System.Drawing.Point(388, 428)
         Me.CategoryCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CategoryCombo)
         Me.SupplierCombo.Name = "SupplierCombo"
-        Me.SupplierCombo.Location = New System.Drawing.Point(388, 428)
+        Me.SupplierCombo.Location = New System.Drawing.Point(578, 428)
         Me.SupplierCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SupplierCombo)
         Me.NameBox.Name = "NameBox"
-        Me.NameBox.Location = New System.Drawing.Point(578, 428)
+        Me.NameBox.Location = New System.Drawing.Point(768, 428)
         Me.NameBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NameBox)
         Me.QuantityInput.Name = "QuantityInput"
-        Me.QuantityInput.Location = New System.Drawing.Point(768, 428)
+        Me.QuantityInput.Location = New System.Drawing.Point(958, 428)
         Me.QuantityInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.QuantityInput)
         Me.SupplierCombo2.Name = "SupplierCombo2"
-        Me.SupplierCombo2.Location = New System.Drawing.Point(958, 428)
+        Me.SupplierCombo2.Location = New System.Drawing.Point(8, 456)
         Me.SupplierCombo2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SupplierCombo2)
         Me.ThirdComboBox.Name = "ThirdComboBox"
-        Me.ThirdComboBox.Location = New System.Drawing.Point(8, 456)
+        Me.ThirdComboBox.Location = New System.Drawing.Point(198, 456)
         Me.ThirdComboBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ThirdComboBox)
         Me.StatusBox.Name = "StatusBox"
-        Me.StatusBox.Location = New System.Drawing.Point(198, 456)
+        Me.StatusBox.Location = New System.Drawing.Point(388, 456)
         Me.StatusBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.StatusBox)
         Me.AddButton.Name = "AddButton"
         Me.AddButton.Text = "AddButton"
-        Me.AddButton.Location = New System.Drawing.Point(388, 456)
+        Me.AddButton.Location = New System.Drawing.Point(578, 456)
         Me.AddButton.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AddButton)
         Me.CodeTextBox.Name = "CodeTextBox"
-        Me.CodeTextBox.Location = New System.Drawing.Point(578, 456)
+        Me.CodeTextBox.Location = New System.Drawing.Point(768, 456)
         Me.CodeTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeTextBox)
         Me.CategoryCombo2.Name = "CategoryCombo2"
-        Me.CategoryCombo2.Location = New System.Drawing.Point(768, 456)
+        Me.CategoryCombo2.Location = New System.Drawing.Point(958, 456)
         Me.CategoryCombo2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CategoryCombo2)
         Me.EnabledCheck.Name = "EnabledCheck"
         Me.EnabledCheck.Text = "EnabledCheck"
-        Me.EnabledCheck.Location = New System.Drawing.Point(958, 456)
+        Me.EnabledCheck.Location = New System.Drawing.Point(8, 484)
         Me.EnabledCheck.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.EnabledCheck)
         Me.DiscountCheckBox.Name = "DiscountCheckBox"
         Me.DiscountCheckBox.Text = "DiscountCheckBox"
-        Me.DiscountCheckBox.Location = New System.Drawing.Point(8, 484)
+        Me.DiscountCheckBox.Location = New System.Drawing.Point(198, 484)
         Me.DiscountCheckBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.DiscountCheckBox)
         Me.NameTextBox2.Name = "NameTextBox2"
-        Me.NameTextBox2.Location = New System.Drawing.Point(198, 484)
+        Me.NameTextBox2.Location = New System.Drawing.Point(388, 484)
         Me.NameTextBox2.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.NameTextBox2)
         Me.SortCombo.Name = "SortCombo"
-        Me.SortCombo.Location = New System.Drawing.Point(388, 484)
+        Me.SortCombo.Location = New System.Drawing.Point(578, 484)
         Me.SortCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SortCombo)
-        Me.FeaturedCheckBox.Name = "FeaturedCheckBox"
-        Me.FeaturedCheckBox.Text = "FeaturedCheckBox"
-        Me.FeaturedCheckBox.Location = New System.Drawing.Point(578, 484)
-        Me.FeaturedCheckBox.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.FeaturedCheckBox)
         Me.BarcodeBox.Name = "BarcodeBox"
         Me.BarcodeBox.Location = New System.Drawing.Point(768, 484)
         Me.BarcodeBox.Size = New System.Drawing.Size(182, 24)
@@ -2341,7 +2345,7 @@ Partial Class frm_0_0_상점관리A
         AddHandler Me.btn_통합가상계좌_번호_신청.Click, AddressOf Me.ConfirmClick
         AddHandler Me.EnabledCheck.Click, AddressOf Me.OnVanTypeOneChecked
         AddHandler Me.SecondCheckBox.Click, AddressOf Me.OnVanTypeTwoChecked
-        AddHandler Me.FeaturedCheckBox.Click, AddressOf Me.OnEvidenceToggleClick
+        AddHandler Me.CHK_지출증빙.Click, AddressOf Me.OnEvidenceToggleClick
         AddHandler Me.ActiveCheckBox.Click, AddressOf Me.OnVatToggleClick
         AddHandler Me.TaxCheckBox.Click, AddressOf Me.OnNewAddressToggleClicked
         AddHandler Me.L_사용중지.Click, AddressOf Me.OnShopLabelClick
