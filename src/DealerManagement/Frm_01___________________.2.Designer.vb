@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
     Inherits System.Windows.Forms.Form
 

@@ -1,23 +1,9 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
     Inherits Form
 
-    Dim _balanceLimit As Long
-    Dim _balanceAmount As Long
-    Dim _chargeMode As String
-    Dim _selectedCode As String
-    Dim _savedAccount As String
-    Dim _driverKey As String
-    Private _agencyBindingSource As BindingSource
-    Private _sendAgencyBindingSource As BindingSource
-    Private _driverBindingSource As BindingSource
-    Dim _lastAgencySearch As String
-    Dim _agencyFilterText As String
-    Dim _driverFilterText As String
-    Dim _backupStoreCode As String
-    Dim _backupAmount As String
 
-    Private Sub OnAgencySearchKeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub OnAgencySearchKeyDown(sender As Object, e As KeyEventArgs) Handles PhoneTextBox.KeyDown
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         If e.KeyCode = Keys.Enter Then
             _lastAgencySearch = GetPhoneTextBox.Text.Trim
@@ -43,7 +29,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub OnDriverSearchKeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub OnDriverSearchKeyDown(sender As Object, e As KeyEventArgs) Handles AccountTextBox.KeyDown
 
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         If e.KeyCode = Keys.Enter Then
@@ -79,7 +65,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub OnDriverSearchCleared(sender As Object, e As EventArgs)
+    Private Sub OnDriverSearchCleared(sender As Object, e As EventArgs) Handles AgentEditButton.Click
         GetAccountTextBox.Text = ""
         기사_검색내역_옮기기()
     End Sub
@@ -92,7 +78,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub OnSendAgencySearchKeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub OnSendAgencySearchKeyDown(sender As Object, e As KeyEventArgs) Handles SearchTextBox.KeyDown
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         If e.KeyCode = Keys.Enter Then
             _driverFilterText = SearchTextBox.Text.Trim
@@ -120,12 +106,12 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         HistoryGrid.ResumeLayout()
     End Sub
 
-    Private Sub OnSendAgencySearchCleared(sender As Object, e As EventArgs)
+    Private Sub OnSendAgencySearchCleared(sender As Object, e As EventArgs) Handles SaveButton.Click
         SearchTextBox.Text = ""
         보낼대리점_검색내역_옮기기()
     End Sub
 
-    Private Sub OnAgencyGridMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnAgencyGridMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles HistoryGrid.CellMouseDown
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
         Else
             _chargeMode = StringTable.StringTable.GetResourceString(36006)
@@ -142,7 +128,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         End If
     End Sub
 
-    Private Sub OnAgencyGridSelected(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnAgencyGridSelected(sender As Object, e As DataGridViewCellMouseEventArgs) Handles ShopGrid.CellMouseClick
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
         Else
             _chargeMode = StringTable.StringTable.GetResourceString(36030)
@@ -157,7 +143,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         End If
     End Sub
 
-    Private Sub OnDriverGridSelected(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnDriverGridSelected(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DriverGrid.CellMouseClick
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
         Else
             _chargeMode = StringTable.StringTable.GetResourceString(36048)
@@ -172,7 +158,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         End If
     End Sub
 
-    Private Sub OnAgencySubGridSelected(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnAgencySubGridSelected(sender As Object, e As DataGridViewCellMouseEventArgs) Handles ResultsGrid.CellMouseClick
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
         Else
             _chargeMode = StringTable.StringTable.GetResourceString(36066)
@@ -188,7 +174,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub OnDriverSubGridSelected(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnDriverSubGridSelected(sender As Object, e As DataGridViewCellMouseEventArgs) Handles RecordGrid.CellMouseClick
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
         Else
             _chargeMode = StringTable.StringTable.GetResourceString(36084)
@@ -204,7 +190,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub OnRefreshTimerTick(sender As Object, e As EventArgs)
+    Private Sub OnConfirmChargeClick(sender As Object, e As EventArgs) Handles ConfirmButton.Click
         RefreshTimer.Stop()
         Dim 역글내역 As Long = CLng(Fix(AmountInput.TextNoComma))
         If 역글내역 <= 0 Then

@@ -6,7 +6,6 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents _sendAgencyGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents _iconList As System.Windows.Forms.ImageList
     Friend WithEvents _driverNameGrid As System.Windows.Forms.DataGridView
     Friend WithEvents _infoLabel10 As System.Windows.Forms.Label
     Friend WithEvents _sendStoreAllButton As System.Windows.Forms.Button
@@ -31,7 +30,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         기본내용읽기()
     End Sub
 
-    Private Sub HandleReloadRequested(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleReloadRequested(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         기본내용읽기()
     End Sub
 
@@ -108,7 +107,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub HandleAccountMaskChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleAccountMaskChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PhoneMaskBox.Click
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(PhoneMaskBox, "dtp 시작 일자")
         기본내용읽기()
     End Sub
@@ -121,7 +120,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub HandlePhoneMaskChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePhoneMaskChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AccountMaskBox.Click
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(AccountMaskBox, "dtp 종료 일자")
         기본내용읽기()
     End Sub
@@ -135,7 +134,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub HandleExportClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleExportClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.Click
         Call App.Configuration.RecordLoader.ExportGridToExcel(_chargeHistoryGrid, My.Application.Info.DirectoryPath & "\청약철회내역" & "_" & "휴대폰번호", True)
     End Sub
 

@@ -100,7 +100,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         End While
         ServerRegistry.Database.CloseReader(conn, reader)
     End Sub
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
         Call RecordLoader.ExportGrid(ResultsGrid, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(30326), True)
     End Sub
     Public Sub 대리점_기본설정_읽어오기_20190110()
@@ -174,7 +174,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         GetChargeGrid.Columns(StringTable.StringTable.GetResourceString(31182)).Width = 300
 
     End Sub
-    Private Sub OnRefreshTimerTick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRefreshTimerTick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshTimer.Tick
         If GlobalState.AgencyRefreshCurCash > 0 Then
             _refreshCount = _refreshCount + 1
             If _refreshCount > 5 Then

@@ -125,7 +125,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub OnFormLoad(sender As Object, e As EventArgs)
+    Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles Me.Load
 
         ' When WindowWidth is 1, the access check and the green background are both skipped.
         If AppSettings.Defaults.WindowWidth = 1 Then
@@ -252,7 +252,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Application.DoEvents()
     End Sub
 
-    Private Sub OnStoreSearchKeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub OnStoreSearchKeyUp(sender As Object, e As KeyEventArgs) Handles ShopUrlTextBox.KeyUp
         ' Key-ups during IME composition are ignored because the text is still incomplete.
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         ' Enter always applies the current text, even if it matches the last search.
@@ -380,7 +380,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Application.DoEvents()
     End Sub
 
-    Private Sub OnDriverSearchKeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub OnDriverSearchKeyUp(sender As Object, e As KeyEventArgs) Handles AmountTextBox.KeyUp
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         If e.KeyCode = Keys.Enter Then
             _lastDriverSearch = GetAmountTextBox().Text.Trim
@@ -410,13 +410,13 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         ResultsGrid().ResumeLayout()
     End Sub
 
-    Private Sub OnClearStoreSearch(sender As Object, e As EventArgs)
+    Private Sub OnClearStoreSearch(sender As Object, e As EventArgs) Handles ShopEditButton.Click
         ' Clearing the box before filtering again produces an empty filter, so all rows return.
         GetAmountTextBox().Text = ""
         상점_검색내역_옮기기()
     End Sub
 
-    Private Sub OnClearAgencySearch(sender As Object, e As EventArgs)
+    Private Sub OnClearAgencySearch(sender As Object, e As EventArgs) Handles ShopAddButton.Click
         ' With the box emptied, the agency grid filter is cleared.
         GetSearchTextBox().Text = ""
         상점_대리점_검색내역_옮기기()

@@ -208,9 +208,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
     Friend WithEvents _sumCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents _balanceTotalLabel As System.Windows.Forms.Label
-    Friend WithEvents _confirmButton2 As System.Windows.Forms.Button
     Friend WithEvents _chargeTypeComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents _advanceHistoryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents _advanceCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents _driverAdvancePointBalanceLabel As System.Windows.Forms.Label
     Friend WithEvents _finalBalanceGrid As System.Windows.Forms.DataGridView

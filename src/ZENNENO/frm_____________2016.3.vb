@@ -4,16 +4,16 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
     Dim TB_기사_충전_잔액_원본 As DataTable
 
-    Private Sub OnRefreshButtonClick(sender As Object, e As EventArgs)
+    Private Sub OnRefreshButtonClick(sender As Object, e As EventArgs) Handles RefreshButton.Click
         포인트내역보기()
         기사잔액읽어오기()
     End Sub
 
-    Private Sub OnReloadButtonClick(sender As Object, e As EventArgs)
+    Private Sub OnReloadButtonClick(sender As Object, e As EventArgs) Handles CancelButton.Click
         기본내용읽기()
     End Sub
 
-    Private Sub OnDriverGridCellClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnDriverGridCellClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles HistoryGrid2.CellMouseClick
         ' Clicks on the header row give a negative index and are ignored.
         If e.RowIndex < 0 Then Exit Sub
         GetHistoryGrid2().CurrentCell = GetHistoryGrid2().Rows(e.RowIndex).Cells(e.ColumnIndex)
@@ -35,7 +35,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         기사잔액읽어오기()
     End Sub
 
-    Private Sub OnFormLoad(sender As Object, e As EventArgs)
+    Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles Me.Load
         Dim S오늘 As String = DataAccess2.ServerRegistry.Database.GetSqlDateTime
         ' Keeps the first 10 characters of the server date, the yyyy-MM-dd part, so both date
         ' boxes start on the server's today.
@@ -64,7 +64,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
     End Sub
 
 
-    Private Sub OnStartDateButtonClick(sender As Object, e As EventArgs)
+    Private Sub OnStartDateButtonClick(sender As Object, e As EventArgs) Handles ResidentNumberBox.Click
         Dim box As MaskedTextBox = GetResidentNumberBox()
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(box, "지급일자")
         SetResidentNumberBox(box)
@@ -80,7 +80,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnEndDateButtonClick(sender As Object, e As EventArgs)
+    Private Sub OnEndDateButtonClick(sender As Object, e As EventArgs) Handles PhoneNumberBox.Click
         Dim box As MaskedTextBox = GetPhoneNumberBox()
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(box, "지급일자")
         SetPhoneNumberBox(box)
@@ -116,11 +116,11 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
     End Sub
 
 
-    Private Sub OnToolbarReloadClick(sender As Object, e As EventArgs)
+    Private Sub OnToolbarReloadClick(sender As Object, e As EventArgs) Handles ConfirmButton.Click
         기본내용읽기()
     End Sub
 
-    Private Sub OnColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
+    Private Sub OnColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles DriverGrid.ColumnWidthChanged
         ' The new width is saved to the file on every change, not only when the form closes.
         _columnWidths(e.Column.Index) = GetDriverGrid().Columns(e.Column.Index).Width
         Call GridSize저장하기()
@@ -195,7 +195,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         FileClose(1)
     End Sub
 
-    Private Sub OnOpenFolderClick(sender As Object, e As EventArgs)
+    Private Sub OnOpenFolderClick(sender As Object, e As EventArgs) Handles ConfirmButton2.Click
 
 
         App.Configuration.RecordLoader.SaveGridAsText(GetDriverGrid(), My.Application.Info.DirectoryPath & "\기사충전내역2016.txt", True)
@@ -306,7 +306,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnStatusTextChanged(sender As Object, e As EventArgs)
+    Private Sub OnStatusTextChanged(sender As Object, e As EventArgs) Handles PeriodComboBox.TextChanged
         ' The amount box is tinted only while the combo reads "사원코드", the value set when a driver
         ' row is clicked.
         If GetPeriodComboBox().Text = "사원코드" Then
@@ -317,7 +317,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
     End Sub
 
 
-    Private Sub OnBalanceTextChanged(sender As Object, e As EventArgs)
+    Private Sub OnBalanceTextChanged(sender As Object, e As EventArgs) Handles AmountInput.TextChanged
         If GetPeriodComboBox().Text = "사원코드" Then
             GetAmountInput().BackColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(234, Byte), CType(212, Byte))
         Else

@@ -8,7 +8,7 @@ Namespace ZENNENO
 Partial Public Class frm_가상계좌_기사충전하기_2016
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnChargeCash_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnChargeCash_Click(sender As System.Object, e As System.EventArgs) Handles SubmitButton.Click
         Dim lngCharge As Long
 
         ' Commas are stripped before Val. Zero is rejected, but negative amounts pass and are
