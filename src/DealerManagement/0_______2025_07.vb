@@ -1,28 +1,7 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_0_0_2_대리점관리_2025_07
     Inherits System.Windows.Forms.Form
 
-    Private ButtonTexts() As String
-    Private ButtonMode As Integer
-    Private FirstButtonState As Integer
-    Private SecondButtonState As Integer
-    Private ChoicePanelState As Integer
-    Private FourthButtonState As Integer
-    Private AmountLimit As Integer
-    Private DefaultButtonKind As Integer
-    Private ClassCode As Integer
-    Private IsBlocked As Integer
-    Private EighthPanelState As Integer
-    Private IsExempt As Integer
-    Private FourthSaveFlag As Integer
-    Private ActiveFlag As Integer
-    Private AltChoicePanelState As Integer
-    Private Quota As Integer
-    Private EighthToggleState As Integer
-    Private Area As Integer
-    Private Channel As Integer
-    Private EleventhToggleState As Integer
-    Private GroupLabel As String
 
     ''' <summary>
     ''' Each case flips one option and then calls 해당버턴_설정하기 with the new value so the button's look

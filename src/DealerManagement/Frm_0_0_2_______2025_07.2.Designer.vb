@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_0_0_2_대리점관리_2025_07
     Inherits System.Windows.Forms.Form
 
@@ -33,6 +33,5 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents _txtAgencyName As TextBox
     Friend WithEvents _btnAction23 As Button
     Friend WithEvents _btnAction22 As Button
-    Friend WithEvents _btnAction21 As Button
 End Class
 End Namespace

@@ -1,9 +1,8 @@
 Imports System.Data.OleDb
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents _pnlBranchManagerSettingM As Panel
     Friend WithEvents _lblBranchManagerSetting As Label
     Friend WithEvents _pnlBranchAllCallViewable As Panel
     Friend WithEvents _lblBranchAllCallViewable As Label

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Inherits Form
 

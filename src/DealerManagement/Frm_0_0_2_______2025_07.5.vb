@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 Imports CefSharp.WinForms
 Imports AppGlobals
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Inherits Form
 

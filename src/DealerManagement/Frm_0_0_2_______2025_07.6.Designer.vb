@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_0_0_2_대리점관리_2025_07
     Inherits System.Windows.Forms.Form
 
@@ -38,8 +38,6 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents btnAction54 As Button
     Friend WithEvents chkExcludeSuspended As CheckBox
     Friend WithEvents pnlCancelCallSetting As Panel
-    Friend WithEvents numAssignCancelPenaltyAmount As NumberInputControl.NumberInput
     Friend WithEvents numAssignCancelPenaltyCumulativeCount As NumberInputControl.NumberInput
-    Friend WithEvents numAssignCancelPenaltyStartCount As NumberInputControl.NumberInput
 End Class
 End Namespace

@@ -1,8 +1,7 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class Frm_0_0_2_대리점관리_2025_07
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents numDepositFeeB1 As NumberInputControl.NumberInput
     Friend WithEvents numInput1 As NumberInputControl.NumberInput
     Friend WithEvents btnAction57 As Button
     Friend WithEvents pnlPanel14 As Panel

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_0_0_2_대리점관리_2025_07
 	Inherits System.Windows.Forms.Form
 

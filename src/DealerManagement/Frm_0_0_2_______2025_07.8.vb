@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class Frm_0_0_2_대리점관리_2025_07
   Inherits System.Windows.Forms.Form
 

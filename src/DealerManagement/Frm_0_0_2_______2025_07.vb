@@ -1,10 +1,9 @@
-Namespace DealerManagement
+Namespace ZENNENO
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Inherits System.Windows.Forms.Form
 
     'Windows Form 디자이너에 필요합니다.
-    Private _components As System.ComponentModel.IContainer
 
     ''' <summary>
     ''' The DesignerGenerated attribute ties these declarations to the Windows Forms designer, which
@@ -142,13 +141,13 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents TXT_가상계좌계약금액 As System.Windows.Forms.TextBox
     Friend WithEvents Button29 As System.Windows.Forms.Button
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Button34 As System.Windows.Forms.Button
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Button33 As System.Windows.Forms.Button
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend TextBox4 As System.Windows.Forms.TextBox
+    Friend TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents TXT_가상계좌출금수수료 As NumberInputControl.NumberInput
     Friend WithEvents TXT_가상계좌입금수수료 As NumberInputControl.NumberInput
     Friend WithEvents CMB_통합가상계좌사용여부 As System.Windows.Forms.ComboBox
@@ -172,7 +171,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents Button37 As System.Windows.Forms.Button
     Friend WithEvents Button41 As System.Windows.Forms.Button
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend TextBox8 As System.Windows.Forms.TextBox
     Friend WithEvents Button28 As System.Windows.Forms.Button
     Friend WithEvents TXT_A지사명 As System.Windows.Forms.TextBox
     Friend WithEvents Num_A총판수수료 As NumberInputControl.NumberInput
@@ -182,7 +181,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents num_리드콜_콜당차감 As NumberInputControl.NumberInput
     Friend WithEvents Button38 As System.Windows.Forms.Button
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend TextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents 관리자내역보기 As System.Windows.Forms.Button
     Friend WithEvents btn_대리점_총판지사전체설정보기 As System.Windows.Forms.Button
     Friend WithEvents txt_충전암호 As System.Windows.Forms.TextBox
@@ -357,8 +356,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents p_상점개별설정_2025 As System.Windows.Forms.Panel
     Friend WithEvents Label104 As System.Windows.Forms.Label
-    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend TextBox9 As System.Windows.Forms.TextBox
+    Friend TextBox6 As System.Windows.Forms.TextBox
     Friend WithEvents Label102 As System.Windows.Forms.Label
     Friend WithEvents Label103 As System.Windows.Forms.Label
     Friend WithEvents Label97 As System.Windows.Forms.Label
@@ -466,7 +465,6 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     ''' that can run before they are assigned must check for Nothing first, or it throws
     ''' NullReferenceException.
     ''' </summary>
-    Private _dealerDataTable As DataTable
     Private _dealerDataAdapter As SqlClient.SqlDataAdapter
     ''' <summary>
     ''' BaseAmount is Long, with a range of about ±9.2 × 10^18. _chargeAmount, DealerBalance,
@@ -475,19 +473,15 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     ''' overflow checking, moving a Long such as 3,000,000,000 into one of them throws
     ''' OverflowException.
     ''' </summary>
-    Private BaseAmount As Long
     ''' <summary>
     ''' ColumnCount is fixed at 35. In VB an array sized from it as New String(ColumnCount) {} has
     ''' 36 elements (indexes 0 to 35), while New String(ColumnCount - 1) {} has exactly 35.
     ''' _columnNames, _columnKeys, _columnWidths and ButtonTexts carry no size of their own here.
     ''' </summary>
-    Private Const ColumnCount As Integer = 35
     ''' <summary>
     ''' Array fields start as Nothing until assigned. Reading .Length or indexing them first throws
     ''' NullReferenceException, and UBound on Nothing throws ArgumentNullException.
     ''' </summary>
-    Private _columnNames As String()
-    Private _columnKeys As String()
     ''' <summary>
     ''' Boolean fields start as False and Integer fields as 0 until assigned. Code that reads them
     ''' before they are set sees these defaults.
@@ -501,163 +495,37 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     ''' 4 full pages and 95 Mod 20 leaves 15 rows for a fifth page.
     ''' </summary>
     Private _currentPageIndex As Integer
-    Private _chargeAmount As Long
-    Private _columnWidths As Integer()
-    Private FirstCheckFlag As Integer
-    Private _rowCount As Integer
-    Private ComboText As String
-    Private PreviousButtonMode As Integer
     ''' <summary>
     ''' A DataGridView row index is tied to the grid's current order. After the grid is sorted or
     ''' reloaded, grid row N and row N of the underlying DataTable can be different records, so a
     ''' stored index must be re-read after either happens.
     ''' </summary>
-    Private SelectedRowIndex As Integer
-    Private _cutoffDayTwo As Integer
-    Private _cutoffDayLast As Integer
-    Private SelectedItemText As String
-    Private _retryCount As Integer
-    Private _isDirty As Boolean
-    Private _isLoaded As Boolean
-    Private PreviousThirdButtonState As Integer
-    Private PreviousFourthButtonState As Integer
-    Private PreviousFifthButtonState As Integer
-    Private PreviousSixthButtonState As Integer
     ''' <summary>
     ''' String fields such as this start as Nothing. VB's = operator treats Nothing and "" as equal,
     ''' but calling .Trim, .Length or .Substring on Nothing throws NullReferenceException. Test with
     ''' = or String.IsNullOrEmpty before calling members.
     ''' </summary>
-    Private DealerCode As String
-    Private _pageSize As Integer
-    Private _branchNumber As Integer
-    Private _lastOrderDays As Integer
-    Private _areaCount As Integer
-    Private _selectedRoot As String
-    Private OwnerName As String
-    Private Address As String
-    Private PhoneNumber As String
     ''' <summary>
     ''' _dealerId, SelectedDealerId and DealerNumber are Long. Passing one to an Integer field or
     ''' parameter throws OverflowException once the value exceeds 2,147,483,647.
     ''' </summary>
-    Private _dealerId As Long
-    Private IsActive As Integer
-    Private IsMainBranch As Integer
-    Private SalesAmount As Integer
-    Private CreditLimit3 As Integer
-    Private MonthlyTarget As Integer
-    Private Discount2 As Integer
-    Private PreviousDealerName As String
-    Private PreviousOwnerName As String
-    Private PreviousAddress As String
-    Private PreviousPhoneNumber As String
-    Private _createdTicks As Long
-    Private PreviousIsActive As Integer
-    Private PreviousClassCode As Integer
-    Private PreviousIsBlocked As Integer
-    Private PreviousIsMainBranch As Integer
-    Private PreviousSalesAmount As Integer
-    Private PreviousCreditLimit As Integer
-    Private PreviousMonthlyTarget As Integer
-    Private PreviousIsTaxFree As Integer
-    Private PreviousDiscount2 As Integer
-    Private _penaltyStartTime As Integer
-    Private PreviousIsClosed As Integer
-    Private DealerName As String
-    Private DealerAddress As String
-    Private _licenseAddressText As String
-    Private _contractNumber As String
-    Private _contractDate As String
-    Private _loginAttempts As Integer
-    Private _approvalCount As Integer
     Private _isBusy As Boolean
     Private _isRefreshing As Boolean
-    Private UserLevel As Integer
-    Private SelectedCode As String
-    Private SelectedName As String
-    Private SelectedBranchName As String
     Private SelectedRegionName As String
-    Private ResultTable As DataTable
     ''' <summary>
     ''' Inside this class the name DataAdapter refers to this field, not to the
     ''' System.Data.Common.DataAdapter type. Any use of that type here must be fully qualified. The
     ''' field pairs with ResultTable, just as _dealerDataAdapter pairs with _dealerDataTable and
     ''' _gridDataAdapter with _gridDataTable.
     ''' </summary>
-    Private DataAdapter As SqlClient.SqlDataAdapter
-    Private ContactName2 As String
-    Private ContactPhone As String
-    Private ContactStatus As String
-    Private ExtraOptionOne As String
-    Private ExtraOptionTwo As String
-    Private ExtraOptionThree As String
-    Private ExtraOptionFour As String
-    Private ExtraOptionsEnabled As Integer
-    Private CreditLimit As Integer
-    Private AccountType As Integer
-    Private LevelCode As Integer
     Private DealerBalance As Long
-    Private PaymentMode As Integer
-    Private ReferenceCode As String
-    Private LastActiveFlag As Integer
-    Private ContactName As String
     Private ContactMemo As String
-    Private CreditLimit2 As Long
     Private CommissionRate As Integer
-    Private PreviousCommissionRate As Integer
     Private SettlementRate As Integer
-    Private Grade As Integer
-    Private _partnerShareRate As Integer
-    Private IsInitializing As Boolean
-    Private Branch As Integer
-    Private PreviousDealerCode As String
-    Private PreviousMenuOption As Integer
-    Private OptionDigitOne As Integer
-    Private OptionDigitTwo As Integer
     Private DepositAmount As Long
-    Private PreviousDepositAmount As Long
-    Private AltPhoneNumber As Long
-    Private PreviousLimitAmount As Long
-    Private PreviousTierLevel As Integer
-    Private ClassCode2 As Integer
-    Private PreviousClassCode2 As Integer
-    Private Category As Integer
-    Private PreviousRateOption As Integer
-    Private ProfitRate As Integer
-    Private PreviousProfitRate As Integer
-    Private _alertLevel As Integer
     Private AlertThreshold As Integer
-    Private _cacheSize As Integer
-    Private _centerFeeLimit As Integer
-    Private _progressValue As Integer
-    Private _checkedCount As Integer
-    Private MaxLength As Integer
-    Private _gridSelectedColumn As Integer
-    Private ListLimit As Integer
-    Private _gridPageSize As Integer
-    Private BranchCode As Integer
-    Private PreviousCardFeeRate As Integer
-    Private AreaCode As Integer
-    Private PreviousCashFeeRate As Integer
-    Private CountryCode As Integer
-    Private PreviousTransferFee As Integer
-    Private RegionCode As Integer
-    Private PreviousSurcharge As Integer
-    Private Discount As Integer
-    Private PreviousDiscount As Integer
-    Private Bonus As Integer
-    Private PreviousBonus As Integer
-    Private _dealerKey As String
-    Private DealerNumber As Long
-    Private Level As Integer
-    Private BusinessNumber As String
     Private _gridDataTable As DataTable
     Private _gridDataAdapter As SqlClient.SqlDataAdapter
-    Private _isAdmin As Boolean
-    Private HasUnsavedChanges As Boolean
-    Private SelectedDealerId As Long
-    Private VatAccrualPending As Boolean
 
 End Class
 End Namespace
