@@ -20,6 +20,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.구분 = New System.Windows.Forms.Button()
+        Me.btn_부가세적립_적용 = New System.Windows.Forms.Button()
         Me.ExtraButton = New System.Windows.Forms.Button()
         Me.FirstButton = New System.Windows.Forms.Button()
         Me.txt검색내용 = New System.Windows.Forms.TextBox()
@@ -304,9 +305,17 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.구분.Text = "구분"
         Me.Controls.Add(Me.구분)
         '
+        ' btn_부가세적립_적용
+        '
+        Me.btn_부가세적립_적용.Location = New System.Drawing.Point(952, 544)
+        Me.btn_부가세적립_적용.Name = "btn_부가세적립_적용"
+        Me.btn_부가세적립_적용.Size = New System.Drawing.Size(110, 28)
+        Me.btn_부가세적립_적용.Text = "btn_부가세적립_적용"
+        Me.Controls.Add(Me.btn_부가세적립_적용)
+        '
         ' ExtraButton
         '
-        Me.ExtraButton.Location = New System.Drawing.Point(952, 544)
+        Me.ExtraButton.Location = New System.Drawing.Point(1070, 544)
         Me.ExtraButton.Name = "ExtraButton"
         Me.ExtraButton.Size = New System.Drawing.Size(110, 28)
         Me.ExtraButton.Text = "ExtraButton"
@@ -314,7 +323,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         '
         ' FirstButton
         '
-        Me.FirstButton.Location = New System.Drawing.Point(1070, 544)
+        Me.FirstButton.Location = New System.Drawing.Point(1188, 544)
         Me.FirstButton.Name = "FirstButton"
         Me.FirstButton.Size = New System.Drawing.Size(110, 28)
         Me.FirstButton.Text = "FirstButton"
@@ -322,518 +331,518 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         '
         ' txt검색내용
         '
-        Me.txt검색내용.Location = New System.Drawing.Point(1188, 544)
+        Me.txt검색내용.Location = New System.Drawing.Point(8, 580)
         Me.txt검색내용.Name = "txt검색내용"
         Me.txt검색내용.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt검색내용)
         '
         ' txt대표자
         '
-        Me.txt대표자.Location = New System.Drawing.Point(8, 580)
+        Me.txt대표자.Location = New System.Drawing.Point(166, 580)
         Me.txt대표자.Name = "txt대표자"
         Me.txt대표자.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt대표자)
         '
         ' txt대리점명
         '
-        Me.txt대리점명.Location = New System.Drawing.Point(166, 580)
+        Me.txt대리점명.Location = New System.Drawing.Point(324, 580)
         Me.txt대리점명.Name = "txt대리점명"
         Me.txt대리점명.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt대리점명)
         '
         ' TXT메모
         '
-        Me.TXT메모.Location = New System.Drawing.Point(324, 580)
+        Me.TXT메모.Location = New System.Drawing.Point(482, 580)
         Me.TXT메모.Name = "TXT메모"
         Me.TXT메모.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TXT메모)
         '
         ' txt지사명
         '
-        Me.txt지사명.Location = New System.Drawing.Point(482, 580)
+        Me.txt지사명.Location = New System.Drawing.Point(640, 580)
         Me.txt지사명.Name = "txt지사명"
         Me.txt지사명.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt지사명)
         '
         ' txt지역
         '
-        Me.txt지역.Location = New System.Drawing.Point(640, 580)
+        Me.txt지역.Location = New System.Drawing.Point(798, 580)
         Me.txt지역.Name = "txt지역"
         Me.txt지역.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt지역)
         '
         ' txt주소
         '
-        Me.txt주소.Location = New System.Drawing.Point(798, 580)
+        Me.txt주소.Location = New System.Drawing.Point(956, 580)
         Me.txt주소.Name = "txt주소"
         Me.txt주소.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt주소)
         '
         ' txt전화번호
         '
-        Me.txt전화번호.Location = New System.Drawing.Point(956, 580)
+        Me.txt전화번호.Location = New System.Drawing.Point(1114, 580)
         Me.txt전화번호.Name = "txt전화번호"
         Me.txt전화번호.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt전화번호)
         '
         ' TXT_전화_FAX
         '
-        Me.TXT_전화_FAX.Location = New System.Drawing.Point(1114, 580)
+        Me.TXT_전화_FAX.Location = New System.Drawing.Point(8, 610)
         Me.TXT_전화_FAX.Name = "TXT_전화_FAX"
         Me.TXT_전화_FAX.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TXT_전화_FAX)
         '
         ' txt대달대행업체명
         '
-        Me.txt대달대행업체명.Location = New System.Drawing.Point(8, 610)
+        Me.txt대달대행업체명.Location = New System.Drawing.Point(166, 610)
         Me.txt대달대행업체명.Name = "txt대달대행업체명"
         Me.txt대달대행업체명.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt대달대행업체명)
         '
         ' txt대리점코드
         '
-        Me.txt대리점코드.Location = New System.Drawing.Point(166, 610)
+        Me.txt대리점코드.Location = New System.Drawing.Point(324, 610)
         Me.txt대리점코드.Name = "txt대리점코드"
         Me.txt대리점코드.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt대리점코드)
         '
         ' txt_A지역지사명
         '
-        Me.txt_A지역지사명.Location = New System.Drawing.Point(324, 610)
+        Me.txt_A지역지사명.Location = New System.Drawing.Point(482, 610)
         Me.txt_A지역지사명.Name = "txt_A지역지사명"
         Me.txt_A지역지사명.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.txt_A지역지사명)
         '
         ' TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(482, 610)
+        Me.TextBox1.Location = New System.Drawing.Point(640, 610)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox1)
         '
         ' TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(640, 610)
+        Me.TextBox2.Location = New System.Drawing.Point(798, 610)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox2)
         '
         ' TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(798, 610)
+        Me.TextBox3.Location = New System.Drawing.Point(956, 610)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox3)
         '
         ' TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(956, 610)
+        Me.TextBox4.Location = New System.Drawing.Point(1114, 610)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox4)
         '
         ' TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(1114, 610)
+        Me.TextBox6.Location = New System.Drawing.Point(8, 640)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox6)
         '
         ' TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(8, 640)
+        Me.TextBox8.Location = New System.Drawing.Point(166, 640)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox8)
         '
         ' TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(166, 640)
+        Me.TextBox9.Location = New System.Drawing.Point(324, 640)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox9)
         '
         ' BlockReasonTextBox
         '
-        Me.BlockReasonTextBox.Location = New System.Drawing.Point(324, 640)
+        Me.BlockReasonTextBox.Location = New System.Drawing.Point(482, 640)
         Me.BlockReasonTextBox.Name = "BlockReasonTextBox"
         Me.BlockReasonTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.BlockReasonTextBox)
         '
         ' CodeBox
         '
-        Me.CodeBox.Location = New System.Drawing.Point(482, 640)
+        Me.CodeBox.Location = New System.Drawing.Point(640, 640)
         Me.CodeBox.Name = "CodeBox"
         Me.CodeBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.CodeBox)
         '
         ' CodeTextBox
         '
-        Me.CodeTextBox.Location = New System.Drawing.Point(640, 640)
+        Me.CodeTextBox.Location = New System.Drawing.Point(798, 640)
         Me.CodeTextBox.Name = "CodeTextBox"
         Me.CodeTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.CodeTextBox)
         '
         ' CompanyTextBox
         '
-        Me.CompanyTextBox.Location = New System.Drawing.Point(798, 640)
+        Me.CompanyTextBox.Location = New System.Drawing.Point(956, 640)
         Me.CompanyTextBox.Name = "CompanyTextBox"
         Me.CompanyTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.CompanyTextBox)
         '
         ' DealerCodeBox
         '
-        Me.DealerCodeBox.Location = New System.Drawing.Point(956, 640)
+        Me.DealerCodeBox.Location = New System.Drawing.Point(1114, 640)
         Me.DealerCodeBox.Name = "DealerCodeBox"
         Me.DealerCodeBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.DealerCodeBox)
         '
         ' DealerNameBox
         '
-        Me.DealerNameBox.Location = New System.Drawing.Point(1114, 640)
+        Me.DealerNameBox.Location = New System.Drawing.Point(8, 670)
         Me.DealerNameBox.Name = "DealerNameBox"
         Me.DealerNameBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.DealerNameBox)
         '
         ' EmailTextBox
         '
-        Me.EmailTextBox.Location = New System.Drawing.Point(8, 670)
+        Me.EmailTextBox.Location = New System.Drawing.Point(166, 670)
         Me.EmailTextBox.Name = "EmailTextBox"
         Me.EmailTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.EmailTextBox)
         '
         ' MailAddressTextBox
         '
-        Me.MailAddressTextBox.Location = New System.Drawing.Point(166, 670)
+        Me.MailAddressTextBox.Location = New System.Drawing.Point(324, 670)
         Me.MailAddressTextBox.Name = "MailAddressTextBox"
         Me.MailAddressTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.MailAddressTextBox)
         '
         ' NameBox
         '
-        Me.NameBox.Location = New System.Drawing.Point(324, 670)
+        Me.NameBox.Location = New System.Drawing.Point(482, 670)
         Me.NameBox.Name = "NameBox"
         Me.NameBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.NameBox)
         '
         ' NameTextBox
         '
-        Me.NameTextBox.Location = New System.Drawing.Point(482, 670)
+        Me.NameTextBox.Location = New System.Drawing.Point(640, 670)
         Me.NameTextBox.Name = "NameTextBox"
         Me.NameTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.NameTextBox)
         '
         ' NoteBox
         '
-        Me.NoteBox.Location = New System.Drawing.Point(640, 670)
+        Me.NoteBox.Location = New System.Drawing.Point(798, 670)
         Me.NoteBox.Name = "NoteBox"
         Me.NoteBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.NoteBox)
         '
         ' OwnerTextBox
         '
-        Me.OwnerTextBox.Location = New System.Drawing.Point(798, 670)
+        Me.OwnerTextBox.Location = New System.Drawing.Point(956, 670)
         Me.OwnerTextBox.Name = "OwnerTextBox"
         Me.OwnerTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.OwnerTextBox)
         '
         ' PersonTextBox
         '
-        Me.PersonTextBox.Location = New System.Drawing.Point(956, 670)
+        Me.PersonTextBox.Location = New System.Drawing.Point(1114, 670)
         Me.PersonTextBox.Name = "PersonTextBox"
         Me.PersonTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.PersonTextBox)
         '
         ' PhoneNumberTextBox
         '
-        Me.PhoneNumberTextBox.Location = New System.Drawing.Point(1114, 670)
+        Me.PhoneNumberTextBox.Location = New System.Drawing.Point(8, 700)
         Me.PhoneNumberTextBox.Name = "PhoneNumberTextBox"
         Me.PhoneNumberTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.PhoneNumberTextBox)
         '
         ' PhoneTextBox
         '
-        Me.PhoneTextBox.Location = New System.Drawing.Point(8, 700)
+        Me.PhoneTextBox.Location = New System.Drawing.Point(166, 700)
         Me.PhoneTextBox.Name = "PhoneTextBox"
         Me.PhoneTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.PhoneTextBox)
         '
         ' RealBusinessNumberTextBox
         '
-        Me.RealBusinessNumberTextBox.Location = New System.Drawing.Point(166, 700)
+        Me.RealBusinessNumberTextBox.Location = New System.Drawing.Point(324, 700)
         Me.RealBusinessNumberTextBox.Name = "RealBusinessNumberTextBox"
         Me.RealBusinessNumberTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.RealBusinessNumberTextBox)
         '
         ' RemarkBox
         '
-        Me.RemarkBox.Location = New System.Drawing.Point(324, 700)
+        Me.RemarkBox.Location = New System.Drawing.Point(482, 700)
         Me.RemarkBox.Name = "RemarkBox"
         Me.RemarkBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.RemarkBox)
         '
         ' RemarksTextBox
         '
-        Me.RemarksTextBox.Location = New System.Drawing.Point(482, 700)
+        Me.RemarksTextBox.Location = New System.Drawing.Point(640, 700)
         Me.RemarksTextBox.Name = "RemarksTextBox"
         Me.RemarksTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.RemarksTextBox)
         '
         ' RepresentativeContactTextBox
         '
-        Me.RepresentativeContactTextBox.Location = New System.Drawing.Point(640, 700)
+        Me.RepresentativeContactTextBox.Location = New System.Drawing.Point(798, 700)
         Me.RepresentativeContactTextBox.Name = "RepresentativeContactTextBox"
         Me.RepresentativeContactTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.RepresentativeContactTextBox)
         '
         ' SearchTextBox2
         '
-        Me.SearchTextBox2.Location = New System.Drawing.Point(798, 700)
+        Me.SearchTextBox2.Location = New System.Drawing.Point(956, 700)
         Me.SearchTextBox2.Name = "SearchTextBox2"
         Me.SearchTextBox2.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.SearchTextBox2)
         '
         ' TXT_BP_CODE
         '
-        Me.TXT_BP_CODE.Location = New System.Drawing.Point(956, 700)
+        Me.TXT_BP_CODE.Location = New System.Drawing.Point(1114, 700)
         Me.TXT_BP_CODE.Name = "TXT_BP_CODE"
         Me.TXT_BP_CODE.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TXT_BP_CODE)
         '
         ' TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(1114, 700)
+        Me.TextBox10.Location = New System.Drawing.Point(8, 730)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox10)
         '
         ' TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(8, 730)
+        Me.TextBox11.Location = New System.Drawing.Point(166, 730)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox11)
         '
         ' TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(166, 730)
+        Me.TextBox12.Location = New System.Drawing.Point(324, 730)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox12)
         '
         ' TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(324, 730)
+        Me.TextBox13.Location = New System.Drawing.Point(482, 730)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox13)
         '
         ' TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(482, 730)
+        Me.TextBox14.Location = New System.Drawing.Point(640, 730)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox14)
         '
         ' TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(640, 730)
+        Me.TextBox15.Location = New System.Drawing.Point(798, 730)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox15)
         '
         ' TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(798, 730)
+        Me.TextBox5.Location = New System.Drawing.Point(956, 730)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox5)
         '
         ' TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(956, 730)
+        Me.TextBox7.Location = New System.Drawing.Point(1114, 730)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox7)
         '
         ' ZipTextBox
         '
-        Me.ZipTextBox.Location = New System.Drawing.Point(1114, 730)
+        Me.ZipTextBox.Location = New System.Drawing.Point(8, 760)
         Me.ZipTextBox.Name = "ZipTextBox"
         Me.ZipTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.ZipTextBox)
         '
         ' msk등록일자
         '
-        Me.msk등록일자.Location = New System.Drawing.Point(8, 760)
+        Me.msk등록일자.Location = New System.Drawing.Point(166, 760)
         Me.msk등록일자.Name = "msk등록일자"
         Me.msk등록일자.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.msk등록일자)
         '
         ' msk계약종료일자
         '
-        Me.msk계약종료일자.Location = New System.Drawing.Point(166, 760)
+        Me.msk계약종료일자.Location = New System.Drawing.Point(324, 760)
         Me.msk계약종료일자.Name = "msk계약종료일자"
         Me.msk계약종료일자.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.msk계약종료일자)
         '
         ' AmountInput
         '
-        Me.AmountInput.Location = New System.Drawing.Point(324, 760)
+        Me.AmountInput.Location = New System.Drawing.Point(482, 760)
         Me.AmountInput.Name = "AmountInput"
         Me.AmountInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.AmountInput)
         '
         ' AmountInput2
         '
-        Me.AmountInput2.Location = New System.Drawing.Point(422, 760)
+        Me.AmountInput2.Location = New System.Drawing.Point(580, 760)
         Me.AmountInput2.Name = "AmountInput2"
         Me.AmountInput2.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.AmountInput2)
         '
         ' CommissionInput
         '
-        Me.CommissionInput.Location = New System.Drawing.Point(520, 760)
+        Me.CommissionInput.Location = New System.Drawing.Point(678, 760)
         Me.CommissionInput.Name = "CommissionInput"
         Me.CommissionInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.CommissionInput)
         '
         ' DiscountInput
         '
-        Me.DiscountInput.Location = New System.Drawing.Point(618, 760)
+        Me.DiscountInput.Location = New System.Drawing.Point(776, 760)
         Me.DiscountInput.Name = "DiscountInput"
         Me.DiscountInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.DiscountInput)
         '
         ' DiscountInput2
         '
-        Me.DiscountInput2.Location = New System.Drawing.Point(716, 760)
+        Me.DiscountInput2.Location = New System.Drawing.Point(874, 760)
         Me.DiscountInput2.Name = "DiscountInput2"
         Me.DiscountInput2.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.DiscountInput2)
         '
         ' EighthNumberInput
         '
-        Me.EighthNumberInput.Location = New System.Drawing.Point(814, 760)
+        Me.EighthNumberInput.Location = New System.Drawing.Point(972, 760)
         Me.EighthNumberInput.Name = "EighthNumberInput"
         Me.EighthNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.EighthNumberInput)
         '
         ' FifthNumberInput
         '
-        Me.FifthNumberInput.Location = New System.Drawing.Point(912, 760)
+        Me.FifthNumberInput.Location = New System.Drawing.Point(1070, 760)
         Me.FifthNumberInput.Name = "FifthNumberInput"
         Me.FifthNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.FifthNumberInput)
         '
         ' FirstNumberInput
         '
-        Me.FirstNumberInput.Location = New System.Drawing.Point(1010, 760)
+        Me.FirstNumberInput.Location = New System.Drawing.Point(1168, 760)
         Me.FirstNumberInput.Name = "FirstNumberInput"
         Me.FirstNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.FirstNumberInput)
         '
         ' FourthNumberInput
         '
-        Me.FourthNumberInput.Location = New System.Drawing.Point(1108, 760)
+        Me.FourthNumberInput.Location = New System.Drawing.Point(1266, 760)
         Me.FourthNumberInput.Name = "FourthNumberInput"
         Me.FourthNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.FourthNumberInput)
         '
         ' LimitInput
         '
-        Me.LimitInput.Location = New System.Drawing.Point(1206, 760)
+        Me.LimitInput.Location = New System.Drawing.Point(8, 790)
         Me.LimitInput.Name = "LimitInput"
         Me.LimitInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.LimitInput)
         '
         ' NinthNumberInput
         '
-        Me.NinthNumberInput.Location = New System.Drawing.Point(8, 790)
+        Me.NinthNumberInput.Location = New System.Drawing.Point(106, 790)
         Me.NinthNumberInput.Name = "NinthNumberInput"
         Me.NinthNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.NinthNumberInput)
         '
         ' NumberInput3
         '
-        Me.NumberInput3.Location = New System.Drawing.Point(106, 790)
+        Me.NumberInput3.Location = New System.Drawing.Point(204, 790)
         Me.NumberInput3.Name = "NumberInput3"
         Me.NumberInput3.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.NumberInput3)
         '
         ' PhoneNumberInput
         '
-        Me.PhoneNumberInput.Location = New System.Drawing.Point(204, 790)
+        Me.PhoneNumberInput.Location = New System.Drawing.Point(302, 790)
         Me.PhoneNumberInput.Name = "PhoneNumberInput"
         Me.PhoneNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.PhoneNumberInput)
         '
         ' QuantityInput
         '
-        Me.QuantityInput.Location = New System.Drawing.Point(302, 790)
+        Me.QuantityInput.Location = New System.Drawing.Point(400, 790)
         Me.QuantityInput.Name = "QuantityInput"
         Me.QuantityInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.QuantityInput)
         '
         ' QuantityInput2
         '
-        Me.QuantityInput2.Location = New System.Drawing.Point(400, 790)
+        Me.QuantityInput2.Location = New System.Drawing.Point(498, 790)
         Me.QuantityInput2.Name = "QuantityInput2"
         Me.QuantityInput2.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.QuantityInput2)
         '
         ' RateInput
         '
-        Me.RateInput.Location = New System.Drawing.Point(498, 790)
+        Me.RateInput.Location = New System.Drawing.Point(596, 790)
         Me.RateInput.Name = "RateInput"
         Me.RateInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.RateInput)
         '
         ' SecondNumberInput
         '
-        Me.SecondNumberInput.Location = New System.Drawing.Point(596, 790)
+        Me.SecondNumberInput.Location = New System.Drawing.Point(694, 790)
         Me.SecondNumberInput.Name = "SecondNumberInput"
         Me.SecondNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.SecondNumberInput)
         '
         ' SeventhNumberInput
         '
-        Me.SeventhNumberInput.Location = New System.Drawing.Point(694, 790)
+        Me.SeventhNumberInput.Location = New System.Drawing.Point(792, 790)
         Me.SeventhNumberInput.Name = "SeventhNumberInput"
         Me.SeventhNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.SeventhNumberInput)
         '
         ' SixthNumberInput
         '
-        Me.SixthNumberInput.Location = New System.Drawing.Point(792, 790)
+        Me.SixthNumberInput.Location = New System.Drawing.Point(890, 790)
         Me.SixthNumberInput.Name = "SixthNumberInput"
         Me.SixthNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.SixthNumberInput)
         '
         ' SpecInput
         '
-        Me.SpecInput.Location = New System.Drawing.Point(890, 790)
+        Me.SpecInput.Location = New System.Drawing.Point(988, 790)
         Me.SpecInput.Name = "SpecInput"
         Me.SpecInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.SpecInput)
         '
         ' StockInput
         '
-        Me.StockInput.Location = New System.Drawing.Point(988, 790)
+        Me.StockInput.Location = New System.Drawing.Point(1086, 790)
         Me.StockInput.Name = "StockInput"
         Me.StockInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.StockInput)
         '
         ' ThirdNumberInput
         '
-        Me.ThirdNumberInput.Location = New System.Drawing.Point(1086, 790)
+        Me.ThirdNumberInput.Location = New System.Drawing.Point(1184, 790)
         Me.ThirdNumberInput.Name = "ThirdNumberInput"
         Me.ThirdNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.ThirdNumberInput)
         '
         ' WriterCodeInput
         '
-        Me.WriterCodeInput.Location = New System.Drawing.Point(1184, 790)
+        Me.WriterCodeInput.Location = New System.Drawing.Point(1282, 790)
         Me.WriterCodeInput.Name = "WriterCodeInput"
         Me.WriterCodeInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.WriterCodeInput)
@@ -1626,6 +1635,20 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         AddHandler btn_대리점명.Click, AddressOf RenameDealer
         AddHandler Btn_사업자번호_변경저장.Click, AddressOf OnSaveClick
         AddHandler btn변경저장.Click, AddressOf RestoreDealerSelection
+        AddHandler DBG_총판지사등록테이블.CellClick, AddressOf OnDealerGridCellClick
+        AddHandler TextBox1.KeyDown, AddressOf OnPartOneKeyDown
+        AddHandler TextBox2.KeyDown, AddressOf OnPartTwoKeyDown
+        AddHandler TextBox3.KeyDown, AddressOf OnPartThreeKeyDown
+        AddHandler TextBox5.KeyDown, AddressOf OnPartFourKeyDown
+        AddHandler TextBox4.KeyDown, AddressOf OnPartFiveKeyDown
+        AddHandler CHK밴사용.Click, AddressOf OnFirstFlagToggled
+        AddHandler ConfirmCheckBox2.Click, AddressOf OnSecondFlagToggled
+        AddHandler SeventhNumberInput.KeyUp, AddressOf OnAmountKeyUp
+        AddHandler DiscountInput2.KeyUp, AddressOf OnDiscountKeyUp
+        AddHandler EighthNumberInput.KeyUp, AddressOf OnQuantityKeyUp
+        AddHandler SecondComboBox.TextChanged, AddressOf OnOptionChanged
+        AddHandler ActiveCheckBox.Click, AddressOf ConfirmVirtualAccountUncheck
+        AddHandler btn_부가세적립_적용.Click, AddressOf OnVatAccrualRequested
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
