@@ -763,10 +763,42 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         AddHandler MovablePanelThird.MouseLeave, AddressOf OnThirdPanelMouseLeave
         AddHandler MovablePanelFourth.MouseEnter, AddressOf OnFourthPanelMouseEnter
         AddHandler MovablePanelFourth.MouseLeave, AddressOf OnFourthPanelMouseLeave
+        AddHandler GroupCallGrid.CellMouseClick, AddressOf OnCallGridCellClick
+        AddHandler WaitingCallGrid.CellMouseClick, AddressOf OnAgencyGridCellClick
         AddHandler SaveButton.Click, AddressOf OnSaveSettingsClick
         AddHandler CloseButton.Click, AddressOf OnHideDetailPanel
         AddHandler ConfirmButton.Click, AddressOf OnSubmitClick
         AddHandler ResetButton.Click, AddressOf btn_삭제_Click
+        AddHandler WaitingCallMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler WaitingCallMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler ResetMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler ResetMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler RemoveMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler RemoveMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler MoveUpMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler MoveUpMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler MoveDownMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler MoveDownMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler SelectAllMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler SelectAllMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler ClearMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler ClearMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler PrintMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler PrintMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler ImportMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler ImportMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler ExportMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler ExportMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler PasteMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler PasteMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler RefreshMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler RefreshMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler HelpMenuItem.Click, AddressOf HandleSubMenuClick
+        AddHandler HelpMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler MenuItem2.Click, AddressOf HandleSubMenuClick
+        AddHandler MenuItem2.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
+        AddHandler Btn_UIStart_B2_콜묶음_설정_잡기.Click, AddressOf HandleSubMenuClick
+        AddHandler Btn_UIStart_B2_콜묶음_설정_잡기.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
