@@ -311,6 +311,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     Public Sub New()
 
         InitializeComponent()
+        WireHandlers()
 
     End Sub
 

@@ -208,5 +208,44 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         End Get
     End Property
 
+    ' The record number and management number of the selected entry, and the extra depositor text,
+    ' which the resets clear.
+    Private S관리번호 As String = ""
+    Private I번호 As Integer = 0
+    Private ExtraDepositText As String = ""
+
+    ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
+    Private Sub WireHandlers()
+        AddHandler Me.Load, AddressOf OnFormLoadInit
+        AddHandler Me.FormClosing, AddressOf OnFormClosingSave
+        AddHandler CloseButton.Click, AddressOf OnCancelAndClose
+        AddHandler CancelButton.Click, AddressOf btn_cancel_Click
+        AddHandler CloseButton2.Click, AddressOf OnCancelClick
+        AddHandler CancelButton2.Click, AddressOf OnCancelClick2
+        AddHandler SaveButton.Click, AddressOf OnSaveClick
+        AddHandler AddButton.Click, AddressOf STbutton_신규입력_Click
+        AddHandler ResetButton.Click, AddressOf OnResetClick
+        AddHandler GetResetButton.Click, AddressOf OnResetClick2
+        AddHandler ConfirmButton.Click, AddressOf OnConfirmClick
+        AddHandler HelpButton.Click, AddressOf OnViewSettingsClick
+        AddHandler ExportButton.Click, AddressOf OnOpenFolderClick
+        AddHandler SettingsTabs.SelectedIndexChanged, AddressOf OnTypeComboIndexChanged
+        AddHandler PeriodComboBox.SelectedIndexChanged, AddressOf OnBranchSelectedChanged
+        AddHandler CategoryComboBox.SelectedIndexChanged, AddressOf OnStoreSelectedChanged
+        AddHandler GetSourceComboBox.TextChanged, AddressOf OnSearchCodeChanged
+        AddHandler GetTypeComboBox.SelectedIndexChanged, AddressOf OnStoreSelected
+        AddHandler TypeBox.SelectedIndexChanged, AddressOf OnCategorySelected
+        AddHandler GetTypeCombo.SelectedIndexChanged, AddressOf OnBranchSelected
+        AddHandler GetMonthComboBox.SelectedIndexChanged, AddressOf OnSelectionChanged
+        AddHandler GetCategoryComboBox.TextChanged, AddressOf ToggleVisibilityOnTextMatch
+        AddHandler GetNoteBox.KeyDown, AddressOf SearchTextKeyDown
+        AddHandler GetItemsGrid.CellMouseClick, AddressOf OnGridCellMouseClick
+        AddHandler DetailGrid.CellClick, AddressOf OnGridCellClick2
+        AddHandler DateMaskedBox.MouseDown, AddressOf OnFirstMaskedBoxMouseDown
+        AddHandler TimeMaskedBox.MouseDown, AddressOf OnSecondMaskedBoxMouseDown
+        AddHandler GetPhoneMaskBox.MouseClick, AddressOf OnDateBoxMouseClick
+        AddHandler EnableCheckBox.CheckedChanged, AddressOf OnToggleInputVisibility
+    End Sub
+
 End Class
 End Namespace

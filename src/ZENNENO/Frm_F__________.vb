@@ -152,6 +152,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
 
         ' 이 호출은 디자이너에 필요합니다.
         InitializeComponent()
+        WireHandlers()
 
     End Sub
 

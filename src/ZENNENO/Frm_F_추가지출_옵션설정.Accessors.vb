@@ -137,5 +137,48 @@ Partial Class Frm_F_추가지출_옵션설정
         StartDateBox = value
     End Sub
 
+    ' The input reset clears the expense type choice, which the view holds in ExpenseTypeCombo.
+    Private ReadOnly Property TypeSelectCombo As System.Windows.Forms.ComboBox
+        Get
+            Return ExpenseTypeCombo
+        End Get
+    End Property
+
+    ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
+    Private Sub WireHandlers()
+        AddHandler Me.Load, AddressOf OnSettingsLoad
+        AddHandler CancelButton2.Click, AddressOf OnCancelClick
+        AddHandler CloseButton.Click, AddressOf OnCloseClick
+        AddHandler SaveButton.Click, AddressOf SaveClick
+        AddHandler SearchTextBox.KeyUp, AddressOf SearchTextBox_KeyUp
+        AddHandler SearchCloseButton.Click, AddressOf ClearSearch_Click
+        For Each radio As RadioButton In New RadioButton() {PercentRadio, NoneRadio, FixedAmountRadio}
+            AddHandler radio.Click, AddressOf OnOptionChanged
+        Next
+        For Each combo As ComboBox In New ComboBox() {TypeCombo, PeriodCombo, CategoryCombo}
+            AddHandler combo.TextChanged, AddressOf UpdateDealerNoticeVisibility
+        Next
+        AddHandler TypeCombo.SelectedIndexChanged, AddressOf TransactionTypeChanged
+        AddHandler AccountCombo.SelectedIndexChanged, AddressOf AgentNameChanged
+        AddHandler ModeCombo.TextChanged, AddressOf OnDeductionTextChanged
+        AddHandler UnitCombo.SelectedIndexChanged, AddressOf OnTargetTextChanged
+        AddHandler PeriodCombo.SelectedIndexChanged, AddressOf OnAgencyChanged
+        AddHandler DateMaskBox.Click, AddressOf OnStartDateClick
+        AddHandler TimeMaskBox.Click, AddressOf OnEndDateClick
+        AddHandler StartDateBox.MouseDown, AddressOf OnFirstMaskMouseDown
+        AddHandler EndDateBox.MouseDown, AddressOf OnSecondMaskMouseDown
+        AddHandler RateInput.TextChanged, AddressOf OnDayCountChanged
+        AddHandler DetailGrid.CellMouseDown, AddressOf OnGridCellMouseDown
+        AddHandler ExpenseGrid2.CellMouseClick, AddressOf OnGridRowSelected
+        AddHandler HelpInfoButton.Click, AddressOf OnShowSettingsRequested
+        AddHandler SaveSettingButton.Click, AddressOf OnOpenFolderClick
+        AddHandler ResetButton.Click, AddressOf OnResetDataClick
+        AddHandler ConfirmButton.Click, AddressOf OnEditButtonClick
+        AddHandler ApplyButton.Click, AddressOf OnDeleteClicked
+        AddHandler CancelOptionButton.Click, AddressOf OnDeleteSelectedClick
+        AddHandler ConfirmButton2.Click, AddressOf OnOpenDialogClick
+        AddHandler AmountInput.KeyPress, AddressOf HandleKeyPress
+    End Sub
+
 End Class
 End Namespace

@@ -204,6 +204,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
 
         ' 이 호출은 디자이너에 필요합니다.
         InitializeComponent()
+        WireHandlers()
 
     End Sub
     Private _changeNumber As Long

@@ -25,6 +25,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
     Public Sub New()
         InitializeComponent()
+        WireHandlers()
     End Sub
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.

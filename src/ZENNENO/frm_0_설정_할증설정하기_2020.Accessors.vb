@@ -12,8 +12,6 @@ Partial Class frm_0_설정_할증설정하기_2020
     Friend WithEvents CardNightBaseInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents DayCountInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents DescriptionLabel2 As System.Windows.Forms.Label
-    Friend WithEvents EnableSurchargeCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents EnableSurchargeCheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents EndHourInput2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents FeeInput24 As System.Windows.Forms.NumericUpDown
     Friend WithEvents GridTitleLabel As System.Windows.Forms.Label
@@ -23,7 +21,6 @@ Partial Class frm_0_설정_할증설정하기_2020
     Friend WithEvents MaximumAmountLabel As System.Windows.Forms.Label
     Friend WithEvents MinimumAmountInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents MinimumAmountLabel As System.Windows.Forms.Label
-    Friend WithEvents ModeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents MultiplierInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents NoteLabel3 As System.Windows.Forms.Label
     Friend WithEvents NumberInput22 As NumberInputControl.NumberInput
@@ -40,19 +37,13 @@ Partial Class frm_0_설정_할증설정하기_2020
     Friend WithEvents OffsetInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents PercentCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents PercentInput As System.Windows.Forms.NumericUpDown
-    Friend WithEvents RatePanel As System.Windows.Forms.Panel
-    Friend WithEvents ReasonTextBox As TextBoxHint
     Friend WithEvents RoundingCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents RoundingCheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents RoundUpCheck As System.Windows.Forms.CheckBox
-    Friend WithEvents RulesGrid2 As System.Windows.Forms.DataGridView
     Friend WithEvents SecondaryFeeInput As NumberInputControl.NumberInput
-    Friend WithEvents SettingsPanel As System.Windows.Forms.Panel
     Friend WithEvents StepInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents SuffixLabel As System.Windows.Forms.Label
     Friend WithEvents SurchargeAmountInput As NumberInputControl.NumberInput
-    Friend WithEvents SurchargeGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents SurchargeGrid2 As System.Windows.Forms.DataGridView
     Friend WithEvents SurchargeRateInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents SurchargeRateInput2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents TargetLabel As System.Windows.Forms.Label
@@ -98,12 +89,12 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return DescriptionLabel2
     End Function
 
-    Friend Function GetEnableSurchargeCheckBox() As System.Windows.Forms.CheckBox
-        Return EnableSurchargeCheckBox
+    Private Function GetEnableSurchargeCheckBox() As System.Windows.Forms.CheckBox
+        Return CHK_할증_배달요금프로적용
     End Function
 
-    Friend Function GetEnableSurchargeCheckBox2() As System.Windows.Forms.CheckBox
-        Return EnableSurchargeCheckBox2
+    Private Function GetEnableSurchargeCheckBox2() As System.Windows.Forms.CheckBox
+        Return CHK_대리점기본으로설정
     End Function
 
     Friend Function GetEndHourInput2() As System.Windows.Forms.NumericUpDown
@@ -142,8 +133,8 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return MinimumAmountLabel
     End Function
 
-    Friend Function GetModeComboBox() As System.Windows.Forms.ComboBox
-        Return ModeComboBox
+    Private Function GetModeComboBox() As System.Windows.Forms.ComboBox
+        Return cmb_상점_그룹
     End Function
 
     Friend Function GetMultiplierInput() As System.Windows.Forms.NumericUpDown
@@ -222,16 +213,16 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return PercentInput
     End Function
 
-    Friend Function GetPriceGrid() As System.Windows.Forms.DataGridView
-        Return _priceGrid
+    Private Function GetPriceGrid() As System.Windows.Forms.DataGridView
+        Return DBG_대리점_기본설정읽어오기
     End Function
 
-    Friend Function GetRatePanel() As System.Windows.Forms.Panel
-        Return RatePanel
+    Private Function GetRatePanel() As System.Windows.Forms.Panel
+        Return P_할증퍼센트보기
     End Function
 
-    Friend Function GetReasonTextBox() As TextBoxHint
-        Return ReasonTextBox
+    Private Function GetReasonTextBox() As ZENNENO.TextBoxHint
+        Return TXT_상점검색
     End Function
 
     Friend Function GetRoundingCheckBox() As System.Windows.Forms.CheckBox
@@ -246,16 +237,16 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return RoundUpCheck
     End Function
 
-    Friend Function GetRulesGrid2() As System.Windows.Forms.DataGridView
-        Return RulesGrid2
+    Private Function GetRulesGrid2() As System.Windows.Forms.DataGridView
+        Return DBG_대리점기본
     End Function
 
     Friend Function GetSecondaryFeeInput() As NumberInputControl.NumberInput
         Return SecondaryFeeInput
     End Function
 
-    Friend Function GetSettingsPanel() As System.Windows.Forms.Panel
-        Return SettingsPanel
+    Private Function GetSettingsPanel() As System.Windows.Forms.Panel
+        Return P_할인할증2020
     End Function
 
     Friend Function GetStepInput() As System.Windows.Forms.NumericUpDown
@@ -270,12 +261,12 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return SurchargeAmountInput
     End Function
 
-    Friend Function GetSurchargeGrid() As System.Windows.Forms.DataGridView
-        Return SurchargeGrid
+    Private Function GetSurchargeGrid() As System.Windows.Forms.DataGridView
+        Return DBG_상점명
     End Function
 
-    Friend Function GetSurchargeGrid2() As System.Windows.Forms.DataGridView
-        Return SurchargeGrid2
+    Private Function GetSurchargeGrid2() As System.Windows.Forms.DataGridView
+        Return DBG_상점명_ORG
     End Function
 
     Friend Function GetSurchargeRateInput() As System.Windows.Forms.NumericUpDown
@@ -310,8 +301,29 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return ValueLabel
     End Function
 
-    Friend Sub SetModeComboBox(value As System.Windows.Forms.ComboBox)
-        ModeComboBox = value
+    Private Sub SetModeComboBox(value As System.Windows.Forms.ComboBox)
+        cmb_상점_그룹 = value
+    End Sub
+
+    ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
+    Private Sub WireHandlers()
+        AddHandler Me.Load, AddressOf OnFormLoad
+        AddHandler btn상점설정나가기_A.Click, AddressOf OnCloseClicked
+        AddHandler btn_설정내용_저장하기.Click, AddressOf OnSaveButtonClick
+        AddHandler Btn_대리점기본설정_저장.Click, AddressOf ApplySurchargeToSelectedRows
+        AddHandler Btn_상점전체선택.Click, AddressOf OnSelectAllRowsClick
+        AddHandler Btn_즉시할증만적용.Click, AddressOf OnApplyImmediateClick
+        AddHandler Btn_시간할증만적용.Click, AddressOf OnSaveTimeSurchargeClick
+        AddHandler Btn_요일만적용.Click, AddressOf OnWeekdaySurchargeClick
+        AddHandler btn_전체보기.Click, AddressOf OnResetClick
+        AddHandler cmb_상점_그룹.TextChanged, AddressOf OnGroupTextChanged
+        AddHandler cmb_상점_그룹.Leave, AddressOf OnGroupLeave
+        AddHandler TXT_상점검색.KeyDown, AddressOf OnSearchKeyDown
+        AddHandler TXT_상점검색.KeyUp, AddressOf OnSearchKeyUp
+        AddHandler DBG_상점명.CellMouseClick, AddressOf OnGridCellClick
+        AddHandler DBG_상점명.CellMouseDown, AddressOf OnGridCellMouseDown
+        AddHandler CHK_대리점기본으로설정.CheckedChanged, AddressOf OnSurchargeCheckChanged
+        AddHandler CHK_할증_배달요금프로적용.MouseUp, AddressOf OnSurchargeDisplayMouseUp
     End Sub
 
 End Class

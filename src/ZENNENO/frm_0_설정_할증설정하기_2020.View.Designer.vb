@@ -31,7 +31,24 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.NumericUpDown16 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown17 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown18 = New System.Windows.Forms.NumericUpDown()
-        Me._priceGrid = New System.Windows.Forms.DataGridView()
+        Me.btn_설정내용_저장하기 = New System.Windows.Forms.Button()
+        Me.btn상점설정나가기_A = New System.Windows.Forms.Button()
+        Me.TXT_상점검색 = New ZENNENO.TextBoxHint()
+        Me.P_할인할증2020 = New System.Windows.Forms.Panel()
+        Me.Btn_상점전체선택 = New System.Windows.Forms.Button()
+        Me.DBG_상점명 = New System.Windows.Forms.DataGridView()
+        Me.CHK_대리점기본으로설정 = New System.Windows.Forms.CheckBox()
+        Me.Btn_대리점기본설정_저장 = New System.Windows.Forms.Button()
+        Me.DBG_대리점기본 = New System.Windows.Forms.DataGridView()
+        Me.CHK_할증_배달요금프로적용 = New System.Windows.Forms.CheckBox()
+        Me.P_할증퍼센트보기 = New System.Windows.Forms.Panel()
+        Me.DBG_상점명_ORG = New System.Windows.Forms.DataGridView()
+        Me.cmb_상점_그룹 = New System.Windows.Forms.ComboBox()
+        Me.btn_전체보기 = New System.Windows.Forms.Button()
+        Me.DBG_대리점_기본설정읽어오기 = New System.Windows.Forms.DataGridView()
+        Me.Btn_즉시할증만적용 = New System.Windows.Forms.Button()
+        Me.Btn_시간할증만적용 = New System.Windows.Forms.Button()
+        Me.Btn_요일만적용 = New System.Windows.Forms.Button()
         Me.AfternoonRateInput5 = New System.Windows.Forms.NumericUpDown()
         Me.AmountCaptionLabel = New System.Windows.Forms.Label()
         Me.AmountInput = New NumberInputControl.NumberInput()
@@ -41,8 +58,6 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.CardNightBaseInput = New System.Windows.Forms.NumericUpDown()
         Me.DayCountInput = New System.Windows.Forms.NumericUpDown()
         Me.DescriptionLabel2 = New System.Windows.Forms.Label()
-        Me.EnableSurchargeCheckBox = New System.Windows.Forms.CheckBox()
-        Me.EnableSurchargeCheckBox2 = New System.Windows.Forms.CheckBox()
         Me.EndHourInput2 = New System.Windows.Forms.NumericUpDown()
         Me.FeeInput24 = New System.Windows.Forms.NumericUpDown()
         Me.GridTitleLabel = New System.Windows.Forms.Label()
@@ -52,7 +67,6 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.MaximumAmountLabel = New System.Windows.Forms.Label()
         Me.MinimumAmountInput = New System.Windows.Forms.NumericUpDown()
         Me.MinimumAmountLabel = New System.Windows.Forms.Label()
-        Me.ModeComboBox = New System.Windows.Forms.ComboBox()
         Me.MultiplierInput = New System.Windows.Forms.NumericUpDown()
         Me.NoteLabel3 = New System.Windows.Forms.Label()
         Me.NumberInput22 = New NumberInputControl.NumberInput()
@@ -69,19 +83,13 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.OffsetInput = New System.Windows.Forms.NumericUpDown()
         Me.PercentCaptionLabel = New System.Windows.Forms.Label()
         Me.PercentInput = New System.Windows.Forms.NumericUpDown()
-        Me.RatePanel = New System.Windows.Forms.Panel()
-        Me.ReasonTextBox = New TextBoxHint()
         Me.RoundingCheckBox = New System.Windows.Forms.CheckBox()
         Me.RoundingCheckBox2 = New System.Windows.Forms.CheckBox()
         Me.RoundUpCheck = New System.Windows.Forms.CheckBox()
-        Me.RulesGrid2 = New System.Windows.Forms.DataGridView()
         Me.SecondaryFeeInput = New NumberInputControl.NumberInput()
-        Me.SettingsPanel = New System.Windows.Forms.Panel()
         Me.StepInput = New System.Windows.Forms.NumericUpDown()
         Me.SuffixLabel = New System.Windows.Forms.Label()
         Me.SurchargeAmountInput = New NumberInputControl.NumberInput()
-        Me.SurchargeGrid = New System.Windows.Forms.DataGridView()
-        Me.SurchargeGrid2 = New System.Windows.Forms.DataGridView()
         Me.SurchargeRateInput = New System.Windows.Forms.NumericUpDown()
         Me.SurchargeRateInput2 = New System.Windows.Forms.NumericUpDown()
         Me.TargetLabel = New System.Windows.Forms.Label()
@@ -242,13 +250,133 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.NumericUpDown18.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
         Me.ViewPanel.Controls.Add(Me.NumericUpDown18)
         '
-        '_priceGrid
+        'btn_설정내용_저장하기
         '
-        Me._priceGrid.Name = "_priceGrid"
-        Me._priceGrid.Size = New System.Drawing.Size(560, 260)
-        Me._priceGrid.AllowUserToAddRows = False
-        Me._priceGrid.RowHeadersVisible = False
-        Me.ViewPanel.Controls.Add(Me._priceGrid)
+        Me.btn_설정내용_저장하기.Name = "btn_설정내용_저장하기"
+        Me.btn_설정내용_저장하기.Size = New System.Drawing.Size(160, 23)
+        Me.btn_설정내용_저장하기.Text = "btn_설정내용_저장하기"
+        Me.ViewPanel.Controls.Add(Me.btn_설정내용_저장하기)
+        '
+        'btn상점설정나가기_A
+        '
+        Me.btn상점설정나가기_A.Name = "btn상점설정나가기_A"
+        Me.btn상점설정나가기_A.Size = New System.Drawing.Size(160, 23)
+        Me.btn상점설정나가기_A.Text = "btn상점설정나가기_A"
+        Me.ViewPanel.Controls.Add(Me.btn상점설정나가기_A)
+        '
+        'TXT_상점검색
+        '
+        Me.TXT_상점검색.Name = "TXT_상점검색"
+        Me.TXT_상점검색.Size = New System.Drawing.Size(160, 23)
+        Me.ViewPanel.Controls.Add(Me.TXT_상점검색)
+        '
+        'P_할인할증2020
+        '
+        Me.P_할인할증2020.Name = "P_할인할증2020"
+        Me.P_할인할증2020.Size = New System.Drawing.Size(200, 60)
+        Me.P_할인할증2020.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ViewPanel.Controls.Add(Me.P_할인할증2020)
+        '
+        'Btn_상점전체선택
+        '
+        Me.Btn_상점전체선택.Name = "Btn_상점전체선택"
+        Me.Btn_상점전체선택.Size = New System.Drawing.Size(160, 23)
+        Me.Btn_상점전체선택.Text = "Btn_상점전체선택"
+        Me.ViewPanel.Controls.Add(Me.Btn_상점전체선택)
+        '
+        'DBG_상점명
+        '
+        Me.DBG_상점명.Name = "DBG_상점명"
+        Me.DBG_상점명.Size = New System.Drawing.Size(560, 260)
+        Me.DBG_상점명.AllowUserToAddRows = False
+        Me.DBG_상점명.RowHeadersVisible = False
+        Me.ViewPanel.Controls.Add(Me.DBG_상점명)
+        '
+        'CHK_대리점기본으로설정
+        '
+        Me.CHK_대리점기본으로설정.Name = "CHK_대리점기본으로설정"
+        Me.CHK_대리점기본으로설정.Size = New System.Drawing.Size(160, 23)
+        Me.CHK_대리점기본으로설정.Text = "CHK_대리점기본으로설정"
+        Me.ViewPanel.Controls.Add(Me.CHK_대리점기본으로설정)
+        '
+        'Btn_대리점기본설정_저장
+        '
+        Me.Btn_대리점기본설정_저장.Name = "Btn_대리점기본설정_저장"
+        Me.Btn_대리점기본설정_저장.Size = New System.Drawing.Size(160, 23)
+        Me.Btn_대리점기본설정_저장.Text = "Btn_대리점기본설정_저장"
+        Me.ViewPanel.Controls.Add(Me.Btn_대리점기본설정_저장)
+        '
+        'DBG_대리점기본
+        '
+        Me.DBG_대리점기본.Name = "DBG_대리점기본"
+        Me.DBG_대리점기본.Size = New System.Drawing.Size(560, 260)
+        Me.DBG_대리점기본.AllowUserToAddRows = False
+        Me.DBG_대리점기본.RowHeadersVisible = False
+        Me.ViewPanel.Controls.Add(Me.DBG_대리점기본)
+        '
+        'CHK_할증_배달요금프로적용
+        '
+        Me.CHK_할증_배달요금프로적용.Name = "CHK_할증_배달요금프로적용"
+        Me.CHK_할증_배달요금프로적용.Size = New System.Drawing.Size(160, 23)
+        Me.CHK_할증_배달요금프로적용.Text = "CHK_할증_배달요금프로적용"
+        Me.ViewPanel.Controls.Add(Me.CHK_할증_배달요금프로적용)
+        '
+        'P_할증퍼센트보기
+        '
+        Me.P_할증퍼센트보기.Name = "P_할증퍼센트보기"
+        Me.P_할증퍼센트보기.Size = New System.Drawing.Size(200, 60)
+        Me.P_할증퍼센트보기.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ViewPanel.Controls.Add(Me.P_할증퍼센트보기)
+        '
+        'DBG_상점명_ORG
+        '
+        Me.DBG_상점명_ORG.Name = "DBG_상점명_ORG"
+        Me.DBG_상점명_ORG.Size = New System.Drawing.Size(560, 260)
+        Me.DBG_상점명_ORG.AllowUserToAddRows = False
+        Me.DBG_상점명_ORG.RowHeadersVisible = False
+        Me.ViewPanel.Controls.Add(Me.DBG_상점명_ORG)
+        '
+        'cmb_상점_그룹
+        '
+        Me.cmb_상점_그룹.Name = "cmb_상점_그룹"
+        Me.cmb_상점_그룹.Size = New System.Drawing.Size(160, 23)
+        Me.ViewPanel.Controls.Add(Me.cmb_상점_그룹)
+        '
+        'btn_전체보기
+        '
+        Me.btn_전체보기.Name = "btn_전체보기"
+        Me.btn_전체보기.Size = New System.Drawing.Size(160, 23)
+        Me.btn_전체보기.Text = "btn_전체보기"
+        Me.ViewPanel.Controls.Add(Me.btn_전체보기)
+        '
+        'DBG_대리점_기본설정읽어오기
+        '
+        Me.DBG_대리점_기본설정읽어오기.Name = "DBG_대리점_기본설정읽어오기"
+        Me.DBG_대리점_기본설정읽어오기.Size = New System.Drawing.Size(560, 260)
+        Me.DBG_대리점_기본설정읽어오기.AllowUserToAddRows = False
+        Me.DBG_대리점_기본설정읽어오기.RowHeadersVisible = False
+        Me.ViewPanel.Controls.Add(Me.DBG_대리점_기본설정읽어오기)
+        '
+        'Btn_즉시할증만적용
+        '
+        Me.Btn_즉시할증만적용.Name = "Btn_즉시할증만적용"
+        Me.Btn_즉시할증만적용.Size = New System.Drawing.Size(160, 23)
+        Me.Btn_즉시할증만적용.Text = "Btn_즉시할증만적용"
+        Me.ViewPanel.Controls.Add(Me.Btn_즉시할증만적용)
+        '
+        'Btn_시간할증만적용
+        '
+        Me.Btn_시간할증만적용.Name = "Btn_시간할증만적용"
+        Me.Btn_시간할증만적용.Size = New System.Drawing.Size(160, 23)
+        Me.Btn_시간할증만적용.Text = "Btn_시간할증만적용"
+        Me.ViewPanel.Controls.Add(Me.Btn_시간할증만적용)
+        '
+        'Btn_요일만적용
+        '
+        Me.Btn_요일만적용.Name = "Btn_요일만적용"
+        Me.Btn_요일만적용.Size = New System.Drawing.Size(160, 23)
+        Me.Btn_요일만적용.Text = "Btn_요일만적용"
+        Me.ViewPanel.Controls.Add(Me.Btn_요일만적용)
         '
         'AfternoonRateInput5
         '
@@ -310,20 +438,6 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.DescriptionLabel2.Size = New System.Drawing.Size(160, 23)
         Me.DescriptionLabel2.Text = "DescriptionLabel2"
         Me.ViewPanel.Controls.Add(Me.DescriptionLabel2)
-        '
-        'EnableSurchargeCheckBox
-        '
-        Me.EnableSurchargeCheckBox.Name = "EnableSurchargeCheckBox"
-        Me.EnableSurchargeCheckBox.Size = New System.Drawing.Size(160, 23)
-        Me.EnableSurchargeCheckBox.Text = "EnableSurchargeCheckBox"
-        Me.ViewPanel.Controls.Add(Me.EnableSurchargeCheckBox)
-        '
-        'EnableSurchargeCheckBox2
-        '
-        Me.EnableSurchargeCheckBox2.Name = "EnableSurchargeCheckBox2"
-        Me.EnableSurchargeCheckBox2.Size = New System.Drawing.Size(160, 23)
-        Me.EnableSurchargeCheckBox2.Text = "EnableSurchargeCheckBox2"
-        Me.ViewPanel.Controls.Add(Me.EnableSurchargeCheckBox2)
         '
         'EndHourInput2
         '
@@ -387,12 +501,6 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.MinimumAmountLabel.Size = New System.Drawing.Size(160, 23)
         Me.MinimumAmountLabel.Text = "MinimumAmountLabel"
         Me.ViewPanel.Controls.Add(Me.MinimumAmountLabel)
-        '
-        'ModeComboBox
-        '
-        Me.ModeComboBox.Name = "ModeComboBox"
-        Me.ModeComboBox.Size = New System.Drawing.Size(160, 23)
-        Me.ViewPanel.Controls.Add(Me.ModeComboBox)
         '
         'MultiplierInput
         '
@@ -504,19 +612,6 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.PercentInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
         Me.ViewPanel.Controls.Add(Me.PercentInput)
         '
-        'RatePanel
-        '
-        Me.RatePanel.Name = "RatePanel"
-        Me.RatePanel.Size = New System.Drawing.Size(200, 60)
-        Me.RatePanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ViewPanel.Controls.Add(Me.RatePanel)
-        '
-        'ReasonTextBox
-        '
-        Me.ReasonTextBox.Name = "ReasonTextBox"
-        Me.ReasonTextBox.Size = New System.Drawing.Size(160, 23)
-        Me.ViewPanel.Controls.Add(Me.ReasonTextBox)
-        '
         'RoundingCheckBox
         '
         Me.RoundingCheckBox.Name = "RoundingCheckBox"
@@ -538,26 +633,11 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.RoundUpCheck.Text = "RoundUpCheck"
         Me.ViewPanel.Controls.Add(Me.RoundUpCheck)
         '
-        'RulesGrid2
-        '
-        Me.RulesGrid2.Name = "RulesGrid2"
-        Me.RulesGrid2.Size = New System.Drawing.Size(560, 260)
-        Me.RulesGrid2.AllowUserToAddRows = False
-        Me.RulesGrid2.RowHeadersVisible = False
-        Me.ViewPanel.Controls.Add(Me.RulesGrid2)
-        '
         'SecondaryFeeInput
         '
         Me.SecondaryFeeInput.Name = "SecondaryFeeInput"
         Me.SecondaryFeeInput.Size = New System.Drawing.Size(100, 23)
         Me.ViewPanel.Controls.Add(Me.SecondaryFeeInput)
-        '
-        'SettingsPanel
-        '
-        Me.SettingsPanel.Name = "SettingsPanel"
-        Me.SettingsPanel.Size = New System.Drawing.Size(200, 60)
-        Me.SettingsPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ViewPanel.Controls.Add(Me.SettingsPanel)
         '
         'StepInput
         '
@@ -578,22 +658,6 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.SurchargeAmountInput.Name = "SurchargeAmountInput"
         Me.SurchargeAmountInput.Size = New System.Drawing.Size(100, 23)
         Me.ViewPanel.Controls.Add(Me.SurchargeAmountInput)
-        '
-        'SurchargeGrid
-        '
-        Me.SurchargeGrid.Name = "SurchargeGrid"
-        Me.SurchargeGrid.Size = New System.Drawing.Size(560, 260)
-        Me.SurchargeGrid.AllowUserToAddRows = False
-        Me.SurchargeGrid.RowHeadersVisible = False
-        Me.ViewPanel.Controls.Add(Me.SurchargeGrid)
-        '
-        'SurchargeGrid2
-        '
-        Me.SurchargeGrid2.Name = "SurchargeGrid2"
-        Me.SurchargeGrid2.Size = New System.Drawing.Size(560, 260)
-        Me.SurchargeGrid2.AllowUserToAddRows = False
-        Me.SurchargeGrid2.RowHeadersVisible = False
-        Me.ViewPanel.Controls.Add(Me.SurchargeGrid2)
         '
         'SurchargeRateInput
         '

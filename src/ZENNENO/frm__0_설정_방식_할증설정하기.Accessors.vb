@@ -22,7 +22,7 @@ Partial Class frm__0_설정_방식_할증설정하기
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents Button7 As System.Windows.Forms.Button
-    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As New System.Windows.Forms.Button
     Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
     Friend WithEvents ButtonPanel2 As System.Windows.Forms.Panel
     Friend WithEvents CancelButton As System.Windows.Forms.Button
@@ -111,12 +111,12 @@ Partial Class frm__0_설정_방식_할증설정하기
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents TailPanel As System.Windows.Forms.Panel
+    Friend WithEvents TailPanel As New System.Windows.Forms.Panel
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents TitleLabel2 As System.Windows.Forms.Label
     Friend WithEvents TitleLabel3 As System.Windows.Forms.Label
     Friend WithEvents TotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents TotalsGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents TotalsGrid As New System.Windows.Forms.DataGridView
     Friend WithEvents TypeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents UnitColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents UnitLabel As System.Windows.Forms.Label
@@ -1239,6 +1239,39 @@ Partial Class frm__0_설정_방식_할증설정하기
 
     Friend Sub SetValueLabel(value As System.Windows.Forms.Label)
         ValueLabel = value
+    End Sub
+
+    ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
+    Private Sub WireHandlers()
+        AddHandler Me.Load, AddressOf HandleFormLoad
+        AddHandler DefaultCheckBox.Click, AddressOf OnLevel1Clicked
+        AddHandler CheckBox3.Click, AddressOf OnLevel2Clicked
+        AddHandler EnableCheckBox2.Click, AddressOf OnLevel3Clicked
+        AddHandler SurchargeCheckBox.Click, AddressOf OnApplyRate1Click
+        AddHandler EnableCheckBox3.Click, AddressOf OnApplyRate2Click
+        AddHandler ActiveCheckBox.Click, AddressOf OnApplyRate3Click
+        AddHandler MinimumCheckBox.Click, AddressOf OnMode1ToggleClick
+        AddHandler RoundCheckBox.Click, AddressOf OnMode2ToggleClick
+        AddHandler MaximumCheckBox.Click, AddressOf OnMode3ToggleClick
+        AddHandler CloseButton2.Click, AddressOf OnCloseClicked
+        AddHandler CancelButton.Click, AddressOf OnCancelClick
+        AddHandler CancelButton3.Click, AddressOf OnCloseButtonClick
+        AddHandler CloseButton.Click, AddressOf EnableEditing
+        AddHandler SaveButton2.Click, AddressOf OnSaveSelectedRates
+        AddHandler ResetButton.Click, AddressOf OnEditModeEnter
+        AddHandler CancelButton2.Click, AddressOf OnEditModeSave
+        AddHandler SaveButton.Click, AddressOf SaveSurcharges
+        AddHandler Button3.Click, AddressOf SaveSelectedRows
+        AddHandler Button1.Click, AddressOf ApplyToAllRows
+        AddHandler ModeComboBox.SelectedIndexChanged, AddressOf OnFirstComboChanged
+        AddHandler TypeComboBox.SelectedIndexChanged, AddressOf OnSecondComboChanged
+        AddHandler LanguageComboBox.SelectedIndexChanged, AddressOf OnSearchSelectRows
+        AddHandler AmountTextBox.KeyUp, AddressOf OnSearchKeyUp
+        AddHandler GetTotalsGrid().CellMouseClick, AddressOf OnCellMouseClickShowStore
+        AddHandler GetTotalsGrid().CellMouseDown, AddressOf OnCellMouseDown
+        AddHandler SurchargeGrid.CellMouseDown, AddressOf OnGridCellMouseDown
+        AddHandler DetailGrid.ColumnHeaderMouseClick, AddressOf OnToggleAllRowsA
+        AddHandler SurchargeGrid2.ColumnHeaderMouseClick, AddressOf OnToggleAllRowsB
     End Sub
 
 End Class
