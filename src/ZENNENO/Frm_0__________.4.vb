@@ -8,7 +8,7 @@ Partial Public Class Frm_0_설정_지연시간설정
 
 
     '===============================================================================================
-    Private Sub OnOptionTagSelected(sender As Object, e As EventArgs)
+    Private Sub OnOptionTagSelected(sender As Object, e As EventArgs) Handles DelayOption01.Click, DelayOption02.Click, DelayOption03.Click, DelayOption04.Click, DelayOption05.Click, DelayOption06.Click
         ' The action depends on the sender control's Name. A control renamed in the designer falls
         ' through to Case Else and does nothing.
         Dim MODEStr As String = sender.Name
@@ -83,7 +83,7 @@ Partial Public Class Frm_0_설정_지연시간설정
 
     End Sub
     '==============================================================================================================
-    Private Sub OnOptionMouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub OnOptionMouseClick(sender As Object, e As MouseEventArgs) Handles DelayOption01.MouseDown, DelayOption02.MouseDown, DelayOption03.MouseDown, DelayOption04.MouseDown, DelayOption05.MouseDown, DelayOption06.MouseDown
         Dim MODEStr As String = sender.Name
 
         Select Case MODEStr
@@ -110,7 +110,7 @@ Partial Public Class Frm_0_설정_지연시간설정
         End Select
     End Sub
     '==============================================================================================================
-    Private Sub OnOptionEnter(sender As Object, e As EventArgs)
+    Private Sub OnOptionEnter(sender As Object, e As EventArgs) Handles DelayOption01.MouseEnter, DelayOption02.MouseEnter, DelayOption03.MouseEnter, DelayOption04.MouseEnter, DelayOption05.MouseEnter, DelayOption06.MouseEnter
         ' Entering one of these controls moves focus to the cancel button, so the option control
         ' itself never keeps focus.
         GetCancelButton.Focus()
@@ -140,7 +140,7 @@ Partial Public Class Frm_0_설정_지연시간설정
 
     End Sub
     '==================================================================================================
-    Private Sub OnOptionHover(sender As Object, e As EventArgs)
+    Private Sub OnOptionHover(sender As Object, e As EventArgs) Handles DelayOption01.MouseLeave, DelayOption02.MouseLeave, DelayOption03.MouseLeave, DelayOption04.MouseLeave, DelayOption05.MouseLeave, DelayOption06.MouseLeave
         Dim MODEStr As String = sender.Name
 
         Select Case MODEStr
@@ -186,7 +186,7 @@ Partial Public Class Frm_0_설정_지연시간설정
 
     End Sub
     '===================================================================================================
-    Private Sub 배정도착_체크됨(sender As Object, e As MouseEventArgs)
+    Private Sub 배정도착_체크됨(sender As Object, e As MouseEventArgs) Handles AssignRadio.MouseClick, DefaultRadioButton.MouseClick
         상점_지연시간표시(_currentDelay)
     End Sub
     '=====================================================================================================
@@ -255,14 +255,14 @@ Partial Public Class Frm_0_설정_지연시간설정
 
     End Sub
     '======================================================================================================
-    Private Sub OnDelayKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnDelayKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DelayValueInput.KeyUp
         ' The input's decimal value is converted to Integer. The display routine then clamps it
         ' and writes the result back into the input.
         _currentDelay = Convert.ToInt32(GetDelayValueInput.Value)
         상점_지연시간표시(_currentDelay)
     End Sub
 
-    Private Sub OnDelayValueMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnDelayValueMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DelayValueInput.MouseUp
         _currentDelay = Convert.ToInt32(GetDelayValueInput.Value)
         상점_지연시간표시(_currentDelay)
     End Sub
@@ -271,7 +271,7 @@ Partial Public Class Frm_0_설정_지연시간설정
 
     End Sub
     '==============================================================================================
-    Private Sub ConfirmDelaySave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ConfirmDelaySave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
 
 
         Dim S_지연시간 As String = ""
@@ -305,7 +305,7 @@ Partial Public Class Frm_0_설정_지연시간설정
     End Sub
     '==============================================================================================
 
-    Private Sub HideManagerPanel(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HideManagerPanel(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         My.Forms.frm_0_0대리점관리자용.Panel4.Visible = False
 
     End Sub

@@ -73,6 +73,7 @@ Partial Class Frm_0_설정_지연시간설정
         Me.ValueLabel = New System.Windows.Forms.Label()
         Me.DefaultRadioButton = New System.Windows.Forms.RadioButton()
         Me.AssignRadio = New System.Windows.Forms.RadioButton()
+        Me.R_상점표시배정 = Me.AssignRadio
         Me.DelayLabel = New System.Windows.Forms.Label()
         Me.OptionPanel = New System.Windows.Forms.Panel()
         Me.Btn_test = New System.Windows.Forms.Button()
@@ -244,7 +245,7 @@ Partial Class Frm_0_설정_지연시간설정
         Me.DelayOption01.BackgroundImage = CType(resources.GetObject("TbMANUFACTURER.BackgroundImage"), System.Drawing.Image)
         Me.DelayOption01.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.DelayOption01.Location = New System.Drawing.Point(199, 58)
-        Me.DelayOption01.Name = "TbMANUFACTURER"
+        Me.DelayOption01.Name = "Command_00"
         Me.DelayOption01.Size = New System.Drawing.Size(57, 55)
         Me.DelayOption01.TabIndex = 1
         Me.DelayOption01.TabStop = False
@@ -284,7 +285,7 @@ Partial Class Frm_0_설정_지연시간설정
         Me.DelayOption04.BackgroundImage = CType(resources.GetObject("PcqUP6ShDq.BackgroundImage"), System.Drawing.Image)
         Me.DelayOption04.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.DelayOption04.Location = New System.Drawing.Point(199, 113)
-        Me.DelayOption04.Name = "PcqUP6ShDq"
+        Me.DelayOption04.Name = "MODE_00"
         Me.DelayOption04.Size = New System.Drawing.Size(57, 55)
         Me.DelayOption04.TabIndex = 1
         Me.DelayOption04.TabStop = False
@@ -294,7 +295,7 @@ Partial Class Frm_0_설정_지연시간설정
         Me.DelayOption02.BackgroundImage = CType(resources.GetObject("ubcmF8YhY6.BackgroundImage"), System.Drawing.Image)
         Me.DelayOption02.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.DelayOption02.Location = New System.Drawing.Point(337, 58)
-        Me.DelayOption02.Name = "ubcmF8YhY6"
+        Me.DelayOption02.Name = "Command2"
         Me.DelayOption02.Size = New System.Drawing.Size(80, 110)
         Me.DelayOption02.TabIndex = 1
         Me.DelayOption02.TabStop = False
@@ -304,7 +305,7 @@ Partial Class Frm_0_설정_지연시간설정
         Me.DelayOption05.BackgroundImage = CType(resources.GetObject("ZUPlP5N1Bb.BackgroundImage"), System.Drawing.Image)
         Me.DelayOption05.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.DelayOption05.Location = New System.Drawing.Point(417, 58)
-        Me.DelayOption05.Name = "ZUPlP5N1Bb"
+        Me.DelayOption05.Name = "Command0"
         Me.DelayOption05.Size = New System.Drawing.Size(80, 110)
         Me.DelayOption05.TabIndex = 1
         Me.DelayOption05.TabStop = False
@@ -314,7 +315,7 @@ Partial Class Frm_0_설정_지연시간설정
         Me.DelayOption06.BackgroundImage = CType(resources.GetObject("3D1FF2vcC3.BackgroundImage"), System.Drawing.Image)
         Me.DelayOption06.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.DelayOption06.Location = New System.Drawing.Point(257, 58)
-        Me.DelayOption06.Name = "3D1FF2vcC3"
+        Me.DelayOption06.Name = "Command1"
         Me.DelayOption06.Size = New System.Drawing.Size(80, 110)
         Me.DelayOption06.TabIndex = 1
         Me.DelayOption06.TabStop = False
@@ -368,7 +369,7 @@ Partial Class Frm_0_설정_지연시간설정
         Me.DelayOption03.BackgroundImage = CType(resources.GetObject("6eLjt6CjdR.BackgroundImage"), System.Drawing.Image)
         Me.DelayOption03.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.DelayOption03.Location = New System.Drawing.Point(126, 788)
-        Me.DelayOption03.Name = "6eLjt6CjdR"
+        Me.DelayOption03.Name = "GB_예약선택"
         Me.DelayOption03.Size = New System.Drawing.Size(150, 50)
         Me.DelayOption03.TabIndex = 1
         Me.DelayOption03.TabStop = False

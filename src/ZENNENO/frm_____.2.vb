@@ -157,7 +157,7 @@ Public Class frm_그룹관리
 
     End Sub
 
-    Private Sub btn대리점_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn대리점_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowAllButton.Click
         frm_0_설정_E_기사거부_대리점에서_등록.ShowDialog()
     End Sub
     Private Sub btn조회_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchButton.Click
@@ -209,7 +209,7 @@ Public Class frm_그룹관리
     Private Sub dbg그룹관리_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GroupDataGrid.KeyUp
         그룹장_자료읽어오기()
     End Sub
-    Private Sub Txt조회_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Txt조회_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SearchTextBox.KeyUp
         If e.KeyCode = Keys.Enter Then
             기본자료읽기()
         End If

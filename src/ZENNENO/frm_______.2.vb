@@ -38,11 +38,11 @@ Public Class frm_배달추가내역
 
     End Sub
 
-    Private Sub txt추가내용_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt추가내용_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtraContentBox.GotFocus
         ExtraContentBox.Focus()
     End Sub
 
-    Private Sub txt추가내용_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub txt추가내용_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ExtraContentBox.MouseDown
         ExtraContentBox.Focus()
     End Sub
 
