@@ -3,7 +3,7 @@
 Namespace ZENNENO
 Partial Class Frm_F_추가지출_옵션설정
 
-    Friend WithEvents HelpButton As System.Windows.Forms.Button
+
 
     Friend Function GetAmountBox() As System.Windows.Forms.TextBox
         Return AmountBox
@@ -65,8 +65,8 @@ Partial Class Frm_F_추가지출_옵션설정
         Return HeaderPanel
     End Function
 
-    Friend Function GetHelpButton() As System.Windows.Forms.Button
-        Return HelpButton
+    Private Function GetHelpButton() As System.Windows.Forms.Button
+        Return HelpInfoButton
     End Function
 
     Friend Function GetHistoryGrid() As System.Windows.Forms.DataGridView
