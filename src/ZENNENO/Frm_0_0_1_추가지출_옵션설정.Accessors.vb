@@ -245,6 +245,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         AddHandler TimeMaskedBox.MouseDown, AddressOf OnSecondMaskedBoxMouseDown
         AddHandler GetPhoneMaskBox.MouseClick, AddressOf OnDateBoxMouseClick
         AddHandler EnableCheckBox.CheckedChanged, AddressOf OnToggleInputVisibility
+        AddHandler CategoryBox.SelectedIndexChanged, AddressOf OnCodeTypeChanged
+        AddHandler GetEnabledCheckBox.MouseClick, AddressOf SaveRecordAndHighlight
+        AddHandler BrowseButton.Click, AddressOf OnGenerateReport
     End Sub
 
 End Class

@@ -1263,6 +1263,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         AddHandler SaveButton.Click, AddressOf SaveSurcharges
         AddHandler Button3.Click, AddressOf SaveSelectedRows
         AddHandler Button1.Click, AddressOf ApplyToAllRows
+        AddHandler Button2.Click, AddressOf OnClearRatesClicked
         AddHandler ModeComboBox.SelectedIndexChanged, AddressOf OnFirstComboChanged
         AddHandler TypeComboBox.SelectedIndexChanged, AddressOf OnSecondComboChanged
         AddHandler LanguageComboBox.SelectedIndexChanged, AddressOf OnSearchSelectRows
