@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_0_설정_상점_배달불가설정_거리요금제설정2020
     Inherits System.Windows.Forms.Form
 
@@ -15,7 +15,6 @@ Partial Class frm_0_설정_상점_배달불가설정_거리요금제설정2020
     Friend WithEvents DistanceTab As System.Windows.Forms.TabPage
     Friend WithEvents DeliveryTab As System.Windows.Forms.TabPage
     Friend WithEvents PreviewBrowser As System.Windows.Forms.WebBrowser
-    Friend WithEvents DeleteButton As System.Windows.Forms.Button
     Friend WithEvents MoveUpButton As System.Windows.Forms.Button
     Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
     Friend WithEvents FeeGrid As System.Windows.Forms.DataGridView
@@ -25,15 +24,12 @@ Partial Class frm_0_설정_상점_배달불가설정_거리요금제설정2020
     Friend WithEvents HelpBrowser As System.Windows.Forms.WebBrowser
     Friend WithEvents ReportBrowser As System.Windows.Forms.WebBrowser
     Friend WithEvents GridPanel As System.Windows.Forms.Panel
-    Friend WithEvents DistanceColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents FeeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents RemarkColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents LimitColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents FooterPanel As System.Windows.Forms.Panel
     Friend WithEvents ZoneGrid2 As System.Windows.Forms.DataGridView
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents SearchBox As System.Windows.Forms.TextBox
-    Friend WithEvents StatusLabel As System.Windows.Forms.Label
     Friend WithEvents PriceGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DetailGrid As System.Windows.Forms.DataGridView
     Friend WithEvents NextButton As System.Windows.Forms.Button

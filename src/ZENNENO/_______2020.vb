@@ -143,7 +143,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
     ''' Keys.ProcessKey arrives while an IME is still composing a character. Skipping it lets the
     ''' filter run only on finished text.
     ''' </summary>
-    Private Sub DongSearchBoxKeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub DongSearchBoxKeyUp(sender As Object, e As KeyEventArgs) Handles SearchBox.KeyUp
         If e.KeyCode = Keys.ProcessKey Then
             Exit Sub
         End If

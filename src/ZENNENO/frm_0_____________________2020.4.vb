@@ -175,7 +175,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         GetSearchBox.Text = ""
     End Sub
 
-    Private Sub OnDealerSearchKeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub OnDealerSearchKeyUp(sender As Object, e As KeyEventArgs) Handles DeliveryAreaCombo.KeyUp
 
         Select Case e.KeyCode
             ' While an IME is composing, the key reports ProcessKey, so the search is not rerun on
@@ -196,7 +196,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
     End Sub
 
-    Private Sub OnDealerSearchButtonClick(sender As Object, e As EventArgs)
+    Private Sub OnDealerSearchButtonClick(sender As Object, e As EventArgs) Handles ApplyButton.Click
 
         _dealerSearchText = DeliveryAreaCombo.Text
         대리점_상점검색(2)
@@ -209,7 +209,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
     End Sub
 
-    Private Sub OnDealerGridCellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnDealerGridCellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles ExceptionGrid.CellMouseClick
 
         ' Clicks on header cells give a negative index and are ignored.
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
@@ -500,7 +500,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
     End Sub
 
-    Private Sub OnFilterKeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub OnFilterKeyUp(sender As Object, e As KeyEventArgs) Handles ValueTextBox.KeyUp
 
         Select Case e.KeyCode
             Case Keys.ProcessKey

@@ -103,7 +103,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         If GlobalState.bln_CheckAll Then frm_0_0대리점관리자용.CheckBox1.Image = frm_버턴모음.Pic_CheckAll_T.Image Else frm_0_0대리점관리자용.CheckBox1.Image = frm_버턴모음.Pic_CheckAll_F.Image
     End Sub
 
-    Private Sub OnSaveClick(sender As Object, e As EventArgs)
+    Private Sub OnSaveClick(sender As Object, e As EventArgs) Handles SaveButton2.Click
         Dim i, j, k As Integer
         Dim SSQL, SCNT As String
         Dim sstrDate As String

@@ -133,7 +133,6 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
     ''' </summary>
     Private _lastRowIndex As Integer = -1
     Private _isDirty As Boolean = False
-    Private _isSaving As Boolean = False
     ''' <summary>
     ''' 21 is 1 + 4 + 16, so this default mask equals Flag1 Or Flag4 Or Flag16. Changing any of
     ''' those three constants without changing this value would make the default disagree with them.

@@ -1,0 +1,39 @@
+Namespace My
+
+    ' Names under which the main screens open forms of the first commit that are declared under
+    ' other names. Each returns the default instance of the form it stands for.
+    Partial Friend Module MyProject
+        Partial Friend Class MyForms
+
+            ' The main screen's "delivery-unavailable dong" panel (frm_0_0대리점관리자용).
+            Public ReadOnly Property frm_배달불가동설정 As Global.ZENNENO.frm_0_설정_상점_배달불가설정_거리요금제설정2020
+                Get
+                    Return Me.frm_0_설정_상점_배달불가설정_거리요금제설정2020
+                End Get
+            End Property
+
+        End Class
+    End Module
+
+End Namespace
+
+Namespace ZENNENO
+
+    ' The same forms under the bare names the main screen calls them by, as default instances.
+    Friend Module FormAliases
+
+        Friend ReadOnly Property frm_배달불가동설정 As frm_0_설정_상점_배달불가설정_거리요금제설정2020
+            Get
+                Return My.Forms.frm_0_설정_상점_배달불가설정_거리요금제설정2020
+            End Get
+        End Property
+
+        Friend ReadOnly Property frm_지연시간설정 As Frm_0_설정_지연시간설정
+            Get
+                Return My.Forms.Frm_0_설정_지연시간설정
+            End Get
+        End Property
+
+    End Module
+
+End Namespace
