@@ -1,4 +1,4 @@
-Namespace ZENNENO
+Namespace DealerManagement
 Partial Public Class frm__0_설정_방식_할증설정하기
 
     Inherits System.Windows.Forms.Form

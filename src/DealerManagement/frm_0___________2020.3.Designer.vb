@@ -1,4 +1,4 @@
-Namespace ZENNENO
+Namespace DealerManagement
 Partial Class frm_0_설정_할증설정하기_2020
     Inherits System.Windows.Forms.Form
 

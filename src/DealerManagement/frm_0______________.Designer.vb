@@ -1,4 +1,4 @@
-Namespace ZENNENO
+Namespace DealerManagement
 Partial Class frm__0_설정_방식_할증설정하기
     Inherits System.Windows.Forms.Form
 
@@ -38,5 +38,6 @@ Partial Class frm__0_설정_방식_할증설정하기
     Friend WithEvents _twentyEighthLabel As System.Windows.Forms.Label
     Friend WithEvents _twentyNinthLabel As System.Windows.Forms.Label
     Friend WithEvents _thirtiethLabel As System.Windows.Forms.Label
+    Friend WithEvents _storeNameMethodThreeGrid As System.Windows.Forms.DataGridView
 End Class
 End Namespace

@@ -1,7 +1,8 @@
-Namespace ZENNENO
+Namespace DealerManagement
 Partial Class frm__0_설정_방식_할증설정하기
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents _saveStoreSettingsButton As System.Windows.Forms.Button
     Friend WithEvents _contentPanel As System.Windows.Forms.Panel
     Friend WithEvents _sixteenthLabel As System.Windows.Forms.Label
     Friend WithEvents _storeNameGrid As System.Windows.Forms.DataGridView

@@ -33,6 +33,7 @@ Partial Class frm__0_설정_방식_할증설정하기
     Friend WithEvents CodeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents ConfirmButton As System.Windows.Forms.Button
+    Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents ContentPanel2 As System.Windows.Forms.Panel
     Friend WithEvents DescriptionLabel As System.Windows.Forms.Label
     Friend WithEvents DescriptionLabel2 As System.Windows.Forms.Label
@@ -254,7 +255,7 @@ Partial Class frm__0_설정_방식_할증설정하기
     End Function
 
     Friend Function GetContentPanel() As System.Windows.Forms.Panel
-        Return _contentPanel
+        Return ContentPanel
     End Function
 
     Friend Function GetContentPanel2() As System.Windows.Forms.Panel
@@ -810,7 +811,7 @@ Partial Class frm__0_설정_방식_할증설정하기
     End Sub
 
     Friend Sub SetContentPanel(value As System.Windows.Forms.Panel)
-        _contentPanel = value
+        ContentPanel = value
     End Sub
 
     Friend Sub SetContentPanel2(value As System.Windows.Forms.Panel)
