@@ -178,7 +178,7 @@ Public Class FRM_0_통계_A_산재보험수납리스트
 
     End Sub
 
-    Private Sub DBG_기사_상세내역_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DBG_기사_상세내역_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DBG_기사_상세내역.CellContentClick
 
         Dim i_row = e.RowIndex
 

@@ -7,7 +7,6 @@ Partial Class frm_기사충전하기_2016
     Friend WithEvents TotalBalanceLabel As System.Windows.Forms.Label
     Friend WithEvents ExportExcelButton As System.Windows.Forms.Button
     Friend WithEvents cb_포인트 As System.Windows.Forms.ComboBox
-    Friend WithEvents AdvanceHistoryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DriverAdvancePointLabel As System.Windows.Forms.Label
     Friend WithEvents DriverFinalBalanceGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DriverAdvanceFinalBalanceGrid As System.Windows.Forms.DataGridView

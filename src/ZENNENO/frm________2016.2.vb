@@ -4,13 +4,13 @@ Namespace ZENNENO
 Partial Public Class frm_기사충전하기_2016
     Inherits System.Windows.Forms.Form
 
-    Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         ' Hiding keeps the form and its loaded tables, so reopening it shows the same state
         ' without a reload.
         Me.Hide()
     End Sub
 
-    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
         포인트내역보기()
         기사잔액읽어오기()
     End Sub
@@ -19,7 +19,7 @@ Partial Public Class frm_기사충전하기_2016
         기본내용읽기()
     End Sub
 
-    Private Sub OnGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub OnGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DriverGrid.CellMouseClick
         ' A negative row index is the header row, which has no driver to load.
         If e.RowIndex < 0 Then
             Exit Sub
@@ -55,7 +55,7 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Dim serverDateTime As String = DataAccess2.ServerRegistry.Database.GetSqlDateTime
         ' The first 10 characters take the date part of the server time, so both date boxes start
@@ -87,7 +87,7 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnDateFieldValidated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDateFieldValidated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CardNumberBox.Click
 
 
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(CardNumberBox, "기사 입출금")
@@ -108,7 +108,7 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnPaymentFieldValidated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPaymentFieldValidated(ByVal sender As Object, ByVal e As System.EventArgs) Handles PinBox.Click
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(PinBox, "기사 잔액")
 
         포인트내역보기()
@@ -145,11 +145,11 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnReloadButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnReloadButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         기본내용읽기()
     End Sub
 
-    Private Sub OnColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs)
+    Private Sub OnColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles SummaryGrid.ColumnWidthChanged
 
 
         ' The file is rewritten on every width change, so it always matches the last resize.
@@ -249,7 +249,7 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnExportClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnExportClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChargeButton2.Click
 
         App.Configuration.RecordLoader.ExportGridToExcel(SummaryGrid, My.Application.Info.DirectoryPath & "\포인트내역.xls", True)
 
@@ -365,7 +365,7 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub UpdatePaymentHighlight(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdatePaymentHighlight(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PeriodComboBox.TextChanged
         If PeriodComboBox.Text = "취소" Then
             ' Both this handler and the one below set the same box, so whichever runs last decides
             ' the colour.
@@ -376,7 +376,7 @@ Partial Public Class frm_기사충전하기_2016
     End Sub
 
 
-    Private Sub UpdateSecondHighlight(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateSecondHighlight(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AmountInput.TextChanged
         If PeriodComboBox.Text = "반려" Then
             AmountInput.BackColor = Color.FromArgb(255, 234, 212)
         Else

@@ -7,7 +7,7 @@ Namespace ZENNENO
 Partial Public Class frm_기사충전하기_2016
     Inherits System.Windows.Forms.Form
 
-    Private Sub ChargeClick(sender As Object, e As EventArgs)
+    Private Sub ChargeClick(sender As Object, e As EventArgs) Handles ChargeButton.Click
         Dim dAmount As Long = 0
         ' Val reads only the leading number, so text that is not a number gives 0 and is rejected.
         ' The Double is rounded to Long, so "1500.5" becomes 1500.
