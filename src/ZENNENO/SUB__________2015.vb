@@ -305,7 +305,7 @@ PASS1:
 
     End Sub
 
-    Private Sub ResetSelectionOnClose(sender As Object, e As FormClosingEventArgs)
+    Private Sub ResetSelectionOnClose(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         _currentRowIndex = -1
         _currentColumnIndex = -1
     End Sub

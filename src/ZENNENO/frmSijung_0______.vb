@@ -51,7 +51,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         _isDirty = False
     End Sub
 
-    Private Sub OnCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub OnCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles pageGrid.CellClick
 
         _currentRowIndex2 = GetPageGrid().CurrentRow.Index
 
@@ -60,7 +60,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     End Sub
 
 
-    Private Sub OnSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles pageGrid.SelectionChanged
 
         _highlightIndex = 0
 
@@ -87,7 +87,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         End If
     End Sub
 
-    Private Sub OnRowHeaderClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub OnRowHeaderClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles ratePlanGrid.RowHeaderMouseClick
 
         If e.RowIndex >= 0 And e.RowIndex < GetRatePlanGrid().RowCount Then
             ' Rows with a blank column 1 carry no zone and are ignored, leaving the previous zone
@@ -173,7 +173,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         해당상점_소속_주소즐겨찾기_2015()
 
     End Sub
-    Private Sub OnTabChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnTabChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles settingsTabs.SelectedIndexChanged
 
         Select Case GetSettingsTabs().SelectedIndex
             Case 0
@@ -232,7 +232,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     Private Sub OnFormActivated(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub OnFormResize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnFormResize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ApplyLayout()
 
     End Sub
@@ -250,7 +250,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
     End Sub
 
-    Private Sub OnWindowStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnWindowStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         ' Layout is redone only on a real state change and never while minimized. ApplyLayout
         ' records the new state.
         If Me.WindowState <> _lastWindowState And Me.WindowState <> FormWindowState.Minimized Then
@@ -296,7 +296,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     ''' Loads the row picked on mouse-down after a delay. _isDirty marks a load in progress, and
     ''' while it is set the timer restarts and tries again instead of starting a second load.
     ''' </summary>
-    Private Sub OnHoverTimerTick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnHoverTimerTick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refreshTimer.Tick
         GetRefreshTimer().Stop()
 
         If _isDirty = True Then
@@ -376,7 +376,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     End Sub
 
 
-    Private Sub OnCellRightClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub OnCellRightClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles chargeGrid.CellMouseClick
 
         If e.RowIndex = -1 Or e.ColumnIndex = -1 Then Exit Sub
         If (e.Button <> Windows.Forms.MouseButtons.Right) Then Exit Sub

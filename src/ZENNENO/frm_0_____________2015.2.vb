@@ -23,27 +23,17 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     Friend WithEvents _deliverableDongColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _codeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _recnoColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _button2 As System.Windows.Forms.Button
-    Friend WithEvents _label2 As System.Windows.Forms.Label
     Friend WithEvents _patentPanel As System.Windows.Forms.Panel
-    Friend WithEvents _label5 As System.Windows.Forms.Label
-    Friend WithEvents _label4 As System.Windows.Forms.Label
-    Friend WithEvents _label3 As System.Windows.Forms.Label
     Friend WithEvents _gpsZoneColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _gpsAmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _gpsUidColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _gpsDisplayOrderColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _centerSearchDataColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _zoneSavingPanel As System.Windows.Forms.Panel
-    Friend WithEvents _label6 As System.Windows.Forms.Label
     Friend WithEvents _zoneRateEditMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _toolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _panel3 As System.Windows.Forms.Panel
-    Friend WithEvents _panel4 As System.Windows.Forms.Panel
     Friend WithEvents _addressFavoritesPanel As System.Windows.Forms.Panel
     Friend WithEvents _copyDestinationButton As System.Windows.Forms.Button
     Friend WithEvents _districtFavoriteMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _toolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _resetAllZoneRatesItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _arsZoneSettingButton As System.Windows.Forms.Button
 

@@ -71,7 +71,7 @@ Namespace ZENNENO
 
         End Sub
 
-        Private Sub 대리점직영검색ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Private Sub 대리점직영검색ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles regionComboBox.SelectedIndexChanged
             대리점별지역읽기()
             Dim t As System.Windows.Forms.ComboBox
             t = GetRatePlanComboBox()
@@ -89,7 +89,7 @@ Namespace ZENNENO
         Private Sub 대리점별지역DataGridView_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
             업체별지역읽기()
         End Sub
-        Private Sub SelectGridRow(sender As Object, e As DataGridViewCellMouseEventArgs)
+        Private Sub SelectGridRow(sender As Object, e As DataGridViewCellMouseEventArgs) Handles historyGrid.CellMouseClick
             ' A click on the column header gives row index -1, which would fail on Rows(-1).
             If e.RowIndex < 0 Then Return
             GetHistoryGrid().CurrentCell = GetHistoryGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)

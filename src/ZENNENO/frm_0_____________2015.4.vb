@@ -224,7 +224,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         Me.Close()
     End Sub
 
-    Private Sub OnLoadRateMap(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnLoadRateMap(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         Dim url As String
         Dim cmb As ComboBox
@@ -278,7 +278,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     ''' Choosing the manual option means mode 0. Leaving mode 1 requires confirmation. Declining
     ''' restores the checks and mode 1.
     ''' </summary>
-    Private Sub OnGeneralRateChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnGeneralRateChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles manualCheckBox.Click
         If GlobalState.MapSettingMode = 0 Then
             GetManualCheckBox().Checked = True
             GetAutoCheckBox().Checked = False
@@ -306,7 +306,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     End Sub
 
 
-    Private Sub rdbtn지도설정_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rdbtn지도설정_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles autoCheckBox.Click
         If GlobalState.MapSettingMode = 1 Then
             GetAutoCheckBox().Checked = True
             GetManualCheckBox().Checked = False
@@ -345,7 +345,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     End Sub
 
 
-    Private Sub InitializeMapForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InitializeMapForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CoInternetSetFeatureEnabled(ModeFlagsAll, 2, True)
         GetMapBrowser2().ObjectForScripting = New ScriptInterface()
         ' Each browser gets its own ScriptInterface, which page script reaches as window.external.

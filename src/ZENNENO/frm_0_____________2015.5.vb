@@ -298,7 +298,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
     End Sub
 
-    Private Sub OnFormLoad2(sender As Object, e As EventArgs)
+    Private Sub OnFormLoad2(sender As Object, e As EventArgs) Handles MyBase.Load
         설정하기()
         GetRefreshTimer().Start()
         GetPageGrid().ClearSelection()

@@ -247,7 +247,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
     End Sub
 
-    Private Sub OnRegionMenuItemClicked(ByVal e As Object, ByVal g As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub OnRegionMenuItemClicked(ByVal e As Object, ByVal g As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles trayContextMenu.ItemClicked
 
         GetTrayContextMenu().Hide()
 
