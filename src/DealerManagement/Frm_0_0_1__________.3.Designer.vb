@@ -1,4 +1,4 @@
-Namespace ZENNENO
+Namespace DealerManagement
 Partial Class Frm_0_0_1_추가지출_옵션설정
     Inherits System.Windows.Forms.Form
 
@@ -37,6 +37,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend WithEvents lblTotal As System.Windows.Forms.Label
     Friend WithEvents numWithdrawAccum As NumberInputControl.NumberInput
     Friend WithEvents panelWithdrawMax As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle46 As System.Windows.Forms.Label
 
 End Class
 End Namespace

@@ -1,4 +1,4 @@
-Namespace ZENNENO
+Namespace DealerManagement
 Partial Class Frm_F_추가지출_옵션설정
     Inherits System.Windows.Forms.Form
 
@@ -9,6 +9,7 @@ Partial Class Frm_F_추가지출_옵션설정
     Friend WithEvents _saveChangesButton As Button
     Friend WithEvents _newRegistrationButton As Button
     Friend WithEvents _rosterGrid As DataGridView
+    Friend WithEvents _closeButton As Button
     Friend WithEvents _contentPanel As Panel
     Friend WithEvents _agencyRadio As RadioButton
     Friend WithEvents _driverRadio As RadioButton

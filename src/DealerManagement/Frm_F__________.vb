@@ -20,7 +20,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
     Friend WithEvents _searchResultsGrid As System.Windows.Forms.DataGridView
     Friend WithEvents _searchButton As System.Windows.Forms.Button
     Friend WithEvents _exportSettingsExcelButton As System.Windows.Forms.Button
-    Friend WithEvents _pauseInUseCheckBox As New System.Windows.Forms.CheckBox
+    Friend WithEvents _pauseInUseCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents _disableButton As System.Windows.Forms.Button
 
     ''' <summary>

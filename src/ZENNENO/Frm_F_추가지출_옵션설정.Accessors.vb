@@ -146,6 +146,8 @@ Partial Class Frm_F_추가지출_옵션설정
 
     ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
     Private Sub WireHandlers()
+        ' The view holds a single check box, the pause-in-use check that the reset clears.
+        _pauseInUseCheckBox = ApplyCheckBox
         AddHandler Me.Load, AddressOf OnSettingsLoad
         AddHandler CancelButton2.Click, AddressOf OnCancelClick
         AddHandler CloseButton.Click, AddressOf OnCloseClick
