@@ -235,7 +235,7 @@ Public Class frm_SMS충전하기
 
     End Sub
 
-    Private Sub dbg그룹보기_SelectionChanged(sender As Object, e As EventArgs)
+    Private Sub dbg그룹보기_SelectionChanged(sender As Object, e As EventArgs) Handles AgencyGrid.SelectionChanged
         On Error Resume Next
         AppGlobals.GlobalState.DatabaseName = AgencyGrid.CurrentRow.Cells(0).Value.ToString
         AgencyComboBox.Text = AppGlobals.GlobalState.DatabaseName
