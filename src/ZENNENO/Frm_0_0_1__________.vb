@@ -12,10 +12,10 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     Friend WithEvents cmbWithdrawTypeFilter As ComboBox
     Friend WithEvents DetailPanel As Panel
     Friend WithEvents gridDriverToDriver As DataGridView
-    Friend WithEvents lblDepositShopDriver As New Label
+    Friend WithEvents lblDepositShopDriver As Label
     Friend WithEvents StatusLabel As Label
     Friend WithEvents txtSearchAll As TextBoxHint
-    Friend WithEvents numWithdrawPercent As New NumberInputControl.NumberInput
+    Friend WithEvents numWithdrawPercent As NumberInputControl.NumberInput
     Friend WithEvents panelHeadOffice As Panel
     Friend WithEvents btnHeadOfficeSelect As Button
     Friend WithEvents cmbHeadOffice As ComboBox

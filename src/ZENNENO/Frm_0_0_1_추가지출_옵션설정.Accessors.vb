@@ -216,6 +216,10 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
 
     ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
     Private Sub WireHandlers()
+        ' The deposit target label and the withdrawal percent input that the resets clear are the view's
+        ' GetTotalLabel2 (filled with the deposit target) and GetAmountInput2 (the percent, at most 10).
+        lblDepositShopDriver = GetTotalLabel2
+        numWithdrawPercent = GetAmountInput2
         AddHandler Me.Load, AddressOf OnFormLoadInit
         AddHandler Me.FormClosing, AddressOf OnFormClosingSave
         AddHandler CloseButton.Click, AddressOf OnCancelAndClose
