@@ -30,7 +30,7 @@ Module ServerRegistry
         End If
         ' UserName and Password are passed on from GlobalState unchanged, so they must already be
         ' set before this call.
-        Server15.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
+        Server15.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerTwo()
         GlobalState.ServerPort = 1433
@@ -40,7 +40,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334524)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server16.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
+        Server16.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerThree()
         GlobalState.ServerPort = 1433
@@ -50,7 +50,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334622)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server13.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
+        Server13.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerFour()
         GlobalState.ServerPort = 1433
@@ -60,7 +60,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334720)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server12.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
+        Server12.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerFive()
         GlobalState.ServerPort = 1433
@@ -70,7 +70,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334818)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server14.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
+        Server14.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerSix()
         GlobalState.ServerPort = 1433
@@ -80,7 +80,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334916)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server17.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
+        Server17.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerSeven()
         GlobalState.ServerPort = 1433
@@ -90,7 +90,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1335014)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server18.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
+        Server18.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
     End Sub
 #Region "Database cau hinh"
     ' Thong tin DB van hanh 
@@ -127,6 +127,53 @@ Module ServerRegistry
     Public Server23 As New DBClass(StringTable.StringTable.GetResourceString(1334304), 1433)
     Public Server24 As New DBClass(StringTable.StringTable.GetResourceString(1334326), 1433)
 #End Region
+
+    ' Other names of the servers above: the database of every screen is Server01, the card
+    ' terminals' servers are Server02 (KCP) and Server03 (KICC), the agency database is Server10,
+    ' the secondary server of ReportBuilder.ConfigureSecondaryServer is Server11 and the agency
+    ' icon server of DBconnection_아이콘대리점 is Server23.
+    Public ReadOnly Property CommonDatabase As DBClass = Server02
+    Public ReadOnly Property SqlExecutor As DBClass = Server03
+    Public ReadOnly Property AgencyDatabase As DBClass = Server10
+    Public ReadOnly Property DatabaseGateway As DBClass = Server11
+    Public ReadOnly Property DatabaseClient As DBClass = Server23
+
+    ''' <summary>
+    ''' Server01 under the name the screens use; its members hand on to Server01, so that both
+    ''' Database.ExecuteSQL(...) and the bare calls of files that import it reach the one server.
+    ''' </summary>
+    Public NotInheritable Class Database
+        Public Shared Sub SetServer(ByVal sUserID As String, ByVal sPassword As String, ByVal sDBName As String, ByVal sServerIp As String, Optional ByVal iServerPort As Integer = 1433)
+            Server01.SetServer(sUserID, sPassword, sDBName, sServerIp, iServerPort)
+        End Sub
+        Public Shared Function ExecuteSQL(ByVal sSQL As String) As Long
+            Return Server01.ExecuteSQL(sSQL)
+        End Function
+        Public Shared Function CloseReader(ByRef conDB As SqlClient.SqlConnection, ByRef reader As SqlClient.SqlDataReader) As Boolean
+            Return Server01.CloseReader(conDB, reader)
+        End Function
+        Public Shared Function GetOneValue(ByVal sSQL As String) As String
+            Return Server01.GetOneValue(sSQL)
+        End Function
+        Public Shared Function GetReader(ByRef conDB As SqlClient.SqlConnection, ByVal sSQL As String, ByRef reader As SqlClient.SqlDataReader) As Boolean
+            Return Server01.GetReader(conDB, sSQL, reader)
+        End Function
+        Public Shared Function GetDatatable(ByVal sSQL As String, ByRef adapter As SqlClient.SqlDataAdapter, ByRef dt As DataTable) As Boolean
+            Return Server01.GetDatatable(sSQL, adapter, dt)
+        End Function
+        Public Shared Function GetSqlDateTime() As String
+            Return Server01.GetSqlDateTime()
+        End Function
+        Public Shared Function GetSqlDateTime2() As String
+            Return Server01.GetSqlDateTime2()
+        End Function
+        Public Shared Function GetLastErrorString() As String
+            Return Server01.GetLastErrorString()
+        End Function
+        Public Shared Function LockFree(ByVal sLockUserKey As String) As Boolean
+            Return Server01.LockFree(sLockUserKey)
+        End Function
+    End Class
 
 End Module
 End Namespace
