@@ -47,7 +47,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     End Sub
 
 
-    Private Sub OnRegionTabChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub OnRegionTabChanged(sender As System.Object, e As System.EventArgs) Handles MainTabs.SelectedIndexChanged
 
         _baseRateGroup = MainTabs.SelectedIndex
 
@@ -222,7 +222,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     End Sub
 
 
-    Private Sub OnFormResized(sender As System.Object, e As System.EventArgs)
+    Private Sub OnFormResized(sender As System.Object, e As System.EventArgs) Handles Me.Resize
         지도크기를_다시조정한다()
 
     End Sub
@@ -232,7 +232,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
 
     End Sub
 
-    Private Sub InitializeForm(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub InitializeForm(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ' -1 means nothing is selected yet.

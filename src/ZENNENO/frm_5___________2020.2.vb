@@ -25,7 +25,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
 
 #Region "지도_관련_작업"
 
-    Private Sub InitializeMapBrowsers(sender As Object, e As EventArgs)
+    Private Sub InitializeMapBrowsers(sender As Object, e As EventArgs) Handles Me.Shown
         ' Runs once per form instance; closing resets only the indices below, not this flag.
         If Not _isMapReady Then
             _isMapReady = True
@@ -44,7 +44,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         End If
     End Sub
 
-    Private Sub OnFormClosing(sender As Object, EEAE As FormClosingEventArgs)
+    Private Sub OnFormClosing(sender As Object, EEAE As FormClosingEventArgs) Handles Me.FormClosing
         ' -1 lies outside any zero-based index, so no map or tab counts as active after closing.
         _activeMapIndex = -1
         _activeTabIndex = -1

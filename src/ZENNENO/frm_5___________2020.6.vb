@@ -31,7 +31,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
 
     End Sub
 
-    Private Sub FormLoad(e As Object, g As EventArgs)
+    Private Sub FormLoad(e As Object, g As EventArgs) Handles MyBase.Load
 
         Call 그리드정렬()
         Call 동이름표시정리하기()
@@ -195,7 +195,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     ''' Runs once per plain click: the mouse-down handler starts the timer and this first tick stops
     ''' it, so the area load happens outside the mouse event.
     ''' </summary>
-    Private Sub ApplySelection_Tick(e As Object, g As EventArgs)
+    Private Sub ApplySelection_Tick(e As Object, g As EventArgs) Handles RefreshTimer.Tick
 
         GetRefreshTimer().Stop()
 

@@ -1702,7 +1702,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
 
     Private _components As System.ComponentModel.IContainer
 
-    Friend WithEvents RateGrid As System.Windows.Forms.DataGridView
+    Friend RateGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ModeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents UnitColumn As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -1824,7 +1824,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     Friend WithEvents NoticeHeaderLabel As System.Windows.Forms.Label
     Friend WithEvents NoticeFooterLabel As System.Windows.Forms.Label
     Friend WithEvents SearchButton As System.Windows.Forms.Button
-    Friend WithEvents SearchBox As System.Windows.Forms.TextBox
+    Friend SearchBox As System.Windows.Forms.TextBox
     Friend WithEvents SearchLabel As System.Windows.Forms.Label
     Friend WithEvents ConfirmButton As System.Windows.Forms.Button
 End Class
