@@ -5,7 +5,7 @@ Public Class SqlServerTests
 
     Private Shared Function NewServer() As Global.ZENNENO.DBClass
         Dim db As New Global.ZENNENO.DBClass
-        db.SetServer("sa", "", "<database>", "127.0.0.1", 1433)
+        db.SetServer("127.0.0.1", "<database>", "sa", "", 1433)
         Return db
     End Function
 

@@ -30,7 +30,7 @@ Module ServerRegistry
         End If
         ' UserName and Password are passed on from GlobalState unchanged, so they must already be
         ' set before this call.
-        Server15.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
+        Server15.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerTwo()
         GlobalState.ServerPort = 1433
@@ -40,7 +40,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334524)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server16.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
+        Server16.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerThree()
         GlobalState.ServerPort = 1433
@@ -50,7 +50,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334622)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server13.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
+        Server13.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerFour()
         GlobalState.ServerPort = 1433
@@ -60,7 +60,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334720)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server12.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
+        Server12.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerFive()
         GlobalState.ServerPort = 1433
@@ -70,7 +70,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334818)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server14.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
+        Server14.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerSix()
         GlobalState.ServerPort = 1433
@@ -80,7 +80,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1334916)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server17.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
+        Server17.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
     End Sub
     Sub ConfigureServerSeven()
         GlobalState.ServerPort = 1433
@@ -90,7 +90,7 @@ Module ServerRegistry
         If File.Exists(StringTable.StringTable.GetResourceString(1335014)) = True Then
             GlobalState.ServerPort = 5606
         End If
-        Server18.SetServer(GlobalState.UserName, GlobalState.Password, GlobalState.DatabaseName, GlobalState.ServerHost, GlobalState.ServerPort)
+        Server18.SetServer(GlobalState.ServerHost, GlobalState.DatabaseName, GlobalState.UserName, GlobalState.Password, GlobalState.ServerPort)
     End Sub
 #Region "Database cau hinh"
     ' Thong tin DB van hanh 

@@ -33,7 +33,7 @@ Module ServerSetup
                                     DataAccess2.ServerRegistry.Server17, DataAccess2.ServerRegistry.Server18, DataAccess2.ServerRegistry.Server19, DataAccess2.ServerRegistry.Server20,
                                     DataAccess2.ServerRegistry.Server21, DataAccess2.ServerRegistry.Server22, DataAccess2.ServerRegistry.Server23, DataAccess2.ServerRegistry.Server24}
         For Each server As ZENNENO.DBClass In servers
-            server.SetServer(Setting("DatabaseUser", "app"), Setting("DatabasePassword", "app"), Setting("DatabaseName", "delivery"), DatabaseHost(), DatabasePort())
+            server.SetServer(DatabaseHost(), Setting("DatabaseName", "delivery"), Setting("DatabaseUser", "app"), Setting("DatabasePassword", "app"), DatabasePort())
         Next
     End Sub
 

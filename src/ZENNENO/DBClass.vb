@@ -99,7 +99,7 @@ Public Class DBClass
     '   更新日期:2010/6/27
     '   2010/6/27:修改参数的默认值
     '----------------------------------------------------------------------------------------
-    Public Sub SetServer(ByVal sUserID As String, ByVal sPassword As String, ByVal sDBName As String, ByVal sServerIp As String, Optional ByVal iServerPort As Integer = 1433)
+    Public Sub SetServer(ByVal sServerIp As String, ByVal sDBName As String, ByVal sUserID As String, ByVal sPassword As String, Optional ByVal iServerPort As Integer = 1433)
 
         If sUserID.Trim = "" Then
             Dim l_objUserID As Object = "UID=<user-id>;"
