@@ -185,7 +185,7 @@ Module GlobalState
     ''' </summary>
     Public CurrentUser  As String
     Public SectionFee  As Long
-    Public m_SelectItem_Column  As Long
+    Public LongValue20  As Long
     Public SelectedStoreCode  As Long
     Public ConStr_mssql_db  As String
     Public DispatchPermission  As Integer
@@ -652,7 +652,7 @@ Module GlobalState
 
     Public eighthSetting  As Integer = 1
     Public ExtraPayAmount  As Integer = 0
-    Public chk_report_SelectedItem  As Boolean = False
+    Public Flag58  As Boolean = False
     Public int_대리점_가맹아이디  As Long = 0
     Public SalesPersonFound  As Boolean = False
 
@@ -944,7 +944,7 @@ Module GlobalState
     Public str센터코드 As String = ""
     Public ServerIP As String = ""
     Public NewBillingText As String = ""
-    Public gr_gijunshi As String = ""
+    Public gr_gijunshi As Integer = 0
     Public LocationText1 As String = ""
     Public LocationText2 As String = ""
     Public ExtraText2 As String = ""
@@ -2625,5 +2625,119 @@ Module GlobalState
     Public UsageField8 As String = ""
     Public UsageField9 As String = ""
     Public UsageField10 As String = ""
+    Public g_i지점ID As Integer = 0
+    Public bql As String = ""
+    Public gVs200TypeChk As Integer = 0
+    Public g_선택된갯수 As Integer = 0
+    Public g_대표노드신규전송 As Integer = 0
+    Public gb_대표기사 As Integer = 0
+    Public gb_PW As String = ""
+    Public gb_대표노드 As Boolean = False
+    Public g_대표노드암호 As String = ""
+    Public g_대리점노드암호 As String = ""
+    Public g_차단암호 As String = ""
+    Public g_대표코드 As String = ""
+    Public g_자동작동신규 As Integer = 0
+    Public g서버포트번호 As Integer = 0
+    Public g_추가조건사용 As Boolean = False
+    Public g_추가조건 As String = ""
+    Public gstrUsing_Centers_GisaBoard As String = ""
+    Public gCoopMode As Boolean = False
+    Public gintAuthorizationCode As Long = 0
+    Public g_기사목록순번설정 As Integer = 0
+    Public g_기사배달시간변경됨 As Boolean = False
+    Public g_상점충전사용 As Integer = 0
+    Public g_로그인암호저장사용여부 As Integer = 0
+    Public g_DB_포트번호 As Integer = 0
+    Public g_DB_IP주소 As String = ""
+    Public g_DB_PWD As String = ""
+    Public g_DB_SCHEME As String = ""
+    Public g_DB_CurrentDataBase As String = ""
+    Public gF_대리점위치지정 As Boolean = False
+    Public 진행상황 As String = ""
+    Public g_int As Integer = 0
+    Public g_SUBUSE As Boolean = False
+    Public g_ID_SIL_AUTH As Boolean = False
+    Public G_sSecurityPassword As String = ""
+    Public G_b본사여부 As Boolean = False
+    Public G_i업무수준 As Integer = 0
+    Public G_이용약관_선택항목 As Integer = 0
+    Public gc_str_Msg_Manager_Cd As String = ""
+    ''' <summary>
+    ''' Names that frm_도착시간변경 and Frm_구역요금_변경 read and write for the values their callers pass
+    ''' under other names: one value each.
+    ''' </summary>
+    Public Property 원래시간Min As Integer
+        Get
+            Return gr_gijunshi
+        End Get
+        Set(ByVal value As Integer)
+            gr_gijunshi = value
+        End Set
+    End Property
+    Public Property 조절시간Min As Integer
+        Get
+            Return gr_OKNo
+        End Get
+        Set(ByVal value As Integer)
+            gr_OKNo = value
+        End Set
+    End Property
+    Public Property 도착예정시간 As Date
+        Get
+            Return gr_BaseTime
+        End Get
+        Set(ByVal value As Date)
+            gr_BaseTime = value
+        End Set
+    End Property
+    Public Property 변경된도착시간확인 As Boolean
+        Get
+            Return check_JACHA
+        End Get
+        Set(ByVal value As Boolean)
+            check_JACHA = value
+        End Set
+    End Property
+    Public Property g금액설정구역 As Long
+        Get
+            Return SelectedZoneNo
+        End Get
+        Set(ByVal value As Long)
+            SelectedZoneNo = value
+        End Set
+    End Property
+    Public Property g금액설정금액 As Long
+        Get
+            Return SelectedFare
+        End Get
+        Set(ByVal value As Long)
+            SelectedFare = value
+        End Set
+    End Property
+    Public Property g금액설정선택 As Boolean
+        Get
+            Return PolygonModified
+        End Get
+        Set(ByVal value As Boolean)
+            PolygonModified = value
+        End Set
+    End Property
+    Public Property m_SelectItem_Column As Long
+        Get
+            Return SelectedFare
+        End Get
+        Set(ByVal value As Long)
+            SelectedFare = value
+        End Set
+    End Property
+    Public Property chk_report_SelectedItem As Boolean
+        Get
+            Return PolygonModified
+        End Get
+        Set(ByVal value As Boolean)
+            PolygonModified = value
+        End Set
+    End Property
 End Module
 End Namespace
