@@ -12,6 +12,14 @@ Namespace My
                 End Get
             End Property
 
+            ' Store management's address-coordinate search (frm_0_0_상점관리A): the store location
+            ' form is the one whose 시작 takes a store's latitude, longitude and address.
+            Public ReadOnly Property frm_주소좌표검색 As Global.ZENNENO.frm_0_설정_상점위치지정
+                Get
+                    Return Me.frm_0_설정_상점위치지정
+                End Get
+            End Property
+
         End Class
     End Module
 
@@ -31,6 +39,20 @@ Namespace ZENNENO
         Friend ReadOnly Property frm_지연시간설정 As Frm_0_설정_지연시간설정
             Get
                 Return My.Forms.Frm_0_설정_지연시간설정
+            End Get
+        End Property
+
+        ' The main screen's menu: the agency's per-user menu permissions behind the admin password.
+        Friend ReadOnly Property Frm_관리자메뉴설정 As FRM_0_설정_대리점권한설정
+            Get
+                Return My.Forms.FRM_0_설정_대리점권한설정
+            End Get
+        End Property
+
+        ' The main screen's menu: registering agencies under a branch.
+        Friend ReadOnly Property Frm_1_0_2_대리점등록 As FRM_0_설정_지사대리점등록
+            Get
+                Return My.Forms.FRM_0_설정_지사대리점등록
             End Get
         End Property
 

@@ -52,6 +52,13 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         Return ChartPanel
     End Function
 
+    ' The same panel under the name the main screen's overlay toggle moves it by.
+    Friend ReadOnly Property PictureBox3 As Panel
+        Get
+            Return ChartPanel
+        End Get
+    End Property
+
     ' The filtered copy of the region list is the three-column grid beside it in the map panel.
     Private ReadOnly Property FilteredRegionGrid As DataGridView
         Get
