@@ -20,6 +20,14 @@ Namespace My
                 End Get
             End Property
 
+            ' The store distance-rate screen's preview (frm_5_상점_거리요금제설정2020): the form that shows
+            ' the section-rate settings (start distance, last distance, fee) for viewing.
+            Public ReadOnly Property frmPreview_View_20160729 As Global.ZENNENO.frm_0_통계_구간요금설정보기
+                Get
+                    Return Me.frm_0_통계_구간요금설정보기
+                End Get
+            End Property
+
         End Class
     End Module
 
