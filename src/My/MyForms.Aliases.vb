@@ -64,6 +64,13 @@ Namespace ZENNENO
             End Get
         End Property
 
+        ' The main screen's agency settings: the branch's per-agency view and one-touch settings.
+        Friend ReadOnly Property frm_대리점_설정 As Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
+            Get
+                Return My.Forms.Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
+            End Get
+        End Property
+
     End Module
 
 End Namespace
