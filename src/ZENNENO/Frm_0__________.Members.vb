@@ -7,10 +7,10 @@ Partial Public Class Frm_0_설정_지연시간설정
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
     Friend WithEvents OkButton As System.Windows.Forms.Button
     Friend WithEvents ResetButton As System.Windows.Forms.Button
-    Friend WithEvents HelpButton As System.Windows.Forms.Button
+    Friend Shadows WithEvents HelpButton As System.Windows.Forms.Button
     Friend WithEvents DelayValueInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents ApplyButton As System.Windows.Forms.Button
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
     Friend WithEvents DelayLabel2 As System.Windows.Forms.Label
     Friend WithEvents DelayOption01 As System.Windows.Forms.PictureBox
     Friend WithEvents PlayPicture As System.Windows.Forms.PictureBox

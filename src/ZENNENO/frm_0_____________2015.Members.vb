@@ -12,7 +12,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     Friend WithEvents refreshButton As System.Windows.Forms.Button
     Friend WithEvents closeButton As System.Windows.Forms.Button
     Friend WithEvents searchBox As System.Windows.Forms.TextBox
-    Friend WithEvents helpButton As System.Windows.Forms.Button
+    Friend Shadows WithEvents helpButton As System.Windows.Forms.Button
     Friend WithEvents nameBox As System.Windows.Forms.TextBox
     Friend WithEvents sidePanel As System.Windows.Forms.Panel
     Friend WithEvents helpButton2 As System.Windows.Forms.Button
@@ -30,7 +30,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     Friend WithEvents okButton As System.Windows.Forms.Button
     Friend WithEvents historyGrid As System.Windows.Forms.DataGridView
     Friend WithEvents okButton2 As System.Windows.Forms.Button
-    Friend WithEvents cancelButton As System.Windows.Forms.Button
+    Friend Shadows WithEvents cancelButton As System.Windows.Forms.Button
     Friend WithEvents resetButton As System.Windows.Forms.Button
     Friend WithEvents ratePlanComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents searchButton As System.Windows.Forms.Button
