@@ -10,9 +10,8 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     Private ReadOnly wb2_5_distance_use_pri_plan_20160629 As New WebBrowser
     Private ReadOnly Timer_설정저장 As New Timer
     Private ReadOnly TabPage3_SearchWeb As New Timer
-    Private ReadOnly dgv_거리요금설정 As New DataGridView
     Private ReadOnly dgv_정산예외_지역선택 As New DataGridView
-    Private ReadOnly DongGrid As New DataGridView
+    Private ReadOnly DongGrid As DataGridView = NewGrid("배달가능/지역", "선택")
     Private ReadOnly SectionFeeGrid As New DataGridView
     Private ReadOnly C100_구간별요금제SSPL As New DataGridView
     Private ReadOnly DongRateGrid As New DataGridView
@@ -37,6 +36,22 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     Private ReadOnly col_m_상점_배달가능동_순번 As New DataGridViewTextBoxColumn
     Private ReadOnly col_m_상점명 As New DataGridViewTextBoxColumn
     Private ReadOnly col_m_완료 As New DataGridViewTextBoxColumn
+
+    ' The distance-fee grid is the view's distance, fee, range and name grid that no other code names.
+    Private ReadOnly Property dgv_거리요금설정 As DataGridView
+        Get
+            Return srviewS_Cust_Distance
+        End Get
+    End Property
+
+    ' A plain grid with the columns the code reads by name.
+    Private Shared Function NewGrid(ParamArray columnNames() As String) As DataGridView
+        Dim grid As New DataGridView
+        For Each columnName As String In columnNames
+            grid.Columns.Add(columnName, columnName)
+        Next
+        Return grid
+    End Function
 
     ' RateGrid and SearchBox hold no WithEvents (their getters' names are taken by other members), so
     ' their handlers are added here once the view exists.
