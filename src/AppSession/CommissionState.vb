@@ -18,6 +18,27 @@ Module CommissionState
         Dim Rank As Integer
         Dim Category As Integer
         Dim Priority As Integer
+        ' The time-window surcharge flag that RecordLoader.LoadRecord reads as RecordId; the
+        ' order and map screens read it under the names below.
+        Dim RecordId As Integer
+
+        ReadOnly Property TimeSurchargeFlag As Integer
+            Get
+                Return RecordId
+            End Get
+        End Property
+
+        ReadOnly Property UseLateNightSurcharge As Integer
+            Get
+                Return RecordId
+            End Get
+        End Property
+
+        ReadOnly Property TimeWindowEnabled As Integer
+            Get
+                Return RecordId
+            End Get
+        End Property
     End Structure
 
     Public TierOneCount As Integer = 0

@@ -31,6 +31,8 @@ Partial Module ContentFetcher
                 If LookupPrimary(sMatchName, sTeam1, sTeam2) Then Return True
             Case LookupMode.SecondaryOnly
                 If LookupSecondary(sMatchName, sTeam1, sTeam2) Then Return True
+            Case LookupMode.Address, LookupMode.LastDongName, LookupMode.Building, LookupMode.Msg닫기
+                Return SplitAddress(sMatchName, mode, sTeam1, sTeam2)
         End Select
         Return False
     End Function
@@ -726,11 +728,89 @@ Partial Module ContentFetcher
     ''' The names give which sources are tried and in what order. TryLookupByMode stops at the first
     ''' source that parses successfully.
     ''' </summary>
+    ''' <summary>
+    ''' The address modes split a Korean address at its district word, the last word that ends in
+    ''' 동, 읍, 면, 리 or 가 (읍 or 면 only for Msg닫기). Address and LastDongName give that word and
+    ''' the rest after it (the lot number); Building gives the words after the lot number (the
+    ''' building) and the address up to the lot number; Msg닫기 gives the address up to the 읍/면
+    ''' word and the rest after it. Without such a word both are "" and the answer is False.
+    ''' </summary>
+    Private Function SplitAddress(ByVal address As String, ByVal mode As LookupMode, ByRef first As String, ByRef second As String) As Boolean
+        Dim words As String() = address.Trim().Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+        Dim endings As String = If(mode = LookupMode.Msg닫기, "읍면", "동읍면리가")
+        first = ""
+        second = ""
+        For i As Integer = words.Length - 1 To 0 Step -1
+            If words(i).Length > 1 AndAlso endings.Contains(words(i).Substring(words(i).Length - 1)) Then
+                Select Case mode
+                    Case LookupMode.Msg닫기
+                        first = String.Join(" ", words, 0, i + 1)
+                        second = String.Join(" ", words, i + 1, words.Length - i - 1)
+                    Case LookupMode.Building
+                        Dim lotEnd As Integer = Math.Min(i + 2, words.Length)
+                        first = String.Join(" ", words, lotEnd, words.Length - lotEnd)
+                        second = String.Join(" ", words, 0, lotEnd)
+                    Case Else
+                        first = words(i)
+                        second = String.Join(" ", words, i + 1, words.Length - i - 1)
+                End Select
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' The address service that the screens ask under the names below: the search text (first
+    ''' argument) or a position (fifth and sixth, longitude and latitude) goes to the service that
+    ''' the AddressServiceUrl setting names, and its answer comes back as text for ExtractValue.
+    ''' Without that setting, or when the service does not answer, the answer is "".
+    ''' </summary>
+    Public Function QueryLookupService(ByVal query As String, ByVal option1 As String, ByVal option2 As String, ByVal option3 As String,
+                                       ByVal x As String, ByVal y As String, ByVal option4 As String) As String
+        Dim baseUrl As String = System.Configuration.ConfigurationManager.AppSettings("AddressServiceUrl")
+        If baseUrl Is Nothing OrElse baseUrl = "" Then Return ""
+        Return FetchString(baseUrl & "?query=" & HttpUtility.UrlEncode(query) & "&x=" & HttpUtility.UrlEncode(x) & "&y=" & HttpUtility.UrlEncode(y) &
+                           "&o1=" & HttpUtility.UrlEncode(option1) & "&o2=" & HttpUtility.UrlEncode(option2) & "&o3=" & HttpUtility.UrlEncode(option3) & "&o4=" & HttpUtility.UrlEncode(option4))
+    End Function
+
+    Public Function SearchAddress(ByVal query As String, ByVal option1 As String, ByVal option2 As String, ByVal option3 As String, ByVal x As String, ByVal y As String, ByVal option4 As String) As String
+        Return QueryLookupService(query, option1, option2, option3, x, y, option4)
+    End Function
+
+    Public Function FindAddress(ByVal query As String, ByVal option1 As String, ByVal option2 As String, ByVal option3 As String, ByVal x As String, ByVal y As String, ByVal option4 As String) As String
+        Return QueryLookupService(query, option1, option2, option3, x, y, option4)
+    End Function
+
+    Public Function GetAddressInfo(ByVal query As String, ByVal option1 As String, ByVal option2 As String, ByVal option3 As String, ByVal x As String, ByVal y As String, ByVal option4 As String) As String
+        Return QueryLookupService(query, option1, option2, option3, x, y, option4)
+    End Function
+
+    Public Function QkrPostNoReturn(ByVal query As String, ByVal option1 As String, ByVal option2 As String, ByVal option3 As String, ByVal x As String, ByVal y As String, ByVal option4 As String) As String
+        Return QueryLookupService(query, option1, option2, option3, x, y, option4)
+    End Function
+
+    Public Function FetchCoordinates(ByVal query As String, ByVal option1 As String, ByVal option2 As String, ByVal option3 As String, ByVal x As String, ByVal y As String, ByVal option4 As String) As String
+        Return QueryLookupService(query, option1, option2, option3, x, y, option4)
+    End Function
+
+    Public Function Get_XY_좌표(ByVal query As String, ByVal option1 As String, ByVal option2 As String, ByVal option3 As String, ByVal x As String, ByVal y As String, ByVal option4 As String) As String
+        Return QueryLookupService(query, option1, option2, option3, x, y, option4)
+    End Function
+
+    Public Function GMap위치값가지고주소변환(ByVal query As String, ByVal option1 As String, ByVal option2 As String, ByVal option3 As String, ByVal x As String, ByVal y As String, ByVal option4 As String) As String
+        Return QueryLookupService(query, option1, option2, option3, x, y, option4)
+    End Function
+
     Public Enum LookupMode
         BothPrimaryFirst = 0
         BothSecondaryFirst = 1
         PrimaryOnly = 2
         SecondaryOnly = 3
+        Address = 4
+        LastDongName = 5
+        Building = 6
+        Msg닫기 = 7
     End Enum
 
 End Module

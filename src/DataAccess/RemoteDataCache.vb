@@ -280,7 +280,7 @@ Module RemoteDataCache
         End If
     End Function
 
-    Public Function QuerySearchService(ByVal query As String, ByVal firstPoint As String, ByVal secondPoint As String, ByVal limit As Integer) As String
+    Public Function SearchNearbyPlaces(ByVal query As String, ByVal firstPoint As String, ByVal secondPoint As String, ByVal limit As Integer) As String
 
         Dim formatted As String = ""
         Dim mode As String = ""

@@ -152,7 +152,7 @@ Partial Module ImageSwitcher
         End Select
     End Sub
 
-    Public Sub SetSubmenuImage(ByVal e As PictureBox)
+    Public Sub call_위로이동선택중지(ByVal e As PictureBox)
         Select Case e.Name
             Case StringTable.StringTable.GetResourceString(1325040)
                 e.Image = frm_버턴모음.imgTab19.Image

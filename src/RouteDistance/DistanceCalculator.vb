@@ -521,6 +521,11 @@ Namespace RouteDistance
             MeasureByAirLine = 0
             MeasureBySPG = 1
             MeasureByCh = 2
+            ' The names the order and map screens use: the straight line, the route asked over
+            ' HTTP, and the road distance read from the map page.
+            Straight = MeasureByAirLine
+            Route = MeasureBySPG
+            Road = MeasureByCh
 
         End Enum
 
@@ -549,6 +554,15 @@ Namespace RouteDistance
                 Return distance
             End If
             Return 0
+        End Function
+
+        ' The screens ask GetDistance under these names.
+        Function HaversineDistance(lat1 As Double, lng1 As Double, lat2 As Double, lng2 As Double, method As DistanceMethod) As Double
+            Return GetDistance(lat1, lng1, lat2, lng2, method)
+        End Function
+
+        Function 거리계산_WPV_x_y_x1_y1해옴(lat1 As Double, lng1 As Double, lat2 As Double, lng2 As Double, method As DistanceMethod) As Double
+            Return GetDistance(lat1, lng1, lat2, lng2, method)
         End Function
 
     End Module

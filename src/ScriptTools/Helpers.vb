@@ -1432,5 +1432,21 @@ Module Helpers
 
     End Function
 
+    ' Copies a file to the destination, making its folder; False when the file cannot be copied.
+    Public Function CopyFile(ByVal sourcePath As String, ByVal destinationPath As String) As Boolean
+        Try
+            Dim folder As String = Path.GetDirectoryName(destinationPath)
+            If folder <> "" Then Directory.CreateDirectory(folder)
+            File.Copy(sourcePath, destinationPath, True)
+        Catch ex As Exception
+            Return False
+        End Try
+        Return True
+    End Function
+
+    Public Function 공통파일복사(ByVal sourcePath As String, ByVal destinationPath As String) As Boolean
+        Return CopyFile(sourcePath, destinationPath)
+    End Function
+
 End Module
 End Namespace

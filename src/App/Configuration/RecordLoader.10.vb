@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 Namespace App.Configuration
-Module RecordLoader
+Partial Module RecordLoader
 
     Public Sub ParseStoredLong(ByRef value As Long, ByVal statusId As String)
         Dim reader As SqlDataReader = Nothing

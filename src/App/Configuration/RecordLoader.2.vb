@@ -1,5 +1,5 @@
 Namespace App.Configuration
-Module RecordLoader
+Partial Module RecordLoader
     Public Sub BuildSearchCriteria(ByRef sWhere As String, ByVal sTextSearch As String, ByVal sFieldSearch As String, ByVal sCurrentBrand As String)
         Select Case AppGlobals.GlobalState.DatabaseMode
             Case StringTable.StringTable.GetResourceString(1340468)
@@ -33,7 +33,7 @@ Module RecordLoader
                 sWhere = StringTable.StringTable.GetResourceString(1341046) & sCurrentBrand & StringTable.StringTable.GetResourceString(1341072)
         End Select
     End Sub
-    Public Sub FillComboFromQuery(ByRef sender As System.Windows.Forms.ComboBox, ByVal sWhere As String)
+    Public Sub FillComboFromRegionQuery(ByRef sender As System.Windows.Forms.ComboBox, ByVal sWhere As String)
         Dim rs As System.Data.SqlClient.SqlDataReader = Nothing
         Dim myConnect As New System.Data.SqlClient.SqlConnection
         Dim nRecordCount As Integer = 0

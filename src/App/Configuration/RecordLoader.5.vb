@@ -91,7 +91,7 @@ Namespace App.Configuration
             FileClose(1)
         End Sub
 
-        Public Sub UpdateStatusRecord(ByVal firstText As String, ByVal secondText As String, ByVal firstNumber As Integer, ByVal secondNumber As Integer)
+        Public Sub RecordFirstLogin(ByVal firstText As String, ByVal secondText As String, ByVal firstNumber As Integer, ByVal secondNumber As Integer)
             SqlText = StringTable.StringTable.GetResourceString(1348530) & firstNumber & StringTable.StringTable.GetResourceString(1348590) & secondNumber & StringTable.StringTable.GetResourceString(1348620)
             SqlText = SqlText & StringTable.StringTable.GetResourceString(1348628) & firstText & StringTable.StringTable.GetResourceString(1348672) & secondText & StringTable.StringTable.GetResourceString(1348702)
             If ExecuteSQL(SqlText) = -1 Then Exit Sub

@@ -232,7 +232,7 @@ Partial Module RecordLoader
         End If
     End Sub
 
-    Public Sub ReadRecord(firstKey As String, secondKey As String, ByRef recordId As Integer, ByRef recordText As String)
+    Public Sub LoadStoreLinkInfo(firstKey As String, secondKey As String, ByRef recordId As Integer, ByRef recordText As String)
         Dim TheConnection As New SqlConnection
         Dim TheDatareader As SqlDataReader = Nothing
         recordId = 0

@@ -168,7 +168,7 @@ Partial Module RecordLoader
 
     End Sub
 
-    Sub SaveStatusRecord()
+    Sub StopSharing()
         Dim mDateText As String = ServerRegistry.Server01.GetSqlDateTime
         AppGlobals.GlobalState.UpdateSql = ""
 

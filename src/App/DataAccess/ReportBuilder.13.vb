@@ -4,10 +4,6 @@ Imports NumberInputControl
 Namespace App.DataAccess
 Partial Module ReportBuilder
 
-    ''' <summary>
-    ''' Parallel arrays filled by LoadRecords. The same index refers to the same row in each.
-    ''' </summary>
-    Public Details() As String
 
 
 
@@ -123,7 +119,7 @@ Partial Module ReportBuilder
             Codes(I) = ""
             ReportSources(I) = ""
             Categories(I) = ""
-            Details(I) = ""
+            TargetCodes(I) = ""
             Flags(I) = ""
             ReportTimestamps(I) = 0
             Offsets(I) = 0
@@ -161,7 +157,7 @@ Partial Module ReportBuilder
                 Codes(QueuedCount) = dr(StringTable.StringTable.GetResourceString(130446))
                 ReportSources(QueuedCount) = dr(StringTable.StringTable.GetResourceString(130458))
                 Categories(QueuedCount) = dr(StringTable.StringTable.GetResourceString(130470))
-                Details(QueuedCount) = dr(StringTable.StringTable.GetResourceString(130478))
+                TargetCodes(QueuedCount) = dr(StringTable.StringTable.GetResourceString(130478))
                 ReportTimestamps(QueuedCount) = Val(CStr(StringTable.StringTable.GetResourceString(130492)) & dr(StringTable.StringTable.GetResourceString(130498)))
                 Offsets(QueuedCount) = Val(CStr(StringTable.StringTable.GetResourceString(130510)) & dr(StringTable.StringTable.GetResourceString(130516)))
                 Flags(QueuedCount) = dr(StringTable.StringTable.GetResourceString(130530))

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Namespace App.DataAccess
-Module ReportBuilder
+Partial Module ReportBuilder
 
 	Public Sub ExecuteAndCountRows(ByVal recordId As Long, ByVal mode As String, ByVal itemId As Long, ByVal typeCode As String, ByVal statusCode As String, ByVal visitCode As String, ByVal changeCode As String, ByVal firstValue As Long, ByVal secondValue As Long, _
 		ByVal reserved As Long, ByRef sqlText As String, ByRef rowCount As Integer)

@@ -5,7 +5,7 @@ Namespace App.DataAccess
 ''' Builds one text block from fixed text fragments and the caller's values. The result lives in
 ''' shared application state, so a later call replaces it.
 ''' </summary>
-Module ReportBuilder
+Partial Module ReportBuilder
 
     ''' <summary>
     ''' The text is built in GlobalState.ReportBuffer and copied to strXml only after the last

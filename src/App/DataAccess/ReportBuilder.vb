@@ -9,14 +9,14 @@ Partial Module ReportBuilder
     Public Codes(50) As String
     Public ReportSources(50) As String
     Public Categories(50) As String
-    Public Descriptions(50) As String
+    Public TargetCodes(50) As String
     Public ReportTimestamps(50) As Long
     Public Offsets(50) As Long
     Public Flags(50) As String
     Public QueuedCount As Integer = 0
     Public FailedCount As Integer = 0
     Public ItemName As String = ""
-    Public ItemCount As Integer = 0
+    Public HeadOfficeFlag As Integer = 0
     Public Category As String = ""
     Public Priority As Integer = 0
     Public ItemTotal As Integer = 0
@@ -28,6 +28,46 @@ Partial Module ReportBuilder
     Private _slotOffset As Integer = 0
     Private _message As String = ""
     Private _lastReportTick As Long = 0
+    ' The status that ReadSingleValue looks for in CONFIRMFR; no file sets it.
+    Private gSTRecACK As String = ""
+
+    ' The head-office (distributor) flag: a special login sets it to 1, and with Category it makes
+    ' the screens list the distributor's agencies. The screens set and read it under these names.
+    Public Property BranchMode As Integer
+        Get
+            Return HeadOfficeFlag
+        End Get
+        Set(ByVal value As Integer)
+            HeadOfficeFlag = value
+        End Set
+    End Property
+
+    Public Property ServerMode As Integer
+        Get
+            Return HeadOfficeFlag
+        End Get
+        Set(ByVal value As Integer)
+            HeadOfficeFlag = value
+        End Set
+    End Property
+
+    Public ReadOnly Property CategoryMode As Integer
+        Get
+            Return HeadOfficeFlag
+        End Get
+    End Property
+
+    Public ReadOnly Property FuelSupportFlag As Integer
+        Get
+            Return HeadOfficeFlag
+        End Get
+    End Property
+
+    Public ReadOnly Property PermissionLevel As Integer
+        Get
+            Return HeadOfficeFlag
+        End Get
+    End Property
 
     Public Sub TryReadReport(value As String, ByRef success As Boolean, ByRef message As String, ByRef remark As String)
     End Sub
