@@ -117,7 +117,7 @@ Loop_Start2:
     ''' </summary>
     Public Sub 시작(ByRef s위도Ret As String, ByRef s경도Ret As String, ByRef s주소참조 As String)
 
-        GlobalState.LocationConfirmed = False
+        GlobalState.확인_상점위치_신규입력_GPS좌표_변경 = False
         Me.txtAddress.Text = Trim(s주소참조)
 
         saLatRet = MAPCoordinate520(s위도Ret)
@@ -176,19 +176,19 @@ Loop_Start2:
     Private Sub btnSavePosition_Click(sender As Object, e As EventArgs) Handles btnSavePosition.Click
         If Me.txtAddress.Text = "" Then
             MsgBox("재차 검색 후 위치를 지정하십시오.", vbCritical)
-            GlobalState.LocationConfirmed = False
+            GlobalState.확인_상점위치_신규입력_GPS좌표_변경 = False
             Exit Sub
         End If
 
-        GlobalState.LocationConfirmed = True
+        GlobalState.확인_상점위치_신규입력_GPS좌표_변경 = True
 
-        ' The shared settings are written only when a coordinate exists. LocationConfirmed is set
+        ' The shared settings are written only when a coordinate exists. The confirmation is set
         ' either way.
         If saLatRet <> "" Then
-            GlobalState.SelectedLatitude = saLatRet
-            GlobalState.SelectedLongitude = saLngRet
+            GlobalState.위도좌표 = saLatRet
+            GlobalState.경도좌표 = saLngRet
             sSearchAddress = Me.txtAddress.Text
-            GlobalState.SelectedAddress = sSearchAddress
+            GlobalState.건물주소 = sSearchAddress
         End If
         Me.Close()
     End Sub
@@ -196,13 +196,13 @@ Loop_Start2:
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         ' 네비로 지정 안했으면, 취소되는 것으로 구현한다... 기존 좌표가 있다하더라도...
-        GlobalState.LocationConfirmed = False
+        GlobalState.확인_상점위치_신규입력_GPS좌표_변경 = False
 
         saLatRet = ""
         saLngRet = ""
-        GlobalState.SelectedLatitude = ""
-        GlobalState.SelectedLongitude = ""
-        GlobalState.SelectedAddress = ""
+        GlobalState.위도좌표 = ""
+        GlobalState.경도좌표 = ""
+        GlobalState.건물주소 = ""
         Me.Close()
     End Sub
     Private Sub txtAddress_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAddress.KeyDown
