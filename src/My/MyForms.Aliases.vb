@@ -38,6 +38,13 @@ Namespace ZENNENO
     ' The same forms under the bare names the main screen calls them by, as default instances.
     Friend Module FormAliases
 
+        ' The login's last-login record: the auto-upgrade form keeps it in Last.Info.
+        Friend ReadOnly Property LastLoginForm As frmAutoUpgrade1
+            Get
+                Return My.Forms.frmAutoUpgrade1
+            End Get
+        End Property
+
         Friend ReadOnly Property frm_배달불가동설정 As frm_0_설정_상점_배달불가설정_거리요금제설정2020
             Get
                 Return My.Forms.frm_0_설정_상점_배달불가설정_거리요금제설정2020
