@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Public Class frm_1_메세지전송_240924
     Inherits System.Windows.Forms.Form
 
@@ -25,7 +25,6 @@ Partial Public Class frm_1_메세지전송_240924
     Friend WithEvents CourierPhoneColumn As DataGridViewTextBoxColumn
     Friend WithEvents StatusColumn As DataGridViewTextBoxColumn
     Friend WithEvents PinColumn As DataGridViewCheckBoxColumn
-    Friend WithEvents SendButton As Button
     Friend WithEvents StarColumn As DataGridViewCheckBoxColumn
     Friend WithEvents RecipientColumn As DataGridViewTextBoxColumn
     Friend WithEvents GroupColumn As DataGridViewTextBoxColumn
@@ -33,10 +32,7 @@ Partial Public Class frm_1_메세지전송_240924
     Friend WithEvents SizeColumn As DataGridViewTextBoxColumn
     Friend WithEvents LabelColumn As DataGridViewTextBoxColumn
     Friend WithEvents FlagColumn As DataGridViewCheckBoxColumn
-    Friend WithEvents StatusLabel As Label
-    Friend WithEvents CountLabel As Label
     Friend WithEvents RefreshTimer As Timer
-    Friend WithEvents ContactGrid As DataGridView
     Friend WithEvents TitleColumn As DataGridViewTextBoxColumn
     Friend WithEvents DateColumn As DataGridViewTextBoxColumn
     Friend WithEvents UserColumn As DataGridViewTextBoxColumn

@@ -1,4 +1,4 @@
-Namespace DealerManagement
+Namespace ZENNENO
 Partial Class frm_1_메세지전송_240924
     Inherits System.Windows.Forms.Form
 

@@ -148,7 +148,7 @@ Public Class Frm_04_통계_대리점기간별내역
 
     End Sub
 
-    Private Sub txt_상점_상점검색_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txt_상점_상점검색_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_상점_상점검색.KeyDown
         상점_검색_gbn = sender.Text
         검색어_더이상입력없음 = False '쓰레드 성격으로 처리위해 반드시 필요
         ' Stopping before starting restarts the full 1000 ms interval, so the tick fires only

@@ -173,7 +173,7 @@ Public Class frm_7_기사위치확인
         End If
 
     End Sub
-    Private Sub dbg기사명_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dbg기사명_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg기사명.CellDoubleClick
         s표시기사 = Me.dbg기사명.CurrentRow.Cells("기사").Value.ToString
         g화면size조정 = 2
         Call 화면size변경()
@@ -183,7 +183,7 @@ Public Class frm_7_기사위치확인
     Private Sub dbg기사명_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
     End Sub
 
-    Private Sub dbg기사명_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dbg기사명_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dbg기사명.DoubleClick
         s표시기사 = Me.dbg기사명.CurrentRow.Cells("기사").Value.ToString
         g화면size조정 = 2
         Call 화면size변경()
@@ -192,7 +192,7 @@ Public Class frm_7_기사위치확인
     Private Sub dbg기사명_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
     End Sub
 
-    Private Sub dbg기사명_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dbg기사명_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg기사명.CellContentDoubleClick
         s표시기사 = Me.dbg기사명.CurrentRow.Cells("기사").Value.ToString
         g화면size조정 = 2
         Call 화면size변경()
@@ -226,11 +226,11 @@ Public Class frm_7_기사위치확인
 
     End Sub
 
-    Private Sub dbg표시하기_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dbg표시하기_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg표시하기.CellClick
         Me.Panel1.Visible = False
     End Sub
 
-    Private Sub dbg기사명_CellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub dbg기사명_CellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg기사명.CellMouseDown
         Dim iy As Integer
         On Error Resume Next
         iy = Val("" & dbg기사명.Rows(e.RowIndex).Cells("건수").Value.ToString)

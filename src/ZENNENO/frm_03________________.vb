@@ -175,7 +175,7 @@ Public Class Frm_03_통계_상점기간별부가세합계내역
     ''' <summary>
     ''' Restarting the 1000 ms timer means it fires one second after the last key.
     ''' </summary>
-    Private Sub SearchInput_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub SearchInput_KeyDown(sender As Object, e As KeyEventArgs) Handles StoreSearchBox.KeyDown
         typedText = sender.Text
         keyIdle = False
         KeyInputTimer.Stop()

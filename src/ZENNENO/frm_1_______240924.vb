@@ -223,6 +223,7 @@ Partial Public Class frm_1_메세지전송_240924
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        WireHandlers()
     End Sub
 End Class
 End Namespace
