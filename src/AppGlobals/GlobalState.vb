@@ -1143,7 +1143,6 @@ Module GlobalState
     Public gb_Level_Is_Ok As Integer = 0
     Public BlockMasterAdmin As Integer = 0
     Public 기사인증여부 As Integer = 0
-    Public RenameConfirmed As Boolean = False
     Public MqttBrokerHost As String = ""
     Public ReceiptNumber As String = ""
     Public NewReceiptNumber As String = ""
@@ -1325,7 +1324,6 @@ Module GlobalState
     Public MyDongNumb As String = ""
     Public InstanceName As String = ""
     Public 결제금액 As Integer = 0
-    Public G_기사_변경여부 As Boolean = False
     Public PendingCommand As String = ""
     Public WatchCount As Integer = 0
     Public AssignableCount As Integer = 0
@@ -1474,7 +1472,6 @@ Module GlobalState
     Public Stk231Qty As Integer = 0
     Public RecordCategory As String = ""
     Public UserMode As String = ""
-    Public settingsLoaded As Integer = 0
     Public loadStep As Integer = 0
     Public loadMessage As String = ""
     Public settingNumber03 As Integer = 0
@@ -1723,7 +1720,6 @@ Module GlobalState
     Public ProgramMode As Integer = 0
     Public RenameDealerCode As String = ""
     Public RenameDealerName As String = ""
-    Public ApprovalState As Integer = 0
     Public HostNumber As String = ""
     Public BranchOfficeName As String = ""
     Public StatusFlag As Integer = 0
@@ -2117,8 +2113,6 @@ Module GlobalState
     Public P_관제콜선택_콜정보 As String = ""
     Public G_공지전달표시 As Boolean = False
     Public G_NoteNumber As String = ""
-    Public G_프로그램_찾아올_기사_이름 As String = ""
-    Public G_기사_변경옵션 As Integer = 0
     Public G_부가통신_거래처번호 As String = ""
     Public G_환산수량 As Long = 0
     Public G_기사명 As String = ""
@@ -2737,6 +2731,58 @@ Module GlobalState
         End Get
         Set(ByVal value As Boolean)
             PolygonModified = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' The rename dialogs (frm_기사_이름_변경, frm_대리점_이름_변경) and the login's settings read hand their
+    ''' results to the callers under these names: one value each.
+    ''' </summary>
+    Public Property G_기사_변경여부 As Boolean
+        Get
+            Return is_return_Master
+        End Get
+        Set(ByVal value As Boolean)
+            is_return_Master = value
+        End Set
+    End Property
+    Public Property G_기사_변경옵션 As Integer
+        Get
+            Return is_return_Mode
+        End Get
+        Set(ByVal value As Integer)
+            is_return_Mode = value
+        End Set
+    End Property
+    Public Property G_프로그램_찾아올_기사_이름 As String
+        Get
+            Return strWork_Name
+        End Get
+        Set(ByVal value As String)
+            strWork_Name = value
+        End Set
+    End Property
+    Public Property RenameConfirmed As Boolean
+        Get
+            Return NameChanged
+        End Get
+        Set(ByVal value As Boolean)
+            NameChanged = value
+        End Set
+    End Property
+    Public Property ApprovalState As Integer
+        Get
+            Return DealerState
+        End Get
+        Set(ByVal value As Integer)
+            DealerState = value
+        End Set
+    End Property
+    Public Property settingsLoaded As Integer
+        Get
+            Return If(IsConnected, 1, 0)
+        End Get
+        Set(ByVal value As Integer)
+            IsConnected = (value <> 0)
         End Set
     End Property
 End Module
