@@ -1525,8 +1525,6 @@ Module GlobalState
     Public S_택배기사여부 As Integer = 0
     Public 영업시간체크중지 As Boolean = False
     Public RemainingCallCount As Integer = 0
-    Public NoticeUrl As String = ""
-    Public NoticeText As String = ""
     Public AutoSendPending As Boolean = False
     Public G_로그인_센터ID As String = ""
     Public G_로그인_지역코드 As String = ""
@@ -2783,6 +2781,25 @@ Module GlobalState
         End Get
         Set(ByVal value As Integer)
             IsConnected = (value <> 0)
+        End Set
+    End Property
+    ''' <summary>
+    ''' The notice-link window (FRM_0_Url공지전달) reads the link and title that the main screen hands it.
+    ''' </summary>
+    Public Property NoticeUrl As String
+        Get
+            Return U_Msg
+        End Get
+        Set(ByVal value As String)
+            U_Msg = value
+        End Set
+    End Property
+    Public Property NoticeText As String
+        Get
+            Return P_UrlTxt
+        End Get
+        Set(ByVal value As String)
+            P_UrlTxt = value
         End Set
     End Property
 End Module
