@@ -158,9 +158,10 @@ Namespace ZENNENO
                         ' here and 1 for riders, and it is set before ShowDialog.
                         AppSettings.Defaults.WindowWidth = 2
                         AppGlobals.GlobalState.대리점_상점_유저 = True
-                        ' Skipped silently when RetryCount is not 1.
+                        ' When RetryCount is not 1 (no virtual accounts), the plain charging screen opens instead.
                         Frm_가상계좌_상점기사충전하기.ShowDialog()
                     Else
+                        frm_대리점충전하기.ShowDialog()
                     End If
                     Return
                 Case StringTable.StringTable.GetResourceString(804382) '/기사금액충전
@@ -169,6 +170,7 @@ Namespace ZENNENO
                         AppGlobals.GlobalState.대리점_상점_유저 = True
                         Frm_가상계좌_상점기사충전하기.ShowDialog()
                     Else
+                        frm_기사충전하기_2016.ShowDialog()
                     End If
                     Return
                 Case StringTable.StringTable.GetResourceString(804402)

@@ -333,6 +333,7 @@ Partial Public Class frm_0_0대리점관리자용
                         Frm_가상계좌_상점기사충전하기.ShowDialog()
                     Else
                         GlobalState.ChargeDialogOpen = True
+                        frm_대리점충전하기.ShowDialog()
                     End If
                     GlobalState.ChargeDialogOpen = False
                 Else

@@ -1030,5 +1030,41 @@ Partial Public Class frm_0_0대리점관리자용
     Private _surchargeAmount As Long = 0L
     Private 통계쿼리 As String = ""
 
+    ' Run on each activation and after each load (as the store screen's active호출 is): counts the
+    ' activations; the main screen's own loading runs in its load and timer steps.
+    Public Sub active호출()
+        _activationCount = _activationCount + 1
+    End Sub
+
+    ' The column layout of the driver statistics grid (DetailGrid, filled from GetHistoryGrid2 in
+    ' 기사_통계보기_선택_20241114): 0 is the row caption ("합  계"), 11 the driver name (the code
+    ' bands and widens column 11 and reads it as the driver's name), the amounts follow it, and
+    ' the per-call flag and settlement columns stand among the fixed-width columns 86-91.
+    Private Const c거래처_기사명 As Integer = 11
+    Private Const c거래처_배송지수량 As Integer = 12
+    Private Const c거래처_현금매출 As Integer = 13
+    Private Const c거래처_카드매출 As Integer = 14
+    Private Const c거래처_외상매출 As Integer = 15
+    Private Const c거래처_계산서매출 As Integer = 16
+    Private Const c거래처_배송비합계 As Integer = 17
+    Private Const c거래처_VAT대상 As Integer = 18
+    Private Const c거래처_총지급액 As Integer = 19
+    Private Const c거래처_마감금액 As Integer = 20
+    Private Const c거래처_마감남은금액 As Integer = 21
+    Private Const c거래처_매출입금 As Integer = 22
+    Private Const c거래처_수수료 As Integer = 23
+    Private Const c거래처_상하차비 As Integer = 24
+    Private Const c거래처_기타비용 As Integer = 25
+    Private Const c거래처_건별수수료 As Integer = 26
+    Private Const c거래처_주유 As Integer = 27
+    Private Const c거래처_도로통행료 As Integer = 28
+    Private Const c거래처_퀵비용 As Integer = 29
+    Private Const c거래처_포장비용 As Integer = 30
+    Private Const c거래처_보험료 As Integer = 31
+    Private Const c기사통계_건별집계여부 As Integer = 86
+    Private Const c기사통계_누적금액정산 As Integer = 87
+    Private Const c기사통계_정산뒤금액 As Integer = 88
+    Private Const c기사통계_마감전송금액 As Integer = 89
+
 End Class
 End Namespace
