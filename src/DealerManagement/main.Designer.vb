@@ -417,7 +417,7 @@ Partial Class frm_1_메세지전송_240924
         Me.TimeColumn.Visible = False
         'ReadColumn
         Me.ReadColumn.HeaderText = "수신시간2"
-        Me.ReadColumn.Name = "수신시간2"
+        Me.ReadColumn.Name = "F06"
         Me.ReadColumn.Visible = False
         'ChatTab
         Me.ChatTab.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
@@ -597,7 +597,7 @@ Partial Class frm_1_메세지전송_240924
         Me.StatusColumn.Visible = False
         'PinColumn
         Me.PinColumn.HeaderText = "수신시간2"
-        Me.PinColumn.Name = "수신시간21"
+        Me.PinColumn.Name = "F06"
         Me.PinColumn.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.PinColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         Me.PinColumn.Visible = False
@@ -971,7 +971,7 @@ Partial Class frm_1_메세지전송_240924
         Me.LabelColumn.Visible = False
         'FlagColumn
         Me.FlagColumn.HeaderText = "수신시간2"
-        Me.FlagColumn.Name = "수신시간213"
+        Me.FlagColumn.Name = "Tgua8ymA4FR"
         Me.FlagColumn.Visible = False
         'RefreshButton
         Me.RefreshButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
