@@ -437,12 +437,12 @@ Module GlobalState
     Public MessageDialogOpen  As Boolean = False
 
     Public 콜센터용판단_주문접수구분  As Integer = 0
-    Public gVal_입력패스워드  As String = ""
-    Public 사용자암호  As String = ""
+    Public Text107  As String = ""
+    Public Text108  As String = ""
     Public GpsLinkSetting  As Integer = 0
     Public g배정취소1회한_시간_연속발생가능_2025_전체  As Integer = 0
     Public UseNewAddress  As Integer = 0
-    Public EnteredPassword  As String = ""
+    Public Text109  As String = ""
     Public 기사_와이파이사용값  As Integer = 0
 
     Public I_기사관리화면_초단위_배정취소허용초단위구분  As Integer = 0
@@ -522,11 +522,11 @@ Module GlobalState
     Public LocationType  As Integer = 0
     Public 기사_배차후_승객콜지연시간_분  As Integer = 1
     Public DbName  As String = ""
-    Public gl_flag_str  As String = ""
+    Public Text129  As String = ""
     Public UserRecordId  As Long = 0
     Public 기사_배차후_승객콜지연시간_내용  As Integer = 0
 
-    Public m_화면암호  As String = ""
+    Public Text130  As String = ""
     Public Save_Order_Trans_Custom  As String = ""
     Public S_관리_상점배정대기_배달추가요금  As String = ""
     Public 기사_배차후_승객콜지연시간_시각  As Integer = 0
@@ -534,7 +534,7 @@ Module GlobalState
     Public g_cmd_message  As String = ""
     Public 건물주소  As String = ""
     Public LoginBranchName  As String = ""
-    Public g_gVkeyCode  As String = ""
+    Public Text137  As String = ""
     Public strServerIP  As String = ""
     Public St_GLOBAL_ADMIN_GRADE_008  As String = ""
     Public ChangeCommand  As String = ""
@@ -820,10 +820,7 @@ Module GlobalState
     Public EmployeeId As String = ""
     Public BatchId As String = ""
     Public MessageTarget As String = ""
-    Public s_암호로사용되는_동이름 As String = ""
-    Public gs입력암호 As String = ""
     Public g_S_기사ID As String = ""
-    Public 암호 As String = ""
     Public CenterCode As String = ""
     Public DatabaseMode As String = ""
     Public FilterValue As String = ""
@@ -871,7 +868,6 @@ Module GlobalState
     Public ChangedCustomerId As String = ""
     Public RegionalBranchName As String = ""
     Public ShopCode As String = ""
-    Public PasswordInput As String = ""
     Public CurrentBranchName As String = ""
     Public seventhSetting As Double = 0
     Public g_SqlText As String = ""
@@ -981,7 +977,6 @@ Module GlobalState
     Public BankName As String = ""
     Public SubSiteNumber As String = ""
     Public sXmlIs As String = ""
-    Public 암호값 As String = ""
     Public ChangeFlag As Integer = 0
     Public PointNumber As Integer = 0
     Public ExtraDelayLevel As Integer = 0
@@ -2623,7 +2618,6 @@ Module GlobalState
     Public g_선택된갯수 As Integer = 0
     Public g_대표노드신규전송 As Integer = 0
     Public gb_대표기사 As Integer = 0
-    Public gb_PW As String = ""
     Public gb_대표노드 As Boolean = False
     Public g_대표노드암호 As String = ""
     Public g_대리점노드암호 As String = ""
@@ -2650,7 +2644,6 @@ Module GlobalState
     Public g_int As Integer = 0
     Public g_SUBUSE As Boolean = False
     Public g_ID_SIL_AUTH As Boolean = False
-    Public G_sSecurityPassword As String = ""
     Public G_b본사여부 As Boolean = False
     Public G_i업무수준 As Integer = 0
     Public G_이용약관_선택항목 As Integer = 0
@@ -2800,6 +2793,122 @@ Module GlobalState
         End Get
         Set(ByVal value As String)
             P_UrlTxt = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' Every screen that asks for a password clears one of these names, shows frm_사용자암호입력 and compares
+    ''' the name with the stored password: the dialog hands the typed text on as 작업암호, one value under all names.
+    ''' </summary>
+    Public Property EnteredPassword As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property g_gVkeyCode As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property gl_flag_str As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property m_화면암호 As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property gVal_입력패스워드 As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property 사용자암호 As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property s_암호로사용되는_동이름 As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property 암호값 As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property gs입력암호 As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property PasswordInput As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property 암호 As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property gb_PW As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property G_sSecurityPassword As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
+        End Set
+    End Property
+    Public Property InputPassword As String
+        Get
+            Return 작업암호
+        End Get
+        Set(ByVal value As String)
+            작업암호 = value
         End Set
     End Property
 End Module
