@@ -148,8 +148,17 @@ Partial Public Class frm_1_메세지전송_240924
         End Try
     End Sub
 
+    ' Reads the stores and drivers that the tabs list (the two filter boxes narrow the stores), when the
+    ' form opens and when the reread button at the bottom is pressed.
+    Private Sub OnRereadClick(sender As Object, e As EventArgs)
+        상점읽어오기()
+        기사읽어오기()
+    End Sub
+
     ' Hooks the handlers that nothing wired to the controls and events they serve.
     Private Sub WireHandlers()
+        AddHandler Me.Load, AddressOf OnRereadClick
+        AddHandler SendButton2.Click, AddressOf OnRereadClick
         AddHandler RefreshTimer.Tick, AddressOf OnRefreshTick
         AddHandler RetryTimer.Tick, AddressOf OnPollTick
         AddHandler CancelButton2.Click, AddressOf OnCloseClick
@@ -166,7 +175,6 @@ Partial Public Class frm_1_메세지전송_240924
         AddHandler SearchTextBox.KeyUp, AddressOf OnMessageFilterKeyUp
         AddHandler PhoneMaskBox.MouseDown, AddressOf OnIdBoxMouseDown
         AddHandler DateMaskBox.MouseDown, AddressOf OnDateBoxMouseDown
-        AddHandler AutoScrollCheckBox.CheckedChanged, AddressOf OnStoreCheckAllChanged
         AddHandler ContactGrid3.CellMouseClick, AddressOf OnModeGridCellMouseClick
         AddHandler RecipientGrid.CellMouseClick, AddressOf 읽은_거래처_목록_기사_MouseClick
     End Sub
