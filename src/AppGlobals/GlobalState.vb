@@ -843,7 +843,6 @@ Module GlobalState
     Public In_Kil_Monitoring_Ha_Sayong_kil_RESERVED_1 As String = ""
     Public DefaultRegionKey As String = ""
     Public DefaultAgencyName As String = ""
-    Public NameBeforeChange As String = ""
     Public CMS_BANAN_Count As String = ""
     Public LocationX As String = ""
     Public LocationY As String = ""
@@ -1125,7 +1124,6 @@ Module GlobalState
     Public RegionQuery As String = ""
     Public StartCode As Integer = 0
     Public 프로그램_사용자구분 As String = ""
-    Public 변경버튼클릭여부 As Boolean = False
     Public VirtualAccountExchangeEnabled As Boolean = False
     Public VirtualAccountExchangeCode As String = ""
     Public 추가시간 As Integer = 0
@@ -1160,7 +1158,6 @@ Module GlobalState
     Public TransferOption As Integer = 0
     Public BankCode As String = ""
     Public ReceiptMedia As String = ""
-    Public ChangeConfirmed As Boolean = False
     Public TotalPendingCount As Integer = 0
     Public ServerCatalog As String = ""
     Public ServerMode As String = ""
@@ -1685,8 +1682,6 @@ Module GlobalState
     Public LastExtraValue1 As String = ""
     Public LastExtraValue2 As String = ""
     Public 사용자_키값 As Long = 0
-    Public 선택된_기사_번호 As String = ""
-    Public 기사_변경_반영사항 As Integer = 0
     Public VirtualAccountContractType As Integer = 0
     Public VirtualAccountTargetNumber As String = ""
     Public InputAmount As Integer = 0
@@ -1768,7 +1763,6 @@ Module GlobalState
     Public G_AgentCodes As String = ""
     Public chgST As String = ""
     Public ResultMessageCode As String = ""
-    Public ChangeMode As Integer = 0
     Public ServerUser As String = ""
     Public DriverPhoneCount As Integer = 0
     Public RefreshRequested As Boolean = False
@@ -2909,6 +2903,58 @@ Module GlobalState
         End Get
         Set(ByVal value As String)
             작업암호 = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' The store-name change dialog (frm_상호변경) and the driver-name dialog (frm_기사_이름_변경) hand their
+    ''' results to the callers under these names: one value each.
+    ''' </summary>
+    Public Property ChangeConfirmed As Boolean
+        Get
+            Return 사용자_변경여부
+        End Get
+        Set(ByVal value As Boolean)
+            사용자_변경여부 = value
+        End Set
+    End Property
+    Public Property ChangeMode As Integer
+        Get
+            Return 결과메세지
+        End Get
+        Set(ByVal value As Integer)
+            결과메세지 = value
+        End Set
+    End Property
+    Public Property NameBeforeChange As String
+        Get
+            Return 업체명
+        End Get
+        Set(ByVal value As String)
+            업체명 = value
+        End Set
+    End Property
+    Public Property 변경버튼클릭여부 As Boolean
+        Get
+            Return is_return_Master
+        End Get
+        Set(ByVal value As Boolean)
+            is_return_Master = value
+        End Set
+    End Property
+    Public Property 기사_변경_반영사항 As Integer
+        Get
+            Return is_return_Mode
+        End Get
+        Set(ByVal value As Integer)
+            is_return_Mode = value
+        End Set
+    End Property
+    Public Property 선택된_기사_번호 As String
+        Get
+            Return strWork_Name
+        End Get
+        Set(ByVal value As String)
+            strWork_Name = value
         End Set
     End Property
 End Module
