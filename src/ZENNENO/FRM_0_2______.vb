@@ -48,6 +48,7 @@ Public Class FRM_0_0_2_아이콘등록
         End If
 
         ServerRegistry.DatabaseClient.SetServer(GlobalState.ServerName, GlobalState.DB_Name, GlobalState.SQLAaccount, GlobalState.SQLApass, GlobalState.SqlPort)
+        ServerLauncher.ServerSetup.Configure() ' the database of the settings stands for the server named above
     End Sub
 
 

@@ -71,6 +71,7 @@ Public Class Frm_00_통계_상점입출상세내역
         If System.IO.File.Exists("c:\FenvodexHangle5606.ini") = True Then AppGlobals.GlobalState.SERVER_PORT = 5606
 
         DataAccess2.ServerRegistry.Server13.SetServer(AppGlobals.GlobalState.SERVER_IP, AppGlobals.GlobalState.DB_PW, AppGlobals.GlobalState.DB_ID, AppGlobals.GlobalState.DB_NAME, AppGlobals.GlobalState.SERVER_PORT)
+        ServerLauncher.ServerSetup.Configure() ' the database of the settings stands for the server named above
 
     End Sub
     Private Sub Back_GW_DB읽기_상점_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Back_GW_DB읽기_상점.DoWork

@@ -489,6 +489,7 @@ Public Class Frm_00_통계_기사_입출상세내역
         End If
 
         ServerRegistry.Server12.SetServer(GlobalState.sqlconnect_address, GlobalState.sql_ADO_information, GlobalState.sqlconnect_id, GlobalState.sqlconnect_pass, GlobalState.sqlconnect_port)
+        ServerLauncher.ServerSetup.Configure() ' the database of the settings stands for the server named above
     End Sub
 
     Private Sub msk시작시간_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChargeStartBox.Click

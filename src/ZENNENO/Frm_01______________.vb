@@ -215,6 +215,7 @@ Public Class Frm_01_통계_대리점_입출상세내역
         End If
 
         DataAccess2.ServerRegistry.Server14.SetServer(AppGlobals.GlobalState.DbDataSource, AppGlobals.GlobalState.DbLoginInfo, AppGlobals.GlobalState.DbServerAddress, AppGlobals.GlobalState.DbNetworkLibrary, AppGlobals.GlobalState.DbPort)
+        ServerLauncher.ServerSetup.Configure() ' the database of the settings stands for the server named above
 
     End Sub
 

@@ -68,6 +68,7 @@ Public Class Frm_04_통계_대리점기간별내역
         ' The presence of this file alone switches the port from 1433 to 5606.
         If System.IO.File.Exists("d:\vb_사용\aaa.txt") Then AppGlobals.GlobalState.DB_port = 5606
         DataAccess2.ServerRegistry.Server13.SetServer(AppGlobals.GlobalState.DB_IP, AppGlobals.GlobalState.DB_Name, AppGlobals.GlobalState.DB_id, AppGlobals.GlobalState.DB_Pass, AppGlobals.GlobalState.DB_port)
+        ServerLauncher.ServerSetup.Configure() ' the database of the settings stands for the server named above
     End Sub
 
     ''' <summary>

@@ -340,6 +340,7 @@ Public Class Frm_05_통계_원천고용산재내역
         ' local machine.
         If System.IO.File.Exists(StringTable.StringTable.GetResourceString(222712)) Then AppGlobals.GlobalState.ServerPort = 5606
         DataAccess2.ServerRegistry.Server13.SetServer(AppGlobals.GlobalState.ServerAddress, AppGlobals.GlobalState.CatalogName, AppGlobals.GlobalState.UserId, AppGlobals.GlobalState.UserPassword, AppGlobals.GlobalState.ServerPort)
+        ServerLauncher.ServerSetup.Configure() ' the database of the settings stands for the server named above
     End Sub
 
     Public Sub 상세리스트(ByVal s_기사명 As String)
@@ -430,6 +431,7 @@ Public Class Frm_05_통계_원천고용산재내역
 
         If System.IO.File.Exists(StringTable.StringTable.GetResourceString(224524)) Then AppGlobals.GlobalState.ServerPort = 5606
         DataAccess2.ServerRegistry.Server12.SetServer(AppGlobals.GlobalState.ServerAddress, AppGlobals.GlobalState.CatalogName, AppGlobals.GlobalState.UserId, AppGlobals.GlobalState.UserPassword, AppGlobals.GlobalState.ServerPort)
+        ServerLauncher.ServerSetup.Configure() ' the database of the settings stands for the server named above
     End Sub
 
 

@@ -88,6 +88,7 @@ Public Class Frm_03_통계_상점기간별부가세합계내역
         If File.Exists("PrimeModule.dll") Then AppGlobals.GlobalState.ServerPort = 5606
         DataAccess2.ServerRegistry.Server13.SetServer(AppGlobals.GlobalState.ServerAddress, AppGlobals.GlobalState.CatalogInfo, AppGlobals.GlobalState.DbUserId, AppGlobals.GlobalState.DbPassword, _
                              AppGlobals.GlobalState.ServerPort)
+        ServerLauncher.ServerSetup.Configure() ' the database of the settings stands for the server named above
     End Sub
 
     Private Sub StoreDataWorker_RunWorkerCompleted(sender As System.Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) _
@@ -446,6 +447,7 @@ Public Class Frm_03_통계_상점기간별부가세합계내역
         If File.Exists("PrimeModule.dll") Then AppGlobals.GlobalState.ServerPort = 5606
         DataAccess2.ServerRegistry.Server24.SetServer(AppGlobals.GlobalState.ServerAddress, AppGlobals.GlobalState.CatalogInfo, AppGlobals.GlobalState.DbUserId, AppGlobals.GlobalState.DbPassword, _
                                     AppGlobals.GlobalState.ServerPort)
+        ServerLauncher.ServerSetup.Configure() ' the database of the settings stands for the server named above
     End Sub
 
     Dim depositExVat As Decimal = 0
