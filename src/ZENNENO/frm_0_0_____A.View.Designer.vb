@@ -52,7 +52,7 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents ActiveCheckBox4 As System.Windows.Forms.CheckBox
     Friend WithEvents StatusLabel4 As System.Windows.Forms.Label
     Friend WithEvents SixthTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents BarcodeBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents BarcodeBox4 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents NotesTextBox As System.Windows.Forms.TextBox
     Friend WithEvents CategoryComboBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents NoteBox As System.Windows.Forms.TextBox
@@ -63,7 +63,7 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents BannerPanel As System.Windows.Forms.Panel
     Friend WithEvents DetailPanel As System.Windows.Forms.Panel
     Friend WithEvents CodeLabel3 As System.Windows.Forms.Label
-    Friend WithEvents SearchBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents SearchBox2 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ActiveCheck3 As System.Windows.Forms.CheckBox
     Friend WithEvents BarcodeTextBox As System.Windows.Forms.TextBox
     Friend WithEvents CodeBox2 As System.Windows.Forms.TextBox
@@ -433,7 +433,7 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetSixthTextBox() As System.Windows.Forms.TextBox
         Return SixthTextBox
     End Function
-    Friend Function GetBarcodeBox4() As System.Windows.Forms.TextBox
+    Friend Function GetBarcodeBox4() As System.Windows.Forms.MaskedTextBox
         Return BarcodeBox4
     End Function
     Friend Function GetCategoryComboBox3() As System.Windows.Forms.ComboBox
@@ -457,7 +457,7 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetCodeLabel3() As System.Windows.Forms.Label
         Return CodeLabel3
     End Function
-    Friend Function GetSearchBox2() As System.Windows.Forms.TextBox
+    Friend Function GetSearchBox2() As System.Windows.Forms.MaskedTextBox
         Return SearchBox2
     End Function
     Friend Function GetActiveCheck3() As System.Windows.Forms.CheckBox
@@ -898,7 +898,7 @@ Partial Class frm_0_0_상점관리A
         Me.ActiveCheckBox4 = New System.Windows.Forms.CheckBox()
         Me.StatusLabel4 = New System.Windows.Forms.Label()
         Me.SixthTextBox = New System.Windows.Forms.TextBox()
-        Me.BarcodeBox4 = New System.Windows.Forms.TextBox()
+        Me.BarcodeBox4 = New System.Windows.Forms.MaskedTextBox()
         Me.NotesTextBox = New System.Windows.Forms.TextBox()
         Me.CategoryComboBox3 = New System.Windows.Forms.ComboBox()
         Me.NoteBox = New System.Windows.Forms.TextBox()
@@ -909,7 +909,7 @@ Partial Class frm_0_0_상점관리A
         Me.BannerPanel = New System.Windows.Forms.Panel()
         Me.DetailPanel = New System.Windows.Forms.Panel()
         Me.CodeLabel3 = New System.Windows.Forms.Label()
-        Me.SearchBox2 = New System.Windows.Forms.TextBox()
+        Me.SearchBox2 = New System.Windows.Forms.MaskedTextBox()
         Me.ActiveCheck3 = New System.Windows.Forms.CheckBox()
         Me.BarcodeTextBox = New System.Windows.Forms.TextBox()
         Me.CodeBox2 = New System.Windows.Forms.TextBox()

@@ -2448,8 +2448,39 @@ Partial Class frm_0_0_기사관리_2025_01
         AddHandler Me.L_배달금액자동충전.Click, AddressOf Me.OnSlotLabelClick
         AddHandler Me.L_콜보기지연.Click, AddressOf Me.OnSlotLabelClick
         AddHandler Me.L_기사시간변경.Click, AddressOf Me.OnSlotLabelClick
+        ' The two user-type check boxes of the user-type panel, and the per-call deduction sum panel.
+        Me.UserTypeCheckBox1.AutoSize = True
+        Me.UserTypePanel.Controls.Add(Me.UserTypeCheckBox1)
+        Me.UserTypeCheckBox2.AutoSize = True
+        Me.UserTypeCheckBox2.Location = New System.Drawing.Point(90, 0)
+        Me.UserTypePanel.Controls.Add(Me.UserTypeCheckBox2)
+        Me.Panel1.Location = New System.Drawing.Point(958, 960)
+        Me.Panel1.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.Panel1)
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
+
+    Friend WithEvents UserTypeCheckBox1 As New System.Windows.Forms.CheckBox()
+    Friend WithEvents UserTypeCheckBox2 As New System.Windows.Forms.CheckBox()
+    Friend WithEvents Panel1 As New System.Windows.Forms.Panel()
+    Friend Function GetLabel7() As System.Windows.Forms.Label
+        Return Label7
+    End Function
+    Friend Function GetLabel6() As System.Windows.Forms.Label
+        Return Label6
+    End Function
+    Friend Function GetPanel3() As System.Windows.Forms.Panel
+        Return Panel3
+    End Function
+    Friend Function GetUserTypeCheckBox1() As System.Windows.Forms.CheckBox
+        Return UserTypeCheckBox1
+    End Function
+    Friend Function GetUserTypeCheckBox2() As System.Windows.Forms.CheckBox
+        Return UserTypeCheckBox2
+    End Function
+    Friend Function GetPanel1() As System.Windows.Forms.Panel
+        Return Panel1
+    End Function
 End Class
 End Namespace

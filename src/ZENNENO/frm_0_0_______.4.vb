@@ -111,7 +111,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         Me.TypeComboBox2.Items.Clear()
         ' The other form's list is cleared here, but only this form's list is filled below.
-        frm_접수내용변경하기.TypeComboBox2.Items.Clear()
+        frm_접수내용변경하기.cmb기사명2.Items.Clear()
         Try
             DataAccess2.ServerRegistry.Database.GetReader(MyConnection5, MyString5, MydataReader_1)
             Do While MydataReader_1.Read

@@ -1003,6 +1003,19 @@ Partial Public Class frm_0_0대리점관리자용
         Return 회원가입날자Control
     End Function
 
+    Friend Function GetCheckBox14() As CheckBox
+        Return CheckBox14
+    End Function
+    Friend Function GetButtonPanel3() As Panel
+        Return ButtonPanel3
+    End Function
+
+    ' The driver-location drawing that the result grid asks of this screen is done by the driver
+    ' location screen, as the dealer list's own call does.
+    Public Sub 기사위치그리기_202506(ByVal S_기사명 As Object, ByVal s_기사대리점 As Object)
+        frm_7_기사위치확인.기사위치그리기_202506(S_기사명, s_기사대리점)
+    End Sub
+
     ' Setters that the files call to put a control back in its field (SetXxx(box)).
     Friend Sub SetFirstMaskedTextBox(value As System.Windows.Forms.MaskedTextBox)
         FirstMaskedTextBox = value

@@ -117,6 +117,11 @@ Partial Public Class frm_0_0대리점관리자용
     Friend WithEvents pnlStatus3 As System.Windows.Forms.Panel
     Friend WithEvents pnlStatus4 As System.Windows.Forms.Panel
     Friend WithEvents pnlDelaySetting As System.Windows.Forms.Panel
+    ' The call-off option beside CheckBox5 (ServerType) and the automatic switch check box beside
+    ' ComboBox12 (Set_기사_지명수신_자동전환_Insert_조건).
+    Friend WithEvents rdoHocHul_Off As New System.Windows.Forms.RadioButton()
+    Friend WithEvents CheckBox14 As New System.Windows.Forms.CheckBox()
+
 
     ''' <summary>
     ''' Creates the controls that the files of this form declare and lays them out plainly: the
@@ -3214,6 +3219,8 @@ Partial Public Class frm_0_0대리점관리자용
         Me.Panel22.Controls.Add(flow5_3203)
         page5.Controls.Add(Me.Panel22)
         flow5_3203.Controls.Add(Me.NumberInput1)
+        Me.CheckBox14.AutoSize = True
+        flow5_3203.Controls.Add(Me.CheckBox14)
         flow5_3203.Controls.Add(Me.ComboBox12)
         Me.Label34.AutoSize = True
         flow5_3203.Controls.Add(Me.Label34)
@@ -4134,6 +4141,8 @@ Partial Public Class frm_0_0대리점관리자용
         flow21_4101.Controls.Add(Me.CheckBox23)
         Me.CheckBox5.AutoSize = True
         flow21_4101.Controls.Add(Me.CheckBox5)
+        Me.rdoHocHul_Off.AutoSize = True
+        flow21_4101.Controls.Add(Me.rdoHocHul_Off)
         Me.CheckBox8.AutoSize = True
         flow21_4101.Controls.Add(Me.CheckBox8)
         Me.CheckBox9.AutoSize = True

@@ -391,7 +391,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
     ''' <summary>The agency server that the code names as Database.</summary>
     Private Function Database() As DBClass
-        Return DataAccess2.ServerRegistry.Database
+        Return DataAccess2.ServerRegistry.Server01
     End Function
 
     ''' <summary>The section-fare settings form that the fare display opens.</summary>
