@@ -2957,5 +2957,63 @@ Module GlobalState
             strWork_Name = value
         End Set
     End Property
+    ''' <summary>
+    ''' Globals that RecordLoader's state and export routines and the screens importing AppGlobals use
+    ''' unqualified.
+    ''' </summary>
+    Public UserField2 As String = ""
+    Public UserField3 As String = ""
+    Public UserField4 As String = ""
+    Public UserField5 As String = ""
+    Public UserField6 As String = ""
+    Public UserField7 As String = ""
+    Public UserField8 As String = ""
+    Public UserField9 As String = ""
+    Public UserField10 As String = ""
+    Public UserField11 As String = ""
+    Public UserField12 As String = ""
+    Public UserField13 As String = ""
+    Public UserField14 As String = ""
+    Public UserField15 As String = ""
+    Public HiddenCode As String
+    Public StateCounter1 As Integer = 0
+    Public StateCounter2 As Integer = 0
+    Public StateCounter3 As Integer = 0
+    Public StateCounter4 As Integer = 0
+    Public StateLevel As Integer = 0
+    Public CompanyKey As String = ""
+    Public CompanyName As String = ""
+    Public CompanyTaxCode As String = ""
+    Public CompanyPhone As Long = 0
+    Public StateCode As Integer = 0
+    Public StateText As String = ""
+    Public StateValueText As Integer = 0
+    Public IsStateMatch As Boolean = False
+    Public StateLongValue As Long = 0
+    Public SelectedCount As Integer = 0
+    Public g_s지사명 As String = ""
+    Public 로그인사용여부 As Integer = 0
+    Public 대리점_사용여부 As Integer = 0
+    Public 서비스사용여부 As Integer = 0
+    Public 통계사용여부 As Integer = 0
+    Public 관리자사용여부 As Integer = 0
+    Public 정보사용자PASS As String = ""
+    Public 정보사용자명 As String = ""
+    Public 상세하부권한사용 As Integer = 0
+    Public 보험권한사용 As Integer = 0
+    Public 기장착권한사용 As Integer = 0
+    Public s_인증증명서draw업로드_s_20210117 As String = ""
+    Public s_총판전화번호 As String = ""
+    Public s_대리점전화번호 As String = ""
+    Public S_A지사명 As String = ""
+    Public s_좌표정보 As String = ""
+    Public i_포천사용자통합_20210901 As Integer = 0
+    Public str_첫화면_액세스전화번호 As String = ""
+    Public s_총판명 As String = ""
+    Public g_지사소속대리점명 As String = ""
+    Public g_지사_대리점명 As String = ""
+    Public g_UID As String = ""
+    Public g_조병인사업자번호 As String = ""
+    Public g_member_id As String = ""
 End Module
 End Namespace
