@@ -254,7 +254,7 @@ Partial Public Class frm_0_0_상점관리A
         Call JALRATO_매칭테이블에_기록하기()
 
     End Sub
-    Public Sub JALRATO_상점정보읽고기록하기_20200526()
+    Public Sub SPC_상점정보읽고기록하기_20200526()
         Call DBconnection3_SPC서버()
 
         Dim sSql As String = ""

@@ -2482,5 +2482,11 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend Function GetPanel1() As System.Windows.Forms.Panel
         Return Panel1
     End Function
+
+    ' Called after the eleven option buttons are drawn from the driver's settings
+    ' (해당기사_버턴표시하기_2025); no file says which buttons it enables, and the drawing already
+    ' shows each button's state, so it changes nothing further.
+    Public Sub 버턴사용여부변경하기()
+    End Sub
 End Class
 End Namespace

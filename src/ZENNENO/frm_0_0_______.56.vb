@@ -51,7 +51,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         ' Only when RetryCount is 1 are the queries rebuilt, the workers started and the lookup
         ' grids refilled. Otherwise only the reload of pending tables below runs.
-        If Defaults.RetryCount = 1 Then
+        If AppSettings.Defaults.RetryCount = 1 Then
 
             Me.DetailPanel.Visible = True
             Me.ButtonPanel2.Visible = False
