@@ -3015,5 +3015,6 @@ Module GlobalState
     Public g_UID As String = ""
     Public g_조병인사업자번호 As String = ""
     Public g_member_id As String = ""
+    Public 입공유출공유지정 As Integer = 0
 End Module
 End Namespace
