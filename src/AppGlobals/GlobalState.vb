@@ -494,7 +494,7 @@ Module GlobalState
     ''' <summary>
     ''' Starts as Nothing like the other form slots and is not cleared here when the form closes.
     ''' </summary>
-    Public StoreAdminForm  As frm_0_0_상점관리A = Nothing
+    Public CurrentStoreForm  As frm_0_0_상점관리A = Nothing
     Public 상점지도표시관리  As Boolean = False
     Public CallRangeFee  As Integer = 0
 
@@ -1641,7 +1641,6 @@ Module GlobalState
     Public RiderCode As String = ""
     Public RiderName As String = ""
     Public 권한_운영자여부 As Boolean = False
-    Public CurrentStoreForm As frm_0_0_상점관리A = Nothing
     Public StoreMode As Integer = 0
     Public StoreServerName As String = ""
     Public TaxDefault As Integer = 0
