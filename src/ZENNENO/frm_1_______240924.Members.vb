@@ -132,13 +132,15 @@ Partial Public Class frm_1_메세지전송_240924
         GetPreviewBox().Text = GetMessageListGrid().CurrentRow.Cells.Item("comment").Value.ToString
     End Sub
 
-    ' Records that this agency read the notice of the given group message.
+    ' Records that this agency read the notice of the given room, as MSG_읽어표시하기_단체 marks the
+    ' messages of the group room it shows.
     Sub 해당공지확인하기(ByVal grcou_id As Long)
         Dim conn As New SqlClient.SqlConnection()
         If Not DataAccess2.ServerRegistry.Server01.Connect(conn) Then Exit Sub
         Try
-            Using cmd As New SqlClient.SqlCommand("UPDATE itc_postMessage SET receive_confirm = 1, receive_confirm_datetime = GETDATE() WHERE itc_postMessage_cou_id = @id", conn)
-                cmd.Parameters.AddWithValue("@id", grcou_id)
+            Using cmd As New SqlClient.SqlCommand("UPDATE ITC_postMessage SET receive_confirm = 1, receive_confirm_datetime = GETDATE() WHERE room_cou_id = @room AND COMPANY_CODE = @company", conn)
+                cmd.Parameters.AddWithValue("@room", grcou_id)
+                cmd.Parameters.AddWithValue("@company", If(AppGlobals.GlobalState.DatabaseName, ""))
                 cmd.ExecuteNonQuery()
             End Using
         Catch ex As Exception

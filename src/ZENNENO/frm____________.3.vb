@@ -23,8 +23,8 @@ Public Class frm_상점위치및메세지보내기
 
     Private Sub 상점위치및메세지보내기_Load(sender As Object, e As EventArgs) Handles Me.Load
         SendButton.Text = "전송하기"
-        상점 = AppGlobals.GlobalState.g상점명
-        소속업체 = AppGlobals.GlobalState.g소속업체명
+        상점 = AppGlobals.GlobalState.gs_MainOrderNo
+        소속업체 = AppGlobals.GlobalState.gs_MainOrderIndex
         상점위도경도읽어오기()
 
         CallCompanyLabel.Text = 상점
