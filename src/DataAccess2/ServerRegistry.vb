@@ -143,8 +143,8 @@ Module ServerRegistry
     ''' Database.ExecuteSQL(...) and the bare calls of files that import it reach the one server.
     ''' </summary>
     Public NotInheritable Class Database
-        Public Shared Sub SetServer(ByVal sUserID As String, ByVal sPassword As String, ByVal sDBName As String, ByVal sServerIp As String, Optional ByVal iServerPort As Integer = 1433)
-            Server01.SetServer(sUserID, sPassword, sDBName, sServerIp, iServerPort)
+        Public Shared Sub SetServer(ByVal sServerIp As String, ByVal sDBName As String, ByVal sUserID As String, ByVal sPassword As String, Optional ByVal iServerPort As Integer = 1433)
+            Server01.SetServer(sServerIp, sDBName, sUserID, sPassword, iServerPort)
         End Sub
         Public Shared Function ExecuteSQL(ByVal sSQL As String) As Long
             Return Server01.ExecuteSQL(sSQL)

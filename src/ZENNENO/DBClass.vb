@@ -21,7 +21,7 @@ Public Class DBClass
     Public Sub New(Optional ByVal sServerIP As String = "127.0.0.1", Optional ByVal iServerPort As Integer = 1433)
         m_objDBOperationLock = "DBOperationLock"
         m_bServerFirstChecked = False
-        SetServer("<sql-user>", "", "<database>", sServerIP, iServerPort)
+        SetServer(sServerIP, "<database>", "<sql-user>", "", iServerPort)
     End Sub
 
     '----------------------------------------------------------------------------------------
