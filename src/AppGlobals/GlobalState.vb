@@ -262,7 +262,7 @@ Module GlobalState
     ''' Short ranges from -32,768 to 32,767. Assigning 40,000 from an Integer throws
     ''' OverflowException.
     ''' </summary>
-    Public ShortValue1  As Short
+    Public m_DB_ReadScheduleRead_Count_Hour  As Short
     Public ShortValue2  As Short
     Public ShortValue3  As Short
     Public ShortValue4  As Short
@@ -437,12 +437,12 @@ Module GlobalState
     Public MessageDialogOpen  As Boolean = False
 
     Public 콜센터용판단_주문접수구분  As Integer = 0
-    Public Text107  As String = ""
-    Public Text108  As String = ""
+    Public 날짜형식5  As String = "yyyyMMdd"
+    Public TC_Range_Space  As String = ""
     Public GpsLinkSetting  As Integer = 0
     Public g배정취소1회한_시간_연속발생가능_2025_전체  As Integer = 0
     Public UseNewAddress  As Integer = 0
-    Public Text109  As String = ""
+    Public SysOfficeCode1  As String = ""
     Public 기사_와이파이사용값  As Integer = 0
 
     Public I_기사관리화면_초단위_배정취소허용초단위구분  As Integer = 0
@@ -522,11 +522,11 @@ Module GlobalState
     Public LocationType  As Integer = 0
     Public 기사_배차후_승객콜지연시간_분  As Integer = 1
     Public DbName  As String = ""
-    Public Text129  As String = ""
+    Public SearchText  As String = ""
     Public UserRecordId  As Long = 0
     Public 기사_배차후_승객콜지연시간_내용  As Integer = 0
 
-    Public Text130  As String = ""
+    Public m_레벨테스트  As String = ""
     Public Save_Order_Trans_Custom  As String = ""
     Public S_관리_상점배정대기_배달추가요금  As String = ""
     Public 기사_배차후_승객콜지연시간_시각  As Integer = 0
@@ -534,7 +534,7 @@ Module GlobalState
     Public g_cmd_message  As String = ""
     Public 건물주소  As String = ""
     Public LoginBranchName  As String = ""
-    Public Text137  As String = ""
+    Public m_로그파일이름명  As String = ""
     Public strServerIP  As String = ""
     Public St_GLOBAL_ADMIN_GRADE_008  As String = ""
     Public ChangeCommand  As String = ""
@@ -652,7 +652,7 @@ Module GlobalState
 
     Public eighthSetting  As Integer = 1
     Public ExtraPayAmount  As Integer = 0
-    Public Flag58  As Boolean = False
+    Public SysAdmin  As Boolean = False
     Public int_대리점_가맹아이디  As Long = 0
     Public SalesPersonFound  As Boolean = False
 
@@ -3015,5 +3015,90 @@ Module GlobalState
     Public g_조병인사업자번호 As String = ""
     Public g_member_id As String = ""
     Public 입공유출공유지정 As Integer = 0
+    ''' <summary>
+    ''' Globals that the main screen, the driver screen and the dialogs importing AppGlobals read
+    ''' unqualified and that no file sets: each starts empty (or False, 0) and keeps the value a
+    ''' screen gives it.
+    ''' </summary>
+    Public 기사대기추가_화면활성화 As Boolean = False
+    Public 주간Call_화면활성화 As Boolean = False
+    Public 기사대기추가_거리콜_화면활성화 As Boolean = False
+    Public m_공유_VIEW As Boolean = False
+    Public m_공유_위치보기 As Boolean = False
+    Public m_기사읽기Skipp As Boolean = False
+    Public DBN_콜직원_컬럼설정 As String = "\콜직원_컬럼설정.clm"
+    Public ST_가상서버_마스터 As String = ""
+    Public ST_환경설정내용 As String = ""
+    Public ST_디비명 As String = ""
+    Public ST_기사_자동배차_즉시배정_시간1 As String = ""
+    Public 기사_자동배차_즉시배정_거리값 As String = ""
+    Public c_Mqtt_SubTopic_기사005 As String = ""
+    Public Now_ As String = ""
+    Public CS_법인코드 As String = ""
+    ''' <summary>
+    ''' The driver screen compares the typed password with these only under Case 0 of a Select on a
+    ''' value it fixes at 1, so no entry is ever checked against them; their values are unknown.
+    ''' </summary>
+    Public CS_부서_본사최고관리자 As String = ""
+    Public CS_부서_현장최고관리자암호 As String = ""
+    Public CS_부서_본사관리자1818암호 As String = ""
+    ''' <summary>
+    ''' The slip screen names in its message the value it compares the slip's field with: the
+    ''' logged-in agency, DatabaseName.
+    ''' </summary>
+    Public ReadOnly Property c_동중심이름 As String
+        Get
+            Return DatabaseName
+        End Get
+    End Property
+    ''' <summary>
+    ''' The group charge asks again for the password of the login: the login form keeps the password
+    ''' it accepted (never empty) as 접수번호.
+    ''' </summary>
+    Public ReadOnly Property LoginPassword As String
+        Get
+            Return 접수번호
+        End Get
+    End Property
+    ''' <summary>
+    ''' Other names under which the screens wait for the broker and publish to it.
+    ''' </summary>
+    Public Function mq1_connection() As Boolean
+        Return Mqtt.Bridge.MqttService.IsConnected()
+    End Function
+    Public Function Is_Connection_Available() As Boolean
+        Return Mqtt.Bridge.MqttService.IsConnected()
+    End Function
+    Public Function f_b지사마지막공지확인() As Boolean
+        Return Mqtt.Bridge.MqttService.IsConnected()
+    End Function
+    Public Sub f_publish(ByVal topic As String, ByVal message As String)
+        Mqtt.Bridge.MqttService.Publish(topic, message)
+    End Sub
+    Public Sub Publish_MqttAgentNew(ByVal topic As String, ByVal message As String)
+        Mqtt.Bridge.MqttService.Publish(topic, message)
+    End Sub
+    ''' <summary>
+    ''' Called after a failed update. Every DBClass call opens and closes its own connection, so no
+    ''' connection is left open to close.
+    ''' </summary>
+    Public Sub db_close()
+    End Sub
+End Module
+End Namespace
+
+Namespace ZENNENO
+''' <summary>
+''' Globals that parts of the main screen read unqualified without importing AppGlobals: the SQL
+''' prefix its preload queries start with, the topic prefix and status of the driver check, and the
+''' texts of its refusal messages.
+''' </summary>
+Module MainScreenGlobals
+    Public gd1 As String = ""
+    Public FC_말머리 As String = ""
+    Public FC_점검중 As String = ""
+    Public 변수_권한없슴메세지_대리점 As String = "해당 화면을 열 수 있는 권한이 없습니다"
+    Public 변수_권한없슴타이틀_대리점 As String = "로그인 계정 권한 체크"
+    Public 변수_입력내용에러_대리점 As String = ""
 End Module
 End Namespace
