@@ -127,6 +127,10 @@ Partial Module RecordLoader
         ExportGridToExcel(grid, savePath, bExec)
     End Sub
 
+    Public Sub api엑셀전송Click(ByVal grid As DataGridView, ByVal savePath As String, ByVal bExec As Boolean)
+        ExportGridToExcel(grid, savePath, bExec)
+    End Sub
+
     Public Sub xlsExport(ByVal grid As DataGridView, ByVal savePath As String, ByVal bExec As Boolean)
         ExportGridToExcel(grid, savePath, bExec)
     End Sub
