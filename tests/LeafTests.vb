@@ -96,3 +96,42 @@ Public Class ButtonImageStoreTests
         End Using
     End Sub
 End Class
+
+Public Class LeafDialogTests
+    <Fact>
+    Public Sub TheArrivalTimeDialogHandsTheAdjustedMinutesAndTheConfirmationToItsCaller()
+        AppGlobals.GlobalState.gr_gijunshi = 10
+        AppGlobals.GlobalState.gr_BaseTime = New Date(2026, 1, 1, 9, 0, 0)
+        AppGlobals.GlobalState.gr_OKNo = 0
+        AppGlobals.GlobalState.check_JACHA = False
+        Using dialog As New ZENNENO.frm_도착시간변경
+            dialog.Show()
+            dialog.btn5분연장.PerformClick()
+            dialog.btn1분감소.PerformClick()
+            Assert.Equal(4, AppGlobals.GlobalState.gr_OKNo)
+            Assert.Equal("14  분+", dialog.lab도착지연시간.Text)
+            dialog.btn_도착시간변경설정.PerformClick()
+        End Using
+        Assert.True(AppGlobals.GlobalState.check_JACHA)
+    End Sub
+
+    <Fact>
+    Public Sub TheZoneFareDialogSetsTheNewFareAndAnEmptyAmountCancels()
+        AppGlobals.GlobalState.SelectedZoneNo = 3
+        AppGlobals.GlobalState.SelectedFare = 5000
+        Using dialog As New ZENNENO.Frm_구역요금_변경
+            dialog.Show()
+            dialog.btn설정.PerformClick()
+        End Using
+        Assert.False(AppGlobals.GlobalState.PolygonModified)
+        Assert.Equal(5000L, AppGlobals.GlobalState.SelectedFare)
+
+        Using dialog As New ZENNENO.Frm_구역요금_변경
+            dialog.Show()
+            dialog.txt설정금액.TextNoComma = "7000"
+            dialog.btn설정.PerformClick()
+        End Using
+        Assert.True(AppGlobals.GlobalState.PolygonModified)
+        Assert.Equal(7000L, AppGlobals.GlobalState.SelectedFare)
+    End Sub
+End Class
