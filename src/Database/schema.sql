@@ -19,3 +19,96 @@ CREATE TABLE Tbl_ConcurrentControl (
 CREATE TABLE 계정이력_르재 (
     user_id nvarchar(50) NOT NULL
 );
+
+-- Branch deposit history (Frm_가상계좌_지사입출_내역보기): the virtual-account branches it lists and
+-- the deposits and withdrawals of each.
+CREATE TABLE vi_가지사 (
+    Aidx nvarchar(20) NOT NULL,
+    A지사명 nvarchar(100) NULL
+);
+CREATE TABLE vi_가출금 (
+    A접수 datetime NULL,
+    A입력 nvarchar(30) NULL,
+    A결과 nvarchar(50) NULL,
+    A대리점명 nvarchar(100) NULL,
+    A입금은행 nvarchar(50) NULL,
+    입금계좌 nvarchar(50) NULL,
+    A금액 int NULL,
+    A수수료 int NULL,
+    A청구금액 int NULL,
+    AISP처리 nvarchar(10) NULL,
+    A사번 nvarchar(20) NULL,
+    A사용자명 nvarchar(50) NULL
+);
+
+-- Store PG charge statistics (Frm_07_통계_상점_PG충전내역): stores by branch and their charges.
+CREATE TABLE st_store (
+    StoreIdx int NOT NULL,
+    StoreName nvarchar(100) NULL,
+    belongBranchCode nvarchar(50) NULL,
+    charge int NULL
+);
+CREATE TABLE cu_Charge (
+    cuIdx int NOT NULL,
+    StoreIdx int NOT NULL,
+    crtDateTime datetime NULL,
+    ChkCharge int NULL,
+    Point int NULL,
+    CorpCash int NULL,
+    HaveMoney int NULL,
+    PayWay int NULL,
+    Name nvarchar(100) NULL,
+    order_DIdx int NULL,
+    ctrlBoardIdx int NULL,
+    usekey nvarchar(50) NULL
+);
+
+-- Store location and notice (frm_상점위치및메세지보내기): the store's place and phones, and the
+-- outgoing notice box.
+CREATE TABLE SALES_SJ (
+    SALES_COMPANY nvarchar(100) NULL,
+    JUSO2 nvarchar(200) NULL,
+    SALES_LOCATION_LAT nvarchar(30) NULL,
+    SALES_LOCATION_LNG nvarchar(30) NULL,
+    SALES_TEL nvarchar(20) NULL,
+    SALES_TEL2 nvarchar(20) NULL
+);
+CREATE TABLE SENDBOX (
+    SB_TYPE nvarchar(10) NULL,
+    SB_LOCATION1 nvarchar(50) NULL,
+    SB_LOCATION2 nvarchar(100) NULL,
+    SB_IJOB nvarchar(100) NULL,
+    SB_CONSIGNCODE nvarchar(50) NULL,
+    SB_ANSCODE nvarchar(50) NULL,
+    SB_MSG nvarchar(4000) NULL,
+    SB_STATUS nvarchar(10) NULL,
+    SB_LDATE datetime NULL,
+    SB_ANSMSG nvarchar(100) NULL
+);
+
+-- Tray notices (TrayBoxForm): a notice read on its popup is marked received (FB전송_결과수신 '4').
+CREATE TABLE 전표북2022 (
+    L bigint NULL,
+    PK_NO nvarchar(50) NULL,
+    F nvarchar(10) NULL,
+    FG nvarchar(10) NULL,
+    메세지ID nvarchar(100) NULL,
+    FB전송_결과수신 nvarchar(10) NULL
+);
+
+-- Virtual-account charging (Frm_가상계좌_상점기사충전하기): the agency's charged balance (onenumber,
+-- in units of 10,000, on its '출력물3' row), its user type and its administrator password.
+CREATE TABLE NetWork_Dacom (
+    Sangho nvarchar(50) NOT NULL,
+    CardType nvarchar(50) NULL,
+    onenumber nvarchar(50) NULL
+);
+CREATE TABLE NetTotal_아이디검색_대리점 (
+    Sangho nvarchar(50) NOT NULL,
+    UserType int NULL
+);
+CREATE TABLE NetWork_관리자기본설정 (
+    Sangho nvarchar(50) NOT NULL,
+    aTable nvarchar(20) NULL,
+    ChooseNumber nvarchar(50) NULL
+);

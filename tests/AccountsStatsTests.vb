@@ -1,0 +1,592 @@
+' Tests of the jobs of the virtual-account, charging, settlement and card screens (issue 8) and of the
+' statistics, message, location, icon and tray-notice screens (issue 10). Each screen is opened as its
+' caller opens it after a good login (the servers pointed at the database of the settings, as the
+' login does), its job is run through its own controls, and what it leaves is read back.
+' Needs stubs/start-services running (the SQL Server replacement on 127.0.0.1:1433 with
+' src/Database/schema.sql loaded, and the MQTT broker), and a display (xvfb-run).
+Imports System.Data
+Imports System.Data.SqlClient
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+
+' What the screen tests share: the login's server setup, rows put in and read back with parameters,
+' message boxes answered while a job runs, the program's default form instances and grid events.
+Friend Module ScreenKit
+
+    ' The login points every server at the database of the settings; the screens run behind it.
+    Friend Sub AfterLogin()
+        ServerLauncher.ServerSetup.Configure()
+    End Sub
+
+    ' The program's own connection to the database of the settings (Server01 after the login's setup).
+    Private Function ConnectionString() As String
+        AfterLogin()
+        Return CStr(GetType(ZENNENO.DBClass).GetMethod("BuildConnectString", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(DataAccess2.ServerRegistry.Server01, Nothing))
+    End Function
+
+    Private Function Command(connection As SqlConnection, text As String, values() As Object) As SqlCommand
+        Dim cmd As New SqlCommand(text, connection)
+        For i As Integer = 0 To values.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
+        Next
+        Return cmd
+    End Function
+
+    ' Runs one statement with @p0, @p1, ... bound to the values; returns the rows it touched.
+    Friend Function Exec(text As String, ParamArray values() As Object) As Integer
+        Using connection As New SqlConnection(ConnectionString())
+            connection.Open()
+            Using cmd As SqlCommand = Command(connection, text, values)
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Function
+
+    Friend Function Rows(text As String, ParamArray values() As Object) As DataTable
+        Using connection As New SqlConnection(ConnectionString())
+            connection.Open()
+            Using cmd As SqlCommand = Command(connection, text, values)
+                Dim table As New DataTable
+                Using reader As SqlDataReader = cmd.ExecuteReader()
+                    table.Load(reader)
+                End Using
+                Return table
+            End Using
+        End Using
+    End Function
+
+    ' A value no other test uses, for the keys of the rows a test writes.
+    Friend Function Unique(prefix As String) As String
+        Return prefix & Guid.NewGuid().ToString("N").Substring(0, 8)
+    End Function
+
+    ' The texts of the message boxes the last Answering met, in order.
+    Friend ReadOnly Shown As New List(Of String)
+
+    Private Function MessageText(box As Form) As String
+        For Each field As FieldInfo In box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
+            If field.FieldType Is GetType(String) AndAlso field.Name.IndexOf("text", StringComparison.OrdinalIgnoreCase) >= 0 Then
+                Return CStr(field.GetValue(box))
+            End If
+        Next
+        Return ""
+    End Function
+
+    ' Runs the job and answers each message box it opens with the answer; returns how many it met.
+    Friend Function Answering(answer As DialogResult, job As Action) As Integer
+        Dim met As New List(Of Form)
+        Shown.Clear()
+        Using timer As New Timer With {.Interval = 40}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        If box.Modal AndAlso box.GetType().Name.IndexOf("MessageBox", StringComparison.OrdinalIgnoreCase) >= 0 AndAlso Not met.Contains(box) Then
+                            met.Add(box)
+                            Shown.Add(MessageText(box))
+                            box.DialogResult = answer
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            Try
+                job()
+            Finally
+                timer.Stop()
+            End Try
+        End Using
+        Return met.Count
+    End Function
+
+    ' The default instance under which the program (My.Forms) reaches a form.
+    Friend Function DefaultInstance(Of T As Form)() As T
+        Dim myProject As Type = GetType(ZENNENO.DBClass).Assembly.GetType("My.MyProject")
+        Dim forms As Object = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
+        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms), T)
+    End Function
+
+    ' The grid events the screens act on, raised as a click on the cell raises them.
+    Friend Sub MouseUpOnCell(grid As DataGridView, row As Integer, column As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        Dim args As New DataGridViewCellMouseEventArgs(column, row, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+        GetType(DataGridView).GetMethod("OnCellMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {args})
+    End Sub
+
+    Friend Sub MouseDownOnCell(grid As DataGridView, row As Integer, column As Integer, Optional button As MouseButtons = MouseButtons.Left)
+        Dim args As New DataGridViewCellMouseEventArgs(column, row, 1, 1, New MouseEventArgs(button, 1, 1, 1, 0))
+        GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {args})
+    End Sub
+
+    ' The cells of a grid's rows as text, row by row.
+    Friend Function GridText(grid As DataGridView) As List(Of String())
+        Dim result As New List(Of String())
+        For Each row As DataGridViewRow In grid.Rows
+            If row.IsNewRow Then Continue For
+            result.Add(row.Cells.Cast(Of DataGridViewCell)().Select(Function(c) If(c.Value Is Nothing, "", c.Value.ToString())).ToArray())
+        Next
+        Return result
+    End Function
+
+    ' The program's folder as the screens name it (My.Application.Info.DirectoryPath of the program).
+    Friend Function ProgramFolder() As String
+        Return Forms2.FormRegistry.AppPaths.Info.DirectoryPath
+    End Function
+
+    Friend Sub Pump(milliseconds As Integer)
+        Dim until As DateTime = DateTime.Now.AddMilliseconds(milliseconds)
+        Do While DateTime.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+End Module
+
+<Collection("Screens")>
+Public Class AmountEntryTests
+
+    ' The order screens open 금액입력하기 for a fare and read what it hands back from
+    ' GlobalState.AmountInputCancelled and GlobalState.EnteredAmount.
+    <Fact>
+    Public Sub ConfirmingAnAmountHandsItToTheOrderScreen_CancellingHandsNothing()
+        AppGlobals.GlobalState.EnteredAmount = 0
+        Using form As New ZENNENO.frm_금액입력하기
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.True(AppGlobals.GlobalState.AmountInputCancelled)
+            form.txt금액.Text = "15000"
+            form.Button2.PerformClick()
+            Assert.False(AppGlobals.GlobalState.AmountInputCancelled)
+            Assert.Equal(15000L, AppGlobals.GlobalState.EnteredAmount)
+        End Using
+
+        Using form As New ZENNENO.frm_금액입력하기
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.txt금액.Text = "9000"
+            form.Button1.PerformClick()
+            Assert.True(AppGlobals.GlobalState.AmountInputCancelled)
+        End Using
+    End Sub
+
+End Class
+
+<Collection("Screens")>
+Public Class CardAmountEntryTests
+
+    Private Shared Sub Prepare(prepaidMode As Integer)
+        AppGlobals.GlobalState.PrepaidMode = prepaidMode
+        AppGlobals.GlobalState.InitialMode = 4
+        AppGlobals.GlobalState.DelayLevel = 0
+        AppGlobals.GlobalState.BaseDelayLevel = 0
+    End Sub
+
+    ' The order screen opens it for a card payment and reads IsConfirmed and PaymentAmount.
+    <Fact>
+    Public Sub TheKeypadBuildsTheAmountAndConfirmHandsItOn()
+        Prepare(0)
+        Using form As New ZENNENO.frm_카드결제금액입력
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.False(AppGlobals.GlobalState.IsConfirmed)
+            For Each key As Button In {form.Digit1Button, form.Digit2Button, form.Digit5Button, form.Digit0Button, form.Digit0Button, form.Digit9Button}
+                key.PerformClick()
+            Next
+            Assert.Equal("125,009", form.AmountInput.Text)
+            form.BackspaceButton.PerformClick()
+            form.BackspaceButton.PerformClick()
+            Assert.Equal("1,250", form.AmountInput.Text)
+            form.Digit0Button.PerformClick()
+            form.ConfirmPaymentButton.PerformClick()
+            Assert.True(AppGlobals.GlobalState.IsConfirmed)
+            Assert.Equal(12500L, CLng(AppGlobals.GlobalState.PaymentAmount))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrepaidModeHoldsConfirmUntilMoreThanAHundred_CancelHandsBackZero()
+        Prepare(1)
+        Try
+            Using form As New ZENNENO.frm_카드결제금액입력
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.False(form.ConfirmPaymentButton.Enabled)
+                form.AmountInput.Text = "100"
+                Assert.False(form.ConfirmPaymentButton.Enabled)
+                form.AmountInput.Text = "101"
+                Assert.True(form.ConfirmPaymentButton.Enabled)
+                form.CancelPaymentButton.PerformClick()
+                Assert.False(AppGlobals.GlobalState.IsConfirmed)
+                Assert.Equal(0L, CLng(AppGlobals.GlobalState.PaymentAmount))
+            End Using
+        Finally
+            AppGlobals.GlobalState.PrepaidMode = 0
+        End Try
+    End Sub
+
+    ' The delay level of the order (DelayLevel + BaseDelayLevel) rules out the shorter delivery times.
+    <Fact>
+    Public Sub TheOrderDelayLevelDisablesTheShorterDeliveryTimes()
+        Prepare(0)
+        AppGlobals.GlobalState.DelayEnabled = True
+        AppGlobals.GlobalState.DelayLevel = 3
+        AppGlobals.GlobalState.BaseDelayLevel = 9
+        Try
+            Using form As New ZENNENO.frm_카드결제금액입력
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.False(form.ImmediateDelayRadio.Enabled)
+                Assert.False(form.Delay5Radio.Enabled)
+                Assert.False(form.Delay10Radio.Enabled)
+                Assert.True(form.Delay15Radio.Enabled)
+                Assert.True(form.Delay50Radio.Enabled)
+            End Using
+        Finally
+            AppGlobals.GlobalState.DelayLevel = 0
+            AppGlobals.GlobalState.BaseDelayLevel = 0
+        End Try
+    End Sub
+
+    ' InitialMode 2 puts the saved delivery time back on its option.
+    <Fact>
+    Public Sub ASavedFiveMinuteDelayChecksTheFiveMinuteOption()
+        Prepare(0)
+        AppGlobals.GlobalState.InitialMode = 2
+        AppGlobals.GlobalState.SavedDelay = 5
+        Try
+            Using form As New ZENNENO.frm_카드결제금액입력
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.True(form.Delay5Radio.Checked)
+                Assert.False(form.Delay10Radio.Checked)
+            End Using
+        Finally
+            AppGlobals.GlobalState.InitialMode = 1
+            AppGlobals.GlobalState.SavedDelay = 0
+        End Try
+    End Sub
+
+End Class
+
+' The card-terminal registration screens that store management opens (frm_0_0_상점관리A.
+' 상점_카드_KCP_KICC_KIS_신청하기). Their gateways are billing services: the stand-in answers unpaid.
+<Collection("Screens")>
+Public Class CardRegistrationTests
+
+    Private Shared Function OpenKcp() As ZENNENO.frm_카드접수_KCP_CALL25
+        AfterLogin()
+        AppGlobals.GlobalState.c_RecordName = "Seoul-ro 1"
+        AppGlobals.GlobalState.c_CardNumber = "031-123-4567"
+        AppGlobals.GlobalState.c_AccountNumber = ""
+        AppGlobals.GlobalState.c_ValidDateYYMM = "1234567890"
+        AppGlobals.GlobalState.c_Paid_Month = "Kim"
+        AppGlobals.GlobalState.c_Scheduled_Date = "800101"
+        Dim form As New ZENNENO.frm_카드접수_KCP_CALL25
+        Answering(DialogResult.OK, Sub() form.Show())
+        Return form
+    End Function
+
+    Private Shared Sub FillTheRest(form As ZENNENO.frm_카드접수_KCP_CALL25)
+        form.GetTextBox11().Text = "Store One"
+        form.GetTextBox6().Text = "010"
+        form.GetTextBox3().Text = "1234"
+        form.GetTextBox1().Text = "5678"
+        form.GetCheckBox1().Checked = True
+    End Sub
+
+    <Fact>
+    Public Sub KcpRegistrationSplitsTheStoreDataAndTheUnpaidAnswerRegistersNothing()
+        Payment.CardGateway.Paid = False
+        AppGlobals.GlobalState.LastBusinessNumber = ""
+        Using form As ZENNENO.frm_카드접수_KCP_CALL25 = OpenKcp()
+            ' The phone number and the business number are split into their boxes.
+            Assert.Equal({"031", "123", "4567"}, {form.GetTextBox7().Text, form.GetTextBox4().Text, form.GetTextBox2().Text})
+            Assert.Equal({"123", "45", "67890"}, {form.GetTextBox8().Text, form.GetReferenceInput().Text, form.GetTerminalInput().Text})
+            Assert.Equal("Seoul-ro 1", form.GetTextBox10().Text)
+            FillTheRest(form)
+
+            Dim boxes As Integer = Answering(DialogResult.OK, Sub() form.Button1.PerformClick())
+
+            Assert.Equal(1, boxes) ' only the "register?" question: every input check passed
+            Assert.Equal(0, AppGlobals.GlobalState.InfoReg)
+            Assert.Equal("", AppGlobals.GlobalState.LastBusinessNumber)
+            Assert.True(form.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KcpInputChecksStopBeforeTheGateway()
+        Payment.CardGateway.Paid = False
+        Using form As ZENNENO.frm_카드접수_KCP_CALL25 = OpenKcp()
+            FillTheRest(form)
+            AppGlobals.GlobalState.InfoReg = 7
+
+            ' A business number of other than ten digits.
+            form.GetTerminalInput().Text = "6789"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+            Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
+
+            ' An expiry (birth date) shorter than six characters.
+            form.GetTerminalInput().Text = "67890"
+            form.GetTextBox5().Text = "8001"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+            Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
+
+            ' The agreement box left unchecked.
+            form.GetTextBox5().Text = "800101"
+            form.GetCheckBox1().Checked = False
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+            Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
+
+            ' All filled, but the question answered Cancel.
+            form.GetCheckBox1().Checked = True
+            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() form.Button1.PerformClick()))
+            Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
+        End Using
+    End Sub
+
+End Class
+
+' The main screen opens the branch deposit history (frm_0_0대리점관리자용: My.Forms.
+' Frm_가상계좌_지사입출_내역보기.ShowDialog()).
+<Collection("Screens")>
+Public Class BranchDepositHistoryTests
+
+    ' The deposit list itself (vi_가출금) is not read here: its CASE gives '연결실패' or a number, which
+    ' the PostgreSQL behind the SQL Server replacement cannot type.
+    <Fact>
+    Public Sub OpeningSetsTodayAndListsTheBranches()
+        Dim branch As String = Unique("B")
+        Exec("insert into vi_가지사 (Aidx, A지사명) values (@p0, @p1)", branch, "Branch " & branch)
+        Try
+            Using form As New ZENNENO.Frm_가상계좌_지사입출_내역보기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+                Assert.Equal(today, form.msk시작일자.Text)
+                Assert.Equal(today, form.msk종료일자.Text)
+                Assert.Contains(GridText(form.DBG_지사내역), Function(r) r(0) = "Branch " & branch & "<br>" & branch)
+
+            End Using
+        Finally
+            Exec("delete from vi_가지사 where Aidx = @p0", branch)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's statistics menu opens the store PG charge statistics
+' (Frm_0_0________.5.vb: Frm_07_통계_상점_PG충전내역.ShowDialog()).
+<Collection("Screens")>
+Public Class StorePgChargeStatisticsTests
+
+    <Fact>
+    Public Sub ConfirmSumsTheDaysChargesOfTheBranchStoresPerStore()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Dim store As Integer = New Random().Next(100000, 900000)
+        Exec("insert into st_store (StoreIdx, StoreName, belongBranchCode) values (@p0, @p1, @p2)", store, "Store " & agency, agency)
+        Exec("insert into st_store (StoreIdx, StoreName, belongBranchCode) values (@p0, @p1, @p2)", store + 1, "Other " & agency, "X" & agency)
+        Dim now As DateTime = Date.Today.AddHours(10)
+        Exec("insert into cu_Charge (cuIdx, StoreIdx, crtDateTime, ChkCharge, Point, CorpCash, HaveMoney) values (@p0, @p1, @p2, 1, 100, 200, 300)", store, store, now)
+        Exec("insert into cu_Charge (cuIdx, StoreIdx, crtDateTime, ChkCharge, Point, CorpCash, HaveMoney) values (@p0, @p1, @p2, 1, 1, 2, 3)", store + 1, store, now)
+        ' Not a completed charge, another day, another branch's store: all left out.
+        Exec("insert into cu_Charge (cuIdx, StoreIdx, crtDateTime, ChkCharge, Point, CorpCash, HaveMoney) values (@p0, @p1, @p2, 0, 5000, 0, 0)", store + 2, store, now)
+        Exec("insert into cu_Charge (cuIdx, StoreIdx, crtDateTime, ChkCharge, Point, CorpCash, HaveMoney) values (@p0, @p1, @p2, 1, 7000, 0, 0)", store + 3, store, now.AddDays(-3))
+        Exec("insert into cu_Charge (cuIdx, StoreIdx, crtDateTime, ChkCharge, Point, CorpCash, HaveMoney) values (@p0, @p1, @p2, 1, 9000, 0, 0)", store + 4, store + 1, now)
+        Try
+            Using form As New ZENNENO.Frm_07_통계_상점_PG충전내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.False(form.AgencyPanel.Visible)
+                form.ConfirmButton.PerformClick()
+                Dim rows As List(Of String()) = GridText(form.StoreSummaryGrid)
+                Assert.Equal(1, rows.Count)
+                Assert.Equal("Store " & agency, rows(0)(0))
+                Assert.Equal(606, CInt(rows(0)(1)))  ' point + corporate cash + paid
+                Assert.Equal(303, CInt(rows(0)(2)))
+                Assert.Equal(202, CInt(rows(0)(3)))
+                Assert.Equal(101, CInt(rows(0)(4)))
+                ' Closing only hides it, so the main screen finds it as it left it.
+                form.CloseButton.PerformClick()
+                form.Close()
+                Assert.False(form.IsDisposed)
+            End Using
+        Finally
+            Exec("delete from cu_Charge where StoreIdx in (@p0, @p1)", store, store + 1)
+            Exec("delete from st_store where StoreIdx in (@p0, @p1)", store, store + 1)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's order grid (menu case 6, frm_0_0_______.52.vb) hands the store and its company
+' through GlobalState.gs_MainOrderNo / gs_MainOrderIndex and opens the store notice screen.
+<Collection("Screens")>
+Public Class StoreNoticeTests
+
+    <Fact>
+    Public Sub OpeningShowsTheStorePhone_SendingQueuesTheNoticeAndCloses()
+        AfterLogin()
+        Dim company As String = Unique("C")
+        AppGlobals.GlobalState.DatabaseName = "AG" & company
+        Exec("insert into SALES_SJ (SALES_COMPANY, JUSO2, SALES_LOCATION_LAT, SALES_LOCATION_LNG, SALES_TEL, SALES_TEL2) values (@p0, @p1, '37.5', '127.0', '0311234567', '')", company, "Shop " & company)
+        AppGlobals.GlobalState.gs_MainOrderNo = "Shop " & company
+        AppGlobals.GlobalState.gs_MainOrderIndex = company
+        Try
+            Using form As New ZENNENO.frm_상점위치및메세지보내기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.Equal("Shop " & company, form.CallCompanyLabel.Text)
+                Assert.StartsWith("031-123-4567", form.PhoneLabel.Text)
+
+                ' An empty notice is refused with a message and nothing is queued.
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.SendButton.PerformClick()))
+                Assert.Equal(0, Rows("select * from SENDBOX where SB_IJOB = @p0", "Shop " & company).Rows.Count)
+
+                form.NoticeTextBox.Text = "Door code 1234"
+                form.SendButton.PerformClick()
+                Dim queued As DataTable = Rows("select SB_TYPE, SB_LOCATION2, SB_MSG, SB_STATUS, SB_ANSMSG from SENDBOX where SB_IJOB = @p0", "Shop " & company)
+                Assert.Equal(1, queued.Rows.Count)
+                Assert.Equal({"11", "AG" & company, "Door code 1234", "0", "AG" & company}, queued.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+                Assert.False(form.Visible)
+            End Using
+        Finally
+            Exec("delete from SENDBOX where SB_IJOB = @p0", "Shop " & company)
+            Exec("delete from SALES_SJ where SALES_COMPANY = @p0", company)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's notice check (frm_0_0_______.cs.2.vb) hands the link and its title on and shows
+' FRM_0_Url공지전달.
+<Collection("Screens")>
+Public Class NoticeLinkTests
+
+    <Fact>
+    Public Sub TheWindowShowsTheTitleItIsHandedAndGoesToTheLink()
+        Dim page As String = IO.Path.Combine(IO.Path.GetTempPath(), Unique("notice") & ".html")
+        IO.File.WriteAllText(page, "<html><body>notice</body></html>")
+        AppGlobals.GlobalState.NoticeUrl = New Uri(page).AbsoluteUri
+        AppGlobals.GlobalState.NoticeText = "Holiday hours"
+        Try
+            Using form As New ZENNENO.FRM_0_Url공지전달
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.Equal("Holiday hours", form.R_txt.Text)
+                form.Btn_닫기.PerformClick()
+                Assert.False(form.Visible)
+            End Using
+        Finally
+            IO.File.Delete(page)
+        End Try
+    End Sub
+
+End Class
+
+' A new message (frm_1_메세지전송_240924, 3.vb) pops up a tray notice: New TrayBoxForm(0, call id,
+' sender, room id).Show(). Its close button marks the notice received and closes it.
+<Collection("Screens")>
+Public Class TrayNoticeTests
+
+    Private Shared Function Label(form As Form, name As String) As String
+        Return form.Controls.Find(name, True)(0).Text
+    End Function
+
+    <Fact>
+    Public Sub TheCloseButtonMarksTheNoticeReceivedAndClosesThePopup()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Dim id As Long = New Random().Next(1000000, 9000000)
+        Exec("insert into 전표북2022 (L, PK_NO, F, FG, 메세지ID, FB전송_결과수신) values (@p0, @p1, '7', '1', 'driver1', '0')", id, agency)
+        Exec("insert into 전표북2022 (L, PK_NO, F, FG, 메세지ID, FB전송_결과수신) values (@p0, @p1, '7', '32', 'driver1', '0')", id, agency)
+        Try
+            Dim popup As New ZENNENO.TrayBoxForm(0, "driver1", "Hello there", id)
+            Answering(DialogResult.OK, Sub() popup.Show())
+            Assert.Equal("driver1", Label(popup, "lblName"))
+            Assert.Equal("Hello there", Label(popup, "lblMsg"))
+            Assert.Contains(popup, ZENNENO.TrayBoxForm.openForms)
+
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(popup.picX, New Object() {EventArgs.Empty})
+
+            Assert.True(popup.IsDisposed OrElse Not popup.Visible)
+            Assert.DoesNotContain(popup, ZENNENO.TrayBoxForm.openForms)
+            Dim marks As DataTable = Rows("select FG, FB전송_결과수신 from 전표북2022 where L = @p0 order by FG", id)
+            Assert.Equal("4", marks.Rows(0)("FB전송_결과수신").ToString())  ' the notice
+            Assert.Equal("0", marks.Rows(1)("FB전송_결과수신").ToString())  ' FG 32 stays
+        Finally
+            ZENNENO.TrayBoxForm.CloseAll()
+            Exec("delete from 전표북2022 where L = @p0", id)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ANewPopupPushesTheOlderOnesUp_ClosingItLetsThemDown()
+        Dim first As New ZENNENO.TrayBoxForm(0, "a", "one", 1)
+        Dim second As New ZENNENO.TrayBoxForm(0, "b", "two", 2)
+        Try
+            first.Show()
+            Dim top As Integer = first.Top
+            second.Show()
+            Assert.Equal(top - (second.Height + 5), first.Top)
+            Assert.Equal(2, ZENNENO.TrayBoxForm.openForms.Count)
+            ZENNENO.TrayBoxForm._CloseSameTag("b")
+            Assert.Equal(0, ZENNENO.TrayBoxForm.openForms.Count) ' the last one left closes with it
+        Finally
+            ZENNENO.TrayBoxForm.CloseAll()
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's settings menu opens the virtual-account charging screen when virtual accounts
+' are in use (RetryCount 1): WindowWidth 1 for drivers, 2 for the agency's stores
+' (Frm_0_0________.5.vb, OnMenuItemSelected).
+<Collection("Screens")>
+Public Class VirtualAccountChargingTests
+
+    Private Shared Function Open(windowWidth As Integer, agency As String) As ZENNENO.Frm_가상계좌_상점기사충전하기
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppSettings.Defaults.RetryCount = 1
+        AppSettings.Defaults.WindowWidth = windowWidth
+        AppGlobals.GlobalState.대리점_상점_유저 = True
+        Dim form As New ZENNENO.Frm_가상계좌_상점기사충전하기
+        ' Its settings come through hidden SQL, so opening says once that it cannot read them.
+        Answering(DialogResult.OK, Sub() form.Show())
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub OpeningShowsTheAgencysChargedBalanceInTenThousands()
+        Dim agency As String = Unique("AG")
+        Exec("insert into NetWork_Dacom (Sangho, CardType, onenumber) values (@p0, '출력물3', '3')", agency)
+        Try
+            Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(1, agency)
+                Assert.Equal("30,000", form.GetNameLabel().Text)
+                Assert.Equal("", form.GetAmountInput().Text)
+            End Using
+        Finally
+            Exec("delete from NetWork_Dacom where Sangho = @p0", agency)
+        End Try
+    End Sub
+
+    ' Each refusal is one message and leaves before the password dialog and the charge.
+    <Fact>
+    Public Sub TheAmountChecksRefuseZeroOverTheLimitAndNegativeAmounts()
+        Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(1, Unique("AG"))
+            ' With no charge limit read, any positive amount is over it.
+            For Each check As String() In {New String() {"", "금액을 입력해"}, New String() {"0", "금액을 입력해"},
+                                            New String() {"50000", "충전 합계 금액이"}, New String() {"-5000", "입력액 금액이 0 보다 작습니다"}}
+                form.GetAmountInput().Text = check(0)
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.btnsendMoneyVol_Ed.PerformClick()))
+                Assert.StartsWith(check(1), Shown(0))
+                Assert.True(form.GetRefreshTimer().Enabled) ' the balance refresh goes on
+            Next
+        End Using
+    End Sub
+
+    ' Charging the agency's stores (WindowWidth 2) is refused for an ordinary agency.
+    <Fact>
+    Public Sub AnOrdinaryAgencyMayNotChargeFromTheStoreWindow()
+        Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(2, Unique("AG"))
+            form.GetAmountInput().Text = "10000"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.btnsendMoneyVol_Ed.PerformClick()))
+            Assert.StartsWith("권한이 없습니다", Shown(0))
+        End Using
+    End Sub
+
+End Class
