@@ -590,3 +590,80 @@ Public Class VirtualAccountChargingTests
     End Sub
 
 End Class
+
+' The main screen's statistics menu opens the moving-settlement history
+' (Frm_0_0________.5.vb: Frm_06_이동정산_입출내역.ShowDialog()).
+<Collection("Screens")>
+Public Class MovingSettlementTests
+
+    <Fact>
+    Public Sub RefreshListsTheAgencysUnsettledWithdrawalsOldestFirst()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppSettings.Defaults.RetryCount = 0
+        Dim insert As String = "insert into vw_출금내역 (RECNO, 방향, 출금종류, 출금자, 상점명, 상점ID, 비고, 전송여부, 정산금액, 출금수정금액, 출금예정금액, 출금금액, 출금등록일자) " &
+                               "values (@p0, '출', 'SP', @p1, @p2, @p3, @p4, 1, 1, @p5, 5000, 5000, @p6)"
+        Exec(insert, "2", agency, "Shop B", "S2", "3", 4000, Date.Today.AddHours(12))
+        Exec(insert, "1", agency, "Shop A", "S1", "2", 3000, Date.Today.AddHours(9))
+        Exec(insert, "3", agency, "Shop C", "S3", "1", 0, Date.Today)               ' nothing modified
+        Exec(insert, "4", "X" & agency, "Shop D", "S4", "1", 2000, Date.Today)     ' another agency
+        Try
+            Using form As New ZENNENO.Frm_06_이동정산_입출내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.False(form.BranchDealerPanel.Visible)
+                Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick())
+                Dim grid As DataGridView = form.UnsettledGrid
+                Assert.Equal(2, grid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                Assert.Equal("Shop A[S1]", grid.Rows(0).Cells("사업장명[사업장ID]").Value.ToString().Trim())
+                Assert.Equal(2, CInt(grid.Rows(0).Cells("미차감횟수").Value))
+                Assert.Equal("Shop B[S2]", grid.Rows(1).Cells("사업장명[사업장ID]").Value.ToString().Trim())
+                Assert.Equal("#,##0", grid.Columns("출금수정금액").DefaultCellStyle.Format)
+            End Using
+        Finally
+            Exec("delete from vw_출금내역 where 출금자 in (@p0, @p1)", agency, "X" & agency)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's statistics menu opens the store deposit/withdrawal history
+' (Frm_0_0________.5.vb: Frm_00_통계_상점입출상세내역.ShowDialog()).
+<Collection("Screens")>
+Public Class StoreHistoryStatisticsTests
+
+    ' The reading waits for the delivery server's "req" answer (tDelivery_touch), then lists the
+    ' agency's slips of the period, ready ones first.
+    <Fact>
+    Public Sub ViewListsTheAgencysSlipsOfTheDayReadyFirst()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppSettings.Defaults.RetryCount = 1
+        Exec("delete from tDelivery_touch where kind = 'req'")
+        Exec("insert into tDelivery_touch (D_CODE, kind) values ('req', 'req')")
+        Dim insert As String = "insert into tIDC_전표 (준비상태, Tdate, D_CODE, D_대리점명, DATA5, DATA2, DATA7, 입고전표, 거래처명, 총구매금액, KEYS, 출고전표) " &
+                               "values (@p0, @p1, @p2, @p3, '0311234567', @p4, 'Seoul', @p5, 'Client', '12000', 'K', '')"
+        Dim day As DateTime = Date.Today
+        Exec(insert, "0", day, "D1", agency, "Shop One", "1001")
+        Exec(insert, "1", day, "D2", agency, "Shop Two", "1002")
+        Exec(insert, "1", day.AddDays(-2), "D3", agency, "Old Shop", "1003")
+        Exec(insert, "1", day, "D4", "X" & agency, "Other Shop", "1004")
+        Try
+            Using form As New ZENNENO.Frm_00_통계_상점입출상세내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim started As DateTime = DateTime.Now
+                Answering(DialogResult.OK, Sub() form.btn충전내역보기.PerformClick())
+                Assert.True(DateTime.Now - started < TimeSpan.FromSeconds(5))
+                Dim rows As List(Of String()) = GridText(form.dbg상점충전내역)
+                Assert.Equal({"D2", "D1"}, rows.Select(Function(r) r(2)).ToArray())
+                Assert.Equal("Shop Two", form.dbg상점충전내역.Rows(0).Cells("업소명").Value.ToString())
+            End Using
+        Finally
+            Exec("delete from tIDC_전표 where D_대리점명 in (@p0, @p1)", agency, "X" & agency)
+            Exec("delete from tDelivery_touch where kind = 'req'")
+            AppSettings.Defaults.RetryCount = 0
+        End Try
+    End Sub
+
+End Class

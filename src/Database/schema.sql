@@ -112,3 +112,46 @@ CREATE TABLE NetWork_관리자기본설정 (
     aTable nvarchar(20) NULL,
     ChooseNumber nvarchar(50) NULL
 );
+
+-- Moving settlement (Frm_06_이동정산_입출내역): the withdrawals, deposits and moves of the
+-- settlement, by agency (출금자), store and driver.
+CREATE TABLE vw_출금내역 (
+    RECNO nvarchar(20) NULL,
+    방향 nvarchar(10) NULL,
+    출금종류 nvarchar(10) NULL,
+    출금자 nvarchar(50) NULL,
+    입금자 nvarchar(50) NULL,
+    상점명 nvarchar(100) NULL,
+    상점ID nvarchar(50) NULL,
+    기사명 nvarchar(50) NULL,
+    비고 nvarchar(50) NULL,
+    전송여부 int NULL,
+    정산금액 int NULL,
+    입금금액 int NULL,
+    이동금액 int NULL,
+    출금금액 int NULL,
+    출금수정금액 int NULL,
+    출금예정금액 int NULL,
+    출금등록일자 datetime NULL
+);
+
+-- Store deposit/withdrawal statistics (Frm_00_통계_상점입출상세내역): the delivery server's ready
+-- marker (kind 'req') and the slips it lists by agency and date.
+CREATE TABLE tDelivery_touch (
+    D_CODE nvarchar(50) NULL,
+    kind nvarchar(20) NULL
+);
+CREATE TABLE tIDC_전표 (
+    준비상태 nvarchar(10) NULL,
+    Tdate datetime NULL,
+    D_CODE nvarchar(50) NULL,
+    D_대리점명 nvarchar(50) NULL,
+    DATA5 nvarchar(50) NULL,
+    DATA2 nvarchar(100) NULL,
+    DATA7 nvarchar(200) NULL,
+    입고전표 nvarchar(50) NULL,
+    거래처명 nvarchar(100) NULL,
+    총구매금액 nvarchar(50) NULL,
+    KEYS nvarchar(50) NULL,
+    출고전표 nvarchar(50) NULL
+);
