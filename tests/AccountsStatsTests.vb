@@ -667,3 +667,86 @@ Public Class StoreHistoryStatisticsTests
     End Sub
 
 End Class
+
+' The main screen opens the store banner notices (main.vb: My.Forms.
+' frm_0_설정_E_상점_배너광고만들기_20240811.ShowDialog()).
+<Collection("Screens")>
+Public Class StoreBannerTests
+
+    Private Shared Function Open(agency As String) As ZENNENO.frm_0_설정_E_상점_배너광고만들기_20240811
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppGlobals.GlobalState.CurrentUser = "tester"
+        Dim form As New ZENNENO.frm_0_설정_E_상점_배너광고만들기_20240811
+        Answering(DialogResult.OK, Sub() form.Show())
+        Return form
+    End Function
+
+    ' Saving a new notice writes one banner row for each checked store of the agency, for the
+    ' period and text on the screen, and unchecks the store.
+    <Fact>
+    Public Sub SavingANewNoticeWritesABannerForEachCheckedStore()
+        Dim agency As String = Unique("AG")
+        Exec("insert into A_상점 (A_번호, s_상점명, s_대리점, s_상점그룹) values (@p0, 'Alpha Pizza', @p1, 'G1')", 91, agency)
+        Exec("insert into A_상점 (A_번호, s_상점명, s_대리점, s_상점그룹) values (@p0, 'Beta Chicken', @p1, 'G1')", 92, agency)
+        Try
+            Using form As ZENNENO.frm_0_설정_E_상점_배너광고만들기_20240811 = Open(agency)
+                Dim grid As DataGridView = form.DBG_대리점소속_상점
+                Assert.Equal(2, grid.RowCount)
+                Dim beta As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) "Beta Chicken".Equals(c.Value)))
+                beta.Cells(0).Value = True
+                form.RTxt_공지내용.Text = "Free delivery today"
+                Answering(DialogResult.OK, Sub() form.Btn_저장하기.PerformClick())
+
+                Dim banners As DataTable = Rows("select s_상점명, s_대리점명, a_시작일자, a_종료일자, s_공지_내용, b_시간, b_작업 from A_상점 where s_대리점명 = @p0", agency)
+                Assert.Equal(1, banners.Rows.Count)
+                Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+                Assert.Equal({"Beta Chicken", agency, today, today, "Free delivery today", "tester", "등록"}, banners.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+                Assert.False(CBool(beta.Cells(0).Value))
+            End Using
+        Finally
+            Exec("delete from A_상점 where s_대리점 = @p0 or s_대리점명 = @p0", agency)
+        End Try
+    End Sub
+
+    ' Saving with no store checked asks for one and writes nothing.
+    <Fact>
+    Public Sub SavingWithNoStoreCheckedWritesNothing()
+        Dim agency As String = Unique("AG")
+        Exec("insert into A_상점 (A_번호, s_상점명, s_대리점) values (@p0, 'Alpha Pizza', @p1)", 93, agency)
+        Try
+            Using form As ZENNENO.frm_0_설정_E_상점_배너광고만들기_20240811 = Open(agency)
+                form.RTxt_공지내용.Text = "Nobody"
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Btn_저장하기.PerformClick()) - CountListErrors())
+                Assert.Equal(0, Rows("select * from A_상점 where s_대리점명 = @p0", agency).Rows.Count)
+            End Using
+        Finally
+            Exec("delete from A_상점 where s_대리점 = @p0 or s_대리점명 = @p0", agency)
+        End Try
+    End Sub
+
+    Private Shared Function CountListErrors() As Integer
+        Return Shown.Where(Function(t) t.Contains("SQL 구문 오류")).Count()
+    End Function
+
+    ' Opening lists the agency's banners still running (ending after today), newest first.
+    <Fact>
+    Public Sub OpeningListsTheAgencysRunningBanners()
+        Dim agency As String = Unique("AG")
+        Dim later As String = Date.Today.AddDays(5).ToString("yyyy-MM-dd")
+        Exec("insert into A_상점 (s_조, s_상점명, a_시작일자, a_종료일자, s_공지_내용) values (@p0, 'Alpha Pizza', '2020-01-01', @p1, 'Running')", agency, later)
+        Exec("insert into A_상점 (s_조, s_상점명, a_시작일자, a_종료일자, s_공지_내용) values (@p0, 'Alpha Pizza', '2020-01-01', '2020-02-01', 'Ended')", agency)
+        Try
+            AfterLogin()
+            AppGlobals.GlobalState.DatabaseName = agency
+            Using form As New ZENNENO.frm_0_설정_E_상점_배너광고만들기_20240811
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.DoesNotContain(Shown, Function(t) t.Contains("SQL 구문 오류"))
+                Assert.Equal({"Running"}, form.DBG_배너공지.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("s_공지_내용").Value.ToString()).ToArray())
+            End Using
+        Finally
+            Exec("delete from A_상점 where s_조 = @p0", agency)
+        End Try
+    End Sub
+
+End Class

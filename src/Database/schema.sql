@@ -155,3 +155,28 @@ CREATE TABLE tIDC_전표 (
     KEYS nvarchar(50) NULL,
     출고전표 nvarchar(50) NULL
 );
+
+-- Store banner notices (frm_0_설정_E_상점_배너광고만들기_20240811): the agency's stores (s_대리점) and
+-- the banner rows written for them (s_대리점명, period, text, author), listed by s_조.
+CREATE TABLE A_상점 (
+    A_번호 int NULL,
+    S_번호 int NULL,
+    s_조 nvarchar(50) NULL,
+    s_상점명 nvarchar(100) NULL,
+    s_상점아이디 nvarchar(50) NULL,
+    s_상점그룹 nvarchar(50) NULL,
+    s_대리점 nvarchar(50) NULL,
+    s_대리점명 nvarchar(50) NULL,
+    s_주소 nvarchar(200) NULL,
+    s_공지_내용 nvarchar(4000) NULL,
+    s_로봇아이디 nvarchar(50) NULL,
+    a_시작일자 nvarchar(10) NULL,
+    a_종료일자 nvarchar(10) NULL,
+    a_영업등록일자 nvarchar(10) NULL,
+    a_폐업일자 nvarchar(10) NULL,
+    a_주소 nvarchar(4000) NULL,
+    a_상점상태 nvarchar(10) NULL,
+    a_상점아이디 nvarchar(50) NULL,
+    b_시간 nvarchar(50) NULL,
+    b_작업 nvarchar(20) NULL
+);
