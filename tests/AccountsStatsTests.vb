@@ -750,3 +750,70 @@ Public Class StoreBannerTests
     End Sub
 
 End Class
+
+' The main screen's settings open the branch's driver refusals (frm_0_0_______.76.vb:
+' frm_E_기사거부_지사에서_등록_2019.ShowDialog()).
+<Collection("Screens")>
+Public Class DriverRefusalTests
+
+    <Fact>
+    Public Sub AddingARefusalRecordsTheSelectedDriverAgainstTheSelectedStore()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into lorneren_기사명단 (기사_Key, 기사_성명, 기사_소속대리점) values ('k1', 'Driver Kim', @p0)", agency)
+        Exec("insert into lorneren_기사명단 (기사_Key, 기사_성명, 기사_소속대리점) values ('k2', 'Driver Lee', @p0)", agency)
+        Exec("insert into STORE (AD_NAME, AD_LICENSE) values ('Alpha Pizza', @p0)", agency)
+        Try
+            Using form As New ZENNENO.frm_E_기사거부_지사에서_등록_2019
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.Equal({"Driver Kim", "Driver Lee"}, GridText(form.DriverListGrid).Select(Function(r) r(0)).ToArray())
+                Assert.Equal({"Alpha Pizza"}, GridText(form.ShopListGrid).Select(Function(r) r(0)).ToArray())
+
+                form.DriverListGrid.Rows(1).Selected = True
+                form.ShopListGrid.Rows(0).Selected = True
+                Answering(DialogResult.OK, Sub() form.AddRejectMenuItem.PerformClick())
+                Assert.Contains(Shown, Function(t) t.StartsWith("거부추가콜 DB 입력 완료"))
+
+                Dim refusals As DataTable = Rows("select 기사거부_상점소속, 기사거부_상점명, 거부기사_성명, 기사거부_기사소속, 관리코드 from lorneren_기사거부처리 where 기사거부_기사소속 = @p0", agency)
+                Assert.Equal(1, refusals.Rows.Count)
+                Assert.Equal({agency, "Alpha Pizza", "Driver Lee", agency, "대리점"}, refusals.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+                ' The driver list is read again with the count of refusals set for each driver.
+                Assert.Equal({"0", "1"}, GridText(form.DriverListGrid).Select(Function(r) r(1)).ToArray())
+
+                ' Adding the same refusal again replaces it rather than doubling it.
+                form.DriverListGrid.Rows(1).Selected = True
+                form.ShopListGrid.Rows(0).Selected = True
+                Answering(DialogResult.OK, Sub() form.AddRejectMenuItem.PerformClick())
+                Assert.Equal(1, Rows("select * from lorneren_기사거부처리 where 기사거부_기사소속 = @p0", agency).Rows.Count)
+            End Using
+        Finally
+            Exec("delete from lorneren_기사거부처리 where 기사거부_기사소속 = @p0 or 기사거부_상점소속 = @p0", agency)
+            Exec("delete from lorneren_기사명단 where 기사_소속대리점 = @p0", agency)
+            Exec("delete from STORE where AD_LICENSE = @p0", agency)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AddingWithNoDriverSelectedAsksForOneAndWritesNothing()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into lorneren_기사명단 (기사_Key, 기사_성명, 기사_소속대리점) values ('k1', 'Driver Kim', @p0)", agency)
+        Exec("insert into STORE (AD_NAME, AD_LICENSE) values ('Alpha Pizza', @p0)", agency)
+        Try
+            Using form As New ZENNENO.frm_E_기사거부_지사에서_등록_2019
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.DriverListGrid.ClearSelection()
+                form.ShopListGrid.Rows(0).Selected = True
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.AddRejectMenuItem.PerformClick()))
+                Assert.StartsWith("선택한 기사가 없습니다", Shown(0))
+                Assert.Equal(0, Rows("select * from lorneren_기사거부처리 where 기사거부_기사소속 = @p0", agency).Rows.Count)
+            End Using
+        Finally
+            Exec("delete from lorneren_기사명단 where 기사_소속대리점 = @p0", agency)
+            Exec("delete from STORE where AD_LICENSE = @p0", agency)
+        End Try
+    End Sub
+
+End Class

@@ -180,3 +180,25 @@ CREATE TABLE A_상점 (
     b_시간 nvarchar(50) NULL,
     b_작업 nvarchar(20) NULL
 );
+
+-- Driver refusals (frm_E_기사거부_지사에서_등록_2019): the agency's drivers, its stores and the
+-- refusal rows (which driver does not take which store's calls).
+CREATE TABLE lorneren_기사명단 (
+    기사_Key nvarchar(50) NULL,
+    기사_성명 nvarchar(50) NULL,
+    기사_소속대리점 nvarchar(50) NULL
+);
+CREATE TABLE STORE (
+    AD_NAME nvarchar(100) NULL,
+    AD_LICENSE nvarchar(50) NULL
+);
+CREATE TABLE lorneren_기사거부처리 (
+    기사거부_상점소속 nvarchar(50) NULL,
+    기사거부_상점명 nvarchar(100) NULL,
+    거부기사_성명 nvarchar(50) NULL,
+    기사거부_기사소속 nvarchar(50) NULL,
+    기사_소속대리점 nvarchar(50) NULL,
+    관리코드 nvarchar(20) NULL,
+    기사거부_입력자성명 nvarchar(50) NULL,
+    기사거부_입력일 datetime NULL
+);
