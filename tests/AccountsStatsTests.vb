@@ -817,3 +817,57 @@ Public Class DriverRefusalTests
     End Sub
 
 End Class
+
+' The main screen's menu opens the agency position form (Frm_0_0________.5.vb:
+' Frm_1_5_1_대리점별좌표옵션.ShowDialog(), the alias of frm_0_설정_대리점위치지정).
+<Collection("Screens")>
+Public Class AgencyPositionTests
+
+    <Fact>
+    Public Sub TheFormShowsTheAgencysPosition_SavingKeepsIt_CancellingLeavesItAlone()
+        Dim latitude As String = "0003553800000000000000000"
+        Dim longitude As String = "0012931100000000000000000"
+        AppGlobals.GlobalState.AgencyProvince = latitude
+        AppGlobals.GlobalState.AgencyDistrict = longitude
+
+        Dim form As ZENNENO.frm_0_설정_대리점위치지정 = DefaultInstance(Of ZENNENO.frm_0_설정_대리점위치지정)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal(latitude, form.LAB_위도.Text)
+            Assert.Equal(longitude, form.LAB_경도.Text)
+            Assert.Equal(1, Answering(DialogResult.Yes, Sub() form.btnSavePosition.PerformClick()))
+            Assert.True(AppGlobals.GlobalState.gF_대리점위치지정)
+            Assert.Equal(latitude, AppGlobals.GlobalState.AgencyProvince)
+        Finally
+            form.Dispose()
+        End Try
+
+        form = DefaultInstance(Of ZENNENO.frm_0_설정_대리점위치지정)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            ' Answering No to the save question is a cancel too.
+            Assert.Equal(2, Answering(DialogResult.No, Sub() form.btnSavePosition.PerformClick()))
+            Assert.False(AppGlobals.GlobalState.gF_대리점위치지정)
+            form.btnCancel.PerformClick()
+            Assert.False(AppGlobals.GlobalState.gF_대리점위치지정)
+            Assert.Equal(latitude, AppGlobals.GlobalState.AgencyProvince)
+            Assert.Equal(longitude, AppGlobals.GlobalState.AgencyDistrict)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    ' Positions are kept as 25 characters: five of degrees, twenty of the fraction.
+    <Fact>
+    Public Sub PositionsAreStoredAsFivePlusTwentyDigitsAndReadBack()
+        Using form As New ZENNENO.frm_0_설정_대리점위치지정
+            Assert.Equal("0003553800000000000000000", form.MAPCoordinate520("35°538"))
+            Assert.Equal("35°538", form.MAPNormalizeCoordinates(form.MAPCoordinate520("35°538")))
+            Assert.Equal("129.311", form.MAPCoordinate520("129.311"))      ' no degree sign: as given
+            Assert.Equal("", form.MAPCoordinate520(""))
+            Assert.Equal("0°0", form.MAPNormalizeCoordinates("0000000000000000000000000"))
+            Assert.Equal("12345", form.MAPNormalizeCoordinates("12345"))   ' not 25 long: as given
+        End Using
+    End Sub
+
+End Class
