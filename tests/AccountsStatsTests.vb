@@ -339,6 +339,61 @@ Public Class CardRegistrationTests
         End Using
     End Sub
 
+    ' KS-NET registration: each missing or malformed entry is refused with its own message, and
+    ' nothing is registered until the question is answered OK.
+    <Fact>
+    Public Sub KsNetInputChecksRefuseEachMissingEntry()
+        AfterLogin()
+        AppGlobals.GlobalState.RegisteredBusinessNo = ""
+        Using form As New ZENNENO.frm_카드접수_KS_NET_CALL25
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim press As Func(Of String) =
+                Function()
+                    Assert.Equal(1, Answering(DialogResult.Cancel, Sub() form.SaveButton.PerformClick()))
+                    Return Shown(0)
+                End Function
+
+            form.GetDateTextBox().Text = "123" : form.GetCustomerNameTextBox().Text = "45" : form.GetCardNumberTextBox().Text = "6789"
+            Assert.StartsWith("사업자번호앞-중간-뒤", press())
+            form.GetCardNumberTextBox().Text = "67890"
+            form.GetApprovalTextBox().Text = "8001"
+            Assert.StartsWith("대표자[생년월일]앞 6자리", press())
+            form.GetApprovalTextBox().Text = "800101"
+            Assert.StartsWith("사업자명을 입력하세요", press())
+            form.GetCardField2().Text = "Store One"
+            Assert.StartsWith("도로명+건물명+번지", press())
+            form.GetCardField3().Text = "Seoul-ro 1"
+            Assert.StartsWith("전화번호를 입력하세요", press())
+            form.GetPaymentAmountTextBox().Text = "010"
+            Assert.StartsWith("이메일을 입력하세요", press())
+            form.GetInstallmentTextBox().Text = "me"
+            Assert.StartsWith("은행을 입력하세요", press())
+            form.GetSearchTextBox().Text = "Bank"
+            Assert.StartsWith("KS-NET은 카드사고유번호(CATID)가 필요합니다", press())
+            form.GetAgreeCheckBox2().Checked = True
+            Assert.StartsWith("카드사 KS-NET KEY업데이트를 진행 하시겠습니까?", press())
+            Assert.Equal("", AppGlobals.GlobalState.RegisteredBusinessNo)
+        End Using
+    End Sub
+
+    ' KICC registration: a business number of other than ten digits is refused; a full one is
+    ' checked against the KICC registrations and sent, and the gateway's refusal is reported.
+    <Fact>
+    Public Sub KiccRegistrationRefusesAShortNumberAndReportsTheRefusedSave()
+        AfterLogin()
+        AppGlobals.GlobalState.DriverMobile = ""
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        Using form As New ZENNENO.frm_카드접수_KICC
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.GetTextBoxSix().Text = "123" : form.GetExpiryBox().Text = "45" : form.GetCardNumberBox().Text = "678"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
+            Assert.StartsWith("사업자번호앞-중간-뒤", Shown(0))
+            form.GetCardNumberBox().Text = "67890"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
+            Assert.StartsWith("정보 저장에 실패했습니다", Shown(0))
+        End Using
+    End Sub
+
 End Class
 
 ' The main screen opens the branch deposit history (frm_0_0대리점관리자용: My.Forms.
