@@ -926,3 +926,31 @@ Public Class AgencyPositionTests
     End Sub
 
 End Class
+
+' The main screen opens the message screen (frm_0_0_______.11.vb: frm_1_메세지전송_240924.ShowDialog()).
+<Collection("Screens")>
+Public Class MessageScreenTests
+
+    ' Opening reads the stores that wrote to the agency's inbox, newest first, into the store list.
+    <Fact>
+    Public Sub OpeningListsTheStoresThatWroteToTheAgencyNewestFirst()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into Tbl_Client_Message_Inbox (PCCode, Name, Date) values (@p0, 'Alpha Pizza', @p1)", "PC-" & agency, Date.Today.AddHours(9))
+        Exec("insert into Tbl_Client_Message_Inbox (PCCode, Name, Date) values (@p0, 'Beta Chicken', @p1)", "PC-" & agency, Date.Today.AddHours(11))
+        Exec("insert into Tbl_Client_Message_Inbox (PCCode, Name, Date) values (@p0, 'Beta Chicken', @p1)", "PC-" & agency, Date.Today.AddHours(11))
+        Exec("insert into Tbl_Client_Message_Inbox (PCCode, Name, Date) values (@p0, '', @p1)", "PC-" & agency, Date.Today.AddHours(12))
+        Exec("insert into Tbl_Client_Message_Inbox (PCCode, Name, Date) values (@p0, 'Gamma', @p1)", "PC-OTHER", Date.Today.AddHours(12))
+        Dim form As ZENNENO.frm_1_메세지전송_240924 = DefaultInstance(Of ZENNENO.frm_1_메세지전송_240924)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim names As String() = form.ContactGrid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
+            Assert.Equal({"Beta Chicken", "Alpha Pizza"}, names)
+        Finally
+            form.Dispose()
+            Exec("delete from Tbl_Client_Message_Inbox where PCCode in (@p0, 'PC-OTHER')", "PC-" & agency)
+        End Try
+    End Sub
+
+End Class

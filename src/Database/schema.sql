@@ -202,3 +202,11 @@ CREATE TABLE lorneren_기사거부처리 (
     기사거부_입력자성명 nvarchar(50) NULL,
     기사거부_입력일 datetime NULL
 );
+
+-- Message screen (frm_1_메세지전송_240924): the stores' messages to an agency's PC (PCCode).
+CREATE TABLE Tbl_Client_Message_Inbox (
+    PCCode nvarchar(100) NULL,
+    Name nvarchar(100) NULL,
+    Date datetime NULL,
+    Email_Site nvarchar(100) NULL
+);
