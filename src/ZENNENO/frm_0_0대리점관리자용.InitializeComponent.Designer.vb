@@ -123,6 +123,10 @@ Partial Public Class frm_0_0대리점관리자용
     Friend WithEvents CheckBox14 As New System.Windows.Forms.CheckBox()
 
 
+    ' The handlers that nothing else wires, added in frm_0_0대리점관리자용.Wiring.vb.
+    Partial Private Sub WireHandlers()
+    End Sub
+
     ''' <summary>
     ''' Creates the controls that the files of this form declare and lays them out plainly: the
     ''' tab pages sit in MainTabControl (or in the tab control declared beside them), and each
@@ -5473,6 +5477,7 @@ Partial Public Class frm_0_0대리점관리자용
         AddHandler Me.loadWorker.DoWork, AddressOf LoadDataInBackground
         AddHandler Me.loadWorker.RunWorkerCompleted, AddressOf BindDetailGrid
         AddHandler Me.RefreshTimer.Tick, AddressOf OnSearchTimerTick
+        WireHandlers()
         Me.Controls.Add(Me.MainTabControl)
         Me.Controls.Add(menuBar)
         Me.MainMenuStrip = menuBar
