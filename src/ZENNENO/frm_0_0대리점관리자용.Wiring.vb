@@ -95,6 +95,11 @@ Partial Public Class frm_0_0대리점관리자용
         AddHandler Me.Btn_상점_광고배너설정_2025.Click, AddressOf OpenBannerAdSettings
         AddHandler Me.Btn_기사관리_2025.Click, AddressOf OnManageDriversClick
         AddHandler Me.Btn_상점충전.Click, AddressOf OnChargeButtonClick
+        AddHandler Me.ApplyButton.Click, AddressOf OnEditDriverName
+        AddHandler Me.saveFeeLimitButton.Click, AddressOf ConfirmSaveFeeLimit
+        AddHandler Me.exportMenuItem2.Click, AddressOf btnMemoExcel_Click
+        AddHandler Me.GetCloseButton7.Click, AddressOf OnHideFormClick
+        AddHandler Me.btn_좌표열기.Click, AddressOf OnOpenFormAndHidePanel
     End Sub
 
     ' the user-management button opens the user permission settings.
@@ -120,6 +125,12 @@ Partial Public Class frm_0_0대리점관리자용
     ' the distance-fare button opens the stores' distance fare settings.
     Private Sub OnDistanceFareSettingsClick(sender As Object, e As EventArgs) Handles Btn_거리요금설정_2025.Click
         My.Forms.frm_5_상점_거리요금제설정2020.ShowDialog()
+    End Sub
+
+    ' the store-management button opens store management, as the receipt menu's store case does.
+    Private Sub OnStoreManagementClick(sender As Object, e As EventArgs) Handles Btn_상점관리2025.Click
+        _dispatchActive = False
+        frm_0_0_상점관리A.ShowDialog()
     End Sub
 
 End Class
