@@ -210,3 +210,51 @@ CREATE TABLE Tbl_Client_Message_Inbox (
     Date datetime NULL,
     Email_Site nvarchar(100) NULL
 );
+
+-- Branch agency registration (FRM_0_설정_지사대리점등록): branches and their agencies.
+CREATE TABLE SFTS_IDX_HGK (
+    ID int NOT NULL,
+    JID nvarchar(50) NULL,
+    MC nvarchar(100) NULL,
+    BJ nvarchar(100) NULL,
+    SPC_NUM nvarchar(50) NULL,
+    TP nvarchar(50) NULL,
+    JS nvarchar(100) NULL,
+    GC nvarchar(50) NULL,
+    MCID nvarchar(50) NULL
+);
+CREATE TABLE SFTS_IDX_DAEK (
+    ID int NOT NULL,
+    DAECID nvarchar(50) NULL,
+    DMC nvarchar(100) NULL,
+    HGID int NULL,
+    JID nvarchar(50) NULL,
+    SPC_NUM nvarchar(50) NULL,
+    TP nvarchar(50) NULL,
+    JS nvarchar(100) NULL,
+    GC nvarchar(50) NULL,
+    NBJ nvarchar(100) NULL
+);
+
+-- Branch reception statistics (Frm_0_통계_F_관제지사접수통계): the control receptions of a company
+-- by branch, for the month (관제접수_내역) or a period (관제접수_통계).
+CREATE TABLE 관제접수_통계 (
+    업체코드 nvarchar(50) NULL,
+    지사명 nvarchar(100) NULL,
+    이관지사명 nvarchar(100) NULL,
+    접수일자 datetime NULL,
+    매출구분 nvarchar(1) NULL,
+    타사이관 nvarchar(1) NULL,
+    출동구분 nvarchar(1) NULL,
+    이관출동 nvarchar(1) NULL
+);
+CREATE TABLE 관제접수_내역 (
+    업체코드 nvarchar(50) NULL,
+    지사명 nvarchar(100) NULL,
+    이관지사명 nvarchar(100) NULL,
+    접수일자 datetime NULL,
+    매출구분 nvarchar(1) NULL,
+    타사이관 nvarchar(1) NULL,
+    출동구분 nvarchar(1) NULL,
+    이관출동 nvarchar(1) NULL
+);

@@ -1,0 +1,127 @@
+' Tests of the jobs of the outer settings, statistics and charging screens (issues 13 and 14) that
+' the program opens: each is opened under the name its caller uses (the aliases of
+' src/My/MyForms.Aliases*.vb, Forms2.FormRegistry, or its own default instance), after a good login.
+' Needs stubs/start-services running (the SQL Server replacement with src/Database/schema.sql) and a
+' display (xvfb-run). The shared pieces (ScreenKit) are in AccountsStatsTests.vb.
+Imports System.Data
+Imports System.Windows.Forms
+
+' The store distance-rate screen previews its section rates in frmPreview_View_20160729 (the alias
+' of frm_0_통계_구간요금설정보기), from GlobalState.sLoadedDistanceItemPay.
+<Collection("Screens")>
+Public Class SectionRatePreviewTests
+
+    <Fact>
+    Public Sub ThePreviewListsOneRowPerStartEndFareTriple()
+        AppGlobals.GlobalState.sLoadedDistanceItemPay = "0,5,3000,5,10,4500"
+        AppGlobals.GlobalState.isAdditional = False
+        AppSession.CommissionState.SettlementRound = 2
+        AppSession.CommissionState.SettlementLimit = 5000
+        Dim form As ZENNENO.frm_0_통계_구간요금설정보기 = DefaultInstance(Of ZENNENO.frm_0_통계_구간요금설정보기)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            ' The rows are written by index up to RowCount, the last one being the grid's new-row line.
+            Dim grid As DataGridView = form.dbg구간별거리요금설정
+            Assert.Equal(2, grid.RowCount)
+            Assert.Equal({"0", "5", "3000"}, grid.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)).ToArray())
+            ' (Under Mono the values written into the new-row line do not stay, so row 1 is not read.)
+            Assert.Equal("10,000", form.lab대리점할증.Text)   ' rounds x limit
+            Assert.Equal("", form.LAB추가할증.Text)
+            form.btn확인.PerformClick()
+            Assert.False(form.Visible)
+        Finally
+            form.Dispose()
+        End Try
+
+        ' A setting shorter than one triple leaves one blank row.
+        AppGlobals.GlobalState.sLoadedDistanceItemPay = "0,5"
+        form = DefaultInstance(Of ZENNENO.frm_0_통계_구간요금설정보기)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal(1, form.dbg구간별거리요금설정.RowCount)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's menu opens the branch agency registration (Frm_1_0_2_대리점등록, the alias of
+' FRM_0_설정_지사대리점등록; also Forms2.FormRegistry.GetSecondaryDialog()).
+<Collection("Screens")>
+Public Class BranchAgencyRegistrationTests
+
+    <Fact>
+    Public Sub OpeningListsTheBranchesNewestFirstAndTheAgenciesByBranch()
+        Dim id As Integer = New Random().Next(100000, 900000)
+        Exec("insert into SFTS_IDX_HGK (ID, JID, MC) values (@p0, 'J1', 'North')", id)
+        Exec("insert into SFTS_IDX_HGK (ID, JID, MC) values (@p0, 'J2', 'South')", id + 1)
+        Exec("insert into SFTS_IDX_DAEK (ID, DAECID, DMC, HGID) values (@p0, 'D1', 'Agency One', @p1)", id, id)
+        Try
+            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = Forms2.FormRegistry.GetSecondaryDialog()
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim branches As List(Of String()) = GridText(form.BranchGrid)
+                Dim south As Integer = branches.FindIndex(Function(r) r(0) = CStr(id + 1))
+                Dim north As Integer = branches.FindIndex(Function(r) r(0) = CStr(id))
+                Assert.True(south >= 0 AndAlso north > south)
+                Assert.Contains(GridText(form.DealerGrid), Function(r) r(0) = CStr(id) AndAlso r(2) = "Agency One")
+
+                ' Double-clicking a branch names it as the chosen branch.
+                form.BranchGrid.CurrentCell = form.BranchGrid.Rows(north).Cells(0)
+                GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.BranchGrid, New Object() {New DataGridViewCellEventArgs(0, north)})
+                Assert.NotEqual("", form.BranchNameLabel.Text)
+            End Using
+        Finally
+            Exec("delete from SFTS_IDX_HGK where ID in (@p0, @p1)", id, id + 1)
+            Exec("delete from SFTS_IDX_DAEK where ID = @p0", id)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen opens the branch reception statistics (BranchStatisticsForm, the alias of
+' Frm_0_통계_F_관제지사접수통계).
+<Collection("Screens")>
+Public Class BranchReceptionStatisticsTests
+
+    <Fact>
+    Public Sub SearchCountsTheReceptionsPerBranch_AndTheExportReadsBack()
+        AfterLogin()
+        Dim company As String = Unique("CO")
+        AppGlobals.GlobalState.LoginCompanyCode = company
+        Dim firstOfMonth As Date = New Date(Date.Today.Year, Date.Today.Month, 1)
+        Dim insert As String = "insert into 관제접수_통계 (업체코드, 지사명, 이관지사명, 접수일자, 매출구분, 타사이관, 출동구분, 이관출동) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, 'N')"
+        Exec(insert, company, "East", "", firstOfMonth, "Y", "N", "Y")
+        Exec(insert, company, "East", "West", firstOfMonth, "N", "Y", "N")
+        Exec(insert, company, "West", "", firstOfMonth, "N", "N", "N")
+        Exec(insert, "X" & company, "East", "", firstOfMonth, "Y", "Y", "Y")   ' another company
+        Try
+            Using form As New ZENNENO.Frm_0_통계_F_관제지사접수통계
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.Equal(firstOfMonth.ToString("yyyy-MM-dd"), form.msk검색시작일자.Text)
+                Assert.Equal(Date.Today.ToString("yyyy-MM-dd"), form.msk검색종료일자.Text)
+                ' The period ends at the start of the end day (its time suffix is a hidden string),
+                ' so the receptions are put on the first of the month.
+                form.msk검색종료일자.Text = firstOfMonth.AddDays(1).ToString("yyyy-MM-dd")
+                Answering(DialogResult.OK, Sub() form.Btn_검색.PerformClick())
+
+                Dim rows As List(Of String()) = GridText(form.DBG_통계보기)
+                ' branch, receptions, sales, handed to others, dispatches
+                Assert.Equal({"East", "2", "1", "1", "1"}, rows(0))
+                Assert.Equal({"West", "2", "0", "0", "0"}, rows(1))
+
+                Dim file As String = ProgramFolder() & "\통계_지사별_결과자료.xls"
+                IO.File.Delete(file)
+                form.btn_엑셀전송.PerformClick()
+                Using stream As New IO.FileStream(file, IO.FileMode.Open, IO.FileAccess.Read)
+                    Dim sheet = NPOI.SS.UserModel.WorkbookFactory.Create(stream).GetSheetAt(0)
+                    Assert.Equal("East", sheet.GetRow(1).GetCell(0).ToString())
+                    Assert.Equal("West", sheet.GetRow(2).GetCell(0).ToString())
+                End Using
+            End Using
+        Finally
+            Exec("delete from 관제접수_통계 where 업체코드 in (@p0, @p1)", company, "X" & company)
+        End Try
+    End Sub
+
+End Class
