@@ -1,0 +1,121 @@
+' The modules every screen calls: ServerSetup and ServerRegistry, RecordLoader's grid exports, log
+' and combo fillers, the last-login record and the values that GlobalState hands
+' from a dialog to its caller. The server tests need stubs/start-services (the SQL Server
+' replacement on 127.0.0.1:1433); the dialogs run under Xvfb.
+Imports System.Windows.Forms
+Imports App.Configuration
+Imports AppGlobals
+Imports DataAccess2
+
+Public Class SharedModulesTests
+
+    ' The servers start at the addresses the code names (hidden, empty); Configure points every one
+    ' at the database of the settings (127.0.0.1 by default), so a row written through the screens'
+    ' Database is read back through the other names of the servers.
+    <Fact>
+    Public Sub ConfigurePointsEveryServerAtTheDatabaseOfTheSettings()
+        ServerLauncher.ServerSetup.Configure()
+        For Each server As ZENNENO.DBClass In {ServerRegistry.Server01, ServerRegistry.Server12, ServerRegistry.Server18, ServerRegistry.Server24}
+            Assert.Equal("127.0.0.1", server.GetServerIP())
+        Next
+
+        Dim stamp As String = New DateTime(1980, 1, 1).AddSeconds(New Random().Next(1, 300000000)).ToString("yyyy-MM-dd HH:mm:ss")
+        Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL("insert into Tbl_WorkRecord (ComputerDateTime) values ('" & stamp & "')"))
+        Try
+            Assert.Equal("1", ServerRegistry.AgencyDatabase.GetOneValue("select count(*) from Tbl_WorkRecord where ComputerDateTime = '" & stamp & "'"))
+            Assert.Equal("1", ServerRegistry.CommonDatabase.GetOneValue("select count(*) from Tbl_WorkRecord where ComputerDateTime = '" & stamp & "'"))
+        Finally
+            ServerRegistry.Server01.ExecuteSQL("delete from Tbl_WorkRecord where ComputerDateTime = '" & stamp & "'")
+        End Try
+    End Sub
+
+    ' The screens' Excel export writes the grid, header first, into a workbook through the Excel
+    ' automation stand-in; a folder path gets a workbook named after the grid.
+    <Fact>
+    Public Sub ExportGridToExcelWritesTheGridIntoAWorkbook()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "export-" & Guid.NewGuid().ToString("N"))
+        Using grid As New DataGridView With {.Name = "dgv_기사", .AllowUserToAddRows = False}
+            grid.Columns.Add("기사코드", "기사코드")
+            grid.Columns.Add("이름", "이름")
+            grid.Rows.Add("A01", "홍길동")
+            grid.Rows.Add("A02", "김철수")
+            Try
+                RecordLoader.ExportGridToExcel(grid, folder & IO.Path.DirectorySeparatorChar, False)
+
+                Dim path As String = IO.Path.Combine(folder, "dgv_기사.xls")
+                Using file As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read)
+                    Dim sheet = NPOI.SS.UserModel.WorkbookFactory.Create(file).GetSheetAt(0)
+                    Assert.Equal("기사코드", sheet.GetRow(0).GetCell(0).StringCellValue)
+                    Assert.Equal("이름", sheet.GetRow(0).GetCell(1).StringCellValue)
+                    Assert.Equal("A02", sheet.GetRow(2).GetCell(0).StringCellValue)
+                    Assert.Equal("김철수", sheet.GetRow(2).GetCell(1).StringCellValue)
+                End Using
+                Assert.False(IO.File.Exists(path & ".txt"))
+            Finally
+                If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+            End Try
+        End Using
+    End Sub
+
+    ' The log calls that pass numbers and check states reach the log writer, which reports the
+    ' failed write with its message (its insert text is hidden, so the write fails).
+    <Fact>
+    Public Sub ALogEntryGivenNumbersReachesTheLogWriter()
+        ServerLauncher.ServerSetup.Configure()
+        Using closer As New OpenDialogCloser()
+            RecordLoader.InsertLogEntry(1, 20, True, "배정", 0, 5)
+            Assert.Equal(1, closer.Messages.Count)
+        End Using
+    End Sub
+
+    ' The combo fillers: an empty code leaves the list as it was; a code empties the list before it
+    ' is read again, and a failed read is shown to the user.
+    <Fact>
+    Public Sub TheComboFillerKeepsTheListForAnEmptyCodeAndRereadsItForACode()
+        ServerLauncher.ServerSetup.Configure()
+        GlobalState.LoadAllMode = 0
+        Using combo As New ComboBox()
+            combo.Items.Add("이전")
+            RecordLoader.FillComboFromQuery(combo, "")
+            Assert.Equal({"이전"}, combo.Items.Cast(Of Object).ToArray())
+
+            Using closer As New OpenDialogCloser()
+                RecordLoader.FillComboFromQuery(combo, "A01")
+                Assert.Empty(combo.Items)
+                Assert.Equal(1, closer.Messages.Count)
+            End Using
+        End Using
+    End Sub
+
+    ' The login's last-login record (TALMETRA_Upgrade\Last.Info beside the program): a login that
+    ' differs from the last one is written and reported, the same login again is not.
+    <Fact>
+    Public Sub TheLastLoginRecordReportsOnlyAChangedLogin()
+        IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ZENNENO.DBClass).Assembly.Location), "TALMETRA_Upgrade"))
+        Dim agency As String = "대리점" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Assert.True(ZENNENO.FormAliases.LastLoginForm.SaveLastLoginWhenDiffernt("서버1", agency, ""))
+        Assert.False(ZENNENO.FormAliases.LastLoginForm.SaveLastLoginWhenDiffernt("서버1", agency, ""))
+        Assert.True(ZENNENO.FormAliases.LastLoginForm.SaveLastLoginWhenDiffernt("서버2", agency, ""))
+    End Sub
+
+    ' The password dialog hands the typed text on, and each caller reads it under its own name.
+    <Fact>
+    Public Sub ThePasswordDialogHandsTheTypedTextToEveryCallersName()
+        GlobalState.gs입력암호 = ""
+        GlobalState.암호값 = ""
+        Using closer As New OpenDialogCloser(Function(dialog)
+                                                 Dim prompt = TryCast(dialog, ZENNENO.frm_사용자암호입력)
+                                                 If prompt Is Nothing Then Return False
+                                                 prompt.txt암호.Text = "4321"
+                                                 prompt.Button1.PerformClick()
+                                                 Return True
+                                             End Function)
+            AppForms.DefaultInstance(Of ZENNENO.frm_사용자암호입력)().ShowDialog()
+        End Using
+        Assert.Equal("4321", GlobalState.gs입력암호)
+        Assert.Equal("4321", GlobalState.암호값)
+        Assert.Equal("4321", GlobalState.EnteredPassword)
+        Assert.Equal("4321", GlobalState.m_화면암호)
+    End Sub
+
+End Class

@@ -1,0 +1,145 @@
+' The program's start: the login form as My.Application makes it its main form, and the main screen
+' as the login opens it after a good code. The forms run under Xvfb; the main screen reads the SQL
+' Server replacement (stubs/start-services) through the servers the login points at it.
+Imports System.Windows.Forms
+
+' Closes the message boxes and dialogs that a job opens while the test waits in it, from a timer on
+' the UI thread (MsgBox blocks the thread that called it). It records each message box's text.
+Friend Class OpenDialogCloser
+    Implements IDisposable
+
+    Private ReadOnly _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _handleDialog As Func(Of Form, Boolean)
+    Public ReadOnly Messages As New List(Of String)
+
+    ' handleDialog gets each other form that opens modally; it returns True once it has done the
+    ' dialog's part (typed, clicked), and the form is not handed to it again.
+    Public Sub New(Optional ByVal handleDialog As Func(Of Form, Boolean) = Nothing)
+        _handleDialog = handleDialog
+        AddHandler _timer.Tick, AddressOf OnTick
+        _timer.Start()
+    End Sub
+
+    Private ReadOnly _handled As New HashSet(Of Form)
+
+    Private Sub OnTick(sender As Object, e As EventArgs)
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If form.GetType().Name = "MessageBoxForm" Then
+                If form.Visible AndAlso Not _handled.Contains(form) Then
+                    _handled.Add(form)
+                    Messages.Add(MessageText(form))
+                    form.DialogResult = DialogResult.OK
+                    form.Close()
+                End If
+            ElseIf _handleDialog IsNot Nothing AndAlso form.Modal AndAlso form.Visible AndAlso Not _handled.Contains(form) Then
+                If _handleDialog(form) Then _handled.Add(form)
+            End If
+        Next
+    End Sub
+
+    ' Mono's message box keeps its text in a field; its caption is the form's Text.
+    Private Shared Function MessageText(ByVal box As Form) As String
+        Dim field = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If field Is Nothing Then Return box.Text
+        Return CStr(field.GetValue(box))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Stop()
+        _timer.Dispose()
+    End Sub
+End Class
+
+' What the program's thread-exception handler (My/ApplicationEvents.vb) does with an exception that
+' an event handler leaves: the program goes on. Here the exception is kept instead of shown.
+Friend Class HandlerExceptionLog
+    Implements IDisposable
+
+    Public ReadOnly Exceptions As New List(Of Exception)
+
+    Public Sub New()
+        AddHandler Application.ThreadException, AddressOf OnThreadException
+    End Sub
+
+    Private Sub OnThreadException(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        Exceptions.Add(e.Exception)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Application.ThreadException, AddressOf OnThreadException
+    End Sub
+End Class
+
+' The program's own My.Forms: the default instance of a form, as the program's code names it (the
+' test assembly has a My namespace of its own).
+Friend Module AppForms
+    Public Function DefaultInstance(Of T As Form)() As T
+        Dim myProject As Type = GetType(ZENNENO.DBClass).Assembly.GetType("My.MyProject")
+        Dim forms As Object = myProject.GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms), T)
+    End Function
+End Module
+
+Public Class StartAndMainScreenTests
+
+    ' The login form is the main form of My.Application; a code that no agency holds is refused with
+    ' the login's own message, the code box is emptied and the main screen stays closed. (Its Load
+    ' lists the files of a hidden, empty folder path and raises; the program's handler goes on.)
+    <Fact>
+    Public Sub TheLoginOpensAsTheMainFormAndRefusesAnUnknownCode()
+        Dim handlerErrors As New HandlerExceptionLog()
+        Dim login As ZENNENO.Frm_0_대리점암호입력 = AppForms.DefaultInstance(Of ZENNENO.Frm_0_대리점암호입력)()
+        Try
+            login.Show()
+            Application.DoEvents()
+            Assert.True(login.Visible)
+
+            login.IdTextBox.Text = "agent1"
+            login.PasswordTextBox.Text = "1234"
+            Using closer As New OpenDialogCloser()
+                login.ConfirmButton.PerformClick()
+                Assert.Equal({"등록되지 않은 코드입니다."}, closer.Messages.ToArray())
+            End Using
+            Assert.Equal("", login.PasswordTextBox.Text)
+            Assert.True(login.Visible)
+            Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is ZENNENO.frm_0_0대리점관리자용)
+        Finally
+            handlerErrors.Dispose()
+            login.Close()
+            login.Dispose()
+        End Try
+    End Sub
+
+    ' Behind the licence check: the main screen opens as the login opens it after a good code, with
+    ' the servers pointed at the database as the login's settings read points them, and shows its
+    ' tab pages.
+    <Fact>
+    Public Sub TheMainScreenOpensBehindTheLicenceCheckAndShowsItsTabs()
+        ServerLauncher.ServerSetup.Configure()
+        Dim handlerErrors As New HandlerExceptionLog()
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = AppForms.DefaultInstance(Of ZENNENO.frm_0_0대리점관리자용)()
+        Try
+            Using closer As New OpenDialogCloser()
+                ' The login shows it under its On Error Resume Next: an exception that the screen's
+                ' Shown handlers leave ends there.
+                Try
+                    main.Show()
+                Catch ex As Exception
+                    handlerErrors.Exceptions.Add(ex)
+                End Try
+                Application.DoEvents()
+            End Using
+            Assert.True(main.Visible)
+            Assert.True(main.MainTabControl.Visible)
+            Assert.NotEmpty(main.MainTabControl.TabPages)
+            Assert.Same(main, main.MainTabControl.TabPages(0).FindForm())
+        Finally
+            ' Closing the main screen ends the program (its FormClosing runs ExitApplication), so the
+            ' test only hides and disposes it.
+            main.Hide()
+            main.Dispose()
+            handlerErrors.Dispose()
+        End Try
+    End Sub
+
+End Class
