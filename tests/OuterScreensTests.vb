@@ -125,3 +125,49 @@ Public Class BranchReceptionStatisticsTests
     End Sub
 
 End Class
+
+' The main screen's settings menu opens the agency point charging when virtual accounts are not in
+' use (Frm_0_0________.5.vb: frm_대리점충전하기.ShowDialog()).
+<Collection("Screens")>
+Public Class AgencyChargingTests
+
+    <Fact>
+    Public Sub OpeningListsTheHeadOfficesAgencies_ChoosingOneShowsItsBalance_ChargingChecksItsInput()
+        AfterLogin()
+        Dim hq As String = Unique("HQ")
+        AppGlobals.GlobalState.HeadOfficeCode = hq
+        AppGlobals.GlobalState.UserLevel = "대리점장"
+        Dim a1 As String = hq & "A1", a2 As String = hq & "A2"
+        Dim insert As String = "insert into member_point_log (idx, MbId, 대리점코드, HQcode, pntFlag, 현재잔액) values (@p0, @p1, @p1, @p2, @p3, @p4)"
+        Exec(insert, 1, a1, hq, "  ", 1000)
+        Exec(insert, 2, a1, hq, "  ", 25000)
+        Exec(insert, 3, a2, hq, "  ", 7000)
+        Exec("insert into member_mbData (MbId, MbName) values (@p0, 'Beta Agency')", a1)
+        Exec("insert into member_mbData (MbId, MbName) values (@p0, 'Alpha Agency')", a2)
+        Try
+            Using form As New ZENNENO.frm_대리점충전하기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim names As String() = form.dbg명단.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("대리점명").Value)).Distinct().ToArray()
+                Assert.Equal({"Alpha Agency", "Beta Agency"}, names)
+                Assert.True(form.cmb대리점명.Visible)
+
+                form.cmb대리점명.Text = ""
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+                Assert.StartsWith("충전 대리점을 선택하십시오", Shown(0))
+
+                Answering(DialogResult.OK, Sub() form.cmb대리점명.Text = a1)
+                Assert.Equal(a1, AppGlobals.GlobalState.DatabaseName)
+                Assert.Equal("25,000", form.lab대리점잔액.Text)   ' the agency's latest balance
+
+                form.txt금액.Text = ""
+                ' The list is read again after the refusal (Button1 then reads the agencies and points).
+                Answering(DialogResult.OK, Sub() form.Button1.PerformClick())
+                Assert.StartsWith("금액을 입력하십시오", Shown(0))
+            End Using
+        Finally
+            Exec("delete from member_point_log where HQcode = @p0", hq)
+            Exec("delete from member_mbData where MbId in (@p0, @p1)", a1, a2)
+        End Try
+    End Sub
+
+End Class

@@ -258,3 +258,29 @@ CREATE TABLE 관제접수_내역 (
     출동구분 nvarchar(1) NULL,
     이관출동 nvarchar(1) NULL
 );
+
+-- Agency point charging (frm_대리점충전하기): each agency's point ledger under its head office
+-- (현재잔액 the balance after the row), the members' names and the point deposits and withdrawals.
+CREATE TABLE member_point_log (
+    idx int NULL,
+    MbId nvarchar(50) NULL,
+    대리점코드 nvarchar(50) NULL,
+    HQcode nvarchar(50) NULL,
+    pntFlag nvarchar(10) NULL,
+    현재잔액 int NULL
+);
+CREATE TABLE member_mbData (
+    MbId nvarchar(50) NULL,
+    MbName nvarchar(100) NULL,
+    MbNickName nvarchar(100) NULL
+);
+CREATE TABLE pointConsole_IO_Log (
+    idx int NULL,
+    입금일시 datetime NULL,
+    MbId nvarchar(50) NULL,
+    HQcode nvarchar(50) NULL,
+    입금액 int NULL,
+    출금액 int NULL,
+    세부입금종류 nvarchar(50) NULL,
+    입출메모 nvarchar(200) NULL
+);
