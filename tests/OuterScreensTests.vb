@@ -171,3 +171,116 @@ Public Class AgencyChargingTests
     End Sub
 
 End Class
+
+' The branch screen opens the business registration (Forms2.FormRegistry.GetPrimaryDialog(),
+' Frm_0_설정_사업자등록증). Saving checks each entry in turn and names the first one missing.
+<Collection("Screens")>
+Public Class BusinessRegistrationTests
+
+    <Fact>
+    Public Sub SavingNamesTheFirstMissingOrMalformedEntry()
+        AfterLogin()
+        AppGlobals.GlobalState.G_대리점명 = Unique("AG")
+        Using form As ZENNENO.Frm_0_설정_사업자등록증 = Forms2.FormRegistry.GetPrimaryDialog()
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal(AppGlobals.GlobalState.G_대리점명, form.LAB_대리점명.Text)
+            Dim save As Func(Of String) =
+                Function()
+                    Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Btn_변경저장.PerformClick()))
+                    Return Shown(0)
+                End Function
+            Assert.StartsWith("상호명을 입력한후", save())
+            form.txt_사업자등록증_상호.Text = "Store One"
+            Assert.StartsWith("대표자 이름을 입력한후", save())
+            form.txt_사업자등록증_대표.Text = "Kim"
+            Assert.Equal("", save())                       ' the address message is a hidden string
+            form.txt_사업자등록증_주소.Text = "Seoul-ro 1"
+            Assert.StartsWith("사업자등록증의 업태를", save())
+            form.txt_사업자등록증_업태.Text = "Service"
+            Assert.StartsWith("사업자등록증의 종목을", save())
+            form.txt_사업자등록증_종목.Text = "Delivery"
+            form.TXT_사업자1.Text = "12"
+            Assert.StartsWith("사업자번호를 입력한후", save())
+            form.TXT_사업자1.Text = "123" : form.TXT_사업자2.Text = "45" : form.TXT_사업자3.Text = "6789"
+            Assert.StartsWith("사업자번호를 입력한후", save())
+            form.TXT_사업자3.Text = "67890"
+            Assert.StartsWith("주민번호를 입력한후", save())
+            form.txt_주민번호앞.Text = "800101" : form.txt_주민번호뒤.Text = "123456"
+            Assert.StartsWith("주민번호를 입력한후", save())
+            Assert.True(form.Visible)
+        End Using
+    End Sub
+
+End Class
+
+' The main screen's menu opens the agency's per-user menu permissions behind the administrator
+' password (Frm_관리자메뉴설정 / AdminSettingsForm, aliases of FRM_0_설정_대리점권한설정).
+<Collection("Screens")>
+Public Class AgencyPermissionTests
+
+    Private Const Table As String = "TALMETRA_SYS_대리점별사용자보호2"
+
+    Private Shared Function Seed() As String
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into " & Table & " (일련번호, 대리점코드, MCODE_ID, 사용자암호) values (1, @p0, '계통전체  관리자', 'pw9')", agency)
+        Exec("insert into " & Table & " (일련번호, 대리점코드, MCODE_ID, 사용자암호, 상점관리권한) values (2, @p0, 'clerk', 'c1', 0)", agency)
+        Return agency
+    End Function
+
+    <Fact>
+    Public Sub TheAdministratorPasswordOpensTheUserList_ANewUserIsRegisteredWithItsPermissions()
+        Dim agency As String = Seed()
+        Try
+            Using form As New ZENNENO.FRM_0_설정_대리점권한설정
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.True(form.P_관리자암호_확인.Visible)
+                Assert.False(form.P_설정내용.Visible)
+
+                form.Txt_대리점관리암호.Text = "pw9"
+                Answering(DialogResult.OK, Sub() form.Btn_암호입력.PerformClick())
+                Assert.True(form.P_설정내용.Visible)
+                Assert.False(form.P_관리자암호_확인.Visible)
+                ' The administrator's own row is not listed.
+                Assert.Equal({"clerk"}, form.dbg사용자관리.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("MCODE_ID").Value)).ToArray())
+
+                form.TXT_ID.Text = "newbie"
+                form.TXT_PASS.Text = "n1"
+                form.CHK_상점관리.Checked = True
+                Answering(DialogResult.OK, Sub() form.btn_변경저장.PerformClick())
+                Dim added As DataTable = Rows("select 사용자암호, 상점관리권한, 기사관리권한 from " & Table & " where 대리점코드 = @p0 and MCODE_ID = 'newbie'", agency)
+                Assert.Equal(1, added.Rows.Count)
+                Assert.Equal({"n1", "1", "0"}, added.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+                Assert.Equal(2, form.dbg사용자관리.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+            End Using
+        Finally
+            Exec("delete from " & Table & " where 대리점코드 = @p0", agency)
+        End Try
+    End Sub
+
+    ' A wrong password is refused; the third wrong one closes the screen.
+    <Fact>
+    Public Sub AWrongPasswordIsRefusedAndTheThirdClosesTheScreen()
+        Dim agency As String = Seed()
+        Try
+            Using form As New ZENNENO.FRM_0_설정_대리점권한설정
+                Answering(DialogResult.OK, Sub() form.Show())
+                For attempt As Integer = 1 To 2
+                    form.Txt_대리점관리암호.Text = "nope"
+                    Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Btn_암호입력.PerformClick()))
+                    Assert.StartsWith("암호가 틀렸습니다", Shown(0))
+                    Assert.False(form.P_설정내용.Visible)
+                    Assert.Equal("", form.Txt_대리점관리암호.Text)
+                Next
+                form.Txt_대리점관리암호.Text = "nope"
+                Assert.Equal(2, Answering(DialogResult.OK, Sub() form.Btn_암호입력.PerformClick()))
+                Assert.StartsWith("암호 입력 회수 초과", Shown(1))
+                Assert.False(form.Visible)
+            End Using
+        Finally
+            Exec("delete from " & Table & " where 대리점코드 = @p0", agency)
+        End Try
+    End Sub
+
+End Class

@@ -284,3 +284,20 @@ CREATE TABLE pointConsole_IO_Log (
     세부입금종류 nvarchar(50) NULL,
     입출메모 nvarchar(200) NULL
 );
+
+-- Agency user permissions (FRM_0_설정_대리점권한설정): per agency, its administrator ('계통전체  관리자')
+-- and users with their passwords and menu permissions.
+CREATE TABLE TALMETRA_SYS_대리점별사용자보호2 (
+    일련번호 int NULL,
+    대리점코드 nvarchar(50) NULL,
+    MCODE_ID nvarchar(50) NULL,
+    사용자암호 nvarchar(50) NULL,
+    상점관리권한 int NULL,
+    기사관리권한 int NULL,
+    충전소주차관리 int NULL,
+    통계관리권한 int NULL,
+    접수대기접속 int NULL,
+    공유설정사용유무 int NULL,
+    암호연속사용 int NULL,
+    IPSECOND3 nvarchar(50) NULL
+);
