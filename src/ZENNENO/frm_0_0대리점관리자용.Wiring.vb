@@ -100,6 +100,12 @@ Partial Public Class frm_0_0대리점관리자용
         AddHandler Me.exportMenuItem2.Click, AddressOf btnMemoExcel_Click
         AddHandler Me.GetCloseButton7.Click, AddressOf OnHideFormClick
         AddHandler Me.btn_좌표열기.Click, AddressOf OnOpenFormAndHidePanel
+        AddHandler Me.SubmitButton.Click, AddressOf OnSaveGroupUsageClick
+        AddHandler Me.CancelButton11.Click, AddressOf OnHidePanelClick
+        AddHandler Me.saveButton5.Click, AddressOf OnRefreshClick2
+        AddHandler Me.cancelButton5.Click, AddressOf OnHideVoucherPanel
+        AddHandler Me.CancelButton12.Click, AddressOf OnStatsPanelReset
+        AddHandler Me.HighlightCheckBox.MouseClick, AddressOf OnFilterCheckClick
     End Sub
 
     ' the user-management button opens the user permission settings.
