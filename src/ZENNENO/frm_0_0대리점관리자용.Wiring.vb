@@ -76,7 +76,7 @@ Partial Public Class frm_0_0대리점관리자용
         AddHandler Me.SummaryGrid3.CellClick, AddressOf OnVoucherCellClick
         AddHandler Me.ItemsGrid.CellEnter, AddressOf OnDriverCellEnter
         AddHandler Me.ItemGrid.CellEnter, AddressOf OnShopCellEnter
-        AddHandler Me.tmr_1초마다.Tick, AddressOf OnTimerTick3
+        AddHandler Me.ClockTimer.Tick, AddressOf OnTimerTick3
         AddHandler Me.refreshTimer4.Tick, AddressOf OnGridRecalcTick
         AddHandler Me.barcodePicture.Click, AddressOf OnOpenGroupSettingsClick
         AddHandler Me.barcodePicture.MouseLeave, AddressOf OnButtonMouseLeave
