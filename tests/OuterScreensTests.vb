@@ -284,3 +284,53 @@ Public Class AgencyPermissionTests
     End Sub
 
 End Class
+
+' The main screen's agency settings open the branch's per-agency one-touch settings
+' (frm_대리점_설정, the alias of Frm_0_설정_G_원터치콜설정_9가지설정_지사설정).
+<Collection("Screens")>
+Public Class OneTouchSettingsTests
+
+    ' 원터치콜잡기 holds two switches: 1 one-touch call, 10 one-touch setting locked (11 both); 2
+    ' makes both read-only. Saving writes them back the same way and records the change.
+    <Fact>
+    Public Sub TheBranchsAgenciesShowTheirSwitches_SavingWritesThemBackAndRecordsIt()
+        AfterLogin()
+        Dim area As String = Unique("AR")
+        AppGlobals.GlobalState.G_로그인_지역코드 = area
+        AppSettings.Defaults.IsDebugMode = False
+        Dim a As String = area & "-A", b As String = area & "-B", c As String = area & "-C"
+        Dim insert As String = "insert into 대리점 (대리점명, AREA_CD, 원터치콜잡기, 전화번호수정금지, 오더사용금지, 공유대리점기사거부콜설정권한, 기사수수료차감보기) values (@p0, @p1, @p2, 0, 0, 0, 0)"
+        Exec(insert, a, area, 11)
+        Exec(insert, b, area, 1)
+        Exec(insert, c, area, 2)
+        ' The server's time (DBClass.GetSqlDateTime) is the newest work record.
+        Exec("insert into Tbl_WorkRecord (ComputerDateTime) values (@p0)", DateTime.Now)
+        Try
+            Dim form As ZENNENO.Frm_0_설정_G_원터치콜설정_9가지설정_지사설정 = DefaultInstance(Of ZENNENO.Frm_0_설정_G_원터치콜설정_9가지설정_지사설정)()
+            Try
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim grid As DataGridView = form.BranchGrid
+                Dim switches As Func(Of Integer, Boolean()) = Function(row) {CBool(grid.Rows(row).Cells("V_원터치콜잡기").Value), CBool(grid.Rows(row).Cells("V_원터치설정금지").Value)}
+                Assert.Equal({a, b, c}, Enumerable.Range(0, 3).Select(Function(r) CStr(grid.Rows(r).Cells(0).Value)).ToArray())
+                Assert.Equal({True, True}, switches(0))
+                Assert.Equal({True, False}, switches(1))
+                Assert.True(grid.Rows(2).Cells("V_원터치콜잡기").ReadOnly)
+
+                grid.Rows(0).Cells("V_원터치설정금지").Value = False
+                grid.Rows(1).Cells("V_원터치설정금지").Value = True
+                Answering(DialogResult.OK, Sub() form.SaveButton.PerformClick())
+                Assert.Contains(Shown, Function(t) t.StartsWith("대리점에 설정되었습니다"))
+
+                Dim saved As DataTable = Rows("select 대리점명, 원터치콜잡기 from 대리점 where AREA_CD = @p0 order by 대리점명", area)
+                Assert.Equal({"1", "11"}, {saved.Rows(0)(1).ToString(), saved.Rows(1)(1).ToString()})
+                Assert.Equal(3, Rows("select * from 대리점설정이력 where 대리점명 in (@p0, @p1, @p2)", a, b, c).Rows.Count)
+            Finally
+                form.Dispose()
+            End Try
+        Finally
+            Exec("delete from 대리점 where AREA_CD = @p0", area)
+            Exec("delete from 대리점설정이력 where 대리점명 in (@p0, @p1, @p2)", a, b, c)
+        End Try
+    End Sub
+
+End Class

@@ -301,3 +301,31 @@ CREATE TABLE TALMETRA_SYS_대리점별사용자보호2 (
     암호연속사용 int NULL,
     IPSECOND3 nvarchar(50) NULL
 );
+
+-- The branch's agencies and their switches (Frm_0_설정_G_원터치콜설정_9가지설정_지사설정), and the
+-- record of each change.
+CREATE TABLE 대리점 (
+    대리점ID nvarchar(50) NULL,
+    대리점명 nvarchar(100) NULL,
+    AREA_CD nvarchar(50) NULL,
+    센터ID nvarchar(50) NULL,
+    원터치콜잡기 int NULL,
+    전화번호수정금지 int NULL,
+    오더사용금지 int NULL,
+    공유대리점기사거부콜설정권한 int NULL,
+    기사수수료차감보기 int NULL,
+    수정일시 datetime NULL
+);
+CREATE TABLE 대리점설정이력 (
+    수정일시 datetime NULL,
+    대리점명 nvarchar(100) NULL,
+    원터치콜잡기 int NULL,
+    전화번호수정금지 int NULL,
+    오더사용금지 int NULL,
+    기사앱탭자동이동사용허용 int NULL,
+    공유대리점기사거부콜설정권한 int NULL,
+    기사수수료차감보기 int NULL,
+    접속아이디 nvarchar(50) NULL,
+    수정자 nvarchar(50) NULL,
+    내용 nvarchar(400) NULL
+);
