@@ -334,3 +334,57 @@ Public Class OneTouchSettingsTests
     End Sub
 
 End Class
+
+' Store management asks for a store's position through My.Forms.frm_주소좌표검색.시작(latitude,
+' longitude, address) (frm_0_0_____A.16.vb; the alias of frm_0_설정_상점위치지정), which shows the
+' map modally and hands the confirmed position back.
+<Collection("Screens")>
+Public Class StorePositionTests
+
+    <Fact>
+    Public Sub SavingHandsThePositionAndAddressBack_CancellingClearsThem()
+        Dim latitude As String = "37:5665", longitude As String = "126:978", address As String = "Seoul-ro 1"
+        Dim form As ZENNENO.frm_0_설정_상점위치지정 = DefaultInstance(Of ZENNENO.frm_0_설정_상점위치지정)()
+        Try
+            Using timer As New Timer With {.Interval = 50}
+                AddHandler timer.Tick, Sub()
+                                           If form.Visible Then
+                                               timer.Stop()
+                                               form.btnSavePosition.PerformClick()
+                                           End If
+                                       End Sub
+                timer.Start()
+                form.시작(latitude, longitude, address)
+            End Using
+            Assert.True(AppGlobals.GlobalState.확인_상점위치_신규입력_GPS좌표_변경)
+            Assert.Equal("0003756650000000000000000", latitude)
+            Assert.Equal("0012697800000000000000000", longitude)
+            Assert.Equal("Seoul-ro 1", address)
+            Assert.Equal(latitude, AppGlobals.GlobalState.위도좌표)
+            Assert.Equal("Seoul-ro 1", AppGlobals.GlobalState.건물주소)
+        Finally
+            form.Dispose()
+        End Try
+
+        form = DefaultInstance(Of ZENNENO.frm_0_설정_상점위치지정)()
+        Try
+            Dim lat2 As String = "37:5", lng2 As String = "127:0", addr2 As String = "Elsewhere"
+            Using timer As New Timer With {.Interval = 50}
+                AddHandler timer.Tick, Sub()
+                                           If form.Visible Then
+                                               timer.Stop()
+                                               form.btnCancel.PerformClick()
+                                           End If
+                                       End Sub
+                timer.Start()
+                form.시작(lat2, lng2, addr2)
+            End Using
+            Assert.False(AppGlobals.GlobalState.확인_상점위치_신규입력_GPS좌표_변경)
+            Assert.Equal("", AppGlobals.GlobalState.위도좌표)
+            Assert.Equal("37:5", lat2)   ' a cancelled position is not handed back
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+End Class
