@@ -954,3 +954,56 @@ Public Class MessageScreenTests
     End Sub
 
 End Class
+
+' The main and store screens open the store charging when virtual accounts are not in use
+' (frm_0_0_______.16.vb: Frm_상점충전하기.ShowDialog()).
+<Collection("Screens")>
+Public Class StoreChargingTests
+
+    <Fact>
+    Public Sub TheAgencysStoresShowTheirBalances_AStoresHistoryIsListed_ChargingChecksItsInput()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppSettings.Defaults.RetryCount = 0
+        AppGlobals.GlobalState.g특수활용 = False
+        Dim store As String = "INSERT INTO 상점정보 (대리점ID, 관리ID, 상점명, 상점구분, b_사용중, 평일만, 충전잔액, 가불잔액, 생성일자) values (@p0, @p1, @p2, '상점', 1, 0, @p3, 0, @p4)"
+        Exec(store, agency, "S1", "Alpha Pizza", 5000, Date.Today.AddDays(-2))
+        Exec(store, agency, "S2", "Beta Chicken", 7000, Date.Today.AddDays(-1))
+        Dim charge As String = "insert into 상점충전내역 (nSerial, sys_regDate, 대리점ID, 관리ID, 입출구분, 충전금액, 잔액, 입출메모, 직전잔액) values (@p0, @p1, @p2, 'S1', '입금', @p3, @p4, @p5, @p6)"
+        Exec(charge, 1, Date.Today.AddHours(10), agency, 3000, 5000, "today", 2000)
+        Exec(charge, 2, Date.Today.AddDays(-5), agency, 2000, 2000, "earlier", 0)
+        Try
+            Using form As New ZENNENO.Frm_상점충전하기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim members As List(Of String()) = GridText(form.MemberGrid)
+                Assert.Equal({"S1", "S2"}, members.Select(Function(r) r(0)).ToArray())
+                Assert.Equal("5000", members(0)(1))   ' a store with charges shows its balance
+                Assert.Equal("", members(1)(1))       ' one without shows none
+
+                ' Charging needs an amount and a chosen store.
+                form.AmountInput.Text = "1000"
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
+                Assert.StartsWith("상점(매장, 노점 등)을 선택하세요", Shown(0))
+
+                Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+                form.StartDateBox.Text = today
+                form.EndDateBox.Text = today
+                Answering(DialogResult.OK, Sub() MouseUpOnCell(form.MemberGrid, 0, 0))
+                Assert.Equal("S1", form.StoreNameLabel.Text)
+                Assert.Equal("5,000", form.StoreBalanceLabel.Text)
+                Dim history As List(Of String()) = GridText(form.ChargeHistoryGrid)
+                Assert.Equal(1, history.Count)                 ' the day's charge only
+                Assert.Equal("today", CStr(form.ChargeHistoryGrid.Rows(0).Cells("입출메모").Value))
+
+                form.AmountInput.Text = ""
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
+                Assert.StartsWith("충전금액을 입력하세요", Shown(0))
+            End Using
+        Finally
+            Exec("delete from 상점정보 where 대리점ID = @p0", agency)
+            Exec("delete from 상점충전내역 where 대리점ID = @p0", agency)
+        End Try
+    End Sub
+
+End Class

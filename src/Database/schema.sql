@@ -329,3 +329,60 @@ CREATE TABLE 대리점설정이력 (
     수정자 nvarchar(50) NULL,
     내용 nvarchar(400) NULL
 );
+
+-- Store charging (Frm_상점충전하기): the agency's stores with their charge and advance balances,
+-- and the charge and advance ledgers (the _End tables hold the closed-out stores).
+CREATE TABLE 상점정보 (
+    대리점ID nvarchar(50) NULL,
+    관리ID nvarchar(50) NULL,
+    상점명 nvarchar(100) NULL,
+    상점구분 nvarchar(20) NULL,
+    담당지점 nvarchar(50) NULL,
+    b_사용중 int NULL,
+    평일만 int NULL,
+    잔액 int NULL,
+    충전잔액 int NULL,
+    가불잔액 int NULL,
+    생성일자 datetime NULL
+);
+CREATE TABLE 상점충전내역 (
+    nSerial int NULL,
+    sys_regDate datetime NULL,
+    대리점ID nvarchar(50) NULL,
+    대리점명 nvarchar(100) NULL,
+    관리ID nvarchar(50) NULL,
+    입출구분 nvarchar(20) NULL,
+    충전금액 int NULL,
+    잔액 int NULL,
+    입출메모 nvarchar(200) NULL,
+    직전잔액 int NULL,
+    기사명 nvarchar(50) NULL,
+    충전구분 nvarchar(20) NULL
+);
+CREATE TABLE 상점충전내역_End (
+    대리점ID nvarchar(50) NULL,
+    관리ID nvarchar(50) NULL,
+    상점구분 nvarchar(20) NULL
+);
+CREATE TABLE 상점가불내역 (
+    nSerial int NULL,
+    sys_regDate datetime NULL,
+    대리점ID nvarchar(50) NULL,
+    대리점명 nvarchar(100) NULL,
+    관리ID nvarchar(50) NULL,
+    입출구분 nvarchar(20) NULL,
+    충전금액 int NULL,
+    잔액 int NULL,
+    입출메모 nvarchar(200) NULL,
+    직전잔액 int NULL,
+    기사명 nvarchar(50) NULL
+);
+CREATE TABLE 상점가불내역_End (
+    대리점ID nvarchar(50) NULL,
+    관리ID nvarchar(50) NULL,
+    상점구분 nvarchar(20) NULL
+);
+CREATE TABLE 상점입출내역 (
+    대리점ID nvarchar(50) NULL,
+    관리ID nvarchar(50) NULL
+);
