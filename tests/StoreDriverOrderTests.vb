@@ -1,0 +1,334 @@
+' Tests of the core screens: store management (frm_0_0_상점관리A), driver management
+' (frm_0_0_기사관리_2025_01), branch order entry (frm_4_대리점주문_201803_통합), order and store
+' location change (frm_대리점_상점_주문위치변경_2016통합) and quick errands (frm_41_퀵심부름_2023).
+' Needs stubs/start-services running (the screens read and write through ServerRegistry's servers,
+' which ServerSetup.Configure points at the SQL Server replacement) and a display (xvfb-run).
+' Each screen is opened as the program opens it after a good login: the servers configured and the
+' login's database name set, then the form's default instance shown as its caller shows it.
+Imports System.Windows.Forms
+
+''' <summary>
+''' Runs a screen's job while answering the message boxes and dialogs it raises, and keeps their
+''' texts. The screens' modal dialogs run their own message loop, in which the timer ticks.
+''' </summary>
+Friend NotInheritable Class ScreenRun
+    Implements IDisposable
+
+    Public Const LoginStore As String = "tsdo_store"
+
+    Public ReadOnly Messages As New List(Of String)
+    Public Answer As DialogResult = DialogResult.OK
+    Private ReadOnly _timer As New Timer With {.Interval = 40}
+
+    Public Sub New()
+        ServerLauncher.ServerSetup.Configure()
+        AppGlobals.GlobalState.DatabaseName = LoginStore
+        AddHandler _timer.Tick, AddressOf AnswerDialogs
+        _timer.Start()
+    End Sub
+
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If dialog.Modal Then
+                ' Mono's message box keeps its text in this field; other dialogs give their title.
+                Dim textField = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Messages.Add(If(textField Is Nothing, dialog.Text, CStr(textField.GetValue(dialog))))
+                dialog.DialogResult = Answer
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Raises a control's protected event method, as the control does on that input.</summary>
+    Public Shared Sub Raise(control As Control, methodName As String, args As EventArgs)
+        GetType(Control).GetMethod(methodName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>
+    ''' Shows a screen as its caller does (Show in place of the caller's ShowDialog, which would
+    ''' block the test) and lets its load's dialogs be answered.
+    ''' </summary>
+    Public Sub Open(form As Form)
+        form.Show()
+        Application.DoEvents()
+        Settle()
+    End Sub
+
+    ' Under Mono the first modal dialog after an exception has left a Load handler that showed one
+    ' returns at once; this one takes that turn, so the dialogs that follow are seen.
+    Private Sub Settle()
+        Dim count As Integer = Messages.Count
+        MessageBox.Show("")
+        If Messages.Count > count Then Messages.RemoveAt(Messages.Count - 1)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Settle()
+        _timer.Stop()
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            form.Dispose()
+        Next
+        _timer.Dispose()
+    End Sub
+End Class
+
+<Collection("Core screens")>
+Public Class StoreManagementTests
+
+    ' The main screen's store menu shows the default instance; the screen lists the login's store.
+    ' Its column list is hidden (empty), so the store read fails and says so, leaving no rows. (The
+    ' load then ends in the VAN-kind read, whose number prefix is hidden too: Long.Parse("") throws,
+    ' and Mono leaves a form whose Load threw unshown.)
+    <Fact>
+    Public Sub OpeningTheStoreScreen_ListsTheLoginStore_AndReportsTheFailedStoreRead()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+
+            Assert.Equal(ScreenRun.LoginStore, form.GetCategoryCombo2.Text)
+            Assert.Contains("자료 조회중 오류입니다.", run.Messages)
+            Assert.Equal(0, form.GetProductGrid.RowCount)
+            ' The load went on past the combos: the name box is locked and two tabs are taken out.
+            Assert.False(form.NameBox.Enabled)
+            Assert.Null(form.GetMainTabControl.TabPages("tbp5264"))
+        End Using
+    End Sub
+
+    ' The "new" button clears the inputs for a new store of the login's store and re-arms the
+    ' duplicate-name check.
+    <Fact>
+    Public Sub NewStoreButton_ClearsTheInputsForANewStoreOfTheLoginStore()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            form.NameBox.Text = "old name"
+            form.NameBox.Enabled = False
+            AppGlobals.GlobalState.ActionCodeChanged = False
+
+            form.Btn_상점신규.PerformClick()
+
+            Assert.Equal("", form.NameBox.Text)
+            Assert.True(form.NameBox.Enabled)
+            Assert.Equal(ScreenRun.LoginStore, form.TitleLabel.Text)
+            Assert.Equal(Format(Now, "yyyy-MM-dd"), Left(form.GetSearchBox2.Text, 10))
+            Assert.False(form.AddButton.Visible)
+            Assert.True(AppGlobals.GlobalState.ActionCodeChanged)
+        End Using
+    End Sub
+
+    ' The save checks its inputs before anything is written: a store without a name is refused
+    ' with one message.
+    <Fact>
+    Public Sub SavingAStoreWithoutAName_IsRefusedWithAMessage()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            run.Messages.Clear()
+
+            form.NameBox.Text = ""
+            form.상점_자료저장하기_2017()
+
+            Assert.Single(run.Messages)
+            Assert.True(form.FooterPanel.Enabled)
+        End Using
+    End Sub
+End Class
+
+<Collection("Core screens")>
+Public Class DriverManagementTests
+
+    ' The main screen's driver menu shows the default instance. The driver list's query text is
+    ' hidden, so the list read lists no driver; the screen stays open with its input panels
+    ' enabled for a new driver.
+    <Fact>
+    Public Sub OpeningTheDriverScreen_ListsNoDriverFromTheHiddenQuery_AndLeavesTheInputsOpen()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+
+            Assert.True(form.Visible)
+            Assert.Equal(0, form.ResultsGrid.RowCount)
+            Assert.True(form.GetDetailPanel.Enabled)
+            Assert.True(form.FilterPanel.Enabled)
+        End Using
+    End Sub
+End Class
+
+<Collection("Core screens")>
+Public Class OrderEntryTests
+
+    ' The main screen starts order intake on the default instance with 주문호출_시작: the order
+    ' tab, call buttons and order panel come up, and the delay choices wait disabled until a store
+    ' is picked.
+    <Fact>
+    Public Sub StartingOrderIntake_ShowsTheOrderTabWithTheDelayChoicesDisabled()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            form.주문호출_시작()
+            Application.DoEvents()
+
+            Assert.True(form.Visible)
+            Assert.True(form.GetMainTabControl.Visible)
+            Assert.Equal(0, form.GetMainTabControl.SelectedIndex)
+            Assert.True(form.GetButtonPanel.Visible)
+            Assert.True(form.OrderPanel.Visible)
+            Assert.False(form.GetPeriodWeekRadio.Enabled)
+            Assert.Equal("", form.GetSearchBox.Text)
+        End Using
+    End Sub
+
+    ' The number pad's back key removes the last character of the search text, and empties a
+    ' one-character text.
+    <Fact>
+    Public Sub KeypadBackKey_RemovesTheLastCharacterOfTheSearchText()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(form)
+            form.GetNoteTextBox.Text = "역삼12"
+            ScreenRun.Raise(form.btn숫자bk, "OnClick", EventArgs.Empty)
+            Assert.Equal("역삼1", form.GetNoteTextBox.Text)
+
+            form.GetNoteTextBox.Text = "7"
+            ScreenRun.Raise(form.btn숫자bk, "OnClick", EventArgs.Empty)
+            Assert.Equal("", form.GetNoteTextBox.Text)
+        End Using
+    End Sub
+
+    ' The card-payment amount dialog hands its delay choice to the order screen, which checks the
+    ' delay button of the same minutes.
+    <Fact>
+    Public Sub ADelayChosenInTheCardAmountDialog_ChecksTheSameDelayOnTheOrderScreen()
+        Using run As New ScreenRun
+            Dim order = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(order)
+            Using amount As New ZENNENO.frm_카드결제금액입력
+                run.Open(amount)
+                amount.Delay20Radio.PerformClick()
+            End Using
+
+            Assert.Equal(20, AppGlobals.GlobalState.SelectedDelay)
+            Assert.True(order.R지연20.Checked)
+            Assert.False(order.R지연10.Checked)
+        End Using
+    End Sub
+
+    ' "Tax included" and "discount allowed" exclude each other: ticking one unticks the other.
+    <Fact>
+    Public Sub TaxIncludedAndDiscountAllowed_ExcludeEachOther()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(form)
+            Dim click As New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)
+
+            form.allowDiscountCheckBox.Checked = True
+            form.includeTaxCheckBox.Checked = True
+            ScreenRun.Raise(form.includeTaxCheckBox, "OnMouseUp", click)
+            Assert.False(form.allowDiscountCheckBox.Checked)
+
+            form.allowDiscountCheckBox.Checked = True
+            ScreenRun.Raise(form.allowDiscountCheckBox, "OnMouseUp", click)
+            Assert.False(form.includeTaxCheckBox.Checked)
+        End Using
+    End Sub
+End Class
+
+<Collection("Core screens")>
+Public Class OrderLocationChangeTests
+
+    ' The main screen's order list shows the default instance to change an order's or store's
+    ' location. The load lays out the call buttons and fills the fields from the hand-on
+    ' values. Once shown, the map and fare display runs into a hidden
+    ' (empty) text that String.Replace refuses, as the code does with the hidden strings.
+    <Fact>
+    Public Sub OpeningTheLocationChange_FillsTheStoreLayoutAndShowsTheDetailChoice()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.SkipForDay = True
+            Dim form = My.Forms.frm_대리점_상점_주문위치변경_2016통합
+            Assert.Throws(Of ArgumentException)(Sub() run.Open(form))
+
+            Assert.True(form.Visible)
+            Assert.True(form.cmb_세부설정확인.Visible)
+            Assert.True(form.ActiveCheckBox.Enabled)
+        End Using
+    End Sub
+End Class
+
+<Collection("Core screens")>
+Public Class QuickErrandTests
+
+    Private Shared Sub CreateCustomerTable()
+        Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+        db.ExecuteSQL("drop table if exists " & ScreenRun.LoginStore)
+        db.ExecuteSQL("create table " & ScreenRun.LoginStore & " ([Index] int, [Name] nvarchar(50), [Tel] nvarchar(20), [Company] nvarchar(50), [SourceAddress] nvarchar(100), [AddressBk] nvarchar(100), [RecipientAddress] nvarchar(100), [RecipientName] nvarchar(50), [RecipientCompany] nvarchar(50), [RecipientTel] nvarchar(20), [LandLordTel] nvarchar(20), [LandLordName] nvarchar(50))")
+        db.ExecuteSQL("insert into " & ScreenRun.LoginStore & " ([Index],[Name],[Tel],[LandLordTel]) values (2, N'김퀵', '0212345678', '01011112222')")
+        db.ExecuteSQL("insert into " & ScreenRun.LoginStore & " ([Index],[Name],[Tel],[LandLordTel]) values (1, N'이심부름', '0298765432', '01033334444')")
+    End Sub
+
+    ' The main screen's quick-errand menu shows the default instance: the title names the login's
+    ' store and the customers of the store's customer table are listed in index order.
+    <Fact>
+    Public Sub OpeningQuickErrands_ListsTheStoreCustomersUnderTheStoreTitle()
+        Using run As New ScreenRun
+            CreateCustomerTable()
+            Dim form = My.Forms.frm_41_퀵심부름_2023
+            run.Open(form)
+
+            Assert.True(form.Visible)
+            Assert.Equal("퀵 심부름 : " & ScreenRun.LoginStore, form.Text)
+            Assert.Equal(2, form.ErrandGrid.Rows.Cast(Of DataGridViewRow)().Count(Function(row) Not row.IsNewRow))
+            Assert.Equal("이심부름", CStr(form.ErrandGrid.Rows(0).Cells(1).Value))
+            Assert.Empty(run.Messages)
+        End Using
+    End Sub
+
+    ' The swap button exchanges pickup and drop-off (name, phone, address and the search text);
+    ' "same as pickup" copies the pickup onto the drop-off.
+    <Fact>
+    Public Sub SwapExchangesPickupAndDropoff_AndSameAsPickupCopiesIt()
+        Using run As New ScreenRun
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            form.txt_Q_출발지_고객명.Text = "출발상점"
+            form.PickupPhoneBox.Text = "0211112222"
+            form.PickupAddressBox.Text = "서울 강남구 역삼동 1"
+            form.NoteBox.Text = "출발메모"
+            form.DropoffCustomerNameBox.Text = "도착고객"
+            form.DropoffPhoneBox.Text = "01033334444"
+            form.DropoffAddressBox.Text = "서울 서초구 서초동 2"
+            form.SearchBox.Text = "도착메모"
+
+            form.SwapPickupDropoffButton.PerformClick()
+
+            Assert.Equal("도착고객", form.txt_Q_출발지_고객명.Text)
+            Assert.Equal("01033334444", form.PickupPhoneBox.Text)
+            Assert.Equal("서울 서초구 서초동 2", form.PickupAddressBox.Text)
+            Assert.Equal("도착메모", form.NoteBox.Text)
+            Assert.Equal("출발상점", form.DropoffCustomerNameBox.Text)
+            Assert.Equal("0211112222", form.DropoffPhoneBox.Text)
+            Assert.Equal("서울 강남구 역삼동 1", form.DropoffAddressBox.Text)
+            Assert.Equal("출발메모", form.SearchBox.Text)
+
+            form.SameAsPickupButton.PerformClick()
+
+            Assert.Equal("도착고객", form.DropoffCustomerNameBox.Text)
+            Assert.Equal("01033334444", form.DropoffPhoneBox.Text)
+            Assert.Equal("서울 서초구 서초동 2", form.DropoffAddressBox.Text)
+            Assert.Equal("도착메모", form.SearchBox.Text)
+        End Using
+    End Sub
+
+    ' Typing a charge adds the distance, waiting and other surcharges into the shown total.
+    <Fact>
+    Public Sub TypingACharge_ShowsTheSumOfTheSurcharges()
+        Using run As New ScreenRun
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            form.OrderAmountInput.Text = "3,000"
+            form.DeliveryChargeInput.Text = "0"
+            form.CommissionInput.Text = "1500"
+
+            ScreenRun.Raise(form.CommissionInput, "OnKeyUp", New KeyEventArgs(Keys.D0))
+
+            Assert.Equal("4,500", form.StatusLabel2.Text)
+        End Using
+    End Sub
+End Class
