@@ -72,13 +72,13 @@ End Class
 
 ' The program's own My.Forms: the default instance of a form, as the program's code names it (the
 ' test assembly has a My namespace of its own).
-Friend Module AppForms
-    Public Function DefaultInstance(Of T As Form)() As T
+Friend NotInheritable Class AppForms
+    Public Shared Function DefaultInstance(Of T As Form)() As T
         Dim myProject As Type = GetType(ZENNENO.DBClass).Assembly.GetType("My.MyProject")
         Dim forms As Object = myProject.GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
         Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms), T)
     End Function
-End Module
+End Class
 
 Public Class StartAndMainScreenTests
 
