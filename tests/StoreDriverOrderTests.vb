@@ -235,18 +235,19 @@ End Class
 Public Class OrderLocationChangeTests
 
     ' The main screen's order list shows the default instance to change an order's or store's
-    ' location. The load lays out the call buttons and fills the fields from the hand-on
-    ' values. Once shown, the map and fare display runs into a hidden
-    ' (empty) text that String.Replace refuses, as the code does with the hidden strings.
+    ' location. The load lays out the call buttons, fills the fields from the hand-on values,
+    ' picks the detail choice and locks the start address; the map waits for the next showing.
     <Fact>
     Public Sub OpeningTheLocationChange_FillsTheStoreLayoutAndShowsTheDetailChoice()
         Using run As New ScreenRun
             AppGlobals.GlobalState.SkipForDay = True
             Dim form = My.Forms.frm_대리점_상점_주문위치변경_2016통합
-            Assert.Throws(Of ArgumentException)(Sub() run.Open(form))
+            run.Open(form)
 
             Assert.True(form.Visible)
             Assert.True(form.cmb_세부설정확인.Visible)
+            Assert.Equal(0, form.cmb_세부설정확인.SelectedIndex)
+            Assert.False(form.txt_출발주소.Enabled)
             Assert.True(form.ActiveCheckBox.Enabled)
         End Using
     End Sub

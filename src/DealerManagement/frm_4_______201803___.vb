@@ -475,7 +475,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
     <DllImport("urlmon.dll", EntryPoint:="CoInternetSetFeatureEnabled", ExactSpelling:=True)>
     <System.Security.SecurityCritical>
     <System.Security.SuppressUnmanagedCodeSecurity>
-    Public Shared Function CoInternetSetFeatureEnabled(ByVal featureEntry As Integer, ByVal dwFlags As Integer, ByVal fEnable As Boolean) As Integer
+    Private Shared Function UrlMonSetFeatureEnabled(ByVal featureEntry As Integer, ByVal dwFlags As Integer, ByVal fEnable As Boolean) As Integer
     End Function
 
     ''' <summary>

@@ -40,7 +40,7 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents DiscountInput2 As NumberInputControl.NumberInput
     Friend WithEvents InfoLabel2 As System.Windows.Forms.Label
     Friend WithEvents DiscountInput As NumberInputControl.NumberInput
-    Friend WithEvents UnitBox As System.Windows.Forms.TextBox
+    Friend WithEvents UnitBox As System.Windows.Forms.ComboBox
     Friend WithEvents FifthTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AutoSaveCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents P4_대리점_콜제한값입력 As System.Windows.Forms.Panel
@@ -82,8 +82,8 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents SupplierTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PriceTextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents ActiveCheck As System.Windows.Forms.CheckBox
-    Friend WithEvents FilterBox As System.Windows.Forms.TextBox
-    Friend WithEvents TypeBox As System.Windows.Forms.TextBox
+    Friend WithEvents FilterBox As System.Windows.Forms.ComboBox
+    Friend WithEvents TypeBox As System.Windows.Forms.ComboBox
     Friend WithEvents ListPanel2 As System.Windows.Forms.Panel
     Friend WithEvents DiscountLabel As System.Windows.Forms.Label
     Friend WithEvents PaidCheck As System.Windows.Forms.CheckBox
@@ -99,8 +99,8 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents EnabledCheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents Tbx_입금계좌 As System.Windows.Forms.TextBox
     Friend WithEvents SecondComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents CategoryBox As System.Windows.Forms.TextBox
-    Friend WithEvents SupplierBox As System.Windows.Forms.TextBox
+    Friend WithEvents CategoryBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SupplierBox As System.Windows.Forms.ComboBox
     Friend WithEvents CancelButton2 As System.Windows.Forms.Button
     Friend WithEvents NameLabel5 As System.Windows.Forms.Label
     Friend WithEvents ck_샘연동제외 As System.Windows.Forms.CheckBox
@@ -409,7 +409,7 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetDiscountInput() As NumberInputControl.NumberInput
         Return DiscountInput
     End Function
-    Friend Function GetUnitBox() As System.Windows.Forms.TextBox
+    Friend Function GetUnitBox() As System.Windows.Forms.ComboBox
         Return UnitBox
     End Function
     Friend Function GetFifthTextBox() As System.Windows.Forms.TextBox
@@ -502,10 +502,10 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetActiveCheck() As System.Windows.Forms.CheckBox
         Return ActiveCheck
     End Function
-    Friend Function GetFilterBox() As System.Windows.Forms.TextBox
+    Friend Function GetFilterBox() As System.Windows.Forms.ComboBox
         Return FilterBox
     End Function
-    Friend Function GetTypeBox() As System.Windows.Forms.TextBox
+    Friend Function GetTypeBox() As System.Windows.Forms.ComboBox
         Return TypeBox
     End Function
     Friend Function GetDiscountLabel() As System.Windows.Forms.Label
@@ -544,10 +544,10 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetSecondComboBox() As System.Windows.Forms.ComboBox
         Return SecondComboBox
     End Function
-    Friend Function GetCategoryBox() As System.Windows.Forms.TextBox
+    Friend Function GetCategoryBox() As System.Windows.Forms.ComboBox
         Return CategoryBox
     End Function
-    Friend Function GetSupplierBox() As System.Windows.Forms.TextBox
+    Friend Function GetSupplierBox() As System.Windows.Forms.ComboBox
         Return SupplierBox
     End Function
     Friend Function GetCancelButton2() As System.Windows.Forms.Button
@@ -886,7 +886,7 @@ Partial Class frm_0_0_상점관리A
         Me.DiscountInput2 = New NumberInputControl.NumberInput()
         Me.InfoLabel2 = New System.Windows.Forms.Label()
         Me.DiscountInput = New NumberInputControl.NumberInput()
-        Me.UnitBox = New System.Windows.Forms.TextBox()
+        Me.UnitBox = New System.Windows.Forms.ComboBox()
         Me.FifthTextBox = New System.Windows.Forms.TextBox()
         Me.AutoSaveCheckBox = New System.Windows.Forms.CheckBox()
         Me.P4_대리점_콜제한값입력 = New System.Windows.Forms.Panel()
@@ -928,8 +928,8 @@ Partial Class frm_0_0_상점관리A
         Me.SupplierTextBox = New System.Windows.Forms.TextBox()
         Me.PriceTextBox2 = New System.Windows.Forms.TextBox()
         Me.ActiveCheck = New System.Windows.Forms.CheckBox()
-        Me.FilterBox = New System.Windows.Forms.TextBox()
-        Me.TypeBox = New System.Windows.Forms.TextBox()
+        Me.FilterBox = New System.Windows.Forms.ComboBox()
+        Me.TypeBox = New System.Windows.Forms.ComboBox()
         Me.ListPanel2 = New System.Windows.Forms.Panel()
         Me.DiscountLabel = New System.Windows.Forms.Label()
         Me.PaidCheck = New System.Windows.Forms.CheckBox()
@@ -945,8 +945,9 @@ Partial Class frm_0_0_상점관리A
         Me.EnabledCheckBox2 = New System.Windows.Forms.CheckBox()
         Me.Tbx_입금계좌 = New System.Windows.Forms.TextBox()
         Me.SecondComboBox = New System.Windows.Forms.ComboBox()
-        Me.CategoryBox = New System.Windows.Forms.TextBox()
-        Me.SupplierBox = New System.Windows.Forms.TextBox()
+        Me.CategoryBox = New System.Windows.Forms.ComboBox()
+        Me.SupplierBox = New System.Windows.Forms.ComboBox()
+        Me.TitleLabel = New System.Windows.Forms.Label()
         Me.CancelButton2 = New System.Windows.Forms.Button()
         Me.NameLabel5 = New System.Windows.Forms.Label()
         Me.ck_샘연동제외 = New System.Windows.Forms.CheckBox()
@@ -1871,6 +1872,10 @@ Partial Class frm_0_0_상점관리A
         Me.SupplierBox.Location = New System.Drawing.Point(388, 876)
         Me.SupplierBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SupplierBox)
+        Me.TitleLabel.Name = "TitleLabel"
+        Me.TitleLabel.Location = New System.Drawing.Point(578, 1212)
+        Me.TitleLabel.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.TitleLabel)
         Me.CancelButton2.Name = "CancelButton2"
         Me.CancelButton2.Text = "CancelButton2"
         Me.CancelButton2.Location = New System.Drawing.Point(578, 876)

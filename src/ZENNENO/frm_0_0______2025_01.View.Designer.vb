@@ -823,6 +823,8 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.LS_중지 = New System.Windows.Forms.Label()
         Me.LS_미사용 = New System.Windows.Forms.Label()
         Me.LS_불가 = New System.Windows.Forms.Label()
+        Me.SubtitleLabel2 = New System.Windows.Forms.Label()
+        Me.HintLabel = New System.Windows.Forms.Label()
         Me.L_기사시간변경 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Btn_기사신규 = New System.Windows.Forms.Button()
@@ -1524,6 +1526,15 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.LS_불가.Location = New System.Drawing.Point(768, 512)
         Me.LS_불가.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.LS_불가)
+        Me.SubtitleLabel2.Name = "SubtitleLabel2"
+        Me.SubtitleLabel2.Location = New System.Drawing.Point(578, 1324)
+        Me.SubtitleLabel2.Size = New System.Drawing.Size(24, 24)
+        Me.Controls.Add(Me.SubtitleLabel2)
+        Me.HintLabel.Name = "HintLabel"
+        Me.HintLabel.Text = "HintLabel"
+        Me.HintLabel.Location = New System.Drawing.Point(768, 1324)
+        Me.HintLabel.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.HintLabel)
         Me.L_기사시간변경.Name = "L_기사시간변경"
         Me.L_기사시간변경.Text = "L_기사시간변경"
         Me.L_기사시간변경.Location = New System.Drawing.Point(958, 512)

@@ -3,6 +3,17 @@
 Namespace ZENNENO
 Partial Public Class frm_4_대리점주문_201803_통합
 
+    ''' <summary>Turns a browser feature on or off where the system browser library is present; elsewhere it reports failure (E_FAIL).</summary>
+    Public Shared Function CoInternetSetFeatureEnabled(ByVal featureEntry As Integer, ByVal flags As Integer, ByVal enable As Boolean) As Integer
+        Try
+            Return UrlMonSetFeatureEnabled(featureEntry, flags, enable)
+        Catch ex As DllNotFoundException
+            Return &H80004005
+        Catch ex As EntryPointNotFoundException
+            Return &H80004005
+        End Try
+    End Function
+
     Friend Property GetNoteTextBox As TextBoxHint
         Get
             Return NoteTextBox
@@ -113,10 +124,10 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
     Friend Property GetStatusAllRadio As System.Windows.Forms.RadioButton
         Get
-            Return statusAllRadio
+            Return R지연즉시
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            statusAllRadio = value
+            R지연즉시 = value
         End Set
     End Property
 
@@ -149,19 +160,19 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
     Friend Property GetRadioButton1 As RadioButton
         Get
-            Return RadioButton1
+            Return R지연5
         End Get
         Set(value As RadioButton)
-            RadioButton1 = value
+            R지연5 = value
         End Set
     End Property
 
     Friend Property GetStatusOpenRadio As System.Windows.Forms.RadioButton
         Get
-            Return statusOpenRadio
+            Return R지연10
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            statusOpenRadio = value
+            R지연10 = value
         End Set
     End Property
 
@@ -185,28 +196,28 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
     Friend Property GetTypeRetailRadio As System.Windows.Forms.RadioButton
         Get
-            Return typeRetailRadio
+            Return R지연15
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            typeRetailRadio = value
+            R지연15 = value
         End Set
     End Property
 
     Friend Property GetPeriodWeekRadio As System.Windows.Forms.RadioButton
         Get
-            Return periodWeekRadio
+            Return R지연20
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            periodWeekRadio = value
+            R지연20 = value
         End Set
     End Property
 
     Friend Property GetStatusClosedRadio As System.Windows.Forms.RadioButton
         Get
-            Return statusClosedRadio
+            Return R지연25
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            statusClosedRadio = value
+            R지연25 = value
         End Set
     End Property
 
@@ -221,19 +232,19 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
     Friend Property GetTypeWholesaleRadio As System.Windows.Forms.RadioButton
         Get
-            Return typeWholesaleRadio
+            Return R지연30
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            typeWholesaleRadio = value
+            R지연30 = value
         End Set
     End Property
 
     Friend Property GetPeriodMonthRadio As System.Windows.Forms.RadioButton
         Get
-            Return periodMonthRadio
+            Return R지연40
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            periodMonthRadio = value
+            R지연40 = value
         End Set
     End Property
 
@@ -248,10 +259,10 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
     Friend Property GetPeriodYearRadio As System.Windows.Forms.RadioButton
         Get
-            Return periodYearRadio
+            Return R지연50
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            periodYearRadio = value
+            R지연50 = value
         End Set
     End Property
 

@@ -5,7 +5,6 @@ Namespace ZENNENO
 Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Inherits Form
 
-    Private ProvinceCode As String
 
     Public Sub 직접검색_명칭검색_결과표시하기()
         Dim b번지찾기 As Boolean

@@ -10,7 +10,6 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Dim _initialized As Boolean
     Dim _placeEvent As Integer
     Dim _agencyStatus As Integer
-    Dim RegionCode As String
 
 #Region "사장님(기사님) 화면에서  목적지 수정 호출"
     Public Sub 호출하기_전표저장시작점_20150825_main()

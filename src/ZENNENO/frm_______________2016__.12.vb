@@ -9,7 +9,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Inherits System.Windows.Forms.Form
 
 
-    Dim pi_버턴모양주소_하늘색() As String
+    Dim pi_버턴모양주소_하늘색(16) As String
 
     Dim pi_선택된출발버턴번호 As Integer
 

@@ -11,7 +11,6 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Dim p_특수문자 As String()
     Const ListOffset As Integer = 22
     Dim SelectedInitialCode As Integer
-    Dim p_목적지_위도 As String
 
     ''' <summary>
     ''' Flow: distance text, then fare, then map, then the fare panels. The 구 and 동 globals are set

@@ -401,6 +401,25 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         End Get
     End Property
 
+    ''' <summary>The call's start coordinate that the load sets (pi_출발호출좌표), read by the map calls under these names.</summary>
+    Private ReadOnly Property p_목적지_위도 As String
+        Get
+            Return pi_출발호출좌표
+        End Get
+    End Property
+
+    Private ReadOnly Property ProvinceCode As String
+        Get
+            Return pi_출발호출좌표
+        End Get
+    End Property
+
+    Private ReadOnly Property RegionCode As String
+        Get
+            Return pi_출발호출좌표
+        End Get
+    End Property
+
     Private Declare Function UrlMonSetFeatureEnabled Lib "urlmon.dll" Alias "CoInternetSetFeatureEnabled" (ByVal featureEntry As Integer, ByVal flags As Integer, ByVal enable As Boolean) As Integer
 
     ''' <summary>Turns a browser feature on or off where the system browser library is present; elsewhere it reports failure (E_FAIL).</summary>

@@ -795,6 +795,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Me.TextBox_지번위치검색.Location = New System.Drawing.Point(712, 4953)
         Me.Controls.Add(Me.TextBox_지번위치검색)
         Me.cmb_세부설정확인.Name = "cmb_세부설정확인"
+        Me.cmb_세부설정확인.Items.AddRange(New Object() {"세부설정확인"})
         Me.cmb_세부설정확인.Size = New System.Drawing.Size(150, 23)
         Me.cmb_세부설정확인.Location = New System.Drawing.Point(866, 4953)
         Me.Controls.Add(Me.cmb_세부설정확인)
