@@ -386,3 +386,108 @@ CREATE TABLE 상점입출내역 (
     대리점ID nvarchar(50) NULL,
     관리ID nvarchar(50) NULL
 );
+
+-- Branch and user screens (tests/BranchAndFareSettingsTests.vb names them too).
+-- frm_상호변경: the duplicate check, the rename request and its history.
+CREATE TABLE 업체정보 (
+    조합명 nvarchar(100) NULL,
+    진단팀명 nvarchar(100) NULL
+);
+CREATE TABLE 신청업체 (
+    신청구분 nvarchar(50) NULL,
+    업체명 nvarchar(100) NULL,
+    변경업체명 nvarchar(100) NULL,
+    진단팀명 nvarchar(100) NULL,
+    처리결과 int NULL,
+    신청일자 datetime NULL
+);
+CREATE TABLE 상호변경이력 (
+    이전업체명 nvarchar(100) NULL,
+    변경업체명 nvarchar(100) NULL,
+    진단팀명 nvarchar(100) NULL
+);
+
+-- FRM_대리점권한설정_사용자입력: the rights of each user of an agency.
+CREATE TABLE 대리점관리 (
+    거래처코드 nvarchar(50) NULL,
+    정보사용자ID nvarchar(50) NULL,
+    정보사용자PASS nvarchar(50) NULL,
+    대리점_사용여부 int NULL,
+    로그인사용여부 int NULL,
+    관리자사용여부 int NULL,
+    서비스사용여부 int NULL,
+    통계사용여부 int NULL,
+    상세하부권한사용 int NULL,
+    보험권한사용 int NULL
+);
+
+-- Frm_1_암호변경_2021: the login accounts.
+CREATE TABLE ACCOUNTS (
+    USERID nvarchar(50) NOT NULL,
+    USERPW nvarchar(100) NULL,
+    BP_USERPW nvarchar(200) NULL
+);
+
+-- Frm_E_관리자정보: the shop's administrators.
+CREATE TABLE T_관리자 (
+    SHOP코드 int NULL,
+    성명 nvarchar(50) NULL,
+    전화번호 nvarchar(50) NULL,
+    EMAIL nvarchar(100) NULL
+);
+
+-- frm_0_설정_배달도착시간설정: each store's arrival time, listed for the agency's orders.
+CREATE TABLE StoreDeliverCtrl (
+    StoreID bigint NULL,
+    StoreNm nvarchar(100) NULL,
+    Deliver int NULL,
+    UseYn int NULL
+);
+CREATE TABLE Order_ (
+    StoreID bigint NULL
+);
+
+-- frm_0_설정_상점별배달지연설정: each store's delivery delay.
+CREATE TABLE DeliveryDelayItem (
+    SellerCode nvarchar(50) NULL,
+    REC bigint NULL,
+    사용 int NULL,
+    지연시간 int NULL,
+    변경프로그램 nvarchar(50) NULL
+);
+CREATE TABLE Client (
+    SangHosil nvarchar(50) NULL,
+    REC bigint NULL,
+    관리업소 int NULL
+);
+
+-- Frm_0_설정_콜차감_일괄변경: the drivers' deductions.
+CREATE TABLE 기사정보 (
+    Recno bigint NULL,
+    본사 nvarchar(50) NULL,
+    그룹명 nvarchar(50) NULL,
+    대리점명 nvarchar(50) NULL,
+    대리점코드 bigint NULL,
+    기사_성명 nvarchar(50) NULL,
+    기사_실소속사 nvarchar(50) NULL,
+    기사_콜비계산유형 nvarchar(10) NULL,
+    기사_콜비자동차감금액 nvarchar(20) NULL,
+    기사_일차감금액 int NULL
+);
+
+-- Frm_0_설정_1_기사배달시간일괄설정: the drivers' working hours (HHMMHHMM).
+CREATE TABLE p_v_BONSA_기사 (
+    RECNO bigint NULL,
+    기사_성명 nvarchar(50) NULL,
+    기사_휴대전화 nvarchar(50) NULL,
+    기사_업무시간 nvarchar(8) NULL
+);
+
+-- Frm_0_설정_2포장완료_상점별설정: whether each store uses takeout and pickup completion.
+CREATE TABLE 셋팅단말_포장완료 (
+    recno bigint NULL,
+    업체명 nvarchar(100) NULL,
+    업체코드 nvarchar(50) NULL,
+    포장사용 int NULL,
+    픽업사용 int NULL
+);

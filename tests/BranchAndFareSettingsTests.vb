@@ -1,0 +1,423 @@
+' Tests of the core screens of branch management, names, users, settings, fares, surcharges,
+' deductions and delivery times. The screens are opened as their callers open them after a good
+' login, their jobs run through their own controls, and what they leave is read back.
+' Needs stubs/start-services running (the SQL Server replacement on 127.0.0.1:1433) and Xvfb.
+
+Friend Module BranchFareKit
+    ' The screens' database (Server01, which ServerRegistry.Database hands on to) on this machine.
+    Friend Sub UseLocalServer()
+        DataAccess2.ServerRegistry.Server01.SetServer("127.0.0.1", "<database>", "sa", "", 1433)
+    End Sub
+
+    Friend Function Sql(text As String) As Long
+        UseLocalServer()
+        Return DataAccess2.ServerRegistry.Server01.ExecuteSQL(text)
+    End Function
+
+    Friend Function Value(text As String) As String
+        UseLocalServer()
+        Return DataAccess2.ServerRegistry.Server01.GetOneValue(text)
+    End Function
+
+    ' A key no other test writes.
+    Friend Function Unique(prefix As String) As String
+        Return prefix & Guid.NewGuid().ToString("N").Substring(0, 10)
+    End Function
+
+    ' Runs a step of a screen, answering each message box it raises (they are modal and would wait
+    ' for a click) with the given button, or closing it; gives back how many boxes there were.
+    ' The texts of the boxes the last steps raised, where the toolkit keeps them.
+    Friend ReadOnly Messages As New List(Of String)
+
+    Friend Function CountMessages(stepToRun As Action, Optional answer As System.Windows.Forms.DialogResult = System.Windows.Forms.DialogResult.None) As Integer
+        Dim seen As New HashSet(Of System.Windows.Forms.Form)
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each open As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
+                        If open.GetType().Name <> "MessageBoxForm" OrElse Not seen.Add(open) Then Continue For
+                        Dim textField = open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        If textField IsNot Nothing Then Messages.Add(CStr(textField.GetValue(open)))
+                        ' The toolkit's buttons carry the answers as their texts (Yes, No, OK).
+                        Dim button As System.Windows.Forms.Button = open.Controls.OfType(Of System.Windows.Forms.Button)().FirstOrDefault(Function(b) answer <> System.Windows.Forms.DialogResult.None AndAlso b.Text = answer.ToString())
+                        If button IsNot Nothing Then button.PerformClick() Else open.Close()
+                    Next
+                End Sub
+            timer.Start()
+            stepToRun()
+            timer.Stop()
+        End Using
+        Return seen.Count
+    End Function
+
+    ' Runs a step as the program's message loop would: an exception that an event handler leaves
+    ' goes to Application.ThreadException and the screen goes on. Gives back that exception.
+    Friend Function LeftByHandler(stepToRun As Action) As Exception
+        Dim caught As Exception = Nothing
+        Dim handler As System.Threading.ThreadExceptionEventHandler = Sub(sender, e) caught = e.Exception
+        AddHandler System.Windows.Forms.Application.ThreadException, handler
+        Try
+            stepToRun()
+        Finally
+            RemoveHandler System.Windows.Forms.Application.ThreadException, handler
+        End Try
+        Return caught
+    End Function
+End Module
+
+Public Class NameAndUserDialogTests
+
+    <Fact>
+    Public Sub TheTradeNameDialogRefusesAnEmptyNameForbiddenCharactersAndATakenNameAndLeavingSaysNoChange()
+        Dim store As String = Unique("상점")
+        Dim team As String = Unique("팀")
+        AppGlobals.GlobalState.업체명 = store
+        AppGlobals.GlobalState.DatabaseName = team
+        Assert.Equal(1L, Sql("insert into 업체정보 (조합명, 진단팀명) values ('" & store & "', '" & team & "')"))
+        Using dialog As New ZENNENO.frm_상호변경
+            dialog.Show()
+            For Each typed As String In {"  ", "a/b", "free name"}
+                dialog.txt상호변경.Text = typed
+                Assert.Equal(1, CountMessages(Sub() dialog.btn신청하기.PerformClick()))
+                Assert.False(dialog.IsDisposed)
+            Next
+            ' A typed forbidden key is dropped.
+            Dim key As New System.Windows.Forms.KeyPressEventArgs("'"c)
+            Dim onKeyPress = GetType(System.Windows.Forms.Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            onKeyPress.Invoke(dialog.txt상호변경, New Object() {key})
+            Assert.Equal(Chr(0), key.KeyChar)
+            AppGlobals.GlobalState.ChangeConfirmed = True
+            dialog.btn나가기.PerformClick()
+        End Using
+        Assert.False(AppGlobals.GlobalState.ChangeConfirmed)
+        Assert.Equal("0", Value("select count(*) from 신청업체 where 업체명 = '" & store & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub ThePermissionDialogReadsTheUsersRightsForTheAgency()
+        Dim agency As String = Unique("대리점")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Assert.Equal(1L, Sql("insert into 대리점관리 (거래처코드, 정보사용자ID, 정보사용자PASS, 대리점_사용여부, 로그인사용여부, 관리자사용여부, 서비스사용여부, 통계사용여부, 상세하부권한사용, 보험권한사용) values ('" & agency & "', 'kim', 'pw1', 1, 1, 0, 1, 0, 1, 0)"))
+        Using dialog As New ZENNENO.FRM_대리점권한설정_사용자입력
+            dialog.ID.Text = ""
+            dialog.P1.Text = ""
+            dialog.Show()
+            dialog.txt_사용자명.Text = "kim"
+            dialog.txt_사용자PASS.Text = "pw1"
+            dialog.Btn_설정확인.PerformClick()
+            Assert.True(dialog.IsDisposed)
+        End Using
+        Assert.Equal(1, AppGlobals.GlobalState.대리점_사용여부)
+        Assert.Equal(1, AppGlobals.GlobalState.로그인사용여부)
+        Assert.Equal(0, AppGlobals.GlobalState.관리자사용여부)
+        Assert.Equal(1, AppGlobals.GlobalState.서비스사용여부)
+        Assert.Equal(1, AppGlobals.GlobalState.상세하부권한사용)
+        Assert.Equal("kim", AppGlobals.GlobalState.정보사용자명)
+        Assert.Equal("pw1", AppGlobals.GlobalState.정보사용자PASS)
+    End Sub
+
+    <Fact>
+    Public Sub ThePermissionDialogGrantsNothingForAWrongPasswordOrEmptyFieldsAndAllForTheMasterPassword()
+        Dim agency As String = Unique("대리점")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Sql("insert into 대리점관리 (거래처코드, 정보사용자ID, 정보사용자PASS, 대리점_사용여부, 로그인사용여부, 관리자사용여부, 서비스사용여부, 통계사용여부, 상세하부권한사용, 보험권한사용) values ('" & agency & "', 'kim', 'pw1', 1, 1, 1, 1, 1, 1, 1)")
+        Using dialog As New ZENNENO.FRM_대리점권한설정_사용자입력
+            dialog.Show()
+            Assert.Equal(1, CountMessages(Sub() dialog.Btn_설정확인.PerformClick()))
+            Assert.False(dialog.IsDisposed)
+            dialog.txt_사용자명.Text = "kim"
+            dialog.txt_사용자PASS.Text = "wrong"
+            dialog.Btn_설정확인.PerformClick()
+        End Using
+        Assert.Equal(0, AppGlobals.GlobalState.로그인사용여부)
+        Assert.Equal("", AppGlobals.GlobalState.정보사용자명)
+
+        Using dialog As New ZENNENO.FRM_대리점권한설정_사용자입력
+            dialog.Show()
+            dialog.txt_사용자명.Text = "anyone"
+            dialog.txt_사용자PASS.Text = "1905"
+            dialog.Btn_설정확인.PerformClick()
+        End Using
+        Assert.Equal(1, AppGlobals.GlobalState.로그인사용여부)
+        Assert.Equal(1, AppGlobals.GlobalState.통계사용여부)
+        Assert.Equal(1, AppGlobals.GlobalState.대리점_사용여부)
+    End Sub
+
+    <Fact>
+    Public Sub ThePasswordDialogHandsTheTypedPasswordOnWhenEnterIsPressed()
+        AppGlobals.GlobalState.암호오류횟수 = 0
+        AppGlobals.GlobalState.작업암호 = ""
+        Using dialog As New ZENNENO.frm_사용자암호입력
+            dialog.Show()
+            Assert.Equal("암호를 입력하세요", dialog.Lab_암호입력하세요.Text)
+            dialog.txt암호.Text = "s3cret"
+            Dim onKeyPress = GetType(System.Windows.Forms.Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            onKeyPress.Invoke(dialog.txt암호, New Object() {New System.Windows.Forms.KeyPressEventArgs(ChrW(13))})
+            Assert.True(dialog.IsDisposed)
+        End Using
+        Assert.Equal("s3cret", AppGlobals.GlobalState.작업암호)
+
+        ' From the third failed try on, the dialog asks the user to call the control room.
+        AppGlobals.GlobalState.암호오류횟수 = 3
+        AppGlobals.GlobalState.인증횟수 = 2
+        Using dialog As New ZENNENO.frm_사용자암호입력
+            dialog.Show()
+            Assert.Equal("통제실로 문의 바랍니다", dialog.Lab_암호입력하세요.Text)
+            Assert.Equal("(2사용자인원,중복인증없습니다)", dialog.lab처리상점갯수.Text)
+            dialog.txt암호.Text = "x"
+            dialog.Button1.PerformClick()
+        End Using
+        Assert.Equal("x", AppGlobals.GlobalState.작업암호)
+        AppGlobals.GlobalState.암호오류횟수 = 0
+        AppGlobals.GlobalState.인증횟수 = 0
+    End Sub
+
+    <Fact>
+    Public Sub ThePasswordChangeDialogStoresTheHashAndTheNewPassword()
+        ' The dialog ends by writing the user fields to a file whose name is hidden (empty), which
+        ' throws after both updates are written.
+        Dim user As String = Unique("user")
+        AppGlobals.GlobalState.DatabaseName = user
+        AppGlobals.GlobalState.PUB_pw = "old-pass"
+        AppGlobals.GlobalState.status_암호변경 = 1
+        Assert.Equal(1L, Sql("insert into ACCOUNTS (USERID, USERPW, BP_USERPW) values ('" & user & "', 'old-pass', '')"))
+        Using dialog As New ZENNENO.Frm_1_암호변경_2021
+            dialog.Show()
+            dialog.TXT_기존암호.Text = "old-pass"
+            dialog.TXT_변경암호.Text = "abcd1234!{x"
+            dialog.TXT_변경확인.Text = "abcd1234!{x"
+            CountMessages(Sub() Record.Exception(Sub() dialog.Btn_암호변경저장.PerformClick()))
+        End Using
+        Assert.Equal("abcd1234!{x", Value("select USERPW from ACCOUNTS where USERID = '" & user & "'"))
+        Assert.Equal(AppGlobals.GlobalState.PUB_new_UserPW, Value("select BP_USERPW from ACCOUNTS where USERID = '" & user & "'"))
+        Assert.NotEqual("", AppGlobals.GlobalState.PUB_new_UserPW)
+        Assert.Equal("암호변경", AppGlobals.GlobalState.PUB_작업프로그램)
+    End Sub
+
+    <Fact>
+    Public Sub ThePasswordChangeDialogRefusesAWrongOldPasswordAShortOneOneWithoutBothMarkKindsAndAMismatch()
+        Dim user As String = Unique("user")
+        AppGlobals.GlobalState.DatabaseName = user
+        AppGlobals.GlobalState.PUB_pw = "old-pass"
+        Sql("insert into ACCOUNTS (USERID, USERPW, BP_USERPW) values ('" & user & "', 'old-pass', '')")
+        Using dialog As New ZENNENO.Frm_1_암호변경_2021
+            dialog.Show()
+            For Each attempt As String() In {
+                    New String() {"wrong", "abcd1234!{x", "abcd1234!{x"},
+                    New String() {"old-pass", "ab1!{", "ab1!{"},
+                    New String() {"old-pass", "abcd1234!!x", "abcd1234!!x"},
+                    New String() {"old-pass", "abcd1234!{x", "abcd1234!{y"}}
+                dialog.TXT_기존암호.Text = attempt(0)
+                dialog.TXT_변경암호.Text = attempt(1)
+                dialog.TXT_변경확인.Text = attempt(2)
+                Assert.Equal(1, CountMessages(Sub() dialog.Btn_암호변경저장.PerformClick()))
+                Assert.False(dialog.IsDisposed)
+            Next
+        End Using
+        Assert.Equal("old-pass", Value("select USERPW from ACCOUNTS where USERID = '" & user & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub TheSettingsFormHandsTheEnteredSettingsOnAndCloses()
+        ' The account and contact reach the Clients row only for the store type "외식", which the
+        ' type list (음식점, 학교, 기업전용; a drop-down list) never holds: see the report.
+        AppGlobals.GlobalState.DatabaseName = Unique("client")
+        AppGlobals.GlobalState.StoreId = 0
+        Using form As New ZENNENO.frm_환경설정
+            form.Show()
+            form.UserNameTextBox.Text = "operator"
+            form.EnteredPasswordTextBox.Text = "0212345678"
+            form.RememberPasswordCheckBox.Checked = True
+            form.SoundAlertCheckBox.Checked = True
+            form.CallTimeSyncCheckBox.Checked = True
+            CountMessages(Sub() form.FourthButton.PerformClick())
+            Assert.True(form.IsDisposed)
+        End Using
+        Assert.Equal("operator", AppGlobals.GlobalState.CurrentUser)
+        Assert.Equal("0212345678", AppGlobals.GlobalState.DefaultPhoneNumber)
+        Assert.Equal(1, AppGlobals.GlobalState.CallerIdEnabled)
+        Assert.Equal(1, AppGlobals.GlobalState.SoundOption)
+        Assert.Equal(1, AppGlobals.GlobalState.CallTimeSync)
+
+        ' Without caller ID the typed number gives way to individual settings.
+        Using form As New ZENNENO.frm_환경설정
+            form.Show()
+            form.EnteredPasswordTextBox.Text = "0212345678"
+            form.RememberPasswordCheckBox.Checked = False
+            form.SilentCheckBox.Checked = True
+            CountMessages(Sub() form.FourthButton.PerformClick())
+        End Using
+        Assert.Equal("개별설정", AppGlobals.GlobalState.DefaultPhoneNumber)
+        Assert.Equal(0, AppGlobals.GlobalState.SoundOption)
+    End Sub
+
+    <Fact>
+    Public Sub TheSettingsFormSavesNothingWithoutADefaultPhoneNumber()
+        AppGlobals.GlobalState.CurrentUser = "before"
+        Using form As New ZENNENO.frm_환경설정
+            form.Show()
+            form.UserNameTextBox.Text = "after"
+            form.EnteredPasswordTextBox.Text = ""
+            Assert.Equal(1, CountMessages(Sub() form.FourthButton.PerformClick()))
+            Assert.False(form.IsDisposed)
+        End Using
+        Assert.NotEqual("after", AppGlobals.GlobalState.CurrentUser)
+    End Sub
+
+    <Fact>
+    Public Sub TheAdminContactsFormClearsTheShopsEmailsOnSave()
+        Dim shop As Integer = New Random().Next(100000, 900000000)
+        AppGlobals.GlobalState.DatabaseName = CStr(shop)
+        Assert.Equal(1L, Sql("insert into T_관리자 (SHOP코드, 성명, 전화번호, EMAIL) values (" & shop & ", '김', '010', 'kim@example.com')"))
+        Using form As New ZENNENO.Frm_E_관리자정보
+            form.Show()
+            Assert.Equal(1, CountMessages(Sub() form.BtnSave.PerformClick()))
+            Assert.True(form.IsDisposed)
+        End Using
+        Assert.Equal("", Value("select EMAIL from T_관리자 where SHOP코드 = " & shop))
+    End Sub
+End Class
+
+Public Class FareAndDeliverySettingsTests
+
+    <Fact>
+    Public Sub TheForcedDispatchSettingsHandTheSimpleViewChoiceOnAndCancelTurnsThePopupOff()
+        AppGlobals.GlobalState.gb_15종차이ALLMSG지점별_간편화면_비교화면_여부 = False
+        Using form As New ZENNENO.frm_강제배차설정화면
+            form.Show()
+            Assert.False(form.chk강제배차간편화면.Checked)
+            form.chk강제배차간편화면.Checked = True
+            form.btn강제배차설정저장.PerformClick()
+            Assert.True(form.IsDisposed)
+        End Using
+        Assert.True(AppGlobals.GlobalState.gb_15종차이ALLMSG지점별_간편화면_비교화면_여부)
+        Assert.True(AppGlobals.GlobalState.gb_15종차이리스트_첫번째_팝업화면_여부)
+
+        Using form As New ZENNENO.frm_강제배차설정화면
+            form.Show()
+            Assert.True(form.chk강제배차간편화면.Checked)
+            form.chk강제배차간편화면.Checked = False
+            form.btn강제배차설정취소.PerformClick()
+        End Using
+        Assert.False(AppGlobals.GlobalState.gb_15종차이리스트_첫번째_팝업화면_여부)
+        Assert.True(AppGlobals.GlobalState.gb_15종차이ALLMSG지점별_간편화면_비교화면_여부)
+    End Sub
+
+    <Fact>
+    Public Sub TheDistanceFareBreakdownChargesEachStartedExtraStep()
+        ' Base 3000 for 2 km; beyond that 500 for each started 2 km: 5 km is 3 km over, two steps.
+        AppGlobals.GlobalState.payManWon = 3000
+        AppGlobals.GlobalState.selKM = 2
+        AppGlobals.GlobalState.addKM = 2
+        AppGlobals.GlobalState.addKMSet = 1
+        AppGlobals.GlobalState.addManWon = 500
+        AppGlobals.GlobalState.maxDist = 5
+        AppGlobals.GlobalState.isOverWr = False
+        Using form As New ZENNENO.frm_거리요금설정내용
+            form.Show()
+            Assert.Equal("3000", form.num기본요금1.Text.Replace(",", ""))
+            Assert.Equal("3", form.num초과거리표시.Text)
+            Assert.Equal("1000", form.num초과요금.Text.Replace(",", ""))
+            Assert.Equal("0", form.num추가요금2.Text)
+            form.btn확인.PerformClick()
+            Assert.True(form.IsDisposed)
+        End Using
+
+        ' Without an extra-distance setting no excess is shown.
+        AppGlobals.GlobalState.addKMSet = 0
+        Using form As New ZENNENO.frm_거리요금설정내용
+            form.Show()
+            Assert.Equal("", form.num초과요금.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheStoreDelaySettingsShowEachStoresDelay()
+        ' The screen's save (Button1) ends in RecordLoader.ExportAllRows, which never returns while
+        ' its SQL is hidden (see the report), so only the listing is run here.
+        Dim seller As String = Unique("seller")
+        AppGlobals.GlobalState.DatabaseName = seller
+        Dim recs As Integer() = {New Random().Next(100000, 300000000), New Random().Next(300000001, 600000000), New Random().Next(600000001, 900000000)}
+        Sql("insert into DeliveryDelayItem (SellerCode, REC, 사용, 지연시간, 변경프로그램) values ('" & seller & "', " & recs(0) & ", 1, 0, '')")
+        Sql("insert into DeliveryDelayItem (SellerCode, REC, 사용, 지연시간, 변경프로그램) values ('" & seller & "', " & recs(1) & ", 1, 15, '')")
+        Sql("insert into DeliveryDelayItem (SellerCode, REC, 사용, 지연시간, 변경프로그램) values ('" & seller & "', " & recs(2) & ", 1, 100, '')")
+        Assert.Equal(1L, Sql("insert into Client (SangHosil, REC, 관리업소) values ('" & seller & "', " & recs(0) & ", 1)"))
+        Using form As New ZENNENO.frm_0_설정_상점별배달지연설정
+            ' Load ends reading the status code through hidden SQL: Long.Parse of an empty text.
+            Assert.IsType(Of FormatException)(LeftByHandler(Sub() form.Show()))
+            Assert.Equal("해제 ", form.cmb설정시간.Text)
+            Dim shown As List(Of String) = form.Dbg업체테이블.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells("지연시간").Value)).OrderBy(Function(t) t).ToList()
+            Assert.Equal(New String() {"100분 ", "15분  ", "해제 "}, shown)
+            Assert.Equal(System.Drawing.Color.White, form.Dbg업체테이블.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().First(Function(r) CStr(r.Cells("지연시간").Value) = "해제 ").Cells(1).Style.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheDriverDeliveryHoursShowAsHoursAndMinutesAndTheTickedDriversGetTheNewHours()
+        ' The read names the agency's view p_v_BONSA_기사 followed by DatabaseName and the write its
+        ' base name; with an empty DatabaseName both are the one table.
+        Dim recno As Integer = New Random().Next(100000, 900000000)
+        AppGlobals.GlobalState.DatabaseName = ""
+        Assert.Equal(1L, Sql("insert into p_v_BONSA_기사 (RECNO, 기사_성명, 기사_휴대전화, 기사_업무시간) values (" & recno & ", '시간기사" & recno & "', '010-1', '10000230')"))
+        Using form As New ZENNENO.Frm_0_설정_1_기사배달시간일괄설정
+            form.Show()
+            Dim row As System.Windows.Forms.DataGridViewRow = form.dbg_기사.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().First(Function(r) CStr(r.Cells("RECNO").Value) = CStr(recno))
+            Assert.Equal("10:00~02:30", CStr(row.Cells(2).Value))
+            form.dbg_기사.ClearSelection()
+            row.Cells(0).Value = True
+            form.N_기사_근무시작시.Value = 9
+            form.N_기사_근무시작분.Value = 5
+            form.N_기사_근무종료시.Value = 23
+            form.N_기사_근무종료분.Value = 0
+            form.btn_변경.PerformClick()
+        End Using
+        Assert.Equal("09052300", Value("select 기사_업무시간 from p_v_BONSA_기사 where RECNO = " & recno))
+        Assert.True(AppGlobals.GlobalState.gblnChange)
+    End Sub
+
+    <Fact>
+    Public Sub ThePackagingSettingsWriteOnlyTheStoresWhoseChoiceChanged()
+        ' The list reads 셋팅단말_포장완료 followed by DatabaseName (its condition is hidden).
+        Dim recno As Integer = New Random().Next(100000, 900000000)
+        AppGlobals.GlobalState.DatabaseName = ""
+        Assert.Equal(1L, Sql("insert into 셋팅단말_포장완료 (recno, 업체명, 업체코드, 포장사용, 픽업사용) values (" & recno & ", '포장상점', 'S1', 0, 1)"))
+        Using form As New ZENNENO.Frm_0_설정_2포장완료_상점별설정
+            form.Show()
+            Dim row As System.Windows.Forms.DataGridViewRow = form.dbg_상점.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().First(Function(r) CStr(r.Cells("RECNO").Value) = CStr(recno))
+            Assert.Equal("포장상점", CStr(row.Cells("포장_상호").Value))
+            Assert.False(CBool(row.Cells("포장_사용").Value))
+            Assert.True(CBool(row.Cells("픽업_사용").Value))
+            row.Cells("포장_사용").Value = True
+            CountMessages(Sub() form.Btn_변경저장.PerformClick())
+        End Using
+        Assert.Equal("1", Value("select 포장사용 from 셋팅단말_포장완료 where recno = " & recno))
+        Assert.Equal("1", Value("select 픽업사용 from 셋팅단말_포장완료 where recno = " & recno))
+    End Sub
+
+    <Fact>
+    Public Sub TheBulkDeductionChangeWritesTheNewAmountsToTheTickedDrivers()
+        Dim recno As Integer = New Random().Next(100000, 900000000)
+        AppGlobals.GlobalState.DatabaseName = "agency"
+        AppGlobals.GlobalState.gb공통관리자변경정보 = False
+        Assert.Equal(1L, Sql("insert into 기사정보 (Recno, 본사, 그룹명, 대리점명, 대리점코드, 기사_성명, 기사_실소속사, 기사_콜비계산유형, 기사_콜비자동차감금액, 기사_일차감금액) values (" & recno & ", '', '', '', 0, '차감기사" & recno & "', '', '0', '300', 0)"))
+        Using form As New ZENNENO.Frm_0_설정_콜차감_일괄변경
+            form.Show()
+            Dim row As System.Windows.Forms.DataGridViewRow = form.DriverGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().First(Function(r) CStr(r.Cells("RECNO").Value) = CStr(recno))
+            Assert.Equal("차감기사" & recno, CStr(row.Cells(1).Value))
+            Assert.Equal("300", CStr(row.Cells(2).Value))
+            row.Cells(0).Value = True
+            form.DeliveryFeeInput.TextNoComma = "450"
+            form.DailyDeductionInput.TextNoComma = "2000"
+            form.DeductionTypeCombo.Text = "01 : 콜비2"
+            Messages.Clear()
+            CountMessages(Sub() form.ChangeButton.PerformClick(), System.Windows.Forms.DialogResult.Yes)
+            Assert.Contains("콜당차감 : 450", Messages.First())
+            Assert.Equal("콜 차감금액 일괄변경 완료 하였습니다.", Messages.Last())
+            Assert.True(form.IsDisposed)
+        End Using
+        Assert.Equal("450", Value("select 기사_콜비자동차감금액 from 기사정보 where Recno = " & recno))
+        Assert.Equal("1", Value("select 기사_콜비계산유형 from 기사정보 where Recno = " & recno))
+        Assert.Equal("2000", Value("select 기사_일차감금액 from 기사정보 where Recno = " & recno))
+        Assert.True(AppGlobals.GlobalState.gb공통관리자변경정보)
+    End Sub
+End Class
