@@ -94,6 +94,45 @@ Public Class NameAndUserDialogTests
     End Sub
 
     <Fact>
+    Public Sub TheDriverNameDialogRefusesDigitsAndEmptyNamesAndLeavingSaysNoChange()
+        ' A name without digits goes on to a check whose SQL is hidden (see the report).
+        AppGlobals.GlobalState.G_기사_변경옵션 = 0
+        AppGlobals.GlobalState.G_프로그램_찾아올_기사_이름 = "김기사"
+        Using dialog As New ZENNENO.frm_기사_이름_변경
+            dialog.Show()
+            Assert.Equal("김기사", dialog.Lab_기사명.Text)
+            Assert.True(dialog.txt_기사변경.Enabled)
+            For Each typed As String In {"   ", "김기사2"}
+                dialog.txt_기사변경.Text = typed
+                Assert.Equal(1, CountMessages(Sub() dialog.btn신청하기.PerformClick()))
+                Assert.False(dialog.P_기사_변경확인.Visible)
+            Next
+            AppGlobals.GlobalState.G_기사_변경여부 = True
+            dialog.btn나가기.PerformClick()
+            Assert.True(dialog.IsDisposed)
+        End Using
+        Assert.False(AppGlobals.GlobalState.G_기사_변경여부)
+    End Sub
+
+    <Fact>
+    Public Sub TheBranchNameDialogAsksForANameAndLeavingSaysNoChange()
+        AppGlobals.GlobalState.ApprovalState = 0
+        AppGlobals.GlobalState.대리점명 = "본점"
+        Using dialog As New ZENNENO.frm_대리점_이름_변경
+            dialog.Show()
+            Assert.Equal("본점", dialog.DealerNameLabel.Text)
+            Assert.True(dialog.NameTextBox.Enabled)
+            dialog.NameTextBox.Text = " "
+            Assert.Equal(1, CountMessages(Sub() dialog.SubmitButton.PerformClick()))
+            Assert.False(dialog.ConfirmPanel.Visible)
+            AppGlobals.GlobalState.RenameConfirmed = True
+            dialog.btn나가기.PerformClick()
+            Assert.True(dialog.IsDisposed)
+        End Using
+        Assert.False(AppGlobals.GlobalState.RenameConfirmed)
+    End Sub
+
+    <Fact>
     Public Sub ThePermissionDialogReadsTheUsersRightsForTheAgency()
         Dim agency As String = Unique("대리점")
         AppGlobals.GlobalState.DatabaseName = agency
