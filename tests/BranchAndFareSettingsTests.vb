@@ -434,6 +434,38 @@ Public Class FareAndDeliverySettingsTests
     End Sub
 
     <Fact>
+    Public Sub TheGroupDelaySettingsRecordTheNewDelaysOfTheTickedGroupsOnly()
+        Dim key As String = Unique("key")
+        AppGlobals.GlobalState.DatabaseName = key
+        Assert.Equal(1L, Sql("insert into 그룹콜환경설정 (가맹점키, 그룹명) values ('" & key & "', '가그룹')"))
+        Assert.Equal(1L, Sql("insert into 그룹콜환경설정 (가맹점키, 그룹명) values ('" & key & "', '나그룹')"))
+        Using form As New ZENNENO.Frm_0_설정_그룹별_콜표시_지연시간설정
+            form.Show()
+            Assert.Equal(2, form.GroupSettingGrid.RowCount)
+            Dim rowOf = Function(name As String) form.GroupSettingGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = name)
+            Assert.Equal("0", CStr(rowOf("가그룹").Cells(2).Value))
+            rowOf("가그룹").Cells(0).Value = True
+            rowOf("나그룹").Cells(0).Value = False
+            form.GroupCallDelayInput.TextNoComma = "30"
+            form.GroupCallbackDelayInput.TextNoComma = "10"
+            Messages.Clear()
+            Assert.Equal(1, CountMessages(Sub() form.ChangeButton.PerformClick()))
+            Assert.Equal("변경 O.K", Messages.Single())
+            Assert.Equal("30", CStr(rowOf("가그룹").Cells(2).Value))
+            Assert.Equal("10", CStr(rowOf("가그룹").Cells(3).Value))
+            Assert.Equal("0", CStr(rowOf("나그룹").Cells(2).Value))
+
+            ' The same delays again change nothing and say nothing.
+            rowOf("가그룹").Cells(0).Value = True
+            form.GroupCallDelayInput.TextNoComma = "30"
+            form.GroupCallbackDelayInput.TextNoComma = "10"
+            Assert.Equal(0, CountMessages(Sub() form.ChangeButton.PerformClick()))
+        End Using
+        Assert.Equal("1", Value("select count(*) from 그룹지연시간설정 where 가맹점키 = '" & key & "'"))
+        Assert.Equal("30", Value("select 콜표시지연시간 from 그룹지연시간설정 where 가맹점키 = '" & key & "' and 그룹명칭 = '가그룹'"))
+    End Sub
+
+    <Fact>
     Public Sub TheBulkDeductionChangeWritesTheNewAmountsToTheTickedDrivers()
         Dim recno As Integer = New Random().Next(100000, 900000000)
         AppGlobals.GlobalState.DatabaseName = "agency"

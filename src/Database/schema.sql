@@ -491,3 +491,24 @@ CREATE TABLE 셋팅단말_포장완료 (
     포장사용 int NULL,
     픽업사용 int NULL
 );
+
+-- Frm_0_설정_그룹별_콜표시_지연시간설정: the call groups, their display delays and their stores.
+CREATE TABLE 그룹콜환경설정 (
+    가맹점키 nvarchar(50) NULL,
+    그룹명 nvarchar(50) NULL
+);
+CREATE TABLE 그룹지연시간설정 (
+    RECNO int IDENTITY(1,1) NOT NULL,
+    가맹점키 nvarchar(50) NULL,
+    그룹명칭 nvarchar(50) NULL,
+    콜표시지연시간 int NULL,
+    콜백표시지연시간 int NULL
+);
+CREATE TABLE 상점명_전화번호_테이블 (
+    RECNO int IDENTITY(1,1) NOT NULL,
+    가맹점키 nvarchar(50) NULL,
+    상호 nvarchar(100) NULL,
+    전화번호 nvarchar(50) NULL,
+    지연시간 int NULL,
+    상점그룹 nvarchar(50) NULL
+);
