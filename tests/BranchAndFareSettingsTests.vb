@@ -3,33 +3,34 @@
 ' login, their jobs run through their own controls, and what they leave is read back.
 ' Needs stubs/start-services running (the SQL Server replacement on 127.0.0.1:1433) and Xvfb.
 
-Friend Module BranchFareKit
+' The helpers of these tests, as members of their base class so that they reach no other tests.
+Public MustInherit Class BranchFareScreenTests
     ' The screens' database (Server01, which ServerRegistry.Database hands on to) on this machine.
-    Friend Sub UseLocalServer()
+    Protected Shared Sub UseLocalServer()
         DataAccess2.ServerRegistry.Server01.SetServer("127.0.0.1", "<database>", "sa", "", 1433)
     End Sub
 
-    Friend Function Sql(text As String) As Long
+    Protected Shared Function Sql(text As String) As Long
         UseLocalServer()
         Return DataAccess2.ServerRegistry.Server01.ExecuteSQL(text)
     End Function
 
-    Friend Function Value(text As String) As String
+    Protected Shared Function Value(text As String) As String
         UseLocalServer()
         Return DataAccess2.ServerRegistry.Server01.GetOneValue(text)
     End Function
 
     ' A key no other test writes.
-    Friend Function Unique(prefix As String) As String
+    Protected Shared Function Unique(prefix As String) As String
         Return prefix & Guid.NewGuid().ToString("N").Substring(0, 10)
     End Function
 
     ' Runs a step of a screen, answering each message box it raises (they are modal and would wait
     ' for a click) with the given button, or closing it; gives back how many boxes there were.
     ' The texts of the boxes the last steps raised, where the toolkit keeps them.
-    Friend ReadOnly Messages As New List(Of String)
+    Protected Shared ReadOnly Messages As New List(Of String)
 
-    Friend Function CountMessages(stepToRun As Action, Optional answer As System.Windows.Forms.DialogResult = System.Windows.Forms.DialogResult.None) As Integer
+    Protected Shared Function CountMessages(stepToRun As Action, Optional answer As System.Windows.Forms.DialogResult = System.Windows.Forms.DialogResult.None) As Integer
         Dim seen As New HashSet(Of System.Windows.Forms.Form)
         Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler timer.Tick,
@@ -52,7 +53,7 @@ Friend Module BranchFareKit
 
     ' Runs a step as the program's message loop would: an exception that an event handler leaves
     ' goes to Application.ThreadException and the screen goes on. Gives back that exception.
-    Friend Function LeftByHandler(stepToRun As Action) As Exception
+    Protected Shared Function LeftByHandler(stepToRun As Action) As Exception
         Dim caught As Exception = Nothing
         Dim handler As System.Threading.ThreadExceptionEventHandler = Sub(sender, e) caught = e.Exception
         AddHandler System.Windows.Forms.Application.ThreadException, handler
@@ -63,9 +64,10 @@ Friend Module BranchFareKit
         End Try
         Return caught
     End Function
-End Module
+End Class
 
 Public Class NameAndUserDialogTests
+    Inherits BranchFareScreenTests
 
     <Fact>
     Public Sub TheTradeNameDialogRefusesAnEmptyNameForbiddenCharactersAndATakenNameAndLeavingSaysNoChange()
@@ -318,6 +320,7 @@ Public Class NameAndUserDialogTests
 End Class
 
 Public Class FareAndDeliverySettingsTests
+    Inherits BranchFareScreenTests
 
     <Fact>
     Public Sub TheForcedDispatchSettingsHandTheSimpleViewChoiceOnAndCancelTurnsThePopupOff()
