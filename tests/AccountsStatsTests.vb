@@ -61,8 +61,10 @@ Friend Module ScreenKit
         Return prefix & Guid.NewGuid().ToString("N").Substring(0, 8)
     End Function
 
-    ' The texts of the message boxes the last Answering met, in order.
+    ' The texts of the message boxes the last Answering met, in order, and the other dialogs it
+    ' cancelled.
     Friend ReadOnly Shown As New List(Of String)
+    Friend ReadOnly Dialogs As New List(Of String)
 
     Private Function MessageText(box As Form) As String
         For Each field As FieldInfo In box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
@@ -76,15 +78,25 @@ Friend Module ScreenKit
     ' Runs the job and answers each message box it opens with the answer; returns how many it met.
     Friend Function Answering(answer As DialogResult, job As Action) As Integer
         Dim met As New List(Of Form)
+        Dim others As New List(Of Form)
+        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Shown.Clear()
+        Dialogs.Clear()
         Using timer As New Timer With {.Interval = 40}
             AddHandler timer.Tick,
                 Sub()
                     For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                        If box.Modal AndAlso box.GetType().Name.IndexOf("MessageBox", StringComparison.OrdinalIgnoreCase) >= 0 AndAlso Not met.Contains(box) Then
+                        If Not box.Modal OrElse met.Contains(box) OrElse others.Contains(box) Then Continue For
+                        If box.GetType().Name.IndexOf("MessageBox", StringComparison.OrdinalIgnoreCase) >= 0 Then
                             met.Add(box)
                             Shown.Add(MessageText(box))
                             box.DialogResult = answer
+                        ElseIf Not before.Contains(box) Then
+                            ' Any other dialog the job opens (a date picker, a password prompt) is
+                            ' cancelled, so that no test waits on it.
+                            others.Add(box)
+                            Dialogs.Add(box.GetType().Name)
+                            box.DialogResult = DialogResult.Cancel
                         End If
                     Next
                 End Sub

@@ -145,7 +145,11 @@ Public Class AgencyChargingTests
         Exec("insert into member_mbData (MbId, MbName) values (@p0, 'Beta Agency')", a1)
         Exec("insert into member_mbData (MbId, MbName) values (@p0, 'Alpha Agency')", a2)
         Try
-            Using form As New ZENNENO.frm_대리점충전하기
+            ' Its view's own text settings already read the chosen agency's points, so it is made
+            ' while message boxes are answered too.
+            Dim made As ZENNENO.frm_대리점충전하기 = Nothing
+            Answering(DialogResult.OK, Sub() made = New ZENNENO.frm_대리점충전하기)
+            Using form As ZENNENO.frm_대리점충전하기 = made
                 Answering(DialogResult.OK, Sub() form.Show())
                 Dim names As String() = form.dbg명단.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("대리점명").Value)).Distinct().ToArray()
                 Assert.Equal({"Alpha Agency", "Beta Agency"}, names)
