@@ -13,7 +13,7 @@ Module ServerSetup
         Return value.Trim
     End Function
 
-    Private Function DatabaseHost() As String
+    Public Function DatabaseHost() As String
         Return Setting("DatabaseHost", "127.0.0.1")
     End Function
 
