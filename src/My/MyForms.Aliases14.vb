@@ -14,6 +14,14 @@ Namespace My
                 End Get
             End Property
 
+            ' The 2018 order screen's current-fare display (frm_4_대리점주문_201803_통합, 현재책정된요금표시):
+            ' the 2016 order screen's same routine opens the section-fare settings view there.
+            Public ReadOnly Property f거래명세서출력창열기 As Global.ZENNENO.frm_0_통계_구간요금설정보기
+                Get
+                    Return Me.frm_0_통계_구간요금설정보기
+                End Get
+            End Property
+
         End Class
     End Module
 

@@ -76,9 +76,6 @@ Namespace ZENNENO
     End Class
 
     ' Screens opened by a menu or button and given nothing by their callers.
-    Public Class f거래명세서출력창열기
-        Inherits Form
-    End Class
     Public Class Frm_F_문안바로등록_최초등록
         Inherits Form
     End Class
