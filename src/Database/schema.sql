@@ -512,3 +512,21 @@ CREATE TABLE 상점명_전화번호_테이블 (
     지연시간 int NULL,
     상점그룹 nvarchar(50) NULL
 );
+);
+
+-- frm_0_설정_상점_배달불가설정_거리요금제설정2020: the store's baemin id, inserted or updated by one
+-- DECLARE/IF NOT EXISTS batch.
+CREATE TABLE tb_store_baemin_id (
+    baemin_id varchar(50) NULL,
+    store_code varchar(50) NULL,
+    db_name varchar(50) NULL
+);
+
+-- FRM_0_0_2_아이콘등록: the branches' running and waiting icons, in the mom schema.
+CREATE SCHEMA mom;
+CREATE TABLE mom.아이콘관리 (
+    대리점위치 nvarchar(100) NULL,
+    대리점명 nvarchar(100) NULL,
+    진행아이콘 nvarchar(100) NULL,
+    대기아이콘 nvarchar(100) NULL
+);

@@ -25,6 +25,8 @@ Module Program
         If PgConnectString.IndexOf("Timezone", StringComparison.OrdinalIgnoreCase) < 0 Then PgConnectString &= ";Timezone=" & TimeZoneInfo.Local.Id
         ' Each TDS session keeps one PostgreSQL connection for its life, so there is nothing to pool.
         If PgConnectString.IndexOf("Pooling", StringComparison.OrdinalIgnoreCase) < 0 Then PgConnectString &= ";Pooling=false"
+        ' The text comparisons of public (below) come before pg_catalog's.
+        If PgConnectString.IndexOf("Search Path", StringComparison.OrdinalIgnoreCase) < 0 Then PgConnectString &= ";Search Path=public,pg_catalog"
 
         PrepareDatabase(schemaPath)
 
@@ -50,7 +52,16 @@ Module Program
             Dim setup As String() = {
                 "CREATE OR REPLACE FUNCTION public.tsql_textcat(text, text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1 || $2'",
                 "DO $$ BEGIN CREATE OPERATOR public.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = public.tsql_textcat); EXCEPTION WHEN duplicate_function THEN NULL; END $$",
-                "UPDATE pg_cast SET castcontext = 'i' WHERE castsource = 'int4'::regtype AND casttarget = 'bool'::regtype"}
+                "UPDATE pg_cast SET castcontext = 'i' WHERE castsource = 'int4'::regtype AND casttarget = 'bool'::regtype",
+                "CREATE OR REPLACE FUNCTION public.tsql_implicit(v text, model anyelement) RETURNS anyelement LANGUAGE plpgsql AS $$ BEGIN EXECUTE pg_catalog.format('SELECT CAST(%L AS %s)', v, pg_catalog.pg_typeof(model)) INTO model; RETURN model; END $$",
+                "CREATE OR REPLACE FUNCTION public.tsql_isdate(v text) RETURNS integer LANGUAGE plpgsql AS $$ BEGIN RETURN CASE WHEN CAST(v AS timestamp) IS NULL THEN 0 ELSE 1 END; EXCEPTION WHEN others THEN RETURN 0; END $$",
+                "CREATE OR REPLACE FUNCTION public.tsql_isdate(v timestamp) RETURNS integer LANGUAGE sql AS 'SELECT CASE WHEN v IS NULL THEN 0 ELSE 1 END'",
+                "CREATE OR REPLACE FUNCTION public.tsql_scope_identity() RETURNS numeric LANGUAGE plpgsql AS $$ BEGIN RETURN lastval(); EXCEPTION WHEN others THEN RETURN NULL; END $$"}
+            ' char and varchar compare as SQL Server does: trailing spaces do not count.
+            For Each op As String() In {({"=", "texteq"}), ({"<>", "textne"}), ({"<", "text_lt"}), ({"<=", "text_le"}), ({">", "text_gt"}), ({">=", "text_ge"})}
+                setup = setup.Concat({"CREATE OR REPLACE FUNCTION public.tsql_" & op(1) & "(text, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT pg_catalog." & op(1) & "(pg_catalog.rtrim($1), pg_catalog.rtrim($2))'",
+                    "DO $$ BEGIN CREATE OPERATOR public." & op(0) & " (LEFTARG = text, RIGHTARG = text, FUNCTION = public.tsql_" & op(1) & "); EXCEPTION WHEN duplicate_function THEN NULL; END $$"}).ToArray()
+            Next
             For Each s As String In setup
                 Using cmd As New NpgsqlCommand(s, conn)
                     cmd.ExecuteNonQuery()
@@ -58,12 +69,12 @@ Module Program
             Next
             If schemaPath Is Nothing Then Return
             Dim translator As New SqlTranslator()
-            For Each stmt As String In translator.Translate(File.ReadAllText(schemaPath))
-                Using cmd As New NpgsqlCommand(stmt, conn)
+            For Each stmt As TsqlStatement In translator.Translate(File.ReadAllText(schemaPath))
+                Using cmd As New NpgsqlCommand(stmt.Sql, conn)
                     Try
                         cmd.ExecuteNonQuery()
-                    Catch ex As PostgresException When ex.SqlState = "42P07"
-                        ' The table is there from an earlier start.
+                    Catch ex As PostgresException When ex.SqlState = "42P07" OrElse ex.SqlState = "42P06"
+                        ' The table or schema is there from an earlier start.
                     End Try
                 End Using
             Next

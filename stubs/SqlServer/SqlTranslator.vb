@@ -2,6 +2,9 @@
 ' Only the forms the program's visible SQL uses: TOP n, ISNULL, GETDATE() and dbo.GetDate(), CONVERT,
 ' CAST types, DATEDIFF, DATEADD, COUNT (int as in T-SQL, not bigint), WITH(NOLOCK), [bracketed names], db.dbo. and dbo. prefixes, N'..',
 ' DELETE without FROM, INSERT without INTO, statements split at ';' and CREATE TABLE column types.
+' Also: statements of a batch not split by ';', DECLARE/SET/SELECT @v, IF [NOT] EXISTS ... ELSE, BEGIN/END,
+' ISNULL(x, number) in x's type, BEGIN/COMMIT TRAN, AS 'alias', CASE mixing text literals and numbers, WITH t AS (SELECT * FROM x WHERE ..)
+' UPDATE t, #temp tables, DATEPART, LEN, REPLICATE, ISDATE and SCOPE_IDENTITY().
 ' '+' on strings is left as it is: PostgreSQL gets a text + text operator at start (Program.vb).
 
 Public Class SqlTranslator
@@ -29,6 +32,8 @@ Public Class SqlTranslator
     ' Lower-case name -> the spelling in schema.sql (shared) and in the current batch (per session).
     Private Shared ReadOnly s_schemaNames As New Concurrent.ConcurrentDictionary(Of String, String)()
     Private ReadOnly m_batchNames As New Dictionary(Of String, String)()
+    ' The PostgreSQL type of each variable the batch declares.
+    Private ReadOnly m_varTypes As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
     Public Shared Sub LearnNames(schemaSql As String)
         For Each t As Tok In Tokenize(schemaSql)
@@ -44,19 +49,28 @@ Public Class SqlTranslator
         Return pgName
     End Function
 
-    Public Function Translate(sql As String) As List(Of String)
+    Public Function Translate(sql As String) As List(Of TsqlStatement)
         m_batchNames.Clear()
-        Dim result As New List(Of String)()
+        m_varTypes.Clear()
+        Dim result As New List(Of TsqlStatement)()
         Dim current As New List(Of Tok)()
         Dim depth As Integer = 0
+        Dim caseDepth As Integer = 0
         Dim tokens As List(Of Tok) = Tokenize(sql)
-        For Each t As Tok In tokens
+        For k As Integer = 0 To tokens.Count - 1
+            Dim t As Tok = tokens(k)
             If t.Kind = TK.Word OrElse t.Kind = TK.Quoted Then
                 Dim key As String = FoldName(IdentName(t))
                 If Not m_batchNames.ContainsKey(key) Then m_batchNames(key) = IdentName(t)
             End If
+            If depth <= 0 AndAlso caseDepth = 0 AndAlso StartsStatement(current, t, At(tokens, NextSig(tokens, k + 1))) Then
+                AddStatement(result, current)
+                current = New List(Of Tok)()
+            End If
             If t.Kind = TK.Sym AndAlso t.Text = "(" Then depth += 1
             If t.Kind = TK.Sym AndAlso t.Text = ")" Then depth -= 1
+            If IsWord(t, "CASE") Then caseDepth += 1
+            If IsWord(t, "END") AndAlso caseDepth > 0 Then caseDepth -= 1
             If t.Kind = TK.Sym AndAlso t.Text = ";" AndAlso depth <= 0 Then
                 AddStatement(result, current)
                 current = New List(Of Tok)()
@@ -68,10 +82,141 @@ Public Class SqlTranslator
         Return result
     End Function
 
-    Private Sub AddStatement(result As List(Of String), tokens As List(Of Tok))
-        If Not tokens.Any(Function(t) t.Kind <> TK.Space) Then Return
-        result.Add(TranslateTokens(tokens).Trim())
+    ' Whether t begins a new statement of a batch whose statements are not separated by ';'.
+    Private Shared Function StartsStatement(current As List(Of Tok), t As Tok, following As Tok) As Boolean
+        Dim first As Tok = At(current, NextSig(current, 0))
+        If first Is Nothing OrElse t.Kind <> TK.Word Then Return False
+        Dim prev As Tok = Nothing
+        For k As Integer = current.Count - 1 To 0 Step -1
+            If current(k).Kind <> TK.Space Then prev = current(k) : Exit For
+        Next
+        Select Case t.Text.ToUpperInvariant()
+            Case "INSERT", "CREATE", "DROP", "ALTER", "TRUNCATE", "DECLARE", "EXEC", "EXECUTE", "ELSE", "BEGIN", "END", "COMMIT", "ROLLBACK"
+                Return True
+            Case "IF"
+                Return Not IsWord(prev, "TABLE", "VIEW", "INDEX", "SCHEMA")
+            Case "DELETE", "UPDATE"
+                Return Not IsWord(prev, "ON") AndAlso Not (IsWord(first, "WITH") AndAlso Not HasTopLevel(current, "SELECT", "INSERT", "UPDATE", "DELETE"))
+            Case "SELECT"
+                If IsWord(prev, "UNION", "ALL", "EXCEPT", "INTERSECT", "AS") Then Return False
+                If IsWord(first, "INSERT") Then Return HasTopLevel(current, "VALUES", "SELECT")
+                If IsWord(first, "WITH") Then Return HasTopLevel(current, "SELECT", "INSERT", "UPDATE", "DELETE")
+                Return True
+            Case "SET"
+                Return following IsNot Nothing AndAlso following.Kind = TK.Var
+            Case "WITH"
+                Return following IsNot Nothing AndAlso (following.Kind = TK.Word OrElse following.Kind = TK.Quoted)
+        End Select
+        Return False
+    End Function
+
+    ' Whether one of the words stands outside parentheses after the first token.
+    Private Shared Function HasTopLevel(tokens As List(Of Tok), ParamArray words As String()) As Boolean
+        Dim depth As Integer = 0
+        For k As Integer = NextSig(tokens, 0) + 1 To tokens.Count - 1
+            If IsSym(tokens(k), "(") Then depth += 1
+            If IsSym(tokens(k), ")") Then depth -= 1
+            If depth = 0 AndAlso IsWord(tokens(k), words) Then Return True
+        Next
+        Return False
+    End Function
+
+    ' One statement of the batch. Control words become marks for TdsSession: IF runs its condition as
+    ' a SELECT, ELSE/BEGIN/END only mark the branches; DECLARE, SET @v and SELECT @v = run as SELECTs
+    ' whose last row sets the variables; BEGIN TRAN/COMMIT TRAN become PostgreSQL's.
+    Private Sub AddStatement(result As List(Of TsqlStatement), tokens As List(Of Tok))
+        Dim firstAt As Integer = NextSig(tokens, 0)
+        If firstAt < 0 Then Return
+        Dim first As Tok = tokens(firstAt)
+        Dim secondAt As Integer = NextSig(tokens, firstAt + 1)
+        Dim rest As List(Of Tok) = tokens.GetRange(firstAt + 1, tokens.Count - firstAt - 1)
+        Select Case If(first.Kind = TK.Word, first.Text.ToUpperInvariant(), "")
+            Case "IF"
+                result.Add(New TsqlStatement("IF", "SELECT " & TranslateTokens(rest).Trim()))
+            Case "ELSE", "END"
+                result.Add(New TsqlStatement(first.Text.ToUpperInvariant(), Nothing))
+            Case "BEGIN", "COMMIT", "ROLLBACK"
+                If IsWord(At(tokens, secondAt), "TRAN", "TRANSACTION") OrElse Not IsWord(first, "BEGIN") Then
+                    result.Add(New TsqlStatement("", first.Text.ToUpperInvariant()))
+                Else
+                    result.Add(New TsqlStatement("BEGIN", Nothing))
+                End If
+            Case "DECLARE"
+                For Each decl As List(Of Tok) In SplitArgs(tokens, firstAt, tokens.Count)
+                    Dim varAt As Integer = NextSig(decl, 0)
+                    If varAt < 0 Then Continue For
+                    Dim eq As Integer = decl.FindIndex(Function(x) IsSym(x, "="))
+                    Dim typeEnd As Integer = If(eq < 0, decl.Count, eq)
+                    Dim name As String = decl(varAt).Text.Substring(1)
+                    m_varTypes(name) = MapType(TypeText(decl.GetRange(varAt + 1, typeEnd - varAt - 1)))
+                    Dim value As String = If(eq < 0, "NULL", Render(decl.GetRange(eq + 1, decl.Count - eq - 1)))
+                    result.Add(New TsqlStatement("", "SELECT CAST(" & value & " AS " & m_varTypes(name) & ")", name))
+                Next
+            Case "SET"
+                If At(tokens, secondAt).Kind <> TK.Var Then GoTo plain
+                Dim name As String = tokens(secondAt).Text.Substring(1)
+                Dim eq As Integer = NextSig(tokens, secondAt + 1)
+                result.Add(New TsqlStatement("", "SELECT " & VarValue(name, tokens.GetRange(eq + 1, tokens.Count - eq - 1)), name))
+            Case "SELECT"
+                If At(tokens, secondAt) IsNot Nothing AndAlso At(tokens, secondAt).Kind = TK.Var AndAlso IsSym(At(tokens, NextSig(tokens, secondAt + 1)), "=") Then
+                    result.Add(SelectIntoVariables(tokens, firstAt))
+                Else
+                    result.Add(New TsqlStatement("", TranslateTokens(tokens).Trim()))
+                End If
+            Case Else
+plain:
+                result.Add(New TsqlStatement("", TranslateTokens(tokens).Trim()))
+        End Select
     End Sub
+
+    ' The value of a SET or SELECT assignment, in the variable's declared type.
+    Private Function VarValue(name As String, expr As List(Of Tok)) As String
+        Dim pgType As String = Nothing
+        If m_varTypes.TryGetValue(name, pgType) Then Return "CAST(" & Render(expr) & " AS " & pgType & ")"
+        Return Render(expr)
+    End Function
+
+    ' SELECT @a = x, @b = y FROM ...: the select list without the assignments; the row sets @a and @b.
+    Private Function SelectIntoVariables(tokens As List(Of Tok), selectAt As Integer) As TsqlStatement
+        Dim names As New List(Of String)()
+        Dim items As New List(Of String)()
+        Dim depth As Integer = 0
+        Dim start As Integer = selectAt + 1
+        Dim k As Integer = start
+        While k <= tokens.Count
+            Dim t As Tok = At(tokens, k)
+            If IsSym(t, "(") Then depth += 1
+            If IsSym(t, ")") Then depth -= 1
+            If t Is Nothing OrElse depth = 0 AndAlso (IsSym(t, ",") OrElse IsWord(t, "FROM", "WHERE", "ORDER", "GROUP")) Then
+                Dim varAt As Integer = NextSig(tokens, start)
+                Dim eq As Integer = NextSig(tokens, varAt + 1)
+                names.Add(tokens(varAt).Text.Substring(1))
+                items.Add(VarValue(names.Last(), tokens.GetRange(eq + 1, k - eq - 1)))
+                start = k + 1
+                If Not IsSym(t, ",") Then Exit While
+            End If
+            k += 1
+        End While
+        Dim tail As String = If(k < tokens.Count, TranslateTokens(tokens.GetRange(k, tokens.Count - k)), "")
+        Return New TsqlStatement("", "SELECT " & String.Join(", ", items) & " " & tail, names.ToArray())
+    End Function
+
+    ' The index after the statement at i, with the statements its IF or BEGIN ... END holds.
+    Public Shared Function Span(list As List(Of TsqlStatement), i As Integer) As Integer
+        If i >= list.Count Then Return i
+        Dim j As Integer = i + 1
+        Select Case list(i).Kind
+            Case "BEGIN"
+                While j < list.Count AndAlso list(j).Kind <> "END"
+                    j = Span(list, j)
+                End While
+                Return j + 1
+            Case "IF"
+                j = Span(list, j)
+                If j < list.Count AndAlso list(j).Kind = "ELSE" Then j = Span(list, j + 1)
+        End Select
+        Return j
+    End Function
 
     ' ---------------------------------------------------------------- tokens
 
@@ -189,6 +334,18 @@ Public Class SqlTranslator
         Return -1
     End Function
 
+    ' The last token before i that is not space.
+    Private Shared Function PrevSig(list As List(Of Tok), i As Integer) As Tok
+        For k As Integer = i - 1 To 0 Step -1
+            If list(k).Kind <> TK.Space Then Return list(k)
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function IsTempName(t As Tok) As Boolean
+        Return t IsNot Nothing AndAlso t.Kind = TK.Word AndAlso t.Text.StartsWith("#")
+    End Function
+
     Private Shared Function At(list As List(Of Tok), i As Integer) As Tok
         Return If(i >= 0 AndAlso i < list.Count, list(i), Nothing)
     End Function
@@ -230,15 +387,25 @@ Public Class SqlTranslator
 
     Private Function TranslateTokens(source As List(Of Tok)) As String
         Dim list As New List(Of Tok)(source)
+        RewriteCteUpdate(list)
         StripPrefixesAndHints(list)
-        If IsWord(At(list, NextSig(list, 0)), "CREATE") AndAlso IsWord(At(list, NextSig(list, NextSig(list, 0) + 1)), "TABLE") Then
+        Dim tableAt As Integer = NextSig(list, NextSig(list, 0) + 1)
+        If IsWord(At(list, NextSig(list, 0)), "CREATE") AndAlso IsWord(At(list, tableAt), "TABLE") Then
             CreateTable(list)
+            If IsTempName(At(list, NextSig(list, tableAt + 1))) Then list.Insert(tableAt, New Tok(TK.Raw, "TEMP "))
         End If
         RewriteFunctions(list)
+        RewriteCaseLiterals(list)
         RewriteTop(list)
+        StringAliases(list)
+        Return Emit(list)
+    End Function
+
+    ' The tokens as text: bracketed names and #temp names quoted as PostgreSQL folds them.
+    Private Shared Function Emit(list As List(Of Tok)) As String
         Dim sb As New StringBuilder()
         For Each t As Tok In list
-            If t.Kind = TK.Quoted Then
+            If t.Kind = TK.Quoted OrElse t.Kind = TK.Word AndAlso t.Text.StartsWith("#") Then
                 sb.Append(""""c).Append(FoldName(IdentName(t)).Replace("""", """""")).Append(""""c)
             Else
                 sb.Append(t.Text)
@@ -284,8 +451,11 @@ Public Class SqlTranslator
                     list.RemoveRange(i, close - i + 1)
                     list.Insert(i, New Tok(TK.Raw, "LOCALTIMESTAMP(3)"))
                 End If
-            ElseIf IsWord(t, "ISNULL") AndAlso IsSym(At(list, NextSig(list, i + 1)), "(") Then
-                list(i) = New Tok(TK.Word, "COALESCE")
+            ElseIf IsWord(t, "REPLICATE", "ISDATE", "SCOPE_IDENTITY") AndAlso IsSym(At(list, NextSig(list, i + 1)), "(") Then
+                list(i) = New Tok(TK.Word, If(IsWord(t, "REPLICATE"), "repeat", "tsql_" & t.Text.ToLowerInvariant()))
+            ElseIf IsWord(t, "INTO") AndAlso IsTempName(At(list, NextSig(list, i + 1))) AndAlso Not IsWord(PrevSig(list, i), "INSERT") Then
+                list.Insert(i + 1, New Tok(TK.Raw, " TEMP"))
+                i += 1
             ElseIf IsWord(t, "DELETE") AndAlso Not IsWord(At(list, NextSig(list, i + 1)), "FROM", "TOP") Then
                 list.Insert(i + 1, New Tok(TK.Raw, " FROM"))
             ElseIf IsWord(t, "INSERT") AndAlso Not IsWord(At(list, NextSig(list, i + 1)), "INTO") Then
@@ -305,7 +475,7 @@ Public Class SqlTranslator
         While i < list.Count
             Dim t As Tok = list(i)
             Dim open As Integer = NextSig(list, i + 1)
-            If IsWord(t, "CONVERT", "CAST", "DATEDIFF", "DATEADD", "COUNT") AndAlso IsSym(At(list, open), "(") AndAlso Not (i > 0 AndAlso IsSym(list(i - 1), ".")) Then
+            If IsWord(t, "CONVERT", "CAST", "DATEDIFF", "DATEADD", "DATEPART", "LEN", "ISNULL", "COUNT") AndAlso IsSym(At(list, open), "(") AndAlso Not (i > 0 AndAlso IsSym(list(i - 1), ".")) Then
                 Dim close As Integer = MatchParen(list, open)
                 If close < 0 Then Exit While
                 Dim args As List(Of List(Of Tok)) = SplitArgs(list, open, close)
@@ -317,6 +487,14 @@ Public Class SqlTranslator
                         If Not IsWord(At(list, NextSig(list, close + 1)), "OVER") Then text = "CAST(count" & Render(list.GetRange(open + 1, close - open - 1)) & " AS integer)"
                     Case "DATEDIFF" : If args.Count = 3 Then text = DateDiffCall(TypeText(args(0)).ToLowerInvariant(), Render(args(1)), Render(args(2)))
                     Case "DATEADD" : If args.Count = 3 Then text = DateAddCall(TypeText(args(0)).ToLowerInvariant(), Render(args(1)), Render(args(2)))
+                    Case "DATEPART" : If args.Count = 2 Then text = DatePartCall(TypeText(args(0)).ToLowerInvariant(), Render(args(1)))
+                    Case "LEN" : text = "length(rtrim(CAST(" & Render(args(0)) & " AS text)))"
+                    Case "ISNULL"
+                        ' The result has the first value's type, as in T-SQL: ISNULL(text, -1) gives '-1'.
+                        Dim number As Decimal
+                        Dim fallback As String = Render(args(1))
+                        If Decimal.TryParse(TypeText(args(1)), number) Then fallback = "tsql_implicit('" & TypeText(args(1)) & "', " & Render(args(0)) & ")"
+                        If args.Count = 2 Then text = "COALESCE(" & Render(args(0)) & ", " & fallback & ")"
                 End Select
                 If text IsNot Nothing Then
                     list.RemoveRange(i, close - i + 1)
@@ -449,6 +627,16 @@ Public Class SqlTranslator
         End Select
     End Function
 
+    ' DATEPART: weekday counts from Sunday = 1 as SQL Server's default DATEFIRST does.
+    Private Shared Function DatePartCall(part As String, d As String) As String
+        Select Case part
+            Case "weekday", "dw", "w" : Return "(CAST(extract(dow from " & d & "::timestamp) AS integer) + 1)"
+            Case "dayofyear", "dy", "y" : Return "CAST(extract(doy from " & d & "::timestamp) AS integer)"
+            Case "millisecond", "ms" : Return "(CAST(floor(extract(milliseconds from " & d & "::timestamp)) AS integer) % 1000)"
+        End Select
+        Return "CAST(floor(extract(" & DatePart(part) & " from " & d & "::timestamp)) AS integer)"
+    End Function
+
     Private Shared Function DateAddCall(part As String, n As String, d As String) As String
         Dim unit As String
         Select Case DatePart(part)
@@ -510,6 +698,103 @@ Public Class SqlTranslator
         Next
     End Sub
 
+    ' x AS 'alias': the string literal becomes a quoted name; AS '' leaves the column unnamed.
+    Private Sub StringAliases(list As List(Of Tok))
+        For i As Integer = 0 To list.Count - 1
+            If list(i).Kind <> TK.Str OrElse Not IsWord(PrevSig(list, i), "AS") Then Continue For
+            Dim name As String = list(i).Text.Substring(1, Math.Max(0, list(i).Text.Length - 2)).Replace("''", "'")
+            If name = "" Then
+                list(i) = New Tok(TK.Space, " ")
+                list(list.FindLastIndex(i, Function(x) IsWord(x, "AS"))) = New Tok(TK.Space, " ")
+                Continue For
+            End If
+            m_batchNames(FoldName(name)) = name
+            list(i) = New Tok(TK.Quoted, "[" & name.Replace("]", "]]") & "]")
+        Next
+    End Sub
+
+    ' CASE whose results mix a text literal with other values: SQL Server gives the CASE the other
+    ' values' type and converts the literal only when its branch is taken, so the literal becomes
+    ' tsql_implicit(literal, other value), converted to the other value's type when it runs.
+    Private Shared Sub RewriteCaseLiterals(list As List(Of Tok))
+        For i As Integer = list.Count - 1 To 0 Step -1
+            If Not IsWord(list(i), "CASE") Then Continue For
+            Dim results As New List(Of List(Of Tok))()
+            Dim literals As New List(Of Integer)()
+            Dim model As String = Nothing
+            Dim depth As Integer = 0
+            Dim start As Integer = -1
+            For j As Integer = i + 1 To list.Count - 1
+                Dim t As Tok = list(j)
+                If IsSym(t, "(") OrElse IsWord(t, "CASE") Then depth += 1
+                If IsSym(t, ")") Then depth -= 1
+                If depth = 0 AndAlso start >= 0 AndAlso IsWord(t, "WHEN", "ELSE", "END") Then
+                    Dim sig As List(Of Integer) = Enumerable.Range(start, j - start).Where(Function(x) list(x).Kind <> TK.Space).ToList()
+                    Dim inner As String = If(sig.Count = 1 AndAlso list(sig(0)).Kind = TK.Str, list(sig(0)).Text.Trim("'"c), Nothing)
+                    Dim number As Decimal
+                    If inner IsNot Nothing AndAlso Not Decimal.TryParse(inner, number) Then
+                        literals.Add(sig(0))
+                    ElseIf inner Is Nothing AndAlso model Is Nothing AndAlso Not (sig.Count = 1 AndAlso IsWord(list(sig(0)), "NULL")) Then
+                        model = Emit(list.GetRange(start, j - start))
+                    End If
+                    start = -1
+                End If
+                If depth = 0 AndAlso IsWord(t, "THEN", "ELSE") Then start = j + 1
+                If IsWord(t, "END") Then
+                    If depth = 0 Then Exit For
+                    depth -= 1
+                End If
+            Next
+            If model Is Nothing Then Continue For
+            For Each k As Integer In literals
+                list(k) = New Tok(TK.Raw, "tsql_implicit(" & list(k).Text & ", " & model.Trim() & ")")
+            Next
+        Next
+    End Sub
+
+    ' WITH t AS (SELECT * FROM x [WHERE c]) UPDATE t SET ... [WHERE w] becomes UPDATE x SET ... WHERE (c) AND (w).
+    Private Shared Sub RewriteCteUpdate(list As List(Of Tok))
+        Dim withAt As Integer = NextSig(list, 0)
+        Dim nameAt As Integer = NextSig(list, withAt + 1)
+        Dim asAt As Integer = NextSig(list, nameAt + 1)
+        Dim open As Integer = NextSig(list, asAt + 1)
+        If Not IsWord(At(list, withAt), "WITH") OrElse Not IsWord(At(list, asAt), "AS") OrElse Not IsSym(At(list, open), "(") Then Return
+        Dim close As Integer = MatchParen(list, open)
+        Dim updateAt As Integer = NextSig(list, close + 1)
+        Dim targetAt As Integer = NextSig(list, updateAt + 1)
+        Dim selectAt As Integer = NextSig(list, open + 1)
+        Dim starAt As Integer = NextSig(list, selectAt + 1)
+        Dim fromAt As Integer = NextSig(list, starAt + 1)
+        If close < 0 OrElse Not IsWord(At(list, updateAt), "UPDATE") OrElse Not IsName(At(list, targetAt), IdentName(list(nameAt))) OrElse
+            Not IsWord(At(list, selectAt), "SELECT") OrElse Not IsSym(At(list, starAt), "*") OrElse Not IsWord(At(list, fromAt), "FROM") Then Return
+        Dim whereAt As Integer = list.FindIndex(fromAt, close - fromAt, Function(x) IsWord(x, "WHERE"))
+        Dim source As List(Of Tok) = list.GetRange(fromAt + 1, If(whereAt < 0, close, whereAt) - fromAt - 1)
+        Dim rest As List(Of Tok) = list.GetRange(targetAt + 1, list.Count - targetAt - 1)
+        If whereAt >= 0 Then
+            Dim condition As List(Of Tok) = list.GetRange(whereAt + 1, close - whereAt - 1)
+            Dim depth As Integer = 0
+            Dim restWhere As Integer = -1
+            For k As Integer = 0 To rest.Count - 1
+                If IsSym(rest(k), "(") Then depth += 1
+                If IsSym(rest(k), ")") Then depth -= 1
+                If depth = 0 AndAlso IsWord(rest(k), "WHERE") Then restWhere = k : Exit For
+            Next
+            Dim joined As New List(Of Tok) From {New Tok(TK.Raw, " WHERE (")}
+            joined.AddRange(condition)
+            If restWhere >= 0 Then
+                joined.Add(New Tok(TK.Raw, ") AND ("))
+                joined.AddRange(rest.GetRange(restWhere + 1, rest.Count - restWhere - 1))
+                rest.RemoveRange(restWhere, rest.Count - restWhere)
+            End If
+            joined.Add(New Tok(TK.Raw, ")"))
+            rest.AddRange(joined)
+        End If
+        list.Clear()
+        list.Add(New Tok(TK.Word, "UPDATE"))
+        list.AddRange(source)
+        list.AddRange(rest)
+    End Sub
+
     ' CREATE TABLE: each column's T-SQL type becomes PostgreSQL's, IDENTITY(1,1) an identity column,
     ' CLUSTERED/NONCLUSTERED and ON [PRIMARY] go.
     Private Shared Sub CreateTable(list As List(Of Tok))
@@ -553,4 +838,18 @@ Public Class SqlTranslator
         list.InsertRange(open + 1, out)
     End Sub
 
+End Class
+
+' One statement of a translated batch: its PostgreSQL text (Nothing for a mark), its kind ("" for a
+' statement that runs, or IF, ELSE, BEGIN, END) and the variables its last row sets.
+Public Class TsqlStatement
+    Public ReadOnly Kind As String
+    Public ReadOnly Sql As String
+    Public ReadOnly Assign As String()
+
+    Public Sub New(kind As String, sql As String, ParamArray assign As String())
+        Me.Kind = kind
+        Me.Sql = sql
+        Me.Assign = assign
+    End Sub
 End Class

@@ -22,8 +22,15 @@ Public Class TdsSession
             m_stream = m_client.GetStream()
             Do
                 Dim type As Integer
-                Dim data As Byte() = ReadMessage(type)
+                Dim status As Integer
+                Dim data As Byte() = ReadMessage(type, status)
                 If data Is Nothing Then Exit Do
+                ' A pooled connection taken again (RESETCONNECTION): its #temp tables go, as SQL Server's do.
+                If (status And 8) <> 0 AndAlso m_pg IsNot Nothing Then
+                    Using cmd As New NpgsqlCommand("DISCARD TEMP", m_pg)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End If
                 Select Case type
                     Case &H12 : OnPrelogin()
                     Case &H10 : OnLogin(data)
@@ -48,11 +55,12 @@ Public Class TdsSession
     End Sub
 
     ' One message: the payloads of packets up to the one marked end of message. Nothing at end of stream.
-    Private Function ReadMessage(ByRef type As Integer) As Byte()
+    Private Function ReadMessage(ByRef type As Integer, ByRef status As Integer) As Byte()
         Dim all As New MemoryStream()
         Dim header(7) As Byte
         Do
             If Not ReadFully(header, 8) Then Return Nothing
+            If all.Length = 0 Then status = header(1)
             type = header(0)
             Dim length As Integer = (CInt(header(2)) << 8) Or header(3)
             Dim payload(length - 9) As Byte
@@ -192,10 +200,11 @@ Public Class TdsSession
     End Sub
 
     ' Runs the statements of one batch in order; the first failure ends the batch with an ERROR token.
-    ' Returns True when a statement failed.
+    ' IF runs its condition and skips the branch not taken; a statement that sets variables sends
+    ' nothing and hands their values on as parameters. Returns True when a statement failed.
     Private Function RunBatch(sql As String, parameters As List(Of NpgsqlParameter), w As TdsWriter, inProc As Boolean) As Boolean
         Dim doneToken As Byte = If(inProc, TdsWriter.TokDoneInProc, TdsWriter.TokDone)
-        Dim statements As List(Of String)
+        Dim statements As List(Of TsqlStatement)
         Try
             statements = m_translator.Translate(sql)
         Catch ex As Exception
@@ -203,20 +212,52 @@ Public Class TdsSession
             w.WriteDone(doneToken, TdsWriter.DoneError Or If(inProc, TdsWriter.DoneMore, 0), 0, 0)
             Return True
         End Try
-        If statements.Count = 0 AndAlso Not inProc Then w.WriteDone(doneToken, 0, 0, 0)
-        For i As Integer = 0 To statements.Count - 1
-            Dim more As Integer = If(inProc OrElse i < statements.Count - 1, TdsWriter.DoneMore, 0)
+        Dim values As New List(Of NpgsqlParameter)(parameters)
+        ' The DONE of the last statement run waits until it is known whether more follow.
+        Dim pending As Long() = Nothing
+        Dim flush As Action = Sub()
+                                  If pending IsNot Nothing Then w.WriteDone(doneToken, CInt(pending(0)) Or TdsWriter.DoneMore, CInt(pending(1)), pending(2))
+                                  pending = Nothing
+                              End Sub
+        Dim i As Integer = 0
+        While i < statements.Count
+            Dim s As TsqlStatement = statements(i)
+            If s.Kind = "ELSE" Then
+                i = SqlTranslator.Span(statements, i + 1)
+                Continue While
+            End If
+            If s.Sql Is Nothing Then
+                i += 1
+                Continue While
+            End If
             Try
-                Using cmd As New NpgsqlCommand(statements(i), m_pg)
-                    For Each p As NpgsqlParameter In parameters
-                        If statements(i).IndexOf("@" & p.ParameterName, StringComparison.OrdinalIgnoreCase) >= 0 Then cmd.Parameters.Add(p.Clone())
+                Using cmd As New NpgsqlCommand(s.Sql, m_pg)
+                    For Each p As NpgsqlParameter In values
+                        If s.Sql.IndexOf("@" & p.ParameterName, StringComparison.OrdinalIgnoreCase) >= 0 Then cmd.Parameters.Add(p.Clone())
                     Next
                     Using reader As NpgsqlDataReader = cmd.ExecuteReader()
-                        If reader.FieldCount > 0 Then
-                            Dim rows As Long = ResultSet.Write(reader, w, m_translator)
-                            w.WriteDone(doneToken, TdsWriter.DoneCount Or more, &HC1, rows)
+                        If s.Kind = "IF" Then
+                            If reader.Read() AndAlso Not reader.IsDBNull(0) AndAlso Convert.ToBoolean(reader.GetValue(0)) Then
+                                i += 1
+                            Else
+                                i = SqlTranslator.Span(statements, i + 1)
+                                If i < statements.Count AndAlso statements(i).Kind = "ELSE" Then i += 1
+                            End If
+                            Continue While
+                        ElseIf s.Assign.Length > 0 Then
+                            While reader.Read()
+                                For k As Integer = 0 To s.Assign.Length - 1
+                                    Dim name As String = s.Assign(k)
+                                    values.RemoveAll(Function(p) String.Equals(p.ParameterName, name, StringComparison.OrdinalIgnoreCase))
+                                    values.Add(New NpgsqlParameter(name, reader.GetValue(k)) With {.DataTypeName = reader.GetDataTypeName(k)})
+                                Next
+                            End While
+                        ElseIf reader.FieldCount > 0 Then
+                            flush()
+                            pending = {TdsWriter.DoneCount, &HC1, ResultSet.Write(reader, w, m_translator)}
                         Else
-                            Dim verb As String = statements(i).TrimStart().Split(" "c, ControlChars.Tab, ControlChars.Cr, ControlChars.Lf)(0).ToUpperInvariant()
+                            flush()
+                            Dim verb As String = s.Sql.TrimStart().Split(" "c, ControlChars.Tab, ControlChars.Cr, ControlChars.Lf)(0).ToUpperInvariant()
                             Dim curCmd As Integer = 0
                             Select Case verb
                                 Case "INSERT" : curCmd = &HC3
@@ -224,23 +265,27 @@ Public Class TdsSession
                                 Case "UPDATE" : curCmd = &HC5
                             End Select
                             If curCmd <> 0 AndAlso reader.RecordsAffected >= 0 Then
-                                w.WriteDone(doneToken, TdsWriter.DoneCount Or more, curCmd, reader.RecordsAffected)
+                                pending = {TdsWriter.DoneCount, curCmd, reader.RecordsAffected}
                             Else
-                                w.WriteDone(doneToken, more, 0, 0)
+                                pending = {0, 0, 0}
                             End If
                         End If
                     End Using
                 End Using
-            Catch ex As PostgresException
-                w.WriteError(ErrorNumber(ex.SqlState), 1, 16, ex.MessageText, i + 1)
-                w.WriteDone(doneToken, TdsWriter.DoneError Or If(inProc, TdsWriter.DoneMore, 0), 0, 0)
-                Return True
             Catch ex As Exception
-                w.WriteError(50000, 1, 16, ex.Message, i + 1)
+                flush()
+                Dim pgEx As PostgresException = TryCast(ex, PostgresException)
+                w.WriteError(If(pgEx Is Nothing, 50000, ErrorNumber(pgEx.SqlState)), 1, 16, If(pgEx Is Nothing, ex.Message, pgEx.MessageText), i + 1)
                 w.WriteDone(doneToken, TdsWriter.DoneError Or If(inProc, TdsWriter.DoneMore, 0), 0, 0)
                 Return True
             End Try
-        Next
+            i += 1
+        End While
+        If pending IsNot Nothing Then
+            w.WriteDone(doneToken, CInt(pending(0)) Or If(inProc, TdsWriter.DoneMore, 0), CInt(pending(1)), pending(2))
+        ElseIf Not inProc Then
+            w.WriteDone(doneToken, 0, 0, 0)
+        End If
         Return False
     End Function
 
