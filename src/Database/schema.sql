@@ -512,7 +512,6 @@ CREATE TABLE 상점명_전화번호_테이블 (
     지연시간 int NULL,
     상점그룹 nvarchar(50) NULL
 );
-);
 
 -- frm_0_설정_상점_배달불가설정_거리요금제설정2020: the store's baemin id, inserted or updated by one
 -- DECLARE/IF NOT EXISTS batch.
