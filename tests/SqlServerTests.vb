@@ -162,9 +162,10 @@ Public Class SqlServerTests
     End Sub
 
     ' frm_13 (group deductions): WITH T AS (SELECT * FROM x WHERE ...) UPDATE T changes only the CTE's rows;
-    ' char and varchar compare as SQL Server does, without trailing spaces.
+    ' char and varchar compare as SQL Server does, without trailing spaces; the delivery-distance save's
+    ' DELETE ... OUTPUT deleted.*, ... INTO moves the deleted rows.
     <Xunit.Fact>
-    Public Sub UpdateThroughACte_ChangesItsRowsOnly_AndComparisonsIgnoreTrailingSpaces()
+    Public Sub UpdateThroughACte_DeleteOutputInto_AndComparisonsIgnoringTrailingSpaces()
         Dim db As Global.ZENNENO.DBClass = NewServer()
         Dim key As String = UniqueKey()
         Exec("insert into tb_store_baemin_id (baemin_id, store_code, db_name) values (@p0, 'S1', 'A'), (@p1, 'S1', 'B')", key & "   ", key & "x")
@@ -173,8 +174,14 @@ Public Class SqlServerTests
             Xunit.Assert.Equal("S9", db.GetOneValue("select store_code from tb_store_baemin_id where baemin_id = '" & key & "'"))
             Xunit.Assert.Equal("S1", db.GetOneValue("select store_code from tb_store_baemin_id where baemin_id = '" & key & "x'"))
             Xunit.Assert.Equal("1", db.GetOneValue("select count(*) from tb_store_baemin_id where baemin_id in ('" & key & "  ') and baemin_id >= '" & key & "' and baemin_id <= '" & key & " '"))
+
+            Exec("insert into t_배달지역설정_거리_시간 (상점코드, 상호명, 거리, 배달지역, 접수시간) values (@p0, @p0, '1.5', 'True', getdate())", key)
+            Xunit.Assert.Equal(1L, db.ExecuteSQL("Delete FROM t_배달지역설정_거리_시간 OUTPUT deleted.*, 'u1', '사용자', '2026-01-02' INTO t_배달지역설정_거리_시간_삭제  Where 상점코드 = '" & key & "'"))
+            Xunit.Assert.Equal("0", db.GetOneValue("select count(*) from t_배달지역설정_거리_시간 where 상점코드 = '" & key & "'"))
+            Xunit.Assert.Equal("1.5 사용자", db.GetOneValue("select 거리 + ' ' + 삭제자명 from t_배달지역설정_거리_시간_삭제 where 상점코드 = '" & key & "'"))
         Finally
             Exec("delete from tb_store_baemin_id where baemin_id like @p0", key & "%")
+            Exec("delete from t_배달지역설정_거리_시간_삭제 where 상점코드 = @p0", key)
         End Try
     End Sub
 

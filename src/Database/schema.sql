@@ -529,3 +529,30 @@ CREATE TABLE mom.아이콘관리 (
     진행아이콘 nvarchar(100) NULL,
     대기아이콘 nvarchar(100) NULL
 );
+);
+
+-- frm_0_설정_상점_배달불가설정_거리요금제설정2020: the store's delivery distances; saving moves the old rows,
+-- with who deleted them and the date, into t_배달지역설정_거리_시간_삭제 (DELETE ... OUTPUT deleted.* INTO).
+CREATE TABLE t_배달지역설정_거리_시간 (
+    상점코드 nvarchar(50) NULL,
+    상호명 nvarchar(100) NULL,
+    거리 nvarchar(20) NULL,
+    배달지역 nvarchar(10) NULL,
+    입력자 nvarchar(50) NULL,
+    접수자 nvarchar(50) NULL,
+    입력시간 nvarchar(20) NULL,
+    접수시간 datetime NULL
+);
+CREATE TABLE t_배달지역설정_거리_시간_삭제 (
+    상점코드 nvarchar(50) NULL,
+    상호명 nvarchar(100) NULL,
+    거리 nvarchar(20) NULL,
+    배달지역 nvarchar(10) NULL,
+    입력자 nvarchar(50) NULL,
+    접수자 nvarchar(50) NULL,
+    입력시간 nvarchar(20) NULL,
+    접수시간 datetime NULL,
+    삭제자 nvarchar(50) NULL,
+    삭제자명 nvarchar(50) NULL,
+    삭제일자 nvarchar(20) NULL
+);

@@ -4,7 +4,7 @@
 ' DELETE without FROM, INSERT without INTO, statements split at ';' and CREATE TABLE column types.
 ' Also: statements of a batch not split by ';', DECLARE/SET/SELECT @v, IF [NOT] EXISTS ... ELSE, BEGIN/END,
 ' ISNULL(x, number) in x's type, BEGIN/COMMIT TRAN, AS 'alias', CASE mixing text literals and numbers, WITH t AS (SELECT * FROM x WHERE ..)
-' UPDATE t, #temp tables, DATEPART, LEN, REPLICATE, ISDATE and SCOPE_IDENTITY().
+' UPDATE t, DELETE ... OUTPUT deleted.* INTO, #temp tables, DATEPART, LEN, REPLICATE, ISDATE and SCOPE_IDENTITY().
 ' '+' on strings is left as it is: PostgreSQL gets a text + text operator at start (Program.vb).
 
 Public Class SqlTranslator
@@ -389,6 +389,7 @@ plain:
         Dim list As New List(Of Tok)(source)
         RewriteCteUpdate(list)
         StripPrefixesAndHints(list)
+        RewriteOutputInto(list)
         Dim tableAt As Integer = NextSig(list, NextSig(list, 0) + 1)
         If IsWord(At(list, NextSig(list, 0)), "CREATE") AndAlso IsWord(At(list, tableAt), "TABLE") Then
             CreateTable(list)
@@ -793,6 +794,27 @@ plain:
         list.Add(New Tok(TK.Word, "UPDATE"))
         list.AddRange(source)
         list.AddRange(rest)
+    End Sub
+
+    ' DELETE FROM x OUTPUT deleted.*, ... INTO y WHERE c becomes
+    ' WITH deleted AS (DELETE FROM x WHERE c RETURNING *) INSERT INTO y SELECT deleted.*, ... FROM deleted.
+    Private Shared Sub RewriteOutputInto(list As List(Of Tok))
+        Dim outputAt As Integer = list.FindIndex(Function(x) IsWord(x, "OUTPUT"))
+        If Not IsWord(At(list, NextSig(list, 0)), "DELETE") OrElse outputAt < 0 Then Return
+        Dim intoAt As Integer = list.FindIndex(outputAt, Function(x) IsWord(x, "INTO"))
+        If intoAt < 0 Then Return
+        Dim whereAt As Integer = list.FindIndex(intoAt, Function(x) IsWord(x, "WHERE"))
+        If whereAt < 0 Then whereAt = list.Count
+        Dim rewritten As New List(Of Tok) From {New Tok(TK.Raw, "WITH deleted AS (")}
+        rewritten.AddRange(list.GetRange(0, outputAt))
+        rewritten.AddRange(list.GetRange(whereAt, list.Count - whereAt))
+        rewritten.Add(New Tok(TK.Raw, " RETURNING *) INSERT INTO"))
+        rewritten.AddRange(list.GetRange(intoAt + 1, whereAt - intoAt - 1))
+        rewritten.Add(New Tok(TK.Raw, " SELECT"))
+        rewritten.AddRange(list.GetRange(outputAt + 1, intoAt - outputAt - 1))
+        rewritten.Add(New Tok(TK.Raw, " FROM deleted"))
+        list.Clear()
+        list.AddRange(rewritten)
     End Sub
 
     ' CREATE TABLE: each column's T-SQL type becomes PostgreSQL's, IDENTITY(1,1) an identity column,

@@ -260,7 +260,7 @@ Public Class TdsSession
                             Dim verb As String = s.Sql.TrimStart().Split(" "c, ControlChars.Tab, ControlChars.Cr, ControlChars.Lf)(0).ToUpperInvariant()
                             Dim curCmd As Integer = 0
                             Select Case verb
-                                Case "INSERT" : curCmd = &HC3
+                                Case "INSERT", "WITH" : curCmd = &HC3
                                 Case "DELETE" : curCmd = &HC4
                                 Case "UPDATE" : curCmd = &HC5
                             End Select
