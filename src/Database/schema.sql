@@ -529,7 +529,6 @@ CREATE TABLE mom.아이콘관리 (
     진행아이콘 nvarchar(100) NULL,
     대기아이콘 nvarchar(100) NULL
 );
-);
 
 -- frm_0_설정_상점_배달불가설정_거리요금제설정2020: the store's delivery distances; saving moves the old rows,
 -- with who deleted them and the date, into t_배달지역설정_거리_시간_삭제 (DELETE ... OUTPUT deleted.* INTO).
