@@ -459,7 +459,6 @@ Module GlobalState
     Public my04_formpoint  As Integer = 0
     Public driverNameColumnWidth1  As Integer = 0
     Public driverNameColumnWidth2  As Integer = 0
-    Public I_CP_콜수제한  As Long = 0
 
     Public SearchKeyword  As String = ""
     Public CardSql  As String = ""
@@ -1167,7 +1166,6 @@ Module GlobalState
     Public cht_call_over_status As Integer = 0
     Public m_User_Authorized As Boolean = False
     Public Call_Spare_Get_Resp_Push As Integer = 0
-    Public b_CP_콜제한유무 As Boolean = False
     Public I_차감방법 As Integer = 0
     Public I_지번검색횟수 As Integer = 0
     Public ExtraFilterCode As String = ""
@@ -1683,7 +1681,6 @@ Module GlobalState
     Public 사용자_키값 As Long = 0
     Public VirtualAccountContractType As Integer = 0
     Public VirtualAccountTargetNumber As String = ""
-    Public InputAmount As Integer = 0
     Public AccountUid As String = ""
     Public FAgency As String = ""
     Public KeySTS As Boolean = False
@@ -2017,9 +2014,6 @@ Module GlobalState
     Public c_Ret_Found As Boolean = False
     Public c_Ret_ZipNo As String = ""
     Public c_Ret_Address As String = ""
-    Public c_RecordName As String = ""
-    Public c_CardNumber As String = ""
-    Public c_AccountNumber As String = ""
     Public c_Paid_Month As String = ""
     Public c_Scheduled_Date As String = ""
     Public 사용가능_계좌번호기본_체크값_카운팅 As Integer = 0
@@ -2641,6 +2635,59 @@ Module GlobalState
     Public G_i업무수준 As Integer = 0
     Public G_이용약관_선택항목 As Integer = 0
     Public gc_str_Msg_Manager_Cd As String = ""
+    ''' <summary>
+    ''' Names that frm_금액입력하기 writes and its callers (the order screens) read for the amount it
+    ''' takes and whether it was cancelled; and names that frm_카드접수_KCP_CALL25 reads for the store's
+    ''' address and two phone numbers that store management sets before opening it: one value each.
+    ''' </summary>
+    Public Property InputAmount As Long
+        Get
+            Return EnteredAmount
+        End Get
+        Set(ByVal value As Long)
+            EnteredAmount = value
+        End Set
+    End Property
+    Public Property I_CP_콜수제한 As Long
+        Get
+            Return EnteredAmount
+        End Get
+        Set(ByVal value As Long)
+            EnteredAmount = value
+        End Set
+    End Property
+    Public Property b_CP_콜제한유무 As Boolean
+        Get
+            Return AmountInputCancelled
+        End Get
+        Set(ByVal value As Boolean)
+            AmountInputCancelled = value
+        End Set
+    End Property
+    Public Property c_RecordName As String
+        Get
+            Return CardStoreName
+        End Get
+        Set(ByVal value As String)
+            CardStoreName = value
+        End Set
+    End Property
+    Public Property c_CardNumber As String
+        Get
+            Return CardPhone
+        End Get
+        Set(ByVal value As String)
+            CardPhone = value
+        End Set
+    End Property
+    Public Property c_AccountNumber As String
+        Get
+            Return CardOwnerName
+        End Get
+        Set(ByVal value As String)
+            CardOwnerName = value
+        End Set
+    End Property
     ''' <summary>
     ''' Names that frm_도착시간변경 and Frm_구역요금_변경 read and write for the values their callers pass
     ''' under other names: one value each.
