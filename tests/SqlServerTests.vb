@@ -134,7 +134,8 @@ Public Class SqlServerTests
 
     ' Frm_가상계좌_지사입출_내역보기 and the statistics screens: 'string' aliases name the columns; a CASE that
     ' mixes a text literal with numbers is a number, and fails only where the literal's branch is taken;
-    ' DATEPART, LEN (not counting trailing spaces), REPLICATE, ISDATE and ISNULL in its first value's type.
+    ' DATEPART, LEN (not counting trailing spaces), REPLICATE, ISDATE, ISNULL in its first value's type and
+    ' GETDATE()-1 as the day before.
     <Xunit.Fact>
     Public Sub SelectLists_StringAliasesCaseOfTextAndNumbersAndTheirFunctions()
         Dim db As Global.ZENNENO.DBClass = NewServer()
@@ -142,7 +143,7 @@ Public Class SqlServerTests
         Exec("insert into vi_가출금 (A대리점명, A접수, A입력, A결과, A청구금액, A수수료, AISP처리) values (@p0, @p1, @p2, @p3, 1000, 100, '1')", key, New DateTime(2026, 3, 4, 13, 5, 0), "12345  ", "입금")
         Try
             Dim sql As String = "select A대리점명 AS '대리점명', Case AISP처리  when '2' then '연결실패' else A청구금액 + isnull(A수수료, 0) End as '청구액', A대리점명 + '[' + AISP처리 + ']' as '사업장명[사업장ID]', " &
-                "DATEPART(hh, A접수) as 시, LEN(A입력) as 길이, REPLICATE('0', 10 - LEN(A입력)) + rtrim(A입력) as 번호, isdate(A결과) as 결과날짜, isdate(A접수) as 접수날짜, ISNULL(A사번, -1) as 사번 from vi_가출금 where A대리점명 = '" & key & "'"
+                "DATEPART(hh, A접수) as 시, LEN(A입력) as 길이, REPLICATE('0', 10 - LEN(A입력)) + rtrim(A입력) as 번호, isdate(A결과) as 결과날짜, isdate(A접수) as 접수날짜, ISNULL(A사번, -1) as 사번, datediff(hh, GETDATE()-1, getdate()) as 하루 from vi_가출금 where A대리점명 = '" & key & "'"
             Dim adapter As System.Data.SqlClient.SqlDataAdapter = Nothing
             Dim table As System.Data.DataTable = Nothing
             Xunit.Assert.True(db.GetDatatable(sql, adapter, table))
@@ -150,7 +151,7 @@ Public Class SqlServerTests
             Dim row As System.Data.DataRow = table.Rows(0)
             Xunit.Assert.Equal(1100, CInt(row("청구액")))
             Xunit.Assert.Equal(key & "[1]", CStr(row("사업장명[사업장ID]")))
-            Xunit.Assert.Equal({13, 5, 0, 1}, {CInt(row("시")), CInt(row("길이")), CInt(row("결과날짜")), CInt(row("접수날짜"))})
+            Xunit.Assert.Equal({13, 5, 0, 1, 24}, {CInt(row("시")), CInt(row("길이")), CInt(row("결과날짜")), CInt(row("접수날짜")), CInt(row("하루"))})
             Xunit.Assert.Equal("0000012345", CStr(row("번호")))
             Xunit.Assert.Equal("-1", row("사번"))
 

@@ -44,7 +44,8 @@ Module Program
         Loop
     End Function
 
-    ' The functions and operators that the translated T-SQL relies on, then the tables of schema.sql.
+    ' The functions and operators that the translated T-SQL relies on (datetime +/- a number of days among
+    ' them), then the tables of schema.sql.
     ' A table that exists already keeps its rows.
     Private Sub PrepareDatabase(schemaPath As String)
         Using conn As New NpgsqlConnection(PgConnectString)
@@ -56,7 +57,11 @@ Module Program
                 "CREATE OR REPLACE FUNCTION public.tsql_implicit(v text, model anyelement) RETURNS anyelement LANGUAGE plpgsql AS $$ BEGIN EXECUTE pg_catalog.format('SELECT CAST(%L AS %s)', v, pg_catalog.pg_typeof(model)) INTO model; RETURN model; END $$",
                 "CREATE OR REPLACE FUNCTION public.tsql_isdate(v text) RETURNS integer LANGUAGE plpgsql AS $$ BEGIN RETURN CASE WHEN CAST(v AS timestamp) IS NULL THEN 0 ELSE 1 END; EXCEPTION WHEN others THEN RETURN 0; END $$",
                 "CREATE OR REPLACE FUNCTION public.tsql_isdate(v timestamp) RETURNS integer LANGUAGE sql AS 'SELECT CASE WHEN v IS NULL THEN 0 ELSE 1 END'",
-                "CREATE OR REPLACE FUNCTION public.tsql_scope_identity() RETURNS numeric LANGUAGE plpgsql AS $$ BEGIN RETURN lastval(); EXCEPTION WHEN others THEN RETURN NULL; END $$"}
+                "CREATE OR REPLACE FUNCTION public.tsql_scope_identity() RETURNS numeric LANGUAGE plpgsql AS $$ BEGIN RETURN lastval(); EXCEPTION WHEN others THEN RETURN NULL; END $$",
+                "CREATE OR REPLACE FUNCTION public.tsql_adddays(timestamp, integer) RETURNS timestamp LANGUAGE sql IMMUTABLE AS 'SELECT $1 + $2 * interval ''1 day'''",
+                "CREATE OR REPLACE FUNCTION public.tsql_subdays(timestamp, integer) RETURNS timestamp LANGUAGE sql IMMUTABLE AS 'SELECT $1 - $2 * interval ''1 day'''",
+                "DO $$ BEGIN CREATE OPERATOR public.+ (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.tsql_adddays); EXCEPTION WHEN duplicate_function THEN NULL; END $$",
+                "DO $$ BEGIN CREATE OPERATOR public.- (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.tsql_subdays); EXCEPTION WHEN duplicate_function THEN NULL; END $$"}
             ' char and varchar compare as SQL Server does: trailing spaces do not count.
             For Each op As String() In {({"=", "texteq"}), ({"<>", "textne"}), ({"<", "text_lt"}), ({"<=", "text_le"}), ({">", "text_gt"}), ({">=", "text_ge"})}
                 setup = setup.Concat({"CREATE OR REPLACE FUNCTION public.tsql_" & op(1) & "(text, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT pg_catalog." & op(1) & "(pg_catalog.rtrim($1), pg_catalog.rtrim($2))'",
