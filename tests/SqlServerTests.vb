@@ -135,7 +135,7 @@ Public Class SqlServerTests
     ' Frm_가상계좌_지사입출_내역보기 and the statistics screens: 'string' aliases name the columns; a CASE that
     ' mixes a text literal with numbers is a number, and fails only where the literal's branch is taken;
     ' DATEPART, LEN (not counting trailing spaces), REPLICATE, ISDATE, ISNULL in its first value's type and
-    ' GETDATE()-1 as the day before.
+    ' GETDATE()-1 as the day before; '' and ' 23:59:59' compared with a datetime read as on 1900-01-01.
     <Xunit.Fact>
     Public Sub SelectLists_StringAliasesCaseOfTextAndNumbersAndTheirFunctions()
         Dim db As Global.ZENNENO.DBClass = NewServer()
@@ -143,7 +143,7 @@ Public Class SqlServerTests
         Exec("insert into vi_가출금 (A대리점명, A접수, A입력, A결과, A청구금액, A수수료, AISP처리) values (@p0, @p1, @p2, @p3, 1000, 100, '1')", key, New DateTime(2026, 3, 4, 13, 5, 0), "12345  ", "입금")
         Try
             Dim sql As String = "select A대리점명 AS '대리점명', Case AISP처리  when '2' then '연결실패' else A청구금액 + isnull(A수수료, 0) End as '청구액', A대리점명 + '[' + AISP처리 + ']' as '사업장명[사업장ID]', " &
-                "DATEPART(hh, A접수) as 시, LEN(A입력) as 길이, REPLICATE('0', 10 - LEN(A입력)) + rtrim(A입력) as 번호, isdate(A결과) as 결과날짜, isdate(A접수) as 접수날짜, ISNULL(A사번, -1) as 사번, datediff(hh, GETDATE()-1, getdate()) as 하루 from vi_가출금 where A대리점명 = '" & key & "'"
+                "DATEPART(hh, A접수) as 시, LEN(A입력) as 길이, REPLICATE('0', 10 - LEN(A입력)) + rtrim(A입력) as 번호, isdate(A결과) as 결과날짜, isdate(A접수) as 접수날짜, ISNULL(A사번, -1) as 사번, datediff(hh, GETDATE()-1, getdate()) as 하루 from vi_가출금 where A대리점명 = '" & key & "' and A접수 >= ' 23:59:59' and A접수 BETWEEN '' AND '2100-01-01'"
             Dim adapter As System.Data.SqlClient.SqlDataAdapter = Nothing
             Dim table As System.Data.DataTable = Nothing
             Xunit.Assert.True(db.GetDatatable(sql, adapter, table))

@@ -54,7 +54,9 @@ Module Program
                 "CREATE OR REPLACE FUNCTION public.tsql_textcat(text, text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1 || $2'",
                 "DO $$ BEGIN CREATE OPERATOR public.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = public.tsql_textcat); EXCEPTION WHEN duplicate_function THEN NULL; END $$",
                 "UPDATE pg_cast SET castcontext = 'i' WHERE castsource = 'int4'::regtype AND casttarget = 'bool'::regtype",
-                "CREATE OR REPLACE FUNCTION public.tsql_implicit(v text, model anyelement) RETURNS anyelement LANGUAGE plpgsql AS $$ BEGIN EXECUTE pg_catalog.format('SELECT CAST(%L AS %s)', v, pg_catalog.pg_typeof(model)) INTO model; RETURN model; END $$",
+                "CREATE OR REPLACE FUNCTION public.tsql_implicit(v text, model anyelement) RETURNS anyelement LANGUAGE plpgsql AS $$ BEGIN " &
+                    "IF pg_catalog.pg_typeof(model) IN ('timestamp'::regtype, 'date'::regtype) AND v ~ '^\s*(\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?)?\s*$' THEN v := '1900-01-01 ' || v; END IF; " &
+                    "EXECUTE pg_catalog.format('SELECT CAST(%L AS %s)', v, pg_catalog.pg_typeof(model)) INTO model; RETURN model; END $$",
                 "CREATE OR REPLACE FUNCTION public.tsql_isdate(v text) RETURNS integer LANGUAGE plpgsql AS $$ BEGIN RETURN CASE WHEN CAST(v AS timestamp) IS NULL THEN 0 ELSE 1 END; EXCEPTION WHEN others THEN RETURN 0; END $$",
                 "CREATE OR REPLACE FUNCTION public.tsql_isdate(v timestamp) RETURNS integer LANGUAGE sql AS 'SELECT CASE WHEN v IS NULL THEN 0 ELSE 1 END'",
                 "CREATE OR REPLACE FUNCTION public.tsql_scope_identity() RETURNS numeric LANGUAGE plpgsql AS $$ BEGIN RETURN lastval(); EXCEPTION WHEN others THEN RETURN NULL; END $$",

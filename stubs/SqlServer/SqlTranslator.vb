@@ -4,7 +4,7 @@
 ' DELETE without FROM, INSERT without INTO, statements split at ';' and CREATE TABLE column types.
 ' Also: statements of a batch not split by ';', DECLARE/SET/SELECT @v, IF [NOT] EXISTS ... ELSE, BEGIN/END,
 ' ISNULL(x, number) in x's type, BEGIN/COMMIT TRAN, AS 'alias', CASE mixing text literals and numbers, WITH t AS (SELECT * FROM x WHERE ..)
-' UPDATE t, DELETE ... OUTPUT deleted.* INTO, #temp tables, DATEPART, LEN, REPLICATE, ISDATE and SCOPE_IDENTITY().
+' UPDATE t, DELETE ... OUTPUT deleted.* INTO, '' and time-only text compared as datetimes, #temp tables, DATEPART, LEN, REPLICATE, ISDATE and SCOPE_IDENTITY().
 ' '+' on strings is left as it is: PostgreSQL gets a text + text operator at start (Program.vb).
 
 Public Class SqlTranslator
@@ -397,6 +397,7 @@ plain:
         End If
         RewriteFunctions(list)
         RewriteCaseLiterals(list)
+        RewriteTimeLiterals(list)
         RewriteTop(list)
         StringAliases(list)
         Return Emit(list)
@@ -752,6 +753,47 @@ plain:
             Next
         Next
     End Sub
+
+    ' x >= '', x < ' 23:59:59', x BETWEEN '' AND '...': SQL Server reads an empty or time-only text as a
+    ' datetime of 1900-01-01, so such a literal compared with x becomes tsql_implicit(literal, x).
+    Private Shared Sub RewriteTimeLiterals(list As List(Of Tok))
+        For i As Integer = 0 To list.Count - 1
+            If list(i).Kind <> TK.Str OrElse Not TimeOnly.IsMatch(list(i).Text) Then Continue For
+            Dim opAt As Integer = LastSig(list, i - 1)
+            If opAt < 0 OrElse Not (IsWord(list(opAt), "BETWEEN", "AND") OrElse list(opAt).Kind = TK.Sym AndAlso "=|<>|!=|<|>|<=|>=".Split("|"c).Contains(list(opAt).Text)) Then Continue For
+            If IsWord(list(opAt), "AND") Then
+                Dim betweenAt As Integer = LastSig(list, LastSig(list, opAt - 1) - 1)
+                If Not IsWord(At(list, betweenAt), "BETWEEN") Then Continue For
+                opAt = betweenAt
+            End If
+            Dim operandEnd As Integer = LastSig(list, opAt - 1)
+            Dim operandStart As Integer = operandEnd
+            If IsSym(At(list, operandEnd), ")") Then
+                Dim depth As Integer = 0
+                For k As Integer = operandEnd To 0 Step -1
+                    If IsSym(list(k), ")") Then depth += 1
+                    If IsSym(list(k), "(") Then depth -= 1
+                    If depth = 0 Then operandStart = k : Exit For
+                Next
+                Dim nameAt As Integer = LastSig(list, operandStart - 1)
+                If nameAt >= 0 AndAlso list(nameAt).Kind = TK.Word AndAlso Not IsWord(list(nameAt), "AND", "OR", "WHERE", "NOT", "ON") Then operandStart = nameAt
+            ElseIf operandEnd < 0 OrElse list(operandEnd).Kind = TK.Sym OrElse list(operandEnd).Kind = TK.Str Then
+                Continue For
+            End If
+            While operandStart >= 2 AndAlso IsSym(list(operandStart - 1), ".") AndAlso (list(operandStart - 2).Kind = TK.Word OrElse list(operandStart - 2).Kind = TK.Quoted)
+                operandStart -= 2
+            End While
+            list(i) = New Tok(TK.Raw, "tsql_implicit(" & list(i).Text & ", " & Emit(list.GetRange(operandStart, operandEnd - operandStart + 1)) & ")")
+        Next
+    End Sub
+
+    Private Shared ReadOnly TimeOnly As New Text.RegularExpressions.Regex("^'\s*(\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?)?\s*'$")
+
+    ' The index of the last token at or before i that is not space; -1 if none.
+    Private Shared Function LastSig(list As List(Of Tok), i As Integer) As Integer
+        While i >= 0 AndAlso list(i).Kind = TK.Space : i -= 1 : End While
+        Return i
+    End Function
 
     ' WITH t AS (SELECT * FROM x [WHERE c]) UPDATE t SET ... [WHERE w] becomes UPDATE x SET ... WHERE (c) AND (w).
     Private Shared Sub RewriteCteUpdate(list As List(Of Tok))
