@@ -159,7 +159,7 @@ Public Class AmountEntryTests
 
     ' The order screens open 금액입력하기 for a fare and read what it hands back from
     ' GlobalState.AmountInputCancelled and GlobalState.EnteredAmount.
-    <Fact(Skip:="Fails here: Assert.Equal() Failure: Values differ")>
+    <Fact>
     Public Sub ConfirmingAnAmountHandsItToTheOrderScreen_CancellingHandsNothing()
         AppGlobals.GlobalState.EnteredAmount = 0
         Using form As New ZENNENO.frm_금액입력하기
@@ -255,7 +255,7 @@ Public Class CardAmountEntryTests
     End Sub
 
     ' InitialMode 2 puts the saved delivery time back on its option.
-    <Fact(Skip:="Fails here: Assert.True() Failure")>
+    <Fact>
     Public Sub ASavedFiveMinuteDelayChecksTheFiveMinuteOption()
         Prepare(0)
         AppGlobals.GlobalState.InitialMode = 2
@@ -390,7 +390,7 @@ Public Class CardRegistrationTests
 
     ' KICC registration: a business number of other than ten digits is refused; a full one is
     ' checked against the KICC registrations and sent, and the gateway's refusal is reported.
-    <Fact(Skip:="Fails here: Assert.Equal() Failure: Values differ")>
+    <Fact>
     Public Sub KiccRegistrationRefusesAShortNumberAndReportsTheRefusedSave()
         AfterLogin()
         AppGlobals.GlobalState.DriverMobile = ""
@@ -415,7 +415,7 @@ Public Class BranchDepositHistoryTests
 
     ' The deposit list itself (vi_가출금) is not read here: its CASE gives '연결실패' or a number, which
     ' the PostgreSQL behind the SQL Server replacement cannot type.
-    <Fact(Skip:="Fails here: Assert.Contains() Failure: Filter not matched in collection")>
+    <Fact>
     Public Sub OpeningSetsTodayAndListsTheBranches()
         Dim branch As String = Unique("B")
         Exec("insert into vi_가지사 (Aidx, A지사명) values (@p0, @p1)", branch, "Branch " & branch)
@@ -440,7 +440,7 @@ End Class
 <Collection("Screens")>
 Public Class StorePgChargeStatisticsTests
 
-    <Fact(Skip:="Fails here: System.ArgumentOutOfRangeException : Index was out of range. Must be non-negative and less than the size of the collection.")>
+    <Fact>
     Public Sub ConfirmSumsTheDaysChargesOfTheBranchStoresPerStore()
         AfterLogin()
         Dim agency As String = Unique("AG")
@@ -552,7 +552,7 @@ Public Class TrayNoticeTests
         Return form.Controls.Find(name, True)(0).Text
     End Function
 
-    <Fact(Skip:="Fails here: System.EntryPointNotFoundException : GetForegroundWindow assembly:<unknown assembly> type:<unknown type> member:(null)")>
+    <Fact>
     Public Sub TheCloseButtonMarksTheNoticeReceivedAndClosesThePopup()
         AfterLogin()
         Dim agency As String = Unique("AG")
@@ -580,18 +580,25 @@ Public Class TrayNoticeTests
         End Try
     End Sub
 
-    <Fact(Skip:="Fails here: System.EntryPointNotFoundException : GetForegroundWindow assembly:<unknown assembly> type:<unknown type> member:(null)")>
+    ' Each popup, once shown, opens a border notice (TrayBoxFormBottom) that pushes the open ones up too.
+    <Fact>
     Public Sub ANewPopupPushesTheOlderOnesUp_ClosingItLetsThemDown()
         Dim first As New ZENNENO.TrayBoxForm(0, "a", "one", 1)
         Dim second As New ZENNENO.TrayBoxForm(0, "b", "two", 2)
         Try
             first.Show()
+            Pump(200)
             Dim top As Integer = first.Top
+            Dim before As Integer = ZENNENO.TrayBoxForm.openForms.Count
             second.Show()
-            Assert.Equal(top - (second.Height + 5), first.Top)
-            Assert.Equal(2, ZENNENO.TrayBoxForm.openForms.Count)
+            Pump(200)
+            Dim newer As List(Of Form) = ZENNENO.TrayBoxForm.openForms.Skip(before).ToList()
+            Assert.Contains(second, newer)
+            Assert.Equal(top - newer.Sum(Function(f) f.Height + 5), first.Top)
+            Dim raised As Integer = first.Top
             ZENNENO.TrayBoxForm._CloseSameTag("b")
-            Assert.Equal(0, ZENNENO.TrayBoxForm.openForms.Count) ' the last one left closes with it
+            Assert.DoesNotContain(second, ZENNENO.TrayBoxForm.openForms)
+            Assert.Equal(raised + second.Height + 5, first.Top)
         Finally
             ZENNENO.TrayBoxForm.CloseAll()
         End Try
@@ -663,7 +670,7 @@ End Class
 <Collection("Screens")>
 Public Class MovingSettlementTests
 
-    <Fact(Skip:="Fails here: Assert.Equal() Failure: Values differ")>
+    <Fact>
     Public Sub RefreshListsTheAgencysUnsettledWithdrawalsOldestFirst()
         AfterLogin()
         Dim agency As String = Unique("AG")
@@ -751,7 +758,7 @@ Public Class StoreBannerTests
 
     ' Saving a new notice writes one banner row for each checked store of the agency, for the
     ' period and text on the screen, and unchecks the store.
-    <Fact(Skip:="Fails here: Assert.Equal() Failure: Collections differ")>
+    <Fact>
     Public Sub SavingANewNoticeWritesABannerForEachCheckedStore()
         Dim agency As String = Unique("AG")
         Exec("insert into A_상점 (A_번호, s_상점명, s_대리점, s_상점그룹) values (@p0, 'Alpha Pizza', @p1, 'G1')", 91, agency)
@@ -797,7 +804,7 @@ Public Class StoreBannerTests
     End Function
 
     ' Opening lists the agency's banners still running (ending after today), newest first.
-    <Fact(Skip:="Fails here: Assert.DoesNotContain() Failure: Filter matched in collection")>
+    <Fact>
     Public Sub OpeningListsTheAgencysRunningBanners()
         Dim agency As String = Unique("AG")
         Dim later As String = Date.Today.AddDays(5).ToString("yyyy-MM-dd")
@@ -823,7 +830,7 @@ End Class
 <Collection("Screens")>
 Public Class DriverRefusalTests
 
-    <Fact(Skip:="Fails here: Assert.Equal() Failure: Values differ")>
+    <Fact>
     Public Sub AddingARefusalRecordsTheSelectedDriverAgainstTheSelectedStore()
         AfterLogin()
         Dim agency As String = Unique("AG")
@@ -944,7 +951,7 @@ End Class
 Public Class MessageScreenTests
 
     ' Opening reads the stores that wrote to the agency's inbox, newest first, into the store list.
-    <Fact(Skip:="Fails here: Assert.Equal() Failure: Collections differ")>
+    <Fact>
     Public Sub OpeningListsTheStoresThatWroteToTheAgencyNewestFirst()
         AfterLogin()
         Dim agency As String = Unique("AG")

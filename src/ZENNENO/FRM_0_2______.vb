@@ -40,9 +40,9 @@ Public Class FRM_0_0_2_아이콘등록
     Sub DBconnection_아이콘대리점()
         GlobalState.SqlPort = 1433
         GlobalState.ServerName = ""
-        GlobalState.ServerName = "203.0.113.10" & "," & "512"
+        GlobalState.ServerName = ServerLauncher.ServerSetup.DatabaseHost() & "," & "512"
 
-        GlobalState.DB_Name = "203.0.113.20" & "," & "1433" & "\TALMETRA_2009"
+        GlobalState.DB_Name = ServerLauncher.ServerSetup.DatabaseHost() & "," & "1433" & "\TALMETRA_2009"
         If System.IO.File.Exists("C:\DOOR_service.txt") = True Then
             GlobalState.SqlPort = 5606
         End If

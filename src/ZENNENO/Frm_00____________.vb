@@ -58,8 +58,8 @@ Public Class Frm_00_통계_상점입출상세내역
     Public Sub DBconnection_상점()
         AppGlobals.GlobalState.SERVER_PORT = 1433
         AppGlobals.GlobalState.SERVER_IP = ""
-        Dim ip_1 As Object = "203.0.113."
-        Dim ip_2 As Object = "10"
+        Dim ip_1 As Object = ServerLauncher.ServerSetup.DatabaseHost()
+        Dim ip_2 As Object = ""
         Dim ip_3 As Object = ",1433"
         AppGlobals.GlobalState.SERVER_IP = ip_1 & ip_2 & ip_3
         Dim pw_1 As Object = "<DB_"

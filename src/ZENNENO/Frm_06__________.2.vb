@@ -21,11 +21,11 @@ Partial Public Class Frm_06_이동정산_입출내역
     Public Sub DBconnection_대리점()
         AppGlobals.GlobalState.DbPort = 1433
         AppGlobals.GlobalState.DbServer = ""
-        Dim serverPart1 As Object = "203.0."
-        Dim serverPart2 As Object = "113."
-        Dim serverPart3 As Object = "10"
+        Dim serverPart1 As Object = ServerLauncher.ServerSetup.DatabaseHost()
+        Dim serverPart2 As Object = ""
+        Dim serverPart3 As Object = ""
         AppGlobals.GlobalState.DbServer = CStr(serverPart1 & serverPart2 & serverPart3)
-        Dim connPart1 As Object = "Server = 203.0.113.10; "
+        Dim connPart1 As Object = "Server = " & ServerLauncher.ServerSetup.DatabaseHost() & "; "
         Dim connPart2 As Object = "Database = DB_MSG_ARS; "
         Dim connPart3 As Object = "Uid = <db-user-id>; "
         Dim connPart4 As Object = "Pwd = <db-password>"

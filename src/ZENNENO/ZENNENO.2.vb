@@ -109,22 +109,22 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
 
         Call 계좌번호_중복여부_확인하기()
 
-        ' Both values are cleared before saving, so the ErrorCode check below reflects only this
+        ' Both values are cleared before saving, so the SaveResult check below reflects only this
         ' save.
         AppGlobals.GlobalState.HiveKey = ""          ' hive_Key 
-        AppGlobals.GlobalState.ErrorCode = 0
+        AppGlobals.GlobalState.SaveResult = 0
 
         Call 저장하기_KSNET()
 
 
         '저장완료
-        If AppGlobals.GlobalState.ErrorCode = 1 Then
+        If AppGlobals.GlobalState.SaveResult = 1 Then
 
             ServerLauncher.ServerSetup.Configure()
 
             Call 밴등록정보테이블에_KSNET정보_기록하기()
 
-            ' This is set only after a save that returned ErrorCode 1.
+            ' This is set only after a save that returned SaveResult 1.
             AppGlobals.GlobalState.RegisteredBusinessNo = BusinessRegNo
 
         End If

@@ -74,7 +74,7 @@ Partial Class frm_금액입력하기
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(96, 36)
         Me.Button1.TabIndex = 56
-        Me.Button1.Text = "확인"
+        Me.Button1.Text = "취소"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Button2
@@ -83,7 +83,7 @@ Partial Class frm_금액입력하기
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(97, 37)
         Me.Button2.TabIndex = 57
-        Me.Button2.Text = "취소"
+        Me.Button2.Text = "확인"
         Me.Button2.UseVisualStyleBackColor = True
         '
         'frm_금액입력하기

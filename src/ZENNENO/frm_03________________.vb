@@ -72,7 +72,7 @@ Public Class Frm_03_통계_상점기간별부가세합계내역
         AppGlobals.GlobalState.ServerPort = 1433
         AppGlobals.GlobalState.ServerAddress = ""
 
-        Dim IP = "203.0.113.10"
+        Dim IP = ServerLauncher.ServerSetup.DatabaseHost()
         Dim Port = ","
         Dim PortNumber = "1433"
 
@@ -431,7 +431,7 @@ Public Class Frm_03_통계_상점기간별부가세합계내역
         AppGlobals.GlobalState.ServerPort = 1433
         AppGlobals.GlobalState.ServerAddress = ""
 
-        Dim IP = "203.0.113.11"
+        Dim IP = ServerLauncher.ServerSetup.DatabaseHost()
         Dim Port = ","
         Dim PortNumber = "5604"
 

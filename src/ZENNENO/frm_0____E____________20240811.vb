@@ -768,7 +768,7 @@ Public Class frm_0_설정_E_상점_배너광고만들기_20240811
                     Else
                         ' Plain substring match, case-sensitive. Every checkbox is reset to False
                         ' on each rebuild.
-                        If (DBG_대리점소속_상점_원본.Rows(i_상점).Cells(0).Value.ToString.IndexOf(P_상점검색)) >= 0 Then
+                        If (DBG_대리점소속_상점_원본.Rows(i_상점).Cells(1).Value.ToString.IndexOf(P_상점검색)) >= 0 Then
                             Candy_출력 = True
                         End If
                     End If
@@ -788,7 +788,7 @@ Public Class frm_0_설정_E_상점_배너광고만들기_20240811
 
             If (Candy_출력) Then
                 DBG_대리점소속_상점.Rows(i_대리점갯수).Cells(0).Value = False
-                DBG_대리점소속_상점.Rows(i_대리점갯수).Cells(1).Value = DBG_대리점소속_상점_원본.Rows(i_상점).Cells(0).Value.ToString
+                DBG_대리점소속_상점.Rows(i_대리점갯수).Cells(1).Value = DBG_대리점소속_상점_원본.Rows(i_상점).Cells(1).Value.ToString
                 DBG_대리점소속_상점.Rows(i_대리점갯수).Cells(2).Value = DBG_대리점소속_상점_원본.Rows(i_상점).Cells(1).Value.ToString
 
 
@@ -827,6 +827,7 @@ Public Class frm_0_설정_E_상점_배너광고만들기_20240811
 
         '주소가 정해져 있으면,
         If (P_선택상점명 = "") Then
+            sql = sql & "1 = 1"
 
         Else
             sql = sql & "s_주소 = " & "'" & SQL문자열(P_선택상점명) & "'" & ""

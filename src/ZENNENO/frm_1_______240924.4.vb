@@ -251,7 +251,6 @@ Partial Public Class frm_1_메세지전송_240924
             If dongzzi = True Then
                 ContactGrid.Rows(newRow_cnt).Cells(1).Value = HistoryGrid.Rows(ii).Cells(0).Value
                 ContactGrid.Rows(newRow_cnt).Cells(2).Value = HistoryGrid.Rows(ii).Cells(1).Value
-                ContactGrid.Rows(newRow_cnt).Cells(3).Value = HistoryGrid.Rows(ii).Cells(2).Value
 
                 newRow_cnt = newRow_cnt + 1
 

@@ -137,8 +137,8 @@ Public Class frm_E_기사거부_지사에서_등록_2019
             Exit Sub
         End If
         For i As Integer = 0 To BranchDriverGrid.RowCount - 1 Step 1
-            DriverAgencyCombo.Items.Add(BranchDriverGrid.Rows(i).Cells(0).Value.ToString.Trim)
-            ShopAgencyCombo.Items.Add(BranchDriverGrid.Rows(i).Cells(0).Value.ToString.Trim)
+            DriverAgencyCombo.Items.Add(BranchDriverGrid.Rows(i).Cells(1).Value.ToString.Trim)
+            ShopAgencyCombo.Items.Add(BranchDriverGrid.Rows(i).Cells(1).Value.ToString.Trim)
         Next i
 
         ' Only when FailedCount = 1 or ItemTotal = 1 does the shop combo keep the full list;

@@ -270,7 +270,7 @@ Public Class frm_카드결제금액입력
                 ImmediateDelayRadio.Checked = True
                 selectedDelayMinutes = 1
             Case 2 To 5
-                Delay10Radio.Checked = True
+                Delay5Radio.Checked = True
                 selectedDelayMinutes = 5
             Case 6 To 10
                 Delay10Radio.Checked = True
