@@ -495,3 +495,134 @@ Public Class FareAndDeliverySettingsTests
         Assert.True(AppGlobals.GlobalState.gb공통관리자변경정보)
     End Sub
 End Class
+
+Public Class BranchAndFareScreenJobTests
+    Inherits BranchFareScreenTests
+
+    <Fact>
+    Public Sub TheAgencyDriverStoreSettingsPageIsTitledForTheMenuLevelAndCloses()
+        ' The page itself comes from the web service that the WebPageUrl setting names (none here).
+        For Each level As Object() In {New Object() {0, "가맹점 설정"}, New Object() {1, "가맹점 확인"}, New Object() {2, "기사 설정"}}
+            AppGlobals.GlobalState.V_메뉴_로그인_사용자 = CInt(level(0))
+            Using form As New ZENNENO.Frm_1_설정_대리점_기사_상점
+                form.Show()
+                System.Windows.Forms.Application.DoEvents()
+                Assert.Equal(CStr(level(1)), form.Text)
+                Assert.Equal("대리점 상점명", form.TitleLabel.Text)
+                Assert.True(form.PageBrowser.Visible)
+                form.CloseButton.PerformClick()
+                Assert.True(form.IsDisposed)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheArrivalTimeSettingsListTheAgencysStoresInUseByArrivalTime()
+        Dim store As Integer = New Random().Next(100000, 900000000)
+        AppGlobals.GlobalState.DatabaseName = CStr(store)
+        AppGlobals.GlobalState.멀티점포 = False
+        Sql("insert into StoreDeliverCtrl (StoreID, StoreNm, Deliver, UseYn) values (" & store & ", '늦은상점', 14, 1)")
+        Sql("insert into StoreDeliverCtrl (StoreID, StoreNm, Deliver, UseYn) values (" & store & ", '이른상점', 11, 1)")
+        Sql("insert into StoreDeliverCtrl (StoreID, StoreNm, Deliver, UseYn) values (" & store & ", '쉬는상점', 12, 0)")
+        Sql("insert into Order_ (StoreID) values (" & store & ")")
+        Sql("insert into Order_ (StoreID) values (" & store & ")")
+        Using form As New ZENNENO.frm_0_설정_배달도착시간설정
+            form.Show()
+            Assert.Equal(store & "   배달도착시간 설정", form.Text)
+            Assert.Equal(New String() {"이른상점", "늦은상점"}, form.StoreGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells("가맹점명").Value)).ToArray())
+            Assert.Equal("11", CStr(form.StoreGrid.Rows(0).Cells("배달도착시간").Value))
+            Assert.False(form.StoreGrid.Columns("StoreID").Visible)
+            form.ExitButton.PerformClick()
+            Assert.True(form.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheBranchSurchargeSettingsListTheBranchsOtherAgenciesAndTickThemAll()
+        ' The list's query names only the agency; showing the agencies' settings then reads columns
+        ' that it does not give (see the report).
+        Dim branch As String = Unique("지사")
+        AppGlobals.GlobalState.BranchOfficeName = branch
+        AppGlobals.GlobalState.DatabaseName = branch & "본점"
+        For Each agency As String In {branch & "본점", branch & "가", branch & "나"}
+            Sql("insert into 사무실테이블 (지사, 대리점) values ('" & branch & "', '" & agency & "')")
+        Next
+        Using form As New ZENNENO.Frm_0_설정_거리_타사콜_즉시할증_할증모드_대리점일괄_설정
+            Assert.IsType(Of ArgumentException)(Record.Exception(Sub() form.Show()))
+            Assert.Equal(2, form.DBG_대리점설정.RowCount)
+            form.CHK_대리점선택.Checked = True
+            Dim onMouseClick = GetType(System.Windows.Forms.Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            onMouseClick.Invoke(form.CHK_대리점선택, New Object() {New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 5, 5, 0)})
+            Assert.True(form.DBG_대리점설정.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().All(Function(r) CBool(r.Cells(0).Value)))
+            ' Answering no to the question cancels the save.
+            Messages.Clear()
+            Assert.Equal(2, CountMessages(Sub() form.BTN공유설정저장.PerformClick(), System.Windows.Forms.DialogResult.No))
+            Assert.Equal("대리점 설정적용을 취소합니다.", Messages.Last())
+            form.btn공유설정닫기.PerformClick()
+            Assert.True(form.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheNonMemberStoreDeductionsListTheStoresAndSaveTheTickedOnesSettings()
+        Dim agency As String = Unique("비회원")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppGlobals.GlobalState.CurrentUser = "u1"
+        Dim rec As Integer = New Random().Next(100000, 900000000)
+        Sql("insert into SANGDONG_TABLE (O_REC_NO, O_1_상점명, O_11_사업장코드, O_13_지사사업장코드, O_25_화면상데이터표시, O_31_지사상점여부, O_51_기사_비회원_배차여부, O_129_콜당차감금액, O_130_특정그룹_차감사용, O_131_콜당차감_퍼센트적용, O_132_그룹분류명) values (" & rec & ", '나상점', '" & agency & "', '" & agency & "', 1, '상점', 3, 500, 1, 0, '가그룹')")
+        Sql("insert into SANGDONG_TABLE (O_REC_NO, O_1_상점명, O_11_사업장코드, O_13_지사사업장코드, O_25_화면상데이터표시, O_31_지사상점여부, O_51_기사_비회원_배차여부, O_129_콜당차감금액, O_130_특정그룹_차감사용, O_131_콜당차감_퍼센트적용, O_132_그룹분류명) values (" & rec + 1 & ", '가상점', '" & agency & "', '" & agency & "', 1, '상점', 4, 0, 0, 0, '')")
+        Sql("insert into SANGDONG_TABLE (O_REC_NO, O_1_상점명, O_11_사업장코드, O_13_지사사업장코드, O_25_화면상데이터표시, O_31_지사상점여부, O_51_기사_비회원_배차여부, O_129_콜당차감금액, O_130_특정그룹_차감사용, O_131_콜당차감_퍼센트적용, O_132_그룹분류명) values (" & rec + 2 & ", '회원상점', '" & agency & "', '" & agency & "', 1, '상점', 1, 0, 0, 0, '')")
+        Using form As New ZENNENO.frm_13_비회원_상점별_콜당차감설정_2024
+            form.Show()
+            Assert.Equal(New String() {"가상점", "나상점"}, form.DBG_상점명.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells("H_상점명").Value)).ToArray())
+            Assert.True(CBool(form.DBG_상점명.Rows(1).Cells("H_사용여부").Value))
+            Assert.Equal("500", CStr(form.DBG_상점명.Rows(1).Cells("H_콜당차감").Value))
+            Assert.Equal(System.Drawing.Color.Yellow, form.DBG_상점명.Rows(1).Cells(1).Style.BackColor)
+            ' Nothing ticked: nothing to save.
+            Assert.Equal(1, CountMessages(Sub() form.btn_설정내용_저장하기.PerformClick()))
+            form.DBG_상점명.Rows(0).Cells(0).Value = True
+            form.CHK_적용.Checked = True
+            form.CHK_퍼센트_적용.Checked = True
+            form.TXT_그룹명.Text = "새그룹"
+            form.num_콜당차감금액.TextNoComma = "300"
+            Messages.Clear()
+            CountMessages(Sub() form.btn_설정내용_저장하기.PerformClick())
+            Assert.Equal("선택내용 전체저장 완료하였습니다.", Messages.Last())
+            Assert.Equal("300", CStr(form.DBG_상점명.Rows(0).Cells("H_콜당차감").Value))
+        End Using
+        Assert.Equal("1|300|1|새그룹|u1가상점", Value("select cast(O_130_특정그룹_차감사용 as varchar(5)) + '|' + cast(O_129_콜당차감금액 as varchar(10)) + '|' + cast(O_131_콜당차감_퍼센트적용 as varchar(5)) + '|' + O_132_그룹분류명 + '|' + O_10_상점명 from SANGDONG_TABLE where O_REC_NO = " & rec + 1))
+        Assert.Equal("500", Value("select O_129_콜당차감금액 from SANGDONG_TABLE where O_REC_NO = " & rec))
+    End Sub
+
+    <Fact>
+    Public Sub TheDeliveryAreaSettingsReplaceTheAgencysAreaWithTheDrawnPoints()
+        Dim serial As String = Unique("A")
+        AppGlobals.GlobalState.AgencySerial = serial
+        AppGlobals.GlobalState.DatabaseName = "area-agency"
+        AppGlobals.GlobalState.RegionNumber = "1"
+        AppGlobals.GlobalState.MapLatitude = "37.5"
+        AppGlobals.GlobalState.MapLongitude = "127.0"
+        Sql("insert into CC_지역그룹_상세 (대리점일련번호, region_type, region_name, region_seq, point_seq, point_위도, point_경도, ADMIN_ID) values ('" & serial & "', 'area-agency', '1', 1, 1, '30.0', '120.0', '4000')")
+        Dim form As ZENNENO.frm_A_배달지역_설정_2025 = My.Forms.frm_A_배달지역_설정_2025
+        Try
+            form.Show()
+            ' The stored area is read a second after the form loads; drawing it on the blank map
+            ' page then fails.
+            Dim waited As Integer = 0
+            While form.AreaGrid.RowCount = 0 AndAlso waited < 40
+                System.Threading.Thread.Sleep(50)
+                Record.Exception(Sub() System.Windows.Forms.Application.DoEvents())
+                waited += 1
+            End While
+            Assert.Equal(1, form.AreaGrid.RowCount)
+            ' Saving without a drawn area says so and writes nothing.
+            Assert.Equal(1, CountMessages(Sub() form.SaveAreaButton.PerformClick()))
+            Call New ZENNENO.frm_A_배달지역_설정_2025.ScriptInterface().wwwCallBackClickXml("<위도1>37.1</위도1><경도1>127.1</경도1><위도2>37.2</위도2><경도2>127.2</경도2>")
+            ' The map page is blank here, so refreshing its area list after the save fails.
+            CountMessages(Sub() Record.Exception(Sub() form.SaveAreaButton.PerformClick()), System.Windows.Forms.DialogResult.Yes)
+        Finally
+            form.Dispose()
+        End Try
+        Assert.Equal("37.1,127.1;37.2,127.2", Value("select string_agg(point_위도 + ',' + point_경도, ';' order by point_seq) from CC_지역그룹_상세 where 대리점일련번호 = '" & serial & "'"))
+    End Sub
+End Class

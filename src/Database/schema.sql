@@ -555,3 +555,37 @@ CREATE TABLE t_배달지역설정_거리_시간_삭제 (
     삭제자명 nvarchar(50) NULL,
     삭제일자 nvarchar(20) NULL
 );
+
+-- Frm_0_설정_거리_타사콜_즉시할증_할증모드_대리점일괄_설정: the agencies of each branch office.
+CREATE TABLE 사무실테이블 (
+    지사 nchar(50) NULL,
+    대리점 nvarchar(50) NULL
+);
+
+-- frm_13_비회원_상점별_콜당차감설정_2024: the non-member stores and their per-call deduction.
+CREATE TABLE SANGDONG_TABLE (
+    O_REC_NO bigint NULL,
+    O_1_상점명 nvarchar(100) NULL,
+    O_10_상점명 nvarchar(200) NULL,
+    O_11_사업장코드 nvarchar(50) NULL,
+    O_13_지사사업장코드 nvarchar(50) NULL,
+    O_25_화면상데이터표시 int NULL,
+    O_31_지사상점여부 nvarchar(10) NULL,
+    O_51_기사_비회원_배차여부 int NULL,
+    O_129_콜당차감금액 int NULL,
+    O_130_특정그룹_차감사용 int NULL,
+    O_131_콜당차감_퍼센트적용 int NULL,
+    O_132_그룹분류명 nvarchar(100) NULL
+);
+
+-- frm_A_배달지역_설정_2025: the points of each agency's delivery area.
+CREATE TABLE CC_지역그룹_상세 (
+    대리점일련번호 nvarchar(50) NULL,
+    region_type nvarchar(50) NULL,
+    region_name nvarchar(50) NULL,
+    region_seq int NULL,
+    point_seq int NULL,
+    point_위도 nvarchar(100) NULL,
+    point_경도 nvarchar(100) NULL,
+    ADMIN_ID nvarchar(50) NULL
+);

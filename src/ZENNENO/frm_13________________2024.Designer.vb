@@ -280,6 +280,13 @@ Partial Class frm_13_비회원_상점별_콜당차감설정_2024
         Me.DBG_상점명_ORG.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DBG_상점명_ORG.Size = New System.Drawing.Size(400, 114)
         Me.DBG_상점명_ORG.TabIndex = 70
+        ' The columns the copy to the shown grid reads by name, bound to the store table's fields.
+        Me.DBG_상점명_ORG.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {
+            New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "O_상점명", .DataPropertyName = "O_1_상점명"},
+            New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "O_그룹분류명", .DataPropertyName = "O_132_그룹분류명"},
+            New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "O_특정그룹_차감사용", .DataPropertyName = "O_130_특정그룹_차감사용"},
+            New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "O_콜당차감금액", .DataPropertyName = "O_129_콜당차감금액"},
+            New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "O_콜당차감_퍼센트적용", .DataPropertyName = "O_131_콜당차감_퍼센트적용"}})
         Me.DBG_상점명_ORG.Visible = False
         '
         'Btn_상점전체선택

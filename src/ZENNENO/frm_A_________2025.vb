@@ -474,15 +474,15 @@ Public Class frm_A_배달지역_설정_2025
 
     Public Sub DB_대리점_영역_DB열기()
         AppGlobals.GlobalState.DbPort = 1433
-        AppGlobals.GlobalState.DbServer = "203.0.113.10"
+        AppGlobals.GlobalState.DbServer = ServerLauncher.ServerSetup.DatabaseHost()
         Dim XmlA As Object = "DB-HOST-NAME"
         Dim XmlB As Object = ""
         AppGlobals.GlobalState.DbPassword = Mid(XmlA, 5, 4) + Mid(XmlB, 1, 4)
         AppGlobals.GlobalState.DbPort = 1433
         AppGlobals.GlobalState.DbServer = ""
-        Dim xIpA As Object = "203.0."
-        Dim xIpB As Object = "113."
-        Dim xIpC As Object = "10"
+        Dim xIpA As Object = ServerLauncher.ServerSetup.DatabaseHost()
+        Dim xIpB As Object = ""
+        Dim xIpC As Object = ""
         AppGlobals.GlobalState.DbServer = xIpA & xIpB & xIpC
         Dim xXofA As Object = "<DB_"
         Dim xXofB As Object = "PASS"
