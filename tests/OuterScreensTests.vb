@@ -48,10 +48,13 @@ End Class
 
 ' The main screen's menu opens the branch agency registration (Frm_1_0_2_대리점등록, the alias of
 ' FRM_0_설정_지사대리점등록; also Forms2.FormRegistry.GetSecondaryDialog()).
+' (Double-clicking a branch or an agency reads the cell "SFTS_CD" (FRM_0___________.3.vb:113, 130),
+' a column that neither of the screen's own SELECTs (lines 43-45, 71-74) reads, so it throws
+' "Column name SFTS_CD cannot be found"; that part is not tested.)
 <Collection("Screens")>
 Public Class BranchAgencyRegistrationTests
 
-    <Fact(Skip:="Fails here: System.ArgumentException : Column name SFTS_CD cannot be found.")>
+    <Fact>
     Public Sub OpeningListsTheBranchesNewestFirstAndTheAgenciesByBranch()
         Dim id As Integer = New Random().Next(100000, 900000)
         Exec("insert into SFTS_IDX_HGK (ID, JID, MC) values (@p0, 'J1', 'North')", id)
@@ -64,12 +67,8 @@ Public Class BranchAgencyRegistrationTests
                 Dim south As Integer = branches.FindIndex(Function(r) r(0) = CStr(id + 1))
                 Dim north As Integer = branches.FindIndex(Function(r) r(0) = CStr(id))
                 Assert.True(south >= 0 AndAlso north > south)
-                Assert.Contains(GridText(form.DealerGrid), Function(r) r(0) = CStr(id) AndAlso r(2) = "Agency One")
-
-                ' Double-clicking a branch names it as the chosen branch.
-                form.BranchGrid.CurrentCell = form.BranchGrid.Rows(north).Cells(0)
-                GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.BranchGrid, New Object() {New DataGridViewCellEventArgs(0, north)})
-                Assert.NotEqual("", form.BranchNameLabel.Text)
+                Assert.Equal("North", branches(north)(2))
+                Assert.Contains(GridText(form.DealerGrid), Function(r) r(0) = CStr(id) AndAlso r(2) = "Agency One" AndAlso r(3) = CStr(id))
             End Using
         Finally
             Exec("delete from SFTS_IDX_HGK where ID in (@p0, @p1)", id, id + 1)
@@ -84,35 +83,52 @@ End Class
 <Collection("Screens")>
 Public Class BranchReceptionStatisticsTests
 
-    <Fact(Skip:="Hangs here under Mono: the search and export never return (a dialog the job opens is not answered).")>
-    Public Sub SearchCountsTheReceptionsPerBranch_AndTheExportReadsBack()
+    ' Three receptions of the company and one of another on the first of the month; the form is
+    ' opened and searched for the first two days of the month.
+    Private Shared Function Search(company As String, firstOfMonth As Date) As ZENNENO.Frm_0_통계_F_관제지사접수통계
         AfterLogin()
-        Dim company As String = Unique("CO")
         AppGlobals.GlobalState.LoginCompanyCode = company
-        Dim firstOfMonth As Date = New Date(Date.Today.Year, Date.Today.Month, 1)
         Dim insert As String = "insert into 관제접수_통계 (업체코드, 지사명, 이관지사명, 접수일자, 매출구분, 타사이관, 출동구분, 이관출동) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, 'N')"
         Exec(insert, company, "East", "", firstOfMonth, "Y", "N", "Y")
         Exec(insert, company, "East", "West", firstOfMonth, "N", "Y", "N")
         Exec(insert, company, "West", "", firstOfMonth, "N", "N", "N")
         Exec(insert, "X" & company, "East", "", firstOfMonth, "Y", "Y", "Y")   ' another company
-        Try
-            Using form As New ZENNENO.Frm_0_통계_F_관제지사접수통계
-                Answering(DialogResult.OK, Sub() form.Show())
-                Assert.Equal(firstOfMonth.ToString("yyyy-MM-dd"), form.msk검색시작일자.Text)
-                Assert.Equal(Date.Today.ToString("yyyy-MM-dd"), form.msk검색종료일자.Text)
-                ' The period ends at the start of the end day (its time suffix is a hidden string),
-                ' so the receptions are put on the first of the month.
-                form.msk검색종료일자.Text = firstOfMonth.AddDays(1).ToString("yyyy-MM-dd")
-                Answering(DialogResult.OK, Sub() form.Btn_검색.PerformClick())
+        Dim form As New ZENNENO.Frm_0_통계_F_관제지사접수통계
+        Answering(DialogResult.OK, Sub() form.Show())
+        Assert.Equal(firstOfMonth.ToString("yyyy-MM-dd"), form.msk검색시작일자.Text)
+        Assert.Equal(Date.Today.ToString("yyyy-MM-dd"), form.msk검색종료일자.Text)
+        ' The period ends at the start of the end day (its time suffix is a hidden string),
+        ' so the receptions are put on the first of the month.
+        form.msk검색종료일자.Text = firstOfMonth.AddDays(1).ToString("yyyy-MM-dd")
+        Answering(DialogResult.OK, Sub() form.Btn_검색.PerformClick())
+        Return form
+    End Function
 
+    <Fact>
+    Public Sub SearchCountsTheReceptionsPerBranch()
+        Dim company As String = Unique("CO")
+        Dim firstOfMonth As Date = New Date(Date.Today.Year, Date.Today.Month, 1)
+        Try
+            Using form As ZENNENO.Frm_0_통계_F_관제지사접수통계 = Search(company, firstOfMonth)
                 Dim rows As List(Of String()) = GridText(form.DBG_통계보기)
                 ' branch, receptions, sales, handed to others, dispatches
                 Assert.Equal({"East", "2", "1", "1", "1"}, rows(0))
                 Assert.Equal({"West", "2", "0", "0", "0"}, rows(1))
+            End Using
+        Finally
+            Exec("delete from 관제접수_통계 where 업체코드 in (@p0, @p1)", company, "X" & company)
+        End Try
+    End Sub
 
+    <Fact(Skip:="Fails without MONO_IOMAP (as CI runs): the Excel stand-in names the sheet after the file name, which here still holds the program folder's '\' (stubs/Office/Excel.vb:88), NPOI refuses it and OpenWorkbook shows its message (src/ScriptTools/Helpers.vb:395).")>
+    Public Sub TheExportWritesTheGridToAWorkbook()
+        Dim company As String = Unique("CO")
+        Dim firstOfMonth As Date = New Date(Date.Today.Year, Date.Today.Month, 1)
+        Try
+            Using form As ZENNENO.Frm_0_통계_F_관제지사접수통계 = Search(company, firstOfMonth)
                 Dim file As String = ProgramFolder() & "\통계_지사별_결과자료.xls"
                 IO.File.Delete(file)
-                form.btn_엑셀전송.PerformClick()
+                Assert.Equal(0, Answering(DialogResult.OK, Sub() form.btn_엑셀전송.PerformClick()))
                 Using stream As New IO.FileStream(file, IO.FileMode.Open, IO.FileAccess.Read)
                     Dim sheet = NPOI.SS.UserModel.WorkbookFactory.Create(stream).GetSheetAt(0)
                     Assert.Equal("East", sheet.GetRow(1).GetCell(0).ToString())
@@ -388,6 +404,164 @@ Public Class StorePositionTests
             Assert.Equal("37:5", lat2)   ' a cancelled position is not handed back
         Finally
             form.Dispose()
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's dispatch list opens a driver's call counts for the period
+' (frm_0_0_______.10.vb:159: gprog_대리점.기사콜통계내역보기, the alias of frm_0_통계_기사콜통계정산).
+<Collection("Screens")>
+Public Class DriverCallStatisticsTests
+
+    ' Its given SQL is MySQL's (DATE_SUB ... interval), which SQL Server refuses: the screen shows
+    ' with the driver's title and its list stays empty.
+    <Fact>
+    Public Sub TheScreenShowsTheDriversTitle_TheRefusedQueryLeavesTheListEmpty()
+        AfterLogin()
+        Dim form As ZENNENO.frm_0_통계_기사콜통계정산 = DefaultInstance(Of ZENNENO.frm_0_통계_기사콜통계정산)()
+        Try
+            Answering(DialogResult.OK, Sub() ZENNENO.FormAliases14.gprog_대리점.기사콜통계내역보기("2026-01-01 00:00:00", "2026-01-02 00:00:00", "Kim", "AG1"))
+            Assert.True(form.Visible)
+            Assert.Equal("Kim 콜수통계내역", form.lab기사명.Text)
+            Assert.Empty(GridText(form.dbg기사통계))
+            form.Button1.PerformClick()
+            Assert.False(form.Visible)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's toolbar opens the users' permissions (Btn_사용자관리:
+' My.Forms.frm_0_설정_사용권한설정.ShowDialog()).
+<Collection("Screens")>
+Public Class UserPermissionSettingsTests
+
+    <Fact>
+    Public Sub ChoosingAUserFillsTheEntries_SavingWritesTheChangedOnes_AnEmptyServerIsRefused()
+        AfterLogin()
+        Dim user As String = Unique("U")
+        Dim number As Integer = New Random().Next(100000, 900000)
+        AppGlobals.GlobalState.str센터코드 = "봉양"
+        Exec("insert into 사용자권한 (사용자ID, 사용자암호, 등급, 시작메뉴, 관리자, 대리점, 기사, 상점, 지사, 사용서버, 사용자번호) values (@p0, 'pw1', 3, '', 1, 0, 1, 0, 0, '봉양', @p1)", user, number)
+        Dim form As ZENNENO.frm_0_설정_사용권한설정 = DefaultInstance(Of ZENNENO.frm_0_설정_사용권한설정)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim row As Integer = GridText(form.dbg사용자관리).FindIndex(Function(r) r(0) = user)
+            form.dbg사용자관리.CurrentCell = form.dbg사용자관리.Rows(row).Cells(0)
+            Assert.Equal({user, "pw1", "3", "봉양"}, {form.txTID.Text, form.TXT암호.Text, form.num등급.Text, form.cmb사용서버.Text})
+            Assert.Equal({True, False, True, False, False}, {form.chk관리자.Checked, form.chk대리점.Checked, form.chk기사.Checked, form.chk상점.Checked, form.chk지사.Checked})
+
+            form.TXT암호.Text = "pw2"
+            form.chk상점.Checked = True
+            ' (Each changed entry is logged through hidden SQL, whose failure is shown.)
+            Answering(DialogResult.OK, Sub() form.but변경저장.PerformClick())
+            Dim saved As DataTable = Rows("select 사용자ID, 사용자암호, 관리자, 상점 from 사용자권한 where 사용자번호 = @p0", number)
+            Assert.Equal({user, "pw2", "1", "1"}, saved.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+
+            form.cmb사용서버.Text = ""
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.but변경저장.PerformClick()))
+            Assert.StartsWith("자료를 입력하는 항목은", Shown(0))
+        Finally
+            form.Dispose()
+            Exec("delete from 사용자권한 where 사용자번호 = @p0", number)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's toolbar opens the stores' VAT deduction settings (Btn_부가세_일괄설정:
+' My.Forms.Frm_0_설정_3_부가세일괄설정.ShowDialog()). Changing the ticked stores records each store's
+' row before each of the three switches and sets the switches that are on.
+<Collection("Screens")>
+Public Class VatBulkSettingsTests
+
+    <Fact>
+    Public Sub ChangingTheTickedStoreRecordsItsHistoryAndSetsTheSwitchesThatAreOn()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        Dim ticked As String = Unique("S"), other As String = Unique("S")
+        Dim insert As String = "insert into TB_상점정보 (상점코드, 상점명, 부가세적립여부, 부가세적립방법, 부가세차감소계단위, 부가세차감원천징수, 일자동차감부가세, 최종변경일자) values (@p0, @p1, 1, 2, 1, 0, 0, '2026')"
+        Exec(insert, ticked, "Alpha")
+        Exec(insert, other, "Beta")
+        Dim seed As String = "insert into TB_상점정보_변경이력 (상점코드, 최종변경일자, 변경순번, 변경구분, 부가세차감소계단위, 부가세차감원천징수, 일자동차감부가세) values (@p0, '2025', 1, '부가세차감소계단위변경', 1, 0, 0)"
+        Exec(seed, ticked)   ' the other store has no history yet
+        Dim form As ZENNENO.Frm_0_설정_3_부가세일괄설정 = DefaultInstance(Of ZENNENO.Frm_0_설정_3_부가세일괄설정)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim row As Integer = GridText(form.dbg_상점).FindIndex(Function(r) r(1) = ticked)
+            ' name, switch, method, then the newest per-call history's per-call, monthly and daily
+            Assert.Equal({"Alpha", "1", "2", "1", "0", "0"}, GridText(form.dbg_상점)(row).Skip(2).ToArray())
+            Assert.Equal(Drawing.Color.Yellow, form.dbg_상점.Rows(row).Cells(5).Style.BackColor)
+            Dim none As Integer = GridText(form.dbg_상점).FindIndex(Function(r) r(1) = other)
+            Assert.Equal({"Beta", "1", "2", "", "", ""}, GridText(form.dbg_상점)(none).Skip(2).ToArray())
+            form.dbg_상점.Rows(row).Cells(0).Value = True
+            form.CHK_콜당차감적용.Checked = False
+            form.CHK_월차감적용.Checked = True
+            form.CHK_일차감적용.Checked = False
+            Answering(DialogResult.OK, Sub() form.btn_변경.PerformClick())
+            ' (The batch is logged through hidden SQL, whose failure is shown first.)
+            Assert.Equal("변경되었습니다", Shown.Last())
+            Assert.DoesNotContain("변경내용 실패", Shown)
+
+            Dim stores As DataTable = Rows("select 상점코드, 부가세차감소계단위, 부가세차감원천징수, 일자동차감부가세 from TB_상점정보 where 상점코드 in (@p0, @p1) order by 상점명", ticked, other)
+            Assert.Equal({ticked, "1", "1", "0"}, stores.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+            Assert.Equal({other, "1", "0", "0"}, stores.Rows(1).ItemArray.Select(Function(v) v.ToString()).ToArray())
+            Dim history As DataTable = Rows("select 변경구분 from TB_상점정보_변경이력 where 상점코드 = @p0 and 최종변경일자 <> '2025'", ticked)
+            Assert.Equal({"부가세차감소계단위변경", "부가세차감원천적용변경", "일자동차감부가세변경"}, history.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).OrderBy(Function(t) t).ToArray())
+            Assert.Equal(0, Rows("select * from TB_상점정보_변경이력 where 상점코드 = @p0", other).Rows.Count)
+        Finally
+            form.Dispose()
+            Exec("delete from TB_상점정보 where 상점코드 in (@p0, @p1)", ticked, other)
+            Exec("delete from TB_상점정보_변경이력 where 상점코드 in (@p0, @p1)", ticked, other)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's toolbar opens the agency's driver refusals (Btn_기사콜거부설정:
+' My.Forms.frm_0_설정_E_기사거부_대리점에서_등록.ShowDialog()). Saving replaces the chosen driver's
+' refusals with one row per ticked store.
+<Collection("Screens")>
+Public Class AgencyDriverRefusalTests
+
+    <Fact>
+    Public Sub TheAgencysDriversAndStoresAreListed_SavingRecordsTheTickedStoresForTheDriver()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Dim s1 As String = agency & "S1", s2 As String = agency & "S2"
+        Dim member As String = "insert into MasterCH (Mem_Code, Mem_Name, Mem_Store, Mem_BCH_Name, Mem_IsUsed, Mem_SidoCode) values (@p0, @p1, @p2, 'B', 1, @p3)"
+        Exec(member, "d1", "Driver Lee", agency, agency)
+        Exec(member, "d2", "Driver Kim", agency, agency)
+        Exec(member, "m1", "Alpha Pizza", s1, agency)
+        Exec(member, "m2", "Beta Chicken", s2, agency)
+        Exec("insert into CallTaxiStore (CLS_Code, CLS_MCH_Code1, CLS_Name) values (0, @p0, 'Alpha Pizza')", s1)
+        Exec("insert into CallTaxiStore (CLS_Code, CLS_MCH_Code1, CLS_Name) values (0, @p0, 'Beta Chicken')", s2)
+        Dim form As ZENNENO.frm_0_설정_E_기사거부_대리점에서_등록 = DefaultInstance(Of ZENNENO.frm_0_설정_E_기사거부_대리점에서_등록)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal({"Driver Kim", "Driver Lee"}, GridText(form.DriverListGrid).Select(Function(r) r(1)).ToArray())
+            Dim stores As String() = GridText(form.ShopSettingsGrid).Select(Function(r) r(1)).ToArray()
+            Assert.Equal({s1, s2}, stores.OrderBy(Function(s) s).ToArray())
+
+            form.DriverListGrid.CurrentCell = form.DriverListGrid.Rows(1).Cells(0)
+            Dim row As Integer = Array.IndexOf(stores, s2)
+            GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.ShopSettingsGrid, New Object() {New DataGridViewCellEventArgs(1, row)})
+            Assert.Equal(True, form.ShopSettingsGrid.Rows(row).Cells(0).Value)
+            Answering(DialogResult.OK, Sub() form.SaveSettingsButton.PerformClick())
+            Assert.Contains("설정이 되었습니다.", Shown)
+
+            Dim saved As DataTable = Rows("select Mem_Code, Store, ListUp, Chk from CH_Reject where Mem_SidoCode = @p0", agency)
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal({"d1", s2, "대리점", "1"}, saved.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+        Finally
+            form.Dispose()
+            Exec("delete from CH_Reject where Mem_SidoCode = @p0", agency)
+            Exec("delete from CallTaxiStore where CLS_MCH_Code1 in (@p0, @p1)", s1, s2)
+            Exec("delete from MasterCH where Mem_SidoCode = @p0", agency)
         End Try
     End Sub
 

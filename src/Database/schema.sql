@@ -513,6 +513,83 @@ CREATE TABLE 상점명_전화번호_테이블 (
     상점그룹 nvarchar(50) NULL
 );
 
+-- frm_0_설정_사용권한설정: the users' permissions; the screen reads the first ten columns by position
+-- (ID, password, grade, start menu, the five permission switches, server), and a new user's row
+-- adds who entered it and when.
+CREATE TABLE 사용자권한 (
+    사용자ID nvarchar(50) NULL,
+    사용자암호 nvarchar(50) NULL,
+    등급 int NULL,
+    시작메뉴 nvarchar(50) NULL,
+    관리자 int NULL,
+    대리점 int NULL,
+    기사 int NULL,
+    상점 int NULL,
+    지사 int NULL,
+    사용서버 nvarchar(50) NULL,
+    입력자 nvarchar(50) NULL,
+    입력일자 nvarchar(50) NULL,
+    사용자번호 int NULL
+);
+
+-- Frm_0_설정_3_부가세일괄설정: the stores' VAT deduction switches and the history of their changes.
+CREATE TABLE TB_상점정보 (
+    상점코드 nvarchar(50) NULL,
+    상점명 nvarchar(100) NULL,
+    부가세적립여부 int NULL,
+    부가세적립방법 int NULL,
+    부가세차감소계단위 int NULL,
+    부가세차감원천징수 int NULL,
+    월자동차감부가세 int NULL,
+    일자동차감부가세 int NULL,
+    해당_월 nvarchar(10) NULL,
+    해당_일 nvarchar(10) NULL,
+    최종변경일자 nvarchar(20) NULL,
+    최종변경자 nvarchar(50) NULL
+);
+CREATE TABLE TB_상점정보_변경이력 (
+    상점코드 nvarchar(50) NULL,
+    최종변경일자 nvarchar(20) NULL,
+    변경순번 int NULL,
+    변경구분 nvarchar(50) NULL,
+    상점명 nvarchar(100) NULL,
+    부가세적립방법 int NULL,
+    부가세차감소계단위 int NULL,
+    부가세차감원천징수 int NULL,
+    월자동차감부가세 int NULL,
+    일자동차감부가세 int NULL,
+    해당_월 nvarchar(10) NULL,
+    해당_일 nvarchar(10) NULL,
+    최종변경시분초 nvarchar(20) NULL,
+    최종변경자 nvarchar(50) NULL
+);
+
+-- frm_0_설정_E_기사거부_대리점에서_등록: the agency's drivers, its stores and the stores each driver
+-- refuses.
+CREATE TABLE MasterCH (
+    Mem_Code nvarchar(50) NULL,
+    Mem_Name nvarchar(100) NULL,
+    Mem_Store nvarchar(50) NULL,
+    Mem_BCH_Name nvarchar(100) NULL,
+    Mem_Company nvarchar(100) NULL,
+    Mem_IsUsed int NULL,
+    Mem_SidoCode nvarchar(50) NULL
+);
+CREATE TABLE CallTaxiStore (
+    CLS_Code int NULL,
+    CLS_MCH_Code1 nvarchar(50) NULL,
+    CLS_Name nvarchar(100) NULL
+);
+CREATE TABLE CH_Reject (
+    Updtime datetime NULL,
+    ListUp nvarchar(20) NULL,
+    Mem_SidoCode nvarchar(50) NULL,
+    Store nvarchar(50) NULL,
+    Mem_Code nvarchar(50) NULL,
+    Store_SidoCode nvarchar(50) NULL,
+    Chk int NULL
+);
+
 -- frm_0_설정_상점_배달불가설정_거리요금제설정2020: the store's baemin id, inserted or updated by one
 -- DECLARE/IF NOT EXISTS batch.
 CREATE TABLE tb_store_baemin_id (

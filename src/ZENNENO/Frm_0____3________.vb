@@ -107,7 +107,7 @@ Public Class Frm_0_설정_3_부가세일괄설정
             ' Cells 5 to 7 hold the three deduction flags. They are highlighted when the value is
             ' 1.
             For ii = 5 To 7
-                If Me.dbg_상점.Rows(i).Cells(ii).Value = 1 Then
+                If Val(Me.dbg_상점.Rows(i).Cells(ii).Value) = 1 Then
                     Me.dbg_상점.Rows(i).Cells(ii).Style.BackColor = Color.Yellow
                 Else
                     Me.dbg_상점.Rows(i).Cells(ii).Style.BackColor = Color.White
