@@ -85,7 +85,7 @@ Namespace Microsoft.Office.Interop.Excel
                 End Using
             Catch ex As Exception When TypeOf ex Is NPOI.POIFS.FileSystem.NotOLE2FileException OrElse TypeOf ex Is ArgumentException
                 Book = New NPOI.XSSF.UserModel.XSSFWorkbook()
-                Dim sheet = Book.CreateSheet(System.IO.Path.GetFileNameWithoutExtension(path))
+                Dim sheet = Book.CreateSheet(System.IO.Path.GetFileNameWithoutExtension(path.Substring(path.LastIndexOf("\"c) + 1)))
                 Dim lines As String() = System.IO.File.ReadAllLines(path, System.Text.Encoding.Default)
                 For r As Integer = 0 To lines.Length - 1
                     Dim fields As String() = lines(r).Split(If(lines(r).Contains(vbTab), ControlChars.Tab, ","c))
