@@ -89,7 +89,7 @@ Public Class SharedModulesTests
 
     ' The login's last-login record (TALMETRA_Upgrade\Last.Info beside the program): a login that
     ' differs from the last one is written and reported, the same login again is not.
-    <Fact(Skip:="frmAutoUpgrade1 writes Last.Info as key=value lines and reads it back through Helpers.ExtractBetween, which looks for XML tags, so every login reads as changed.")>
+    <Fact>
     Public Sub TheLastLoginRecordReportsOnlyAChangedLogin()
         IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ZENNENO.DBClass).Assembly.Location), "TALMETRA_Upgrade"))
         Dim agency As String = "대리점" & Guid.NewGuid().ToString("N").Substring(0, 8)

@@ -881,7 +881,7 @@ Module Helpers
     End Function
     Public Function FormatCurrentTimestamp() As String
 
-        Return String.Format("{0}{1}{2}{3}{4}{5}", Now.Year, Now.Month, Now.Day, Now.Hour, Now.Minute, Now.Second)
+        Return String.Format("{0:yyyy-MM-dd HH:mm:ss}", Now)
 
     End Function
 

@@ -8,5 +8,14 @@ Partial Public Class frmAutoUpgrade1
     Private Const DEF_StringServerName As String = "서버명"
     Private Const DEF_StringDefaultValueOfAgencyName As String = ""
 
+    ' The value of the "key=" line of Last.Info, the key=value lines that SaveLastLoginWhenDiffernt
+    ' writes; "" when no line starts with the key.
+    Private Shared Function LastInfoValue(ByVal sLineTotal As String, ByVal sKey As String) As String
+        For Each sLine As String In sLineTotal.Split({vbCrLf, vbLf}, StringSplitOptions.None)
+            If sLine.StartsWith(sKey) Then Return sLine.Substring(sKey.Length)
+        Next
+        Return ""
+    End Function
+
 End Class
 End Namespace

@@ -322,15 +322,15 @@ Public Class frmAutoUpgrade1
             Return
         End If
 
-        m_sSiteNmaeInLastInfo = CStr(ScriptTools.Helpers.ExtractBetween(sLineTotal, DEF_StringAgencyName + "="))
-        m_sStoreNmaeInLastInfo = CStr(ScriptTools.Helpers.ExtractBetween(sLineTotal, DEF_StringStoreName + "="))
+        m_sSiteNmaeInLastInfo = LastInfoValue(sLineTotal, DEF_StringAgencyName + "=")
+        m_sStoreNmaeInLastInfo = LastInfoValue(sLineTotal, DEF_StringStoreName + "=")
         m_sStoreNmaeInLastInfo = ""
 
         If (m_sSiteNmaeInLastInfo = "") Then
             m_sSiteNmaeInLastInfo = DEF_StringDefaultValueOfAgencyName
             m_sStoreNmaeInLastInfo = ""
         End If
-        m_sServerNmaeInLastInfo = CStr(ScriptTools.Helpers.ExtractBetween(sLineTotal, DEF_StringServerName + "="))
+        m_sServerNmaeInLastInfo = LastInfoValue(sLineTotal, DEF_StringServerName + "=")
     End Sub
 
 

@@ -277,7 +277,7 @@ Partial Public Class frm_0_0_상점관리A
     Public Sub 상점_DB_통합가상계좌열기()
 
         GlobalState.pub_db서버포트 = 1433
-        GlobalState.pub_db서버IP = "203.0.113.10"
+        GlobalState.pub_db서버IP = ServerLauncher.ServerSetup.DatabaseHost()
 
         Dim obj_DB앞자리 As Object = "DB__SHOP"
         Dim obj_DB뒷자리 As Object = "DATA"
@@ -289,7 +289,7 @@ Partial Public Class frm_0_0_상점관리A
         Dim obj_IP1 As Object = "203.0."
         Dim obj_IP2 As Object = "113."
         Dim obj_IP3 As Object = "10"
-        GlobalState.pub_db서버IP = obj_IP1 & obj_IP2 & obj_IP3
+        GlobalState.pub_db서버IP = ServerLauncher.ServerSetup.DatabaseHost()
 
         Dim obj_DB1 As Object = "SHOP"
         Dim obj_DB2 As Object = "_DB"
