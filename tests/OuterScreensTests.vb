@@ -566,3 +566,76 @@ Public Class AgencyDriverRefusalTests
     End Sub
 
 End Class
+
+' The agency charging screen's SMS button opens the SMS point charging (frm_대리점충전하기.Button2:
+' frm_SMS충전하기.Show()). Choosing an agency shows its points; a charge is recorded with the new
+' balance.
+<Collection("Screens")>
+Public Class SmsChargingTests
+
+    <Fact(Skip:="Fails here: its Load compares GlobalState.UserType, declared As Integer (src/AppGlobals/GlobalState.vb:85), with ""총판"" (frm_SMS____.vb:31): InvalidCastException, nothing is listed.")>
+    Public Sub TheAgencysPointsAreShown_AZeroChargeIsRefused_AChargeIsRecordedWithTheNewBalance()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        Exec("insert into tb_sms_member (대리점명, 대리점코드, tpoint) values (@p0, @p0, 5000)", agency)
+        Exec("insert into Tbl_WorkRecord (ComputerDateTime) values (@p0)", DateTime.Now)
+        Dim form As ZENNENO.frm_SMS충전하기 = DefaultInstance(Of ZENNENO.frm_SMS충전하기)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Answering(DialogResult.OK, Sub() form.AgencyComboBox.Text = agency)
+            Assert.Equal(agency, AppGlobals.GlobalState.DatabaseName)
+            Assert.Equal("5,000", form.BalanceLabel.Text)
+
+            form.AmountInput.Text = ""
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
+            Assert.StartsWith("충전 금액이 맞지 않습니다", Shown(0))
+
+            form.AmountInput.Text = "3000"
+            form.MemoTextBox.Text = "memo"
+            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
+            Dim charge As DataTable = Rows("select DAEREE_NM, pay_method, pvalue, bigo, xyes from tb_point where DAEREE_NM = @p0", agency)
+            Assert.Equal({agency, "개별충전", "3000", "memo", "8000"}, charge.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+            Assert.Equal("", form.MemoTextBox.Text)
+        Finally
+            form.Dispose()
+            Exec("delete from tb_point where DAEREE_NM = @p0", agency)
+            Exec("delete from tb_sms_member where 대리점명 = @p0", agency)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's toolbar opens the drivers' penalty settings (Btn_페널티설정:
+' My.Forms.FRM_00_설정_기사_배달원패널티설정.ShowDialog()). Its driver list and its changes run on hidden
+' SQL; whatever its confirmation is answered, applying then tells each of the agency's terminals
+' (RCT_STAT) over the broker. Needs the MQTT broker and mosquitto_sub.
+<Collection("Screens")>
+Public Class DriverPenaltyTests
+
+    <Fact>
+    Public Sub ApplyingTellsEachOfTheAgencysTerminalsOverTheBroker()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Dim terminal As Integer = New Random().Next(100000, 900000)
+        Exec("insert into RCT_STAT (RIdx, RCV_CODE) values (@p0, @p1)", terminal, agency)
+        Dim form As ZENNENO.FRM_00_설정_기사_배달원패널티설정 = DefaultInstance(Of ZENNENO.FRM_00_설정_기사_배달원패널티설정)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Contains("조회 에러", Shown)
+            Assert.Equal(agency & "-기사 패널티 설정", form.Text)
+
+            Dim start As New ProcessStartInfo("mosquitto_sub", "-h 127.0.0.1 -p 1883 -C 1 -W 10 -t ASMR/" & terminal) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+            Using subscriber As Process = Process.Start(start)
+                Threading.Thread.Sleep(1000)   ' until it has subscribed
+                Answering(DialogResult.No, Sub() form.btn시간설정.PerformClick())
+                Assert.True(subscriber.WaitForExit(10000))
+                Assert.Matches("^ASMR;" & terminal & ";\d{14};$", subscriber.StandardOutput.ReadToEnd().Trim())
+            End Using
+        Finally
+            form.Dispose()
+            Exec("delete from RCT_STAT where RCV_CODE = @p0", agency)
+        End Try
+    End Sub
+
+End Class

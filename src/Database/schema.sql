@@ -666,3 +666,36 @@ CREATE TABLE CC_지역그룹_상세 (
     point_경도 nvarchar(100) NULL,
     ADMIN_ID nvarchar(50) NULL
 );
+
+-- frm_SMS충전하기: the agencies' SMS points and their charges.
+CREATE TABLE tb_sms_member (
+    대리점명 nvarchar(100) NULL,
+    대리점코드 nvarchar(50) NULL,
+    tpoint int NULL
+);
+CREATE TABLE tb_point (
+    idx int IDENTITY(1,1) NOT NULL,
+    est_datetime datetime NULL,
+    DAEREE_NM nvarchar(100) NULL,
+    pay_method nvarchar(50) NULL,
+    pvalue int NULL,
+    bigo nvarchar(200) NULL,
+    ingubun nvarchar(100) NULL,
+    yyyymm nvarchar(50) NULL,
+    xyes int NULL
+);
+
+-- FRM_00_설정_기사_배달원패널티설정: the agency's terminals, each told over the broker to reload.
+CREATE TABLE RCT_STAT (
+    RIdx int NULL,
+    RCV_CODE nvarchar(50) NULL
+);
+
+-- FRM_가상계좌_은행별할당KICC_XX: the KICC virtual accounts left to hand out, by bank.
+CREATE TABLE V_가상계좌번호_기사할당하기_KICC (
+    은행명 nvarchar(20) NULL,
+    계좌번호 nvarchar(50) NULL,
+    할당건수 int NULL,
+    VAN_CD nvarchar(20) NULL,
+    U3_은행코드 nvarchar(10) NULL
+);
