@@ -639,3 +639,78 @@ Public Class DriverPenaltyTests
     End Sub
 
 End Class
+
+' The main screen's settings menu opens the driver charging when virtual accounts are not in use
+' (Frm_0_0________.5.vb:173: frm_기사충전하기_2016.ShowDialog()). Charging checks its amount first,
+' then that a driver and a charge kind are chosen, before it asks for the password.
+<Collection("Screens")>
+Public Class DriverChargingTests
+
+    <Fact>
+    Public Sub ChargingChecksTheAmountThenTheChosenDriverBeforeThePassword()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        Dim form As ZENNENO.frm_기사충전하기_2016 = DefaultInstance(Of ZENNENO.frm_기사충전하기_2016)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+
+            form.AmountInput.Text = ""
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
+            Assert.StartsWith("체크할 금액을 입력하십시오", Shown(0))
+
+            form.AmountInput.Text = "5000"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
+            Assert.StartsWith("기사아이디 또는 충전분류를 선택해 주세요", Shown(0))
+            Assert.Empty(Dialogs)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's delay button shows the delay settings' panel (frm_0_0_______.11.vb:85:
+' frm_지연시간설정.pan_시간설정 into SecondPanel, then 시간설정_start()). The step buttons move the
+' agency's delay by 10, 1 or 5 minutes in the chosen direction, kept within fast (0) and relaxed
+' (100); applying asks to save the shown delay.
+<Collection("Screens")>
+Public Class DelaySettingsTests
+
+    <Fact>
+    Public Sub TheStepsMoveTheDelayWithinItsRange_ApplyingAsksToSaveIt()
+        AfterLogin()
+        AppGlobals.GlobalState.DelayLevel = 20
+        Dim form As ZENNENO.Frm_0_설정_지연시간설정 = ZENNENO.FormAliases.frm_지연시간설정
+        Dim click As Action(Of Control) = Sub(c) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
+        Dim host As New Form   ' stands for the main screen's SecondPanel
+        Try
+            form.pan_시간설정.Parent = host
+            host.Show()
+            Answering(DialogResult.OK, Sub() form.시간설정_start())
+            Assert.Equal("20분", form.DelayValueLabel.Text)
+            click(form.DelayOption05)                     ' +10
+            Assert.Equal("30분", form.DelayValueLabel.Text)
+            click(form.DelayOption04)                     ' downwards
+            click(form.DelayOption02)                     ' -5
+            Assert.Equal("25분", form.DelayValueLabel.Text)
+
+            Assert.Equal(1, Answering(DialogResult.No, Sub() form.ApplyButton.PerformClick()))
+            Assert.Equal("정시배정으로 25분으로 설정저장하시겠습니까?", Shown(0))
+            Assert.Equal(20, AppGlobals.GlobalState.DelayLevel)   ' not saved on No
+
+            For i As Integer = 1 To 3
+                click(form.DelayOption05)                 ' -10, three times
+            Next
+            Assert.Equal("빠른배정", form.DelayValueLabel.Text)
+            click(form.DelayOption01)                     ' upwards
+            For i As Integer = 1 To 11
+                click(form.DelayOption05)
+            Next
+            Assert.Equal("여유배정", form.DelayValueLabel.Text)
+        Finally
+            host.Dispose()
+            form.Dispose()
+        End Try
+    End Sub
+
+End Class
