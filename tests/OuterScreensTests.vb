@@ -120,7 +120,7 @@ Public Class BranchReceptionStatisticsTests
         End Try
     End Sub
 
-    <Fact(Skip:="Fails without MONO_IOMAP (as CI runs): the Excel stand-in names the sheet after the file name, which here still holds the program folder's '\' (stubs/Office/Excel.vb:88), NPOI refuses it and OpenWorkbook shows its message (src/ScriptTools/Helpers.vb:395).")>
+    <Fact>
     Public Sub TheExportWritesTheGridToAWorkbook()
         Dim company As String = Unique("CO")
         Dim firstOfMonth As Date = New Date(Date.Today.Year, Date.Today.Month, 1)
@@ -361,7 +361,7 @@ End Class
 <Collection("Screens")>
 Public Class StorePositionTests
 
-    <Fact(Skip:="Fails here: System.DllNotFoundException : urlmon.dll assembly:<unknown assembly> type:<unknown type> member:(null)")>
+    <Fact>
     Public Sub SavingHandsThePositionAndAddressBack_CancellingClearsThem()
         Dim latitude As String = "37:5665", longitude As String = "126:978", address As String = "Seoul-ro 1"
         Dim form As ZENNENO.frm_0_설정_상점위치지정 = DefaultInstance(Of ZENNENO.frm_0_설정_상점위치지정)()
