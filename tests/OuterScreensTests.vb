@@ -714,3 +714,32 @@ Public Class DelaySettingsTests
     End Sub
 
 End Class
+
+' The store distance-fare settings open the distance's delivery areas (______.2.vb:356:
+' frm_거리요금재추가설정.ShowDialog()). It names the chosen district; the bulk-category button shows
+' the category choice in place of delete and add, and leaving the change without Yes puts them back.
+<Collection("Screens")>
+Public Class DistanceAreaTests
+
+    <Fact>
+    Public Sub TheDistrictIsNamed_TheBulkCategoryChoiceComesAndGoes()
+        AfterLogin()
+        AppGlobals.GlobalState.sCurrentAddr = "Jung-gu-읍면"
+        Dim form As ZENNENO.frm_거리요금재추가설정 = DefaultInstance(Of ZENNENO.frm_거리요금재추가설정)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal("Jung-gu", form.DistrictLabel.Text)
+
+            form.CategoryBulkButton.PerformClick()
+            Assert.True(form.CategoryCombo.Visible AndAlso form.ChangeButton.Visible)
+            Assert.False(form.DeleteButton.Visible OrElse form.AddChangeButton.Visible)
+            Assert.Equal(1, Answering(DialogResult.No, Sub() form.ChangeButton.PerformClick()))
+            Assert.StartsWith("선택된 항목의 카테고리을 변경하시겠습니까", Shown(0))
+            Assert.False(form.CategoryCombo.Visible OrElse form.ChangeButton.Visible)
+            Assert.True(form.DeleteButton.Visible AndAlso form.AddChangeButton.Visible)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+End Class

@@ -84,7 +84,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         End If
     End Sub
 
-    Private Sub OnCloseClick(sender As Object, e As EventArgs)
+    Private Sub OnCloseClick(sender As Object, e As EventArgs) Handles CloseButton.Click
         Me.Close()
     End Sub
 
