@@ -488,7 +488,6 @@ Module GlobalState
     Public CallDisplayChanged  As Boolean = False
     Public OrderType  As Integer = 0
 
-    Public PhoneNumber1  As String = ""
     Public CallRangeFrom  As Integer = 0
     ''' <summary>
     ''' Starts as Nothing like the other form slots and is not cleared here when the form closes.
@@ -502,7 +501,6 @@ Module GlobalState
     Public z962W5cJK16  As Boolean = False
     Public MessageSendFormAlt  As frm_1_메세지전송_240924 = Nothing
 
-    Public PhoneNumber2  As String = ""
     Public SettingsSql  As String = ""
 
     Public CallRangeTo  As Integer = 0
@@ -2637,8 +2635,9 @@ Module GlobalState
     Public gc_str_Msg_Manager_Cd As String = ""
     ''' <summary>
     ''' Names that frm_금액입력하기 writes and its callers (the order screens) read for the amount it
-    ''' takes and whether it was cancelled; and names that frm_카드접수_KCP_CALL25 reads for the store's
-    ''' address and two phone numbers that store management sets before opening it: one value each.
+    ''' takes and whether it was cancelled; and names that frm_카드접수_KCP_CALL25 and
+    ''' frm_카드접수_KS_NET_CALL25 read for the store's address, phone and mobile phone that store
+    ''' management sets before opening them: one value each.
     ''' </summary>
     Public Property InputAmount As Long
         Get
@@ -2681,6 +2680,22 @@ Module GlobalState
         End Set
     End Property
     Public Property c_AccountNumber As String
+        Get
+            Return CardOwnerName
+        End Get
+        Set(ByVal value As String)
+            CardOwnerName = value
+        End Set
+    End Property
+    Public Property PhoneNumber1 As String
+        Get
+            Return CardPhone
+        End Get
+        Set(ByVal value As String)
+            CardPhone = value
+        End Set
+    End Property
+    Public Property PhoneNumber2 As String
         Get
             Return CardOwnerName
         End Get
