@@ -82,7 +82,7 @@ Module GlobalState
     Public slipCloseTime  As Date
     Public FieldValue  As Integer
 
-    Public UserType  As Integer = 0
+    Public UserType  As String = "0"
 
     Public SQLString  As String = ""
     Public MessageRequested  As Boolean = False
