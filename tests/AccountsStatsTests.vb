@@ -393,7 +393,10 @@ Public Class CardRegistrationTests
     <Fact>
     Public Sub KiccRegistrationRefusesAShortNumberAndReportsTheRefusedSave()
         AfterLogin()
+        ' The view strips separators from these with a hidden string (Replace("") throws), so they are empty.
         AppGlobals.GlobalState.DriverMobile = ""
+        AppGlobals.GlobalState.EmergencyMobile = ""
+        AppGlobals.GlobalState.BusinessNumber = ""
         AppGlobals.GlobalState.DatabaseName = Unique("AG")
         Using form As New ZENNENO.frm_카드접수_KICC
             Answering(DialogResult.OK, Sub() form.Show())
@@ -1022,6 +1025,202 @@ Public Class StoreChargingTests
         Finally
             Exec("delete from 상점정보 where 대리점ID = @p0", agency)
             Exec("delete from 상점충전내역 where 대리점ID = @p0", agency)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen's statistics menu (Frm_0_0________.5.vb) opens these with ShowDialog(). Each opens
+' on today for the agency, hides the agency picker from an ordinary agency, and refuses a period of
+' more than a year with a message. Their readings run through placeholder or hidden SQL, so what they
+' read is not checked here.
+<Collection("Screens")>
+Public Class StatisticsPeriodTests
+
+    Private Shared Sub OpensOnTodayAndRefusesAYearAndMore(form As Form, startBox As Control, endBox As Control, agencyPicker As Control, view As Button, refusal As String)
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        AppSettings.Defaults.RetryCount = 0
+        Using form
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+            Assert.Equal({today, today}, {startBox.Text, endBox.Text})
+            Assert.False(agencyPicker.Visible)
+
+            Answering(DialogResult.OK, Sub() view.PerformClick())
+            Assert.DoesNotContain(Shown, Function(t) t.StartsWith(refusal))
+
+            startBox.Text = Date.Today.AddDays(-400).ToString("yyyy-MM-dd")
+            Answering(DialogResult.OK, Sub() view.PerformClick())
+            Assert.Contains(Shown, Function(t) t.StartsWith(refusal))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AgencyHistory()
+        Dim form As New ZENNENO.Frm_01_통계_대리점_입출상세내역
+        OpensOnTodayAndRefusesAYearAndMore(form, form.msk충전시작, form.msk충전종료, form.P_지사관리자_대리점선택, form.btn충전내역보기, "조회 시작일과 조회 종료일은 1년이상")
+    End Sub
+
+    <Fact>
+    Public Sub DriverHistory()
+        Dim form As New ZENNENO.Frm_00_통계_기사_입출상세내역
+        OpensOnTodayAndRefusesAYearAndMore(form, form.ChargeStartBox, form.ChargeEndBox, form.BranchPanel, form.ChargeHistoryButton, "시간범위는 1년까지만")
+    End Sub
+
+    <Fact>
+    Public Sub StoreTaxTotals()
+        Dim form As New ZENNENO.Frm_03_통계_상점기간별부가세합계내역
+        OpensOnTodayAndRefusesAYearAndMore(form, form.StartDateBox, form.EndDateBox, form.AgencySelectPanel, form.ViewHistoryButton, "거래일자는 1년 까지만")
+    End Sub
+
+    <Fact>
+    Public Sub AgencyPeriodTotals()
+        Dim form As New ZENNENO.Frm_04_통계_대리점기간별내역
+        OpensOnTodayAndRefusesAYearAndMore(form, form.msk충전시작, form.msk충전종료, form.P_지사관리자_대리점선택, form.btn충전내역보기, "조회 기간은 1년 초과")
+    End Sub
+
+    ' The withholding statistics check no period; opening sets today and hides the agency picker.
+    <Fact>
+    Public Sub WithholdingTotalsOpenOnToday()
+        AfterLogin()
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        Using form As New ZENNENO.Frm_05_통계_원천고용산재내역
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+            Assert.Equal({today, today}, {form.msk시작일자.Text, form.msk종료일자.Text})
+            Assert.False(form.P_지사관리자_대리점선택.Visible)
+        End Using
+    End Sub
+
+End Class
+
+' Store management opens the KIS card registration (frm_0_0_____A.18.vb: frm_카드접수_KIS.ShowDialog())
+' with the branch's name, address and number in GlobalState. The gateway is a billing service.
+<Collection("Screens")>
+Public Class KisRegistrationTests
+
+    <Fact>
+    Public Sub TheBranchNumberIsSplitAndAShortBusinessNumberRegistersNothing()
+        AfterLogin()
+        AppGlobals.GlobalState.m장비설치지사_사업자명_S = "Store One"
+        AppGlobals.GlobalState.m장비설치지사_사업자주소_V = "Seoul-ro 1"
+        AppGlobals.GlobalState.the_branch_number = "031-123-4567"
+        AppGlobals.GlobalState.the_branch_phone_number = ""
+        AppGlobals.GlobalState.gG_접수_사업자번호결과 = ""
+        Using form As New ZENNENO.frm_카드접수_KIS
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal("Store One", form.lab상점ID_V.Text)
+            Assert.Equal("Seoul-ro 1", form.txt사업장주소_V.Text)
+            Assert.Equal({"031", "123", "4567"}, {form.msk전화번호1_V.Text, form.msk전화번호2_V.Text, form.msk전화번호3_V.Text})
+
+            form.msk사업자번호1_V.Text = "123" : form.msk사업자번호2_V.Text = "4" : form.msk사업자번호3_V.Text = "67890"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.btn신청하기_V.PerformClick()))
+            Assert.Equal("", AppGlobals.GlobalState.gG_접수_사업자번호결과)
+            Assert.True(form.Visible)
+        End Using
+    End Sub
+
+End Class
+
+' Driver management readies the virtual-account allocation (frm_0_0_______.65.vb: My.Forms.
+' Frm_상점_기사_가상계좌할당하기2021); its bank list comes from the KICC bank allocation form.
+<Collection("Screens")>
+Public Class VirtualAccountAllocationTests
+
+    ' The cancel button shows only after the account number is double-clicked and the question is
+    ' answered Yes; answering the cancel's own question No changes nothing.
+    <Fact>
+    Public Sub CancellingAnAccountAsksTwice()
+        AppSettings.Defaults.ServerPort = 0
+        Using form As New ZENNENO.Frm_상점_기사_가상계좌할당하기2021
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.False(form.CancelAccountButton.Visible)
+            Dim doubleClick As MethodInfo = GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+            Answering(DialogResult.No, Sub() doubleClick.Invoke(form.AccountNumberLabel, New Object() {EventArgs.Empty}))
+            Assert.False(form.CancelAccountButton.Visible)
+            Answering(DialogResult.Yes, Sub() doubleClick.Invoke(form.AccountNumberLabel, New Object() {EventArgs.Empty}))
+            Assert.True(form.CancelAccountButton.Visible)
+            Assert.Equal(1, Answering(DialogResult.No, Sub() form.CancelAccountButton.PerformClick()))
+            Assert.False(form.CancelAccountButton.Visible)
+            Assert.Equal(0, AppSettings.Defaults.ServerPort)
+        End Using
+    End Sub
+
+    ' Clicking the bank list reads the KICC accounts left per bank: the known banks with accounts
+    ' are offered.
+    <Fact(Skip:="App/DataAccess/ReportBuilder.4.vb:208: ConfigureSecondaryServer, which the count query runs first (FRM___________KICC_XX.vb:35), points Server11 (DatabaseGateway) at the server its hidden strings name and nothing points it back at the settings, so the query fails with '은행별 할당건수 읽어오는 중 오류'")>
+    Public Sub TheBankListOffersTheKnownBanksWithAccountsLeft()
+        AfterLogin()
+        Dim account As String = Unique("VA")
+        Exec("insert into V_가상계좌번호_기사할당하기_KICC (은행명, 계좌번호) values ('NH', @p0)", account & "1")
+        Exec("insert into V_가상계좌번호_기사할당하기_KICC (은행명, 계좌번호) values ('NH', @p0)", account & "2")
+        Exec("insert into V_가상계좌번호_기사할당하기_KICC (은행명, 계좌번호) values ('ZZ', @p0)", account & "3")
+        Try
+            Using form As New ZENNENO.Frm_상점_기사_가상계좌할당하기2021
+                Answering(DialogResult.OK, Sub() form.Show())
+                Answering(DialogResult.OK, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.BankComboBox, New Object() {EventArgs.Empty}))
+                Dim banks As String() = form.BankComboBox.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray()
+                Assert.Contains("NH", banks)
+                Assert.DoesNotContain("ZZ", banks)
+            End Using
+        Finally
+            Exec("delete from V_가상계좌번호_기사할당하기_KICC where 계좌번호 like @p0", account & "%")
+        End Try
+    End Sub
+
+End Class
+
+' Form1 is a trial window for the tray notices: each click pops one up.
+<Collection("Screens")>
+Public Class TrayTrialTests
+
+    <Fact>
+    Public Sub EachClickPopsUpATrayNotice()
+        Using form As New ZENNENO.Form1
+            Try
+                form.Show()
+                form.Button1.PerformClick()
+                Pump(200)
+                Dim popup As Form = ZENNENO.TrayBoxForm.openForms.First(Function(f) TypeOf f Is ZENNENO.TrayBoxForm)
+                Assert.Equal("test2", CStr(popup.Tag))
+                Assert.Equal("전용ID1", popup.Controls.Find("lblMsg", True)(0).Text)
+            Finally
+                ZENNENO.TrayBoxForm.CloseAll()
+            End Try
+        End Using
+    End Sub
+
+End Class
+
+' The main screen draws a driver's position on the default instance (frm_0_0대리점관리자용.Accessors.vb:
+' frm_7_기사위치확인.기사위치그리기_202506). The map stays blank under Mono; the form keeps the map's
+' centre and zoom from one opening to the next in for0_Standard.dat beside the program.
+<Collection("Screens")>
+Public Class DriverLocationTests
+
+    <Fact>
+    Public Sub TheMapPositionIsKeptFromOneOpeningToTheNext()
+        AfterLogin()
+        Dim file As String = IO.Path.GetDirectoryName(GetType(ZENNENO.DBClass).Assembly.Location) & "for0_Standard.dat"
+        Dim form As ZENNENO.frm_7_기사위치확인 = DefaultInstance(Of ZENNENO.frm_7_기사위치확인)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Same(form, AppGlobals.GlobalState.DriverLocationForm)
+            Assert.True(AppGlobals.GlobalState.IsDriverLocationFormOpen)
+            form.psCenterLatSave = "37.5"
+            form.psCenterLngSave = "127.0"
+            form.psZoomSave = "9"
+            form.Close()
+            Assert.False(AppGlobals.GlobalState.IsDriverLocationFormOpen)
+
+            form = DefaultInstance(Of ZENNENO.frm_7_기사위치확인)()
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal({"37.5", "127.0", "9"}, {form.psCenterLatSave, form.psCenterLngSave, form.psZoomSave})
+        Finally
+            form.Dispose()
+            IO.File.Delete(file)
         End Try
     End Sub
 

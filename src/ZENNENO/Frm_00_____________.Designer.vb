@@ -90,7 +90,7 @@ Partial Class Frm_00_통계_기사_입출상세내역
         'ChargeStartBox
         '
         Me.ChargeStartBox.Location = New System.Drawing.Point(85, 9)
-        Me.ChargeStartBox.Mask = "00000000"
+        Me.ChargeStartBox.Mask = "0000-00-00"
         Me.ChargeStartBox.Name = "msk충전시작"
         Me.ChargeStartBox.Size = New System.Drawing.Size(70, 21)
         Me.ChargeStartBox.TabIndex = 157
@@ -98,7 +98,7 @@ Partial Class Frm_00_통계_기사_입출상세내역
         'ChargeEndBox
         '
         Me.ChargeEndBox.Location = New System.Drawing.Point(193, 9)
-        Me.ChargeEndBox.Mask = "00000000"
+        Me.ChargeEndBox.Mask = "0000-00-00"
         Me.ChargeEndBox.Name = "msk충전종료"
         Me.ChargeEndBox.Size = New System.Drawing.Size(73, 21)
         Me.ChargeEndBox.TabIndex = 159
