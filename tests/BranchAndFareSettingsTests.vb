@@ -625,4 +625,92 @@ Public Class BranchAndFareScreenJobTests
         End Try
         Assert.Equal("37.1,127.1;37.2,127.2", Value("select string_agg(point_위도 + ',' + point_경도, ';' order by point_seq) from CC_지역그룹_상세 where 대리점일련번호 = '" & serial & "'"))
     End Sub
+    <Fact>
+    Public Sub TheDelaySettingsTickEveryListedAgencyOnOpeningAndTheButtonsToggleThem()
+        ' The main form lists the agencies in the settings' grid before opening it.
+        Dim form As ZENNENO.Frm_지연시간_전체설정 = My.Forms.Frm_지연시간_전체설정
+        Try
+            form.대리점리스트표시().RowCount = 2
+            form.대리점리스트표시().Rows(0).Cells(1).Value = "가대리점"
+            form.대리점리스트표시().Rows(1).Cells(1).Value = "나대리점"
+            form.Show()
+            Dim ticked = Function() form.대리점리스트표시().Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CBool(r.Cells(0).Value)).ToArray()
+            Assert.Equal(New Boolean() {True, True}, ticked())
+            form.ButtonSave.PerformClick()
+            Assert.Equal(New Boolean() {False, False}, ticked())
+            Dim onCellClick = GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            onCellClick.Invoke(form.대리점리스트표시(), New Object() {New System.Windows.Forms.DataGridViewCellEventArgs(0, 1)})
+            Assert.Equal(New Boolean() {False, True}, ticked())
+            form.ButtonApply.PerformClick()
+            Assert.False(form.Visible)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheExtraExpenseOptionsOpenForTheSignedInAgencyAndClosingRestoresIt()
+        ' A signed-in user of no listed grade; the settings' read (hidden SQL) fails with a message.
+        AppGlobals.GlobalState.DatabaseName = "지출대리점"
+        AppGlobals.GlobalState.LoginGrade = "operator"
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        Using form As New ZENNENO.Frm_0_0_1_추가지출_옵션설정
+            CountMessages(Sub() form.Show())
+            Assert.Equal("지출대리점", form.CategoryComboBox.Text)
+            Assert.Equal(New Object() {"지출대리점"}, form.TypeBox.Items.Cast(Of Object)().ToArray())
+            form.EnableCheckBox.Checked = True
+            Assert.False(form.GetLimitInput.Visible)
+            form.EnableCheckBox.Checked = False
+            Assert.True(form.GetLimitInput.Visible)
+            AppGlobals.GlobalState.DatabaseName = "다른대리점"
+            form.CloseButton.PerformClick()
+            Assert.True(form.IsDisposed)
+        End Using
+        Assert.Equal("지출대리점", AppGlobals.GlobalState.DatabaseName)
+    End Sub
+
+    <Fact>
+    Public Sub TheExpenseOptionsDialogOpensModallyForTheStoreAndRefusesANegativeAmount()
+        AppGlobals.GlobalState.DatabaseName = "옵션대리점"
+        Dim form As New ZENNENO.Frm_F_추가지출_옵션설정
+        Dim shown As Boolean = False
+        Dim failure As Exception = Nothing
+        ' The buttons' panel starts hidden (its category's caption is a hidden string): their
+        ' clicks are raised as a click on them would.
+        Dim onClick = GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Messages.Clear()
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 300}
+            AddHandler timer.Tick,
+                Sub()
+                    timer.Stop()
+                    shown = form.Visible AndAlso form.Modal
+                    Try
+                        form.AmountInput.TextNoComma = "-500"
+                        failure = Record.Exception(Sub() onClick.Invoke(form.SaveButton, New Object() {EventArgs.Empty}))
+                    Finally
+                        onClick.Invoke(form.CloseButton, New Object() {EventArgs.Empty})
+                    End Try
+                End Sub
+            timer.Start()
+            CountMessages(Sub() form.시작("옵션대리점", 2))
+        End Using
+        form.Dispose()
+        Assert.True(shown)
+        Assert.Null(failure)
+        Assert.Contains("금액을 양수로 입력해 주세요....", Messages)
+    End Sub
+
+    <Fact>
+    Public Sub TheFareCopyOffersTheSignedInAgencyAndCopiesNothingWithoutAChosenStore()
+        AppGlobals.GlobalState.DatabaseName = "복사대리점"
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        Using form As New ZENNENO.frm_0_0_C_상점설정_동명_거리요금제_복사하기
+            ' Each combo's choice reads its stores through hidden SQL, which fails with a message.
+            Assert.Equal(2, CountMessages(Sub() form.Show()))
+            Assert.Equal(New Object() {"복사대리점"}, form.cmb_대리점명.Items.Cast(Of Object)().ToArray())
+            Assert.Equal("복사대리점", form.cmb_복사할_대리점명.Text)
+            Assert.False(form.p_검색대리점.Visible)
+            Assert.Equal(1, CountMessages(Sub() form.CMB_복사하기.PerformClick()))
+        End Using
+    End Sub
 End Class
