@@ -94,7 +94,7 @@ Public Class SqlServerTests
         Xunit.Assert.Equal("", db.GetOneValue("select Name from Tbl_NoSuchTable"))
     End Sub
 
-    ' The T-SQL batches the screens send without ';' between their statements.
+    ' The T-SQL batches the screens send without ';' between their statements; SCOPE_IDENTITY and @@IDENTITY.
     <Xunit.Fact>
     Public Sub Batches_RunStatementByStatement_WithVariablesIfElseBlocksTempTablesAndScopeIdentity()
         Dim db As Global.ZENNENO.DBClass = NewServer()
@@ -126,6 +126,11 @@ Public Class SqlServerTests
             ' frm_0_0 (sales entry): INSERT then SELECT SCOPE_IDENTITY() gives the new row's identity.
             Dim identity As String = db.GetOneValue("INSERT 그룹지연시간설정 (가맹점키, 그룹명칭) VALUES ('" & key & "', 'G') ; SELECT SCOPE_IDENTITY()")
             Xunit.Assert.Equal(db.GetOneValue("select RECNO from 그룹지연시간설정 where 가맹점키 = '" & key & "'"), identity)
+            ' frm_4 (drivers): a list followed by SELECT @@IDENTITY in one batch fills the list.
+            Dim adapter As System.Data.SqlClient.SqlDataAdapter = Nothing
+            Dim table As System.Data.DataTable = Nothing
+            Xunit.Assert.True(db.GetDatatable(" SELECT  *  FROM  그룹지연시간설정    WHERE 가맹점키 ='" & key & "' ORDER BY RECNO ASC; SELECT @@IDENTITY;", adapter, table))
+            Xunit.Assert.Equal("G", CStr(table.Rows(0)("그룹명칭")))
         Finally
             Exec("delete from tb_store_baemin_id where baemin_id = @p0", key)
             Exec("delete from 그룹지연시간설정 where 가맹점키 = @p0", key)

@@ -4,7 +4,7 @@
 ' DELETE without FROM, INSERT without INTO, statements split at ';' and CREATE TABLE column types.
 ' Also: statements of a batch not split by ';', DECLARE/SET/SELECT @v, IF [NOT] EXISTS ... ELSE, BEGIN/END,
 ' ISNULL(x, number) in x's type, BEGIN/COMMIT TRAN, AS 'alias', CASE mixing text literals and numbers, WITH t AS (SELECT * FROM x WHERE ..)
-' UPDATE t, DELETE ... OUTPUT deleted.* INTO, '' and time-only text compared as datetimes, #temp tables, DATEPART, LEN, REPLICATE, ISDATE and SCOPE_IDENTITY().
+' UPDATE t, DELETE ... OUTPUT deleted.* INTO, '' and time-only text compared as datetimes, #temp tables, DATEPART, LEN, REPLICATE, ISDATE, SCOPE_IDENTITY() and @@IDENTITY.
 ' '+' on strings is left as it is: PostgreSQL gets a text + text operator at start (Program.vb).
 
 Public Class SqlTranslator
@@ -453,6 +453,8 @@ plain:
                     list.RemoveRange(i, close - i + 1)
                     list.Insert(i, New Tok(TK.Raw, "LOCALTIMESTAMP(3)"))
                 End If
+            ElseIf t.Kind = TK.Var AndAlso t.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase) Then
+                list(i) = New Tok(TK.Raw, "tsql_scope_identity()")
             ElseIf IsWord(t, "REPLICATE", "ISDATE", "SCOPE_IDENTITY") AndAlso IsSym(At(list, NextSig(list, i + 1)), "(") Then
                 list(i) = New Tok(TK.Word, If(IsWord(t, "REPLICATE"), "repeat", "tsql_" & t.Text.ToLowerInvariant()))
             ElseIf IsWord(t, "INTO") AndAlso IsTempName(At(list, NextSig(list, i + 1))) AndAlso Not IsWord(PrevSig(list, i), "INSERT") Then
