@@ -609,6 +609,29 @@ Public Class TrayNoticeTests
 
 End Class
 
+' Each tray popup, once shown, opens a border notice (TrayBoxFormBottom) at the bottom right; given a
+' lifetime, it closes itself when that ends and leaves the list of open notices.
+<Collection("Screens")>
+Public Class TrayBorderNoticeTests
+
+    <Fact>
+    Public Sub ABorderNoticeWithALifetimeClosesItself()
+        Dim border As New ZENNENO.TrayBoxFormBottom(100, "border")
+        Try
+            border.Show()
+            Assert.Contains(border, ZENNENO.TrayBoxForm.openForms)
+            Assert.Equal(Screen.PrimaryScreen.WorkingArea.Height - border.Height - 5, border.Top)
+            Pump(600)
+            Assert.DoesNotContain(border, ZENNENO.TrayBoxForm.openForms)
+            Assert.False(border.Visible)
+        Finally
+            ZENNENO.TrayBoxForm.CloseAll()
+            border.Dispose()
+        End Try
+    End Sub
+
+End Class
+
 ' The main screen's settings menu opens the virtual-account charging screen when virtual accounts
 ' are in use (RetryCount 1): WindowWidth 1 for drivers, 2 for the agency's stores
 ' (Frm_0_0________.5.vb, OnMenuItemSelected).
