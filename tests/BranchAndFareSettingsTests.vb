@@ -713,4 +713,69 @@ Public Class BranchAndFareScreenJobTests
             Assert.Equal(1, CountMessages(Sub() form.CMB_복사하기.PerformClick()))
         End Using
     End Sub
+    <Fact>
+    Public Sub TheNameChangeListsTheAgenciesTheirStoresAndDriversAndAsksForATargetAgency()
+        Dim agency As String = Guid.NewGuid().ToString("N").Substring(0, 5)
+        Dim owner As String = Unique("사업자")
+        AppGlobals.GlobalState.관리자여부 = True
+        AppGlobals.GlobalState.사업자번호 = owner
+        Sql("insert into ZENNENO_SANG_CLI (상호, PC명, 사업자번호) values ('" & agency & "-01', 'SANGDAESERVERUPDATE_20241127', '" & owner & "')")
+        Sql("insert into ZENNENO_SANG_CLI (상호, PC명, 사업자번호) values ('" & agency & "-02', 'SANGDAESERVERUPDATE_20241127', '" & owner & "')")
+        Sql("insert into 거래처 (거래처코드, 거래처명, 상위거래처) values ('1', '" & agency & "상점', '')")
+        Sql("insert into 거래처 (거래처코드, 거래처명, 상위거래처) values ('2', '" & agency & "기사', '')")
+        Using form As New ZENNENO.frm_1_상점_기사_대리점명변경
+            form.Show()
+            Assert.Equal(New String() {agency}, form.DBG_리스트_대리점.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+            Assert.Equal(1, form.DBG_변경_리스트_대리점.RowCount)
+            ' Choosing the agency lists the stores and drivers named after it.
+            Dim onCellMouseUp = GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            onCellMouseUp.Invoke(form.DBG_리스트_대리점, New Object() {New System.Windows.Forms.DataGridViewCellMouseEventArgs(0, 0, 1, 1, New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 1, 1, 0))})
+            Assert.Equal(New String() {agency & "기사", agency & "상점"}, form.DBG_리스트_상점.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+            Assert.Equal(2, form.DBG_리스트_기사.RowCount)
+            Messages.Clear()
+            Assert.Equal(1, CountMessages(Sub() form.Btn_이동예약하기.PerformClick()))
+            Assert.Equal("변경할 대리점을 선택해주세요", Messages.Single())
+            ' An agency name that a store already bears is refused.
+            Sql("insert into 거래처 (거래처코드, 거래처명, 상위거래처) values ('3', '" & agency & "', '')")
+            Messages.Clear()
+            CountMessages(Sub() form.Btn_이동예약하기.PerformClick())
+            Assert.Equal("이미 존재하는 대리점명입니다.", Messages.Single())
+            form.Btn_종료하기.PerformClick()
+            Assert.True(form.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheStoreSurchargeSettingsOpenOnTheApplyCaptionAndTheDefaultSwitchLocksTheSettings()
+        ' The stores and the agency's surcharges are read through hidden SQL, which fails with a message.
+        AppGlobals.GlobalState.DatabaseName = "할증대리점"
+        Using form As New ZENNENO.frm_0_설정_할증설정하기_2020
+            Assert.Equal(1, CountMessages(Sub() form.Show()))
+            Assert.Equal("적용", form.GetCancelButton().Text)
+            Assert.Equal("20221118", form.GetSuffixLabel().Text)
+            form.CHK_대리점기본으로설정.Checked = True
+            Assert.False(form.P_할인할증2020.Enabled)
+            form.CHK_대리점기본으로설정.Checked = False
+            Assert.True(form.P_할인할증2020.Enabled)
+            form.btn상점설정나가기_A.PerformClick()
+            Assert.True(form.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSurchargeMethodSettingsKeepTheMethodsTabAndTheEditButtonUnlocksTheRates()
+        ' The method is read through hidden SQL; the user named by a hidden (empty) string gets method 3.
+        AppGlobals.GlobalState.DatabaseName = "방식대리점"
+        AppGlobals.GlobalState.CurrentUser = ""
+        Using form As New ZENNENO.frm__0_설정_방식_할증설정하기
+            CountMessages(Sub() form.Show())
+            Assert.Equal(1, form.GetTabControl1().TabPages.Count)
+            Assert.True(form.GetCloseButton().Visible)
+            Assert.False(form.GetLimitUpDown().Enabled)
+            form.CloseButton.PerformClick()
+            Assert.True(form.GetLimitUpDown().Enabled)
+            Assert.False(form.GetCloseButton().Visible)
+            Assert.True(form.GetSaveButton2().Visible)
+        End Using
+    End Sub
 End Class

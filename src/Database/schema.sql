@@ -699,3 +699,16 @@ CREATE TABLE V_가상계좌번호_기사할당하기_KICC (
     VAN_CD nvarchar(20) NULL,
     U3_은행코드 nvarchar(10) NULL
 );
+
+-- frm_1_상점_기사_대리점명변경: the agencies' names (the first five characters of 상호) and their
+-- stores and drivers, whose names begin with the agency's.
+CREATE TABLE ZENNENO_SANG_CLI (
+    상호 nvarchar(100) NULL,
+    PC명 nvarchar(100) NULL,
+    사업자번호 nvarchar(50) NULL
+);
+CREATE TABLE 거래처 (
+    거래처코드 nvarchar(50) NULL,
+    거래처명 nvarchar(100) NULL,
+    상위거래처 nvarchar(100) NULL
+);
