@@ -1,6 +1,7 @@
 ' SQL Server replacement (stand-in for the SQL Server that DBClass and System.Data.SqlClient talk to).
 ' A TDS listener on 127.0.0.1 that takes any login and runs each T-SQL statement, translated by
-' SqlTranslator, on PostgreSQL through Npgsql. Started by stubs/start-services.
+' SqlTranslator, on PostgreSQL through Npgsql. Started by stubs/start-services. Loads schema.sql at start
+' and again, on the next connection, whenever the file has changed.
 '   SqlServer [--port N] [--pg "Npgsql connection string"] [--schema path/to/schema.sql]
 ' The port also comes from SQLSERVER_PORT (default 1433), the PostgreSQL connection from SQLSERVER_PG.
 
@@ -34,8 +35,18 @@ Module Program
         listener.Start()
         Console.WriteLine("SQL Server replacement listening on 127.0.0.1:" & port)
         Dim spid As Integer = 50
+        Dim schemaTime As DateTime = If(schemaPath Is Nothing, Nothing, File.GetLastWriteTimeUtc(schemaPath))
         Do
             Dim client As TcpClient = listener.AcceptTcpClient()
+            ' Tables added to schema.sql since are created before the connection is served.
+            If schemaPath IsNot Nothing AndAlso File.GetLastWriteTimeUtc(schemaPath) <> schemaTime Then
+                schemaTime = File.GetLastWriteTimeUtc(schemaPath)
+                Try
+                    PrepareDatabase(schemaPath)
+                Catch ex As Exception
+                    Console.Error.WriteLine("schema.sql: " & ex.Message)
+                End Try
+            End If
             spid += 1
             Dim session As New TdsSession(client, spid)
             Dim t As New Threading.Thread(AddressOf session.Run)
