@@ -778,4 +778,52 @@ Public Class BranchAndFareScreenJobTests
             Assert.True(form.GetSaveButton2().Visible)
         End Using
     End Sub
+    <Fact>
+    Public Sub TheBranchManagementOpensAndNewClearsTheEnteredBranch()
+        ' The branches are listed through hidden SQL, which fails with a message.
+        AppGlobals.GlobalState.SearchCondition = "x"
+        Using form As New ZENNENO.Frm_0_0_2_대리점관리_2025_07
+            CountMessages(Sub() form.Show())
+            form.NameTextBox.Text = "새대리점"
+            form.OwnerTextBox.Text = "김대표"
+            form.CodeTextBox.Text = "A1"
+            form.ActiveCheckBox.Checked = True
+            form.DiscountUpDown.Value = 30
+            CountMessages(Sub() form.but신규.PerformClick())
+            Assert.Equal("", form.NameTextBox.Text)
+            Assert.Equal("", form.OwnerTextBox.Text)
+            Assert.Equal("", form.CodeTextBox.Text)
+            Assert.False(form.ActiveCheckBox.Checked)
+            Assert.Equal(10D, form.DiscountUpDown.Value)
+            Assert.Equal(2D, form.LimitUpDown.Value)
+            form.btn종료.PerformClick()
+            Assert.True(form.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheBundledCallSettingsPlaceTheirOptionsPanelAndTheSwitchesLockThePanels()
+        ' Loading stops where it sets the grids' property named by a hidden string, and the toolkit
+        ' then disposes the form; the panels it placed before that stay placed.
+        AppGlobals.GlobalState.DatabaseName = "묶음대리점"
+        Dim form As ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기 = My.Forms.Frm_0_0_설정_관제묶음콜_대기콜_설정하기
+        Try
+            CountMessages(Sub() form.Show())
+            Assert.Equal(New System.Drawing.Point(200, 100), form.OptionsPanel.Location)
+            Assert.True(form.IsDisposed)
+        Finally
+            form.Dispose()
+        End Try
+        ' The switches as the view wires them.
+        Using settings As New ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기
+            settings.AutoAssignCheckBox.Checked = True
+            Assert.False(settings.SettingsPanel.Enabled)
+            settings.AutoAssignCheckBox.Checked = False
+            Assert.True(settings.SettingsPanel.Enabled)
+            settings.ManualCallCheckBox.Checked = True
+            Assert.True(settings.GroupPanel.Enabled AndAlso settings.PriorityPanel.Enabled)
+            settings.ManualCallCheckBox.Checked = False
+            Assert.False(settings.GroupPanel.Enabled OrElse settings.PriorityPanel.Enabled)
+        End Using
+    End Sub
 End Class
