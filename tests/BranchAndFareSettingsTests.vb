@@ -802,19 +802,10 @@ Public Class BranchAndFareScreenJobTests
     End Sub
 
     <Fact>
-    Public Sub TheBundledCallSettingsPlaceTheirOptionsPanelAndTheSwitchesLockThePanels()
-        ' Loading stops where it sets the grids' property named by a hidden string, and the toolkit
-        ' then disposes the form; the panels it placed before that stay placed.
-        AppGlobals.GlobalState.DatabaseName = "묶음대리점"
-        Dim form As ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기 = My.Forms.Frm_0_0_설정_관제묶음콜_대기콜_설정하기
-        Try
-            CountMessages(Sub() form.Show())
-            Assert.Equal(New System.Drawing.Point(200, 100), form.OptionsPanel.Location)
-            Assert.True(form.IsDisposed)
-        Finally
-            form.Dispose()
-        End Try
-        ' The switches as the view wires them.
+    Public Sub TheBundledCallSettingsSwitchesLockTheirPanels()
+        ' Its Load stops where it sets the grids' property named by a hidden string, and the toolkit
+        ' then disposes the form (and leaves the forms shown later disabled): the switches are run
+        ' as the view wires them, on the form not yet shown.
         Using settings As New ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             settings.AutoAssignCheckBox.Checked = True
             Assert.False(settings.SettingsPanel.Enabled)
