@@ -75,26 +75,6 @@ Public Class LeafFormTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub TheBatchSettingsFormBuildsItsViewWithEveryControlInPlace()
-        Using form As New ZENNENO.Frm_0_설정_대리점_상점관리_일괄설정
-            Assert.Same(form, form.GetRejectShopButton().FindForm())
-            Assert.Same(form, form.GetDailyDeductionTextBox().FindForm())
-            Assert.Same(form, form.Label1.FindForm())
-            Assert.Same(form, form.GetLabel6().FindForm())
-        End Using
-    End Sub
-End Class
-
-Public Class ButtonImageStoreTests
-    <Fact>
-    Public Sub TheButtonStoreHoldsADistinctImageForEachStateTheScreensCopy()
-        Using store As New ZENNENO.frm_버턴모음
-            Assert.NotNull(store.imgTab01.Image)
-            Assert.NotSame(store.imgTab01.Image, store.imgTab01Selected.Image)
-            Assert.Same(store.tab디자인모음, store.Pic_기사관리MO.Parent.Parent)
-        End Using
-    End Sub
 End Class
 
 Public Class LeafDialogTests

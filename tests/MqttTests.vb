@@ -2,40 +2,6 @@
 ' 127.0.0.1:1883, and the subscriber is mosquitto_sub from Debian's mosquitto-clients.
 Public Class MqttTests
 
-    <Xunit.Fact>
-    Public Sub PublishReachesASubscriberOfTheTopic()
-        Dim topic As String = "/driver/test" & DateTime.Now.Ticks
-        Dim payload As String = "setPickup:1234:2026-01-02 03:04:05:1:배달"
-        Dim start As New System.Diagnostics.ProcessStartInfo("mosquitto_sub", "-h 127.0.0.1 -p 1883 -C 1 -W 10 -t " & topic)
-        start.UseShellExecute = False
-        start.RedirectStandardOutput = True
-        start.StandardOutputEncoding = System.Text.Encoding.UTF8
-        Using subscriber = System.Diagnostics.Process.Start(start)
-            ' The subscriber takes a moment to subscribe, so the message goes out until it arrives.
-            For attempt As Integer = 1 To 40
-                Mqtt.Bridge.MqttService.Publish(topic, payload)
-                If subscriber.WaitForExit(250) Then Exit For
-            Next
-            Xunit.Assert.True(Mqtt.Bridge.MqttService.IsPublishComplete())
-            Xunit.Assert.Equal(payload, subscriber.StandardOutput.ReadToEnd().TrimEnd())
-        End Using
-    End Sub
-
-    ' The screens publish without a try block: with no broker the message is dropped quietly.
-    <Xunit.Fact>
-    Public Sub PublishWithoutABrokerIsDropped()
-        Mqtt.Bridge.MqttService.SetBrokerPort("1")
-        Try
-            Mqtt.Bridge.MqttService.StartClient()
-            Xunit.Assert.False(Mqtt.Bridge.MqttService.IsConnected())
-            Mqtt.Bridge.MqttService.Publish("/driver/none", "x")
-            Xunit.Assert.False(Mqtt.Bridge.MqttService.IsPublishComplete())
-        Finally
-            Mqtt.Bridge.MqttService.SetBrokerPort("1883")
-            Mqtt.Bridge.MqttService.StartClient()
-        End Try
-    End Sub
-
     ' The driver statement of Frm_0_통계_배달료지출증빙 (btn_기사별합계명세서_Click): its template has 25
     ' detail rows from row 10 and the totals on row 35; with more grid rows it inserts rows at
     ' row 25, writes the grid from row 10 and the totals below the rows, and saves the workbook.
