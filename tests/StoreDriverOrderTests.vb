@@ -131,6 +131,40 @@ Public Class StoreManagementTests
             Assert.True(form.FooterPanel.Enabled)
         End Using
     End Sub
+
+    ' Typing a VAT amount above zero in the store's VAT box clears "expense evidence": the two
+    ' are not used together.
+    <Fact>
+    Public Sub TypingAVatAmount_ClearsTheExpenseEvidenceChoice()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            form.CHK_지출증빙.Checked = True
+
+            form.QuantityInput.Text = "0"
+            ScreenRun.Raise(form.QuantityInput, "OnKeyUp", New KeyEventArgs(Keys.D0))
+            Assert.True(form.CHK_지출증빙.Checked)
+
+            form.QuantityInput.Text = "10"
+            ScreenRun.Raise(form.QuantityInput, "OnKeyUp", New KeyEventArgs(Keys.D0))
+            Assert.False(form.CHK_지출증빙.Checked)
+        End Using
+    End Sub
+
+    ' The store's two display options exclude each other: ticking one unticks the other.
+    <Fact>
+    Public Sub TheStoresTwoDisplayOptions_ExcludeEachOther()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            form.VisibleCheckBox.Checked = True
+            form.EnabledCheckBox2.Checked = True
+            Assert.False(form.VisibleCheckBox.Checked)
+
+            form.VisibleCheckBox.Checked = True
+            Assert.False(form.EnabledCheckBox2.Checked)
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
@@ -149,6 +183,36 @@ Public Class DriverManagementTests
             Assert.Equal(0, form.ResultsGrid.RowCount)
             Assert.True(form.GetDetailPanel.Enabled)
             Assert.True(form.FilterPanel.Enabled)
+        End Using
+    End Sub
+
+    ' The delete button takes back a driver's termination: for a driver not terminated it is
+    ' refused with its message and nothing is deleted.
+    <Fact>
+    Public Sub DeletingADriverNotTerminated_IsRefusedWithTheTerminationMessage()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            run.Messages.Clear()
+
+            form.Btn_기사삭제.PerformClick()
+
+            Assert.Contains(run.Messages, Function(m) m.StartsWith("계약해지 번복은 기사가 계약해지 상태일때만 가능합니다."))
+            Assert.True(form.Visible)
+        End Using
+    End Sub
+
+    ' The search keyword box drops the angle brackets as they are typed.
+    <Fact>
+    Public Sub TheKeywordBox_DropsAngleBrackets()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.KeywordTextBox.Text = "<b>김기사</b>"
+
+            ScreenRun.Raise(form.KeywordTextBox, "OnKeyUp", New KeyEventArgs(Keys.B))
+
+            Assert.Equal("b김기사/b", form.KeywordTextBox.Text)
         End Using
     End Sub
 End Class
@@ -229,6 +293,36 @@ Public Class OrderEntryTests
             Assert.False(form.includeTaxCheckBox.Checked)
         End Using
     End Sub
+
+    ' "Search again" starts the destination search over once a store is chosen: the search text
+    ' is emptied and opened, the suggestion list hidden and the chosen point dropped. With no
+    ' store button chosen it only locks the district choice. (The tabs open on a click in the
+    ' store list, as here; the list itself is read by hidden SQL.)
+    <Fact>
+    Public Sub SearchAgain_ClearsTheSearchOnceAStoreIsChosen()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(form)
+            form.GetMainTabControl.Enabled = True
+            AppGlobals.GlobalState.현재대리점선택버턴값 = 0
+            form.GetDealerComboBox.Enabled = True
+            form.GetNoteTextBox.Text = "역삼"
+            form.btn다시검색.PerformClick()
+            Assert.False(form.GetDealerComboBox.Enabled)
+            Assert.Equal("역삼", form.GetNoteTextBox.Text)
+
+            AppGlobals.GlobalState.현재대리점선택버턴값 = 1
+            AppGlobals.GlobalState.선택된위도 = 37
+            form.GetNoteTextBox.Enabled = False
+            form.GetSuggestionList.Visible = True
+            form.btn다시검색.PerformClick()
+
+            Assert.Equal("", form.GetNoteTextBox.Text)
+            Assert.True(form.GetNoteTextBox.Enabled)
+            Assert.False(form.GetSuggestionList.Visible)
+            Assert.Equal(0, AppGlobals.GlobalState.선택된위도)
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
@@ -249,6 +343,25 @@ Public Class OrderLocationChangeTests
             Assert.Equal(0, form.cmb_세부설정확인.SelectedIndex)
             Assert.False(form.txt_출발주소.Enabled)
             Assert.True(form.ActiveCheckBox.Enabled)
+        End Using
+    End Sub
+
+    ' The number pad types its digits into the area search and the back key takes the last off.
+    <Fact>
+    Public Sub NumberPad_TypesDigitsIntoTheAreaSearch_AndBackKeyRemovesTheLast()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.SkipForDay = True
+            Dim form = My.Forms.frm_대리점_상점_주문위치변경_2016통합
+            run.Open(form)
+            form.txt_guyek_search.Text = ""
+
+            form._num1Button.PerformClick()
+            form._num0Button.PerformClick()
+            form._num9Button.PerformClick()
+            Assert.Equal("109", form.txt_guyek_search.Text)
+
+            form._numBkButton.PerformClick()
+            Assert.Equal("10", form.txt_guyek_search.Text)
         End Using
     End Sub
 End Class
@@ -330,6 +443,65 @@ Public Class QuickErrandTests
             ScreenRun.Raise(form.CommissionInput, "OnKeyUp", New KeyEventArgs(Keys.D0))
 
             Assert.Equal("4,500", form.StatusLabel2.Text)
+        End Using
+    End Sub
+
+    ' Saving a new customer: refused without phone and address, refused when the store's customer
+    ' list already holds the mobile number, else the customer is written as a quick-errand
+    ' customer (kind 2) of the login's store and the screen says so.
+    <Fact>
+    Public Sub SavingANewCustomer_WritesTheCustomerOfTheStore()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            db.ExecuteSQL("drop table if exists " & ScreenRun.LoginStore)
+            db.ExecuteSQL("delete from 거래처G")
+            db.ExecuteSQL("delete from 고객관리")
+            db.ExecuteSQL("insert into 고객관리 (고객관리번호, 고객전화, 출발지_지점명) values (1, '01055556666', '" & ScreenRun.LoginStore & "')")
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            form.InputTextBox.Text = "한빛상사"
+            form.get_DetailTextBox.Text = "서울 중구 을지로 1"
+            run.Messages.Clear()
+
+            form.CustomerInfoSaveButton.PerformClick()
+            Assert.Equal({"필수내용이 없음 ㅠㅡ"}, run.Messages)
+
+            form.get_ContactTextBox.Text = "0212345678"
+            form.GetInputTextBox01.Text = "01055556666"
+            form.CustomerInfoSaveButton.PerformClick()
+            Assert.StartsWith("우측 고객명단에 존재합니다 !!", run.Messages.Last())
+            Assert.Equal("0", CStr(db.GetOneValue("select count(*) from 거래처G")))
+
+            form.GetInputTextBox01.Text = "01077778888"
+            form.CustomerInfoSaveButton.PerformClick()
+
+            Assert.Contains("고객명단 추가완료 !!", run.Messages)
+            Assert.Equal("0212345678", CStr(db.GetOneValue("select 호출명칭 from 거래처G where 회원사명 = N'한빛상사' and 자료구분0_상점1_고객2 = 2 and 고객사내코드 = '" & ScreenRun.LoginStore & "'")))
+        End Using
+    End Sub
+
+    ' The cargo, dispatch, trip-kind and confirmation choices each light only the button chosen
+    ' in their group.
+    <Fact>
+    Public Sub ChoosingAnOption_LightsOnlyThatButtonOfItsGroup()
+        Using run As New ScreenRun
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+
+            form.QuickErrandButton03.PerformClick()
+            form.QuickErrandButton11.PerformClick()
+            form.QuickErrandButton10.PerformClick()
+            form.QuickErrandButton09.PerformClick()
+            form.QuickErrandButton08.PerformClick()
+
+            Assert.Equal(Drawing.Color.Yellow, form.QuickErrandButton11.BackColor)
+            Assert.Equal(Drawing.Color.White, form.QuickErrandButton03.BackColor)
+            Assert.Equal(Drawing.Color.Yellow, form.QuickErrandButton10.BackColor)
+            Assert.Equal(Drawing.Color.White, form.QuickErrandButton14.BackColor)
+            Assert.Equal(Drawing.Color.Yellow, form.QuickErrandButton09.BackColor)
+            Assert.Equal(Drawing.Color.White, form.QuickErrandButton13.BackColor)
+            Assert.Equal(Drawing.Color.Yellow, form.QuickErrandButton08.BackColor)
+            Assert.Equal(Drawing.Color.White, form.QuickErrandButton12.BackColor)
         End Using
     End Sub
 End Class

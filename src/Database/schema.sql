@@ -712,3 +712,44 @@ CREATE TABLE 거래처 (
     거래처명 nvarchar(100) NULL,
     상위거래처 nvarchar(100) NULL
 );
+
+-- frm_41_퀵심부름_2023: the quick-errand customers (자료구분0_상점1_고객2 = 2) that the customer
+-- save adds, their address book, and the store's customer list that the save first looks in.
+CREATE TABLE 거래처G (
+    REC int IDENTITY(1,1) NOT NULL,
+    회원사명 nvarchar(100) NULL,
+    호출명칭 nvarchar(100) NULL,
+    전화번호 nvarchar(50) NULL,
+    고객주소 nvarchar(200) NULL,
+    자료구분0_상점1_고객2 int NULL,
+    업종SEQ int NULL,
+    야간할증 int NULL,
+    부가세 int NULL,
+    수정일자 nvarchar(30) NULL,
+    고객사내코드 nvarchar(50) NULL,
+    GPS_경도 nvarchar(30) NULL,
+    GPS_위도 nvarchar(30) NULL,
+    입력자 nvarchar(50) NULL,
+    활성화_여부 nvarchar(10) NULL,
+    그룹명 nvarchar(100) NULL,
+    사무실팩스번호 nvarchar(50) NULL,
+    지점명칭 nvarchar(100) NULL,
+    전화번호메모 nvarchar(200) NULL,
+    지번주소 nvarchar(200) NULL,
+    입력일자 nvarchar(50) NULL
+);
+CREATE TABLE 거래처G_주소록 (
+    회원사명 nvarchar(100) NULL,
+    전화번호 nvarchar(50) NULL,
+    고객주소 nvarchar(200) NULL,
+    상세주소 nvarchar(200) NULL,
+    고객사내코드 nvarchar(50) NULL,
+    거래처REC nvarchar(20) NULL,
+    입력자 nvarchar(50) NULL,
+    비고 nvarchar(200) NULL
+);
+CREATE TABLE 고객관리 (
+    고객관리번호 int NULL,
+    고객전화 nvarchar(50) NULL,
+    출발지_지점명 nvarchar(100) NULL
+);
