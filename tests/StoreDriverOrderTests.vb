@@ -202,6 +202,30 @@ Public Class DriverManagementTests
         End Using
     End Sub
 
+    ' Ticking "all drivers' calls" and answering yes turns the office's calls to the phone: the
+    ' login driver's all-call reception is written as 핸드폰콜 and the setting kept.
+    <Fact>
+    Public Sub TickingAllDriversCalls_TurnsTheOfficeCallsToThePhone()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            db.ExecuteSQL("delete from dgt기사")
+            db.ExecuteSQL("insert into dgt기사 (기사명, 전체콜수신) values ('" & ScreenRun.LoginStore & "', N'전화수신')")
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.chk_기사_전체기사콜보기.Checked = False
+            run.Messages.Clear()
+            run.Answer = DialogResult.Yes
+
+            ScreenRun.Raise(form.chk_기사_전체기사콜보기, "OnClick", EventArgs.Empty)
+
+            Assert.Equal("사무실콜을 핸드폰으로 돌리시겠습니까?", run.Messages.First())
+            Assert.True(form.chk_기사_전체기사콜보기.Checked)
+            Assert.Equal(1, AppGlobals.GlobalState.FSharedrate)
+            Assert.Equal("핸드폰콜", CStr(db.GetOneValue("select 전체콜수신 from dgt기사 where 기사명 = '" & ScreenRun.LoginStore & "'")))
+            db.ExecuteSQL("delete from dgt기사")
+        End Using
+    End Sub
+
     ' The search keyword box drops the angle brackets as they are typed.
     <Fact>
     Public Sub TheKeywordBox_DropsAngleBrackets()

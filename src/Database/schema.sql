@@ -753,3 +753,15 @@ CREATE TABLE 고객관리 (
     고객전화 nvarchar(50) NULL,
     출발지_지점명 nvarchar(100) NULL
 );
+
+-- frm_0_0_기사관리_2025_01: the drivers' call settings (all-call reception, prepaid auto charge)
+-- and the counts that the item read lists.
+CREATE TABLE dgt기사 (
+    기사명 nvarchar(50) NULL,
+    배달수 int NULL,
+    완료수 int NULL,
+    블랙기사 nvarchar(10) NULL,
+    전체콜수신 nvarchar(20) NULL,
+    수신연락처 nvarchar(50) NULL,
+    선불배달기사자동충전 nvarchar(20) NULL
+);

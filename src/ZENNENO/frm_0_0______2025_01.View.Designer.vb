@@ -41,7 +41,12 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend WithEvents BirthDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents CheckBox12 As System.Windows.Forms.CheckBox
-    Friend WithEvents 체크전화수신 As System.Windows.Forms.CheckBox
+    ' The all-drivers' call box: its Click handler reads and sets it under this name.
+    Friend ReadOnly Property 체크전화수신 As System.Windows.Forms.CheckBox
+        Get
+            Return chk_기사_전체기사콜보기
+        End Get
+    End Property
     Friend WithEvents CategoryComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ListPanel As System.Windows.Forms.Panel
     Friend WithEvents NameTextBox2 As System.Windows.Forms.TextBox
@@ -872,7 +877,6 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.BirthDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.CheckBox12 = New System.Windows.Forms.CheckBox()
-        Me.체크전화수신 = New System.Windows.Forms.CheckBox()
         Me.CategoryComboBox = New System.Windows.Forms.ComboBox()
         Me.ListPanel = New System.Windows.Forms.Panel()
         Me.NameTextBox2 = New System.Windows.Forms.TextBox()
@@ -1747,11 +1751,6 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.CheckBox12.Location = New System.Drawing.Point(578, 736)
         Me.CheckBox12.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CheckBox12)
-        Me.체크전화수신.Name = "체크전화수신"
-        Me.체크전화수신.Text = "체크전화수신"
-        Me.체크전화수신.Location = New System.Drawing.Point(768, 736)
-        Me.체크전화수신.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.체크전화수신)
         Me.CategoryComboBox.Name = "CategoryComboBox"
         Me.CategoryComboBox.Location = New System.Drawing.Point(958, 736)
         Me.CategoryComboBox.Size = New System.Drawing.Size(182, 24)
