@@ -318,6 +318,27 @@ Public Class OrderEntryTests
         End Using
     End Sub
 
+    ' Closing the order screen only hides it for the next order: the instance stays, and the
+    ' search text, tax/discount choices and typed destination are cleared.
+    <Fact>
+    Public Sub ClosingTheOrderScreen_HidesItAndClearsTheOrderInputs()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(form)
+            form.GetSearchBox.Text = "역삼동"
+            form.GetNoteTextBox.Text = "테헤란로"
+            form.includeTaxCheckBox.Checked = True
+
+            form.Close()
+
+            Assert.False(form.IsDisposed)
+            Assert.False(form.Visible)
+            Assert.Equal("", form.GetSearchBox.Text)
+            Assert.Equal("", form.GetNoteTextBox.Text)
+            Assert.False(form.includeTaxCheckBox.Checked)
+        End Using
+    End Sub
+
     ' "Search again" starts the destination search over once a store is chosen: the search text
     ' is emptied and opened, the suggestion list hidden and the chosen point dropped. With no
     ' store button chosen it only locks the district choice. (The tabs open on a click in the
