@@ -475,6 +475,31 @@ Public Class QuickErrandTests
         End Using
     End Sub
 
+    ' "New input" clears the errand being entered: pickup and drop-off, the customer's mobile,
+    ' the charge total and the cargo choice.
+    <Fact>
+    Public Sub NewInput_ClearsTheErrandBeingEntered()
+        Using run As New ScreenRun
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            form.GetPhoneBox.Text = "출발상점"
+            form.GetAddressBox.Text = "서울 강남구 역삼동 1"
+            form.GetCommentBox.Text = "도착고객"
+            form.GetInputTextBox01.Text = "01012345678"
+            form.StatusLabel2.Text = "4,500"
+            form.QuickErrandButton03.PerformClick()
+
+            form.NewInputButton.PerformClick()
+
+            Assert.Equal("", form.GetPhoneBox.Text)
+            Assert.Equal("", form.GetAddressBox.Text)
+            Assert.Equal("", form.GetCommentBox.Text)
+            Assert.Equal("", form.GetInputTextBox01.Text)
+            Assert.Equal("", form.StatusLabel2.Text)
+            Assert.Equal(Drawing.Color.White, form.QuickErrandButton03.BackColor)
+        End Using
+    End Sub
+
     ' Typing a charge adds the distance, waiting and other surcharges into the shown total.
     <Fact>
     Public Sub TypingACharge_ShowsTheSumOfTheSurcharges()
