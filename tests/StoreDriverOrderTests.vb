@@ -151,6 +151,27 @@ Public Class StoreManagementTests
         End Using
     End Sub
 
+    ' Ticking the Kakao link opens the link code input and ranks the link first; unticking
+    ' closes and empties it.
+    <Fact>
+    Public Sub TheKakaoLinkBox_OpensAndClosesTheLinkCodeInput()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            form.CHK_카카오연동코드.Checked = False
+
+            form.CHK_카카오연동코드.Checked = True
+            Assert.True(form.GetQuantityTextBox.Visible)
+            Assert.Equal(1, AppGlobals.GlobalState.카카오연동순위)
+
+            form.GetQuantityTextBox.Text = "K123"
+            form.CHK_카카오연동코드.Checked = False
+            Assert.False(form.GetQuantityTextBox.Visible)
+            Assert.Equal("", form.GetQuantityTextBox.Text)
+            Assert.Equal(0, AppGlobals.GlobalState.카카오연동순위)
+        End Using
+    End Sub
+
     ' The store's two display options exclude each other: ticking one unticks the other.
     <Fact>
     Public Sub TheStoresTwoDisplayOptions_ExcludeEachOther()

@@ -49,7 +49,6 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents FilterCombo As System.Windows.Forms.ComboBox
     Friend WithEvents RegionComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents PriceInput As NumberInputControl.NumberInput
-    Friend WithEvents ActiveCheckBox4 As System.Windows.Forms.CheckBox
     Friend WithEvents StatusLabel4 As System.Windows.Forms.Label
     Friend WithEvents SixthTextBox As System.Windows.Forms.TextBox
     Friend WithEvents BarcodeBox4 As System.Windows.Forms.MaskedTextBox
@@ -425,7 +424,7 @@ Partial Class frm_0_0_상점관리A
         Return PriceInput
     End Function
     Friend Function GetActiveCheckBox4() As System.Windows.Forms.CheckBox
-        Return ActiveCheckBox4
+        Return CHK_카카오연동코드
     End Function
     Friend Function GetStatusLabel4() As System.Windows.Forms.Label
         Return StatusLabel4
@@ -895,7 +894,6 @@ Partial Class frm_0_0_상점관리A
         Me.FilterCombo = New System.Windows.Forms.ComboBox()
         Me.RegionComboBox = New System.Windows.Forms.ComboBox()
         Me.PriceInput = New NumberInputControl.NumberInput()
-        Me.ActiveCheckBox4 = New System.Windows.Forms.CheckBox()
         Me.StatusLabel4 = New System.Windows.Forms.Label()
         Me.SixthTextBox = New System.Windows.Forms.TextBox()
         Me.BarcodeBox4 = New System.Windows.Forms.MaskedTextBox()
@@ -1648,11 +1646,6 @@ Partial Class frm_0_0_상점관리A
         Me.PriceInput.Location = New System.Drawing.Point(768, 624)
         Me.PriceInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.PriceInput)
-        Me.ActiveCheckBox4.Name = "ActiveCheckBox4"
-        Me.ActiveCheckBox4.Text = "ActiveCheckBox4"
-        Me.ActiveCheckBox4.Location = New System.Drawing.Point(958, 624)
-        Me.ActiveCheckBox4.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.ActiveCheckBox4)
         Me.StatusLabel4.Name = "StatusLabel4"
         Me.StatusLabel4.Text = "StatusLabel4"
         Me.StatusLabel4.Location = New System.Drawing.Point(8, 652)
