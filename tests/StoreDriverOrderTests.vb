@@ -247,6 +247,46 @@ Public Class DriverManagementTests
         End Using
     End Sub
 
+    ' Saving the agency's point balance to keep, after the yes, writes it to the login's settings
+    ' row.
+    <Fact>
+    Public Sub SavingThePointBalanceToKeep_WritesItToTheLoginsSettings()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            db.ExecuteSQL("delete from 법인이_직원에게_합당한_권한리스트관리")
+            db.ExecuteSQL("insert into 법인이_직원에게_합당한_권한리스트관리 (법인코드, 사원코드, L_대리점포인트유지잔액) values ('', '" & ScreenRun.LoginStore & "', 0)")
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            run.Answer = DialogResult.Yes
+            form.GetWageInput.Text = "50,000"
+
+            form.btn_대리점포인트유지잔액_저장.PerformClick()
+
+            Assert.Equal("50000", CStr(db.GetOneValue("select L_대리점포인트유지잔액 from 법인이_직원에게_합당한_권한리스트관리 where 사원코드 = '" & ScreenRun.LoginStore & "'")))
+        End Using
+    End Sub
+
+    ' Ticking "calls in order of time left" and answering yes keeps the order on and writes it to
+    ' the login's settings row.
+    <Fact>
+    Public Sub TickingCallsByTimeLeft_KeepsTheOrderAndWritesIt()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            db.ExecuteSQL("delete from 법인이_직원에게_합당한_권한리스트관리")
+            db.ExecuteSQL("insert into 법인이_직원에게_합당한_권한리스트관리 (법인코드, 사원코드, I_배달기사_콜_남은시간순서로만보기) values ('', '" & ScreenRun.LoginStore & "', 0)")
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.CHK_콜남은시간순서로보기.Checked = False
+            run.Answer = DialogResult.Yes
+
+            ScreenRun.Raise(form.CHK_콜남은시간순서로보기, "OnClick", EventArgs.Empty)
+
+            Assert.True(form.CHK_콜남은시간순서로보기.Checked)
+            Assert.Equal(1, AppGlobals.GlobalState.remainingTimeSort)
+            Assert.Equal("1", CStr(db.GetOneValue("select I_배달기사_콜_남은시간순서로만보기 from 법인이_직원에게_합당한_권한리스트관리 where 사원코드 = '" & ScreenRun.LoginStore & "'")))
+        End Using
+    End Sub
+
     ' The search keyword box drops the angle brackets as they are typed.
     <Fact>
     Public Sub TheKeywordBox_DropsAngleBrackets()

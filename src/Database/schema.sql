@@ -765,3 +765,13 @@ CREATE TABLE dgt기사 (
     수신연락처 nvarchar(50) NULL,
     선불배달기사자동충전 nvarchar(20) NULL
 );
+
+-- frm_0_0_기사관리_2025_01: the settings kept per company and employee (the login): the agency's
+-- point balance to keep and the call list in order of time left.
+CREATE TABLE 법인이_직원에게_합당한_권한리스트관리 (
+    법인코드 nvarchar(50) NULL,
+    사원코드 nvarchar(50) NULL,
+    기본_최고_관리자 nvarchar(50) NULL,
+    L_대리점포인트유지잔액 bigint NULL,
+    I_배달기사_콜_남은시간순서로만보기 int NULL
+);

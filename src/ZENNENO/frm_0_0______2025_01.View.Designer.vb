@@ -2329,7 +2329,7 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.SearchHintBox = Me.B_txt_기사_일차감
         Me.SortComboBox = Me.B_cmb_기사_배달대행차감유형
         Me.SortLabel = Me.B08_목적지변경
-        Me.ActiveCheckBox2 = Me.B_CHK_기사_목적지_변경허용
+        Me.ActiveCheckBox2 = Me.CHK_콜남은시간순서로보기
         Me.RetiredCheckBox = Me.B_CHK_기사원천징수사용여부
         Me.LicenseCheckBox = Me.CHK_POS연동대기보기
         Me.InsuredCheckBox = Me.CHK_완료콜안보이기
