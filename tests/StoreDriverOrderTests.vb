@@ -561,6 +561,31 @@ Public Class QuickErrandTests
         End Using
     End Sub
 
+    ' Enter in the pickup phone box checks the number's length: a short number is warned about
+    ' once and cleared on the second Enter; a full number passes without a word.
+    <Fact>
+    Public Sub EnterInThePickupPhone_WarnsOfAShortNumberThenClearsIt()
+        Using run As New ScreenRun
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            run.Messages.Clear()
+            Dim enter As New KeyPressEventArgs(ChrW(Keys.Enter))
+
+            form.NoteInput.Text = "02-123-456"
+            ScreenRun.Raise(form.NoteInput, "OnKeyPress", enter)
+            Assert.Equal({"연락처[전화번호] 글자수 확인"}, run.Messages)
+            Assert.Equal("02-123-456", form.NoteInput.Text)
+
+            ScreenRun.Raise(form.NoteInput, "OnKeyPress", enter)
+            Assert.Equal("", form.NoteInput.Text)
+
+            form.NoteInput.Text = "02-1234-5678"
+            ScreenRun.Raise(form.NoteInput, "OnKeyPress", enter)
+            Assert.Single(run.Messages)
+            Assert.Equal("02-1234-5678", form.NoteInput.Text)
+        End Using
+    End Sub
+
     ' Typing a charge adds the distance, waiting and other surcharges into the shown total.
     <Fact>
     Public Sub TypingACharge_ShowsTheSumOfTheSurcharges()
