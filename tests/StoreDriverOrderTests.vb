@@ -400,6 +400,25 @@ Public Class OrderEntryTests
         End Using
     End Sub
 
+    ' Picking a destination in the area list hands its name to the destination boxes (locking
+    ' the typed one) and its amount on.
+    <Fact>
+    Public Sub PickingADestinationInTheAreaList_HandsItsNameAndAmountOn()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(form)
+            form.OrderGrid2.Rows.Clear()
+            form.OrderGrid2.Rows.Add("역삼동 테헤란로", "3000", "3500")
+
+            GetType(DataGridView).GetMethod("OnCellMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.OrderGrid2, {New DataGridViewCellMouseEventArgs(0, 0, 2, 2, New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))})
+
+            Assert.Equal("역삼동 테헤란로", form.GetCustomerCodeBox.Text)
+            Assert.Equal("역삼동 테헤란로", form.GetNoteTextBox.Text)
+            Assert.False(form.GetNoteTextBox.Enabled)
+            Assert.Equal(3500, AppGlobals.GlobalState.SelectedRowAmount)
+        End Using
+    End Sub
+
     ' "Search again" starts the destination search over once a store is chosen: the search text
     ' is emptied and opened, the suggestion list hidden and the chosen point dropped. With no
     ' store button chosen it only locks the district choice. (The tabs open on a click in the
