@@ -471,6 +471,26 @@ Public Class OrderLocationChangeTests
         End Using
     End Sub
 
+    ' Picking a store in the store list fills the store's address and ID boxes from the row and
+    ' locks the ID.
+    <Fact>
+    Public Sub PickingAStoreInTheList_FillsItsAddressAndLocksItsId()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.SkipForDay = True
+            Dim form = My.Forms.frm_대리점_상점_주문위치변경_2016통합
+            run.Open(form)
+            form.dgv_상점List.Rows.Clear()
+            form.dgv_상점List.Rows.Add("서울 강남구 역삼동 1", "7", "S001", "", "")
+            form.tbID.Enabled = True
+
+            GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.dgv_상점List, {New DataGridViewCellMouseEventArgs(0, 0, 2, 2, New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))})
+
+            Assert.Equal("서울 강남구 역삼동 1", form.tb상점주소.Text)
+            Assert.Equal("서울 강남구 역삼동 1", form.tbID.Text)
+            Assert.False(form.tbID.Enabled)
+        End Using
+    End Sub
+
     ' The number pad types its digits into the area search and the back key takes the last off.
     <Fact>
     Public Sub NumberPad_TypesDigitsIntoTheAreaSearch_AndBackKeyRemovesTheLast()
