@@ -287,6 +287,26 @@ Public Class DriverManagementTests
         End Using
     End Sub
 
+    ' "Select all" ticks and selects every listed driver and locks the single-driver inputs for a
+    ' batch change; a second click clears them and opens the inputs again.
+    <Fact>
+    Public Sub SelectAllDrivers_TicksEveryRowAndLocksTheDetailInputs()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.ResultsGrid.Rows.Add(False)
+            form.ResultsGrid.Rows.Add(False)
+
+            form.btn_기사_기사전체선택.PerformClick()
+            Assert.Equal(2, form.ResultsGrid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow AndAlso CBool(r.Cells(0).Value) AndAlso r.Selected))
+            Assert.False(form.GetDetailPanel.Enabled)
+
+            form.btn_기사_기사전체선택.PerformClick()
+            Assert.All(form.ResultsGrid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow), Sub(r) Assert.False(CBool(r.Cells(0).Value)))
+            Assert.True(form.GetDetailPanel.Enabled)
+        End Using
+    End Sub
+
     ' The search keyword box drops the angle brackets as they are typed.
     <Fact>
     Public Sub TheKeywordBox_DropsAngleBrackets()
