@@ -172,6 +172,33 @@ Public Class StoreManagementTests
         End Using
     End Sub
 
+    ' "Select all" ticks and selects every listed store and locks the single-store inputs for a
+    ' batch change; a second click clears them and opens the inputs again. (The list's columns
+    ' come from hidden SQL; one check column stands in for them.)
+    <Fact>
+    Public Sub SelectAllStores_TicksEveryRowAndLocksTheSingleStoreInputs()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            Dim grid = form.GetProductGrid
+            If grid.ColumnCount = 0 Then grid.Columns.Add("선택", "선택")
+            grid.Rows.Add(False)
+            grid.Rows.Add(False)
+            ' The load clears the selection over the filled list, as "new" does.
+            ScreenRun.Raise(form.Btn_상점신규, "OnClick", EventArgs.Empty)
+            form.NameBox.Text = "한빛상점"
+
+            ScreenRun.Raise(form.btn_상점_상점전체선택, "OnClick", EventArgs.Empty)
+            Assert.Equal(2, grid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow AndAlso CBool(r.Cells(0).Value) AndAlso r.Selected))
+            Assert.False(form.FooterPanel.Enabled)
+            Assert.Equal("", form.NameBox.Text)
+
+            ScreenRun.Raise(form.btn_상점_상점전체선택, "OnClick", EventArgs.Empty)
+            Assert.Equal(0, grid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow AndAlso CBool(r.Cells(0).Value)))
+            Assert.True(form.FooterPanel.Enabled)
+        End Using
+    End Sub
+
     ' The store's two display options exclude each other: ticking one unticks the other.
     <Fact>
     Public Sub TheStoresTwoDisplayOptions_ExcludeEachOther()
