@@ -472,10 +472,10 @@ Partial Public Class frm_4_대리점주문_201803_통합
     ''' exception. SuppressUnmanagedCodeSecurity makes the runtime skip its per-call permission
     ''' check on callers.
     ''' </summary>
-    <DllImport("urlmon.dll", EntryPoint:="CoInternetSetFeatureEnabled", ExactSpelling:=True)>
+    <DllImport("urlmon.dll", ExactSpelling:=True)>
     <System.Security.SecurityCritical>
     <System.Security.SuppressUnmanagedCodeSecurity>
-    Private Shared Function UrlMonSetFeatureEnabled(ByVal featureEntry As Integer, ByVal dwFlags As Integer, ByVal fEnable As Boolean) As Integer
+    Public Shared Function CoInternetSetFeatureEnabled(ByVal featureEntry As Integer, ByVal dwFlags As Integer, ByVal fEnable As Boolean) As Integer
     End Function
 
     ''' <summary>

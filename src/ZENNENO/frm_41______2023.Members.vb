@@ -3,17 +3,6 @@
 Namespace ZENNENO
 Partial Public Class frm_41_퀵심부름_2023
 
-    ''' <summary>Turns a browser feature on or off where the system browser library is present; elsewhere it reports failure (E_FAIL).</summary>
-    Public Shared Function CoInternetSetFeatureEnabled(ByVal featureEntry As Integer, ByVal flags As Integer, ByVal enable As Boolean) As Integer
-        Try
-            Return UrlMonSetFeatureEnabled(featureEntry, flags, enable)
-        Catch ex As DllNotFoundException
-            Return &H80004005
-        Catch ex As EntryPointNotFoundException
-            Return &H80004005
-        End Try
-    End Function
-
     Friend Function get_OrderGrid() As DataGridView
         Return OrderGrid
     End Function

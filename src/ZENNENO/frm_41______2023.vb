@@ -322,10 +322,10 @@ Partial Class frm_41_퀵심부름_2023
     ''' address of two Int32 values laid out like a Win32 POINT and can both read and overwrite
     ''' them. Only messages whose lParam is a POINT pointer match that signature.
     ''' </summary>
-    <DllImport("urlmon.dll", EntryPoint:="CoInternetSetFeatureEnabled", ExactSpelling:=True)>
+    <DllImport("urlmon.dll", ExactSpelling:=True)>
     <System.Security.SuppressUnmanagedCodeSecurity>
     <System.Security.SecurityCritical>
-    Private Shared Function UrlMonSetFeatureEnabled(featureEntry As Int32, dwFlags As Int32, fEnable As Boolean) As Int32
+    Public Shared Function CoInternetSetFeatureEnabled(featureEntry As Int32, dwFlags As Int32, fEnable As Boolean) As Int32
     End Function
 
     ' Windows 메시지 전달을 위한 함수 선언

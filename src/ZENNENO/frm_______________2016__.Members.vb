@@ -420,18 +420,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         End Get
     End Property
 
-    Private Declare Function UrlMonSetFeatureEnabled Lib "urlmon.dll" Alias "CoInternetSetFeatureEnabled" (ByVal featureEntry As Integer, ByVal flags As Integer, ByVal enable As Boolean) As Integer
-
-    ''' <summary>Turns a browser feature on or off where the system browser library is present; elsewhere it reports failure (E_FAIL).</summary>
-    Private Shared Function CoInternetSetFeatureEnabled(ByVal featureEntry As Integer, ByVal flags As Integer, ByVal enable As Boolean) As Integer
-        Try
-            Return UrlMonSetFeatureEnabled(featureEntry, flags, enable)
-        Catch ex As DllNotFoundException
-            Return &H80004005
-        Catch ex As EntryPointNotFoundException
-            Return &H80004005
-        End Try
-    End Function
+    Private Declare Function CoInternetSetFeatureEnabled Lib "urlmon.dll" (ByVal featureEntry As Integer, ByVal flags As Integer, ByVal enable As Boolean) As Integer
 
     ''' <summary>Orders the filtered place rows by their distance column (6), nearest first.</summary>
     Private Sub 현위치에서_가장가까운거리를_재계산_Sort()
