@@ -316,7 +316,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     End Sub
 
 
-    Private Sub OnAddRateButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnAddRateButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles ResetButton.Click
         Dim etc As Int32
         Dim 길이 As Int32
         Dim 단위문자 As String

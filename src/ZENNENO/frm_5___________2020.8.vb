@@ -25,7 +25,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     End Sub
 
 
-    Private Sub SaveFeeSettings(sender As Object, e As EventArgs)
+    Private Sub SaveFeeSettings(sender As Object, e As EventArgs) Handles btnSave_Distance.Click
 
         Dim sSql As String
         Dim iSelectIndex As Integer
@@ -362,7 +362,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     End Sub
 
 
-    Private Sub ClearSearchClick(sender As Object, e As EventArgs)
+    Private Sub ClearSearchClick(sender As Object, e As EventArgs) Handles btnInsert_Empty.Click
         get_SearchBox.Text = ""
         _lastAreaName = ""
         전체읽기()
@@ -389,7 +389,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         선택된갯수만큼_상점명복사하기()
     End Sub
 
-    Private Sub ResetFeesClick(sender As Object, e As EventArgs)
+    Private Sub ResetFeesClick(sender As Object, e As EventArgs) Handles ApplyButton.Click
 
 
         구간별요금_기룍하기()

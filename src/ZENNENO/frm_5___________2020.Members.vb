@@ -20,7 +20,8 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     Private ReadOnly dgv_DanGol_Region As New DataGridView
     Private ReadOnly dgv_SangPoList_DetailRegion As New DataGridView
     Private ReadOnly dgv As New DataGridView
-    Private ReadOnly dgvCopy As New DataGridView
+    ' 기본내용읽기 empties the copy to no rows, so it keeps no new-row line.
+    Private ReadOnly dgvCopy As New DataGridView With {.AllowUserToAddRows = False}
     Private ReadOnly tab_상점_배달가능동_List As New DataGridView
     Private ReadOnly BBB_distance_DataGridView1 As New DataGridView
     Private ReadOnly DataGridView_show_for_used_reageon_20160911 As New DataGridView
@@ -54,8 +55,8 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     End Function
 
     ' RateGrid and SearchBox hold no WithEvents (their getters' names are taken by other members), so
-    ' their handlers are added here once the view exists.
-    Private Sub WireViewHandlers(sender As Object, e As EventArgs) Handles MyBase.Load
+    ' their handlers are added here once the view exists, as WithEvents would add them (New calls it).
+    Private Sub WireViewHandlers()
         AddHandler RateGrid.CellMouseDown, AddressOf OnGridCellMouseDown
         AddHandler RateGrid.CellMouseDown, AddressOf OnGridCellMouseDownStartTimer
         AddHandler RateGrid.SelectionChanged, AddressOf HighlightSelectedRows

@@ -279,6 +279,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        WireViewHandlers()
     End Sub
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
