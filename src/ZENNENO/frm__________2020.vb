@@ -65,7 +65,7 @@ Public Class frm_카드_충전_올랫_2020
         End If
 
     End Sub
-    Private Sub CheckButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubmitButton.Click
         자료변수입력점검()
     End Sub
 
