@@ -97,7 +97,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
     ''' Writes the current flag to every row and then flips it. The field starts as False, so the
     ''' first click clears all ticks and the second ticks them all.
     ''' </summary>
-    Private Sub ToggleAllDongCheckboxes(sender As Object, e As EventArgs)
+    Private Sub ToggleAllDongCheckboxes(sender As Object, e As EventArgs) Handles NextButton.Click
         Dim i As Integer
         If Me.GetFeeGrid().RowCount <= 0 Then Exit Sub
         For i = 0 To Me.GetFeeGrid().RowCount - 1 Step 1
@@ -155,7 +155,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
     End Sub
 
-    Private Sub ClearDongSearchClick(sender As Object, e As EventArgs)
+    Private Sub ClearDongSearchClick(sender As Object, e As EventArgs) Handles CloseButton.Click
         Me.SearchBox().Text = ""
         _dealerFilter = ""
         동검색_내용복사하기()
@@ -169,7 +169,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
     End Sub
 
-    Private Sub ShopNameSearchKeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub ShopNameSearchKeyUp(sender As Object, e As KeyEventArgs) Handles SearchBox2.KeyUp
         If e.KeyCode = Keys.ProcessKey Then
             Exit Sub
         End If
@@ -238,13 +238,13 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
     End Sub
 
-    Private Sub ClearDeliveryAreaAndSearch(sender As Object, e As EventArgs)
+    Private Sub ClearDeliveryAreaAndSearch(sender As Object, e As EventArgs) Handles CancelButton2.Click
         Me.DeliveryAreaCombo().Text = ""
         _dealerSearchText = ""
         대리점_상점검색(2)
     End Sub
 
-    Private Sub ClearShopNameAndSearch(sender As Object, e As EventArgs)
+    Private Sub ClearShopNameAndSearch(sender As Object, e As EventArgs) Handles CheckSettingsButton.Click
         Me.GetSearchBox().Text = ""
         _shopNameSearchText = ""
         대리점_상점검색(1)

@@ -244,7 +244,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         MsgBox("해당 상점에 배달제한지역을 저장했습니다. 즉시 반영 됩니다.", MsgBoxStyle.Critical)
     End Sub
 
-    Private Sub OnConfirmSaveClick(sender As Object, e As EventArgs)
+    Private Sub OnConfirmSaveClick(sender As Object, e As EventArgs) Handles StoreApplyButton.Click
 
         ' Yes carries on with the save and the broadcast; any other answer returns without
         ' changing anything.

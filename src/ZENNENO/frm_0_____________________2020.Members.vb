@@ -86,8 +86,9 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         Return FeeGrid
     End Function
 
+    ' The store-name search is the box beside the 상호 label over the store list; SearchBox is the dong search.
     Private Function GetSearchBox() As System.Windows.Forms.TextBox
-        Return SearchBox
+        Return SearchBox2
     End Function
 
     Private Function GetDistanceGrid() As System.Windows.Forms.DataGridView
