@@ -37,19 +37,19 @@ Public Class NoDeliveryAndDelaySettingsTests
                               form.배달가능동_읽어오기()
                               form.대리점_상점읽기()
                           End Sub)
-            Assert.Equal(3, form.FeeGrid.RowCount)
+            Assert.Equal(3, form.StoreGrid.RowCount)
 
             form.NextButton.PerformClick()   ' the first click clears every tick
             form.NextButton.PerformClick()
-            Assert.All(form.FeeGrid.Rows.Cast(Of DataGridViewRow)(), Sub(row) Assert.Equal(True, row.Cells(0).Value))
+            Assert.All(form.StoreGrid.Rows.Cast(Of DataGridViewRow)(), Sub(row) Assert.Equal(True, row.Cells(0).Value))
             Assert.Equal("가동, 나동, 다동", form.NoteBox.Text)
 
             form.SearchBox.Text = "나"
             GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.SearchBox, New Object() {New KeyEventArgs(Keys.D)})
-            Assert.Equal(1, form.FeeGrid.RowCount)
+            Assert.Equal(1, form.StoreGrid.RowCount)
             form.CloseButton.PerformClick()
             Assert.Equal("", form.SearchBox.Text)
-            Assert.Equal({"가동", "나동", "다동"}, form.FeeGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(1).Value)).ToArray())
+            Assert.Equal({"가동", "나동", "다동"}, form.StoreGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(1).Value)).ToArray())
         Finally
             host.Dispose()
             form.Dispose()

@@ -111,7 +111,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         동_변경내용_적용하기()
     End Sub
 
-    Private Sub ToggleAllShopCheckboxes(sender As Object, e As EventArgs)
+    Private Sub ToggleAllShopCheckboxes(sender As Object, e As EventArgs) Handles SaveButton2.Click
         Dim i As Integer
         대리점_동검색_상점동명에_복사하기()
         If Me.GetExceptionGrid().RowCount <= 0 Then Exit Sub
@@ -125,7 +125,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         End If
     End Sub
 
-    Private Sub ToggleAllRegionCheckboxes(sender As Object, e As EventArgs)
+    Private Sub ToggleAllRegionCheckboxes(sender As Object, e As EventArgs) Handles DeleteButton.Click
         Dim i As Integer
         동검색_내용복사하기()
         If Me.DongSearchGrid().RowCount <= 0 Then Exit Sub

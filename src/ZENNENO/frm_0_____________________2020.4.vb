@@ -196,13 +196,13 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
     End Sub
 
-    Private Sub OnDealerSearchButtonClick(sender As Object, e As EventArgs) Handles ApplyButton.Click
+    Private Sub OnDealerSearchButtonClick(sender As Object, e As EventArgs)
 
         _dealerSearchText = DeliveryAreaCombo.Text
         대리점_상점검색(2)
     End Sub
 
-    Private Sub OnFilterResetClick(sender As Object, e As EventArgs)
+    Private Sub OnFilterResetClick(sender As Object, e As EventArgs) Handles ApplyButton.Click
         ValueTextBox.Text = ""
         _gpsDisplayFilter = ""
         동검색_내용복사하기()

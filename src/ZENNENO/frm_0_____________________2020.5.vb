@@ -71,12 +71,12 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
     ''' Leaves _isSurchargeDirty untouched, so the next toggle flips from the flag, not from the
     ''' width shown.
     ''' </summary>
-    Private Sub OnNarrowLayoutClick(sender As Object, e As EventArgs)
+    Private Sub OnNarrowLayoutClick(sender As Object, e As EventArgs) Handles ResetButton2.Click
         frm_0_0대리점관리자용.SubFormPanel.Width = 528
         ChartPanel.Width = 528
     End Sub
 
-    Private Sub OnWidthToggleClick(sender As Object, e As EventArgs)
+    Private Sub OnWidthToggleClick(sender As Object, e As EventArgs) Handles CloseFormButton.Click
         If _isSurchargeDirty Then
             _isSurchargeDirty = False
         Else
@@ -103,7 +103,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         If GlobalState.bln_CheckAll Then frm_0_0대리점관리자용.CheckBox1.Image = frm_버턴모음.Pic_CheckAll_T.Image Else frm_0_0대리점관리자용.CheckBox1.Image = frm_버턴모음.Pic_CheckAll_F.Image
     End Sub
 
-    Private Sub OnSaveClick(sender As Object, e As EventArgs) Handles SaveButton2.Click
+    Private Sub OnSaveClick(sender As Object, e As EventArgs) Handles AddButton.Click
         Dim i, j, k As Integer
         Dim SSQL, SCNT As String
         Dim sstrDate As String
@@ -244,7 +244,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         MsgBox("해당 상점에 배달제한지역을 저장했습니다. 즉시 반영 됩니다.", MsgBoxStyle.Critical)
     End Sub
 
-    Private Sub OnConfirmSaveClick(sender As Object, e As EventArgs) Handles StoreApplyButton.Click
+    Private Sub OnConfirmSaveClick(sender As Object, e As EventArgs) Handles ResetButton.Click
 
         ' Yes carries on with the save and the broadcast; any other answer returns without
         ' changing anything.

@@ -1,4 +1,7 @@
 ' Members that the code of frm_0_설정_상점_배달불가설정_거리요금제설정2020 uses under other names.
+' The view creates its controls in the order and of the types of the first commit's fields
+' (frm_0_____________________2020.vb), which name what each control is: SearchBox txt_대리점_동검색,
+' StoreGrid DBG_대리점_동명, SearchBox2 txt_대리점_상점검색, BaseFeeGrid DBG_상점배달가능여부.
 ' InitializeComponent creates the controls below under these names; the code reaches them through
 ' the accessors.
 Namespace ZENNENO
@@ -73,20 +76,21 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         End Get
     End Property
 
-    ' The dong search results are the rows copied into the fee grid.
+    ' The grid under the store-dong select-all button (btn_상점_동선택 of the first commit's fields).
     Private Function DongSearchGrid() As DataGridView
-        Return FeeGrid
+        Return BaseFeeGrid
     End Function
 
     Private Function GetExceptionGrid() As System.Windows.Forms.DataGridView
         Return ExceptionGrid
     End Function
 
+    ' The dealer's dong list with its check boxes under the dong search (DBG_대리점_동명).
     Private Function GetFeeGrid() As System.Windows.Forms.DataGridView
-        Return FeeGrid
+        Return StoreGrid
     End Function
 
-    ' The store-name search is the box beside the 상호 label over the store list; SearchBox is the dong search.
+    ' The store-name search (txt_대리점_상점검색); SearchBox is the dong search.
     Private Function GetSearchBox() As System.Windows.Forms.TextBox
         Return SearchBox2
     End Function
