@@ -7,19 +7,6 @@ Imports System.Windows.Forms
 <Collection("Screens")>
 Public Class DistanceRateScreenTests
 
-    ' The two tables the screen's store list reads (상점읽어오기), made here while
-    ' src/Database/schema.sql does not hold them; an existing table is kept.
-    Private Shared Sub StoreListTables()
-        For Each table As String In {
-            "CREATE TABLE SY_User (re_id nvarchar(50) NOT NULL, re_name nvarchar(100) NULL, user_code nvarchar(50) NULL, branch_code nvarchar(50) NULL)",
-            "CREATE TABLE SU_ChargeEgo (contract_code nvarchar(50) NULL, contract_name nvarchar(100) NULL, user_code nvarchar(50) NULL, charge_code nvarchar(50) NULL, contract_from nvarchar(20) NULL, contract_to nvarchar(20) NULL, tax_useing int NULL, tax_rate int NULL, sbs_num nvarchar(50) NULL, etc nvarchar(200) NULL, worker_id nvarchar(50) NULL, distance int NULL)"}
-            Try
-                Exec(table)
-            Catch ex As Exception
-            End Try
-        Next
-    End Sub
-
     ' Mono's WebBrowser has no engine here, so a navigation never completes and the screen's
     ' NavigateAndWait waits out its 5 seconds each time; this reports the navigation it waits on
     ' complete, as a browser with an engine would, while the step runs. (The one its constructor's
@@ -46,7 +33,6 @@ Public Class DistanceRateScreenTests
     <Fact>
     Public Sub TheScreenListsTheAgencysContractsAndShowAllRestoresTheListAfterASearch()
         AfterLogin()
-        StoreListTables()
         Dim agency As String = Unique("대리점")
         Dim worker As String = Unique("w")
         Dim other As String = Unique("대리점")

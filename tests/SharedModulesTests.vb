@@ -91,7 +91,7 @@ Public Class SharedModulesTests
     ' differs from the last one is written and reported, the same login again is not.
     <Fact>
     Public Sub TheLastLoginRecordReportsOnlyAChangedLogin()
-        IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ZENNENO.DBClass).Assembly.Location), "TALMETRA_Upgrade"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(If(Reflection.Assembly.GetEntryAssembly(), GetType(ZENNENO.DBClass).Assembly).Location), "TALMETRA_Upgrade"))
         Dim agency As String = "대리점" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Assert.True(ZENNENO.FormAliases.LastLoginForm.SaveLastLoginWhenDiffernt("서버1", agency, ""))
         Assert.False(ZENNENO.FormAliases.LastLoginForm.SaveLastLoginWhenDiffernt("서버1", agency, ""))

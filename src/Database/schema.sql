@@ -775,3 +775,27 @@ CREATE TABLE 법인이_직원에게_합당한_권한리스트관리 (
     L_대리점포인트유지잔액 bigint NULL,
     I_배달기사_콜_남은시간순서로만보기 int NULL
 );
+
+-- frm_5_상점_거리요금제설정2020: the workers (user_code is the agency) and the stores' distance-fare
+-- contracts that its store list (상점읽어오기) reads.
+CREATE TABLE SY_User (
+    re_id nvarchar(50) NOT NULL,
+    re_name nvarchar(100) NULL,
+    user_code nvarchar(50) NULL,
+    branch_code nvarchar(50) NULL
+);
+
+CREATE TABLE SU_ChargeEgo (
+    contract_code nvarchar(50) NULL,
+    contract_name nvarchar(100) NULL,
+    user_code nvarchar(50) NULL,
+    charge_code nvarchar(50) NULL,
+    contract_from nvarchar(20) NULL,
+    contract_to nvarchar(20) NULL,
+    tax_useing int NULL,
+    tax_rate int NULL,
+    sbs_num nvarchar(50) NULL,
+    etc nvarchar(200) NULL,
+    worker_id nvarchar(50) NULL,
+    distance int NULL
+);
