@@ -1,19 +1,21 @@
-' The two settings screens the main screen shows inside its own panels: the store's no-delivery
-' areas (frm_0_0_______.48.vb OnToggleOverlayClick: frm_배달불가동설정.배달불가동_설정_시작(), its
-' PictureBox3 panel into the detail panel) and the delay settings (frm_0_0_______.11.vb 지연시간_설정:
-' frm_지연시간설정.pan_시간설정 into SecondPanel, then 시간설정_start()). A plain form stands for the main
-' screen's panel. Needs stubs/start-services running (the SQL Server replacement on 127.0.0.1:1433)
-' and a display (xvfb-run). The shared pieces are in BranchAndFareSettingsTests.vb and AccountsStatsTests.vb.
+' The store's no-delivery areas, which the main screen shows inside its own detail panel
+' (frm_0_0_______.48.vb OnToggleOverlayClick: frm_배달불가동설정.배달불가동_설정_시작(), its PictureBox3
+' panel into the detail panel); a plain form stands for that panel. (The delay settings, which it shows
+' the same way, are in OuterScreensTests.vb: DelaySettingsTests.) Needs stubs/start-services running
+' (the SQL Server replacement on 127.0.0.1:1433) and a display (xvfb-run). The shared pieces are in
+' BranchAndFareSettingsTests.vb and AccountsStatsTests.vb.
+Imports System.Data
 Imports System.Windows.Forms
 
 <Collection("Screens")>
 Public Class NoDeliveryAndDelaySettingsTests
     Inherits BranchFareScreenTests
 
-    ' The store's deliverable dongs are listed with check boxes; select-all ticks them all and names
-    ' them in the note, and clearing the dong search brings back the whole list.
+    ' The store's deliverable dongs are listed with check boxes; clearing the dong search brings back
+    ' the whole list, select-all ticks them all and names them in the note, and setting them saves the
+    ' ticked ones as no-delivery dongs, which stay ticked when the list is read again.
     <Fact>
-    Public Sub SelectAllTicksEveryListedDong_ClearingTheDongSearchListsThemAllAgain()
+    Public Sub TheDongSearchIsCleared_SelectAllTicksTheDongs_SettingSavesTheTickedOnes()
         AfterLogin()
         Dim store As String = Unique("ST")
         AppGlobals.GlobalState.DatabaseName = store
@@ -39,44 +41,30 @@ Public Class NoDeliveryAndDelaySettingsTests
                           End Sub)
             Assert.Equal(3, form.StoreGrid.RowCount)
 
-            form.NextButton.PerformClick()   ' the first click clears every tick
-            form.NextButton.PerformClick()
-            Assert.All(form.StoreGrid.Rows.Cast(Of DataGridViewRow)(), Sub(row) Assert.Equal(True, row.Cells(0).Value))
-            Assert.Equal("가동, 나동, 다동", form.NoteBox.Text)
-
             form.SearchBox.Text = "나"
             GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.SearchBox, New Object() {New KeyEventArgs(Keys.D)})
             Assert.Equal(1, form.StoreGrid.RowCount)
             form.CloseButton.PerformClick()
             Assert.Equal("", form.SearchBox.Text)
             Assert.Equal({"가동", "나동", "다동"}, form.StoreGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(1).Value)).ToArray())
+
+            form.NextButton.PerformClick()   ' the first click clears every tick
+            form.NextButton.PerformClick()
+            Assert.Equal({True, True, True}, form.StoreGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CBool(row.Cells(0).Value)).ToArray())
+            Assert.Equal("가동, 나동, 다동", form.NoteBox.Text)
+
+            ' Setting them saves one no-delivery row a ticked dong, and the list read again keeps them ticked.
+            form.StoreGrid.Rows(1).Cells(0).Value = False
+            Assert.Equal(2, CountMessages(Sub() form.ResetButton.PerformClick(), DialogResult.Yes))
+            Assert.Equal({"가동", "다동"}, Rows("select 거리 from t_배달지역설정_거리_시간 where 상점코드 = @p0 order by 거리", store).Rows.Cast(Of DataRow)().Select(Function(row) CStr(row(0))).ToArray())
+            Assert.Equal({True, False, True}, form.StoreGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CBool(row.Cells(0).Value)).ToArray())
+            Assert.Equal("가동,다동", form.NoteBox.Text)
         Finally
             host.Dispose()
             form.Dispose()
             Exec("delete from t_상점 where 상점코드 = @p0", store)
-        End Try
-    End Sub
-
-    ' START takes the agency's saved delay again, dropping a change that was not applied.
-    <Fact>
-    Public Sub StartShowsTheSavedDelayAgain()
-        AfterLogin()
-        AppGlobals.GlobalState.DelayLevel = 40
-        Dim form As ZENNENO.Frm_0_설정_지연시간설정 = ZENNENO.FormAliases.frm_지연시간설정
-        Dim host As New Form   ' stands for the main screen's SecondPanel
-        Try
-            form.pan_시간설정.Parent = host
-            host.Show()
-            CountMessages(Sub() form.시간설정_start())
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.DelayOption05, New Object() {EventArgs.Empty})   ' +10
-            Assert.Equal("50분", form.DelayValueLabel.Text)
-
-            CountMessages(Sub() form.HelpButton.PerformClick())
-            Assert.Equal("40분", form.DelayValueLabel.Text)
-            Assert.Equal(40, AppGlobals.GlobalState.DelayLevel)
-        Finally
-            host.Dispose()
-            form.Dispose()
+            Exec("delete from t_배달지역설정_거리_시간 where 상점코드 = @p0", store)
+            Exec("delete from t_배달지역설정_거리_시간_삭제 where 상점코드 = @p0", store)
         End Try
     End Sub
 

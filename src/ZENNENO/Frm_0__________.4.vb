@@ -178,7 +178,7 @@ Partial Public Class Frm_0_설정_지연시간설정
 
     End Sub
     '==================================================================================================
-    Private Sub OnStartRequested(sender As Object, e As EventArgs) Handles HelpButton.Click
+    Private Sub OnStartRequested(sender As Object, e As EventArgs)
         시간설정_start()
     End Sub
     '==================================================================================================

@@ -356,11 +356,11 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
 
         s_group_title = ""
-        s_group_title = "Select t_배달지역설정_거리_시간.접수시간 "
+        s_group_title = "Select t_배달지역설정_거리_시간.거리 "
         ' Rows are matched when either the store code or the trade name equals DatabaseName.
         s_group_title = s_group_title + "FROM t_배달지역설정_거리_시간 Where 상점코드 = '" + EscapeSql(GlobalState.DatabaseName) + "' Or 상호명 = '" + EscapeSql(GlobalState.DatabaseName) + "'"
-        s_group_title += " Group By t_배달지역설정_거리_시간.접수시간 "
-        s_group_title += " Order By t_배달지역설정_거리_시간.접수시간 "
+        s_group_title += " Group By t_배달지역설정_거리_시간.거리 "
+        s_group_title += " Order By t_배달지역설정_거리_시간.거리 "
         If ServerRegistry.Server01.GetDatatable(s_group_title, _adapterGpsAmount, _dtGpsAmount) = False Then
             Exit Sub
         End If
