@@ -6,7 +6,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     Private _deleteId As Long
     Private _currentColumnIndex As Integer
 
-    Private Sub SaveGridRatesToDatabase(sender As Object, e As EventArgs)
+    Private Sub SaveGridRatesToDatabase(sender As Object, e As EventArgs) Handles cancelButton2.Click
         Dim n_max_rows As Integer
 
         Dim tempCPOINT As Long

@@ -258,7 +258,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         End If
     End Sub
 
-    Private Sub OnGridCellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub OnGridCellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles pageGrid.CellMouseDown
 
         If GetHeaderPanel().Visible Then GetHeaderPanel().Visible = False
 
@@ -394,7 +394,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     End Sub
 
     '선택한 예외지역 삭제
-    Private Sub OnDeleteCheckedRates(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteCheckedRates(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closeMenuItem.Click
         ' Stops before the extra trailing row. Rows whose sequence is 0 or less are skipped even
         ' when selected.
         For rowIdx = 0 To GetChargeGrid().RowCount - 2

@@ -86,7 +86,7 @@ Namespace ZENNENO
 
         End Sub
 
-        Private Sub 대리점별지역DataGridView_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        Private Sub 대리점별지역DataGridView_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles detailGrid.SelectionChanged
             업체별지역읽기()
         End Sub
         Private Sub SelectGridRow(sender As Object, e As DataGridViewCellMouseEventArgs) Handles historyGrid.CellMouseClick
@@ -301,7 +301,7 @@ Namespace ZENNENO
             Return Nothing
         End Function
 
-        Private Sub DeleteSelectedRows(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Private Sub DeleteSelectedRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nextButton.Click
             Dim i As Integer, Code업체직영 As Long
             Dim 상점코드값 As Long
 

@@ -151,7 +151,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
     End Sub
 
-    Private Sub OnAddRowClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnAddRowClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles browseButton.Click
         ' A row added earlier but not finished is cleared, along with its drawn path, before
         ' another is added.
         If bIns_Flag = True Then
@@ -188,7 +188,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
 
 
-    Private Sub OnEditDistanceClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnEditDistanceClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles saveMenuItem.Click
         Dim sText As String
         sText = GetChargeGrid().CurrentCell.Value
         GlobalState.SelectedCellText = sText

@@ -237,7 +237,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
     End Sub
 
-    Private Sub OnCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub OnCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles ratePlanGrid.CellMouseDown
         If (e.RowIndex = -1) Or (e.ColumnIndex = -1) Then
             Exit Sub
         ElseIf e.Button <> System.Windows.Forms.MouseButtons.Right Then
@@ -250,7 +250,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         GetGridContextMenu2().Show(GetRatePlanGrid(), wp)
     End Sub
 
-    Private Sub OnCellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub OnCellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles ratePlanGrid.CellDoubleClick
         구역요금수정하기()
     End Sub
 
@@ -286,7 +286,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
     End Sub
 
-    Private Sub OnEditMenuClick(sender As Object, e As EventArgs)
+    Private Sub OnEditMenuClick(sender As Object, e As EventArgs) Handles settingsMenuItem.Click
 
         구역요금수정하기()
 

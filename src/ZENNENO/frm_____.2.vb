@@ -30,7 +30,7 @@ Public Class frm_그룹관리
         End If
     End Sub
 
-    Private Sub dbg그룹관리_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dbg그룹관리_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupDataGrid.KeyDown
         Dim Active_Row_Index As Integer = 0
         On Error Resume Next
         Active_Row_Index = GroupDataGrid.CurrentRow.Index

@@ -1,0 +1,44 @@
+' The designated-rate map settings screen (frm_0_설정_지정요금제_지도_2015, issue 13), opened as its
+' default instance after a good login. Needs stubs/start-services running (the SQL Server replacement
+' on 127.0.0.1:1433) and a display (xvfb-run). The shared pieces (ScreenKit) are in
+' AccountsStatsTests.vb. Its maps (WebBrowser) never load here: opening waits on them as long as its
+' own NavigateAndWait does (about 5 s each), and no longer.
+Imports System.Windows.Forms
+
+<Collection("Screens")>
+Public Class RateMapFormTests
+
+    ' Picking a region in the region list reads the agencies' map addresses that contain it
+    ' (대리점별지역읽기) into the agency region grid, ordered by address, the manager code hidden.
+    <Fact>
+    Public Sub PickingARegionListsTheAgencyAddressesInItByAddress()
+        AfterLogin()
+        Dim agency As String = Unique("대리점")
+        Dim region As String = Unique("구")
+        AppGlobals.GlobalState.DatabaseName = agency
+        ' The table the region list reads, made here while schema.sql does not hold it; an existing
+        ' table is kept.
+        Try
+            Exec("CREATE TABLE 상점지정_테이블 (상점직영코드 nvarchar(50) NULL, 대리점별칭 nvarchar(50) NULL, 대리점지도주소 nvarchar(200) NULL, 대리점UUID nvarchar(50) NULL, 관리담당자코드 nvarchar(50) NULL)")
+        Catch ex As Exception
+        End Try
+        Exec("insert into 상점지정_테이블 (상점직영코드, 대리점별칭, 대리점지도주소, 대리점UUID, 관리담당자코드) values ('S2', @p0, @p1, 'U2', '7')", agency, "서울 " & region & " 나동")
+        Exec("insert into 상점지정_테이블 (상점직영코드, 대리점별칭, 대리점지도주소, 대리점UUID, 관리담당자코드) values ('S1', @p0, @p1, 'U1', '7')", agency, "서울 " & region & " 가동")
+        Exec("insert into 상점지정_테이블 (상점직영코드, 대리점별칭, 대리점지도주소, 대리점UUID, 관리담당자코드) values ('S3', @p0, '부산 다동', 'U3', '7')", agency)
+        Dim form As ZENNENO.frm_0_설정_지정요금제_지도_2015 = DefaultInstance(Of ZENNENO.frm_0_설정_지정요금제_지도_2015)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim index As Integer = form.regionComboBox.Items.Add(region)
+            Answering(DialogResult.OK, Sub() form.regionComboBox.SelectedIndex = index)
+
+            Dim rows As List(Of String()) = GridText(form.detailGrid)
+            Assert.Equal({"S1", "S2"}, rows.Select(Function(r) r(0)).ToArray())
+            Assert.Equal("서울 " & region & " 가동", rows(0)(2))
+            Assert.False(form.detailGrid.Columns(4).Visible)
+        Finally
+            form.Dispose()
+            Exec("delete from 상점지정_테이블 where 대리점별칭 = @p0", agency)
+        End Try
+    End Sub
+
+End Class
