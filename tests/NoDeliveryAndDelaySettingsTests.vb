@@ -19,12 +19,6 @@ Public Class NoDeliveryAndDelaySettingsTests
         AfterLogin()
         Dim store As String = Unique("ST")
         AppGlobals.GlobalState.DatabaseName = store
-        ' The store table the dong list reads (배달가능동_읽어오기), made here while schema.sql does not
-        ' hold it; an existing table is kept.
-        Try
-            Exec("CREATE TABLE t_상점 (상점코드 nvarchar(50) NULL, 배달가능동 nvarchar(50) NULL)")
-        Catch ex As Exception
-        End Try
         For Each dong As String In {"가동", "나동", "다동"}
             Exec("insert into t_상점 (상점코드, 배달가능동) values (@p0, @p1)", store, dong)
         Next

@@ -799,3 +799,15 @@ CREATE TABLE SU_ChargeEgo (
     worker_id nvarchar(50) NULL,
     distance int NULL
 );
+
+-- frm_0_설정_상점_배달불가설정_거리요금제설정2020: the dongs a store delivers to (배달가능동_읽어오기) and
+-- the agencies of a store's delivery area (대리점_상점읽기).
+CREATE TABLE t_상점 (
+    상점코드 nvarchar(50) NULL,
+    배달가능동 nvarchar(50) NULL
+);
+
+CREATE TABLE t_상점_배달지역 (
+    상점코드 nvarchar(50) NULL,
+    대리점코드 nvarchar(50) NULL
+);
