@@ -16,12 +16,6 @@ Public Class RateMapFormTests
         Dim agency As String = Unique("대리점")
         Dim region As String = Unique("구")
         AppGlobals.GlobalState.DatabaseName = agency
-        ' The table the region list reads, made here while schema.sql does not hold it; an existing
-        ' table is kept.
-        Try
-            Exec("CREATE TABLE 상점지정_테이블 (상점직영코드 nvarchar(50) NULL, 대리점별칭 nvarchar(50) NULL, 대리점지도주소 nvarchar(200) NULL, 대리점UUID nvarchar(50) NULL, 관리담당자코드 nvarchar(50) NULL)")
-        Catch ex As Exception
-        End Try
         Exec("insert into 상점지정_테이블 (상점직영코드, 대리점별칭, 대리점지도주소, 대리점UUID, 관리담당자코드) values ('S2', @p0, @p1, 'U2', '7')", agency, "서울 " & region & " 나동")
         Exec("insert into 상점지정_테이블 (상점직영코드, 대리점별칭, 대리점지도주소, 대리점UUID, 관리담당자코드) values ('S1', @p0, @p1, 'U1', '7')", agency, "서울 " & region & " 가동")
         Exec("insert into 상점지정_테이블 (상점직영코드, 대리점별칭, 대리점지도주소, 대리점UUID, 관리담당자코드) values ('S3', @p0, '부산 다동', 'U3', '7')", agency)

@@ -811,3 +811,12 @@ CREATE TABLE t_상점_배달지역 (
     상점코드 nvarchar(50) NULL,
     대리점코드 nvarchar(50) NULL
 );
+
+-- frm_0_설정_지정요금제_지도_2015: the stores an agency has placed on its map (대리점별지역읽기).
+CREATE TABLE 상점지정_테이블 (
+    상점직영코드 nvarchar(50) NULL,
+    대리점별칭 nvarchar(50) NULL,
+    대리점지도주소 nvarchar(200) NULL,
+    대리점UUID nvarchar(50) NULL,
+    관리담당자코드 nvarchar(50) NULL
+);
