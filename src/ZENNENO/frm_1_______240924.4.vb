@@ -383,7 +383,7 @@ Partial Public Class frm_1_메세지전송_240924
 
     End Sub
 
-    Private Sub OnStoreCheckAllChanged(sender As Object, e As EventArgs)
+    Private Sub OnStoreCheckAllChanged(sender As Object, e As EventArgs) Handles SaveButton.Click
 
         '1. 읽은 거래처 선택까지
         If ContactGrid.RowCount <= 0 Then Exit Sub
@@ -404,7 +404,7 @@ Partial Public Class frm_1_메세지전송_240924
 
     End Sub
 
-    Private Sub OnArticleCheckAllChanged(sender As Object, e As EventArgs)
+    Private Sub OnArticleCheckAllChanged(sender As Object, e As EventArgs) Handles ChatQueryButton.Click
 
         '1. 읽은 거래처 선택까지
 
@@ -425,7 +425,7 @@ Partial Public Class frm_1_메세지전송_240924
     End Sub
 
 
-    Private Sub OnMessageCheckAllChanged(sender As Object, e As EventArgs)
+    Private Sub OnMessageCheckAllChanged(sender As Object, e As EventArgs) Handles SendButton3.Click
 
         '1. 읽은 거래처 선택까지
 
