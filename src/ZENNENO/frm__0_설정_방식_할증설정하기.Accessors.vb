@@ -1243,6 +1243,12 @@ Partial Class frm__0_설정_방식_할증설정하기
     End Sub
 
     ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
+    ' Each tab's buttons are told apart by the first commit's fields (____________.vb): the view adds
+    ' each container's children in the reverse order of those declarations, so Button4/Button5 are
+    ' btn설정저장/btn설정취소 (their creation also lines up with the declarations by type), Button7/Button8
+    ' btn상점설정저장하기/btn상점설정나가기, SaveButton/CancelButton their _A copies on the totals tab, and
+    ' ApplyButton2/CloseButton2 btn_그룹선택/btn_선택취소. CancelButton3 and ApplyButton sit on the
+    ' header of the check-box grid under them: the select-all buttons (btn모두선택, btn시간할증모두선택).
     Private Sub WireHandlers()
         AddHandler Me.Load, AddressOf HandleFormLoad
         AddHandler DefaultCheckBox.Click, AddressOf OnLevel1Clicked
@@ -1254,17 +1260,17 @@ Partial Class frm__0_설정_방식_할증설정하기
         AddHandler MinimumCheckBox.Click, AddressOf OnMode1ToggleClick
         AddHandler RoundCheckBox.Click, AddressOf OnMode2ToggleClick
         AddHandler MaximumCheckBox.Click, AddressOf OnMode3ToggleClick
-        AddHandler CloseButton2.Click, AddressOf OnCloseClicked
+        AddHandler Button8.Click, AddressOf OnCloseClicked
         AddHandler CancelButton.Click, AddressOf OnCancelClick
-        AddHandler CancelButton3.Click, AddressOf OnCloseButtonClick
+        AddHandler Button5.Click, AddressOf OnCloseButtonClick
         AddHandler CloseButton.Click, AddressOf EnableEditing
         AddHandler SaveButton2.Click, AddressOf OnSaveSelectedRates
         AddHandler ResetButton.Click, AddressOf OnEditModeEnter
         AddHandler CancelButton2.Click, AddressOf OnEditModeSave
-        AddHandler SaveButton.Click, AddressOf SaveSurcharges
-        AddHandler Button3.Click, AddressOf SaveSelectedRows
-        AddHandler Button1.Click, AddressOf ApplyToAllRows
-        AddHandler Button2.Click, AddressOf OnClearRatesClicked
+        AddHandler Button7.Click, AddressOf SaveSurcharges
+        AddHandler SaveButton.Click, AddressOf SaveSelectedRows
+        AddHandler Button4.Click, AddressOf ApplyToAllRows
+        AddHandler CloseButton2.Click, AddressOf OnClearRatesClicked
         AddHandler ModeComboBox.SelectedIndexChanged, AddressOf OnFirstComboChanged
         AddHandler TypeComboBox.SelectedIndexChanged, AddressOf OnSecondComboChanged
         AddHandler LanguageComboBox.SelectedIndexChanged, AddressOf OnSearchSelectRows
@@ -1272,8 +1278,8 @@ Partial Class frm__0_설정_방식_할증설정하기
         AddHandler GetTotalsGrid().CellMouseClick, AddressOf OnCellMouseClickShowStore
         AddHandler GetTotalsGrid().CellMouseDown, AddressOf OnCellMouseDown
         AddHandler SurchargeGrid.CellMouseDown, AddressOf OnGridCellMouseDown
-        AddHandler DetailGrid.ColumnHeaderMouseClick, AddressOf OnToggleAllRowsA
-        AddHandler SurchargeGrid2.ColumnHeaderMouseClick, AddressOf OnToggleAllRowsB
+        AddHandler CancelButton3.MouseClick, AddressOf OnToggleAllRowsA
+        AddHandler ApplyButton.MouseClick, AddressOf OnToggleAllRowsB
     End Sub
 
 End Class
