@@ -215,6 +215,11 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Private ExtraDepositText As String = ""
 
     ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
+    ' The view creates its controls in the types of the first commit's fields (0_0_1__________.vb), which
+    ' name them: ConfirmButton Btn_닫기, ExportButton Btn_설정검색 (ends the row of the filters that
+    ' 설정내용보기_202507 reads), HelpButton btn_전체보기_상점기사 (beside the search box over the list),
+    ' ResetButton btn_설정내용_엑셀출력, GetResetButton btn_A_일수_계산 (between the withdrawal period
+    ' and the day count), PurchaseVendorButton and GetOkButton the target searches of the two twin panels.
     Private Sub WireHandlers()
         ' The deposit target label and the withdrawal percent input that the resets clear are the view's
         ' GetTotalLabel2 (filled with the deposit target) and GetAmountInput2 (the percent, at most 10).
@@ -223,16 +228,14 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         AddHandler Me.Load, AddressOf OnFormLoadInit
         AddHandler Me.FormClosing, AddressOf OnFormClosingSave
         AddHandler CloseButton.Click, AddressOf OnCancelAndClose
-        AddHandler CancelButton.Click, AddressOf btn_cancel_Click
-        AddHandler CloseButton2.Click, AddressOf OnCancelClick
+        AddHandler ConfirmButton.Click, AddressOf btn_cancel_Click
         AddHandler CancelButton2.Click, AddressOf OnCancelClick2
-        AddHandler SaveButton.Click, AddressOf OnSaveClick
-        AddHandler AddButton.Click, AddressOf STbutton_신규입력_Click
-        AddHandler ResetButton.Click, AddressOf OnResetClick
-        AddHandler GetResetButton.Click, AddressOf OnResetClick2
-        AddHandler ConfirmButton.Click, AddressOf OnConfirmClick
-        AddHandler HelpButton.Click, AddressOf OnViewSettingsClick
-        AddHandler ExportButton.Click, AddressOf OnOpenFolderClick
+        AddHandler ResetButton.Click, AddressOf OnOpenFolderClick
+        AddHandler GetResetButton.Click, AddressOf OnCalcDaysClick
+        AddHandler GetOkButton.Click, AddressOf OnResetClick2
+        AddHandler PurchaseVendorButton.Click, AddressOf OnConfirmClick
+        AddHandler HelpButton.Click, AddressOf OnGenerateReport
+        AddHandler ExportButton.Click, AddressOf OnViewSettingsClick
         AddHandler SettingsTabs.SelectedIndexChanged, AddressOf OnTypeComboIndexChanged
         AddHandler PeriodComboBox.SelectedIndexChanged, AddressOf OnBranchSelectedChanged
         AddHandler CategoryComboBox.SelectedIndexChanged, AddressOf OnStoreSelectedChanged
@@ -251,7 +254,6 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         AddHandler EnableCheckBox.CheckedChanged, AddressOf OnToggleInputVisibility
         AddHandler CategoryBox.SelectedIndexChanged, AddressOf OnCodeTypeChanged
         AddHandler GetEnabledCheckBox.MouseClick, AddressOf SaveRecordAndHighlight
-        AddHandler BrowseButton.Click, AddressOf OnGenerateReport
     End Sub
 
 End Class

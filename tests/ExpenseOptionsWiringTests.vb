@@ -1,0 +1,26 @@
+' Tests of the extra-expense option screen's buttons as its view places them (see the wiring in
+' Frm_0_0_1_추가지출_옵션설정.Accessors.vb). Needs stubs/start-services running (the screen's reads
+' go to the SQL Server replacement on 127.0.0.1:1433) and Xvfb.
+Public Class ExpenseOptionsWiringTests
+    Inherits BranchFareScreenTests
+
+    <Fact>
+    Public Sub TheShowAllButtonBesideTheSearchListsEveryStoreAgain()
+        AppGlobals.GlobalState.DatabaseName = "전체보기대리점"
+        AppGlobals.GlobalState.LoginGrade = "operator"
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        Using form As New ZENNENO.Frm_0_0_1_추가지출_옵션설정
+            CountMessages(Sub() form.Show())
+            ' The agency's stores as the store read leaves them (its SQL is a hidden string).
+            Dim stores As New DataTable()
+            stores.Columns.Add("상점명")
+            stores.Rows.Add(" 가게하나 ")
+            stores.Rows.Add("가게둘")
+            form.ExpenseGrid.DataSource = stores
+            System.Windows.Forms.Application.DoEvents()
+            CountMessages(Sub() form.HelpButton.PerformClick())
+            Assert.Equal(New String() {"가게하나", "가게둘"},
+                         form.DetailGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+        End Using
+    End Sub
+End Class
