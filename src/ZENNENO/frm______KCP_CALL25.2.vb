@@ -15,7 +15,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
     ''' One key is replaced by sending another keystroke to the focused control. A second key is
     ''' swallowed by setting Handled, so it never reaches the box.
     ''' </summary>
-    Private Sub FilterAmountKeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub FilterAmountKeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         If e.KeyChar = StringTable.StringTable.GetResourceString(1416638) Then
             SendKeys.Send(StringTable.StringTable.GetResourceString(1416644))
         End If

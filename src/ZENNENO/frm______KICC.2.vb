@@ -23,7 +23,7 @@ Partial Public Class frm_카드접수_KICC
     Private Sub HandleMaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs)
     End Sub
 
-    Private Sub HandleKeyPressSendKeys(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub HandleKeyPressSendKeys(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' The queued keys go to whichever control has focus. The pressed key is still inserted
         ' unless it also matches the check below.
         If e.KeyChar = StringTable.StringTable.GetResourceString(1426596) Then

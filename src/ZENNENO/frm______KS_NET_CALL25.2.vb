@@ -29,7 +29,7 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
     Private Sub HandleMaskInputRejected(sender As Object, e As MaskInputRejectedEventArgs)
     End Sub
 
-    Private Sub HandleKeyPressFilter(sender As Object, e As KeyPressEventArgs)
+    Private Sub HandleKeyPressFilter(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' The first key only queues extra keystrokes through SendKeys and still reaches the
         ' control; only the second check sets Handled, which stops that key from reaching it.
         If e.KeyChar = StringTable.StringTable.GetResourceString(1443838) Then SendKeys.Send(StringTable.StringTable.GetResourceString(1443844))
