@@ -23,4 +23,32 @@ Public Class ExpenseOptionsWiringTests
                          form.DetailGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheHistorySearchButtonReadsTheSettingsHistory()
+        ' The read's head is a hidden string, so the server refuses it and the screen says so.
+        AppGlobals.GlobalState.DatabaseName = "검색대리점"
+        UseLocalServer()
+        Dim form As New ZENNENO.Frm_F_추가지출_옵션설정
+        Dim failures As Integer = -1
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 300}
+            AddHandler timer.Tick,
+                Sub()
+                    timer.Stop()
+                    Try
+                        form.SettingsTabs.SelectedTab = form.AdvancedTab
+                        ' The box is closed by whichever watcher sees it first; its text is kept.
+                        Dim before As Integer = Messages.Count
+                        CountMessages(Sub() form.ConfirmButton2.PerformClick())
+                        failures = Messages.Count - before
+                    Finally
+                        form.Close()
+                    End Try
+                End Sub
+            timer.Start()
+            CountMessages(Sub() form.시작("검색대리점", 2))
+        End Using
+        form.Dispose()
+        Assert.Equal(1, failures)
+    End Sub
 End Class

@@ -172,13 +172,14 @@ Partial Class Frm_F_추가지출_옵션설정
         AddHandler RateInput.TextChanged, AddressOf OnDayCountChanged
         AddHandler DetailGrid.CellMouseDown, AddressOf OnGridCellMouseDown
         AddHandler ExpenseGrid2.CellMouseClick, AddressOf OnGridRowSelected
-        AddHandler HelpInfoButton.Click, AddressOf OnShowSettingsRequested
+        ' ConfirmButton2 is Btn_검색하기 of the first commit's fields (Frm_F__________.vb): it sits in the
+        ' row of the search boxes that 설정내용보기_20240813 reads, as on Frm_0_0_1_추가지출_옵션설정.
+        AddHandler ConfirmButton2.Click, AddressOf OnShowSettingsRequested
         AddHandler SaveSettingButton.Click, AddressOf OnOpenFolderClick
         AddHandler ResetButton.Click, AddressOf OnResetDataClick
         AddHandler ConfirmButton.Click, AddressOf OnEditButtonClick
         AddHandler ApplyButton.Click, AddressOf OnDeleteClicked
         AddHandler CancelOptionButton.Click, AddressOf OnDeleteSelectedClick
-        AddHandler ConfirmButton2.Click, AddressOf OnOpenDialogClick
         AddHandler AmountInput.KeyPress, AddressOf HandleKeyPress
     End Sub
 
