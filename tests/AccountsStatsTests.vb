@@ -998,6 +998,31 @@ Public Class MessageScreenTests
         End Try
     End Sub
 
+    ' The store tab's select-all button ticks every listed store (check and kept-selection columns)
+    ' and the next press unticks them.
+    <Fact>
+    Public Sub TheStoreListsSelectAllButtonTicksEveryStoreAndThenUnticksThem()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into Tbl_Client_Message_Inbox (PCCode, Name, Date) values (@p0, 'Alpha Pizza', @p1)", "PC-" & agency, Date.Today.AddHours(9))
+        Exec("insert into Tbl_Client_Message_Inbox (PCCode, Name, Date) values (@p0, 'Beta Chicken', @p1)", "PC-" & agency, Date.Today.AddHours(11))
+        Dim form As ZENNENO.frm_1_메세지전송_240924 = DefaultInstance(Of ZENNENO.frm_1_메세지전송_240924)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim ticks = Function(column As String) form.ContactGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CBool(r.Cells(column).Value)).ToArray()
+            Assert.Equal(2, form.ContactGrid.RowCount)
+            form.SaveButton.PerformClick()
+            Assert.Equal({True, True}, ticks("수신"))
+            Assert.Equal({True, True}, ticks("F06"))
+            form.SaveButton.PerformClick()
+            Assert.Equal({False, False}, ticks("수신"))
+        Finally
+            form.Dispose()
+            Exec("delete from Tbl_Client_Message_Inbox where PCCode = @p0", "PC-" & agency)
+        End Try
+    End Sub
+
 End Class
 
 ' The main and store screens open the store charging when virtual accounts are not in use

@@ -817,4 +817,80 @@ Public Class BranchAndFareScreenJobTests
             Assert.False(settings.GroupPanel.Enabled OrElse settings.PriorityPanel.Enabled)
         End Using
     End Sub
+
+    ' The surcharge method screen's totals tab: its selection-cancel button (btn_선택취소) asks first.
+    <Fact>
+    Public Sub TheTotalsTabsCancelSelectionButtonClearsTheRulesAndTheSelectedStoresOnlyWhenConfirmed()
+        ' The user named by a hidden (empty) string gets method 3: only the totals tab stays.
+        AppGlobals.GlobalState.DatabaseName = "방식대리점"
+        AppGlobals.GlobalState.CurrentUser = ""
+        Using form As New ZENNENO.frm__0_설정_방식_할증설정하기
+            CountMessages(Sub() form.Show())
+            Dim grid = form.GetTotalsGrid()
+            If grid.DataSource Is Nothing Then grid.RowCount = 2
+            grid.Rows(0).Selected = True
+            form.GetMaxInput().Text = "500"
+            form.GetSurchargeCheckBox().Checked = True
+
+            Assert.Equal(1, CountMessages(Sub() form.CloseButton2.PerformClick(), System.Windows.Forms.DialogResult.No))
+            Assert.Equal("500", form.GetMaxInput().TextNoComma)
+            Assert.True(form.GetSurchargeCheckBox().Checked)
+            Assert.True(grid.Rows(0).Selected)
+
+            Assert.Equal(1, CountMessages(Sub() form.CloseButton2.PerformClick(), System.Windows.Forms.DialogResult.Yes))
+            Assert.Equal("0", form.GetMaxInput().TextNoComma)
+            Assert.False(form.GetSurchargeCheckBox().Checked)
+            Assert.Equal(0, grid.SelectedRows.Count)
+            Assert.False(form.IsDisposed)
+        End Using
+    End Sub
+
+    ' The extra-expense option screen's show-all button beside the search lists every store again.
+    <Fact>
+    Public Sub TheShowAllButtonBesideTheSearchListsEveryStoreAgain()
+        AppGlobals.GlobalState.DatabaseName = "전체보기대리점"
+        AppGlobals.GlobalState.LoginGrade = "operator"
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        Using form As New ZENNENO.Frm_0_0_1_추가지출_옵션설정
+            CountMessages(Sub() form.Show())
+            ' The agency's stores as the store read leaves them (its SQL is a hidden string).
+            Dim stores As New DataTable()
+            stores.Columns.Add("상점명")
+            stores.Rows.Add(" 가게하나 ")
+            stores.Rows.Add("가게둘")
+            form.ExpenseGrid.DataSource = stores
+            System.Windows.Forms.Application.DoEvents()
+            CountMessages(Sub() form.HelpButton.PerformClick())
+            Assert.Equal(New String() {"가게하나", "가게둘"},
+                         form.DetailGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheHistorySearchButtonReadsTheSettingsHistory()
+        ' The read's head is a hidden string, so the server refuses it and the screen says so.
+        AppGlobals.GlobalState.DatabaseName = "검색대리점"
+        UseLocalServer()
+        Dim form As New ZENNENO.Frm_F_추가지출_옵션설정
+        Dim failures As Integer = -1
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 300}
+            AddHandler timer.Tick,
+                Sub()
+                    timer.Stop()
+                    Try
+                        form.SettingsTabs.SelectedTab = form.AdvancedTab
+                        ' The box is closed by whichever watcher sees it first; its text is kept.
+                        Dim before As Integer = Messages.Count
+                        CountMessages(Sub() form.ConfirmButton2.PerformClick())
+                        failures = Messages.Count - before
+                    Finally
+                        form.Close()
+                    End Try
+                End Sub
+            timer.Start()
+            CountMessages(Sub() form.시작("검색대리점", 2))
+        End Using
+        form.Dispose()
+        Assert.Equal(1, failures)
+    End Sub
 End Class
