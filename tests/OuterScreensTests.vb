@@ -323,8 +323,6 @@ Public Class OneTouchSettingsTests
         Exec(insert, a, area, 11)
         Exec(insert, b, area, 1)
         Exec(insert, c, area, 2)
-        ' The server's time (DBClass.GetSqlDateTime) is the newest work record.
-        Exec("insert into Tbl_WorkRecord (ComputerDateTime) values (@p0)", DateTime.Now)
         Try
             Dim form As ZENNENO.Frm_0_설정_G_원터치콜설정_9가지설정_지사설정 = DefaultInstance(Of ZENNENO.Frm_0_설정_G_원터치콜설정_9가지설정_지사설정)()
             Try
@@ -568,36 +566,37 @@ Public Class AgencyDriverRefusalTests
 End Class
 
 ' The agency charging screen's SMS button opens the SMS point charging (frm_대리점충전하기.Button2:
-' frm_SMS충전하기.Show()). Choosing an agency shows its points; a charge is recorded with the new
-' balance.
+' frm_SMS충전하기.Show()). It opens on today's period (the server's time, DBClass.GetSqlDateTime);
+' choosing an agency shows its points and the day's charges; a charge is recorded at the server's time
+' with the new balance.
 <Collection("Screens")>
 Public Class SmsChargingTests
 
     <Fact>
-    Public Sub TheAgencysPointsAreShown_AZeroChargeIsRefused_AChargeIsRecordedWithTheNewBalance()
+    Public Sub TheAgencysPointsAndChargesOfTheDayAreShown_AZeroChargeIsRefused_AChargeIsRecordedWithTheNewBalance()
         AfterLogin()
         Dim agency As String = Unique("AG")
         Exec("insert into tb_sms_member (대리점명, 대리점코드, tpoint) values (@p0, @p0, 5000)", agency)
-        Exec("insert into Tbl_WorkRecord (ComputerDateTime) values (@p0)", DateTime.Now)
+        Exec("insert into tb_point (est_datetime, DAEREE_NM, pvalue, xyes) values (@p0, @p1, 5000, 5000)", Today.AddHours(12), agency)
         Dim form As ZENNENO.frm_SMS충전하기 = DefaultInstance(Of ZENNENO.frm_SMS충전하기)()
         Try
             Answering(DialogResult.OK, Sub() form.Show())
-            Answering(DialogResult.OK, Sub() form.AgencyComboBox.Text = agency)
+            Assert.Equal({Today.ToString("yyyy-MM-dd"), Today.ToString("yyyy-MM-dd")}, {form.StartDateBox.Text, form.EndDateBox.Text})
+            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.AgencyComboBox.Text = agency))
             Assert.Equal(agency, AppGlobals.GlobalState.DatabaseName)
             Assert.Equal("5,000", form.BalanceLabel.Text)
+            Assert.Equal(agency, GridText(form.ChargeHistoryGrid).Single()(2))
 
             form.AmountInput.Text = ""
-            ' After each click the history is read again for the period boxes, which take the first ten
-            ' characters of the server time as yyyy-MM-dd (the Korean date format); in another culture
-            ' that read fails and shows its own message, so only the first message is checked.
             Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick())
-            Assert.StartsWith("충전 금액이 맞지 않습니다", Shown(0))
+            Assert.Equal({"충전 금액이 맞지 않습니다 !"}, Shown.ToArray())
 
             form.AmountInput.Text = "3000"
             form.MemoTextBox.Text = "memo"
-            Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick())
-            Dim charge As DataTable = Rows("select DAEREE_NM, pay_method, pvalue, bigo, xyes from tb_point where DAEREE_NM = @p0", agency)
-            Assert.Equal({agency, "개별충전", "3000", "memo", "8000"}, charge.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
+            Dim charge As DataTable = Rows("select DAEREE_NM, pay_method, pvalue, bigo, xyes, est_datetime from tb_point where DAEREE_NM = @p0 and pay_method = '개별충전'", agency)
+            Assert.Equal({agency, "개별충전", "3000", "memo", "8000"}, charge.Rows(0).ItemArray.Take(5).Select(Function(v) v.ToString()).ToArray())
+            Assert.InRange(CDate(charge.Rows(0)("est_datetime")), Now.AddMinutes(-5), Now.AddMinutes(5))
             Assert.Equal("", form.MemoTextBox.Text)
         Finally
             form.Dispose()

@@ -20,12 +20,12 @@ Public Class SharedModulesTests
         Next
 
         Dim stamp As String = New DateTime(1980, 1, 1).AddSeconds(New Random().Next(1, 300000000)).ToString("yyyy-MM-dd HH:mm:ss")
-        Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL("insert into Tbl_WorkRecord (ComputerDateTime) values ('" & stamp & "')"))
+        Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL("insert into tb_point (est_datetime) values ('" & stamp & "')"))
         Try
-            Assert.Equal("1", ServerRegistry.AgencyDatabase.GetOneValue("select count(*) from Tbl_WorkRecord where ComputerDateTime = '" & stamp & "'"))
-            Assert.Equal("1", ServerRegistry.CommonDatabase.GetOneValue("select count(*) from Tbl_WorkRecord where ComputerDateTime = '" & stamp & "'"))
+            Assert.Equal("1", ServerRegistry.AgencyDatabase.GetOneValue("select count(*) from tb_point where est_datetime = '" & stamp & "'"))
+            Assert.Equal("1", ServerRegistry.CommonDatabase.GetOneValue("select count(*) from tb_point where est_datetime = '" & stamp & "'"))
         Finally
-            ServerRegistry.Server01.ExecuteSQL("delete from Tbl_WorkRecord where ComputerDateTime = '" & stamp & "'")
+            ServerRegistry.Server01.ExecuteSQL("delete from tb_point where est_datetime = '" & stamp & "'")
         End Try
     End Sub
 

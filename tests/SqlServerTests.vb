@@ -26,7 +26,7 @@ Public Class SqlServerTests
         Return "K" & Guid.NewGuid().ToString("N").Substring(0, 9)
     End Function
 
-    ' A work-record time no other test writes.
+    ' A charge time no other test writes.
     Private Shared Function UniqueStamp() As DateTime
         Return New DateTime(1990, 1, 1).AddSeconds(New Random().Next(1, 300000000))
     End Function
@@ -37,32 +37,31 @@ Public Class SqlServerTests
         Dim stamp As DateTime = UniqueStamp()
         Dim literal As String = "'" & stamp.ToString("yyyy-MM-dd HH:mm:ss") & "'"
 
-        Xunit.Assert.Equal(2L, db.ExecuteSQL("insert into Tbl_WorkRecord (ComputerDateTime) values (" & literal & ");insert into Tbl_WorkRecord (ComputerDateTime) values (" & literal & ")"))
+        Xunit.Assert.Equal(2L, db.ExecuteSQL("insert into tb_point (est_datetime) values (" & literal & ");insert into tb_point (est_datetime) values (" & literal & ")"))
 
         Dim adapter As System.Data.SqlClient.SqlDataAdapter = Nothing
         Dim table As System.Data.DataTable = Nothing
-        Xunit.Assert.True(db.GetDatatable("select ComputerDateTime from dbo.Tbl_WorkRecord WITH (NOLOCK) where ComputerDateTime = " & literal, adapter, table))
+        Xunit.Assert.True(db.GetDatatable("select est_datetime from dbo.tb_point WITH (NOLOCK) where est_datetime = " & literal, adapter, table))
         Xunit.Assert.Equal(2, table.Rows.Count)
-        Xunit.Assert.Equal(stamp, CDate(table.Rows(0)("ComputerDateTime")))
+        Xunit.Assert.Equal(stamp, CDate(table.Rows(0)("est_datetime")))
 
         Dim conn As New System.Data.SqlClient.SqlConnection
         Dim reader As System.Data.SqlClient.SqlDataReader = Nothing
-        Xunit.Assert.True(db.GetReader(conn, "select top 1 ComputerDateTime from Tbl_WorkRecord where ComputerDateTime = " & literal, reader))
+        Xunit.Assert.True(db.GetReader(conn, "select top 1 est_datetime from tb_point where est_datetime = " & literal, reader))
         Xunit.Assert.True(reader.Read())
         Xunit.Assert.Equal(stamp, reader.GetDateTime(0))
         Xunit.Assert.False(reader.Read())
         db.CloseReader(conn, reader)
 
-        Xunit.Assert.Equal(2L, db.ExecuteSQL("delete from Tbl_WorkRecord where ComputerDateTime = " & literal))
+        Xunit.Assert.Equal(2L, db.ExecuteSQL("delete from tb_point where est_datetime = " & literal))
     End Sub
 
+    ' The server's time is Tbl_WorkRecord's: the current time as yyyy-MM-dd HH:mm:ss, with no row written.
     <Xunit.Fact>
     Public Sub GetOneValue_AndGetSqlDateTime_Answer()
         Dim db As Global.ZENNENO.DBClass = NewServer()
-        Xunit.Assert.Equal(1L, db.ExecuteSQL("insert into Tbl_WorkRecord (ComputerDateTime) values (getdate())"))
-
-        Xunit.Assert.Equal("1", db.GetOneValue("select count(*) from Tbl_WorkRecord where ComputerDateTime = (select max(ComputerDateTime) from Tbl_WorkRecord)"))
-        Dim serverTime As DateTime = CDate(db.GetSqlDateTime())
+        Xunit.Assert.Equal("1", db.GetOneValue("select count(*) from Tbl_WorkRecord"))
+        Dim serverTime As DateTime = DateTime.ParseExact(db.GetSqlDateTime(), "yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         Xunit.Assert.InRange(serverTime, Now.AddMinutes(-5), Now.AddMinutes(5))
     End Sub
 

@@ -1,10 +1,9 @@
 -- Tables and columns that the program's own SQL names, as T-SQL. The SQL Server replacement
 -- (stubs/SqlServer) loads this file when it starts; a table that exists already keeps its rows.
 
--- DBClass: GetSqlDateTime reads the newest ComputerDateTime.
-CREATE TABLE Tbl_WorkRecord (
-    ComputerDateTime datetime NULL DEFAULT (getdate())
-);
+-- DBClass: GetSqlDateTime reads the newest ComputerDateTime as the server's current time, which its
+-- callers cut as yyyy-MM-dd HH:mm:ss.
+CREATE VIEW Tbl_WorkRecord AS SELECT CONVERT(varchar(19), GETDATE(), 120) AS ComputerDateTime;
 
 -- DBClass: LockRequest/LockFree. One row per held keyword (LockKey) under the request's key
 -- (LockUserKey); rows older than cLockTimeoutSeconds + 1 seconds are purged by UnLockTimeoutLocks.
