@@ -1220,6 +1220,36 @@ Public Class VirtualAccountAllocationTests
 
 End Class
 
+' The main screen opens the combined account history (Frm_0_0________.5.vb:88). Its first Load
+' handler sets up the month's daily view from the month list, which only the second one fills: on
+' opening the set up stops at the empty month ("-01" is no date) and the screen goes on. With the
+' month in the list, the set up lists it from its first day, in the bottom row.
+<Collection("Screens")>
+Public Class VirtualAccountHistory2018Tests
+
+    <Fact>
+    Public Sub OpeningStopsAtTheEmptyMonth_WithTheMonthTheDailyViewStartsOnItsFirstDay()
+        AfterLogin()
+        Dim left As Exception = Nothing
+        Dim handler As Threading.ThreadExceptionEventHandler = Sub(sender, e) left = e.Exception
+        Dim form As ZENNENO.frm_통합가상계좌_입출내역보기2018 = DefaultInstance(Of ZENNENO.frm_통합가상계좌_입출내역보기2018)()
+        AddHandler Application.ThreadException, handler
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Contains("""-01""", left.Message)
+            Dim month As String = Date.Today.ToString("yyyy-MM")
+            form.AccountCombo.Items.Add(month)
+            form.AccountCombo.Text = month
+            form.가상계좌_통계_일별통계_한달일자_기본세팅하기()
+            Assert.Equal({month & "-01", "0", "0", "0"}, GridText(form.PendingGrid).Last().Take(4).ToArray())
+        Finally
+            RemoveHandler Application.ThreadException, handler
+            form.Dispose()
+        End Try
+    End Sub
+
+End Class
+
 ' Form1 is a trial window for the tray notices: each click pops one up.
 <Collection("Screens")>
 Public Class TrayTrialTests

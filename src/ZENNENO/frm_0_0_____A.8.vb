@@ -302,7 +302,7 @@ Partial Public Class frm_0_0_상점관리A
         Call StatusProbe.Start()
 
         Dim M_dtm_today As String
-        M_dtm_today = Format(Now, "YYYY-MM-DD")
+        M_dtm_today = Format(Now, "yyyy-MM-dd")
 
         _allowEdit = True
         CategoryCombo.Items.Clear()

@@ -25,7 +25,7 @@ Partial Public Class frm_0_0대리점관리자용
             End If
         Next
         Dim S_현재시간 As String
-        S_현재시간 = Format(Now, "YYYY-MM-DD HH:mm:ss")
+        S_현재시간 = Format(Now, "yyyy-MM-dd HH:mm:ss")
         S_토픽 = ""
         S_종류 = ""
         S_토픽 = "/driver/" & S_배달원명

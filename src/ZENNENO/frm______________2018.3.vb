@@ -17,8 +17,8 @@ Namespace ZENNENO
             Dim 전체_건수, 전체_금액 As Long
             Dim START_YMD, END_YMD As String
 
-            Dim 금일 As String = Format(Now, "YYYYMMDD")
-            연도 = Format(Now, "YYYY")
+            Dim 금일 As String = Format(Now, "yyyyMMdd")
+            연도 = Format(Now, "yyyy")
             i列 = 0
             전체_건수 = 0
             주차 = 0
@@ -29,11 +29,11 @@ Namespace ZENNENO
             END_YMD = ""
 
             변수_기본날짜 = AccountCombo().Text & "-01"
-            Dim S_일자 As String = Format(DateAdd(DateInterval.Day, 1, 변수_기본날짜), "YYYY-MM-DD")
-            변수_종료날짜 = Format(DateAdd(DateInterval.Day, -1, CDate(S_일자)), "YYYY-MM-DD")
+            Dim S_일자 As String = Format(DateAdd(DateInterval.Day, 1, 변수_기본날짜), "yyyy-MM-dd")
+            변수_종료날짜 = Format(DateAdd(DateInterval.Day, -1, CDate(S_일자)), "yyyy-MM-dd")
 
-            START_YMD = Format(변수_기본날짜, "YYYY-MM-DD") & " 00:00:00"
-            END_YMD = Format(변수_종료날짜, "YYYY-MM-DD") & " 23:59:59"
+            START_YMD = Format(변수_기본날짜, "yyyy-MM-dd") & " 00:00:00"
+            END_YMD = Format(변수_종료날짜, "yyyy-MM-dd") & " 23:59:59"
 
             월 = 1
 
@@ -42,7 +42,7 @@ Namespace ZENNENO
                 시작_일자 = 연도
             Else
                 변수_오늘 = False
-                시작_일자 = Format(변수_종료날짜, "DD")
+                시작_일자 = Format(변수_종료날짜, "dd")
             End If
 
             ' The rows have to exist before the loop below addresses them by index.
