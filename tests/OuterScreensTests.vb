@@ -591,16 +591,18 @@ Public Class SmsChargingTests
             Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick())
             Assert.Equal({"충전 금액이 맞지 않습니다 !"}, Shown.ToArray())
 
+            ' The refusal reads the agency list again; the agency is chosen in it before charging.
+            form.AgencyGrid.CurrentCell = form.AgencyGrid.Rows.Cast(Of DataGridViewRow)().First(Function(r) agency.Equals(r.Cells(0).Value)).Cells(0)
             form.AmountInput.Text = "3000"
-            form.MemoTextBox.Text = "memo"
+            form.MemoTextBox.Text = agency
             Assert.Equal(0, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
-            Dim charge As DataTable = Rows("select DAEREE_NM, pay_method, pvalue, bigo, xyes, est_datetime from tb_point where DAEREE_NM = @p0 and pay_method = '개별충전'", agency)
-            Assert.Equal({agency, "개별충전", "3000", "memo", "8000"}, charge.Rows(0).ItemArray.Take(5).Select(Function(v) v.ToString()).ToArray())
+            Dim charge As DataTable = Rows("select DAEREE_NM, pay_method, pvalue, bigo, xyes, est_datetime from tb_point where bigo = @p0", agency)
+            Assert.Equal({agency, "개별충전", "3000", agency, "8000"}, charge.Rows(0).ItemArray.Take(5).Select(Function(v) v.ToString()).ToArray())
             Assert.InRange(CDate(charge.Rows(0)("est_datetime")), Now.AddMinutes(-5), Now.AddMinutes(5))
             Assert.Equal("", form.MemoTextBox.Text)
         Finally
             form.Dispose()
-            Exec("delete from tb_point where DAEREE_NM = @p0", agency)
+            Exec("delete from tb_point where DAEREE_NM = @p0 or bigo = @p0", agency)
             Exec("delete from tb_sms_member where 대리점명 = @p0", agency)
         End Try
     End Sub
