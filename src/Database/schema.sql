@@ -819,3 +819,492 @@ CREATE TABLE 상점지정_테이블 (
     대리점UUID nvarchar(50) NULL,
     관리담당자코드 nvarchar(50) NULL
 );
+
+-- Frm_01_가상계좌_대리점_상점_기사충전하기: the distributor (S_회사_대리점 '총판') and its code, its
+-- agencies (by 총판명 or 부대리점부호), their stores and drivers, the distributor's control row, the
+-- unprocessed-deposit recount and the arbitrary charge with its account.
+CREATE TABLE Tb_Company_Info (
+    S_회사명 nvarchar(100) NULL,
+    S_회사_대리점 nvarchar(20) NULL,
+    대리점부호 nvarchar(50) NULL
+);
+CREATE TABLE Tb_Order_Control (
+    S_총판명 nvarchar(100) NULL,
+    S_계좌번호 nvarchar(50) NULL,
+    S_입금 int NULL
+);
+CREATE TABLE Tb_owner_info (
+    S_대리점명 nvarchar(100) NULL,
+    S_총판명 nvarchar(100) NULL,
+    S_대리점주소 nvarchar(200) NULL,
+    S_사업자번호 nvarchar(20) NULL,
+    S_대리점전화 nvarchar(30) NULL,
+    S_대리점fax nvarchar(30) NULL,
+    S_대리점handy nvarchar(30) NULL,
+    S_대표명 nvarchar(50) NULL,
+    S_대표ph nvarchar(30) NULL,
+    S_대표email nvarchar(100) NULL,
+    S_대리점부호 nvarchar(50) NULL,
+    부대리점부호 nvarchar(50) NULL,
+    S_대리점승인 nvarchar(10) NULL,
+    D_등록일자 datetime NULL,
+    PartnerKey nvarchar(50) NULL,
+    Final_Proc_Date datetime NULL,
+    Prt_Count int NULL
+);
+CREATE TABLE Tb_Partner_Info (
+    S_상점명칭 nvarchar(100) NULL,
+    S_대리점명 nvarchar(100) NULL,
+    S_총판명 nvarchar(100) NULL,
+    S_상점주소 nvarchar(200) NULL,
+    S_사업자번호 nvarchar(20) NULL,
+    S_상점전화 nvarchar(30) NULL,
+    S_상점fax nvarchar(30) NULL,
+    S_대표명 nvarchar(50) NULL,
+    S_대표ph nvarchar(30) NULL,
+    S_대표email nvarchar(100) NULL,
+    S_상점모바일폰 nvarchar(30) NULL,
+    S_대리점승인 nvarchar(10) NULL,
+    S_기사전용 nvarchar(10) NULL,
+    S_기사번호 nvarchar(50) NULL,
+    D_등록일자 datetime NULL,
+    PartnerKey nvarchar(50) NULL
+);
+CREATE TABLE Tb_Driver_Info (
+    S_기사명 nvarchar(100) NULL,
+    S_상위대리점명 nvarchar(100) NULL,
+    S_상위총판명 nvarchar(100) NULL,
+    S_기사이동폰 nvarchar(30) NULL,
+    S_기사거주지 nvarchar(200) NULL,
+    D_생년월일 datetime NULL,
+    S_은행명 nvarchar(50) NULL,
+    S_계좌번호 nvarchar(50) NULL,
+    S_예금주명 nvarchar(50) NULL,
+    S_리스금액 int NULL,
+    S_대리점승인 nvarchar(10) NULL,
+    S_기사부호 nvarchar(50) NULL,
+    PartnerKey nvarchar(50) NULL,
+    FLD_GISA_TARIF nvarchar(200) NULL,
+    FLD_GISA_TARIF_CHANGE nvarchar(200) NULL,
+    FLD_CR_RANGING_CHANGED nvarchar(10) NULL,
+    FLD_GISA_TARIF_CHANGE_DATE datetime NULL,
+    bonbu_ceo_no nvarchar(50) NULL,
+    center_code nvarchar(50) NULL
+);
+CREATE TABLE Tb_Member_list (
+    S_대리점명 nvarchar(100) NULL,
+    미처리금액 bigint NULL
+);
+CREATE TABLE Tb_Deposit_PAY_ALL (
+    S_D1_order int NULL,
+    S_D시작_결제일 nvarchar(20) NULL,
+    S_D3_TalmeTra_pgs_Date nvarchar(20) NULL,
+    S_기사명 nvarchar(100) NULL,
+    S_확인코드 nvarchar(50) NULL,
+    지사명 nvarchar(100) NULL,
+    지점명 nvarchar(100) NULL,
+    S_총판명 nvarchar(100) NULL,
+    S_대리점명 nvarchar(100) NULL,
+    D_입금일자 nvarchar(20) NULL,
+    D_입금요청일자 nvarchar(20) NULL,
+    D_지사_입금확인일자 nvarchar(20) NULL,
+    D_완료_일자 nvarchar(20) NULL,
+    S_입금은행 nvarchar(50) NULL,
+    S_입금계좌 nvarchar(50) NULL,
+    S_입금자명 nvarchar(50) NULL,
+    S_접수_사업자종류 nvarchar(20) NULL,
+    S_의뢰_사업자번호 nvarchar(20) NULL,
+    S_의뢰_사업자명 nvarchar(100) NULL,
+    Deposit_Amt_A bigint NULL,
+    Deposit_Amt_CR_D bigint NULL,
+    Deposit_Amt_R_I bigint NULL,
+    Deposit_Amt_Comm bigint NULL,
+    Deposit_Amt_Ext bigint NULL,
+    Deposit_Amt_Add bigint NULL,
+    Deposit_Amt_T bigint NULL,
+    TalmeTra_res_Amt bigint NULL,
+    S_확인 nvarchar(20) NULL,
+    S_에스크로사용 nvarchar(10) NULL,
+    총판금액 bigint NULL,
+    대리점금액 bigint NULL,
+    사업소득자여부 nvarchar(10) NULL,
+    프리랜서금액 bigint NULL,
+    원천징수금액 bigint NULL,
+    부가세금액 bigint NULL,
+    수수료금액 bigint NULL,
+    대리점요율 decimal(18,2) NULL
+);
+CREATE TABLE MONEY_CHANGE_TBL (
+    money_list_gb nvarchar(10) NULL,
+    STS nvarchar(10) NULL,
+    COM_CODE nvarchar(100) NULL,
+    TARGET_CODE nvarchar(100) NULL,
+    ACCOUNT_KEY nvarchar(100) NULL,
+    BILL nvarchar(20) NULL,
+    MEMO nvarchar(200) NULL,
+    ETC_MEMO nvarchar(200) NULL,
+    REG_INFO nvarchar(200) NULL,
+    step_gb nvarchar(20) NULL
+);
+CREATE TABLE acount_table (
+    com_code nvarchar(100) NULL,
+    money_change_point bigint NULL,
+    SMS_B int NULL
+);
+
+-- Frm_가상계좌_상점기사충전하기: the agency's (CompCode) vehicles by area and type (WindowWidth 1) or
+-- the agents of its users, and the virtual-account point history of its stores (NetTotal_상점).
+CREATE TABLE Agent (
+    CompCode nvarchar(100) NULL,
+    UserNo nvarchar(50) NULL,
+    Agent nvarchar(50) NULL,
+    AgentName nvarchar(100) NULL
+);
+CREATE TABLE AgentUser (
+    CompCode nvarchar(100) NULL,
+    UserNo nvarchar(50) NULL,
+    Agent nvarchar(50) NULL
+);
+CREATE TABLE carmaster (
+    CompCode nvarchar(100) NULL,
+    Name nvarchar(100) NULL,
+    Area nvarchar(50) NULL,
+    CarType nvarchar(50) NULL
+);
+CREATE TABLE NetTotal_상점 (
+    aSangho nvarchar(100) NULL,
+    aNodeID nvarchar(50) NULL,
+    AutoTime nvarchar(30) NULL,
+    SaleDate nvarchar(30) NULL,
+    Name nvarchar(100) NULL,
+    OneNumber bigint NULL,
+    TwoNumber bigint NULL,
+    ThreeNumber bigint NULL
+);
+
+-- Frm_0_통계_일자별_추가지출항목보기: the daily extra expenses (추가지출일자 yyyy-MM-dd) by agency and
+-- person, and the agencies under the current one.
+CREATE TABLE tbl_추가지출항목 (
+    대리점명 nvarchar(100) NULL,
+    추가지출인원 nvarchar(100) NULL,
+    이름 nvarchar(100) NULL,
+    사무실 nvarchar(100) NULL,
+    추가지출일자 nvarchar(20) NULL,
+    추가지출금액 int NULL,
+    영업장ID nvarchar(50) NULL,
+    입고차감구분 nvarchar(20) NULL,
+    SIM nvarchar(50) NULL,
+    출금대상 nvarchar(100) NULL
+);
+CREATE TABLE V_대리점정보 (
+    대리점명 nvarchar(100) NULL,
+    사업자등록번호 nvarchar(20) NULL,
+    상위대리점명 nvarchar(100) NULL,
+    레벨 nvarchar(10) NULL,
+    서버구분 nvarchar(50) NULL
+);
+
+-- Frm_02_대리점_통계_계산서: the agencies, their receptions and the money moved for them, by class.
+CREATE TABLE view_대리점 (
+    기본대리점명 nvarchar(100) NULL,
+    대리점_아이디 int NULL
+);
+CREATE TABLE view_접수내역_기본 (
+    이동번호 int NULL,
+    대리점아이디 int NULL,
+    담당대리점아이디 int NULL,
+    이동유형 nvarchar(20) NULL,
+    입력일시 datetime NULL,
+    접수방법 int NULL
+);
+CREATE TABLE view_접수내역_기본2 (
+    이동번호 int NULL,
+    대리점아이디 int NULL,
+    담당대리점아이디 int NULL,
+    기본대리점명 nvarchar(100) NULL,
+    입력일시 datetime NULL,
+    접수방법 int NULL
+);
+CREATE TABLE view_입출금내역_기본 (
+    이동번호 int NULL,
+    기본 nvarchar(50) NULL,
+    금액 int NULL,
+    금액_지사 int NULL,
+    원가1 int NULL,
+    보험금 int NULL,
+    분류1 nvarchar(50) NULL,
+    분류코드 nvarchar(20) NULL,
+    비고 nvarchar(200) NULL,
+    대리점_아이디_23 int NULL,
+    소속 nvarchar(20) NULL
+);
+CREATE TABLE view_가맹점_기본 (
+    아이디 int NULL,
+    대리점_아이디 int NULL
+);
+CREATE TABLE view_분류_통계용 (
+    ID int NULL,
+    분류코드 nvarchar(20) NULL,
+    분류 nvarchar(20) NULL
+);
+
+-- Frm_02_통계_상점_통계_계산서: the day's cash counts and deposits of the agencies' machines.
+CREATE TABLE dc_won_log (
+    대리점id nvarchar(50) NULL,
+    거래일시 nvarchar(30) NULL,
+    신권 int NULL,
+    구권 int NULL,
+    불량권 int NULL,
+    원권_체크번호 nvarchar(50) NULL,
+    신권_체크번호 nvarchar(50) NULL,
+    투입기_구권 int NULL,
+    충전기_구권 int NULL,
+    계수기_구권 int NULL,
+    투입기_신권 int NULL,
+    충전기_신권 int NULL,
+    계수기_신권 int NULL,
+    입금 int NULL,
+    출금 int NULL,
+    DCV출금 int NULL,
+    분배금 int NULL,
+    입금액 int NULL,
+    출금액 int NULL,
+    DCV출금액 int NULL,
+    입금건수 int NULL,
+    출금건수 int NULL,
+    DCV출금건수 int NULL
+);
+
+-- Frm_0_설정_지사소속_대리점공유설정_하기_2019: each agency's settings (RECNO read first) and the
+-- branch's sharing rows; the employees' part that the broker is sent.
+CREATE TABLE E_대리점환경설정 (
+    RECNO int IDENTITY(1,1) NOT NULL,
+    설정값 int NULL,
+    설정종류 nvarchar(100) NULL,
+    연결값 nvarchar(100) NULL,
+    작성자 nvarchar(100) NULL,
+    C대리점명 nvarchar(100) NULL,
+    대리점명 nvarchar(100) NULL,
+    T풀링퍼센트 int NULL,
+    M풀링퍼센트 int NULL,
+    T풀링지연시간 nvarchar(50) NULL,
+    M풀링지연시간 nvarchar(50) NULL,
+    SA_EMP_ID nvarchar(50) NULL,
+    작성일시 datetime NULL DEFAULT (getdate())
+);
+CREATE TABLE E_공유설정테이블 (
+    RECNO int IDENTITY(1,1) NOT NULL,
+    UID nvarchar(100) NULL,
+    HSP_NAME nvarchar(100) NULL,
+    PART nvarchar(50) NULL,
+    T풀링순위 nvarchar(10) NULL,
+    T풀링퍼센트 int NULL,
+    M풀링퍼센트 int NULL,
+    T풀링지연분 int NULL,
+    M풀링지연분 int NULL,
+    T풀링지연시간 nvarchar(50) NULL,
+    작성자REC nvarchar(100) NULL
+);
+CREATE TABLE E_사원관리테이블 (
+    대리점명 nvarchar(100) NULL,
+    PART nvarchar(50) NULL
+);
+
+-- Frm_0_설정_거리_타사콜_즉시할증_할증모드_대리점일괄_설정: each agency's surcharge mode and its
+-- other-company call limit, by RECNO.
+CREATE TABLE 할증설정 (
+    RECNO int IDENTITY(1,1) NOT NULL,
+    대리점 nvarchar(100) NULL,
+    할증설정 int NULL,
+    예약전화타사콜보기 int NULL
+);
+
+-- Frm_0_설정_콜당월차감_부가세일괄설정: the company's stores and their VAT switches (CD_VAL1..3).
+CREATE TABLE CD_TBL_STORE (
+    CD_ID int NULL,
+    CD_NM nvarchar(100) NULL,
+    CD_VAL1 nvarchar(20) NULL,
+    CD_VAL2 nvarchar(20) NULL,
+    CD_VAL3 nvarchar(20) NULL,
+    CD_USE int NULL,
+    CD_COMPANY nvarchar(100) NULL
+);
+
+-- Frm_0_설정_배달가능동시군구설정하기: the numbering row and the dongs/districts a store delivers to.
+CREATE TABLE cls_관리번호 (
+    구분 nvarchar(50) NULL,
+    no int NULL,
+    값 nvarchar(50) NULL
+);
+CREATE TABLE ods_배달가능동시군구 (
+    no int IDENTITY(1,1) NOT NULL,
+    ODE_동 nvarchar(50) NULL,
+    ODE_법정_시군구 nvarchar(50) NULL,
+    use_yn nvarchar(1) NULL,
+    comment nvarchar(200) NULL
+);
+
+-- Frm_가상계좌_입출내역: the fixed and the live calls (same columns, read together by select *).
+CREATE TABLE Gisa_Call_Fix (
+    기사배정담당 nvarchar(100) NULL,
+    대리점명 nvarchar(100) NULL,
+    대리점코드 nvarchar(50) NULL,
+    콜대리점코드 nvarchar(50) NULL,
+    정산 nvarchar(100) NULL,
+    bc대상 nvarchar(100) NULL,
+    전표종류 int NULL,
+    결과내용NO int NULL,
+    요금 int NULL,
+    수수료 int NULL,
+    기사수입금 int NULL,
+    기사점수 int NULL,
+    prepayfeeKind int NULL,
+    prepayfee int NULL,
+    expressfee int NULL,
+    접수시간 datetime NULL,
+    기사배정시간 datetime NULL,
+    처리결과처리일시 nvarchar(30) NULL,
+    processed_flag int NULL,
+    TimeCheck int NULL,
+    plusTime int NULL
+);
+CREATE TABLE GisaCall_View (
+    기사배정담당 nvarchar(100) NULL,
+    대리점명 nvarchar(100) NULL,
+    대리점코드 nvarchar(50) NULL,
+    콜대리점코드 nvarchar(50) NULL,
+    정산 nvarchar(100) NULL,
+    bc대상 nvarchar(100) NULL,
+    전표종류 int NULL,
+    결과내용NO int NULL,
+    요금 int NULL,
+    수수료 int NULL,
+    기사수입금 int NULL,
+    기사점수 int NULL,
+    prepayfeeKind int NULL,
+    prepayfee int NULL,
+    expressfee int NULL,
+    접수시간 datetime NULL,
+    기사배정시간 datetime NULL,
+    처리결과처리일시 nvarchar(30) NULL,
+    processed_flag int NULL,
+    TimeCheck int NULL,
+    plusTime int NULL
+);
+
+-- frm_41_퀵심부름_2023: the quick-errand customer book (a customer's start and destination rows).
+CREATE TABLE t_심부름퀵고객DB (
+    출발지 nvarchar(100) NULL,
+    전화 nvarchar(30) NULL,
+    DB_구분 nvarchar(20) NULL,
+    구분 nvarchar(20) NULL,
+    전화내선 nvarchar(20) NULL,
+    지역구분 nvarchar(50) NULL,
+    위도 nvarchar(20) NULL,
+    경도 nvarchar(20) NULL,
+    담당자 nvarchar(100) NULL,
+    개인회사 nvarchar(20) NULL,
+    주소 nvarchar(200) NULL,
+    회사일반 nvarchar(20) NULL,
+    상태표시 nvarchar(50) NULL,
+    이메일 nvarchar(100) NULL,
+    등록일 nvarchar(30) NULL,
+    홈페이지 nvarchar(100) NULL,
+    최근자 nvarchar(100) NULL
+);
+
+-- Frm_00_통계_기사_입출상세내역: the branch's drivers, their remarks and the member counts by state.
+CREATE TABLE TB_기사정보 (
+    기사번호 nvarchar(50) NULL,
+    기사상태 nvarchar(20) NULL,
+    지사번호 nvarchar(50) NULL,
+    매장구분 nvarchar(20) NULL,
+    상점대표 nvarchar(50) NULL,
+    등급 int NULL,
+    구분 nvarchar(20) NULL,
+    작업변경일 datetime NULL,
+    기사직위 nvarchar(20) NULL,
+    기준금액 int NULL,
+    기준금액_경고1 int NULL,
+    기준금액_경고2 int NULL,
+    기준금액_경고3 int NULL,
+    제한금액 int NULL,
+    전일잔고 int NULL,
+    익일 int NULL,
+    전일매출 int NULL,
+    시작시간 nvarchar(20) NULL,
+    종료시간 nvarchar(20) NULL,
+    종료기사번호 nvarchar(50) NULL,
+    지사하위대리점명 nvarchar(100) NULL,
+    지사하위대리점종속ID nvarchar(50) NULL,
+    지사하위대리점소속ID nvarchar(50) NULL,
+    매장_지사소속_대리점명 nvarchar(100) NULL
+);
+CREATE TABLE TB_기사적요선택 (
+    기사번호 nvarchar(50) NULL,
+    매장_지사소속_대리점명 nvarchar(100) NULL,
+    지사하위대리점명 nvarchar(100) NULL,
+    적요 nvarchar(200) NULL,
+    작업변경일 datetime NULL
+);
+CREATE TABLE TB_회원현황 (
+    기사번호 nvarchar(50) NULL,
+    시작시간 nvarchar(20) NULL,
+    회원수 int NULL,
+    정상 int NULL,
+    경고1 int NULL,
+    경고2 int NULL,
+    경고3 int NULL
+);
+
+-- Frm_04_통계_대리점기간별내역: the card charge slips, old and current (rDate yyyyMMdd...).
+CREATE TABLE TB_jsanginfo (
+    jun_Num nvarchar(50) NULL,
+    rDate nvarchar(20) NULL,
+    terminal nvarchar(50) NULL,
+    cardnum nvarchar(50) NULL,
+    chungjun int NULL,
+    discount int NULL,
+    point int NULL,
+    total1 int NULL,
+    cardcnl int NULL,
+    danpoint int NULL,
+    pointSum int NULL,
+    money int NULL,
+    istallment nvarchar(20) NULL,
+    sangho nvarchar(100) NULL,
+    daename nvarchar(100) NULL,
+    jagi nvarchar(50) NULL,
+    appsum int NULL,
+    cardGubun nvarchar(20) NULL,
+    ohyang nvarchar(20) NULL,
+    sunumbant nvarchar(50) NULL,
+    BIGO_txt nvarchar(200) NULL,
+    충전구분 int NULL,
+    sangID nvarchar(50) NULL
+);
+CREATE TABLE TB_jsanginfo_old (
+    jun_Num nvarchar(50) NULL,
+    rDate nvarchar(20) NULL,
+    terminal nvarchar(50) NULL,
+    cardnum nvarchar(50) NULL,
+    chungjun int NULL,
+    discount int NULL,
+    point int NULL,
+    total1 int NULL,
+    cardcnl int NULL,
+    danpoint int NULL,
+    pointSum int NULL,
+    money int NULL,
+    istallment nvarchar(20) NULL,
+    sangho nvarchar(100) NULL,
+    daename nvarchar(100) NULL,
+    jagi nvarchar(50) NULL,
+    appsum int NULL,
+    cardGubun nvarchar(20) NULL,
+    ohyang nvarchar(20) NULL,
+    sunumbant nvarchar(50) NULL,
+    BIGO_txt nvarchar(200) NULL,
+    충전구분 int NULL,
+    sangID nvarchar(50) NULL
+);
