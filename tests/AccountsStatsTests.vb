@@ -645,22 +645,33 @@ Public Class VirtualAccountChargingTests
         AppSettings.Defaults.WindowWidth = windowWidth
         AppGlobals.GlobalState.대리점_상점_유저 = True
         Dim form As New ZENNENO.Frm_가상계좌_상점기사충전하기
-        ' Its settings come through hidden SQL, so opening says once that it cannot read them.
         Answering(DialogResult.OK, Sub() form.Show())
+        ' Its list of vehicles or agents (Agent, AgentUser, carmaster) is read.
+        Assert.DoesNotContain("자료를 읽을수 없습니다.", Shown)
         Return form
+    End Function
+
+    ' The first column of the list of vehicles or agents (the summary grid).
+    Private Shared Function Listed(form As ZENNENO.Frm_가상계좌_상점기사충전하기) As String()
+        Return GridText(form.GetSummaryGrid()).Select(Function(row) row(0)).ToArray()
     End Function
 
     <Fact>
     Public Sub OpeningShowsTheAgencysChargedBalanceInTenThousands()
         Dim agency As String = Unique("AG")
         Exec("insert into NetWork_Dacom (Sangho, CardType, onenumber) values (@p0, '출력물3', '3')", agency)
+        Exec("insert into Agent (CompCode, UserNo, AgentName) values (@p0, '1', 'agent')", agency)
+        Exec("insert into carmaster (CompCode, Name, Area, CarType) values (@p0, 'Car1', 'North', 'Van')", agency)
         Try
             Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(1, agency)
                 Assert.Equal("30,000", form.GetNameLabel().Text)
                 Assert.Equal("", form.GetAmountInput().Text)
+                Assert.Equal({"Car1(North Van)"}, Listed(form))
             End Using
         Finally
             Exec("delete from NetWork_Dacom where Sangho = @p0", agency)
+            Exec("delete from Agent where CompCode = @p0", agency)
+            Exec("delete from carmaster where CompCode = @p0", agency)
         End Try
     End Sub
 
@@ -682,11 +693,43 @@ Public Class VirtualAccountChargingTests
     ' Charging the agency's stores (WindowWidth 2) is refused for an ordinary agency.
     <Fact>
     Public Sub AnOrdinaryAgencyMayNotChargeFromTheStoreWindow()
-        Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(2, Unique("AG"))
-            form.GetAmountInput().Text = "10000"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.btnsendMoneyVol_Ed.PerformClick()))
-            Assert.StartsWith("권한이 없습니다", Shown(0))
-        End Using
+        Dim agency As String = Unique("AG")
+        Exec("insert into AgentUser (CompCode, UserNo) values (@p0, '7')", agency)
+        Exec("insert into Agent (CompCode, UserNo, AgentName) values (@p0, '7', 'Store7')", agency)
+        Try
+            Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(2, agency)
+                Assert.Equal({"Store7"}, Listed(form))
+                form.GetAmountInput().Text = "10000"
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.btnsendMoneyVol_Ed.PerformClick()))
+                Assert.StartsWith("권한이 없습니다", Shown(0))
+            End Using
+        Finally
+            Exec("delete from AgentUser where CompCode = @p0", agency)
+            Exec("delete from Agent where CompCode = @p0", agency)
+        End Try
+    End Sub
+
+    ' The agency/store/driver charging screen (Frm_01_가상계좌_대리점_상점_기사충전하기) opened for a
+    ' distributor: it finds itself in Tb_Company_Info (총판, with its code) and lists its agencies.
+    <Fact>
+    Public Sub TheDistributorScreenListsTheDistributorsAgencies()
+        AfterLogin()
+        Dim distributor As String = Unique("DS")
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = distributor
+        AppSettings.Defaults.WindowWidth = 2
+        Exec("insert into Tb_Company_Info (S_회사명, S_회사_대리점, 대리점부호) values (@p0, '총판', @p1)", distributor, "C" & distributor)
+        Exec("insert into Tb_owner_info (S_대리점명, S_총판명) values (@p0, @p1)", agency, distributor)
+        Try
+            Using form As New ZENNENO.Frm_01_가상계좌_대리점_상점_기사충전하기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.DoesNotContain("총판 정보전달 오류입니다.", Shown)
+                Assert.Equal({agency}, GridText(form.GetShopGrid()).Select(Function(row) row(0)).ToArray())
+            End Using
+        Finally
+            Exec("delete from Tb_owner_info where S_대리점명 = @p0", agency)
+            Exec("delete from Tb_Company_Info where S_회사명 = @p0", distributor)
+        End Try
     End Sub
 
 End Class
