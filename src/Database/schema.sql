@@ -1308,3 +1308,254 @@ CREATE TABLE TB_jsanginfo_old (
     충전구분 int NULL,
     sangID nvarchar(50) NULL
 );
+
+-- Frm_07_통계_상점_PG충전내역 (store detail): the charges' users and their corporations, the
+-- devices' deduction messages and the charge's previous price.
+CREATE TABLE su_user (
+    v_userkey nvarchar(50) NULL,
+    corpKey nvarchar(50) NULL,
+    StoreName nvarchar(100) NULL
+);
+CREATE TABLE su_corporate (
+    v_corporatekey nvarchar(50) NULL,
+    hanName nvarchar(100) NULL
+);
+CREATE TABLE su_deviceIO (
+    sIdx int NULL,
+    chrgerid int NULL,
+    msgdetail nvarchar(50) NULL
+);
+CREATE TABLE cu_chargeStart (
+    cuIdx int NULL,
+    CropUserID nvarchar(50) NULL,
+    PrevChargePrice int NULL,
+    PrevChargeTime datetime NULL
+);
+
+-- Frm_06_이동정산_입출내역: the delivery server's ready flag (the first column, read as "False"),
+-- its settings by name, the users' names, the products and the exported orders' sales class.
+CREATE TABLE TB_RECEIPT (
+    Value bit NULL
+);
+CREATE TABLE Tbl_Config (
+    Name nvarchar(100) NULL,
+    Value nvarchar(200) NULL
+);
+CREATE TABLE tbl_User (
+    로그인ID nvarchar(50) NULL,
+    이름 nvarchar(50) NULL
+);
+CREATE TABLE tbl_Product (
+    단품코드 nvarchar(50) NULL,
+    단품명 nvarchar(100) NULL,
+    등록일자 datetime NULL,
+    단가 int NULL,
+    재고 int NULL
+);
+CREATE TABLE tbl_Order_Export (
+    수주번호 nvarchar(50) NULL,
+    매출분류 nvarchar(50) NULL
+);
+
+-- frm_0_0_상점관리A: the store's Kakao link and balances (tbl_shopinfo), its POS matching rows, its
+-- sales basics, its map switch, the VAT-deduction records and its KICC registration counts, and the
+-- newly registered store's number.
+CREATE TABLE tbl_shopinfo (
+    l_카카오id bigint NULL,
+    s_shopcode nvarchar(50) NULL,
+    s_사업자번호 nvarchar(20) NULL,
+    s_카카오연동순위 int NULL,
+    s_카카오연동번호 nvarchar(50) NULL,
+    s_shop실제잔액 bigint NULL,
+    s_shop무통장잔액 bigint NULL
+);
+CREATE TABLE POS_상점_매칭테이블_20200526 (
+    FLC상점코드 bigint NULL,
+    거래처코드 nvarchar(50) NULL,
+    업체_상점코드 nvarchar(50) NULL,
+    업체코드 nvarchar(50) NULL,
+    FLC브랜드 nvarchar(50) NULL,
+    업체_브랜드 nvarchar(50) NULL,
+    담당자 nvarchar(50) NULL,
+    통신여부 int NULL
+);
+CREATE TABLE JALRATO_상점정보 (
+    상점코드 bigint NULL,
+    업체_상점코드 nvarchar(50) NULL,
+    업체_브랜드 nvarchar(50) NULL
+);
+CREATE TABLE tb_sales_basic (
+    sales_code nvarchar(50) NULL,
+    sales_status nvarchar(10) NULL,
+    sales_SignName_temp nvarchar(200) NULL
+);
+CREATE TABLE tbl_Admin_Set (
+    코드 nvarchar(50) NULL,
+    할증영역_지도표시_상점보기여부20220407 nvarchar(10) NULL
+);
+CREATE TABLE TBL_SangCha_Temp_2 (
+    UID nvarchar(50) NULL,
+    수정자 nvarchar(50) NULL,
+    수정일시 datetime NULL,
+    변경칼럼 nvarchar(50) NULL
+);
+CREATE TABLE TBL_Sangcha_Temp (
+    상점UID nvarchar(50) NULL,
+    일자 datetime NULL,
+    사유 nvarchar(200) NULL,
+    금액 int NULL,
+    취소여부 nvarchar(10) NULL,
+    기록여부 nvarchar(10) NULL,
+    기록자 nvarchar(50) NULL,
+    기록일시 datetime NULL,
+    부가세 nvarchar(10) NULL
+);
+CREATE TABLE TBL_sangcha (
+    uid bigint NULL,
+    상호 nvarchar(100) NULL,
+    등록증_담당자성명 nvarchar(50) NULL,
+    JikWiMyeong nvarchar(50) NULL,
+    Hidden_Phone nvarchar(30) NULL,
+    kiccKey nvarchar(100) NULL,
+    kiccKey_API nvarchar(100) NULL,
+    GongUID nvarchar(50) NULL
+);
+CREATE TABLE TBL_get_Sangcha (
+    GongUID nvarchar(50) NULL
+);
+CREATE TABLE TBL_Gong (
+    UID nvarchar(50) NULL
+);
+CREATE TABLE 상점 (
+    SEQNO int IDENTITY(1,1) NOT NULL,
+    등록지점 nvarchar(10) NULL,
+    최종수정시간 nvarchar(30) NULL,
+    지점명1 nvarchar(100) NULL
+);
+
+-- frm_카드접수_KS_NET_CALL25: the KS-NET update requests by business number (its newest key).
+CREATE TABLE M18_케이넷정보업데이트요청 (
+    [R##키값] int NULL,
+    R40_대표자사업자등록번호_계좌번호 nvarchar(50) NULL
+);
+
+-- TrayBoxFormBottom: the crossadd rows marked done unless their magazine work order is open.
+CREATE TABLE TALMETRA_2_Corrugation_CrossaddTrend1_TB (
+    Ot_0245 nvarchar(50) NULL,
+    Y_3125 nvarchar(50) NULL,
+    LFID6LI19FF int NULL
+);
+CREATE TABLE MILD3_TALMETRA_Magazine_WO (
+    Y_3100 nvarchar(50) NULL,
+    Y_3117 nvarchar(50) NULL
+);
+
+-- Frm_상점충전하기 (charge push): the notices written for the agency and its store users' numbers.
+CREATE TABLE 공지내역 (
+    등록일시 nvarchar(30) NULL,
+    대리점ID nvarchar(100) NULL,
+    공지대상 nvarchar(50) NULL,
+    공지내용 nvarchar(1000) NULL,
+    수신확인 int NULL,
+    공지구분 nvarchar(20) NULL,
+    담당지점 nvarchar(100) NULL,
+    등록자 nvarchar(100) NULL,
+    비고 nvarchar(200) NULL
+);
+CREATE TABLE 상점사용자 (
+    대리점ID nvarchar(100) NULL,
+    사용자고유번호 nvarchar(50) NULL
+);
+
+-- Frm_F_추가지출_옵션설정: the members' manager pairs and the agencies' managers.
+CREATE TABLE FMS0215 (
+    F_manager_name nvarchar(50) NULL,
+    PAN_F_manager_name nvarchar(50) NULL
+);
+CREATE TABLE v_FMS0081 (
+    company_name nvarchar(100) NULL,
+    manager_name nvarchar(50) NULL
+);
+
+-- frm_0_설정_위치검색오류_추가지정_2019: the positions added by hand for addresses the search missed.
+CREATE TABLE M0_Position_NEW (
+    ID int IDENTITY(1,1) NOT NULL,
+    등록날짜 datetime NULL,
+    대리점이름 nvarchar(100) NULL,
+    지역 nvarchar(50) NULL,
+    서버Name nvarchar(50) NULL,
+    서버 nvarchar(50) NULL,
+    검색문자 nvarchar(100) NULL,
+    검색주소 nvarchar(200) NULL,
+    신주소 nvarchar(200) NULL,
+    구주소 nvarchar(200) NULL,
+    위도 nvarchar(20) NULL,
+    경도 nvarchar(20) NULL,
+    구분동 nvarchar(50) NULL,
+    대리점명지정 nvarchar(100) NULL,
+    확인자료 nvarchar(500) NULL
+);
+
+-- Frm_상점_기사_가상계좌할당하기2021: the virtual accounts handed to stores and drivers.
+CREATE TABLE 가상계좌정보테이블 (
+    할당가상계좌 nvarchar(50) NULL,
+    활성여부 nvarchar(1) NULL,
+    신청구분 nvarchar(20) NULL,
+    할당상점명 nvarchar(100) NULL,
+    할당지사명 nvarchar(100) NULL,
+    할당상점사업자번호 nvarchar(20) NULL,
+    할당기사명 nvarchar(100) NULL,
+    할당기사사업자번호 nvarchar(20) NULL,
+    업소등록번호 nvarchar(50) NULL
+);
+
+-- Frm_고객관리_엑셀파일변환 and the main screen's fare lookup: the customers, by phone and call.
+CREATE TABLE 고객정보 (
+    고객_구분 nvarchar(50) NULL,
+    입력_일자 nvarchar(30) NULL,
+    입력_DB nvarchar(100) NULL,
+    고객_전화번호 nvarchar(30) NULL,
+    고객_전화번호2 nvarchar(30) NULL,
+    고객_주소 nvarchar(200) NULL,
+    고객_주소위도 nvarchar(20) NULL,
+    고객_주소경도 nvarchar(20) NULL,
+    고객_진행지정 nvarchar(50) NULL,
+    고객_주소동이름 nvarchar(50) NULL,
+    고객_주소번지 nvarchar(50) NULL,
+    고객_기타설명 nvarchar(200) NULL,
+    고객전화1 nvarchar(30) NULL,
+    고객요금CALLSIGN nvarchar(50) NULL,
+    콜번호 int NULL,
+    지사명 nvarchar(100) NULL
+);
+
+-- frm_0_0_기사관리_2025_01: the agencies in use with their company names, the phone calls handled by
+-- each driver, the call log of a setting change and the counselors' delete marks.
+CREATE TABLE V_N_Agency (
+    대리점명 nvarchar(100) NULL,
+    사업자번호 nvarchar(20) NULL,
+    사용유무 nvarchar(10) NULL,
+    s_business_no nvarchar(20) NULL
+);
+CREATE TABLE dgt의뢰사 (
+    사업자번호 nvarchar(20) NULL,
+    회사명 nvarchar(100) NULL
+);
+CREATE TABLE tblPhoneCalls (
+    부전처리담당자 nvarchar(100) NULL,
+    담당자 nvarchar(100) NULL,
+    전화기사콜구분 nvarchar(10) NULL,
+    전화기사콜결과 nvarchar(10) NULL
+);
+CREATE TABLE DGT통화로그 (
+    대리점명 nvarchar(100) NULL,
+    로그시간 nvarchar(30) NULL,
+    로그내용 nvarchar(200) NULL
+);
+CREATE TABLE my_SangDamWon (
+    rowid int NULL,
+    삭제일자 nvarchar(30) NULL,
+    삭제기사명 nvarchar(100) NULL,
+    삭제기사id nvarchar(50) NULL,
+    사유 nvarchar(200) NULL
+);
