@@ -1467,16 +1467,6 @@ CREATE TABLE 상점사용자 (
     사용자고유번호 nvarchar(50) NULL
 );
 
--- Frm_F_추가지출_옵션설정: the members' manager pairs and the agencies' managers.
-CREATE TABLE FMS0215 (
-    F_manager_name nvarchar(50) NULL,
-    PAN_F_manager_name nvarchar(50) NULL
-);
-CREATE TABLE v_FMS0081 (
-    company_name nvarchar(100) NULL,
-    manager_name nvarchar(50) NULL
-);
-
 -- frm_0_설정_위치검색오류_추가지정_2019: the positions added by hand for addresses the search missed.
 CREATE TABLE M0_Position_NEW (
     ID int IDENTITY(1,1) NOT NULL,
@@ -1530,7 +1520,7 @@ CREATE TABLE 고객정보 (
 );
 
 -- frm_0_0_기사관리_2025_01: the agencies in use with their company names, the phone calls handled by
--- each driver, the call log of a setting change and the counselors' delete marks.
+-- each driver and the call log of a setting change.
 CREATE TABLE V_N_Agency (
     대리점명 nvarchar(100) NULL,
     사업자번호 nvarchar(20) NULL,
@@ -1551,11 +1541,4 @@ CREATE TABLE DGT통화로그 (
     대리점명 nvarchar(100) NULL,
     로그시간 nvarchar(30) NULL,
     로그내용 nvarchar(200) NULL
-);
-CREATE TABLE my_SangDamWon (
-    rowid int NULL,
-    삭제일자 nvarchar(30) NULL,
-    삭제기사명 nvarchar(100) NULL,
-    삭제기사id nvarchar(50) NULL,
-    사유 nvarchar(200) NULL
 );
