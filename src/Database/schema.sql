@@ -1127,7 +1127,7 @@ CREATE TABLE CD_TBL_STORE (
     CD_VAL2 nvarchar(20) NULL,
     CD_VAL3 nvarchar(20) NULL,
     CD_USE int NULL,
-    CD_COMPANY nvarchar(100) NULL
+    CD_COMPANY int NULL
 );
 
 -- Frm_0_설정_배달가능동시군구설정하기: the numbering row and the dongs/districts a store delivers to.
