@@ -1358,7 +1358,7 @@ CREATE TABLE tbl_Order_Export (
 );
 
 -- frm_0_0_상점관리A: the store's Kakao link and balances (tbl_shopinfo), its POS matching rows, its
--- map switch, the VAT-deduction records and its KICC registration counts, and the
+-- sales basics, its map switch, the VAT-deduction records and its KICC registration counts, and the
 -- newly registered store's number.
 CREATE TABLE tbl_shopinfo (
     l_카카오id bigint NULL,
@@ -1383,6 +1383,11 @@ CREATE TABLE JALRATO_상점정보 (
     상점코드 bigint NULL,
     업체_상점코드 nvarchar(50) NULL,
     업체_브랜드 nvarchar(50) NULL
+);
+CREATE TABLE tb_sales_basic (
+    sales_code nvarchar(50) NULL,
+    sales_status nvarchar(10) NULL,
+    sales_SignName_temp nvarchar(200) NULL
 );
 CREATE TABLE tbl_Admin_Set (
     코드 nvarchar(50) NULL,

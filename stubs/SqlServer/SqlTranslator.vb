@@ -158,6 +158,8 @@ Public Class SqlTranslator
                 Dim eq As Integer = NextSig(tokens, secondAt + 1)
                 result.Add(New TsqlStatement("", "SELECT " & VarValue(name, tokens.GetRange(eq + 1, tokens.Count - eq - 1)), name))
             Case "SELECT"
+                ' SQL Server refuses a select list left empty, where PostgreSQL would answer no columns.
+                If IsWord(At(tokens, secondAt), "FROM") Then Throw New FormatException("Incorrect syntax near the keyword 'FROM'.")
                 If At(tokens, secondAt) IsNot Nothing AndAlso At(tokens, secondAt).Kind = TK.Var AndAlso IsSym(At(tokens, NextSig(tokens, secondAt + 1)), "=") Then
                     result.Add(SelectIntoVariables(tokens, firstAt))
                 Else
