@@ -193,7 +193,8 @@ Public Class AgencyChargingTests
 End Class
 
 ' The branch screen opens the business registration (Forms2.FormRegistry.GetPrimaryDialog(),
-' Frm_0_설정_사업자등록증). Saving checks each entry in turn and names the first one missing.
+' Frm_0_설정_사업자등록증). A store with no registration row opens on an empty form; saving checks
+' each entry in turn and names the first one missing.
 <Collection("Screens")>
 Public Class BusinessRegistrationTests
 
@@ -202,7 +203,7 @@ Public Class BusinessRegistrationTests
         AfterLogin()
         AppGlobals.GlobalState.G_대리점명 = Unique("AG")
         Using form As ZENNENO.Frm_0_설정_사업자등록증 = Forms2.FormRegistry.GetPrimaryDialog()
-            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.Show()))   ' no registration row: an empty form
             Assert.Equal(AppGlobals.GlobalState.G_대리점명, form.LAB_대리점명.Text)
             Dim save As Func(Of String) =
                 Function()

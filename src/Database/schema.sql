@@ -819,3 +819,37 @@ CREATE TABLE 상점지정_테이블 (
     대리점UUID nvarchar(50) NULL,
     관리담당자코드 nvarchar(50) NULL
 );
+
+-- RecordLoader (store-group lists of the surcharge settings, MST3 limits, settings save): the whya1 entries.
+CREATE TABLE whya1 (
+    fa1 nvarchar(100) NULL,
+    w9b10 nvarchar(100) NULL,
+    fa44 nvarchar(50) NULL,
+    fa29 int NULL,
+    fa8 nvarchar(50) NULL,
+    fa10 nvarchar(50) NULL,
+    fa71 nvarchar(50) NULL,
+    itm nvarchar(50) NULL,
+    w1 nvarchar(50) NULL,
+    fa42 nvarchar(50) NULL,
+    fa74 nvarchar(50) NULL,
+    fa38 int NULL,
+    fa40 int NULL,
+    fa41 nvarchar(50) NULL
+);
+
+-- Frm_0_설정_사업자등록증: the store's business registration (DB_읽어오기, 내용저장하기).
+CREATE TABLE LC_사업소득사업자정보 (
+    매장코드 nvarchar(50) NULL,
+    사업자번호 nvarchar(20) NULL,
+    사업자번호앞 nvarchar(20) NULL,
+    주민번호앞 nvarchar(20) NULL,
+    상호 nvarchar(100) NULL,
+    대표자 nvarchar(50) NULL,
+    사업자주소1 nvarchar(200) NULL,
+    업태 nvarchar(100) NULL,
+    업종 nvarchar(100) NULL,
+    전화번호 nvarchar(20) NULL,
+    팩스번호 nvarchar(20) NULL,
+    등록거부사유 nvarchar(200) NULL
+);
