@@ -853,3 +853,568 @@ CREATE TABLE LC_사업소득사업자정보 (
     팩스번호 nvarchar(20) NULL,
     등록거부사유 nvarchar(200) NULL
 );
+
+-- ReportBuilder (message confirmation counters, LoadCounters / ReadDifference / ReadRecordFields): the confirmation rows.
+CREATE TABLE CONFIRMFR (
+    CONFIRM_FRID bigint NULL,
+    con_frid bigint NULL,
+    confirm_id bigint NULL,
+    RevFr_ID bigint NULL,
+    SEND_FRID nvarchar(50) NULL,
+    Sender nvarchar(50) NULL,
+    STATUS nvarchar(10) NULL,
+    Send_Message nvarchar(500) NULL,
+    Rec_Message nvarchar(500) NULL
+);
+
+CREATE TABLE REQ_RECFR (
+    REQRECFR_REFNO bigint NULL,
+    RECFR_REFNO nvarchar(50) NULL,
+    REQFR_REFNO nvarchar(50) NULL,
+    Sender nvarchar(50) NULL,
+    STATUS nvarchar(10) NULL
+);
+
+CREATE TABLE ConfirmMsg (
+    Message_ID nvarchar(50) NULL,
+    RevFr_ID bigint NULL,
+    CONFIRM_FRID bigint NULL
+);
+
+-- ReportBuilder (ReadRecordDetails, ReadRecordDetailsExtended): a receipt's credit note layout.
+CREATE TABLE EXP_TBL (
+    RCP_NO nvarchar(50) NULL,
+    CREDIT_NOTES_LAY_ID bigint NULL
+);
+
+CREATE TABLE CREDIT_NOTES_LAY_2_TBL (
+    ROW_ID bigint NULL,
+    CREDIT_NOTES_LAY_GROUP int NULL,
+    CREDIT_NOTES_LAY_ID bigint NULL,
+    CREDIT_NOTES_LAY_LAY_GROUP int NULL,
+    CREDIT_NOTES_LAY_NO nvarchar(50) NULL,
+    SALE_NO nvarchar(50) NULL,
+    COMP_CHK int NULL
+);
+
+CREATE TABLE CREDIT_NOTES_LAY_LOG_2_TBL (
+    ROW_ID bigint NULL,
+    CREDIT_NOTES_LAY_GROUP int NULL,
+    CREDIT_NOTES_LAY_ID bigint NULL,
+    CREDIT_NOTES_LAY_LAY_GROUP int NULL,
+    CREDIT_NOTES_LAY_NO nvarchar(50) NULL,
+    SALE_NO nvarchar(50) NULL,
+    COMP_CHK int NULL
+);
+
+-- ReportBuilder.LoadReport (login, main screen): the board of an assembly number.
+CREATE TABLE cat_Board (
+    ASSY_Number nvarchar(50) NULL,
+    [DESC] nvarchar(200) NULL,
+    Uphn_ID nvarchar(50) NULL,
+    Uphw_ID nvarchar(50) NULL,
+    HW_Rev nvarchar(50) NULL,
+    Upsw_ID nvarchar(50) NULL,
+    SW_Rev nvarchar(50) NULL,
+    Kermit_ProfileName nvarchar(50) NULL,
+    Kermit_ProfileRev nvarchar(50) NULL,
+    IPIC_Rev nvarchar(50) NULL,
+    IPIC_EffDate nvarchar(50) NULL
+);
+
+-- RecordLoader (settings save, LoadAllSettings, LoadSettingsRecord): the work rows and their stations.
+CREATE TABLE work (
+    sfc nvarchar(50) NULL,
+    itm nvarchar(50) NULL,
+    alw int NULL,
+    stno nvarchar(50) NULL,
+    opt nvarchar(50) NULL,
+    typ2 nvarchar(50) NULL,
+    cmt1 nvarchar(100) NULL,
+    prc nvarchar(50) NULL,
+    o_fc nvarchar(50) NULL,
+    Pmt1 nvarchar(50) NULL,
+    ali1 int NULL,
+    ali7 nvarchar(50) NULL,
+    n11 nvarchar(50) NULL,
+    typ6 nvarchar(50) NULL,
+    aliwo10 int NULL,
+    aliwo1 int NULL,
+    c9u int NULL,
+    aliwo4 int NULL,
+    sihw068 int NULL,
+    ali2 int NULL,
+    c8u int NULL,
+    tan2 int NULL,
+    w3J int NULL,
+    t3L int NULL,
+    r2B int NULL,
+    v2B int NULL,
+    tan6 int NULL
+);
+
+CREATE TABLE orw (
+    opt nvarchar(50) NULL,
+    alw int NULL,
+    stno nvarchar(50) NULL,
+    typ2 nvarchar(50) NULL
+);
+
+CREATE TABLE orw_b03 (
+    opt nvarchar(50) NULL,
+    Fb3_alw int NULL,
+    Fb3_RTi int NULL
+);
+
+-- RecordLoader.LoadSettings (login): the document of a number.
+CREATE TABLE sda_dokumen_fktk (
+    sda_dokumen_fktk_id int NULL,
+    sda_fktk_id int NULL,
+    no_dokumen nvarchar(50) NULL,
+    tgl_dokumen nvarchar(50) NULL,
+    sah_id int NULL,
+    sda_kategori_dokumen_id int NULL,
+    jabatan nvarchar(100) NULL,
+    file_url nvarchar(200) NULL,
+    sda_satuan_kerja_id int NULL,
+    sda_subsatuan_kerja nvarchar(100) NULL,
+    sda_unit_kerja_id int NULL,
+    sda_sda_id int NULL,
+    is_wegh_id int NULL,
+    sda_wilayah_id int NULL,
+    sda_area_id int NULL,
+    sda_uni_layanan_id int NULL
+);
+
+-- FRM_WC 가상계좌 (상점_가상계좌_은행별_배당갯수_읽어오기, WC_해당은행_가상계좌번호_할당하기): virtual accounts by bank.
+CREATE TABLE WC_가상계좌_사용정보 (
+    ACH_할당번호 int NULL,
+    ACH_가상계좌번호 nvarchar(50) NULL,
+    GOR_주민번호 nvarchar(50) NULL,
+    MAP_은행코드 nvarchar(10) NULL
+);
+
+CREATE TABLE WC_가상계좌_할당기관별 (
+    MAP_은행코드 nvarchar(10) NULL,
+    MAP_가능은행코드 nvarchar(10) NULL,
+    MAP_가능은행명 nvarchar(50) NULL
+);
+
+CREATE TABLE WC_모계좌_은행할당정보 (
+    GUN_모계좌 nvarchar(10) NULL,
+    MAP_은행코드 nvarchar(10) NULL
+);
+
+CREATE TABLE TB_상점 (
+    SSD_대리점코드 nvarchar(50) NULL,
+    SSD_대리점명 nvarchar(100) NULL,
+    SSD_상점코드 nvarchar(50) NULL,
+    SSD_상점명 nvarchar(100) NULL
+);
+
+CREATE TABLE WC_가상계좌_할당개수 (
+    ACH_할당개수 int NULL,
+    ACH_할당자명 nvarchar(50) NULL,
+    MAP_거래사업자상호 nvarchar(100) NULL,
+    MAP_거래사업자번호 nvarchar(50) NULL,
+    GOR_주민번호 nvarchar(50) NULL,
+    GOR_지사 nvarchar(50) NULL,
+    MAP_은행코드 int NULL
+);
+
+-- FRM_wc_가상계좌_은행별할당202406 (해당은행_가상계좌번호_할당하기): the waiting accounts and their links.
+CREATE TABLE 계좌이체_가상계좌서비스 (
+    계좌번호 nvarchar(50) NULL,
+    사용여부 nvarchar(10) NULL
+);
+
+CREATE TABLE 계좌이체_가상계좌연결테이블 (
+    가상계좌번호 bigint NULL,
+    거래처명 nvarchar(100) NULL,
+    대리점명 nvarchar(100) NULL,
+    사용여부 nvarchar(10) NULL,
+    은행명 nvarchar(50) NULL,
+    은행번호 int NULL,
+    변경일시 datetime NULL
+);
+
+-- FRM_가상계좌_은행별할당KICC_XX (해당은행_가상계좌번호_할당하기): the agency's bank and the accounts.
+CREATE TABLE L1_대리점 (
+    B0_대리점명 nvarchar(100) NULL,
+    B0_은행명 nvarchar(50) NULL
+);
+
+CREATE TABLE P2_가상계좌 (
+    우편번호 bigint NULL,
+    주소_동 nvarchar(50) NULL,
+    주소_지번 nvarchar(50) NULL
+);
+
+-- FRM_0_통계_A_고용보험수납리스트: the employment insurance payers and deliveries.
+CREATE TABLE Z_50_입금자리스트 (
+    일자 datetime NULL,
+    저장일시 nvarchar(30) NULL,
+    배달원코드 nvarchar(50) NULL,
+    배달원명 nvarchar(50) NULL,
+    직급구분 nvarchar(50) NULL,
+    입금계좌번호 nvarchar(50) NULL,
+    입금구분 nvarchar(50) NULL,
+    업체명 nvarchar(100) NULL,
+    면적 nvarchar(50) NULL,
+    호수 nvarchar(50) NULL,
+    동산개별 nvarchar(50) NULL,
+    품명 nvarchar(100) NULL,
+    금액 int NULL,
+    입금자 nvarchar(50) NULL,
+    고용보험 int NULL,
+    대리점명 nvarchar(100) NULL
+);
+
+CREATE TABLE 배달완료 (
+    관리번호 nvarchar(20) NULL,
+    배달구분 nvarchar(50) NULL,
+    배달완료_배달원ID int NULL,
+    접수일자 datetime NULL,
+    S_적립금액 int NULL
+);
+
+CREATE TABLE 배달건수 (
+    관리번호 nvarchar(20) NULL,
+    배달구분 nvarchar(50) NULL,
+    출근일자 datetime NULL,
+    배달일자 datetime NULL,
+    배달건수 int NULL
+);
+
+CREATE TABLE 배달원원장 (
+    ID int NULL,
+    기사명 nvarchar(50) NULL
+);
+
+CREATE TABLE 배달산재보험수납 (
+    관리번호 nvarchar(20) NULL,
+    배달구분 nvarchar(50) NULL,
+    배달완료_배달원ID nvarchar(50) NULL,
+    접수일자 datetime NULL
+);
+
+-- FRM_0_통계_A1 (20250407): the realtime savings, the delivery men and their insurance.
+CREATE TABLE S_REALTIME (
+    SN int IDENTITY(1,1) NOT NULL,
+    S_입력자 nvarchar(50) NULL,
+    S_기사번호 nvarchar(50) NULL,
+    S_배달원 nvarchar(50) NULL,
+    S_적립번호 nvarchar(50) NULL,
+    S_적립금액 int NULL,
+    S_적립전화번호 nvarchar(20) NULL,
+    S_적립완료 int NULL,
+    S_적립완료시간 datetime NULL,
+    S_이체시간 nvarchar(30) NULL,
+    S_지급코드 nvarchar(50) NULL,
+    NAME_NAME nvarchar(50) NULL,
+    S_수신번호 nvarchar(20) NULL,
+    S_작업시간 nvarchar(30) NULL,
+    Fee_기본구간 int NULL
+);
+
+CREATE TABLE E_DALIVERYMAN (
+    NAME_CODE nvarchar(10) NULL,
+    DALIVERYMAN_CODE nvarchar(50) NULL,
+    입고금액 int NULL,
+    차량운영비 int NULL
+);
+
+CREATE TABLE E_EMPLOYMENT_INSURANCE (
+    DATE_DATA datetime NULL,
+    s_주민번호 nvarchar(20) NULL
+);
+
+-- Frm_0_0_2 대리점관리 2025_07 (추가기능_설정하기, 대리점충전금액읽어오기, 총판지사, 대리점신규가입, VAN 사용): the agency's sales, charges and branches.
+CREATE TABLE POS_MAIN_TBL (
+    구분 nvarchar(20) NULL,
+    매출업체번호 nvarchar(50) NULL,
+    매입업체번호 nvarchar(50) NULL,
+    마감시간 nvarchar(30) NULL,
+    총매입액 int NULL
+);
+
+CREATE TABLE [2_매출등록] (
+    일련번호 bigint NULL,
+    상품권 int NULL,
+    구분 nvarchar(10) NULL,
+    거래처 nvarchar(50) NULL,
+    매출업체 nvarchar(50) NULL,
+    매입업체 nvarchar(50) NULL
+);
+
+CREATE TABLE [5_1_가맹접수입력] (
+    할인금액업데이트 int NULL,
+    오픈일자 nvarchar(30) NULL,
+    매출금액 nvarchar(20) NULL,
+    매출처명 nvarchar(100) NULL,
+    총매입금액 int NULL,
+    접수일자 nvarchar(50) NULL,
+    접수상태 int NULL,
+    입금금액 int NULL,
+    접수담당자 nvarchar(50) NULL,
+    매출업체번호 nvarchar(50) NULL,
+    접수일시 nvarchar(100) NULL,
+    매입금액 int NULL
+);
+
+CREATE TABLE [5_2_가맹매입입금처리] (
+    할인금액업데이트 int NULL,
+    매입금액 nvarchar(20) NULL,
+    매출처명 nvarchar(100) NULL,
+    총매입금액 int NULL,
+    접수일자 nvarchar(50) NULL,
+    접수상태 int NULL,
+    입금금액 int NULL,
+    접수담당자 nvarchar(50) NULL,
+    매입업체번호 nvarchar(50) NULL,
+    접수일시 nvarchar(100) NULL
+);
+
+CREATE TABLE agency_save_p (
+    id int IDENTITY(1,1) NOT NULL,
+    a_code nvarchar(50) NULL,
+    charge int NULL
+);
+
+CREATE TABLE agency_save_p_wu (
+    id int IDENTITY(1,1) NOT NULL,
+    a_code nvarchar(50) NULL,
+    charge int NULL
+);
+
+CREATE TABLE T0_총판지사 (
+    일련번호 int NULL,
+    총판지사 nvarchar(100) NULL,
+    이름명 nvarchar(100) NULL,
+    대표자명 nvarchar(50) NULL,
+    대표자연락처 nvarchar(20) NULL,
+    사업자번호 nvarchar(20) NULL,
+    실사업자번호 nvarchar(20) NULL,
+    총판사용여부 nvarchar(10) NULL,
+    temp_14 nvarchar(50) NULL,
+    associate_user_pw int NULL,
+    direct_yn nvarchar(50) NULL
+);
+
+CREATE TABLE H0_용역업체 (
+    ID int IDENTITY(1,1) NOT NULL,
+    대리점 nvarchar(100) NULL,
+    입력일시 nvarchar(30) NULL,
+    사용종류 int NULL
+);
+
+CREATE TABLE 회사정보 (
+    사업자_일련번호 int NULL,
+    van사용종류 int NULL
+);
+
+-- Frm_0_0_1 입금 (기사To기사_입금기사명), 기사 정보 변경, 기사 PUSH: the drivers.
+CREATE TABLE 기사 (
+    기사ID nvarchar(50) NULL,
+    기사명 nvarchar(50) NULL,
+    대리점명 nvarchar(100) NULL,
+    그룹ID int NULL,
+    INDEX_NO int NULL
+);
+
+-- FRM_E10_적용_일괄보험사갱신 (기사_읽어오기, 선택내용_변경하기): the drivers' section fees and their change log.
+CREATE TABLE TB_0005_Driver_info (
+    기사_사업자번호 nvarchar(50) NULL,
+    기사_성명 nvarchar(50) NULL,
+    기사구간요금1 nvarchar(100) NULL,
+    기사구간요금2 nvarchar(100) NULL,
+    폐지구간시작1 int NULL,
+    폐지구간종료1 int NULL,
+    폐지구간요금1 int NULL,
+    폐지구간시작2 int NULL,
+    폐지구간종료2 int NULL,
+    폐지구간요금2 int NULL,
+    기사_차량번호 nvarchar(50) NULL,
+    기사_입사일 nvarchar(30) NULL,
+    회원_수정시간 datetime NULL
+);
+
+CREATE TABLE TB_0006_Driver_info_log (
+    기사_사업자번호 nvarchar(50) NULL,
+    기사_차량번호 nvarchar(50) NULL,
+    변경전내용 nvarchar(500) NULL,
+    회원_수정시간 datetime NULL,
+    변경후내용 nvarchar(500) NULL,
+    회원_수정자 nvarchar(50) NULL
+);
+
+-- main screen (기사배정하기_다중선택, 기사_배정픽업취소): the voucher documents, vehicles and clients.
+CREATE TABLE _doc (
+    c25 nvarchar(10) NULL,
+    c41 int NULL
+);
+
+CREATE TABLE 차량정보 (
+    전표번호 bigint NULL,
+    거래처고유번호 int NULL,
+    상태 nvarchar(20) NULL,
+    기사상태 nvarchar(20) NULL,
+    기사아이디 nvarchar(50) NULL,
+    이전기사아이디 nvarchar(50) NULL,
+    기사고유번호 bigint NULL,
+    기사명 nvarchar(50) NULL,
+    기사운임구간 nvarchar(50) NULL,
+    차량번호 nvarchar(50) NULL,
+    조정금액1 int NULL,
+    조정금액2 int NULL,
+    출금금액 int NULL,
+    입금금액 int NULL,
+    매출금액 int NULL,
+    부가세 int NULL,
+    청구운임 int NULL,
+    상태변경시간 nvarchar(100) NULL,
+    상태변경일시 datetime NULL,
+    배정시간 datetime NULL,
+    상차일시 datetime NULL,
+    배차담당자번호 nvarchar(50) NULL,
+    배차담당자명 nvarchar(50) NULL,
+    배차시간 datetime NULL
+);
+
+CREATE TABLE 거래처목록 (
+    거래처고유번호 int NULL
+);
+
+-- FRM_관리자일별통계 (자료확인, 대리점통계): the day's receipts.
+CREATE TABLE 내역1 (
+    내역1키 int NULL,
+    RegDate23 nvarchar(30) NULL,
+    대리점번호 nvarchar(50) NULL,
+    A0접수상태 nvarchar(20) NULL,
+    A1가산포인트 int NULL,
+    A3총금액 int NULL
+);
+
+-- Frm_0_통계_1_상점접수내역보기: the recent delivery orders.
+CREATE TABLE view_최근배달주문 (
+    주문번호 nvarchar(50) NULL,
+    주문일시 nvarchar(30) NULL
+);
+
+-- Frm_0_0_설정_관제묶음콜_대기콜_설정하기: the waiting calls, the agency markers, the area, the notices.
+CREATE TABLE Call_Waiting_D (
+    전표번호 nvarchar(20) NULL,
+    대기상태 int NULL,
+    접수년월일 nvarchar(30) NULL,
+    배차일자 nvarchar(30) NULL,
+    배차순번 int NULL,
+    출발지1 nvarchar(200) NULL,
+    출발지2 nvarchar(200) NULL,
+    입력일시 nvarchar(30) NULL,
+    호출일자 nvarchar(30) NULL
+);
+
+CREATE TABLE CallSMS_D (
+    ReceiveTime datetime NULL
+);
+
+CREATE TABLE DR_call_center_tbl_GC (
+    dAPIKEY nvarchar(50) NULL,
+    dCALL_MAINTER nvarchar(50) NULL,
+    dCALL_GBN nvarchar(50) NULL,
+    dCALL_SUNBHO int NULL,
+    dCALL_CPCD nvarchar(50) NULL,
+    dCALL_CPNAME nvarchar(100) NULL,
+    dCALL_NAME nvarchar(100) NULL,
+    dCALL_MAPKEYNAME nvarchar(50) NULL,
+    dCALL_LOCATIONX nvarchar(30) NULL,
+    dCALL_LOCATIONY nvarchar(30) NULL,
+    dCALL_ADDRNAME nvarchar(200) NULL,
+    dCALL_TRANSPORT nvarchar(50) NULL,
+    dCALL_USECAR nvarchar(50) NULL,
+    dCALL_COMPANYCODE nvarchar(50) NULL,
+    dCALL_YNSTAS nvarchar(10) NULL,
+    dCALL_POL_PIC nvarchar(200) NULL,
+    dCALL_POL_ICON nvarchar(200) NULL
+);
+
+CREATE TABLE ZENNENO_AreaInfo (
+    AreID nvarchar(50) NULL,
+    AreNM nvarchar(100) NULL,
+    orderFlg int NULL,
+    callFlg int NULL,
+    firstMDT nvarchar(30) NULL,
+    regdtm datetime NULL
+);
+
+CREATE TABLE t_sms_history (
+    발신번호 nvarchar(30) NULL,
+    수신번호 nvarchar(30) NULL,
+    발송내용 nvarchar(2000) NULL
+);
+
+CREATE TABLE tRentCar (
+    no int IDENTITY(1,1) NOT NULL,
+    UCompany nvarchar(100) NULL
+);
+
+-- main screen (센터관리사용중기록하기, 대리점잠금모드기록하기, 기사읽어두기, 상점읽어두기): use and lock logs, drivers and stores read ahead.
+CREATE TABLE FC_D_사용중LOG (
+    대리점코드 nvarchar(50) NULL,
+    님버 nvarchar(50) NULL,
+    사용중 int NULL
+);
+
+CREATE TABLE FC_D_잠금LOG (
+    대리점코드 nvarchar(50) NULL,
+    님버 nvarchar(50) NULL,
+    잠금 int NULL
+);
+
+CREATE TABLE t01iamk_jk_user_info (
+    user_id nvarchar(50) NULL,
+    user_nm nvarchar(50) NULL,
+    ma10user_id nvarchar(50) NULL,
+    jjgn nvarchar(50) NULL,
+    dmls_ksjn nvarchar(50) NULL
+);
+
+CREATE TABLE t03ip00_ma40sangho (
+    user_id nvarchar(50) NULL,
+    ma40sangho nvarchar(100) NULL,
+    kzsrk00 nvarchar(50) NULL,
+    ma10user_id nvarchar(50) NULL,
+    jjgn nvarchar(50) NULL
+);
+
+-- Frm_01 상점기사충전 (OnConfirmChargeClick): the administrator password of a client.
+CREATE TABLE set_admin (
+    거래처 nvarchar(50) NULL,
+    암호 nvarchar(50) NULL
+);
+
+-- frm_0_0_기사관리_2025_01 (기사_추가설정_구간요금_읽어오기): the section fees of a driver group.
+CREATE TABLE tb_talmetra_gisa_그룹관리_추가사용설정 (
+    추가설정_구간지사 nvarchar(50) NULL,
+    추가설정_구간대리점 nvarchar(50) NULL,
+    추가설정_구간자료1 nvarchar(500) NULL
+);
+
+-- Frm_00_통계_상점입출상세내역 (충전내역읽어오기): the franchise stores.
+CREATE TABLE tfranchise_b (
+    D_CODE nvarchar(50) NULL,
+    D_ID nvarchar(50) NULL,
+    D_지사명 nvarchar(100) NULL,
+    업소명 nvarchar(100) NULL,
+    주소 nvarchar(200) NULL,
+    전화번호 nvarchar(20) NULL,
+    최종업데이트 nvarchar(30) NULL,
+    Tdate datetime NULL
+);
+
+-- frm_41_퀵심부름_2023 (Q_출발도착지_고객DB_읽어오기): the customer list.
+CREATE TABLE 고객리스트 (
+    사업장코드 nvarchar(50) NULL,
+    출발지상호 nvarchar(100) NULL,
+    도착지상호 nvarchar(100) NULL
+);
