@@ -1418,3 +1418,581 @@ CREATE TABLE 고객리스트 (
     출발지상호 nvarchar(100) NULL,
     도착지상호 nvarchar(100) NULL
 );
+
+-- frm_0_통계_기사콜통계정산 (기사콜통계내역보기): the drivers joined to the calls.
+CREATE TABLE tbl_기사정보 (
+    i_기사코드 nvarchar(50) NULL,
+    i_현재상태 nvarchar(10) NULL,
+    i_소속대리점 nvarchar(50) NULL,
+    i_이름 nvarchar(50) NULL
+);
+
+-- frm_0_설정_지정요금제_지도_2015 (DeleteSelectedRows, 지도설정_설정저장하기, 선택동에_즐겨찾기_일괄복사하기, 상점읽어오기):
+-- the shops' addresses, the map settings, the address favourites and the exchange's shops, zones and tariffs.
+CREATE TABLE 상점주소_테이블 (
+    업체구분 nvarchar(50) NULL,
+    대리점교체코드 nvarchar(50) NULL,
+    상점코드 int NULL,
+    대리점분류코드 int NULL,
+    지정담당코드 nvarchar(50) NULL,
+    기본주소 nvarchar(200) NULL,
+    상세주소 nvarchar(200) NULL,
+    대리점지도주소 nvarchar(200) NULL,
+    대리점상세주소 nvarchar(200) NULL,
+    경도 nvarchar(30) NULL,
+    위도 nvarchar(30) NULL,
+    기록일자 nvarchar(20) NULL,
+    기록시간 nvarchar(20) NULL
+);
+
+CREATE TABLE 거리요금설정 (
+    거리요금제_2015보기 nvarchar(50) NULL,
+    전역지도보기 int NULL,
+    거리요금제_2015 nvarchar(50) NULL,
+    경로찾기 nvarchar(50) NULL
+);
+
+CREATE TABLE tSALE (
+    AppType nvarchar(50) NULL,
+    saleKhg int NULL,
+    DongCode nvarchar(max) NULL,
+    jemok nvarchar(max) NULL,
+    gu nvarchar(50) NULL,
+    respos nvarchar(max) NULL,
+    adressid nvarchar(50) NULL,
+    edit_date nvarchar(30) NULL
+);
+
+CREATE TABLE t_call_store (
+    ExchangeID int NULL,
+    ServiceIDX int NULL,
+    cs_code nvarchar(50) NULL,
+    cs_si nvarchar(50) NULL,
+    conn_zone nvarchar(50) NULL
+);
+
+CREATE TABLE t_call_company (
+    ExchangeID int NULL,
+    co_code nvarchar(50) NULL,
+    b_co_code nvarchar(50) NULL,
+    b_co_code_type int NULL
+);
+
+CREATE TABLE t_zone (
+    ExchangeID int NULL,
+    ServiceIDX int NULL,
+    charge_Info_id int NULL,
+    Charge_Info_sido_sigun nvarchar(50) NULL
+);
+
+CREATE TABLE t_call_tariff (
+    ct_id int NULL,
+    ct_name nvarchar(100) NULL
+);
+
+CREATE TABLE t_alloc_admin (
+    co_code nvarchar(50) NULL,
+    dept_code int NULL,
+    using_flag int NULL,
+    admin_name nvarchar(100) NULL,
+    subExName nvarchar(100) NULL
+);
+
+-- frm_0_통계_대리점충전내역보기 (충전내역읽어오기): the users' point charges, payments and advertising charges.
+CREATE TABLE BT_USER_D000 (
+    F_USER_ID nvarchar(50) NULL,
+    F_NAME nvarchar(100) NULL
+);
+
+CREATE TABLE BT_USER_POINT_CHARGE_D000 (
+    F_USER_ID nvarchar(50) NULL,
+    F_PAY_DATETIME datetime NULL,
+    F_IN_OUT nvarchar(10) NULL,
+    F_AMOUNT decimal(18,2) NULL,
+    F_DESCRIPTION nvarchar(200) NULL,
+    F_TOTAL decimal(18,2) NULL
+);
+
+CREATE TABLE BT_USER_POINT_PAY_D000 (
+    F_USER_ID nvarchar(50) NULL,
+    F_PAY_DATETIME datetime NULL,
+    F_IN_OUT nvarchar(10) NULL,
+    F_AMOUNT decimal(18,2) NULL,
+    F_DESCRIPTION nvarchar(200) NULL,
+    F_TOTAL decimal(18,2) NULL
+);
+
+CREATE TABLE BT_ADPD_ADVR_POINT_CHARGE_D000 (
+    F_USER_ID nvarchar(50) NULL,
+    F_PAY_DATETIME datetime NULL,
+    F_IN_OUT nvarchar(10) NULL,
+    F_AMOUNT decimal(18,2) NULL,
+    F_DESCRIPTION nvarchar(200) NULL,
+    F_TOTAL decimal(18,2) NULL
+);
+
+-- frm_0_설정_상점_배달불가설정_거리요금제설정2020 (OnSaveClick): the stores' delivery-app options and their refused districts.
+CREATE TABLE tb_store_baemin_option (
+    db_name nvarchar(50) NULL,
+    store_code nvarchar(50) NULL,
+    yogiyo_disabled_areas nvarchar(10) NULL,
+    last_update_id nvarchar(50) NULL,
+    last_update_name nvarchar(50) NULL,
+    last_update_time nvarchar(30) NULL
+);
+
+CREATE TABLE tb_store_disabled_dong (
+    db_name nvarchar(50) NULL,
+    store_code nvarchar(50) NULL,
+    dong_name nvarchar(50) NULL,
+    use_yn nvarchar(10) NULL,
+    last_update_id nvarchar(50) NULL,
+    last_update_name nvarchar(50) NULL,
+    last_update_time nvarchar(30) NULL
+);
+
+-- frm_1_메세지전송_240924 (해당공지확인하기): the messages a click confirms as read.
+CREATE TABLE ITC_postMessage (
+    room_cou_id bigint NULL,
+    COMPANY_CODE nvarchar(50) NULL,
+    receive_confirm int NULL,
+    receive_confirm_datetime datetime NULL
+);
+
+-- Frm_03_통계_상점기간별부가세합계내역 (충전내역읽어오기, 해당상점_본사_총판_지사_대리점_수수료구하기1): the stores'
+-- deposits and withdrawals, the ledger and its partner stores, the agency-paid sales and the terminal clients.
+CREATE TABLE v_상점입출내역 (
+    대리점코드 nvarchar(50) NULL,
+    상점명 nvarchar(100) NULL,
+    후납구분 nvarchar(20) NULL,
+    거래일자 nvarchar(30) NULL,
+    거래처코드 nvarchar(50) NULL,
+    거래처명 nvarchar(100) NULL,
+    거래구분 nvarchar(20) NULL,
+    취소유무 nvarchar(10) NULL,
+    입금금액 decimal(18,2) NULL,
+    부가세 decimal(18,2) NULL,
+    출금금액 decimal(18,2) NULL,
+    누계금액 decimal(18,2) NULL,
+    상점단가 decimal(18,2) NULL,
+    수수료1 decimal(18,2) NULL,
+    수수료2 decimal(18,2) NULL,
+    거래적요 nvarchar(200) NULL,
+    순번 int NULL,
+    P_UID bigint NULL
+);
+
+CREATE TABLE 거래원장 (
+    UID bigint NULL,
+    제휴점UID bigint NULL,
+    제휴점입금액 decimal(18,2) NULL
+);
+
+CREATE TABLE 가맹점 (
+    UID bigint NULL,
+    사업자명 nvarchar(100) NULL
+);
+
+CREATE TABLE v_상점입출내역_제휴점입금추가 (
+    상점명 nvarchar(100) NULL,
+    P_상점명 nvarchar(100) NULL,
+    거래일자 nvarchar(30) NULL,
+    입금금액 decimal(18,2) NULL,
+    부가세 decimal(18,2) NULL,
+    수수료1 decimal(18,2) NULL,
+    수수료2 decimal(18,2) NULL,
+    출금금액 decimal(18,2) NULL,
+    상점대행수수료 decimal(18,2) NULL,
+    매입단가 decimal(18,2) NULL,
+    매출건수 int NULL,
+    makWa_out0_in1 int NULL
+);
+
+CREATE TABLE 단말거래처 (
+    업체코드 nvarchar(100) NULL,
+    대리점코드 nvarchar(50) NULL
+);
+
+-- frm_4_대리점주문_201803_통합 (배달가능동_동앞지역_읽어오기): the districts of a city.
+CREATE TABLE dan_bj_gugun (
+    city nvarchar(50) NULL,
+    gugun nvarchar(50) NULL
+);
+
+-- frm_5_상점_거리요금제설정2020 (설정하기): the store's copied distance fares (the INSERT names no columns: the
+-- agency, contract, store, a flag, the check stamp, a flag, the contract end and the distance, in that order)
+-- and the start area it remembers.
+CREATE TABLE TS_suCharge (
+    user_code nvarchar(50) NULL,
+    contract_code nvarchar(50) NULL,
+    store_code nvarchar(50) NULL,
+    use_flag int NULL,
+    check_time nvarchar(200) NULL,
+    sent_flag int NULL,
+    contract_to nvarchar(20) NULL,
+    distance int NULL
+);
+
+CREATE TABLE suChurgeStartArea (
+    user_code nvarchar(50) NULL,
+    contract_code nvarchar(50) NULL,
+    old_contract_code nvarchar(50) NULL,
+    check_time nvarchar(200) NULL,
+    distance bigint NULL,
+    tab_index int NULL
+);
+
+-- frm_41_퀵심부름_2023 (고객추가정보_읽어오기20230819, 심부름추가정보_변경하기): the guardians' survey and the errands.
+CREATE TABLE 설문_보호자중요내용_2023 (
+    보호자 nvarchar(50) NULL,
+    주소 nvarchar(200) NULL,
+    입력일자 datetime NULL
+);
+
+CREATE TABLE 심부름접수현황 (
+    레코드키 int NULL,
+    최종변경일 datetime NULL
+);
+
+-- frm_A_ARS지역설정Bxx (자료읽기, 목적지보기, 내용변경b, 신규가입b): the agency's and the shops' ARS delivery areas.
+CREATE TABLE ARS지역설정 (
+    NO int IDENTITY(1,1) NOT NULL,
+    CODE int NULL,
+    AREA nvarchar(100) NULL,
+    PRICE nvarchar(20) NULL,
+    대리점명 nvarchar(50) NULL,
+    업종명 nvarchar(100) NULL,
+    상점명 nvarchar(100) NULL,
+    수량 int NULL,
+    상점번호 int NULL
+);
+
+CREATE TABLE 상점별배달지역설정 (
+    NO int IDENTITY(1,1) NOT NULL,
+    CODE int NULL,
+    AREA nvarchar(100) NULL,
+    PRICE nvarchar(20) NULL,
+    대리점명 nvarchar(50) NULL,
+    업종명 nvarchar(100) NULL
+);
+
+-- frm_A_배달지역_설정_2025 (frm_Load): the station coordinates it records (the INSERT names no columns).
+CREATE TABLE M_역좌표 (
+    위도 nvarchar(30) NULL,
+    경도 nvarchar(30) NULL,
+    대리점명 nvarchar(50) NULL
+);
+
+-- frm_KCP설정내용 (폼로드): the company's own client entry.
+CREATE TABLE 거래처등록 (
+    거래처구분 nvarchar(20) NULL,
+    회사코드 nvarchar(50) NULL,
+    사업자명 nvarchar(100) NULL,
+    사업자번호1 nvarchar(20) NULL,
+    사업장주소 nvarchar(200) NULL,
+    대표자성명 nvarchar(50) NULL,
+    핸드폰 nvarchar(20) NULL,
+    전화번호1 nvarchar(20) NULL,
+    사업자번호2 nvarchar(20) NULL,
+    메모 nvarchar(200) NULL
+);
+
+-- frm__0_설정_방식_할증설정하기 (상점자료읽기, 상점_개별할증방식_변경하기_20160728): the stores of surcharge method 3
+-- and the settings it updates.
+CREATE TABLE t_MemberSangse (
+    memCode nvarchar(20) NULL,
+    memNumberOnly nvarchar(50) NULL,
+    memDeleteFlag nvarchar(10) NULL
+);
+
+CREATE TABLE t_Setting4010 (
+    설정 nvarchar(50) NULL
+);
+
+-- frm_상호변경 (btn신청하기_Click): the manager accounts.
+CREATE TABLE 담당자계정 (
+    담당자_생성id int NULL,
+    act_result int NULL
+);
+
+-- frm_환경설정 (배달시간불러오기, 배달운영시간설정하기, G_대리점_환경설정저장): the agency's delivery hours and its client settings.
+CREATE TABLE BasicSettings (
+    ClientCode nvarchar(50) NULL,
+    DeliveryTimeAvailable int NULL,
+    DeliveryTimeFrom_Hour int NULL,
+    DeliveryTimeFrom_Min int NULL,
+    DeliveryTimeTo_Hour int NULL,
+    DeliveryTimeTo_Min int NULL,
+    Delivery_OperationTime int NULL
+);
+
+CREATE TABLE Clients (
+    ClientCode nvarchar(50) NULL,
+    OR_은행명 nvarchar(50) NULL,
+    OR_예금주 nvarchar(50) NULL,
+    OR_계좌번호 nvarchar(50) NULL,
+    OR_대리점연락처 nvarchar(20) NULL,
+    OR_가상계좌사용 int NULL,
+    OR_호출시간동기화 int NULL,
+    OR_오더톡사용 int NULL
+);
+
+-- frm_카드접수_KICC (저장하기_KICC_20240517, 사업자등록번호_중복여부): the card-terminal applications.
+CREATE TABLE SJ_KICC_CreditCard_Sign (
+    idx int IDENTITY(1,1) NOT NULL,
+    Txt_SangHo nvarchar(100) NULL,
+    Txt_SaUpJa_No nvarchar(20) NULL,
+    Txt_Counter nvarchar(50) NULL,
+    Txt_MEMBER_NAME nvarchar(50) NULL,
+    Txt_HP1 nvarchar(20) NULL,
+    Txt_HP2 nvarchar(20) NULL,
+    Txt_EMAIL nvarchar(100) NULL,
+    WRITEDAY nvarchar(30) NULL,
+    Txt_DanJiMyung nvarchar(100) NULL,
+    Combo_StateName nvarchar(50) NULL,
+    Txt_CityName nvarchar(50) NULL,
+    Txt_BungJi nvarchar(50) NULL,
+    Txt_DongName nvarchar(50) NULL,
+    Txt_BuildName nvarchar(100) NULL,
+    Txt_YooPyung nvarchar(20) NULL,
+    Radio_Gubun nvarchar(20) NULL,
+    Txt_SP_ID nvarchar(50) NULL,
+    Txt_Op_Name nvarchar(50) NULL,
+    Txt_Op_Phone nvarchar(20) NULL,
+    PointCardNo nvarchar(50) NULL,
+    Sign_Image nvarchar(max) NULL,
+    Pdf_FileName nvarchar(200) NULL
+);
+
+-- frm_카드접수_KIS (계좌번호_중복여부_확인하기, 저장하기_KIS, 밴등록정보테이블KIS에_KIS정보_기록하기): the branches, the VAN
+-- service applications and the VAN registrations.
+CREATE TABLE 지사테이블 (
+    사업자등록번호 nvarchar(20) NULL
+);
+
+CREATE TABLE VAN사_카드사_부가서비스신청_KIS (
+    전화번호1 nvarchar(50) NULL,
+    등록날짜 nvarchar(30) NULL,
+    대표지점ID nvarchar(50) NULL,
+    사업자번호V nvarchar(50) NULL,
+    대표자주민번호_V nvarchar(50) NULL
+);
+
+CREATE TABLE 밴등록정보테이블 (
+    지사ID nvarchar(50) NULL,
+    지사명V nvarchar(100) NULL,
+    사업자번호V nvarchar(50) NULL,
+    예비B nvarchar(200) NULL
+);
+
+-- frm_카드접수_KS_NET_CALL25 (저장하기_KSNET, 밴등록정보테이블에_KSNET정보_기록하기): the KSNET registrations and the VAN settings.
+CREATE TABLE TBRC_SETNET (
+    ksrcbn nvarchar(50) NULL,
+    ksrcnm nvarchar(100) NULL,
+    ksmstb nvarchar(50) NULL,
+    kspwd nvarchar(50) NULL,
+    svgbn_s nvarchar(50) NULL,
+    crgbn_s nvarchar(50) NULL,
+    mcgbn_s nvarchar(50) NULL,
+    bsgbn_s nvarchar(50) NULL,
+    itmbn_s nvarchar(50) NULL,
+    ttgbn_s nvarchar(50) NULL,
+    tyymm_s nvarchar(50) NULL,
+    asgbn_s nvarchar(50) NULL,
+    bangbn nvarchar(50) NULL,
+    regdt nvarchar(50) NULL,
+    kslevel nvarchar(50) NULL,
+    a_lvstr nvarchar(200) NULL,
+    B_lvstr nvarchar(200) NULL,
+    ksgubun nvarchar(50) NULL,
+    clgbn nvarchar(10) NULL,
+    ksstatus nvarchar(10) NULL,
+    rtsedt nvarchar(30) NULL,
+    gubun nvarchar(10) NULL,
+    han_tra nvarchar(50) NULL,
+    Tid nvarchar(50) NULL,
+    Mid32 nvarchar(50) NULL
+);
+
+CREATE TABLE BAN_SETTING (
+    BAN_CODE int NULL,
+    BANGBN nvarchar(50) NULL,
+    BAN_NAME nvarchar(100) NULL,
+    BAN_WA nvarchar(50) NULL,
+    CARDGB nvarchar(50) NULL,
+    SVGBN_S nvarchar(50) NULL,
+    CRGBN_S nvarchar(50) NULL,
+    MCGBN_S nvarchar(50) NULL,
+    BSGBN_S nvarchar(50) NULL,
+    ITMBN_S nvarchar(50) NULL,
+    TTGBN_S nvarchar(50) NULL,
+    TYYMM_S nvarchar(50) NULL,
+    ASGBN_S nvarchar(50) NULL,
+    REGDT nvarchar(200) NULL,
+    KSLEVEL nvarchar(50) NULL,
+    A_LVSTR nvarchar(200) NULL,
+    B_LVSTR nvarchar(200) NULL,
+    KSGUBUN nvarchar(50) NULL,
+    TID nvarchar(50) NULL,
+    CLGBN nvarchar(10) NULL
+);
+
+-- frm_기사충전하기_2016 (기사읽어오기, 공지신규전송_0상점_1기사): the agency's drivers and the notices a charge sends.
+CREATE TABLE 기사등록 (
+    상호 nvarchar(50) NULL,
+    금액 decimal(18,2) NULL,
+    포인트누적 decimal(18,2) NULL,
+    삭제 nvarchar(10) NULL,
+    지사코드 nvarchar(50) NULL,
+    대표코드 nvarchar(50) NULL
+);
+
+CREATE TABLE 공지사항 (
+    구분 nvarchar(50) NULL,
+    등록일 nvarchar(30) NULL,
+    읽음 nvarchar(10) NULL
+);
+
+-- frm_기사_이름_변경 (Load, btn신청하기_Click): the drivers' names.
+CREATE TABLE tbl_Worker_pay (
+    Worker_index int NULL,
+    Worker_Name nvarchar(50) NULL,
+    Worker_Name_change nvarchar(50) NULL
+);
+
+-- frm_거리요금재추가설정 (선택지역일괄변경하기): the delivery addresses' kinds.
+CREATE TABLE T_Deli_Address_Detail (
+    nid int NULL,
+    구분 nvarchar(100) NULL
+);
+
+-- frm_대리점_이름_변경 (Load, SubmitButton_Click, ConfirmButton_Click): the branches' names.
+CREATE TABLE t_branch (
+    branch_no int NULL,
+    branch_name nvarchar(100) NULL,
+    branch_lev int NULL,
+    bno nvarchar(50) NULL
+);
+
+-- frm_가상계좌_기사충전하기_2016 (포인트내역보기, 이전잔액보기): the drivers' points, cars and details.
+CREATE TABLE MG01 (
+    CarNo nvarchar(50) NULL,
+    in_point decimal(18,2) NULL,
+    In_Selling decimal(18,2) NULL,
+    out_point decimal(18,2) NULL,
+    out_selling decimal(18,2) NULL,
+    JobQend nvarchar(30) NULL
+);
+
+CREATE TABLE TB_Carinfo (
+    CarNo nvarchar(50) NULL,
+    CarNo5 nvarchar(50) NULL,
+    CPNO nvarchar(50) NULL
+);
+
+CREATE TABLE TB_Driver (
+    CarNo nvarchar(50) NULL,
+    CarNo3 nvarchar(50) NULL,
+    CarNo5 nvarchar(50) NULL,
+    Name nvarchar(50) NULL,
+    Car_Company nvarchar(50) NULL,
+    CPNO nvarchar(50) NULL,
+    LANID nvarchar(10) NULL
+);
+
+-- Frm_0_통계_F1_소속별접수통계 (Btn_검색_Click): the deleted receipts by the hour.
+CREATE TABLE Accept (
+    receipt_number nvarchar(50) NULL,
+    order_number nvarchar(50) NULL,
+    광주병원 nvarchar(50) NULL,
+    대전병원 nvarchar(50) NULL,
+    의료기관_F nvarchar(50) NULL,
+    제작 nvarchar(50) NULL,
+    타병원의뢰 nvarchar(50) NULL,
+    실사료 nvarchar(50) NULL,
+    도면 nvarchar(50) NULL,
+    의뢰단순변심 nvarchar(50) NULL,
+    실사1_수정요청 nvarchar(50) NULL,
+    실사2_수정요청 nvarchar(50) NULL,
+    실사3_수정요청 nvarchar(50) NULL,
+    전송1_수정요청 nvarchar(50) NULL,
+    전송2_수정요청 nvarchar(50) NULL,
+    전송3_수정요청 nvarchar(50) NULL,
+    재제작 nvarchar(50) NULL,
+    재촬영 nvarchar(50) NULL,
+    SMS_발송 nvarchar(50) NULL,
+    판독의뢰 nvarchar(50) NULL,
+    test실사 nvarchar(50) NULL,
+    DELETE_DATE datetime NULL,
+    MODALITY nvarchar(10) NULL
+);
+
+-- frm_7_기사위치확인 (상점위치확인하기, chkGPS의무사용_Click): the members' positions and GPS setting.
+CREATE TABLE 회원사랑방 (
+    접수대리점 nvarchar(50) NULL,
+    업체명 nvarchar(100) NULL,
+    경도 nvarchar(30) NULL,
+    위도 nvarchar(30) NULL,
+    GPS위치정보연동 int NULL
+);
+
+-- frm_그룹충전하기 (그룹읽어오기, 포인트내역보기, 그룹잔액읽어오기, 충전push발송, 그룹_충전_잔액_원본_읽어오기,
+-- 그룹가불_잔액_원본_읽어오기): the agency's groups, their point history, the users and the groups' balances.
+CREATE TABLE 사용자그룹 (
+    대리점 nvarchar(50) NULL,
+    그룹코드 nvarchar(50) NULL
+);
+
+CREATE TABLE 포인트이력 (
+    Num int IDENTITY(1,1) NOT NULL,
+    입출금액 decimal(18,2) NULL,
+    금액 decimal(18,2) NULL,
+    최종잔액 decimal(18,2) NULL,
+    입력시간 datetime NULL,
+    대리점 nvarchar(50) NULL,
+    입력자 nvarchar(50) NULL,
+    입출메모 nvarchar(200) NULL,
+    입출종류 nvarchar(50) NULL,
+    일괄입력번호 nvarchar(50) NULL
+);
+
+CREATE TABLE 사용자 (
+    사용자아이디 nvarchar(50) NULL,
+    사용자그룹 nvarchar(50) NULL,
+    전화번호 nvarchar(20) NULL,
+    메모번호 nvarchar(50) NULL
+);
+
+CREATE TABLE 가불포인트잔액리스트 (
+    Num int NULL,
+    대리점 nvarchar(50) NULL,
+    그룹명 nvarchar(50) NULL,
+    최종잔액 decimal(18,2) NULL
+);
+
+CREATE TABLE 그룹가불잔액리스트 (
+    Num int NULL,
+    대리점 nvarchar(50) NULL,
+    그룹명 nvarchar(50) NULL,
+    최종잔액 decimal(18,2) NULL
+);
+
+-- frm_대리점충전하기 (충전push발송): the mobile app's users.
+CREATE TABLE mobile_APP_TB (
+    mb_id nvarchar(50) NULL,
+    user_id nvarchar(50) NULL
+);
+
+-- frm_0_0대리점관리자용 (기사_콜과거순서로만보기, 기사_배차거부혀용여부, 기사_픽업강제여부_저장하기, 기사_메세지전송허용여부):
+-- the riders' settings.
+CREATE TABLE LGT_MEM_RIDER_INFO (
+    Table_Index int NULL,
+    ID nvarchar(50) NULL,
+    회사코드 nvarchar(50) NULL,
+    퇴사여부 int NULL,
+    근무_콜과거순서로만보기 int NULL,
+    배달기사_콜과거순서로만보기 int NULL,
+    기사콜거부 int NULL,
+    기사_픽업강제여부 int NULL,
+    문자수신허용여부 int NULL
+);
