@@ -494,6 +494,25 @@ Public Class FareAndDeliverySettingsTests
         Assert.Equal("2000", Value("select 기사_일차감금액 from 기사정보 where Recno = " & recno))
         Assert.True(AppGlobals.GlobalState.gb공통관리자변경정보)
     End Sub
+
+    ' The ARS area settings (frm_A_ARS지역설정Bxx) open on the agency's areas by code, and read its
+    ' shops (상점정보) without a message.
+    <Fact>
+    Public Sub TheArsAreaSettingsListTheAgencysAreasByCode()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into ARS지역설정 (CODE, AREA, PRICE, 대리점명, 업종명) values (11, @p0, '3000', @p1, @p1)", "역삼동", agency)
+        Exec("insert into ARS지역설정 (CODE, AREA, PRICE, 대리점명, 업종명) values (10, @p0, '2500', @p1, @p1)", "삼성동", agency)
+        Dim form As ZENNENO.frm_A_ARS지역설정Bxx = DefaultInstance(Of ZENNENO.frm_A_ARS지역설정Bxx)()
+        Try
+            Assert.Equal(0, Answering(System.Windows.Forms.DialogResult.OK, Sub() form.Show()))
+            Assert.Equal({"10 삼성동 2500", "11 역삼동 3000"}, GridText(form.RegionGrid).Select(Function(r) String.Join(" ", r.Take(3))).ToArray())
+        Finally
+            form.Dispose()
+            Exec("delete from ARS지역설정 where 대리점명 = @p0", agency)
+        End Try
+    End Sub
 End Class
 
 Public Class BranchAndFareScreenJobTests
@@ -768,7 +787,8 @@ Public Class BranchAndFareScreenJobTests
         AppGlobals.GlobalState.DatabaseName = "방식대리점"
         AppGlobals.GlobalState.CurrentUser = ""
         Using form As New ZENNENO.frm__0_설정_방식_할증설정하기
-            CountMessages(Sub() form.Show())
+            ' Method 3 lists the stores of t_MemberSangse; no read-failure message.
+            Assert.Equal(0, CountMessages(Sub() form.Show()))
             Assert.Equal(1, form.GetTabControl1().TabPages.Count)
             Assert.True(form.GetCloseButton().Visible)
             Assert.False(form.GetLimitUpDown().Enabled)

@@ -652,23 +652,64 @@ End Class
 Public Class DriverChargingTests
 
     <Fact>
-    Public Sub ChargingChecksTheAmountThenTheChosenDriverBeforeThePassword()
+    Public Sub ChargingListsTheAgencysDriversAndChecksTheAmountThenTheChosenDriverBeforeThePassword()
         AfterLogin()
-        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into 기사등록 (상호, 금액, 포인트누적, 삭제, 지사코드) values (@p0, 2000, 0, '0', @p1)", "기사B", agency)
+        Exec("insert into 기사등록 (상호, 금액, 포인트누적, 삭제, 지사코드) values (@p0, 1000, 0, '0', @p1)", "기사A", agency)
+        Exec("insert into 기사등록 (상호, 금액, 포인트누적, 삭제, 지사코드) values (@p0, 3000, 0, '1', @p1)", "기사C", agency)
         Dim form As ZENNENO.frm_기사충전하기_2016 = DefaultInstance(Of ZENNENO.frm_기사충전하기_2016)()
         Try
-            Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.Show()))
+            ' A row for each undeleted driver of the agency, read in name order into the hidden
+            ' grid the list is filled from. The list's cells take a column "ID" that the read
+            ' does not give, so they stay empty.
+            Assert.Equal({"기사A", "기사B"}, GridText(form.HistoryGrid2).Select(Function(r) r(0)).ToArray())
+            Assert.Equal(2, form.DriverGrid.RowCount)
 
             form.AmountInput.Text = ""
             Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
             Assert.StartsWith("체크할 금액을 입력하십시오", Shown(0))
 
+            ' Choosing a driver takes its id from a column ("가맹비/전합") the list does not have,
+            ' so the charge still asks for a driver and the password dialog does not open.
+            form.DriverGrid.Rows(0).Selected = True
+            Dim click As New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+            GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.DriverGrid, New Object() {click})
             form.AmountInput.Text = "5000"
             Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
             Assert.StartsWith("기사아이디 또는 충전분류를 선택해 주세요", Shown(0))
             Assert.Empty(Dialogs)
         Finally
             form.Dispose()
+            Exec("delete from 기사등록 where 지사코드 = @p0", agency)
+        End Try
+    End Sub
+
+    ' The group charging (frm_그룹충전하기) lists the agency's groups and shows a chosen group's
+    ' balance, the newest of its point history.
+    <Fact>
+    Public Sub TheGroupChargingListsTheAgencysGroupsAndShowsTheChosenGroupsBalance()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into 사용자그룹 (대리점, 그룹코드) values (@p0, @p1)", agency, "그룹B")
+        Exec("insert into 사용자그룹 (대리점, 그룹코드) values (@p0, @p1)", agency, "그룹A")
+        Exec("insert into 포인트이력 (대리점, 입력자, 최종잔액, 입력시간) values (@p0, @p1, 1000, getdate())", agency, "그룹A")
+        Exec("insert into 포인트이력 (대리점, 입력자, 최종잔액, 입력시간) values (@p0, @p1, 1500, getdate())", agency, "그룹A")
+        Dim form As ZENNENO.frm_그룹충전하기 = DefaultInstance(Of ZENNENO.frm_그룹충전하기)()
+        Try
+            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.Show()))
+            Assert.Equal({"그룹A", "그룹B"}, GridText(form.dbg명단).Select(Function(r) r(0)).ToArray())
+            Assert.Equal("가불포인트잔액: 0        가불잔액:0", form.lab잔액합계.Text)
+
+            form.cmb그룹명.Text = "그룹A"
+            Assert.Equal("1,500", form.lab그룹잔액.Text)
+        Finally
+            form.Dispose()
+            Exec("delete from 포인트이력 where 대리점 = @p0", agency)
+            Exec("delete from 사용자그룹 where 대리점 = @p0", agency)
         End Try
     End Sub
 

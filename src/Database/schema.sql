@@ -334,7 +334,9 @@ CREATE TABLE 대리점설정이력 (
 CREATE TABLE 상점정보 (
     대리점ID nvarchar(50) NULL,
     관리ID nvarchar(50) NULL,
+    대리점 nvarchar(50) NULL,
     상점명 nvarchar(100) NULL,
+    상점번호 int NULL,
     상점구분 nvarchar(20) NULL,
     담당지점 nvarchar(50) NULL,
     b_사용중 int NULL,
