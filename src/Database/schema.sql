@@ -1543,6 +1543,8 @@ CREATE TABLE DGT통화로그 (
     대리점명 nvarchar(100) NULL,
     로그시간 nvarchar(30) NULL,
     로그내용 nvarchar(200) NULL
+);
+
 -- RecordLoader (store-group lists of the surcharge settings, MST3 limits, settings save): the whya1 entries.
 CREATE TABLE whya1 (
     fa1 nvarchar(100) NULL,
