@@ -819,3 +819,261 @@ CREATE TABLE 상점지정_테이블 (
     대리점UUID nvarchar(50) NULL,
     관리담당자코드 nvarchar(50) NULL
 );
+
+-- frm_0_0대리점관리자용 (driver call settings) and frm__0_설정_방식_할증설정하기 (store list): members
+CREATE TABLE t_Member (
+    MT_ID nvarchar(50) NULL,
+    DC_CODE nvarchar(50) NULL,
+    ONE_TOUCH_SELECT_ORDER nvarchar(10) NULL,
+    BEFORE_CHARGE nvarchar(10) NULL,
+    TIME_CONTROL nvarchar(10) NULL,
+    memCode nvarchar(20) NULL,
+    memDeleteFlag nvarchar(10) NULL,
+    memNumberOnly nvarchar(50) NULL,
+    상호 nvarchar(100) NULL,
+    순발할증 int NULL,
+    유류할증 int NULL,
+    지방할증 int NULL,
+    특판상점더블클릭광고반영 int NULL,
+    Flag_할증합산 int NULL
+);
+
+
+-- frm_0_0대리점관리자용 (payment change, driver assignment and change): slips, runs and call state
+CREATE TABLE 전표등록 (
+    전표번호 bigint NULL,
+    처리단계 int NULL,
+    접수여부 int NULL
+);
+
+CREATE TABLE 전표입력 (
+    콜센터KEY bigint NULL,
+    배달요금차감기사콜금액 nvarchar(20) NULL,
+    기사명 nvarchar(50) NULL,
+    전표상태 nvarchar(20) NULL
+);
+
+CREATE TABLE 운행정보 (
+    전표번호 bigint NULL,
+    배차완료여부 nvarchar(20) NULL,
+    선택삭제여부 nvarchar(10) NULL,
+    배차차량번호 nvarchar(50) NULL
+);
+
+CREATE TABLE Call_State (
+    realTime int NULL
+);
+
+CREATE TABLE AchroDSP_도착시작전_신규 (
+    접수번호 nvarchar(50) NULL,
+    DB서버번호 int NULL
+);
+
+CREATE TABLE LK_cmslist (
+    idx int NULL,
+    회비_조정후청구금액 int NULL
+);
+
+CREATE TABLE Talmetra_mdriver_Table (
+    Talmetra_mdriverid int NULL,
+    Talmetra_mdriver_name nvarchar(50) NULL,
+    Talmetra_mdriver_firm_name nvarchar(100) NULL
+);
+
+CREATE TABLE Tbl_기사별_거래_감시용 (
+    Kil_Monitoring_Batch_update_number bigint NULL,
+    Int_Kil_Monitoring_gi_sahng int NULL
+);
+
+
+-- frm_0_0대리점관리자용 (slip cancel): card approvals of the original transaction and refund requests
+CREATE TABLE tbRequest_URL_원거래 (
+    N_SEQ bigint NULL,
+    d_RegDate datetime NULL,
+    d_ModDate datetime NULL,
+    c_UseYN nvarchar(10) NULL,
+    c_SendYN nvarchar(10) NULL,
+    c_SendRsltCd nvarchar(10) NULL,
+    c_RemoteCall nvarchar(50) NULL,
+    c_Msg07 nvarchar(50) NULL
+);
+
+CREATE TABLE happy_wallet (
+    contract nvarchar(50) NULL,
+    구분 nvarchar(20) NULL,
+    Converted nvarchar(50) NULL,
+    금액 int NULL
+);
+
+CREATE TABLE t_virtual_bank_account_regist (
+    p_defined nvarchar(50) NULL,
+    p_start_date datetime NULL,
+    p_end_date datetime NULL,
+    rowNumber int NULL,
+    loan_limit bigint NULL,
+    p_state nvarchar(50) NULL,
+    p_state_memo nvarchar(200) NULL,
+    p_tell nvarchar(50) NULL,
+    loan_gubun int NULL
+);
+
+
+-- frm_0_0대리점관리자용 (driver order, driver options): bit-operation drivers, drivers and their log
+CREATE TABLE BIT연산기사관리 (
+    FC코드 int NULL,
+    CODE int NULL
+);
+
+CREATE TABLE DRIVERS (
+    drcode nvarchar(50) NULL,
+    ddnum nvarchar(50) NULL,
+    사업자 nvarchar(50) NULL,
+    기사콜당차감금액합산보기 int NULL
+);
+
+CREATE TABLE DRIVER_LOG (
+    LOGNUM int NULL
+);
+
+CREATE TABLE TALMETRA_M_COMPANY_DRIVER (
+    일련번호 nvarchar(50) NULL,
+    콜잡기여부 nvarchar(10) NULL
+);
+
+CREATE TABLE TB_RIDER_INFO (
+    allow_userint1 int NULL,
+    CHA_IN_COSTRATE nvarchar(50) NULL,
+    CHA_TP_COST nvarchar(50) NULL
+);
+
+CREATE TABLE Car_Set_CALCULATE_SUB_DRIVER (
+    BONBU_CEO_NO nvarchar(50) NULL,
+    WORK_ITEM nvarchar(50) NULL
+);
+
+
+-- frm_0_0대리점관리자용 (selected driver): live and closed balances
+CREATE TABLE 플러스_기사콜_재산계산_txt (
+    w_대리점ID nvarchar(50) NULL,
+    w_기사ID nvarchar(50) NULL,
+    w_금액 int NULL,
+    입력일시순서 datetime NULL
+);
+
+CREATE TABLE 플러스_기사콜_재산계산_완료_txt (
+    w_대리점ID nvarchar(50) NULL,
+    w_기사ID nvarchar(50) NULL,
+    w_기사잔액 int NULL,
+    입력일시순서 datetime NULL
+);
+
+CREATE TABLE 플러스_사용자읽기_txt (
+    w_대리점ID nvarchar(50) NULL,
+    w_기사ID nvarchar(50) NULL,
+    w_잔액 int NULL,
+    입력일시순서 datetime NULL
+);
+
+
+-- frm_0_0대리점관리자용 (timers, penalty menus, dealer lists): settings, surcharge settings, kakao classes, dealers
+CREATE TABLE tb_config (
+    ORCALLYN int NULL
+);
+
+CREATE TABLE mbir301t (
+    mbrn111 nvarchar(50) NULL,
+    cacu103 int NULL,
+    bsgo112 int NULL,
+    bsgo114 int NULL,
+    lpgo112 int NULL,
+    lpgo114 int NULL,
+    lpgo116 int NULL,
+    hq111 int NULL,
+    hq112 int NULL,
+    mbir071 int NULL,
+    mbir073 int NULL,
+    mbir075 int NULL
+);
+
+CREATE TABLE tbl_Kakao_class (
+    gubun nvarchar(10) NULL,
+    K_name nvarchar(50) NULL,
+    K_association nvarchar(100) NULL,
+    state int NULL
+);
+
+CREATE TABLE tbl_Kakao_user (
+    login_ID nvarchar(50) NULL,
+    K_name nvarchar(50) NULL
+);
+
+CREATE TABLE TB_대리점관리 (
+    C_CO_Code nvarchar(50) NULL,
+    cp_saupja nvarchar(50) NULL,
+    cp_name nvarchar(100) NULL,
+    cp_bunhoo nvarchar(50) NULL,
+    사무실위치 nvarchar(200) NULL,
+    제휴구분 nvarchar(50) NULL,
+    기사콜잠금기능 nvarchar(10) NULL,
+    대리점관리코드 nvarchar(50) NULL,
+    입금계좌 nvarchar(50) NULL,
+    입금예금주 nvarchar(50) NULL,
+    입금은행 nvarchar(50) NULL,
+    출금계좌 nvarchar(50) NULL,
+    출금예금주 nvarchar(50) NULL,
+    출금은행 nvarchar(50) NULL,
+    CMSCODE nvarchar(50) NULL
+);
+
+CREATE TABLE D_area_delivery_time (
+    gubun nvarchar(20) NULL,
+    center_name nvarchar(50) NULL
+);
+
+CREATE TABLE 직영점_관리점설정 (
+    총판코드 nvarchar(50) NULL
+);
+
+CREATE TABLE t_limit_econtract_paybacklist_20250101_20250610_plus (
+    p_coID bigint NULL,
+    coName nvarchar(50) NULL
+);
+
+
+-- frm_0_0_기사관리_2025_01 (driver save, delete, branch dealers): fee tiers, driver data, dealer info, fee changes
+CREATE TABLE financecd (
+    code nvarchar(100) NULL,
+    mcode nvarchar(50) NULL,
+    numfld1 nvarchar(50) NULL,
+    numfld2 nvarchar(50) NULL,
+    datefld1 datetime NULL,
+    datefld2 datetime NULL,
+    charfld1 nvarchar(100) NULL,
+    charfld2 nvarchar(50) NULL
+);
+
+CREATE TABLE ALLDATA (
+    userid nvarchar(50) NULL,
+    keyXmemo nvarchar(50) NULL
+);
+
+CREATE TABLE tb_대리점정보 (
+    B대리점명 nvarchar(100) NULL,
+    E총판별 int NULL,
+    대리점관리비율 decimal(18,2) NULL,
+    지역본부 nvarchar(50) NULL,
+    A지사명 nvarchar(50) NULL
+);
+
+CREATE TABLE 기사관리_지사명칭_데이터베이스 (
+    기사관리_요금제변경 nvarchar(50) NULL,
+    기사관리_업무구분_이전 nvarchar(50) NULL,
+    기사관리_건단가 int NULL,
+    기사관리_요금변경일자 nvarchar(50) NULL,
+    기사관리_부가세적용여부 nvarchar(10) NULL,
+    기사관리_입금구분_설정 nvarchar(10) NULL,
+    기사관리_요금변경금액_부가세포함 nvarchar(50) NULL,
+    기사관리_은행이체수수료 int NULL,
+    기사관리_콜당차감금액합산보기설정 nvarchar(10) NULL
+);
+
