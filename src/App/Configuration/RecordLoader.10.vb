@@ -43,6 +43,7 @@ Partial Module RecordLoader
         ' Val turns non-numeric text into 0 and reads only a leading number, so "12abc" gives 12.
         sql &= " WHERE tah = " & Val(periodYear) & " and bln = " & Val(periodMonth) & vbCrLf
         DataAccess2.ServerRegistry.Database.GetReader(connection, sql, reader)
+        Try
         ' Only the first row is read. With no row, the ByRef outputs and the global fields keep
         ' their earlier values.
         If reader.Read Then
@@ -53,7 +54,9 @@ Partial Module RecordLoader
             chronologyId = Val(StringTable.StringTable.GetResourceString(1363092) & reader("sda_kronologi_id"))
             AppGlobals.GlobalState.PeriodRecordId = Val(StringTable.StringTable.GetResourceString(1363116) & reader("sda_pemdajaan_id"))
         End If
+        Finally
         DataAccess2.ServerRegistry.Database.CloseReader(connection, reader)
+        End Try
     End Sub
 
     Public Sub LoadEmployeeRecordId(ByVal employeeNumber As String)
@@ -79,18 +82,18 @@ Partial Module RecordLoader
     Public Sub SubmitDelayedCommand(ByVal itemId As String, ByVal primaryNumber As Integer, ByVal secondaryNumber As Integer)
         Dim reader As SqlDataReader = Nothing
         Dim connection As New SqlConnection
-        On Error Resume Next
         Dim primaryCode, secondaryCode, updateSql, deleteSql As String
         ' Str adds a leading space to non-negative numbers, and Trim removes it, so 12 gives "12"
         ' as the table suffix.
         Dim serviceUnitText As String = Str(AppGlobals.GlobalState.ServiceUnitId).Trim
         Dim attempt As Integer
-        ' Checks up to six times, one second apart, then continues whether or not the broker is
-        ' connected.
+        ' Checks up to six times, one second apart, then stops with an error if the broker is
+        ' still not connected.
         For attempt = 0 To 5
             If Mqtt.Bridge.MqttService.IsConnected() Then Exit For
             System.Threading.Thread.Sleep(1000)
         Next
+        If Not Mqtt.Bridge.MqttService.IsConnected() Then Throw New System.InvalidOperationException("The broker is not connected.")
         deleteSql = ""
         updateSql = ""
         ' Pads to four digits, e.g. 7 gives "10007", then "0007".
@@ -106,7 +109,7 @@ Partial Module RecordLoader
         DataAccess2.ServerRegistry.Database.CloseReader(connection, reader)
     End Sub
 
-    Public Sub LoadSettings(ByVal documentNumber As String, ByVal result As String)
+    Public Sub LoadSettings(ByVal documentNumber As String, ByRef result As String)
         Dim reader As SqlDataReader = Nothing
         Dim connection As New SqlConnection
         AppGlobals.GlobalState.SettingsStatus = 0
@@ -122,8 +125,8 @@ Partial Module RecordLoader
         sql &= ",sda_uni_layanan_id,sda_dokumen_fktk.sda_kategori_dokumen_id" + vbCrLf
         sql = sql & " FROM sda_dokumen_fktk" + vbCrLf
         sql = sql & " WHERE no_dokumen = '" & Replace(documentNumber, "'", "''") & "'"
-        On Error Resume Next
         DataAccess2.ServerRegistry.Database.GetReader(connection, sql, reader)
+        Try
         If reader.Read Then
             ' DatabaseName is later used to qualify the table in ParseStoredLong, so this must
             ' load first.
@@ -143,7 +146,9 @@ Partial Module RecordLoader
             AppGlobals.GlobalState.ServiceUnitId = Val(reader("sda_uni_layanan_id"))
             result = AppGlobals.GlobalState.DatabaseName
         End If
+        Finally
         DataAccess2.ServerRegistry.Database.CloseReader(connection, reader)
+        End Try
     End Sub
 
 End Module
