@@ -39,9 +39,9 @@ Partial Module RecordLoader
         ' literal.
         strLtkKey = strLtkKey & StringTable.StringTable.GetResourceString(1364796) & Replace(e, "'", "''") & StringTable.StringTable.GetResourceString(1364830)
 
-        ' From here on a failing statement is skipped instead of raising. A field whose read or
-        ' conversion fails keeps its prior value.
-        On Error Resume Next
+        ' From here on a failing statement jumps to LoadFailed, which marks the order as not
+        ' loaded and then releases the reader.
+        On Error GoTo LoadFailed
         Call DataAccess2.ServerRegistry.Server01.GetReader(conCN, strLtkKey, DRd)
 
         If DRd.Read Then
@@ -54,7 +54,7 @@ Partial Module RecordLoader
             AppGlobals.GlobalState.SingleProductID = CStr(DRd.Item(StringTable.StringTable.GetResourceString(1364876)))
             AppGlobals.GlobalState.ProgramID = CStr(DRd.Item(StringTable.StringTable.GetResourceString(1364884)))
             ' Val yields 0 for non-numeric text. CInt, used for some columns, raises instead, so
-            ' under Resume Next those fields are left unchanged.
+            ' the order is then marked as not loaded.
             AppGlobals.GlobalState.FChargeGap = Val(DRd.Item(StringTable.StringTable.GetResourceString(1364894)))
             AppGlobals.GlobalState.CurrProgressBar = CInt(DRd.Item(StringTable.StringTable.GetResourceString(1364906)))
             AppGlobals.GlobalState.CurrBatchBar = Val(DRd.Item(StringTable.StringTable.GetResourceString(1364924)))
@@ -120,10 +120,16 @@ Partial Module RecordLoader
 
         End If
 
+ReleaseReader:
         ' Runs whether or not a row was read, so the reader and connection are released on every
         ' path.
+        On Error Resume Next
         Call DataAccess2.ServerRegistry.Server01.CloseReader(conCN, DRd)
+        Exit Sub
 
+LoadFailed:
+        AppGlobals.GlobalState.LtkType = 0
+        Resume ReleaseReader
 
     End Sub
 End Module
