@@ -50,6 +50,7 @@ Partial Module RecordLoader
         sql = sql & "WHERE MS.MTG_NO='" & Replace(meetingNo, "'", "''") & "' AND MS.CS_SN='" & Replace(scheduleSerial, "'", "''") & "' "
 
         ServerRegistry.Database.GetReader(connection, sql, reader)
+        Try
         ' Only the first row returned is read.
         If reader.Read() Then
             GlobalState.LookupStatus = "FOUND"
@@ -116,7 +117,6 @@ Partial Module RecordLoader
                 GlobalState.SkipForDay = True
             End If
 
-            GlobalState.SkipForDay = False
             GlobalState.EventColor = reader("EVT_COLOR")
 
             ' For input type 1, an end date before the server's current day deactivates the
@@ -132,7 +132,9 @@ Partial Module RecordLoader
 
         End If
 
+        Finally
         ServerRegistry.Database.CloseReader(connection, reader)
+        End Try
 
     End Sub
 
