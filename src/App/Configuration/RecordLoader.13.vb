@@ -30,13 +30,15 @@ Partial Module RecordLoader
         ' Rows sort by c.ali10 and then c.ict4, and only the first row is read below.
         sSql &= "group by a.ali1,c.cmt1,c.typ3 ," &
                         "a.ali7,a.n11,b.tyd,t.cmt1,c.ict4,c.ali10 ," &
-                        "a.Pmt1,c.ict6,a.stno ,c.typ4, a.typ6 ,c.sk5 " &
+                        "a.Pmt1,c.ict6,a.stno ,c.typ4, a.typ6 ,c.sk5 ,a.o_fc " &
              " Order by c.ali10,c.ict4 "
 
         On Error Resume Next
         DataAccess2.ServerRegistry.Server01.GetReader(cn, sSql, mdr)
         '----- move saved record if exists -----
-        If mdr.Read Then
+        Dim hasRow As Boolean = False
+        hasRow = mdr.Read
+        If hasRow Then
             ' Val keeps only the leading numeric part of a value, so an empty or non-numeric field
             ' gives 0. p38 is built by text concatenation, so only a number at its start survives.
             AppGlobals.GlobalState.Stk232Qty = Val("" & mdr("s01"))
@@ -77,6 +79,8 @@ Partial Module RecordLoader
             tt = s.Substring(s3, s5)
         Catch ex As Exception
             MessageBox.Show("Error in TryExtractBetween", "Error")
+            tt = ""
+            Return False
         End Try
         Return True
     End Function
@@ -172,6 +176,8 @@ Partial Module RecordLoader
             s5 = s4 - s3
             tt = s.Substring(s3, s5)
         Catch ex As Exception
+            tt = ""
+            Return False
         End Try
         Return True
     End Function
@@ -251,14 +257,14 @@ Partial Module RecordLoader
         sSql &= "c9u STK232,"
         sSql &= "aliwo4 wxtill,"
         sSql &= "sihw068 ASC51,"
-        sSql &= "ali2 4460053nil,"
-        sSql &= "c8u 4470055nil,"
-        sSql &= "tan2 4470059nil,"
-        sSql &= "w3J 4470084nil,"
-        sSql &= "t3L 4470087nil,"
-        sSql &= "r2B 4470085nil ,"
-        sSql &= "v2B 4470090nil,"
-        sSql &= "tan6 4480028nil  "
+        sSql &= "ali2 [4460053nil],"
+        sSql &= "c8u [4470055nil],"
+        sSql &= "tan2 [4470059nil],"
+        sSql &= "w3J [4470084nil],"
+        sSql &= "t3L [4470087nil],"
+        sSql &= "r2B [4470085nil] ,"
+        sSql &= "v2B [4470090nil],"
+        sSql &= "tan6 [4480028nil]  "
 
         sSql &= "                                         from work "
         sSql &= "where sfc='" & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & "' "
