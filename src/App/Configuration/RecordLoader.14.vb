@@ -32,7 +32,9 @@ Public Sub LoadSettings(ByRef resultText As String, ByRef unusedText As String, 
 
         ServerRegistry.Server01.GetReader(connection, query, reader)
 
-        If reader.Read() Then
+        Dim hasRow As Boolean = False
+        hasRow = reader.Read()
+        If hasRow Then
             GlobalState.loadStep = 0
             GlobalState.loadCount = 0
 
@@ -113,12 +115,12 @@ Public Sub LoadSettings(ByRef resultText As String, ByRef unusedText As String, 
             GlobalState.settingText08 = reader(StringTable.StringTable.GetResourceString(1378280))
             GlobalState.settingText09 = reader(StringTable.StringTable.GetResourceString(1378290))
             GlobalState.settingText10 = reader(StringTable.StringTable.GetResourceString(1378300))
-            GlobalState.settingNumber10 = CInt(reader(StringTable.StringTable.GetResourceString(1378312)))
+            GlobalState.settingNumber10 = CInt(If(IsDBNull(reader(StringTable.StringTable.GetResourceString(1378312))), 0, reader(StringTable.StringTable.GetResourceString(1378312))))
 
-            AppSession.CommissionState.ProcessMode = CInt(reader(StringTable.StringTable.GetResourceString(1378328)))
+            AppSession.CommissionState.ProcessMode = CInt(If(IsDBNull(reader(StringTable.StringTable.GetResourceString(1378328))), 0, reader(StringTable.StringTable.GetResourceString(1378328))))
 
 
-            logValue = CInt(reader(StringTable.StringTable.GetResourceString(1378344)))
+            logValue = CInt(If(IsDBNull(reader(StringTable.StringTable.GetResourceString(1378344))), 0, reader(StringTable.StringTable.GetResourceString(1378344))))
             If logValue = 1 Then
                 GlobalState.logQueries = True
                 If GlobalState.settingText07 = "" Then GlobalState.logQueries = False
