@@ -14,35 +14,37 @@ Partial Module RecordLoader
 
         GlobalState.SQLString = StringTable.StringTable.GetResourceString(1380240)
         If column = StringTable.StringTable.GetResourceString(1380282) Then
-            GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380290) & NewData & StringTable.StringTable.GetResourceString(1380326) & Password & StringTable.StringTable.GetResourceString(1380358)
+            GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380290) & EscapeSqlText(NewData) & StringTable.StringTable.GetResourceString(1380326) & EscapeSqlText(Password) & StringTable.StringTable.GetResourceString(1380358)
         ElseIf column = StringTable.StringTable.GetResourceString(1380366) Then
-            GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380374) & NewData & StringTable.StringTable.GetResourceString(1380410) & Password & StringTable.StringTable.GetResourceString(1380442)
+            GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380374) & EscapeSqlText(NewData) & StringTable.StringTable.GetResourceString(1380410) & EscapeSqlText(Password) & StringTable.StringTable.GetResourceString(1380442)
         ElseIf column = StringTable.StringTable.GetResourceString(1380450) Then
-            GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380460) & NewData & StringTable.StringTable.GetResourceString(1380496)
+            GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380460) & EscapeSqlText(NewData) & StringTable.StringTable.GetResourceString(1380496)
         Else
             Exit Sub
         End If
         If ServerRegistry.Database.ExecuteSQL(GlobalState.SQLString) <> True Then
+        Else
+            Exit Sub
         End If
 
         GlobalState.SQLString = ""
         GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380560)
         GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380606)
         GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380740)
-        GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380766) & UnitID & StringTable.StringTable.GetResourceString(1380772)
+        GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380766) & EscapeSqlText(UnitID) & StringTable.StringTable.GetResourceString(1380772)
         GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380780) & HashedValue & StringTable.StringTable.GetResourceString(1380786)
         GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380794)
         GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380806)
-        GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380836) & column & StringTable.StringTable.GetResourceString(1380842)
-        GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380850) & NewData & StringTable.StringTable.GetResourceString(1380856)
+        GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380836) & EscapeSqlText(column) & StringTable.StringTable.GetResourceString(1380842)
+        GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380850) & EscapeSqlText(NewData) & StringTable.StringTable.GetResourceString(1380856)
 
         Select Case column
             Case StringTable.StringTable.GetResourceString(1380868)
-                GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380876) & Password & StringTable.StringTable.GetResourceString(1380882)
+                GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380876) & EscapeSqlText(Password) & StringTable.StringTable.GetResourceString(1380882)
                 GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380890)
             Case StringTable.StringTable.GetResourceString(1380904)
                 GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380912)
-                GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380926) & Password & StringTable.StringTable.GetResourceString(1380932)
+                GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380926) & EscapeSqlText(Password) & StringTable.StringTable.GetResourceString(1380932)
             Case StringTable.StringTable.GetResourceString(1380940)
                 GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380950)
                 GlobalState.SQLString = GlobalState.SQLString & StringTable.StringTable.GetResourceString(1380964)
@@ -64,7 +66,7 @@ Partial Module RecordLoader
 
         SQLString = ""
         SQLString = StringTable.StringTable.GetResourceString(1381002)
-        SQLString = SQLString & StringTable.StringTable.GetResourceString(1381092) & LoginName & StringTable.StringTable.GetResourceString(1381124)
+        SQLString = SQLString & StringTable.StringTable.GetResourceString(1381092) & EscapeSqlText(LoginName) & StringTable.StringTable.GetResourceString(1381124)
 
         ServerRegistry.Database.GetReader(SQLConnection, SQLString, SQLReader)
         If SQLReader.Read = True Then
@@ -101,7 +103,7 @@ Partial Module RecordLoader
 
         SQLString = ""
         SQLString = StringTable.StringTable.GetResourceString(1381146)
-        SQLString = SQLString & StringTable.StringTable.GetResourceString(1381250) & AdminCode & StringTable.StringTable.GetResourceString(1381284)
+        SQLString = SQLString & StringTable.StringTable.GetResourceString(1381250) & EscapeSqlText(AdminCode) & StringTable.StringTable.GetResourceString(1381284)
 
         Try
             ServerRegistry.Database.GetReader(SQLConnection, SQLString, SQLReader)
@@ -129,7 +131,7 @@ Partial Module RecordLoader
 
                 SQLString = ""
                 SQLString = StringTable.StringTable.GetResourceString(1381336)
-                SQLString = SQLString & StringTable.StringTable.GetResourceString(1381418) & CheckColumn & StringTable.StringTable.GetResourceString(1381444)
+                SQLString = SQLString & StringTable.StringTable.GetResourceString(1381418) & EscapeSqlText(CheckColumn) & StringTable.StringTable.GetResourceString(1381444)
                 ServerRegistry.Database.GetReader(SQLConnection, SQLString, SQLReader)
                 If SQLReader.Read = True Then
                     GlobalState.ExistingAdminName = True
@@ -141,7 +143,7 @@ Partial Module RecordLoader
 
                 SQLString = ""
                 SQLString = StringTable.StringTable.GetResourceString(1381462)
-                SQLString = SQLString & StringTable.StringTable.GetResourceString(1381548) & CheckColumn & StringTable.StringTable.GetResourceString(1381576)
+                SQLString = SQLString & StringTable.StringTable.GetResourceString(1381548) & EscapeSqlText(CheckColumn) & StringTable.StringTable.GetResourceString(1381576)
                 ServerRegistry.Database.GetReader(SQLConnection, SQLString, SQLReader)
                 If SQLReader.Read = True Then
                     GlobalState.ExistingAdminName = True
@@ -153,7 +155,7 @@ Partial Module RecordLoader
 
                 SQLString = ""
                 SQLString = StringTable.StringTable.GetResourceString(1381600)
-                SQLString = SQLString & StringTable.StringTable.GetResourceString(1381684) & CheckColumn & StringTable.StringTable.GetResourceString(1381710)
+                SQLString = SQLString & StringTable.StringTable.GetResourceString(1381684) & EscapeSqlText(CheckColumn) & StringTable.StringTable.GetResourceString(1381710)
                 ServerRegistry.Database.GetReader(SQLConnection, SQLString, SQLReader)
                 If SQLReader.Read = True Then
                     GlobalState.ExistingAdminName = True
@@ -165,7 +167,7 @@ Partial Module RecordLoader
 
                 SQLString = ""
                 SQLString = StringTable.StringTable.GetResourceString(1381730)
-                SQLString = SQLString & StringTable.StringTable.GetResourceString(1381862) & CheckColumn & StringTable.StringTable.GetResourceString(1381892)
+                SQLString = SQLString & StringTable.StringTable.GetResourceString(1381862) & EscapeSqlText(CheckColumn) & StringTable.StringTable.GetResourceString(1381892)
                 ServerRegistry.Database.GetReader(SQLConnection, SQLString, SQLReader)
                 If SQLReader.Read = True Then
                     GlobalState.ExistingAdminName = True
