@@ -13,7 +13,9 @@ Partial Module RecordLoader
         Str = Str & StringTable.StringTable.GetResourceString(&H151CD4) & Replace(getUser, "'", "''") & StringTable.StringTable.GetResourceString(&H151CF6) & Replace(getYyk, "'", "''") & StringTable.StringTable.GetResourceString(&H151D12)
         On Error Resume Next
         DataAccess2.ServerRegistry.Server01.GetReader(con, Str, ds)
-        If (ds.Read()) Then
+        Dim hasRow As Boolean = False
+        hasRow = ds.Read()
+        If hasRow Then
             GlobalState.sYO2N8rdISX = 0 : GlobalState.wtV2N3ttbtg = 0 : GlobalState.De92NyCcOin = 1
             GlobalState.eZ22NsFhiSN = StringTable.StringTable.GetResourceString(&H151D1A)
             GlobalState.DatabaseName = CStr(ds(StringTable.StringTable.GetResourceString(&H151D24)))
