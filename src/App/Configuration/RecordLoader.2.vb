@@ -123,19 +123,19 @@ Partial Module RecordLoader
             Case StringTable.StringTable.GetResourceString(1341590)
                 sTest = ""
                 sTest = StringTable.StringTable.GetResourceString(1341598)
-                sTest = sTest & StringTable.StringTable.GetResourceString(1341680) & search & StringTable.StringTable.GetResourceString(1341706)
+                sTest = sTest & StringTable.StringTable.GetResourceString(1341680) & EscapeSqlText(search) & StringTable.StringTable.GetResourceString(1341706)
                 DataAccess2.ServerRegistry.Database.GetReader(myConnect, sTest, rs)
                 If (rs.Read()) Then AppGlobals.GlobalState.RecordFound = True Else AppGlobals.GlobalState.RecordFound = False
             Case StringTable.StringTable.GetResourceString(1341714)
                 sTest = ""
                 sTest = StringTable.StringTable.GetResourceString(1341724)
-                sTest = sTest & StringTable.StringTable.GetResourceString(1341812) & search & StringTable.StringTable.GetResourceString(1341844) & search & StringTable.StringTable.GetResourceString(1341872)
+                sTest = sTest & StringTable.StringTable.GetResourceString(1341812) & EscapeSqlText(search) & StringTable.StringTable.GetResourceString(1341844) & EscapeSqlText(search) & StringTable.StringTable.GetResourceString(1341872)
                 DataAccess2.ServerRegistry.Database.GetReader(myConnect, sTest, rs)
                 If (rs.Read()) Then AppGlobals.GlobalState.RecordFound = True Else AppGlobals.GlobalState.RecordFound = False
             Case StringTable.StringTable.GetResourceString(1341880)
                 sTest = ""
                 sTest = StringTable.StringTable.GetResourceString(1341890)
-                sTest = sTest & StringTable.StringTable.GetResourceString(1341974) & search & StringTable.StringTable.GetResourceString(1342000)
+                sTest = sTest & StringTable.StringTable.GetResourceString(1341974) & EscapeSqlText(search) & StringTable.StringTable.GetResourceString(1342000)
                 DataAccess2.ServerRegistry.Database.GetReader(myConnect, sTest, rs)
                 If (rs.Read()) Then AppGlobals.GlobalState.RecordFound = True Else AppGlobals.GlobalState.RecordFound = False
         End Select
@@ -152,9 +152,9 @@ Partial Module RecordLoader
 
         sTest = StringTable.StringTable.GetResourceString(1342008)
         If lSealNumberOID <> Nothing Then
-            sTest = sTest & StringTable.StringTable.GetResourceString(1342090) & sContainerOID & StringTable.StringTable.GetResourceString(1342116) & sValue & StringTable.StringTable.GetResourceString(1342150) & lSealNumberOID & StringTable.StringTable.GetResourceString(1342186)
+            sTest = sTest & StringTable.StringTable.GetResourceString(1342090) & EscapeSqlText(sContainerOID) & StringTable.StringTable.GetResourceString(1342116) & EscapeSqlText(sValue) & StringTable.StringTable.GetResourceString(1342150) & lSealNumberOID & StringTable.StringTable.GetResourceString(1342186)
         Else
-            sTest = sTest & StringTable.StringTable.GetResourceString(1342194) & sContainerOID & StringTable.StringTable.GetResourceString(1342220) & sValue & StringTable.StringTable.GetResourceString(1342254)
+            sTest = sTest & StringTable.StringTable.GetResourceString(1342194) & EscapeSqlText(sContainerOID) & StringTable.StringTable.GetResourceString(1342220) & EscapeSqlText(sValue) & StringTable.StringTable.GetResourceString(1342254)
         End If
 
 
@@ -169,7 +169,7 @@ Partial Module RecordLoader
         Dim sTest As String = ""
 
         sTest = StringTable.StringTable.GetResourceString(1342264)
-        sTest = sTest & StringTable.StringTable.GetResourceString(1342350) & sContainerOID & StringTable.StringTable.GetResourceString(1342376) & sValue & StringTable.StringTable.GetResourceString(1342410)
+        sTest = sTest & StringTable.StringTable.GetResourceString(1342350) & EscapeSqlText(sContainerOID) & StringTable.StringTable.GetResourceString(1342376) & EscapeSqlText(sValue) & StringTable.StringTable.GetResourceString(1342410)
 
 
         DataAccess2.ServerRegistry.Database.GetReader(myConnect, sTest, rs)
@@ -185,19 +185,19 @@ Partial Module RecordLoader
             Case StringTable.StringTable.GetResourceString(1342420)
                 sTest = ""
                 sTest = StringTable.StringTable.GetResourceString(1342428)
-                sTest = sTest & StringTable.StringTable.GetResourceString(1342510) & search & StringTable.StringTable.GetResourceString(1342536)
+                sTest = sTest & StringTable.StringTable.GetResourceString(1342510) & EscapeSqlText(search) & StringTable.StringTable.GetResourceString(1342536)
                 DataAccess2.ServerRegistry.Database.GetReader(myConnect, sTest, rs)
                 If (rs.Read()) Then AppGlobals.GlobalState.RecordExistsFlag = True Else AppGlobals.GlobalState.RecordExistsFlag = False
             Case StringTable.StringTable.GetResourceString(1342544)
                 sTest = ""
                 sTest = StringTable.StringTable.GetResourceString(1342554)
-                sTest = sTest & StringTable.StringTable.GetResourceString(1342640) & search & StringTable.StringTable.GetResourceString(1342668)
+                sTest = sTest & StringTable.StringTable.GetResourceString(1342640) & EscapeSqlText(search) & StringTable.StringTable.GetResourceString(1342668)
                 DataAccess2.ServerRegistry.Database.GetReader(myConnect, sTest, rs)
                 If (rs.Read()) Then AppGlobals.GlobalState.RecordExistsFlag = True Else AppGlobals.GlobalState.RecordExistsFlag = False
             Case StringTable.StringTable.GetResourceString(1342676)
                 sTest = ""
                 sTest = StringTable.StringTable.GetResourceString(1342686)
-                sTest = sTest & StringTable.StringTable.GetResourceString(1342770) & search & StringTable.StringTable.GetResourceString(1342796)
+                sTest = sTest & StringTable.StringTable.GetResourceString(1342770) & EscapeSqlText(search) & StringTable.StringTable.GetResourceString(1342796)
                 DataAccess2.ServerRegistry.Database.GetReader(myConnect, sTest, rs)
                 If (rs.Read()) Then AppGlobals.GlobalState.RecordExistsFlag = True Else AppGlobals.GlobalState.RecordExistsFlag = False
         End Select
@@ -205,5 +205,10 @@ Partial Module RecordLoader
 
         DataAccess2.ServerRegistry.Database.CloseReader(myConnect, rs)
     End Sub
+
+    Private Function EscapeSqlText(ByVal sText As String) As String
+        If sText Is Nothing Then Return sText
+        Return sText.Replace("'", "''")
+    End Function
 End Module
 End Namespace
