@@ -42,7 +42,7 @@ Partial Module RecordLoader
         Dim I As Integer
         GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(1346092) & GlobalState.LocationId & StringTable.StringTable.GetResourceString(1346122) & GlobalState.SelectedKey & StringTable.StringTable.GetResourceString(1346152)
         ServerRegistry.Database.GetReader(cn, GlobalState.SqlText, dr)
-        While dr.Read
+        While dr IsNot Nothing AndAlso dr.Read
             ItemNo = Trim(Str("" & dr.Item(StringTable.StringTable.GetResourceString(1346188))))
             For I = 0 To 5
                 If MqttService.CloudServerResponds() = True Then Exit For
@@ -69,7 +69,7 @@ Partial Module RecordLoader
         Dim I As Integer
         GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(1346316) & GlobalState.LocationId & StringTable.StringTable.GetResourceString(1346346) & GlobalState.SelectedKey & StringTable.StringTable.GetResourceString(1346376)
         ServerRegistry.Database.GetReader(cn, GlobalState.SqlText, dr)
-        While dr.Read
+        While dr IsNot Nothing AndAlso dr.Read
             ItemNo = Trim(Str("" & dr.Item(StringTable.StringTable.GetResourceString(1346412))))
             For I = 0 To 5
                 If MqttService.CloudServerResponds() = True Then Exit For
@@ -201,7 +201,7 @@ Partial Module RecordLoader
 
 
     Public Sub LoadSettingsFromDatabase()
-        Dim ActiveFlag As Integer
+        Dim ActiveFlag As Integer = 1
         Dim dr As SqlDataReader = Nothing
         Dim cn As New SqlConnection
         On Error Resume Next
@@ -224,7 +224,7 @@ Partial Module RecordLoader
         sql = sql & StringTable.StringTable.GetResourceString(1347854) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1347890) & GlobalState.SlipDate & StringTable.StringTable.GetResourceString(1347918)
         ServerRegistry.Database.GetReader(cn, sql, dr)
 
-        If dr.Read Then
+        If dr IsNot Nothing AndAlso dr.Read Then
             ActiveFlag = CInt(dr.Item(StringTable.StringTable.GetResourceString(1347924)))
             GlobalState.SettingName = "" & dr.Item(StringTable.StringTable.GetResourceString(1347934))
             GlobalState.SettingValue = "" & dr.Item(StringTable.StringTable.GetResourceString(1347946))
