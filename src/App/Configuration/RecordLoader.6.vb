@@ -14,7 +14,7 @@ Partial Module RecordLoader
         iID = 0
         sSQL = "" '
         sSQL = StringTable.StringTable.GetResourceString(1349708)
-        sSQL = sSQL & StringTable.StringTable.GetResourceString(1349814) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1349848) & sorg & StringTable.StringTable.GetResourceString(1349876) & sstaff & StringTable.StringTable.GetResourceString(1349908)
+        sSQL = sSQL & StringTable.StringTable.GetResourceString(1349814) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1349848) & Replace(sorg, "'", "''") & StringTable.StringTable.GetResourceString(1349876) & Replace(sstaff, "'", "''") & StringTable.StringTable.GetResourceString(1349908)
         iID = Long.Parse(StringTable.StringTable.GetResourceString(1349916) + ServerRegistry.Database.GetOneValue(sSQL))
         If iID <> 0 Then
             GlobalState.StaffIDNo = iID
@@ -49,6 +49,7 @@ Partial Module RecordLoader
         ServerRegistry.Database.GetReader(cnADO, sSQL, reader)
         If reader.Read = False Then
             bFound = False
+            ServerRegistry.Database.CloseReader(cnADO, reader)
             Exit Sub
         Else
             saValues(1) = reader.Item(StringTable.StringTable.GetResourceString(1350408))
