@@ -13,6 +13,9 @@ Partial Module RecordLoader
 
     Public Sub SaveRecord(ByVal ten_function As Long, ByVal ID As String, ByVal prs_key As Long,
                              ByVal ma_cbcnv_out As String, ByVal cbcnv_out_name As String)
+        ID = EscapeSqlText(ID)
+        ma_cbcnv_out = EscapeSqlText(ma_cbcnv_out)
+        cbcnv_out_name = EscapeSqlText(cbcnv_out_name)
         sql = ""
         sql = StringTable.StringTable.GetResourceString(1355268)
         sql = sql + StringTable.StringTable.GetResourceString(1355320)
@@ -57,6 +60,9 @@ Partial Module RecordLoader
     End Sub
     Public Sub SaveRecordWithCode(ByVal ten_function As Long, ByVal ID As String, ByVal prs_key As Long,
                              ByVal ma_cbcnv_out As String, ByVal cbcnv_out_name As String, ByVal ma_ctsp As String, ByVal ten_ctsp As String, ByVal dvt_ctsp As String)
+        ID = EscapeSqlText(ID)
+        ma_cbcnv_out = EscapeSqlText(ma_cbcnv_out)
+        dvt_ctsp = EscapeSqlText(dvt_ctsp)
         sql = ""
         sql = StringTable.StringTable.GetResourceString(1356648)
         sql = sql + StringTable.StringTable.GetResourceString(1356700)
