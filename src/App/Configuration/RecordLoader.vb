@@ -57,13 +57,13 @@ Partial Module RecordLoader
             mSQL = StringTable.StringTable.GetResourceString(1338476)
         End If
 
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338588) & AutoValue & StringTable.StringTable.GetResourceString(1338612)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338588) & Replace(AutoValue, "'", "''") & StringTable.StringTable.GetResourceString(1338612)
         mSQL = mSQL & StringTable.StringTable.GetResourceString(1338622) & mDateText & StringTable.StringTable.GetResourceString(1338630)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338640) & Action & StringTable.StringTable.GetResourceString(1338648)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338658) & Type & StringTable.StringTable.GetResourceString(1338666)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338676) & FLCID & StringTable.StringTable.GetResourceString(1338684)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338694) & TALMETRAReplyID & StringTable.StringTable.GetResourceString(1338702)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338712) & mFLCID.Trim() & StringTable.StringTable.GetResourceString(1338720)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338640) & Replace(Action, "'", "''") & StringTable.StringTable.GetResourceString(1338648)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338658) & Replace(Type, "'", "''") & StringTable.StringTable.GetResourceString(1338666)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338676) & Replace(FLCID, "'", "''") & StringTable.StringTable.GetResourceString(1338684)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338694) & Replace(TALMETRAReplyID, "'", "''") & StringTable.StringTable.GetResourceString(1338702)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338712) & Replace(mFLCID.Trim(), "'", "''") & StringTable.StringTable.GetResourceString(1338720)
         If Type = StringTable.StringTable.GetResourceString(1338728) Or Type = StringTable.StringTable.GetResourceString(1338744) Then
             mSQL &= StringTable.StringTable.GetResourceString(1338760)
         Else
@@ -105,14 +105,14 @@ Partial Module RecordLoader
 
         mSQL = ""
         mSQL = StringTable.StringTable.GetResourceString(1338858)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338984) & AutoValue & StringTable.StringTable.GetResourceString(1339008)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1338984) & Replace(AutoValue, "'", "''") & StringTable.StringTable.GetResourceString(1339008)
         mSQL = mSQL & StringTable.StringTable.GetResourceString(1339018) & mDateText & StringTable.StringTable.GetResourceString(1339026)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339036) & Dep & StringTable.StringTable.GetResourceString(1339044)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339054) & Type & StringTable.StringTable.GetResourceString(1339062)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339072) & FLCID & StringTable.StringTable.GetResourceString(1339080)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339090) & TALMETRAReplyID & StringTable.StringTable.GetResourceString(1339098)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339108) & mText & StringTable.StringTable.GetResourceString(1339116)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339126) & mFLCID & StringTable.StringTable.GetResourceString(1339134)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339036) & Replace(Dep, "'", "''") & StringTable.StringTable.GetResourceString(1339044)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339054) & Replace(Type, "'", "''") & StringTable.StringTable.GetResourceString(1339062)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339072) & Replace(FLCID, "'", "''") & StringTable.StringTable.GetResourceString(1339080)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339090) & Replace(TALMETRAReplyID, "'", "''") & StringTable.StringTable.GetResourceString(1339098)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339108) & Replace(mText, "'", "''") & StringTable.StringTable.GetResourceString(1339116)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339126) & Replace(mFLCID, "'", "''") & StringTable.StringTable.GetResourceString(1339134)
         mSQL = mSQL & StringTable.StringTable.GetResourceString(1339142) & CStr(Auto) & StringTable.StringTable.GetResourceString(1339150)
 
         If ServerRegistry.Server01.ExecuteSQL(mSQL) <> -1 Then
@@ -204,7 +204,7 @@ Partial Module RecordLoader
         mSQL = ""
         mSQL = StringTable.StringTable.GetResourceString(1339672)
         mSQL &= StringTable.StringTable.GetResourceString(1339790)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339866) & GroupId & StringTable.StringTable.GetResourceString(1339902) & ItemId & StringTable.StringTable.GetResourceString(1339936)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1339866) & Replace(GroupId, "'", "''") & StringTable.StringTable.GetResourceString(1339902) & Replace(ItemId, "'", "''") & StringTable.StringTable.GetResourceString(1339936)
 
         Try
             ServerRegistry.Server01.GetReader(mConnection, mSQL, mReader)
@@ -235,7 +235,7 @@ Partial Module RecordLoader
         mConnection = New SqlConnection
         Dim mSQL As String = ""
         mSQL = StringTable.StringTable.GetResourceString(1340046)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1340216) & Key & StringTable.StringTable.GetResourceString(1340250)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1340216) & Replace(Key, "'", "''") & StringTable.StringTable.GetResourceString(1340250)
 
 
         On Error Resume Next
@@ -269,9 +269,9 @@ Partial Module RecordLoader
 
         mSQL = ""
         mSQL = StringTable.StringTable.GetResourceString(1340270)
-        mSQL = mSQL & StringTable.StringTable.GetResourceString(1340394) & GroupId & StringTable.StringTable.GetResourceString(1340412) & ItemId & StringTable.StringTable.GetResourceString(1340438)
+        mSQL = mSQL & StringTable.StringTable.GetResourceString(1340394) & Replace(GroupId, "'", "''") & StringTable.StringTable.GetResourceString(1340412) & Replace(ItemId, "'", "''") & StringTable.StringTable.GetResourceString(1340438)
 
-        On Error Resume Next
+        Try
         ServerRegistry.Server01.GetReader(mConnection, mSQL, mReader)
         If mReader.Read Then
             AppGlobals.GlobalState.RecordId = 0
@@ -283,6 +283,12 @@ Partial Module RecordLoader
 
         End If
         ServerRegistry.Server01.CloseReader(mConnection, mReader)
+        Catch ex As System.Exception
+            AppGlobals.GlobalState.RecordState = 0
+            AppGlobals.GlobalState.RecordText = ""
+            FoundId = ""
+            ServerRegistry.Server01.CloseReader(mConnection, mReader)
+        End Try
 
     End Sub
 
