@@ -85,7 +85,7 @@ Partial Module ReportBuilder
 
                 AppGlobals.GlobalState.SettingText = dr(StringTable.StringTable.GetResourceString(129618))
                 AppGlobals.GlobalState.SettingValue3 = Val(CStr(StringTable.StringTable.GetResourceString(129634)) & dr(StringTable.StringTable.GetResourceString(129640)))
-                AppGlobals.GlobalState.SettingValue11 = Val(CStr(StringTable.StringTable.GetResourceString(129662)) & dr(StringTable.StringTable.GetResourceString(129668)))
+                AppGlobals.GlobalState.SettingValue7 = Val(CStr(StringTable.StringTable.GetResourceString(129662)) & dr(StringTable.StringTable.GetResourceString(129668)))
                 AppGlobals.GlobalState.SettingCode = dr(StringTable.StringTable.GetResourceString(129292))
 
             Loop
