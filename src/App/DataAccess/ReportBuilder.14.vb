@@ -7,6 +7,11 @@ Partial Module ReportBuilder
 		ByVal reserved As Long, ByRef sqlText As String, ByRef rowCount As Integer)
 		Dim extraFilter As String
 		Dim sql As String = ""
+		mode = Replace(mode, "'", "''''")
+		typeCode = Replace(typeCode, "'", "''''")
+		statusCode = Replace(statusCode, "'", "''''")
+		visitCode = Replace(visitCode, "'", "''''")
+		changeCode = Replace(changeCode, "'", "''''")
 		sql = "SELECT ''[MgNgKh]"
 		sql = sql & ",''[HoTen]"
 		sql = sql & ",''[TenDV]"
