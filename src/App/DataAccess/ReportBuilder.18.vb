@@ -2,10 +2,14 @@ Namespace App.DataAccess
 Partial Friend Module ReportBuilder
 
     Sub BuildAndExecuteQuery(ByVal planNo As Long, ByVal planType As String, ByVal partNo As Long, ByVal processCode As String, ByVal equipment As String, ByVal lotNo As String, ByVal recipe As String, ByVal quantity As Long, ByVal turnCount As Long, ByVal reserved As Long, ByRef executedSql As String, ByRef rowCount As Integer)
+        processCode = QuoteSqlText(processCode)
+        equipment = QuoteSqlText(equipment)
+        lotNo = QuoteSqlText(lotNo)
+        recipe = QuoteSqlText(recipe)
         AppGlobals.GlobalState.SqlText = StringTable.StringTable.GetResourceString(145230)
         AppGlobals.GlobalState.SqlText &= StringTable.StringTable.GetResourceString(145260)
         AppGlobals.GlobalState.SqlText &= StringTable.StringTable.GetResourceString(145436)
-        AppGlobals.GlobalState.SqlText &= StringTable.StringTable.GetResourceString(145492) & planType & StringTable.StringTable.GetResourceString(145498)
+        AppGlobals.GlobalState.SqlText &= StringTable.StringTable.GetResourceString(145492) & QuoteSqlText(planType) & StringTable.StringTable.GetResourceString(145498)
         AppGlobals.GlobalState.SqlText &= StringTable.StringTable.GetResourceString(145508) & planNo & StringTable.StringTable.GetResourceString(145516)
         AppGlobals.GlobalState.SqlText &= StringTable.StringTable.GetResourceString(145528) & processCode & StringTable.StringTable.GetResourceString(145536)
         AppGlobals.GlobalState.SqlText &= StringTable.StringTable.GetResourceString(145548) & partNo & StringTable.StringTable.GetResourceString(145556)
