@@ -51,14 +51,24 @@ Partial Module ReportBuilder
             Loop
             ServerRegistry.Server01.CloseReader(cn, SQLDr3)
         Catch ex As Exception
-            ' The reader is closed before logging, and fields assigned before the failure keep
-            ' their values.
+            ' The reader is closed before logging; FailedCount and ItemName go back to their reset
+            ' values, so the caller sees no loaded row.
             ServerRegistry.Server01.CloseReader(cn, SQLDr3)
             RecordLoader.InsertLogEntry("Error Query Reject Reason", StringTable.StringTable.GetResourceString(151090), GlobalState.DatabaseName, "QUERY_REJECT_REON", 0, StringTable.StringTable.GetResourceString(151138))
+            FailedCount = 0
+            ItemName = ""
         End Try
 
 
     End Sub
+
+    Private Function TryReadRow(ByVal dr As SqlDataReader) As Boolean
+        Try
+            Return dr IsNot Nothing AndAlso dr.Read
+        Catch
+            Return False
+        End Try
+    End Function
 
     ''' <summary>
     ''' Runs two lookups. The first fills partlist, revision and board values and copies some into
@@ -117,7 +127,7 @@ Partial Module ReportBuilder
 
         ' With no row, partlistFlag, Dp, OS, boardValue, boardNum and swProfileRev keep the
         ' caller's values and Defaults is unchanged.
-        If SQLDr1.Read Then
+        If TryReadRow(SQLDr1) Then
             Dim revFlag As Integer = 0
             revFlag = Val("&H" & SQLDr1.Item("Partlist_Rev"))
 
@@ -166,7 +176,7 @@ Partial Module ReportBuilder
 
         ServerRegistry.Server01.GetReader(cn, strSQL, SQLDr1)
 
-        If SQLDr1.Read Then
+        If TryReadRow(SQLDr1) Then
             Dim discrepFlag As Integer = 0
             discrepFlag = Val("&H" & SQLDr1.Item("Dplist_Value"))
             qualValue = Val("&H" & SQLDr1.Item("Go_ind"))
