@@ -12,11 +12,11 @@ Partial Module ReportBuilder
         CmdText = CmdText & "-1) AS SRES"
         Select Case TypeTurb
             Case "0"
-                CmdText = CmdText & "," & NameAgr
+                CmdText = CmdText & ",'" & Replace(NameAgr, "'", "''") & "'"
             Case "1"
-                CmdText = CmdText & "," & AppGlobals.GlobalState.DatabaseName & "," & DT1
+                CmdText = CmdText & "," & AppGlobals.GlobalState.DatabaseName & ",'" & Replace(DT1, "'", "''") & "'"
             Case "2"
-                CmdText = CmdText & "," & AppGlobals.GlobalState.DatabaseName & "," & DT2
+                CmdText = CmdText & "," & AppGlobals.GlobalState.DatabaseName & ",'" & Replace(DT2, "'", "''") & "'"
         End Select
         DataAccess2.ServerRegistry.Server01.GetReader(Cn, CmdText, rs)
         If rs.Read Then
@@ -43,11 +43,11 @@ Partial Module ReportBuilder
         CmdText = CmdText & "-1) AS SRES"
         Select Case TypeTurb
             Case "0"
-                CmdText = CmdText & "," & NameAgr
+                CmdText = CmdText & ",'" & Replace(NameAgr, "'", "''") & "'"
             Case "1"
-                CmdText = CmdText & "," & AppGlobals.GlobalState.DatabaseName & "," & DT1
+                CmdText = CmdText & "," & AppGlobals.GlobalState.DatabaseName & ",'" & Replace(DT1, "'", "''") & "'"
             Case "2"
-                CmdText = CmdText & "," & AppGlobals.GlobalState.DatabaseName & "," & DT2
+                CmdText = CmdText & "," & AppGlobals.GlobalState.DatabaseName & ",'" & Replace(DT2, "'", "''") & "'"
         End Select
         DataAccess2.ServerRegistry.Server01.GetReader(Cn, CmdText, rs)
         If rs.Read Then
