@@ -121,6 +121,7 @@ Partial Module ReportBuilder
         Exit Sub
 
 SqlErr:
+        ServerRegistry.Server01.CloseReader(sqlConnection1, Rs)
         Exit Sub
 
     End Sub
@@ -279,8 +280,8 @@ SqlErr:
             tmpCreditNotesLayRowID = Rs.Item("ROW_ID")
             tmpCreditNotesLayGroup = Rs.Item("CREDIT_NOTES_LAY_GROUP")
             ' CREDIT_NOTES_LAY_ID appears twice in both select lists, and lookup by name returns
-            ' the first such column. On the receipt path that is EXP_TBL's value.
-            tmpCreditNotesLayID = Rs.Item("CREDIT_NOTES_LAY_ID")
+            ' the first such column, so the fourth column (ordinal 3) is read by position here.
+            tmpCreditNotesLayID = Rs.Item(3)
             tmpCreditNotesLayLayGroup = Rs.Item("CREDIT_NOTES_LAY_LAY_GROUP")
             tmpCreditNotesLayNo = Rs.Item("CREDIT_NOTES_LAY_NO")
             HaveRs2 = 1
@@ -298,6 +299,7 @@ SqlErr:
         Exit Sub
 
 SqlErr:
+        ServerRegistry.Server01.CloseReader(sqlConnection1, Rs)
         Exit Sub
 
     End Sub
@@ -372,7 +374,7 @@ SqlErr:
             tmpCreditNotesLayRowID = Rs.Item("ROW_ID")
             tmpCreditNotesLayGroup = Rs.Item("CREDIT_NOTES_LAY_GROUP")
 
-            tmpCreditNotesLayID = Rs.Item("CREDIT_NOTES_LAY_ID")
+            tmpCreditNotesLayID = Rs.Item(3)
             tmpCreditNotesLayLayGroup = Rs.Item("CREDIT_NOTES_LAY_LAY_GROUP")
             tmpCreditNotesLayNo = Rs.Item("CREDIT_NOTES_LAY_NO")
 
@@ -390,6 +392,7 @@ SqlErr:
         Exit Sub
 
 SqlErr:
+        ServerRegistry.Server01.CloseReader(sqlConnection1, Rs)
         Exit Sub
 
     End Sub
