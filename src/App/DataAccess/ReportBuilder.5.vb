@@ -216,8 +216,8 @@ Partial Module ReportBuilder
             CONFRID = Val("" & DR.Item("CONFIRM_FRID"))
             INTAmt = Val("" & DR.Item("con_frid"))
             INTRefno = Val("" & DR.Item("RevFr_ID"))
-            SndMsg = DR.Item("Send_Message")
-            RecMsg = DR.Item("Rec_Message")
+            SndMsg = "" & DR.Item("Send_Message")
+            RecMsg = "" & DR.Item("Rec_Message")
             INTFCnt = Val("" & DR.Item("confirm_id"))
         End If
         ServerRegistry.Server01.CloseReader(DBWriterT, DR)
