@@ -4,6 +4,9 @@ Imports AppGlobals
 Namespace App.DataAccess
 Partial Module ReportBuilder
     Public Sub InsertLogEntry(ByVal e As String, ByVal g As Long, ByVal m As String, ByVal o As String, ByVal z As String)
+        m = Replace(m, "'", "''")
+        z = Replace(z, "'", "''")
+        o = Replace(o, "'", "''")
         GlobalState.SQL94 = StringTable.StringTable.GetResourceString(96920)
         GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(97072)
         GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(97198)
@@ -61,7 +64,7 @@ Partial Module ReportBuilder
         Dim aa As String = ""
 
         aa = StringTable.StringTable.GetResourceString(99752)
-        aa = aa & StringTable.StringTable.GetResourceString(99876) & g & StringTable.StringTable.GetResourceString(99906)
+        aa = aa & StringTable.StringTable.GetResourceString(99876) & Replace(g, "'", "''") & StringTable.StringTable.GetResourceString(99906)
         aa = aa & StringTable.StringTable.GetResourceString(99916)
         e = 0
 
@@ -80,6 +83,7 @@ Partial Module ReportBuilder
 
         Dim ab As String = StringTable.StringTable.GetResourceString(99982)
         ab = ab & StringTable.StringTable.GetResourceString(100114) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(100148)
+        e = Replace(e, "'", "''")
 
         Select Case g
             Case 2
@@ -152,13 +156,17 @@ Partial Module ReportBuilder
 
     Public Sub SaveRecord(ByVal e As Long, ByVal g As String, ByVal m As Long, ByVal o As String, ByVal z As String, ByVal aa As String, ByVal ab As String)
         If AppSettings.Defaults.RetryCount = 1 Then Exit Sub
+        z = Replace(z, "'", "''")
+        o = Replace(o, "'", "''")
+        aa = Replace(aa, "'", "''")
+        ab = Replace(ab, "'", "''")
 
         GlobalState.SQL94 = ""
         GlobalState.SQL94 = StringTable.StringTable.GetResourceString(100704)
         GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(100754)
         GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(100860)
         GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(100886) & z & StringTable.StringTable.GetResourceString(100894)
-        GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(100926) & g & StringTable.StringTable.GetResourceString(100934)
+        GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(100926) & Replace(g, "'", "''") & StringTable.StringTable.GetResourceString(100934)
         GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(100944) & e & StringTable.StringTable.GetResourceString(100950)
         GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(100958) & o & StringTable.StringTable.GetResourceString(100964)
         GlobalState.SQL94 = GlobalState.SQL94 & StringTable.StringTable.GetResourceString(100972) & m & StringTable.StringTable.GetResourceString(100978)
