@@ -13,9 +13,13 @@ Partial Module ReportBuilder
         ByVal upperLimit As Long,
         ByVal lowerLimit As Long,
     ByRef DoNeedNoChange1 As String, ByRef affectedRows As Integer)
+        DkunHases = QuoteSqlText(DkunHases)
+        WIPCode = QuoteSqlText(WIPCode)
+        StorCode = QuoteSqlText(StorCode)
+        zdAreaCarton = QuoteSqlText(zdAreaCarton)
         AppGlobals.GlobalState.SqlText = StringTable.StringTable.GetResourceString(101632)
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(101808)
-        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(101864) & ddlPackType & StringTable.StringTable.GetResourceString(101870)
+        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(101864) & QuoteSqlText(ddlPackType) & StringTable.StringTable.GetResourceString(101870)
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(101880) & objectId & StringTable.StringTable.GetResourceString(101888)
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(101900) & DkunHases & StringTable.StringTable.GetResourceString(101908)
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(101920) & zoneId & StringTable.StringTable.GetResourceString(101928)
