@@ -2,9 +2,13 @@ Namespace App.DataAccess
 Partial Module ReportBuilder
 
     Public Sub ExecuteUpdate(iId As Long, iModule As String, iAction_name As Long, iAction As String, iData_model_type As String, iData_model As String, iReference As String, iRefer_object_id As Long, iTarget_id As Long, iStatus As Long, ByRef iVar_sql As String, ByRef iVar_log As Integer)
+        iAction = QuoteSqlText(iAction)
+        iData_model_type = QuoteSqlText(iData_model_type)
+        iData_model = QuoteSqlText(iData_model)
+        iReference = QuoteSqlText(iReference)
         AppGlobals.GlobalState.SqlText = StringTable.StringTable.GetResourceString(103442)
         AppGlobals.GlobalState.SqlText &= StringTable.StringTable.GetResourceString(103616)
-        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(103672) & iModule & StringTable.StringTable.GetResourceString(103678)
+        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(103672) & QuoteSqlText(iModule) & StringTable.StringTable.GetResourceString(103678)
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(103688) & iId & StringTable.StringTable.GetResourceString(103696)
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(103708) & iAction & StringTable.StringTable.GetResourceString(103716)
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(103728) & iAction_name & StringTable.StringTable.GetResourceString(103736)
