@@ -207,7 +207,7 @@ Partial Module ReportBuilder
             GlobalState.cp_Msgx22 &= StringTable.StringTable.GetResourceString(118524)
             GlobalState.cp_Msgx22 &= StringTable.StringTable.GetResourceString(118584)
             GlobalState.cp_Msgx22 &= StringTable.StringTable.GetResourceString(118612)
-            GlobalState.cp_Msgx22 &= StringTable.StringTable.GetResourceString(118628) & actualValue & StringTable.StringTable.GetResourceString(118776)
+            GlobalState.cp_Msgx22 &= StringTable.StringTable.GetResourceString(118628) & expectedValue & StringTable.StringTable.GetResourceString(118776)
             GlobalState.cp_Msgx22 &= StringTable.StringTable.GetResourceString(118852)
             GlobalState.cp_Msgx22 &= StringTable.StringTable.GetResourceString(118872)
             GlobalState.cp_Msgx22 &= StringTable.StringTable.GetResourceString(118930)
