@@ -292,6 +292,7 @@ Module CommissionState
         SaturdayCeiling = ""
         ActiveSales = 0
         ActiveSalesCount = 0
+        BonusRateCount = 0
 
         settingsSql = StringTable.StringTable.GetResourceString(1483930)
         settingsSql &= StringTable.StringTable.GetResourceString(1484034)
@@ -519,7 +520,7 @@ Module CommissionState
             If dayCeiling < dayFloor Then
                 If timeNow > dayFloor Or timeNow < dayCeiling Then
                     total = total + dayRate
-                    tierBonus = 100
+                    dayBonus = 100
                     notes &= StringTable.StringTable.GetResourceString(1487978)
                     DayPercent = dayRate
                 Else
@@ -533,7 +534,7 @@ Module CommissionState
                     DayPercent = dayRate
                 ElseIf dayFloor = StringTable.StringTable.GetResourceString(1488002) And dayCeiling = StringTable.StringTable.GetResourceString(1488014) Then
                     total = total + dayRate
-                    tierBonus = 100
+                    dayBonus = 100
                     notes &= StringTable.StringTable.GetResourceString(1488026)
                     DayPercent = dayRate
                 Else
@@ -695,7 +696,7 @@ Module CommissionState
                 If dayCeiling < dayFloor Then
                     If timeNow > dayFloor Or timeNow < dayCeiling Then
                         total = total + dayRate
-                        tierBonus = 100
+                        dayBonus = 100
                         DayPercent = dayRate
                     Else
                         DayPercent = 0
@@ -707,12 +708,14 @@ Module CommissionState
                         DayPercent = dayRate
                     ElseIf dayFloor = StringTable.StringTable.GetResourceString(1488050) And dayCeiling = StringTable.StringTable.GetResourceString(1488062) Then
                         total = total + dayRate
-                        tierBonus = 100
+                        dayBonus = 100
                         DayPercent = dayRate
                     Else
                         DayPercent = 0
                     End If
                 End If
+            Else
+                DayPercent = 0
             End If
 
             If baseBonus + tierBonus + dayBonus > 0 Then
