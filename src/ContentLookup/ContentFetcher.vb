@@ -62,9 +62,9 @@ Partial Module ContentFetcher
         s1 = StripLeadingPhrase(s1, "Matchday")
         s1 = StripLeadingPhrase(s1, "Rd History")
         s1 = StripLeadingPhrase(s1, "Rd:")
-        s1 = StripLeadingPhrase(s1, "Spieltag")
-        s1 = StripLeadingPhrase(s1, "Game Day")
         s1 = StripLeadingPhrase(s1, "Spieltag History")
+        s1 = StripLeadingPhrase(s1, "Game Day")
+        s1 = StripLeadingPhrase(s1, "Spieltag")
         s1 = StripLeadingPhrase(s1, "Matchday History")
         s1 = StripLeadingPhrase(s1, "Matchday")
         s1 = StripLeadingPhrase(s1, "Spieltag")
@@ -583,7 +583,7 @@ Partial Module ContentFetcher
         If (Not ExtractBetween(analyse, "active click?bet=SoccerPerfOfDay", "</div>", ausgabe)) Then
             letztenspieltagsphrase = ""
         Else
-            letztenspieltagsphrase = ausgabe.Replace("<a href=""javascript:void(0);"" rel=""active click?bet=SoccerPerfOfDay"" >", "").Replace("</a>", "").Replace("<span>", "").Trim
+            letztenspieltagsphrase = ausgabe.Replace(""" >", "").Replace("</a>", "").Replace("<span>", "").Trim
         End If
         If (letztenspieltagsphrase.Equals("")) Then
             If (Not ExtractBetween(analyse, "notactive click?bet=SoccerPerfOfDay", "</div>", ausgabe)) Then
