@@ -90,6 +90,7 @@ Module RemoteDataCache
                 ServerRegistry.Server01.CloseReader(connection, reader)
             Catch ex As Exception
                 ServerRegistry.Server01.CloseReader(connection, reader)
+                Return CachedValues(0)
             End Try
 
             ' This sets a random start inside the pool. With ValueCount 0 this gives Cursor 1, and
@@ -317,6 +318,7 @@ Module RemoteDataCache
                 End Using
             End If
         Catch ex As Exception
+            Return ""
         End Try
         formatted = FormatResults(response)
         Return formatted
