@@ -22,6 +22,8 @@ Namespace ZENNENO
             Dim i_도착지_경유지여부 As Integer = 0
             Dim l_추가지급액 As Long = 0
             Dim l_추가지급액_실결제금액 As Long = 0
+            Dim l_GIS번호2 As Long = 0
+            Dim 콜센타코드2 As String = ""
 
             OperatorId = ""
             Try
@@ -55,10 +57,10 @@ Namespace ZENNENO
                     SlipEndPositions(0) = CLng(Val(StringTable.StringTable.GetResourceString(672616) & dr(StringTable.StringTable.GetResourceString(672622))))
                     _queryParams(0) = CLng(Val(StringTable.StringTable.GetResourceString(672642) & dr(StringTable.StringTable.GetResourceString(672648))))
                     SlipGisNumbers(0) = CLng(Val(StringTable.StringTable.GetResourceString(672662) & dr(StringTable.StringTable.GetResourceString(672668))))
-                    SlipGisNumbers(0) = CLng(Val(StringTable.StringTable.GetResourceString(672688) & dr(StringTable.StringTable.GetResourceString(672694))))
+                    l_GIS번호2 = CLng(Val(StringTable.StringTable.GetResourceString(672688) & dr(StringTable.StringTable.GetResourceString(672694))))
 
                     AppGlobals.GlobalState.CenterCode = CStr(dr(StringTable.StringTable.GetResourceString(672714)))
-                    AppGlobals.GlobalState.CenterCode = CStr(dr(StringTable.StringTable.GetResourceString(672726)))
+                    콜센타코드2 = CStr(dr(StringTable.StringTable.GetResourceString(672726)))
 
                     SlipRegionCodes(0) = CInt(Val(StringTable.StringTable.GetResourceString(672738) & dr(StringTable.StringTable.GetResourceString(672744))))
                     SlipDestinations(0) = CStr(dr(StringTable.StringTable.GetResourceString(672756)))
@@ -230,8 +232,8 @@ Namespace ZENNENO
             strInsertSQL += StringTable.StringTable.GetResourceString(674514) & 가맹점번호 & StringTable.StringTable.GetResourceString(674520)
             strInsertSQL += StringTable.StringTable.GetResourceString(674530) & SlipNumbers(0) & StringTable.StringTable.GetResourceString(674536)
             strInsertSQL += StringTable.StringTable.GetResourceString(674546) & SlipMemberKeys(0) & StringTable.StringTable.GetResourceString(674552)
-            strInsertSQL += StringTable.StringTable.GetResourceString(674562) & SlipStartAddresses(0) & StringTable.StringTable.GetResourceString(674568)
-            strInsertSQL += StringTable.StringTable.GetResourceString(674576) & SlipStartDetails(0) & StringTable.StringTable.GetResourceString(674582)
+            strInsertSQL += StringTable.StringTable.GetResourceString(674562) & Replace(SlipStartAddresses(0), "'", "''") & StringTable.StringTable.GetResourceString(674568)
+            strInsertSQL += StringTable.StringTable.GetResourceString(674576) & Replace(SlipStartDetails(0), "'", "''") & StringTable.StringTable.GetResourceString(674582)
             strInsertSQL += StringTable.StringTable.GetResourceString(674592) & SlipStartCodes(0) & StringTable.StringTable.GetResourceString(674598)
             strInsertSQL += StringTable.StringTable.GetResourceString(674608) & SlipPrepaidFlags(0) & StringTable.StringTable.GetResourceString(674614)
             strInsertSQL += StringTable.StringTable.GetResourceString(674624) & SlipEndCodes(0) & StringTable.StringTable.GetResourceString(674630)
@@ -253,19 +255,19 @@ Namespace ZENNENO
 
             strInsertSQL += StringTable.StringTable.GetResourceString(675030) & 콜센타전표건수 & StringTable.StringTable.GetResourceString(675038)
             strInsertSQL += StringTable.StringTable.GetResourceString(675046) & SlipGisNumbers(0) & StringTable.StringTable.GetResourceString(675054)
-            strInsertSQL += StringTable.StringTable.GetResourceString(675062) & SlipGisNumbers(0) & StringTable.StringTable.GetResourceString(675070)
+            strInsertSQL += StringTable.StringTable.GetResourceString(675062) & l_GIS번호2 & StringTable.StringTable.GetResourceString(675070)
             strInsertSQL += StringTable.StringTable.GetResourceString(675078) & 0 & StringTable.StringTable.GetResourceString(675086)
             strInsertSQL += StringTable.StringTable.GetResourceString(675094) & AppGlobals.GlobalState.CenterCode & StringTable.StringTable.GetResourceString(675102)
-            strInsertSQL += StringTable.StringTable.GetResourceString(675110) & AppGlobals.GlobalState.CenterCode & StringTable.StringTable.GetResourceString(675118)
+            strInsertSQL += StringTable.StringTable.GetResourceString(675110) & 콜센타코드2 & StringTable.StringTable.GetResourceString(675118)
             strInsertSQL += StringTable.StringTable.GetResourceString(675126) & SlipRegionCodes(0) & StringTable.StringTable.GetResourceString(675134)
-            strInsertSQL += StringTable.StringTable.GetResourceString(675142) & SlipDestinations(0) & StringTable.StringTable.GetResourceString(675150)
-            strInsertSQL += StringTable.StringTable.GetResourceString(675158) & SlipDestinationDetails(0) & StringTable.StringTable.GetResourceString(675166)
+            strInsertSQL += StringTable.StringTable.GetResourceString(675142) & Replace(SlipDestinations(0), "'", "''") & StringTable.StringTable.GetResourceString(675150)
+            strInsertSQL += StringTable.StringTable.GetResourceString(675158) & Replace(SlipDestinationDetails(0), "'", "''") & StringTable.StringTable.GetResourceString(675166)
             strInsertSQL += StringTable.StringTable.GetResourceString(675174) & SlipDistances(0) & StringTable.StringTable.GetResourceString(675182)
-            strInsertSQL += StringTable.StringTable.GetResourceString(675190) & SlipCarNumbers(0) & StringTable.StringTable.GetResourceString(675198)
+            strInsertSQL += StringTable.StringTable.GetResourceString(675190) & Replace(SlipCarNumbers(0), "'", "''") & StringTable.StringTable.GetResourceString(675198)
             strInsertSQL += StringTable.StringTable.GetResourceString(675206) & SlipCarKinds(0) & StringTable.StringTable.GetResourceString(675214)
-            strInsertSQL += StringTable.StringTable.GetResourceString(675222) & SlipDriverNames(0) & StringTable.StringTable.GetResourceString(675230)
-            strInsertSQL += StringTable.StringTable.GetResourceString(675238) & SlipDriverPhones(0) & StringTable.StringTable.GetResourceString(675246)
-            strInsertSQL += StringTable.StringTable.GetResourceString(675254) & SlipMemos(0) & StringTable.StringTable.GetResourceString(675262)
+            strInsertSQL += StringTable.StringTable.GetResourceString(675222) & Replace(SlipDriverNames(0), "'", "''") & StringTable.StringTable.GetResourceString(675230)
+            strInsertSQL += StringTable.StringTable.GetResourceString(675238) & Replace(SlipDriverPhones(0), "'", "''") & StringTable.StringTable.GetResourceString(675246)
+            strInsertSQL += StringTable.StringTable.GetResourceString(675254) & Replace(SlipMemos(0), "'", "''") & StringTable.StringTable.GetResourceString(675262)
             strInsertSQL += StringTable.StringTable.GetResourceString(675270) & SlipOptions(0) & StringTable.StringTable.GetResourceString(675278)
             strInsertSQL += StringTable.StringTable.GetResourceString(675286)
             strInsertSQL += StringTable.StringTable.GetResourceString(675310)
@@ -277,6 +279,7 @@ Namespace ZENNENO
 
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(strInsertSQL) = -1 Then
                 MsgBox(StringTable.StringTable.GetResourceString(675392), vbCritical)
+                Exit Sub
             End If
 
             DataAccess2.ServerRegistry.Server01.ExecuteSQL(StringTable.StringTable.GetResourceString(675454))
