@@ -129,7 +129,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
                 End Select
                 해당버턴_설정하기(StringTable.StringTable.GetResourceString(301892), ChoicePanelState)
             Case StringTable.StringTable.GetResourceString(301912)
-                ' Clicking this button maps 2 to 0, 12 to 10, 0 to 1, and 10 or 11 to 12. Unlisted
+                ' Clicking this button maps 2 to 0, 12 to 10, 0 to 2, and 10 or 11 to 12. Unlisted
                 ' values stay as they are.
                 Select Case ChoicePanelState
                     Case 2
@@ -137,7 +137,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
                     Case 12
                         ChoicePanelState = 10
                     Case 0
-                        ChoicePanelState = 1
+                        ChoicePanelState = 2
                     Case 10, 11
                         ChoicePanelState = 12
                 End Select
