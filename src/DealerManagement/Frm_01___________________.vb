@@ -22,7 +22,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         GetDriverGrid.SuspendLayout()
         Dim 검색작업1 As String = ""
         Dim 검색작업2 As String = ""
-        If GetPhoneTextBox.Text.Trim <> "" Then 검색작업1 = " AND 대리점명칭 like '%" & GetPhoneTextBox.Text.Trim & "%'"
+        If GetPhoneTextBox.Text.Trim <> "" Then 검색작업1 = "S_대리점명 like '%" & SqlQuote(GetPhoneTextBox.Text.Trim) & "%'"
         _agencyBindingSource.Filter = 검색작업1
         GetDriverGrid.DataSource = _agencyBindingSource
         GetDriverGrid.ResumeLayout()
@@ -49,7 +49,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         GetRecordGrid.SuspendLayout()
         Dim 검색작업1 As String = ""
         Dim 검색작업2 As String = ""
-        If GetAccountTextBox.Text.Trim <> "" Then 검색작업1 = " AND 기사명칭 like '%" & GetAccountTextBox.Text.Trim & "%'"
+        If GetAccountTextBox.Text.Trim <> "" Then 검색작업1 = "S_기사명 like '%" & SqlQuote(GetAccountTextBox.Text.Trim) & "%'"
         _driverBindingSource.Filter = 검색작업1
         GetRecordGrid.DataSource = _driverBindingSource
         GetRecordGrid.Columns(0).Width = 350
@@ -98,7 +98,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         HistoryGrid.SuspendLayout()
         Dim 검색작업1 As String = ""
         Dim 검색작업2 As String = ""
-        If SearchTextBox.Text.Trim <> "" Then 검색작업1 = " AND 대리점명칭 like '%" & SearchTextBox.Text.Trim & "%'"
+        If SearchTextBox.Text.Trim <> "" Then 검색작업1 = "S_대리점명 like '%" & SqlQuote(SearchTextBox.Text.Trim) & "%'"
         _sendAgencyBindingSource.Filter = 검색작업1
         HistoryGrid.DataSource = _sendAgencyBindingSource
         HistoryGrid.Columns(0).Width = 350
@@ -203,12 +203,14 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
             RefreshTimer.Start()
             Exit Sub
         End If
-        If _selectedCode.Trim = "" Then
+        If _selectedCode Is Nothing OrElse _selectedCode.Trim = "" Then
             MsgBox("사업자번호가 선택되지 않았습니다.", vbCritical)
+            RefreshTimer.Start()
             Exit Sub
         End If
         Select Case _chargeMode
             Case StringTable.StringTable.GetResourceString(36482)
+                RefreshTimer.Start()
                 Exit Sub
             Case StringTable.StringTable.GetResourceString(36492)
                 _selectedCode = _backupStoreCode
@@ -219,13 +221,14 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
                 TargetDetailTextBox.Text = _driverKey
                 _savedAccount = ""
             Case Else
+                RefreshTimer.Start()
                 Exit Sub
         End Select
         AppGlobals.GlobalState.암호 = ""
         frm_사용자암호입력.ShowDialog()
         Dim 최고암호 As String = DataAccess2.ServerRegistry.Server01.GetOneValue("select 암호 from set_admin where 거래처 = '" & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & "'")
         If AppGlobals.GlobalState.관리자로그인 = True Then
-            If AppGlobals.GlobalState.암호 = 최고암호 Or AppGlobals.GlobalState.암호 = "880808" Then
+            If AppGlobals.GlobalState.암호 = 최고암호 Then
             Else
                 MsgBox("암호가 맞지 않습니다.", vbCritical)
                 AmountInput.Text = ""
@@ -233,7 +236,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
                 Exit Sub
             End If
         Else
-            If AppGlobals.GlobalState.암호 = 최고암호 Or AppGlobals.GlobalState.암호 = "770707" Then
+            If AppGlobals.GlobalState.암호 = 최고암호 Then
             Else
                 MsgBox("암호가 맞지 않습니다.", vbCritical)
                 AmountInput.Text = ""
