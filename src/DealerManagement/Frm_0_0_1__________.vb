@@ -15,33 +15,33 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
 
         L_strSQL = StringTable.StringTable.GetResourceString(244162)
         L_strSQL += StringTable.StringTable.GetResourceString(244454)
-        L_strSQL += StringTable.StringTable.GetResourceString(244742) & SelectedTypeLabel & StringTable.StringTable.GetResourceString(244750)
-        L_strSQL += StringTable.StringTable.GetResourceString(244762) & StagedPrimaryStore & StringTable.StringTable.GetResourceString(244770)
-        L_strSQL += StringTable.StringTable.GetResourceString(244782) & StagedPrimaryArticle & StringTable.StringTable.GetResourceString(244790)
-        L_strSQL += StringTable.StringTable.GetResourceString(244802) & SelectedTypeText & StringTable.StringTable.GetResourceString(244810)
-        L_strSQL += StringTable.StringTable.GetResourceString(244822) & FirstDepositName & StringTable.StringTable.GetResourceString(244830)
-        L_strSQL += StringTable.StringTable.GetResourceString(244842) & SecondDepositName & StringTable.StringTable.GetResourceString(244850)
-        L_strSQL += StringTable.StringTable.GetResourceString(244862) & SelectedOptionText & StringTable.StringTable.GetResourceString(244870)
-        L_strSQL += StringTable.StringTable.GetResourceString(244882) & StagedPrimaryStore & StringTable.StringTable.GetResourceString(244890)
-        L_strSQL += StringTable.StringTable.GetResourceString(244902) & StagedPrimaryArticle & StringTable.StringTable.GetResourceString(244910)
-        L_strSQL += StringTable.StringTable.GetResourceString(244922) & SelectedShopName & StringTable.StringTable.GetResourceString(244930)
-        L_strSQL += StringTable.StringTable.GetResourceString(244942) & FirstOptionAmount & StringTable.StringTable.GetResourceString(244950)
-        L_strSQL += StringTable.StringTable.GetResourceString(244962) & SecondOptionAmount & StringTable.StringTable.GetResourceString(244970)
-        L_strSQL += StringTable.StringTable.GetResourceString(244982) & SelectedMonthText & StringTable.StringTable.GetResourceString(244990)
-        L_strSQL += StringTable.StringTable.GetResourceString(245002) & OptionOneText & StringTable.StringTable.GetResourceString(245010)
-        L_strSQL += StringTable.StringTable.GetResourceString(245022) & OptionTwoText & StringTable.StringTable.GetResourceString(245030)
-        L_strSQL += StringTable.StringTable.GetResourceString(245042) & OptionFourValue & StringTable.StringTable.GetResourceString(245050)
-        L_strSQL += StringTable.StringTable.GetResourceString(245062) & OptionFiveText & StringTable.StringTable.GetResourceString(245070)
-        L_strSQL += StringTable.StringTable.GetResourceString(245082) & OptionSixValue & StringTable.StringTable.GetResourceString(245090)
-        L_strSQL += StringTable.StringTable.GetResourceString(245102) & OptionEightText & StringTable.StringTable.GetResourceString(245110)
+        L_strSQL += StringTable.StringTable.GetResourceString(244742) & SqlText(SelectedTypeLabel) & StringTable.StringTable.GetResourceString(244750)
+        L_strSQL += StringTable.StringTable.GetResourceString(244762) & SqlText(StagedPrimaryStore) & StringTable.StringTable.GetResourceString(244770)
+        L_strSQL += StringTable.StringTable.GetResourceString(244782) & SqlText(StagedPrimaryArticle) & StringTable.StringTable.GetResourceString(244790)
+        L_strSQL += StringTable.StringTable.GetResourceString(244802) & SqlText(SelectedTypeText) & StringTable.StringTable.GetResourceString(244810)
+        L_strSQL += StringTable.StringTable.GetResourceString(244822) & SqlText(FirstDepositName) & StringTable.StringTable.GetResourceString(244830)
+        L_strSQL += StringTable.StringTable.GetResourceString(244842) & SqlText(SecondDepositName) & StringTable.StringTable.GetResourceString(244850)
+        L_strSQL += StringTable.StringTable.GetResourceString(244862) & SqlText(SelectedOptionText) & StringTable.StringTable.GetResourceString(244870)
+        L_strSQL += StringTable.StringTable.GetResourceString(244882) & SqlText(StagedPrimaryStore) & StringTable.StringTable.GetResourceString(244890)
+        L_strSQL += StringTable.StringTable.GetResourceString(244902) & SqlText(StagedPrimaryArticle) & StringTable.StringTable.GetResourceString(244910)
+        L_strSQL += StringTable.StringTable.GetResourceString(244922) & SqlText(SelectedShopName) & StringTable.StringTable.GetResourceString(244930)
+        L_strSQL += StringTable.StringTable.GetResourceString(244942) & SqlText(FirstOptionAmount) & StringTable.StringTable.GetResourceString(244950)
+        L_strSQL += StringTable.StringTable.GetResourceString(244962) & SqlText(SecondOptionAmount) & StringTable.StringTable.GetResourceString(244970)
+        L_strSQL += StringTable.StringTable.GetResourceString(244982) & SqlText(SelectedMonthText) & StringTable.StringTable.GetResourceString(244990)
+        L_strSQL += StringTable.StringTable.GetResourceString(245002) & SqlText(OptionOneText) & StringTable.StringTable.GetResourceString(245010)
+        L_strSQL += StringTable.StringTable.GetResourceString(245022) & SqlText(OptionTwoText) & StringTable.StringTable.GetResourceString(245030)
+        L_strSQL += StringTable.StringTable.GetResourceString(245042) & SqlText(OptionFourValue) & StringTable.StringTable.GetResourceString(245050)
+        L_strSQL += StringTable.StringTable.GetResourceString(245062) & SqlText(OptionFiveText) & StringTable.StringTable.GetResourceString(245070)
+        L_strSQL += StringTable.StringTable.GetResourceString(245082) & SqlText(OptionSixValue) & StringTable.StringTable.GetResourceString(245090)
+        L_strSQL += StringTable.StringTable.GetResourceString(245102) & SqlText(OptionEightText) & StringTable.StringTable.GetResourceString(245110)
         L_strSQL += StringTable.StringTable.GetResourceString(245122) & _calcStartText & StringTable.StringTable.GetResourceString(245130)
-        L_strSQL += StringTable.StringTable.GetResourceString(245142) & SelectedCodeText & StringTable.StringTable.GetResourceString(245150)
-        L_strSQL += StringTable.StringTable.GetResourceString(245162) & OptionThreeValue & StringTable.StringTable.GetResourceString(245170)
+        L_strSQL += StringTable.StringTable.GetResourceString(245142) & SqlText(SelectedCodeText) & StringTable.StringTable.GetResourceString(245150)
+        L_strSQL += StringTable.StringTable.GetResourceString(245162) & SqlText(OptionThreeValue) & StringTable.StringTable.GetResourceString(245170)
         L_strSQL += StringTable.StringTable.GetResourceString(245182)
-        L_strSQL += StringTable.StringTable.GetResourceString(245202) & OptionSevenValue & StringTable.StringTable.GetResourceString(245210)
+        L_strSQL += StringTable.StringTable.GetResourceString(245202) & SqlText(OptionSevenValue) & StringTable.StringTable.GetResourceString(245210)
         L_strSQL += StringTable.StringTable.GetResourceString(245222) & App.DataAccess.ReportBuilder.Category & StringTable.StringTable.GetResourceString(245230)
         L_strSQL += StringTable.StringTable.GetResourceString(245242) & App.DataAccess.ReportBuilder.ItemName & StringTable.StringTable.GetResourceString(245250)
-        L_strSQL += StringTable.StringTable.GetResourceString(245262) & OperatorName & StringTable.StringTable.GetResourceString(245270)
+        L_strSQL += StringTable.StringTable.GetResourceString(245262) & SqlText(OperatorName) & StringTable.StringTable.GetResourceString(245270)
         L_strSQL += StringTable.StringTable.GetResourceString(245282)
         L_strSQL += StringTable.StringTable.GetResourceString(245326) & AppGlobals.GlobalState.CurrentUser & AppGlobals.GlobalState.AffiliateCode & StringTable.StringTable.GetResourceString(245334)
 
@@ -53,6 +53,10 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
             Call 입력변수CLEAR하기_2025() : Call TEXT_클리어하기() : Call 설정내용보기_202507()
         End If
     End Sub
+
+    Private Function SqlText(ByVal s As String) As String
+        Return Replace(s, "'", "''")
+    End Function
 
     Private Sub STbutton_신규입력_Click(sender As Object, e As EventArgs)
 
@@ -147,11 +151,12 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
 
         L_strSQL += StringTable.StringTable.GetResourceString(245992) & AppGlobals.GlobalState.CurrentUser & AppGlobals.GlobalState.AffiliateCode & StringTable.StringTable.GetResourceString(246024) & L_실행일시 & StringTable.StringTable.GetResourceString(246036) & L_recno & StringTable.StringTable.GetResourceString(246042)
         L_strSQL += StringTable.StringTable.GetResourceString(246056)
-        L_strSQL += StringTable.StringTable.GetResourceString(246098) & OperatorName & StringTable.StringTable.GetResourceString(246122)
+        L_strSQL += StringTable.StringTable.GetResourceString(246098) & SqlText(OperatorName) & StringTable.StringTable.GetResourceString(246122)
         L_strSQL += StringTable.StringTable.GetResourceString(246134)
         L_strSQL += StringTable.StringTable.GetResourceString(246160) & L_recno & StringTable.StringTable.GetResourceString(246200)
 
         If DataAccess2.ServerRegistry.Database.ExecuteSQL(L_strSQL) = -1 Then
+            MsgBox("등록시 문제가 발생했습니다.", 16)
             Exit Sub
         Else
         End If
