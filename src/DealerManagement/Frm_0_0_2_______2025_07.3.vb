@@ -319,8 +319,6 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
             CreditLimit = 0
         End If
 
-        CreditLimit = 1
-
         ComboText = GetNoteBox().Text
         Grade = GetDealerComboBox().SelectedIndex
         ' Val returns a Double, and assigning it to an integer field rounds half to even: "2.5"
