@@ -369,10 +369,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         ' OptionDigitOne is the ones digit, e.g. 152 gives 2.
         OptionDigitOne = FirstCheckFlag Mod 10
 
-        ' "/" is floating division and binds before Mod, and CInt rounds half to even. The
-        ' hundreds digit can therefore round up from the tens digit: 140 gives 1.4 and so 1, while
-        ' 160 gives 1.6 and so 2.
-        OptionDigitTwo = CInt(FirstCheckFlag / 100 Mod 10)
+        ' "\" is integer division, so OptionDigitTwo is the hundreds digit, e.g. 160 gives 1.
+        OptionDigitTwo = CInt((FirstCheckFlag \ 100) Mod 10)
 
 
         ' Digit 2 checks box 2 and leaves box 1 as it was. Every other value except 1 unchecks box
@@ -393,15 +391,15 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         End Select
 
 
-        ' This runs after the first Select, so a digit of 0 or 1 here overrides any box 2 state
-        ' set above. Other values touch box 1 instead and leave box 2 alone.
+        ' This runs after the first Select, so any digit here overrides any box 2 state set
+        ' above. Only 1 checks box 2; every other value unchecks it.
         Select Case OptionDigitTwo
             Case 0
                 GetConfirmCheckBox2().Checked = False
             Case 1
                 GetConfirmCheckBox2().Checked = True
             Case Else
-                GetConfirmCheckBox1().Checked = False
+                GetConfirmCheckBox2().Checked = False
         End Select
 
 
