@@ -19,7 +19,7 @@ Public Sub 부가세적립_적용하기()
 
   ls_sql = ""
   ls_sql = StringTable.StringTable.GetResourceString(304148)
-  ls_sql = ls_sql & StringTable.StringTable.GetResourceString(304188) & GetDealerComboBox().Text.Trim & StringTable.StringTable.GetResourceString(304216)
+  ls_sql = ls_sql & StringTable.StringTable.GetResourceString(304188) & GetDealerComboBox().Text.Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(304216)
   ls_sql = ls_sql & StringTable.StringTable.GetResourceString(304232) & _dealerKey & StringTable.StringTable.GetResourceString(304274)
 
   If DataAccess2.ServerRegistry.Database.ExecuteSQL(ls_sql) = -1 Then
