@@ -52,11 +52,11 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             SqlText.AppendLine(StringTable.StringTable.GetResourceString(489774))
             SqlText.AppendLine(StringTable.StringTable.GetResourceString(489790))
             SqlText.AppendLine(StringTable.StringTable.GetResourceString(489872))
-            SqlText.AppendLine(StringTable.StringTable.GetResourceString(489934) & _filterText & StringTable.StringTable.GetResourceString(489978))
+            SqlText.AppendLine(StringTable.StringTable.GetResourceString(489934) & _filterText.Replace("'", "''") & StringTable.StringTable.GetResourceString(489978))
             SqlText.AppendLine(StringTable.StringTable.GetResourceString(489988))
             SqlText.AppendLine(StringTable.StringTable.GetResourceString(490010))
             SqlText.AppendLine(StringTable.StringTable.GetResourceString(490094))
-            SqlText.AppendLine(StringTable.StringTable.GetResourceString(490152) & _filterText & StringTable.StringTable.GetResourceString(490196))
+            SqlText.AppendLine(StringTable.StringTable.GetResourceString(490152) & _filterText.Replace("'", "''") & StringTable.StringTable.GetResourceString(490196))
             SqlText.AppendLine(StringTable.StringTable.GetResourceString(490204))
             SqlText.AppendLine(StringTable.StringTable.GetResourceString(490314))
             SqlText.AppendLine(StringTable.StringTable.GetResourceString(490406))
@@ -76,13 +76,14 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
             If DataAccess2.ServerRegistry.Server20.GetDatatable(SqlText.ToString, _dataAdapter4, _dispatchTable) = False Then
                 e.Result = False
-                Exit Sub
+                Throw New Exception(DataAccess2.ServerRegistry.Server20.GetLastErrorString())
             Else
                 e.Result = True
 
             End If
         Catch ex As Exception
             e.Result = False
+            Throw
         End Try
 
     End Sub
@@ -92,6 +93,10 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Try
 
 
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message)
+                Exit Sub
+            End If
             If e.Result = True Then
                 Me.Invoke(New MethodInvoker(AddressOf BindDispatchGrid))
             Else
