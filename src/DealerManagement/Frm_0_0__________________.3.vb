@@ -31,6 +31,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             ' selected.
             _matchedCount = 0
             _columnIndex = 0
+            Dim 매칭조건건수 As Integer = 0
 
             For j As Integer = 0 To get_CallListGrid().RowCount - 1
                 If get_CallListGrid().Rows(j).Cells(StringTable.StringTable.GetResourceString(491254)).Value.ToString.Trim = StringTable.StringTable.GetResourceString(491266) Then
@@ -41,6 +42,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
                 If get_CallListGrid().Rows(j).Cells(StringTable.StringTable.GetResourceString(491272)).Value.ToString.Trim > StringTable.StringTable.GetResourceString(491280) _
                 Or get_CallListGrid().Rows(j).Cells(StringTable.StringTable.GetResourceString(491286)).Value.ToString.Trim > StringTable.StringTable.GetResourceString(491294) Then
                     _columnIndex += 1
+                    If get_CallListGrid().Rows(j).Cells(StringTable.StringTable.GetResourceString(491254)).Value.ToString.Trim = StringTable.StringTable.GetResourceString(491266) Then 매칭조건건수 += 1
                 End If
             Next
 
@@ -49,7 +51,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             Dim 십분전건수_AD As Integer = _columnIndex
             ' Worked example: if 12 rows match and 5 of them are counted in _columnIndex, this
             ' gives 12 - 5 = 7.
-            Dim 십분후건수_AD As Integer = _matchedCount - _columnIndex
+            Dim 십분후건수_AD As Integer = _matchedCount - 매칭조건건수
 
             Dim 특이콜건수 As Integer = 0
             Dim 선결제건수 As Integer = 0
@@ -70,7 +72,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
                 App.Configuration.RecordLoader.SetGridInternalProperty(get_WaitingCallGrid(), True)
 
-                ' The row count set here is an upper bound on how many rows can be filled. With
+                ' The row count set here is the starting size of the grid before filling. With
                 ' either auto-assign box checked, every call row fits. Otherwise the bound is the
                 ' count precomputed for the mode.
                 If GetAutoAssignCheckBox2().Checked Or get_AutoAssignCheckBox().Checked Then
@@ -78,18 +80,15 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
                 Else
 
                     ' Modes 0, 4 and 9 have no case here, so the row count left from the previous
-                    ' refresh stays as the bound.
+                    ' refresh stays as the starting size.
                     Select Case _agencyIndex
                         Case 1
-                            ' When the selected mode has nothing to show, the refresh ends before
-                            ' any row is written.
-                            If _columnIndex < 1 Then Exit Sub
+                            ' When the selected mode has nothing to show, the grid starts empty
+                            ' and is still trimmed and labelled below.
                             get_WaitingCallGrid().RowCount = _columnIndex
                         Case 2
-                            If _matchedCount - _columnIndex < 1 Then Exit Sub
-                            get_WaitingCallGrid().RowCount = _matchedCount - _columnIndex
+                            get_WaitingCallGrid().RowCount = 십분후건수_AD
                         Case 3
-                            If _matchedCount < 1 Then Exit Sub
                             get_WaitingCallGrid().RowCount = _matchedCount
                     End Select
                 End If
@@ -199,12 +198,10 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
                     If 표시여부 Then
                         선택콜건수 += 1
-                        ' If more rows qualify than the pre-sized bound allows, the whole refresh
-                        ' ends here. The trim, ClearSelection, ResumeLayout and the label updates
-                        ' below are then not reached.
+                        ' If more rows qualify than the pre-sized grid holds, the grid grows so the
+                        ' fill continues.
                         If 선택콜건수 > get_WaitingCallGrid().RowCount Then
-                            _isAdding = False
-                            Exit Sub
+                            get_WaitingCallGrid().RowCount = 선택콜건수
 
                         End If
 
