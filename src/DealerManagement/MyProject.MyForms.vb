@@ -64,7 +64,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
         If (ServerRegistry.Server01.ExecuteSQL(G_strSQL) <> -1) Then
 
         Else
-
+            MsgBox("대리점포인트 유지잔액 저장에 실패했습니다.", vbCritical)
+            Exit Sub
         End If
 
 
@@ -83,6 +84,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         G_sSecurityPassword = ""
         frm_사용자암호입력.ShowDialog()
+        If G_sSecurityPassword = "" Then Exit Sub
 
         Dim 권한권한 As Integer
 
@@ -179,7 +181,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Dim S_sNumber As String = ""
 
         Dim S_도착시간 As String = Format(Now(), "HHmmss")
-        On Error Resume Next
+        On Error GoTo ErrHandler
 
         Dim i_TF As Integer
         i_TF = G_이용약관_선택항목
@@ -241,7 +243,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
         If (ServerRegistry.Server01.ExecuteSQL(G_strSQL) <> -1) Then
 
         Else
-
+            MsgBox("이용약관 선택항목 저장에 실패했습니다.", vbCritical)
+            Exit Sub
         End If
 
         Dim S_대리점콜공유시간 As Integer
@@ -263,6 +266,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
 
         MsgBox("포인트 약관 선택이 완료되었습니다.", vbCritical)
+        Exit Sub
+ErrHandler:
+        MsgBox("이용약관 선택항목 저장 중 오류가 발생했습니다." & Chr(13) & Err.Description, vbCritical)
 
 
     End Sub
