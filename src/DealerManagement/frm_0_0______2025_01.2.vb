@@ -76,29 +76,29 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' changed, nothing is logged or written.
         If changed Then
 
-            AppGlobals.GlobalState.taxSetting = taxValue
-            AppGlobals.GlobalState.hoursSetting = hoursValue
-            AppGlobals.GlobalState.discountSetting = discountValue
-            AppGlobals.GlobalState.countSetting = countValue
-            ' CInt rounds half to even, so an entry of 2.5 is stored as 2 and 3.5 as 4, while the
-            ' comparison above used the unrounded Double.
-            AppGlobals.GlobalState.eighthSetting = CInt(eighthValue)
-            AppGlobals.GlobalState.seventhSetting = CInt(seventhValue)
-
             AppGlobals.GlobalState.sqlText = StringTable.StringTable.GetResourceString(348766)
             AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(348806) & discountValue & StringTable.StringTable.GetResourceString(348844)
             AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(348854) & taxValue & StringTable.StringTable.GetResourceString(348886)
             AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(348896) & hoursValue & StringTable.StringTable.GetResourceString(348926)
-            ' These three lines read countSetting, eighthSetting and seventhSetting back from
-            ' GlobalState, so they must stay after the assignments above or the statement would
-            ' carry the old values.
-            AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(348938) & AppGlobals.GlobalState.countSetting & StringTable.StringTable.GetResourceString(348978)
-            AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(348990) & AppGlobals.GlobalState.eighthSetting & StringTable.StringTable.GetResourceString(349034)
-            AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(349044) & AppGlobals.GlobalState.seventhSetting & StringTable.StringTable.GetResourceString(349084)
+            ' These three lines use the same rounded values that are stored in GlobalState below,
+            ' so the statement and GlobalState carry the same values.
+            AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(348938) & countValue & StringTable.StringTable.GetResourceString(348978)
+            AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(348990) & CInt(eighthValue) & StringTable.StringTable.GetResourceString(349034)
+            AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(349044) & CInt(seventhValue) & StringTable.StringTable.GetResourceString(349084)
             AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(349092) & _driverCode & StringTable.StringTable.GetResourceString(349126)
 
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.sqlText) = 1 Then
 
+                AppGlobals.GlobalState.taxSetting = taxValue
+                AppGlobals.GlobalState.hoursSetting = hoursValue
+                AppGlobals.GlobalState.discountSetting = discountValue
+                AppGlobals.GlobalState.countSetting = countValue
+                ' CInt rounds half to even, so an entry of 2.5 is stored as 2 and 3.5 as 4, while the
+                ' comparison above used the unrounded Double.
+                AppGlobals.GlobalState.eighthSetting = CInt(eighthValue)
+                AppGlobals.GlobalState.seventhSetting = CInt(seventhValue)
+            Else
+                MsgBox("기사 설정을 저장하지 못했습니다.")
             End If
 
         End If
@@ -190,11 +190,12 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         AppGlobals.GlobalState.sqlText = AppGlobals.GlobalState.sqlText & StringTable.StringTable.GetResourceString(349566) & _driverCode & StringTable.StringTable.GetResourceString(349602)
 
-        If Not DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.sqlText) = -1 Then
-
+        If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.sqlText) = -1 Then
+            MsgBox("설정을 저장하지 못했습니다.")
+            Exit Sub
         End If
 
-        ' The log entry and the message below are written whatever ExecuteSQL returned.
+        ' The log entry and the message below are written only when ExecuteSQL did not return -1.
         Call App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(349612), settingValue, StringTable.StringTable.GetResourceString(349648), _driverCode, I_배달기사_콜과거순서로만보기, StringTable.StringTable.GetResourceString(349662))
 
         timeText = Format(Now, StringTable.StringTable.GetResourceString(349698))
