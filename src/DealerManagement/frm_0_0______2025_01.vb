@@ -29,14 +29,14 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Friend WithEvents RegisterButton As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Opens the driver screen modally with the current driver code already in the search box;
+    ''' Opens the driver screen modally with the given driver ID already in the search box;
     ''' returns only after the screen is closed.
     ''' </summary>
     Public Sub 기사_시작(PL_기사_배달원ID As Long)
 
         ' Must run before ShowDialog, because ShowDialog blocks until the form closes and the box
         ' has to be filled when the form first appears.
-        GetSearchTextBox2.Text = DriverCode
+        GetSearchTextBox2.Text = PL_기사_배달원ID.ToString()
 
         ' A form shown with ShowDialog is hidden rather than disposed when closed, so the caller
         ' owns disposing this instance.
