@@ -14,13 +14,18 @@ Partial Public Class frm_0_0대리점관리자용
 
     '기본접수통계 집계요청
     Sub 접수통계집계보기()
-        ' Any failing line is skipped. If the mask text is not a date, CDate fails and the
-        ' variable keeps its default Date value instead of stopping the run.
+        ' Any failing line is skipped. Mask text that is not a date stops the run with a
+        ' message before CDate is reached.
         On Error Resume Next
 
         ' In VB.NET, "As Date" applies to both names in this Dim, so both are Dates and not
         ' Objects. The same holds for the String declarations below.
         Dim Ttransper_Combo_Start, Ttransper_Combo_End As Date
+
+        If Not IsDate(FirstMaskedTextBox.Text) OrElse Not IsDate(SecondMaskedTextBox.Text) Then
+            MsgBox("Invalid date.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         Ttransper_Combo_Start = CDate(FirstMaskedTextBox.Text)
         Ttransper_Combo_End = CDate(SecondMaskedTextBox.Text)
