@@ -15,7 +15,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         If g.RowIndex < 0 Then Exit Sub
 
-        dealerGrid3.CurrentCell = dealerGrid3.Rows(g.RowIndex).Cells(g.ColumnIndex)
+        If g.ColumnIndex >= 0 Then dealerGrid3.CurrentCell = dealerGrid3.Rows(g.RowIndex).Cells(g.ColumnIndex)
 
         _selectedRowIndex3 = g.RowIndex
         If g.Button = MouseButtons.Right Then
@@ -203,7 +203,9 @@ Partial Public Class frm_0_0대리점관리자용
 
         GlobalState.gc_SqlQuery = StringTable.StringTable.GetResourceString(646618) & _driverCode & StringTable.StringTable.GetResourceString(646730)
         GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(646738) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(646774) & _driverCode & StringTable.StringTable.GetResourceString(646806)
-        If Not ServerRegistry.Server01.ExecuteSQL(GlobalState.gc_SqlQuery) = -1 Then
+        If ServerRegistry.Server01.ExecuteSQL(GlobalState.gc_SqlQuery) = -1 Then
+            MsgBox("통합가상계좌 삭제에 실패했습니다.", MsgBoxStyle.Critical)
+            Exit Sub
         End If
 
         If amountInput3.Text = "" Then amountInput3.TextNoComma = "0"
@@ -249,15 +251,16 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
         GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(647340) & flagValue & StringTable.StringTable.GetResourceString(647350)
-        GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(647364) & secondComboBox.Text & StringTable.StringTable.GetResourceString(647374)
-        GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(647386) & fifthTextBox.Text & StringTable.StringTable.GetResourceString(647396)
-        GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(647408) & fourthTextBox.Text & StringTable.StringTable.GetResourceString(647418)
+        GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(647364) & secondComboBox.Text.Replace("'", "''") & StringTable.StringTable.GetResourceString(647374)
+        GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(647386) & fifthTextBox.Text.Replace("'", "''") & StringTable.StringTable.GetResourceString(647396)
+        GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(647408) & fourthTextBox.Text.Replace("'", "''") & StringTable.StringTable.GetResourceString(647418)
         GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(647430) & amountInput3.TextNoComma & StringTable.StringTable.GetResourceString(647440)
         GlobalState.gc_SqlQuery = GlobalState.gc_SqlQuery & StringTable.StringTable.GetResourceString(647452)
 
         If Not ServerRegistry.Server01.ExecuteSQL(GlobalState.gc_SqlQuery) = -1 Then
             Exit Sub
         End If
+        MsgBox("통합가상계좌 저장에 실패했습니다.", MsgBoxStyle.Critical)
 
     End Sub
 
