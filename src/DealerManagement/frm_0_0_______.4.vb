@@ -23,7 +23,7 @@ Partial Public Class frm_0_0대리점관리자용
             Exit Sub
         End If
 
-        On Error Resume Next
+        On Error GoTo 배차확인오류
 
         _isMonitoring = True
         감시상태변경()
@@ -178,6 +178,12 @@ Partial Public Class frm_0_0대리점관리자용
 
         _callWaitState = 0
         전표가들어왔을경우_2023()
+        Exit Sub
+
+배차확인오류:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        _isMonitoring = False
+        감시상태변경()
     End Sub
 
     Public Sub 묶음콜_다중강제배차처리하기(ByVal S_기사명 As String)
@@ -267,7 +273,7 @@ Partial Public Class frm_0_0대리점관리자용
             End If
 
             If GlobalState.상점지도표시관리 = True Then
-                Dim S_C_기사명 As String = GetAccountGrid.CurrentRow.Cells("S_T_기사명").Value.ToString
+                Dim S_C_기사명 As String = S_T_기사명
                 frm_7_기사위치확인.기사위치그리기_202506(S_N_호출기사, S_C_기사명)
             End If
 
