@@ -174,7 +174,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' For a "yyyy-MM-dd HH:mm:ss" timestamp this takes "HH:mm". Zero-padded text lets the
         ' string comparisons follow clock order.
         s작업시각_5자만 = Mid(s날짜, 12, 5)
-        If s작업시각_5자만 >= "17:00" And s작업시각_5자만 < "10:00" Then
+        If s작업시각_5자만 >= "17:00" Or s작업시각_5자만 < "10:00" Then
 
             Dim s익일오전10시이후선택행 As String
             s익일오전10시이후선택행 = Format(GetAccountGrid().Rows(AppGlobals.GlobalState.추가최대행수).Cells("일시").Value, "yyyy-MM-dd")
@@ -188,6 +188,8 @@ Partial Public Class frm_0_0대리점관리자용
             Call 충전금액출금하기()
         Else
             MsgBox("출금기록정보 문제로 출금실패했습니다. 영업팀장에게 문의바랍니다.", MsgBoxStyle.Critical)
+            _isMonitoring = False
+            감시상태변경()
         End If
 
     End Sub
