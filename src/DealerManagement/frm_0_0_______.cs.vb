@@ -75,6 +75,7 @@ Partial Public Class frm_0_0대리점관리자용
             Dim k As Integer
             Dim VALUE_INT3 As Long
             Dim n As Integer
+            Dim TARGET_ROW As Long = -1
 
             If COM_U <> COM_READ Then '미상변경된것 발견
                 ' This check must run before the highest read date is raised below; otherwise the
@@ -82,6 +83,7 @@ Partial Public Class frm_0_0대리점관리자용
                 ' slip would never force the full reload.
                 If DB_DATE_read > _selectedDate And COM_READ_YN = StringTable.StringTable.GetResourceString(732478) Then '읽은게 지금전표보는 날짜보다 이후 자료이면 전체를 다시 읽는다
                     _isInitialDataLoaded = True
+                    GetAccountGrid().ResumeLayout()
                     전표전체다시읽기()
                     Exit Sub
                 End If
@@ -109,6 +111,7 @@ Partial Public Class frm_0_0대리점관리자용
                     ' Every new slip goes to index 0, which is why the writes below all target
                     ' Rows(0).
                     GetAccountGrid().Rows.Insert(0, 1)
+                    TARGET_ROW = 0
                     IS_INSERT = True
                     ' Counts only inserted slips and shows the total in the label.
                     _currentRow = _currentRow + 1
@@ -160,6 +163,7 @@ Partial Public Class frm_0_0대리점관리자용
                     If Val(StringTable.StringTable.GetResourceString(732964) & GetDealerGrid4().Rows(i).Cells(StringTable.StringTable.GetResourceString(732970)).Value) <> 0 Then GetAccountGrid().Rows(0).Cells(StringTable.StringTable.GetResourceString(732990)).Value = GetDealerGrid4().Rows(i).Cells(StringTable.StringTable.GetResourceString(733014)).Value
                     전표표시_선별색칠하기_2014_1128(0, COM_DATE)
                 Else
+                    TARGET_ROW = FOUND_ROW
                     For k = 0 To GetDealerGrid4().ColumnCount - 3
                         GetAccountGrid().Rows(FOUND_ROW).Cells(k).Value = GetDealerGrid4().Rows(i).Cells(k).Value
                         If IsDBNull(GetAccountGrid().Rows(FOUND_ROW).Cells(k).Value) Then GetAccountGrid().Rows(FOUND_ROW).Cells(k).Value = ""
@@ -217,14 +221,14 @@ Partial Public Class frm_0_0대리점관리자용
                         GetAccountGrid().Rows(i_row).Cells(StringTable.StringTable.GetResourceString(734062)).Value = GetDealerGrid4().Rows(i).Cells(StringTable.StringTable.GetResourceString(734084)).Value
                         GetAccountGrid().Rows(i_row).Cells(StringTable.StringTable.GetResourceString(734098)).Value = GetDealerGrid4().Rows(i).Cells(StringTable.StringTable.GetResourceString(734114)).Value.ToString()
                         전표표시_선별색칠하기_2014_1128(i_row, COM_DATE)
+                        TARGET_ROW = i_row
                         Exit For
                     End If
                 Next
             End If
 
-            ' The source index i is also used as the slip grid index here, so the slip grid needs
-            ' at least as many rows as the source.
-            GetAccountGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(734126)).Value = GetDealerGrid4().Rows(i).Cells(StringTable.StringTable.GetResourceString(734148)).Value
+            ' The value goes to the slip row that was inserted or updated for this source row.
+            If TARGET_ROW >= 0 Then GetAccountGrid().Rows(TARGET_ROW).Cells(StringTable.StringTable.GetResourceString(734126)).Value = GetDealerGrid4().Rows(i).Cells(StringTable.StringTable.GetResourceString(734148)).Value
 
             ' Keeps the latest read date seen so the next pass and the reload test compare against
             ' it.
