@@ -293,7 +293,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
             End If
 
             If _monthCallCount + _todayCallCount >= GlobalState.CallRangeFrom + 0 And _monthCallCount + _todayCallCount <= GlobalState.CallRangeTo + 0 Then
-                Call App.DataAccess.ReportBuilder.SaveRecord(GlobalState.CallRangeFee, StringTable.StringTable.GetResourceString(1131810), 0, temp_SMS메시지, GlobalState.SlipDate, GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(1131816))
+                Call App.DataAccess.ReportBuilder.SaveRecord(GlobalState.CallRangeFee, StringTable.StringTable.GetResourceString(1131810), 0, temp_SMS메시지, _agencyCode, GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(1131816))
             End If
         End If
 건너뛰기2:
