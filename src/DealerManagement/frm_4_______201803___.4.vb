@@ -274,7 +274,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
                     ' Pos_num is -1 when the cell matched only after 동 was removed. At 1 or below,
                     ' the whole word is kept.
                     If Pos_num > 1 Then
-                        TrimmedSearchAddress = Mid((SearchWord & " "), Pos_num, SearchWord.Length - Pos_num + 2).Trim
+                        TrimmedSearchAddress = Mid((SearchWord & " "), Pos_num + 1, SearchWord.Length - Pos_num + 1).Trim
                     Else
                         TrimmedSearchAddress = Mid((SearchWord & " "), 1, SearchWord.Length + 2).Trim
                     End If
