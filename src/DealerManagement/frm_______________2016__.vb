@@ -25,7 +25,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             " , " & MAPNormalizeCoordinates(DestinationCoordinate.Trim) &
             ");  var marker2 = new daum.maps.Marker({    position: New_LatLng2 });   marker2.setMap(map);  marker2.setImage(new kakao.maps.MarkerImage('https://maps-assets.example/img/red_b.png',new kakao.maps.Size(64, 66),{ offset: new kakao.maps.Point(27, 42) }));</script> </head>" & "" &
             "<body style='margin-top: 0px; margin-bottom: 0px; margin-left: 0px; margin-right: 0px'><div id='map' style='width:" & MapWebBrowser.Width - 5 &
-            "px; height:" & MapWebBrowser.Height - 5
+            "px; height:" & MapWebBrowser.Height - 5 & "px;'></div></body></html>"
 
         Call NavigateAndWait2(MapWebBrowser, str_msmsms)
 
@@ -41,7 +41,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         _isArchived = False
         AddHandler _mapBrowser.DocumentCompleted, AddressOf OnMapDocumentCompleted
 
-        _mapBrowser.Navigate(Url_주소)
+        _mapBrowser.DocumentText = Url_주소
 
         Dim timeout As Integer = 0
 
