@@ -36,6 +36,7 @@ Module ItemNotifier
         Else
             GlobalState.PrimaryValue = -1
         End If
+        If Err.Number <> 0 Then GlobalState.PrimaryValue = -1
         Call ServerRegistry.Server01.CloseReader(MyConn3, MyReader3)
 
     End Sub
@@ -64,6 +65,7 @@ Module ItemNotifier
         Else
             SecondaryValue = -1
         End If
+        If Err.Number <> 0 Then SecondaryValue = -1
         Call ServerRegistry.Server01.CloseReader(MyConn3, MyReader3)
 
     End Sub
@@ -244,10 +246,10 @@ Module ItemNotifier
                     MqttService.Publish(topic, payload)
                     Exit For
                 End If
-                For waitCount As Integer = 0 To 5
-                    If MqttService.IsPublishComplete() = True Then Exit For
-                    Threading.Thread.Sleep(1000)
-                Next
+            Next
+            For waitCount As Integer = 0 To 5
+                If MqttService.IsPublishComplete() = True Then Exit For
+                Threading.Thread.Sleep(1000)
             Next
         Else
             Exit Sub
@@ -374,7 +376,7 @@ Module ItemNotifier
         On Error Resume Next
 
         GlobalState.SqlText = StringTable.StringTable.GetResourceString(1336534)
-        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(1336642) & GlobalState.GroupId & StringTable.StringTable.GetResourceString(1336672) & GlobalState.FilterText & StringTable.StringTable.GetResourceString(1336702)
+        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(1336642) & ("" & GlobalState.GroupId).Replace("'", "''") & StringTable.StringTable.GetResourceString(1336672) & ("" & GlobalState.FilterText).Replace("'", "''") & StringTable.StringTable.GetResourceString(1336702)
         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(1336738)
         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(1336760)
         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(1336876)
@@ -384,7 +386,7 @@ Module ItemNotifier
         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(1337070)
         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(1337090)
         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(1337176)
-        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(1337204) & GlobalState.GroupId & StringTable.StringTable.GetResourceString(1337312)
+        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(1337204) & ("" & GlobalState.GroupId).Replace("'", "''") & StringTable.StringTable.GetResourceString(1337312)
         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(1337320)
         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(1337346)
 
@@ -398,6 +400,10 @@ Module ItemNotifier
         ItemCount = 0
         Do While MyReader5.Read
             ItemCount = ItemCount + 1
+            If ItemCount > UBound(ItemNames) Then
+                ReDim Preserve ItemNames(ItemCount)
+                ReDim Preserve ItemValues(ItemCount)
+            End If
             ItemValues(ItemCount) = Trim(Str("" & MyReader5.Item(StringTable.StringTable.GetResourceString(1337378))))
             ItemNames(ItemCount) = Trim(CStr(MyReader5.Item(StringTable.StringTable.GetResourceString(1337388))))
         Loop
