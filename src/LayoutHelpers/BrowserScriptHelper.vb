@@ -13,7 +13,7 @@ Module BrowserScriptHelper
     'Kiểu Double,
     Private Function CDouble(ByVal e As String) As Double
         Try
-            CDouble = Convert.ToDouble(e)
+            CDouble = Convert.ToDouble(e, Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
             CDouble = 0
         End Try
@@ -307,7 +307,7 @@ Module BrowserScriptHelper
             ServerRegistry.Server01.CloseReader(SqlConn, objReader)
         Catch ex As Exception
             ServerRegistry.Server01.CloseReader(SqlConn, objReader)
-            Return False
+            Throw
         End Try
         Return value
     End Function
