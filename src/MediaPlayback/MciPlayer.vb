@@ -22,14 +22,14 @@ Module MciPlayer
             req.UserAgent = StringTable.StringTable.GetResourceString(1393968)
             ' Setting Proxy to Nothing makes the request go direct, bypassing the system proxy.
             req.Proxy = Nothing
-            Dim resp As HttpWebResponse = CType(req.GetResponse, HttpWebResponse)
-            Dim s As Stream = resp.GetResponseStream
+            Using resp As HttpWebResponse = CType(req.GetResponse, HttpWebResponse)
+            Using s As Stream = resp.GetResponseStream
             Dim retByte(100000) As Byte
             Dim remainBytes As Integer = retByte.Length
             Dim len As Integer = 0
             ' True is returned only when no step throws. A partly written file can remain after a
             ' failure.
-            Dim fs As New FileStream(save_file_name, FileMode.OpenOrCreate, FileAccess.Write)
+            Using fs As New FileStream(save_file_name, FileMode.OpenOrCreate, FileAccess.Write)
             Do While remainBytes > 0
                 Dim iByte As Integer = s.Read(retByte, len, remainBytes)
                 If 0 = iByte Then
@@ -41,6 +41,9 @@ Module MciPlayer
             Loop
             s.Close()
             fs.Close()
+            End Using
+            End Using
+            End Using
         Catch ex As Exception
             Return False
         End Try
