@@ -22,14 +22,14 @@ Module PhoneticMatcher
                 ' InexactMatch is only ever set to 1, never reset, so the caller must clear it
                 ' before each call. Mid returns whatever is left when the code is shorter than the
                 ' term.
-                If Mid(Code_FirstL, 1, SearchText.Length) = SearchText Then Else InexactMatch = 1
+                If Mid(SourceText, 1, SearchText.Length) = SearchText Or Mid(Code_FirstL, 1, SearchText.Length) = SearchText Then Else InexactMatch = 1
                 Return True
             End If
         Else
             ' An empty search term takes this branch, and IndexOf("") returns 0, so it matches
             ' every text.
             If (SourceText.IndexOf(Code_FirstU) >= 0 Or Code_FirstL.IndexOf(Code_FirstU) >= 0) Then
-                If Mid(Code_FirstL, 1, SearchText.Length) = SearchText Then Else InexactMatch = 1
+                If Mid(SourceText, 1, SearchText.Length) = SearchText Or Mid(Code_FirstL, 1, SearchText.Length) = SearchText Then Else InexactMatch = 1
                 Return True
             End If
         End If
