@@ -75,8 +75,8 @@ Module ServerQuery
         Dim work As String = strQ.Substring(4)
         Try
             While Not work.Equals("")
-                ' A trailing fragment shorter than 20 characters throws here. The Catch keeps the
-                ' sums made so far.
+                ' A trailing fragment shorter than 20 characters throws here. The Catch clears the
+                ' sums and reports failure.
                 s20 = work.Substring(0, 20)
                 work = work.Substring(20)
                 Dim s4 As String = s20.Substring(0, 4)  '결과코드 
@@ -87,8 +87,11 @@ Module ServerQuery
                 outTotalCost += Val(s10) '금액
             End While
         Catch ex As Exception
+            outCount = 0
+            outTotalCost = 0
+            Return False
         End Try
-        Return False
+        Return True
     End Function
     Private Function SocketCommQue(ByVal IPAddress As String, _
                                     ByVal PortNo As Integer, _
