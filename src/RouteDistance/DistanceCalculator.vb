@@ -63,10 +63,10 @@ Namespace RouteDistance
         End Function
 
         Function FetchDistanceByHttp(lat1 As Double, lng1 As Double, lat2 As Double, lng2 As Double) As Double
-            Dim lat1Text As String = "" & lat1
-            Dim lng1Text As String = "" & lng1
-            Dim lat2Text As String = "" & lat2
-            Dim lng2Text As String = "" & lng2
+            Dim lat1Text As String = lat1.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim lng1Text As String = lng1.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim lat2Text As String = lat2.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim lng2Text As String = lng2.ToString(Globalization.CultureInfo.InvariantCulture)
 
             Dim url As String =
                 StringTable.StringTable.GetResourceString(17652) & lng1Text &
@@ -82,7 +82,7 @@ Namespace RouteDistance
                 result = StringTable.StringTable.GetResourceString(18000)
             End If
             Try
-                Return CDbl(result)
+                Return Double.Parse(result, Globalization.CultureInfo.InvariantCulture)
             Catch ex As Exception
             End Try
             Return 0
@@ -167,13 +167,13 @@ Namespace RouteDistance
             If message.IndexOf(StringTable.StringTable.GetResourceString(18102)) >= 0 Then
                 Try
                     message = message.Replace(StringTable.StringTable.GetResourceString(18110), "").Replace(StringTable.StringTable.GetResourceString(18118), "")
-                    Return Convert.ToInt64(CDec(message) * 1000)
+                    Return Convert.ToInt64(Decimal.Parse(message, Globalization.CultureInfo.InvariantCulture) * 1000)
                 Catch ex As Exception
                 End Try
             Else
                 Try
                     message = message.Replace(StringTable.StringTable.GetResourceString(18124), "").Replace(StringTable.StringTable.GetResourceString(18130), "")
-                    Return Convert.ToInt64(CDec(message))
+                    Return Convert.ToInt64(Decimal.Parse(message, Globalization.CultureInfo.InvariantCulture))
                 Catch ex As Exception
                 End Try
             End If
@@ -199,10 +199,10 @@ Namespace RouteDistance
 
         Function FetchDistanceByBrowser(lat1 As Double, lng1 As Double, lat2 As Double, lng2 As Double) As Double
 
-            Dim lat1Text As String = "" & lat1
-            Dim lng1Text As String = "" & lng1
-            Dim lat2Text As String = "" & lat2
-            Dim lng2Text As String = "" & lng2
+            Dim lat1Text As String = lat1.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim lng1Text As String = lng1.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim lat2Text As String = lat2.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim lng2Text As String = lng2.ToString(Globalization.CultureInfo.InvariantCulture)
 
             Dim distance As Double = 0
             Dim pageHtml As String = ""
@@ -246,10 +246,10 @@ Namespace RouteDistance
 
         Function FetchDistanceByChromium(lat1 As Double, lng1 As Double, lat2 As Double, lng2 As Double) As Double
 
-            Dim lat1Text As String = "" & lat1
-            Dim lng1Text As String = "" & lng1
-            Dim lat2Text As String = "" & lat2
-            Dim lng2Text As String = "" & lng2
+            Dim lat1Text As String = lat1.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim lng1Text As String = lng1.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim lat2Text As String = lat2.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim lng2Text As String = lng2.ToString(Globalization.CultureInfo.InvariantCulture)
 
             Dim url As String =
                 StringTable.StringTable.GetResourceString(19248) & lng1Text &
@@ -288,6 +288,7 @@ Namespace RouteDistance
 
                 End Try
             Else
+                If chromeView Is Nothing Then Return 0
                 chromeView.LoadHtml(StringTable.StringTable.GetResourceString(19692))
                 Application.DoEvents()
                 Threading.Thread.Sleep(100)
@@ -321,6 +322,7 @@ Namespace RouteDistance
         Private chromeView As CefSharp.WinForms.WebView
 
         Private Function WaitForChromeLoaded() As Boolean
+            If chromeView Is Nothing Then Return False
             Dim count As Integer
             For count = 0 To 100
                 If chromeView.IsLoading = False Then Return True
@@ -381,13 +383,12 @@ Namespace RouteDistance
                 Dim request As Net.HttpWebRequest = Net.WebRequest.Create(url)
                 request.UserAgent = StringTable.StringTable.GetResourceString(18736)
                 request.Proxy = Nothing
-                Dim response As Net.HttpWebResponse = request.GetResponse()
-                Dim responseStream As IO.Stream = response.GetResponseStream
+                Using response As Net.HttpWebResponse = request.GetResponse()
+                Using responseStream As IO.Stream = response.GetResponseStream
                 Dim buffer(100000) As Byte
                 Dim bufferSize As Integer = buffer.Length
                 Dim offset As Integer = 0
-                Dim output As IO.FileStream
-                output = New IO.FileStream(fileName, IO.FileMode.Create, IO.FileAccess.Write)
+                Using output As IO.FileStream = New IO.FileStream(fileName, IO.FileMode.Create, IO.FileAccess.Write)
                 Dim bytesRead As Integer
                 Do While (bufferSize > 0)
                     progress = progress + Fix(Rnd() * 7)
@@ -402,6 +403,9 @@ Namespace RouteDistance
                     totalRead = totalRead + bytesRead
                 Loop
                 responseStream.Close() : output.Close()
+                End Using
+                End Using
+                End Using
             Catch ex As Exception
                 Return DownloadFileByUrlMon(url, fileName)
             End Try
@@ -503,7 +507,7 @@ Namespace RouteDistance
             Try
                 Dim rootKey As String = StringTable.StringTable.GetResourceString(20194)
                 Dim keyPath As String = StringTable.StringTable.GetResourceString(20234)
-                Dim currentValue As String = CStr(Microsoft.Win32.Registry.CurrentUser.OpenSubKey(keyPath).GetValue(exeName & StringTable.StringTable.GetResourceString(20402)))
+                Dim currentValue As String = CStr(Microsoft.Win32.Registry.GetValue(rootKey & keyPath, exeName & StringTable.StringTable.GetResourceString(20402), Nothing))
 
                 If currentValue Is Nothing OrElse CInt(currentValue) <> emulation Then
 
