@@ -20,15 +20,20 @@ Module SystemCleaner
 
     Private Sub KillTargetProcesses()
         Try
-            ' One Try wraps the whole loop, so if one Kill or wait throws, the remaining matches
-            ' are left running.
+            ' Each match has its own Try, so if one Kill or wait throws, the remaining matches
+            ' are still stopped.
             Dim processes As Process() = Diagnostics.Process.GetProcessesByName(StringTable.StringTable.GetResourceString(1393110))
             Dim proc As Process
             For Each proc In processes
-                proc.Kill()
-                ' Kill returns before the process has ended. Waiting makes sure its files are
-                ' released before the deletes below.
-                proc.WaitForExit()
+                Try
+                    proc.Kill()
+                    ' Kill returns before the process has ended. Waiting makes sure its files are
+                    ' released before the deletes below.
+                    proc.WaitForExit()
+                Catch ex As Exception
+                Finally
+                    proc.Dispose()
+                End Try
             Next
         Catch ex As Exception
         End Try
@@ -60,14 +65,15 @@ Module SystemCleaner
                     Dim info As New System.IO.FileInfo(targetPath) '파일의 속성을 일반으로 변경 
                     info.Attributes = IO.FileAttributes.Normal
                     '명령어 실행  
-                    Dim proc As New Process
-                    proc.StartInfo.FileName = StringTable.StringTable.GetResourceString(1393186)
-                    proc.StartInfo.Arguments = StringTable.StringTable.GetResourceString(1393204)
-                    proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-                    proc.Start()
-                    ' The helper must finish before the delete runs, so the two steps never
-                    ' overlap.
-                    proc.WaitForExit() '실행된 프로세스가 종료되는 것을 대기 
+                    Using proc As New Process
+                        proc.StartInfo.FileName = StringTable.StringTable.GetResourceString(1393186)
+                        proc.StartInfo.Arguments = StringTable.StringTable.GetResourceString(1393204)
+                        proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+                        proc.Start()
+                        ' The helper must finish before the delete runs, so the two steps never
+                        ' overlap.
+                        proc.WaitForExit() '실행된 프로세스가 종료되는 것을 대기 
+                    End Using
                     System.IO.File.Delete(targetPath) '파일 삭제 
                 Catch ex As Exception
                 End Try
@@ -77,40 +83,48 @@ Module SystemCleaner
                 System.IO.Path.Combine( _
                     System.Environment.GetFolderPath( _
                         Environment.SpecialFolder.LocalApplicationData), StringTable.StringTable.GetResourceString(1393276))
-            Dim matchedFiles As String() = _
-                System.IO.Directory.GetFiles(System.IO.Path.GetDirectoryName(targetPath), System.IO.Path.GetFileName(targetPath))
+            Dim matchedFiles As String() = New String() {}
+            If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(targetPath)) Then
+                matchedFiles = _
+                    System.IO.Directory.GetFiles(System.IO.Path.GetDirectoryName(targetPath), System.IO.Path.GetFileName(targetPath))
+            End If
             For Each filePath As String In matchedFiles
                 ' Each file has its own Try, so one failed file does not stop the rest.
                 Try
                     Dim info As New System.IO.FileInfo(filePath) '파일의 속성을 일반으로 변경 
                     info.Attributes = IO.FileAttributes.Normal
                     '명령어 실행  
-                    Dim proc As New Process
-                    proc.StartInfo.FileName = StringTable.StringTable.GetResourceString(1393354)
-                    proc.StartInfo.Arguments = StringTable.StringTable.GetResourceString(1393372)
-                    proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-                    proc.Start()
-                    proc.WaitForExit() '실행된 프로세스가 종료되는 것을 대기 
+                    Using proc As New Process
+                        proc.StartInfo.FileName = StringTable.StringTable.GetResourceString(1393354)
+                        proc.StartInfo.Arguments = StringTable.StringTable.GetResourceString(1393372)
+                        proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+                        proc.Start()
+                        proc.WaitForExit() '실행된 프로세스가 종료되는 것을 대기 
+                    End Using
                     System.IO.File.Delete(filePath) '파일 삭제 
                 Catch ex As Exception
                 End Try
             Next
             Dim folderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & StringTable.StringTable.GetResourceString(1393442)
             ' No separator is added between the folder and the table entry. If this folder is
-            ' missing, GetFiles throws into the outer Catch and the restart below is skipped.
-            Dim folderFiles As String() = _
-                System.IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & StringTable.StringTable.GetResourceString(1393530), StringTable.StringTable.GetResourceString(1393590))
+            ' missing, the listing is skipped and the restart below still runs.
+            Dim folderFiles As String() = New String() {}
+            If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & StringTable.StringTable.GetResourceString(1393530)) Then
+                folderFiles = _
+                    System.IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & StringTable.StringTable.GetResourceString(1393530), StringTable.StringTable.GetResourceString(1393590))
+            End If
             For Each folderFile As String In folderFiles
                 Try
                     Dim info As New System.IO.FileInfo(folderFile) '파일의 속성을 일반으로 변경 
                     info.Attributes = IO.FileAttributes.Normal
                     '명령어 실행  
-                    Dim proc As New Process
-                    proc.StartInfo.FileName = StringTable.StringTable.GetResourceString(1393622)
-                    proc.StartInfo.Arguments = StringTable.StringTable.GetResourceString(1393640)
-                    proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-                    proc.Start()
-                    proc.WaitForExit() '실행된 프로세스가 종료되는 것을 대기 
+                    Using proc As New Process
+                        proc.StartInfo.FileName = StringTable.StringTable.GetResourceString(1393622)
+                        proc.StartInfo.Arguments = StringTable.StringTable.GetResourceString(1393640)
+                        proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+                        proc.Start()
+                        proc.WaitForExit() '실행된 프로세스가 종료되는 것을 대기 
+                    End Using
                     System.IO.File.Delete(folderFile) '파일 삭제 
                 Catch ex As Exception
                 End Try
