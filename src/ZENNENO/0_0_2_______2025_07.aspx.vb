@@ -7,12 +7,14 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Private SelectedLeafName As String
 
     Private Sub OnTreeNodeSelected(sender As Object, e As TreeViewEventArgs)
-        ' Only these four are cleared; OwnerName, Address, ClassCode and IsBlocked keep their
+        ' Only these are cleared; OwnerName and Address keep their
         ' values from an earlier pick when a shallower node is chosen.
         SelectedCode = ""
         SelectedName = ""
         SelectedBranchName = ""
         SelectedLeafName = ""
+        ClassCode = 0
+        IsBlocked = 0
 
         Dim NODE = e.Node
         Select Case NODE.Level
