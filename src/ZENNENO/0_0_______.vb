@@ -36,8 +36,8 @@ Partial Public Class frm_0_0대리점관리자용
 
     End Sub
     Public Sub 센터관리사용중기록하기(PI_사용중내용 As Integer)
-        GlobalState.s_sql = "" : GlobalState.s_sql = "insert into FC_D_사용중LOG(대리점코드,님버,사용중) values(" & PI_사용중내용
-        GlobalState.s_sql = GlobalState.s_sql & ",'" & GlobalState.CurrentUserCode & "')"
+        GlobalState.s_sql = "" : GlobalState.s_sql = "insert into FC_D_사용중LOG(대리점코드,님버,사용중) values('" & GlobalState.DatabaseName & "','" & GlobalState.CurrentUserCode & "'," & PI_사용중내용
+        GlobalState.s_sql = GlobalState.s_sql & ")"
         ' A return of -1 is treated as failure. The user only sees a message, and the insert is
         ' not retried.
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.s_sql) = -1 Then
@@ -93,8 +93,8 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
 
     Public Sub 대리점잠금모드기록하기(I_기록내용 As Integer)
-        GlobalState.s_sql = "" : GlobalState.s_sql = "insert into FC_D_잠금LOG(대리점코드,님버,잠금) values(" & I_기록내용
-        GlobalState.s_sql = GlobalState.s_sql & ",'" & GlobalState.DatabaseName & "')"
+        GlobalState.s_sql = "" : GlobalState.s_sql = "insert into FC_D_잠금LOG(대리점코드,님버,잠금) values('" & GlobalState.DatabaseName & "','" & GlobalState.CurrentUserCode & "'," & I_기록내용
+        GlobalState.s_sql = GlobalState.s_sql & ")"
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.s_sql) = -1 Then
             MsgBox("LOGㄱㄱㄱ", MsgBoxStyle.Critical)
         End If
