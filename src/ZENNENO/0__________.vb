@@ -187,6 +187,22 @@ Public Class Frm_0_설정_사업자등록증
             MsgBox("주민번호를 입력한후 사용해 주세요", MsgBoxStyle.Critical)
             Exit Sub
         End If
+        Dim ChkCon As SqlConnection = New SqlConnection
+        Dim ChkReader As SqlDataReader = Nothing
+        Dim 행수 As Integer = 0
+        Try
+            ServerRegistry.Database.GetReader(ChkCon, "SELECT COUNT(*) AS 건수 FROM LC_사업소득사업자정보 WHERE 매장코드 = '" & Replace(GlobalState.G_대리점명, "'", "''") & "'", ChkReader)
+            If ChkReader.Read() Then 행수 = CInt(Val("" & ChkReader("건수")))
+            ServerRegistry.Database.CloseReader(ChkCon, ChkReader)
+        Catch err As Exception
+            MessageBox.Show(err.Message)
+            ServerRegistry.Database.CloseReader(ChkCon, ChkReader)
+            Exit Sub
+        End Try
+        If 행수 = 0 Then
+            MsgBox("등록된 사업자 정보가 없어 저장할 수 없습니다", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         WhereStr = "UPDATE LC_사업소득사업자정보  set "
         WhereStr &= ""
         WhereStr = WhereStr & "" & GlobalState.SqlKeyword & Format(Now, "") & ""
