@@ -44,17 +44,16 @@ Public Class frm_0_설정_배달도착시간설정
         strOwnerCode = ""
         ' In multi-store mode, the head-office store number's rows are listed too.
         If GlobalState.멀티점포 Then
-            strOwnerCode = " OR (d.UseYn = 1 AND o.StoreID = " & GlobalState.본점번호 & ")"
+            strOwnerCode = " OR (d.UseYn = 1 AND d.StoreID = " & GlobalState.본점번호 & ")"
         End If
-        str_where = " WHERE (d.UseYn = 1 AND o.StoreID = " & GlobalState.DatabaseName & ")"
+        str_where = " WHERE (d.UseYn = 1 AND d.StoreID = " & GlobalState.DatabaseName & ")"
         str_where += strOwnerCode
 
 
         Dim ssql As String
         ssql = " SELECT  d.StoreID, d.StoreNm AS '가맹점명', d.Deliver  as '배달도착시간' "
         ssql += " FROM dbo.StoreDeliverCtrl d"
-        ssql += " LEFT JOIN Order_ o ON  d.StoreID = o.StoreID"
-        ' GROUP BY folds the repeated rows that the join to Order_ gives for each store.
+        ' GROUP BY folds any repeated rows for each store.
         ssql = ssql & str_where & "  GROUP BY d.StoreID, d.StoreNm, d.Deliver Order BY DELIVER"
 
         If Not ServerRegistry.Database.GetDatatable(ssql, mDa_dagahead等錄商號, mDt等錄商號) Then
