@@ -55,7 +55,7 @@ Partial Public Class frm_0_0대리점관리자용
             GetDriverGrid().RowCount = GetItemsGrid2().RowCount
             For nRow = 0 To GetItemsGrid2().RowCount - 1
                 GetDriverGrid().Rows(nRow).Cells(1).Value = GetItemsGrid2().Rows(nRow).Cells(0).Value.ToString.Trim
-                GetDriverGrid().Rows(nRow).Cells(2).Value = GetItemsGrid2().Rows(nRow).Cells(2).Value.ToString.Trim
+                GetDriverGrid().Rows(nRow).Cells(2).Value = GetItemsGrid2().Rows(nRow).Cells(1).Value.ToString.Trim
             Next
         End If
         If OrderGrid.RowCount < 1 Then
