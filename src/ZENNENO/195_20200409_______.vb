@@ -19,7 +19,7 @@ Partial Public Class frm_0_0대리점관리자용
         If AppGlobals.GlobalState.logQueries Then
             If AppSettings.Defaults.IsDebugMode = True Then
                 S_query = S_query & " where jjgn = '" & EscapeSql(_callGroupName) & "'"
-                S_query = S_query & " order by  val(kzsrk00) desc;"
+                S_query = S_query & " order by  val(kzsrk00) desc"
             Else
                 If GetCustomerGrid().RowCount = _selectedCount Or _selectedCount = 0 Then '전체
                     S_query = S_query & " where ma10user_id = '" & EscapeSql(AppGlobals.GlobalState.HeadOfficeUserId) & "'"
@@ -30,7 +30,7 @@ Partial Public Class frm_0_0대리점관리자용
         Else
             If AppSettings.Defaults.IsDebugMode = True Then
                 S_query = S_query & "  where user_id='" & EscapeSql(_callGroupName) & "'"
-                S_query = S_query & " order by  val(kzsrk00) desc;"
+                S_query = S_query & " order by  val(kzsrk00) desc"
             Else
                 S_query = S_query & "  where user_id='" & EscapeSql(AppGlobals.GlobalState.DatabaseName) & "'"
             End If
