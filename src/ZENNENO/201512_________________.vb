@@ -116,6 +116,8 @@ Public Class frm_카드결제요청금액변경_201512
             ' In prepaid mode 1 only an amount above 100 enables Confirm: 100 does not, 101 does.
             If Val(txt결제금액.TextNoComma) > 100 Then
                 Me.btn_카드결제요청금액변경설정.Enabled = True
+            Else
+                Me.btn_카드결제요청금액변경설정.Enabled = False
             End If
         End If
 
