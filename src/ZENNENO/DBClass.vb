@@ -10,6 +10,7 @@ Public Class DBClass
     Private m_sLastError As String
     Private m_objDBOperationLock As Object
     Private m_bServerFirstChecked As Boolean
+    Private m_objPortLock As New Object
 
     '----------------------------------------------------------------------------------------
     '   DBClass
@@ -140,6 +141,7 @@ Public Class DBClass
     ' 修改日期:2012/3/11
     '----------------------------------------------------------------------------------------
     Public Function Connect(ByRef Conn As SqlClient.SqlConnection) As Boolean
+        SyncLock m_objPortLock
         '----------------------------------------------------------
         '2012/3/11 增加第一次连接时检查 5606 端口的标记文件是否存在
         '----------------------------------------------------------
@@ -172,9 +174,12 @@ Public Class DBClass
                     Return False
                 End Try
                 '如果连的是 5606, 则检查5606文件在不在，不在则生成
-                If System.IO.File.Exists("C:\SQLConnect5606.txt") = False Then
-                    System.IO.File.AppendAllText("C:\SQLConnect5606.txt", "SQL Server的连接接口为5606")
-                End If
+                Try
+                    If System.IO.File.Exists("C:\SQLConnect5606.txt") = False Then
+                        System.IO.File.AppendAllText("C:\SQLConnect5606.txt", "SQL Server的连接接口为5606")
+                    End If
+                Catch exc As Exception
+                End Try
             Else
                 SetLastError(ex.Message)
                 Return False
@@ -182,6 +187,7 @@ Public Class DBClass
         End Try
 
         Return True
+        End SyncLock
     End Function
 
     '----------------------------------------------------------------------------------------
@@ -250,6 +256,7 @@ Public Class DBClass
             Me.Connect(conDB)
         Catch exc As Exception
             SetLastError(exc.Message)
+            conDB.Close()
             Return -1
         End Try
 
@@ -495,7 +502,7 @@ Public Class DBClass
 
             GetReader(conDB, sSQL, reader)
             While reader.Read()
-                MessageBox.Show("Row2:" & reader("UserID"))
+                MessageBox.Show("Row2:" & reader("UnitID"))
                 MessageBox.Show("Row1:" & Convert.ToInt32(reader("UnitID")))
             End While
 
