@@ -72,12 +72,12 @@ Public Class FRM_0_0_2_아이콘등록
             Dim Str As String
             sb.AppendLine("SELECT *   ")
             sb.AppendLine("FROM mom.아이콘관리 ")
-            ' 대리점명 is matched with LIKE, so % or _ in the dealer name act as wildcards.
+            ' 대리점명 is matched exactly.
             sb.AppendLine("WHERE 대리점위치='" & Replace(Me.기본위치, "'", "''") & "' ")
 
             '대리점 친구 만 처리 할수 있게 한다...
             '아래부분이 핵심임
-            sb.AppendLine("and 대리점명 like '" & Replace(Me.선택된대리점및위치, "'", "''") & "' ")
+            sb.AppendLine("and 대리점명 = '" & Replace(Me.선택된대리점및위치, "'", "''") & "' ")
 
             Str = sb.ToString
 
@@ -419,10 +419,11 @@ Public Class FRM_0_0_2_아이콘등록
         GlobalState.NewQueryString = "delete from mom.아이콘관리 "
         GlobalState.NewQueryString += "where 대리점명='" & Replace(Me.선택된대리점및위치, "'", "''") & "'  "
 
-        ' Only a return of -1 is treated as failure; after a failed delete the inserts still run.
+        ' Only a return of -1 is treated as failure; after a failed delete nothing is inserted.
         If Not (ServerRegistry.DatabaseClient.ExecuteSQL(GlobalState.NewQueryString) = -1) Then
         Else
             MsgBox("Delte 처리 과정에 문제가 발생 했습니다.", vbCritical)
+            Exit Sub
         End If
 
         For nextRowNumb As Integer = 0 To (ImageGrid.RowCount - 1)
@@ -431,7 +432,7 @@ Public Class FRM_0_0_2_아이콘등록
             GlobalState.NewQueryString = "insert into mom.아이콘관리 "
             GlobalState.NewQueryString += "(대리점위치,대리점명,진행아이콘,대기아이콘) "
             GlobalState.NewQueryString += "values "
-            GlobalState.NewQueryString += "('" & Replace(Me.선택된대리점및위치, "'", "''") & "', "
+            GlobalState.NewQueryString += "('" & Replace(Me.기본위치, "'", "''") & "', "
             GlobalState.NewQueryString += "'" & ImageGrid.Rows(nextRowNumb).Cells("대리점명").Value.ToString.Trim.Replace("'", "''") & "', "
             GlobalState.NewQueryString += "'" & ImageGrid.Rows(nextRowNumb).Cells("진행아이콘이름").Value.ToString.Trim.Replace("'", "''") & "', "
             GlobalState.NewQueryString += "'" & ImageGrid.Rows(nextRowNumb).Cells("대기아이콘이름").Value.ToString.Trim.Replace("'", "''") & "' "
@@ -439,7 +440,8 @@ Public Class FRM_0_0_2_아이콘등록
 
             If Not (ServerRegistry.DatabaseClient.ExecuteSQL(GlobalState.NewQueryString) = -1) Then
             Else
-
+                MsgBox("Insert 처리 과정에 문제가 발생 했습니다.", vbCritical)
+                Exit Sub
             End If
 
         Next
