@@ -50,8 +50,8 @@ Public Class FRM_0_통계_A1_기사실명등록_리스트20250407
         End If
         Dim KKK = e.RowIndex
 
-        ' Data is reloaded only when the selected server changes. Btn_검색 also overwrites s_서버선택,
-        ' so right after a search, clicking the last server it looped over does not reload.
+        ' Data is reloaded only when the selected server changes. Btn_검색 clears s_서버선택 after its
+        ' loop, and a failed agency load clears it so the next click runs the load again.
         If s_서버선택 <> ServerGrid.CurrentRow.Cells(0).Value.ToString Then
             s_서버선택 = ServerGrid.CurrentRow.Cells(0).Value.ToString
             ' This runs first because it sets AppGlobals.GlobalState.s_대리점 and calls
@@ -63,7 +63,7 @@ Public Class FRM_0_통계_A1_기사실명등록_리스트20250407
             ssql = ssql & ""
             ssql = ssql & " and S_적립완료시간 >='" & s_kkk & "' and S_적립완료시간 <='" & s_aaa & " ' "
             ssql = ssql & " Order by S_적립완료시간  "
-            If DataAccess2.ServerRegistry.Database.GetDatatable(ssql, adapt_대리점명, DS_대리점명) = False Then Exit Sub
+            If DataAccess2.ServerRegistry.Database.GetDatatable(ssql, adapt_대리점명, DS_대리점명) = False Then s_서버선택 = "" : Exit Sub
             AgencyGrid.DataSource = DS_대리점명
             ' Columns are addressed by position, so the query must return at least two columns.
             AgencyGrid.Columns(0).Width = 180
@@ -231,7 +231,9 @@ Public Class FRM_0_통계_A1_기사실명등록_리스트20250407
         s_kkk = s_시작
         s_aaa = s_종료
 
-        ' Each pass overwrites s_서버선택, so after the loop it holds the row-10 server name.
+        ' Each pass overwrites s_서버선택, so the shown server's settings are restored after the loop and
+        ' s_서버선택 is cleared, so the next click on any server reloads it for the new range.
+        Dim s_이전서버 As String = s_서버선택
         For i = 3 To 10
             If Mid(ServerGrid.Rows(i).Cells(0).Value.ToString, 1, 2) = "소계" Then
                 Continue For
@@ -240,6 +242,8 @@ Public Class FRM_0_통계_A1_기사실명등록_리스트20250407
             s_서버선택 = ServerGrid.Rows(i).Cells(0).Value.ToString
             Call 해당서버_대리점읽기(KKK)
         Next
+        If s_이전서버 <> "" Then AppGlobals.GlobalState.s_대리점 = s_이전서버 : ServerLauncher.ServerSetup.Configure()
+        s_서버선택 = ""
         Application.DoEvents()
     End Sub
 
