@@ -28,14 +28,14 @@ Public Class FRM_0_통계_A_산재보험수납리스트
     Dim Str_읽을_기간2 As String = ""
 
     Private Sub DBG_서버명_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DBG_서버명.CellClick
-        If Mid(DBG_서버명.Rows(e.RowIndex).Cells(0).Value.ToString(), 1, 2) = "□" Then Exit Sub
+        If e.RowIndex < 0 OrElse Mid(DBG_서버명.Rows(e.RowIndex).Cells(0).Value.ToString(), 1, 2) = "□" Then Exit Sub
         If (Mid(DBG_서버명.CurrentRow.Cells(0).Value.ToString(), 1, 2) = "■") Then
             Exit Sub
         End If
         Dim i_대리점 As Integer = e.RowIndex
 
-        ' Str_현재서버 is updated before the query runs. If the read fails, another click on the same
-        ' row does not repeat it.
+        ' Str_현재서버 is updated before the query runs. If the read fails, it is cleared so another
+        ' click on the same row repeats it.
         If Str_현재서버 <> DBG_서버명.CurrentRow.Cells(0).Value.ToString() Then
             Str_현재서버 = DBG_서버명.CurrentRow.Cells(0).Value.ToString()
             해당서버_대리점읽기(i_대리점)
@@ -49,6 +49,7 @@ Public Class FRM_0_통계_A_산재보험수납리스트
             strSelect += " where  A.배달구분 = '산재보험수납' group by  c.기사명"
 
             If DataAccess2.ServerRegistry.Server01.GetDatatable(strSelect, Da_대리점, Dt_대리점) = False Then
+                Str_현재서버 = ""
                 Exit Sub
             End If
 
@@ -123,7 +124,7 @@ Public Class FRM_0_통계_A_산재보험수납리스트
         ' select the row the same way a left click does.
         DBG_대리점명.CurrentCell = DBG_대리점명.Rows(e.RowIndex).Cells(e.ColumnIndex)
 
-        Str_현재기사 = DBG_대리점명.Rows(e.RowIndex).Cells("S_적립금액").Value.ToString().Trim()
+        Str_현재기사 = Mid(DBG_대리점명.Rows(e.RowIndex).Cells(0).Value.ToString(), 3).Trim()
         해당_배달원읽어오기()
     End Sub
 
@@ -154,9 +155,9 @@ Public Class FRM_0_통계_A_산재보험수납리스트
         DBG_기사리스트.DataSource = Dt_거래처
         DBG_기사리스트.Columns(0).Width = 180
         DBG_기사리스트.Columns(1).Width = 180
-        DBG_기사리스트.Columns(2).Width = 100
-        DBG_기사리스트.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        DBG_기사리스트.Columns(2).DefaultCellStyle.Format = "#,##0"
+        DBG_기사리스트.Columns(1).Width = 100
+        DBG_기사리스트.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DBG_기사리스트.Columns(1).DefaultCellStyle.Format = "#,##0"
         DBG_기사리스트.ClearSelection()
         ' Lets the grid repaint before the handler returns.
         Application.DoEvents()
@@ -250,7 +251,7 @@ Public Class FRM_0_통계_A_산재보험수납리스트
 
 
         Dim strD_전체날짜 As Date = msk검색시작일자.Text & "/01"
-        Dim strDate_당월1 As String = Format(DateAdd("d", 1, strD_전체날짜), "yyyyMMdd")
+        Dim strDate_당월1 As String = Format(DateAdd("m", 1, strD_전체날짜), "yyyy-MM-dd")
         Dim strDate_당월2 As Date = Format(DateAdd("d", -1, strDate_당월1), "yyyy-MM-dd")
 
         Str_읽을_내용1 = Format(strD_전체날짜, "yyyy-MM-dd") & " "
@@ -260,7 +261,7 @@ Public Class FRM_0_통계_A_산재보험수납리스트
         Str_읽을_기간2 = Str_읽을_내용2
 
         Dim iRow As Integer
-        For iRow = 3 To 10
+        For iRow = 3 To Math.Min(10, DBG_서버명.RowCount - 1)
 
             If Mid(DBG_서버명.Rows(iRow).Cells(0).Value.ToString(), 1, 2) = "□" Then
             Else
@@ -288,7 +289,7 @@ Public Class FRM_0_통계_A_산재보험수납리스트
 
 
         Dim strD_전체날짜 As Date = msk검색시작일자.Text & "/01"
-        Dim strDate_당월1 As String = Format(DateAdd("d", 1, strD_전체날짜), "yyyyMMdd")
+        Dim strDate_당월1 As String = Format(DateAdd("m", 1, strD_전체날짜), "yyyy-MM-dd")
         Dim strDate_당월2 As Date = Format(DateAdd("d", -1, strDate_당월1), "yyyy-MM-dd")
 
         Str_읽을_내용1 = Format(strD_전체날짜, "yyyy-MM-dd") & " "
@@ -333,9 +334,9 @@ Public Class FRM_0_통계_A_산재보험수납리스트
 
         DBG_배달원_통계.Columns(3).DefaultCellStyle.Format = "#,##0"
         DBG_배달원_통계.Columns(4).DefaultCellStyle.Format = "#,##0"
-        DBG_배달원_통계.Columns(6).DefaultCellStyle.Format = "#,##0"
-        DBG_배달원_통계.Columns(7).DefaultCellStyle.Format = "#,##0"
-        DBG_배달원_통계.Columns(8).DefaultCellStyle.Format = "#,##0"
+        If DBG_배달원_통계.ColumnCount > 6 Then DBG_배달원_통계.Columns(6).DefaultCellStyle.Format = "#,##0"
+        If DBG_배달원_통계.ColumnCount > 7 Then DBG_배달원_통계.Columns(7).DefaultCellStyle.Format = "#,##0"
+        If DBG_배달원_통계.ColumnCount > 8 Then DBG_배달원_통계.Columns(8).DefaultCellStyle.Format = "#,##0"
         Application.DoEvents()
         DBG_배달원_통계.ClearSelection()
 
@@ -401,8 +402,8 @@ Public Class FRM_0_통계_A_산재보험수납리스트
         DBG_배달원_통계.Columns(3).DefaultCellStyle.Format = "#,##0"
         DBG_배달원_통계.Columns(4).DefaultCellStyle.Format = "#,##0"
         DBG_배달원_통계.Columns(5).DefaultCellStyle.Format = "#,##0"
-        DBG_배달원_통계.Columns(6).DefaultCellStyle.Format = "#,##0"
-        DBG_배달원_통계.Columns(7).DefaultCellStyle.Format = "#,##0"
+        If DBG_배달원_통계.ColumnCount > 6 Then DBG_배달원_통계.Columns(6).DefaultCellStyle.Format = "#,##0"
+        If DBG_배달원_통계.ColumnCount > 7 Then DBG_배달원_통계.Columns(7).DefaultCellStyle.Format = "#,##0"
 
         DBG_배달원_통계.ClearSelection()
 
@@ -434,7 +435,7 @@ Public Class FRM_0_통계_A_산재보험수납리스트
 
         ' 1 limits the daily counts to Str_현재기사; 0 takes every courier.
         If I_종류 = 1 Then
-            strSelect += " and a.배달완료_배달원ID = '" & Replace(Str_현재기사, "'", "''") & "'"
+            strSelect += " and a.배달완료_배달원ID IN (SELECT ID FROM 배달원원장 WHERE 기사명 = '" & Replace(Str_현재기사, "'", "''") & "')"
         End If
 
         strSelect += " group by  B.출근일자 "
@@ -444,7 +445,7 @@ Public Class FRM_0_통계_A_산재보험수납리스트
         If DataAccess2.ServerRegistry.Server01.GetDatatable(strSelect, Da_일별건수, Dt_일별건수) = False Then
         Else
             DBG_배달원_일별건수.DataSource = Dt_일별건수
-            DBG_배달원_통계.ClearSelection()
+            DBG_배달원_일별건수.ClearSelection()
         End If
 
 
