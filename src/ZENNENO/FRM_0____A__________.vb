@@ -82,7 +82,7 @@ Public Class FRM_0_통계_A_고용보험수납리스트
                 cmd_str += " GROUP BY 배달원명, 배달원코드 "
                 cmd_str += " ORDER BY 배달원명 "
 
-                If Not DataAccess2.ServerRegistry.Server01.GetDatatable(cmd_str, da_기사리스트, dt_기사리스트) Then Exit Sub
+                If Not DataAccess2.ServerRegistry.Server01.GetDatatable(cmd_str, da_기사리스트, dt_기사리스트) Then 대리점_변경됨 = "" : Exit Sub
 
                 Me.DBG_대리점명.DataSource = dt_기사리스트
                 ' Widths go by position: 0 is 배달원명 and 1 is S_고용보험. C_배달원 is read by name on
@@ -451,9 +451,9 @@ Public Class FRM_0_통계_A_고용보험수납리스트
         s_시작일자 = s_시작
         s_종료일자 = s_종료
 
-        ' Only rows 3 to 10 are refreshed; rows whose name starts with "--" are skipped, as in the
+        ' Only rows 3 to 10 that exist are refreshed; rows whose name starts with "--" are skipped, as in the
         ' click handler.
-        For i_행 As Integer = 3 To 10
+        For i_행 As Integer = 3 To Math.Min(10, Me.DBG_서버명.RowCount - 1)
             If Mid(Me.DBG_서버명.Rows(i_행).Cells(0).Value.ToString, 1, 2) = "--" Then
             Else
                 Dim i_대리점 As Integer = i_행
@@ -524,7 +524,7 @@ Public Class FRM_0_통계_A_고용보험수납리스트
         If Not DataAccess2.ServerRegistry.Server01.GetDatatable(cmd_str, da_배달원별_일별건수, dt_배달원별_일별건수) Then
         Else
             Me.DBG_배달원_일별건수.DataSource = dt_배달원별_일별건수
-            Me.DBG_배달원_통계.ClearSelection()
+            Me.DBG_배달원_일별건수.ClearSelection()
         End If
     End Sub
 
