@@ -110,7 +110,7 @@ Public Class FRM_0_설정_지사대리점등록
             Exit Sub
         End If
 
-        BranchNameLabel.Text = BranchGrid.CurrentRow.Cells("SFTS_CD").Value.ToString
+        BranchNameLabel.Text = BranchGrid.CurrentRow.Cells("MC").Value.ToString
         SDLJ = BranchGrid.CurrentRow.Cells("ID").Value.ToString
 
     End Sub
@@ -127,8 +127,8 @@ Public Class FRM_0_설정_지사대리점등록
             Exit Sub
         End If
 
-        DealerNameLabel.Text = DealerGrid.CurrentRow.Cells("SFTS_CD").Value.ToString
-        DALJMC = DealerGrid.CurrentRow.Cells("DALJMC").Value.ToString
+        DealerNameLabel.Text = DealerGrid.CurrentRow.Cells("DMC").Value.ToString
+        DALJMC = DealerGrid.CurrentRow.Cells("DMC").Value.ToString
 
 
     End Sub
@@ -138,6 +138,11 @@ Public Class FRM_0_설정_지사대리점등록
         Dim sSqlHead As String
         Dim nLogResult As Long
         Dim sLogMessage As String
+
+        If String.IsNullOrEmpty(SDLJ) OrElse String.IsNullOrEmpty(DALJMC) Then
+            MessageBox.Show("지사와 대리점을 선택하십시오.")
+            Exit Sub
+        End If
 
         ' Any answer but Yes cancels before the log entry or any statement runs.
         If MsgBox("초기화 하시겠습니까?", MsgBoxStyle.YesNo) = vbYes Then
