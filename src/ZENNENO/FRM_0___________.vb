@@ -338,6 +338,10 @@ Public Class FRM_0_설정_대리점권한설정
         Me.CHK_상점관리.Checked = False
         Me.CHK_암호연속사용.Checked = False
         Me.CHK_충전관리.Checked = False
+        Me.CHK_통계관리.Checked = False
+        Me.CHK_접수대기접속.Checked = False
+        Me.CHK_공유설정.Checked = False
+        Me.TXT_ID.Text = ""
         Me.TXT_PASS.Text = ""
         d_일련번호 = 0
     End Sub
@@ -363,6 +367,7 @@ Public Class FRM_0_설정_대리점권한설정
             dStrSql = dStrSql & " and  대리점코드 = '" & Replace(GlobalState.DatabaseName, "'", "''") & "'"
 
             On Error Resume Next
+            Err.Clear()
             ServerRegistry.Server01.GetReader(dCmd, dStrSql, dr대리점권한)
             If dr대리점권한.Read Then
                 strsql_t = CStr(dr대리점권한("사용자암호"))
@@ -370,7 +375,14 @@ Public Class FRM_0_설정_대리점권한설정
             Else
             End If
 
+            Dim dReadErr As Integer = Err.Number
+
             ServerRegistry.Server01.CloseReader(dCmd, dr대리점권한)
+
+            If dReadErr <> 0 Then
+                MsgBox("관리자 정보 조회중 에러가 발생", MsgBoxStyle.Critical)
+                Exit Sub
+            End If
 
             If strsql_t = Me.Txt_대리점관리암호.Text.Trim Then
                 Call 기본자료읽기()
@@ -413,7 +425,7 @@ Public Class FRM_0_설정_대리점권한설정
             Exit Sub
         End If
 
-        gn_chk1_StS = dbg사용자관리.Rows(e.RowIndex).Cells("상점관리권한5A").Value
+        gn_chk1_StS = dbg사용자관리.Rows(e.RowIndex).Cells("상점관리권한").Value
         gn_chk1_유지그리드 = gn_chk1_StS
         If gn_chk1_StS = 1 Then
             Me.CHK_상점관리.Checked = True
