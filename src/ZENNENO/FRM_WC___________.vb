@@ -136,13 +136,13 @@ Public Class FRM_WC_가상계좌_은행별할당
 
         Dim M_임시변수 As String = ServerRegistry.Server11.GetOneValue(GlobalState.SqlCmd)
 
-        ' A non-empty first value means a usable bank was found, and its accounts are read by bank
-        ' name. An empty value creates a counter row instead and reads by the bank code in
+        ' A non-empty first value means a usable account was found, and it is read by its account
+        ' number. An empty value creates a counter row instead and reads by the bank code in
         ' UpdateUrl.
         If M_임시변수 <> "" Then
             GlobalState.SqlCmd = "SELECT H.ACH_가상계좌번호 as R_카운트1, J.MAP_가능은행코드 as R_카운트2, J.MAP_가능은행명 as R_카운트3 FROM WC_가상계좌_사용정보 AS H "
             GlobalState.SqlCmd &= "inner join WC_가상계좌_할당기관별 as J ON(H.MAP_은행코드 = J.MAP_은행코드) "
-            GlobalState.SqlCmd &= " WHERE  J.MAP_가능은행명 = '" & SqlText(M_임시변수) & "' "
+            GlobalState.SqlCmd &= " WHERE  H.ACH_가상계좌번호 = '" & SqlText(M_임시변수) & "' "
             GlobalState.SqlCmd &= " ORDER BY ACH_할당번호"
 
             Try
@@ -153,10 +153,6 @@ Public Class FRM_WC_가상계좌_은행별할당
                     Defaults.LastUpdateTicks = CLng(Val("" & dataReader("R_카운트2")))
                     Defaults.ServerVersion = CStr(dataReader("R_카운트3"))
                     Defaults.ServerRegion = CStr(dataReader("R_카운트1"))
-
-                    ' After the loop, LastUpdateTicks holds Val(M_임시변수), not the R_카운트2 value read
-                    ' on the line above. Val gives 0 for text that does not start with a number.
-                    Defaults.LastUpdateTicks = CLng(Val(M_임시변수))
                 End While
                 ' The reader and connection are closed on both the normal and the exception path.
                 ' On an exception, [L0022] is logged and the method returns before the message is
@@ -196,6 +192,8 @@ Public Class FRM_WC_가상계좌_은행별할당
             GlobalState.SqlCmd &= "WHERE SKD.MAP_은행코드 = '" & SqlText(Defaults.UpdateUrl) & "' "
             GlobalState.SqlCmd &= "ORDER BY ACH_할당번호"
 
+            Defaults.LastUpdateTicks = 0
+
             Try
                 ServerRegistry.Server11.GetReader(mysql, GlobalState.SqlCmd, dataReader)
                 While dataReader.Read
@@ -211,7 +209,7 @@ Public Class FRM_WC_가상계좌_은행별할당
             End Try
 
             ' The counter rises only if the last row read carried a positive numeric bank code.
-            ' When no row is read, LastUpdateTicks keeps whatever value it held before this call.
+            ' When no row is read, LastUpdateTicks stays 0.
             If Defaults.LastUpdateTicks > 0 Then
                 GlobalState.SqlCmd = ""
                 GlobalState.SqlCmd = "update WC_가상계좌_할당개수 "
@@ -222,7 +220,7 @@ Public Class FRM_WC_가상계좌_은행별할당
                 ' than 2 or 3, no business-name filter is added.
                 Select Case Defaults.ServerPort
                     Case 2
-                        GlobalState.SqlCmd &= "and MAP_거래사업자상호 = '" & SqlText(Defaults.ProxyUser) & "' "
+                        GlobalState.SqlCmd &= "and MAP_거래사업자상호 = '" & SqlText(Defaults.ProxyPassword) & "' "
                         GlobalState.SqlCmd &= "and ACH_할당자명 = '' "
                         GlobalState.SqlCmd &= "and MAP_거래사업자번호 = '' "
                     Case 3
@@ -267,9 +265,11 @@ Public Class FRM_WC_가상계좌_은행별할당
         GlobalState.SqlCmd &= "and MAP_대리점명 = '" & SqlText(s_대리점명) & "' "
 
 
-        ' The return value is ignored, so a failed delete is not reported.
+        ' A failed delete is reported.
         If ServerRegistry.Server11.ExecuteSQL(GlobalState.SqlCmd) <> -1 Then
             Exit Sub
+        Else
+            MsgBox("WC가상계좌_연결테이블 할당취소에서 오류 발생!!", MsgBoxStyle.Critical)
         End If
 
     End Sub
@@ -281,7 +281,7 @@ Public Class FRM_WC_가상계좌_은행별할당
         Me.M_가상계좌_변수 = ""
         Me.M_사용자명 = S_사용자명
         Me.M_기사명 = S_기사명
-        Me.M_가상계좌_할당종류 = 0
+        Me.M_가상계좌_할당종류 = I_할당종류
     End Sub
 
     Private Sub Btn_신한_Click(sender As Object, e As EventArgs) Handles Btn_신한.Click
