@@ -146,13 +146,13 @@ Public Class FRM_관리자일별통계
         DealerGrid.Columns(8).DefaultCellStyle.Format = "#,##0"
 
         ssql1 = ""
-        D1 = CInt(Val(Mid(EndDateBox.Text, 9, 2)))
+        D1 = CInt(Val(Mid(EndDateBox.Text, 11, 2)))
 
-        D2 = CInt(Val(Mid(StartDateBox.Text, 9, 2)))
+        D2 = CInt(Val(Mid(StartDateBox.Text, 11, 2)))
 
         ' Year and month come only from the start box, so every day in the loop is read as part of
         ' that month. The end box supplies only its day number.
-        sDate = Mid(StartDateBox.Text, 1, 8)
+        sDate = Mid(StartDateBox.Text, 1, 10)
 
         ' Only the day numbers are compared. An equal pair stops here with a message before the
         ' grid is touched.
@@ -175,13 +175,13 @@ Public Class FRM_관리자일별통계
             ' before that pass's queries run.
             Select Case k
                 Case 1
-                    GlobalState.StatServerName = "[대리점통계]"
+                    GlobalState.StatServerName = "[감시상태]"
                     서버선택()
                 Case 2
-                    GlobalState.StatServerName = "[대리점통계]"
+                    GlobalState.StatServerName = "[웹감시상태]"
                     서버선택()
                 Case 3
-                    GlobalState.StatServerName = "[대리점통계]"
+                    GlobalState.StatServerName = "[대리점감시]"
                     서버선택()
             End Select
 
@@ -200,7 +200,7 @@ Public Class FRM_관리자일별통계
 
                 GlobalState.SqlText = "SELECT 접수건수 = COUNT(*) "
                 GlobalState.SqlText &= ",완료건수 = SUM(CASE WHEN A1가산포인트 >= 0 THEN 1 ELSE 0 END) "
-                GlobalState.SqlText &= ",총건수 = SUM(A3총금액) "
+                GlobalState.SqlText &= ",총건수 = COUNT(*), 총금액 = SUM(A3총금액) "
                 GlobalState.SqlText &= ",배정 = SUM(CASE WHEN A0접수상태 = '기사배정' THEN 1 ELSE 0 END) "
                 GlobalState.SqlText &= ",취소 = SUM(CASE WHEN A0접수상태 = '취소' THEN 1 ELSE 0 END) "
                 ' The card column is a fixed 0, so every card count built from it stays 0.
@@ -304,8 +304,8 @@ Public Class FRM_관리자일별통계
             End While
 
             GlobalState.TotalReceivedCount = (GlobalState.TotalReceivedCount + lTempD1)
-            GlobalState.TotalAssignedCount = (GlobalState.TotalAssignedCount + lTempD2)
-            GlobalState.TotalCompletedCount = (GlobalState.TotalCompletedCount + lTemp3)
+            GlobalState.TotalAssignedCount = (GlobalState.TotalAssignedCount + lTemp3)
+            GlobalState.TotalCompletedCount = (GlobalState.TotalCompletedCount + lTempD2)
             GlobalState.TotalCanceledCount = (GlobalState.TotalCanceledCount + lTemp4)
             GlobalState.TotalCardCount = (GlobalState.TotalCardCount + lTempNow)
             ' When the name matches none of the three cases, ism stays 0 and no per-server label
@@ -314,8 +314,8 @@ Public Class FRM_관리자일별통계
                 Case "[감시상태]"
                     ism = 1
                     mlDay(ism) = (mlDay(ism) + lTempD1)
-                    mldayE(ism) = (mldayE(ism) + lTempD2)
-                    mbStatus(ism) = (mbStatus(ism) + lTemp3)
+                    mldayE(ism) = (mldayE(ism) + lTemp3)
+                    mbStatus(ism) = (mbStatus(ism) + lTempD2)
                     mbRxStatus(ism) = (mbRxStatus(ism) + lTemp4)
                     mlNowDay(ism) = (mlNowDay(ism) + lTempNow)
                     ReceivedCount1.Text = Format(mlDay(ism), "#,##0;-#,##0; ")
@@ -327,8 +327,8 @@ Public Class FRM_관리자일별통계
                 Case "[웹감시상태]"
                     ism = 2
                     mlDay(ism) = (mlDay(ism) + lTempD1)
-                    mldayE(ism) = (mldayE(ism) + lTempD2)
-                    mbStatus(ism) = (mbStatus(ism) + lTemp3)
+                    mldayE(ism) = (mldayE(ism) + lTemp3)
+                    mbStatus(ism) = (mbStatus(ism) + lTempD2)
                     mbRxStatus(ism) = (mbRxStatus(ism) + lTemp4)
                     mlNowDay(ism) = (mlNowDay(ism) + lTempNow)
                     ReceivedCount2.Text = Format(mlDay(ism), "#,##0;-#,##0; ")
@@ -340,8 +340,8 @@ Public Class FRM_관리자일별통계
                 Case "[대리점감시]"
                     ism = 3
                     mlDay(ism) = (mlDay(ism) + lTempD1)
-                    mldayE(ism) = (mldayE(ism) + lTempD2)
-                    mbStatus(ism) = (mbStatus(ism) + lTemp3)
+                    mldayE(ism) = (mldayE(ism) + lTemp3)
+                    mbStatus(ism) = (mbStatus(ism) + lTempD2)
                     mbRxStatus(ism) = (mbRxStatus(ism) + lTemp4)
                     mlNowDay(ism) = (mlNowDay(ism) + lTempNow)
                     ReceivedCount3.Text = Format(mlDay(ism), "#,##0;-#,##0; ")
@@ -454,16 +454,19 @@ Public Class FRM_관리자일별통계
 
         Dim ssql As String = ""
 
-        ssql = "[exec 상점잔액읽기]"
+        ssql = "[상점잔액읽기]"
         ssql = ssql & "'" & GlobalState.SlipDate & "','" & GlobalState.DatabaseName & "',0"
 
         ssql = ssql & ",0"
         ml상점잔액 = 0
-        DataAccess2.ServerRegistry.Database.GetReader(dbc, ssql, mdr)
-        If mdr.Read() = True Then
-            ml상점잔액 = CLng(mdr("총금액"))
-        End If
-        DataAccess2.ServerRegistry.Database.CloseReader(dbc, mdr)
+        Try
+            DataAccess2.ServerRegistry.Database.GetReader(dbc, ssql, mdr)
+            If mdr.Read() = True Then
+                ml상점잔액 = CLng(mdr("총금액"))
+            End If
+        Finally
+            DataAccess2.ServerRegistry.Database.CloseReader(dbc, mdr)
+        End Try
     End Sub
 
 
