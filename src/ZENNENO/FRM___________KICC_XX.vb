@@ -83,11 +83,11 @@ Public Class FRM_가상계좌_은행별할당KICC_XX
                         Case "농협", "NH"
                             If I_총개수 > 0 Then
                                 I_은행할당가능 = 1
-                                Me.ShinhanButton.Enabled = True
-                                Me.ShinhanButton.BackColor = Color.FromArgb(192, 255, 192)
+                                Me.NonghyupButton.Enabled = True
+                                Me.NonghyupButton.BackColor = Color.FromArgb(192, 255, 192)
                             Else
-                                Me.ShinhanButton.Enabled = False
-                                Me.ShinhanButton.BackColor = Color.FromArgb(255, 192, 192)
+                                Me.NonghyupButton.Enabled = False
+                                Me.NonghyupButton.BackColor = Color.FromArgb(255, 192, 192)
                             End If
 
                             S_은행할당가능부문 = "농협="
@@ -95,11 +95,11 @@ Public Class FRM_가상계좌_은행별할당KICC_XX
                         Case "국민", "KB"
                             If I_총개수 > 0 Then
                                 I_은행할당가능 = 1
-                                Me.WoriButton.Enabled = True
-                                Me.WoriButton.BackColor = Color.FromArgb(192, 255, 192)
+                                Me.KookminButton.Enabled = True
+                                Me.KookminButton.BackColor = Color.FromArgb(192, 255, 192)
                             Else
-                                Me.WoriButton.Enabled = False
-                                Me.WoriButton.BackColor = Color.FromArgb(255, 192, 192)
+                                Me.KookminButton.Enabled = False
+                                Me.KookminButton.BackColor = Color.FromArgb(255, 192, 192)
                             End If
 
                             S_은행할당가능부문 = "국민="
@@ -131,11 +131,11 @@ Public Class FRM_가상계좌_은행별할당KICC_XX
                         Case "신한", "SH"
                             If I_총개수 > 0 Then
                                 I_은행할당가능 = 1
-                                Me.WoriButton.Enabled = True
-                                Me.WoriButton.BackColor = Color.FromArgb(192, 255, 192)
+                                Me.ShinhanButton.Enabled = True
+                                Me.ShinhanButton.BackColor = Color.FromArgb(192, 255, 192)
                             Else
-                                Me.WoriButton.Enabled = False
-                                Me.WoriButton.BackColor = Color.FromArgb(255, 192, 192)
+                                Me.ShinhanButton.Enabled = False
+                                Me.ShinhanButton.BackColor = Color.FromArgb(255, 192, 192)
                             End If
 
                             S_은행할당가능부문 = "신한="
@@ -162,7 +162,7 @@ Public Class FRM_가상계좌_은행별할당KICC_XX
     End Sub
     ''' <summary>
     ''' Only stores context for later calls. The bank name is cleared, and the allocation kind is
-    ''' always reset to 0 whatever I_할당종류 holds.
+    ''' kept as passed in I_할당종류.
     ''' </summary>
     Public Sub 가상계좌_start(ByVal S_대리점명 As String, ByVal S_상점명 As String, ByVal S_기사명 As String, ByVal S_사용자명 As String, ByVal I_할당종류 As Integer)
 
@@ -171,7 +171,7 @@ Public Class FRM_가상계좌_은행별할당KICC_XX
         gs_해당은행명 = ""
         gs_가상계좌사용자ID = S_사용자명
         gs_기사명 = S_기사명
-        gi_은행할당종류 = 0
+        gi_은행할당종류 = I_할당종류
 
     End Sub
     ''' <summary>
@@ -218,19 +218,21 @@ Public Class FRM_가상계좌_은행별할당KICC_XX
 
                 Else
                     MsgBox("해당 대리점의 할당가능한 가상계좌번호가 없습니다", MsgBoxStyle.Critical)
+                    Exit Sub
                 End If
 
                 Dim pReader As SqlClient.SqlDataReader = Nothing
                 Dim pCONN As New SqlClient.SqlConnection
 
                 SQL_NUM = " Select Top 1 * From CALRANIX.dbo.V_가상계좌번호_기사할당하기_KICC"
-                SQL_NUM = SQL_NUM & " Where 은행명 = '" & Replace(Defaults.UpdateUrl, "'", "''") & "'"
+                SQL_NUM = SQL_NUM & " Where 은행명 = '" & Replace(S_선택은행, "'", "''") & "'"
 
                 Try
                     DatabaseGateway.GetReader(pCONN, SQL_NUM, pReader)
 
-                    ' TOP 1 means this runs at most once. If no row comes back, the three Defaults
-                    ' values keep whatever they held before.
+                    ' TOP 1 means this runs at most once. If no row comes back, the count stays 0
+                    ' and the update below is skipped.
+                    Defaults.LastUpdateTicks = 0
                     While pReader.Read()
 
                         ' Prefixing "" turns a DBNull into "", and Val("") is 0, so a missing
@@ -246,6 +248,7 @@ Public Class FRM_가상계좌_은행별할당KICC_XX
                 Catch ex As Exception
                     Call Database.CloseReader(pCONN, pReader)
                     RecordLoader.InsertLogEntry("", "", DatabaseName, "", 0, "")
+                    MessageBox.Show("가상계좌번호 읽어오는 중 오류: " & ex.Message)
                     Exit Sub
                 End Try
 
@@ -310,9 +313,11 @@ Public Class FRM_가상계좌_은행별할당KICC_XX
 
         SQL_NUM = SQL_NUM & " and 대리점명='" & Replace(s_대리점명, "'", "''") & "' "
 
-        ' The method ends the same way on success or failure, and no message is shown.
+        ' A failed update is reported.
         If DatabaseGateway.ExecuteSQL(SQL_NUM) <> -1 Then
             Exit Sub
+        Else
+            MsgBox("가상계좌 할당취소 중 오류 발생!!", MsgBoxStyle.Critical)
         End If
 
     End Sub
