@@ -17,6 +17,9 @@ Public Class FRM_대리점권한설정_사용자입력
         서비스사용여부 = 0
         통계사용여부 = 0
         관리자사용여부 = 0
+        상세하부권한사용 = 0
+        기장착권한사용 = 0
+        보험권한사용 = 0
         정보사용자PASS = ""
         정보사용자명 = ""
 
@@ -27,7 +30,7 @@ Public Class FRM_대리점권한설정_사용자입력
 
         strSQL = "SELECT * FROM [대리점관리] "
         strSQL = strSQL & "WHERE 거래처코드='" & Replace(DatabaseName, "'", "''") & "' AND 정보사용자ID='" & Replace(S_사용자명, "'", "''") & "' " & "and  정보사용자PASS='" & Replace(S_사용자PASS, "'", "''") & "'"
-        On Error Resume Next
+        Try
         DataAccess2.ServerRegistry.Database.GetReader(dbConn, strSQL, reader)
         If reader.Read Then
 
@@ -42,6 +45,19 @@ Public Class FRM_대리점권한설정_사용자입력
             정보사용자명 = S_사용자명
 
         End If
+        Catch ex As Exception
+            로그인사용여부 = 0
+            대리점_사용여부 = 0
+            서비스사용여부 = 0
+            통계사용여부 = 0
+            관리자사용여부 = 0
+            상세하부권한사용 = 0
+            기장착권한사용 = 0
+            보험권한사용 = 0
+            정보사용자PASS = ""
+            정보사용자명 = ""
+            MsgBox("사용자 권한을 읽어오지 못했습니다. " & ex.Message, MsgBoxStyle.Critical)
+        End Try
         DataAccess2.ServerRegistry.Database.CloseReader(dbConn, reader)
 
 
