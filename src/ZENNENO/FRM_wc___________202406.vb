@@ -64,10 +64,10 @@ Public Class FRM_wc_가상계좌_은행별할당202406
         GlobalState.ComSqlA = ""
         GlobalState.ComSqlA = " Update 계좌이체_가상계좌서비스 "
         GlobalState.ComSqlA = GlobalState.ComSqlA & " Set 사용여부='대기' "
-        GlobalState.ComSqlA = GlobalState.ComSqlA & " Where 계좌번호='' "
+        GlobalState.ComSqlA = GlobalState.ComSqlA & " Where 계좌번호='" & SqlText(S_계좌번호) & "' "
 
-        ' For any other user kind, only the dealer name filters the update, so every matching row
-        ' of that dealer is set back to '대기'.
+        ' For any other user kind, only the account number and dealer name filter the update, so
+        ' every matching row of that account and dealer is set back to '대기'.
         If s_가상계좌사용자종류 = "상점" Then
             GlobalState.ComSqlA = GlobalState.ComSqlA & " And 상점명='" & SqlText(s_상점명) & "' "
         ElseIf s_가상계좌사용자종류 = "기사" Then
@@ -77,7 +77,7 @@ Public Class FRM_wc_가상계좌_은행별할당202406
         GlobalState.ComSqlA = GlobalState.ComSqlA & " And 대리점명='" & SqlText(s_대리점명) & "' "
 
         If ServerRegistry.Server11.ExecuteSQL(GlobalState.ComSqlA) = -1 Then
-
+            MsgBox("계좌이체_가상계좌서비스 할당취소에서 오류 발생!!", MsgBoxStyle.Critical)
         Else
 
         End If
@@ -128,6 +128,7 @@ Public Class FRM_wc_가상계좌_은행별할당202406
         GlobalState.ComSqlA = GlobalState.ComSqlA & " FROM 계좌이체_가상계좌서비스"
         GlobalState.ComSqlA = GlobalState.ComSqlA & " Where 계좌번호='" & SqlText(Defaults.UpdateUrl) & "'"
 
+        Defaults.LastUpdateTicks = 0
         Try
             Call ServerRegistry.Server11.GetReader(sqlConn, GlobalState.ComSqlA, sqlReader)
             ' If several rows match, the values from the last row read are kept; prefixing "0"
