@@ -61,7 +61,7 @@ Partial Public Class frm_0_0_상점관리A
 
         S_약칭 = GetShortNameBox().Text
         If GetFooterLabel2().BackColor = Color.FromArgb(&HC0, &HFF, &HC0) Then
-            S_UPDATE항목_내역 = S_UPDATE항목_내역 & S_구분자 & "약칭" & "=" & chr34 & S_약칭 & chr34
+            S_UPDATE항목_내역 = S_UPDATE항목_내역 & S_구분자 & "약칭" & "=" & chr34 & S_약칭.Replace("""", """""") & chr34
             S_구분자 = ", "
             S_UPDATE항목_누적 = S_UPDATE항목_누적 & "" & ", " & "약칭" & "=" & "" & S_약칭 & ""
         End If
@@ -133,7 +133,7 @@ Partial Public Class frm_0_0_상점관리A
         If GetTypeBox().Text = GlobalState.FreeFreightApplied Then
             S_무료운임변경 = 1
             S_무료운임_항목 = GetBarcodeBox3().Text
-            S_무료운임 = CInt(GetQuantityInput2().TextNoComma)
+            If Not Integer.TryParse(GetQuantityInput2().TextNoComma, S_무료운임) Then S_무료운임 = 0
             If S_무료운임 < 0 Then S_무료운임 = 0
         Else
             S_무료운임변경 = 0
@@ -142,7 +142,7 @@ Partial Public Class frm_0_0_상점관리A
         End If
         If GetTaxLabel2().BackColor = Color.FromArgb(&HC0, &HFF, &HC0) Then
             S_UPDATE항목_내역 = S_UPDATE항목_내역 & S_구분자 & "" & GlobalState.FreeFreightChangeField & "=" & chr34 & S_무료운임변경 & chr34
-            S_UPDATE항목_내역 = S_UPDATE항목_내역 & chrComma & GlobalState.FreeFreightItemField & "=" & "" & S_무료운임_항목 & ""
+            S_UPDATE항목_내역 = S_UPDATE항목_내역 & chrComma & GlobalState.FreeFreightItemField & "=" & chr34 & S_무료운임_항목.Replace("""", """""") & chr34
             S_UPDATE항목_내역 = S_UPDATE항목_내역 & chrComma & GlobalState.FreeFreightField & "=" & "" & S_무료운임 & ""
             S_구분자 = ", "
             S_UPDATE항목_누적 = S_UPDATE항목_누적 & ", " & GlobalState.FreeFreightChangeField & "=" & "" & S_무료운임변경 & S_무료운임_항목 & S_무료운임
@@ -282,7 +282,7 @@ Partial Public Class frm_0_0_상점관리A
         If InfoLabel23.BackColor = Color.FromArgb(&HC0, &HFF, &HC0) Then
             S_UPDATE항목_내역 = S_UPDATE항목_내역 & S_구분자 & "" & m_S_식단가d1조사 & "=" & "" & R_식단가d1조사_비율값 & ""
             S_구분자 = ", "
-            S_UPDATE항목_누적 = S_UPDATE항목_누적 & ", " & m_S_식단가d1조사 & "=" & "" & 스마트_부가세포함 & ""
+            S_UPDATE항목_누적 = S_UPDATE항목_누적 & ", " & m_S_식단가d1조사 & "=" & "" & R_식단가d1조사_비율값 & ""
         End If
 
         If Not S_구분자 = "" Then
