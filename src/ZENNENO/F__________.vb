@@ -27,9 +27,9 @@ Partial Public Class Frm_F_추가지출_옵션설정
         For i = 0 To 17
             If i <> 4 Then
                 If i = 3 Or i = 6 Or i = 7 Then
-                    GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(853806) & Trim(_itemNotes(i)) & StringTable.StringTable.GetResourceString(853818)
+                    GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(853806) & Replace(Trim(_itemNotes(i)), "'", "''") & StringTable.StringTable.GetResourceString(853818)
                 Else
-                    GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(853828) & Trim(_itemNotes(i)) & StringTable.StringTable.GetResourceString(853836)
+                    GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(853828) & Replace(Trim(_itemNotes(i)), "'", "''") & StringTable.StringTable.GetResourceString(853836)
                 End If
             End If
         Next
@@ -55,7 +55,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
         GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(854102)
         For i = 0 To 17
             If i <> 4 Then
-                GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(854198) & Trim(_cellValues(i)) & StringTable.StringTable.GetResourceString(854206)
+                GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(854198) & Replace(Trim(_cellValues(i)), "'", "''") & StringTable.StringTable.GetResourceString(854206)
             End If
         Next
         GlobalState.SqlText = GlobalState.SqlText & "insert_minute)"
@@ -87,9 +87,9 @@ Partial Public Class Frm_F_추가지출_옵션설정
             If i <> 4 Then
                 If _cellValues(i) <> _itemNotes(i) Then
                     If aCount > 0 Then
-                        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(854460) & _columnNames(i) & StringTable.StringTable.GetResourceString(854470) & Trim(_cellValues(i)) & StringTable.StringTable.GetResourceString(854480)
+                        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(854460) & _columnNames(i) & StringTable.StringTable.GetResourceString(854470) & Replace(Trim(_cellValues(i)), "'", "''") & StringTable.StringTable.GetResourceString(854480)
                     Else
-                        GlobalState.SqlText = GlobalState.SqlText & _columnNames(i) & StringTable.StringTable.GetResourceString(854488) & Trim(_cellValues(i)) & StringTable.StringTable.GetResourceString(854498)
+                        GlobalState.SqlText = GlobalState.SqlText & _columnNames(i) & StringTable.StringTable.GetResourceString(854488) & Replace(Trim(_cellValues(i)), "'", "''") & StringTable.StringTable.GetResourceString(854498)
                     End If
                     aCount = aCount + 1
                 End If
