@@ -49,11 +49,13 @@ Partial Public Class frm_0_0_기사관리_2025_01
         s_차감금액합산내용 = I_기사콜당차감금액합산보기
         GlobalState.s_query = GlobalState.s_query & " WHERE 기사님번호 = " & _driverCode & StringTable.StringTable.GetResourceString(362942)
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.s_query) = -1 Then
+            Exit Sub
         Else
         End If
+        If Err.Number <> 0 Then Exit Sub
         Call App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(362952), s_차감금액합산내용, StringTable.StringTable.GetResourceString(362980), _driverCode, 0, StringTable.StringTable.GetResourceString(363010))
 
-        GlobalState.s_query = GlobalState.s_query & StringTable.StringTable.GetResourceString(363032) & _driverCode & StringTable.StringTable.GetResourceString(363120)
+        GlobalState.s_query = StringTable.StringTable.GetResourceString(363032) & _driverCode & StringTable.StringTable.GetResourceString(363120)
         SQL_문 = ServerRegistry.Server01.GetOneValue(GlobalState.s_query)
         N_cnt = 0
         Do
