@@ -115,6 +115,7 @@ Partial Public Class frm_0_0대리점관리자용
             GetPhotoPictureBox().Enabled = True
             GetBannerPictureBox().Enabled = True
             GetLogoPictureBox().Enabled = True
+            GetDeleteButton2().Enabled = True
             GetSaveButton7().Enabled = True
             GetSearchPictureBox2().BringToFront()
         End If
