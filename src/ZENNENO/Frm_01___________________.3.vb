@@ -48,6 +48,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
             GlobalState.QueryText = GlobalState.QueryText & StringTable.StringTable.GetResourceString(29914)
         End If
         If ServerRegistry.Database.ExecuteSQL(GlobalState.QueryText) = -1 Then
+            Exit Sub
         Else
         End If
         reader = Nothing
@@ -75,6 +76,10 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         GlobalState.QueryText = StringTable.StringTable.GetResourceString(29986)
         GlobalState.QueryText = GlobalState.QueryText & StringTable.StringTable.GetResourceString(30038) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(30070)
         ServerRegistry.Database.GetReader(conn, GlobalState.QueryText, reader)
+        If reader Is Nothing Then
+            ServerRegistry.Database.CloseReader(conn, reader)
+            Exit Sub
+        End If
 
         While reader.Read()
             Dim strTemp As String = Trim(Str("" & reader(StringTable.StringTable.GetResourceString(30078))))
@@ -126,8 +131,12 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         If GlobalState.DatabaseName = "" Then
             Exit Sub
         End If
-        Dim asFROM As DateTime = PhoneMaskBox.Text
-        Dim asTo As DateTime = AccountMaskBox.Text
+        Dim asFROM As DateTime
+        Dim asTo As DateTime
+        If Not DateTime.TryParse(PhoneMaskBox.Text, asFROM) OrElse Not DateTime.TryParse(AccountMaskBox.Text, asTo) Then
+            MsgBox("조회 날짜를 확인하세요.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         Dim asRangeDay As Integer = DateDiff(DateInterval.Day, asFROM, asTo)
         If asRangeDay > 31 Then
             MsgBox(StringTable.StringTable.GetResourceString(30474), MsgBoxStyle.Critical)
