@@ -278,8 +278,8 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         ' Empty text leaves the filter empty, and an empty filter shows every row.
         If GetSearchTextBox().Text.Trim = "" Then
         Else
-            ' A trailing % makes this a starts-with match: "ab" gives S_상점명칭 like 'ab%'.
-            Str_Filter = "S_상점명칭 like '" & SqlQuote(GetSearchTextBox().Text.Trim) & "%'"
+            ' A trailing % makes this a starts-with match: "ab" gives S_대리점명 like 'ab%'.
+            Str_Filter = "S_대리점명 like '" & SqlQuote(GetSearchTextBox().Text.Trim) & "%'"
         End If
         _agencyStoreBindingSource.Filter = Str_Filter
         GetShopGrid().DataSource = _agencyStoreBindingSource
@@ -324,7 +324,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
             Exit Sub
         End If
 
-        _agencyStoreBindingSource.DataSource = _agencyTable2
+        _agencyStoreBindingSource.DataSource = _storeAgencyTable
         _agencyBindingSource.DataSource = _driverAgencyTable
 
         _sendAgencyBindingSource.DataSource = _storeAgencyTable
