@@ -218,10 +218,14 @@ Public Class Frm_02_대리점_통계_계산서
         Dim time2 As DateTime
 
 
-        ' The masked text is converted to Date implicitly. An incomplete or invalid date raises an
-        ' InvalidCastException, and nothing in this method catches it.
-        time1 = StartDateBox.Text
-        time2 = EndDateBox.Text
+        ' The masked text is parsed as a Date. An incomplete or invalid date ends the method after
+        ' the cursor and the progress panel are restored.
+        If Not Date.TryParse(StartDateBox.Text, time1) OrElse Not Date.TryParse(EndDateBox.Text, time2) Then
+            Me.Cursor = Windows.Forms.Cursors.Default
+            WarningPanel.Visible = False
+            MsgBox("날짜를 확인하세요.")
+            Exit Sub
+        End If
 
 
         Dim Ss시작일자 As String
@@ -266,7 +270,7 @@ Public Class Frm_02_대리점_통계_계산서
         strQuery += " from  view_대리점  AS t1 "
         strQuery += " LEFT JOIN("
         strQuery += " "
-        strQuery += " SELECT t1.기본대리점명,t1.대리점_아이디 as '대리점ID', "
+        strQuery += " SELECT t1.기본대리점명 as '그룹대리점명',t1.대리점_아이디 as '대리점ID', "
         strQuery += "        sum(CASE t5.분류 WHEN '출동' THEN t4.금액 ELSE 0 END) AS '총출동',								sum(CASE   WHEN t4.분류1 = '출장비' THEN t4.금액 ELSE 0 END) AS '출장비', "
         strQuery += "        sum(CASE   WHEN t4.분류1 IN ('출장비', '조정비') THEN t4.금액 ELSE 0 END) AS '출장비조정비',	sum(CASE   WHEN t4.분류1 = '조정비' THEN t4.금액 ELSE 0 END) AS '조정비', "
         strQuery += " sum(t4.보험금) AS '보험금',        sum(CASE   WHEN t4.분류1 = '수신료' THEN t4.금액 ELSE 0 END) AS '수신료', "
@@ -291,7 +295,7 @@ Public Class Frm_02_대리점_통계_계산서
         ' expressions. Any change to a deposit rule must be made both here and in the column it
         ' matches, in both halves of the UNION.
         strQuery += "  sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%계좌입금%' THEN t4.금액 ELSE 0 END)  +sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%카트입금%' THEN t4.금액 ELSE 0 END) "
-        strQuery += "        +sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%이동통신사입금%' THEN t4.금액 ELSE 0 END) "
+        strQuery += "        +sum(CASE   WHEN t5.분류 = '입금' AND t4.비고 LIKE '%이동통신사입금%' THEN t4.금액 ELSE 0 END) "
         strQuery += "        +sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%현금입금%' THEN t4.금액 ELSE 0 END) AS '총입금', "
 
         strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%보증%' THEN t4.금액 ELSE 0 END) AS '출금보증', "
@@ -315,11 +319,11 @@ Public Class Frm_02_대리점_통계_계산서
         strQuery += " and t4.분류1 IN ( '입금')"
         strQuery += "THEN t4.금액 ELSE 0 END) AS '출금지사입금',"
 
-        strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%전자결제%' THEN t4.금액 ELSE 0 END) AS '출금전자결제', "
+        strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%전자결제%' THEN t4.금액 ELSE 0 END) AS '출금전자결제2', "
         strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%증권금융결제원%' THEN t4.금액 ELSE 0 END) AS '출금증권금융결제원', "
         strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%지사이월%' THEN t4.금액 ELSE 0 END) AS '출금지사이월', "
 
-        strQuery += " SUM(CASE WHEN t5.분류 = '출금' AND t4.분류1 = '입금' THEN t4.금액 ELSE 0 END) AS '출금지사입금' "
+        strQuery += " SUM(CASE WHEN t5.분류 = '출금' AND t4.분류1 = '입금' THEN t4.금액 ELSE 0 END) AS '출금지사입금2' "
 
         strQuery += "  from  view_대리점  AS t1 "
         strQuery += "LEFT JOIN( SELECT t2.기본, t3.대리점_아이디,t2.* "
@@ -339,7 +343,7 @@ Public Class Frm_02_대리점_통계_계산서
         strQuery += "  "
 
         strQuery += " GROUP BY t1.기본대리점명"
-        strQuery += "  ) as t2 on t2.기본대리점명 = t1.기본대리점명"
+        strQuery += "  ) as t2 on t2.그룹대리점명 = t1.기본대리점명"
 
 
         strQuery += " where 1=1 "
@@ -367,7 +371,7 @@ Public Class Frm_02_대리점_통계_계산서
         strQuery += "FROM view_입출금내역_기본 as item "
         strQuery += "inner join view_접수내역_기본2 as t3 on  t3.이동번호 = item.이동번호 "
         strQuery += "WHERE t3.담당대리점아이디 = t1.대리점_아이디  and 입력일시>= '" & Ss시작일자 & "'  and 입력일시<=  '" & Ss종료일자 & "'  AND 접수방법 != 6 AND t3.기본대리점명 = '더베스트' LIMIT 1) AS '출동총합' FROM  view_대리점  AS t1 LEFT JOIN( "
-        strQuery += "SELECT '소계' AS '기본대리점명', 0 as '대리점ID', "
+        strQuery += "SELECT '소계' AS '그룹대리점명', 0 as '대리점ID', "
         strQuery += "   sum(CASE t5.분류 WHEN '출동' THEN t4.금액 ELSE 0 END) AS '총출동',								sum(CASE   WHEN t4.분류1 = '출장비' THEN t4.금액 ELSE 0 END) AS '출장비', "
         strQuery += "        sum(CASE   WHEN t4.분류1 IN ('출장비', '조정비') THEN t4.금액 ELSE 0 END) AS '출장비조정비', "
         strQuery += "        sum(CASE   WHEN t4.분류1 = '조정비' THEN t4.금액 ELSE 0 END) AS '조정비',  sum(t4.보험금) AS '보험금',   "
@@ -385,7 +389,7 @@ Public Class Frm_02_대리점_통계_계산서
 
         strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%계좌입금%' THEN t4.금액 ELSE 0 END) AS '계좌입금', "
 
-        strQuery += "sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%계좌입금%' THEN t4.금액 ELSE 0 END)  +sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%카트입금%' THEN t4.금액 ELSE 0 END) +sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%이동통신사입금%' THEN t4.금액 ELSE 0 END) +sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%현금입금%' THEN t4.금액 ELSE 0 END) AS '총입금', "
+        strQuery += "sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%계좌입금%' THEN t4.금액 ELSE 0 END)  +sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%카트입금%' THEN t4.금액 ELSE 0 END) +sum(CASE   WHEN t5.분류 = '입금' AND t4.비고 LIKE '%이동통신사입금%' THEN t4.금액 ELSE 0 END) +sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%현금입금%' THEN t4.금액 ELSE 0 END) AS '총입금', "
 
         strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%보증%' THEN t4.금액 ELSE 0 END) AS '출금보증', "
 
@@ -409,10 +413,10 @@ Public Class Frm_02_대리점_통계_계산서
 
 
 
-        strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%전자결제%' THEN t4.금액 ELSE 0 END) AS '출금전자결제', "
+        strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%전자결제%' THEN t4.금액 ELSE 0 END) AS '출금전자결제2', "
         strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%증권금융결제원%' THEN t4.금액 ELSE 0 END) AS '출금증권금융결제원', "
         strQuery += "        sum(CASE   WHEN t5.분류 = '출금' AND t4.비고 LIKE '%지사이월%' THEN t4.금액 ELSE 0 END) AS '출금지사이월'"
-        strQuery += " , SUM(CASE WHEN t5.분류 = '출금' AND t4.분류1 = '입금' THEN t4.금액 ELSE 0 END) AS '출금지사입금'"
+        strQuery += " , SUM(CASE WHEN t5.분류 = '출금' AND t4.분류1 = '입금' THEN t4.금액 ELSE 0 END) AS '출금지사입금2'"
 
         strQuery += " from  view_대리점  AS t1 "
         strQuery += "LEFT JOIN( "
@@ -426,7 +430,7 @@ Public Class Frm_02_대리점_통계_계산서
         strQuery += "and 입력일시 >= '" & Ss시작일자 & "' and 입력일시 <=  '" & Ss종료일자 & "'  "
         strQuery += "and 정산.접수방법!= 6 "
         strQuery += ") AS t4 ON t4.대리점_아이디 = t1.대리점_아이디 "
-        strQuery += "inner join view_분류_통계용 as t5 on t5.분류코드 = t4.분류코드AND t5.ID=t4.대리점_아이디_23  AND ('대리점'=t4.소속)  "
+        strQuery += "inner join view_분류_통계용 as t5 on t5.분류코드 = t4.분류코드 AND t5.ID=t4.대리점_아이디_23  AND ('대리점'=t4.소속)  "
 
 
         strQuery += "  where 1=1 "
@@ -434,7 +438,7 @@ Public Class Frm_02_대리점_통계_계산서
         strQuery += "  "
 
         strQuery += " GROUP BY t1.기본대리점명"
-        strQuery += "  ) as t2 on t2.기본대리점명 = t1.기본대리점명"
+        strQuery += "  ) as t2 on t2.그룹대리점명 = t1.기본대리점명"
 
         strQuery += " where 1=1 "
 
@@ -498,24 +502,24 @@ Public Class Frm_02_대리점_통계_계산서
         If i > 0 Then
             ' The first key is seeded from row 0 so that the first row never closes an empty
             ' group. The i > 0 guard keeps row 0 from being read on an empty result.
-            If DealerStatsGrid5.Rows(0).Cells(0).Value Is Nothing Then
+            If DealerStatsGrid5.Rows(0).Cells(1).Value Is Nothing Then
                 아이디 = ""
             Else
-                아이디 = DealerStatsGrid5.Rows(0).Cells(0).Value.ToString
+                아이디 = DealerStatsGrid5.Rows(0).Cells(1).Value.ToString
             End If
         End If
 
-        ' Rows are grouped by consecutive equal values in the first result column, so the row
+        ' Rows are grouped by consecutive equal values in the dealer-name result column, so the row
         ' order returned by the query decides the groups. When the value changes, a yellow
         ' subtotal row for the previous group is written at j+숫자. Then 숫자 grows by 2 and two rows
         ' are appended, which leaves one empty row before the next group. Example with keys A, A,
         ' B: rows 0–1 hold A, row 2 holds the A subtotal, row 3 stays empty, row 4 holds B, and
         ' after the loop row 5 gets the B subtotal.
         For j As Integer = 0 To i - 1
-            If DealerStatsGrid5.Rows(j).Cells(0).Value Is Nothing Then
+            If DealerStatsGrid5.Rows(j).Cells(1).Value Is Nothing Then
                 st_아이디 = ""
             Else
-                st_아이디 = DealerStatsGrid5.Rows(j).Cells(0).Value.ToString
+                st_아이디 = DealerStatsGrid5.Rows(j).Cells(1).Value.ToString
             End If
 
             If 아이디 <> st_아이디 Then
@@ -540,7 +544,7 @@ Public Class Frm_02_대리점_통계_계산서
             ' 12, -12.7 becomes -12). The other columns are copied as text. Cell positions follow
             ' the order of the SELECT list, so reordering the query shifts every column here.
             For k As Integer = 0 To 20
-                If DealerStatsGrid5.Rows(j).Cells(k).Value Is Nothing Then
+                If DealerStatsGrid5.Rows(j).Cells(k).Value Is Nothing OrElse IsDBNull(DealerStatsGrid5.Rows(j).Cells(k).Value) Then
                     Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(k).Value = ""
                 ElseIf k > 1 And k < 14 Then
                     Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(k).Value = Fix(DealerStatsGrid5.Rows(j).Cells(k).Value.ToString)
@@ -549,11 +553,11 @@ Public Class Frm_02_대리점_통계_계산서
                 End If
             Next
 
-            대리점합계 = 대리점합계 + Fix(DealerStatsGrid5.Rows(j).Cells(13).Value.ToString)
+            대리점합계 = 대리점합계 + _셀숫자(DealerStatsGrid5.Rows(j).Cells(13).Value)
             ' Hidden column 12 is rebuilt after the copy loop as source column 11 plus source
             ' column 13, replacing the value copied there. For example, 1,000 and 250 give 1,250.
-            ' Both source cells must hold numeric text or Fix raises an error.
-            Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(12).Value = Fix(DealerStatsGrid5.Rows(j).Cells(11).Value.ToString) + Fix(DealerStatsGrid5.Rows(j).Cells(13).Value.ToString)
+            ' Empty source cells count as 0; other values must hold numeric text or the conversion raises an error.
+            Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(12).Value = _셀숫자(DealerStatsGrid5.Rows(j).Cells(11).Value) + _셀숫자(DealerStatsGrid5.Rows(j).Cells(13).Value)
             Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(21).Value = ""
         Next
 
@@ -564,8 +568,8 @@ Public Class Frm_02_대리점_통계_계산서
         Me.DealerStatisticsGrid.RowCount = Me.DealerStatisticsGrid.RowCount + 1
         Me.DealerStatisticsGrid.Rows(dataRowht).Cells(0).Value = 아이디
         Me.DealerStatisticsGrid.Rows(dataRowht).Cells(1).Value = ""
-        ' The closing subtotal row takes its running total in column 15.
-        Me.DealerStatisticsGrid.Rows(dataRowht).Cells(15).Value = 대리점합계
+        ' The closing subtotal row takes its running total in column 13.
+        Me.DealerStatisticsGrid.Rows(dataRowht).Cells(13).Value = 대리점합계
         For k As Integer = 0 To 20
             Me.DealerStatisticsGrid.Rows(dataRowht).Cells(k).Style.BackColor = Color.Yellow
         Next
@@ -600,6 +604,11 @@ Public Class Frm_02_대리점_통계_계산서
         WarningPanel.Visible = False
 
     End Sub
+
+    Private Function _셀숫자(ByVal v As Object) As Double
+        If v Is Nothing OrElse IsDBNull(v) Then Return 0
+        Return Fix(CDbl(v.ToString))
+    End Function
 
 #Region "sub 그리드 더블버퍼 설정"
     ''' <summary>
@@ -674,7 +683,7 @@ Public Class Frm_02_대리점_통계_계산서
                 Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(0).Value = 대리점이름
                 Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(1).Value = ""
 
-                Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(7).Value = 고객객단가
+                Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(6).Value = 고객객단가
 
                 대리점이름 = st_이름
                 고객객단가 = 0
@@ -743,7 +752,6 @@ Public Class Frm_02_대리점_통계_계산서
                 End If
 
                 Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(15).Value = "통합서버2"
-                고객객단가 = 고객객단가 + Fix(DealerStatsGrid6.Rows(j).Cells(7).Value.ToString)
 
             Next
 
@@ -789,7 +797,6 @@ Public Class Frm_02_대리점_통계_계산서
                 End If
 
                 Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(15).Value = "통합서버3"
-                고객객단가 = 고객객단가 + Fix(DealerStatsGrid7.Rows(j).Cells(7).Value.ToString)
 
             Next
             고객객단가 = 고객객단가 + Fix(DealerStatsGrid7.Rows(j).Cells(7).Value.ToString)
@@ -837,7 +844,6 @@ Public Class Frm_02_대리점_통계_계산서
                 End If
 
                 Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(15).Value = "통합서버4"
-                고객객단가 = 고객객단가 + Fix(DealerStatsGrid8.Rows(j).Cells(7).Value.ToString)
 
             Next
             고객객단가 = 고객객단가 + Fix(DealerStatsGrid8.Rows(j).Cells(7).Value.ToString)
@@ -887,9 +893,6 @@ Public Class Frm_02_대리점_통계_계산서
                 Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(15).Value = "통합서버5"
 
 
-                고객객단가 = 고객객단가 + Fix(DealerStatsGrid9.Rows(j).Cells(7).Value.ToString)
-
-
             Next
             고객객단가 = 고객객단가 + Fix(DealerStatsGrid9.Rows(j).Cells(7).Value.ToString)
             Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(6).Value = 고객객단가
@@ -936,9 +939,6 @@ Public Class Frm_02_대리점_통계_계산서
                 End If
 
                 Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(15).Value = "통합DB매출내역서버6"
-
-
-                고객객단가 = 고객객단가 + Fix(DealerStatsGrid10.Rows(j).Cells(7).Value.ToString)
 
             Next
             고객객단가 = 고객객단가 + Fix(DealerStatsGrid10.Rows(j).Cells(7).Value.ToString)
