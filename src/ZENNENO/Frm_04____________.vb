@@ -128,7 +128,11 @@ Public Class Frm_04_통계_대리점기간별내역
             '내부에서 검색어 값을 변경 설정한 경우
         End If
 
-        If dbg_대리점내역_bk.RowCount = 0 Then Exit Sub '해당 상점아이디에 대한 충전내역이 없는 경우
+        If datatable_상점기간별통계 Is Nothing OrElse datatable_상점기간별통계.Rows.Count = 0 Then '해당 상점아이디에 대한 충전내역이 없는 경우
+            dbg_대리점내역_bk.ResumeLayout()
+            P_상점검색_시간.Visible = False
+            Exit Sub
+        End If
 
         dbg_대리점내역_bk.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         dbg_대리점내역_bk.Columns(2).DefaultCellStyle.Format = "yyyy-MM-dd HH:mm"
@@ -209,15 +213,17 @@ Public Class Frm_04_통계_대리점기간별내역
         End If
     End Sub
     Public Sub 충전내역읽어오기()
-        ' Every failing statement below is skipped; unparsable date text leaves the Date variable
-        ' at its default, and a missing column name only skips that line.
+        ' Every failing statement below is skipped; unparsable date text ends the read with a
+        ' message, and a missing column name only skips that line.
         On Error Resume Next
         On Error Resume Next
         Dim 날짜주기 As Integer
         Dim transfer_S As String, transfer_L As String
         Dim 시작날짜 As Date, 끝날짜 As Date
-        시작날짜 = msk충전시작.Text
-        끝날짜 = msk충전종료.Text
+        If Not Date.TryParse(msk충전시작.Text, 시작날짜) OrElse Not Date.TryParse(msk충전종료.Text, 끝날짜) Then
+            MsgBox("조회 날짜를 확인하세요.", vbCritical)
+            Exit Sub
+        End If
 
         날짜주기 = DateDiff(DateInterval.Day, 시작날짜, 끝날짜)
         ' A range longer than 366 days is not rejected: after the message the end is reset to one
@@ -237,7 +243,7 @@ Public Class Frm_04_통계_대리점기간별내역
         App.Configuration.RecordLoader.BuildSuffixedPair(시작날짜, 끝날짜, transfer_S, transfer_L)
 
         Dim get_temp As String, transfer_total As String
-        Dim 증가변수 As Integer, 소계col_sum As Integer, col_num As Integer, row_sum As Integer, row_num As Integer
+        Dim 증가변수 As Integer, 소계col_sum As Decimal, col_num As Integer, row_sum As Decimal, row_num As Integer
         ' With any other setting the read is skipped and only the fallback check and grid rebuild
         ' run, using whatever data is already bound.
         If AppSettings.Defaults.RetryCount = 1 Then
@@ -260,7 +266,7 @@ Public Class Frm_04_통계_대리점기간별내역
             transfer_total = transfer_total & "t0.pointSum 우회포인트,t0.money as 잔액, "
             transfer_total = transfer_total & "t0.istallment as 거래구분, t0.sangho as 가맹점명, t0.daename as 대리점명, t0.jagi as 기기번호, t0.appsum, t0.cardGubun as 카드구분,"
             transfer_total = transfer_total & "t0.ohyang as 입력방식, t0.sunumbant as 승인번호, t0.BIGO_txt as 비고사항, "
-            transfer_total = transfer_total & "CASE t0.충전구분 WHEN 0 THEN '정상거래' WHEN 1 THEN '천원권' WHEN 2 THEN '오만원권' WHEN 3 THEN '현장사용분' WHEN 4 THEN '현장시용반환' WHEN 5 THEN '지역상품권' WHEN 7 THEN '시스템지급' WHEN 8 THEN '환불사용분' WHEN 9 THEN '회원비리기' WHEN 11 THEN '가족사용분' end as 충전구분, "
+            transfer_total = transfer_total & "CASE t0.충전구분 WHEN 0 THEN '정상거래' WHEN 1 THEN '천원권' WHEN 2 THEN '오만원권' WHEN 3 THEN '현장사용분' WHEN 4 THEN '현장사용반환' WHEN 5 THEN '지역상품권' WHEN 7 THEN '시스템지급' WHEN 8 THEN '환불사용분' WHEN 9 THEN '회원비리기' WHEN 11 THEN '가족사용분' end as 충전구분, "
             transfer_total = transfer_total & "t0.sangID as 상점아이디, "
             transfer_total = transfer_total & "SUBSTRING(t0.rDate,1,8) as 접수일 "
             transfer_total = transfer_total & "from TB_jsanginfo_old as t0"
@@ -365,19 +371,19 @@ Public Class Frm_04_통계_대리점기간별내역
                     End If
                     row_sum = 0
                     If col_num = 0 Then
-                        ' Column 0 is copied as formatted text and never summed; its total cell
+                        ' Column 0 is copied as is and never summed; its total cell
                         ' holds the "합 계" label instead.
-                        dbg_대리점내역.Rows(row_num).Cells(0).Value = Format(dbg_대리점내역_bk.Rows(row_num).Cells(0).Value, "yyyy-MM-dd HH:mm")
+                        dbg_대리점내역.Rows(row_num).Cells(0).Value = dbg_대리점내역_bk.Rows(row_num).Cells(0).Value
                     Else
                         '낱개건수 소계
                         If dbg_대리점내역_bk.Rows(row_num).Cells(col_num).Value Is Nothing Then
                         Else
                             ' Val reads only the leading number, so text columns become 0 and
-                            ' "1,000" becomes 1; the Double is rounded into an Integer, and column
-                            ' sums are also held in Integer.
+                            ' "1,000" becomes 1; the Double is held in a Decimal, and column
+                            ' sums are also held in Decimal.
                             row_sum = Val(dbg_대리점내역_bk.Rows(row_num).Cells(col_num).Value.ToString)
                         End If
-                        dbg_대리점내역.Rows(row_num).Cells(col_num).Value = row_sum
+                        dbg_대리점내역.Rows(row_num).Cells(col_num).Value = dbg_대리점내역_bk.Rows(row_num).Cells(col_num).Value
                         소계col_sum = 소계col_sum + row_sum
                     End If
                 Next
