@@ -66,8 +66,9 @@ Partial Public Class Frm_06_이동정산_입출내역
 
         'DGV 데이터테이블
         If Not DataAccess2.ServerRegistry.AgencyDatabase.GetDatatable(_dealerKeyword, _dataAdapter, _resultTable) Then
-            ' On failure _resultTable is left as it was, and the completion handler still binds
-            ' it.
+            ' On failure _resultTable is left as it was, and the completion handler does not
+            ' bind it.
+            e.Cancel = True
             Exit Sub
         End If
     End Sub
@@ -76,6 +77,10 @@ Partial Public Class Frm_06_이동정산_입출내역
     Private Sub BindResultToGrid(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles LoadWorker.RunWorkerCompleted
         ' This runs on RunWorkerCompleted, after the worker's query. Clearing Filter shows every
         ' row.
+        If e.Cancelled Then
+            MessageBox.Show("데이터를 불러오지 못했습니다.")
+            Exit Sub
+        End If
         _bindingSource.DataSource = _resultTable
         _bindingSource.Filter = ""
 
