@@ -206,7 +206,7 @@ Partial Public Class Frm_06_이동정산_입출내역
     '여러군데에서 동시처리 하므로 공통함수로 작성처리
     Public Sub 이동정산_설정내역_읽어오기()
 
-        On Error Resume Next
+        On Error GoTo ErrHandler
 
 
         Dim se1StartDate = CDate(GetStartMaskBox().Text)
@@ -242,12 +242,13 @@ Partial Public Class Frm_06_이동정산_입출내역
 
             GetSelectionGrid().SuspendLayout()
 
-            GetSelectionGrid().Columns("대리점명").Visible = False
-            GetSelectionGrid().Columns("대리점계정아이디").Visible = False
+            If GetSelectionGrid().Columns.Contains("대리점명") Then GetSelectionGrid().Columns("대리점명").Visible = False
+            If GetSelectionGrid().Columns.Contains("대리점계정아이디") Then GetSelectionGrid().Columns("대리점계정아이디").Visible = False
 
 
             If GetSelectionGrid().RowCount > 0 Then
             Else
+                GetSelectionGrid().ResumeLayout()
                 Exit Sub
             End If
         Else
@@ -261,7 +262,11 @@ Partial Public Class Frm_06_이동정산_입출내역
 
         GetSelectionGrid().ClearSelection()
         GetSelectionGrid().ResumeLayout()
+        Exit Sub
 
+ErrHandler:
+        GetSelectionGrid().ResumeLayout()
+        MsgBox("오류 " & Err.Description, vbCritical)
 
     End Sub
 
@@ -274,7 +279,7 @@ Partial Public Class Frm_06_이동정산_입출내역
     Public Sub LoadDataToGrid_대리점_20250806(시작일자컨트롤 As Windows.Forms.MaskedTextBox, 종료일자컨트롤 As Windows.Forms.MaskedTextBox, Grid As Windows.Forms.DataGridView, BindingSrc As BindingSource,
                                               oAdpt As SqlClient.SqlDataAdapter, oDt As DataTable, 대리점명 As String)
 
-        On Error Resume Next
+        On Error GoTo ErrHandler
 
         Dim SD As Date = CDate(시작일자컨트롤.Text)
         Dim ED As Date = CDate(종료일자컨트롤.Text)
@@ -447,6 +452,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
         If ServerRegistry.AgencyDatabase.GetDatatable(sSqlstr.ToString, oAdpt, oDt) = False Then
             MsgBox("데이터가 없습니다.", vbCritical)
+            Grid.ResumeLayout()
             Exit Sub
         End If
         BindingSrc.DataSource = oDt
@@ -458,6 +464,11 @@ Partial Public Class Frm_06_이동정산_입출내역
         End If
 
         Grid.ResumeLayout()
+        Exit Sub
+
+ErrHandler:
+        Grid.ResumeLayout()
+        MsgBox("오류 " & Err.Description, vbCritical)
     End Sub
 
     Private Sub OnPrimaryFilterKeyDown(sender As Object, e As KeyEventArgs) Handles DateBox.KeyDown
