@@ -329,9 +329,9 @@ Partial Public Class Frm_06_이동정산_입출내역
         End If
 
 
-        ' _selectedAmount holds the row's 미차감횟수, shown with separators, so 1234 appears as
+        ' _balance holds the row's 출금수정금액, shown with separators, so 1234 appears as
         ' "1,234".
-        If MsgBox(_exportFileName & vbCrLf & _exportPath & " - " & Format(_selectedAmount, "#,##0") & " 금액으로 복원하시겠습니까?", vbYesNo) = vbYes Then
+        If MsgBox(_exportFileName & vbCrLf & _exportPath & " - " & Format(_balance, "#,##0") & " 금액으로 복원하시겠습니까?", vbYesNo) = vbYes Then
             ' The changed amount is sent as text, and whatever message comes back is shown. The
             ' field is then cleared.
             S_메세지 = Submissions.SubmissionService.SubmitAndLog(CStr(_balance))
