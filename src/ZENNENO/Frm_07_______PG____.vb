@@ -216,10 +216,13 @@ Public Class Frm_07_통계_상점_PG충전내역
         Dim ST_Date, ED_Date As Date
 
 
-        ' These lines need a full date in each masked box, because CDate throws on text that is
-        ' not a date.
-        ST_Date = CDate(StartDateBox.Text)
-        ED_Date = CDate(EndDateBox.Text)
+        ' Text that is not a full date in each masked box ends the method after the cursor is
+        ' restored.
+        If Not Date.TryParse(StartDateBox.Text, ST_Date) OrElse Not Date.TryParse(EndDateBox.Text, ED_Date) Then
+            Me.Cursor = Cursors.Default
+            MsgBox("날짜를 확인하세요.")
+            Exit Sub
+        End If
 
 
         ' CStr gives the date in the current culture's short format, and SQL Server must parse
@@ -253,8 +256,11 @@ Public Class Frm_07_통계_상점_PG충전내역
         str_SQL_Text += " AS S ON C.StoreIdx = S.StoreIdx " & " GROUP BY S.StoreName "
 
 
-        ' When the query fails, the grid keeps whatever it was bound to before.
+        ' When the query fails, the grid is cleared and the styling below is skipped.
         If DataAccess2.ServerRegistry.Server01.GetDatatable(str_SQL_Text, da_총매출내역, dt_총매출내역) = False Then
+            StoreSummaryGrid.DataSource = Nothing
+            Me.Cursor = Cursors.Default
+            Exit Sub
 
         Else
             StoreSummaryGrid.DataSource = dt_총매출내역
@@ -264,7 +270,7 @@ Public Class Frm_07_통계_상점_PG충전내역
         StoreSummaryGrid.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         StoreSummaryGrid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-        StoreSummaryGrid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        StoreSummaryGrid.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         ' For example, 12345 shows as "12,345 원".
         StoreSummaryGrid.Columns(1).DefaultCellStyle.Format = "#,##0 ""원"""
@@ -309,7 +315,7 @@ Public Class Frm_07_통계_상점_PG충전내역
     Private Sub ExcelButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExcelButton.Click
 
         ' The time stamp down to the second gives each export its own file name.
-        ScriptTools.Helpers.ExportGrid(StoreDetailGrid, My.Application.Info.DirectoryPath & "상점정산별PG충전내역" & Format(Now, "yyyy-MM-dd (HH시mm분 ss초)") & ".xls", True)
+        ScriptTools.Helpers.ExportGrid(StoreDetailGrid, IO.Path.Combine(My.Application.Info.DirectoryPath, "상점정산별PG충전내역" & Format(Now, "yyyy-MM-dd (HH시mm분 ss초)") & ".xls"), True)
 
     End Sub
 
@@ -362,8 +368,11 @@ Public Class Frm_07_통계_상점_PG충전내역
         Dim ST_Date, ED_Date As Date
 
 
-        ST_Date = CDate(StartDateBox.Text)
-        ED_Date = CDate(EndDateBox.Text)
+        If Not Date.TryParse(StartDateBox.Text, ST_Date) OrElse Not Date.TryParse(EndDateBox.Text, ED_Date) Then
+            Me.Cursor = Cursors.Default
+            MsgBox("날짜를 확인하세요.")
+            Exit Sub
+        End If
 
 
         key_procDdate = CStr(ST_Date)
@@ -427,10 +436,10 @@ Public Class Frm_07_통계_상점_PG충전내역
         StoreDetailGrid.Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
 
-        StoreDetailGrid.Columns(1).DefaultCellStyle.Format = "yyyy-MM-dd HH:mm:ss"
+        StoreDetailGrid.Columns(8).DefaultCellStyle.Format = "yyyy-MM-dd HH:mm:ss"
         StoreDetailGrid.Columns(3).DefaultCellStyle.Format = "#,##0 ""원"""
         StoreDetailGrid.Columns(4).DefaultCellStyle.Format = "#,##0 ""원"""
-        StoreDetailGrid.Columns(5).DefaultCellStyle.Format = "#,##0 ""원"""
+        StoreDetailGrid.Columns(10).DefaultCellStyle.Format = "#,##0 ""원"""
         StoreDetailGrid.Columns(7).DefaultCellStyle.Format = "#,##0 ""원"""
         StoreDetailGrid.Columns(9).DefaultCellStyle.Format = "#,##0 ""원"""
         StoreDetailGrid.Columns(0).Width = 120
