@@ -323,6 +323,8 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         If s_검색단어.Trim = "" Then
             Exit Sub
         End If
+        ' Only a word swapped below is written back to the search box, which the user is typing in.
+        Dim s_입력단어 As String = s_검색단어
 
         Select Case S_입출금
             Case StringTable.StringTable.GetResourceString(241940)
@@ -343,7 +345,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                         s_검색단어 = StringTable.StringTable.GetResourceString(241996)
                         _shopSearchWord = s_검색단어
                 End Select
-                If (EditMode = 12 > 10) Then GetNoteBox().Text = s_검색단어
+                If (EditMode > 10) AndAlso s_검색단어 <> s_입력단어 Then GetNoteBox().Text = s_검색단어
                 Dim s_검색할자료 As String = UCase(s_상점기사명.Replace(" ", ""))
 
                 If PhoneticMatching.PhoneticMatcher.MatchesPhonetically(s_검색할자료, s_검색단어, 1) = True Then
@@ -368,7 +370,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                         s_검색단어 = StringTable.StringTable.GetResourceString(242066)
                         _articleSearchWord = s_검색단어
                 End Select
-                If (EditMode = 12 > 10) Then GetNoteBox().Text = s_검색단어
+                If (EditMode > 10) AndAlso s_검색단어 <> s_입력단어 Then GetNoteBox().Text = s_검색단어
 
                 Dim s_검색할자료 As String = UCase(s_상점기사명.Replace(" ", ""))
                 If PhoneticMatching.PhoneticMatcher.MatchesPhonetically(s_검색할자료, s_검색단어, 1) = True Then
