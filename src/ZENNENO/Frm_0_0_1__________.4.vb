@@ -99,9 +99,10 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
             Me.DetailGrid.ColumnHeadersDefaultCellStyle.BackColor = Color.FromArgb(192, 255, 255)
         End If
 
-        ' With an empty source grid this exits after the header is restyled, so rows from the
-        ' previous filter stay in the target grid.
+        ' With an empty source grid this empties the target grid and exits after the header is
+        ' restyled.
         If Me.ExpenseGrid.RowCount <= 0 Then
+            Me.DetailGrid.RowCount = 0
             Exit Sub
         End If
         ' The target grid is first sized to the full source row count so every match can be
@@ -151,6 +152,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         End If
 
         If Me.OptionGrid.RowCount <= 0 Then
+            Me.DetailGrid.RowCount = 0
             Exit Sub
         End If
         Me.DetailGrid.RowCount = Me.OptionGrid.RowCount
