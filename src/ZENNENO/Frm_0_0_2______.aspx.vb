@@ -84,7 +84,7 @@ Namespace ZENNENO
             End If
 
             GlobalState.G_SQL = "Update 회사정보 Set         댕기기업체코드 = ''"
-            GlobalState.G_SQL = GlobalState.G_SQL & " Where     사업자_일련번호='" & Replace(_dealerKey, "'", "''") & "' "
+            GlobalState.G_SQL = GlobalState.G_SQL & " Where     사업자_일련번호=" & BaseAmount & " "
 
             If ServerRegistry.Database.ExecuteSQL(GlobalState.G_SQL) <> -1 Then
 
@@ -93,9 +93,9 @@ Namespace ZENNENO
             End If
 
             GlobalState.G_SQL = "Update 회사정보 Set"
-            GlobalState.G_SQL &= " Where"
-            GlobalState.G_SQL = GlobalState.G_SQL & "     사업자_일련번호='" & Replace(_dealerKey, "'", "''") & "' "
             GlobalState.G_SQL = GlobalState.G_SQL & " 사업자등록관리자비밀번호='" & Replace(EmailTextBox.Text.Trim(), "'", "''") & "'"
+            GlobalState.G_SQL &= " Where"
+            GlobalState.G_SQL = GlobalState.G_SQL & "     사업자_일련번호=" & BaseAmount & " "
 
             If ExemptCheckBox.Checked Then
                 GlobalState.G_SQL &= ""
@@ -106,7 +106,7 @@ Namespace ZENNENO
             If ServerRegistry.Database.ExecuteSQL(GlobalState.G_SQL) <> -1 Then
 
             Else
-
+                MsgBox("처리중 에러가 발생했습니다", MsgBoxStyle.Critical)
             End If
         End Sub
 
@@ -234,7 +234,8 @@ Namespace ZENNENO
             If ServerRegistry.Database.ExecuteSQL(GlobalState.G_SQL) <> -1 Then
 
             Else
-
+                MsgBox("처리중 에러가 발생했습니다", MsgBoxStyle.Critical)
+                Return
             End If
 
             GetDealerGrid.CurrentRow.Cells(51).Value = i_세팅
