@@ -40,7 +40,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         End If
         GetStatusLabel5().Text = Format(_chargeAmount, "#,##0")
 
-        If GetPeriodComboBox().Text = "kg" Then
+        If GetPeriodComboBox().Text = "선불형" Then
             ' The price is rate times charge, e.g. rate 3 with charge 12000 shows 36,000;
             ' non-numeric rate text gives 0.
             GetAmountInput2().Text = Format(Val(GetRateInput().TextNoComma) * _chargeAmount, "#,##0")
@@ -268,8 +268,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     End Sub
 
     Private Sub OnGridCellClick(sender As Object, e As DataGridViewCellMouseEventArgs)
-        ' Header clicks arrive with row index -1 and are ignored.
-        If e.RowIndex < 0 Then Exit Sub
+        ' Header clicks arrive with row or column index -1 and are ignored.
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
         GetDealerGrid().CurrentCell = GetDealerGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
         SelectedRowIndex = e.RowIndex
         개인대리점자료읽어오기()
