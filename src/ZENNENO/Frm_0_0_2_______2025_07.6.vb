@@ -158,7 +158,7 @@ Namespace ZENNENO
 
             sql = sql & "" & " 적요 = '" & Replace(AppGlobals.GlobalState.CurrentUser, "'", "''") & "'" & vbCrLf
 
-            sql = sql & " where 일련번호 = " & vbCrLf
+            sql = sql & " where 일련번호 = " & BaseAmount & vbCrLf
 
             firstSql = "" & sql
 
