@@ -33,9 +33,9 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
                 Else
                     SQL = " insert into POS_MAIN_TBL (구분) values('오류')  "
-                    ' This UPDATE has no WHERE clause, so every POS_MAIN_TBL row, including the
-                    ' inserted one, gets this dealer key.
-                    SQL = SQL & " update POS_MAIN_TBL set 매출업체번호 = '" & Replace(_dealerKey, "'", "''") & "'  "
+                    ' This UPDATE gives only the inserted row, the one without a dealer key yet,
+                    ' this dealer key.
+                    SQL = SQL & " update POS_MAIN_TBL set 매출업체번호 = '" & Replace(_dealerKey, "'", "''") & "' where 구분 = '오류' and 매출업체번호 is null and 매입업체번호 is null  "
 
                     If Server01.ExecuteSQL(SQL) <> -1 Then
 
@@ -92,7 +92,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
                 Else
                     SQL = " insert into POS_MAIN_TBL (구분) values('오류')  "
-                    SQL = SQL & " update POS_MAIN_TBL set 매입업체번호 = '" & Replace(_dealerKey, "'", "''") & "'  "
+                    SQL = SQL & " update POS_MAIN_TBL set 매입업체번호 = '" & Replace(_dealerKey, "'", "''") & "' where 구분 = '오류' and 매출업체번호 is null and 매입업체번호 is null  "
 
                     If Server01.ExecuteSQL(SQL) <> -1 Then
 
