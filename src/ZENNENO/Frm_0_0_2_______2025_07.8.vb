@@ -31,15 +31,15 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
                 If nResult > 0 Then
                     If i = 13 Then
-                        strUpdateQuery += StringTable.StringTable.GetResourceString(296452) & _columnNames(i) & StringTable.StringTable.GetResourceString(296462) & Trim(ButtonTexts(i)) & StringTable.StringTable.GetResourceString(296472) & ButtonTexts(13).Trim & StringTable.StringTable.GetResourceString(296498)
+                        strUpdateQuery += StringTable.StringTable.GetResourceString(296452) & _columnNames(i) & StringTable.StringTable.GetResourceString(296462) & Trim(ButtonTexts(i)).Replace("'", "''") & StringTable.StringTable.GetResourceString(296472) & ButtonTexts(13).Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(296498)
                     Else
-                        strUpdateQuery += StringTable.StringTable.GetResourceString(296506) & _columnNames(i) & StringTable.StringTable.GetResourceString(296516) & Trim(ButtonTexts(i)) & StringTable.StringTable.GetResourceString(296526)
+                        strUpdateQuery += StringTable.StringTable.GetResourceString(296506) & _columnNames(i) & StringTable.StringTable.GetResourceString(296516) & Trim(ButtonTexts(i)).Replace("'", "''") & StringTable.StringTable.GetResourceString(296526)
                     End If
                 Else
                     If i = 13 Then
-                        strUpdateQuery += _columnNames(i) & StringTable.StringTable.GetResourceString(296534) & Trim(ButtonTexts(i)) & StringTable.StringTable.GetResourceString(296544) & ButtonTexts(13).Trim & StringTable.StringTable.GetResourceString(296578)
+                        strUpdateQuery += _columnNames(i) & StringTable.StringTable.GetResourceString(296534) & Trim(ButtonTexts(i)).Replace("'", "''") & StringTable.StringTable.GetResourceString(296544) & ButtonTexts(13).Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(296578)
                     Else
-                        strUpdateQuery += _columnNames(i) & StringTable.StringTable.GetResourceString(296586) & Trim(ButtonTexts(i)) & StringTable.StringTable.GetResourceString(296596)
+                        strUpdateQuery += _columnNames(i) & StringTable.StringTable.GetResourceString(296586) & Trim(ButtonTexts(i)).Replace("'", "''") & StringTable.StringTable.GetResourceString(296596)
                     End If
                 End If
 
@@ -73,11 +73,11 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
         If GetAutoRenewCheckBox().Checked = True Then
             strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(296734)
-            strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(296776) & GetNoteBox().Text.Trim & StringTable.StringTable.GetResourceString(296804)
+            strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(296776) & GetNoteBox().Text.Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(296804)
             strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(296812)
         Else
             strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(296852)
-            strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(296894) & GetNoteBox().Text.Trim & StringTable.StringTable.GetResourceString(296922)
+            strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(296894) & GetNoteBox().Text.Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(296922)
             strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(296930)
         End If
 
@@ -419,7 +419,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         End If
 
         If ContactName <> PreviousContactName Then
-            strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(300338) & ContactName & StringTable.StringTable.GetResourceString(300366)
+            strUpdateQuery = strUpdateQuery & StringTable.StringTable.GetResourceString(300338) & ContactName.Replace("'", "''") & StringTable.StringTable.GetResourceString(300366)
             RecordLoader.InsertLogEntryWithPrefix(
                 StringTable.StringTable.GetResourceString(300374),
                 PreviousContactName,
@@ -516,9 +516,9 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
             End If
             GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(300824) & temp_pointer & StringTable.StringTable.GetResourceString(300860)
 
-            GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(300874) & get_TextBox14().Text & StringTable.StringTable.GetResourceString(300924)
-            GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(300938) & get_TextBox15().Text & StringTable.StringTable.GetResourceString(300992)
-            GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(301006) & get_TextBox13().Text & StringTable.StringTable.GetResourceString(301058)
+            GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(300874) & get_TextBox14().Text.Replace("'", "''") & StringTable.StringTable.GetResourceString(300924)
+            GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(300938) & get_TextBox15().Text.Replace("'", "''") & StringTable.StringTable.GetResourceString(300992)
+            GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(301006) & get_TextBox13().Text.Replace("'", "''") & StringTable.StringTable.GetResourceString(301058)
             GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(301074) & GetNumberInput3().TextNoComma & StringTable.StringTable.GetResourceString(301112)
             GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(301124) & OnlineContractId & StringTable.StringTable.GetResourceString(301162)
 
