@@ -395,6 +395,30 @@ Public Class FareAndDeliverySettingsTests
     End Sub
 
     <Fact>
+    Public Sub TheStoreDelaySettingsSaveTheChosenDelayOfTheTickedStoreAndClose()
+        ' The save ends in RecordLoader.ExportAllRows, whose reader does not open while its SQL is
+        ' hidden; the save still returns and the screen closes.
+        Dim seller As String = Unique("seller")
+        AppGlobals.GlobalState.DatabaseName = seller
+        Dim rec As Integer = New Random().Next(100000, 900000000)
+        Try
+            Sql("insert into DeliveryDelayItem (SellerCode, REC, 사용, 지연시간, 변경프로그램) values ('" & seller & "', " & rec & ", 1, 0, '')")
+            Assert.Equal(1L, Sql("insert into Client (SangHosil, REC, 관리업소) values ('" & seller & "', " & rec & ", 1)"))
+            Using form As New ZENNENO.frm_0_설정_상점별배달지연설정
+                LeftByHandler(Sub() form.Show())
+                form.Dbg업체테이블.Rows(0).Cells(0).Value = True
+                form.cmb설정시간.Text = "15분"
+                form.Button1.PerformClick()
+                Assert.True(form.IsDisposed)
+            End Using
+            Assert.Equal("15", Value("select 지연시간 from DeliveryDelayItem where SellerCode = '" & seller & "'"))
+        Finally
+            Sql("delete from DeliveryDelayItem where SellerCode = '" & seller & "'")
+            Sql("delete from Client where SangHosil = '" & seller & "'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheDriverDeliveryHoursShowAsHoursAndMinutesAndTheTickedDriversGetTheNewHours()
         ' The read names the agency's view p_v_BONSA_기사 followed by DatabaseName and the write its
         ' base name; with an empty DatabaseName both are the one table.
