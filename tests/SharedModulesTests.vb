@@ -68,6 +68,25 @@ Public Class SharedModulesTests
         End Using
     End Sub
 
+    ' The quantities of the scanned work order (LoadAllSettings, which the main screen's settings
+    ' buttons run) are read from the database's work row.
+    <Fact>
+    Public Sub TheWorkOrderQuantitiesAreReadFromTheWorkRow()
+        ServerLauncher.ServerSetup.Configure()
+        Dim sfc As String = "작업" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        GlobalState.DatabaseName = sfc
+        GlobalState.Stk231Qty = 0
+        GlobalState.Qty4480028 = 0
+        Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL("insert into work (sfc, aliwo1, tan6) values ('" & sfc & "', 12, 9)"))
+        Try
+            RecordLoader.LoadAllSettings()
+            Assert.Equal(12, GlobalState.Stk231Qty)
+            Assert.Equal(9, GlobalState.Qty4480028)
+        Finally
+            ServerRegistry.Database.ExecuteSQL("delete from work where sfc = '" & sfc & "'")
+        End Try
+    End Sub
+
     ' The combo fillers: an empty code leaves the list as it was; a code empties the list before it
     ' is read again, and a failed read is shown to the user.
     <Fact>
