@@ -137,4 +137,33 @@ Public Class SharedModulesTests
         Assert.Equal("4321", GlobalState.m_화면암호)
     End Sub
 
+    ' The fare surcharge by percentage shares (ProcessMode 5): a day percentage that an earlier
+    ' call left is not added again on a day with no day rate.
+    <Fact>
+    Public Sub ThePayoutAddsNoDayShareLeftFromAnEarlierCall()
+        Dim savedMode As Integer = AppSession.CommissionState.ProcessMode
+        Dim savedEnabled As Integer = AppSession.CommissionState.PercentageEnabled
+        Dim savedCount As Integer = AppSession.CommissionState.BonusRateCount
+        Try
+            AppSession.CommissionState.ProcessMode = 5
+            AppSession.CommissionState.PercentageEnabled = 1
+            AppSession.CommissionState.BonusRateCount = 1
+            AppSession.CommissionState.ActiveSalesCount = 0
+            AppSession.CommissionState.TierOneCount = 0
+            AppSession.CommissionState.SundayRate = 0 : AppSession.CommissionState.MondayRate = 0
+            AppSession.CommissionState.TuesdayRate = 0 : AppSession.CommissionState.WednesdayRate = 0
+            AppSession.CommissionState.ThursdayRate = 0 : AppSession.CommissionState.FridayRate = 0
+            AppSession.CommissionState.SaturdayRate = 0
+            AppSession.CommissionState.DayPercent = 10
+            Dim result As Long
+            AppSession.CommissionState.ComputeTotalPayout(1, result, 1000)
+            Assert.Equal(1000L, result)
+        Finally
+            AppSession.CommissionState.ProcessMode = savedMode
+            AppSession.CommissionState.PercentageEnabled = savedEnabled
+            AppSession.CommissionState.BonusRateCount = savedCount
+            AppSession.CommissionState.DayPercent = 0
+        End Try
+    End Sub
+
 End Class
