@@ -712,6 +712,26 @@ Public Class BranchAndFareScreenJobTests
         Assert.Equal("지출대리점", AppGlobals.GlobalState.DatabaseName)
     End Sub
 
+    ' The agency's board row (cat_Board) fails part-way (its remark column is a hidden name): the
+    ' screen does not use the half-read row as a loaded one and offers the signed-in agency.
+    <Fact>
+    Public Sub TheExtraExpenseOptionsIgnoreAHalfReadBoardRow()
+        Dim agency As String = Unique("보드")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppGlobals.GlobalState.LoginGrade = "operator"
+        App.DataAccess.ReportBuilder.HeadOfficeFlag = 0
+        Sql("insert into cat_Board (ASSY_Number, Uphn_ID, Uphw_ID, HW_Rev, Upsw_ID, Kermit_ProfileName, Kermit_ProfileRev, IPIC_Rev) values ('" & agency & "', '본사', '0', '', '0', '1', '0', '0')")
+        Try
+            Using form As New ZENNENO.Frm_0_0_1_추가지출_옵션설정
+                CountMessages(Sub() form.Show())
+                Assert.Equal(0, App.DataAccess.ReportBuilder.FailedCount)
+                Assert.Equal(New Object() {agency}, form.TypeBox.Items.Cast(Of Object)().ToArray())
+            End Using
+        Finally
+            Sql("delete from cat_Board where ASSY_Number = '" & agency & "'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TheExpenseOptionsDialogOpensModallyForTheStoreAndRefusesANegativeAmount()
         AppGlobals.GlobalState.DatabaseName = "옵션대리점"
