@@ -732,6 +732,31 @@ Public Class VirtualAccountChargingTests
         End Try
     End Sub
 
+    ' Typing an agency name into the driver tab's agency search narrows that grid to the agency.
+    <Fact>
+    Public Sub TheAgencySearchNarrowsTheDriverTabsAgencies()
+        AfterLogin()
+        Dim distributor As String = Unique("DS")
+        Dim agency As String = Unique("AG")
+        Dim other As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = distributor
+        AppSettings.Defaults.WindowWidth = 2
+        Exec("insert into Tb_Company_Info (S_회사명, S_회사_대리점, 대리점부호) values (@p0, '총판', @p1)", distributor, "C" & distributor)
+        Exec("insert into Tb_owner_info (S_대리점명, S_총판명) values (@p0, @p1)", agency, distributor)
+        Exec("insert into Tb_owner_info (S_대리점명, S_총판명) values (@p0, @p1)", other, distributor)
+        Try
+            Using form As New ZENNENO.Frm_01_가상계좌_대리점_상점_기사충전하기
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.GetPhoneTextBox().Text = agency
+                form.기사_대리점_검색내역_옮기기()
+                Assert.Equal({agency}, GridText(form.GetDriverGrid()).Select(Function(row) row(0)).ToArray())
+            End Using
+        Finally
+            Exec("delete from Tb_owner_info where S_총판명 = @p0", distributor)
+            Exec("delete from Tb_Company_Info where S_회사명 = @p0", distributor)
+        End Try
+    End Sub
+
 End Class
 
 ' The main screen's statistics menu opens the moving-settlement history
