@@ -866,6 +866,21 @@ Public Class BranchAndFareScreenJobTests
     End Sub
 
     <Fact>
+    Public Sub TheBranchManagementKeepsAnUncheckedCreditLimit()
+        ' The screen's values are taken for saving; the credit limit goes into the insert.
+        AppGlobals.GlobalState.SearchCondition = "x"
+        Using form As New ZENNENO.Frm_0_0_2_대리점관리_2025_07
+            CountMessages(Sub() form.Show())
+            form.CreditLimitCheckBox.Checked = False
+            form.FirstNumberInput.Text = "0" : form.SecondNumberInput.Text = "0"
+            form.변수내용_text자료를변수로옮기기()
+            Dim creditLimit = form.GetType().GetField("CreditLimit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.Equal(0, CInt(creditLimit.GetValue(form)))
+            form.btn종료.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheBundledCallSettingsSwitchesLockTheirPanels()
         ' Its Load stops where it sets the grids' property named by a hidden string, and the toolkit
         ' then disposes the form (and leaves the forms shown later disabled): the switches are run
