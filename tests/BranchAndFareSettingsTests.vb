@@ -867,16 +867,14 @@ Public Class BranchAndFareScreenJobTests
 
     <Fact>
     Public Sub TheBranchManagementKeepsAnUncheckedCreditLimit()
-        ' The screen's values are taken for saving; the credit limit goes into the insert.
-        AppGlobals.GlobalState.SearchCondition = "x"
+        ' The screen's values are taken for saving, on the form not yet shown (its Load stops on
+        ' the hidden list query); the credit limit goes into the insert.
         Using form As New ZENNENO.Frm_0_0_2_대리점관리_2025_07
-            CountMessages(Sub() form.Show())
             form.CreditLimitCheckBox.Checked = False
             form.FirstNumberInput.Text = "0" : form.SecondNumberInput.Text = "0"
             form.변수내용_text자료를변수로옮기기()
             Dim creditLimit = form.GetType().GetField("CreditLimit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Assert.Equal(0, CInt(creditLimit.GetValue(form)))
-            form.btn종료.PerformClick()
         End Using
     End Sub
 
