@@ -314,6 +314,33 @@ Public Class DriverManagementTests
         End Using
     End Sub
 
+    ' Ticking "past calls first" and answering yes: when the write is refused (its statement is
+    ' hidden, so the server refuses it) the screen says so and tells the client's terminals nothing.
+    <Fact>
+    Public Sub TickingPastCallsFirst_WhenTheWriteFails_SaysSoAndTellsNoTerminal()
+        Using run As New ScreenRun
+            Dim client As Integer = New Random().Next(100000, 900000)
+            AppGlobals.GlobalState.ClientId = client
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.콜과거순서로만보기_chk.Checked = False
+            run.Messages.Clear()
+            run.Answer = DialogResult.Yes
+            Try
+                Dim start As New Diagnostics.ProcessStartInfo("mosquitto_sub", "-h 127.0.0.1 -p 1883 -C 1 -W 5 -t " & client) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+                Using subscriber As Diagnostics.Process = Diagnostics.Process.Start(start)
+                    Threading.Thread.Sleep(1000)   ' until it has subscribed
+                    ScreenRun.Raise(form.콜과거순서로만보기_chk, "OnClick", EventArgs.Empty)
+                    Assert.True(subscriber.WaitForExit(10000))
+                    Assert.Equal("", subscriber.StandardOutput.ReadToEnd().Trim())
+                End Using
+                Assert.Contains("설정을 저장하지 못했습니다.", run.Messages)
+            Finally
+                AppGlobals.GlobalState.ClientId = 0
+            End Try
+        End Using
+    End Sub
+
     ' "Select all" ticks and selects every listed driver and locks the single-driver inputs for a
     ' batch change; a second click clears them and opens the inputs again.
     <Fact>
