@@ -575,9 +575,14 @@ Public Class BranchAndFareScreenJobTests
             Assert.Equal(New String() {"이른상점", "늦은상점"}, form.StoreGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells("가맹점명").Value)).ToArray())
             Assert.Equal("11", CStr(form.StoreGrid.Rows(0).Cells("배달도착시간").Value))
             Assert.False(form.StoreGrid.Columns("StoreID").Visible)
+            ' A store without orders is listed too.
+            Sql("delete from Order_ where StoreID = " & store)
+            form.등록업체읽기()
+            Assert.Equal(New String() {"이른상점", "늦은상점"}, form.StoreGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells("가맹점명").Value)).ToArray())
             form.ExitButton.PerformClick()
             Assert.True(form.IsDisposed)
         End Using
+        Sql("delete from StoreDeliverCtrl where StoreID = " & store)
     End Sub
 
     <Fact>
