@@ -48,9 +48,6 @@ End Class
 
 ' The main screen's menu opens the branch agency registration (Frm_1_0_2_대리점등록, the alias of
 ' FRM_0_설정_지사대리점등록; also Forms2.FormRegistry.GetSecondaryDialog()).
-' (Double-clicking a branch or an agency reads the cell "SFTS_CD" (FRM_0___________.3.vb:113, 130),
-' a column that neither of the screen's own SELECTs (lines 43-45, 71-74) reads, so it throws
-' "Column name SFTS_CD cannot be found"; that part is not tested.)
 <Collection("Screens")>
 Public Class BranchAgencyRegistrationTests
 
@@ -72,6 +69,31 @@ Public Class BranchAgencyRegistrationTests
             End Using
         Finally
             Exec("delete from SFTS_IDX_HGK where ID in (@p0, @p1)", id, id + 1)
+            Exec("delete from SFTS_IDX_DAEK where ID = @p0", id)
+        End Try
+    End Sub
+
+    ' Double-clicking a branch and an agency shows their names.
+    <Fact>
+    Public Sub DoubleClickingABranchAndAnAgencyShowsTheirNames()
+        Dim id As Integer = New Random().Next(100000, 900000)
+        Exec("insert into SFTS_IDX_HGK (ID, JID, MC) values (@p0, 'J1', 'North')", id)
+        Exec("insert into SFTS_IDX_DAEK (ID, DAECID, DMC, HGID) values (@p0, 'D1', 'Agency One', @p1)", id, id)
+        Try
+            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = Forms2.FormRegistry.GetSecondaryDialog()
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim doubleClick = GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                Dim branch As Integer = GridText(form.BranchGrid).FindIndex(Function(r) r(0) = CStr(id))
+                form.BranchGrid.CurrentCell = form.BranchGrid.Rows(branch).Cells(0)
+                doubleClick.Invoke(form.BranchGrid, New Object() {New DataGridViewCellEventArgs(0, branch)})
+                Dim agency As Integer = GridText(form.DealerGrid).FindIndex(Function(r) r(0) = CStr(id))
+                form.DealerGrid.CurrentCell = form.DealerGrid.Rows(agency).Cells(0)
+                doubleClick.Invoke(form.DealerGrid, New Object() {New DataGridViewCellEventArgs(0, agency)})
+                Assert.Equal("North", form.BranchNameLabel.Text)
+                Assert.Equal("Agency One", form.DealerNameLabel.Text)
+            End Using
+        Finally
+            Exec("delete from SFTS_IDX_HGK where ID = @p0", id)
             Exec("delete from SFTS_IDX_DAEK where ID = @p0", id)
         End Try
     End Sub
@@ -274,6 +296,29 @@ Public Class AgencyPermissionTests
                 Assert.Equal(1, added.Rows.Count)
                 Assert.Equal({"n1", "1", "0"}, added.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
                 Assert.Equal(2, form.dbg사용자관리.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+            End Using
+        Finally
+            Exec("delete from " & Table & " where 대리점코드 = @p0", agency)
+        End Try
+    End Sub
+
+    ' Clicking a user shows its name and rights; the new-entry button clears them again.
+    <Fact>
+    Public Sub ClickingAUserShowsItsRights_NewEntryClearsThem()
+        Dim agency As String = Seed()
+        Exec("update " & Table & " set 기사관리권한 = 1, 충전소주차관리 = 0, 통계관리권한 = 1, 접수대기접속 = 1, 공유설정사용유무 = 0, 암호연속사용 = 0 where 대리점코드 = @p0 and MCODE_ID = 'clerk'", agency)
+        Try
+            Using form As New ZENNENO.FRM_0_설정_대리점권한설정
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.Txt_대리점관리암호.Text = "pw9"
+                Answering(DialogResult.OK, Sub() form.Btn_암호입력.PerformClick())
+                MouseUpOnCell(form.dbg사용자관리, 0, 0)
+                Assert.Equal("clerk", form.TXT_ID.Text)
+                Assert.True(form.CHK_기사관리.Checked AndAlso form.CHK_통계관리.Checked AndAlso form.CHK_접수대기접속.Checked)
+                Assert.False(form.CHK_상점관리.Checked)
+                form.Btn_신규등록.PerformClick()
+                Assert.Equal("", form.TXT_ID.Text)
+                Assert.False(form.CHK_기사관리.Checked OrElse form.CHK_통계관리.Checked OrElse form.CHK_접수대기접속.Checked)
             End Using
         Finally
             Exec("delete from " & Table & " where 대리점코드 = @p0", agency)
