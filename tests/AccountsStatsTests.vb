@@ -757,6 +757,32 @@ Public Class VirtualAccountChargingTests
         End Try
     End Sub
 
+    ' The agency search box filters the agency list by the typed start of the agency's name and
+    ' leaves the history grid's own copy of the agencies whole.
+    <Fact>
+    Public Sub TheAgencySearchFiltersTheAgencyListOnly()
+        AfterLogin()
+        Dim distributor As String = Unique("DS")
+        Dim first As String = Unique("AG")
+        Dim second As String = Unique("BG")
+        AppGlobals.GlobalState.DatabaseName = distributor
+        AppSettings.Defaults.WindowWidth = 2
+        Exec("insert into Tb_Company_Info (S_회사명, S_회사_대리점, 대리점부호) values (@p0, '총판', @p1)", distributor, "C" & distributor)
+        Exec("insert into Tb_owner_info (S_대리점명, S_총판명) values (@p0, @p2), (@p1, @p2)", first, second, distributor)
+        Try
+            Using form As New ZENNENO.Frm_01_가상계좌_대리점_상점_기사충전하기
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.GetSearchTextBox().Text = second.Substring(0, 4)
+                form.상점_대리점_검색내역_옮기기()
+                Assert.Equal({second}, GridText(form.GetShopGrid()).Select(Function(row) row(0)).ToArray())
+                Assert.Equal(2, GridText(form.HistoryGrid).Count)
+            End Using
+        Finally
+            Exec("delete from Tb_owner_info where S_대리점명 in (@p0, @p1)", first, second)
+            Exec("delete from Tb_Company_Info where S_회사명 = @p0", distributor)
+        End Try
+    End Sub
+
 End Class
 
 ' The main screen's statistics menu opens the moving-settlement history
@@ -790,6 +816,28 @@ Public Class MovingSettlementTests
             End Using
         Finally
             Exec("delete from vw_출금내역 where 출금자 in (@p0, @p1)", agency, "X" & agency)
+        End Try
+    End Sub
+
+    ' The restore menu of a right-clicked row asks about the changed amount it would submit.
+    <Fact>
+    Public Sub TheRestoreMenuAsksAboutTheRowsChangedAmount()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppSettings.Defaults.RetryCount = 0
+        Exec("insert into vw_출금내역 (RECNO, 방향, 출금종류, 출금자, 상점명, 상점ID, 비고, 전송여부, 정산금액, 출금수정금액, 출금예정금액, 출금금액, 출금등록일자) " &
+             "values ('1', '출', 'SP', @p0, 'Shop A', 'S1', '2', 1, 1, 3000, 5000, 5000, @p1)", agency, Date.Today)
+        Try
+            Using form As New ZENNENO.Frm_06_이동정산_입출내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick())
+                MouseDownOnCell(form.UnsettledGrid, 0, 0, MouseButtons.Right)
+                Assert.Equal(1, Answering(DialogResult.No, Sub() form.DepositMenuItem.PerformClick()))
+                Assert.EndsWith("SP - 3,000 금액으로 복원하시겠습니까?", Shown(0))
+            End Using
+        Finally
+            Exec("delete from vw_출금내역 where 출금자 = @p0", agency)
         End Try
     End Sub
 
