@@ -1245,6 +1245,30 @@ Public Class StatisticsPeriodTests
         OpensOnTodayAndRefusesAYearAndMore(form, form.msk충전시작, form.msk충전종료, form.P_지사관리자_대리점선택, form.btn충전내역보기, "조회 기간은 1년 초과")
     End Sub
 
+    ' The agency's slips read for the period are shown as read: slip number and shop name kept.
+    <Fact>
+    Public Sub AgencyPeriodTotalsShowTheSlipsAsRead()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        AppSettings.Defaults.RetryCount = 1
+        Exec("insert into TB_jsanginfo (jun_Num, rDate, cardnum, chungjun, sangho, daename, 충전구분) values ('1001', '10/10/2026 10:00', 'C1', 5000, 'Shop One', @p0, 0)", agency)
+        Try
+            Using form As New ZENNENO.Frm_04_통계_대리점기간별내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.msk충전시작.Text = "2026-01-01"
+                form.msk충전종료.Text = "2026-12-31"
+                Answering(DialogResult.OK, Sub() form.btn충전내역보기.PerformClick())
+                Dim row As DataGridViewRow = form.dbg_대리점내역.Rows(0)
+                Assert.Equal({"1001", "Shop One"}, {CStr(row.Cells("전표번호").Value), CStr(row.Cells("가맹점명").Value)})
+            End Using
+        Finally
+            Exec("delete from TB_jsanginfo where daename = @p0", agency)
+            AppSettings.Defaults.RetryCount = 0
+        End Try
+    End Sub
+
     ' The withholding statistics check no period; opening sets today and hides the agency picker.
     <Fact>
     Public Sub WithholdingTotalsOpenOnToday()
