@@ -1245,9 +1245,10 @@ Public Class StatisticsPeriodTests
         OpensOnTodayAndRefusesAYearAndMore(form, form.msk충전시작, form.msk충전종료, form.P_지사관리자_대리점선택, form.btn충전내역보기, "조회 기간은 1년 초과")
     End Sub
 
-    ' The agency's slips read for the period are shown as read: slip number and shop name kept.
+    ' The agency's slips read for the period are shown as read (slip number and shop name kept), and
+    ' a card search that finds nothing can be cleared again.
     <Fact>
-    Public Sub AgencyPeriodTotalsShowTheSlipsAsRead()
+    Public Sub AgencyPeriodTotalsShowTheSlipsAsReadAndAnEmptySearchCanBeCleared()
         AfterLogin()
         Dim agency As String = Unique("AG")
         AppGlobals.GlobalState.DatabaseName = agency
@@ -1262,6 +1263,11 @@ Public Class StatisticsPeriodTests
                 Answering(DialogResult.OK, Sub() form.btn충전내역보기.PerformClick())
                 Dim row As DataGridViewRow = form.dbg_대리점내역.Rows(0)
                 Assert.Equal({"1001", "Shop One"}, {CStr(row.Cells("전표번호").Value), CStr(row.Cells("가맹점명").Value)})
+                For Each search As String In {"ZZ", ""}
+                    form.txt_상점_상점검색.Text = search
+                    form.상점충전_검색내역_옮기기()
+                Next
+                Assert.Equal(1, form.dbg_대리점내역_bk.RowCount)
             End Using
         Finally
             Exec("delete from TB_jsanginfo where daename = @p0", agency)
