@@ -481,6 +481,19 @@ Public Class StorePgChargeStatisticsTests
         End Try
     End Sub
 
+    ' A half-typed start date is answered with a message, and the cursor comes back.
+    <Fact>
+    Public Sub AHalfTypedDateIsRefusedWithAMessage()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        Using form As New ZENNENO.Frm_07_통계_상점_PG충전내역
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.StartDateBox.Text = "2026-12"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick()))
+            Assert.Equal(Cursors.Default, form.Cursor)
+        End Using
+    End Sub
+
 End Class
 
 ' The main screen's order grid (menu case 6, frm_0_0_______.52.vb) hands the store and its company
