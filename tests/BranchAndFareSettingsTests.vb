@@ -891,6 +891,26 @@ Public Class BranchAndFareScreenJobTests
         End Using
     End Sub
 
+    ' A sales change with no serial chosen gives only its new POS row the dealer key.
+    <Fact>
+    Public Sub TheSalesChangeWithoutASerialKeepsTheEarlierPosRowsDealerKeys()
+        Dim earlier As String = Unique("앞대리점")
+        Dim dealer As String = Unique("새대리점")
+        Sql("insert into POS_MAIN_TBL (구분, 매출업체번호) values ('오류', '" & earlier & "')")
+        Try
+            Using form As New ZENNENO.Frm_0_0_2_대리점관리_2025_07
+                ' The dealer the grid's chosen row would set (its cells are named by hidden strings).
+                GetType(ZENNENO.Frm_0_0_2_대리점관리_2025_07).GetField("_dealerKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, dealer)
+                CountMessages(Sub() form.추가기능_설정하기("매출변경"))
+            End Using
+            Assert.Equal("1", Value("select count(*) from POS_MAIN_TBL where 매출업체번호 = '" & earlier & "'"))
+            Assert.Equal("1", Value("select count(*) from POS_MAIN_TBL where 매출업체번호 = '" & dealer & "'"))
+        Finally
+            Sql("delete from POS_MAIN_TBL where 매출업체번호 in ('" & earlier & "', '" & dealer & "')")
+            Sql("delete from [5_1_가맹접수입력] where 접수일자 = '" & dealer & "'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TheBranchManagementKeepsAnUncheckedCreditLimit()
         ' The screen's values are taken for saving, on the form not yet shown (its Load stops on
@@ -966,6 +986,27 @@ Public Class BranchAndFareScreenJobTests
             CountMessages(Sub() form.HelpButton.PerformClick())
             Assert.Equal(New String() {"가게하나", "가게둘"},
                          form.DetailGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+        End Using
+    End Sub
+
+    ' For an agency without stores the show-all button empties the list the last agency left.
+    <Fact>
+    Public Sub TheShowAllButtonEmptiesTheListForAnAgencyWithoutStores()
+        AppGlobals.GlobalState.DatabaseName = "빈상점대리점"
+        AppGlobals.GlobalState.LoginGrade = "operator"
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        Using form As New ZENNENO.Frm_0_0_1_추가지출_옵션설정
+            CountMessages(Sub() form.Show())
+            Dim stores As New DataTable()
+            stores.Columns.Add("상점명")
+            stores.Rows.Add("가게하나")
+            form.ExpenseGrid.DataSource = stores
+            System.Windows.Forms.Application.DoEvents()
+            CountMessages(Sub() form.HelpButton.PerformClick())
+            form.ExpenseGrid.DataSource = stores.Clone()
+            System.Windows.Forms.Application.DoEvents()
+            CountMessages(Sub() form.HelpButton.PerformClick())
+            Assert.Equal(0, form.DetailGrid.RowCount)
         End Using
     End Sub
 
