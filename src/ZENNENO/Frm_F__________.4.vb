@@ -273,7 +273,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
         _lastSearchKey = ""
 
         Dim i As Integer
-        If e.RowIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
             Exit Sub
         End If
 
