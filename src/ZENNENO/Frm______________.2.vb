@@ -172,7 +172,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
     Private Sub HandleGridCellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgr_CenterHistory.CellMouseDown
 
         ' Clicks on the column header arrive with RowIndex -1 and are ignored.
-        If e.RowIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
             Return
         End If
 
