@@ -278,7 +278,7 @@ Public Class frm_7_기사위치확인
 
 
     Private Sub dbg기사명_CellMouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg기사명.CellMouseUp
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
 
         dbg기사명.CurrentCell = dbg기사명.Rows(e.RowIndex).Cells(e.ColumnIndex)
     End Sub
