@@ -743,7 +743,7 @@ Public Class frm_그룹충전하기
     Private Sub dbg명단_CellMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dbg명단.CellMouseUp
 
 
-        If e.RowIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
             Exit Sub
         End If
         ' Setting CurrentCell makes CurrentRow point at the clicked row. Header clicks (row -1)
