@@ -354,7 +354,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     End Sub
 
     Private Sub OnGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
 
         ResultsGrid().CurrentCell = ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
 
