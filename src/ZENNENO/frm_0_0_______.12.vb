@@ -316,7 +316,7 @@ Partial Public Class frm_0_0대리점관리자용
     Private Sub OnGridCellClickSelect(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
 
         ' Header clicks arrive with row index -1.
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
         gridResults.CurrentCell = gridResults.Rows(e.RowIndex).Cells(e.ColumnIndex)
 
         ' Column 0 is the tick column; clicking it toggles the value instead of selecting the
