@@ -235,7 +235,7 @@ Partial Public Class frm_0_0대리점관리자용
 
 
     Private Sub OnGridCellMouseDown3(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
 
         DetailGrid.CurrentCell = DetailGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
 
