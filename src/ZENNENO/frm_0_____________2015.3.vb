@@ -91,7 +91,7 @@ Namespace ZENNENO
         End Sub
         Private Sub SelectGridRow(sender As Object, e As DataGridViewCellMouseEventArgs) Handles historyGrid.CellMouseClick
             ' A click on the column header gives row index -1, which would fail on Rows(-1).
-            If e.RowIndex < 0 Then Return
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             GetHistoryGrid().CurrentCell = GetHistoryGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
 
             ' A missing column or null cell skips only that assignment, so the fields it would
