@@ -206,7 +206,7 @@ Partial Public Class frm_1_메세지전송_240924
         Dim i_file_id As Int32
         Dim grcou_id As Long
 
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
 
         선택_Clear하기()
 
