@@ -115,7 +115,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
     End Sub
 
     Private Sub OnDestinationGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
-        If e.RowIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
         Else
             ' The flag skips exactly one mouse-down and is cleared when it is used.
             If IsItemSelected Then
@@ -334,7 +334,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
     End Sub
 
     Private Sub OnCustomerGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
-        If e.RowIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
             Return
         End If
         Dim rowIndex As Integer = e.RowIndex
