@@ -258,7 +258,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
     Private Sub OnGridCellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
 
         ' A negative row index means the header was clicked, so nothing is selected.
-        If e.RowIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
 
         Else
 
