@@ -167,7 +167,7 @@ Public Class frm_E_기사거부_지사에서_등록_2019
     End Sub
     ''선택한 기사 정보 읽어오기
     Private Sub DBG_상담이력_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DriverListGrid.CellMouseUp
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
         ' Moves the current row to the clicked one so CurrentRow below reads the clicked driver,
         ' then loads only that driver's refusals (mode 1).
         DriverListGrid.CurrentCell = DriverListGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
