@@ -174,7 +174,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
 
     Private Sub OnGridCellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         ' A header click gives RowIndex -1. Without this check Rows(-1) would throw.
-        If e.RowIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
             Exit Sub
         End If
         SurchargeGrid.CurrentCell = SurchargeGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
