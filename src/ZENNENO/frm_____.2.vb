@@ -337,7 +337,7 @@ Public Class frm_그룹관리
     End Sub
 
     Private Sub 그룹장_제대로_선택(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GroupDataGrid.CellMouseUp
-        If e.RowIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
             Exit Sub
         End If
         GroupDataGrid.CurrentCell = GroupDataGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
