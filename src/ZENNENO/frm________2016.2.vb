@@ -21,7 +21,7 @@ Partial Public Class frm_기사충전하기_2016
 
     Private Sub OnGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DriverGrid.CellMouseClick
         ' A negative row index is the header row, which has no driver to load.
-        If e.RowIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
             Exit Sub
         End If
 
