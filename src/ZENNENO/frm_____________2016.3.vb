@@ -15,7 +15,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
     Private Sub OnDriverGridCellClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles HistoryGrid2.CellMouseClick
         ' Clicks on the header row give a negative index and are ignored.
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
         GetHistoryGrid2().CurrentCell = GetHistoryGrid2().Rows(e.RowIndex).Cells(e.ColumnIndex)
         On Error Resume Next
         ' _searchDate must be set before 포인트내역보기 and 기사잔액읽어오기 below, because both build their
