@@ -166,7 +166,7 @@ Namespace ZENNENO
         Private Sub OnShopGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DetailGrid.CellMouseDown
 
             ' A header click reports row -1, which has no data row to read.
-            If e.RowIndex < 0 Then Exit Sub
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
             ' Moving the current cell first makes CurrentRow on the next lines refer to the
             ' clicked row.
             DetailGrid().CurrentCell = DetailGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
@@ -195,7 +195,7 @@ Namespace ZENNENO
 
         Private Sub OnDailyGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles PendingGrid.CellMouseDown
 
-            If e.RowIndex < 0 Then Exit Sub
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
             PendingGrid().CurrentCell = PendingGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
 
             Dim s_기준_날짜 As String
@@ -205,7 +205,7 @@ Namespace ZENNENO
         End Sub
         Private Sub OnItemGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles RowGrid.CellMouseDown
 
-            If e.RowIndex < 0 Then Exit Sub
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
             RowGrid().CurrentCell = RowGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
 
             ' These filters are read by the detail view called below, so they must be set before
