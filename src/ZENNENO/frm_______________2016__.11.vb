@@ -61,7 +61,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
     Private Sub OnStoreGridCellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         ' A header click gives a RowIndex of -1, and Rows(-1) would throw.
-        If e.RowIndex < 0 Then Return
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
         Dim n As Integer = e.RowIndex
         dgv_상점List().CurrentCell = dgv_상점List().Rows(e.RowIndex).Cells(e.ColumnIndex)
         GlobalState.FIO_JuSO_BunHO2 = 0
