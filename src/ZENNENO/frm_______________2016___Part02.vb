@@ -336,7 +336,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
     Private Sub ZoneGrid_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
         ' Clicks on the header row are ignored.
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
         ' _isBilled skips exactly one current-cell change and is then cleared.
         If _isBilled Then
             _isBilled = False
