@@ -398,7 +398,7 @@ Module ItemNotifier
             ItemValues(i) = CStr(0)
         Next
         ItemCount = 0
-        Do While MyReader5.Read
+        Do While MyReader5 IsNot Nothing AndAlso MyReader5.Read
             ItemCount = ItemCount + 1
             If ItemCount > UBound(ItemNames) Then
                 ReDim Preserve ItemNames(ItemCount)
