@@ -719,7 +719,7 @@ Public Class Frm_상점충전하기
 
         ServerRegistry.Server01.GetReader(ocnn_xxxpush, GlobalState.gs충전내역upload쿼리, og_xxxpush)
 
-        Do While og_xxxpush.Read
+        Do While og_xxxpush IsNot Nothing AndAlso og_xxxpush.Read
             Dim s폰번호 As String = Trim(Str("" & og_xxxpush.Item("사용자고유번호")))
 
             Dim i시도횟수 As Integer
