@@ -32,7 +32,7 @@ Namespace ZENNENO
             ' The time is taken once before the loop, so every notice sent in one run carries the
             ' same timestamp.
             Dim sentAt As String = Format(Now, StringTable.StringTable.GetResourceString(411406))
-            While reader.Read()
+            While reader IsNot Nothing AndAlso reader.Read()
                 ' Prefixing "" turns a DBNull into an empty string, and Trim removes the leading
                 ' space Str puts before a non-negative number.
                 target = Trim(Str("" & reader(StringTable.StringTable.GetResourceString(411448))))
