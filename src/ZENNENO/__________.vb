@@ -296,7 +296,7 @@ Public Class frm_대리점충전하기
 
         ' One push is sent for every app row registered to the dealer. With no rows, nothing is
         ' sent.
-        While reader.Read
+        While reader IsNot Nothing AndAlso reader.Read
             Dim RevID As String
             Dim ptag As String
             ' Concatenating with "" turns a DBNull user_id into a string before Str is applied.
