@@ -99,7 +99,7 @@ Public Class FRM_00_설정_기사_배달원패널티설정
         Dim NQQRY01 As String
         Dim PEMQ As Integer
 
-        Do While RC_RS.Read()
+        Do While RC_RS IsNot Nothing AndAlso RC_RS.Read()
 
             ' Trim drops the leading space Str puts before a non-negative number.
             RIdx = Trim(Str("" & RC_RS.Item("RIdx")))
