@@ -162,7 +162,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         GlobalState.G_SQL_직접수행문 = GlobalState.G_SQL_직접수행문 & StringTable.StringTable.GetResourceString(343154) & _driverCode & StringTable.StringTable.GetResourceString(343186)
 
         ServerRegistry.Server01.GetReader(MyConnection, GlobalState.G_SQL_직접수행문, myReader)
-        While (myReader.Read())
+        While myReader IsNot Nothing AndAlso myReader.Read()
             to_접수번호 = Trim(Str("" & myReader(StringTable.StringTable.GetResourceString(343194))))
 
             For count As Integer = 0 To 5
