@@ -224,7 +224,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText + "  WHERE" + " 그룹ID = " + Replace(_driverCode, "'", "''") + " "
         DataAccess2.ServerRegistry.Database.GetReader(sqlCn, AppGlobals.GlobalState.SqlText, Msqlreader)
-        Do Until Msqlreader.Read = False
+        Do Until Msqlreader Is Nothing OrElse Msqlreader.Read = False
             전송변수 = Trim(Str("" & Msqlreader.Item("기사ID")))
             Dim Broker_cmd As String
             Dim Broker_msg As String
@@ -263,7 +263,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText + "  WHERE" + " 그룹ID = " + Replace(_driverCode, "'", "''") + " "
         DataAccess2.ServerRegistry.Database.GetReader(sqlCn, AppGlobals.GlobalState.SqlText, Msqlreader)
-        Do Until Msqlreader.Read = False
+        Do Until Msqlreader Is Nothing OrElse Msqlreader.Read = False
             전송변수 = Trim(Str("" & Msqlreader.Item("기사ID")))
             Dim Broker_cmd As String
             Dim Broker_msg As String
