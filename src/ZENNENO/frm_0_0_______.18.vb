@@ -206,7 +206,7 @@ Partial Public Class frm_0_0대리점관리자용
         strSQL = "select * from 플러스_사용자읽기_txt "
         strSQL = strSQL & " where w_대리점ID = '" & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & "' "
         DataAccess2.ServerRegistry.Database.GetReader(cnn, strSQL, rsn)
-        Do While rsn.Read
+        Do While rsn IsNot Nothing AndAlso rsn.Read
             기사ID = Trim(Str("" & rsn.Item("w_기사ID")))
             ' Waits up to six seconds per driver (0 to 5, one second each) for the link, then
             ' publishes whether or not it connected. The wait blocks the form.
