@@ -375,7 +375,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         Call ServerRegistry.Database.GetReader(sendDBConnection, GlobalState.sSql, first_SendDataReader)
 
-        Do While first_SendDataReader.Read
+        Do While first_SendDataReader IsNot Nothing AndAlso first_SendDataReader.Read
 
             DENY_CAR_NO = Trim(Str("" & first_SendDataReader.Item("serialNumber")))
 
@@ -423,7 +423,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         Call ServerRegistry.Database.GetReader(sendDBConnection, GlobalState.sSql, first_SendDataReader)
 
-        Do While first_SendDataReader.Read
+        Do While first_SendDataReader IsNot Nothing AndAlso first_SendDataReader.Read
 
             ' Str puts a leading space before a non-negative number; Trim removes it so the topic
             ' has no space.
