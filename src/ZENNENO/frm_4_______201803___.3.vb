@@ -466,7 +466,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         DataAccess2.ServerRegistry.Database.GetReader(M_객체, s_카운팅_문장, M_레코드셑)
 
         ' Both fields take the same count, and the last row read wins.
-        While M_레코드셑.Read
+        While M_레코드셑 IsNot Nothing AndAlso M_레코드셑.Read
 
             _acceptedCount = M_레코드셑.Item("@i_콜전화건수")
 
