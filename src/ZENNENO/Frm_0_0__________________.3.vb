@@ -208,12 +208,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 	End Sub
 
 	''' <summary>
-	''' Nothing gives 0, and text that does not parse also gives 0. Parsing follows the current
-	''' culture's number format.
+	''' Nothing gives 0, and text that does not parse also gives 0. Parsing uses the invariant
+	''' culture's number format (a point as the decimal mark).
 	''' </summary>
 	Private Function ParseDoubleOrZero(ByVal strStartPoint As String) As Double
 		Try
-			Return Convert.ToDouble(strStartPoint)
+			Return Convert.ToDouble(strStartPoint, Globalization.CultureInfo.InvariantCulture)
 		Catch ex As Exception
 			Return 0
 		End Try
