@@ -105,7 +105,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         Try
             ' Any value that fails to parse, including text in another culture's number format,
             ' silently becomes 0.
-            value = Convert.ToDouble([String])
+            value = Convert.ToDouble([String], Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
             value = 0
         End Try
