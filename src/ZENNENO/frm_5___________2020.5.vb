@@ -197,7 +197,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     Private Function ParseDoubleOrZero(sValue As String) As Double
         Dim dValue As Double
         Try
-            dValue = Convert.ToDouble(sValue)
+            dValue = Convert.ToDouble(sValue, Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
             dValue = 0
         End Try
