@@ -111,7 +111,7 @@ Public Class frm_A_배달지역_설정_2025
     Private Function ToDoubleOrZero(ByVal sValue As String) As Double
         Dim dValue As Double
         Try
-            dValue = Convert.ToDouble(sValue)
+            dValue = Convert.ToDouble(sValue, Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
             dValue = 0
         End Try
