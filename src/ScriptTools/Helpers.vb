@@ -673,12 +673,12 @@ Module Helpers
             Dim httpReq As HttpWebRequest = DirectCast(System.Net.WebRequest.Create(strFilePathAddress), HttpWebRequest)
             httpReq.UserAgent = "Mozilla/4.0 (compatible; MSIE 7.0; Windows NT 5.2; .NET CLR 1.0.3705; .NET CLR 1.1.4322; .NET CLR 2.0.50727)"
             httpReq.Proxy = Nothing
-            Dim httpRes As HttpWebResponse = DirectCast(httpReq.GetResponse(), HttpWebResponse)
-            Dim rssStream As Stream = httpRes.GetResponseStream()
+            Using httpRes As HttpWebResponse = DirectCast(httpReq.GetResponse(), HttpWebResponse)
+            Using rssStream As Stream = httpRes.GetResponseStream()
             Dim buf As Byte() = New Byte(100000) {}
             Dim bufSize As Integer = buf.Length
             Dim len As Integer = 0
-            Dim writeFile As FileStream = New FileStream(localFilePath, FileMode.OpenOrCreate, IO.FileAccess.Write)
+            Using writeFile As FileStream = New FileStream(localFilePath, FileMode.OpenOrCreate, IO.FileAccess.Write)
             While bufSize > 0
                 Dim readSize As Integer = rssStream.Read(buf, len, bufSize)
                 If readSize = 0 Then Exit While
@@ -688,6 +688,9 @@ Module Helpers
             End While
             rssStream.Close()
             writeFile.Close()
+            End Using
+            End Using
+            End Using
         Catch
             Return False
         End Try
@@ -708,12 +711,12 @@ Module Helpers
             Dim httpReq As HttpWebRequest = DirectCast(System.Net.WebRequest.Create(strDownloadAddress), HttpWebRequest)
             httpReq.UserAgent = "Mozilla/4.0 (compatible; MSIE 7.0; Windows NT 5.2; .NET CLR 1.0.3705; .NET CLR 1.1.4322; .NET CLR 2.0.50727)"
             httpReq.Proxy = Nothing
-            Dim httpRes As HttpWebResponse = DirectCast(httpReq.GetResponse(), HttpWebResponse)
-            Dim rssStream As Stream = httpRes.GetResponseStream()
+            Using httpRes As HttpWebResponse = DirectCast(httpReq.GetResponse(), HttpWebResponse)
+            Using rssStream As Stream = httpRes.GetResponseStream()
             Dim buf As Byte() = New Byte(100000) {}
             Dim bufSize As Integer = buf.Length
             Dim len As Integer = 0
-            Dim writeFile As FileStream = New FileStream(localFilePath, FileMode.Create, IO.FileAccess.Write)
+            Using writeFile As FileStream = New FileStream(localFilePath, FileMode.Create, IO.FileAccess.Write)
             While bufSize > 0
                 Dim readSize As Integer = rssStream.Read(buf, len, bufSize)
                 If readSize = 0 Then Exit While
@@ -723,6 +726,9 @@ Module Helpers
             End While
             rssStream.Close()
             writeFile.Close()
+            End Using
+            End Using
+            End Using
         Catch Ex As Exception
 
             Dim errMsg As String = Ex.Message
