@@ -193,13 +193,13 @@ Public Class frmAutoUpgrade1
             Dim oHttpRequest As System.Net.HttpWebRequest = System.Net.WebRequest.Create(sURL)
             oHttpRequest.UserAgent = "Mozilla/5.0"
             oHttpRequest.Proxy = Nothing
-            Dim oHttpResponse As System.Net.HttpWebResponse = oHttpRequest.GetResponse
-            Dim stream As System.IO.Stream = oHttpResponse.GetResponseStream()
+            Using oHttpResponse As System.Net.HttpWebResponse = oHttpRequest.GetResponse
+            Using stream As System.IO.Stream = oHttpResponse.GetResponseStream()
             Dim nArySize As Long = 100000
             Dim aryBuff(nArySize) As Byte
             Dim length As Integer = aryBuff.Length
             Dim current As Integer = 0
-            Dim oFs As New System.IO.FileStream(sFileName, IO.FileMode.Create, System.IO.FileAccess.Write)
+            Using oFs As New System.IO.FileStream(sFileName, IO.FileMode.Create, System.IO.FileAccess.Write)
             Do While length > 0
 
                 iCurrent = iCurrent + Fix(Rnd() * 7)
@@ -222,6 +222,9 @@ Public Class frmAutoUpgrade1
             _UpdateStatusBar(1, 1, llTotalSize, llTotalSize, sFileName)
             stream.Close()
             oFs.Close()
+            End Using
+            End Using
+            End Using
         Catch exception1 As Exception
             ' 위에 루틴에서 에러 발생시 진행됨.
             Return m_pvt_HttpDownloadFile_CallIE(sURL, sFileName)
