@@ -88,10 +88,12 @@ Public Class frm_카드결제금액입력
     Private Sub AmountInput_TextChanged(sender As Object, e As EventArgs) Handles AmountInput.TextChanged
 
         If AppGlobals.GlobalState.PrepaidMode = 1 Then
-            ' Confirm is only ever enabled here, never disabled again. For example, typing 101
-            ' enables it, and backspacing to 10 leaves it enabled.
+            ' Confirm is enabled only for an amount above 100. For example, typing 101 enables
+            ' it, and backspacing to 10 disables it again.
             If Val(AmountInput.TextNoComma) > 100 Then
                 ConfirmPaymentButton.Enabled = True
+            Else
+                ConfirmPaymentButton.Enabled = False
             End If
         End If
     End Sub
