@@ -321,9 +321,9 @@ Partial Public Class frm_0_0_상점관리A
         If (Me.GetCategoryCombo().Text = StringTable.StringTable.GetResourceString(429744)) Then
             _batchSize = 1
             _linkedCode = Me.GetBarcodeBox().Text
-            ' This CInt has no Try around it, so empty or non-numeric text raises out of this sub.
-            ' Negative values are clamped to 0.
-            _agencyCodeValue = CInt(Me.GetQuantityInput3().TextNoComma)
+            ' Empty or non-numeric text gives 0 instead of raising out of this sub. Negative values
+            ' are clamped to 0.
+            If Not Integer.TryParse(Me.GetQuantityInput3().TextNoComma, _agencyCodeValue) Then _agencyCodeValue = 0
             If (_agencyCodeValue < 0) Then _agencyCodeValue = 0
         Else
             _batchSize = 0
