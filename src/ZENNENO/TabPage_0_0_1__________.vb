@@ -22,7 +22,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                     SQL = StringTable.StringTable.GetResourceString(246462)
                     SQL = SQL & StringTable.StringTable.GetResourceString(246518) & AppGlobals.GlobalState.CurrentUser & AppGlobals.GlobalState.ReleaseYearMonth & StringTable.StringTable.GetResourceString(246550) & 선택해제일 & StringTable.StringTable.GetResourceString(246566) & Me.SelectedDistributionId & StringTable.StringTable.GetResourceString(246578)
                     SQL += StringTable.StringTable.GetResourceString(246600)
-                    SQL = SQL & StringTable.StringTable.GetResourceString(246642) & OperatorName & StringTable.StringTable.GetResourceString(246666)
+                    SQL = SQL & StringTable.StringTable.GetResourceString(246642) & SqlText(OperatorName) & StringTable.StringTable.GetResourceString(246666)
                     SQL += StringTable.StringTable.GetResourceString(246678)
                     SQL = SQL & StringTable.StringTable.GetResourceString(246704) & Me.SelectedDistributionId & StringTable.StringTable.GetResourceString(246744)
 
@@ -42,7 +42,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                     SQL = StringTable.StringTable.GetResourceString(246842)
                     SQL = SQL & StringTable.StringTable.GetResourceString(246898) & AppGlobals.GlobalState.CurrentUser & AppGlobals.GlobalState.ReleaseYearMonth & StringTable.StringTable.GetResourceString(246930) & 선택해제일 & StringTable.StringTable.GetResourceString(246946) & Me.SelectedDistributionId & StringTable.StringTable.GetResourceString(246958)
                     SQL += StringTable.StringTable.GetResourceString(246980)
-                    SQL = SQL & StringTable.StringTable.GetResourceString(247022) & OperatorName & StringTable.StringTable.GetResourceString(247046)
+                    SQL = SQL & StringTable.StringTable.GetResourceString(247022) & SqlText(OperatorName) & StringTable.StringTable.GetResourceString(247046)
                     SQL += StringTable.StringTable.GetResourceString(247058)
                     SQL = SQL & StringTable.StringTable.GetResourceString(247084) & Me.SelectedDistributionId & StringTable.StringTable.GetResourceString(247124)
 
