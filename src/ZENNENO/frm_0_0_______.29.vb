@@ -7,8 +7,8 @@ Partial Public Class frm_0_0대리점관리자용
     Inherits Form
 
     ''' <summary>
-    ''' Inserts the retained balance, then logs the same amount. Logging runs whatever the insert
-    ''' returns.
+    ''' Inserts the retained balance, then logs the same amount. A failed insert shows a message
+    ''' and is not logged.
     ''' </summary>
     Public Sub 대리점금액유지잔액저장(L_대리점포인트유지잔액 As Long)
 
@@ -17,6 +17,8 @@ Partial Public Class frm_0_0대리점관리자용
 20:        GlobalState.sSQL = GlobalState.sSQL & " coName = '" & SQL문자열값(GlobalState.DatabaseName) & "' "
 
 52:        If ServerRegistry.Server01.ExecuteSQL(GlobalState.sSQL) = -1 Then
+            MsgBox("대리점포인트 유지잔액 저장에 실패했습니다.", vbCritical)
+            Exit Sub
         Else
 
         End If
