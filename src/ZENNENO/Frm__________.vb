@@ -89,6 +89,11 @@ Public Class Frm_가상계좌_입출내역
         Me.CourierStatsGrid.RowCount = 0
         Me.StoreStatsGrid.RowCount = 0
 
+        If Not IsDate(Me.StartDateBox.Text) OrElse Not IsDate(Me.EndDateBox.Text) Then
+            MsgBox("Invalid date.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
         '특정 접수에 대한 처리표 원본 표시  기존 변수 ======================================
         접수통계집계보기()
 
@@ -472,8 +477,8 @@ Public Class Frm_가상계좌_입출내역
     End Sub
 
     Sub 원본자료읽기_통계일자_20160426()
-        ' Any failing statement is skipped. A date box that cannot be parsed leaves its Date
-        ' variable at the default value.
+        ' Any failing statement is skipped. 통계내용보기, the only caller, has already checked that
+        ' both date boxes hold dates.
         On Error Resume Next
         Dim vdt시작일자 As Date
         Dim vdt종료일자 As Date
