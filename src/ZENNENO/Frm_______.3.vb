@@ -352,7 +352,7 @@ Public Class Frm_상점충전하기
     ''' is the clicked row.
     ''' </summary>
     Private Sub MemberGrid_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles MemberGrid.CellMouseUp
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
 
         MemberGrid.CurrentCell = MemberGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
 
