@@ -481,6 +481,19 @@ Public Class StorePgChargeStatisticsTests
         End Try
     End Sub
 
+    ' A half-typed start date is answered with a message, and the cursor comes back.
+    <Fact>
+    Public Sub AHalfTypedDateIsRefusedWithAMessage()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        Using form As New ZENNENO.Frm_07_통계_상점_PG충전내역
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.StartDateBox.Text = "2026-12"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick()))
+            Assert.Equal(Cursors.Default, form.Cursor)
+        End Using
+    End Sub
+
 End Class
 
 ' The main screen's order grid (menu case 6, frm_0_0_______.52.vb) hands the store and its company
@@ -732,6 +745,57 @@ Public Class VirtualAccountChargingTests
         End Try
     End Sub
 
+    ' Typing an agency name into the driver tab's agency search narrows that grid to the agency.
+    <Fact>
+    Public Sub TheAgencySearchNarrowsTheDriverTabsAgencies()
+        AfterLogin()
+        Dim distributor As String = Unique("DS")
+        Dim agency As String = Unique("AG")
+        Dim other As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = distributor
+        AppSettings.Defaults.WindowWidth = 2
+        Exec("insert into Tb_Company_Info (S_회사명, S_회사_대리점, 대리점부호) values (@p0, '총판', @p1)", distributor, "C" & distributor)
+        Exec("insert into Tb_owner_info (S_대리점명, S_총판명) values (@p0, @p1)", agency, distributor)
+        Exec("insert into Tb_owner_info (S_대리점명, S_총판명) values (@p0, @p1)", other, distributor)
+        Try
+            Using form As New ZENNENO.Frm_01_가상계좌_대리점_상점_기사충전하기
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.GetPhoneTextBox().Text = agency
+                form.기사_대리점_검색내역_옮기기()
+                Assert.Equal({agency}, GridText(form.GetDriverGrid()).Select(Function(row) row(0)).ToArray())
+            End Using
+        Finally
+            Exec("delete from Tb_owner_info where S_총판명 = @p0", distributor)
+            Exec("delete from Tb_Company_Info where S_회사명 = @p0", distributor)
+        End Try
+    End Sub
+
+    ' The agency search box filters the agency list by the typed start of the agency's name and
+    ' leaves the history grid's own copy of the agencies whole.
+    <Fact>
+    Public Sub TheAgencySearchFiltersTheAgencyListOnly()
+        AfterLogin()
+        Dim distributor As String = Unique("DS")
+        Dim first As String = Unique("AG")
+        Dim second As String = Unique("BG")
+        AppGlobals.GlobalState.DatabaseName = distributor
+        AppSettings.Defaults.WindowWidth = 2
+        Exec("insert into Tb_Company_Info (S_회사명, S_회사_대리점, 대리점부호) values (@p0, '총판', @p1)", distributor, "C" & distributor)
+        Exec("insert into Tb_owner_info (S_대리점명, S_총판명) values (@p0, @p2), (@p1, @p2)", first, second, distributor)
+        Try
+            Using form As New ZENNENO.Frm_01_가상계좌_대리점_상점_기사충전하기
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.GetSearchTextBox().Text = second.Substring(0, 4)
+                form.상점_대리점_검색내역_옮기기()
+                Assert.Equal({second}, GridText(form.GetShopGrid()).Select(Function(row) row(0)).ToArray())
+                Assert.Equal(2, GridText(form.HistoryGrid).Count)
+            End Using
+        Finally
+            Exec("delete from Tb_owner_info where S_대리점명 in (@p0, @p1)", first, second)
+            Exec("delete from Tb_Company_Info where S_회사명 = @p0", distributor)
+        End Try
+    End Sub
+
 End Class
 
 ' The main screen's statistics menu opens the moving-settlement history
@@ -765,6 +829,28 @@ Public Class MovingSettlementTests
             End Using
         Finally
             Exec("delete from vw_출금내역 where 출금자 in (@p0, @p1)", agency, "X" & agency)
+        End Try
+    End Sub
+
+    ' The restore menu of a right-clicked row asks about the changed amount it would submit.
+    <Fact>
+    Public Sub TheRestoreMenuAsksAboutTheRowsChangedAmount()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppSettings.Defaults.RetryCount = 0
+        Exec("insert into vw_출금내역 (RECNO, 방향, 출금종류, 출금자, 상점명, 상점ID, 비고, 전송여부, 정산금액, 출금수정금액, 출금예정금액, 출금금액, 출금등록일자) " &
+             "values ('1', '출', 'SP', @p0, 'Shop A', 'S1', '2', 1, 1, 3000, 5000, 5000, @p1)", agency, Date.Today)
+        Try
+            Using form As New ZENNENO.Frm_06_이동정산_입출내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick())
+                MouseDownOnCell(form.UnsettledGrid, 0, 0, MouseButtons.Right)
+                Assert.Equal(1, Answering(DialogResult.No, Sub() form.DepositMenuItem.PerformClick()))
+                Assert.EndsWith("SP - 3,000 금액으로 복원하시겠습니까?", Shown(0))
+            End Using
+        Finally
+            Exec("delete from vw_출금내역 where 출금자 = @p0", agency)
         End Try
     End Sub
 
@@ -1170,6 +1256,36 @@ Public Class StatisticsPeriodTests
     Public Sub AgencyPeriodTotals()
         Dim form As New ZENNENO.Frm_04_통계_대리점기간별내역
         OpensOnTodayAndRefusesAYearAndMore(form, form.msk충전시작, form.msk충전종료, form.P_지사관리자_대리점선택, form.btn충전내역보기, "조회 기간은 1년 초과")
+    End Sub
+
+    ' The agency's slips read for the period are shown as read (slip number and shop name kept), and
+    ' a card search that finds nothing can be cleared again.
+    <Fact>
+    Public Sub AgencyPeriodTotalsShowTheSlipsAsReadAndAnEmptySearchCanBeCleared()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        AppSettings.Defaults.RetryCount = 1
+        Exec("insert into TB_jsanginfo (jun_Num, rDate, cardnum, chungjun, sangho, daename, 충전구분) values ('1001', '10/10/2026 10:00', 'C1', 5000, 'Shop One', @p0, 0)", agency)
+        Try
+            Using form As New ZENNENO.Frm_04_통계_대리점기간별내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.msk충전시작.Text = "2026-01-01"
+                form.msk충전종료.Text = "2026-12-31"
+                Answering(DialogResult.OK, Sub() form.btn충전내역보기.PerformClick())
+                Dim row As DataGridViewRow = form.dbg_대리점내역.Rows(0)
+                Assert.Equal({"1001", "Shop One"}, {CStr(row.Cells("전표번호").Value), CStr(row.Cells("가맹점명").Value)})
+                For Each search As String In {"ZZ", ""}
+                    form.txt_상점_상점검색.Text = search
+                    form.상점충전_검색내역_옮기기()
+                Next
+                Assert.Equal(1, form.dbg_대리점내역_bk.RowCount)
+            End Using
+        Finally
+            Exec("delete from TB_jsanginfo where daename = @p0", agency)
+            AppSettings.Defaults.RetryCount = 0
+        End Try
     End Sub
 
     ' The withholding statistics check no period; opening sets today and hides the agency picker.

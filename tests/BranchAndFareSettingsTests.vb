@@ -184,6 +184,27 @@ Public Class NameAndUserDialogTests
         Assert.Equal(1, AppGlobals.GlobalState.대리점_사용여부)
     End Sub
 
+    ' The master password grants the fitting rights; a later wrong password takes them back.
+    <Fact>
+    Public Sub AWrongPasswordAfterTheMasterPasswordLeavesNoFittingRights()
+        UseLocalServer()
+        AppGlobals.GlobalState.DatabaseName = Unique("대리점")
+        Using dialog As New ZENNENO.FRM_대리점권한설정_사용자입력
+            dialog.Show()
+            dialog.txt_사용자명.Text = "anyone"
+            dialog.txt_사용자PASS.Text = "1905"
+            dialog.Btn_설정확인.PerformClick()
+        End Using
+        Assert.Equal(1, AppGlobals.GlobalState.기장착권한사용)
+        Using dialog As New ZENNENO.FRM_대리점권한설정_사용자입력
+            dialog.Show()
+            dialog.txt_사용자명.Text = "kim"
+            dialog.txt_사용자PASS.Text = "wrong"
+            Assert.Equal(0, CountMessages(Sub() dialog.Btn_설정확인.PerformClick()))
+        End Using
+        Assert.Equal(0, AppGlobals.GlobalState.기장착권한사용)
+    End Sub
+
     <Fact>
     Public Sub ThePasswordDialogHandsTheTypedPasswordOnWhenEnterIsPressed()
         AppGlobals.GlobalState.암호오류횟수 = 0
@@ -395,6 +416,30 @@ Public Class FareAndDeliverySettingsTests
     End Sub
 
     <Fact>
+    Public Sub TheStoreDelaySettingsSaveTheChosenDelayOfTheTickedStoreAndClose()
+        ' The save ends in RecordLoader.ExportAllRows, whose reader does not open while its SQL is
+        ' hidden; the save still returns and the screen closes.
+        Dim seller As String = Unique("seller")
+        AppGlobals.GlobalState.DatabaseName = seller
+        Dim rec As Integer = New Random().Next(100000, 900000000)
+        Try
+            Sql("insert into DeliveryDelayItem (SellerCode, REC, 사용, 지연시간, 변경프로그램) values ('" & seller & "', " & rec & ", 1, 0, '')")
+            Assert.Equal(1L, Sql("insert into Client (SangHosil, REC, 관리업소) values ('" & seller & "', " & rec & ", 1)"))
+            Using form As New ZENNENO.frm_0_설정_상점별배달지연설정
+                LeftByHandler(Sub() form.Show())
+                form.Dbg업체테이블.Rows(0).Cells(0).Value = True
+                form.cmb설정시간.Text = "15분"
+                form.Button1.PerformClick()
+                Assert.True(form.IsDisposed)
+            End Using
+            Assert.Equal("15", Value("select 지연시간 from DeliveryDelayItem where SellerCode = '" & seller & "'"))
+        Finally
+            Sql("delete from DeliveryDelayItem where SellerCode = '" & seller & "'")
+            Sql("delete from Client where SangHosil = '" & seller & "'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheDriverDeliveryHoursShowAsHoursAndMinutesAndTheTickedDriversGetTheNewHours()
         ' The read names the agency's view p_v_BONSA_기사 followed by DatabaseName and the write its
         ' base name; with an empty DatabaseName both are the one table.
@@ -551,9 +596,14 @@ Public Class BranchAndFareScreenJobTests
             Assert.Equal(New String() {"이른상점", "늦은상점"}, form.StoreGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells("가맹점명").Value)).ToArray())
             Assert.Equal("11", CStr(form.StoreGrid.Rows(0).Cells("배달도착시간").Value))
             Assert.False(form.StoreGrid.Columns("StoreID").Visible)
+            ' A store without orders is listed too.
+            Sql("delete from Order_ where StoreID = " & store)
+            form.등록업체읽기()
+            Assert.Equal(New String() {"이른상점", "늦은상점"}, form.StoreGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells("가맹점명").Value)).ToArray())
             form.ExitButton.PerformClick()
             Assert.True(form.IsDisposed)
         End Using
+        Sql("delete from StoreDeliverCtrl where StoreID = " & store)
     End Sub
 
     <Fact>
@@ -686,6 +736,26 @@ Public Class BranchAndFareScreenJobTests
             Assert.True(form.IsDisposed)
         End Using
         Assert.Equal("지출대리점", AppGlobals.GlobalState.DatabaseName)
+    End Sub
+
+    ' The agency's board row (cat_Board) fails part-way (its remark column is a hidden name): the
+    ' screen does not use the half-read row as a loaded one and offers the signed-in agency.
+    <Fact>
+    Public Sub TheExtraExpenseOptionsIgnoreAHalfReadBoardRow()
+        Dim agency As String = Unique("보드")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppGlobals.GlobalState.LoginGrade = "operator"
+        App.DataAccess.ReportBuilder.HeadOfficeFlag = 0
+        Sql("insert into cat_Board (ASSY_Number, Uphn_ID, Uphw_ID, HW_Rev, Upsw_ID, Kermit_ProfileName, Kermit_ProfileRev, IPIC_Rev) values ('" & agency & "', '본사', '0', '', '0', '1', '0', '0')")
+        Try
+            Using form As New ZENNENO.Frm_0_0_1_추가지출_옵션설정
+                CountMessages(Sub() form.Show())
+                Assert.Equal(0, App.DataAccess.ReportBuilder.FailedCount)
+                Assert.Equal(New Object() {agency}, form.TypeBox.Items.Cast(Of Object)().ToArray())
+            End Using
+        Finally
+            Sql("delete from cat_Board where ASSY_Number = '" & agency & "'")
+        End Try
     End Sub
 
     <Fact>
@@ -821,6 +891,39 @@ Public Class BranchAndFareScreenJobTests
         End Using
     End Sub
 
+    ' A sales change with no serial chosen gives only its new POS row the dealer key.
+    <Fact>
+    Public Sub TheSalesChangeWithoutASerialKeepsTheEarlierPosRowsDealerKeys()
+        Dim earlier As String = Unique("앞대리점")
+        Dim dealer As String = Unique("새대리점")
+        Sql("insert into POS_MAIN_TBL (구분, 매출업체번호) values ('오류', '" & earlier & "')")
+        Try
+            Using form As New ZENNENO.Frm_0_0_2_대리점관리_2025_07
+                ' The dealer the grid's chosen row would set (its cells are named by hidden strings).
+                GetType(ZENNENO.Frm_0_0_2_대리점관리_2025_07).GetField("_dealerKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, dealer)
+                CountMessages(Sub() form.추가기능_설정하기("매출변경"))
+            End Using
+            Assert.Equal("1", Value("select count(*) from POS_MAIN_TBL where 매출업체번호 = '" & earlier & "'"))
+            Assert.Equal("1", Value("select count(*) from POS_MAIN_TBL where 매출업체번호 = '" & dealer & "'"))
+        Finally
+            Sql("delete from POS_MAIN_TBL where 매출업체번호 in ('" & earlier & "', '" & dealer & "')")
+            Sql("delete from [5_1_가맹접수입력] where 접수일자 = '" & dealer & "'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheBranchManagementKeepsAnUncheckedCreditLimit()
+        ' The screen's values are taken for saving, on the form not yet shown (its Load stops on
+        ' the hidden list query); the credit limit goes into the insert.
+        Using form As New ZENNENO.Frm_0_0_2_대리점관리_2025_07
+            form.CreditLimitCheckBox.Checked = False
+            form.FirstNumberInput.Text = "0" : form.SecondNumberInput.Text = "0"
+            form.변수내용_text자료를변수로옮기기()
+            Dim creditLimit = form.GetType().GetField("CreditLimit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.Equal(0, CInt(creditLimit.GetValue(form)))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheBundledCallSettingsSwitchesLockTheirPanels()
         ' Its Load stops where it sets the grids' property named by a hidden string, and the toolkit
@@ -883,6 +986,27 @@ Public Class BranchAndFareScreenJobTests
             CountMessages(Sub() form.HelpButton.PerformClick())
             Assert.Equal(New String() {"가게하나", "가게둘"},
                          form.DetailGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+        End Using
+    End Sub
+
+    ' For an agency without stores the show-all button empties the list the last agency left.
+    <Fact>
+    Public Sub TheShowAllButtonEmptiesTheListForAnAgencyWithoutStores()
+        AppGlobals.GlobalState.DatabaseName = "빈상점대리점"
+        AppGlobals.GlobalState.LoginGrade = "operator"
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        Using form As New ZENNENO.Frm_0_0_1_추가지출_옵션설정
+            CountMessages(Sub() form.Show())
+            Dim stores As New DataTable()
+            stores.Columns.Add("상점명")
+            stores.Rows.Add("가게하나")
+            form.ExpenseGrid.DataSource = stores
+            System.Windows.Forms.Application.DoEvents()
+            CountMessages(Sub() form.HelpButton.PerformClick())
+            form.ExpenseGrid.DataSource = stores.Clone()
+            System.Windows.Forms.Application.DoEvents()
+            CountMessages(Sub() form.HelpButton.PerformClick())
+            Assert.Equal(0, form.DetailGrid.RowCount)
         End Using
     End Sub
 

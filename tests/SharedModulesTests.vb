@@ -68,6 +68,25 @@ Public Class SharedModulesTests
         End Using
     End Sub
 
+    ' The quantities of the scanned work order (LoadAllSettings, which the main screen's settings
+    ' buttons run) are read from the database's work row.
+    <Fact>
+    Public Sub TheWorkOrderQuantitiesAreReadFromTheWorkRow()
+        ServerLauncher.ServerSetup.Configure()
+        Dim sfc As String = "작업" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        GlobalState.DatabaseName = sfc
+        GlobalState.Stk231Qty = 0
+        GlobalState.Qty4480028 = 0
+        Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL("insert into work (sfc, aliwo1, tan6) values ('" & sfc & "', 12, 9)"))
+        Try
+            RecordLoader.LoadAllSettings()
+            Assert.Equal(12, GlobalState.Stk231Qty)
+            Assert.Equal(9, GlobalState.Qty4480028)
+        Finally
+            ServerRegistry.Database.ExecuteSQL("delete from work where sfc = '" & sfc & "'")
+        End Try
+    End Sub
+
     ' The combo fillers: an empty code leaves the list as it was; a code empties the list before it
     ' is read again, and a failed read is shown to the user.
     <Fact>
@@ -116,6 +135,35 @@ Public Class SharedModulesTests
         Assert.Equal("4321", GlobalState.암호값)
         Assert.Equal("4321", GlobalState.EnteredPassword)
         Assert.Equal("4321", GlobalState.m_화면암호)
+    End Sub
+
+    ' The fare surcharge by percentage shares (ProcessMode 5): a day percentage that an earlier
+    ' call left is not added again on a day with no day rate.
+    <Fact>
+    Public Sub ThePayoutAddsNoDayShareLeftFromAnEarlierCall()
+        Dim savedMode As Integer = AppSession.CommissionState.ProcessMode
+        Dim savedEnabled As Integer = AppSession.CommissionState.PercentageEnabled
+        Dim savedCount As Integer = AppSession.CommissionState.BonusRateCount
+        Try
+            AppSession.CommissionState.ProcessMode = 5
+            AppSession.CommissionState.PercentageEnabled = 1
+            AppSession.CommissionState.BonusRateCount = 1
+            AppSession.CommissionState.ActiveSalesCount = 0
+            AppSession.CommissionState.TierOneCount = 0
+            AppSession.CommissionState.SundayRate = 0 : AppSession.CommissionState.MondayRate = 0
+            AppSession.CommissionState.TuesdayRate = 0 : AppSession.CommissionState.WednesdayRate = 0
+            AppSession.CommissionState.ThursdayRate = 0 : AppSession.CommissionState.FridayRate = 0
+            AppSession.CommissionState.SaturdayRate = 0
+            AppSession.CommissionState.DayPercent = 10
+            Dim result As Long
+            AppSession.CommissionState.ComputeTotalPayout(1, result, 1000)
+            Assert.Equal(1000L, result)
+        Finally
+            AppSession.CommissionState.ProcessMode = savedMode
+            AppSession.CommissionState.PercentageEnabled = savedEnabled
+            AppSession.CommissionState.BonusRateCount = savedCount
+            AppSession.CommissionState.DayPercent = 0
+        End Try
     End Sub
 
 End Class

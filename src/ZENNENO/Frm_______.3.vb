@@ -352,7 +352,7 @@ Public Class Frm_상점충전하기
     ''' is the clicked row.
     ''' </summary>
     Private Sub MemberGrid_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles MemberGrid.CellMouseUp
-        If e.RowIndex < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
 
         MemberGrid.CurrentCell = MemberGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
 
@@ -719,7 +719,7 @@ Public Class Frm_상점충전하기
 
         ServerRegistry.Server01.GetReader(ocnn_xxxpush, GlobalState.gs충전내역upload쿼리, og_xxxpush)
 
-        Do While og_xxxpush.Read
+        Do While og_xxxpush IsNot Nothing AndAlso og_xxxpush.Read
             Dim s폰번호 As String = Trim(Str("" & og_xxxpush.Item("사용자고유번호")))
 
             Dim i시도횟수 As Integer
