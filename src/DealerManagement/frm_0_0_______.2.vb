@@ -23,7 +23,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim Ttransper_Combo_Start, Ttransper_Combo_End As Date
 
         If Not IsDate(FirstMaskedTextBox.Text) OrElse Not IsDate(SecondMaskedTextBox.Text) Then
-            MsgBox("Invalid date.", MsgBoxStyle.Critical)
+            MsgBox("조회 날짜를 확인하세요.", MsgBoxStyle.Critical)
             Exit Sub
         End If
 

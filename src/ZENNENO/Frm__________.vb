@@ -90,7 +90,7 @@ Public Class Frm_가상계좌_입출내역
         Me.StoreStatsGrid.RowCount = 0
 
         If Not IsDate(Me.StartDateBox.Text) OrElse Not IsDate(Me.EndDateBox.Text) Then
-            MsgBox("Invalid date.", MsgBoxStyle.Critical)
+            MsgBox("조회 날짜를 확인하세요.", MsgBoxStyle.Critical)
             Exit Sub
         End If
 

@@ -36,8 +36,7 @@ Partial Module RecordLoader
         On Error Resume Next
         DataAccess2.ServerRegistry.Server01.GetReader(cn, sSql, mdr)
         '----- move saved record if exists -----
-        Dim hasRow As Boolean = False
-        hasRow = mdr.Read
+        Dim hasRow As Boolean = mdr.Read
         If hasRow Then
             ' Val keeps only the leading numeric part of a value, so an empty or non-numeric field
             ' gives 0. p38 is built by text concatenation, so only a number at its start survives.

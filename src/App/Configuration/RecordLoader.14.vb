@@ -32,8 +32,7 @@ Public Sub LoadSettings(ByRef resultText As String, ByRef unusedText As String, 
 
         ServerRegistry.Server01.GetReader(connection, query, reader)
 
-        Dim hasRow As Boolean = False
-        hasRow = reader.Read()
+        Dim hasRow As Boolean = reader.Read()
         If hasRow Then
             GlobalState.loadStep = 0
             GlobalState.loadCount = 0

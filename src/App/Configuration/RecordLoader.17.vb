@@ -13,8 +13,7 @@ Partial Module RecordLoader
         Str = Str & StringTable.StringTable.GetResourceString(&H151CD4) & Replace(getUser, "'", "''") & StringTable.StringTable.GetResourceString(&H151CF6) & Replace(getYyk, "'", "''") & StringTable.StringTable.GetResourceString(&H151D12)
         On Error Resume Next
         DataAccess2.ServerRegistry.Server01.GetReader(con, Str, ds)
-        Dim hasRow As Boolean = False
-        hasRow = ds.Read()
+        Dim hasRow As Boolean = ds.Read()
         If hasRow Then
             GlobalState.sYO2N8rdISX = 0 : GlobalState.wtV2N3ttbtg = 0 : GlobalState.De92NyCcOin = 1
             GlobalState.eZ22NsFhiSN = StringTable.StringTable.GetResourceString(&H151D1A)
