@@ -12,16 +12,7 @@ Public Class FRM_대리점권한설정_사용자입력
 
         Dim strSQL As String = ""
 
-        로그인사용여부 = 0
-        대리점_사용여부 = 0
-        서비스사용여부 = 0
-        통계사용여부 = 0
-        관리자사용여부 = 0
-        상세하부권한사용 = 0
-        기장착권한사용 = 0
-        보험권한사용 = 0
-        정보사용자PASS = ""
-        정보사용자명 = ""
+        권한초기화()
 
         If DatabaseName = "총판" Then Exit Sub
 
@@ -46,21 +37,25 @@ Public Class FRM_대리점권한설정_사용자입력
 
         End If
         Catch ex As Exception
-            로그인사용여부 = 0
-            대리점_사용여부 = 0
-            서비스사용여부 = 0
-            통계사용여부 = 0
-            관리자사용여부 = 0
-            상세하부권한사용 = 0
-            기장착권한사용 = 0
-            보험권한사용 = 0
-            정보사용자PASS = ""
-            정보사용자명 = ""
+            권한초기화()
             MsgBox("사용자 권한을 읽어오지 못했습니다. " & ex.Message, MsgBoxStyle.Critical)
         End Try
         DataAccess2.ServerRegistry.Database.CloseReader(dbConn, reader)
 
 
+    End Sub
+
+    Private Sub 권한초기화()
+        로그인사용여부 = 0
+        대리점_사용여부 = 0
+        서비스사용여부 = 0
+        통계사용여부 = 0
+        관리자사용여부 = 0
+        상세하부권한사용 = 0
+        기장착권한사용 = 0
+        보험권한사용 = 0
+        정보사용자PASS = ""
+        정보사용자명 = ""
     End Sub
 
     Private Sub Btn_설정확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_설정확인.Click
