@@ -745,35 +745,11 @@ Public Class VirtualAccountChargingTests
         End Try
     End Sub
 
-    ' Typing an agency name into the driver tab's agency search narrows that grid to the agency.
+    ' Each agency search narrows only its own grid: the driver tab's search by the typed agency name,
+    ' the agency list's by the typed start of the name, which leaves the history grid's own copy of
+    ' the agencies whole.
     <Fact>
-    Public Sub TheAgencySearchNarrowsTheDriverTabsAgencies()
-        AfterLogin()
-        Dim distributor As String = Unique("DS")
-        Dim agency As String = Unique("AG")
-        Dim other As String = Unique("AG")
-        AppGlobals.GlobalState.DatabaseName = distributor
-        AppSettings.Defaults.WindowWidth = 2
-        Exec("insert into Tb_Company_Info (S_회사명, S_회사_대리점, 대리점부호) values (@p0, '총판', @p1)", distributor, "C" & distributor)
-        Exec("insert into Tb_owner_info (S_대리점명, S_총판명) values (@p0, @p1)", agency, distributor)
-        Exec("insert into Tb_owner_info (S_대리점명, S_총판명) values (@p0, @p1)", other, distributor)
-        Try
-            Using form As New ZENNENO.Frm_01_가상계좌_대리점_상점_기사충전하기
-                Answering(DialogResult.OK, Sub() form.Show())
-                form.GetPhoneTextBox().Text = agency
-                form.기사_대리점_검색내역_옮기기()
-                Assert.Equal({agency}, GridText(form.GetDriverGrid()).Select(Function(row) row(0)).ToArray())
-            End Using
-        Finally
-            Exec("delete from Tb_owner_info where S_총판명 = @p0", distributor)
-            Exec("delete from Tb_Company_Info where S_회사명 = @p0", distributor)
-        End Try
-    End Sub
-
-    ' The agency search box filters the agency list by the typed start of the agency's name and
-    ' leaves the history grid's own copy of the agencies whole.
-    <Fact>
-    Public Sub TheAgencySearchFiltersTheAgencyListOnly()
+    Public Sub TheAgencySearchesNarrowOnlyTheirOwnGrids()
         AfterLogin()
         Dim distributor As String = Unique("DS")
         Dim first As String = Unique("AG")
@@ -785,6 +761,9 @@ Public Class VirtualAccountChargingTests
         Try
             Using form As New ZENNENO.Frm_01_가상계좌_대리점_상점_기사충전하기
                 Answering(DialogResult.OK, Sub() form.Show())
+                form.GetPhoneTextBox().Text = first
+                form.기사_대리점_검색내역_옮기기()
+                Assert.Equal({first}, GridText(form.GetDriverGrid()).Select(Function(row) row(0)).ToArray())
                 form.GetSearchTextBox().Text = second.Substring(0, 4)
                 form.상점_대리점_검색내역_옮기기()
                 Assert.Equal({second}, GridText(form.GetShopGrid()).Select(Function(row) row(0)).ToArray())

@@ -182,20 +182,9 @@ Public Class NameAndUserDialogTests
         Assert.Equal(1, AppGlobals.GlobalState.로그인사용여부)
         Assert.Equal(1, AppGlobals.GlobalState.통계사용여부)
         Assert.Equal(1, AppGlobals.GlobalState.대리점_사용여부)
-    End Sub
-
-    ' The master password grants the fitting rights; a later wrong password takes them back.
-    <Fact>
-    Public Sub AWrongPasswordAfterTheMasterPasswordLeavesNoFittingRights()
-        UseLocalServer()
-        AppGlobals.GlobalState.DatabaseName = Unique("대리점")
-        Using dialog As New ZENNENO.FRM_대리점권한설정_사용자입력
-            dialog.Show()
-            dialog.txt_사용자명.Text = "anyone"
-            dialog.txt_사용자PASS.Text = "1905"
-            dialog.Btn_설정확인.PerformClick()
-        End Using
         Assert.Equal(1, AppGlobals.GlobalState.기장착권한사용)
+
+        ' A wrong password after the master password takes the fitting rights back, with no message.
         Using dialog As New ZENNENO.FRM_대리점권한설정_사용자입력
             dialog.Show()
             dialog.txt_사용자명.Text = "kim"
