@@ -295,6 +295,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         If BranchReloadPending = True Then 총판지사_읽어오기20250209()
         BranchReloadPending = False
         기본자료읽기()
+        Dim I_찾은줄 As Integer = -1
         If SelectedDealerId <> 0 Then
             ' Rows are matched on column F0, whose cell text goes through Val. "12abc" gives 12
             ' and non-numeric text gives 0. Because SelectedDealerId is nonzero here, a row that
@@ -303,11 +304,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
                 If SelectedDealerId = Val(GetDealerGrid().Rows(i).Cells("F0").Value.ToString) Then
                     GetDealerGrid().Rows(i).Selected = True
                     SelectedRowIndex = i
+                    I_찾은줄 = i
                     Exit For
                 End If
             Next
         End If
-        If SelectedDealerId <> 0 Then
+        If SelectedDealerId <> 0 AndAlso I_찾은줄 >= 0 Then
             ' Setting CurrentCell moves the grid's current row. The dealer detail read on the next
             ' line relies on that.
             GetDealerGrid().CurrentCell = GetDealerGrid().Rows(SelectedRowIndex).Cells(2)
@@ -323,13 +325,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     ''' </summary>
     Public Sub 대리점_설정변경_저장하기()
         Dim I_줄번호 As Integer = 0
-        ' From here on, any runtime error, such as there being no current row, is skipped and
-        ' execution continues with the next line.
-        On Error Resume Next
-        ' This is cleared before anything can fail, so an error or a no-change save leaves 0 and
-        ' the caller skips reselection.
+        ' Any runtime error of the save is passed on to the caller. A new dealer can be saved with
+        ' no current row, as when the list is empty.
+        On Error GoTo 0
+        ' This is cleared before anything can fail, so an error or a no-change save leaves 0.
         SelectedDealerId = 0
-        I_줄번호 = GetDealerGrid().CurrentRow.Index
+        If GetDealerGrid().CurrentRow IsNot Nothing Then I_줄번호 = GetDealerGrid().CurrentRow.Index
         ' The save call below is expected to set this when it stores something. A False result
         ' keeps SelectedDealerId at 0.
         HasUnsavedChanges = False
