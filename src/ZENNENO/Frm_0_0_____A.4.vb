@@ -151,6 +151,7 @@ Partial Public Class frm_0_0_상점관리A
             CommissionState.PeriodDays = 0
             CommissionState.SalesVolume = 0
             GlobalState.DelayLevel = 0
+            Server01.CloseReader(Con, Reader)
             Exit Sub
         End If
 
@@ -205,8 +206,9 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         CommissionState.CurrencyCode = ""
-        ' MultiplierBase is not reset here. If the Saturday flag is off, the holiday amount is
-        ' added to whatever value MultiplierBase already holds.
+        ' MultiplierBase starts from 0. If the Saturday flag is off, only the holiday amount is
+        ' added to it.
+        CommissionState.MultiplierBase = 0
         If ni_토요할증사용 > 0 Then
             CommissionState.MultiplierBase = ni_토요할증금액
         End If
