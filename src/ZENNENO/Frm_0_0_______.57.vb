@@ -30,11 +30,11 @@ Partial Public Class frm_0_0대리점관리자용
 
         Dim b상점명만족조건 As Boolean
 
-        ' Returns before the grid is cleared, so an empty dealer grid leaves earlier results in
+        ' The grid is cleared first, so an empty dealer grid leaves no earlier results in
         ' ItemGrid.
+        ItemGrid.RowCount = 0
         If GetDealerGrid().RowCount < 1 Then Exit Sub
 
-        ItemGrid.RowCount = 0
         Dim n_rows As Integer = 0
 
         Dim b_점검 As Boolean = False
@@ -45,9 +45,10 @@ Partial Public Class frm_0_0대리점관리자용
         For i As Integer = 0 To GetDealerGrid().RowCount - 1
             b상점명만족조건 = False
 
-            ' Rows whose store name contains the text 상점명구분 are skipped entirely.
-            If GetDealerGrid().Rows(i).Cells("상점명").Value.ToString() Is Nothing Then
-                'pass
+            ' Rows with no store name, or whose store name contains the text 상점명구분, are skipped
+            ' entirely.
+            If GetDealerGrid().Rows(i).Cells("상점명").Value Is Nothing Then
+                b상점명만족조건 = True
             ElseIf GetDealerGrid().Rows(i).Cells("상점명").Value.ToString().IndexOf("상점명구분") >= 0 Then
                 b상점명만족조건 = True
             End If
@@ -56,8 +57,8 @@ Partial Public Class frm_0_0대리점관리자용
                 ' Only rows whose 총량권구분 equals GlobalState.DatabaseName are counted.
                 If GetDealerGrid().Rows(i).Cells("총량권구분").Value.ToString().Trim() = GlobalState.DatabaseName Then
                     ' The 지점 filter is a trimmed, case-insensitive substring match, and an empty
-                    ' filter accepts every row. b_점검 only decides whether a row may start a new
-                    ' group; the counters below still run for every matching row.
+                    ' filter accepts every row. b_점검 decides whether a row may start a new
+                    ' group and whether the counters below include it.
                     If FilterTextBox.Text <> "" Then
                         If GetDealerGrid().Rows(i).Cells("지점").Value Is Nothing Then
                             b_점검 = False
@@ -95,6 +96,7 @@ Partial Public Class frm_0_0대리점관리자용
                     Else
                         'pass
                     End If
+                    If b_점검 = True Then
                     n접수건수 = n접수건수 + 1
                     n총건수 = n총건수 + 1
 
@@ -120,6 +122,7 @@ Partial Public Class frm_0_0대리점관리자용
                         End If
                     Else
                         'pass
+                    End If
                     End If
                 End If
             End If
