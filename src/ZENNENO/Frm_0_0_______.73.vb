@@ -102,9 +102,10 @@ Partial Public Class frm_0_0대리점관리자용
         ' Single quotes are doubled so the database name stays inside its SQL string literal.
         sCommand_SQL = sCommand_SQL & StringTable.StringTable.GetResourceString(799776) & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(799798)
 
-        ' A -1 result only shows a message. The log, publish and state update below still run.
+        ' A -1 result shows a message and leaves before the log, publish and state update below.
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(sCommand_SQL) = -1 Then
             MsgBox(StringTable.StringTable.GetResourceString(799808), MsgBoxStyle.Critical)
+            Exit Sub
         End If
 
         App.Configuration.RecordLoader.WriteLogEntry(AppGlobals.GlobalState.DatabaseName, StringTable.StringTable.GetResourceString(799848) & sInsertValue, AppGlobals.GlobalState.MemberNo)
@@ -186,6 +187,7 @@ Partial Public Class frm_0_0대리점관리자용
 
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(sCommand_SQL) = -1 Then
                 MsgBox(StringTable.StringTable.GetResourceString(800710), MsgBoxStyle.Critical)
+                Exit Sub
             End If
 
             ' The log keeps both the combo text and the numeric mode, value and option that were
