@@ -84,10 +84,13 @@ Namespace ZENNENO
             ' The history opens only when RetryCount is 1. Otherwise the panel is still hidden but
             ' nothing opens.
             If AppSettings.Defaults.RetryCount = 1 Then
-                On Error Resume Next
-                frm_통합가상계좌_입출내역보기2018.ShowDialog()
-                ' Disposing the default instance means the next opening gets a new form.
-                frm_통합가상계좌_입출내역보기2018.Dispose()
+                Try
+                    frm_통합가상계좌_입출내역보기2018.ShowDialog()
+                    ' Disposing the default instance means the next opening gets a new form.
+                    frm_통합가상계좌_입출내역보기2018.Dispose()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                End Try
             End If
         End Sub
 
