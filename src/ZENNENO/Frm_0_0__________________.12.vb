@@ -69,6 +69,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
 
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(tmpSQL) = -1 Then
+            Exit Sub
         Else
         End If
 
@@ -275,7 +276,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
                 im1 = sdata.IndexOf("</Title>")
                 If intNO < 0 Or im1 <= intNO Then
                 Else
-                    tmp_Address = sdata.Substring(intNO + 4, (im1 - intNO) - 4).Trim
+                    tmp_Address = sdata.Substring(intNO + "<Desc>".Length, (im1 - intNO) - "<Desc>".Length).Trim
                 End If
 
                 AppGlobals.GlobalState._____선택되어지는_구글맵_상점명 = tmp_Address
