@@ -298,7 +298,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 		GetMovablePanelSecond().Width = GetMovablePanelSecond().Width + 15
 		GetMovablePanelFirst().Width = GetMovablePanelFirst().Width + 15
 		GetMovablePanelThird().Left = GetMovablePanelThird().Left + 15
-		GetMovablePanelThird().Width = GetRightPanel().Width - 15
+		GetMovablePanelThird().Width = GetMovablePanelThird().Width - 15
 		Tim_지도크기변경2초.Start()
 	End Sub
 
