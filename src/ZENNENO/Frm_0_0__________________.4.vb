@@ -39,7 +39,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         End Select
 
         Try
-            If GetMapBrowser().Url Is Nothing Or GetMapBrowser().Document.Body Is Nothing Then
+            If GetMapBrowser().Url Is Nothing OrElse GetMapBrowser().Document.Body Is Nothing Then
                 GC.Collect()
                 GC.WaitForPendingFinalizers()
                 GC.Collect()
@@ -326,23 +326,23 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
                 Select Case s_찾을단어
                     Case "일원"
                         s_찾을단어 = "강동구 일원을 찾는중"
-                        _lastSearchText = s_찾을단어
-                        get_SearchTextBox().Text = s_찾을단어
+                        S_대기콜_검색어_출발지명_20250629 = s_찾을단어
+                        get_FilterTextBox().Text = s_찾을단어
                     Case "제천"
                         s_찾을단어 = "충북 제천시를 찾는중"
-                        _lastSearchText = s_찾을단어
-                        get_SearchTextBox().Text = s_찾을단어
+                        S_대기콜_검색어_출발지명_20250629 = s_찾을단어
+                        get_FilterTextBox().Text = s_찾을단어
 
 
                     Case "대구"
                         s_찾을단어 = "대구 관련 지역을 찾는중"
-                        _lastSearchText = s_찾을단어
-                        get_SearchTextBox().Text = s_찾을단어
+                        S_대기콜_검색어_출발지명_20250629 = s_찾을단어
+                        get_FilterTextBox().Text = s_찾을단어
 
                     Case "구미"
                         s_찾을단어 = "경북 구미시를 찾는중"
-                        _lastSearchText = s_찾을단어
-                        get_SearchTextBox().Text = s_찾을단어
+                        S_대기콜_검색어_출발지명_20250629 = s_찾을단어
+                        get_FilterTextBox().Text = s_찾을단어
 
 
                 End Select
