@@ -10,6 +10,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
     Public Sub 관제콜설정_저장하기()
         On Error Resume Next
+        Dim 파일열림 As Boolean = False
 
         If GetAcceptCheckBox().Checked = True Then
             AutoAssignEnabled = True
@@ -94,7 +95,9 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
         ' Write and Input must list the same fields in the same order and count. A new field goes
         ' at the end of both, or every later field reads into the wrong variable.
+        On Error GoTo 저장실패
         FileOpen(1, My.Application.Info.DirectoryPath & "\관제콜설정_저장하기" & AppGlobals.GlobalState.DatabaseName & ".DP", OpenMode.Output)
+        파일열림 = True
         Write(1, AutoAssignEnabled)
         Write(1, AutoAssignDisabled)
         Write(1, SuspendDispatch)
@@ -115,6 +118,16 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         FileClose(1)
 
         해당설정_표시하기()
+        Exit Sub
+
+저장실패:
+        MsgBox("저장실패", MsgBoxStyle.Critical)
+        Resume 저장정리
+저장정리:
+        On Error Resume Next
+        If 파일열림 = True Then
+            FileClose(1)
+        End If
 
     End Sub
     ''' <summary>
@@ -288,11 +301,10 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         frm_0_설정_대리점위치지정.시작(AppGlobals.GlobalState.AgencyProvince, AppGlobals.GlobalState.AgencyDistrict, KD_새주소)
 
         If AppGlobals.GlobalState.LocationSelectCancelled = True Then
+            AppGlobals.GlobalState.AgencyProvince = BK_시도
+            AppGlobals.GlobalState.AgencyDistrict = BK_시군구
             Exit Sub
         End If
-
-        AppGlobals.GlobalState.AgencyProvince = BK_시도
-        AppGlobals.GlobalState.AgencyDistrict = BK_시군구
 
 
     End Sub
