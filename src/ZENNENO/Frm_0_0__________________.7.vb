@@ -33,14 +33,15 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
 
         Catch ex As Exception
-
+            MsgBox("접속 에러 입니다. 잠시 후 다시 시도해 주세요", vbCritical)
+            Exit Sub
         Finally
             ' This is cleared in Finally so a failed load or an exception does not block the next
             ' run.
             _isBusy = False
         End Try
 
-        ' This runs on every completion, success or not, so the wait-call grid always reflects
+        ' This runs on every completion that did not throw, success or not, so the wait-call grid always reflects
         ' what HistoryGrid now holds.
         Call 관제_대기콜_읽어그리드에_넣기_20250626("", "")
 
@@ -88,7 +89,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
             ' With no source rows there is nothing to compare or draw, so the method leaves before
             ' the change check.
-            HistoryGrid.Rows.Clear()
+            GroupCallGrid.Rows.Clear()
 
             Application.DoEvents()
 
@@ -259,7 +260,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
                 '------------------------------------------------------------------------
 
-                If S_검색단어.Length > 1 Then
+                If S_검색단어.Length > 0 Then
                     B_구정보와_다른가 = True
                 End If
 
