@@ -182,6 +182,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         ' handlers while the lock is still held, and a call made then exits here.
         If IsLocked = True Then Exit Sub
         IsLocked = True
+        Try
         Dim S_전체위경도갱신용 As String = ""
         Dim B_매입폴사용안함 As Boolean = False
 
@@ -358,12 +359,15 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
         End If
 
-        ' Selection state and the lock are reset only when the run reaches this point. The lock is
-        ' released before the refresh timer restarts.
+        ' Selection state is reset only when the run reaches this point. The lock is released
+        ' before the refresh timer restarts, and also when the run ends early on an error.
         IsMapSelecting = False
         AppGlobals.GlobalState.S_위경도_갱신할기사명 = ""
         IsLocked = False
         GetRefreshTimer().Start()
+        Finally
+            IsLocked = False
+        End Try
 
     End Sub
 
