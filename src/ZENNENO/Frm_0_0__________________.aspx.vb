@@ -55,6 +55,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
         Dim S_기본GPS경도 As String = ""
 
+        Dim S_최대순번 As String = Me._lastCallKey
+
         For 줄번호 = 0 To GroupCallGrid.RowCount - 1
             ' A non-numeric or empty cell makes Fix throw.
             S_거리숫자 = Fix(GroupCallGrid.Rows(줄번호).Cells("거리숫자").Value.ToString.Trim)
@@ -65,6 +67,9 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             ' always shown, and the largest 등록일시24 among them is kept for the end of the run.
             If GroupCallGrid.Rows(줄번호).Cells("순번").Value.ToString.Trim > Me._lastCallKey Then
                 행_검색됨 = True
+                If GroupCallGrid.Rows(줄번호).Cells("순번").Value.ToString.Trim > S_최대순번 Then
+                    S_최대순번 = GroupCallGrid.Rows(줄번호).Cells("순번").Value.ToString.Trim
+                End If
                 If GroupCallGrid.Rows(줄번호).Cells("등록일시24").Value.ToString.Trim > Me._agencyPhoneText Then
                     Me._agencyPhoneText = GroupCallGrid.Rows(줄번호).Cells("등록일시24").Value.ToString.Trim
                 End If
@@ -155,8 +160,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
         ' Advances the key only after the loop, so every row in this run is compared against the
         ' same starting key.
-        If Me._agencyPhoneText > Me._lastCallKey Then
-            Me._lastCallKey = Me._agencyPhoneText
+        If S_최대순번 > Me._lastCallKey Then
+            Me._lastCallKey = S_최대순번
         End If
 
         ' The icon key and branch are single-use and are cleared after each run.
