@@ -70,12 +70,12 @@ Public Class Frm_0_설정_1_기사구간요금
             ' A blank name leaves all six amount columns blank.
             If 변경후내용.Trim = "" Then
             Else
-                App.Configuration.RecordLoader.TryExtractBetweenSilently(변경후내용, "×", "×", 기사구간1)
-                App.Configuration.RecordLoader.TryExtractBetweenSilently(변경후내용, "◁", "▷", 기사구간2)
-                App.Configuration.RecordLoader.TryExtractBetweenSilently(변경후내용, "[", "]", 폐지구간시작1)
-                App.Configuration.RecordLoader.TryExtractBetweenSilently(변경후내용, "(", ")", 폐지구간종료1)
-                App.Configuration.RecordLoader.TryExtractBetweenSilently(변경후내용, "{", "}", 금액차감1)
-                App.Configuration.RecordLoader.TryExtractBetweenSilently(변경후내용, "♨", "♨", 폐지구간시작2)
+                기사구간1 = SourceGrid.Rows(i).Cells("기사구간요금1").Value.ToString.Trim
+                기사구간2 = SourceGrid.Rows(i).Cells("기사구간요금2").Value.ToString.Trim
+                폐지구간시작1 = SourceGrid.Rows(i).Cells("폐지구간시작1").Value.ToString.Trim
+                폐지구간종료1 = SourceGrid.Rows(i).Cells("폐지구간종료1").Value.ToString.Trim
+                금액차감1 = SourceGrid.Rows(i).Cells("폐지구간요금1").Value.ToString.Trim
+                폐지구간시작2 = SourceGrid.Rows(i).Cells("폐지구간시작2").Value.ToString.Trim
             End If
 
 
@@ -167,6 +167,10 @@ Public Class Frm_0_설정_1_기사구간요금
                     '5. 로그 기록 남기기------------------------------------
                     Send_Query = "UPDATE TB_0005_Driver_info SET "
 
+                    Send_Query &= "기사구간요금1 = '" & Replace(Start1Input.TextNoComma, "'", "''") & "', 기사구간요금2 = '" & Replace(End1Input.TextNoComma, "'", "''") & "', "
+                    Send_Query &= "폐지구간시작1 = '" & Replace(Deduct1Input.TextNoComma, "'", "''") & "', 폐지구간종료1 = '" & Replace(Start2Input.TextNoComma, "'", "''") & "', "
+                    Send_Query &= "폐지구간요금1 = '" & Replace(End2Input.TextNoComma, "'", "''") & "', 폐지구간시작2 = '" & Replace(Deduct2Input.TextNoComma, "'", "''") & "', "
+
                     Send_Query &= "회원_수정시간 = GETDATE() "
 
                     ' Drivers are matched by name inside the 사업자번호, so drivers sharing a name are
@@ -176,13 +180,14 @@ Public Class Frm_0_설정_1_기사구간요금
                     ' Keeps a blank 선택성명 from matching drivers whose name is empty.
                     Send_Query &= " and 기사_성명 <> ''"
 
-                    ' A failed update still goes on to the log insert and the next driver, and the
-                    ' closing message appears either way.
+                    ' A failed update stops here, before the log insert, the next driver and the
+                    ' closing message.
                     If DataAccess2.ServerRegistry.Database.ExecuteSQL(Send_Query) <> -1 Then
 
                         '성공
                     Else
                         MsgBox("데이타 수정시 문제가 발생하였습니다." & vbNewLine & "프로그램을 종료후 다시 처리바랍니다", vbCritical)
+                        Exit Sub
                     End If
                     Send_Query = ""
                     Send_Query = "INSERT INTO TB_0006_Driver_info_log("
@@ -190,8 +195,8 @@ Public Class Frm_0_설정_1_기사구간요금
                     Send_Query &= "변경전내용,회원_수정시간,"
                     Send_Query &= "변경후내용,회원_수정자)"
                     Send_Query = Send_Query & "VALUES('" & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & "',"
-                    Send_Query = Send_Query & "'" & Replace(선택성명, "'", "''") & "',"
-                    Send_Query &= "'',"
+                    Send_Query = Send_Query & "'" & Replace(SourceGrid.Rows(i).Cells("기사_차량번호").Value.ToString.Trim, "'", "''") & "',"
+                    Send_Query = Send_Query & "'" & Replace(변경전내용, "'", "''") & "',"
                     Send_Query &= "GETDATE(),"
                     ' With the default inputs, range 1 gives "기사구간요금1=0×999999×0×"; × and ◁
                     ' separate the amounts of each range.
