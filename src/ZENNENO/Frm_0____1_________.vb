@@ -54,6 +54,7 @@ Public Class Frm_0_통계_1_상점접수내역보기
 #End Region
 
     Dim S_상점_이전문자열 As String = ""
+    Dim S_기사_이전문자열 As String = ""
 
     Dim B_긴문자열_붙여넣음 As Boolean = False
     Dim B_우클릭 As Boolean = False
@@ -181,9 +182,9 @@ Public Class Frm_0_통계_1_상점접수내역보기
         RecordLoader.SetGridInternalProperty(StoreOrderGrid, True)
 
         '날짜 설정은 시간 검색하기위해서 사용
-        S_오늘날짜 = Format(Now, "yyyy-MM-dd+00:00:00")
-        S_MyDateS_1 = S_오늘날짜 & "+00:00"
-        S_MyDateS_2 = CStr(DateAdd("d", 1, S_오늘날짜)) & "+00:00"
+        S_오늘날짜 = Format(Now, "yyyy-MM-dd")
+        S_MyDateS_1 = S_오늘날짜 & " 00:00:00"
+        S_MyDateS_2 = Format(DateAdd("d", 1, Now), "yyyy-MM-dd") & " 00:00:00"
         S_검색조건 = " and (주문일시 between '" & S_MyDateS_1 & "' and '" & S_MyDateS_2 & "') "
         S_검색조건 &= S_추가쿼리
 
@@ -366,7 +367,7 @@ Public Class Frm_0_통계_1_상점접수내역보기
             DriverSearchBox.HintDetails.HintText = "긴문자열 붙여넣기 차단"
             B_긴문자열_붙여넣음 = True
         Else
-            If DriverSearchBox.Text.Length - S_상점_이전문자열.Length > 2 Then
+            If DriverSearchBox.Text.Length - S_기사_이전문자열.Length > 2 Then
                 DriverSearchBox.Focus()
                 DriverSearchBox.HintDetails.HintText = "긴문자열 붙여넣기 차단"
                 B_긴문자열_붙여넣음 = True
@@ -379,6 +380,14 @@ Public Class Frm_0_통계_1_상점접수내역보기
 
     Private Sub DriverSearchBox_KeyUp(sender As Object, e As KeyEventArgs) Handles DriverSearchBox.KeyUp
 
+        If B_긴문자열_붙여넣음 Then
+            B_긴문자열_붙여넣음 = False
+            Exit Sub
+        End If
+
+        If e.KeyCode = Keys.ProcessKey Then Exit Sub
+
+        S_기사_이전문자열 = DriverSearchBox.Text
 
     End Sub
 
@@ -387,15 +396,15 @@ Public Class Frm_0_통계_1_상점접수내역보기
         If e.Button = MouseButtons.Right Then
 
             If B_우클릭 = True Then
-                StoreSearchBox.Focus()
-                StoreSearchBox.HintDetails.HintText = "마우스 우클릭 메모리 초기화"
+                DriverSearchBox.Focus()
+                DriverSearchBox.HintDetails.HintText = "마우스 우클릭 메모리 초기화"
             End If
 
             B_우클릭 = False
 
-            S_상점_이전문자열 = DriverSearchBox.Text
+            S_기사_이전문자열 = DriverSearchBox.Text
 
-            If S_상점_이전문자열.Length > 0 Then
+            If S_기사_이전문자열.Length > 0 Then
 
             Else
             End If
@@ -638,14 +647,13 @@ Public Class Frm_0_통계_1_상점접수내역보기
 
         Dim B_검색결과 As Boolean
         Dim s_상점명 As String
-        Dim I_변환코드 As Integer
 
         StoreOrderGrid.SuspendLayout()
         RecordLoader.SetGridInternalProperty(StoreOrderGrid, True)
 
         I_찾은주문건수 = 0
         ' Only matching source rows are copied, and the display grid grows by one row per match.
-        ' If nothing matches, RowCount is never set, and the rows already shown stay.
+        ' After the loop, RowCount is set to the number of matches, so rows shown before are cleared.
         For i = 0 To StoreOrderSourceGrid.RowCount - 1
 
             Dim I_주문상태 As Integer = 0
@@ -671,16 +679,15 @@ Public Class Frm_0_통계_1_상점접수내역보기
                         Case 2 '주문일시
                             StoreOrderGrid.Rows(I_찾은주문건수).Cells(j).Value = Format(StoreOrderSourceGrid.Rows(i).Cells(j).Value, "MM/dd[HH:mm]")
                         Case 4
-                            ' Here column 4 is read as hex text. For example, "A" gives 10 and
-                            ' shows 스탑, and an empty cell gives 0 and shows 앱 >>.
-                            I_변환코드 = CInt(Val("&H" & StoreOrderSourceGrid.Rows(i).Cells(j).Value))
-                            Select Case I_변환코드
+                            ' Column 4 is shown as in the load view: 0 gives 단독, 1 gives 프로모션,
+                            ' and any other value gives 추가.
+                            Select Case StoreOrderSourceGrid.Rows(i).Cells(j).Value
                                 Case 0
-                                    StoreOrderGrid.Rows(I_찾은주문건수).Cells(j).Value = "앱 >>"
+                                    StoreOrderGrid.Rows(I_찾은주문건수).Cells(j).Value = "단독"
                                 Case 1
-                                    StoreOrderGrid.Rows(I_찾은주문건수).Cells(j).Value = "앱 <<"
+                                    StoreOrderGrid.Rows(I_찾은주문건수).Cells(j).Value = "프로모션"
                                 Case Else
-                                    StoreOrderGrid.Rows(I_찾은주문건수).Cells(j).Value = "스탑"
+                                    StoreOrderGrid.Rows(I_찾은주문건수).Cells(j).Value = "추가"
                             End Select
                         Case 8 To 9
                             StoreOrderGrid.Rows(I_찾은주문건수).Cells(j).Value = Format(StoreOrderSourceGrid.Rows(i).Cells(j).Value, "MM/dd[HH:mm]")
@@ -695,6 +702,8 @@ Public Class Frm_0_통계_1_상점접수내역보기
             End If
 
         Next i
+
+        StoreOrderGrid.RowCount = I_찾은주문건수
 
         StoreOrderGrid.Columns("배달요금").DefaultCellStyle.Format = "N0"
         StoreOrderGrid.Columns("계산호출금액").DefaultCellStyle.Format = "N0"
@@ -727,6 +736,7 @@ Public Class Frm_0_통계_1_상점접수내역보기
             CountLabel.Text = "[" & Format(StoreOrderSourceGrid.RowCount, "#,###건]")
         Else
             StoreOrderGrid.RowCount = 0
+            StoreOrderGrid.ResumeLayout()
             Exit Sub
         End If
 
