@@ -50,10 +50,10 @@ Public Class Frm_0_설정_1_기사배달시간일괄설정
         If e.RowIndex < 0 Then Return
         If e.ColumnIndex < 0 Then Return
         Dim str_time As String = dbg_기사.Rows(e.RowIndex).Cells(2).Value.ToString()
-        N_기사_근무시작시.Value = Mid(str_time, 1, 2)
-        N_기사_근무시작분.Value = Mid(str_time, 4, 2)
-        N_기사_근무종료시.Value = Mid(str_time, 7, 2)
-        N_기사_근무종료분.Value = Mid(str_time, 10, 2)
+        N_기사_근무시작시.Value = Val(Mid(str_time, 1, 2))
+        N_기사_근무시작분.Value = Val(Mid(str_time, 4, 2))
+        N_기사_근무종료시.Value = Val(Mid(str_time, 7, 2))
+        N_기사_근무종료분.Value = Val(Mid(str_time, 10, 2))
     End Sub
 
     Private Sub dbg_기사_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dbg_기사.CellContentClick
@@ -71,7 +71,7 @@ Public Class Frm_0_설정_1_기사배달시간일괄설정
                 ' "09". Start 10:00 and end 02:30 give "10000230".
                 Dim delivery_time As String = Mid(Str(100 + N_기사_근무시작시.Value).Trim(), 2, 2) + Mid(Str(100 + N_기사_근무시작분.Value).Trim(), 2, 2) + Mid(Str(100 + N_기사_근무종료시.Value).Trim(), 2, 2) + Mid(Str(100 + N_기사_근무종료분.Value).Trim(), 2, 2)
                 Dim str_cmd As String = ""
-                str_cmd = "UPDATE p_v_BONSA_기사"
+                str_cmd = "UPDATE p_v_BONSA_기사" + GlobalState.DatabaseName
                 str_cmd = str_cmd + " SET 기사_업무시간 = '" + delivery_time + "'"
                 str_cmd = str_cmd + " WHERE RECNO = " + CStr(nRecNo)
                 ServerRegistry.Server01.ExecuteSQL(str_cmd)
