@@ -177,7 +177,8 @@ Public Class Frm_0_설정_2포장완료_상점별설정
                 sSql = sSql & " WHERE RECNO = " & iRecno
                 If DataAccess2.ServerRegistry.Server01.ExecuteSQL(sSql) = -1 Then
                     '실패시.
-
+                    MessageBox.Show("저장하지 못했습니다: " & sNAME)
+                    Continue For
                 Else
                     '성공시.
 
