@@ -48,8 +48,13 @@ Public Class Frm_0_통계_F_관제지사접수통계
         Dim S_date1 As Date
         Dim sDate2 As Date
 
-        ' From here on a failing line is skipped and the next one runs, so an unparseable date or
-        ' an empty cell does not stop the handler.
+        If Not IsDate(Me.msk검색시작일자.Text) OrElse Not IsDate(Me.msk검색종료일자.Text) Then
+            MsgBox("검색 일자를 확인하세요.")
+            Exit Sub
+        End If
+
+        ' From here on a failing line is skipped and the next one runs, so an empty cell does not
+        ' stop the handler.
         On Error Resume Next
 
         S_date1 = Me.msk검색시작일자.Text
