@@ -14,6 +14,7 @@ Public Class Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
 
     Dim DBw_dt As DataTable
     Dim sql_da As System.Data.SqlClient.SqlDataAdapter
+    Private 저장오류 As Boolean = False
 
     Public Sub 대리점_보기설정_읽기_20231212()
         Dim sql As String = ""
@@ -33,9 +34,10 @@ Public Class Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
         Else
             OriginalGrid.DataSource = DBw_dt
 
-            ' When no rows come back, BranchGrid is not resized, so any rows from an earlier load
+            ' When no rows come back, BranchGrid is cleared so no rows from an earlier load
             ' stay on screen.
             If OriginalGrid.RowCount < 1 Then
+                BranchGrid.Rows.Clear()
                 Exit Sub
             End If
 
@@ -175,6 +177,7 @@ Public Class Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
     End Sub
 
     Public Sub 저장하기()
+        저장오류 = False
         Dim Ms_name As String = ""
 
         Dim 원터치콜잡기_col1 As Integer = 0
@@ -229,6 +232,9 @@ Public Class Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
                 End If
 
                 각단위칼럼_합 = 원터치콜잡기_col1 + 원터치설정금지_col2
+                If CInt(OriginalGrid.Rows(fx).Cells("원터치콜잡기").Value) = 2 Then
+                    각단위칼럼_합 = 2
+                End If
 
                 If BranchGrid.Rows(fx).Cells("V_기사앱접속전화번호검사").Value = True Then
                     전화번호수정금지_col6 = 1
@@ -265,6 +271,7 @@ Public Class Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
                     If ServerRegistry.Database.ExecuteSQL(YM) <> -1 Then
 
                     Else
+                        저장오류 = True
                         MsgBox("대리점업로드 오류 입니다.", vbCritical)
                     End If
                 End If
@@ -331,6 +338,7 @@ Public Class Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
                 If ServerRegistry.Database.ExecuteSQL(GlobalState.기사수수료_총금액보기) <> -1 Then
 
                 Else
+                    저장오류 = True
                     MsgBox("대리점업로드 오류 입니다.", vbCritical)
                 End If
 
@@ -357,10 +365,11 @@ Public Class Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
             If ServerRegistry.Database.ExecuteSQL(sql) <> -1 Then
 
             Else
+                저장오류 = True
                 MsgBox("대리점업로드 오류 입니다.", vbCritical)
             End If
 
-            If Ms_name <> "dorbevia" Then
+            If Ms_name <> "dorbevia" AndAlso Ms_name <> "" Then
 
                 GlobalState.기사수수료_총금액보기 = GlobalState.기사수수료_총금액보기 + " select 대리점ID from 대리점 where 대리점명='" + Replace(Ms_name, "'", "''") + "'"
 
@@ -403,7 +412,9 @@ Public Class Frm_0_설정_G_원터치콜설정_9가지설정_지사설정
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveButton.Click
         저장하기()
         대리점_보기설정_읽기_20231212()
-        MsgBox("대리점에 설정되었습니다.", vbCritical)
+        If Not 저장오류 Then
+            MsgBox("대리점에 설정되었습니다.", vbInformation)
+        End If
     End Sub
 
     Private Sub Form_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
