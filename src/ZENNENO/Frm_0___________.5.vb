@@ -182,9 +182,9 @@ Public Class Frm_0_통계_배달료지출증빙
 
         ' These indexes follow the SELECT list order (일자, BOX_CODE, 거래처명, 순번, 단가, 배달구분, NUM), so
         ' reordering the list moves the formatting.
-        DBG_거래내역.Columns(3).DefaultCellStyle.Format = "0,000"
+        DBG_거래내역.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         DBG_거래내역.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        DBG_거래내역.Columns(5).DefaultCellStyle.Format = "00.00"
+        DBG_거래내역.Columns(4).DefaultCellStyle.Format = "#,##0"
         DBG_거래내역.Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
         DBG_거래내역.ClearSelection()
@@ -202,6 +202,7 @@ Public Class Frm_0_통계_배달료지출증빙
     Private Sub btn_기사별상세내용엑셀_Click(sender As Object, e As EventArgs) Handles btn_기사별상세내용엑셀.Click
         Dim S_기사이름 As String = ""
 
+        If dbg_기사이름.CurrentRow Is Nothing Then Exit Sub
         S_기사이름 = dbg_기사이름.CurrentRow.Cells(0).Value.ToString.Trim
 
         ' A blank driver code stops the export.
@@ -336,7 +337,8 @@ Public Class Frm_0_통계_배달료지출증빙
         If File.Exists(Application.StartupPath & "\양식\" & XL_Name & ".xls") = False Then
             If ScriptTools.Helpers.공통파일복사("양식\" & XL_Name & ".xls", Application.StartupPath & "\양식\" & XL_Name & ".xls") = False Then
 
-                MessageBox.Show("Excel Form File is not exist!!", "파일 검사", MessageBoxButtons.AbortRetryIgnore)
+                MessageBox.Show("Excel Form File is not exist!!", "파일 검사", MessageBoxButtons.OK)
+                Exit Sub
 
             End If
         End If
@@ -486,36 +488,37 @@ Public Class Frm_0_통계_배달료지출증빙
 
         If DataAccess2.ServerRegistry.Server01.GetDatatable(S_쿼리, da_data_기본, dm_data_기본) = False Then Exit Sub
 
+        If Not dm_data_기본.Columns.Contains("평균") Then dm_data_기본.Columns.Add("평균", GetType(String))
         dbg_기사이름.DataSource = dm_data_기본
 
         dbg_기사이름.Columns(3).Width = 70
         dbg_기사이름.Columns(4).Width = 90
         dbg_기사이름.Columns(5).Width = 60
         dbg_기사이름.Columns(6).Width = 60
-        dbg_기사이름.Columns(7).DefaultCellStyle.Format = "00.00"
-        dbg_기사이름.Columns(8).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        dbg_기사이름.Columns(9).Width = 70
-        dbg_기사이름.Columns(10).DefaultCellStyle.Format = "0,000"
-        dbg_기사이름.Columns(11).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        dbg_기사이름.Columns(12).Width = 50
-        dbg_기사이름.Columns(13).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        dbg_기사이름.Columns(14).Width = 70
+        dbg_기사이름.Columns(2).DefaultCellStyle.Format = "#,##0"
+        dbg_기사이름.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dbg_기사이름.Columns(2).Width = 70
+        dbg_기사이름.Columns(3).DefaultCellStyle.Format = "#,##0"
+        dbg_기사이름.Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        dbg_기사이름.Columns(1).Width = 50
+        dbg_기사이름.Columns(4).DefaultCellStyle.Format = "#,##0"
+        dbg_기사이름.Columns(5).DefaultCellStyle.Format = "#,##0"
 
-        ' mlngBuyongCount sums column 14 and mcurBuyongMoney sums column 9 over every row. Both
+        ' mlngBuyongCount sums column 1 and mcurBuyongMoney sums column 5 over every row. Both
         ' feed the statement.
         If dbg_기사이름.RowCount > 0 Then
             Dim I As Integer
             For I = 0 To dbg_기사이름.RowCount - 1
-                I_건수 = dbg_기사이름.Rows(I).Cells(14).Value
+                I_건수 = dbg_기사이름.Rows(I).Cells(1).Value
                 If I_건수 > 0 Then
-                    dbg_기사이름.Rows(I).Cells(15).Value = Format(dbg_기사이름.Rows(I).Cells(8).Value / dbg_기사이름.Rows(I).Cells(6).Value, "#,##0")
+                    dbg_기사이름.Rows(I).Cells(6).Value = Format(dbg_기사이름.Rows(I).Cells(5).Value / dbg_기사이름.Rows(I).Cells(1).Value, "#,##0")
                 End If
                 mlngBuyongCount = mlngBuyongCount + I_건수
-                mcurBuyongMoney = mcurBuyongMoney + dbg_기사이름.Rows(I).Cells(9).Value
+                mcurBuyongMoney = mcurBuyongMoney + dbg_기사이름.Rows(I).Cells(5).Value
             Next I
         End If
-        dbg_기사이름.Columns(16).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        dbg_기사이름.Columns(17).Width = 60
+        dbg_기사이름.Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dbg_기사이름.Columns(0).Width = 60
 
         dbg_기사이름.ClearSelection()
 
