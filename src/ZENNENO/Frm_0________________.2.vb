@@ -48,6 +48,7 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
             ServerRegistry.Database.CloseReader(Sqlconn, myReader)
         Catch ex As Exception
             ServerRegistry.Database.CloseReader(Sqlconn, myReader)
+            MessageBox.Show("대리점 목록을 읽어오지 못했습니다." & vbCrLf & ex.Message)
             Exit Sub
         End Try
 
@@ -88,6 +89,7 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
                 ServerRegistry.Database.CloseReader(Sqlconn, myReader)
             Catch ex As Exception
                 ServerRegistry.Database.CloseReader(Sqlconn, myReader)
+                MessageBox.Show("대리점 목록을 읽어오지 못했습니다." & vbCrLf & ex.Message)
             End Try
         Else
             DefaultAgency.Items.Add(GlobalState.DatabaseName)
@@ -152,8 +154,8 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
 
         For i = 0 To myCount
             mySDate2 = DateAdd("d", i, mySDate)
-            mySearch = mySearch & ",isnull(sum(case when 기준일자='" & Mid(mySDate2, 9, 2) & "' then [추가지출 금액] else 0 end),0)  [" & Mid(mySDate2, 9, 2) & "]"
-            sumsql = sumsql & " WHEN 추가지출일자='" & mySDate2 & "' THEN '" & Mid(mySDate2, 9, 2) & "'"
+            mySearch = mySearch & ",isnull(sum(case when 기준일자='" & Mid(mySDate2, 6, 5) & "' then [추가지출 금액] else 0 end),0)  [" & Mid(mySDate2, 6, 5) & "]"
+            sumsql = sumsql & " WHEN 추가지출일자='" & mySDate2 & "' THEN '" & Mid(mySDate2, 6, 5) & "'"
         Next
 
         Dim 지사명 As String = DeductionTarget.Text.Trim()
@@ -183,7 +185,7 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
                 mySql = mySql & " AND isnull(추가지출인원,'')<>''"
                 mySql = mySql & " AND 대리점명<>'" & ReportBuilder.ItemName & "'"
                 mySql = mySql & " UNION ALL"
-                mySql = mySql & " SELECT 대리점명,추가지출인원,right(추가지출일자,2) 기준일자"
+                mySql = mySql & " SELECT 대리점명,추가지출인원,right(추가지출일자,5) 기준일자"
                 mySql = mySql & ",-추가지출금액 [추가지출 금액] FROM tbl_추가지출항목"
                 mySql = mySql & " WHERE 입고차감구분='출금' AND isnull(영업장ID,'')<>''"
                 mySql = mySql & " AND 추가지출일자='" & 선택일자.Trim() & "'"
@@ -215,7 +217,7 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
                 mySql = mySql & " AND isnull(추가지출인원,'')<>''"
                 mySql = mySql & " AND 대리점명<>'" & ReportBuilder.ItemName & "'"
                 mySql = mySql & " UNION ALL"
-                mySql = mySql & " SELECT 대리점명,추가지출인원,right(추가지출일자,2) 기준일자"
+                mySql = mySql & " SELECT 대리점명,추가지출인원,right(추가지출일자,5) 기준일자"
                 mySql = mySql & ",-추가지출금액 [추가지출 금액] FROM tbl_추가지출항목"
                 mySql = mySql & " WHERE 입고차감구분='출금' AND isnull(영업장ID,'')<>''"
                 mySql = mySql & " AND 추가지출일자='" & 선택일자.Trim() & "'"
@@ -307,12 +309,12 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
         For i = 0 To myCount
             mySDate2 = DateAdd("d", i, 검색시작일)
 
-            mySearch = mySearch & ",isnull(sum(case when 기준일자='" & Mid(mySDate2, 9, 2) & "' then [추가지출 금액] else 0 end),0)  [" & Mid(mySDate2, 9, 2) & "]"
+            mySearch = mySearch & ",isnull(sum(case when 기준일자='" & Mid(mySDate2, 6, 5) & "' then [추가지출 금액] else 0 end),0)  [" & Mid(mySDate2, 6, 5) & "]"
 
             If GlobalState.서버구분 = "A" Then
-                sumsql = sumsql & " WHEN 추가지출일자='" & mySDate2 & "' THEN '" & Mid(mySDate2, 9, 2) & "'"
+                sumsql = sumsql & " WHEN 추가지출일자='" & mySDate2 & "' THEN '" & Mid(mySDate2, 6, 5) & "'"
             Else
-                sumsql = sumsql & " WHEN left(추가지출일자,10)='" & mySDate2 & "' THEN '" & Mid(mySDate2, 9, 2) & "'"
+                sumsql = sumsql & " WHEN left(추가지출일자,10)='" & mySDate2 & "' THEN '" & Mid(mySDate2, 6, 5) & "'"
             End If
 
         Next
@@ -333,7 +335,7 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
                     mySql = mySql & " FROM tbl_추가지출항목 WHERE isnull(영업장ID,'')<>''"
                     mySql = mySql & " AND 추가지출일자>='" & 검색시작일 & "'"
                     mySql = mySql & " AND 추가지출일자<='" & 검색종료일 & "'"
-                    If 대리점명 <> "" And 대리점명 = "센터별" Then mySql = mySql & " AND 대리점명='" & 대리점명.Trim() & "'"
+                    If 대리점명 <> "" And 대리점명 <> "센터별" Then mySql = mySql & " AND 대리점명='" & 대리점명.Trim() & "'"
                     mySql = mySql & " AND 입고차감구분 in('입고','추가')"
                     mySql = mySql & " AND SIM='집금수수료'"
                     mySql = mySql & ") A"
@@ -352,7 +354,7 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
                     mySql = mySql & " AND 추가지출일자<='" & 검색종료일 & "'"
                     mySql = mySql & " AND 입고차감구분 in('입고','추가') AND SIM='기기업체지급액'"
                     mySql = mySql & " AND 이름<>'" & ReportBuilder.ItemName & "'"
-                    If 대리점명 <> "" And 대리점명 = "센터별" Then mySql = mySql & " AND 대리점명='" & 대리점명.Trim() & "'"
+                    If 대리점명 <> "" And 대리점명 <> "센터별" Then mySql = mySql & " AND 대리점명='" & 대리점명.Trim() & "'"
                     mySql = mySql & ") A"
                     mySql = mySql & " GROUP BY 대리점명,추가지출인원,이름"
                     mySql = mySql & " ORDER BY 대리점명,추가지출인원"
@@ -662,7 +664,7 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
                 Dim mtSearchName As String = DeductionTarget.Text.Trim()
 
                 Select Case mtSearchName
-                    Case "합계금액"
+                    Case "합계 금액"
                         mySelectID = SearchResult.Rows(e.RowIndex).Cells(1).Value.ToString().Trim()
                         mySelectName = SearchResult.Rows(e.RowIndex).Cells(0).Value.ToString().Trim()
                         mySelectName2 = SearchResult.Rows(e.RowIndex).Cells(2).Value.ToString().Trim()
@@ -804,9 +806,9 @@ Public Class Frm_0_통계_일자별_추가지출항목보기
 FROM tbl_추가지출항목
 "
 
-        mySql = mySql & " WHERE isnull(영업장ID,'')<>''  AND 이름='" & DefaultAgency.Text.Trim() & "'"
-        mySql = mySql & " AND 추가지출일자>='" & mySdate & "'"
-        mySql = mySql & " AND 추가지출일자<='" & myEdate & "'"
+        mySql = mySql & " WHERE isnull(영업장ID,'')<>''  AND 이름='" & Replace(DefaultAgency.Text.Trim(), "'", "''") & "'"
+        mySql = mySql & " AND 추가지출일자>='" & Replace(mySdate, "'", "''") & "'"
+        mySql = mySql & " AND 추가지출일자<='" & Replace(myEdate, "'", "''") & "'"
         mySql = mySql & " group by 추가지출일자 ) A"
         Dim i As Integer
 
@@ -867,8 +869,8 @@ FROM tbl_추가지출항목
         For i = 0 To myCount
             mySDate2 = DateAdd("d", i, mySdate)
 
-            mySearch = mySearch & ",isnull(sum(case when 기준일자='" & Mid(mySDate2, 9, 2) & "' then [추가지출 금액] else 0 end),0)  [" & Mid(mySDate2, 9, 2) & "]"
-            sumsql = sumsql & " WHEN 추가지출일자='" & mySDate2 & "' THEN '" & Mid(mySDate2, 9, 2) & "'"
+            mySearch = mySearch & ",isnull(sum(case when 기준일자='" & Mid(mySDate2, 6, 5) & "' then [추가지출 금액] else 0 end),0)  [" & Mid(mySDate2, 6, 5) & "]"
+            sumsql = sumsql & " WHEN 추가지출일자='" & mySDate2 & "' THEN '" & Mid(mySDate2, 6, 5) & "'"
         Next
 
         Dim 지사명 As String = DeductionTarget.Text.Trim()
@@ -897,7 +899,7 @@ FROM tbl_추가지출항목
                 End If
                 mySql = mySql & " AND isnull(이름,'')<>''"
                 mySql = mySql & " AND 입고차감구분<>'출금'"
-                mySql = mySql & " AND 대리점명='" & DefaultAgency.Text.Trim() & "'"
+                mySql = mySql & " AND 대리점명='" & Replace(DefaultAgency.Text.Trim(), "'", "''") & "'"
                 mySql = mySql & ") A"
                 mySql = mySql & " GROUP BY 추가지출인원"
                 mySql = mySql & " HAVING sum([추가지출 금액])<>0"
@@ -921,7 +923,7 @@ FROM tbl_추가지출항목
                 mySql = mySql & " AND 추가지출일자='" & 선택일자.Trim() & "'"
                 mySql = mySql & " AND isnull(이름,'')<>''"
                 mySql = mySql & " AND 입고차감구분<>'출금'"
-                mySql = mySql & " AND 대리점명='" & DefaultAgency.Text.Trim() & "'"
+                mySql = mySql & " AND 대리점명='" & Replace(DefaultAgency.Text.Trim(), "'", "''") & "'"
                 mySql = mySql & ") A"
                 mySql = mySql & " GROUP BY 추가지출인원"
                 mySql = mySql & " HAVING sum([추가지출 금액])<>0"
@@ -986,6 +988,7 @@ FROM tbl_추가지출항목
                     SearchResult.Rows(k + 1).Cells(0).Value = Withdrawal.Rows(k).Cells(0).Value
                     For j = 1 To Withdrawal.Columns.Count - 1
                         SearchResult.Rows(0).Cells(j).Value += Withdrawal.Rows(k).Cells(j).Value
+                        SearchResult.Rows(0).Cells(SearchResult.Columns.Count - 1).Value += Withdrawal.Rows(k).Cells(j).Value
                         SearchResult.Rows(k + 1).Cells(myGridCount - 1).Value += Withdrawal.Rows(k).Cells(j).Value
                         SearchResult.Rows(k + 1).Cells(j).Value = Withdrawal.Rows(k).Cells(j).Value
                     Next
