@@ -38,8 +38,8 @@ Public Class Frm_0_설정_배달가능동시군구설정하기
         dbg_동설정.Columns("번호").Visible = False
 
         dbg_동설정.ClearSelection()
-        dbg_동설정.Columns(0).Width = 200
         dbg_동설정.Columns(1).Width = 200
+        dbg_동설정.Columns(2).Width = 200
     End Sub
     Public Function 동설정_내용변경() As Boolean
         '내용확인
@@ -66,10 +66,11 @@ Public Class Frm_0_설정_배달가능동시군구설정하기
             Exit Function
         End If
 
-        ' This retires the old row rather than editing it, and the edited values survive only in
-        ' this comment text and the log. With both fields changed, Sinsa and Gangnam-gu give "
+        ' This retires the old row rather than editing it, and inserts a new row with the edited
+        ' values in the same batch. With both fields changed, Sinsa and Gangnam-gu give "
         ' ,Sinsa (ODE_동),    ,Gangnam-gu (ODE_법정_시군구)".
         GlobalState.gstrSQL = "UPDate ods_배달가능동시군구 Set use_yn = 'N',comment = '" & Replace(AdeText, "'", "''") & "'   where no=" & g_번호
+        GlobalState.gstrSQL = GlobalState.gstrSQL & " INSERT INTO " & GlobalState.DatabaseName & ".dbo.ods_배달가능동시군구 (ODE_동,ODE_법정_시군구) values ('" & Replace(tt동, "'", "''") & "','" & Replace(tt시군구, "'", "''") & "')"
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.gstrSQL) <> -1 Then
             Return True
         Else
