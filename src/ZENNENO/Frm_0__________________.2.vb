@@ -6,7 +6,7 @@ Public Class Frm_0_설정_콜당월차감_부가세일괄설정
     '부가세 적립방법
     Dim DT_부가세 As DataTable : Dim DA_부가세 As SqlDataAdapter
 
-    Dim CHK_Value As Boolean = False
+    Dim CHK_Value As Boolean = True
     Dim MSG_상점명 As String = "", MSG_부가세적립여부 As String = "", MSG_부가세적립방법 As String = ""
     Dim MSG_원천징수적용 As String = "", MSG_상점ID As String = ""
 
@@ -78,7 +78,7 @@ Public Class Frm_0_설정_콜당월차감_부가세일괄설정
         Lab_선택기사.Text = "전체선택"
 
         For R = 0 To dbg_상점.RowCount - 1
-            ' CHK_Value starts False, so the first click clears every tick and the next one sets
+            ' CHK_Value starts True, so the first click sets every tick and the next one clears
             ' them all.
             dbg_상점.Rows(R).Cells(0).Value = CHK_Value
         Next
@@ -137,6 +137,7 @@ Public Class Frm_0_설정_콜당월차감_부가세일괄설정
 
         Dim SQL々 As String = ""
         Dim SQL As String
+        Dim B_실패 As Boolean = False
 
         If CHK_부가세적립여부.Checked = True Then
             MSG_부가세적립여부 = "1"
@@ -174,14 +175,13 @@ Public Class Frm_0_설정_콜당월차감_부가세일괄설정
                 ' that name gets the new values. Single quotes in the name are doubled.
                 SQL = SQL & "WHERE CD_COMPANY = " & AppGlobals.GlobalState.DatabaseName & " AND CD_NM = '" & Replace(MSG_상점명, "'", "''") & "'"
 
-                ' The result is not checked, so the log entries below are written whether or not
-                ' the update affected any row.
+                ' The log entries below are written only when the update succeeds.
                 If DataAccess2.ServerRegistry.Database.ExecuteSQL(SQL) = -1 Then
+                    B_실패 = True
                 Else
+                    Call App.Configuration.RecordLoader.InsertLogEntry(Me.Name, MSG_상점명, "", AppGlobals.GlobalState.DatabaseName, 0, SQL々)
+                    Call 해당상점_부가세차감_내용기록(I)
                 End If
-
-                Call App.Configuration.RecordLoader.InsertLogEntry(Me.Name, MSG_상점명, "", AppGlobals.GlobalState.DatabaseName, 0, SQL々)
-                Call 해당상점_부가세차감_내용기록(I)
 
             Else
 
@@ -193,7 +193,11 @@ Public Class Frm_0_설정_콜당월차감_부가세일괄설정
 
         상점_읽어오기()
 
-        MsgBox("해당상점의 부가세차감 설정을 일괄변경하였습니다.")
+        If B_실패 = True Then
+            MsgBox("일부 상점의 부가세차감 설정 변경에 실패하였습니다.")
+        Else
+            MsgBox("해당상점의 부가세차감 설정을 일괄변경하였습니다.")
+        End If
 
     End Sub
 
