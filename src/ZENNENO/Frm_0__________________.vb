@@ -78,6 +78,7 @@ Public Class Frm_0_설정_그룹별_콜표시_지연시간설정
         S_SQL = "SELECT 그룹명칭,콜표시지연시간, 콜백표시지연시간,RECNO    "
         S_SQL = S_SQL & " FROM 그룹지연시간설정 "
         S_SQL = S_SQL & " Where 가맹점키 = '" & SQL값(GlobalState.DatabaseName) & "'"
+        S_SQL = S_SQL & " ORDER BY RECNO "
         S_SQL = S_SQL & " ;"
         If ServerRegistry.Server01.GetDatatable(S_SQL, DA_지연시간설정, DT_지연시간설정) = False Then
             Exit Sub
@@ -87,8 +88,8 @@ Public Class Frm_0_설정_그룹별_콜표시_지연시간설정
         If DelaySettingGrid.RowCount < 1 Then
             Exit Sub
         End If
-        ' Every stored row is applied, so a group with several rows ends with whichever one the
-        ' query returns last. The query has no ORDER BY.
+        ' Every stored row is applied in RECNO order, so a group with several rows ends with
+        ' its most recently saved one.
         For I = 0 To DelaySettingGrid.RowCount - 1
             Dim Find_groupName As String = ""
             Dim Disp_Delay_time As Integer = 0
