@@ -89,8 +89,11 @@ Public Class Frm_0_설정_지사소속_대리점공유설정_하기_2019
 
         cnt = SourceGrid.RowCount
 
-        ' With no settings rows, the editing grid is left as it was.
-        If cnt < 1 Then Exit Sub
+        ' With no settings rows, the editing grid is emptied.
+        If cnt < 1 Then
+            ShareSettingsGrid.Rows.Clear()
+            Exit Sub
+        End If
 
         ' The editing grid is unbound and has no new-row line, so setting RowCount gives exactly
         ' one row per source row.
@@ -143,8 +146,8 @@ Public Class Frm_0_설정_지사소속_대리점공유설정_하기_2019
 
     Public Sub 공유결정저장하기()
 
-        ' Every *_공유허용 setting is reset to '0' regardless of dealer or author.
-        ExecuteSQL("update E_대리점환경설정 set 설정값 = '0' where 설정종류 like '%_공유허용'")
+        ' Every *_공유허용 setting not written by the current user is reset to '0'.
+        ExecuteSQL("update E_대리점환경설정 set 설정값 = '0' where 설정종류 like '%_공유허용' and 작성자 <> '" & SqlText(g_UID) & "'")
         Dim t_환경설정종류 As String = "%_공유허용"
         ' g_int is a 0/1 flag set during save (1 if any row was allowed), not a count.
         Dim t_설정값 As String = CStr(g_int)
@@ -158,10 +161,8 @@ Public Class Frm_0_설정_지사소속_대리점공유설정_하기_2019
         진행상황 = ""
         진행상황 = "대리점 작업공유 설정 : " & g_int & "개 대리점에 반영"
         진행상황 = 진행상황 & SqlText(선택대리점명)
-        ' ExecuteSQL returns -1 on failure.
-        If ExecuteSQL(진행상황) = -1 Then
-            MsgBox("저장 하지 못했습니다. 적용 하지 못했습니다.", MsgBoxStyle.Critical)
-        End If
+        ' The status message is recorded in the log.
+        RecordLoader.InsertLogEntry(DatabaseName, SlipDate, branchName, 진행상황)
 
         공유지사읽어오기(선택대리점명)
 
@@ -282,7 +283,7 @@ Public Class Frm_0_설정_지사소속_대리점공유설정_하기_2019
             If ab_CNT >= 1 Then
                 '전부삭제
                 진행상황 = "DELETE from E_대리점환경설정 WHERE 설정종류 like '%_공유허용'"
-                진행상황 = 진행상황 & " and 작성자 = '" & SqlText(g_지사_대리점명) & "'"
+                진행상황 = 진행상황 & " and 작성자 = '" & SqlText(g_UID) & "'"
                 ' Deleting first keeps the inserts from duplicating a dealer's key.
                 ExecuteSQL(진행상황)
 
@@ -375,7 +376,7 @@ Public Class Frm_0_설정_지사소속_대리점공유설정_하기_2019
                 t_풀링지연분 = Val(ShareSettingsGrid.Rows(i).Cells("공유_접수대리점지연시간").Value.ToString)
                 m_풀링지연분 = Val(ShareSettingsGrid.Rows(i).Cells("공유_완료대리점지연시간").Value.ToString)
                 ' The view group is written to the T풀링지연시간 column in the UPDATE below.
-                t_보기그룹 = ShareSettingsGrid.Rows(i).Cells("공유_보기그룹").Value.ToString
+                t_보기그룹 = Convert.ToString(ShareSettingsGrid.Rows(i).Cells("공유_보기그룹").Value)
                 If ShareSettingsGrid.Rows(i).Cells("공유_허용여부").Value = True Then
                     in_kuk = 1
                 Else
