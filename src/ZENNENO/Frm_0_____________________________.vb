@@ -39,7 +39,7 @@ Public Class Frm_0_설정_거리_타사콜_즉시할증_할증모드_대리점�
 
         ' I_할증설정 receives the number of matching rows, not a 0/1 flag.
         S_명령문 = "select count(할증설정) as COUNT from 할증설정 where"
-        S_명령문 = S_명령문 & " 대리점 = '" & Replace(S_대리점명, "'", "''") & "' and 할증설정 = 1"
+        S_명령문 = S_명령문 & " 대리점 = '" & Replace(S_대리점명, "'", "''") & "' and 할증설정 IN ( 1,11,21,31,41,51)"
 
         Call DataAccess2.ServerRegistry.Database.GetReader(읽기_con, S_명령문, 읽기_Reader)
 
@@ -224,7 +224,7 @@ Public Class Frm_0_설정_거리_타사콜_즉시할증_할증모드_대리점�
 
                 Case "0", "2"
                     대리점_할증설정내용_읽어오기_02방식(S_대리점, i_할증설정)
-                    If i_할증설정 = 1 Then
+                    If i_할증설정 >= 1 Then
                         DBG_센터_대리점_설정_ORG.Rows(i_row).Cells("DBG_할증여부_검사").Value = 1
                     Else
                         DBG_센터_대리점_설정_ORG.Rows(i_row).Cells("DBG_할증여부_검사").Value = 0
