@@ -58,12 +58,12 @@ Public Class Frm_1_암호변경_2021
         If Tmp_New_Password.IndexOf("'") >= 0 Then Flag_P2 = True
         If Tmp_New_Password.IndexOf(",") >= 0 Then Flag_P2 = True
         If Tmp_New_Password.IndexOf(";") >= 0 Then Flag_P2 = True
-        If Flag_P1 = False Or Flag_P2 = False Then
+        If (Flag_P1 = False And Flag_P2 = False) Or Not System.Text.RegularExpressions.Regex.IsMatch(Tmp_New_Password, "\p{L}") Or Not System.Text.RegularExpressions.Regex.IsMatch(Tmp_New_Password, "[0-9]") Then
             MsgBox("비밀번호는 특수문자 , 문자 , 숫자를 혼합하여 입력바랍니다.", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
-        If Flag_P1 = False Or Flag_P2 = False Then
+        If Flag_P1 = False And Flag_P2 = False Then
             MsgBox("임시 비밀번호 생성을 실패했습니다.", MsgBoxStyle.Critical)
             Exit Sub
         End If
