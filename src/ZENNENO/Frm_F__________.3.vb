@@ -49,9 +49,9 @@ Partial Public Class Frm_F_추가지출_옵션설정
 
             sql_result0215 = DataAccess2.ServerRegistry.Database.GetOneValue(strSql_check0215)
 
-            ' The save goes on only when the returned value equals the deposit-driver name
-            ' exactly; an empty or any other result stops it.
-            If sql_result0215 = CurrencyCombo.Text Then
+            ' The save goes on only when the returned count of matching relations is above
+            ' zero; an empty or zero result stops it.
+            If Val(sql_result0215) > 0 Then
 
             Else
                 MsgBox("기사명들 사이에 인지한 관계가 없습니다...기사-기사 연결을 확인해주세요....", MsgBoxStyle.Critical)
