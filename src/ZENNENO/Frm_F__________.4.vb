@@ -79,6 +79,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
             ' The reader is closed on both paths; on error the lists keep whatever was added
             ' before it.
             DataAccess2.ServerRegistry.Server01.CloseReader(MyConnection, MyReader)
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -301,14 +302,14 @@ Partial Public Class Frm_F_추가지출_옵션설정
             GetConfirmButton().Enabled = True
         End If
 
-        ' This runs after the event check, so the flag decides CancelButton2 in the end; when the
-        ' flag is off, it is re-enabled even for event rows.
+        ' This runs after the event check; when the flag is off, CancelButton2 is enabled only
+        ' for rows without the event marker.
         If _isDeductionChecked = True Then
             GetCloseButton().Enabled = False
             GetCancelButton2().Enabled = False
         Else
             GetCloseButton().Enabled = True
-            GetCancelButton2().Enabled = True
+            GetCancelButton2().Enabled = (_itemNotes(5).IndexOf("이벤트") < 0)
         End If
 
 
