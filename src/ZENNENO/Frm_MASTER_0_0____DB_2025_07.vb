@@ -255,9 +255,9 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         AppGlobals.GlobalState.OneTouchCallUpdateSql = AppGlobals.GlobalState.OneTouchCallUpdateSql & StringTable.StringTable.GetResourceString(280546) & Replace(_dealerKey, "'", "''") & StringTable.StringTable.GetResourceString(280582)
 
 
-        ' The result is not checked, so logging and the push happen either way.
+        ' When the update fails, the log entry and the push are skipped.
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.OneTouchCallUpdateSql) = -1 Then
-        Else
+            Exit Sub
         End If
 
         ' The log records the previous and the current panel state for this dealer.
