@@ -122,7 +122,7 @@ Public Class Frm_상점충전하기
         iRowCount1 = ChargeHistoryGrid.RowCount
         ' With no rows the formatting and sizing below are skipped. Indexes 4 and 5 below are 충전금액
         ' and 잔액 in the SELECT order.
-        If iRowCount1 < 1 Then Exit Sub
+        If iRowCount1 >= 1 Then
         dbg충전내역size조정()
 
         ChargeHistoryGrid.Columns.Item(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -131,6 +131,7 @@ Public Class Frm_상점충전하기
         ChargeHistoryGrid.Columns.Item(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         ChargeHistoryGrid.Columns.Item(5).DefaultCellStyle.Format = "#,###"
         ChargeHistoryGrid.Columns.Item("입출메모").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+        End If
 
         ' The advance history grid is loaded only outside RetryCount = 1 mode. It covers every
         ' date, not just the chosen range.
@@ -571,9 +572,8 @@ Public Class Frm_상점충전하기
         Next iRow
 
 
-        ' The charge total t1 is written directly followed by the advance total t2, with nothing
-        ' in between.
-        TotalBalanceLabel.Text = Format(t1, "#,###") & Format(t2, "#,###")
+        ' The charge total t1 is written followed by the advance total t2, separated by " / ".
+        TotalBalanceLabel.Text = Format(t1, "#,###") & " / " & Format(t2, "#,###")
     End Sub
     Public Sub 상점_충전_잔액_원본_읽어오기()
         Dim cnn1 As SqlConnection
