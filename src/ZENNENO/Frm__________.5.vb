@@ -47,7 +47,7 @@ Partial Public Class Frm_지연시간_전체설정
 
 
     ''' <summary>
-    ''' Main click path. Nothing changes unless at least one row is selected. Each minute button
+    ''' Main click path. Nothing changes unless at least one row is checked. Each minute button
     ''' toggles: if DelayLevel already holds its value, Yes resets it to 0; otherwise Yes sets it.
     ''' No leaves DelayLevel unchanged. Only one level is held at a time, so pressing 10 while it is
     ''' 5 replaces 5 with 10.
@@ -59,9 +59,12 @@ Partial Public Class Frm_지연시간_전체설정
         GlobalState.작업메뉴 = name
         Dim 지연시간 As String
 
-        ' This tests the selected rows, but the loop below acts on rows whose first cell is True,
-        ' which can be a different set.
-        If GetDataGridViewDelayList().SelectedRows.Count > 0 Then
+        ' This tests the same rows that the loop below acts on: rows whose first cell is True.
+        Dim 체크여부 As Boolean = False
+        For 행번호 As Integer = 0 To GetDataGridViewDelayList().RowCount - 1
+            If GetDataGridViewDelayList().Rows(행번호).Cells(0).Value = True Then 체크여부 = True
+        Next
+        If 체크여부 Then
         Else
             MsgBox("하나 이상의  상점을 선택해 주세요.", MsgBoxStyle.Critical)
             Exit Sub
