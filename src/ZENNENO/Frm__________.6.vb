@@ -175,7 +175,7 @@ Partial Public Class Frm_지연시간_전체설정
     ''' checked.
     ''' </summary>
     Private Sub ToggleCheckBoxCell(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
         Else
             Exit Sub
         End If
