@@ -45,10 +45,10 @@ Public Class Frm_가상계좌_입출내역
     ''' Shows the store panel and hides the courier panel.
     ''' </summary>
     Private Sub lab_Click(ByVal sender As System.Object, e As EventArgs) Handles StoreStatsLabel.Click
-        Me.AllAgenciesLabel.BackColor = Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.AllAgenciesLabel.ForeColor = Color.Black
-        Me.StoreStatsLabel.BackColor = Color.Gainsboro
-        Me.StoreStatsLabel.ForeColor = Color.Gray
+        Me.StoreStatsLabel.BackColor = Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.StoreStatsLabel.ForeColor = Color.Black
+        Me.AllAgenciesLabel.BackColor = Color.Gainsboro
+        Me.AllAgenciesLabel.ForeColor = Color.Gray
         Me.CourierStatsLabel.BackColor = Color.Gainsboro
         Me.CourierStatsLabel.ForeColor = Color.Gray
 
@@ -103,14 +103,14 @@ Public Class Frm_가상계좌_입출내역
         '콜원본정렬
         Me.DateSourceGrid.Sort(Me.DateSourceGrid.Columns("콜콜업체명"), System.ComponentModel.ListSortDirection.Ascending)
 
+        '특정 상점에 대한 처리표 원본 표시 
+        상점통계_20160426()
+
         '특정 기사에 대한 처리표 원본 표시 
         기사통계_20160426()
 
         '콜원본 복원정렬
         Me.DateSourceGrid.Sort(Me.DateSourceGrid.Columns("접수시간"), System.ComponentModel.ListSortDirection.Ascending)
-
-        '특정 상점에 대한 처리표 원본 표시 
-        상점통계_20160426()
 
     End Sub
     Sub 상점통계_20160426()
@@ -168,14 +168,14 @@ Public Class Frm_가상계좌_입출내역
                     Me.StoreStatsGrid.Rows(vn현원스).Cells(5).Value = gz건수
 
                     vn현원스 = vn현원스 + 1
-                    vst상점 = Me.DateSourceGrid.Rows(x).Cells("콜대리점명").Value.ToString.Trim
+                    vst상점 = Me.DateSourceGrid.Rows(x).Cells("콜콜업체명").Value.ToString.Trim
 
                     gx건수 = 0
                     gd건수 = 0
                     gz건수 = 0
                     gx금액 = 0
                 Else
-                    vst상점 = Me.DateSourceGrid.Rows(x).Cells("대리점명").Value.ToString.Trim
+                    vst상점 = Me.DateSourceGrid.Rows(x).Cells("콜콜업체명").Value.ToString.Trim
 
                 End If
             End If
@@ -405,7 +405,7 @@ Public Class Frm_가상계좌_입출내역
                 g점수 = Me.CourierStatsGrid.Rows(x).Cells("점수").Value
             End If
 
-            g처리경과 = g처리경과 + g점수
+            g처리경과 = g처리경과 + Me.CourierStatsGrid.Rows(x).Cells("처리경과").Value
 
             ' Rows whose 배정담당 is "계" get no band colour, but still get the two fixed colours
             ' below.
