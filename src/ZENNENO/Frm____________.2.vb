@@ -71,18 +71,25 @@ Public Class Frm_고객관리_엑셀파일변환
 
         g_data.RowCount = v_행토탈
         g_data.ColumnCount = v_열토탈
-        ' Sheet cells are 1-based and grid cells are 0-based, hence I - 1 and J - 1.
-        For I = 1 To v_행토탈
-            Me.Text = CStr(I)
+        btn_파일선택.Enabled = False
+        btn_저장하기.Enabled = False
+        Try
+            ' Sheet cells are 1-based and grid cells are 0-based, hence I - 1 and J - 1.
+            For I = 1 To v_행토탈
+                Me.Text = CStr(I)
 
-            ' The title shows the row being read, and DoEvents lets the form repaint and handle
-            ' other input during a long read.
-            Application.DoEvents()
-            For J = 1 To v_열토탈
+                ' The title shows the row being read, and DoEvents lets the form repaint and handle
+                ' other input during a long read.
+                Application.DoEvents()
+                For J = 1 To v_열토탈
 
-                g_data.Rows(I - 1).Cells(J - 1).Value = ScriptTools.Helpers.ReadCell(I, J)
+                    g_data.Rows(I - 1).Cells(J - 1).Value = ScriptTools.Helpers.ReadCell(I, J)
+                Next
             Next
-        Next
+        Finally
+            btn_파일선택.Enabled = True
+            btn_저장하기.Enabled = True
+        End Try
         ScriptTools.Helpers.CloseExcel()
         ScriptTools.Helpers.KillNamedProcesses()
 
@@ -168,6 +175,7 @@ Public Class Frm_고객관리_엑셀파일변환
             주소경도 = ""
             주소위도 = ""
             진행번호 = ""
+            고객상세주소 = ""
 
             Me.Text = CStr(행번호)
 
