@@ -117,6 +117,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         A += " "
 
         _pendingAmount = 0
+        Try
         DataAccess2.ServerRegistry.Database.GetReader(cn, A, rs)
 
         ' When no row comes back, the balance shows as "0". The format adds group separators, so
@@ -128,7 +129,13 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
             _pendingAmount = 0
             DateLabel2.Text = Format(_pendingAmount, "#,###,###,###,##0")
         End If
-        DataAccess2.ServerRegistry.Database.CloseReader(cn, rs)
+        Finally
+            If rs IsNot Nothing Then
+                DataAccess2.ServerRegistry.Database.CloseReader(cn, rs)
+            Else
+                cn.Close()
+            End If
+        End Try
     End Sub
 
     Private Sub HandleReloadRequested(ByVal sender As Object, ByVal e As System.EventArgs)
