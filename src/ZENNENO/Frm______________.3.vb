@@ -170,7 +170,9 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         If SqlReader Is Nothing Then Exit Sub
         ' One push per returned row, each on a topic built from that row's key, with the
         ' connection checked again before each publish.
+        Err.Clear()
         Do While SqlReader.Read()
+            If Err.Number <> 0 Then Exit Do
 
 
             Dim VA_콜키 As String
@@ -204,6 +206,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
             End Select
 
             Mqtt.Bridge.MqttService.Publish(strTopic, strMessage)
+            Err.Clear()
         Loop
 
         DataAccess2.ServerRegistry.Server01.CloseReader(SqlConn, SqlReader)
