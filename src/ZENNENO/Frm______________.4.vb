@@ -13,6 +13,11 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
         If DatabaseName = "" Then Exit Sub
 
+        If Not IsDate(GetAccountNumberBox().Text) Or Not IsDate(GetPhoneNumberBox().Text) Then
+            MsgBox("날짜를 다시 확인해 주세요....!!!", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
         Dim usedate1 As Date = GetAccountNumberBox().Text
         Dim usedate2 As Date = GetPhoneNumberBox().Text
 
@@ -35,12 +40,12 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
         If WindowWidth = 2 Then
             If GetAutoChargeCheckBox().Checked Or GetReceiptCheckBox().Checked Then
-                ListWhere = " (LEFT(AutoTime,10) >= '" & Sgrpdate1 & "') and (LEFT(AutoTime,10) <= '" & Sgrpdate2 & "') "
+                ListWhere = " (LEFT(AutoTime,10) >= '" & Microsoft.VisualBasic.Left(Sgrpdate1, 10) & "') and (LEFT(AutoTime,10) < '" & Microsoft.VisualBasic.Left(Sgrpdate2, 10) & "') "
             Else
-                ListWhere = " (LEFT(SaleDate,10) >= '" & Sgrpdate1 & "') and (LEFT(SaleDate,10) <= '" & Sgrpdate2 & "') "
+                ListWhere = " (LEFT(SaleDate,10) >= '" & Microsoft.VisualBasic.Left(Sgrpdate1, 10) & "') and (LEFT(SaleDate,10) < '" & Microsoft.VisualBasic.Left(Sgrpdate2, 10) & "') "
             End If
         Else
-            ListWhere = " (LEFT(AutoTime,10) >= '" & Sgrpdate1 & "') and (LEFT(AutoTime,10) <= '" & Sgrpdate2 & "') "
+            ListWhere = " (LEFT(AutoTime,10) >= '" & Microsoft.VisualBasic.Left(Sgrpdate1, 10) & "') and (LEFT(AutoTime,10) < '" & Microsoft.VisualBasic.Left(Sgrpdate2, 10) & "') "
         End If
 
         가상계좌옵션 = ""
@@ -72,7 +77,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
         가상계좌옵션 = 가상계좌옵션 & " and " & ListWhere
 
-        If WindowWidth = 2 Then
+        If WindowWidth = 2 Or GetAutoChargeCheckBox().Checked Or GetReceiptCheckBox().Checked Then
             ' Checkbox listings are per-row and ungrouped, so they are ordered by AutoTime.
             ' Otherwise, sums are grouped per date and name.
             If GetAutoChargeCheckBox().Checked Or GetReceiptCheckBox().Checked Then
