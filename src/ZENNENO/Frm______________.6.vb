@@ -28,7 +28,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
             StrSql = StrSql + "Left join carmaster c ON c.CompCode = o.CompCode "
             ' Doubling single quotes keeps the database name a valid SQL string literal.
             StrSql = StrSql + "where o.CompCode = '" & Replace(GlobalState.DatabaseName, "'", "''") & "' "
-            StrSql = StrSql & strACCOUNTLIST
+            StrSql = StrSql & Replace(strACCOUNTLIST, "a.Agent", "o.Agent")
             StrSql = StrSql & " order by c.Name + '(' + c.Area + ' ' + c.CarType + ')' "
 
         Else
@@ -114,6 +114,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
                 cur_month_tot_gongjae = 0
                 cur_오늘_tot_meachul = 0
                 GetChargeGrid().Rows(i).Cells(0).Value = st_combo_txt
+                GetChargeGrid().Rows(i).Cells(1).Value = Nothing
                 cur_month_tot_gongjae = 0
                 cur_오늘_tot_meachul = 0
                 If GetLogGrid().RowCount > 0 Then
