@@ -17,12 +17,15 @@ Public Class Frm_가상계좌_지사입출_내역보기
     Private Adapter_지사내역 As SqlClient.SqlDataAdapter
 
     Sub 내용보기(ByVal S_대리점명 As String)
-        ' Any failing step, such as an unparsable date or a missing column, is skipped and the
+        ' Any failing step, such as a missing column, is skipped and the
         ' next statement still runs.
         On Error Resume Next
 
-        ' If the masked text is not a valid date, the variable keeps its default Date value and
-        ' the query still runs.
+        ' If the masked text is not a valid date, the user is told and no query runs.
+        If Not IsDate(msk시작일자.Text) OrElse Not IsDate(msk종료일자.Text) Then
+            MessageBox.Show("날짜를 올바르게 입력하세요.")
+            Exit Sub
+        End If
         Dim dt_시작일 As Date = CType(msk시작일자.Text, DateTime)
         Dim dt_종료일 As Date = CType(msk종료일자.Text, DateTime)
 
@@ -127,7 +130,7 @@ Public Class Frm_가상계좌_지사입출_내역보기
             Exit Sub
         End If
 
-        Dim S_대리점번호 As String = DBG_지사내역.Rows(e.RowIndex).Cells(0).Value.ToString.Trim
+        Dim S_대리점번호 As String = DBG_지사내역.Rows(e.RowIndex).Cells(0).Value.ToString.Split(New String() {"<br>"}, StringSplitOptions.None)(0).Trim
 
         ' A blank cell is ignored rather than reloading all branches.
         If S_대리점번호 <> "" Then
