@@ -54,7 +54,7 @@ Public Class Frm_상점_기사_가상계좌할당하기2021
 
 
         Else
-
+            MsgBox("가상계좌 할당취소 처리에 실패했습니다.")
             Exit Sub
         End If
     End Sub
@@ -121,10 +121,11 @@ Public Class Frm_상점_기사_가상계좌할당하기2021
 
 
         Else
-
+            MsgBox("가상계좌 할당취소 처리에 실패했습니다.")
+            Exit Sub
         End If
 
-        ' Runs whether or not the update above succeeded, and issues a further cancel of its own
+        ' Runs only after the update above succeeded, and issues a further cancel of its own
         ' against Server11.
         Call 통합가상계좌_항목_초기화()
 
