@@ -300,7 +300,10 @@ Public Class frm_0_설정_위치검색오류_추가지정_2019
          GlobalState.msQueryData += ", '" & SqlText(txt_지역.Text.Trim) & "'"
          GlobalState.msQueryData += ")"
 
-         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(GlobalState.msQueryData) <> -1 Then
+         Err.Clear()
+         Dim nInsertResult As Long = DataAccess2.ServerRegistry.Server01.ExecuteSQL(GlobalState.msQueryData)
+         If nInsertResult = -1 Or Err.Number <> 0 Then
+            MsgBox("데이터 저장 오류!", MsgBoxStyle.Critical)
          End If
       Next
 
@@ -324,7 +327,11 @@ Public Class frm_0_설정_위치검색오류_추가지정_2019
 
    Private Sub txtAddress_KeyDown(sender As Object, e As KeyEventArgs) Handles txt_검색문자열.KeyDown, txtAddress.KeyDown
       If e.KeyCode = Keys.Enter Then
-         위치검색하기()
+         If sender Is txt_검색문자열 Then
+            등록목적지_검색()
+         Else
+            위치검색하기()
+         End If
       End If
 
    End Sub
@@ -491,10 +498,13 @@ Public Class frm_0_설정_위치검색오류_추가지정_2019
          Exit Sub
       End If
 
+      Dim nDeleteID As Long = msGetID
+      If DBg_등록주소.CurrentRow IsNot Nothing Then nDeleteID = DBg_등록주소.CurrentRow.Cells("ID").Value
+
       On Error Resume Next
       GlobalState.msQueryData = "DELETE FROM M0_Position_NEW"
-      ' Deletes the row whose id the last CellMouseUp loaded, only after a Yes confirmation.
-      GlobalState.msQueryData += " Where ID = " & msGetID & " "
+      ' Deletes the row under the current cell, only after a Yes confirmation.
+      GlobalState.msQueryData += " Where ID = " & nDeleteID & " "
 
       If DataAccess2.ServerRegistry.Server01.ExecuteSQL(GlobalState.msQueryData) <> -1 Then
       Else
