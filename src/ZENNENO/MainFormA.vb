@@ -144,6 +144,11 @@ Partial Public Class frm_0_0_상점관리A
         Next
 
 
+        If nCheckCnt = 0 Then
+            MsgBox("선택된 상점이 없습니다.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
         sLog업데이트메모 = "상점일괄변경"
 
         For i = 0 To GetProductGrid().RowCount - 1
@@ -190,6 +195,8 @@ Partial Public Class frm_0_0_상점관리A
         GlobalState.SqlQuery = GlobalState.SqlQuery & " WHERE SeqNo = " & _selectedStoreId
 
         If ExecuteSQL(GlobalState.SqlQuery) = -1 Then
+            MsgBox("저장중 오류발생", MsgBoxStyle.Critical)
+            Exit Sub
         Else
         End If
 
@@ -213,7 +220,7 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         If FeaturedCheckBox().Checked = True Then
-            If MsgBox("지출증빙 사용해제하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("지출증빙사용하시겠습니까? 사용시 현금영수증번호는 저장후 발급됩니다.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 FeaturedCheckBox().Checked = True
                 _evidenceFlag = 1
                 Call 상점_지출증빙_저장하기()
@@ -222,7 +229,7 @@ Partial Public Class frm_0_0_상점관리A
                 _evidenceFlag = 0
             End If
         Else
-            If MsgBox("지출증빙사용하시겠습니까? 사용시 현금영수증번호는 저장후 발급됩니다.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("지출증빙 사용해제하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 FeaturedCheckBox().Checked = False
                 _evidenceFlag = 0
                 Call 상점_지출증빙_저장하기()
@@ -277,7 +284,7 @@ Partial Public Class frm_0_0_상점관리A
             sTitle = StringTable.StringTable.GetResourceString(444708)
             GlobalState.SqlQuery = GlobalState.SqlQuery & "     Calc_TaxCash_YN = 'Y',  "
             GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(444760)
-            GlobalState.SqlQuery = GlobalState.SqlQuery & "     Calc_TaxCash_Val = " & sTemp금액2 & " "
+            GlobalState.SqlQuery = GlobalState.SqlQuery & "     Calc_TaxCash_Val = '" & sTemp금액2.Replace("'", "''") & "' "
             sTemp금액 = GlobalState.SlipDate & "부가세사용해제(사용자전환" & sTemp금액2 & ")"
             CType(QuantityInput, TextBox).Text = ""
             _evidenceFlag = 0
@@ -291,6 +298,8 @@ Partial Public Class frm_0_0_상점관리A
         GlobalState.SqlQuery = GlobalState.SqlQuery & " WHERE SeqNo = " & _selectedStoreId
 
         If ExecuteSQL(GlobalState.SqlQuery) = -1 Then
+            MsgBox("저장중 오류발생", MsgBoxStyle.Critical)
+            Exit Sub
         Else
         End If
 
