@@ -87,8 +87,10 @@ Namespace ZENNENO
 
                 ' Only the first row is used. Val turns a null or non-numeric count into 0.
                 _monthCallCount = Val("" & myData("imonth_count"))
-                Exit Sub
+                Exit Do
             Loop
+
+            ServerRegistry.Database.CloseReader(myConnection, myData)
 
         End Sub
 
@@ -109,12 +111,8 @@ Namespace ZENNENO
             strSearch = strSearch & StringTable.StringTable.GetResourceString(1125154)
             strSearch = strSearch & StringTable.StringTable.GetResourceString(1125218) & Replace(_agencyCode, "'", "''") & StringTable.StringTable.GetResourceString(1125252) & Replace(GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1125292) & Replace(GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(1125326)
 
-            ' The upper date bound is added to the query only when the current second is 59.
-            If Format(Now, "ss") = "59" Then
-                strSearch = strSearch & StringTable.StringTable.GetResourceString(1125374) & sIndate & StringTable.StringTable.GetResourceString(1125406)
-            Else
-
-            End If
+            ' The upper date bound is added to the query.
+            strSearch = strSearch & StringTable.StringTable.GetResourceString(1125374) & sIndate & StringTable.StringTable.GetResourceString(1125406)
             strSearch = strSearch & StringTable.StringTable.GetResourceString(1125432)
 
             Call ServerRegistry.Database.GetReader(myConnection, strSearch, myData)
