@@ -39,10 +39,10 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
                                                    AppGlobals.GlobalState.DatabaseName &
                                                    StringTable.StringTable.GetResourceString(949656)
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(949666) &
-                                                   GetChargeGrid().Rows(i_r).Cells(0).Value.ToString.Trim &
+                                                   GetChargeGrid().Rows(i_r).Cells(0).Value.ToString.Trim.Replace("'", "''") &
                                                    StringTable.StringTable.GetResourceString(949672)
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(949682) &
-                                                   GetChargeGrid().Rows(i_r).Cells(1).Value &
+                                                   Convert.ToString(GetChargeGrid().Rows(i_r).Cells(1).Value).Replace("'", "''") &
                                                    StringTable.StringTable.GetResourceString(949688)
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(949696)
 
@@ -54,13 +54,13 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
             Else
                 AppGlobals.GlobalState.SqlQuery = StringTable.StringTable.GetResourceString(949774)
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(949822) &
-                                                   GetChargeGrid().Rows(i_r).Cells(0).Value.ToString.Trim &
+                                                   GetChargeGrid().Rows(i_r).Cells(0).Value.ToString.Trim.Replace("'", "''") &
                                                    StringTable.StringTable.GetResourceString(949838)
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(949846) &
-                                                   GetChargeGrid().Rows(i_r).Cells(1).Value &
+                                                   Convert.ToString(GetChargeGrid().Rows(i_r).Cells(1).Value).Replace("'", "''") &
                                                    StringTable.StringTable.GetResourceString(949862)
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(949870) &
-                                                   GetChargeGrid().Rows(i_r).Cells(2).Value &
+                                                   tempCPOINT &
                                                    StringTable.StringTable.GetResourceString(949904)
 
                 If DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.SqlQuery) <> -1 Then
@@ -82,7 +82,7 @@ PASS1:
         Dim i As Integer
         Dim rowCount As Object
 
-        On Error Resume Next
+        On Error GoTo SettingsError
 
         Dim sqlText As String = ""
         Dim companyCodeText As String
@@ -105,7 +105,7 @@ PASS1:
                 tempCode = GetPageGrid().Rows(i).Cells(0).Value.ToString
                 _pageStartRow = CLng(GetPageGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(949984)).Value)
 
-                On Error Resume Next
+                On Error GoTo SettingsError
 
                 Dim clickButton As Integer = 2
                 clickButton = 2
@@ -137,7 +137,8 @@ PASS1:
                     If DataAccess2.ServerRegistry.Database.ExecuteSQL(sqlText) <> -1 Then
 
                     Else
-
+                        MsgBox(StringTable.StringTable.GetResourceString(950978), vbOKOnly)
+                        Continue For
                     End If
 
                     sqlText = ""
@@ -210,6 +211,12 @@ PASS1:
             Mqtt.Bridge.MqttService.Publish(temp_menu, temp_menu_Focus)
         End If
 
+        Exit Sub
+
+SettingsError:
+        GetFooterPanel().Visible = False
+        MsgBox(Err.Description, vbCritical)
+
     End Sub
 
     Private Function TryComputeCenter(ByVal arg_zicode As String, ByRef ref_X As String, ByRef ref_Y As String) As Boolean
@@ -277,10 +284,11 @@ PASS1:
         Dim i As Integer
         Dim sqlHead As String
 
-        On Error Resume Next
+        On Error GoTo DeleteError
 
         For i = 0 To GetHistoryGrid().RowCount - 1
             If GetHistoryGrid().Rows(i).Selected = True Then
+                _editingRateId = 0
                 _editingRateId = CLng(GetHistoryGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(951640)).Value)
 
                 If _editingRateId <> 0 Then
@@ -302,6 +310,12 @@ PASS1:
 
         업체별지역읽기()
         _editingRateId = 0
+
+        Exit Sub
+
+DeleteError:
+        MsgBox(Err.Description, vbCritical)
+        Resume Next
 
     End Sub
 
