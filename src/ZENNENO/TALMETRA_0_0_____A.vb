@@ -310,8 +310,8 @@ Namespace ZENNENO
                 Else
                     ThumbnailPictureBox.Enabled = True
                     _allSelected2 = False
-                    GetCodeLabel3.Visible = True
-                    DiscountCheckBox.Visible = True
+                    GetCodeLabel3.Enabled = True
+                    DiscountCheckBox.Enabled = True
                     _allSelected = False
                     FooterPanel.Enabled = True
                     GetDetailPanel3.Enabled = True
