@@ -649,6 +649,7 @@ Namespace ZENNENO
             큰락잡기 = 큰락잡기 & StringTable.StringTable.GetResourceString(652566) & _slipNumber
 
             If Val(DataAccess2.ServerRegistry.Server01.GetOneValue(큰락잡기)) > 3 Then
+                If Not AppGlobals.GlobalState.lockKey.Equals("") Then DataAccess2.ServerRegistry.Server01.LockFree(AppGlobals.GlobalState.lockKey)
                 _isCancelled = False
                 Exit Sub
             End If
