@@ -54,6 +54,10 @@ Partial Class frm_기사충전하기_2016
         If AppGlobals.GlobalState.DatabaseName = "" Then
             Exit Sub
         End If
+        If Not IsDate(GetCardNumberBox.Text) Or Not IsDate(GetPinBox.Text) Then
+            MsgBox("날짜 형식이 올바르지 않습니다.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         startDate = CDate(GetCardNumberBox.Text)
         endDate = CDate(GetPinBox.Text)
         dayCount = CInt(DateDiff(DateInterval.Day, startDate, endDate))
@@ -81,6 +85,7 @@ Partial Class frm_기사충전하기_2016
         totalB = 0
         totalC = 0
         totalD = 0
+        Err.Clear()
         DataAccess2.ServerRegistry.Server01.GetReader(conn, sql, reader)
         If reader.Read() Then
             totalA = CLng(Val(reader(StringTable.StringTable.GetResourceString(1245308))))
@@ -88,7 +93,13 @@ Partial Class frm_기사충전하기_2016
             totalB = CLng(Val(reader(StringTable.StringTable.GetResourceString(1245332))))
             totalD = CLng(Val(reader(StringTable.StringTable.GetResourceString(1245344))))
         End If
+        ' CloseReader's own Try blocks clear Err, so the read's error is kept before it runs.
+        Dim readError As Integer = Err.Number
         DataAccess2.ServerRegistry.Server01.CloseReader(conn, reader)
+        If readError <> 0 Then
+            MsgBox("자료를 읽을수 없습니다.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         GetStatusLabel.Text = Format(totalA, StringTable.StringTable.GetResourceString(1245356))
         GetMemoLabel.Text = Format(totalC, StringTable.StringTable.GetResourceString(1245380))
         GetReceiptLabel.Text = Format(totalB, StringTable.StringTable.GetResourceString(1245404))
