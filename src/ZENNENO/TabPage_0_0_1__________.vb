@@ -30,6 +30,8 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
 
                     Else
 
+                        MsgBox("선택해제 저장에 실패했습니다.", vbCritical)
+                        Exit Sub
                     End If
                     GetItemsGrid().Rows(SelectedRowIndex).Cells("Chk_선택해제").Value = "Y"
                     Me.SelectedDistributionId = 0
@@ -50,6 +52,8 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
 
                     Else
 
+                        MsgBox("선택 취소 저장에 실패했습니다.", vbCritical)
+                        Exit Sub
                     End If
                     GetItemsGrid().Rows(SelectedRowIndex).Cells("Chk_선택해제").Value = "N"
                     Me.SelectedDistributionId = 0
@@ -319,8 +323,8 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         Sql += StringTable.StringTable.GetResourceString(249314)
         Sql = Sql & StringTable.StringTable.GetResourceString(249390) & GetPhoneMaskBox().Text & StringTable.StringTable.GetResourceString(249428) & GetPhoneMaskBox().Text & StringTable.StringTable.GetResourceString(249464)
 
-        If SearchTextBox().Text <> "" Then Sql = Sql & StringTable.StringTable.GetResourceString(249476) & SearchTextBox().Text.Trim & StringTable.StringTable.GetResourceString(249506)
-        If GetMemoTextBox().Text <> "" Then Sql = Sql & StringTable.StringTable.GetResourceString(249514) & GetMemoTextBox().Text.Trim & StringTable.StringTable.GetResourceString(249544)
+        If SearchTextBox().Text <> "" Then Sql = Sql & StringTable.StringTable.GetResourceString(249476) & SearchTextBox().Text.Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(249506)
+        If GetMemoTextBox().Text <> "" Then Sql = Sql & StringTable.StringTable.GetResourceString(249514) & GetMemoTextBox().Text.Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(249544)
 
         If CurrencyComboBox().Text = "" Or CurrencyComboBox().SelectedItem Is Nothing = True Then
 
