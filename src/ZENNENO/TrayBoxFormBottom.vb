@@ -60,7 +60,7 @@ Public Class TrayBoxFormBottom
         ' Step 1: Position
 
         '' position this window at the bottom-right corner of the screen
-        Me.Location = New Point(System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - Me.Width - 5, (System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height) - Me.Height - 5)
+        Me.Location = New Point(System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Right - Me.Width - 5, (System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Bottom) - Me.Height - 5)
 
         ' push all other open notifications UP by the height of this notification (which entirely conceals
         ' all open notifications)
@@ -172,7 +172,7 @@ Public Class TrayBoxFormBottom
         AppGlobals.GlobalState.SqlQuery += "e_yyyymmdd" '출고요청일
         ' Single quotes are doubled before the name goes into the SQL text.
         AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery + "," + Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") + "t_yyyymmdd" '출고지시일
-        AppGlobals.GlobalState.SqlQuery += "sHIt_SeqTime5836 AS In_Time"  '출고시간
+        AppGlobals.GlobalState.SqlQuery += ",sHIt_SeqTime5836 AS In_Time"  '출고시간
 
         If DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.SqlQuery) <> -1 Then
         Else
