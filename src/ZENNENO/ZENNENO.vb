@@ -38,7 +38,7 @@ Namespace ZENNENO
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(DestinationLongitude) & "', "
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(AppGlobals.GlobalState.DatabaseName) & "', "
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(GetInputTextBox01().Text) & "', "
-                    s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(RegistrationDate) & "', "
+                    s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(DropoffPlace) & "', "
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(DropoffCompany) & "', "
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(CallRecordKey) & "', "
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(FeeSummary) & "', "
@@ -213,7 +213,7 @@ Namespace ZENNENO
             s_기본적용 = s_기본적용 & " 최근자 = '" & Q_SQL문자열(AppGlobals.GlobalState.CurrentUser) & "'"
             ' The whole key is rebuilt from the same fields used by the existence check for this
             ' direction.
-            s_기본적용 = s_기본적용 & " where 출발지 = '" & Q_SQL문자열(s_출발지) & "' and 담당자 = '" & Q_SQL문자열(AppGlobals.GlobalState.DatabaseName) & "' and 전화 = '" & Q_SQL문자열(s_전화) & "' and 위도 = '" & Q_SQL문자열(s_출발위도) & "' and 경도 = '" & Q_SQL문자열(s_출발경도) & "' and 지역구분 = '" & Q_SQL문자열(s_출발도착) & "'"
+            s_기본적용 = s_기본적용 & " where 출발지 = '" & Q_SQL문자열(s_출발지) & "' and 담당자 = '" & Q_SQL문자열(AppGlobals.GlobalState.DatabaseName) & "' and 전화 = '" & Q_SQL문자열(s_전화) & "' and 위도 = '" & Q_SQL문자열(s_출발위도) & "' and 경도 = '" & Q_SQL문자열(s_출발경도) & "' and 구분 = '" & Q_SQL문자열(s_출발도착) & "'"
 
             ' A row count of zero still counts as success.
             If (DataAccess2.ServerRegistry.Database.ExecuteSQL(s_기본적용) <> -1) Then
