@@ -53,6 +53,7 @@ Partial Public Class frm_0_0대리점관리자용
         Else
             MsgBox("전표상태의 가변을 확인할 수 없습니다. 콜센터에 문의하여 주셔야 합니다.", vbCritical)
             RecordLoader.InsertLogEntry(GlobalState.DatabaseName, GlobalState.SlipDate, GlobalState.branchName, StringTable.StringTable.GetResourceString(691656) & GlobalState.SQL)
+            _isMonitoring = False : Call 감시상태변경()
             Exit Sub
         End If
 
