@@ -86,14 +86,15 @@ Public Class Frm_0_통계_F1_소속별접수통계
         strSQL = ""
         strSQL &= " SELECT "
         ' When 최근시작연도 is today at midnight, rows are bucketed by deletion hour. Hours 9–17 become
-        ' '소속8'. Hours 18–23 become '소속3', because every hour is below 09+24 = 33. Hours 0–8 match
-        ' neither branch and give NULL. Any other start date puts every row under 'd'.
-        strSQL &= " CASE WHEN " & 최근시작연도 & " = '" & Format(Now, "yyyy-MM-dd") & " 00:00:00' THEN "
-        strSQL &= " (CASE WHEN DATEPART(hh, xi.삭제시각) >= 9 AND DATEPART(hh, xi.삭제시각) < 18  THEN '소속8'  "
-        strSQL &= " WHEN DATEPART(hh, xi.삭제시각) >= 18 AND DATEPART(hh, xi.삭제시각) < 09+24  THEN '소속3'  "
-        strSQL &= " END) "
-        strSQL &= " Else 'd' "
-        strSQL &= " End  AS LvName "
+        ' '소속8'. Hours 18–23 and 0–8 become '소속3'. Any other start date puts every row under 'd'.
+        strSQL2 = ""
+        strSQL2 &= " CASE WHEN '" & 최근시작연도 & "' = '" & Format(Now, "yyyy-MM-dd") & " 00:00:00' THEN "
+        strSQL2 &= " (CASE WHEN DATEPART(hh, xi.삭제시각) >= 9 AND DATEPART(hh, xi.삭제시각) < 18  THEN '소속8'  "
+        strSQL2 &= " WHEN DATEPART(hh, xi.삭제시각) >= 18 OR DATEPART(hh, xi.삭제시각) < 9  THEN '소속3'  "
+        strSQL2 &= " END) "
+        strSQL2 &= " Else 'd' "
+        strSQL2 &= " End "
+        strSQL &= strSQL2 & " AS LvName "
         strSQL &= " ,COUNT(order_number) AS cnt_order "
         strSQL &= " FROM "
         strSQL &= " ( "
@@ -126,10 +127,10 @@ Public Class Frm_0_통계_F1_소속별접수통계
         strSQL &= "    AND DELETE_DATE >= '" & 최근시작연도 & "' "
         strSQL &= "    AND DELETE_DATE <= '" & 최근종료연도 & "' "
         strSQL &= ") as xi"
-        ' Grouping is by the full deletion timestamp, so each distinct time is its own row, newest
-        ' first.
-        strSQL &= " GROUP BY xi.삭제시각 "
-        strSQL &= " ORDER BY xi.삭제시각 DESC "
+        ' Grouping is by the department label, so each department is one row, the one with the
+        ' newest deletion first.
+        strSQL &= " GROUP BY " & strSQL2
+        strSQL &= " ORDER BY MAX(xi.삭제시각) DESC "
 
         ' On a False return, DataSource is not reassigned, so the grid keeps whatever it showed
         ' before.
