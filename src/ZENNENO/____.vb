@@ -74,7 +74,7 @@ Public Class frm_7_기사위치확인
     Public psZoomSave As String
 
     Public Sub 위치저장하기()
-        FileOpen(1, My.Application.Info.DirectoryPath + "for0_Standard.dat", OpenMode.Output)
+        FileOpen(1, System.IO.Path.Combine(My.Application.Info.DirectoryPath, "for0_Standard.dat"), OpenMode.Output)
         Write(1, psCenterLatSave)
         Write(1, psCenterLngSave)
         Write(1, psZoomSave)
@@ -82,11 +82,14 @@ Public Class frm_7_기사위치확인
     End Sub
 
     Public Sub 위치읽어오기()
-        FileOpen(1, My.Application.Info.DirectoryPath + "for0_Standard.dat", OpenMode.Input)
-        Input(1, psCenterLatSave)
-        Input(1, psCenterLngSave)
-        Input(1, psZoomSave)
-        FileClose(1)
+        FileOpen(1, System.IO.Path.Combine(My.Application.Info.DirectoryPath, "for0_Standard.dat"), OpenMode.Input)
+        Try
+            Input(1, psCenterLatSave)
+            Input(1, psCenterLngSave)
+            Input(1, psZoomSave)
+        Finally
+            FileClose(1)
+        End Try
     End Sub
     Private Sub frm_7_기사위치확인_ResizeEnd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
         Call 화면size변경()
@@ -106,7 +109,7 @@ Public Class frm_7_기사위치확인
         sgoogleMapTrue = sTarget
         Me.sgoogleMap = sTarget
         bHtmlComplete = True
-        If (Me.wwwMap.Url Is Nothing) Or (Me.wwwMap.Document.Body Is Nothing) Then
+        If (Me.wwwMap.Url Is Nothing) OrElse (Me.wwwMap.Document Is Nothing) OrElse (Me.wwwMap.Document.Body Is Nothing) Then
             GC.Collect()
         ElseIf Me.wwwMap.Url.ToString = sTarget Then
             sTarget = "about:blank"
@@ -141,6 +144,9 @@ Public Class frm_7_기사위치확인
         If dtr읽기.Read Then
             GlobalState.StoreLongitude = "" & dtr읽기.Item("경도")
             GlobalState.StoreLatitude = "" & dtr읽기.Item("위도")
+        Else
+            GlobalState.StoreLongitude = ""
+            GlobalState.StoreLatitude = ""
         End If
         DataAccess2.ServerRegistry.Database.CloseReader(conn읽기, dtr읽기)
 
@@ -317,6 +323,10 @@ Public Class frm_7_기사위치확인
         End If
 
         If DataAccess2.ServerRegistry.Database.ExecuteSQL(GlobalState.SqlText) = -1 Then
+            MsgBox("GPS 기능의 설정 변경에 실패했습니다.", MsgBoxStyle.Critical)
+            chkGPS의무사용.Checked = Not chkGPS의무사용.Checked
+            If chkGPS의무사용.Checked = True Then GlobalState.GpsLinkSetting = 1 Else GlobalState.GpsLinkSetting = 0
+            Exit Sub
         Else
         End If
 
@@ -612,6 +622,8 @@ Public Class frm_7_기사위치확인
             s소속 = ""
             s전화번호 = ""
             s거래처 = ""
+            stt1 = ""
+            i경과일수 = Integer.MaxValue
 
             s기사명 = Me.dbg기사상태.Rows(ix - 1).Cells("기사명").Value.ToString
             s첫번째값 = Me.dbg기사상태.Rows(ix - 1).Cells(0).Value.ToString
