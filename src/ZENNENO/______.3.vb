@@ -125,8 +125,8 @@ Public Class frm_그룹충전하기
 
             If dbg_그룹_최종잔액_원본_리스트.RowCount > 0 Then
                 For kk = 0 To dbg_그룹_최종잔액_원본_리스트.RowCount - 1
-                    If str그룹명 = dbg_그룹_최종잔액_원본_리스트.Rows(kk).Cells(0).Value.ToString Then
-                        가불포인트잔액 = dbg_그룹_최종잔액_원본_리스트.Rows(kk).Cells(1).Value
+                    If str그룹명 = dbg_그룹_최종잔액_원본_리스트.Rows(kk).Cells("그룹명").Value.ToString Then
+                        가불포인트잔액 = dbg_그룹_최종잔액_원본_리스트.Rows(kk).Cells("최종잔액").Value
                         dbg명단.Rows(ii).Cells(1).Value = 가불포인트잔액
                         Exit For
                     End If
@@ -135,8 +135,8 @@ Public Class frm_그룹충전하기
 
             If dbg_그룹_가불_최종잔액_원본_리스트.RowCount > 0 Then
                 For kk = 0 To dbg_그룹_가불_최종잔액_원본_리스트.RowCount - 1
-                    If str그룹명 = dbg_그룹_가불_최종잔액_원본_리스트.Rows(kk).Cells(0).Value.ToString Then
-                        가불잔액 = dbg_그룹_가불_최종잔액_원본_리스트.Rows(kk).Cells(1).Value
+                    If str그룹명 = dbg_그룹_가불_최종잔액_원본_리스트.Rows(kk).Cells("그룹명").Value.ToString Then
+                        가불잔액 = dbg_그룹_가불_최종잔액_원본_리스트.Rows(kk).Cells("최종잔액").Value
                         dbg명단.Rows(ii).Cells(2).Value = 가불잔액
                         Exit For
                     End If
@@ -186,8 +186,8 @@ Public Class frm_그룹충전하기
         End If
 
         '1.2fix Period
-        Dim SD기간 As String = CStr(검색시작달력) & ", 12:00:00"
-        Dim ED기간 As String = CStr(DateAdd("d", 1, 검색종료달력)) & ", 12:00:00"
+        Dim SD기간 As String = Format(검색시작달력, "yyyy-MM-dd") & " 00:00:00"
+        Dim ED기간 As String = Format(DateAdd("d", 1, 검색종료달력), "yyyy-MM-dd") & " 00:00:00"
 
         Dim SP기간 As String = ""
 
@@ -303,7 +303,7 @@ Public Class frm_그룹충전하기
             Dim 메모번호 As String
             Dim 전송메시지 As String
 
-            전화번호 = Trim(Str("" & dbrd("전화번호")))
+            전화번호 = Trim("" & dbrd("전화번호"))
 
             Dim chk As Integer = 0
             ' Polls the MQTT connection at most six times, one second apart (about 6 seconds),
