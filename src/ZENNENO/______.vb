@@ -118,9 +118,10 @@ Partial Public Class Frm_F_추가지출_옵션설정
                 Loop
                 Call ServerRegistry.Database.CloseReader(myConn, myDR)
             Catch ex As Exception
-                ' The reader is closed on both paths. A read error is swallowed, and the combos
-                ' keep the rows added before it.
+                ' The reader is closed on both paths. A read error is shown to the user, and the
+                ' combos keep the rows added before it.
                 Call ServerRegistry.Database.CloseReader(myConn, myDR)
+                MsgBox("대리점 목록을 읽지 못했습니다. " & ex.Message, MsgBoxStyle.Exclamation)
             End Try
 
             ' This exit keeps the list login parts from also getting the single database-name
