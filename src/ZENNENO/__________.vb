@@ -92,17 +92,16 @@ Public Class frm_대리점충전하기
 
         ' With no dealer code set, nothing is queried and the grids keep their old contents.
         If GlobalState.DatabaseName = "" Then Exit Sub
-        ' sDate stays on the form and is reused as the timestamp in the push message. The push
-        ' therefore carries the time of the last history refresh.
+        ' sDate stays on the form and is set again just before a push message is sent, so the
+        ' push carries the time of the charge.
         sDate = ServerRegistry.Server01.GetSqlDateTime
         wsdate = Microsoft.VisualBasic.Left(sDate, 10)
 
-        ' Before 08:00 on the local clock the range starts at 07:59:59 of the start date; from
-        ' 08:00 on it starts at 23:59:59 of that date.
+        ' The range starts at 07:59:59 of the start date, whatever the hour on the local clock.
         If Hour(Now()) >= 0 And Hour(Now()) <= 7 Then
             검색시작일 = msk검색시작일자.Text & " 7:59:59"
         Else
-            검색시작일 = msk검색시작일자.Text & " 23:59:59"
+            검색시작일 = msk검색시작일자.Text & " 7:59:59"
         End If
 
 
@@ -111,8 +110,7 @@ Public Class frm_대리점충전하기
 
         Dim sqlstr2 As String
         ' The upper bound is 07:59:59 of the day after the end date and is exclusive. With start
-        ' and end both set to day D and the clock past 08:00, only rows from D 23:59:59 up to D+1
-        ' 07:59:59 are counted.
+        ' and end both set to day D, rows from D 07:59:59 up to D+1 07:59:59 are counted.
         sqlstr2 = DateAdd("d", 1, msk종료일자.Text) & " 7:59:59"
 
         sqlstr = ""
@@ -122,9 +120,9 @@ Public Class frm_대리점충전하기
 
         sqlstr1 = " Select sum(p.입금액) as 입금포인트,"
         sqlstr1 = sqlstr1 & " sum(p.출금액) as 출금포인트 ,"
-        ' 전일잔고 is the net of the same rows. For example, in 500 and out 200 gives 300, and the
-        ' shown balance is 300 + 500 - 200 = 600.
-        sqlstr1 = sqlstr1 & " sum(p.입금액 - p.출금액) as 전일잔고 "
+        ' 전일잔고 is the net of the rows before the range start, and the shown balance adds the
+        ' range's deposits and subtracts its withdrawals.
+        sqlstr1 = sqlstr1 & " (select sum(q.입금액 - q.출금액) from pointConsole_IO_Log q where q.Mbid ='" & EscapeSql(GlobalState.DatabaseName) & "' and q.입금일시 < '" & 검색시작일 & "') as 전일잔고 "
         sqlstr1 = sqlstr1 & " from pointConsole_IO_Log P "
         sqlstr1 = sqlstr1 & " where Mbid ='" & EscapeSql(GlobalState.DatabaseName) & "'"
         sqlstr1 = sqlstr1 & sqlstr
@@ -146,8 +144,8 @@ Public Class frm_대리점충전하기
             잔액포인트 = 전일포인트 + 입금포인트 - 출금포인트
         End If
         ServerRegistry.Server01.CloseReader(myConnection, reader)
-        ' In order, these labels hold the net, the withdrawals, the deposits and the derived
-        ' balance.
+        ' In order, these labels hold the earlier balance, the withdrawals, the deposits and the
+        ' derived balance.
         lab입금.Text = Format(전일포인트, "#,##0")
         lab출금.Text = Format(출금포인트, "#,##0")
         lab입금액.Text = Format(입금포인트, "#,##0")
@@ -198,7 +196,7 @@ Public Class frm_대리점충전하기
         If Hour(Now()) >= 0 And Hour(Now()) <= 7 Then
             검색시작일 = msk검색시작일자.Text & " " & "7:59:59"
         Else
-            검색시작일 = msk검색시작일자.Text & " " & "23:59:59"
+            검색시작일 = msk검색시작일자.Text & " " & "7:59:59"
         End If
 
         조건절 = " and p.입금일시  < '" & 검색시작일 & "'"
@@ -213,7 +211,7 @@ Public Class frm_대리점충전하기
         ServerRegistry.Server01.GetReader(myConnection, sqlstr, reader)
         If reader.Read Then
             lab이전잔액금액.Text = Format(reader("이전잔액"), "###,###")
-            lab이전일자.Text = Format(reader("이전일자"), "###,###")
+            lab이전일자.Text = 검색시작일
 
         End If
         ServerRegistry.Server01.CloseReader(myConnection, reader)
@@ -292,6 +290,7 @@ Public Class frm_대리점충전하기
         GlobalState.QueryText = "SELECT * FROM [mobile_APP_TB]"
         GlobalState.QueryText = GlobalState.QueryText & " where mb_id ='" & EscapeSql(GlobalState.DatabaseName) & "'"
 
+        sDate = ServerRegistry.Server01.GetSqlDateTime
         ServerRegistry.Server01.GetReader(myConnection, GlobalState.QueryText, reader)
 
         ' One push is sent for every app row registered to the dealer. With no rows, nothing is
@@ -352,7 +351,7 @@ Public Class frm_대리점충전하기
         GlobalState.QueryText = "INSERT INTO pointConsole_IO_Log ("
         GlobalState.QueryText = GlobalState.QueryText & "  입금일시, MbId, HQcode, 입금액, 세부입금종류, 입출메모 )"
         GlobalState.QueryText = GlobalState.QueryText & " VALUES ("
-        GlobalState.QueryText = GlobalState.QueryText & "' ' "
+        GlobalState.QueryText = GlobalState.QueryText & "'" & 시작일자 & "' "
         GlobalState.QueryText = GlobalState.QueryText & ",'" & EscapeSql(GlobalState.DatabaseName) & "'"
         GlobalState.QueryText = GlobalState.QueryText & ",'" & EscapeSql(GlobalState.CurrentUser) & "'"
         GlobalState.QueryText = GlobalState.QueryText & "," & 금액 & ""
@@ -368,7 +367,7 @@ Public Class frm_대리점충전하기
             GlobalState.QueryText = "INSERT INTO pointConsole_IO_Log ("
             GlobalState.QueryText = GlobalState.QueryText & "  입금일시, MbId, HQcode, 입금액, 세부입금종류, 입출메모 )"
             GlobalState.QueryText = GlobalState.QueryText & " VALUES ("
-            GlobalState.QueryText = GlobalState.QueryText & "' ' "
+            GlobalState.QueryText = GlobalState.QueryText & "'" & 시작일자 & "' "
             GlobalState.QueryText = GlobalState.QueryText & ",'" & EscapeSql(GlobalState.DatabaseName) & "'"
             GlobalState.QueryText = GlobalState.QueryText & ",'" & EscapeSql(GlobalState.CurrentUser) & "'"
             GlobalState.QueryText = GlobalState.QueryText & "," & 금액 & ""
