@@ -93,6 +93,11 @@ Public Class FRM_00_설정_기사_배달원패널티설정
         SqlQuery = SqlQuery & "WHERE RCT_STAT.RCV_CODE = '" & Replace(DatabaseName, "'", "''") & "' " & vbCrLf
 
         Database.GetReader(T_RS, SqlQuery, RC_RS)
+        If RC_RS Is Nothing Then
+            Database.CloseReader(T_RS, RC_RS)
+            MessageBox.Show("조회 에러")
+            Exit Sub
+        End If
 
         Dim RIdx As String
         Dim MQTT_TOPIC_CODE As String
@@ -168,11 +173,10 @@ Public Class FRM_00_설정_기사_배달원패널티설정
 
                             SqlQuery = TMPSQL1
                             If Database.ExecuteSQL(SqlQuery) <> -1 Then
+                                ' Only destination-hiding changes are logged, once per updated row.
+                                InsertLogEntry("", SQLW_CUSTOMER, CMB목적지감추기.Text, "", T_RCV_CODE, "")
                             Else
                             End If
-
-                            ' Only destination-hiding changes are logged, once per updated row.
-                            InsertLogEntry("", SQLW_CUSTOMER, CMB목적지감추기.Text, "", T_RCV_CODE, "")
                         End If
                         '================================================================
 
