@@ -53,7 +53,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim 구문 As String = ""
         Dim 회사코드 As String = ""
 
-        구문 = "SELECT 배달기사_콜과거순서로만보기  FROM  LGT_MEM_RIDER_INFO where Table_Index = " & o_user_ID
+        구문 = "SELECT 근무_콜과거순서로만보기  FROM  LGT_MEM_RIDER_INFO where Table_Index = " & o_user_ID
         회사코드 = "1" & "," & o_user_ID & "," & o_join & "," _
                   & ""
 
