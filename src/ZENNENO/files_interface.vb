@@ -7,7 +7,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     Private _districtRateAdapter As System.Data.SqlClient.SqlDataAdapter
 
     Private Sub SaveAreaPricing(ByVal sender As System.Object, ByVal e As System.EventArgs)   '업체폴리곤그리기
-        On Error Resume Next
+        On Error GoTo ErrHandler
         If MsgBox("지도상에 폴리곤 첨부 후 - 업체별 폴리곤 설정[신규업체등록]", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
         Else
             Exit Sub
@@ -55,10 +55,13 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         고정요금push()
 
         업체별지역읽기()
+        Exit Sub
+ErrHandler:
+        MsgBox("자료저장실패 - " & Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Private Sub ApplyAllAreaPricing(ByVal sender As System.Object, ByVal e As System.EventArgs)   '일괄저장[체크박스선택된행들]
-        On Error Resume Next
+        On Error GoTo ErrHandler
 
         '예외지역DB등록 (업체별로 대동,행정동강제선택변경하여 폴리곤속성으로 저장)
 
@@ -131,7 +134,9 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         고정요금push()
 
         업체별지역읽기()
-
+        Exit Sub
+ErrHandler:
+        MsgBox("자료저장실패 - " & Err.Description, MsgBoxStyle.Critical)
     End Sub
 
 
