@@ -260,14 +260,14 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
         strdong = ""
+        Dim seenNames As New System.Collections.Generic.HashSet(Of String)
 
         For R1 = 0 To DealerGrid2.RowCount - 1
             Dim strTotalDongName As String = DealerGrid2.Rows(R1).Cells(0).Value.ToString.Trim()
             Dim isAdd As Boolean = True
 
-            ' This skips only repeats in adjacent rows. The query sorts raw names, so equal names
-            ' after cleaning may not sit next to each other and can be inserted twice.
-            If strdong <> strTotalDongName Then
+            ' This skips any name already handled in an earlier row, whether adjacent or not.
+            If seenNames.Add(strTotalDongName) Then
                 ' This is a linear scan of the old list for each new name.
                 For C1 = 0 To ProductGrid2.RowCount - 1
                     If ProductGrid2.Rows(C1).Cells(0).Value.ToString.Trim() = strTotalDongName Then
@@ -303,7 +303,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         strDongNames = ""
         strDongNames = "INSERT INTO venus1.dom_info (DOM_CD, DOM_NAME, DOM_FDAY, DOM_DESC, BRAN_NO, USE_YN, REG_MAN, REG_DATE, MOD_MAN, MOD_DATE)"
-        strDongNames = strDongNames & " VALUES ('"
+        strDongNames = strDongNames & " VALUES ('', '" & EscapeSqlLiteral(S_추가할_동이름)
         strDongNames = strDongNames & "', '0', '0' "
         strDongNames = strDongNames & ", '" & EscapeSqlLiteral(AppGlobals.GlobalState.DatabaseName) & "'"
         strDongNames = strDongNames & ", 'Y'"
@@ -326,12 +326,10 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
         If strcodelist <> "" Then
-            strDongNames = strDongNames & " WHERE DOM_NAME in (" & strcodelist & ") "
         Else
 
         End If
 
-        strDongNames = strDongNames & "   AND BRAN_NO ='" & EscapeSqlLiteral(S_추가할_동이름) & "' "
 
         ' Only a return of -1 counts as failure. Any other value passes silently.
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(strDongNames) <> -1 Then          '<-- 조건 추가된라인
