@@ -270,10 +270,6 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
             Exit Sub
         End If
 
-        ' Clicks during a load are ignored here. The timer picks up the latest row once the load
-        ' ends.
-        If _isDirty = True Then Exit Sub
-
         _currentRowIndex2 = e.RowIndex
 
         ' A repeated mouse-down on the row already queued does not restart the timer.
@@ -285,6 +281,9 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         _cachedRate = GetPageGrid().Rows(_currentRowIndex2).Cells(StringTable.StringTable.GetResourceString(949160)).Value
 
         _currentRowIndex = _currentRowIndex2
+        ' Clicks during a load only record the row and its keys here. The timer picks up the
+        ' latest row once the load ends.
+        If _isDirty = True Then Exit Sub
         GetRefreshTimer().Start()
 
         System.Windows.Forms.Application.DoEvents()
@@ -404,6 +403,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
                 AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(949456) & GetChargeGrid().Rows(rowIdx).Cells(2).Value
                 If DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
                 Else
+                    MsgBox(StringTable.StringTable.GetResourceString(949088), MsgBoxStyle.Critical)
                 End If
             Else
             End If
