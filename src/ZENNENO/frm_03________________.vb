@@ -280,6 +280,7 @@ Public Class Frm_03_통계_상점기간별부가세합계내역
             ' The query is kept in a field so the Server01 retry and StoreDataWorker can run it
             ' again.
             chargeSql = SQL
+            readState = 0
             DBconnection_상점()
 
             '2. 비동기화로 데이타 읽어온다.
@@ -365,6 +366,7 @@ Public Class Frm_03_통계_상점기간별부가세합계내역
         ' With no rows, the fee merge and the store list are skipped.
         If ChargeHistoryGrid.RowCount > 0 Then
         Else
+            ChargeHistoryGrid.ResumeLayout()
             Exit Sub
         End If
 
@@ -521,8 +523,11 @@ Public Class Frm_03_통계_상점기간별부가세합계내역
 
         Dim S_SQL As String = SQLcommand.ToString
 
-        ' On failure AgencyFeeGrid keeps its previous data source.
-        If Not DataAccess2.ServerRegistry.Server01.GetDatatable(SQLcommand.ToString, feeAdapter, feeTable) Then Exit Sub
+        ' On failure AgencyFeeGrid is cleared.
+        If Not DataAccess2.ServerRegistry.Server01.GetDatatable(SQLcommand.ToString, feeAdapter, feeTable) Then
+            AgencyFeeGrid.DataSource = Nothing
+            Exit Sub
+        End If
 
         AgencyFeeGrid.DataSource = feeTable
 
