@@ -520,7 +520,7 @@ Public Class frm_0_0_C_상점설정_동명_거리요금제_복사하기
         Else
             If txt_대리점_상점검색TO.Text.Length > 1 Or e.KeyCode = Keys.Enter Then
                 If 이전값_txt_상점검색2 <> txt_대리점_상점검색TO.Text.Trim() Then
-                    이전값_txt_상점검색 = txt_대리점_상점검색TO.Text.Trim()
+                    이전값_txt_상점검색2 = txt_대리점_상점검색TO.Text.Trim()
                     상점검색(1, 0)
                 End If
             End If
