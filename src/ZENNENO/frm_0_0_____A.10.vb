@@ -260,8 +260,8 @@ Partial Public Class frm_0_0_상점관리A
             ' With no rows, the fields keep the values cleared by 카드충전_화면초기화.
             Do While objReader.Read()
 
-                ' CStr of a NULL column throws. Control then goes to the Catch, and fields read
-                ' before that column keep their new values.
+                ' CStr of a NULL column throws. Control then goes to the Catch, which clears the
+                ' fields read before that column.
                 CardNumber1 = CStr(objReader(StringTable.StringTable.GetResourceString(421034)))
                 CardNumber2 = CStr(objReader(StringTable.StringTable.GetResourceString(421042)))
                 BusinessNumber2 = CStr(objReader(StringTable.StringTable.GetResourceString(421052)))
@@ -294,9 +294,12 @@ Partial Public Class frm_0_0_상점관리A
             End If
 
         Catch ex As Exception
-            ' On failure the checkbox enabling step is skipped, and the event is logged against
-            ' StoreCode.
+            ' On failure the read fields are cleared, both checkboxes are left editable, and the
+            ' event is logged against StoreCode.
             CloseReader(cn, objReader)
+            카드충전_화면초기화()
+            GetActiveCheckBox3().Enabled = True
+            ActiveCheckBox.Enabled = True
             InsertLogEntry(StringTable.StringTable.GetResourceString(421182), StringTable.StringTable.GetResourceString(421198), StoreCode, StringTable.StringTable.GetResourceString(421230), 0, StringTable.StringTable.GetResourceString(421246))
         End Try
 
