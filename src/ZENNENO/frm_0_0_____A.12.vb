@@ -143,7 +143,9 @@ Partial Public Class frm_0_0_상점관리A
 
         Dim n As Integer
         n = GetCategoryComboBox2().Text.IndexOf("-")
-        ' The dash must sit at index 2 or later, so the brand has at least two characters. For
+        If n < 0 Then n = GetCategoryComboBox2().Text.Length
+        ' The dash, or the end of the text when there is no dash, must sit at index 2 or later, so
+        ' the brand has at least two characters. For
         ' example, "GF - name" gives an index of 3, and Mid(…,1,3).Trim() gives "GF".
         If n > 1 Then
             _storeBrand = Mid(GetCategoryComboBox2().Text, 1, n).Trim()
@@ -239,7 +241,7 @@ Partial Public Class frm_0_0_상점관리A
         Else
             ' An existing row is accepted only when all four fields equal the current values. Any
             ' difference blocks the save.
-            If n거래처코드 = AppGlobals.GlobalState.CompanyCode And n업체코드 = StoreCode And n브랜드 = OperatorId And n상점번호 = _categoryCode Then
+            If n거래처코드 = LabelText And n업체코드 = AppGlobals.GlobalState.CompanyCode And n브랜드 = StoreCode And n상점번호 = _categoryCode Then
                 '이미 등록되어 있음
             Else
                 MsgBox("거래처번호 " + LabelText + " 이미 매칭테이블에 등록된 정보입니다.", MsgBoxStyle.Critical)
