@@ -217,7 +217,7 @@ Partial Public Class frm_0_0_상점관리A
 
         SetRowNo = GetProductGrid.CurrentRow.Index
 
-        If SetRowNo < 1 Then
+        If SetRowNo < 0 Then
             Exit Sub
         Else
             SetRowNo = GetProductGrid.CurrentRow.Index
