@@ -19,7 +19,8 @@ Partial Public Class frm_0_0_상점관리A
             Exit Sub
         End If
         On Error Resume Next
-        Dim pNowRow As Integer = 0
+        ' With no current row, pNowRow stays -1 and the grid updates below are skipped.
+        Dim pNowRow As Integer = -1
 
         pNowRow = GetProductGrid().CurrentRow.Index
         If pNowRow >= 1 Then pNowRow = GetProductGrid().CurrentRow.Index
@@ -64,7 +65,7 @@ Partial Public Class frm_0_0_상점관리A
             GlobalState.CardSql = StringTable.StringTable.GetResourceString(427694)
             Select Case CheckDigit
                 '//카드승인번호 
-                Case 1
+                Case 1, 4
                     GlobalState.CardSql += StringTable.StringTable.GetResourceString(427736) + GlobalState.CardApprovalNo + StringTable.StringTable.GetResourceString(427762)
                 Case 2
                     GlobalState.CardSql += StringTable.StringTable.GetResourceString(427774) + GlobalState.KisApprovalNo + StringTable.StringTable.GetResourceString(427800)
@@ -103,7 +104,7 @@ Partial Public Class frm_0_0_상점관리A
             GlobalState.CardSql += StringTable.StringTable.GetResourceString(428036) + CStr(_selectedStoreId)
 
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(GlobalState.CardSql) <> -1 Then
-                If GlobalState.CardPgType = 5 Or GlobalState.CardPgType = 7 Or GlobalState.CardPgType = 4 Then
+                If GlobalState.CardPgType = 5 Or GlobalState.CardPgType = 6 Or GlobalState.CardPgType = 4 Then
                     '//결재방법
                     GetProductGrid().Rows(pNowRow).Cells(StringTable.StringTable.GetResourceString(428066)).Value = pPInX
                 Else
