@@ -135,7 +135,7 @@ Partial Public Class frm_0_0_상점관리A
             Else
                 If MsgBox(StringTable.StringTable.GetResourceString(430672), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
                 '기존의 좌표값이 수정없다면 종료한다.
-                If OriginalValues(33) = _fieldValues(33) Or OriginalValues(34) = _fieldValues(34) Then
+                If OriginalValues(33) = _fieldValues(33) And OriginalValues(34) = _fieldValues(34) Then
                     Exit Sub
                 End If
                 Call App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(430756), OriginalValues(33), AppGlobals.GlobalState.경도좌표, AppGlobals.GlobalState.SlipDate, _selectedStoreId, _fieldValues(1))
@@ -148,7 +148,7 @@ Partial Public Class frm_0_0_상점관리A
                 _fieldValues(6) = AppGlobals.GlobalState.건물주소
 
                 ' nCurrPos is the grid row that is updated and reselected after the save.
-                nCurrPos = GetProductGrid.CurrentRow.Index
+                If GetProductGrid.CurrentRow Is Nothing Then nCurrPos = -1 Else nCurrPos = GetProductGrid.CurrentRow.Index
                 If nCurrPos < 1 Then
 
                 Else
@@ -173,16 +173,18 @@ Partial Public Class frm_0_0_상점관리A
                 If DataAccess2.ServerRegistry.Database.ExecuteSQL(strSQL) = -1 Then
                     MsgBox(StringTable.StringTable.GetResourceString(431000), MsgBoxStyle.Critical)
                 End If
-                ' The grid row is updated in place, so the list shows the new address and
-                ' coordinates without a reload. Two cells receive the same building address.
-                GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431040)).Value = AppGlobals.GlobalState.건물주소
-                GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431048)).Value = AppGlobals.GlobalState.건물주소
-                GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431056)).Value = AppGlobals.GlobalState.경도좌표
-                GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431068)).Value = AppGlobals.GlobalState.위도좌표
-                ' DoEvents lets the grid process pending messages before the row is reselected.
-                Application.DoEvents()
-                GetProductGrid.Rows(nCurrPos).Selected = True
-                GetProductGrid.CurrentCell = GetProductGrid.Rows(nCurrPos).Cells(0)
+                If nCurrPos >= 0 Then
+                    ' The grid row is updated in place, so the list shows the new address and
+                    ' coordinates without a reload. Two cells receive the same building address.
+                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431040)).Value = AppGlobals.GlobalState.건물주소
+                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431048)).Value = AppGlobals.GlobalState.건물주소
+                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431056)).Value = AppGlobals.GlobalState.경도좌표
+                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431068)).Value = AppGlobals.GlobalState.위도좌표
+                    ' DoEvents lets the grid process pending messages before the row is reselected.
+                    Application.DoEvents()
+                    GetProductGrid.Rows(nCurrPos).Selected = True
+                    GetProductGrid.CurrentCell = GetProductGrid.Rows(nCurrPos).Cells(0)
+                End If
                 ' The selected store is read again, so the arrays match what was just saved.
                 Call 상점_선택된_상점자료_읽어오기()
             End If
