@@ -340,9 +340,9 @@ Partial Public Class frm_0_0_상점관리A
         ' cannot fail on it.
         QRY = "select A.SangHo, A.DamDangJa, A.JikWiMyeong, ISNULL(A.Hidden_Phone, 'ERR:NOPHONENUM') As Hidden_Phone" & vbCrLf
         QRY = QRY & "  , A.kiccKey, A.kiccKey_API, A.SangC_C" & vbCrLf
-        QRY = QRY & "from (select 	상호, 등록증_담당자성명, JikWiMyeong, Hidden_Phone, kiccKey, kiccKey_API" & vbCrLf
+        QRY = QRY & "from (select 	상호 As SangHo, 등록증_담당자성명 As DamDangJa, JikWiMyeong, Hidden_Phone, kiccKey, kiccKey_API" & vbCrLf
         QRY = QRY & "  , (select SangCha_ALL from ( ( select A.GongUID, (SELECT COUNT(*) FROM TBL_get_Sangcha B WHERE B.GongUID=A.GongUID) AS SangCha_ALL" & vbCrLf
-        QRY = QRY & "  from (SELECT * FROM TBl_SangCha s) A ) T2 inner join TBL_Gong T1 on T2.GongUID=T1.UID )SangC_C" & vbCrLf
+        QRY = QRY & "  from (SELECT * FROM TBl_SangCha s) A ) T2 inner join TBL_Gong T1 on T2.GongUID=T1.UID ) )SangC_C" & vbCrLf
         QRY = QRY & "  from TBL_sangcha a" & vbCrLf
         ' _selectedStoreId is an Int64, so only a number is concatenated here.
         QRY = QRY & "  where uid=" & _selectedStoreId & ") A"
