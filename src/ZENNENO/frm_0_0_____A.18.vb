@@ -361,9 +361,9 @@ Partial Public Class frm_0_0_상점관리A
                 Else
 
                     MsgBox("상점코드 변경중 오류발생" & Chr(13) & AppGlobals.GlobalState.ChangeCommand & Chr(13) & "이유 확인요랑", MsgBoxStyle.Critical)
+                    AddButton.BackColor = Color.Yellow
+                    AddButton.Text = "KIS등록진행중"
                 End If
-                AddButton.BackColor = Color.Yellow
-                AddButton.Text = "KIS등록진행중"
             Else
                 AppGlobals.GlobalState.ChangeCommand = ""
 
