@@ -327,10 +327,12 @@ Partial Public Class frm_0_0_상점관리A
         AppGlobals.GlobalState.S_관리_상점배정대기_배달추가요금 = AppGlobals.GlobalState.S_관리_상점배정대기_배달추가요금 & StringTable.StringTable.GetResourceString(441370) & Replace(StoreCode, "'", "''") & StringTable.StringTable.GetResourceString(441406)
 
 
-        ' The result of ExecuteSQL is not checked, so the log entry below is written whether or
-        ' not the update succeeded.
+        ' When the update does not succeed, the pending values are reset to the saved globals and
+        ' no log entry is written.
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.S_관리_상점배정대기_배달추가요금) = -1 Then
-
+            FeeDisplayMode = AppGlobals.GlobalState.화면_배달요금_추가요금합산_표시_색
+            PendingSwitchFlag = AppGlobals.GlobalState.화면_배정대기_코드전환_색
+            Exit Sub
         Else
 
         End If
@@ -401,12 +403,13 @@ Partial Public Class frm_0_0_상점관리A
 
     ''' <summary>
     ''' Copies the card-charge form into the fields and then registers the store. The empty-field
-    ''' checks only show a message and move focus.
+    ''' checks show a message, move focus and stop the method.
     ''' </summary>
     Public Sub 카드충전_읽은내역_txt를_변수로()
         If GetDescriptionTextBox.Text = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(441588), MsgBoxStyle.Critical)
             GetDescriptionTextBox.Focus()
+            Exit Sub
 
 
         End If
@@ -415,12 +418,14 @@ Partial Public Class frm_0_0_상점관리A
         If GetStockTextBox.Text = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(441612), MsgBoxStyle.Critical)
             GetStockTextBox.Focus()
+            Exit Sub
         End If
 
 
         If UnitPriceTextBox.Text = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(441636), MsgBoxStyle.Critical)
             UnitPriceTextBox.Focus()
+            Exit Sub
         End If
 
 
@@ -436,11 +441,13 @@ Partial Public Class frm_0_0_상점관리A
             Else
                 MsgBox(StringTable.StringTable.GetResourceString(441682), MsgBoxStyle.Critical)
                 GetNameTextBox2.Focus()
+                Exit Sub
             End If
 
             If (CodeTextBox.Text.Trim = "") Or (NameTextBox.Text.Trim = "") Then
                 MsgBox(StringTable.StringTable.GetResourceString(441712), MsgBoxStyle.Critical)
                 CodeTextBox.Focus()
+                Exit Sub
             End If
         Else
 
