@@ -58,12 +58,14 @@ Partial Public Class frm_0_0_상점관리A
         End If
         ' The whole item area is filled first, so the text is not drawn over what was painted
         ' there before.
-        e.Graphics.FillRectangle(New SolidBrush(BackgroundColor), e.Bounds)
+        Using bgBrush As New SolidBrush(BackgroundColor)
+            e.Graphics.FillRectangle(bgBrush, e.Bounds)
+        End Using
 
 
         itemText = cb.Items(e.Index).ToString
 
-        e.Graphics.DrawString(itemText, cb.Font, New SolidBrush(Color.Black), CInt(e.Bounds.X), CInt(e.Bounds.Y))
+        e.Graphics.DrawString(itemText, cb.Font, Brushes.Black, CInt(e.Bounds.X), CInt(e.Bounds.Y))
 
         e.DrawFocusRectangle()
     End Sub
