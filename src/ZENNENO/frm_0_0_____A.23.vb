@@ -220,8 +220,8 @@ Partial Public Class frm_0_0_상점관리A
             End If
         Next
 
-        SDATAa += "" & "'" & Replace(GlobalState.CurrentUser, "'", "''") & "', " & vbCrLf
         SDATAa += "'" & 오늘날짜 & "', " & vbCrLf
+        SDATAa += "" & "'" & Replace(GlobalState.CurrentUser, "'", "''") & "', " & vbCrLf
         ' The literal "없음" writes '0'. Any other choice writes an empty string.
         If SupplierCombo.Text = "없음" Then
             SDATAa += "'0', " & vbCrLf
