@@ -30,9 +30,9 @@ Namespace ZENNENO
                         Call App.Configuration.RecordLoader.InsertLogEntry(_fieldLabels(i), OriginalValues(i), _fieldValues(i), StringTable.StringTable.GetResourceString(456182), _selectedStoreId, StringTable.StringTable.GetResourceString(456194))
 
                         If Kdk > 0 Then
-                            strq = strq & StringTable.StringTable.GetResourceString(456208) & _fieldLabels(i) & StringTable.StringTable.GetResourceString(456218) & Trim(_fieldValues(i)) & StringTable.StringTable.GetResourceString(456228)
+                            strq = strq & StringTable.StringTable.GetResourceString(456208) & _fieldLabels(i) & StringTable.StringTable.GetResourceString(456218) & Replace(Trim(_fieldValues(i)), "'", "''") & StringTable.StringTable.GetResourceString(456228)
                         Else
-                            strq = strq & _fieldLabels(i) & StringTable.StringTable.GetResourceString(456236) & Trim(_fieldValues(i)) & StringTable.StringTable.GetResourceString(456246)
+                            strq = strq & _fieldLabels(i) & StringTable.StringTable.GetResourceString(456236) & Replace(Trim(_fieldValues(i)), "'", "''") & StringTable.StringTable.GetResourceString(456246)
                         End If
                         Kdk = Kdk + 1
 
@@ -247,6 +247,7 @@ Namespace ZENNENO
                         field16 = _fieldValues(16)
                         App.Configuration.RecordLoader.SaveRecord(StringTable.StringTable.GetResourceString(459176), StoreCode, field1, field15, field16)
                     End If
+                    On Error GoTo 0
                 End If
             Else
                 MsgBox(StringTable.StringTable.GetResourceString(459184) & AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(459224), MsgBoxStyle.Critical)
