@@ -300,16 +300,28 @@ Partial Public Class frm_0_0_상점관리A
         Dim appValue As String
 
         appName = CategoryComboBox.Text.Trim()
-        ' A typed * acts as a wildcard: "ab*c" becomes like '%ab%c%'. If either the column name or
-        ' the search text is empty, the filter is cleared.
-        appValue = SearchTextBox.Text.Trim().Replace("*", "%")
+        ' Wildcard and bracket characters in the search text are matched literally. If either the
+        ' column name or the search text is empty, the filter is cleared.
+        appValue = SearchTextBox.Text.Trim()
 
         If appValue = "" OrElse appName = "" Then
             _storeBindingSource.Filter = ""
         Else
-            _storeBindingSource.Filter = appName & " like '%" & appValue.Replace("'", "''") & "%'"
+            _storeBindingSource.Filter = appName & " like '%" & 상점_LIKE문자처리(appValue).Replace("'", "''") & "%'"
         End If
     End Sub
+
+    Private Function 상점_LIKE문자처리(value As String) As String
+        Dim sb As New StringBuilder()
+        For Each ch As Char In value
+            If ch = "["c OrElse ch = "]"c OrElse ch = "*"c OrElse ch = "%"c Then
+                sb.Append("[").Append(ch).Append("]")
+            Else
+                sb.Append(ch)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
 
     Private Sub OnFilterTextChanged(sender As Object, e As System.EventArgs)
         상점_필터적용()
@@ -489,8 +501,8 @@ Partial Public Class frm_0_0_상점관리A
     End Sub
 
     Private Sub OnGridCellMouseDown(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        ' Clicks on the column header row (RowIndex -1) are ignored.
-        If e.RowIndex < 0 Then Exit Sub
+        ' Clicks on the column header row (RowIndex -1) or the row header (ColumnIndex -1) are ignored.
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
 
         If SupplierCombo.Text = "사업자선택" Then
             ContentPanel.Visible = False
