@@ -345,8 +345,9 @@ Partial Public Class frm_0_0_상점관리A
 
                 ' The id is stored in the field before each call. Afterwards the field holds the
                 ' last selected row's id.
+                _selectedStoreId = 0
                 _selectedStoreId = CLng(Val(ProductGrid.Rows(row).Cells(StringTable.StringTable.GetResourceString(411304)).Value.ToString))
-                상점_추가입력정보만변경하기()
+                If _selectedStoreId <> 0 Then 상점_추가입력정보만변경하기()
 
             End If
         Next row
