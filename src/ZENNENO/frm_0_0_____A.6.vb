@@ -40,9 +40,12 @@ Partial Public Class frm_0_0_상점관리A
         For [In] = 0 To Ga0 - 1
 
             If ProductGrid.Rows([In]).Selected = True Then
-                ' Val turns non-numeric text into 0, so a row with an unreadable ID cell yields
+                ' Val turns non-numeric text into 0, so a row with a non-numeric ID cell yields
                 ' store ID 0.
-                _selectedStoreId = Val(ProductGrid.Rows([In]).Cells(StringTable.StringTable.GetResourceString(412476)).Value.ToString)
+                Err.Clear()
+                B = ProductGrid.Rows([In]).Cells(StringTable.StringTable.GetResourceString(412476)).Value.ToString
+                If Err.Number <> 0 Then Continue For
+                _selectedStoreId = Val(B)
 
                 I_변경_체크여부 = 0
                 GlobalState.g_strSql = ""
@@ -109,6 +112,8 @@ Partial Public Class frm_0_0_상점관리A
         GlobalState.g_strSql = GlobalState.g_strSql + StringTable.StringTable.GetResourceString(412760) + Replace(StoreCode, "'", "''") + StringTable.StringTable.GetResourceString(412796)
 
         If ServerRegistry.Database.ExecuteSQL(GlobalState.g_strSql) = -1 Then
+            MsgBox("[SaveStoreNameChange]업데이트 하는데 문제가 생겼습니다..", MsgBoxStyle.Critical)
+            Exit Sub
         Else
         End If
 
@@ -140,11 +145,15 @@ Partial Public Class frm_0_0_상점관리A
         ServerRegistry.Server08.SetServer(GlobalState.g_상점용_ip_address, GlobalState.g_상점용_DB경로, GlobalState.g_상점용_DB_사용자ID, GlobalState.g_상점용_DB_사용자_비밀번호, GlobalState.g_상점용_SERVERNAME)
     End Sub
 
+    Private _suppressConfirmCheck As Boolean
+
     ''' <summary>
     ''' The question depends on the new check state. Yes keeps that state and saves; No restores the
     ''' previous state and saves nothing.
     ''' </summary>
     Private Sub ConfirmCheckedChanged(sender As Object, e As EventArgs)
+
+        If _suppressConfirmCheck Then Exit Sub
 
         Dim I_변경여부 As Boolean
 
@@ -154,7 +163,9 @@ Partial Public Class frm_0_0_상점관리A
                 ActiveCheckBox2.Checked = True
                 상점_자료저장하기_2017()
             Else
+                _suppressConfirmCheck = True
                 ActiveCheckBox2.Checked = False
+                _suppressConfirmCheck = False
             End If
         Else
             I_변경여부 = MsgBox(StringTable.StringTable.GetResourceString(413202), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
@@ -162,7 +173,9 @@ Partial Public Class frm_0_0_상점관리A
                 ActiveCheckBox2.Checked = False
                 상점_자료저장하기_2017()
             Else
+                _suppressConfirmCheck = True
                 ActiveCheckBox2.Checked = True
+                _suppressConfirmCheck = False
             End If
         End If
 
@@ -191,6 +204,8 @@ Partial Public Class frm_0_0_상점관리A
             GlobalState.g_strSql = GlobalState.g_strSql + StringTable.StringTable.GetResourceString(413510) & _selectedStoreId
 
             If ServerRegistry.Database.ExecuteSQL(GlobalState.g_strSql) = -1 Then
+                MsgBox("[상점_카드현금_호출시_금액필수_저장하기]업데이트 하는데 문제가 생겼습니다..", MsgBoxStyle.Critical)
+                Exit Sub
             Else
             End If
             상점설정_변경_PUSH(_selectedStoreId)
@@ -338,6 +353,8 @@ Partial Public Class frm_0_0_상점관리A
         GlobalState.g_strSql = GlobalState.g_strSql + StringTable.StringTable.GetResourceString(414240) & _selectedStoreId
 
         If ServerRegistry.Database.ExecuteSQL(GlobalState.g_strSql) = -1 Then
+            MsgBox("[대리점_엑셀전송_여부저장하기_20171122]업데이트 하는데 문제가 생겼습니다..", MsgBoxStyle.Critical)
+            Exit Sub
         Else
         End If
 
