@@ -141,7 +141,7 @@ Partial Public Class frm_0_0_상점관리A
         GlobalState.str_변경sql = GlobalState.str_변경sql & " WHERE s_shopcode = '" & Replace(OperatorId, "'", "''") & "'    AND s_사업자번호 = '" & Replace(StoreCode, "'", "''") & "'    AND l_카카오id = " & _selectedStoreId & " "
 
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.str_변경sql) = -1 Then
-
+            Exit Sub
         Else
 
         End If
@@ -163,6 +163,7 @@ Partial Public Class frm_0_0_상점관리A
         GlobalState.str_변경sql = GlobalState.str_변경sql & " "
 
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.str_변경sql) = -1 Then
+            Exit Sub
 
         Else
 
@@ -364,15 +365,21 @@ Partial Public Class frm_0_0_상점관리A
 
         _balance2 = 0
 
-        ServerRegistry.Server01.GetReader(pub_sqlconn, sql_문자열, information_read)
+        Try
+            ServerRegistry.Server01.GetReader(pub_sqlconn, sql_문자열, information_read)
 
-        If information_read.Read Then
-            _balance2 = information_read("총합액")
-        End If
-        ' Grouped format, e.g. 1234567 becomes "1,234,567" and 0 stays "0".
-        GetFooterLabel().Text = Format(_balance2, "###,###,###,##0")
+            If information_read.Read Then
+                _balance2 = information_read("총합액")
+            End If
+            ' Grouped format, e.g. 1234567 becomes "1,234,567" and 0 stays "0".
+            GetFooterLabel().Text = Format(_balance2, "###,###,###,##0")
 
-        ServerRegistry.Server01.CloseReader(pub_sqlconn, information_read)
+            ServerRegistry.Server01.CloseReader(pub_sqlconn, information_read)
+        Catch ex As Exception
+            ServerRegistry.Server01.CloseReader(pub_sqlconn, information_read)
+
+            RecordLoader.InsertLogEntry("상점_상점잔액읽어오기", "시작", StoreCode, RecordLoader.objmsgSTR.str_DB, 0, sql_문자열)
+        End Try
 
         If Defaults.RetryCount = 1 Then
             ErrorLabel().Text = ""
@@ -386,15 +393,21 @@ Partial Public Class frm_0_0_상점관리A
 
             _balance2 = 0
 
-            ServerRegistry.Server01.GetReader(pub_sqlconn, sql_문자열, information_read)
+            Try
+                ServerRegistry.Server01.GetReader(pub_sqlconn, sql_문자열, information_read)
 
-            If information_read.Read Then
-                _balance2 = information_read("총합액")
-            End If
+                If information_read.Read Then
+                    _balance2 = information_read("총합액")
+                End If
 
-            ErrorLabel().Text = Format(_balance2, "###,###,###,##0")
+                ErrorLabel().Text = Format(_balance2, "###,###,###,##0")
 
-            ServerRegistry.Server01.CloseReader(pub_sqlconn, information_read)
+                ServerRegistry.Server01.CloseReader(pub_sqlconn, information_read)
+            Catch ex As Exception
+                ServerRegistry.Server01.CloseReader(pub_sqlconn, information_read)
+
+                RecordLoader.InsertLogEntry("상점_상점잔액읽어오기", "시작", StoreCode, RecordLoader.objmsgSTR.str_DB, 0, sql_문자열)
+            End Try
         End If
 
 
