@@ -21,7 +21,7 @@ Partial Public Class frm_0_0_상점관리A
         Dim MKS_USER_FLAG As String
         Dim Mint_Result As Integer
 
-        If Mstr_ParamVal(10) = Mstr_ParamVal(10) & gc_str_Msg_Manager_Cd Then
+        If Mstr_ParamVal(10) = gc_str_Msg_Manager_Cd Then
             MKS_USER_FLAG = Mstr_ParamVal(12)
         Else
             MKS_USER_FLAG = StoreCode
