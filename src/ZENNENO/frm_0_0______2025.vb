@@ -11,9 +11,10 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
     Sub 기사_선택된_배달원자료_읽어오기()
 
-        ' Any line that throws is skipped and the next one runs, so a field whose read fails keeps
-        ' the value from the previously selected courier.
-        On Error Resume Next
+        ' A line that throws stops the read, says so and clears the inputs, so values left from
+        ' the previously selected courier are neither shown nor saved for this one.
+        If ResultsGrid.CurrentRow Is Nothing Then Exit Sub
+        On Error GoTo ReadFailed
         SaveButton.Visible = True
 
         Dim k As Integer
@@ -290,6 +291,15 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' After the balance is read, its box is locked and greyed.
         CB_선택기사_엑셀잔액_TextBox.Enabled = False
         CB_선택기사_엑셀잔액_TextBox.BackColor = Color.WhiteSmoke
+        Exit Sub
+
+ReadFailed:
+        SaveButton.Visible = False
+        MsgBox(Err.Description, vbCritical)
+        Resume ClearInputs
+ClearInputs:
+        On Error Resume Next
+        기사_입력항목을clear하기()
 
 
     End Sub
