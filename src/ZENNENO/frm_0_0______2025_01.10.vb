@@ -186,7 +186,7 @@ Namespace ZENNENO
                     Call RecordLoader.InsertLogEntryWithPrefix("기사관리", S_기사명, S_사용지사, "", L_선택기사_REC, "", S_변경내역)
                     Call 기사005push_보내기(L_선택기사_REC)
                 Else
-                    MsgBox("시스템[요금정산_지사명칭_데이터베이스] 오류가 발생하였습니다. [요금변경알림구분_ 1080 ]작성자 bravidor" & GlobalState.CommonSql & "", MsgBoxStyle.Critical)
+                    MsgBox("시스템[요금정산_지사명칭_데이터베이스] 오류가 발생하였습니다. [요금변경알림구분_ 1080 ]작성자 bravidor" & SQL & "", MsgBoxStyle.Critical)
                 End If
 
             End If
@@ -256,7 +256,8 @@ Namespace ZENNENO
             If ServerRegistry.Database.ExecuteSQL(GlobalState.CommonSql) <> -1 Then
 
             Else
-
+                MsgBox("시스템[기사_기사요금변경한도금액] 오류가 발생하였습니다." & GlobalState.CommonSql & "", MsgBoxStyle.Critical)
+                Exit Sub
             End If
 
             Call RecordLoader.InsertLogEntry("기사_기사요금변경한도금액", "", "", Me._driverCode, I_기사_기사요금변경한도금액, "")
