@@ -263,7 +263,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
             GetNameTextBox().BackColor = Color.Gainsboro
             GetNameTextBox().Enabled = False
         Else
-            GetMonthComboBox().Text = "반려 사유 없음"
+            GetMonthComboBox().Text = "반려 사유 있음"
             GetNameTextBox().Enabled = True
             GetNameTextBox().BackColor = Color.FromArgb(255, 255, 210)
             GetNameTextBox().Text = CellValues(22)
