@@ -208,7 +208,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 str_LOC_UN &= StringTable.StringTable.GetResourceString(368250)
                 str_LOC_UN &= StringTable.StringTable.GetResourceString(368262)
 
-                If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.SqlQuery) <> -1 Then
+                If DataAccess2.ServerRegistry.Server01.ExecuteSQL(str_LOC_UN) <> -1 Then
                 Else
 
                 End If
