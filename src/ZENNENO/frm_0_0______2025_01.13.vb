@@ -151,14 +151,15 @@ Namespace ZENNENO
             ' non-empty string, so the first call always writes.
             If SavedFeeTableValue <> FeeTableValue Then
                 strMsg = "insert into financecd "
-                strMsg = strMsg & "( numfld1, numfld2 ) "
-                strMsg = strMsg & " values ('" & EscapeLiteral(_driverCode) & "','" & EscapeLiteral(DriverCode) & "'"
+                strMsg = strMsg & "( code, mcode, numfld1, numfld2 ) "
+                strMsg = strMsg & " values ('" & EscapeLiteral(FeeTableValue) & "','" & EscapeLiteral(AppGlobals.GlobalState.CurrentUser) & "','" & EscapeLiteral(_driverCode) & "','" & EscapeLiteral(DriverCode) & "'"
                 strMsg = strMsg & " )"
 
                 If DataAccess2.ServerRegistry.Database.ExecuteSQL(strMsg) <> -1 Then
 
                 Else
                     MsgBox("신규 등록에 실패했습니다. 다시 선택해주세요.", vbCritical)
+                    Exit Sub
                 End If
 
                 strMsg = ""
@@ -185,9 +186,10 @@ Namespace ZENNENO
 
                 Else
                     MsgBox("수정하는데 문제가 발생하였습니다. 잠시후 다시 시도해주시기 바랍니다.", vbCritical)
+                    Exit Sub
                 End If
 
-                ' This runs after both statements whatever they returned, so the same tier string
+                ' This runs only after both statements succeeded, so the same tier string
                 ' is not written again on a later call.
                 SavedFeeTableValue = FeeTableValue
                 MsgBox("저장되었습니다.")
