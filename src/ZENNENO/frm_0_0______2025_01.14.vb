@@ -27,7 +27,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 + StringTable.StringTable.GetResourceString(371768)
 
         ' Fields are reset before the query so a code with no matching row leaves empty values
-        ' instead of the previous engineer's data. Age is not reset here.
+        ' instead of the previous engineer's data.
+        Age = 0
         DriverId2 = ""
         Phone = ""
         Grade = 0
