@@ -50,7 +50,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 With Me
                     .GetComboBox1().Text = Mid(CombinedDate & vbNullChar, 1, 10).Trim
                     .GetComboBox2().Text = s_인증증명서draw업로드_s_20210117
-                    .GetComboBox1().Text = IssueDate
+                    If IssueDate.Trim <> "" Then .GetComboBox1().Text = IssueDate
                     .GetTextBox1().Text = Memo
                     .GetCheckBox102().Checked = True
                     .GetPanel2().Visible = True
@@ -300,8 +300,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         DataAccess2.ServerRegistry.ConfigureServerOne()
 
-        ' The table is bound below whether or not this query succeeds.
+        ' The table is bound below only when this query succeeds.
         If DataAccess2.ServerRegistry.Server15.GetDatatable(S_SQLStmt, _dataAdapter23, _dataTable23) = False Then
+            Exit Sub
 
 
         Else
@@ -537,9 +538,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' S_A지사명. Any other mode adds the branch name to the match. Both modes use the form's
         ' s_총판명 field.
         If i_지사장여부 = 0 Then
-            S_SQLStmt += " and 지역본부 + A지사명 = '" + Replace(s_총판명, "'", "''") + "』대리점"
+            S_SQLStmt += " and 지역본부 + A지사명 = '" + Replace(s_총판명, "'", "''") + "』대리점' "
         Else
-            S_SQLStmt += " and 지역본부 = '" + Replace(s_총판명, "'", "''") + "』" + Replace(S_A지사명, "'", "''") + "』대리점"
+            S_SQLStmt += " and 지역본부 = '" + Replace(s_총판명, "'", "''") + "』" + Replace(S_A지사명, "'", "''") + "』대리점' "
         End If
         S_SQLStmt += " and (B대리점명 <> '1대리점') "
 
