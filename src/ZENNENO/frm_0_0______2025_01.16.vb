@@ -24,9 +24,11 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Else
             combo = DirectCast(sender, ComboBox)
             fillColor = If((e.State And DrawItemState.Selected) = DrawItemState.Selected, Color.LightBlue, Color.White)
-            e.Graphics.FillRectangle(New SolidBrush(fillColor), e.Bounds)
+            Using fillBrush As New SolidBrush(fillColor)
+                e.Graphics.FillRectangle(fillBrush, e.Bounds)
+            End Using
             itemText = combo.Items(e.Index).ToString()
-            e.Graphics.DrawString(itemText, combo.Font, New SolidBrush(Color.Black), e.Bounds.X, e.Bounds.Y)
+            e.Graphics.DrawString(itemText, combo.Font, Brushes.Black, e.Bounds.X, e.Bounds.Y)
             e.DrawFocusRectangle()
         End If
     End Sub
@@ -150,11 +152,11 @@ Partial Public Class frm_0_0_기사관리_2025_01
             Case StringTable.StringTable.GetResourceString(373686)
                 If _distanceLimitState = 0 Then
                     GetCountLabel3().Image = JoinDateLabel().Image
+                    GetNumberInput1().Text = _distanceLimitState
                 Else
                     GetCountLabel3().Image = DetailLabel().Image
                     GetNumberInput1().Text = _distanceLimitValue
                 End If
-                GetNumberInput1().Text = _distanceLimitState
                 _intValue80 = _distanceLimitState
                 _articleGroupIndex = _distanceLimitValue
             Case StringTable.StringTable.GetResourceString(373706)
@@ -280,9 +282,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
                     _distanceLimitState = 0
                     GetCountLabel3().Image = JoinDateLabel().Image
                 Else
-                    _distanceLimitState = _intValue80
+                    _distanceLimitState = 1
                     GetCountLabel3().Image = DetailLabel().Image
-                    GetNumberInput1().Text = _distanceLimitState
+                    GetNumberInput1().Text = _distanceLimitValue
                 End If
                 _intValue80 = _distanceLimitState
             Case StringTable.StringTable.GetResourceString(373934)
