@@ -78,8 +78,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' literal.
         GlobalState.Sql = GlobalState.Sql + " WHERE 사용자아이디 = '" + Replace(_driverCode, "'", "''") + "'"
 
-        ' The push and log below run whatever this update returns.
+        ' The push and log below run only when this update succeeds.
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.Sql) = -1 Then
+            Exit Sub
         Else
         End If
 
@@ -131,6 +132,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Sql = Sql + " WHERE 사용자아이디 = '" + Replace(_driverCode, "'", "''") + "'"
 
         If ServerRegistry.Server01.ExecuteSQL(Sql) = -1 Then
+            Exit Sub
         Else
         End If
 
@@ -183,8 +185,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Dim i As Integer
 
 
-        ' Any failing step is skipped and the next one runs, so the log and push still happen
-        ' after a failed update or lookup.
+        ' A failed update or lookup leaves the method before the log and push that depend on
+        ' it.
         On Error Resume Next
         GlobalState.Sql = StringTable.StringTable.GetResourceString(376240)
 
@@ -204,14 +206,18 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
 
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.Sql) = -1 Then
+            Exit Sub
         Else
         End If
+        If Err.Number <> 0 Then Exit Sub
 
 
         Call RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(376414), S_대리기사아이디키값, StringTable.StringTable.GetResourceString(376440), _driverCode, 0, StringTable.StringTable.GetResourceString(376464))
 
-        GlobalState.Sql = GlobalState.Sql + StringTable.StringTable.GetResourceString(376486) + Replace(_driverCode, "'", "''") + StringTable.StringTable.GetResourceString(376574)
+        GlobalState.Sql = StringTable.StringTable.GetResourceString(376486) + Replace(_driverCode, "'", "''") + StringTable.StringTable.GetResourceString(376574)
+        Err.Clear()
         S_콜상세값 = ServerRegistry.Server01.GetOneValue(GlobalState.Sql)
+        If Err.Number <> 0 Then Exit Sub
 
         ' Checks the network up to six times with a one-second sleep after each failure, about six
         ' seconds at most on the UI thread. The push below is sent whether or not the network came
