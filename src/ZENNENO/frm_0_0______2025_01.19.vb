@@ -203,10 +203,10 @@ Partial Public Class frm_0_0_기사관리_2025_01
             If CellValueCopies(10) <> "" Then
                 Dim nn As Integer = CellValueCopies(10).IndexOf("확정일: ")
                 If nn >= 0 Then
-                    Dim 확정일 As Date = Mid(CellValueCopies(10), nn + 4, 10)
+                    Dim 확정일 As Date = Mid(CellValueCopies(10), nn + 6, 10)
                     Dim 오늘 As Date = Format(Now, "yyyy-MM-dd")
                     Dim n As Integer = DateDiff(DateInterval.Day, 확정일, 오늘, Microsoft.VisualBasic.FirstDayOfWeek.Sunday, Microsoft.VisualBasic.FirstWeekOfYear.Jan1)
-                    If n > 90 Then
+                    If n <= 90 Then
                     Else
                         MsgBox("기사 계약해지 후 90일이 지나면 계약해지의 번복은 불가능합니다.", MsgBoxStyle.Critical)
                         _flag11 = False
