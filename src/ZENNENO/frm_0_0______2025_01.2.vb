@@ -39,7 +39,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
             SqlCmd = SqlCmd & " FROM V_N_Agency Where 사용유무='9'"
 
-            If GlobalState.gb_user = "0416756" Then   '임시 조건 코드
+            If GlobalState.gs_user = "0416756" Then   '임시 조건 코드
                 SqlCmd = SqlCmd & " and s_business_no in (" & GlobalState.CurrentUser & ")"
             End If
 
@@ -92,7 +92,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Sub 기사_GridSize읽어오기()
         Dim icnt As Integer
         On Error Resume Next
-        FileOpen(1, My.Application.Info.DirectoryPath & "DBG배달원관리_Grid.Txt", OpenMode.Input)
+        FileOpen(1, IO.Path.Combine(My.Application.Info.DirectoryPath, "DBG배달원관리_Grid.Txt"), OpenMode.Input)
         icnt = 0
         Do Until EOF(1)
             Input(1, _columnWidths(icnt))
@@ -107,7 +107,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Sub 기사_GridSize저장하기()
         Dim icnt As Integer
         On Error Resume Next
-        FileOpen(1, My.Application.Info.DirectoryPath & "DBG배달원관리_Grid.Txt", OpenMode.Output)
+        FileOpen(1, IO.Path.Combine(My.Application.Info.DirectoryPath, "DBG배달원관리_Grid.Txt"), OpenMode.Output)
 
         ' Exactly 28 widths are written, one per column in index order. 기사_GridSize읽어오기 reads them
         ' back in that order until end of file.
@@ -239,11 +239,12 @@ Partial Public Class frm_0_0_기사관리_2025_01
             GlobalState.Fstr = GlobalState.Fstr & "전화수신"
             contact_str = "전화수신"
         End If
-        ' Quotes in the driver name are doubled. The ExecuteSQL result is not acted on, so the log
-        ' entry and the push below happen either way.
+        ' Quotes in the driver name are doubled. If ExecuteSQL fails, the log entry and the push
+        ' below are skipped.
         GlobalState.Fstr = GlobalState.Fstr & "' Where 기사명='" & Replace(_driverCode, "'", "''") & "'"
         If Not ServerRegistry.Database.ExecuteSQL(GlobalState.Fstr) = True Then
         Else
+            Exit Sub
         End If
         Dim FChangeYN As String = "전체콜수신"
         Dim ChangeCol As String = contact_str
@@ -267,10 +268,11 @@ Partial Public Class frm_0_0_기사관리_2025_01
             GlobalState.Fstr = GlobalState.Fstr & "충전안함"
             charge_str = "충전안함"
         End If
-        ' The ExecuteSQL result is not acted on, so the change is logged even if the update fails.
+        ' If ExecuteSQL fails, the change is not logged.
         GlobalState.Fstr = GlobalState.Fstr & "' where 기사명='" & Replace(_driverCode, "'", "''") & "'"
         If Not ServerRegistry.Database.ExecuteSQL(GlobalState.Fstr) = True Then
         Else
+            Exit Sub
         End If
 
         Dim FChangeYN As String = "선불배달기사자동충전"
