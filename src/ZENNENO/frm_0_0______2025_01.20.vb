@@ -30,15 +30,15 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Dim 권한 As String = ServerRegistry.Server01.GetOneValue("SELECT 일반 FROM SYS_Table_PinNo_Level WHERE SYS_SEQ = '" & SqlQuote(_driverCode) & "'")
 
 
-        ' Both branches accept the same two values. Only the rejection message differs.
+        ' Both branches accept the same value. Only the rejection message differs.
         If GlobalState.gb_Level_Is_Ok = 1 Then
-            If Not (GlobalState.gl_flag_str = 권한 Or GlobalState.gl_flag_str = "<MASTER_PIN>") Then
+            If Not (GlobalState.gl_flag_str = 권한) Then
                 MsgBox("일반사용자 사번이 아닙니다.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
 
         Else
-            If Not (GlobalState.gl_flag_str = 권한 Or GlobalState.gl_flag_str = "<MASTER_PIN>") Then
+            If Not (GlobalState.gl_flag_str = 권한) Then
                 MsgBox("본사 사번이 아닙니다.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
@@ -192,12 +192,12 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Dim 권한 As String = ServerRegistry.Server01.GetOneValue("SELECT 일반 FROM SYS_Table_PinNo_Level WHERE SYS_SEQ = '" & SqlQuote(_driverCode) & "'")
         If GlobalState.gb_Level_Is_Ok = 1 Then
 
-            If Not (GlobalState.gl_flag_str = 권한 Or GlobalState.gl_flag_str = "<MASTER_PIN>") Then
+            If Not (GlobalState.gl_flag_str = 권한) Then
                 MsgBox("일반사용자 사번이 아닙니다.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
         Else
-            If Not (GlobalState.gl_flag_str = 권한 Or GlobalState.gl_flag_str = "<MASTER_PIN>") Then
+            If Not (GlobalState.gl_flag_str = 권한) Then
                 MsgBox("본사    사번이 아닙니다.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
