@@ -263,7 +263,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Call 기사_선택된_배달원자료_읽어오기()
 
 
-        ResultsGrid.CurrentRow.Selected = True
+        If ResultsGrid.CurrentRow IsNot Nothing Then ResultsGrid.CurrentRow.Selected = True
     End Sub
 
 
