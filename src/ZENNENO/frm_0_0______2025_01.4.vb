@@ -127,9 +127,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' literal.
         AppGlobals.GlobalState.실행_SQL문 = AppGlobals.GlobalState.실행_SQL문 & StringTable.StringTable.GetResourceString(339794) & Replace(_driverCode, "'", "''") & StringTable.StringTable.GetResourceString(339830)
 
-        ' The result is not acted on, so the log entry and the MQTT notice below are sent whether
-        ' or not the update succeeded.
+        ' When the update fails, the log entry and the MQTT notice below are not sent.
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.실행_SQL문) = -1 Then
+            Exit Sub
         Else
         End If
 
@@ -268,8 +268,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
             End If
         End If
 
-        ' From here on, runtime errors are skipped. If CurrentRow is Nothing, the failed read
-        ' leaves Cow_Chk_Row at 0.
+        ' Runtime errors are skipped while the row index is read. If CurrentRow is Nothing, the
+        ' failed read leaves Cow_Chk_Row at 0.
         On Error Resume Next
 
         Cow_Chk_Row = ResultsGrid.CurrentRow.Index
@@ -278,6 +278,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Else
             Cow_Chk_Row = ResultsGrid.CurrentRow.Index
         End If
+
+        On Error GoTo SaveError
 
         If (nx_Select > 1) Or (Cow_Check = True) Then
 
@@ -308,6 +310,11 @@ Partial Public Class frm_0_0_기사관리_2025_01
             ResultsGrid.CurrentCell = ResultsGrid.Rows(Cow_Chk_Row).Cells(0)
             기사_선택된_배달원자료_읽어오기()  '결과반영
         End If
+
+        Exit Sub
+
+SaveError:
+        MsgBox(Err.Description, vbCritical)
 
     End Sub
 
