@@ -44,13 +44,16 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         현재잔액 = 0
         ServerRegistry.Server01.GetReader(MyConnection, sqlstring, myReader)
+        Try
         If myReader.Read Then
             현재잔액 = CLng(myReader(StringTable.StringTable.GetResourceString(342324)))
         End If
 
         GetEmailLabel2().Text = Format(현재잔액, StringTable.StringTable.GetResourceString(342336))
 
+        Finally
         ServerRegistry.Server01.CloseReader(MyConnection, myReader)
+        End Try
 
         If Defaults.RetryCount = 1 Then
             Me.GetStoreBalanceLabel().Text = ""
@@ -72,13 +75,16 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         현재잔액 = 0
         ServerRegistry.Server01.GetReader(MyConnection, sqlstring, myReader)
+        Try
         If myReader.Read Then
             현재잔액 = CLng(myReader(StringTable.StringTable.GetResourceString(342560)))
         End If
 
         GetStoreBalanceLabel().Text = Format(현재잔액, StringTable.StringTable.GetResourceString(342572))
 
+        Finally
         ServerRegistry.Server01.CloseReader(MyConnection, myReader)
+        End Try
     End Sub
 
 
@@ -106,7 +112,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         GlobalState.G_SQL_직접수행문 = GlobalState.G_SQL_직접수행문 & StringTable.StringTable.GetResourceString(342780) & _driverCode & StringTable.StringTable.GetResourceString(342816)
 
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.G_SQL_직접수행문) = True Then
-
+            Exit Sub
 
         Else
 
