@@ -33,11 +33,11 @@ Namespace ZENNENO
             ' the statement.
             AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(346744) & Replace(_driverCode, "'", "''") & StringTable.StringTable.GetResourceString(346780)
 
-            ' The log entry and status publish below run whether or not ExecuteSQL returns -1.
+            ' The log entry and status publish below run only when ExecuteSQL does not return -1.
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
 
             Else
-
+                Exit Sub
             End If
 
             Dim mod_prg As String = StringTable.StringTable.GetResourceString(346790)
@@ -79,9 +79,9 @@ Namespace ZENNENO
             AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(347050) & Replace(_driverCode, "'", "''") & StringTable.StringTable.GetResourceString(347086)
 
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
-
+                AppGlobals.GlobalState.OneClickAllowTime = I_기사_원클릭_가배정허용시간
             Else
-
+                Exit Sub
             End If
 
             Dim mod_prg As String = StringTable.StringTable.GetResourceString(347096)
@@ -116,10 +116,9 @@ Namespace ZENNENO
 
             If MsgBox(StringTable.StringTable.GetResourceString(347284), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                ' The global is updated before the save so that a later "No" at the prompt
+                ' The global is updated by the save once stored so that a later "No" at the prompt
                 ' restores this value, not the older one.
                 _oneClickTime = CInt(GetPriceInput().TextNoComma)
-                AppGlobals.GlobalState.OneClickAllowTime = _oneClickTime
 
                 Call 기사_원클릭가배정허용시간_저장하기(_oneClickTime)
 
@@ -255,7 +254,6 @@ Namespace ZENNENO
                 If MsgBox(StringTable.StringTable.GetResourceString(347552), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
                     GetApprovedCheckBox().Checked = True
-                    AppGlobals.GlobalState.DestinationDistanceMode = 1
 
                     Call 기사_기사앱_목적지거리표시(1)
 
@@ -271,7 +269,6 @@ Namespace ZENNENO
                 If MsgBox(StringTable.StringTable.GetResourceString(347656), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
                     GetApprovedCheckBox().Checked = False
-                    AppGlobals.GlobalState.DestinationDistanceMode = 0
 
                     Call 기사_기사앱_목적지거리표시(0)
 
@@ -313,9 +310,9 @@ Namespace ZENNENO
             AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & StringTable.StringTable.GetResourceString(347908) & Replace(_driverCode, "'", "''") & StringTable.StringTable.GetResourceString(347944)
 
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
-
+                AppGlobals.GlobalState.DestinationDistanceMode = If(I_배달기사_목적지거리표시 = 1, 1, 0)
             Else
-
+                Exit Sub
             End If
 
             Dim mod_prg As String = StringTable.StringTable.GetResourceString(347954)
