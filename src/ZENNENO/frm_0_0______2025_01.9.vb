@@ -78,6 +78,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " where userid = """ & Replace(_driverCode, """", """""") & """"
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(357838)
             Case 2
+                AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " where userid = """ & Replace(_driverCode, """", """""") & """"
+                AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " And keyXmemo  = """ & Replace(DriverCode, """", """""") & """"
             Case 3
                 AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " where userid = """ & Replace(_driverCode, """", """""") & """"
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(357932)
@@ -102,6 +104,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " where userid = """ & Replace(_driverCode, """", """""") & """"
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(358146)
             Case 2
+                AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " where userid = """ & Replace(_driverCode, """", """""") & """"
+                AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " And keyXmemo  = """ & Replace(DriverCode, """", """""") & """"
             Case 3
                 AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " where userid = """ & Replace(_driverCode, """", """""") & """"
                 AppGlobals.GlobalState.SqlQuery &= StringTable.StringTable.GetResourceString(358222)
@@ -167,8 +171,11 @@ Partial Public Class frm_0_0_기사관리_2025_01
                     sql = sql & StringTable.StringTable.GetResourceString(359038) & AppGlobals.GlobalState.LoginId & StringTable.StringTable.GetResourceString(359044)
                     sql &= StringTable.StringTable.GetResourceString(359052)
                     sql &= StringTable.StringTable.GetResourceString(359064)
-                    If DataAccess2.ServerRegistry.Server01.ExecuteSQL(sql) <> -1 Then
+                    Dim executed As Boolean = False
+                    executed = DataAccess2.ServerRegistry.Server01.ExecuteSQL(sql) <> -1
+                    If executed Then
                     Else
+                        MsgBox("처리에 실패 하였습니다. (" & CStr(DriverId) & ")", vbCritical)
                     End If
                 End If
             Next
@@ -223,9 +230,12 @@ Partial Public Class frm_0_0_기사관리_2025_01
             sql = sql & StringTable.StringTable.GetResourceString(359818) & AppGlobals.GlobalState.LoginId & StringTable.StringTable.GetResourceString(359824)
             sql &= StringTable.StringTable.GetResourceString(359832)
             sql &= StringTable.StringTable.GetResourceString(359844)
-            If DataAccess2.ServerRegistry.Server01.ExecuteSQL(sql) <> -1 Then
+            Dim executed As Boolean = False
+            executed = DataAccess2.ServerRegistry.Server01.ExecuteSQL(sql) <> -1
+            If executed Then
                 Exit Sub
             End If
+            MsgBox("처리에 실패 하였습니다.", vbCritical)
         End If
     End Sub
 
