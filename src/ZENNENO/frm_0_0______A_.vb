@@ -172,7 +172,8 @@ Partial Public Class frm_0_0_상점관리A
         ' The log entry is written before the update runs, so it exists even if ExecuteSQL fails.
         RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(435204), CStr(RegistrationType), CStr(I_설정), StoreCode, _selectedStoreId, GlobalState.CurrentUser)
 
-        curRow = GetProductGrid().CurrentRow.Index
+        curRow = -1
+        If GetProductGrid().CurrentRow IsNot Nothing Then curRow = GetProductGrid().CurrentRow.Index
         If curRow < 1 Then
 
         Else
@@ -196,7 +197,7 @@ Partial Public Class frm_0_0_상점관리A
 
         Else
             MsgBox("VAN 계약시 고정밴진행" & Chr(13) + Chr(10) + "고정밴 진행 사용 가능합니다.", 16)
-            If GetEnabledCheck().Checked = True Then
+            If GetSecondCheckBox().Checked = True Then
                 GetSecondCheckBox().Checked = False
             End If
             Exit Sub
@@ -368,9 +369,14 @@ Partial Public Class frm_0_0_상점관리A
             End While
             ServerRegistry.Database.CloseReader(conn, reader)
         Catch ex As Exception
-            ' The method exits before the text boxes are filled, so they keep the previous store's
-            ' values while GlobalState stays cleared.
+            ' The text boxes are cleared to match the cleared GlobalState before the method exits.
             ServerRegistry.Database.CloseReader(conn, reader)
+            GetCommentTextBox().Text = ""
+            GetMemoTextBox().Text = ""
+            NameTextBox2().Text = ""
+            CodeTextBox().Text = ""
+            GetKeywordTextBox().Text = ""
+            GetBarcodeBox2().Text = ""
             '12. 에러 처리
             RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(436774), StringTable.StringTable.GetResourceString(436790), StoreCode, StringTable.StringTable.GetResourceString(436836), 0, StringTable.StringTable.GetResourceString(436852)) '''20230901
 
