@@ -12,12 +12,12 @@ Partial Public Class frm_0_0대리점관리자용
     Dim _driverAdapter As System.Data.SqlClient.SqlDataAdapter
 
     Public Sub 대리점_가상계좌_충전내역보기20161027()
-        ' Any runtime error here, such as date text CDate cannot parse, skips to the next
-        ' statement instead of leaving the method, so later steps can run on default or stale
-        ' values.
+        ' Any other runtime error here skips to the next statement instead of leaving the
+        ' method, so later steps can run on default or stale values.
         On Error Resume Next
 
         If GlobalState.DatabaseName = "" Then Exit Sub
+        If Not IsDate(Me.FourthMaskedTextBox().Text) OrElse Not IsDate(Me.FifthMaskedTextBox().Text) Then Exit Sub
 
         Dim dt시작일자 As Date = CDate(Me.FourthMaskedTextBox().Text)
         Dim dt종료일자 As Date = CDate(Me.FifthMaskedTextBox().Text)
@@ -216,8 +216,10 @@ Partial Public Class frm_0_0대리점관리자용
         GlobalState.sSql = GlobalState.sSql & " ORDER BY cp_name Asc"
         GlobalState.sSql = GlobalState.sSql & vbCr
 
-        ' The table is bound whether or not the query succeeded.
+        ' The table is bound only when the query succeeded; otherwise the grid is cleared.
         If ServerRegistry.Database.GetDatatable(GlobalState.sSql, _driverAdapter, _driverTable4) = False Then
+            Me.StockGrid.DataSource = Nothing
+            Exit Sub
         Else
         End If
 
