@@ -125,6 +125,7 @@ Partial Public Class frm_0_0대리점관리자용
                 '2018.07.01
                 sql &= vbCrLf & " from D_customer "
             Else
+                sql &= vbCrLf & " from D_customer "
                 sql &= vbCrLf & " where dae_1='" & Replace(GlobalState.대리점직영여부, "'", "''") & "'"
             End If
             If GlobalState.대리점사업자구분 = "Y" Then
@@ -204,13 +205,12 @@ Partial Public Class frm_0_0대리점관리자용
         End If
         Dim sql As String = ""
         '환ㅂ불금을 연산합니다_자동충전금_환불하기
-        sql = "Select Converted,Sum(금액) as 금액합계"
+        sql = "Select Sum(금액) as 금액합계,Converted"
         sql &= vbCrLf & " from happy_wallet"
         sql &= vbCrLf & " where 구분='환불요청중'"
         sql &= ""
         sql &= ""
         sql &= vbCrLf & " and contract='" & L_전표번호 & "'"
-        sql &= "" & L_전표번호 & ""
         sql &= vbCrLf & " group by Converted Order by Converted Desc"
         ' Val turns an empty or non-numeric result into 0.
         L_금액합계 = Val(ServerRegistry.Server01.GetOneValue(sql))
