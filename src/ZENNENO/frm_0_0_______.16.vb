@@ -168,8 +168,8 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
 
     Public Sub 대리점_통합가상계좌_충전내역보기201810()
-        ' Any runtime error, such as CDate on unparsable text, is skipped. The date then stays at
-        ' its default and execution carries on.
+        ' Any runtime error is skipped and execution carries on. Date text is checked before
+        ' conversion, so an unparsable date stops the search with a message.
         On Error Resume Next
         Dim i1 As Integer
         Dim i2 As Integer
@@ -181,6 +181,10 @@ Partial Public Class frm_0_0대리점관리자용
         Dim date_diff As Integer
 
         If GlobalState.DatabaseName = "" Then Exit Sub
+        If Not IsDate(FourthMaskedTextBox.Text) Or Not IsDate(FifthMaskedTextBox.Text) Then
+            MsgBox("검색기간의 날짜를 확인하세요.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         date_from = CDate(FourthMaskedTextBox.Text)
         date_to = CDate(FifthMaskedTextBox.Text)
 
