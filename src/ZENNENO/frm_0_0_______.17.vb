@@ -86,6 +86,10 @@ Partial Public Class frm_0_0대리점관리자용
                     AppGlobals.GlobalState.선불콜시작콜수 = 0
                     AppGlobals.GlobalState.선불콜차감금액 = 0
                 End If
+            Else
+                AppGlobals.GlobalState.선불콜운영방식 = 0
+                AppGlobals.GlobalState.선불콜시작콜수 = 0
+                AppGlobals.GlobalState.선불콜차감금액 = 0
             End If
             DataAccess2.ServerRegistry.Database.CloseReader(myConnection_CD, myReader_CD)
 
@@ -205,6 +209,7 @@ Partial Public Class frm_0_0대리점관리자용
         End Select
 
         If DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.ST_쿼리문) = -1 Then
+            MessageBox.Show(StringTable.StringTable.GetResourceString(615222) & AppGlobals.GlobalState.ST_쿼리문)
             Exit Sub
         End If
     End Sub
