@@ -84,7 +84,7 @@ Partial Class frm_0_0대리점관리자용
         _hasExtraFields = True
         Dim currentTime As String
         If Me.전표내용변경20191010("완차 완료") = True Then
-            DataAccess2.ServerRegistry.Server01.ExecuteSQL("UPDATE Talmetra_WantJucha_Table set WanChachange_String = '완차요청완료'")
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("UPDATE Talmetra_WantJucha_Table set WanChachange_String = '완차요청완료' WHERE Talmetra_wjuchaid =" & CStr(_slipNumber))
             ItemNotification.ItemNotifier.PendingOverride = 0
             ItemNotification.ItemNotifier.SecondaryValue = 0
             해당기사_REC_읽어오기_20191010(AppGlobals.GlobalState.branchName, AppGlobals.GlobalState.currentSlipNo, ItemNotification.ItemNotifier.SecondaryValue)
@@ -146,7 +146,7 @@ Partial Class frm_0_0대리점관리자용
 
         AppGlobals.GlobalState.retryCount = 0
         If Me.전표내용변경20191010("완료") = True Then
-            DataAccess2.ServerRegistry.Server01.ExecuteSQL("UPDATE Talmetra_WantJucha_Table set WanChachange_String = '완차요청완료'")
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("UPDATE Talmetra_WantJucha_Table set WanChachange_String = '완차요청완료' WHERE Talmetra_wjuchaid =" & CStr(_slipNumber))
             ItemNotification.ItemNotifier.PendingOverride = 0
             ItemNotification.ItemNotifier.SecondaryValue = 0
             If AppGlobals.GlobalState.currentSlipNo = AppGlobals.GlobalState.originalSlipNo Then
@@ -255,11 +255,16 @@ Partial Class frm_0_0대리점관리자용
         If reader.Read Then
             slipState = Val(reader.Item("Talmetra_wjucha_state_complete"))
         End If
+        reader.Close()
+        connection.Close()
 
         If slipState = 2 Then
 
             Me.전표배정취소저장하기(slipState)
 
+        Else
+            _isMonitoring = False
+            Me.감시상태변경()
         End If
 
 
@@ -315,7 +320,7 @@ Partial Class frm_0_0대리점관리자용
             _dayDifference = 0
             AppGlobals.GlobalState.isReceivingNow = True
             If 전표내용변경20191010("배차및완료취소") = True Then
-                DataAccess2.ServerRegistry.Server01.ExecuteSQL("UPDATE Talmetra_WantJucha_Table set WanChachange_String = '완차취소요청완료'")
+                DataAccess2.ServerRegistry.Server01.ExecuteSQL("UPDATE Talmetra_WantJucha_Table set WanChachange_String = '완차취소요청완료' WHERE Talmetra_wjuchaid =" & CStr(_slipNumber))
                 ItemNotification.ItemNotifier.NotifyItems(strTgt)
             Else
 
@@ -333,7 +338,12 @@ Partial Class frm_0_0대리점관리자용
 
         If MsgBox("원클릭 가배정 허용시간을 변경하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' CInt raises an exception for text that is not a whole number within Integer range.
-            Me._assignTimeLimit = CInt(Me.GetDiscountInput4.TextNoComma)
+            Try
+                Me._assignTimeLimit = CInt(Me.GetDiscountInput4.TextNoComma)
+            Catch ex As Exception
+                Me.GetDiscountInput4.Text = AppGlobals.GlobalState.oneClickMaxMinutes
+                Exit Sub
+            End Try
             AppGlobals.GlobalState.oneClickMaxMinutes = Me._assignTimeLimit
             Me.기사_원클릭가배정허용시간_저장하기(Me._assignTimeLimit)
         Else
