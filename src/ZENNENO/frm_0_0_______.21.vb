@@ -25,24 +25,27 @@ Partial Public Class frm_0_0대리점관리자용
 
                 ' Only 1 counts as on: 1 becomes 0, and any other value (0, or an unexpected 2)
                 ' becomes 1.
+                Dim prevComSellect = GlobalState.ComSellect
                 If GlobalState.ComSellect = 1 Then
                     GlobalState.ComSellect = 0
                 Else
                     GlobalState.ComSellect = 1
                 End If
 
-                ' The in-memory flag is already toggled at this point, so it keeps the new value
-                ' whatever ExecuteSQL returns.
+                ' The in-memory flag is already toggled at this point; it is restored if ExecuteSQL
+                ' returns -1.
                 GlobalState.SQL = "Update SN_USER set "
                 GlobalState.SQL = GlobalState.SQL & " CommSe = " & GlobalState.ComSellect & " "
                 ' Doubling single quotes keeps the user id inside the SQL literal, e.g. ab'c is
                 ' sent as 'ab''c'.
                 GlobalState.SQL = GlobalState.SQL & " Where UserIDX='" & Replace(GlobalState.DatabaseName, "'", "''") & "'"
-                If Not ServerRegistry.Server01.ExecuteSQL(GlobalState.SQL) = -1 Then
+                If ServerRegistry.Server01.ExecuteSQL(GlobalState.SQL) = -1 Then
+                    GlobalState.ComSellect = prevComSellect
+                    Exit Sub
                 End If
 
-                ' The new value is passed twice. The entry is written after the update is
-                ' attempted and does not depend on its result.
+                ' The new value is passed twice. The entry is written only after the update
+                ' succeeds.
                 RecordLoader.InsertLogEntry("tbGroup", GlobalState.ComSellect, "", GlobalState.DatabaseName, GlobalState.ComSellect, "일련번호이력사용유무")
 
             Case ""
@@ -131,6 +134,8 @@ Partial Public Class frm_0_0대리점관리자용
                     Exit Sub
                 End If
 
+                Dim prevBulkCOMSellect = GlobalState.BulkCOMSellect
+                Dim prevBulkChecked As Boolean = GetCheckBox32().Checked
                 If GlobalState.BulkCOMSellect = 1 Then
                     GlobalState.BulkCOMSellect = 0
                     ' Only this option mirrors its state on a checkbox, which must be changed
@@ -144,7 +149,10 @@ Partial Public Class frm_0_0대리점관리자용
                 GlobalState.SQL = "Update SN_USER set "
                 GlobalState.SQL = GlobalState.SQL & " BulkCOMSellect = " & GlobalState.BulkCOMSellect & " "
                 GlobalState.SQL = GlobalState.SQL & " Where UserIDX='" & Replace(GlobalState.DatabaseName, "'", "''") & "'"
-                If Not ServerRegistry.Server01.ExecuteSQL(GlobalState.SQL) = -1 Then
+                If ServerRegistry.Server01.ExecuteSQL(GlobalState.SQL) = -1 Then
+                    GlobalState.BulkCOMSellect = prevBulkCOMSellect
+                    GetCheckBox32().Checked = prevBulkChecked
+                    Exit Sub
                 End If
 
                 RecordLoader.InsertLogEntry("일괄A/S입력 연결방식", GlobalState.BulkCOMSellect, "", GlobalState.DatabaseName, GlobalState.BulkCOMSellect, "일련번호이력사용유무")
