@@ -19,6 +19,10 @@ Partial Public Class frm_0_0대리점관리자용
 
     Public Sub 원본자료읽기_통계일자_20160426()
         On Error Resume Next
+        If Not IsDate(FirstMaskedTextBox().Text) OrElse Not IsDate(SecondMaskedTextBox().Text) Then
+            MsgBox("날짜를 확인하세요.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         GetDealerGrid().SuspendLayout()
 
         Dim dtS As Date = FirstMaskedTextBox().Text
