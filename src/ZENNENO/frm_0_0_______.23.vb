@@ -96,7 +96,7 @@ L_1:
                         dt3 = GetColumnGrid().Rows(i).Cells("입고일").Value
                         ' Whole weeks from 제조사 to 등록일 are written into the 최초입고일 cell, e.g. 3
                         ' weeks shows "3주".
-                        L = DateDiff(DateInterval.WeekOfYear, dt1, dt2)
+                        L = DateDiff(DateInterval.Weekday, dt1, dt2)
                         GetColumnGrid().Rows(i).Cells("최초입고일").Value = Format(L, "##") & "주"
 
                     End If
@@ -110,7 +110,7 @@ L_1:
             End Select
             ' Other drivers' shops are greyed; own shops turn white except for 5 days, which keep
             ' their earlier colour.
-            If GetColumnGrid().Rows(i).Cells("기사코드").Value.ToString.Trim <> AppGlobals.GlobalState.DatabaseName Then
+            If Convert.ToString(GetColumnGrid().Rows(i).Cells("기사코드").Value).Trim <> AppGlobals.GlobalState.DatabaseName Then
                 GetColumnGrid().Rows(i).Cells("상점명").Style.BackColor = Color.FromArgb(224, 224, 224)
             ElseIf i_주차_일수 <> 5 Then
                 GetColumnGrid().Rows(i).Cells("상점명").Style.BackColor = Color.White
