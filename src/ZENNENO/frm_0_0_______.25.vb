@@ -21,9 +21,9 @@ Partial Public Class frm_0_0대리점관리자용
 
         Dim St_work_err As String = ""
 
-        ' From here on, a failing statement does not stop the routine. Execution continues with
-        ' the next line, so later steps run even after an earlier one failed.
-        On Error Resume Next
+        ' From here on, a failing statement stops the routine. Control passes to ErrHandler, which
+        ' reports the error and sets monitoring back before leaving.
+        On Error GoTo ErrHandler
 
         ' Monitoring is marked busy before any check, so the status change sees it while the slip
         ' is being reassigned.
@@ -74,7 +74,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim St_t_date_time As String = ServerRegistry.Server01.GetSqlDateTime2
         Dim dt2 As String = _lastCheckDate
 
-        If DateDiff("n", dt2, St_t_date_time) > 24 Then
+        If DateDiff("h", dt2, St_t_date_time) > 24 Then
             MsgBox("24시간이 지난 전표는 변경이 되지 않습니다. ", MsgBoxStyle.Critical)
             _isMonitoring = False
             Call 감시상태변경()
@@ -286,6 +286,12 @@ Partial Public Class frm_0_0대리점관리자용
 
         Call 감시상태변경()
 
+        Exit Sub
+
+ErrHandler:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        _isMonitoring = False
+        Call 감시상태변경()
 
     End Sub
 
