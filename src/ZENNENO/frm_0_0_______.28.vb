@@ -279,6 +279,7 @@ Partial Public Class frm_0_0대리점관리자용
                         DealerGrid3.Rows(k - 1).Cells(1).Style.BackColor = Color.Gainsboro
                     ' Unlisted statuses get no colour and are not counted in any label.
                     Case Else
+                        DealerGrid3.Rows(k - 1).Cells(1).Style.BackColor = Color.Empty
 
                 End Select
             End If
