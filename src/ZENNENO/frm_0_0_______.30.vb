@@ -11,9 +11,9 @@ Partial Public Class frm_0_0대리점관리자용
 
 
     Private Sub ProcessSlip(ByVal e As Object, ByVal g As System.EventArgs)
-        ' Any failing statement is skipped and the next one runs, so the lock release calls
-        ' further down are still reached after an error.
-        On Error Resume Next
+        ' A failing statement jumps to the handler at the end, which releases the lock and
+        ' resets the monitoring state before leaving.
+        On Error GoTo ErrHandler
         ' Every exit path below sets this back to False and calls 감시상태변경 before leaving.
         _isMonitoring = True
         감시상태변경()
@@ -143,6 +143,14 @@ Partial Public Class frm_0_0대리점관리자용
         _isMonitoring = False
         감시상태변경()
         ServerRegistry.Server01.LockFree(GlobalState.lockKey)
+        Exit Sub
+
+ErrHandler:
+        ServerRegistry.Server01.LockFree(GlobalState.lockKey)
+        GlobalState.lockKey = ""
+        _isMonitoring = False
+        감시상태변경()
+        MsgBox(Err.Description, vbCritical)
 
     End Sub
 
