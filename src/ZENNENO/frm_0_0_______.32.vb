@@ -106,7 +106,7 @@ Partial Public Class frm_0_0대리점관리자용
             m_주민번호정상입력 = False
             Call 주민번호형식_검사하기_20220311(m_주민번호정상입력)
             If m_주민번호정상입력 = False Then
-                If YearComboBox().Text = "개인" Then
+                If YearComboBox().Text <> "개인" Then
 
                 Else
                     MsgBox("개인일 경우ㅐ만 주민번호, 여권번호 검사를 수행합니다.")
