@@ -373,7 +373,7 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
 
-        find_idx = 0
+        find_idx = -1
 
         ' With zero rows the loop does not run.
         Dim ucount_id = Me.GetProductGrid().RowCount - 1
@@ -387,8 +387,10 @@ Partial Public Class frm_0_0_상점관리A
         Next
 
 
-        ' If no row matches, find_idx stays 0 and the first row is selected and reloaded instead.
-        ' An empty grid makes Rows(0) throw.
+        ' If no row matches, nothing is selected or reloaded.
+        If find_idx < 0 Then
+            Exit Sub
+        End If
         Me.GetProductGrid().Rows(find_idx).Selected = True
         ' Setting CurrentCell makes the row current, not only highlighted, before the details are
         ' read.
