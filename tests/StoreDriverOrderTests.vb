@@ -213,6 +213,80 @@ Public Class StoreManagementTests
             Assert.False(form.EnabledCheckBox2.Checked)
         End Using
     End Sub
+
+    ' Ticking "expense evidence" asks whether to use it: the box is already ticked when its click
+    ' handler runs. Answering No takes the tick back.
+    <Fact>
+    Public Sub TickingExpenseEvidence_AsksWhetherToUseIt()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            form.CHK_지출증빙.Checked = False
+            run.Messages.Clear()
+            run.Answer = DialogResult.No
+
+            ScreenRun.Raise(form.CHK_지출증빙, "OnClick", EventArgs.Empty)
+
+            Assert.Equal("지출증빙사용하시겠습니까? 사용시 현금영수증번호는 저장후 발급됩니다.", run.Messages(0))
+            Assert.False(form.CHK_지출증빙.Checked)
+        End Using
+    End Sub
+
+    ' A new store's save goes on past the name to the other input checks when the store list has
+    ' no rows (no current row); the first of them stops it with its message.
+    <Fact>
+    Public Sub SavingANewStoreWithAnEmptyList_GoesOnToTheInputChecks()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            run.Messages.Clear()
+
+            form.NameBox.Text = "한빛상점"
+            form.상점_자료저장하기_2017()
+
+            Assert.Single(run.Messages)
+        End Using
+    End Sub
+
+    ' Cancelling "select all" opens again the discount box and its label, which "select all"
+    ' locked.
+    <Fact>
+    Public Sub CancellingSelectAll_UnlocksTheDiscountBoxAndItsLabel()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            Dim grid = form.GetProductGrid
+            If grid.ColumnCount = 0 Then grid.Columns.Add("선택", "선택")
+            grid.Rows.Add(False)
+            ScreenRun.Raise(form.Btn_상점신규, "OnClick", EventArgs.Empty)
+
+            ScreenRun.Raise(form.btn_상점_상점전체선택, "OnClick", EventArgs.Empty)
+            Assert.False(form.DiscountCheckBox.Enabled)
+
+            ScreenRun.Raise(form.btn_상점_상점전체선택, "OnClick", EventArgs.Empty)
+            Assert.True(form.DiscountCheckBox.Enabled)
+            Assert.True(form.GetCodeLabel3.Enabled)
+        End Using
+    End Sub
+
+    ' A fee display choice whose save fails is not kept as the store's setting. (The update's
+    ' text is hidden, so the server refuses it.)
+    <Fact>
+    Public Sub AFailedFeeDisplaySave_KeepsTheStoredSetting()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            AppGlobals.GlobalState.화면_배달요금_추가요금합산_표시_색 = 0
+            AppGlobals.GlobalState.화면_배정대기_코드전환_색 = 0
+            form.상점_PGM_배정대기표시()
+            form.해당버턴_표시하기_상점_2025("OTT설정_7")
+            run.Answer = DialogResult.Yes
+
+            ScreenRun.Raise(form.Btn_PGM합산표시_설정, "OnClick", EventArgs.Empty)
+
+            Assert.Equal(0, AppGlobals.GlobalState.화면_배달요금_추가요금합산_표시_색)
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
