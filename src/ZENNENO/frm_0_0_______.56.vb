@@ -228,9 +228,9 @@ Partial Public Class frm_0_0대리점관리자용
             Filter = ""
         Else
             If NameTextBox5.Text.Trim <> "" Then
-                ' The station name matches anywhere in the text, and quotes are doubled for the
-                ' filter expression.
-                Filter = "STATION_NAME LIKE '%" + Replace(NameTextBox5.Text.Trim, "'", "''") + "%'"
+                ' The station name matches anywhere in the text, and quotes are doubled and wildcard
+                ' and bracket characters bracketed for the filter expression.
+                Filter = "STATION_NAME LIKE '%" + Replace(System.Text.RegularExpressions.Regex.Replace(NameTextBox5.Text.Trim, "[\[\]*%]", "[$0]"), "'", "''") + "%'"
                 temp_onestring = " AND "
             End If
             If FilterTextBox.Text.Trim <> "" Then
@@ -329,7 +329,7 @@ Partial Public Class frm_0_0대리점관리자용
             Filter2 = ""
         Else
             If CodeTextBox2.Text.Trim <> "" Then
-                Filter2 = "STATION_NAME LIKE '%" + Replace(CodeTextBox2.Text.Trim, "'", "''") + "%'"
+                Filter2 = "STATION_NAME LIKE '%" + Replace(System.Text.RegularExpressions.Regex.Replace(CodeTextBox2.Text.Trim, "[\[\]*%]", "[$0]"), "'", "''") + "%'"
                 temp_onestring = " AND "
             End If
             If NameTextBox.Text.Trim <> "" Then
