@@ -518,9 +518,10 @@ Public Class Frm_00_통계_기사_입출상세내역
             Return ""
         End If
 
-        ' Doubling quotes keeps the text inside a quoted literal in a filter or SQL string.
+        ' Doubling quotes keeps the text inside a quoted literal in a filter or SQL string, and
+        ' bracketing wildcard and bracket characters matches them literally in a filter's like.
         ' Nothing returns "".
-        Return s.Replace("'", "''").Trim
+        Return System.Text.RegularExpressions.Regex.Replace(s.Replace("'", "''").Trim, "[\[\]*%]", "[$0]")
 
     End Function
 
