@@ -122,7 +122,7 @@ Public Class Frm_04_통계_대리점기간별내역
         If Me.txt_상점_상점검색.Text.Trim = "" Then
             필터링구문_상점검색txt = ""
         ElseIf Me.txt_상점_상점검색.Text.Trim <> "" Then
-            필터링구문_상점검색txt = "카드번호 like '%" & Me.txt_상점_상점검색.Text.Trim.Replace("'", "''") & "%'"
+            필터링구문_상점검색txt = "카드번호 like '%" & System.Text.RegularExpressions.Regex.Replace(Me.txt_상점_상점검색.Text.Trim, "[\[\]*%]", "[$0]").Replace("'", "''") & "%'"
             날짜선택txt = ""
         Else
             '내부에서 검색어 값을 변경 설정한 경우
