@@ -279,7 +279,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         If GetSearchTextBox().Text.Trim = "" Then
         Else
             ' A trailing % makes this a starts-with match: "ab" gives S_대리점명 like 'ab%'.
-            Str_Filter = "S_대리점명 like '" & SqlQuote(GetSearchTextBox().Text.Trim) & "%'"
+            Str_Filter = "S_대리점명 like '" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetSearchTextBox().Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
         End If
         _agencyStoreBindingSource.Filter = Str_Filter
         GetShopGrid().DataSource = _agencyStoreBindingSource
@@ -402,7 +402,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         ' Empty text clears the filter, and a non-empty one matches shop names that start with it.
         If GetAmountTextBox().Text.Trim = "" Then
         Else
-            Str_Filter = "S_상점명칭 like '" & SqlQuote(GetAmountTextBox().Text.Trim) & "%'"
+            Str_Filter = "S_상점명칭 like '" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetAmountTextBox().Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
         End If
         _storeBindingSource.Filter = Str_Filter
         ResultsGrid().DataSource = _storeBindingSource
