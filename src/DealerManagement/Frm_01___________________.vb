@@ -22,7 +22,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         GetDriverGrid.SuspendLayout()
         Dim 검색작업1 As String = ""
         Dim 검색작업2 As String = ""
-        If GetPhoneTextBox.Text.Trim <> "" Then 검색작업1 = "S_대리점명 like '%" & SqlQuote(GetPhoneTextBox.Text.Trim) & "%'"
+        If GetPhoneTextBox.Text.Trim <> "" Then 검색작업1 = "S_대리점명 like '%" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetPhoneTextBox.Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
         _agencyBindingSource.Filter = 검색작업1
         GetDriverGrid.DataSource = _agencyBindingSource
         GetDriverGrid.ResumeLayout()
@@ -49,7 +49,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         GetRecordGrid.SuspendLayout()
         Dim 검색작업1 As String = ""
         Dim 검색작업2 As String = ""
-        If GetAccountTextBox.Text.Trim <> "" Then 검색작업1 = "S_기사명 like '%" & SqlQuote(GetAccountTextBox.Text.Trim) & "%'"
+        If GetAccountTextBox.Text.Trim <> "" Then 검색작업1 = "S_기사명 like '%" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetAccountTextBox.Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
         _driverBindingSource.Filter = 검색작업1
         GetRecordGrid.DataSource = _driverBindingSource
         GetRecordGrid.Columns(0).Width = 350
@@ -98,7 +98,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         HistoryGrid.SuspendLayout()
         Dim 검색작업1 As String = ""
         Dim 검색작업2 As String = ""
-        If SearchTextBox.Text.Trim <> "" Then 검색작업1 = "S_대리점명 like '%" & SqlQuote(SearchTextBox.Text.Trim) & "%'"
+        If SearchTextBox.Text.Trim <> "" Then 검색작업1 = "S_대리점명 like '%" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(SearchTextBox.Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
         _sendAgencyBindingSource.Filter = 검색작업1
         HistoryGrid.DataSource = _sendAgencyBindingSource
         HistoryGrid.Columns(0).Width = 350
