@@ -287,6 +287,24 @@ Public Class StoreManagementTests
             Assert.Equal(0, AppGlobals.GlobalState.화면_배달요금_추가요금합산_표시_색)
         End Using
     End Sub
+
+    ' The map-stores option can be switched on: its button flips the option first, and a Yes to
+    ' the question keeps it on.
+    <Fact>
+    Public Sub SwitchingOnTheMapStoresOption_KeepsItOn()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.g_sales_Sw_GPRS = 0
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A = 0
+            run.Answer = DialogResult.Yes
+
+            form.해당버턴_표시하기_상점_2025("SMS발송")
+
+            Assert.Equal(1, AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A)
+            AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A = 0
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
