@@ -94,6 +94,7 @@ Partial Public Class frm_0_0대리점관리자용
                     Exit Sub
                 End If
 
+                Dim prevBzComSellect = GlobalState.BzComSellect
                 If GlobalState.BzComSellect = 1 Then
                     GlobalState.BzComSellect = 0
                 Else
@@ -103,7 +104,9 @@ Partial Public Class frm_0_0대리점관리자용
                 GlobalState.SQL = "Update SN_USER set "
                 GlobalState.SQL = GlobalState.SQL & " BzComSellect = " & GlobalState.BzComSellect & " "
                 GlobalState.SQL = GlobalState.SQL & " Where UserIDX='" & Replace(GlobalState.DatabaseName, "'", "''") & "'"
-                If Not ServerRegistry.Server01.ExecuteSQL(GlobalState.SQL) = -1 Then
+                If ServerRegistry.Server01.ExecuteSQL(GlobalState.SQL) = -1 Then
+                    GlobalState.BzComSellect = prevBzComSellect
+                    Exit Sub
                 End If
 
                 RecordLoader.InsertLogEntry("A/S 입력방식", GlobalState.BzComSellect, "", GlobalState.DatabaseName, GlobalState.BzComSellect, "일련번호이력사용유무")
