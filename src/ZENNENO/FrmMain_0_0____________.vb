@@ -269,15 +269,18 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
 
     Private Sub OnVirtualAccountHistoryClick(sender As Object, e As EventArgs)
-        ' The history dialog opens only when RetryCount is 1. Errors while showing or disposing it
-        ' are skipped.
+        ' The history dialog opens only when RetryCount is 1. An error while showing or disposing
+        ' it is shown in a message.
         If AppSettings.Defaults.RetryCount = 1 Then
-            On Error Resume Next
-            With frm_통합가상계좌_입출내역보기2018
-                .ShowDialog()
-                ' A form shown with ShowDialog is not disposed on close, so it is disposed here.
-                .Dispose()
-            End With
+            Try
+                With frm_통합가상계좌_입출내역보기2018
+                    .ShowDialog()
+                    ' A form shown with ShowDialog is not disposed on close, so it is disposed here.
+                    .Dispose()
+                End With
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            End Try
         End If
     End Sub
 
