@@ -137,7 +137,7 @@ Partial Public Class frm_0_0대리점관리자용
                     StockGrid.Rows(j2).Cells(2).Style.BackColor = Color.FromArgb(255, 192, 192)
                 Else
                     Dim isAction As Boolean = False
-                    If StockGrid.Rows(j2).Cells(StringTable.StringTable.GetResourceString(686914)).Value.ToString Is Nothing Then
+                    If StockGrid.Rows(j2).Cells(StringTable.StringTable.GetResourceString(686914)).Value Is Nothing Then
                     ElseIf Not StockGrid.Rows(j2).Cells(StringTable.StringTable.GetResourceString(686922)).Value.ToString.IndexOf(StringTable.StringTable.GetResourceString(686930)) < 0 Then
                         isAction = True
                     End If
