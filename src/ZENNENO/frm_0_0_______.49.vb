@@ -85,7 +85,7 @@ Partial Public Class frm_0_0대리점관리자용
                 ' white only where they apply.
                 For NEXT순번 = 0 To 열마지막번호 : GetAccountGrid().Rows(L전표라인번호).Cells(NEXT순번).Style.BackColor = Color.White : Next
 
-                If GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(710006)).Value.ToString Is Nothing Then
+                If GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(710006)).Value Is Nothing Then
                     GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(710022)).Value = StringTable.StringTable.GetResourceString(710032)
                 ElseIf GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(710040)).Value.ToString <> "" Then
 
@@ -204,7 +204,7 @@ Partial Public Class frm_0_0대리점관리자용
                         GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(711024)).Style.BackColor = Color.FromArgb(&H32, &HFC, &H32)
 
                     Case Else
-                        If GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(711034)).Value.ToString Is Nothing Then
+                        If GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(711034)).Value Is Nothing Then
                             GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(711050)).Value = StringTable.StringTable.GetResourceString(711060)
                         ElseIf GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(711072)).Value.ToString <> "" Then
                             If GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(711088)).Value.ToString.Length = 7 Then
@@ -333,7 +333,7 @@ Partial Public Class frm_0_0대리점관리자용
                 ' 완료여부 becomes true when the cell text contains the marker string anywhere, that
                 ' is, when IndexOf returns 0 or more.
                 Dim 완료여부 As Boolean = False
-                If GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(712220)).Value.ToString Is Nothing Then
+                If GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(712220)).Value Is Nothing Then
                 Else
                     If GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(712230)).Value.ToString.IndexOf(StringTable.StringTable.GetResourceString(712240)) >= 0 Then
                         완료여부 = True
