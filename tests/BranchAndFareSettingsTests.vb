@@ -913,6 +913,28 @@ Public Class BranchAndFareScreenJobTests
         End Using
     End Sub
 
+    ' The bundled-call settings empty their group call list once no loaded call is left.
+    <Fact>
+    Public Sub TheBundledCallSettingsEmptyTheGroupCallListWhenNoCallIsLeft()
+        Using settings As New ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기
+            settings.GroupCallGrid.ColumnCount = 1
+            settings.GroupCallGrid.Rows.Add("콜1")
+            settings.GroupCallGrid.Rows.Add("콜2")
+            settings.관제_대기콜_읽어그리드에_넣기_20250626("", "")
+            Assert.Equal(0, settings.GroupCallGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+        End Using
+    End Sub
+
+    ' A shop clicked on the bundled-call settings' map hands over its name, the text between
+    ' <Desc> and </Title> of the page's callback.
+    <Fact>
+    Public Sub AShopClickedOnTheBundledCallMapHandsOverItsName()
+        Dim page As New ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기.ScriptInterface()
+        page.wwwCallBack("Location: 37.5,127.0<Desc>행복분식</Title>")
+        AppForms.DefaultInstance(Of ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기)().Dispose()
+        Assert.Equal("행복분식", AppGlobals.GlobalState._____선택되어지는_구글맵_상점명)
+    End Sub
+
     <Fact>
     Public Sub TheBundledCallSettingsSwitchesLockTheirPanels()
         ' Its Load stops where it sets the grids' property named by a hidden string, and the toolkit
