@@ -327,9 +327,9 @@ Partial Public Class frm_기사충전하기_2016
             strSQL = strSQL & " '" & DatabaseName & "'"
             strSQL = strSQL & ")"
         End If
-        ' The insert result is not acted on, so the notification below is sent either way.
+        ' When the insert fails, the notification below is not sent.
         If ServerRegistry.Database.ExecuteSQL(strSQL) = -1 Then
-
+            Exit Sub
         Else
 
         End If
