@@ -408,11 +408,10 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
         End If
 
-        ' Nothing checks this result, so the live message below is sent even when the insert
-        ' fails.
+        ' When the insert fails, the live message below is not sent.
         nResult = ServerRegistry.Database.ExecuteSQL(SQL)
         If nResult = -1 Then
-
+            Exit Sub
 
         Else
 
