@@ -117,15 +117,16 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     End Sub
 
     ''' <summary>
-    ''' Deletes the tariff of every selected row and skips rows with id 0. On Error Resume Next lets
-    ''' the loop go on after a failing row.
+    ''' Deletes the tariff of every selected row and skips rows with id 0. A failing row shows its
+    ''' error and the loop goes on.
     ''' </summary>
     Public Sub 해당자료삭제()
 
-        On Error Resume Next
+        On Error GoTo DeleteError
         Dim ii As Integer
         For ii = 0 To GetDetailGrid().RowCount - 1
             If GetDetailGrid().Rows(ii).Selected Then
+                _deleteId = 0
                 _deleteId = GetDetailGrid().Rows(ii).Cells(COL_CT_ID).Value
                 If _deleteId <> 0 Then
                     GlobalState.gstrSQL = ""
@@ -146,6 +147,12 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         Next
         ' Reset so the next SaveAgency takes the insert path.
         _deleteId = 0
+
+        Exit Sub
+
+DeleteError:
+        MsgBox(Err.Description, vbCritical)
+        Resume Next
 
     End Sub
 
