@@ -54,6 +54,11 @@ Public Class Frm_0_통계_F1_소속별접수통계
         Dim dtp검색종료일자 As DateTime
         Dim msg As String = ""
 
+        If Not IsDate(Me.msk검색시작일자.Text) OrElse Not IsDate(Me.msk검색종료일자.Text) Then
+            MsgBox("검색 일자를 확인하세요.")
+            Exit Sub
+        End If
+
         ' [ Error 처리 루틴 ] 
         On Error Resume Next
 
