@@ -93,6 +93,7 @@ Public Class Frm_01_통계_대리점_입출상세내역
             qry = qry & "declare @st_date varchar(10)=(select '" & st_date_1 & "'), @en_date varchar(10)=(select '" & en_date_1 & "'),"
             qry += "<대리점입출내역_조회쿼리_5>"
             qry_대리점 = qry
+            조회상태 = 0
 
             DBconnection_대리점()
             Dim retStr As String = ""
