@@ -249,6 +249,7 @@ Public Class Frm_00_통계_상점입출상세내역
             send_query = send_query & " and tdate >='" & stdate1 & "' and tdate <='" & stdate2 & "'"
             send_query = send_query & " ORDER BY 준비상태 desc, 입고전표+출고전표 desc"
             m_충전내역쿼리 = send_query
+            m_Cnt_읽기체크 = 0
 
             DBconnection_상점()
 
