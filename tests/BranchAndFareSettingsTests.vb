@@ -316,7 +316,7 @@ Public Class NameAndUserDialogTests
     End Sub
 
     <Fact>
-    Public Sub TheAdminContactsFormClearsTheShopsEmailsOnSave()
+    Public Sub TheAdminContactsFormKeepsTheShopsEmailsOnSave()
         Dim shop As Integer = New Random().Next(100000, 900000000)
         AppGlobals.GlobalState.DatabaseName = CStr(shop)
         Assert.Equal(1L, Sql("insert into T_관리자 (SHOP코드, 성명, 전화번호, EMAIL) values (" & shop & ", '김', '010', 'kim@example.com')"))
@@ -325,7 +325,7 @@ Public Class NameAndUserDialogTests
             Assert.Equal(1, CountMessages(Sub() form.BtnSave.PerformClick()))
             Assert.True(form.IsDisposed)
         End Using
-        Assert.Equal("", Value("select EMAIL from T_관리자 where SHOP코드 = " & shop))
+        Assert.Equal("kim@example.com", Value("select EMAIL from T_관리자 where SHOP코드 = " & shop))
     End Sub
 End Class
 
