@@ -327,6 +327,25 @@ Public Class NameAndUserDialogTests
         End Using
         Assert.Equal("kim@example.com", Value("select EMAIL from T_관리자 where SHOP코드 = " & shop))
     End Sub
+
+    <Fact>
+    Public Sub TheAdminContactsFormListsTheShopsContactsAndSavesAnEditedPhone()
+        Dim shop As Integer = New Random().Next(100000, 900000000)
+        AppGlobals.GlobalState.DatabaseName = CStr(shop)
+        Assert.Equal(1L, Sql("insert into T_관리자 (SHOP코드, 성명, 전화번호, EMAIL) values (" & shop & ", '박', '010', 'park@example.com')"))
+        Try
+            Using form As New ZENNENO.Frm_E_관리자정보
+                form.Show()
+                Assert.Equal("박", CStr(form.GridContacts.Rows(0).Cells(0).Value))
+                form.GridContacts.Rows(0).Cells(1).Value = "0212345678"
+                Assert.Equal(1, CountMessages(Sub() form.BtnSave.PerformClick()))
+                Assert.True(form.IsDisposed)
+            End Using
+            Assert.Equal("0212345678", Value("select 전화번호 from T_관리자 where SHOP코드 = " & shop & " and 성명 = '박'"))
+        Finally
+            Sql("delete from T_관리자 where SHOP코드 = " & shop)
+        End Try
+    End Sub
 End Class
 
 Public Class FareAndDeliverySettingsTests
