@@ -162,6 +162,19 @@ Public Class BranchReceptionStatisticsTests
         End Try
     End Sub
 
+    ' A start date that is no date (the 30th of February) is refused with a message.
+    <Fact>
+    Public Sub SearchRefusesADateThatIsNoDate()
+        AfterLogin()
+        AppGlobals.GlobalState.LoginCompanyCode = Unique("CO")
+        Using form As New ZENNENO.Frm_0_통계_F_관제지사접수통계
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.msk검색시작일자.Text = Date.Today.Year & "-02-30"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Btn_검색.PerformClick()))
+            Assert.Equal("검색 일자를 확인하세요.", Shown(0))
+        End Using
+    End Sub
+
 End Class
 
 ' The main screen's settings menu opens the agency point charging when virtual accounts are not in
