@@ -719,7 +719,9 @@ Public Class DriverChargingTests
         Exec("insert into 기사등록 (상호, 금액, 포인트누적, 삭제, 지사코드) values (@p0, 3000, 0, '1', @p1)", "기사C", agency)
         Dim form As ZENNENO.frm_기사충전하기_2016 = DefaultInstance(Of ZENNENO.frm_기사충전하기_2016)()
         Try
-            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.Show()))
+            ' The point history's totals are read with hidden SQL, which fails, and that is told.
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Show()))
+            Assert.StartsWith("자료를 읽을수 없습니다", Shown(0))
             ' A row for each undeleted driver of the agency, read in name order into the hidden
             ' grid the list is filled from. The list's cells take a column "ID" that the read
             ' does not give, so they stay empty.
@@ -734,7 +736,7 @@ Public Class DriverChargingTests
             ' so the charge still asks for a driver and the password dialog does not open.
             form.DriverGrid.Rows(0).Selected = True
             Dim click As New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
-            GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.DriverGrid, New Object() {click})
+            Answering(DialogResult.OK, Sub() GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.DriverGrid, New Object() {click}))
             form.AmountInput.Text = "5000"
             Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
             Assert.StartsWith("기사아이디 또는 충전분류를 선택해 주세요", Shown(0))
