@@ -81,7 +81,9 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
             Exit Sub
         End If
 
+        Err.Clear()
         While reader.Read()
+            If Err.Number <> 0 Then Exit While
             Dim strTemp As String = Trim(Str("" & reader(StringTable.StringTable.GetResourceString(30078))))
             Dim asData As String
             Dim asTopic As String
@@ -102,6 +104,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
             End Select
 
             MqttService.Publish(asTopic, asData)
+            Err.Clear()
         End While
         ServerRegistry.Database.CloseReader(conn, reader)
     End Sub
