@@ -295,7 +295,9 @@ Public Class frm_대리점충전하기
 
         ' One push is sent for every app row registered to the dealer. With no rows, nothing is
         ' sent.
+        Err.Clear()
         While reader IsNot Nothing AndAlso reader.Read
+            If Err.Number <> 0 Then Exit While
             Dim RevID As String
             Dim ptag As String
             ' Concatenating with "" turns a DBNull user_id into a string before Str is applied.
@@ -317,7 +319,7 @@ Public Class frm_대리점충전하기
             ptag = "/Push/PHP_PUSH_DATA.php?client_id=" & RevID
             emsg = "000|0000|0000|2|0|" & RevID & "||0||1||0||0||" & sDate & ""
             MqttService.SendPush(ptag, emsg)
-
+            Err.Clear()
         End While
 
         ServerRegistry.Server01.CloseReader(myConnection, reader)
