@@ -719,7 +719,9 @@ Public Class Frm_상점충전하기
 
         ServerRegistry.Server01.GetReader(ocnn_xxxpush, GlobalState.gs충전내역upload쿼리, og_xxxpush)
 
+        Err.Clear()
         Do While og_xxxpush IsNot Nothing AndAlso og_xxxpush.Read
+            If Err.Number <> 0 Then Exit Do
             Dim s폰번호 As String = Trim(Str("" & og_xxxpush.Item("사용자고유번호")))
 
             Dim i시도횟수 As Integer
@@ -741,6 +743,7 @@ Public Class Frm_상점충전하기
             s전송메시지 = "충전," & s폰번호 & "," & s공지등록일시 & ","
 
             MqttService.Publish(topic_s폰번호, s전송메시지)
+            Err.Clear()
         Loop
 
         ServerRegistry.Server01.CloseReader(ocnn_xxxpush, og_xxxpush)
