@@ -722,7 +722,7 @@ Public Class Frm_상점충전하기
         Err.Clear()
         Do While og_xxxpush IsNot Nothing AndAlso og_xxxpush.Read
             If Err.Number <> 0 Then Exit Do
-            Dim s폰번호 As String = Trim(Str("" & og_xxxpush.Item("사용자고유번호")))
+            Dim s폰번호 As String = Trim("" & og_xxxpush.Item("사용자고유번호"))
 
             Dim i시도횟수 As Integer
 
