@@ -1184,6 +1184,40 @@ Public Class StoreChargingTests
         End Try
     End Sub
 
+    ' A store with no charges in the chosen days still gets its own advance history, not the one of
+    ' the store chosen before it.
+    <Fact>
+    Public Sub AStoreWithNoChargesInThePeriodShowsItsOwnAdvanceHistory()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppSettings.Defaults.RetryCount = 0
+        AppGlobals.GlobalState.g특수활용 = False
+        Dim store As String = "INSERT INTO 상점정보 (대리점ID, 관리ID, 상점명, 상점구분, b_사용중, 평일만, 충전잔액, 가불잔액, 생성일자) values (@p0, @p1, @p2, '상점', 1, 0, 0, 0, @p3)"
+        Exec(store, agency, "S1", "Alpha Pizza", Date.Today.AddDays(-2))
+        Exec(store, agency, "S2", "Beta Chicken", Date.Today.AddDays(-1))
+        Exec("insert into 상점충전내역 (nSerial, sys_regDate, 대리점ID, 관리ID, 입출구분, 충전금액, 잔액, 입출메모, 직전잔액) values (1, @p0, @p1, 'S1', '입금', 3000, 3000, 'today', 0)", Date.Today.AddHours(10), agency)
+        Exec("insert into 상점가불내역 (nSerial, sys_regDate, 대리점ID, 관리ID, 입출구분, 충전금액, 잔액, 입출메모, 직전잔액) values (1, @p0, @p1, 'S1', '입금', 2000, 2000, 'advance', 0)", Date.Today.AddHours(9), agency)
+        Try
+            Using form As New ZENNENO.Frm_상점충전하기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+                form.StartDateBox.Text = today
+                form.EndDateBox.Text = today
+                Answering(DialogResult.OK, Sub() MouseUpOnCell(form.MemberGrid, 0, 0))
+                Assert.Equal(1, GridText(form.AdvanceHistoryGrid).Count)
+                Answering(DialogResult.OK, Sub() MouseUpOnCell(form.MemberGrid, 1, 0))
+                Assert.Equal("S2", form.StoreNameLabel.Text)
+                Assert.Empty(GridText(form.ChargeHistoryGrid))
+                Assert.Empty(GridText(form.AdvanceHistoryGrid))
+            End Using
+        Finally
+            Exec("delete from 상점정보 where 대리점ID = @p0", agency)
+            Exec("delete from 상점충전내역 where 대리점ID = @p0", agency)
+            Exec("delete from 상점가불내역 where 대리점ID = @p0", agency)
+        End Try
+    End Sub
+
 End Class
 
 ' The main screen's statistics menu (Frm_0_0________.5.vb) opens these with ShowDialog(). Each opens
