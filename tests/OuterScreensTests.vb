@@ -225,6 +225,31 @@ Public Class AgencyChargingTests
         End Try
     End Sub
 
+    ' The balance before the period is the net of the earlier rows, and the shown balance adds the
+    ' period's deposits and takes off its withdrawals.
+    <Fact>
+    Public Sub TheBalanceIsTheEarlierBalancePlusThePeriodsDepositsLessItsWithdrawals()
+        AfterLogin()
+        Dim hq As String = Unique("HQ")
+        AppGlobals.GlobalState.HeadOfficeCode = hq
+        AppGlobals.GlobalState.UserLevel = "대리점장"
+        Dim agency As String = hq & "A1"
+        Dim insert As String = "insert into pointConsole_IO_Log (idx, 입금일시, MbId, HQcode, 입금액, 출금액) values (@p0, @p1, @p2, @p3, @p4, @p5)"
+        Exec(insert, 1, Date.Today.AddDays(-1).AddHours(10), agency, hq, 500, 0)
+        Exec(insert, 2, Date.Today.AddHours(10), agency, hq, 300, 100)
+        Try
+            Dim made As ZENNENO.frm_대리점충전하기 = Nothing
+            Answering(DialogResult.OK, Sub() made = New ZENNENO.frm_대리점충전하기)
+            Using form As ZENNENO.frm_대리점충전하기 = made
+                Answering(DialogResult.OK, Sub() form.Show())
+                Answering(DialogResult.OK, Sub() form.cmb대리점명.Text = agency)
+                Assert.Equal({"500", "100", "300", "700"}, {form.lab입금.Text, form.lab출금.Text, form.lab입금액.Text, form.lab출금액.Text})
+            End Using
+        Finally
+            Exec("delete from pointConsole_IO_Log where HQcode = @p0", hq)
+        End Try
+    End Sub
+
 End Class
 
 ' The branch screen opens the business registration (Forms2.FormRegistry.GetPrimaryDialog(),
