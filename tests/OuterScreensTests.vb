@@ -798,6 +798,30 @@ Public Class DriverChargingTests
         End Try
     End Sub
 
+    ' Each listed group shows its own newest balances from the two balance lists, and the label sums
+    ' them.
+    <Fact>
+    Public Sub TheGroupListShowsEachGroupsBalancesAndTheirSums()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into 사용자그룹 (대리점, 그룹코드) values (@p0, @p1)", agency, "그룹A")
+        Exec("insert into 가불포인트잔액리스트 (Num, 대리점, 그룹명, 최종잔액) values (1, @p0, @p1, 1000)", agency, "그룹A")
+        Exec("insert into 그룹가불잔액리스트 (Num, 대리점, 그룹명, 최종잔액) values (1, @p0, @p1, 700)", agency, "그룹A")
+        Dim form As ZENNENO.frm_그룹충전하기 = DefaultInstance(Of ZENNENO.frm_그룹충전하기)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim row As String() = GridText(form.dbg명단)(0)
+            Assert.Equal({"그룹A", "1000", "700"}, {row(0), CStr(CLng(Val(row(1)))), CStr(CLng(Val(row(2))))})
+            Assert.Equal("가불포인트잔액: 1,000        가불잔액:700", form.lab잔액합계.Text)
+        Finally
+            form.Dispose()
+            Exec("delete from 가불포인트잔액리스트 where 대리점 = @p0", agency)
+            Exec("delete from 그룹가불잔액리스트 where 대리점 = @p0", agency)
+            Exec("delete from 사용자그룹 where 대리점 = @p0", agency)
+        End Try
+    End Sub
+
 End Class
 
 ' The main screen's delay button shows the delay settings' panel (frm_0_0_______.11.vb:85:
