@@ -688,6 +688,26 @@ Public Class VirtualAccountChargingTests
         End Try
     End Sub
 
+    ' With several agents chosen (G_멀티), the list of vehicles is still read, limited to them.
+    <Fact>
+    Public Sub WithSeveralAgentsChosenTheVehiclesAreStillListed()
+        Dim agency As String = Unique("AG")
+        Exec("insert into Agent (CompCode, UserNo, Agent, AgentName) values (@p0, '1', 'A1', 'agent')", agency)
+        Exec("insert into carmaster (CompCode, Name, Area, CarType) values (@p0, 'Car1', 'North', 'Van')", agency)
+        AppGlobals.GlobalState.G_멀티 = True
+        AppGlobals.GlobalState.G_AgentCodes = "'A1'"
+        Try
+            Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(1, agency)
+                Assert.Equal({"Car1(North Van)"}, Listed(form))
+            End Using
+        Finally
+            AppGlobals.GlobalState.G_멀티 = False
+            AppGlobals.GlobalState.G_AgentCodes = ""
+            Exec("delete from Agent where CompCode = @p0", agency)
+            Exec("delete from carmaster where CompCode = @p0", agency)
+        End Try
+    End Sub
+
     ' Each refusal is one message and leaves before the password dialog and the charge.
     <Fact>
     Public Sub TheAmountChecksRefuseZeroOverTheLimitAndNegativeAmounts()
