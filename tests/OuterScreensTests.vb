@@ -435,6 +435,107 @@ Public Class OneTouchSettingsTests
         End Try
     End Sub
 
+    ' An agency locked with code 2 (its cells read-only) keeps code 2 when the branch saves.
+    <Fact>
+    Public Sub SavingKeepsALockedAgencysCode()
+        AfterLogin()
+        Dim area As String = Unique("AR")
+        AppGlobals.GlobalState.G_로그인_지역코드 = area
+        AppSettings.Defaults.IsDebugMode = False
+        Dim locked As String = area & "-L"
+        Exec("insert into 대리점 (대리점명, AREA_CD, 원터치콜잡기, 전화번호수정금지, 오더사용금지, 공유대리점기사거부콜설정권한, 기사수수료차감보기) values (@p0, @p1, 2, 0, 0, 0, 0)", locked, area)
+        Try
+            Dim form As ZENNENO.Frm_0_설정_G_원터치콜설정_9가지설정_지사설정 = DefaultInstance(Of ZENNENO.Frm_0_설정_G_원터치콜설정_9가지설정_지사설정)()
+            Try
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.True(form.BranchGrid.Rows(0).Cells("V_원터치콜잡기").ReadOnly)
+                Answering(DialogResult.OK, Sub() form.SaveButton.PerformClick())
+                Assert.Equal("2", Rows("select 원터치콜잡기 from 대리점 where 대리점명 = @p0", locked).Rows(0)(0).ToString())
+                Assert.True(form.BranchGrid.Rows(0).Cells("V_원터치콜잡기").ReadOnly)
+            Finally
+                form.Dispose()
+            End Try
+        Finally
+            Exec("delete from 대리점 where AREA_CD = @p0", area)
+            Exec("delete from 대리점설정이력 where 대리점명 = @p0", locked)
+        End Try
+    End Sub
+
+End Class
+
+' The drivers' section fares (Frm_0_설정_1_기사구간요금): the agency's drivers with their stored
+' fares; the ticked drivers get the entered fares, and each change is logged.
+<Collection("Screens")>
+Public Class DriverSectionFareTests
+
+    <Fact>
+    Public Sub TheDriversShowTheirStoredFares_ChangingWritesTheEnteredFaresAndLogsThem()
+        AfterLogin()
+        Dim agency As String = Unique("SF")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into TB_0005_Driver_info (기사_사업자번호, 기사_성명, 기사구간요금1, 기사구간요금2, 폐지구간시작1, 폐지구간종료1, 폐지구간요금1, 폐지구간시작2, 기사_차량번호) values (@p0, '김기사', '1000', '5000', 300, 2000, 6000, 400, '12가3456')", agency)
+        Try
+            Using form As New ZENNENO.Frm_0_설정_1_기사구간요금
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.Equal({"김기사", "1000", "5000", "300", "2000", "6000", "400"}, Enumerable.Range(1, 7).Select(Function(c) CStr(form.DriverGrid.Rows(0).Cells(c).Value)).ToArray())
+
+                MouseUpOnCell(form.DriverGrid, 0, 1)
+                form.Start1Input.Text = "1500"
+                form.DriverGrid.Rows(0).Cells(0).Value = True
+                Answering(DialogResult.OK, Sub() form.ChangeButton.PerformClick())
+                Assert.Equal({"수정처리를 완료 하였습니다"}, Shown.ToArray())
+            End Using
+            Dim saved As DataRow = Rows("select 기사구간요금1, 기사구간요금2, 폐지구간시작1, 폐지구간종료1, 폐지구간요금1, 폐지구간시작2 from TB_0005_Driver_info where 기사_사업자번호 = @p0", agency).Rows(0)
+            Assert.Equal({"1500", "5000", "300", "2000", "6000", "400"}, saved.ItemArray.Select(Function(v) v.ToString()).ToArray())
+            Dim logged As DataTable = Rows("select 기사_차량번호, 변경전내용 from TB_0006_Driver_info_log where 기사_사업자번호 = @p0", agency)
+            Assert.Equal(1, logged.Rows.Count)
+            Assert.Equal("12가3456", logged.Rows(0)(0).ToString())
+            Assert.StartsWith("기사구간요금1 = '1000', 기사구간요금2 = '5000'", logged.Rows(0)(1).ToString())
+        Finally
+            Exec("delete from TB_0005_Driver_info where 기사_사업자번호 = @p0", agency)
+            Exec("delete from TB_0006_Driver_info_log where 기사_사업자번호 = @p0", agency)
+        End Try
+    End Sub
+
+End Class
+
+' The branch's agency sharing settings (Frm_0_설정_지사소속_대리점공유설정_하기_2019): an agency's
+' sharing rows, edited and saved in sub-use mode under the signed-in UID.
+<Collection("Screens")>
+Public Class AgencySharingSettingsTests
+
+    <Fact>
+    Public Sub SavingInSubUseModeKeepsTheAllowedShareAndReportsNoFailure()
+        AfterLogin()
+        Dim uid As String = Unique("UID"), dealer As String = Unique("DL"), partner As String = Unique("PT")
+        AppGlobals.GlobalState.g_SUBUSE = True
+        AppGlobals.GlobalState.g_UID = uid
+        Exec("insert into E_대리점환경설정 (설정값, 설정종류, 연결값, 작성자, C대리점명, 대리점명, T풀링퍼센트, M풀링퍼센트, T풀링지연시간, M풀링지연시간) values (0, @p0, '개선장비', @p1, @p2, @p3, 10, 20, '5', '6')", partner & "_공유허용", uid, dealer, partner)
+        Try
+            Using form As New ZENNENO.Frm_0_설정_지사소속_대리점공유설정_하기_2019
+                Answering(DialogResult.OK, Sub() form.Show())
+                ' The branch's agencies as the list read leaves them (its procedure is not in the schema).
+                Dim dealers As New DataTable()
+                dealers.Columns.Add("대리점명")
+                dealers.Rows.Add(dealer)
+                form.DealerGrid.DataSource = dealers
+                Application.DoEvents()
+                MouseUpOnCell(form.DealerGrid, 0, 0)
+                Assert.Equal(partner, CStr(form.ShareSettingsGrid.Rows(0).Cells("공유_대리점명").Value))
+                form.ShareSettingsGrid.Rows(0).Cells("공유_허용여부").Value = True
+                ' (The data files' write shows its own messages, whose texts are hidden strings.)
+                Answering(DialogResult.OK, Sub() form.SaveButton.PerformClick())
+                Assert.DoesNotContain("저장 하지 못했습니다. 적용 하지 못했습니다.", Shown)
+            End Using
+            Dim kept As DataTable = Rows("select 설정값 from E_대리점환경설정 where 설정종류 = @p0 and 작성자 = @p1", partner & "_공유허용", uid)
+            Assert.Equal(1, kept.Rows.Count)
+            Assert.Equal("1", kept.Rows(0)(0).ToString())
+        Finally
+            AppGlobals.GlobalState.g_SUBUSE = False
+            Exec("delete from E_대리점환경설정 where 작성자 = @p0 or C대리점명 = @p1", uid, dealer)
+        End Try
+    End Sub
+
 End Class
 
 ' Store management asks for a store's position through My.Forms.frm_주소좌표검색.시작(latitude,
