@@ -92,8 +92,8 @@ Public Class TrayBoxForm
         Next
 
         ' Position the window above the system tray
-        Me.Location = New Point(Screen.PrimaryScreen.WorkingArea.Width - Me.Width - 5, _
-                                Screen.PrimaryScreen.WorkingArea.Height - Me.Height - 5)
+        Me.Location = New Point(Screen.PrimaryScreen.WorkingArea.Right - Me.Width - 5, _
+                                Screen.PrimaryScreen.WorkingArea.Bottom - Me.Height - 5)
 
         ' Push the older windows up
         For Each _form As Form In TrayBoxForm.openForms
