@@ -246,7 +246,7 @@ Public Class NameAndUserDialogTests
     End Sub
 
     <Fact>
-    Public Sub ThePasswordChangeDialogRefusesAWrongOldPasswordAShortOneOneWithoutBothMarkKindsAndAMismatch()
+    Public Sub ThePasswordChangeDialogRefusesAWrongOldPasswordAShortOneOneWithoutADigitAndAMismatch()
         Dim user As String = Unique("user")
         AppGlobals.GlobalState.DatabaseName = user
         AppGlobals.GlobalState.PUB_pw = "old-pass"
@@ -256,7 +256,7 @@ Public Class NameAndUserDialogTests
             For Each attempt As String() In {
                     New String() {"wrong", "abcd1234!{x", "abcd1234!{x"},
                     New String() {"old-pass", "ab1!{", "ab1!{"},
-                    New String() {"old-pass", "abcd1234!!x", "abcd1234!!x"},
+                    New String() {"old-pass", "abcdefgh!{x", "abcdefgh!{x"},
                     New String() {"old-pass", "abcd1234!{x", "abcd1234!{y"}}
                 dialog.TXT_기존암호.Text = attempt(0)
                 dialog.TXT_변경암호.Text = attempt(1)
@@ -468,6 +468,27 @@ Public Class FareAndDeliverySettingsTests
         End Using
         Assert.Equal("09052300", Value("select 기사_업무시간 from p_v_BONSA_기사 where RECNO = " & recno))
         Assert.True(AppGlobals.GlobalState.gblnChange)
+    End Sub
+
+    <Fact>
+    Public Sub TheDriverDeliveryHoursOfADriverWithoutStoredHoursShowAsZeroOnAClick()
+        Dim recno As Integer = New Random().Next(100000, 900000000)
+        AppGlobals.GlobalState.DatabaseName = ""
+        Assert.Equal(1L, Sql("insert into p_v_BONSA_기사 (RECNO, 기사_성명, 기사_휴대전화, 기사_업무시간) values (" & recno & ", '시간기사" & recno & "', '010-1', '')"))
+        Try
+            Using form As New ZENNENO.Frm_0_설정_1_기사배달시간일괄설정
+                form.Show()
+                Dim row As System.Windows.Forms.DataGridViewRow = form.dbg_기사.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().First(Function(r) CStr(r.Cells("RECNO").Value) = CStr(recno))
+                form.N_기사_근무시작시.Value = 9
+                form.N_기사_근무종료분.Value = 30
+                Dim onCellClick = GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                onCellClick.Invoke(form.dbg_기사, New Object() {New System.Windows.Forms.DataGridViewCellEventArgs(1, row.Index)})
+                Assert.Equal(0D, form.N_기사_근무시작시.Value)
+                Assert.Equal(0D, form.N_기사_근무종료분.Value)
+            End Using
+        Finally
+            Sql("delete from p_v_BONSA_기사 where RECNO = " & recno)
+        End Try
     End Sub
 
     <Fact>
