@@ -1473,7 +1473,7 @@ Public Class DriverLocationTests
     <Fact>
     Public Sub TheMapPositionIsKeptFromOneOpeningToTheNext()
         AfterLogin()
-        Dim file As String = IO.Path.GetDirectoryName(GetType(ZENNENO.DBClass).Assembly.Location) & "for0_Standard.dat"
+        Dim file As String = IO.Path.Combine(ProgramFolder(), "for0_Standard.dat")
         Dim form As ZENNENO.frm_7_기사위치확인 = DefaultInstance(Of ZENNENO.frm_7_기사위치확인)()
         Try
             Answering(DialogResult.OK, Sub() form.Show())
@@ -1484,10 +1484,32 @@ Public Class DriverLocationTests
             form.psZoomSave = "9"
             form.Close()
             Assert.False(AppGlobals.GlobalState.IsDriverLocationFormOpen)
+            Assert.True(IO.File.Exists(file))
 
             form = DefaultInstance(Of ZENNENO.frm_7_기사위치확인)()
             Answering(DialogResult.OK, Sub() form.Show())
             Assert.Equal({"37.5", "127.0", "9"}, {form.psCenterLatSave, form.psCenterLngSave, form.psZoomSave})
+        Finally
+            form.Dispose()
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    ' A position file cut short on an earlier run: the reading stops part-way, and the next save
+    ' on closing still writes the file.
+    <Fact>
+    Public Sub ACutShortMapPositionFileIsWrittenAgainOnClosing()
+        AfterLogin()
+        Dim file As String = IO.Path.Combine(ProgramFolder(), "for0_Standard.dat")
+        IO.File.WriteAllText(file, """37.5""," & vbCrLf)
+        Dim form As ZENNENO.frm_7_기사위치확인 = DefaultInstance(Of ZENNENO.frm_7_기사위치확인)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.psCenterLatSave = "36.1"
+            form.psCenterLngSave = "128.2"
+            form.psZoomSave = "7"
+            form.Close()
+            Assert.Equal("""36.1"",""128.2"",""7""", IO.File.ReadAllText(file).Replace(vbCrLf, "").Replace(vbLf, "").TrimEnd(","c))
         Finally
             form.Dispose()
             IO.File.Delete(file)
