@@ -831,6 +831,34 @@ Public Class BranchAndFareScreenJobTests
             Assert.Equal(1, CountMessages(Sub() form.CMB_복사하기.PerformClick()))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheFareCopyFiltersTheSourceStoresAgainAfterASearchInTheTargetStores()
+        AppGlobals.GlobalState.DatabaseName = "복사대리점"
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        Using form As New ZENNENO.frm_0_0_C_상점설정_동명_거리요금제_복사하기
+            CountMessages(Sub() form.Show())
+            ' The agency's stores (read through hidden SQL) as the hidden source list holds them.
+            Dim stores As New System.Data.DataTable
+            stores.Columns.Add("상점명")
+            stores.Columns.Add("REC")
+            stores.Rows.Add("가나상점", "1")
+            stores.Rows.Add("가다상점", "2")
+            stores.Rows.Add("마바상점", "3")
+            form.dbg_상점명_선택_원본.DataSource = stores
+            Dim onKeyUp = GetType(System.Windows.Forms.Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim typeIn = Sub(box As System.Windows.Forms.TextBox, text As String)
+                             box.Text = text
+                             onKeyUp.Invoke(box, New Object() {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.A)})
+                         End Sub
+            Dim shown = Function() form.dbg_상점명_선택.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
+            typeIn(form.txt_대리점_상점검색, "가나")
+            Assert.Equal(New String() {"가나상점"}, shown())
+            typeIn(form.txt_대리점_상점검색TO, "마바")
+            typeIn(form.txt_대리점_상점검색, "마바")
+            Assert.Equal(New String() {"마바상점"}, shown())
+        End Using
+    End Sub
     <Fact>
     Public Sub TheNameChangeListsTheAgenciesTheirStoresAndDriversAndAsksForATargetAgency()
         Dim agency As String = Guid.NewGuid().ToString("N").Substring(0, 5)
