@@ -128,7 +128,7 @@ Public Class Frm_03_통계_상점기간별부가세합계내역
         If StoreSearchBox.Text.Trim = "" Then
             filter_string = ""
         ElseIf StoreSearchBox.Text.Trim <> "" Then
-            filter_string = "(상점명 LIKE '%" & StoreSearchBox.Text.Trim & "%')"
+            filter_string = "(상점명 LIKE '%" & System.Text.RegularExpressions.Regex.Replace(StoreSearchBox.Text.Trim, "[\[\]*%]", "[$0]") & "%')"
             Sort_String = "상점명 ASC"
         Else
         End If
