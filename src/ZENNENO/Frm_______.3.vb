@@ -663,10 +663,10 @@ Public Class Frm_상점충전하기
             GlobalState.gs충전내역upload쿼리 = GlobalState.gs충전내역upload쿼리 & "'')"
         End If
 
-        ' Both outcomes of the insert are empty, so the push below goes out whatever ExecuteSQL
-        ' returns.
+        ' When the insert fails, the push below is not sent.
         If Not (ServerRegistry.Server01.ExecuteSQL(GlobalState.gs충전내역upload쿼리) = -1) Then
         Else
+            Exit Sub
         End If
 
         '공지 push발송
