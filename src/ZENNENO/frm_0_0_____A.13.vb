@@ -257,12 +257,14 @@ Partial Public Class frm_0_0_상점관리A
         If IsDirty Then
 
             If new_make Then
+                SetRowNo = -1
                 For i = 0 To Me.GetProductGrid.RowCount - 1
                     If GetProductGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(427534)).Value = _selectedStoreId Then
                         SetRowNo = i
                         Exit For
                     End If
                 Next
+                If SetRowNo < 0 Then Exit Sub
             End If
 
             With Me.GetProductGrid
