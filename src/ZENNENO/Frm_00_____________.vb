@@ -127,6 +127,7 @@ Public Class Frm_00_통계_기사_입출상세내역
             SQLstr = SQLstr & " and [등급]<>2 and [등급]<>99"
             ' Kept in a field so the Server01 retry below and 기사읽기_검색 can run the same text again.
             strSearch_x_g_채널 = SQLstr
+            Progress_dbg기사충전내역 = 0
             ' Sets Server12's target. It must run before any Server12 call.
             DBconnection_기사()
 
