@@ -170,6 +170,11 @@ Public Class frm_그룹충전하기
 
         '1.1Check  [ . 입력된 기간체크-한달기간제한.. .]
 
+        If Not IsDate(msk검색시작일자.Text) OrElse Not IsDate(msk검색종료.Text) Then
+            MsgBox("검색 일자를 확인하세요.")
+            Exit Sub
+        End If
+
         검색시작달력 = CDate(msk검색시작일자.Text)
         검색종료달력 = CDate(msk검색종료.Text)
 
