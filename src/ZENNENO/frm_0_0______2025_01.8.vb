@@ -55,13 +55,13 @@ Partial Public Class frm_0_0_기사관리_2025_01
         End If
         ' Single quotes in the driver code are doubled so the code stays inside its quoted
         ' literal.
-        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText + "SET_방법 " + "SET " + "I_기사_지역지사_기사보기고정 = " + " WHERE" + " 유저ID = " + " '" + Replace(_driverCode, "'", "''") + "'"
+        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText + "SET_방법 " + "SET " + "I_기사_지역지사_기사보기고정 = " & I_기사_지역지사_기사보기고정 & " WHERE" + " 유저ID = " + " '" + Replace(_driverCode, "'", "''") + "'"
 
-        ' Both branches are empty, so the log and the push below run whether or not the update
+        ' A failed update returns here, so the log and the push below run only after the update
         ' succeeded.
         If DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
         Else
-
+            Exit Sub
         End If
 
         Call App.Configuration.RecordLoader.InsertLogEntry("SET_방법", C_기사_지역지사_기사보기고정, "", _driverCode, I_기사_지역지사_기사보기고정, "")
@@ -219,10 +219,10 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         Dim IV_time As String = Format(Now, "yyyy-MM-dd HH:mm")
 
-        AppGlobals.GlobalState.SqlText = "SELECT " & "TOP 50 기사ID FROM 기사 Order by INDEX_NO DESC"
+        AppGlobals.GlobalState.SqlText = "SELECT " & "TOP 50 기사ID FROM 기사"
 
 
-        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText + "  WHERE" + " 그룹ID = " + Replace(_driverCode, "'", "''") + " "
+        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText + "  WHERE" + " 그룹ID = " + Replace(_driverCode, "'", "''") + " " + "Order by INDEX_NO DESC"
         DataAccess2.ServerRegistry.Database.GetReader(sqlCn, AppGlobals.GlobalState.SqlText, Msqlreader)
         Do Until Msqlreader Is Nothing OrElse Msqlreader.Read = False
             전송변수 = Trim(Str("" & Msqlreader.Item("기사ID")))
@@ -258,10 +258,10 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' The time is local and to the minute.
         Dim IV_time As String = Format(Now, "yyyy-MM-dd HH:mm")
 
-        AppGlobals.GlobalState.SqlText = "SELECT " & "TOP 50 기사ID FROM 기사 Order by INDEX_NO DESC"
+        AppGlobals.GlobalState.SqlText = "SELECT " & "TOP 50 기사ID FROM 기사"
 
 
-        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText + "  WHERE" + " 그룹ID = " + Replace(_driverCode, "'", "''") + " "
+        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText + "  WHERE" + " 그룹ID = " + Replace(_driverCode, "'", "''") + " " + "Order by INDEX_NO DESC"
         DataAccess2.ServerRegistry.Database.GetReader(sqlCn, AppGlobals.GlobalState.SqlText, Msqlreader)
         Do Until Msqlreader Is Nothing OrElse Msqlreader.Read = False
             전송변수 = Trim(Str("" & Msqlreader.Item("기사ID")))
@@ -307,10 +307,10 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         If DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
         Else
-
+            Exit Sub
         End If
 
-        ' The log is written whatever the update returned.
+        ' The log is written only after the update succeeded.
         Call App.Configuration.RecordLoader.InsertLogEntry("SET_방법", B_기사거리설정가능여부, "", _driverCode, I_기사거리설정가능여부, "")
 
         Dim IV_time As String = Format(Now, "yyyy-MM-dd HH:mm")
