@@ -466,6 +466,114 @@ Public Class DriverManagementTests
             Assert.Equal("b김기사/b", form.KeywordTextBox.Text)
         End Using
     End Sub
+
+    ' Taking back the termination of a driver whose note says it was confirmed ten days ago reads
+    ' the date after the label and goes on to the delete (no driver number here, so the delete
+    ' stops at its own check), without the after-90-days refusal.
+    <Fact>
+    Public Sub TakingBackATerminationConfirmedTenDaysAgo_IsNotRefused()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            Dim grid = form.ResultsGrid
+            While grid.ColumnCount < 24
+                grid.Columns.Add("c" & grid.ColumnCount, "c" & grid.ColumnCount)
+            End While
+            Dim cells(23) As Object
+            cells(0) = False
+            For k As Integer = 1 To 23
+                cells(k) = ""
+            Next
+            cells(11) = "해지 확정일: " & Format(DateAdd(DateInterval.Day, -10, Now), "yyyy-MM-dd")
+            cells(13) = "13"
+            grid.Rows.Add(cells)
+            grid.CurrentCell = grid.Rows(0).Cells(1)
+            form.기사_선택된_배달원자료_읽어오기()
+            run.Messages.Clear()
+
+            form.Btn_기사삭제.PerformClick()
+
+            Assert.DoesNotContain(run.Messages, Function(m) m.StartsWith("기사 계약해지 후 90일이 지나면"))
+            Assert.DoesNotContain(run.Messages, Function(m) m.StartsWith("계약해지 번복은 기사가 계약해지 상태일때만"))
+            Assert.True(form.Visible)
+        End Using
+    End Sub
+
+    ' A driver whose row has an empty cell does not show the driver selected before him: the
+    ' driver ID box does not keep the earlier driver's ID.
+    <Fact>
+    Public Sub SelectingADriverWithAnEmptyCell_DoesNotShowTheEarlierDriversId()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            Dim grid = form.ResultsGrid
+            While grid.ColumnCount < 24
+                grid.Columns.Add("c" & grid.ColumnCount, "c" & grid.ColumnCount)
+            End While
+            Dim first(23) As Object
+            Dim second(23) As Object
+            first(0) = False
+            second(0) = False
+            For k As Integer = 1 To 23
+                first(k) = "A" & k
+                second(k) = "B" & k
+            Next
+            second(2) = Nothing
+            grid.Rows.Add(first)
+            grid.Rows.Add(second)
+
+            grid.CurrentCell = grid.Rows(0).Cells(1)
+            form.기사_선택된_배달원자료_읽어오기()
+            grid.CurrentCell = grid.Rows(1).Cells(1)
+            form.기사_선택된_배달원자료_읽어오기()
+
+            Assert.NotEqual("A2", form.기사입력_기사아이디.Text)
+        End Using
+    End Sub
+
+    ' Saving a driver's fee tiers stores the tier string: the new row carries it and the login
+    ' user, so the update that follows finds the row and copies them.
+    <Fact>
+    Public Sub SavingFeeTiers_StoresTheTierString()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            db.ExecuteSQL("delete from financecd")
+            AppGlobals.GlobalState.CurrentUser = "tier_user"
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.GetFirstNumberInput.Text = "10"
+            form.GetSecondNumberInput.Text = "20"
+            form.GetThirdNumberInput.Text = "30"
+            form.GetFourthNumberInput.Text = "40"
+            form.GetFifthNumberInput.Text = "50"
+            form.GetSixthNumberInput.Text = "60"
+            run.Messages.Clear()
+
+            form.기사_해당기사_요금구간설정_내용기록()
+
+            Assert.Equal("20-50-40-60-10-30-", CStr(db.GetOneValue("select charfld1 from financecd where mcode = 'tier_user'")))
+            Assert.Contains("저장되었습니다.", run.Messages)
+            db.ExecuteSQL("delete from financecd")
+            AppGlobals.GlobalState.CurrentUser = ""
+        End Using
+    End Sub
+
+    ' Ticking "destination distance" and answering yes: when the write is refused (its statement
+    ' is hidden, so the server refuses it) the mode the program keeps stays off.
+    <Fact>
+    Public Sub TickingDestinationDistance_WhenTheWriteFails_KeepsTheModeOff()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.DestinationDistanceMode = 0
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.GetApprovedCheckBox.Checked = False
+            run.Answer = DialogResult.Yes
+
+            ScreenRun.Raise(form.GetApprovedCheckBox, "OnClick", EventArgs.Empty)
+
+            Assert.Equal(0, AppGlobals.GlobalState.DestinationDistanceMode)
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
