@@ -467,6 +467,21 @@ Public Class DriverManagementTests
         End Using
     End Sub
 
+    ' A key pressed in the driver list while it lists no driver leaves the screen as it was.
+    <Fact>
+    Public Sub AKeyInTheEmptyDriverList_LeavesTheScreenOpen()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            Assert.Null(form.ResultsGrid.CurrentRow)
+
+            ScreenRun.Raise(form.ResultsGrid, "OnKeyDown", New KeyEventArgs(Keys.Down))
+
+            Assert.True(form.Visible)
+            Assert.True(form.GetDetailPanel.Enabled)
+        End Using
+    End Sub
+
     ' Taking back the termination of a driver whose note says it was confirmed ten days ago reads
     ' the date after the label and goes on to the delete (no driver number here, so the delete
     ' stops at its own check), without the after-90-days refusal.
