@@ -688,6 +688,26 @@ Public Class VirtualAccountChargingTests
         End Try
     End Sub
 
+    ' With several agents chosen (G_멀티), the list of vehicles is still read, limited to them.
+    <Fact>
+    Public Sub WithSeveralAgentsChosenTheVehiclesAreStillListed()
+        Dim agency As String = Unique("AG")
+        Exec("insert into Agent (CompCode, UserNo, Agent, AgentName) values (@p0, '1', 'A1', 'agent')", agency)
+        Exec("insert into carmaster (CompCode, Name, Area, CarType) values (@p0, 'Car1', 'North', 'Van')", agency)
+        AppGlobals.GlobalState.G_멀티 = True
+        AppGlobals.GlobalState.G_AgentCodes = "'A1'"
+        Try
+            Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(1, agency)
+                Assert.Equal({"Car1(North Van)"}, Listed(form))
+            End Using
+        Finally
+            AppGlobals.GlobalState.G_멀티 = False
+            AppGlobals.GlobalState.G_AgentCodes = ""
+            Exec("delete from Agent where CompCode = @p0", agency)
+            Exec("delete from carmaster where CompCode = @p0", agency)
+        End Try
+    End Sub
+
     ' Each refusal is one message and leaves before the password dialog and the charge.
     <Fact>
     Public Sub TheAmountChecksRefuseZeroOverTheLimitAndNegativeAmounts()
@@ -1184,6 +1204,40 @@ Public Class StoreChargingTests
         End Try
     End Sub
 
+    ' A store with no charges in the chosen days still gets its own advance history, not the one of
+    ' the store chosen before it.
+    <Fact>
+    Public Sub AStoreWithNoChargesInThePeriodShowsItsOwnAdvanceHistory()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        AppSettings.Defaults.RetryCount = 0
+        AppGlobals.GlobalState.g특수활용 = False
+        Dim store As String = "INSERT INTO 상점정보 (대리점ID, 관리ID, 상점명, 상점구분, b_사용중, 평일만, 충전잔액, 가불잔액, 생성일자) values (@p0, @p1, @p2, '상점', 1, 0, 0, 0, @p3)"
+        Exec(store, agency, "S1", "Alpha Pizza", Date.Today.AddDays(-2))
+        Exec(store, agency, "S2", "Beta Chicken", Date.Today.AddDays(-1))
+        Exec("insert into 상점충전내역 (nSerial, sys_regDate, 대리점ID, 관리ID, 입출구분, 충전금액, 잔액, 입출메모, 직전잔액) values (1, @p0, @p1, 'S1', '입금', 3000, 3000, 'today', 0)", Date.Today.AddHours(10), agency)
+        Exec("insert into 상점가불내역 (nSerial, sys_regDate, 대리점ID, 관리ID, 입출구분, 충전금액, 잔액, 입출메모, 직전잔액) values (1, @p0, @p1, 'S1', '입금', 2000, 2000, 'advance', 0)", Date.Today.AddHours(9), agency)
+        Try
+            Using form As New ZENNENO.Frm_상점충전하기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+                form.StartDateBox.Text = today
+                form.EndDateBox.Text = today
+                Answering(DialogResult.OK, Sub() MouseUpOnCell(form.MemberGrid, 0, 0))
+                Assert.Equal(1, GridText(form.AdvanceHistoryGrid).Count)
+                Answering(DialogResult.OK, Sub() MouseUpOnCell(form.MemberGrid, 1, 0))
+                Assert.Equal("S2", form.StoreNameLabel.Text)
+                Assert.Empty(GridText(form.ChargeHistoryGrid))
+                Assert.Empty(GridText(form.AdvanceHistoryGrid))
+            End Using
+        Finally
+            Exec("delete from 상점정보 where 대리점ID = @p0", agency)
+            Exec("delete from 상점충전내역 where 대리점ID = @p0", agency)
+            Exec("delete from 상점가불내역 where 대리점ID = @p0", agency)
+        End Try
+    End Sub
+
 End Class
 
 ' The main screen's statistics menu (Frm_0_0________.5.vb) opens these with ShowDialog(). Each opens
@@ -1419,7 +1473,7 @@ Public Class DriverLocationTests
     <Fact>
     Public Sub TheMapPositionIsKeptFromOneOpeningToTheNext()
         AfterLogin()
-        Dim file As String = IO.Path.GetDirectoryName(GetType(ZENNENO.DBClass).Assembly.Location) & "for0_Standard.dat"
+        Dim file As String = IO.Path.Combine(ProgramFolder(), "for0_Standard.dat")
         Dim form As ZENNENO.frm_7_기사위치확인 = DefaultInstance(Of ZENNENO.frm_7_기사위치확인)()
         Try
             Answering(DialogResult.OK, Sub() form.Show())
@@ -1430,10 +1484,32 @@ Public Class DriverLocationTests
             form.psZoomSave = "9"
             form.Close()
             Assert.False(AppGlobals.GlobalState.IsDriverLocationFormOpen)
+            Assert.True(IO.File.Exists(file))
 
             form = DefaultInstance(Of ZENNENO.frm_7_기사위치확인)()
             Answering(DialogResult.OK, Sub() form.Show())
             Assert.Equal({"37.5", "127.0", "9"}, {form.psCenterLatSave, form.psCenterLngSave, form.psZoomSave})
+        Finally
+            form.Dispose()
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    ' A position file cut short on an earlier run: the reading stops part-way, and the next save
+    ' on closing still writes the file.
+    <Fact>
+    Public Sub ACutShortMapPositionFileIsWrittenAgainOnClosing()
+        AfterLogin()
+        Dim file As String = IO.Path.Combine(ProgramFolder(), "for0_Standard.dat")
+        IO.File.WriteAllText(file, """37.5""," & vbCrLf)
+        Dim form As ZENNENO.frm_7_기사위치확인 = DefaultInstance(Of ZENNENO.frm_7_기사위치확인)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.psCenterLatSave = "36.1"
+            form.psCenterLngSave = "128.2"
+            form.psZoomSave = "7"
+            form.Close()
+            Assert.Equal("""36.1"",""128.2"",""7""", IO.File.ReadAllText(file).Replace(vbCrLf, "").Replace(vbLf, "").TrimEnd(","c))
         Finally
             form.Dispose()
             IO.File.Delete(file)

@@ -246,7 +246,7 @@ Public Class NameAndUserDialogTests
     End Sub
 
     <Fact>
-    Public Sub ThePasswordChangeDialogRefusesAWrongOldPasswordAShortOneOneWithoutBothMarkKindsAndAMismatch()
+    Public Sub ThePasswordChangeDialogRefusesAWrongOldPasswordAShortOneOneWithoutADigitAndAMismatch()
         Dim user As String = Unique("user")
         AppGlobals.GlobalState.DatabaseName = user
         AppGlobals.GlobalState.PUB_pw = "old-pass"
@@ -256,7 +256,7 @@ Public Class NameAndUserDialogTests
             For Each attempt As String() In {
                     New String() {"wrong", "abcd1234!{x", "abcd1234!{x"},
                     New String() {"old-pass", "ab1!{", "ab1!{"},
-                    New String() {"old-pass", "abcd1234!!x", "abcd1234!!x"},
+                    New String() {"old-pass", "abcdefgh!{x", "abcdefgh!{x"},
                     New String() {"old-pass", "abcd1234!{x", "abcd1234!{y"}}
                 dialog.TXT_기존암호.Text = attempt(0)
                 dialog.TXT_변경암호.Text = attempt(1)
@@ -316,7 +316,7 @@ Public Class NameAndUserDialogTests
     End Sub
 
     <Fact>
-    Public Sub TheAdminContactsFormClearsTheShopsEmailsOnSave()
+    Public Sub TheAdminContactsFormKeepsTheShopsEmailsOnSave()
         Dim shop As Integer = New Random().Next(100000, 900000000)
         AppGlobals.GlobalState.DatabaseName = CStr(shop)
         Assert.Equal(1L, Sql("insert into T_관리자 (SHOP코드, 성명, 전화번호, EMAIL) values (" & shop & ", '김', '010', 'kim@example.com')"))
@@ -325,7 +325,26 @@ Public Class NameAndUserDialogTests
             Assert.Equal(1, CountMessages(Sub() form.BtnSave.PerformClick()))
             Assert.True(form.IsDisposed)
         End Using
-        Assert.Equal("", Value("select EMAIL from T_관리자 where SHOP코드 = " & shop))
+        Assert.Equal("kim@example.com", Value("select EMAIL from T_관리자 where SHOP코드 = " & shop))
+    End Sub
+
+    <Fact>
+    Public Sub TheAdminContactsFormListsTheShopsContactsAndSavesAnEditedPhone()
+        Dim shop As Integer = New Random().Next(100000, 900000000)
+        AppGlobals.GlobalState.DatabaseName = CStr(shop)
+        Assert.Equal(1L, Sql("insert into T_관리자 (SHOP코드, 성명, 전화번호, EMAIL) values (" & shop & ", '박', '010', 'park@example.com')"))
+        Try
+            Using form As New ZENNENO.Frm_E_관리자정보
+                form.Show()
+                Assert.Equal("박", CStr(form.GridContacts.Rows(0).Cells(0).Value))
+                form.GridContacts.Rows(0).Cells(1).Value = "0212345678"
+                Assert.Equal(1, CountMessages(Sub() form.BtnSave.PerformClick()))
+                Assert.True(form.IsDisposed)
+            End Using
+            Assert.Equal("0212345678", Value("select 전화번호 from T_관리자 where SHOP코드 = " & shop & " and 성명 = '박'"))
+        Finally
+            Sql("delete from T_관리자 where SHOP코드 = " & shop)
+        End Try
     End Sub
 End Class
 
@@ -449,6 +468,27 @@ Public Class FareAndDeliverySettingsTests
         End Using
         Assert.Equal("09052300", Value("select 기사_업무시간 from p_v_BONSA_기사 where RECNO = " & recno))
         Assert.True(AppGlobals.GlobalState.gblnChange)
+    End Sub
+
+    <Fact>
+    Public Sub TheDriverDeliveryHoursOfADriverWithoutStoredHoursShowAsZeroOnAClick()
+        Dim recno As Integer = New Random().Next(100000, 900000000)
+        AppGlobals.GlobalState.DatabaseName = ""
+        Assert.Equal(1L, Sql("insert into p_v_BONSA_기사 (RECNO, 기사_성명, 기사_휴대전화, 기사_업무시간) values (" & recno & ", '시간기사" & recno & "', '010-1', '')"))
+        Try
+            Using form As New ZENNENO.Frm_0_설정_1_기사배달시간일괄설정
+                form.Show()
+                Dim row As System.Windows.Forms.DataGridViewRow = form.dbg_기사.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().First(Function(r) CStr(r.Cells("RECNO").Value) = CStr(recno))
+                form.N_기사_근무시작시.Value = 9
+                form.N_기사_근무종료분.Value = 30
+                Dim onCellClick = GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                onCellClick.Invoke(form.dbg_기사, New Object() {New System.Windows.Forms.DataGridViewCellEventArgs(1, row.Index)})
+                Assert.Equal(0D, form.N_기사_근무시작시.Value)
+                Assert.Equal(0D, form.N_기사_근무종료분.Value)
+            End Using
+        Finally
+            Sql("delete from p_v_BONSA_기사 where RECNO = " & recno)
+        End Try
     End Sub
 
     <Fact>
@@ -791,6 +831,34 @@ Public Class BranchAndFareScreenJobTests
             Assert.Equal(1, CountMessages(Sub() form.CMB_복사하기.PerformClick()))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheFareCopyFiltersTheSourceStoresAgainAfterASearchInTheTargetStores()
+        AppGlobals.GlobalState.DatabaseName = "복사대리점"
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        Using form As New ZENNENO.frm_0_0_C_상점설정_동명_거리요금제_복사하기
+            CountMessages(Sub() form.Show())
+            ' The agency's stores (read through hidden SQL) as the hidden source list holds them.
+            Dim stores As New System.Data.DataTable
+            stores.Columns.Add("상점명")
+            stores.Columns.Add("REC")
+            stores.Rows.Add("가나상점", "1")
+            stores.Rows.Add("가다상점", "2")
+            stores.Rows.Add("마바상점", "3")
+            form.dbg_상점명_선택_원본.DataSource = stores
+            Dim onKeyUp = GetType(System.Windows.Forms.Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim typeIn = Sub(box As System.Windows.Forms.TextBox, text As String)
+                             box.Text = text
+                             onKeyUp.Invoke(box, New Object() {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.A)})
+                         End Sub
+            Dim shown = Function() form.dbg_상점명_선택.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
+            typeIn(form.txt_대리점_상점검색, "가나")
+            Assert.Equal(New String() {"가나상점"}, shown())
+            typeIn(form.txt_대리점_상점검색TO, "마바")
+            typeIn(form.txt_대리점_상점검색, "마바")
+            Assert.Equal(New String() {"마바상점"}, shown())
+        End Using
+    End Sub
     <Fact>
     Public Sub TheNameChangeListsTheAgenciesTheirStoresAndDriversAndAsksForATargetAgency()
         Dim agency As String = Guid.NewGuid().ToString("N").Substring(0, 5)
@@ -911,6 +979,28 @@ Public Class BranchAndFareScreenJobTests
             Dim creditLimit = form.GetType().GetField("CreditLimit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Assert.Equal(0, CInt(creditLimit.GetValue(form)))
         End Using
+    End Sub
+
+    ' The bundled-call settings empty their group call list once no loaded call is left.
+    <Fact>
+    Public Sub TheBundledCallSettingsEmptyTheGroupCallListWhenNoCallIsLeft()
+        Using settings As New ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기
+            settings.GroupCallGrid.ColumnCount = 1
+            settings.GroupCallGrid.Rows.Add("콜1")
+            settings.GroupCallGrid.Rows.Add("콜2")
+            settings.관제_대기콜_읽어그리드에_넣기_20250626("", "")
+            Assert.Equal(0, settings.GroupCallGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+        End Using
+    End Sub
+
+    ' A shop clicked on the bundled-call settings' map hands over its name, the text between
+    ' <Desc> and </Title> of the page's callback.
+    <Fact>
+    Public Sub AShopClickedOnTheBundledCallMapHandsOverItsName()
+        Dim page As New ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기.ScriptInterface()
+        page.wwwCallBack("Location: 37.5,127.0<Desc>행복분식</Title>")
+        AppForms.DefaultInstance(Of ZENNENO.Frm_0_0_설정_관제묶음콜_대기콜_설정하기)().Dispose()
+        Assert.Equal("행복분식", AppGlobals.GlobalState._____선택되어지는_구글맵_상점명)
     End Sub
 
     <Fact>

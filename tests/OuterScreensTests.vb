@@ -162,6 +162,19 @@ Public Class BranchReceptionStatisticsTests
         End Try
     End Sub
 
+    ' A start date that is no date (the 30th of February) is refused with a message.
+    <Fact>
+    Public Sub SearchRefusesADateThatIsNoDate()
+        AfterLogin()
+        AppGlobals.GlobalState.LoginCompanyCode = Unique("CO")
+        Using form As New ZENNENO.Frm_0_통계_F_관제지사접수통계
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.msk검색시작일자.Text = Date.Today.Year & "-02-30"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Btn_검색.PerformClick()))
+            Assert.Equal("검색 일자를 확인하세요.", Shown(0))
+        End Using
+    End Sub
+
 End Class
 
 ' The main screen's settings menu opens the agency point charging when virtual accounts are not in
@@ -209,6 +222,31 @@ Public Class AgencyChargingTests
         Finally
             Exec("delete from member_point_log where HQcode = @p0", hq)
             Exec("delete from member_mbData where MbId in (@p0, @p1)", a1, a2)
+        End Try
+    End Sub
+
+    ' The balance before the period is the net of the earlier rows, and the shown balance adds the
+    ' period's deposits and takes off its withdrawals.
+    <Fact>
+    Public Sub TheBalanceIsTheEarlierBalancePlusThePeriodsDepositsLessItsWithdrawals()
+        AfterLogin()
+        Dim hq As String = Unique("HQ")
+        AppGlobals.GlobalState.HeadOfficeCode = hq
+        AppGlobals.GlobalState.UserLevel = "대리점장"
+        Dim agency As String = hq & "A1"
+        Dim insert As String = "insert into pointConsole_IO_Log (idx, 입금일시, MbId, HQcode, 입금액, 출금액) values (@p0, @p1, @p2, @p3, @p4, @p5)"
+        Exec(insert, 1, Date.Today.AddDays(-1).AddHours(10), agency, hq, 500, 0)
+        Exec(insert, 2, Date.Today.AddHours(10), agency, hq, 300, 100)
+        Try
+            Dim made As ZENNENO.frm_대리점충전하기 = Nothing
+            Answering(DialogResult.OK, Sub() made = New ZENNENO.frm_대리점충전하기)
+            Using form As ZENNENO.frm_대리점충전하기 = made
+                Answering(DialogResult.OK, Sub() form.Show())
+                Answering(DialogResult.OK, Sub() form.cmb대리점명.Text = agency)
+                Assert.Equal({"500", "100", "300", "700"}, {form.lab입금.Text, form.lab출금.Text, form.lab입금액.Text, form.lab출금액.Text})
+            End Using
+        Finally
+            Exec("delete from pointConsole_IO_Log where HQcode = @p0", hq)
         End Try
     End Sub
 
@@ -394,6 +432,107 @@ Public Class OneTouchSettingsTests
         Finally
             Exec("delete from 대리점 where AREA_CD = @p0", area)
             Exec("delete from 대리점설정이력 where 대리점명 in (@p0, @p1, @p2)", a, b, c)
+        End Try
+    End Sub
+
+    ' An agency locked with code 2 (its cells read-only) keeps code 2 when the branch saves.
+    <Fact>
+    Public Sub SavingKeepsALockedAgencysCode()
+        AfterLogin()
+        Dim area As String = Unique("AR")
+        AppGlobals.GlobalState.G_로그인_지역코드 = area
+        AppSettings.Defaults.IsDebugMode = False
+        Dim locked As String = area & "-L"
+        Exec("insert into 대리점 (대리점명, AREA_CD, 원터치콜잡기, 전화번호수정금지, 오더사용금지, 공유대리점기사거부콜설정권한, 기사수수료차감보기) values (@p0, @p1, 2, 0, 0, 0, 0)", locked, area)
+        Try
+            Dim form As ZENNENO.Frm_0_설정_G_원터치콜설정_9가지설정_지사설정 = DefaultInstance(Of ZENNENO.Frm_0_설정_G_원터치콜설정_9가지설정_지사설정)()
+            Try
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.True(form.BranchGrid.Rows(0).Cells("V_원터치콜잡기").ReadOnly)
+                Answering(DialogResult.OK, Sub() form.SaveButton.PerformClick())
+                Assert.Equal("2", Rows("select 원터치콜잡기 from 대리점 where 대리점명 = @p0", locked).Rows(0)(0).ToString())
+                Assert.True(form.BranchGrid.Rows(0).Cells("V_원터치콜잡기").ReadOnly)
+            Finally
+                form.Dispose()
+            End Try
+        Finally
+            Exec("delete from 대리점 where AREA_CD = @p0", area)
+            Exec("delete from 대리점설정이력 where 대리점명 = @p0", locked)
+        End Try
+    End Sub
+
+End Class
+
+' The drivers' section fares (Frm_0_설정_1_기사구간요금): the agency's drivers with their stored
+' fares; the ticked drivers get the entered fares, and each change is logged.
+<Collection("Screens")>
+Public Class DriverSectionFareTests
+
+    <Fact>
+    Public Sub TheDriversShowTheirStoredFares_ChangingWritesTheEnteredFaresAndLogsThem()
+        AfterLogin()
+        Dim agency As String = Unique("SF")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into TB_0005_Driver_info (기사_사업자번호, 기사_성명, 기사구간요금1, 기사구간요금2, 폐지구간시작1, 폐지구간종료1, 폐지구간요금1, 폐지구간시작2, 기사_차량번호) values (@p0, '김기사', '1000', '5000', 300, 2000, 6000, 400, '12가3456')", agency)
+        Try
+            Using form As New ZENNENO.Frm_0_설정_1_기사구간요금
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.Equal({"김기사", "1000", "5000", "300", "2000", "6000", "400"}, Enumerable.Range(1, 7).Select(Function(c) CStr(form.DriverGrid.Rows(0).Cells(c).Value)).ToArray())
+
+                MouseUpOnCell(form.DriverGrid, 0, 1)
+                form.Start1Input.Text = "1500"
+                form.DriverGrid.Rows(0).Cells(0).Value = True
+                Answering(DialogResult.OK, Sub() form.ChangeButton.PerformClick())
+                Assert.Equal({"수정처리를 완료 하였습니다"}, Shown.ToArray())
+            End Using
+            Dim saved As DataRow = Rows("select 기사구간요금1, 기사구간요금2, 폐지구간시작1, 폐지구간종료1, 폐지구간요금1, 폐지구간시작2 from TB_0005_Driver_info where 기사_사업자번호 = @p0", agency).Rows(0)
+            Assert.Equal({"1500", "5000", "300", "2000", "6000", "400"}, saved.ItemArray.Select(Function(v) v.ToString()).ToArray())
+            Dim logged As DataTable = Rows("select 기사_차량번호, 변경전내용 from TB_0006_Driver_info_log where 기사_사업자번호 = @p0", agency)
+            Assert.Equal(1, logged.Rows.Count)
+            Assert.Equal("12가3456", logged.Rows(0)(0).ToString())
+            Assert.StartsWith("기사구간요금1 = '1000', 기사구간요금2 = '5000'", logged.Rows(0)(1).ToString())
+        Finally
+            Exec("delete from TB_0005_Driver_info where 기사_사업자번호 = @p0", agency)
+            Exec("delete from TB_0006_Driver_info_log where 기사_사업자번호 = @p0", agency)
+        End Try
+    End Sub
+
+End Class
+
+' The branch's agency sharing settings (Frm_0_설정_지사소속_대리점공유설정_하기_2019): an agency's
+' sharing rows, edited and saved in sub-use mode under the signed-in UID.
+<Collection("Screens")>
+Public Class AgencySharingSettingsTests
+
+    <Fact>
+    Public Sub SavingInSubUseModeKeepsTheAllowedShareAndReportsNoFailure()
+        AfterLogin()
+        Dim uid As String = Unique("UID"), dealer As String = Unique("DL"), partner As String = Unique("PT")
+        AppGlobals.GlobalState.g_SUBUSE = True
+        AppGlobals.GlobalState.g_UID = uid
+        Exec("insert into E_대리점환경설정 (설정값, 설정종류, 연결값, 작성자, C대리점명, 대리점명, T풀링퍼센트, M풀링퍼센트, T풀링지연시간, M풀링지연시간) values (0, @p0, '개선장비', @p1, @p2, @p3, 10, 20, '5', '6')", partner & "_공유허용", uid, dealer, partner)
+        Try
+            Using form As New ZENNENO.Frm_0_설정_지사소속_대리점공유설정_하기_2019
+                Answering(DialogResult.OK, Sub() form.Show())
+                ' The branch's agencies as the list read leaves them (its procedure is not in the schema).
+                Dim dealers As New DataTable()
+                dealers.Columns.Add("대리점명")
+                dealers.Rows.Add(dealer)
+                form.DealerGrid.DataSource = dealers
+                Application.DoEvents()
+                MouseUpOnCell(form.DealerGrid, 0, 0)
+                Assert.Equal(partner, CStr(form.ShareSettingsGrid.Rows(0).Cells("공유_대리점명").Value))
+                form.ShareSettingsGrid.Rows(0).Cells("공유_허용여부").Value = True
+                ' (The data files' write shows its own messages, whose texts are hidden strings.)
+                Answering(DialogResult.OK, Sub() form.SaveButton.PerformClick())
+                Assert.DoesNotContain("저장 하지 못했습니다. 적용 하지 못했습니다.", Shown)
+            End Using
+            Dim kept As DataTable = Rows("select 설정값 from E_대리점환경설정 where 설정종류 = @p0 and 작성자 = @p1", partner & "_공유허용", uid)
+            Assert.Equal(1, kept.Rows.Count)
+            Assert.Equal("1", kept.Rows(0)(0).ToString())
+        Finally
+            AppGlobals.GlobalState.g_SUBUSE = False
+            Exec("delete from E_대리점환경설정 where 작성자 = @p0 or C대리점명 = @p1", uid, dealer)
         End Try
     End Sub
 
@@ -706,7 +845,9 @@ Public Class DriverChargingTests
         Exec("insert into 기사등록 (상호, 금액, 포인트누적, 삭제, 지사코드) values (@p0, 3000, 0, '1', @p1)", "기사C", agency)
         Dim form As ZENNENO.frm_기사충전하기_2016 = DefaultInstance(Of ZENNENO.frm_기사충전하기_2016)()
         Try
-            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.Show()))
+            ' The point history's totals are read with hidden SQL, which fails, and that is told.
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Show()))
+            Assert.StartsWith("자료를 읽을수 없습니다", Shown(0))
             ' A row for each undeleted driver of the agency, read in name order into the hidden
             ' grid the list is filled from. The list's cells take a column "ID" that the read
             ' does not give, so they stay empty.
@@ -721,7 +862,7 @@ Public Class DriverChargingTests
             ' so the charge still asks for a driver and the password dialog does not open.
             form.DriverGrid.Rows(0).Selected = True
             Dim click As New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
-            GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.DriverGrid, New Object() {click})
+            Answering(DialogResult.OK, Sub() GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.DriverGrid, New Object() {click}))
             form.AmountInput.Text = "5000"
             Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ChargeButton.PerformClick()))
             Assert.StartsWith("기사아이디 또는 충전분류를 선택해 주세요", Shown(0))
@@ -754,6 +895,30 @@ Public Class DriverChargingTests
         Finally
             form.Dispose()
             Exec("delete from 포인트이력 where 대리점 = @p0", agency)
+            Exec("delete from 사용자그룹 where 대리점 = @p0", agency)
+        End Try
+    End Sub
+
+    ' Each listed group shows its own newest balances from the two balance lists, and the label sums
+    ' them.
+    <Fact>
+    Public Sub TheGroupListShowsEachGroupsBalancesAndTheirSums()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into 사용자그룹 (대리점, 그룹코드) values (@p0, @p1)", agency, "그룹A")
+        Exec("insert into 가불포인트잔액리스트 (Num, 대리점, 그룹명, 최종잔액) values (1, @p0, @p1, 1000)", agency, "그룹A")
+        Exec("insert into 그룹가불잔액리스트 (Num, 대리점, 그룹명, 최종잔액) values (1, @p0, @p1, 700)", agency, "그룹A")
+        Dim form As ZENNENO.frm_그룹충전하기 = DefaultInstance(Of ZENNENO.frm_그룹충전하기)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            Dim row As String() = GridText(form.dbg명단)(0)
+            Assert.Equal({"그룹A", "1000", "700"}, {row(0), CStr(CLng(Val(row(1)))), CStr(CLng(Val(row(2))))})
+            Assert.Equal("가불포인트잔액: 1,000        가불잔액:700", form.lab잔액합계.Text)
+        Finally
+            form.Dispose()
+            Exec("delete from 가불포인트잔액리스트 where 대리점 = @p0", agency)
+            Exec("delete from 그룹가불잔액리스트 where 대리점 = @p0", agency)
             Exec("delete from 사용자그룹 where 대리점 = @p0", agency)
         End Try
     End Sub

@@ -213,6 +213,98 @@ Public Class StoreManagementTests
             Assert.False(form.EnabledCheckBox2.Checked)
         End Using
     End Sub
+
+    ' Ticking "expense evidence" asks whether to use it: the box is already ticked when its click
+    ' handler runs. Answering No takes the tick back.
+    <Fact>
+    Public Sub TickingExpenseEvidence_AsksWhetherToUseIt()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            form.CHK_지출증빙.Checked = False
+            run.Messages.Clear()
+            run.Answer = DialogResult.No
+
+            ScreenRun.Raise(form.CHK_지출증빙, "OnClick", EventArgs.Empty)
+
+            Assert.Equal("지출증빙사용하시겠습니까? 사용시 현금영수증번호는 저장후 발급됩니다.", run.Messages(0))
+            Assert.False(form.CHK_지출증빙.Checked)
+        End Using
+    End Sub
+
+    ' A new store's save goes on past the name to the other input checks when the store list has
+    ' no rows (no current row); the first of them stops it with its message.
+    <Fact>
+    Public Sub SavingANewStoreWithAnEmptyList_GoesOnToTheInputChecks()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            run.Messages.Clear()
+
+            form.NameBox.Text = "한빛상점"
+            form.상점_자료저장하기_2017()
+
+            Assert.Single(run.Messages)
+        End Using
+    End Sub
+
+    ' Cancelling "select all" opens again the discount box and its label, which "select all"
+    ' locked.
+    <Fact>
+    Public Sub CancellingSelectAll_UnlocksTheDiscountBoxAndItsLabel()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            Dim grid = form.GetProductGrid
+            If grid.ColumnCount = 0 Then grid.Columns.Add("선택", "선택")
+            grid.Rows.Add(False)
+            ScreenRun.Raise(form.Btn_상점신규, "OnClick", EventArgs.Empty)
+
+            ScreenRun.Raise(form.btn_상점_상점전체선택, "OnClick", EventArgs.Empty)
+            Assert.False(form.DiscountCheckBox.Enabled)
+
+            ScreenRun.Raise(form.btn_상점_상점전체선택, "OnClick", EventArgs.Empty)
+            Assert.True(form.DiscountCheckBox.Enabled)
+            Assert.True(form.GetCodeLabel3.Enabled)
+        End Using
+    End Sub
+
+    ' A fee display choice whose save fails is not kept as the store's setting. (The update's
+    ' text is hidden, so the server refuses it.)
+    <Fact>
+    Public Sub AFailedFeeDisplaySave_KeepsTheStoredSetting()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            AppGlobals.GlobalState.화면_배달요금_추가요금합산_표시_색 = 0
+            AppGlobals.GlobalState.화면_배정대기_코드전환_색 = 0
+            form.상점_PGM_배정대기표시()
+            form.해당버턴_표시하기_상점_2025("OTT설정_7")
+            run.Answer = DialogResult.Yes
+
+            ScreenRun.Raise(form.Btn_PGM합산표시_설정, "OnClick", EventArgs.Empty)
+
+            Assert.Equal(0, AppGlobals.GlobalState.화면_배달요금_추가요금합산_표시_색)
+        End Using
+    End Sub
+
+    ' The map-stores option can be switched on: its button flips the option first, and a Yes to
+    ' the question keeps it on.
+    <Fact>
+    Public Sub SwitchingOnTheMapStoresOption_KeepsItOn()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.g_sales_Sw_GPRS = 0
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A = 0
+            run.Answer = DialogResult.Yes
+
+            form.해당버턴_표시하기_상점_2025("SMS발송")
+
+            Assert.Equal(1, AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A)
+            AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A = 0
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
@@ -372,6 +464,129 @@ Public Class DriverManagementTests
             ScreenRun.Raise(form.KeywordTextBox, "OnKeyUp", New KeyEventArgs(Keys.B))
 
             Assert.Equal("b김기사/b", form.KeywordTextBox.Text)
+        End Using
+    End Sub
+
+    ' A key pressed in the driver list while it lists no driver leaves the screen as it was.
+    <Fact>
+    Public Sub AKeyInTheEmptyDriverList_LeavesTheScreenOpen()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            Assert.Null(form.ResultsGrid.CurrentRow)
+
+            ScreenRun.Raise(form.ResultsGrid, "OnKeyDown", New KeyEventArgs(Keys.Down))
+
+            Assert.True(form.Visible)
+            Assert.True(form.GetDetailPanel.Enabled)
+        End Using
+    End Sub
+
+    ' Taking back the termination of a driver whose note says it was confirmed ten days ago reads
+    ' the date after the label and goes on to the delete (no driver number here, so the delete
+    ' stops at its own check), without the after-90-days refusal.
+    <Fact>
+    Public Sub TakingBackATerminationConfirmedTenDaysAgo_IsNotRefused()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            Dim grid = form.ResultsGrid
+            While grid.ColumnCount < 24
+                grid.Columns.Add("c" & grid.ColumnCount, "c" & grid.ColumnCount)
+            End While
+            Dim cells(23) As Object
+            cells(0) = False
+            For k As Integer = 1 To 23
+                cells(k) = ""
+            Next
+            cells(11) = "해지 확정일: " & Format(DateAdd(DateInterval.Day, -10, Now), "yyyy-MM-dd")
+            cells(13) = "13"
+            grid.Rows.Add(cells)
+            grid.CurrentCell = grid.Rows(0).Cells(1)
+            form.기사_선택된_배달원자료_읽어오기()
+            run.Messages.Clear()
+
+            form.Btn_기사삭제.PerformClick()
+
+            Assert.DoesNotContain(run.Messages, Function(m) m.StartsWith("기사 계약해지 후 90일이 지나면"))
+            Assert.DoesNotContain(run.Messages, Function(m) m.StartsWith("계약해지 번복은 기사가 계약해지 상태일때만"))
+            Assert.True(form.Visible)
+        End Using
+    End Sub
+
+    ' A driver whose row has an empty cell does not show the driver selected before him: the
+    ' driver ID box does not keep the earlier driver's ID.
+    <Fact>
+    Public Sub SelectingADriverWithAnEmptyCell_DoesNotShowTheEarlierDriversId()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            Dim grid = form.ResultsGrid
+            While grid.ColumnCount < 24
+                grid.Columns.Add("c" & grid.ColumnCount, "c" & grid.ColumnCount)
+            End While
+            Dim first(23) As Object
+            Dim second(23) As Object
+            first(0) = False
+            second(0) = False
+            For k As Integer = 1 To 23
+                first(k) = "A" & k
+                second(k) = "B" & k
+            Next
+            second(2) = Nothing
+            grid.Rows.Add(first)
+            grid.Rows.Add(second)
+
+            grid.CurrentCell = grid.Rows(0).Cells(1)
+            form.기사_선택된_배달원자료_읽어오기()
+            grid.CurrentCell = grid.Rows(1).Cells(1)
+            form.기사_선택된_배달원자료_읽어오기()
+
+            Assert.NotEqual("A2", form.기사입력_기사아이디.Text)
+        End Using
+    End Sub
+
+    ' Saving a driver's fee tiers stores the tier string: the new row carries it and the login
+    ' user, so the update that follows finds the row and copies them.
+    <Fact>
+    Public Sub SavingFeeTiers_StoresTheTierString()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            db.ExecuteSQL("delete from financecd")
+            AppGlobals.GlobalState.CurrentUser = "tier_user"
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.GetFirstNumberInput.Text = "10"
+            form.GetSecondNumberInput.Text = "20"
+            form.GetThirdNumberInput.Text = "30"
+            form.GetFourthNumberInput.Text = "40"
+            form.GetFifthNumberInput.Text = "50"
+            form.GetSixthNumberInput.Text = "60"
+            run.Messages.Clear()
+
+            form.기사_해당기사_요금구간설정_내용기록()
+
+            Assert.Equal("20-50-40-60-10-30-", CStr(db.GetOneValue("select charfld1 from financecd where mcode = 'tier_user'")))
+            Assert.Contains("저장되었습니다.", run.Messages)
+            db.ExecuteSQL("delete from financecd")
+            AppGlobals.GlobalState.CurrentUser = ""
+        End Using
+    End Sub
+
+    ' Ticking "destination distance" and answering yes: when the write is refused (its statement
+    ' is hidden, so the server refuses it) the mode the program keeps stays off.
+    <Fact>
+    Public Sub TickingDestinationDistance_WhenTheWriteFails_KeepsTheModeOff()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.DestinationDistanceMode = 0
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.GetApprovedCheckBox.Checked = False
+            run.Answer = DialogResult.Yes
+
+            ScreenRun.Raise(form.GetApprovedCheckBox, "OnClick", EventArgs.Empty)
+
+            Assert.Equal(0, AppGlobals.GlobalState.DestinationDistanceMode)
         End Using
     End Sub
 End Class
