@@ -316,20 +316,7 @@ Public Class NameAndUserDialogTests
     End Sub
 
     <Fact>
-    Public Sub TheAdminContactsFormKeepsTheShopsEmailsOnSave()
-        Dim shop As Integer = New Random().Next(100000, 900000000)
-        AppGlobals.GlobalState.DatabaseName = CStr(shop)
-        Assert.Equal(1L, Sql("insert into T_관리자 (SHOP코드, 성명, 전화번호, EMAIL) values (" & shop & ", '김', '010', 'kim@example.com')"))
-        Using form As New ZENNENO.Frm_E_관리자정보
-            form.Show()
-            Assert.Equal(1, CountMessages(Sub() form.BtnSave.PerformClick()))
-            Assert.True(form.IsDisposed)
-        End Using
-        Assert.Equal("kim@example.com", Value("select EMAIL from T_관리자 where SHOP코드 = " & shop))
-    End Sub
-
-    <Fact>
-    Public Sub TheAdminContactsFormListsTheShopsContactsAndSavesAnEditedPhone()
+    Public Sub TheAdminContactsFormListsTheShopsContactsAndSavesAnEditedPhone_KeepingTheEmails()
         Dim shop As Integer = New Random().Next(100000, 900000000)
         AppGlobals.GlobalState.DatabaseName = CStr(shop)
         Assert.Equal(1L, Sql("insert into T_관리자 (SHOP코드, 성명, 전화번호, EMAIL) values (" & shop & ", '박', '010', 'park@example.com')"))
@@ -342,6 +329,7 @@ Public Class NameAndUserDialogTests
                 Assert.True(form.IsDisposed)
             End Using
             Assert.Equal("0212345678", Value("select 전화번호 from T_관리자 where SHOP코드 = " & shop & " and 성명 = '박'"))
+            Assert.Equal("park@example.com", Value("select EMAIL from T_관리자 where SHOP코드 = " & shop))
         Finally
             Sql("delete from T_관리자 where SHOP코드 = " & shop)
         End Try

@@ -116,9 +116,10 @@ Public Class StoreManagementTests
     End Sub
 
     ' The save checks its inputs before anything is written: a store without a name is refused
-    ' with one message.
+    ' with one message. With a name, a new store's save goes on to the other input checks even
+    ' when the store list has no rows (no current row); the first of them stops it with its message.
     <Fact>
-    Public Sub SavingAStoreWithoutAName_IsRefusedWithAMessage()
+    Public Sub SavingAStoreWithoutAName_IsRefusedWithAMessage_WithANameItGoesOnToTheInputChecks()
         Using run As New ScreenRun
             Dim form = My.Forms.frm_0_0_상점관리A
             run.Open(form)
@@ -129,6 +130,12 @@ Public Class StoreManagementTests
 
             Assert.Single(run.Messages)
             Assert.True(form.FooterPanel.Enabled)
+
+            run.Messages.Clear()
+            form.NameBox.Text = "한빛상점"
+            form.상점_자료저장하기_2017()
+
+            Assert.Single(run.Messages)
         End Using
     End Sub
 
@@ -229,22 +236,6 @@ Public Class StoreManagementTests
 
             Assert.Equal("지출증빙사용하시겠습니까? 사용시 현금영수증번호는 저장후 발급됩니다.", run.Messages(0))
             Assert.False(form.CHK_지출증빙.Checked)
-        End Using
-    End Sub
-
-    ' A new store's save goes on past the name to the other input checks when the store list has
-    ' no rows (no current row); the first of them stops it with its message.
-    <Fact>
-    Public Sub SavingANewStoreWithAnEmptyList_GoesOnToTheInputChecks()
-        Using run As New ScreenRun
-            Dim form = My.Forms.frm_0_0_상점관리A
-            run.Open(form)
-            run.Messages.Clear()
-
-            form.NameBox.Text = "한빛상점"
-            form.상점_자료저장하기_2017()
-
-            Assert.Single(run.Messages)
         End Using
     End Sub
 

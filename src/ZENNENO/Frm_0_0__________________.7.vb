@@ -41,8 +41,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             _isBusy = False
         End Try
 
-        ' This runs on every completion that did not throw, success or not, so the wait-call grid always reflects
-        ' what HistoryGrid now holds.
+        ' This runs on every completion that did not throw, success or not, so the wait-call grid
+        ' always reflects what HistoryGrid now holds.
         Call 관제_대기콜_읽어그리드에_넣기_20250626("", "")
 
         ' This block runs only on the first completion. _isAutoRefresh latches True, so later

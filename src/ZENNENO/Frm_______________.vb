@@ -17,8 +17,7 @@ Public Class Frm_가상계좌_지사입출_내역보기
     Private Adapter_지사내역 As SqlClient.SqlDataAdapter
 
     Sub 내용보기(ByVal S_대리점명 As String)
-        ' Any failing step, such as a missing column, is skipped and the
-        ' next statement still runs.
+        ' Any failing step, such as a missing column, is skipped and the next statement still runs.
         On Error Resume Next
 
         ' If the masked text is not a valid date, the user is told and no query runs.
