@@ -33,6 +33,7 @@ Partial Public Class frm_0_0대리점관리자용
             Else
                 GlobalState.ReRegOption1 = 0
                 GlobalState.ReRegOption2 = 0
+                GlobalState.ReRegOption3 = 0
             End If
             GlobalState.ShopSetting1 = Val(StringTable.StringTable.GetResourceString(661896) & r.Item(StringTable.StringTable.GetResourceString(661902)))
             GlobalState.ShopSetting2 = Val(StringTable.StringTable.GetResourceString(661916) & r.Item(StringTable.StringTable.GetResourceString(661922)))
@@ -113,7 +114,7 @@ Partial Public Class frm_0_0대리점관리자용
             Dim strQuery As String
             iCount = 0
             strQuery = ""
-            strQuery = "select SU_Code,SU_Name from CompanyUnit"
+            strQuery = "select SU_Code,SU_Name,SU_Reserved10 from CompanyUnit"
             strQuery = strQuery & " where SU_Level='05" & SqlQuoteEscape(GlobalState.g_라이트모드센터코드) & "' and SU_Reserved9=2"
             strQuery = strQuery & StringTable.StringTable.GetResourceString(662138)
             strQuery = strQuery & "  order by SU_Code"
@@ -132,7 +133,7 @@ Partial Public Class frm_0_0대리점관리자용
                         Me.GetFilterCombo().Items.Add(SN)
                         If Not iCount = 0 Then
                             GlobalState.g_대리점이름리스트 = GlobalState.g_대리점이름리스트 & "," & SN
-                            _callGroupName = _callGroupName & "','" & SqlQuoteEscape(SN) & "'"
+                            _callGroupName = _callGroupName & ",'" & SqlQuoteEscape(SN) & "'"
                             GlobalState.g_조회유닛N명칭 = _callGroupName
                         Else
                             GlobalState.g_대리점이름리스트 = SN
@@ -171,6 +172,8 @@ Partial Public Class frm_0_0대리점관리자용
                 DataAccess2.ServerRegistry.Server01.CloseReader(cn, r)
             Catch ex As Exception
                 DataAccess2.ServerRegistry.Server01.CloseReader(cn, r)
+                _isCenterLoaded = False
+                MessageBox.Show(ex.Message)
             End Try
         Else
             If ReportBuilder.ItemTotal = 1 Then
@@ -185,7 +188,7 @@ Partial Public Class frm_0_0대리점관리자용
                 _callGroupName = ""
                 GlobalState.g_조회유닛N명칭 = ""
                 iCount = 0
-                strQuery = "select SU_Code,SU_Name from CompanyUnit"
+                strQuery = "select SU_Code,SU_Name,SU_Reserved10 from CompanyUnit"
                 strQuery = strQuery & StringTable.StringTable.GetResourceString(662442)
                 strQuery = strQuery & StringTable.StringTable.GetResourceString(662490)
                 strQuery = strQuery & " where SU_Code in (" & ReportBuilder.ItemRemark & ") and SU_Reserved9=1"
@@ -209,7 +212,7 @@ Partial Public Class frm_0_0대리점관리자용
                             Me.GetFilterCombo().Items.Add(SN)
                             If Not iCount = 0 Then
                                 GlobalState.g_대리점이름리스트 = GlobalState.g_대리점이름리스트 & "," & SN
-                                _callGroupName = _callGroupName & "','" & SqlQuoteEscape(SN) & "'"
+                                _callGroupName = _callGroupName & ",'" & SqlQuoteEscape(SN) & "'"
                                 GlobalState.g_조회유닛N명칭 = _callGroupName
                             Else
                                 GlobalState.g_대리점이름리스트 = SN
@@ -250,6 +253,8 @@ Partial Public Class frm_0_0대리점관리자용
                     DataAccess2.ServerRegistry.Server01.CloseReader(cn, r)
                 Catch ex As Exception
                     DataAccess2.ServerRegistry.Server01.CloseReader(cn, r)
+                    _isCenterLoaded = False
+                    MessageBox.Show(ex.Message)
                 End Try
             Else
                 '구버전 사용하기
