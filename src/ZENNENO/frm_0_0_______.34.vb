@@ -129,6 +129,10 @@ Partial Public Class frm_0_0대리점관리자용
 		nRowCount = OrderGrid.RowCount
 
 		If nRowCount < 1 Then
+			DealerGrid3.RowCount = 0
+			If gCoopMode Then
+				My.Forms.frm_DriverBoard.DealerGrid3.RowCount = 0
+			End If
 			Exit Sub
 		End If
 
@@ -177,6 +181,7 @@ Partial Public Class frm_0_0대리점관리자용
 
 		If Not ServerRegistry.Server01.ExecuteSQL(gstrSQL) = -1 Then
 		Else
+			Exit Sub
 		End If
 
 		Dim txt4 As String = StringTable.StringTable.GetResourceString(666458)
