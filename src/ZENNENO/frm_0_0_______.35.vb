@@ -31,20 +31,21 @@ Namespace ZENNENO
             Dim temp_memo As String = GetAccountGrid().Rows(_selectedRowIndex4).Cells(StringTable.StringTable.GetResourceString(666932)).Value.ToString
             GlobalState.SelectedMemo = Trim(Replace(temp_memo, StringTable.StringTable.GetResourceString(666944), ""))
             _previousSubsidy = GlobalState.SubsidyAmount
+            If Err.Number <> 0 Then GoTo ResetMonitoring
 
             My.Forms.frm_D_대리점_지원금설정_2023.Close()
             My.Forms.frm_D_대리점_지원금설정_2023.ShowDialog()
 
-            If GlobalState.SubsidyDialogConfirmed = False Then Exit Sub
+            If GlobalState.SubsidyDialogConfirmed = False Then GoTo ResetMonitoring
             If _previousSubsidy = 0 And GlobalState.SubsidyAmount = 0 Then
                 If GlobalState.SubsidyAmount = 0 Then
-                    Exit Sub
+                    GoTo ResetMonitoring
                 End If
             End If
 
             If temp_qty > 3 Then
                 MsgBox(StringTable.StringTable.GetResourceString(666954), 16)
-                Exit Sub
+                GoTo ResetMonitoring
             End If
 
             Dim 변경금액 As Long = GlobalState.SubsidyAmount - _previousSubsidy
@@ -70,7 +71,7 @@ Namespace ZENNENO
             Call ReportBuilder.SaveRecordWithResult(L_Memo234, L_Memo1, _slipNumber, L_Memo5, GlobalState.DatabaseName, L_123, l_ass, l_date, L_recnum, L_worker_return_DT, add_memo_str, L_worker_return_memo6, l_errchk)
             If l_errchk <= 0 Then
                 MsgBox(StringTable.StringTable.GetResourceString(667134), 16)
-                Exit Sub
+                GoTo ResetMonitoring
             End If
 
             If 전표내용변경_20230125_지원금_변경() = True Then
@@ -113,6 +114,7 @@ Namespace ZENNENO
 
             부분전표가들어왔을경우처리()
 
+ResetMonitoring:
             _isMonitoring = False
             감시상태변경()
         End Sub
