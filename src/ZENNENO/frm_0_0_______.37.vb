@@ -142,15 +142,23 @@ Namespace ZENNENO
             Dim jscontact As Integer
             Dim jeonpyo_scr1contact As Integer
             Dim i As Integer
-            ' Because errors resume on the next line, a failed cell read leaves this at 0 and the
-            ' check below passes.
+            ' Because errors resume on the next line, a failed cell read is detected from Err and
+            ' stops before any server write.
             jeonpyo_scr1contact = 0
             _selectedRowIndex4 = _currentRow
             ' A change count above 1 stops here, before any server write, and asks for a
             ' double-click instead.
+            Err.Clear()
             jeonpyo_scr1contact = GetAccountGrid().Rows(_selectedRowIndex4).Cells("서버송신용_파일1열_SCR1").Value
+            If Err.Number <> 0 Then
+                _isMonitoring = False
+                감시상태변경()
+                Exit Sub
+            End If
             If jeonpyo_scr1contact > 1 Then
                 MsgBox("정보가 변경된 상태 입니다(더블클릭하세요)", vbCritical)
+                _isMonitoring = False
+                감시상태변경()
                 Exit Sub
             End If
             ' Val gives 0 for empty or non-numeric text, so a blank entry sets a delay of 0.
@@ -187,7 +195,7 @@ Namespace ZENNENO
             _currentDateTime = tmp_str_now
             szSELECT = "EXEC SP_SET_CALL_TIMEDELAY "
             szSELECT = szSELECT & " '" & I_기사콜표시지연시간 & "' "
-            szSELECT = szSELECT & ", '" & _slipNumber
+            szSELECT = szSELECT & ", '" & _slipNumber & "'"
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(szSELECT) > 0 Then
                 전표변경_기사콜표시_시간설정 = True
                 DataAccess2.ServerRegistry.Server01.ExecuteSQL("EXEC SP_SET_CALL_DELAY ")
@@ -222,6 +230,8 @@ Namespace ZENNENO
             ' "1899999" fails.
             If _branchCode.Length = 7 And _branchCode >= "1900000" Then
             Else
+                _isMonitoring = False
+                감시상태변경()
                 Exit Sub
             End If
             Dim sqlserv As String
