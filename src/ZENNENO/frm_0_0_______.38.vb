@@ -62,7 +62,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim False_result As Long = 0
 
         Dim current_Date As DateTime
-        current_Date = Format(Now, "yyyy-MM-dd")
+        current_Date = Now
 
         ' Paired with ResumeLayout after the loop, so the grid lays out once instead of once per
         ' cell write.
@@ -135,7 +135,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                     I_sum_min = DateDiff("n", dat_first_시간, current_Date)
 
-                    GetAccountGrid().Rows(False_result).Cells("대기시간").Value = Mid(Str(1000000 + I_min).Trim, 1, 7)
+                    GetAccountGrid().Rows(False_result).Cells("대기시간").Value = Mid(Str(1000000 + I_sum_min).Trim, 1, 7)
 
                     If I_sum_min > 300 Then
                         GetAccountGrid().Rows(False_result).Cells("출발예정").Value = "장기청구"
@@ -167,7 +167,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                     I_sum_min = DateDiff("n", dat_first_시간, current_Date)
 
-                    GetAccountGrid().Rows(False_result).Cells("대기시간").Value = Mid(Str(1000000 + I_min).Trim, 1, 7)
+                    GetAccountGrid().Rows(False_result).Cells("대기시간").Value = Mid(Str(1000000 + I_sum_min).Trim, 1, 7)
 
                     If I_sum_min > 300 Then
                         GetAccountGrid().Rows(False_result).Cells("출발예정").Value = "장기청구"
@@ -186,7 +186,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                 Case 4
 
-                    GetAccountGrid().Rows(False_result).Cells("대기시간").Value = Mid(Str(1000000 + I_min).Trim, 1, 7)
+                    GetAccountGrid().Rows(False_result).Cells("대기시간").Value = Mid(Str(1000000 + I_sum_min).Trim, 1, 7)
 
                 Case 5
 
