@@ -229,7 +229,7 @@ Partial Public Class frm_0_0대리점관리자용
                         child_1_0.DropDownItems.Clear()
                         For k As Integer = 0 To GetItemsGrid2().RowCount - 1
                             ' Matching uses trimmed, case-sensitive text equality.
-                            If GetItemsGrid2().Rows(k).Cells(StringTable.StringTable.GetResourceString(687038)).Value.ToString.Trim = staff_name Then
+                            If GetItemsGrid2().Rows(k).Cells(StringTable.StringTable.GetResourceString(687038)).Value.ToString.Trim = staff_name.Trim Then
                                 sql = GetItemsGrid2().Rows(k).Cells(StringTable.StringTable.GetResourceString(687052)).Value.ToString.Trim
                                 If Not Trim(sql) = "" Then
 
