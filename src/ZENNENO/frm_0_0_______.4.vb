@@ -157,6 +157,10 @@ Partial Public Class frm_0_0대리점관리자용
         Dim testInt As Integer
         Dim dDateDiff As Long
 
+        If Not IsDate(Me.FirstMaskedTextBox.Text) OrElse Not IsDate(Me.SecondMaskedTextBox.Text) Then
+            MsgBox("날짜를 올바르게 입력하세요.", vbExclamation)
+            Exit Sub
+        End If
         baseDateOne = CDate(Me.FirstMaskedTextBox.Text)
         baseDatetWo = CDate(Me.SecondMaskedTextBox.Text)
 
