@@ -15,6 +15,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         Dim menuItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         Dim sGonggi As String
+        Dim bPrevMonitoring As Boolean = _isMonitoring
         _isMonitoring = True
         감시상태변경()
 
@@ -36,9 +37,9 @@ Partial Public Class frm_0_0대리점관리자용
         Else
             ' 저장에 실패 
         End If
-        ' The flag is cleared and the state routine rerun only on a normal return from the steps
-        ' above.
-        _isMonitoring = False
+        ' 감시상태변경 toggles the flag, so it is set to the opposite of its earlier value and the
+        ' toggle restores that value, only on a normal return from the steps above.
+        _isMonitoring = Not bPrevMonitoring
         감시상태변경()
 
     End Sub
@@ -113,6 +114,7 @@ Partial Public Class frm_0_0대리점관리자용
         Val(GetNumberInput03().TextNoComma) & ","
 
         ' When nothing changed, no row is updated, no log row is written and no message appears.
+        Dim bSaveFailed As Boolean = False
         If Not _savedZoneFareText = _zoneFareText Then
             sSQL = " UPDATE TB_DRIVER_INFO "
             sSQL = sSQL & vbCrLf & " SET   FLD_GISA_TARIF_CHANGE_DATE = NOW() "
@@ -125,6 +127,7 @@ Partial Public Class frm_0_0대리점관리자용
 
             Else
                 ' 저장에 실패 
+                bSaveFailed = True
                 MsgBox("기사 구간요금 'TB_DRIVER_INFO 요금테이블에 변경내용 저장 실패했습니다." _
                       , MsgBoxStyle.Critical)
             End If
@@ -147,6 +150,7 @@ Partial Public Class frm_0_0대리점관리자용
 
             If Database.ExecuteSQL(sSQL) <> -1 Then
             Else
+                bSaveFailed = True
                 MsgBox("기사 구간요금 운행전환항목설정 테이블에 변경내용 저장 실패했습니다." _
                       , MsgBoxStyle.Critical)
             End If
@@ -155,7 +159,9 @@ Partial Public Class frm_0_0대리점관리자용
             _savedZoneFareText = _zoneFareText
             ' 해당 기사 구간요금 설정 내용 기록 2015 0 9 
 
-            MsgBox("기사 추가설정_구간요금 설정 내용이 변경 되었습니다.")
+            If Not bSaveFailed Then
+                MsgBox("기사 추가설정_구간요금 설정 내용이 변경 되었습니다.")
+            End If
         End If
 
     End Sub
@@ -209,8 +215,8 @@ Partial Public Class frm_0_0대리점관리자용
         GlobalState.originalSlipNo = GetAccountGrid().CurrentRow.Cells("확인일반").Value.ToString
 
 
-        ' "hh" is a 12-hour hour with no AM/PM marker, so 13:05:00 formats as 01:05:00.
-        _lastCheckDate = Format(GetAccountGrid().CurrentRow.Cells("입금확인").Value, "yyyy-MM-dd hh:mm:ss")
+        ' "HH" is a 24-hour hour, so 13:05:00 formats as 13:05:00.
+        _lastCheckDate = Format(GetAccountGrid().CurrentRow.Cells("입금확인").Value, "yyyy-MM-dd HH:mm:ss")
 
         RowIntValueThree = CInt(GetAccountGrid().CurrentRow.Cells("실입금").Value)
         RowIntValueTwo = CInt(GetAccountGrid().CurrentRow.Cells("세금계산서발행금액").Value)
