@@ -43,7 +43,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                     ' Each code is bracketed with "]" doubled so it stays one bracketed name. For
                     ' example, code a]b becomes [a]]b].
-                    _selectedCodes = _selectedCodes & "',[" & Check_Pc.Replace("]", "]]") & "]"
+                    _selectedCodes = _selectedCodes & ",[" & Check_Pc.Replace("]", "]]") & "]"
                     _branchCode2 = _branchCode2 & " [" & Check_Pc.Replace("]", "]]") & "]=''"
                 End If
             End If
@@ -76,6 +76,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' The database part runs only when ItemTotal or FailedCount is 1.
         If ReportBuilder.ItemTotal = 1 Or ReportBuilder.FailedCount = 1 Then
         Else
+            FileClose(1)
             Exit Sub
         End If
 
@@ -95,6 +96,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                 If Not ServerRegistry.Server01.GetDatatable(Record_Str, _dataAdapter, _dataTable) Then
                     MessageBox.Show("68 ★자료受信 過程에서 問題가 生緣습니다.")
+                    FileClose(1)
                     Exit Sub
                 End If
 
@@ -123,6 +125,7 @@ Partial Public Class frm_0_0대리점관리자용
                     v_000 = 0
                     v_001n = 0
                     v_002 = 0
+                    Cell_Serial = ""
 
                     Cell_Serial = GetCustomerGrid.Rows(idx).Cells("").Value.ToString.Trim
 
