@@ -71,7 +71,7 @@ Partial Public Class frm_0_0대리점관리자용
                 Dim sql As String
                 sql = ""
                 sql = " SELECT ISNULL((SELECT rank() over(order by T.리턴기간 asc) as 순서    FROM 직영점_관리점설정 as TM  WITH(NOLOCK)  LEFT JOIN "
-                sql = sql & " 직영점_직영점설정 as T WITH(NOLOCK) ON TM.총판코드 = T.거래처ID   WHERE " & AppGlobals.GlobalState.DealerId & "),0) as 순서 "
+                sql = sql & " 직영점_직영점설정 as T WITH(NOLOCK) ON TM.총판코드 = T.거래처ID   WHERE T.거래처ID = '" & AppGlobals.GlobalState.DealerId & "'),0) as 순서 "
                 If DataAccess2.ServerRegistry.Database.GetDatatable(sql, _dataAdapter, _dataTable) = False Then
                     MessageBox.Show("데이터 조회중 오류가 발생했습니다.")
                     FileClose(1)
