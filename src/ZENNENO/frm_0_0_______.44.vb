@@ -47,7 +47,7 @@ Partial Public Class frm_0_0대리점관리자용
 					
 					On Error Resume Next
 					
-					Dim strTime As String = Format(Now, "yyyy-MM-dd hh:mm:ss")
+					Dim strTime As String = Format(Now, "yyyy-MM-dd HH:mm:ss")
 					Dim strResetUser As String = "Update talmetra_m_user set 사용자암호='<RESET_PASSWORD>',로그실패횟수='0' Where 사용자코드='" & _selectedDriverId2 & "'"
 					
 					MqttService.MqttSend_Report("DB", strResetUser)
@@ -62,9 +62,9 @@ Partial Public Class frm_0_0대리점관리자용
 					Next 
 					
 					Dim strsql As String = ""
-					strsql = "insert into [TALMETRA_I_USERLOG] ([발생시각],[log_id],[작업내용]) values ('" & strTime & "','" & Replace(GlobalState.DatabaseName, "'", "''") & "','사용자 비밀번호 초기화 [SERVER(" & Trim(GlobalState.XID_VALUE) & ")]')"
+					strsql = "insert into [TALMETRA_I_USERLOG] ([발생시각],[log_id],[작업내용]) values ('" & strTime & "','" & Replace(GlobalState.DatabaseName, "'", "''") & "','사용자 비밀번호 초기화 [SERVER(" & _selectedDriverId2 & ")]')"
 					
-					strsql = strsql & " insert into [TALMETRA_I_USERLOG_SVR] ([발생시각],[log_id],[작업내용],[차량번호],[순번]) values ('" & strTime & "','" & Replace(GlobalState.DatabaseName, "'", "''") & "','사용자 비밀번호 초기화',''," & Trim(GlobalState.XID_VALUE) & ")"
+					strsql = strsql & " insert into [TALMETRA_I_USERLOG_SVR] ([발생시각],[log_id],[작업내용],[차량번호],[순번]) values ('" & strTime & "','" & Replace(GlobalState.DatabaseName, "'", "''") & "','사용자 비밀번호 초기화',''," & _selectedDriverId2 & ")"
 					
 					If ServerRegistry.Database.ExecuteSQL(strsql) = -1 Then
 					End If
@@ -109,7 +109,7 @@ Partial Public Class frm_0_0대리점관리자용
 			On Error Resume Next
 			
 			
-			Dim strTime As String = Format(Now, "yyyy-MM-dd hh:mm:ss")
+			Dim strTime As String = Format(Now, "yyyy-MM-dd HH:mm:ss")
 			
 			Dim strResetUser As String = "Update talmetra_m_user set 사용자암호='<RESET_PASSWORD>',로그실패횟수='0' where 사용자코드='" & Trim(GlobalState.XID_VALUE) & "'"
 			
@@ -166,13 +166,6 @@ Partial Public Class frm_0_0대리점관리자용
 		
 		
 		Dim I2 As Integer
-		For I2 = 0 To 5
-			If MqttService.MqttRcvReport() Then
-				Exit For
-			Else
-				Call System.Threading.Thread.Sleep(1000)
-			End If
-		Next 
 		
 		
 		Dim strTime As String = Format(Now, "yyyy-MM-dd hh:mm:ss")
@@ -182,6 +175,14 @@ Partial Public Class frm_0_0대리점관리자용
 		strSaveSQL = "Update TALMETRA_M_COMPANY_DRIVER set 콜잡기여부 = '" & I_설정 & "' Where 일련번호='" & strDriverCode & "'"
 		
 		MqttService.MqttSend_Report("DB", strSaveSQL)
+		
+		For I2 = 0 To 5
+			If MqttService.MqttRcvReport() Then
+				Exit For
+			Else
+				Call System.Threading.Thread.Sleep(1000)
+			End If
+		Next 
 		
 		ServerRegistry.Database.CloseReader(objConn, objReader)
 		
@@ -200,7 +201,7 @@ Partial Public Class frm_0_0대리점관리자용
 					CheckBox5.Checked = True
 					Opt_PushGet_NO.Checked = False
 				Case Else
-					Opt_PushGet_NO.Checked = False
+					Opt_PushGet_NO.Checked = True
 					CheckBox5.Checked = False
 			End Select
 		End If
