@@ -248,7 +248,7 @@ Partial Public Class frm_0_0대리점관리자용
 
             선택라인자료_변수로_옮기기_20150526(rowIndex)
 
-            If DriverCount >= 2 Then
+            If Val(DriverCount) >= 2 Then
                 Continue For
             End If
 
@@ -414,7 +414,7 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
     Private Sub OnPaymentTypeChanged(sender As Object, e As EventArgs)
 
-        Dim paymentText As String = sender.[ReadOnly]
+        Dim paymentText As String = sender.Text
 
         결제방식_선결로변경(paymentText)
 
