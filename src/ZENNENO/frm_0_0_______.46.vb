@@ -32,7 +32,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         ' Aborts when the expected slip number no longer matches the selected slip, so a slip that
         ' changed since it was selected is not modified.
-        If ExpectedReceiptNo <> _slipNumber Then MsgBox("해당 전표에 변동이 있습니다." & Chr(13) & Chr(10) & "다시 처리하시기 바랍니다.", MsgBoxStyle.Critical) : Exit Sub
+        If ExpectedReceiptNo <> _slipNumber Then MsgBox("해당 전표에 변동이 있습니다." & Chr(13) & Chr(10) & "다시 처리하시기 바랍니다.", MsgBoxStyle.Critical) : _isMonitoring = False : 감시상태변경() : Exit Sub
 
         Dim S_SQL As String
         ' The stage is read again from the database because the cached row can be stale; if no row
@@ -44,6 +44,8 @@ Partial Public Class frm_0_0대리점관리자용
         If Rs0.Read Then
             I_처리단계 = Val(Rs0.Item("처리단계"))
         End If
+        Rs0.Close()
+        Cn0.Close()
 
         ' Stage 4 or higher means the deposit is already complete, so nothing is changed.
         If I_처리단계 < 4 Then
@@ -98,7 +100,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim S_변경내용 As String
         ' The clicked menu item's tooltip becomes the change note appended to field 9.
         S_변경내용 = sender.ToolTipText
-        결제방식_카드로변경(S_변경내용)
+        결제방식_선결로변경(S_변경내용)
 
     End Sub
     Public Sub 결제방식_카드로변경(ByVal S_변경내용 As String)
@@ -130,6 +132,8 @@ Partial Public Class frm_0_0대리점관리자용
         If Rs0.Read Then
             I_처리단계 = Val(Rs0.Item("처리단계"))
         End If
+        Rs0.Close()
+        Cn0.Close()
 
         If I_처리단계 < 4 Then
 
@@ -168,7 +172,7 @@ Partial Public Class frm_0_0대리점관리자용
                 _rowValues(3) = S_DATE
                 ' Appends the manager card-payment marker to field 8.
                 _rowValues(8) &= "(관)카드결제"
-                _rowValues(8) = _rowValues(8).Replace("(관)카드결제(관)카드결제", "").Trim
+                _rowValues(8) = _rowValues(8).Replace("(관)카드결제(관)카드결제", "(관)카드결제").Trim
                 _rowValues(25) = "카드"
 
                 _rowValues(9) &= S_변경내용
@@ -227,7 +231,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         Dim S_SQL As String
 
-        If ExpectedReceiptNo <> _slipNumber Then MsgBox("해당 전표에 변동이 있습니다." & Chr(13) & Chr(10) & "다시 처리하시기 바랍니다.", MsgBoxStyle.Critical) : Exit Sub
+        If ExpectedReceiptNo <> _slipNumber Then MsgBox("해당 전표에 변동이 있습니다." & Chr(13) & Chr(10) & "다시 처리하시기 바랍니다.", MsgBoxStyle.Critical) : _isMonitoring = False : 감시상태변경() : Exit Sub
 
         S_SQL = "select 처리단계 from 전표등록 WITH (NOLOCK) where 전표번호 = " & _slipNumber
 
@@ -236,6 +240,8 @@ Partial Public Class frm_0_0대리점관리자용
         If Rs0.Read Then
             I_처리단계 = Val(Rs0.Item("처리단계"))
         End If
+        Rs0.Close()
+        Cn0.Close()
 
         If I_처리단계 < 4 Then
 
