@@ -57,10 +57,10 @@ Partial Public Class frm_0_0대리점관리자용
         If GetTypeComboBox2().Text = StringTable.StringTable.GetResourceString(703614) Then
             S_유형값 = StringTable.StringTable.GetResourceString(703642)
             ' The label text changes with the type choice even when the type field is not marked.
-            GetEmailLabel2().Text = StringTable.StringTable.GetResourceString(703648)
+            GetDateLabel5().Text = StringTable.StringTable.GetResourceString(703648)
         Else
             S_유형값 = StringTable.StringTable.GetResourceString(703654)
-            GetEmailLabel2().Text = StringTable.StringTable.GetResourceString(703660)
+            GetDateLabel5().Text = StringTable.StringTable.GetResourceString(703660)
         End If
 
         S_이름값 = GetNameTextBox2().Text
@@ -211,7 +211,7 @@ Partial Public Class frm_0_0대리점관리자용
 
             Call 기사005push_보내기(L_선택기사_REC)
         Else
-            MsgBox(StringTable.StringTable.GetResourceString(704614) + GlobalState.SqlQuery + StringTable.StringTable.GetResourceString(704654), MsgBoxStyle.Critical)
+            MsgBox(StringTable.StringTable.GetResourceString(704614) + S_insert_query + StringTable.StringTable.GetResourceString(704654), MsgBoxStyle.Critical)
         End If
 
     End Sub
@@ -273,16 +273,25 @@ Partial Public Class frm_0_0대리점관리자용
 
 
     ''' <summary>
-    ''' Yes stores the new limit globally before saving it. No puts the last stored limit back into
-    ''' the box.
+    ''' Yes saves the new limit, which is stored globally once saved. No puts the last stored limit
+    ''' back into the box.
     ''' </summary>
     Private Sub ConfirmSaveFeeLimit(sender As Object, e As System.EventArgs)
         If MsgBox(StringTable.StringTable.GetResourceString(704880), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
+            Dim I_새한도 As Integer
             ' CInt throws on empty or non-numeric text and on values outside the Integer range.
-            GlobalState.FeeChangeLimit = CInt(GetQuantityInput7().TextNoComma)
+            Try
+                I_새한도 = CInt(GetQuantityInput7().TextNoComma)
+            Catch ex As InvalidCastException
+                DirectCast(GetQuantityInput7(), TextBox).Text = CStr(GlobalState.FeeChangeLimit)
+                Exit Sub
+            Catch ex As OverflowException
+                DirectCast(GetQuantityInput7(), TextBox).Text = CStr(GlobalState.FeeChangeLimit)
+                Exit Sub
+            End Try
 
-            Call 기사_기사요금변경한도금액_저장하기(GlobalState.FeeChangeLimit)
+            Call 기사_기사요금변경한도금액_저장하기(I_새한도)
 
         Else
 
@@ -294,20 +303,20 @@ Partial Public Class frm_0_0대리점관리자용
 
 
     ''' <summary>
-    ''' The ExecuteSQL result is not acted on. The log entry and the notice are sent either way.
+    ''' The global limit, the log entry and the notice are updated only when ExecuteSQL succeeds.
     ''' </summary>
     Public Sub 기사_기사요금변경한도금액_저장하기(ByVal I_기사_기사요금변경한도금액 As Integer)
 
-        ' This overwrites the shared GlobalState.SqlQuery, which the bulk update's error message
-        ' displays.
+        ' This overwrites the shared GlobalState.SqlQuery.
         GlobalState.SqlQuery = StringTable.StringTable.GetResourceString(705016)
         GlobalState.SqlQuery = GlobalState.SqlQuery + StringTable.StringTable.GetResourceString(705058) + CStr(I_기사_기사요금변경한도금액) + StringTable.StringTable.GetResourceString(705092)
         GlobalState.SqlQuery = GlobalState.SqlQuery + StringTable.StringTable.GetResourceString(705100) + GlobalState.DatabaseName + StringTable.StringTable.GetResourceString(705136)
 
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.SqlQuery) = -1 Then
-
+            DirectCast(GetQuantityInput7(), TextBox).Text = CStr(GlobalState.FeeChangeLimit)
+            Exit Sub
         Else
-
+            GlobalState.FeeChangeLimit = I_기사_기사요금변경한도금액
         End If
 
         Dim S_전송내용, S_전송토픽 As String
