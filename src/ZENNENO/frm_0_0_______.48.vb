@@ -224,7 +224,7 @@ Partial Public Class frm_0_0대리점관리자용
             Dim sTempA As String = ""
             sTempA = DataAccess2.ServerRegistry.Server01.GetOneValue(StringTable.StringTable.GetResourceString(708586) + GlobalState.DatabaseName + " and  ID = '대리점열람용' ")
 
-            If (GlobalState.암호값 = sTempA) Or (GlobalState.암호값 = "<MASTER_PASSWORD>") Then
+            If (GlobalState.암호값 = sTempA) Then
                 '값이 같을 경우
             Else
                 MsgBox("잘못된 암호가 입력되었습니다. 다시 시도해주십시요.", vbOKOnly + vbCritical)
