@@ -324,9 +324,11 @@ Partial Public Class frm_0_0대리점관리자용
                 ' value.
                 Dim 시작일시 As Date = CDate(시작문자)
                 Dim 종료일시 As Date = CDate(종료문자)
-                경과값 = DateDiff(StringTable.StringTable.GetResourceString(712162), 시작일시, 종료일시)
-                ' Type 4 shows the span between two stored times, not the time up to 기준시간.
-                GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(712168)).Value = Format(경과값, StringTable.StringTable.GetResourceString(712182)) & StringTable.StringTable.GetResourceString(712194)
+                If IsDate(시작문자) And IsDate(종료문자) Then
+                    경과값 = DateDiff(StringTable.StringTable.GetResourceString(712162), 시작일시, 종료일시)
+                    ' Type 4 shows the span between two stored times, not the time up to 기준시간.
+                    GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(712168)).Value = Format(경과값, StringTable.StringTable.GetResourceString(712182)) & StringTable.StringTable.GetResourceString(712194)
+                End If
 
                 GetAccountGrid().Rows(L전표라인번호).Cells(StringTable.StringTable.GetResourceString(712206)).Value = Mid(Str(1000000 + 운행일수).Trim, 1, 7)
 
