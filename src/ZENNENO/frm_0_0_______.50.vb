@@ -169,7 +169,7 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
     Public Sub 해당_전표취소_선택()
         Dim Florea_flag As Boolean = False
-        ' Runtime errors do not stop this method; execution carries on at the next statement. Each
+        ' Until the save, runtime errors do not stop this method; execution carries on at the next statement. Each
         ' refusal below therefore clears _isMonitoring, calls 감시상태변경 and exits on its own.
         On Error Resume Next
 
@@ -299,6 +299,7 @@ Partial Public Class frm_0_0대리점관리자용
 
 
         Dim Tr_취소내역 As String = ""
+        On Error GoTo CancelSaveFailed
         ' Levels 1 and 3 or above only save the slip. Level 2 also flags and logs the original
         ' transaction.
         Select Case _accountLevel
@@ -347,6 +348,11 @@ Partial Public Class frm_0_0대리점관리자용
         End Select
         _callWaitState = 0
         Call 전표가들어왔을경우_2023()
+        Exit Sub
+CancelSaveFailed:
+        MsgBox(Err.Description, vbCritical)
+        _isMonitoring = False
+        감시상태변경()
     End Sub
 End Class
 End Namespace
