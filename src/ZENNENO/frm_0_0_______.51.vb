@@ -9,9 +9,9 @@ Partial Public Class frm_0_0대리점관리자용
 
     Private Sub SaveSlip()
         Dim 최초충전포인트 As Boolean = False
-        ' Errors raised below do not stop the routine; execution resumes at the next statement, so
-        ' later steps run even if an earlier database call failed.
-        On Error Resume Next
+        ' Errors raised below stop the routine; the handler at the end reports the error and turns
+        ' monitoring off.
+        On Error GoTo SaveSlipError
 
 
         ' Monitoring stays on while the slip is processed. Each validation exit below turns it off
@@ -134,6 +134,7 @@ Partial Public Class frm_0_0대리점관리자용
             ' from the normal call at the end.
             GlobalState.slipMismatch = True
             부분전표가들어왔을경우처리()
+            _isMonitoring = False : 감시상태변경() '로딩완료
             Exit Sub
         End If
 
@@ -220,6 +221,7 @@ Partial Public Class frm_0_0대리점관리자용
                 Else
 
                     MsgBox("부분출금에러값이 발생하였습니다. ", vbCritical)
+                    _isMonitoring = False : 감시상태변경() '로딩완료
                     Exit Sub
                 End If
             End If
@@ -241,6 +243,7 @@ Partial Public Class frm_0_0대리점관리자용
                 ServerRegistry.Database.ExecuteSQL(StringTable.StringTable.GetResourceString(716402))
             Else
                 MsgBox(StringTable.StringTable.GetResourceString(716564), vbCritical)
+                _isMonitoring = False : 감시상태변경() '로딩완료
                 Exit Sub
             End If
         End If
@@ -252,6 +255,11 @@ Partial Public Class frm_0_0대리점관리자용
         부분전표가들어왔을경우처리()
 
 
+        _isMonitoring = False : 감시상태변경() '로딩완료
+        Exit Sub
+
+SaveSlipError:
+        MsgBox(Err.Description, vbCritical)
         _isMonitoring = False : 감시상태변경() '로딩완료
     End Sub
 End Class
