@@ -14,7 +14,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         If e.RowIndex < 0 Then Exit Sub
 
-        On Error Resume Next
+        On Error GoTo HandlerFailed
 
         Dim state As Integer
         Dim NowTime As String = ServerRegistry.Server01.GetSqlDateTime2()
@@ -64,7 +64,7 @@ Partial Public Class frm_0_0대리점관리자용
                     RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(717456), totalMinutesText, baseMinutesText, StringTable.StringTable.GetResourceString(717476), _slipNumber, StringTable.StringTable.GetResourceString(717492))
                     RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(717504), remarkText, newRemark, StringTable.StringTable.GetResourceString(717522), _slipNumber, StringTable.StringTable.GetResourceString(717538))
 
-                    GlobalState.SqlText = StringTable.StringTable.GetResourceString(717550) & totalMinutesText & StringTable.StringTable.GetResourceString(717612) & newRemark & StringTable.StringTable.GetResourceString(717636)
+                    GlobalState.SqlText = StringTable.StringTable.GetResourceString(717550) & totalMinutesText & StringTable.StringTable.GetResourceString(717612) & Replace(newRemark, "'", "''") & StringTable.StringTable.GetResourceString(717636)
                     GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(717646) & NowTime & StringTable.StringTable.GetResourceString(717674)
                     GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(717684) & NowTime & StringTable.StringTable.GetResourceString(717786)
                     GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(717796) & _slipNumber
@@ -90,7 +90,7 @@ Partial Public Class frm_0_0대리점관리자용
                         GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718156) & NowTime & StringTable.StringTable.GetResourceString(718162)
                         GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718170) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(718176)
                         GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718184) & Trim(slipDate) & StringTable.StringTable.GetResourceString(718190)
-                        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718198) & remarkText & StringTable.StringTable.GetResourceString(718204) & totalMinutes & StringTable.StringTable.GetResourceString(718216) & arrivalTime & StringTable.StringTable.GetResourceString(718242)
+                        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718198) & Replace(remarkText, "'", "''") & StringTable.StringTable.GetResourceString(718204) & totalMinutes & StringTable.StringTable.GetResourceString(718216) & arrivalTime & StringTable.StringTable.GetResourceString(718242)
                         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(718250)
                         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(718262)
                         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(718274)
@@ -112,7 +112,7 @@ Partial Public Class frm_0_0대리점관리자용
                             GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718478) & NowTime & StringTable.StringTable.GetResourceString(718484)
                             GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718492) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(718498)
                             GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718506) & Trim(branch) & StringTable.StringTable.GetResourceString(718512)
-                            GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718520) & remarkText & StringTable.StringTable.GetResourceString(718526) & totalMinutes & StringTable.StringTable.GetResourceString(718538) & arrivalTime & StringTable.StringTable.GetResourceString(718564)
+                            GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(718520) & Replace(remarkText, "'", "''") & StringTable.StringTable.GetResourceString(718526) & totalMinutes & StringTable.StringTable.GetResourceString(718538) & arrivalTime & StringTable.StringTable.GetResourceString(718564)
                             GlobalState.SqlText &= StringTable.StringTable.GetResourceString(718572)
                             GlobalState.SqlText &= StringTable.StringTable.GetResourceString(718584)
                             GlobalState.SqlText &= StringTable.StringTable.GetResourceString(718596)
@@ -528,7 +528,7 @@ Partial Public Class frm_0_0대리점관리자용
                     GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(722976) & NowTime & StringTable.StringTable.GetResourceString(722982)
                     GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(722990) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(722996)
                     GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(723004) & Trim(GlobalState.OrderNumber) & StringTable.StringTable.GetResourceString(723010)
-                    GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(723018) & orderAddress & StringTable.StringTable.GetResourceString(723024) & _rowValues(8) & StringTable.StringTable.GetResourceString(723036)
+                    GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(723018) & Replace(orderAddress, "'", "''") & StringTable.StringTable.GetResourceString(723024) & Replace(_rowValues(8), "'", "''") & StringTable.StringTable.GetResourceString(723036)
                     GlobalState.SqlText &= StringTable.StringTable.GetResourceString(723044)
                     GlobalState.SqlText &= StringTable.StringTable.GetResourceString(723056)
                     GlobalState.SqlText &= StringTable.StringTable.GetResourceString(723070)
@@ -553,7 +553,7 @@ Partial Public Class frm_0_0대리점관리자용
                         GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(723276) & NowTime & StringTable.StringTable.GetResourceString(723282)
                         GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(723290) & GlobalState.DriverCode & StringTable.StringTable.GetResourceString(723296)
                         GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(723304) & Trim(GlobalState.OrderSubNumber) & StringTable.StringTable.GetResourceString(723310)
-                        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(723318) & orderAddress & StringTable.StringTable.GetResourceString(723336) & _rowValues(8) & StringTable.StringTable.GetResourceString(723348)
+                        GlobalState.SqlText = GlobalState.SqlText & StringTable.StringTable.GetResourceString(723318) & Replace(orderAddress, "'", "''") & StringTable.StringTable.GetResourceString(723336) & Replace(_rowValues(8), "'", "''") & StringTable.StringTable.GetResourceString(723348)
                         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(723356)
                         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(723368)
                         GlobalState.SqlText &= StringTable.StringTable.GetResourceString(723382)
@@ -565,8 +565,9 @@ Partial Public Class frm_0_0대리점관리자용
                             agentRecText = Str(ItemNotifier.SecondaryValue).Trim()
                         End If
 
-                        ItemNotifier.SendStringReport(GlobalState.originalSlipNo, GlobalState.currentSlipNo, driverRecText, agentRecText, NowTime)
                     End If
+
+                    ItemNotifier.SendStringReport(GlobalState.originalSlipNo, GlobalState.currentSlipNo, driverRecText, agentRecText, NowTime)
                 Else
                     MsgBox(StringTable.StringTable.GetResourceString(723414), MsgBoxStyle.Critical)
                 End If
@@ -574,6 +575,9 @@ Partial Public Class frm_0_0대리점관리자용
                 부분전표가들어왔을경우처리()
 
         End Select
+        Exit Sub
+HandlerFailed:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 End Class
 End Namespace
