@@ -50,6 +50,7 @@ Partial Public Class frm_0_0대리점관리자용
             Catch ex As Exception
                 Dim str스캔5 As String
                 str스캔5 = ex.Message
+                GetAccountGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(734462)).Value = Nothing
             End Try
 
             ' This method only ever raises these fields, so they hold the latest date seen in any
@@ -139,11 +140,10 @@ Partial Public Class frm_0_0대리점관리자용
         ' together must be adjacent after this sort.
         MainGrid().Sort(col이전정렬기준, System.ComponentModel.ListSortDirection.Ascending)
 
-        ' A first row whose trimmed key is empty matches this start value and receives an empty
-        ' slip number.
+        ' A row whose trimmed key is empty never matches, so it keeps its own slip number.
         str이전출발주소 = "" : str이전도착주소 = "" : str전표번호 = ""
         For i = 0 To MainGrid().RowCount - 1
-            If str이전출발주소 = MainGrid().Rows.Item(i).Cells(StringTable.StringTable.GetResourceString(735296)).Value.ToString.Trim Then  '이전행과 같다.
+            If str이전출발주소 <> "" AndAlso str이전출발주소 = MainGrid().Rows.Item(i).Cells(StringTable.StringTable.GetResourceString(735296)).Value.ToString.Trim Then  '이전행과 같다.
                 ' MainGrid was re-sorted, so each row carries its source row index from the first
                 ' loop; that index addresses the matching row in the account grid.
                 int1 = MainGrid().Rows.Item(i).Cells(StringTable.StringTable.GetResourceString(735310)).Value '행번호 원래것
@@ -168,8 +168,8 @@ Partial Public Class frm_0_0대리점관리자용
     ''' GetAccountGrid(), so this handler fits only that grid.
     ''' </summary>
     Private Sub GridSortCompare(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewSortCompareEventArgs)
-        ' Any failing statement is skipped, which leaves e.SortResult at its last value; the
-        ' handler still reaches e.Handled = True.
+        ' Any failing statement is skipped; if one failed, the handler exits before
+        ' e.Handled = True so the grid uses its default comparison.
         On Error Resume Next
 
         If _sortColumnName = "" Then _sortColumnName = StringTable.StringTable.GetResourceString(735408)
@@ -248,6 +248,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         ' This runs on every comparison the grid makes, not once per sort.
         GetAccountGrid().ClearSelection()   '칼라 표시
+        If Err.Number <> 0 Then Exit Sub
         ' Marks the event handled so the grid uses e.SortResult instead of its default comparison.
         e.Handled = True
     End Sub
