@@ -7,9 +7,9 @@ Partial Public Class frm_0_0대리점관리자용
 	Private _rightDragStartX As Integer
 
 	Private Sub OnSaveSlipClick(ByVal sender As Object, ByVal e As EventArgs)
-		' Any failing statement is skipped and the next one runs, so a failed insert or parse does
-		' not stop the later inserts, the publish or the notification.
-		On Error Resume Next
+		' Any failing statement ends the save with a message, so a failed insert or parse does
+		' stop the later inserts, the publish and the notification.
+		On Error GoTo 저장오류
 		_isMonitoring = True
 		Call 감시상태변경()
 
@@ -49,13 +49,13 @@ Partial Public Class frm_0_0대리점관리자용
 		Else
 		End If
 
-		DataAccess2.ServerRegistry.Server01.ExecuteSQL("UPDATE tSan SET 전산매출 = 1 ")
+		DataAccess2.ServerRegistry.Server01.ExecuteSQL("UPDATE tSan SET 전산매출 = 1 WHERE 거래처코드='" & Replace(_partnerCode, "'", "''") & "' ")
 
 		ItemNotification.ItemNotifier.NotifyItems(NowDate)
 
 		Dim 점_전산매출KEY As String
 		점_전산매출KEY = "Select sKey from 전산매출 Where 총금액=0"
-		점_전산매출KEY += " and 거래처코드='" & Replace(_partnerCode, "'", "''") & "' and 거래처='" & Replace(_selectedRowName, "'", "''") & "'"
+		점_전산매출KEY += " and 거래처코드='" & Replace(_dealerCode, "'", "''") & "' and 거래처='" & Replace(_dealerCode, "'", "''") & Replace(_selectedRowName, "'", "''") & "' order by sKey desc"
 		점_총금액 = Long.Parse("" & DataAccess2.ServerRegistry.Server01.GetOneValue(점_전산매출KEY))
 
 		Dim 사장님_전산매출KEY As String
@@ -97,6 +97,10 @@ Partial Public Class frm_0_0대리점관리자용
 		_callWaitState = 0
 
 		전표가들어왔을경우_2023()
+		Exit Sub
+
+저장오류:
+		MsgBox(Err.Description, MsgBoxStyle.Critical)
 
 	End Sub
 
