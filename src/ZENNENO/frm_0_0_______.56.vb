@@ -117,7 +117,7 @@ Partial Public Class frm_0_0대리점관리자용
 
             Dim SQL5 As String = ""
             SQL5 = "SELECT TALMETRA_PARTNER_CHARGE.MEMBER_ID, MEMBER_ORDERNAME, MEMBER_TYPE, MEMBER_RECOM, TRAN_DATETIME,  STATION_NAME, TRAN_OK, DIVISION, "
-            SQL5 = SQL5 + "TRAN_CHANGE_POINT,BACK_CHANGE_POINT,IDNO FROM TALMETRA_PARTNER_CHARGE "
+            SQL5 = SQL5 + "TRAN_CHARGE_POINT,BACK_CHARGE_POINT,IDNO FROM TALMETRA_PARTNER_CHARGE "
             SQL5 = SQL5 + " LEFT JOIN TALMETRA_PARTNER_USER ON TALMETRA_PARTNER_CHARGE.MEMBER_ID = TALMETRA_PARTNER_USER.MEMBER_ID "
             SQL5 = SQL5 + " WHERE TRAN_OK='Y' AND MEMBER_RECOM=N'" + Replace(DatabaseName, "'", "''") + "' AND TRAN_DATETIME>='"
             SQL5 = SQL5 + STRSDATE1 + "' AND TRAN_DATETIME<='" + STREDATE1 + "' order by  TRAN_DATETIME desc"
@@ -257,9 +257,9 @@ Partial Public Class frm_0_0대리점관리자용
             End If
         End If
 
-        ' An empty filter leaves DealerBindingSource's current filter as it is.
+        ' An empty filter clears DealerBindingSource's filter so all rows show.
+        DealerBindingSource.Filter = Filter
         If Filter = "" Then : Else
-            DealerBindingSource.Filter = Filter
             Me.StockGrid2.DataSource = DealerBindingSource
             ' The indexes are positions in DealerQuery's select list: 2 is MEMBER_TYPE and 4 is
             ' RESERVED_DATETIME.
@@ -355,8 +355,8 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
 
-        ' The filter and column formats are applied only when PriceGrid has rows.
-        If Me.PriceGrid.RowCount = 0 Then : Else
+        ' The filter and column formats are applied only when PriceGrid has columns.
+        If Me.PriceGrid.Columns.Count = 0 Then : Else
 
             PriceGrid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             PriceGrid.Columns(2).DefaultCellStyle.Format = "N0"
@@ -365,9 +365,9 @@ Partial Public Class frm_0_0대리점관리자용
             _pageBindingSource.Filter = Filter2
             Me.PriceGrid.DataSource = _pageBindingSource
 
-            PriceGrid.ResumeLayout()
-            Me.ButtonPanel2.Visible = False
         End If
+        PriceGrid.ResumeLayout()
+        Me.ButtonPanel2.Visible = False
     End Sub
 
 End Class
