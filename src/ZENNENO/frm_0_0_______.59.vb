@@ -18,6 +18,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         On Error Resume Next
         RecordLoader.SetGridInternalProperty(GetAccountGrid(), True)
+        If Not IsDate(GetBaseDateTextBox().Text) Then Exit Sub
 
         dt_기준일자From_2 = GetBaseDateTextBox().Text
         dt_기준일자To_2 = GetBaseDateTextBox().Text
