@@ -78,6 +78,7 @@ Partial Public Class frm_0_0대리점관리자용
             현금건수 = Val(reader("현금건수"))
             현금합계 = Val(reader("현금합계"))
         End If
+        ServerRegistry.Database.CloseReader(dbcon1, reader)
 
         ' The "0,000" format pads small values, so 5 shows as "0,005" and zero as "0,000".
         NameLabel.Text = Format(외상건수, "0,000")
