@@ -28,6 +28,7 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
         If (_useDateRange = True) Then
+            If (Not IsDate(GetDateTextBox().Text)) Then Exit Sub
             startDay = CDate(GetDateTextBox().Text)
             endDay = CDate(GetDateTextBox().Text)
             whereSql = ""
