@@ -116,7 +116,7 @@ Partial Public Class frm_0_0대리점관리자용
 		
 		
 		AmountInput5().Text = Me.CurrentZone
-		HintTextBox.Text = Format(Me.AgencyNumber, "yyyy-MM-dd")
+		HintTextBox.Text = Format(Me.AgencyNumber, "0")
 		StoreComboBox().Text = Me.AgencyName
 		
 		If Me.CurrentRegion = 1 Then
@@ -243,12 +243,12 @@ Partial Public Class frm_0_0대리점관리자용
 		Dim 선택 As String
 		
 		
-		' Only when both the form and OriginalFields(12) say "0" are field 10 and the account date
+		' Only when the form says "0" and OriginalFields(12) does not are field 10 and the account date
 		' rewritten with the current time. OriginalFields must hold at least 13 entries.
 		If YearComboBox().Text = "판매기사" Then
 			CurrentFields(12) = "0"
 			
-			If OriginalFields(12) = "0" Then
+			If OriginalFields(12) <> "0" Then
 				
 				CurrentFields(10) = StringTable.StringTable.GetResourceString(768510) + CurrentFields(5) + "설치기사로 변경 " + Format(Now, "yyyy-MM-dd HH:mm")
 				' The box is written first and then read back, so field 5 holds the box's masked
@@ -334,10 +334,10 @@ Partial Public Class frm_0_0대리점관리자용
 		
 		If ComboBox7.Text = "내용 보기" Then
 			CurrentFields(19) = "0"
-			Label92.Text = StringTable.StringTable.GetResourceString(768898)
+			Label8.Text = StringTable.StringTable.GetResourceString(768898)
 		Else
 			CurrentFields(19) = "1"
-			Label92.Text = StringTable.StringTable.GetResourceString(768904)
+			Label8.Text = StringTable.StringTable.GetResourceString(768904)
 		End If
 		
 		CurrentFields(20) = TextBox3.Text
@@ -389,7 +389,7 @@ Partial Public Class frm_0_0대리점관리자용
 		
 		
 		If GetAutoSaveCheckBox().Checked = True Then
-			CurrentTeam = "위성 정보를 보여 줌"
+			CurrentTeam = "1"
 		Else
 			CurrentTeam = ""
 		End If
@@ -430,6 +430,7 @@ Partial Public Class frm_0_0대리점관리자용
 			
 			GetPanel12().Visible = True
 		Else
+			GetPanel12().Visible = False
 			GetComboBox14().Text = ""
 			GetComboBox23().Text = ""
 			GetTextBox13().Text = ""
