@@ -60,9 +60,9 @@ Partial Public Class frm_0_0대리점관리자용
                 App.Configuration.RecordLoader.InsertLogEntry(FieldLabels(nI), OriginalFields(nI), CurrentFields(nI), _
                                         StringTable.StringTable.GetResourceString(769344), _selectedDriverId2, StringTable.StringTable.GetResourceString(769358))
                 If i변경개수 > 0 Then
-                    s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769374) & FieldLabels(nI) & StringTable.StringTable.GetResourceString(769384) & Trim(CurrentFields(nI)) & StringTable.StringTable.GetResourceString(769394)
+                    s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769374) & FieldLabels(nI) & StringTable.StringTable.GetResourceString(769384) & Trim(CurrentFields(nI)).Replace("'", "''") & StringTable.StringTable.GetResourceString(769394)
                 Else
-                    s_배달원자료변경1 = s_배달원자료변경1 & FieldLabels(nI) & StringTable.StringTable.GetResourceString(769402) & Trim(CurrentFields(nI)) & StringTable.StringTable.GetResourceString(769412)
+                    s_배달원자료변경1 = s_배달원자료변경1 & FieldLabels(nI) & StringTable.StringTable.GetResourceString(769402) & Trim(CurrentFields(nI)).Replace("'", "''") & StringTable.StringTable.GetResourceString(769412)
                 End If
                 i변경개수 = i변경개수 + 1
             End If
@@ -86,9 +86,9 @@ Partial Public Class frm_0_0대리점관리자용
             App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(769544), NewGroupName, AgencyName, _
                                     StringTable.StringTable.GetResourceString(769560), _selectedDriverId2, StringTable.StringTable.GetResourceString(769576))
             If i변경개수 > 0 Then
-                s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769592) & AgencyName & StringTable.StringTable.GetResourceString(769616)
+                s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769592) & Replace(AgencyName, "'", "''") & StringTable.StringTable.GetResourceString(769616)
             Else
-                s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769624) & AgencyName & StringTable.StringTable.GetResourceString(769642)
+                s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769624) & Replace(AgencyName, "'", "''") & StringTable.StringTable.GetResourceString(769642)
             End If
             i변경개수 = i변경개수 + 1
             기사_그룹변경PUSH()
@@ -105,13 +105,13 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
         If OriginalContact <> Address1 Then
-            s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769760) & Address1 & StringTable.StringTable.GetResourceString(769800)
+            s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769760) & Replace(Address1, "'", "''") & StringTable.StringTable.GetResourceString(769800)
         End If
 
         s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769808) & Priority & StringTable.StringTable.GetResourceString(769838)
 
         If CurrentTeam <> OriginalTeam Then
-            s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769846) & CurrentTeam & StringTable.StringTable.GetResourceString(769884)
+            s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769846) & Replace(CurrentTeam, "'", "''") & StringTable.StringTable.GetResourceString(769884)
         End If
 
         s_배달원자료변경1 = s_배달원자료변경1 & StringTable.StringTable.GetResourceString(769892) & MaxFare & StringTable.StringTable.GetResourceString(769936)
