@@ -134,9 +134,9 @@ Partial Public Class frm_0_0대리점관리자용
                 GetPanel12().Visible = False
                 GetCheckBox22().Checked = False
             Else
-                GetComboBox14().Text = Mid(Address & "0000000000", 1, 10).Trim
                 GetComboBox23().Text = DriverAddress
                 GetComboBox14().Text = DriverPhone
+                GetComboBox14().Text = Mid(Address & "0000000000", 1, 10).Trim
                 GetTextBox13().Text = DriverMobile
                 '2022년 12월 10일 사업자번호 인증이 되지 않은 배달원의 사업자번호 옵션을 사용으로 설정함
                 GetCheckBox22().Checked = True
@@ -204,8 +204,8 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
         ' This runs after DriverMobile was written into the same box earlier in this sub, so the
-        ' box ends up showing PreviousNote.
-        GetTextBox13().Text = PreviousNote
+        ' box shows PreviousNote only when DriverMobile is blank.
+        If DriverMobile.Trim = "" Then GetTextBox13().Text = PreviousNote
         GetInputTextBox().Text = OfficePhone
         If CountLeft7 = 1 Then GetStatusCheckBox().Checked = True Else GetStatusCheckBox().Checked = False
 
