@@ -428,8 +428,11 @@ Partial Public Class frm_0_0대리점관리자용
 
     End If
 
-    ' The result is not checked, so the log and the push run even if this statement fails.
-    DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.g_sql)
+    ' Only -1 counts as failure; then the log and the push are skipped.
+    If DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.g_sql) = -1 Then
+      MsgBox(StringTable.StringTable.GetResourceString(779144) & AppGlobals.GlobalState.g_sql & StringTable.StringTable.GetResourceString(779184), MsgBoxStyle.Critical)
+      Exit Sub
+    End If
 
     Dim userid As String = StringTable.StringTable.GetResourceString(780048)
     Dim userid2 As String = txt_DATE
