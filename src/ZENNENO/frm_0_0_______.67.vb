@@ -101,23 +101,24 @@ Partial Public Class frm_0_0대리점관리자용
 
             If ReportBuilder.FailedCount = 1 Then
 
-                GlobalState.g_sql = GlobalState.g_sql & ",TB_RIDER_INFO.CHA_IN_COSTRATE = " & SqlLiteral(ReportBuilder.ItemName) & ","
+                GlobalState.g_sql = GlobalState.g_sql & " WHERE rider_ccity = " & SqlLiteral(ReportBuilder.ItemName)
 
                 S확장적요 = "ATM7vehicle자동충전얼마:" & ReportBuilder.ItemName
 
             Else
 
-                GlobalState.g_sql = GlobalState.g_sql & ",TB_RIDER_INFO.CHA_TP_COST = " & SqlLiteral(GlobalState.DatabaseName) & ","
+                GlobalState.g_sql = GlobalState.g_sql & " WHERE rider_ccity = " & SqlLiteral(GlobalState.DatabaseName)
             End If
 
         Else
 
-            GlobalState.g_sql = GlobalState.g_sql & ",TB_RIDER_INFO.CHA_TP_COST = " & SqlLiteral(GlobalState.DatabaseName) & ","
+            GlobalState.g_sql = GlobalState.g_sql & " WHERE rider_ccity = " & SqlLiteral(GlobalState.DatabaseName)
 
         End If
 
         If ServerRegistry.Database.ExecuteSQL(GlobalState.g_sql) = -1 Then
-
+            MsgBox("자동충전 설정 저장에 실패했습니다.", MsgBoxStyle.Critical)
+            Exit Sub
 
         Else
 
@@ -227,7 +228,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                 GlobalState.g_sql = GlobalState.g_sql & " WHERE rider_ccity = " & SqlLiteral(GlobalState.DatabaseName)
 
-                S확장적요 = "값:" & ReportBuilder.ItemName & "/" & GlobalState.gFLC콜배정자동취소1회한_사용여부_2025_before & "/" & GlobalState.gFLC콜배정자동취소1회한_시간_연속발생가능_초_년월_2025_before & "/" & GlobalState.gFLC콜배정자동취소1회한_시간_연속발생가능_초_년월_2025_after & "/" & GlobalState.gFLC콜배정자동취소1회한_사용여부_2025_after
+                S확장적요 = "값:" & GlobalState.DatabaseName & "/" & GlobalState.gFLC콜배정자동취소1회한_사용여부_2025_before & "/" & GlobalState.gFLC콜배정자동취소1회한_시간_연속발생가능_초_년월_2025_before & "/" & GlobalState.gFLC콜배정자동취소1회한_시간_연속발생가능_초_년월_2025_after & "/" & GlobalState.gFLC콜배정자동취소1회한_사용여부_2025_after
 
             End If
 
@@ -240,6 +241,8 @@ Partial Public Class frm_0_0대리점관리자용
 
 
         If ServerRegistry.Database.ExecuteSQL(GlobalState.g_sql) = -1 Then
+            MsgBox("콜지연 시간 설정 저장에 실패했습니다.", MsgBoxStyle.Critical)
+            Exit Sub
         Else
 
 
@@ -292,7 +295,7 @@ Partial Public Class frm_0_0대리점관리자용
                 ' On No, the box is re-checked and the seconds are re-read from PriceInput without
                 ' saving.
                 CheckBoxNine.Checked = True
-                GlobalState.g배정취소1회한_시간_연속발생가능_2025_전체 = CInt(PriceInput.TextNoComma)
+                GlobalState.g배정취소1회한_시간_연속발생가능_2025_전체 = CInt(Val(PriceInput.TextNoComma))
             End If
         End If
 
