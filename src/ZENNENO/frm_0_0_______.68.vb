@@ -43,18 +43,19 @@ Partial Public Class frm_0_0대리점관리자용
                 wheresql = " 대리점ID = '" & ReportBuilder.ItemName & "'" & I_기사배정취소허용여부
             Else
                 GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & "  where ( 대리점ID = '" & Replace(GlobalState.DatabaseName, "'", "''") & "')"
-                wheresql = " 대리점ID = '" & ReportBuilder.ItemName & "'" & I_기사배정취소허용여부
+                wheresql = " 대리점ID = '" & GlobalState.DatabaseName & "'" & I_기사배정취소허용여부
             End If
         Else
             GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & "  where ( 대리점ID = '" & Replace(GlobalState.DatabaseName, "'", "''") & "')"
         End If
 
-        ' Both branches are empty, so the change record and the log message below are written
-        ' whether or not this returns -1.
+        ' When this returns -1 the user is told, and the change record and the log message below
+        ' are not written.
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.TC_SQL_D) <> -1 Then
 
         Else
-
+            MsgBox("저장에 실패했습니다.", vbCritical)
+            Exit Sub
         End If
 
         Dim S_Cmd As String
@@ -141,7 +142,7 @@ Partial Public Class frm_0_0대리점관리자용
                 wheresql = " 대리점ID = '" & ReportBuilder.ItemName & "'" & I_기사와이파이허용여부
             Else
                 GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & "  where ( 대리점ID = '" & Replace(GlobalState.DatabaseName, "'", "''") & "')"
-                wheresql = " 대리점ID = '" & ReportBuilder.ItemName & "'" & I_기사와이파이허용여부
+                wheresql = " 대리점ID = '" & GlobalState.DatabaseName & "'" & I_기사와이파이허용여부
             End If
         Else
             GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & "  where ( 대리점ID = '" & Replace(GlobalState.DatabaseName, "'", "''") & "')"
@@ -150,7 +151,8 @@ Partial Public Class frm_0_0대리점관리자용
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.TC_SQL_D) <> -1 Then
 
         Else
-
+            MsgBox("저장에 실패했습니다.", vbCritical)
+            Exit Sub
         End If
 
         Dim S_Cmd As String
@@ -186,6 +188,8 @@ Partial Public Class frm_0_0대리점관리자용
             If Val(QuantityInput.TextNoComma) > 99998 Then
                 QuantityInput.Text = "99998"
                 MsgBox("기사 거리설정은 최대 99998KM입니다.", vbCritical)
+                CheckBoxEleven.Checked = False
+                GlobalState.S_DriverRangeUseNo = 0
                 Exit Sub
             Else
                 If MsgBox("기사 거리설정 사용 여부를 선택하시겠습까?", vbYesNo) = vbYes Then
@@ -238,7 +242,7 @@ Partial Public Class frm_0_0대리점관리자용
                 wheresql = " 대리점ID = '" & ReportBuilder.ItemName & "'" & I_기사거리설정가능여부
             Else
                 GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & "  where ( 대리점ID = '" & Replace(GlobalState.DatabaseName, "'", "''") & "')"
-                wheresql = " 대리점ID = '" & ReportBuilder.ItemName & "'" & I_기사거리설정가능여부
+                wheresql = " 대리점ID = '" & GlobalState.DatabaseName & "'" & I_기사거리설정가능여부
             End If
         Else
             GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & "  where ( 대리점ID = '" & Replace(GlobalState.DatabaseName, "'", "''") & "')"
@@ -247,7 +251,8 @@ Partial Public Class frm_0_0대리점관리자용
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.TC_SQL_D) <> -1 Then
 
         Else
-
+            MsgBox("저장에 실패했습니다.", vbCritical)
+            Exit Sub
         End If
 
         Dim S_Cmd As String
