@@ -20,7 +20,7 @@ Partial Public Class frm_0_0대리점관리자용
             GlobalState.sqlQuery = GlobalState.sqlQuery & "ONE_TOUCH_SELECT_ORDER = '" + CStr(I_배달기사_원터치콜잡기) + "'"
             Str_SubId = CStr(I_배달기사_원터치콜잡기)
         Else
-            GlobalState.sqlQuery = GlobalState.sqlQuery & "ONE_TOUCH_SELECT_ORDER = null" '빈문자열이아니라 빈칸
+            GlobalState.sqlQuery = GlobalState.sqlQuery & "ONE_TOUCH_SELECT_ORDER = null " '빈문자열이아니라 빈칸
             Str_SubId = "빈칸"
         End If
 
@@ -43,11 +43,11 @@ Partial Public Class frm_0_0대리점관리자용
             GlobalState.sqlQuery = GlobalState.sqlQuery & "WHERE MT_ID = '" & SqlText(GlobalState.DatabaseName) & "'"
         End If
 
-        ' The log entry and the push below run whatever ExecuteSQL returns, including -1.
+        ' The log entry and the push below run only when ExecuteSQL does not return -1.
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.sqlQuery) <> -1 Then
 
         Else
-
+            Exit Sub
         End If
 
         RecordLoader.InsertLogEntryWithPrefix("FLMsg{{STATUS_MODIFY}}", Str_SubId, "FLMsg{{UPDATE_MEMBER_CONFIG}}", GlobalState.DatabaseName, 0, ChrW(2), strQuery)
@@ -71,7 +71,7 @@ Partial Public Class frm_0_0대리점관리자용
             If MsgBox("원터치콜잡기 기능을 ON 하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 CheckBoxEight().Checked = True
                 GlobalState.oneTouchCall = 1
-                기사_상점충전여부_저장하기(1)
+                기사_원터치콜잡기여부_저장하기(1)
             Else
                 CheckBoxEight().Checked = False
                 GlobalState.oneTouchCall = 0
@@ -80,7 +80,7 @@ Partial Public Class frm_0_0대리점관리자용
             If MsgBox("원터치콜잡기 기능을 OFF 하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 CheckBoxEight().Checked = False
                 GlobalState.oneTouchCall = 0
-                기사_상점충전여부_저장하기(0)
+                기사_원터치콜잡기여부_저장하기(0)
             Else
                 CheckBoxEight().Checked = True
                 GlobalState.oneTouchCall = 1
@@ -120,7 +120,7 @@ Partial Public Class frm_0_0대리점관리자용
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.sqlQuery) <> -1 Then
 
         Else
-
+            Exit Sub
         End If
 
         RecordLoader.InsertLogEntryWithPrefix("FLMsg{{STATUS_MODIFY}}", Str_SubId, "FLMsg{{UPDATE_MEMBER_CONFIG}}", GlobalState.DatabaseName, 0, ChrW(2), strQuery)
@@ -196,7 +196,7 @@ Partial Public Class frm_0_0대리점관리자용
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.sqlQuery) <> -1 Then
 
         Else
-
+            Exit Sub
         End If
 
         ' Unlike the other saves, this log entry passes the flag itself as the numeric argument
