@@ -155,13 +155,13 @@ Partial Public Class frm_0_0대리점관리자용
         Dim n총금액 As Long = 0
         Dim n선택열번호 As Long = 0
 
-        ' Every summary row is counted, whatever its uid. ToString throws if a "총콜금액" cell is
-        ' empty. Val reads only the leading number, so amounts must hold plain digits.
+        ' Every summary row is counted, whatever its uid. An empty "총콜금액" cell adds 0.
+        ' Val reads only the leading number, so amounts must hold plain digits.
         For i = 0 To GetSummaryGrid().RowCount - 1
 
             n선택열번호 = GetSummaryGrid().Rows(i).Cells(0).Value
             n건수 += 1
-            n총금액 += Val(GetSummaryGrid().Rows(i).Cells("총콜금액").Value.ToString)
+            n총금액 += Val("" & GetSummaryGrid().Rows(i).Cells("총콜금액").Value)
 
             ' A uid of 0 or less adds to the totals but highlights nothing.
             If n선택열번호 > 0 Then
@@ -229,8 +229,8 @@ Partial Public Class frm_0_0대리점관리자용
                 n배차확인건수 = Val("" & dataReader.Item("nBaechaJeonsongCount"))
                 n운행건수 = Val("" & dataReader.Item("nCompleteCount"))
                 n운행거리 = Val("" & dataReader.Item("nTotalDistanceSum"))
-                n예약건수 = Val("" & dataReader.Item("nCancelCount"))
-                n취소건수 = Val("" & dataReader.Item("nRsvConfirmCount"))
+                n예약건수 = Val("" & dataReader.Item("nRsvConfirmCount"))
+                n취소건수 = Val("" & dataReader.Item("nCancelCount"))
                 n금액 = Val("" & dataReader.Item("nRsvPriceCount"))
 
                 _dataLoaded = True
@@ -282,8 +282,10 @@ Partial Public Class frm_0_0대리점관리자용
         Dim s오늘 As String
         Dim sQuery As String = ""
 
-        s이번달_1일 = Format(Now(), "yyyy년MM월") & "01일"
-        s오늘 = Format(Now(), "yyyy년MM월dd일")
+        s이번달_1일 = Format(Now(), "yyyy-MM") & "-01"
+        ' The upper bound is the day before today: 당일_콜수_검사하기 counts today's calls, and the
+        ' callers add the two counts.
+        s오늘 = Format(DateAdd("d", -1, Now()), "yyyy-MM-dd")
 
         dataReader = Nothing
         sqlConnection1 = New System.Data.SqlClient.SqlConnection
@@ -296,15 +298,18 @@ Partial Public Class frm_0_0대리점관리자용
         sQuery = sQuery & " WHERE naewabusertype=8 And nCallState=14 And Convert(varchar(10),CallEndtime,120) between '" & s이번달_1일 & "' AND '" & s오늘 & "'  " & vbCrLf & " SELECT * FROM #Temp "
 
 
-        ServerRegistry.Database.GetReader(sqlConnection1, sQuery, dataReader)
-        ' COUNT returns exactly one row, so the loop body runs once.
-        While dataReader.Read
+        Try
+            ServerRegistry.Database.GetReader(sqlConnection1, sQuery, dataReader)
+            ' COUNT returns exactly one row, so the loop body runs once.
+            While dataReader.Read
 
-            MonthlyCallsBeforeToday = Val("" & dataReader.Item("nCount"))
-            Exit While
+                MonthlyCallsBeforeToday = Val("" & dataReader.Item("nCount"))
+                Exit While
 
-        End While
-        ServerRegistry.Database.CloseReader(sqlConnection1, dataReader) '리더사용후 연결과 리더 가비지 관계로 메모리 누수 생김 따라서 연결과리더 꼭 닫아준다.
+            End While
+        Finally
+            ServerRegistry.Database.CloseReader(sqlConnection1, dataReader) '리더사용후 연결과 리더 가비지 관계로 메모리 누수 생김 따라서 연결과리더 꼭 닫아준다.
+        End Try
 
     End Sub
 
@@ -320,7 +325,7 @@ Partial Public Class frm_0_0대리점관리자용
 
 
         s이번달_1일 = Format(Now(), "yyyy년MM월") & "01일시"
-        s오늘 = Format(Now(), "yyyy년MM월dd일") & "일시"
+        s오늘 = Format(Now(), "yyyy-MM-dd") & " 00:00"
 
         dataReader = Nothing
         sqlConnection1 = New System.Data.SqlClient.SqlConnection
@@ -331,15 +336,18 @@ Partial Public Class frm_0_0대리점관리자용
         sQuery = sQuery & "[" & GlobalState.SlipDate & "].[" & GlobalState.originalSlipNo & "].Recv_call "
         sQuery = sQuery & " WHERE naewabusertype=8 And nCallState=14 And Convert(varchar(14),CallEndtime,120)+'00' >= '" & s오늘 & "' "
 
-        ServerRegistry.Database.GetReader(sqlConnection1, sQuery, dataReader)
-        While dataReader.Read
+        Try
+            ServerRegistry.Database.GetReader(sqlConnection1, sQuery, dataReader)
+            While dataReader.Read
 
-            TodayCallCount = Val("" & dataReader.Item("nCount"))
+                TodayCallCount = Val("" & dataReader.Item("nCount"))
 
-            Exit While
+                Exit While
 
-        End While
-        ServerRegistry.Database.CloseReader(sqlConnection1, dataReader) '리더사용후 연결과 리더 가비지 관계로 메모리 누수 생김 따라서 연결과리더 꼭 닫아준다.
+            End While
+        Finally
+            ServerRegistry.Database.CloseReader(sqlConnection1, dataReader) '리더사용후 연결과 리더 가비지 관계로 메모리 누수 생김 따라서 연결과리더 꼭 닫아준다.
+        End Try
 
     End Sub
 
