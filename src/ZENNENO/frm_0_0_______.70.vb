@@ -157,7 +157,7 @@ Partial Class frm_0_0대리점관리자용
                 ST_가맹점아이디 = " and 상점찾기아이디 = '" + QuoteEscaped(ReportBuilder.ItemName) + "' "
             Else
                 GlobalState.쿼리문 = GlobalState.쿼리문 + ST_디비명 + ".dbo.rider_T_상점정보 Set " & vbNewLine + " 라이더콜타사선택방식 = " + CStr(I_배달기사_상점충전여부) + " " _
-                + "                               where 상점찾기아이디 = '" + GlobalState.DatabaseName + "' "
+                + "                               where 가맹점아이디 = '" + GlobalState.DatabaseName + "' "
             End If
         Else
             GlobalState.쿼리문 = GlobalState.쿼리문 + ST_디비명 + ".dbo.rider_T_상점정보 Set " & vbNewLine + " 라이더콜타사선택방식 = " + CStr(I_배달기사_상점충전여부) + " " _
@@ -166,8 +166,8 @@ Partial Class frm_0_0대리점관리자용
         If ServerRegistry.Server01.ExecuteSQL(GlobalState.쿼리문) = -1 Then
         Else
         End If
-        Call RecordLoader.InsertLogEntryWithPrefix(StringTable.StringTable.GetResourceString(793404), ST_이벤트내용, StringTable.StringTable.GetResourceString(793432), GlobalState.DatabaseName, 0, StringTable.StringTable.GetResourceString(793446), ST_가맹점아이디)
-        GlobalState.쿼리문 = GlobalState.쿼리문 + ST_디비명 + ".dbo.rider_T_상점정보 where 상점찾기아이디 = '" + QuoteEscaped(ReportBuilder.ItemName) + "' "
+        Call RecordLoader.InsertLogEntryWithPrefix(StringTable.StringTable.GetResourceString(793404), ST_이벤트내용, StringTable.StringTable.GetResourceString(793432), GlobalState.DatabaseName, I_배달기사_상점충전여부, StringTable.StringTable.GetResourceString(793446), ST_가맹점아이디)
+        GlobalState.쿼리문 = "select 가맹점아이디 from " + ST_디비명 + ".dbo.rider_T_상점정보 where 상점찾기아이디 = '" + QuoteEscaped(ReportBuilder.ItemName) + "' "
         ST_가맹점아이디 = ServerRegistry.Server01.GetOneValue(GlobalState.쿼리문)
         Dim count = 0
         ' Waits for MQTT to load, sleeping one second per pass. It gives up after the sixth pass,
