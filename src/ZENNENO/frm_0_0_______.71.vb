@@ -36,7 +36,7 @@ Partial Public Class frm_0_0대리점관리자용
                 GlobalState.SqlText = GlobalState.SqlText & ", 사업자 = '" & Replace(ReportBuilder.ItemName, "'", "''") & "' "
                 SqlStr = StringTable.StringTable.GetResourceString(794984) & ReportBuilder.ItemName & StringTable.StringTable.GetResourceString(794996) & CStr(I_기사콜당차감금액합산보기)
             Else
-                GlobalState.SqlText = GlobalState.SqlText & ", ddnum = '" & Replace(GlobalState.DatabaseName, "'", "''") & "' "
+                GlobalState.SqlText = GlobalState.SqlText & "where drcode = '" & Replace(GlobalState.DatabaseName, "'", "''") & "' "
                 SqlStr = StringTable.StringTable.GetResourceString(795080) & ReportBuilder.ItemName & StringTable.StringTable.GetResourceString(795100) & CStr(I_기사콜당차감금액합산보기)
             End If
         Else
@@ -157,8 +157,8 @@ Partial Public Class frm_0_0대리점관리자용
 
         SqlStr = ""
 
-        ' This repeats the branching of the deduction setting, but here the second branch
-        ' restricts by drcode instead of setting a column.
+        ' This repeats the branching of the deduction setting, and the second branch likewise
+        ' restricts by drcode.
         If GetActiveCheck().Checked = True Then
             If ReportBuilder.FailedCount = 1 Then
                 GlobalState.SqlText = GlobalState.SqlText & ", 사업자 = '" & Replace(ReportBuilder.ItemName, "'", "''") & "' "
