@@ -70,6 +70,8 @@ Partial Public Class frm_0_0대리점관리자용
             GlobalState.AmountSetting1 = amount1
             GlobalState.AmountSetting3 = amount3
             GlobalState.AmountSetting2 = amount2
+            GlobalState.AmountSetting4 = amount4
+            GlobalState.QuantitySetting = quantity
             GlobalState.BalanceSetting = balance
             GlobalState.TotalSetting = CInt(total)
             GlobalState.DiscountSetting = CInt(discount)
