@@ -226,9 +226,9 @@ Partial Public Class frm_0_0대리점관리자용
                 End If
                 DeliveryAreaSettingsForm.WindowState = FormWindowState.Maximized
                 변경전동이름저장하기_20170217()
-                ' Show is modeless, so the call below runs as soon as the form appears, not after
-                ' the user closes it. The save call above runs before the form is shown.
-                DeliveryAreaSettingsForm.Show()
+                ' ShowDialog blocks, so the call below runs only after the user closes the form.
+                ' The save call above runs before the form is shown.
+                DeliveryAreaSettingsForm.ShowDialog()
                 거리요금제설정_배달가능지역_변경확인_20170217()
             Case StringTable.StringTable.GetResourceString(803094)
                 _dispatchActive = False
