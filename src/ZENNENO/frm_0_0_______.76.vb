@@ -100,11 +100,11 @@ Partial Public Class frm_0_0대리점관리자용
                     End If
                 End If
 
-                ' Show is not modal. The old area names are saved before the form appears, and the
-                ' fee-area check runs at once, not after the form is closed.
+                ' ShowDialog blocks. The old area names are saved before the form appears, and the
+                ' fee-area check runs after the form is closed.
                 frm_0_A_무선접수_자료전달_위탁대리점용_20191120.WindowState = FormWindowState.Maximized
                 변경전동이름저장하기_20170217()
-                frm_0_A_무선접수_자료전달_위탁대리점용_20191120.Show()
+                frm_0_A_무선접수_자료전달_위탁대리점용_20191120.ShowDialog()
                 거리요금제설정_배달가능지역_변경확인_20170217()
 
             Case "메뉴_조회하기"
@@ -410,9 +410,10 @@ Partial Public Class frm_0_0대리점관리자용
             End Select
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
-        ' Any exception in the Try is discarded, and refresh is still turned back on. Exit Sub
+        ' Any exception in the Try is shown to the user, and refresh is still turned back on. Exit Sub
         ' inside the Try skips this line, so a rejected row leaves SlipRefreshEnabled as it was.
         AppGlobals.GlobalState.SlipRefreshEnabled = True
 
@@ -485,6 +486,7 @@ Partial Public Class frm_0_0대리점관리자용
             End Select
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
         AppGlobals.GlobalState.SlipRefreshEnabled = True
