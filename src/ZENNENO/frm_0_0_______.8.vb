@@ -249,6 +249,8 @@ Partial Public Class frm_0_0대리점관리자용
         GlobalState.SqlQuery += StringTable.StringTable.GetResourceString(596776)
 
         If ServerRegistry.Database.GetDatatable(GlobalState.SqlQuery, _detailAdapter, _detailTable) = False Then
+            RecordLoader.InsertLogEntry(GlobalState.DatabaseName, GlobalState.SlipDate, GlobalState.branchName, "전송오류:" & GlobalState.SqlQuery)
+            Exit Sub
         End If
 
         GetReverseSettlementGrid().DataSource = _detailTable
@@ -303,7 +305,7 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
 
-        For idx = 0 To 35
+        For idx = 0 To 34
             If _columnWidths2(idx) < 20 Then
                 _columnWidths2(idx) = 100
             End If
@@ -392,6 +394,8 @@ Partial Public Class frm_0_0대리점관리자용
             GlobalState.SqlQuery = GlobalState.SqlQuery & StringTable.StringTable.GetResourceString(597118) & Replace(GlobalState.DatabaseName, "'", "''") & StringTable.StringTable.GetResourceString(597152)
 
             If ServerRegistry.Database.ExecuteSQL(GlobalState.SqlQuery) = -1 Then
+                RecordLoader.InsertLogEntry(GlobalState.DatabaseName, GlobalState.SlipDate, GlobalState.branchName, "전송오류:" & GlobalState.SqlQuery)
+                Exit Sub
             Else
             End If
             Call 대리점_그룹변경PUSH()
