@@ -36,8 +36,8 @@ Partial Public Class frm_0_0대리점관리자용
         lHis할증 = 0
         lOil전체 = 0
         liHq = 0
-        ' When no settings row exists, every value stays 0. PeriodDays 0 then gives ExportPath
-        ' "총알".
+        ' When no settings row exists, every value stays 0. PeriodDays 0 then leaves ExportPath
+        ' empty.
         If rs.Read Then
             AppSession.CommissionState.PeriodDays = rs.Item("cacu103").ToString
             li기본 = rs.Item("bsgo114").ToString
@@ -67,7 +67,7 @@ Partial Public Class frm_0_0대리점관리자용
         ' last. For example, PeriodDays 3 with both flags at 1 ends as "총알+기름+엘피지".
         AppSession.CommissionState.MaxAmount = li종료
         AppSession.CommissionState.ExportPath = ""
-        If AppSession.CommissionState.PeriodDays < 1 Then
+        If AppSession.CommissionState.PeriodDays >= 1 Then
             AppSession.CommissionState.ExportPath = "총알"
         End If
         If lih액화할증 = 1 Then
@@ -89,8 +89,9 @@ Partial Public Class frm_0_0대리점관리자용
             AppSession.CommissionState.ExportPath = "총알+기름+엘피지"
         End If
         AppSession.CommissionState.CurrencyCode = ""
-        ' MultiplierBase is not reset in this method. When only the LPG surcharge is on, its
-        ' amount is added to whatever value was already there.
+        AppSession.CommissionState.MultiplierBase = 0
+        ' MultiplierBase is reset to 0 first. When only the LPG surcharge is on, its
+        ' amount is added to that 0.
         If lih액화할증 > 0 Then
             AppSession.CommissionState.MultiplierBase = llOil액화
         End If
@@ -298,11 +299,11 @@ Partial Public Class frm_0_0대리점관리자용
             liRC = liRC + 1
             ' Val returns 0 for empty or non-numeric text, so such rows add nothing. For example,
             ' amounts 50000 and 30000 give "대리점개수/금액:2/원80,000".
-            llSum = llSum + Val(GetDetailGrid().Rows(lir).Cells("3").Value.ToString)
+            llSum = llSum + Val(GetDetailGrid().Rows(lir).Cells(3).Value.ToString)
             If llIndex > 0 Then
                 For li합계라인 = 0 To GetDealerGrid6().RowCount - 1
                     ' Only the first summary row with the same agency code is shown in pink.
-                    If GetDealerGrid6().Rows(li합계라인).Cells("1").Value = llIndex Then
+                    If GetDealerGrid6().Rows(li합계라인).Cells(0).Value = llIndex Then
                         For liCol = 0 To GetDealerGrid6().Columns.Count - 1
                             GetDealerGrid6().Rows(li합계라인).Cells(liCol).Style.BackColor = System.Drawing.Color.FromArgb(255, 128, 128)
                         Next
