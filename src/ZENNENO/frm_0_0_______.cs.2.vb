@@ -146,9 +146,9 @@ Partial Public Class frm_0_0대리점관리자용
 
             긴급_공지읽어오기_20250411_관리자공지()
 
-            ' Leaving here skips the highlight image update and the pending auto-send timer at the
-            ' end of this method, so neither runs when there is no notice.
-            If _noticeId = 0 Or _noticeTitle.Trim = "" Then Exit Sub
+            ' With no notice the display block below is skipped, but the highlight image update and
+            ' the pending auto-send timer at the end of this method still run.
+            If _noticeId <> 0 AndAlso _noticeTitle.Trim <> "" Then
 
             ThirdPanel().Visible = True
 
@@ -173,6 +173,8 @@ Partial Public Class frm_0_0대리점관리자용
                     FRM_0_Url공지전달.Activate()
 
                 End If
+
+            End If
 
             End If
 
