@@ -45,12 +45,12 @@ Partial Public Class frm_0_0대리점관리자용
             End If
         Else
             If GlobalState.g_Gunsetmode = 1 Then
-                If Not GlobalState.사용자암호 = dbInfo And Not GlobalState.사용자암호 = "MASTER_PASSWORD" Then
+                If Not GlobalState.사용자암호 = dbInfo Then
                     MsgBox("사용자 암호가 일치하지 않습니다. 다시 입력 후 확인 바랍니다." + vbCrLf + "혹시 본사에 문의사항이 있는 경우" + vbCrLf + "거래처 코드와 매장코드, 암호화 토큰을 보내면 빠른 조치가 가능합니다.", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
             Else
-                If Not GlobalState.사용자암호 = dbInfo And Not GlobalState.사용자암호 = "MASTER_PASSWORD" Then
+                If Not GlobalState.사용자암호 = dbInfo Then
                     MsgBox("사용자 암호가 일치하지 않습니다. 다시 입력 후 확인 바랍니다." + vbCrLf + "혹시 본사에 문의사항이 있는 경우" + vbCrLf + "거래처 코드와 매장코드, 암호화 토큰을 보내면 빠른 조치가 가능합니다.", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
