@@ -25,6 +25,11 @@ Partial Public Class frm_0_0대리점관리자용
         tCarno = ""
         iTEMCNT = 2
 
+        If DealerGrid3.CurrentRow Is Nothing OrElse DealerGrid3.CurrentRow.Cells("배차담당").Value Is Nothing OrElse DealerGrid3.CurrentRow.Cells("찾을때_지사").Value Is Nothing OrElse DealerGrid3.CurrentRow.Cells("찾을때_차량번호").Value Is Nothing Then
+            _assignSucceeded = False
+            Exit Sub
+        End If
+
         _defaultAgentCode = DealerGrid3.CurrentRow.Cells("배차담당").Value.ToString
         Dim tFacno As String
         tFacno = DealerGrid3.CurrentRow.Cells("찾을때_지사").Value.ToString
@@ -152,7 +157,9 @@ Partial Public Class frm_0_0대리점관리자용
             Exit Sub
         End If
 
-        GetAccountGrid().CurrentCell = GetAccountGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
+        If e.ColumnIndex >= 0 Then
+            GetAccountGrid().CurrentCell = GetAccountGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
+        End If
 
         _includeHidden = False
 
