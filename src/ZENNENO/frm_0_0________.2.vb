@@ -13,7 +13,7 @@ Namespace ZENNENO
         Public Sub 배달요금추가변경()
 
 
-            On Error Resume Next
+            On Error GoTo 오류처리
             Dim ss1 As String = StringTable.StringTable.GetResourceString(653596) & _slipNumber & StringTable.StringTable.GetResourceString(653732)
 
             Dim ss1_bm As String = ServerRegistry.Database.GetOneValue(ss1)
@@ -71,7 +71,7 @@ Namespace ZENNENO
             If GlobalState.BillingText <> GlobalState.NewBillingText Then
             Else
                 If GlobalState.ExtraAmount = 0 Then
-                    Exit Sub
+                    GoTo 감시해제
                 End If
             End If
 
@@ -79,7 +79,7 @@ Namespace ZENNENO
                 MsgBox("현재 마일리지로 적용시키는 배달요금은 직접변경이 불가능 합니다." & vbCrLf & _
                        "-----------------------------------------------------------------" & vbCrLf & _
                        "[반품/반송 >>>[직원마일리지]나 [지점마일리지] 선택해서 변경]", MsgBoxStyle.Critical)
-                Exit Sub
+                GoTo 감시해제
             End If
 
             GlobalState.TotalCharge = GlobalState.BaseFee + GlobalState.ExtraAmount
@@ -88,7 +88,7 @@ Namespace ZENNENO
 
             If 마일리지총액 > 49999 Then
                 MsgBox("마일리지 총액이 49,999을 초과할수 없습니다.", MsgBoxStyle.Critical)
-                Exit Sub
+                GoTo 감시해제
             End If
 
 
@@ -126,7 +126,7 @@ Namespace ZENNENO
                                " - 해당배치 사용금액 : " & Format(sum_Global_m, "###,###,###") & _
                                " - 이번거래금액 : " & Format(출발금액 + mile_money, "###,###,###") & vbCrLf & _
                                "입금배치 금액이 부족해서 진행할 수 없습니다.", MsgBoxStyle.Critical)
-                        Exit Sub
+                        GoTo 감시해제
                     End If
                 Else
                 End If
@@ -157,7 +157,7 @@ Namespace ZENNENO
 
                     If 확인지점 <> 요금종류 Then
                         MsgBox("전표 정보확인 요망[작업 중지] - 프로그램 재시작 요망", MsgBoxStyle.Critical)
-                        Exit Sub
+                        GoTo 감시해제
 
                     End If
 
@@ -376,9 +376,14 @@ Namespace ZENNENO
 
 
             부분전표가들어왔을경우처리()
+감시해제:
             _isMonitoring = False
 
             감시상태변경()
+            Exit Sub
+오류처리:
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Resume 감시해제
 
 
         End Sub
