@@ -20,6 +20,8 @@ Partial Public Class frm_0_0대리점관리자용
         If _assignerType = 2 Then
         Else
             MsgBox(StringTable.StringTable.GetResourceString(728636), MsgBoxStyle.Critical)
+            _isMonitoring = False
+            감시상태변경()
             Exit Sub
         End If
 
@@ -276,7 +278,7 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
 
     Private Sub ToggleCheckCell(sender As Object, e As DataGridViewCellEventArgs)
-        If e.ColumnIndex > 0 Then
+        If e.ColumnIndex > 0 AndAlso e.RowIndex >= 0 Then
         Else
             Return
         End If
