@@ -57,7 +57,7 @@ Partial Public Class frm_0_0대리점관리자용
             If ActiveCheckBox2.Checked And DefaultCheckBox.Checked Or ActiveCheckBox2.Checked = False And DefaultCheckBox.Checked = False Then
 
             ElseIf ActiveCheckBox2.Checked Then
-                msg = msg + msg2 + "((DW_M_Ok = " + Chr(39) + "0" + Chr(39) + " OR (DW_M_Ok = '1' AND DW_M_OK_Date >= GETDATE()-1)))"
+                msg = msg + msg2 + "((DW_M_Ok = " + Chr(39) + "0" + Chr(39) + " OR (DW_M_Ok = '1' AND DW_M_OK_Date >= #" + Now.AddDays(-1).ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) + "#)))"
                 msg2 = " And "
             Else
                 msg = msg + msg2 + "(DW_M_Ok = " + Chr(39) + "0" + Chr(39) + ")"
@@ -72,9 +72,9 @@ Partial Public Class frm_0_0대리점관리자용
                 ' Only rows whose first cell is True add an ID. These are ORed and wrapped in
                 ' parentheses so they AND with the other clauses. With none ticked, no clause is
                 ' added.
-                For inni As Integer = 0 To DealerGrid2.RowCount - 1
-                    If DealerGrid2.Rows(inni).Cells(0).Value = True Then
-                        ph_msg = ph_msg + ph_msg2 + "DW_M_ID = '" + DealerGrid2.Rows(inni).Cells(1).Value.ToString.Trim + "'"
+                For inni As Integer = 0 To ShopGrid.RowCount - 1
+                    If ShopGrid.Rows(inni).Cells(0).Value = True Then
+                        ph_msg = ph_msg + ph_msg2 + "DW_M_ID = '" + ShopGrid.Rows(inni).Cells(1).Value.ToString.Trim + "'"
                         ph_msg2 = " Or "
                     End If
                 Next
@@ -164,6 +164,11 @@ Partial Public Class frm_0_0대리점관리자용
 
     Sub 기사통계_20160426()
 
+
+        If Not IsDate(FirstMaskedTextBox.Text) Or Not IsDate(SecondMaskedTextBox.Text) Then
+            MsgBox("날짜 형식 오류", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         ' Any failing statement below is skipped and execution continues.
         On Error Resume Next
