@@ -428,11 +428,14 @@ Namespace ZENNENO
 
             AppGlobals.GlobalState.S_공통변경_쿼리 = AppGlobals.GlobalState.S_공통변경_쿼리 & StringTable.StringTable.GetResourceString(626790) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(626826)
 
-            ' The execution result does not stop what follows: the log entry and the broadcast
-            ' below run whether or not the update returned -1.
+            ' When the update returns -1 a message is shown and the log entry and the broadcast
+            ' below are skipped.
             If Not DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.S_공통변경_쿼리) = -1 Then
 
             Else
+
+                MsgBox("저장에 실패했습니다.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+                Exit Sub
 
             End If
 
