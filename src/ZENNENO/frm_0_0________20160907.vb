@@ -95,6 +95,7 @@ Partial Public Class frm_0_0대리점관리자용
                 _hasHighlightedRow = True
             End If
 
+            부분전표상태 = -1
             부분전표상태 = Val(GetAccountGrid().Rows(rowIdx).Cells(StringTable.StringTable.GetResourceString(690168)).Value.ToString)
             ' Rows with status 4, 5 or any other value keep their cells and colours untouched.
             Select Case 부분전표상태
