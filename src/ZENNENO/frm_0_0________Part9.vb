@@ -15,9 +15,8 @@ Partial Public Class frm_0_0대리점관리자용
         Dim nCnt As Integer, sRecv As String = "", sTitle As String, sTopic As String, sResult As String, nRetry As Integer
         Dim sNow As String = Format(Now, "yyyy-MM-dd HH:mm:ss")
 
-        ' If any step fails, the next one still runs, so the completion message appears even after
-        ' a failed update or publish.
-        On Error Resume Next
+        ' If any step fails, the error is reported and the completion message is not shown.
+        On Error GoTo ErrHandler
         ' The flags from before the edit are kept so that a save with no changes can return early.
         nCnt = CInt(AppGlobals.GlobalState.HiddenItemFlags) '명령전비트
         ' Each check box adds its own bit, from 1 up to 512. For example, if only the approved and
@@ -40,6 +39,9 @@ Partial Public Class frm_0_0대리점관리자용
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & " B_운영구분 = " & AppGlobals.GlobalState.HiddenItemFlags & StringTable.StringTable.GetResourceString(656166)
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & " Where N_PK = " & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(656208)
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.SqlText) = -1 Then
+            AppGlobals.GlobalState.HiddenItemFlags = nCnt
+            MsgBox("저장에 실패하였습니다.", MsgBoxStyle.Critical)
+            Exit Sub
         Else
         End If
 
@@ -58,7 +60,10 @@ Partial Public Class frm_0_0대리점관리자용
         sTopic = StringTable.StringTable.GetResourceString(656368) & sRecv
         sTitle = StringTable.StringTable.GetResourceString(656390) & sRecv & StringTable.StringTable.GetResourceString(656410) & sNow & StringTable.StringTable.GetResourceString(656422)
         Mqtt.Bridge.MqttService.Publish(sTopic, sTitle)
-        MsgBox("완료하였습니다.", MsgBoxStyle.Critical)
+        MsgBox("완료하였습니다.", MsgBoxStyle.Information)
+        Exit Sub
+ErrHandler:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Public Sub 기사앱_기사통계항목숨기기설정_20220222()
@@ -220,7 +225,7 @@ Partial Public Class frm_0_0대리점관리자용
 
     Private Sub OnDealerSelectionChanged(sender As Object, e As EventArgs)
         If _lastSelection <> GetComboBox14().Text Then
-            _lastSelection = _defaultSelection
+            _lastSelection = GetComboBox14().Text
             ' The old stay codes are cleared first, so codes for the previous type do not remain
             ' next to the reloaded ones.
             GetComboBox23().Items.Clear()
