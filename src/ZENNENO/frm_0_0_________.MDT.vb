@@ -41,7 +41,6 @@ Partial Public Class frm_0_0대리점관리자용
                     ' hand. It is first sized to every result row and then cut back to the match
                     ' count at the end. For example, 50 results with 12 matches leave 12 rows.
                     GetDealerGrid4().Rows.Clear()
-                    GetDealerGrid4().RowCount = GetResultsGrid().RowCount
                     ' Columns are copied by name only once per form instance. If the results grid
                     ' later gains columns, the dealer grid keeps the old set.
                     If _columnsBuilt Then
@@ -56,6 +55,7 @@ Partial Public Class frm_0_0대리점관리자용
 
 
                     End If
+                    GetDealerGrid4().RowCount = GetResultsGrid().RowCount
 
                     Dim CONUTS As Integer
                     CONUTS = 0
