@@ -151,7 +151,7 @@ Partial Public Class frm_0_0대리점관리자용
         On Error Resume Next
         App.Configuration.RecordLoader.SetGridInternalProperty(GetAccountGrid(), True)
         Dim S_년월 As String
-        S_검색조건SQL = " where (ds_scd='" & EscapeSql(_startDate) & "') and (ds_scd <='" & EscapeSql(_endDate) & "') "
+        S_검색조건SQL = " where (ds_scd>='" & EscapeSql(_startDate) & "') and (ds_scd <='" & EscapeSql(_endDate) & "') "
         If _agentFilter <> "" Then
             S_검색조건SQL = S_검색조건SQL & StringTable.StringTable.GetResourceString(765136) & _agentFilter & StringTable.StringTable.GetResourceString(765174)
         End If
