@@ -116,8 +116,8 @@ Public Class frm_0_설정_2_상점위치지정
         www좌표표시()
         ' Blocks until the form closes. The outputs below are read only after that.
         Me.ShowDialog()
-        ' Cancel clears m위도, so the caller's arguments are left as they were.
-        If m위도 <> "" Then
+        ' Only Save sets mbPositionOK, so otherwise the caller's arguments are left as they were.
+        If GlobalState.mbPositionOK Then
             s위도Ret = m위도
             s경도Ret = m경도
             s주소참조 = m주소
@@ -203,6 +203,8 @@ Public Class frm_0_설정_2_상점위치지정
                 RemoteDataCache.QueryLookupService(GlobalState.strSearchAddress & "대한민국" & txtAddress.Text, sTempLat, sTempLong)
             Catch ex As Exception
                 Application.DoEvents()
+                MsgBox(ex.Message, vbCritical)
+                Exit Sub
             End Try
 
             '구글좌표
@@ -238,8 +240,13 @@ Public Class frm_0_설정_2_상점위치지정
                 sLocaldata = as지번주소(_i)
 
                 sTempLat = "" : sTempLong = ""
-                ' This call has no Try, so an exception here leaves this method.
-                RemoteDataCache.QueryLookupService(sLocaldata & "추가검색없음" & txtAddress.Text, sTempLat, sTempLong)
+                ' An exception here is reported and ends this method.
+                Try
+                    RemoteDataCache.QueryLookupService(sLocaldata & "추가검색없음" & txtAddress.Text, sTempLat, sTempLong)
+                Catch ex As Exception
+                    MsgBox(ex.Message, vbCritical)
+                    Exit Sub
+                End Try
 
                 If sTempLat <> "" And sTempLong <> "" Then
 
