@@ -14,8 +14,8 @@ Public Class frm_0_설정_E_기사거부_대리점에서_등록
     Call 초기자료읽기()
   End Sub
   Public Sub 초기자료읽기()
-    Call 기사읽기()
     Call 상점읽기()
+    Call 기사읽기()
   End Sub
   Public Sub 상점읽기()
     On Error Resume Next
@@ -130,18 +130,20 @@ Public Class frm_0_설정_E_기사거부_대리점에서_등록
     ShopStatusGrid.DataSource = D거부
     MaxRow = ShopStatusGrid.RowCount
 
+    For j = 0 To ShopSettingsGrid.RowCount - 1
+      ShopSettingsGrid.Rows(j).Cells(0).Value = False
+      ShopSettingsGrid.Rows(j).Cells(1).Style.BackColor = Color.White
+    Next
     If MaxRow < 1 Then Exit Sub
-    ' Row i of the refusal result is applied to row i of the shop grid.
+    ' Each refusal row's store code checks the shop grid row holding the same store code.
     For i = 0 To ShopStatusGrid.RowCount - 1
-
-      If ShopStatusGrid.Rows(i).Cells(0).Value = 1 Then
-        ShopSettingsGrid.Rows(i).Cells(0).Value = True
-        ShopSettingsGrid.Rows(i).Cells(1).Style.BackColor = Color.FromArgb(255, 192, 192)
-      Else
-        ShopSettingsGrid.Rows(i).Cells(0).Value = False
-        ShopSettingsGrid.Rows(i).Cells(1).Style.BackColor = Color.White
-      End If
-      ShopSettingsGrid.Rows(i).Cells(1).Value = ShopStatusGrid.Rows(i).Cells(1).Value
+      Dim 거부코드 As String = Convert.ToString(ShopStatusGrid.Rows(i).Cells(0).Value)
+      For j = 0 To ShopSettingsGrid.RowCount - 1
+        If 거부코드 <> "" AndAlso Convert.ToString(ShopSettingsGrid.Rows(j).Cells(1).Value) = 거부코드 Then
+          ShopSettingsGrid.Rows(j).Cells(0).Value = True
+          ShopSettingsGrid.Rows(j).Cells(1).Style.BackColor = Color.FromArgb(255, 192, 192)
+        End If
+      Next
     Next
     ShopSettingsGrid.ClearSelection()
   End Sub
