@@ -118,7 +118,7 @@ Public Class frm_0_통계_공유전표A
           If elapsedDays > 300 Then
             VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "장기"
           Else
-            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "hh") & ":" & Format(receiptTime, "nn") & ""
+            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "HH") & ":" & Format(receiptTime, "mm") & ""
 
           End If
 
@@ -126,9 +126,9 @@ Public Class frm_0_통계_공유전표A
           VoucherGrid.Rows(rowIndex).Cells("col상태2").Style.BackColor = Color.LightYellow
 
 
-          ' Matches only the loaded value "입". This case then replaces the cell with "입대기" or
+          ' Matches the loaded value "입" or an earlier "입대기". This case then replaces the cell with "입대기" or
           ' "출대기", so the cell no longer holds the original group.
-          If VoucherGrid.Rows(rowIndex).Cells("col접수그룹").Value = "입" Then
+          If VoucherGrid.Rows(rowIndex).Cells("col접수그룹").Value = "입" OrElse VoucherGrid.Rows(rowIndex).Cells("col접수그룹").Value = "입대기" Then
             VoucherGrid.Rows(rowIndex).Cells("col접수그룹").Value = "입대기"
             VoucherGrid.Rows(rowIndex).Cells("col상태").Style.BackColor = Color.Cyan
           Else
@@ -182,7 +182,7 @@ Public Class frm_0_통계_공유전표A
           If elapsedDays > 300 Then
             VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "장기"
           Else
-            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "hh") & ":" & Format(receiptTime, "nn") & ""
+            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "HH") & ":" & Format(receiptTime, "mm") & ""
 
           End If
 
@@ -231,7 +231,7 @@ Public Class frm_0_통계_공유전표A
           If elapsedDays > 300 Then
             VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "장기"
           Else
-            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "hh") & ":" & Format(receiptTime, "nn") & ""
+            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "HH") & ":" & Format(receiptTime, "mm") & ""
 
           End If
 
@@ -375,7 +375,7 @@ Public Class frm_0_통계_공유전표A
   Private Sub ExportButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportButton.Click
     ' Exports to a CSV in the application folder, named from the current time down to the second.
     ' Two exports within the same second produce the same name.
-    api엑셀전송Click(VoucherGrid, My.Application.Info.DirectoryPath & "\" & Format(Now, "yyyyMMddhhmmss") & ".csv", True)
+    api엑셀전송Click(VoucherGrid, My.Application.Info.DirectoryPath & "\" & Format(Now, "yyyyMMddHHmmss") & ".csv", True)
   End Sub
 
   ''' <summary>
@@ -408,7 +408,7 @@ Public Class frm_0_통계_공유전표A
   End Sub
 
   ''' <summary>
-  ''' Same colour layout as 선별하기, but col상태2 is read as text and matched against status labels.
+  ''' Same colour layout as 선별하기, but col상태2 is read as text and matched against status codes and labels.
   ''' Unlisted labels leave the row unchanged.
   ''' </summary>
   Sub 선별하기2()
@@ -442,7 +442,7 @@ Public Class frm_0_통계_공유전표A
 
       Select Case status
         ' This case sets no col상태 text and does not overwrite col일자, unlike the numeric case 1.
-        Case "접수대기", "입고대기"
+        Case "1", "접수대기", "입고대기"
           VoucherGrid.Rows(rowIndex).Cells("col상태2").Style.BackColor = Color.White
           VoucherGrid.Rows(rowIndex).Cells("col일자").Style.BackColor = Color.White
           VoucherGrid.Rows(rowIndex).Cells("col접수그룹").Style.BackColor = Color.White
@@ -478,12 +478,12 @@ Public Class frm_0_통계_공유전표A
           If elapsedDays > 300 Then
             VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "장기"
           Else
-            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "hh") & ":" & Format(receiptTime, "nn") & ""
+            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "HH") & ":" & Format(receiptTime, "mm") & ""
 
           End If
 
         ' Unlike the numeric case 2, col접수그룹 keeps its value here and only its colour changes.
-        Case "입고대기중", "출고대기중"
+        Case "2", "입고대기중", "출고대기중"
 
           VoucherGrid.Rows(rowIndex).Cells("col상태2").Style.BackColor = Color.LightYellow
 
@@ -526,11 +526,11 @@ Public Class frm_0_통계_공유전표A
             VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "장기"
 
           Else
-            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "hh") & ":" & Format(receiptTime, "nn") & ""
+            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "HH") & ":" & Format(receiptTime, "mm") & ""
 
           End If
 
-        Case "입공유전표", "공유전표입력중", "입공유전표처리대기"
+        Case "3", "입공유전표", "공유전표입력중", "입공유전표처리대기"
           VoucherGrid.Rows(rowIndex).Cells("col상태2").Style.BackColor = Color.FromArgb(CType(255, Byte), CType(192, Byte), CType(128, Byte))
           VoucherGrid.Rows(rowIndex).Cells("col접수경과").Style.BackColor = Color.FromArgb(CType(255, Byte), CType(192, Byte), CType(128, Byte))
           VoucherGrid.Rows(rowIndex).Cells("col주문조").Style.BackColor = Color.FromArgb(CType(255, Byte), CType(192, Byte), CType(128, Byte))
@@ -572,11 +572,11 @@ Public Class frm_0_통계_공유전표A
             VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "장기"
 
           Else
-            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "hh") & ":" & Format(receiptTime, "nn") & ""
+            VoucherGrid.Rows(rowIndex).Cells("col접수경과").Value = "" & Format(elapsedDays, "00") & " 일 " & Format(receiptTime, "HH") & ":" & Format(receiptTime, "mm") & ""
 
           End If
 
-        Case "출공유전표", "공유전표처리완료"
+        Case "4", "출공유전표", "공유전표처리완료"
           VoucherGrid.Rows(rowIndex).Cells("col상태2").Style.BackColor = Color.SkyBlue
 
           VoucherGrid.Rows(rowIndex).Cells("col접수구분").Style.BackColor = Color.SkyBlue
@@ -600,7 +600,7 @@ Public Class frm_0_통계_공유전표A
           VoucherGrid.Rows(rowIndex).Cells("col우선구분").Style.BackColor = Color.SkyBlue
           VoucherGrid.Rows(rowIndex).Cells("col접수경과분").Style.BackColor = Color.SkyBlue
           VoucherGrid.Rows(rowIndex).Cells("col일자").Style.BackColor = Color.SkyBlue
-        Case "주문보류중", "처리완료", "서류요청중", "서류부족", "Customer Reject"
+        Case "5", "주문보류중", "처리완료", "서류요청중", "서류부족", "Customer Reject"
           VoucherGrid.Rows(rowIndex).Cells("col상태2").Style.BackColor = Color.FromArgb(CType(255, Byte), CType(192, Byte), CType(192, Byte))
 
           VoucherGrid.Rows(rowIndex).Cells("col접수구분").Style.BackColor = Color.FromArgb(CType(255, Byte), CType(192, Byte), CType(192, Byte))
