@@ -28,7 +28,9 @@ Partial Class frm_0_0_기사관리_2025_01
         If ExecuteSQL(sql) <> -1 Then
 
         Else
-
+            MsgBox("저장하지 못했습니다.", MsgBoxStyle.Critical)
+            _checkState = 기사_원터치콜잡기사용여부
+            Exit Sub
         End If
 
         ' The log entry is written whether or not the update succeeded.
@@ -88,7 +90,7 @@ Partial Class frm_0_0_기사관리_2025_01
                     기사_사용함().Checked = True
                     기사_사용안함().Checked = False
                 Case Else
-                    기사_사용안함().Checked = False
+                    기사_사용안함().Checked = True
                     기사_사용함().Checked = False
             End Select
 
