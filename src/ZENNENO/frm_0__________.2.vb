@@ -149,7 +149,18 @@ Loop_Start2:
 
 
     Private Sub 위치_초기화_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If Not GlobalState.확인_상점위치_신규입력_GPS좌표_변경 Then
+            saLatRet = ""
+            saLngRet = ""
+        End If
     End Sub
+
+    Private Function IsLatLngSwapped(ByVal sLat As String, ByVal sLng As String) As Boolean
+        Dim dLat, dLng As Double
+        If Not Double.TryParse(CStr(MAPNormalizeCoordinates(sLat)), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, dLat) Then Return False
+        If Not Double.TryParse(CStr(MAPNormalizeCoordinates(sLng)), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, dLng) Then Return False
+        Return Math.Abs(dLat) > 90 AndAlso Math.Abs(dLng) <= 90
+    End Function
 
     ''' <summary>
     ''' Every resize reloads the map at the stored center.
@@ -229,7 +240,8 @@ Loop_Start2:
         ' each is tried in order with ",", and the first that yields both coordinates wins.
         sArry = OldAddress.Split(",")
         ix = sArry.Length
-        ' Cleared first, so a failed lookup leaves both empty and triggers the message below.
+        Dim sPrevLat As String = saLatRet, sPrevLng As String = saLngRet
+        ' Cleared first, so a lookup that finds nothing leaves both empty and triggers the message below.
         saLatRet = ""
         saLngRet = ""
 
@@ -239,7 +251,10 @@ Loop_Start2:
             Try
                 RemoteDataCache.QueryLookupService(GlobalState.SearchRegion + "+" + txtAddress.Text, saLat, saLng)
             Catch ex As Exception
-                Application.DoEvents()
+                saLatRet = sPrevLat
+                saLngRet = sPrevLng
+                MsgBox(ex.Message, vbCritical)
+                Exit Sub
             End Try
 
             If "" & saLat <> "" And "" & saLng <> "" Then
@@ -249,9 +264,9 @@ Loop_Start2:
 
                 Dim nTempForceFilpValue As String
 
-                ' When the latitude text does not begin with "37.", latitude and longitude are
-                ' swapped.
-                If saLatRet.Substring(0, 3) <> "37." Then
+                ' When the latitude value is out of range but the longitude is not, latitude and
+                ' longitude are swapped.
+                If IsLatLngSwapped(saLatRet, saLngRet) Then
                     nTempForceFilpValue = saLngRet
                     saLngRet = saLatRet
                     saLatRet = nTempForceFilpValue
@@ -274,7 +289,7 @@ Loop_Start2:
 
 
                     Dim nTempForceFilpValue As String
-                    If saLatRet.Substring(0, 3) <> "37." Then
+                    If IsLatLngSwapped(saLatRet, saLngRet) Then
                         nTempForceFilpValue = saLngRet
                         saLngRet = saLatRet
                         saLatRet = nTempForceFilpValue
