@@ -198,7 +198,7 @@ Public Class frm_0_설정_사용권한설정
         For i = 0 To 9
             strSql = strSql & str항목명(i) & ","
         Next
-        strSql = strSql & ") values("
+        strSql = strSql & "입력자,입력일자) values("
         strTempData = ""
         For i = 0 To 9
             strTempData = strTempData & "'" & Replace(Trim(str항목내용(i)), "'", "''") & "',"
