@@ -126,7 +126,7 @@ Public Class frm_0_설정_대리점위치지정
         Call Npost우편번호을찾기하기()
         Me.ShowDialog()
         ' Cancel clears the latitude, which leaves the caller's values untouched.
-        If m외부호출Call대리점위경도지정금액 <> "" Then
+        If gF_대리점위치지정 AndAlso m외부호출Call대리점위경도지정금액 <> "" Then
             s위도Ret = m외부호출Call대리점위경도지정금액
             s경도Ret = m외부호출Call대리점위경도지정주소
             s주소참조 = m번주소검색
@@ -171,8 +171,10 @@ Public Class frm_0_설정_대리점위치지정
             wwwMap.ObjectForScripting = New ScriptInterface
         End If
 
-        m외부호출Call대리점위경도지정금액 = m기본금액_대리점
-        m외부호출Call대리점위경도지정주소 = m기본주소_대리점
+        If m외부호출Call대리점위경도지정금액 = "" Then
+            m외부호출Call대리점위경도지정금액 = m기본금액_대리점
+            m외부호출Call대리점위경도지정주소 = m기본주소_대리점
+        End If
         LAB_경도.Text = m외부호출Call대리점위경도지정주소
         LAB_위도.Text = m외부호출Call대리점위경도지정금액
 
@@ -221,8 +223,8 @@ Public Class frm_0_설정_대리점위치지정
 
         Dim sRet As String
         Dim s검색_주소 As String = ""
-        ' Cleared first so that a lookup failure or exception leaves both values empty and
-        ' triggers the message below.
+        ' Cleared first so that a lookup failure or exception leaves both values empty; a
+        ' failed lookup then triggers the message below.
         m외부호출Call대리점위경도지정금액 = "" : m외부호출Call대리점위경도지정주소 = ""
         Dim sY As String = ""
         Dim sX As String = ""
@@ -246,9 +248,10 @@ Public Class frm_0_설정_대리점위치지정
 
 
         Catch ex As Exception
-            ' Exceptions are swallowed here. The empty sY and sX then lead to the not-found
-            ' message.
+            ' The error is shown and the search ends here, keeping the entered address.
             System.Windows.Forms.Application.DoEvents()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
         ' Both coordinates are required before the map is moved.
