@@ -14,25 +14,25 @@ Public Class frm_0_통계_기사콜통계정산
         Me.lab기사명.Text = s기사명 & " 콜수통계내역"
 
 
-        mSql = " SELECT DATE_SUB(j_접수시각,interval 30 minute) AS 기준일,"
+        mSql = " SELECT DATE(DATE_SUB(j_접수시각,interval 30 minute)) AS 기준일,"
 
         ' An 'M' receiver number with a driver code other than '0000' fits none of the three
         ' columns but still counts in 전체콜.
-        mSql = mSql & " CASE WHEN LEFT(j_접수자번호,1) != 'M'"
-        mSql = mSql & " AND  i_기사코드!='0000' THEN COUNT(j_제휴사코드)"
-        mSql = mSql & " ELSE 0"
-        mSql = mSql & " END AS '정규콜',"
+        mSql = mSql & " COUNT(CASE WHEN LEFT(j_접수자번호,1) != 'M'"
+        mSql = mSql & " AND  i_기사코드!='0000' THEN j_제휴사코드"
+        mSql = mSql & " ELSE NULL"
+        mSql = mSql & " END) AS '정규콜',"
 
-        mSql = mSql & " CASE WHEN LEFT(j_접수자번호,1) != 'M' "
-        mSql = mSql & " AND  i_기사코드='0000' THEN COUNT(j_제휴사코드)"
-        mSql = mSql & " ELSE 0"
-        mSql = mSql & " END AS '굴림콜',"
+        mSql = mSql & " COUNT(CASE WHEN LEFT(j_접수자번호,1) != 'M' "
+        mSql = mSql & " AND  i_기사코드='0000' THEN j_제휴사코드"
+        mSql = mSql & " ELSE NULL"
+        mSql = mSql & " END) AS '굴림콜',"
 
 
-        mSql = mSql & " CASE WHEN LEFT(j_접수자번호,1)='M'"
-        mSql = mSql & " AND i_기사코드='0000' THEN COUNT(j_제휴사코드)"
-        mSql = mSql & " ELSE 0"
-        mSql = mSql & " END AS '무료콜',"
+        mSql = mSql & " COUNT(CASE WHEN LEFT(j_접수자번호,1)='M'"
+        mSql = mSql & " AND i_기사코드='0000' THEN j_제휴사코드"
+        mSql = mSql & " ELSE NULL"
+        mSql = mSql & " END) AS '무료콜',"
 
         mSql = mSql & "  COUNT(j_제휴사코드) AS 전체콜"
 
@@ -51,7 +51,7 @@ Public Class frm_0_통계_기사콜통계정산
         mSql = mSql & " AND '" & Replace(종료일자, "'", "''") & "'"
 
 
-        mSql = mSql & " GROUP BY DATE_SUB(j_접수시각,interval 30 minute)"
+        mSql = mSql & " GROUP BY DATE(DATE_SUB(j_접수시각,interval 30 minute))"
 
         ' If the query fails, the grid keeps its previous rows.
         If Not DataAccess2.ServerRegistry.Database.GetDatatable(mSql, da콜정보취소, mDt콜정보취소) Then Exit Sub
