@@ -278,8 +278,8 @@ Partial Public Class frm_0_설정_할증설정하기_2020
     Public Sub 해당상점_설정자료읽어오기(ByVal i_row As Integer)
 
         Dim k As Integer
-        ' Rows below index 1 are ignored.
-        If i_row < 1 Then Exit Sub
+        ' Rows below index 0 are ignored.
+        If i_row < 0 Then Exit Sub
 
         ' If this cell is empty, the current shop stays selected.
         If GetSurchargeGrid().Rows(i_row).Cells(StringTable.StringTable.GetResourceString(1469830)).Value Is Nothing Then Exit Sub
