@@ -82,7 +82,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         If Val(_surchargeValues(40)) > 0 Then
             GetRoundingCheckBox.Checked = True
         Else
-            GetRoundingCheckBox.Checked = True
+            GetRoundingCheckBox.Checked = False
 
         End If
 
