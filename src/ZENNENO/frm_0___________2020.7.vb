@@ -138,6 +138,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
     ''' </summary>
     Sub 상점검색(S_상점명 As String)
         Dim 누적로우 = 0
+        GetSurchargeGrid().Rows.Clear()
 
         For i As Integer = 0 To GetSurchargeGrid2().RowCount - 1
             If (GetSurchargeGrid2().Rows(i).Cells(0).Value.ToString.IndexOf(S_상점명) >= 0) Then
@@ -195,6 +196,8 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(SQL) <> -1 Then
 
         Else
+            MsgBox("저장실패", MsgBoxStyle.Critical)
+            Exit Sub
         End If
         ' _selectedShopCode holds the last selected row processed, so only that shop is reselected
         ' after the reload.
@@ -276,6 +279,8 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(SQL) <> -1 Then
 
         Else
+            MsgBox("저장실패", MsgBoxStyle.Critical)
+            Exit Sub
         End If
         str_선택 = _selectedShopCode
         Call 상점자료읽기()
@@ -377,6 +382,8 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(SQL) <> -1 Then
 
         Else
+            MsgBox("저장실패", MsgBoxStyle.Critical)
+            Exit Sub
         End If
         ' Only the last processed shop is reselected after 상점자료읽기 reloads the grid.
         str_선택 = _selectedShopCode
