@@ -112,7 +112,8 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(aa) <> -1 Then
 
         Else
-
+            MsgBox("할증내역이 변경되지 않았습니다", MsgBoxStyle.Critical)
+            Exit Sub
         End If
 
         Dim 변경전상호 As String = _selectedShopCode
