@@ -25,7 +25,7 @@ Class frm_0_통계_구간요금설정보기
             dbg구간별거리요금설정.RowCount = 1
             Exit Sub
         Else
-            dbg구간별거리요금설정.RowCount = Int(tCount \ 3)
+            dbg구간별거리요금설정.RowCount = Int(tCount \ 3) + If(dbg구간별거리요금설정.AllowUserToAddRows, 1, 0)
         End If
         I = 0
 
