@@ -52,7 +52,7 @@ Public Class frm_0_설정_상점별배달지연설정
 
         For i As Integer = 0 To dbg행수
             Dbg업체테이블.Rows(i).Cells(0).Value = False
-            Dbg업체테이블.Rows(i).Cells("REC").Value = Dbg상점1.Rows(i).Cells(0).Value.ToString
+            Dbg업체테이블.Rows(i).Cells("REC").Value = Dbg상점1.Rows(i).Cells(2).Value.ToString
             Dbg업체테이블.Rows(i).Cells("상점명").Value = Dbg상점1.Rows(i).Cells(2).Value
             Dbg업체테이블.Rows(i).Cells("관리업소").Value = Dbg상점1.Rows(i).Cells(3).Value
 
