@@ -27,6 +27,10 @@ Public Class frm_0_통계_대리점충전내역보기
 
         Dim dtStrt As Date
         Dim dtEnd As Date
+        If Not IsDate(StartDateBox.Text) OrElse Not IsDate(EndDateBox.Text) Then
+            MsgBox("날짜가 올바르지 않습니다.", vbCritical)
+            Exit Sub
+        End If
         dtStrt = CDate(StartDateBox.Text)
         dtEnd = CDate(EndDateBox.Text)
 
@@ -60,8 +64,9 @@ Public Class frm_0_통계_대리점충전내역보기
         sSql += " WHERE   F_PAY_DATETIME between '" + str1 + "' AND '" + str2 + "' ) USRP"
         sSql += " LEFT OUTER JOIN BT_USER_D000 U ON U.F_USER_ID = USRP.F_USER_ID"
 
-        ' The hidden grids are staging tables only. When a query fails, a grid keeps its earlier
-        ' table and those rows are merged again.
+        ' The hidden grids are staging tables only. Each grid is cleared before its query, so a
+        ' failed query leaves it empty.
+        Server1Grid.DataSource = Nothing
         If ServerRegistry.Server01.GetDatatable(sSql, dta대리점충전내역, dtb대리점충전내역) Then    '2017-02-28
             Server1Grid.DataSource = dtb대리점충전내역
         End If
@@ -75,6 +80,7 @@ Public Class frm_0_통계_대리점충전내역보기
         sSql += " WHERE   F_PAY_DATETIME between '" + str1 + "' AND '" + str2 + "' ) USRPY"
         sSql += " LEFT OUTER JOIN BT_USER_D000 U ON U.F_USER_ID = USRPY.F_USER_ID"
 
+        Server2Grid.DataSource = Nothing
         If ServerRegistry.Server01.GetDatatable(sSql, dta대리점결제내역, dtb대리점결제내역) Then    '2017-02-28
             Server2Grid.DataSource = dtb대리점결제내역
         End If
@@ -90,6 +96,7 @@ Public Class frm_0_통계_대리점충전내역보기
         sSql += " WHERE   F_PAY_DATETIME between '" + str1 + "' AND '" + str2 + "' ) USRPC"
         sSql += " LEFT OUTER JOIN BT_USER_D000 U ON U.F_USER_ID = USRPC.F_USER_ID"
 
+        Server3Grid.DataSource = Nothing
         If ServerRegistry.Server01.GetDatatable(sSql, dta상점On이력료, dtb상점On이력료) Then    '2017-02-28
             Server3Grid.DataSource = dtb상점On이력료
         End If
@@ -119,9 +126,9 @@ Public Class frm_0_통계_대리점충전내역보기
             StoreChargeGrid.Rows(TotalCnt).Cells(0).Value = "서버1"
 
             tmpID = Server1Grid.Rows(i).Cells(0).Value.ToString
-            ' Only this loop converts cells 3 and 5 with CLng; the other two copy the raw values.
+            ' Only this loop converts cells 3 and 6 with CLng; the other two copy the raw values.
             tmpNum = CLng(Server1Grid.Rows(i).Cells(3).Value)
-            tmpTotal = CLng(Server1Grid.Rows(i).Cells(5).Value)
+            tmpTotal = CLng(Server1Grid.Rows(i).Cells(6).Value)
 
             StoreChargeGrid.Rows(TotalCnt).Cells(1).Value = tmpID
             StoreChargeGrid.Rows(TotalCnt).Cells(2).Value = Server1Grid.Rows(i).Cells(1).Value.ToString
@@ -140,7 +147,7 @@ Public Class frm_0_통계_대리점충전내역보기
             StoreChargeGrid.Rows(TotalCnt).Cells(3).Value = Server2Grid.Rows(i).Cells(2).Value.ToString
             StoreChargeGrid.Rows(TotalCnt).Cells(4).Value = Server2Grid.Rows(i).Cells(3).Value
             StoreChargeGrid.Rows(TotalCnt).Cells(5).Value = Server2Grid.Rows(i).Cells(4).Value.ToString
-            StoreChargeGrid.Rows(TotalCnt).Cells(6).Value = Server2Grid.Rows(i).Cells(5).Value
+            StoreChargeGrid.Rows(TotalCnt).Cells(6).Value = Server2Grid.Rows(i).Cells(6).Value
             TotalCnt = TotalCnt + 1
 
         Next
@@ -152,7 +159,7 @@ Public Class frm_0_통계_대리점충전내역보기
             StoreChargeGrid.Rows(TotalCnt).Cells(3).Value = Server3Grid.Rows(i).Cells(2).Value.ToString
             StoreChargeGrid.Rows(TotalCnt).Cells(4).Value = Server3Grid.Rows(i).Cells(3).Value
             StoreChargeGrid.Rows(TotalCnt).Cells(5).Value = Server3Grid.Rows(i).Cells(4).Value.ToString
-            StoreChargeGrid.Rows(TotalCnt).Cells(6).Value = Server3Grid.Rows(i).Cells(5).Value
+            StoreChargeGrid.Rows(TotalCnt).Cells(6).Value = Server3Grid.Rows(i).Cells(6).Value
 
 
             TotalCnt = TotalCnt + 1
