@@ -21,7 +21,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
 
             If GetTotalsGrid().Rows(j2).Selected = True Then
                 pm_코드 = GetTotalsGrid().Rows(j2).Cells("상호").Value.ToString
-                On Error Resume Next
+                On Error GoTo 0
                 If Trim(pm_코드) = "" Then
 
                 Else
@@ -157,7 +157,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
 
         li_행수 = GetDetailGrid().RowCount - 1
         li_행수2 = GetSurchargeGrid2().RowCount - 1
-        If li_행수 < 1 Then
+        If li_행수 < 0 Then
 
         Else
             For li_행 = 0 To li_행수
