@@ -97,6 +97,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
                 Exit While
             End If
         End While
+        RemoveHandler e.DocumentCompleted, AddressOf OnDocumentCompleted
         _documentLoaded = False
     End Sub
 
@@ -196,7 +197,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         Dim nTxtLength As Integer = 0
         Dim s출발치환시작코드로 As String = ""
         Dim nIndex As Integer = 0
-        nTxtLength = Len(Trim(sText))
+        nTxtLength = Len(RTrim(sText))
         ' Only one trailing separator is removed. Single-character text is left as is.
         If nTxtLength > 1 Then
             s출발치환시작코드로 = Mid(sText, nTxtLength, 1)
@@ -336,8 +337,8 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     Public Sub 지도설정_설정저장하기()
         GlobalState.SettingSql = ""
         Dim sql As String = "INSERT INTO 거리요금설정 (거리요금제_2015보기, 전역지도보기,거리요금제_2015,경로찾기) "
-        sql = sql & " VALUES('지도', " & GlobalState.MapSettingMode & ",'"
-        sql = sql & " " & GlobalState.MapProviderMode & ",' ')"
+        sql = sql & " VALUES('지도', " & GlobalState.MapSettingMode & ","
+        sql = sql & " '" & GlobalState.MapProviderMode & "',' ')"
         GlobalState.SettingSql = sql
         If ServerRegistry.Database.ExecuteSQL(GlobalState.SettingSql) = -1 Then
             MsgBox("오류 발생", vbCritical)
