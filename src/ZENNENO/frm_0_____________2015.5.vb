@@ -38,6 +38,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
         If iSvcDay = 0 Then
             MsgBox("요금을 정상적으로 입력해주세요........", MsgBoxStyle.Critical)
+            Exit Sub
         End If
 
         m_PolygonModifyIs = False
@@ -105,7 +106,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         If _cachedZoneId > 0 Then
 
             GlobalState.gSqlTx = ""
-            On Error Resume Next
+            On Error GoTo SaveStoreError
             GlobalState.gSqlTx = ""
 
             GlobalState.gSqlTx &= StringTable.StringTable.GetResourceString(952240)
@@ -128,7 +129,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         Else
 
             GlobalState.gSqlTx = ""
-            On Error Resume Next
+            On Error GoTo SaveStoreError
             GlobalState.gSqlTx = ""
 
             GlobalState.gSqlTx &= StringTable.StringTable.GetResourceString(952710)
@@ -151,6 +152,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
             End If
         End If
+        On Error Resume Next
         GetStatusLabel2().Text = ""
         GetTitleLabel().Text = ""
         GetStoreNameBox().Text = ""
@@ -160,6 +162,10 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
         해당상점_소속_주소즐겨찾기_2015()
         GetRateGrid().ClearSelection()
+        Exit Sub
+
+SaveStoreError:
+        MsgBox("판매점/고객 좌표등록중 실패하였습니다.....", MsgBoxStyle.Critical)
 
     End Sub
 
