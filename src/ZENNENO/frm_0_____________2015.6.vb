@@ -251,7 +251,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
 
         GetTrayContextMenu().Hide()
 
-        ' The clicked menu text becomes the gu value that the update matches on.
+        ' The clicked menu text becomes the gu value that the update assigns.
         GlobalState.Selectgus = g.ClickedItem.ToString
 
         If MsgBox("선택 " & GetRateGrid().SelectedRows.Count & "경로를 " & GlobalState.Selectgus & " 동으로 이동을 진행하시겠습니까?",
@@ -292,15 +292,15 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         GlobalState.SqlQuery = ""
         GlobalState.SqlQuery = GlobalState.SqlQuery & "UPDATE tSALE Set "
         ' DongCode and jemok are set to the same values the WHERE clause matches on, so only
-        ' respos and edit_date actually change.
+        ' gu, respos and edit_date actually change.
         GlobalState.SqlQuery = GlobalState.SqlQuery & " DongCode='" & Replace(_cachedPolygonXml, "'", "''") & "', "
+        GlobalState.SqlQuery = GlobalState.SqlQuery & " gu='" & Replace(GlobalState.Selectgus, "'", "''") & "', "
         GlobalState.SqlQuery = GlobalState.SqlQuery & " jemok='" & Replace(_cachedMapHtml, "'", "''") & "', "
         GlobalState.SqlQuery = GlobalState.SqlQuery & " respos='" & Replace(_lastMapResponse, "'", "''") & "', "
         GlobalState.SqlQuery = GlobalState.SqlQuery & " edit_date='" & regdate & "' "
         GlobalState.SqlQuery = GlobalState.SqlQuery & " where  AppType='" & Replace(GlobalState.DatabaseName, "'", "''") & "' and dongcode='" & Replace(_cachedPolygonXml, "'", "''") & "' "
         ' ChooseSaleKhg is placed in the SQL without quotes, so it has to hold a number.
         GlobalState.SqlQuery = GlobalState.SqlQuery & " and jemok='" & Replace(_cachedMapHtml, "'", "''") & "' and saleKhg=" & GlobalState.ChooseSaleKhg & " "
-        GlobalState.SqlQuery = GlobalState.SqlQuery & " and gu='" & Replace(GlobalState.Selectgus, "'", "''") & "' "
         jjtxt = ""
         GlobalState.SqlQuery = GlobalState.SqlQuery & " and adressid='" & jjtxt & "'"
 
