@@ -276,7 +276,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
         ' DoEvents pumps messages so DocumentCompleted can run on this thread. Other UI events can
         ' also run during the wait. 500 × 10 ms gives about 5 seconds, after which it returns as
-        ' if loaded and the handler stays attached.
+        ' if loaded and the handler is detached.
         While (_documentLoaded = False)
             cnt = cnt + 1
 
@@ -287,6 +287,8 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
                 Exit While
             End If
         End While
+
+        RemoveHandler _browser.DocumentCompleted, AddressOf OnBrowserDocumentCompleted
 
         ' Reset so the next call starts waiting from False.
         _documentLoaded = False
@@ -404,7 +406,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         Dim sSql2$
 
         sSql$ = ""
-        dbo_time$ = Format(Now, "yyyy-mm-dd hh:nn:ss")
+        dbo_time$ = Format(Now, "yyyy-MM-dd HH:mm:ss")
 
         sSql$ = StringTable.StringTable.GetResourceString(915102) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(915176)
         sSql$ = sSql$ + StringTable.StringTable.GetResourceString(915190) & AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(915214)
