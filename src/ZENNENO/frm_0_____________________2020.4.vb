@@ -162,11 +162,12 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
                 DeliveryAreaCombo.Items.Add(Item)
             End While
             DataAccess2.ServerRegistry.Database.CloseReader(con, dr)
-            ' The blank entry is added last, and only on success. On failure the combo keeps
-            ' whatever was read before the error.
+            ' The blank entry is added last. On failure the combo keeps whatever was read before
+            ' the error, and the blank entry is still added.
             DeliveryAreaCombo.Items.Add("")
         Catch ex As Exception
             DataAccess2.ServerRegistry.Database.CloseReader(con, dr)
+            DeliveryAreaCombo.Items.Add("")
         End Try
     End Sub
 
@@ -217,7 +218,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         Dim 운행파트명 As String
         운행파트명 = GetExceptionGrid.Rows(e.RowIndex).Cells(1).Value.ToString
         ' RegionGrid gets DetailGrid's row count here. If HistoryGrid returns no rows, RegionGrid
-        ' keeps that count and its old contents.
+        ' is cleared below.
         GetDistanceGrid.RowCount = DetailGrid.RowCount
         RegionGrid.RowCount = DetailGrid.RowCount
 
@@ -266,6 +267,10 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
                 RegionGrid.Rows(R2).Cells(1).Value = HistoryGrid.Rows(R2).Cells(0).Value.ToString
 
             Next
+
+        Else
+
+            RegionGrid.Rows.Clear()
 
         End If
 
