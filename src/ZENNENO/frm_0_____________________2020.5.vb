@@ -36,6 +36,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
             ' it updates store_code and db_name on the existing row.
             GlobalState.SstrSql = GlobalState.SstrSql & " SET @db_name = '" & SqlText(GlobalState.DatabaseName) & "' IF NOT EXISTS(SELECT baemin_id FROM tb_store_baemin_id where baemin_id = @baemin_id) INSERT INTO tb_store_baemin_id (baemin_id, store_code, db_name) Values(@baemin_id, @store_code, @db_name) ELSE UPDATE tb_store_baemin_id Set store_code = @store_code, db_name = @db_name where baemin_id = @baemin_id"
             If ServerRegistry.Server01.ExecuteSQL(GlobalState.SstrSql) = -1 Then
+                MsgBox("상점 정보 저장 중 오류가 발생했습니다.", MsgBoxStyle.Critical)
             Else
             End If
         End If
@@ -109,7 +110,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
         Dim sstrDate As String
         Dim Query_Select As String
         Dim S_DongName As String
-        Dim bln_Found As Boolean
+        Dim bln_Found, bln_Inserted As Boolean
         If GetExceptionGrid.RowCount <= 0 Then Exit Sub
         Dim bln As Boolean = False
         Me.Cursor = Cursors.WaitCursor '<Waitcursor>
@@ -127,7 +128,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
 
         Dim bln_2 As Boolean = False
         For i = 0 To DataGridView1.RowCount - 1 '선택
-            If RegionGrid.Rows(i).Cells(0).Value = True Then bln_2 = True
+            If DataGridView1.Rows(i).Cells(0).Value = True Then bln_2 = True
         Next
         ' If no area is checked, saving leaves the store with no restricted areas. Only an
         ' explicit Yes goes ahead.
@@ -165,6 +166,7 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
                     Exit Sub
                 End If
 
+                bln_Inserted = False
                 For j = 0 To DataGridView1.RowCount - 1
                     Query_Select = ""
                     bln_Found = False
@@ -190,17 +192,17 @@ Partial Public Class frm_0_설정_상점_배달불가설정_거리요금제설�
                             Query_Select &= "'" & SqlText(GlobalState.My_Login_ID) & "','" & SqlText(GlobalState.My_Login_Name) & "','" & sstrDate & "'"
                             Query_Select &= ")"
                             Query_Select &= ";"
-                            ' A notice goes out for every inserted area, so a store with three new
-                            ' areas gets three notices.
+                            ' A store with new areas gets one notice after all of its inserts.
                             If Not ServerRegistry.Server01.ExecuteSQL(Query_Select) = -1 Then
                             Else
                                 MsgBox(Query_Select)
                             End If
 
-                            배달불가_PUSH및_공지전송(SCNT, 1)
+                            bln_Inserted = True
                         End If
                     End If
                 Next
+                If bln_Inserted Then 배달불가_PUSH및_공지전송(SCNT, 1)
             End If
         Next
 
