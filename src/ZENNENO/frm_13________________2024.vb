@@ -160,7 +160,7 @@ Public Class frm_13_비회원_상점별_콜당차감설정_2024
     End Sub
 
     Sub 상점자료읽기()
-        On Error Resume Next
+        On Error GoTo ErrRead
         Dim MySql As String
         Dim mysql_my As String
 
@@ -195,13 +195,17 @@ Public Class frm_13_비회원_상점별_콜당차감설정_2024
 
         DBG_상점명_ORG.DataSource = myTable
         읽은상점_복사하기()
+        Exit Sub
+ErrRead:
+        DBG_상점명.RowCount = 0
+        MessageBox.Show(Err.Description)
     End Sub
 
     Sub 읽은상점_복사하기()
         Dim ik As Integer
 
-        ' An error on any row stops the copy at that row. The caller's On Error Resume Next then
-        ' carries on without a message.
+        ' An error on any row stops the copy at that row. The caller then clears the grid and
+        ' shows the error.
         If DBG_상점명_ORG.RowCount > 0 Then
 
             DBG_상점명.RowCount = DBG_상점명_ORG.RowCount
