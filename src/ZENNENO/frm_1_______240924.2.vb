@@ -182,6 +182,7 @@ Partial Public Class frm_1_메세지전송_240924
         Else
 
         End If
+        GetQueueGrid().DataSource = Nothing
         GetQueueGrid().RowCount = 0
     End Sub
 
@@ -236,7 +237,7 @@ Partial Public Class frm_1_메세지전송_240924
         Long_MasterRoom = 0
         Str_SQL = StringTable.StringTable.GetResourceString(1087314)
         Str_SQL += StringTable.StringTable.GetResourceString(1087356)
-        Str_SQL += StringTable.StringTable.GetResourceString(1087410) + AppGlobals.GlobalState.g_S_기사ID + StringTable.StringTable.GetResourceString(1087472) + S_기사ID + StringTable.StringTable.GetResourceString(1087482)
+        Str_SQL += StringTable.StringTable.GetResourceString(1087410) + AppGlobals.GlobalState.g_S_기사ID + StringTable.StringTable.GetResourceString(1087472) + S_기사ID.Replace("'", "''") + StringTable.StringTable.GetResourceString(1087482)
 
         Long_MasterRoom = Long.Parse(StringTable.StringTable.GetResourceString(1087490) + DataAccess2.ServerRegistry.Database.GetOneValue(Str_SQL))
 
@@ -244,13 +245,13 @@ Partial Public Class frm_1_메세지전송_240924
 
             Str_SQL = StringTable.StringTable.GetResourceString(1087496)
             Str_SQL += StringTable.StringTable.GetResourceString(1087568)
-            Str_SQL += StringTable.StringTable.GetResourceString(1087626) + AppGlobals.GlobalState.g_S_기사ID + StringTable.StringTable.GetResourceString(1087640) + S_기사ID + StringTable.StringTable.GetResourceString(1087650)
+            Str_SQL += StringTable.StringTable.GetResourceString(1087626) + AppGlobals.GlobalState.g_S_기사ID + StringTable.StringTable.GetResourceString(1087640) + S_기사ID.Replace("'", "''") + StringTable.StringTable.GetResourceString(1087650)
 
             If Not (DataAccess2.ServerRegistry.Database.ExecuteSQL(Str_SQL) = -1) Then
                 Long_MasterRoom = 0
                 Str_SQL = StringTable.StringTable.GetResourceString(1087662)
                 Str_SQL += StringTable.StringTable.GetResourceString(1087704)
-                Str_SQL += StringTable.StringTable.GetResourceString(1087758) + AppGlobals.GlobalState.g_S_기사ID + StringTable.StringTable.GetResourceString(1087820) + S_기사ID + StringTable.StringTable.GetResourceString(1087830)
+                Str_SQL += StringTable.StringTable.GetResourceString(1087758) + AppGlobals.GlobalState.g_S_기사ID + StringTable.StringTable.GetResourceString(1087820) + S_기사ID.Replace("'", "''") + StringTable.StringTable.GetResourceString(1087830)
                 Long_MasterRoom = Long.Parse(StringTable.StringTable.GetResourceString(1087838) + DataAccess2.ServerRegistry.Database.GetOneValue(Str_SQL))
             Else
                 MsgBox(StringTable.StringTable.GetResourceString(1087844) + AppGlobals.GlobalState.g_S_기사ID + StringTable.StringTable.GetResourceString(1087916) + S_기사ID + StringTable.StringTable.GetResourceString(1087926), MsgBoxStyle.Critical)
