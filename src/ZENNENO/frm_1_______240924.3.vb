@@ -260,15 +260,15 @@ Partial Public Class frm_1_메세지전송_240924
 
         If e.ColumnIndex = 0 Then
 
-            If AttachmentGrid.CurrentRow.Cells.Item(0).Value = True Then
-                AttachmentGrid.CurrentRow.Cells.Item(0).Value = False
+            If AttachmentGrid.Rows(e.RowIndex).Cells.Item(0).Value = True Then
+                AttachmentGrid.Rows(e.RowIndex).Cells.Item(0).Value = False
             Else
-                AttachmentGrid.CurrentRow.Cells.Item(0).Value = True
+                AttachmentGrid.Rows(e.RowIndex).Cells.Item(0).Value = True
             End If
         Else
 
             선택_Clear하기()
-            AttachmentGrid.CurrentRow.Cells.Item(0).Value = True
+            AttachmentGrid.Rows(e.RowIndex).Cells.Item(0).Value = True
         End If
 
     End Sub
@@ -407,7 +407,12 @@ Partial Public Class frm_1_메세지전송_240924
 
     Private Sub OnLinkClicked(ByVal sender As Object, ByVal e As LinkClickedEventArgs)
 
-        Process.Start(e.LinkText.ToString())
+        Dim linkUri As System.Uri = Nothing
+        Dim linkText As String = e.LinkText.ToString()
+        If linkText.StartsWith("www.", StringComparison.OrdinalIgnoreCase) Then linkText = "http://" & linkText
+        If System.Uri.TryCreate(linkText, System.UriKind.Absolute, linkUri) AndAlso (linkUri.Scheme = System.Uri.UriSchemeHttp OrElse linkUri.Scheme = System.Uri.UriSchemeHttps OrElse linkUri.Scheme = System.Uri.UriSchemeMailto) Then
+            Process.Start(linkUri.AbsoluteUri)
+        End If
 
     End Sub
 
