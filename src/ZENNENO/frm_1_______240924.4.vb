@@ -55,8 +55,11 @@ Partial Public Class frm_1_메세지전송_240924
         HistoryGrid.DataSource = _noticeTable2
 
 
-        ' On an empty result ContactGrid is not rebuilt and keeps its earlier rows.
-        If HistoryGrid.RowCount <= 0 Then Exit Sub
+        ' On an empty result ContactGrid is emptied as well.
+        If HistoryGrid.RowCount <= 0 Then
+            ContactGrid.RowCount = 0
+            Exit Sub
+        End If
 
         If HistoryGrid.RowCount > 0 Then
 
@@ -80,6 +83,11 @@ Partial Public Class frm_1_메세지전송_240924
             Where_str = Replace(PhoneMaskBox.Text, "'", "''") & " 00:00:00"
         Else
             Where_str = Replace(PhoneMaskBox.Text, "'", "''") & " 00:00:00"
+        End If
+
+        If Not IsDate(DateMaskBox.Text) Then
+            MessageBox.Show("날짜 형식이 올바르지 않습니다.")
+            Exit Sub
         End If
 
         ' The end bound is midnight after the DateMaskBox day, so that whole day falls inside the
@@ -533,10 +541,10 @@ Partial Public Class frm_1_메세지전송_240924
 
         Dim Email As String = GetRecipientGrid().CurrentRow.Cells(2).Value.ToString
 
-        If GetRecipientGrid().RowCount > 0 Then
-            For ii = 0 To GetRecipientGrid().RowCount - 1
+        If GetTemplateGrid().RowCount > 1 Then
+            For ii = 1 To GetTemplateGrid().RowCount - 1
 
-                If GetRecipientGrid().Rows(ii).Cells(1).Value.ToString.Trim = Email Then
+                If Convert.ToString(GetTemplateGrid().Rows(ii).Cells(2).Value).Trim = Email Then
 
                     GetTemplateGrid().FirstDisplayedScrollingRowIndex = ii
                     GetTemplateGrid().ClearSelection()
