@@ -5,8 +5,8 @@ Partial Public Class frm_41_퀵심부름_2023
     Dim PS_주소_GPS_위도 As String
 
     ''' <summary>
-    ''' Rebuilds the order grid from the errand grid. It keeps only rows whose 자료구분0_상점1_고객2 is 1
-    ''' and that match the search text. An empty search keeps every type-1 row.
+    ''' Rebuilds the order grid from the errand grid. It keeps only rows whose 자료구분0_상점1_고객2 is 2
+    ''' and that match the search text. An empty search keeps every type-2 row.
     ''' </summary>
     Public Sub QN_읽은고객자료에서_Q고객만_분류하기_20230607()
 
@@ -61,7 +61,7 @@ Partial Public Class frm_41_퀵심부름_2023
             End If
             Dim PB As Boolean = False
             If P_자료있다 = True Then
-                If L_자료구분0_상점1_고객2 = 1 Then
+                If L_자료구분0_상점1_고객2 = 2 Then
                     PB = True
                 Else
                     PB = False
