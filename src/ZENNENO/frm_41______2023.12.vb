@@ -185,7 +185,7 @@ Partial Public Class frm_41_퀵심부름_2023
 		
 		DropoffCompany = ""
 		S_SQL = "update 고객관리 set "
-		S_SQL = S_SQL & ",고객메모='" & Replace(DeliveryTime, "'", "''") & "'"
+		S_SQL = S_SQL & "고객메모='" & Replace(DeliveryTime, "'", "''") & "'"
 		S_SQL = S_SQL & "" & DeliveryLocation & ""
 		S_SQL = S_SQL & ",고객전화='" & Replace(S_전화, "'", "''") & "'"
 		S_SQL = S_SQL & "" & MemoText & ""
