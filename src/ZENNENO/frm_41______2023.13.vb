@@ -26,7 +26,7 @@ Partial Public Class frm_41_퀵심부름_2023
         strSQL += StringTable.StringTable.GetResourceString(1177802)
         strSQL += StringTable.StringTable.GetResourceString(1177976)
         strSQL += StringTable.StringTable.GetResourceString(1178002) & nowDateTime & StringTable.StringTable.GetResourceString(1178008)
-        strSQL += StringTable.StringTable.GetResourceString(1178016) & CustomerName & StringTable.StringTable.GetResourceString(1178022)
+        strSQL += StringTable.StringTable.GetResourceString(1178016) & CustomerName.Replace("'", "''") & StringTable.StringTable.GetResourceString(1178022)
         Dim strShopName As String = StoreName
         If AreaFilter.Trim() <> "" Then strShopName += StringTable.StringTable.GetResourceString(1178030) & AreaFilter.Trim() & StringTable.StringTable.GetResourceString(1178048)
         If DeliveryMemo.Trim() <> "" Then strShopName += StringTable.StringTable.GetResourceString(1178056) & DeliveryMemo.Trim() & StringTable.StringTable.GetResourceString(1178074)
@@ -77,6 +77,7 @@ Partial Public Class frm_41_퀵심부름_2023
         If Not (DataAccess2.ServerRegistry.Database.ExecuteSQL(strSQL) = -1) Then
         Else
             MsgBox(StringTable.StringTable.GetResourceString(1178794), MsgBoxStyle.Critical)
+            Exit Sub
         End If
 
         DataAccess2.ServerRegistry.Database.ExecuteSQL(StringTable.StringTable.GetResourceString(1178824))
