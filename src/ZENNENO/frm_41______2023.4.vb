@@ -108,6 +108,7 @@ Partial Public Class frm_41_퀵심부름_2023
             End If
         End While
 
+        RemoveHandler Me.WebBrowserMain.DocumentCompleted, AddressOf OnDocumentCompleted
         ' Resets the flag so the next call starts from False.
         FlagValue12 = False
     End Sub
