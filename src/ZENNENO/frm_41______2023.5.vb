@@ -364,7 +364,7 @@ Partial Public Class frm_41_퀵심부름_2023
                                                               s요금문구 & _
                                                               "<font color=red;><strong> 비포장</strong></font>"
         Try
-            wwwMapArg.Document.InvokeScript("verfyLocation", New String() {s경도위도})
+            wwwMapArg.Document.InvokeScript("verfyLocation", New Object() {MAPNormalizeCoordinates(s상점위도), MAPNormalizeCoordinates(s상점경도), MAPNormalizeCoordinates(s목적지위도), MAPNormalizeCoordinates(s목적지경도), s거리문자열.Trim})
         Catch ex As Exception
             s대체스크립트 = "verfyLocation(" & MAPNormalizeCoordinates(s상점위도.Trim) & ", " & MAPNormalizeCoordinates(s상점경도.Trim) & ", " & MAPNormalizeCoordinates(s목적지위도.Trim) & ", " & MAPNormalizeCoordinates(s목적지경도.Trim) & ", '" & s거리문자열 & "', " & wwwMapArg.Width - 5 & ", " & wwwMapArg.Height - 5
             NavigateAndWaitForPage(wwwMapArg, s대체스크립트)        '20160913
