@@ -261,6 +261,7 @@ Partial Public Class frm_41_퀵심부름_2023
                             Exit Sub
                         End If
                     Case 3
+                        If ErrandGrid.Rows(jj).Cells(6).Value.ToString.Trim = s_검색할내용 Then
                         S_주소구분 = "" & ErrandGrid.Rows(jj).Cells(3).Value.ToString.Trim
                         If S_주소구분 <> "" Then
                             get_NoteInput.Text = ErrandGrid.Rows(jj).Cells(3).Value.ToString.Trim
@@ -283,10 +284,13 @@ Partial Public Class frm_41_퀵심부름_2023
 
                         DestinationLongitude = Latitude
                         DestinationLatitude = Longitude
+                            Exit Sub
+                        End If
                     Case 4
 
                     Case Else ' 직접입력
-
+                        If ErrandGrid.Rows(jj).Cells(5).Value.ToString.Trim = s_검색할내용 _
+                            Or ErrandGrid.Rows(jj).Cells(10).Value.ToString.Trim = s_검색할내용 Then
                         get_PickupInput.Text = ErrandGrid.Rows(jj).Cells(5).Value.ToString.Trim
                         get_AddressInput.Text = ErrandGrid.Rows(jj).Cells(15).Value.ToString.Trim
                         GetSearchBox.Text = ErrandGrid.Rows(jj).Cells(15).Value.ToString.Trim
@@ -306,7 +310,8 @@ Partial Public Class frm_41_퀵심부름_2023
 
                         ContactPhone = Latitude
                         DestinationLongitude2 = Longitude
-
+                            Exit Sub
+                        End If
                 End Select
             Next jj
         End If
