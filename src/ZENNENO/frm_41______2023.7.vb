@@ -16,7 +16,7 @@ Partial Public Class frm_41_퀵심부름_2023
         Dim 업체명_flag As Boolean = False
 
         If AppGlobals.GlobalState.B_심부름_직접검색_명칭검색 = True Then
-            If AppGlobals.GlobalState.G_심부름번호 = 1 Then
+            If AppGlobals.GlobalState.G_심부름번호 = 0 Then
                 Call 심부름_출발지_검색초기화()
                 GetPreviewBrowser2().Visible = False
             Else
@@ -87,7 +87,7 @@ Partial Public Class frm_41_퀵심부름_2023
         ' The count is reset on every click so that a count left from an earlier click cannot pass
         ' the check below.
         CountValue10 = 0
-        IndexValue15 = 2
+        IndexValue15 = 1
 
         ' With a blank driver box, a fixed key is used and the driver lookup is skipped.
         If GetHintBox().Text.Trim = "" Then
@@ -96,6 +96,7 @@ Partial Public Class frm_41_퀵심부름_2023
 
 
             CallRecordKey = GetHintBox().Text
+            IndexValue15 = 2
             If CallRecordKey <> "" And CallRecordKey <> StringTable.StringTable.GetResourceString(1162864) Then
                 Call 담당기사_REC검색(CallRecordKey, CountValue10)
 
