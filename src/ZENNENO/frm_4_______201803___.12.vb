@@ -193,14 +193,14 @@ Partial Public Class frm_4_대리점주문_201803_통합
         Sql = Sql & StringTable.StringTable.GetResourceString(1134292) & 0 & StringTable.StringTable.GetResourceString(1134300)
         Sql = Sql & StringTable.StringTable.GetResourceString(1134308) & AppGlobals.GlobalState.UserId & StringTable.StringTable.GetResourceString(1134316)
         Sql = Sql & StringTable.StringTable.GetResourceString(1134324) & AppGlobals.GlobalState.UserId & StringTable.StringTable.GetResourceString(1134332)
-        Sql = Sql & StringTable.StringTable.GetResourceString(1134340) & JibunAddress & StringTable.StringTable.GetResourceString(1134348)
-        Sql = Sql & StringTable.StringTable.GetResourceString(1134356) & _roadAddress & StringTable.StringTable.GetResourceString(1134364)
+        Sql = Sql & StringTable.StringTable.GetResourceString(1134340) & Replace(JibunAddress, "'", "''") & StringTable.StringTable.GetResourceString(1134348)
+        Sql = Sql & StringTable.StringTable.GetResourceString(1134356) & Replace(_roadAddress, "'", "''") & StringTable.StringTable.GetResourceString(1134364)
         Sql = Sql & StringTable.StringTable.GetResourceString(1134372) & _labelTicks & StringTable.StringTable.GetResourceString(1134380)
-        Sql = Sql & StringTable.StringTable.GetResourceString(1134388) & _callSummary & StringTable.StringTable.GetResourceString(1134396)
+        Sql = Sql & StringTable.StringTable.GetResourceString(1134388) & Replace(_callSummary, "'", "''") & StringTable.StringTable.GetResourceString(1134396)
         Sql = Sql & StringTable.StringTable.GetResourceString(1134404) & _pickCount & StringTable.StringTable.GetResourceString(1134412)
-        Sql = Sql & StringTable.StringTable.GetResourceString(1134420) & _selectedFareName & StringTable.StringTable.GetResourceString(1134428)
-        Sql = Sql & StringTable.StringTable.GetResourceString(1134436) & _salesRepName & StringTable.StringTable.GetResourceString(1134444)
-        Sql = Sql & StringTable.StringTable.GetResourceString(1134452) & _customerCode & StringTable.StringTable.GetResourceString(1134460)
+        Sql = Sql & StringTable.StringTable.GetResourceString(1134420) & Replace(_selectedFareName, "'", "''") & StringTable.StringTable.GetResourceString(1134428)
+        Sql = Sql & StringTable.StringTable.GetResourceString(1134436) & Replace(_salesRepName, "'", "''") & StringTable.StringTable.GetResourceString(1134444)
+        Sql = Sql & StringTable.StringTable.GetResourceString(1134452) & Replace(_customerCode, "'", "''") & StringTable.StringTable.GetResourceString(1134460)
         Sql = Sql & StringTable.StringTable.GetResourceString(1134468) & _fareMode & StringTable.StringTable.GetResourceString(1134476)
 
         If AppSettings.Defaults.RetryCount = 1 Then
@@ -222,6 +222,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         If Not DataAccess2.ServerRegistry.Server01.ExecuteSQL(Sql) = -1 Then
         Else
             MsgBox(StringTable.StringTable.GetResourceString(1134554), vbCritical)
+            Exit Sub
         End If
 
         DataAccess2.ServerRegistry.Server01.ExecuteSQL(StringTable.StringTable.GetResourceString(1134604))
