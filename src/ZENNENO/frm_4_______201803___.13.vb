@@ -106,7 +106,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         Dim SQL As String
         ' This keeps only the first four characters of each gugun, with duplicates removed.
         SQL = "Select distinct left(gugun,4) as dongname  from dan_bj_gugun"
-        SQL = SQL & " where city like  %" & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & "%"
+        SQL = SQL & " where city like  '%" & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & "%'"
         SQL &= " order by dongname asc"
         ' The grid is bound even when the read fails, so it then shows whatever AreaTable already
         ' holds.
@@ -382,6 +382,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
             앞문자열 = 앞문자열.Replace("다", "")
             앞문자열 = 앞문자열.Replace("바", "")
             앞문자열 = 앞문자열.Replace("사", "")
+            토탈문자열길이 = Math.Max(Len(Trim(앞문자열)), 1)
 
             과연 = (Mid(앞문자열, 토탈문자열길이, 1) = "가" Or
                 Mid(앞문자열, 토탈문자열길이, 1) = "나" Or
