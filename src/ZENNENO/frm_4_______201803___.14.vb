@@ -35,6 +35,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         I_슈_할증금액변경 = AppSession.CommissionState.AdjustmentCount
         I_슈_할증배달시간변경 = AppSession.CommissionState.SettlementLimit
 
+        Dim I_시간할증변경 As Integer = AppSession.CommissionState.TierFlag
         AppSession.CommissionState.SettlementRound = 0
         AppSession.CommissionState.TierFlag = 0
         AppSession.CommissionState.SettlementLimit = 0
@@ -85,7 +86,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
             End If
         End If
 
-        If AppSession.CommissionState.SettlementRound <> I_휴_할증금액변경 Or I_휴_할증금액변경 <> AppSession.CommissionState.SettlementRound Or L_전_할증금액변경 <> AppSession.CommissionState.SettlementLimit Then
+        If AppSession.CommissionState.SettlementRound <> I_휴_할증금액변경 Or I_시간할증변경 <> AppSession.CommissionState.TierFlag Or L_전_할증금액변경 <> AppSession.CommissionState.SettlementLimit Then
             PB_동읽기 = True
         End If
 
