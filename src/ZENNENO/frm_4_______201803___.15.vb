@@ -41,8 +41,8 @@ Partial Public Class frm_4_대리점주문_201803_통합
             If i_가나다_코드 = 16 Then
                 '16번 숫자로 나오기 시작
 
-                If (해당_지역1.Substring(0, 1) > "가" Or
-                    해당_지역1.Substring(0, 1) < "하") Then
+                If (해당_지역1.Substring(0, 1) < "가" Or
+                    해당_지역1.Substring(0, 1) > "힣") Then
                     GetCustomerGrid().RowCount = i_상점수 + 1
 
                     GetCustomerGrid().Rows(i_상점수).Cells("배차콜번호").Value = GetDataGridView2().Rows(Ii).Cells("배차콜번호").Value.ToString
@@ -124,7 +124,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
                         GetCustomerGrid().Rows(0).Cells("지역").Style.BackColor = Color.FromArgb(255, 255, 192)
                     End If
                 End If
-                If II2 > 20 Then Exit For
+                If GetDealerComboBox().Items.Count - 1 - II2 > 20 Then Exit For
             Next
         End If
 
@@ -238,6 +238,11 @@ Partial Public Class frm_4_대리점주문_201803_통합
                 End If
 
                 strSearch주소 = ContentFetcher.FindAddress(encText, "", "", "", "", "", "")
+                If strSearch주소.IndexOf("LatesetTM") >= 0 Then
+                    B_VALUECHECK = False
+                    해당주소를_찾은경우_20240803(strSearch주소, B_VALUECHECK)
+                    Exit Sub
+                End If
             End If
         End If
         지도_명칭_검색하기_202408(encText)
