@@ -126,10 +126,10 @@ Partial Public Class frm_4_대리점주문_201803_통합
             Dim strRecvDataCode2 As String = ""
             If iFind = 0 Then
                 ' The remote search runs only when the local lookup found nothing. If the reply
-                ' carries the error text, the handler runs and the sub returns, so the remaining
-                ' keyword pieces and the final checks are skipped.
+                ' is not empty and lacks the error text, the handler runs and the sub returns, so
+                ' the remaining keyword pieces and the final checks are skipped.
                 strRecvDataCode2 = ContentLookup.ContentFetcher.SearchAddress(strSearchQuery, "", "", "", "", "", "")
-                If Not strRecvDataCode2.IndexOf("검색하는 주소 오류. 다시 확인") < 0 Then
+                If strRecvDataCode2 <> "" AndAlso strRecvDataCode2.IndexOf("검색하는 주소 오류. 다시 확인") < 0 Then
                     Dim bFind2 As Boolean = False
                     해당주소를_찾은경우_20240803(strRecvDataCode2, bFind2)
                     Exit Sub
