@@ -90,16 +90,16 @@ Partial Public Class frm_4_대리점주문_201803_통합
         sAddr = Mid(sCoordinate520, 1, 5)
         sCoord = Mid(sCoordinate520, 6, 20)
 
-        '앞에 0이 있으면 제거
-        Do While Mid(sAddr, 1, 1) = "0"
+        '앞에 공백이 있으면 제거
+        Do While Mid(sAddr, 1, 1) = " "
             sAddr = Mid(sAddr, 2)
         Loop
 
-        ' An address made only of zeros stays "0" rather than becoming empty.
+        ' An address made only of padding becomes "0" rather than empty.
         If sAddr = "" Then sAddr = "0"
 
-        '뒤에 0을 제거 
-        Do While Len(sCoord) > 1 And Mid(sCoord, Len(sCoord), 1) = "0"
+        '뒤에 공백을 제거 
+        Do While Len(sCoord) > 0 AndAlso Mid(sCoord, Len(sCoord), 1) = " "
             sCoord = Mid(sCoord, 1, Len(sCoord) - 1)
         Loop
 
