@@ -453,7 +453,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         종료일자 = DateAdd("d", 1, 종료일자) & " 06:59:59"
 
 
-        s_카운팅_문장 = " SELECT   SELECT @i_콜전화건수:= COUNT(*) FROM 대리점콜접수_테이블 "
+        s_카운팅_문장 = " SELECT COUNT(*) AS [@i_콜전화건수] FROM 대리점콜접수_테이블 "
         s_카운팅_문장 &= " WHERE "
         s_카운팅_문장 &= " 대리점주문 = '1'  "
         s_카운팅_문장 = s_카운팅_문장 & " AND (출금지점_콜비용 ='" & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & "' OR 출금지점_콜비용 ='선불' OR 출금지점_콜비용 ='기타')  AND 접수대리점 ='" & Replace(AppGlobals.GlobalState.DatabaseName, "'", "''") & "'"
@@ -500,13 +500,13 @@ Partial Public Class frm_4_대리점주문_201803_통합
         '시작일자는 07:00:00 부터
         '종료일자는 다음날
 
-        If Hour(Now) >= 0 And Hour(Now) <= 7 Then
+        If Hour(Now) >= 0 And Hour(Now) <= 6 Then
             s_종료_시작_일자 = DateAdd("d", -1, 현재일자) & " 07:00:00"
+            s_종료_종료_일자 = 현재일자 & " 06:59:59"
         Else
             s_종료_시작_일자 = 현재일자 & " 07:00:00"
+            s_종료_종료_일자 = DateAdd("d", 1, 현재일자) & " 06:59:59"
         End If
-
-        s_종료_종료_일자 = DateAdd("d", 1, 현재일자) & " 06:59:59"
 
         s출금일자 = ""
 
