@@ -193,11 +193,10 @@ Partial Public Class frm_4_대리점주문_201803_통합
             SS = SS + "   해당도시코드  = '" + SqlLiteralText(AppGlobals.GlobalState.s하차지주소) + "'"
             SS = SS + " or 가능동2 = '" + SqlLiteralText(AppGlobals.GlobalState.s하차지주소) + "')"
         Else
-            SS = SS + "   해당도시코드  = '" + SqlLiteralText(s주소배열(0)) + "')"
-            SS = SS + " or 가능동2 = '" + SqlLiteralText(s주소배열(0)) + "')"
+            SS = SS + "   해당도시코드  = '" + SqlLiteralText(s주소배열(0)) + "'"
+            SS = SS + " or 가능동2 = '" + SqlLiteralText(s주소배열(0)) + "'"
             For i번호 = 1 To i순서 - 1
-                SS = SS + " or 가능동2 = '" + SqlLiteralText(s주소배열(i번호)) + "')"
-                SS = SS + " or 가능동2 = '" + SqlLiteralText(s주소배열(i번호)) + "')"
+                SS = SS + " or 가능동2 = '" + SqlLiteralText(s주소배열(i번호)) + "'"
             Next
             SS = SS + ")"
         End If
@@ -209,6 +208,8 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
 
         If DataAccess2.ServerRegistry.Database.GetDatatable(SS, _dongDataAdapter, _dongDataTable) = False Then
+            GridRowCount = GetDataGridView2().RowCount
+            Exit Sub
         Else
             GetDataGridView2().DataSource = _dongDataTable
         End If
@@ -301,6 +302,12 @@ Partial Public Class frm_4_대리점주문_201803_통합
         i시작 = 0
         n순번 = 0
         For i시작 = 0 To ZoneRateCount - 1
+            SS_원래주소 = ""
+            SS_전체주소 = ""
+            L_요금 = 0
+            L_거리 = 0
+            S_동이름 = ""
+            S_권역명 = ""
             SS_원래주소 = GetOrderGrid().Rows(i시작).Cells(2).Value.ToString()
             SS_전체주소 = Replace(SS_원래주소, " ", "")
             L_요금 = GetOrderGrid().Rows(i시작).Cells(FLD_기본요금).Value
