@@ -222,7 +222,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
             GetDealerComboBox().Items.Add(배열콤마(i호실))
             아파트이름 = 배열콤마(i호실)
 
-            s동이름 = Replace(아파트이름, StringTable.StringTable.GetResourceString(1120318), "")
+            s동이름 = Trim(Replace(아파트이름, StringTable.StringTable.GetResourceString(1120318), ""))
 
             i아파트이름길이 = 0
             s콤바제거아파트 = ""
@@ -318,6 +318,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
                 If dd < ww Then dd = ww
             Next
             .DropDownWidth = dd
+            objGraphics.Dispose()
         End With
     End Sub
 
