@@ -400,13 +400,15 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
     ''' <summary>
     ''' The minutes are set both before and after the display call, so the chosen value holds
-    ''' whatever that call leaves. Only this 1-minute handler leaves _cardPaymentDone and
-    ''' _delayMinutesSaved as they were.
+    ''' whatever that call leaves. Each handler also sets _cardPaymentDone and
+    ''' _delayMinutesSaved.
     ''' </summary>
     Private Sub OnDelay1Clicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
         DefaultDeliveryTime = 1
         Call 지연시간표시하기()
         DefaultDeliveryTime = 1
+        _cardPaymentDone = True
+        _delayMinutesSaved = DefaultDeliveryTime
     End Sub
 
     Private Sub OnDelay5Clicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
