@@ -46,7 +46,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         sChange1 = Replace(GetDealerComboBox().Text, StringTable.StringTable.GetResourceString(1122308), "")
         ' Input that starts with "A" and ends with "F" switches to mode 1, which shows the order
         ' panel instead of the content panel.
-        If Mid(GetDealerComboBox().Text, 1, 1) = "A" And Mid(sChange1, Len(sChange1), 1) = "F" Then
+        If Len(sChange1) > 0 AndAlso Mid(GetDealerComboBox().Text, 1, 1) = "A" AndAlso Mid(sChange1, Len(sChange1), 1) = "F" Then
             _searchMode = 1
             GetFooterPanel().Visible = False
             GetToolbarPanel().Visible = False
@@ -78,8 +78,6 @@ Partial Public Class frm_4_대리점주문_201803_통합
                     End If
                 End If
                 Dim cEndYn As String = Mid(cWork, iLenBunji, 1)
-
-                cWork = Replace(cWork, "2", "")
 
                 ' A digit or "-" at this position is cut off with everything after it. For
                 ' example, "101-3F" drops the F to length 5, finds "3" there and keeps "101-".
