@@ -54,11 +54,12 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
         SelectedOrderNo = 0
         DataAccess2.ServerRegistry.Database.GetReader(Cn, Sql, str)
+        Try
         '-- 읽기수행.
         If str.Read = True Then
             AppGlobals.GlobalState.PrId = str!PrId
             AppGlobals.GlobalState.ParentPrId = str!PrId_p
-            Dim tapnumText As String = str!Tapnum
+            Dim tapnumText As String = "" & str!Tapnum
             Dim m As Integer = Val("" & str!Tapnum)
             AppGlobals.GlobalState.VersionNumber = Val("" & str!Vernum)
             AppGlobals.GlobalState.PrintSetting = "" & str!PrtSet
@@ -147,7 +148,9 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
 
         End If
+        Finally
         DataAccess2.ServerRegistry.Database.CloseReader(Cn, str)
+        End Try
 
     End Sub
 #End Region
