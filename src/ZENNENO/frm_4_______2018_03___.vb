@@ -20,8 +20,6 @@ Partial Public Class frm_4_대리점주문_201803_통합
             DefaultDeliveryTime = AppGlobals.GlobalState.BaseDelayLevel + AppGlobals.GlobalState.추가시간 + AppGlobals.GlobalState.DelayLevel
         End If
 
-        DefaultDeliveryTime = 0
-
         ' Every choice is re-enabled first because the Select below only disables, so a previous
         ' call's state would otherwise remain.
         GetStatusAllRadio().Enabled = True
