@@ -55,9 +55,9 @@ Partial Public Class frm_5_상점_거리요금제설정2020
 
                         If len_ > 1 Then
 
-                            ' A name that ends in "(" is left as it is. Any other selected name
+                            ' A name that ends in "(" or ")" is left as it is. Any other selected name
                             ' gets ")" appended.
-                            If Mid(Str14, len_, 1) = "(" Then
+                            If Mid(Str14, len_, 1) = "(" Or Mid(Str14, len_, 1) = ")" Then
 
                             Else
                                 If len_ > 1 Then DongGrid.Rows(Row_Index).Cells("배달가능/지역").Value = Str14 & ")"
@@ -166,7 +166,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
                 If 순서 > 0 And 금액 > 0 Then
                     ' Each kept row becomes distance_order_fee, joined by "|". Rows (3,1,3000) and
                     ' (5,2,4000) give "3_1_3000|5_2_4000".
-                    If For_Index = 0 Then
+                    If Len(_currentAreaKey) = 0 Then
                         _currentAreaKey = 거리 & "_" & 순서 & "_" & 금액
                     Else
                         _currentAreaKey = _currentAreaKey & "|" & 거리 & "_" & 순서 & "_" & 금액
