@@ -19,9 +19,9 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         Dim 할증비율 As Integer
         할증비율 = 0 : 층수 = 0
 
-        ' From here on, any runtime error moves on to the next statement instead of ending the
-        ' save. The loop and the final notice still run.
-        On Error Resume Next
+        ' From here on, a runtime error ends the save and is passed to the caller, so no later
+        ' row is saved and no notice is published.
+        On Error GoTo 0
 
 
         Dim nRow As Integer
@@ -86,7 +86,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
             a5 = Val(BaseFeeInput.TextNoComma) : b5 = Val(DistanceFeeInput.TextNoComma)
             b1 = Val(SurchargeInput.TextNoComma) : b3 = Val(DiscountInput.TextNoComma)
 
-            On Error Resume Next
+            On Error GoTo 0
             SQL = "select * from "
             SQL = SQL & StringTable.StringTable.GetResourceString(1184636)
             SQL = SQL & StringTable.StringTable.GetResourceString(1184666) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1184702) & sql_store & "'"
