@@ -92,7 +92,8 @@ Partial Public Class frm_5_상점_거리요금제설정2020
     End Sub
 
     Private Sub OnCurrentRowChanged(sender As Object, e As EventArgs)
-        _pendingSortKey = Trim(DongRateGrid.CurrentRow.Cells(0).Value.ToString())
+        If DongRateGrid.CurrentRow Is Nothing Then Exit Sub
+        _pendingSortKey = Trim("" & DongRateGrid.CurrentRow.Cells(0).Value)
     End Sub
 
     Private Sub CopyValueToNextRow(sender As Object, e As DataGridViewCellEventArgs)
