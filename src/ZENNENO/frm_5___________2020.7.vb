@@ -30,11 +30,11 @@ Partial Public Class frm_5_상점_거리요금제설정2020
 
                 msSql = ""
                 Dim sGetTime As String
-                sGetTime = Format(Now(), "yyyy-mm-dd hh:NN:ss")
+                sGetTime = Format(Now(), "yyyy-MM-dd HH:mm:ss")
                 msSql = "INSERT INTO TS_suCharge " & vbCrLf & "SELECT '" & GlobalState.DatabaseName & "',contract_code"
-                msSql = msSql & vbCrLf & ",'" & msv_접수상점 & "',1"
+                msSql = msSql & vbCrLf & ",'" & Replace(msv_접수상점, "'", "''") & "',1"
                 msSql = msSql & vbCrLf & ",'" & sGetTime & GlobalState.DatabaseName & GlobalState.gm_UserName & "',0"
-                msSql = msSql & vbCrLf & ",contract_to,distance FROM SU_ChargeEgo WHERE user_code = '" & GlobalState.DatabaseName & "' AND contract_code = '" & msv_접수상점 & "'"
+                msSql = msSql & vbCrLf & ",contract_to,distance FROM SU_ChargeEgo WHERE user_code = '" & GlobalState.DatabaseName & "' AND contract_code = '" & Replace(msv_접수상점, "'", "''") & "'"
 
                 sE17 = 0
                 sE17 = DataAccess2.ServerRegistry.Database.ExecuteSQL(msSql)
@@ -74,8 +74,8 @@ Partial Public Class frm_5_상점_거리요금제설정2020
                             msSql = "INSERT suChargeAreaDilevery SET"
                             msSql = msSql & vbCrLf
                             msSql = msSql & " user_code='" & GlobalState.DatabaseName & "'"
-                            msSql = msSql & vbCrLf & ",contract_code='" & msv_접수상점 & "'"
-                            msSql = msSql & vbCrLf & ",dlv_area = '" & msMsg & "'" & vbCrLf & ",area_id = "
+                            msSql = msSql & vbCrLf & ",contract_code='" & Replace(msv_접수상점, "'", "''") & "'"
+                            msSql = msSql & vbCrLf & ",dlv_area = '" & msMsg.Replace("'", "''") & "'" & vbCrLf & ",area_id = "
                             msSql = msSql & msBDID & vbCrLf & ",distance = "
                             msSql = msSql & msDISTANCE & vbCrLf & ",dong_code = "
                             msSql = msSql & mi3 & " "
@@ -85,7 +85,8 @@ Partial Public Class frm_5_상점_거리요금제설정2020
                             If sE17 <> -1 Then
 
                             Else
-
+                                MsgBox("구간거리가 저장되지 않았습니다.", vbCritical)
+                                Continue For
                             End If
 
 
@@ -107,9 +108,9 @@ Partial Public Class frm_5_상점_거리요금제설정2020
                         msin1Time = Format(Now(), "yyyy-mm-dd hh:NN:ss")
 
                         msin1 = "UPDATE suChurgeStartArea SET " & vbCrLf & " user_code='" & GlobalState.DatabaseName & "'"
-                        msin1 = msin1 & vbCrLf & ",contract_code='" & msv_접수상점 & "'"
+                        msin1 = msin1 & vbCrLf & ",contract_code='" & Replace(msv_접수상점, "'", "''") & "'"
                         msin1 = msin1 & vbCrLf & ",check_time='" & sGetTime & GlobalState.DatabaseName & GlobalState.gm_UserName & "'"
-                        msin1 = msin1 & vbCrLf & " WHERE user_code='" & GlobalState.DatabaseName & "' AND contract_code<>'" & msv_접수상점 & "'"
+                        msin1 = msin1 & vbCrLf & " WHERE user_code='" & GlobalState.DatabaseName & "' AND contract_code<>'" & Replace(msv_접수상점, "'", "''") & "'"
 
                         sE17 = 0
                         sE17 = DataAccess2.ServerRegistry.Database.ExecuteSQL(msin1)
@@ -125,7 +126,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
 
                         msStartArea = msStartArea & "INSERT "
                         msStartArea = msStartArea & "INTO suChurgeStartArea "
-                        msStartArea = msStartArea & "(distance,contract_code,user_code,tab_index) VALUES (" & _lastSaveTicks & ",'" & msv_접수상점 & "','" & GlobalState.DatabaseName & "'," & MainTabs.SelectedIndex & ")"
+                        msStartArea = msStartArea & "(distance,contract_code,user_code,tab_index) VALUES (" & _lastSaveTicks & ",'" & Replace(msv_접수상점, "'", "''") & "','" & GlobalState.DatabaseName & "'," & MainTabs.SelectedIndex & ")"
                         msStartArea = msStartArea & " ON DUPLICATE KEY UPDATE"
                         msStartArea = msStartArea & " old_contract_code='" & _areaSearchKey & "',tab_index=" & MainTabs.SelectedIndex & ","
                         msStartArea = msStartArea & "user_code='" & GlobalState.DatabaseName & "'"
@@ -177,7 +178,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
             msv_접수상점 = ""
             For i1 = 0 To Me.RateGrid.RowCount - 1
                 If Me.RateGrid.Rows(i1).Selected = True Then
-                    msv_접수상점 = msv_접수상점 & Me.RateGrid.Rows(i1).Cells(col_m_상점명.Index).Value.ToString & ","
+                    msv_접수상점 = Me.RateGrid.Rows(i1).Cells(col_m_상점명.Index).Value.ToString
                     If msv_접수상점.Trim <> _areaSearchKey.Trim Then
                         Dim msLog_suChargeHistory As String
                         Dim msv_HisTime As String
