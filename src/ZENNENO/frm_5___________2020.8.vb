@@ -17,7 +17,8 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         sSql &= " Order by Sang_Name Asc "
 
         If Not DataAccess2.ServerRegistry.Database.GetDatatable(sSql, _exceptionAdapter, _exceptionTable) Then
-
+            MessageBox.Show("해당동 예외지역 자료를 읽는중 문제가 발생했습니다.")
+            Exit Sub
         End If
 
         dgv_BackJang_List_Exception.DataSource = _exceptionTable
@@ -140,9 +141,6 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         End If
 
 
-        _hasChanges = False
-
-
         If _lastRefreshTicks = 0 Then
 
             sSql = StringTable.StringTable.GetResourceString(1196778)
@@ -173,6 +171,7 @@ Partial Public Class frm_5_상점_거리요금제설정2020
             MessageBox.Show("거리요금제에 해당동 DB 저장중 문제가 발생했습니다. 프로그램팀과 문의 하시기 바랍니다.")
 
         Else
+            _hasChanges = False
             System.Windows.Forms.Application.DoEvents()
             예외지역지도다시표시하기()
             iSelectIndex = MainTabs.SelectedIndex
