@@ -105,7 +105,7 @@ Public Class frm_A_ARS지역설정Bxx
 
         GlobalState.SqlText = ""
         Dim sSql As String
-        sSql = "UPDATE 상점별배달지역설정"
+        sSql = "UPDATE ARS지역설정"
         sSql = sSql & " SET CODE = " & Me.ShopCodeNumericUpDown.Value & ","
         sSql = sSql & " AREA = '" & SqlQuote(ShopDestinationTextBox.Text) & "',"
         sSql = sSql & " PRICE = '" & SqlQuote(ShopFeeTextBox.Text) & "'"
@@ -147,7 +147,7 @@ Public Class frm_A_ARS지역설정Bxx
         '상점신규가입
         GlobalState.SqlText = ""
         Dim sSql As String
-        sSql = "INSERT INTO 상점별배달지역설정(CODE,AREA,PRICE,대리점명,업종명"
+        sSql = "INSERT INTO ARS지역설정(CODE,AREA,PRICE,대리점명,업종명"
         sSql = sSql & ") VALUES ("
         sSql = sSql & "" & Me.ShopCodeNumericUpDown.Value & ","
         sSql = sSql & "'" & SqlQuote(ShopDestinationTextBox.Text) & "',"
@@ -467,7 +467,7 @@ Public Class frm_A_ARS지역설정Bxx
             If ShopRegionGrid.Rows(x).Selected = True Then
                 lng맥스번호a = ShopRegionGrid.Rows(x).Cells("NO").Value
                 GlobalState.SqlText = ""
-                sSql = "delete 상점별배달지역설정"
+                sSql = "delete ARS지역설정"
 
                 GlobalState.SqlText = sSql + " WHERE NO=" & lng맥스번호a
 
