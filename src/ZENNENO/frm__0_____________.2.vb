@@ -50,10 +50,10 @@ Namespace ZENNENO
             Dim mm As Integer = 0
             Dim tempstring As String = ""
 
-            ' pp is the last row index, not the count. With RowCount 1, pp is 0 and the routine
+            ' pp is the last row index, not the count. With RowCount 0, pp is -1 and the routine
             ' exits here, before ExportAllRows, the reload and the reset of HasPendingChanges.
             pp = GetSurchargeGrid().RowCount - 1 '전체 추가수
-            If pp < 1 Then Exit Sub
+            If pp < 0 Then Exit Sub
             For mm = 0 To pp '파악된 추가수만큼 입력
                 tempstring = GetSurchargeGrid().Rows(mm).Cells(StringTable.StringTable.GetResourceString(892422)).Value.ToString
 
@@ -61,9 +61,9 @@ Namespace ZENNENO
                 If GetSurchargeGrid().Rows(mm).Selected = True Then
                     tempstring = GetSurchargeGrid().Rows(mm).Cells(StringTable.StringTable.GetResourceString(892430)).Value.ToString
 
-                    ' From here to the end of this routine every runtime error is skipped, so a
-                    ' failing row, ExportAllRows or the reload runs on without a message.
-                    On Error Resume Next
+                    ' From here to the end of this routine a runtime error jumps to SaveFailed,
+                    ' which shows it and leaves HasPendingChanges set.
+                    On Error GoTo SaveFailed
                     If Trim(tempstring) = "" Then '해당칸이 없음
                     Else  '해당칸이 있음
                         ' The same three fee boxes are read for every selected row, so all
@@ -98,6 +98,9 @@ Namespace ZENNENO
             ' shows what was stored.
             Call 상점자료읽기()
             HasPendingChanges = False
+            Exit Sub
+SaveFailed:
+            MsgBox(Err.Description, vbCritical)
 
         End Sub
 
