@@ -23,6 +23,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
 
 
         n상점수 = 0
+        GetTotalsGrid().Rows.Clear()
 
 
         For i행 = 0 To GetShopDataGrid().RowCount - 1
