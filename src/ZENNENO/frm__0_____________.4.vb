@@ -301,7 +301,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
         AppGlobals.GlobalState.SqlText = "Update t_Setting4010 set "
         AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & S변경내용
 
-        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & " Where 설정 = '" & Replace(s입력조건, "'", "''") & "' And 파라.할증방식.방식 = '방식.할증' And 파라.할증방식.할증상점명 = '" & Replace(S_상점명, "'", "''") & "'"
+        AppGlobals.GlobalState.SqlText = AppGlobals.GlobalState.SqlText & " Where 설정 = '" & Replace(SS, "'", "''") & "' And 파라.할증방식.방식 = '방식.할증' And 파라.할증방식.할증상점명 = '" & Replace(S_상점명, "'", "''") & "'"
 
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.SqlText) = -1 Then
             MsgBox("개별할증방식 갱신 저장시 에러", MsgBoxStyle.Critical)
