@@ -22,7 +22,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
 
         On Error Resume Next
         DataAccess2.ServerRegistry.Database.GetReader(cnn, sSql, oFdr)
-        If oFdr.Read Then
+        If Err.Number = 0 AndAlso oFdr.Read Then
             ' Val yields 0 for a non-numeric value, so such a value reads as method 0.
             MethodType = CInt(Val(oFdr.Item(StringTable.StringTable.GetResourceString(898560))))
             If DataAccess2.ServerRegistry.Database.ExecuteSQL(sSql) = -1 Then
@@ -32,6 +32,10 @@ Partial Public Class frm__0_설정_방식_할증설정하기
             End If
         End If
         DataAccess2.ServerRegistry.Database.CloseReader(cnn, oFdr)
+        If Err.Number <> 0 Then
+            MessageBox.Show(Err.Description)
+            Err.Clear()
+        End If
 
         ' An upper bound of 18 gives 19 names, at indexes 0 to 18.
         ReDim _itemNames(18)
