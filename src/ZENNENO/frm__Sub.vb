@@ -76,8 +76,8 @@ Public Class frm달력Sub
     ''' 오늘 날짜로 설정
     ''' </summary>
     Private Sub TodayButton_Click(sender As Object, e As EventArgs) Handles TodayButton.Click
-        DateTextBox.Text = Now.Year & "." & Now.Month & "." & Now.Day
-        ShowCalendar(Now)
+        DateTextBox.Text = FormatDate(Now)
+        Calendar.SetDate(Now)
     End Sub
 
     ''' <summary>
@@ -154,10 +154,10 @@ Public Class frm달력Sub
     End Function
 
     ''' <summary>
-    ''' Month and day are not zero-padded, so month 3 is written as "3", not "03".
+    ''' Month and day are zero-padded, so month 3 is written as "03", not "3".
     ''' </summary>
     Private Function FormatDate(ByVal d As Date) As String
-        Return d.Year & "-" & d.Month & "-" & d.Day
+        Return d.Year.ToString("0000") & "-" & d.Month.ToString("00") & "-" & d.Day.ToString("00")
     End Function
 
     ''' <summary>
@@ -236,7 +236,7 @@ Public Class frm달력Sub
     Private Sub DateTextBox_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles DateTextBox.TextChanged
         Dim s As String
         s = GetDayLetter(ParseDate(DateTextBox.Text)) + "요일"
-        If s.Length <= 2 Then
+        If DateTextBox.Text.Length < 8 OrElse Not IsDate(DateTextBox.Text.Substring(0, 4) & "-" & DateTextBox.Text.Substring(4, 2) & "-" & DateTextBox.Text.Substring(6, 2)) Then
             s = ""
         End If
         DayLetterLabel.Text = s
