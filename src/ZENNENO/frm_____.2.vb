@@ -228,8 +228,12 @@ Public Class frm_그룹관리
             입력항목을clear하기()
             form_loading = True
         Else
+            Dim keep_l As Long = Value_l
+            text자료를변수로옮기기()
             기본자료읽기()
             입력항목을clear하기()
+            변수내용을text로옮기기()
+            Value_l = keep_l
         End If
 
     End Sub
@@ -369,6 +373,7 @@ Public Class frm_그룹관리
 
         Next
 
+        If help_t = 0 Then Return True
         GlobalState.Sql_s = sql_head & " where id = " & Value_l
 
         If ServerRegistry.Database.ExecuteSQL(GlobalState.Sql_s) <> -1 Then
@@ -416,6 +421,7 @@ Public Class frm_그룹관리
 
     Private Sub dbg그룹관리_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles GroupDataGrid.ColumnWidthChanged
         If form_loading = False Then Exit Sub
+        If e.Column.Index > UBound(GridTextSize) Then Exit Sub
         GridTextSize(e.Column.Index) = GroupDataGrid.Columns(e.Column.Index).Width
         GridSize저장하기()
     End Sub
