@@ -103,10 +103,10 @@ Public Class frm_상호변경
         End If
 
 
-        ' This counts rows matching the current 업체명 and DatabaseName, and any count above zero
+        ' This counts rows matching the requested new name and DatabaseName, and any count above zero
         ' blocks the request.
         strSql = "select count(*) from 업체정보 where "
-        strSql = strSql + "조합명 = " & Chr(39) & SqlText(GlobalState.업체명) & Chr(39) & " and 진단팀명 = " & Chr(39) & SqlText(GlobalState.DatabaseName) & Chr(39)
+        strSql = strSql + "조합명 = " & Chr(39) & SqlText(Me.txt상호변경.Text.Trim) & Chr(39) & " and 진단팀명 = " & Chr(39) & SqlText(GlobalState.DatabaseName) & Chr(39)
 
         Dim lvlNUmber As Long = 0
 
