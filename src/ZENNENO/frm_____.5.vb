@@ -94,6 +94,7 @@ Public Partial Class frm_환경설정
         GlobalState.SqlText = GlobalState.SqlText & ", DeliveryTimeTo_Hour ='" & G_배달시간종료시 & "'"
         GlobalState.SqlText = GlobalState.SqlText & ", DeliveryTimeTo_Min ='" & G_배달시간종료분 & "'"
         GlobalState.SqlText = GlobalState.SqlText & ", Delivery_OperationTime =" & G_시작시간
+        GlobalState.SqlText = GlobalState.SqlText & " where ClientCode ='" & SqlEscape(GlobalState.DatabaseName) & "'"
 
         If ServerRegistry.Database.ExecuteSQL(GlobalState.SqlText) <> -1 Then
 
@@ -124,14 +125,14 @@ Public Partial Class frm_환경설정
 
 
         WStr = "INSERT INTO BasicSettings"
-        WStr = WStr & " SET"
-        T2 = "  DeliveryTimeAvailable ='" & G_배달시간설정 & "'"
-        T2 = T2 & ", DeliveryTimeFrom_Hour ='" & G_배달시간시작시 & "'"
-        T2 = T2 & ", DeliveryTimeFrom_Min  ='" & G_배달시간시작분 & "'"
-        T2 = T2 & ", DeliveryTimeTo_Hour   ='" & G_배달시간종료시 & "'"
-        T2 = T2 & ", DeliveryTimeTo_Min    ='" & G_배달시간종료분 & "'"
+        WStr = WStr & " (DeliveryTimeAvailable, DeliveryTimeFrom_Hour, DeliveryTimeFrom_Min, DeliveryTimeTo_Hour, DeliveryTimeTo_Min, ClientCode)"
+        T2 = " VALUES ('" & G_배달시간설정 & "'"
+        T2 = T2 & ", '" & G_배달시간시작시 & "'"
+        T2 = T2 & ", '" & G_배달시간시작분 & "'"
+        T2 = T2 & ", '" & G_배달시간종료시 & "'"
+        T2 = T2 & ", '" & G_배달시간종료분 & "'"
         ' ClientCode is the only text from outside this form, and it goes through SqlEscape.
-        T2 = T2 & ", ClientCode ='" & SqlEscape(GlobalState.DatabaseName) & "'"
+        T2 = T2 & ", '" & SqlEscape(GlobalState.DatabaseName) & "')"
 
         GlobalState.SqlText = WStr & T2
 
@@ -350,7 +351,7 @@ Public Partial Class frm_환경설정
     ''' "음식점".
     ''' </summary>
     Public Sub 배달시간설정()
-        If GlobalState.StoreType = "음식점" And GlobalState.DeliveryTimeEnabled = 1 Then
+        If TypeComboBox.Text = "음식점" And GlobalState.DeliveryTimeEnabled = 1 Then
             DeliveryOperationGroupBox.Visible = True
             DeliveryTimeCheckBox.Enabled = True
 
@@ -358,7 +359,7 @@ Public Partial Class frm_환경설정
             DeliveryTimeCheckBox.Enabled = False
         End If
 
-        If DeliveryTimeCheckBox.Checked And GlobalState.StoreType = "음식점" Then
+        If DeliveryTimeCheckBox.Checked And TypeComboBox.Text = "음식점" Then
             StartMinuteNumeric.Enabled = True
             StartHourNumeric.Enabled = True
             EndMinuteNumeric.Enabled = True
@@ -537,17 +538,17 @@ Public Partial Class frm_환경설정
             GlobalState.SqlText = GlobalState.SqlText & ",OR_오더톡사용 = " & GlobalState.OrderTalkEnabled
             GlobalState.SqlText = GlobalState.SqlText & " where ClientCode='" & SqlEscape(GlobalState.DatabaseName) & "'"
 
-            ' The result is not checked, so a failed update gives no message.
+            ' A failed update shows a message.
             If ServerRegistry.Database.ExecuteSQL(GlobalState.SqlText) <> -1 Then
 
             Else
-
+                MsgBox("대리점 환경정보가 변경되지 않았습니다.", MsgBoxStyle.Critical)
             End If
         End If
 
         ' Delivery hours are written only when delivery time is enabled and the store type is
-        ' "외식".
-        If GlobalState.DeliveryTimeEnabled = 1 And GlobalState.StoreType = "외식" Then
+        ' "외식" or "음식점".
+        If GlobalState.DeliveryTimeEnabled = 1 And (GlobalState.StoreType = "외식" Or GlobalState.StoreType = "음식점") Then
 
             If DeliveryTimeCheckBox.Checked Then
                 G_배달시간설정 = 1
@@ -559,7 +560,7 @@ Public Partial Class frm_환경설정
             G_배달시간종료시 = Convert.ToInt32(EndHourNumeric.Value)
             G_배달시간종료분 = Convert.ToInt32(EndMinuteNumeric.Value)
 
-            배달운영시간설정하기()
+            배달운영시간변경하기_202006()
             은행정보표시하기()
 
         End If
