@@ -284,10 +284,10 @@ Partial Public Class frm_카드접수_KCP_CALL25
         ApprovalPassword = GetApprovalPasswordBox().Text
         Memo = GetMemoBox().Text
 
-        If GetKeyPressBox1().Text = "" Then
+        If GetAmountTextBox().Text = "" Then
             MsgBox("우편번호가 입력되지 않았습니다." & vbCrLf &
                "우편번호는 직접타이핑을 하면 안되고, 우편번호조회 버튼을 클릭해서 선택해야 합니다.", 16)
-            GetKeyPressBox1().Focus()
+            GetAmountTextBox().Focus()
             Exit Sub
         End If
 
