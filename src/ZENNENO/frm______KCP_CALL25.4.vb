@@ -227,7 +227,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
         If CardNumberPart2.Trim() = "" Then Exit Function
         DuplicateCount = 0
         AppGlobals.GlobalState.QueryText = StringTable.StringTable.GetResourceString(1424566)
-        AppGlobals.GlobalState.QueryText = AppGlobals.GlobalState.QueryText & StringTable.StringTable.GetResourceString(1424618) & CardNumberPart2 & StringTable.StringTable.GetResourceString(1424656)
+        AppGlobals.GlobalState.QueryText = AppGlobals.GlobalState.QueryText & StringTable.StringTable.GetResourceString(1424618) & CardNumberPart2.Replace("'", "''") & StringTable.StringTable.GetResourceString(1424656)
         DuplicateCount = Long.Parse(StringTable.StringTable.GetResourceString(1424664) & DataAccess2.ServerRegistry.CommonDatabase.GetOneValue(AppGlobals.GlobalState.QueryText))
 
         If DuplicateCount > 0 Then
