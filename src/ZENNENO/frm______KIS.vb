@@ -597,7 +597,7 @@ Public Class frm_카드접수_KIS
 
         명령SQL = 명령SQL & "[대표지점ID] = '" & SQL문자열(대표지점ID.Replace("-", "")) & "',"
         명령SQL = 명령SQL & "[사업자번호V] = '" & SQL문자열(GlobalState.DatabaseName.Replace("-", "")) & "',"
-        명령SQL = 명령SQL & "[대표자주민번호_V] = '" & SQL문자열(상점명.Replace("-", "")) & "',"
+        명령SQL = 명령SQL & "[대표자주민번호_V] = '" & SQL문자열(개인_주민번호_또는_사업자번호.Replace("-", "")) & "',"
         명령SQL = 명령SQL & "" & SQL문자열(사업자등록번호.Replace("-", "")) & ""
         명령SQL = 명령SQL & "" & SQL문자열(사업자명.Replace("-", "")) & ""
         명령SQL = 명령SQL & "" & SQL문자열(대표자성명.Replace("-", "")) & ""
