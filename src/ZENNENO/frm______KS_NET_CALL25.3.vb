@@ -245,6 +245,7 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         TEL2 = ""
         TEL3 = ""
 
+        Stel = Stel.Trim()
         If Len(Stel.Trim()) < 11 Then
             Exit Sub
         End If
