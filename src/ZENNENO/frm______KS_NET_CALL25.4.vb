@@ -150,7 +150,7 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
             strSQL = ""
 
 
-            strSQL = "INSERT INTO BAN_SETTING(BAN_CODE,BANGBN,BAN_NAME,BAN_WA,CARDGB,SVGBN_S,CRGBN_S,MCGBN_S,BSGBN_S,ITMBN_S,TTGBN_S,TYYMM_S,ASGBN_S,REGDT,KSLEVEL,A_LVSTR,B_LVSTR,KSGUBUN,TID,CLGBN)"
+            strSQL = "INSERT INTO BAN_SETTING(BAN_CODE,BAN_NAME,BAN_WA,CARDGB,SVGBN_S,CRGBN_S,MCGBN_S,BSGBN_S,ITMBN_S,TTGBN_S,TYYMM_S,CLGBN,REGDT)"
             strSQL = strSQL & " VALUES ("
             ' Here BranchNo is written as a quoted string literal, unlike in the WHERE clause
             ' above.
