@@ -16,7 +16,7 @@ Public Class frm_도착시간변경
         ' The shift counts from 도착예정시간, e.g. 원래시간Min 10 plus 조절시간Min 5 moves 09:00 to 09:15 and
         ' shows "15  분+".
         BusDelayTime = DateAdd(DateInterval.Minute, (원래시간Min + 조절시간Min), 도착예정시간)
-        lab도착시간.Text = Format(BusDelayTime, "yyyy-MM-dd hh:mm:ss") + "    +" + CStr(원래시간Min + 조절시간Min) + ""
+        lab도착시간.Text = Format(BusDelayTime, "yyyy-MM-dd HH:mm:ss") + "    +" + CStr(원래시간Min + 조절시간Min) + ""
         lab도착지연시간.Text = CStr(원래시간Min + 조절시간Min) + "  분+"
     End Sub
     Dim iCnt As Integer = 0
@@ -52,8 +52,8 @@ Public Class frm_도착시간변경
         BusArrivalTime = 도착예정시간
         조절시간Min = 0
         BusDelayTime = DateAdd(DateInterval.Minute, 원래시간Min, 도착예정시간)
-        lab원래시간.Text = Format(BusDelayTime, "yyyy-MM-dd hh:mm:ss") + "  " + CStr(원래시간Min) + "min"
-        lab도착시간.Text = Format(BusDelayTime, "yyyy-MM-dd hh:mm:ss") + "    " + CStr(원래시간Min) + "min"
+        lab원래시간.Text = Format(BusDelayTime, "yyyy-MM-dd HH:mm:ss") + "  " + CStr(원래시간Min) + "min"
+        lab도착시간.Text = Format(BusDelayTime, "yyyy-MM-dd HH:mm:ss") + "    " + CStr(원래시간Min) + "min"
         lab도착지연시간.Text = CStr(원래시간Min + 조절시간Min) + "min"
     End Sub
 
