@@ -25,7 +25,11 @@ Partial Public Class frm_0_0대리점관리자용
         _tickCount = 0
         ' Nothing below runs unless the user answers Yes. The secondary server is configured
         ' before the value is read for InitialDealerCode.
-        If MsgBox("이 버튼 함부로 누르면 안됩니다", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        Dim tickTimer As System.Windows.Forms.Timer = TryCast(sender, System.Windows.Forms.Timer)
+        If tickTimer IsNot Nothing Then tickTimer.Stop()
+        Dim answer As MsgBoxResult = MsgBox("이 버튼 함부로 누르면 안됩니다", MsgBoxStyle.YesNo)
+        If tickTimer IsNot Nothing Then tickTimer.Start()
+        If answer = MsgBoxResult.Yes Then
         Else
             Exit Sub
         End If
