@@ -286,6 +286,7 @@ Public Class frm_거리요금재추가설정
                 GlobalState.strSQL = GlobalState.strSQL & " where nid = " & lIDX
                 If DataAccess2.ServerRegistry.Database.ExecuteSQL(GlobalState.strSQL) <> -1 Then
                 Else
+                    MsgBox("작업중 오류가 검생하였습니다.", vbCritical + vbOKOnly)
                 End If
             End If
         Next
@@ -380,6 +381,8 @@ Public Class frm_거리요금재추가설정
         sSql = sSql & StringTable.StringTable.GetResourceString(869714) & GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(869772)
         sSql += StringTable.StringTable.GetResourceString(869782)
         If Not DataAccess2.ServerRegistry.Database.GetDatatable(sSql, ad배달지역BK, dtb배달지역BK) Then
+            MsgBox("작업중 오류가 검생하였습니다.", vbCritical + vbOKOnly)
+            Exit Sub
         Else
             ShadowGrid.DataSource = dtb배달지역BK
         End If
@@ -457,6 +460,8 @@ Public Class frm_거리요금재추가설정
                 GlobalState.strSQL += StringTable.StringTable.GetResourceString(871270)
                 If DataAccess2.ServerRegistry.Database.ExecuteSQL(GlobalState.strSQL) <> -1 Then
                 Else
+                    MsgBox("작업중 오류가 검생하였습니다.", vbCritical + vbOKOnly)
+                    Continue For
                 End If
 
                 GlobalState.strSQL = ""
@@ -490,14 +495,14 @@ Public Class frm_거리요금재추가설정
         If Len(Trim(LongitudeLabel.Text)) = 25 And Len(Trim(LatitudeLabel.Text)) = 25 Then
             GlobalState.sTargetLat = LatitudeLabel.Text
             GlobalState.sTargetLng = LongitudeLabel.Text
-            If MsgBox(StringTable.StringTable.GetResourceString(871550), vbYesNo) = MsgBoxResult.Yes Then
-                If Trim(DestinationNameBox.Text) = "" Then
-                    MsgBox(StringTable.StringTable.GetResourceString(871590), vbCritical)
-                    Exit Sub
-                End If
-            Else
+        End If
+        If MsgBox(StringTable.StringTable.GetResourceString(871550), vbYesNo) = MsgBoxResult.Yes Then
+            If Trim(DestinationNameBox.Text) = "" Then
+                MsgBox(StringTable.StringTable.GetResourceString(871590), vbCritical)
                 Exit Sub
             End If
+        Else
+            Exit Sub
         End If
 
         If idx목적지 = 0 Then
