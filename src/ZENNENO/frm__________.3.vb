@@ -27,7 +27,7 @@ Public Class frm_대리점_이름_변경
         If GlobalState.DealerState = 1 Then
             GlobalState.SqlText = ""
             GlobalState.SqlText = "update t_branch set branch_name='"
-            GlobalState.SqlText = GlobalState.SqlText + "' where  branch_no = " & 신규대리점
+            GlobalState.SqlText = GlobalState.SqlText + SqlEscape(NameTextBox.Text) + "' where  branch_no = " & 신규대리점
             If ServerRegistry.Server01.ExecuteSQL(GlobalState.SqlText) <> -1 Then
                 GlobalState.DealerState = 3
                 GlobalState.NameChanged = True
