@@ -142,6 +142,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
                 GetExportGrid.SuspendLayout()
                 If Not DataAccess2.ServerRegistry.Server01.GetDatatable(s_cmd, _checkAdapter, _checkTable) Then
+                    GetExportGrid.ResumeLayout()
                     Exit Sub
                 End If
                 GetExportGrid.DataSource = _checkTable
@@ -382,16 +383,16 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         입금합계 = 0
         출금합계 = 0
         If GetAccountGrid.RowCount > 0 Then
-            ' Column 3 adds up into the deposit total and column 2 into the withdrawal total. The
-            ' last row is skipped because it holds the totals.
+            ' The ledger's 입금금액 column adds up into the deposit total and its 출금금액 column into
+            ' the withdrawal total. The last row is skipped because it holds the totals.
             For i As Integer = 0 To GetAccountGrid.RowCount - 2
-                입금합계 += GetAccountGrid.Rows(i).Cells(3).Value
-                출금합계 += GetAccountGrid.Rows(i).Cells(2).Value
+                입금합계 += GetAccountGrid.Rows(i).Cells(LedgerGrid.Columns(sz_입금금액).Index).Value
+                출금합계 += GetAccountGrid.Rows(i).Cells(LedgerGrid.Columns(sz_출금금액).Index).Value
             Next
 
             GetAccountGrid.Rows(GetAccountGrid.RowCount - 1).Cells(1).Value = "합계"
-            GetAccountGrid.Rows(GetAccountGrid.RowCount - 1).Cells(3).Value = 입금합계
-            GetAccountGrid.Rows(GetAccountGrid.RowCount - 1).Cells(2).Value = 출금합계
+            GetAccountGrid.Rows(GetAccountGrid.RowCount - 1).Cells(LedgerGrid.Columns(sz_입금금액).Index).Value = 입금합계
+            GetAccountGrid.Rows(GetAccountGrid.RowCount - 1).Cells(LedgerGrid.Columns(sz_출금금액).Index).Value = 출금합계
 
             For i As Integer = 0 To GetAccountGrid.ColumnCount - 1
                 GetAccountGrid.Rows(GetAccountGrid.RowCount - 1).Cells(i).Style.BackColor = Color.Yellow
