@@ -49,6 +49,11 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         '기기번호 입력 여부 확인
         If AppGlobals.GlobalState.DatabaseName = "" Then Exit Sub
 
+        If Not IsDate(GetResidentNumberBox.Text) Or Not IsDate(GetPhoneNumberBox.Text) Then
+            MsgBox("조회 날짜를 확인하세요.", vbCritical)
+            Exit Sub
+        End If
+
         Dim new_date As Date = CDate(GetResidentNumberBox.Text) ''변경된 날짜를 날짜타입변환후 대입
         Dim new_date2 As Date = CDate(GetPhoneNumberBox.Text)
 
@@ -100,6 +105,8 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
             Out_Selling_I = Val(myReader("out_selling"))
         End If
 
+        DataAccess2.ServerRegistry.Database.CloseReader(conn, myReader)
+
         GetNoticeLabel.Text = Format(pa, "#,##0")
         GetTotalLabel.Text = Format(Out_Point_I, "#,##0")
         GetCardNumberLabel.Text = Format(In_Selling_I, "#,##0")
@@ -118,7 +125,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
             Sel1 = Sel1 + ""
         End If
         Sel1 = Sel1 & "" & AppGlobals.GlobalState.DatabaseName & "%' " & _searchDate & ""
-        Sel1 = Sel1 & "" & Sel2
+        Sel1 = Sel1 & "" & Mid(Sel2, 2)
         Sel1 = Sel1 & "ORDER BY CarNo5"
 
         If DataAccess2.ServerRegistry.Database.GetDatatable(Sel1, _finalBalanceAdapter, _finalBalanceTable) = False Then Exit Sub
