@@ -54,7 +54,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         Dim strMemo_문자열 As String = ""
 
         If 추가금액 < 0 Then
-            strMemo_문자열 = "수수료부을금액[-" & Format(추가금액, "#,##0") & "]" & strMemo_취소문자열
+            strMemo_문자열 = "수수료부을금액[" & Format(추가금액, "#,##0") & "]" & strMemo_취소문자열
 
         Else
             strMemo_문자열 = "수수료부을금액[" & Format(추가금액, "#,##0") & "]" & strMemo_취소문자열
