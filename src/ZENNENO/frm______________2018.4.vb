@@ -210,6 +210,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
             MsgBox(StringTable.StringTable.GetResourceString(976508), MsgBoxStyle.Critical)
 
             dt_end = DateAdd(StringTable.StringTable.GetResourceString(976558), 1, dt_start) : Me.SecondMaskBox.Text = dt_end
+            str_end = dt_end
 
         End If
 
