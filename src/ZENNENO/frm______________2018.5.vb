@@ -224,6 +224,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
             MsgBox("기간이 너무 큽니다. 1년 이내로 설정해주세요.", MsgBoxStyle.Critical)
             datetime2 = DateAdd("d", 1, datetime1)
             SecondMaskBox.Text = CStr(datetime2)
+            str_date2 = CStr(datetime2)
         Else
         End If
 
@@ -272,6 +273,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
             MsgBox("기간이 너무 큽니다. 1달 이내로 설정해주세요.", MsgBoxStyle.Critical)
             datetime2 = DateAdd("d", 1, datetime1)
             SecondMaskBox.Text = CStr(datetime2)
+            str_date2 = CStr(datetime2)
         Else
         End If
 
@@ -311,6 +313,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         ' select 조거문 구성 
         '=========================================================
         If DataAccess2.ServerRegistry.Database.GetDatatable(s_SQL, DetailAdapter, DetailTable) = False Then
+            MessageBox.Show("조회 중 오류가 발생했습니다.")
+            Exit Sub
         Else
             HistoryGrid.DataSource = DetailTable
         End If
