@@ -96,6 +96,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
         If HistoryGrid().RowCount > 0 Then
         Else
+            Me.PageGrid().ResumeLayout()
             Exit Sub
         End If
 
@@ -290,6 +291,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If PageGrid().RowCount > 0 Then
 
         Else
+            Me.PageGrid().ResumeLayout()
             Exit Sub
         End If
 
@@ -318,6 +320,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
             MsgBox("조회 가능한 날짜가 아닙니다. 기간을 한달 미만으로 설정해주시기 바랍니다", MsgBoxStyle.Critical)
             DT_종료날짜 = DateAdd("d", 1, DT_시작날짜)
             SecondMaskBox().Text = DT_종료날짜
+            S_종료날짜 = CStr(DT_종료날짜)
         Else
 
 
