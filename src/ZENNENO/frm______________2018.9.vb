@@ -35,7 +35,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
                     Dim 조건i As Integer
                     For 조건i = 0 To 조건_배열_갯수 - 1
 
-                        If 전체내역.Rows(전체내역_i).Cells(0).Value.ToString.Trim = 조건_배열(조건i).Trim Then
+                        If Convert.ToString(전체내역.Rows(전체내역_i).Cells(0).Value).Trim = 조건_배열(조건i).Trim Then
                             If 전체내역.Rows(전체내역_i).Cells(1).Value.ToString.Trim = 입출_배열(조건i).Trim Then
                                 자료_있나_체크 = True
                                 Exit For
@@ -81,6 +81,9 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
                 End If
 
             Next
+            TotalGrid.RowCount = 입출내역_i
+        Else
+            TotalGrid.RowCount = 0
         End If
 
 
@@ -318,6 +321,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
             If 이택스_체크 Or (이름_찾았나 And 라디오_조건) Then
                 Dim j As Integer
                 For j = 0 To DepositGrid.ColumnCount - 1
+                    GetHistoryGrid2.Rows(s_i).Cells(j).Style.BackColor = Color.Empty
                     If DepositGrid.Rows(i).Cells(j).Value Is Nothing Then
                         ' Empty cells are shown as "0" so the totals below can add them.
                         GetHistoryGrid2.Rows(s_i).Cells(j).Value = "0"
