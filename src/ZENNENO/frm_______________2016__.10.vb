@@ -249,6 +249,12 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
                 If Any_동이름 <> "" And gAny_번지 <> "" Then
                     DetailAddress = CStr(MAPCoordinate520(Any_동이름))
                     DestinationCoordinate = CStr(MAPCoordinate520(gAny_번지))
+                    If DetailAddress.Substring(0, 3) <> "126" Then
+                        Dim temp_ID As String
+                        temp_ID = DestinationCoordinate
+                        DestinationCoordinate = DetailAddress
+                        DetailAddress = temp_ID
+                    End If
 
                     Call ComputeDistanceText()
 
