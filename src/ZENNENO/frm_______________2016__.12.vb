@@ -212,7 +212,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             If gs_상점_지역명.Length > 0 Then
                 찾은위치 = gs_상점_지번주소.IndexOf(gs_상점_지역명)
                 If 찾은위치 > 1 Then
-                    gs_상점_지번주소 = Mid(gs_상점_지번주소, 찾은위치, gs_상점_지번주소.Length - 찾은위치 + 1)
+                    gs_상점_지번주소 = Mid(gs_상점_지번주소, 찾은위치 + 1, gs_상점_지번주소.Length - 찾은위치)
                     gs_상점_지번주소 = Replace(gs_상점_지번주소, gs_상점_지역명, "")
                 End If
             End If
