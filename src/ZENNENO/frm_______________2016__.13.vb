@@ -83,7 +83,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             Str_말자 = Str_말자.Replace("(통)", "")
             ' Int_호길이 is the trimmed length taken before the suffix words were stripped, so the
             ' position tested is counted on the original text.
-            If Mid(Str_말자, Int_호길이, 1) = "0" Or Mid(Str_말자, Int_호길이, 1) = "1" Or Mid(Str_말자, Int_호길이, 1) = "2" Or Mid(Str_말자, Int_호길이, 1) = "3" Or Mid(Str_말자, Int_호길이, 1) = "4" Or Mid(Str_말자, Int_호길이, 1) = "5" Or Mid(Str_말자, Int_호길이, 1) = "6" Or Mid(Str_말자, Int_호길이, 1) = "7" Or Mid(Str_말자, Int_호길이, 1) = "8" Then
+            If Mid(Str_말자, Int_호길이, 1) = "0" Or Mid(Str_말자, Int_호길이, 1) = "1" Or Mid(Str_말자, Int_호길이, 1) = "2" Or Mid(Str_말자, Int_호길이, 1) = "3" Or Mid(Str_말자, Int_호길이, 1) = "4" Or Mid(Str_말자, Int_호길이, 1) = "5" Or Mid(Str_말자, Int_호길이, 1) = "6" Or Mid(Str_말자, Int_호길이, 1) = "7" Or Mid(Str_말자, Int_호길이, 1) = "8" Or Mid(Str_말자, Int_호길이, 1) = "9" Then
                 st_호 = Int_호길이 - 1
                 Str_말자 = Mid(Str_말자, 1, st_호)
             End If
@@ -309,7 +309,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             ' CustomerName "22:00" and RegionCode "06:00", the window wraps past midnight: "23:30"
             ' and "05:00" both apply.
             If _currentRouteInfo.RegionCode < _currentRouteInfo.CustomerName Then
-                If S_현재시간 > _currentRouteInfo.CustomerName Or S_현재시간 < _currentRouteInfo.RegionCode Then
+                If S_현재시간 >= _currentRouteInfo.CustomerName Or S_현재시간 < _currentRouteInfo.RegionCode Then
                     CommissionState.TierFlag = 1
                     CommissionState.SettlementRound = 1
                     CommissionState.SettlementLimit = CInt(CommissionState.SettlementLimit + _currentRouteInfo.Total)
