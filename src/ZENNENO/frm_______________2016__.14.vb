@@ -101,6 +101,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             ' Both coordinates must be present. A single missing value counts as not found.
             If Not (lat = "") And Not (lng = "") Then
 
+                Err.Clear()
+
                 DetailAddress = CStr(MAPCoordinate520(lat))
 
                 DestinationCoordinate = CStr(MAPCoordinate520(lng))
@@ -165,6 +167,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
                     Call 초기화면버턴누른효과(0, 1)
                     Exit Sub
                 End If
+
+                If Err.Number <> 0 Then Exit For
 
                 B_좌표찾기성공 = True
                 Exit For
