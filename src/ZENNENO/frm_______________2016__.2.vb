@@ -139,6 +139,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         DataAccess2.ServerRegistry.Database.CloseReader(sqlConnection1, dataReader)
         Exit Sub
 오류H:
+        DataAccess2.ServerRegistry.Database.CloseReader(sqlConnection1, dataReader)
         Exit Sub
     End Sub
     '=================================================================
