@@ -37,7 +37,7 @@ Partial Public Class frm_0_0대리점관리자용
                 strQuery = "WHERE DC_CODE  = '" & ReportBuilder.ItemName & "' and MT_Level = '" & CStr(I_배달기사_원터치콜잡기)
             Else
                 GlobalState.sqlQuery = GlobalState.sqlQuery & "WHERE DC_CODE  = '" & SqlText(GlobalState.DatabaseName) & "'"
-                strQuery = "WHERE DC_CODE  = '" & ReportBuilder.ItemName & "' and MT_Level = '" & CStr(I_배달기사_원터치콜잡기)
+                strQuery = "WHERE DC_CODE  = '" & GlobalState.DatabaseName & "' and MT_Level = '" & CStr(I_배달기사_원터치콜잡기)
             End If
         Else
             GlobalState.sqlQuery = GlobalState.sqlQuery & "WHERE MT_ID = '" & SqlText(GlobalState.DatabaseName) & "'"
@@ -112,7 +112,7 @@ Partial Public Class frm_0_0대리점관리자용
                 strQuery = "WHERE DC_CODE  = '" & ReportBuilder.ItemName & "' and MT_Level = '" & CStr(I_배달기사_상점충전여부)
             Else
                 GlobalState.sqlQuery = GlobalState.sqlQuery + "WHERE DC_CODE  = '" & SqlText(GlobalState.DatabaseName) & "'"
-                strQuery = "WHERE DC_CODE  = '" & ReportBuilder.ItemName & "' and MT_Level = '" & CStr(I_배달기사_상점충전여부)
+                strQuery = "WHERE DC_CODE  = '" & GlobalState.DatabaseName & "' and MT_Level = '" & CStr(I_배달기사_상점충전여부)
             End If
         Else
             GlobalState.sqlQuery = GlobalState.sqlQuery + "WHERE MT_ID = '" & SqlText(GlobalState.DatabaseName) & "'"
@@ -188,7 +188,7 @@ Partial Public Class frm_0_0대리점관리자용
                 strQuery = "WHERE DC_CODE  = '" & ReportBuilder.ItemName & "' and MT_Level = '" & CStr(I_배달기사_콜_남은시간순서로만보기)
             Else
                 GlobalState.sqlQuery = GlobalState.sqlQuery + "WHERE DC_CODE  = '" & SqlText(GlobalState.DatabaseName) & "'"
-                strQuery = "WHERE DC_CODE  = '" & ReportBuilder.ItemName & "' and MT_Level = '" & CStr(I_배달기사_콜_남은시간순서로만보기)
+                strQuery = "WHERE DC_CODE  = '" & GlobalState.DatabaseName & "' and MT_Level = '" & CStr(I_배달기사_콜_남은시간순서로만보기)
             End If
         Else
             GlobalState.sqlQuery = GlobalState.sqlQuery + "WHERE MT_ID = '" & SqlText(GlobalState.DatabaseName) & "'"
