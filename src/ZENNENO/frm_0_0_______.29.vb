@@ -63,7 +63,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                 If GlobalState.gCheck_Popup_Unload = 1 Then
 
-                    If GlobalState.gVal_입력패스워드 = GlobalState.gVal_대리점제어보안패스워드 Or GlobalState.gVal_입력패스워드 = "<MASTER_PASSWORD>" Then
+                    If GlobalState.gVal_입력패스워드 = GlobalState.gVal_대리점제어보안패스워드 Then
 
                     Else
                         MsgBox("you can input password as a developper..", MsgBoxStyle.Critical)
@@ -73,7 +73,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                 Else
 
-                    If GlobalState.gVal_입력패스워드 = GlobalState.gVal_대리점제어운영자패스워드 Or GlobalState.gVal_입력패스워드 = "<MASTER_PASSWORD>" Then
+                    If GlobalState.gVal_입력패스워드 = GlobalState.gVal_대리점제어운영자패스워드 Then
 
                     Else
                         MsgBox("you can input password for run ..", MsgBoxStyle.Critical)
@@ -87,7 +87,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                 If GlobalState.gCheck_Popup_Unload = 1 Then
 
-                    If GlobalState.gVal_입력패스워드 = GlobalState.gVal_대리점제어보안패스워드 Or GlobalState.gVal_입력패스워드 = "<MASTER_PASSWORD>" Then
+                    If GlobalState.gVal_입력패스워드 = GlobalState.gVal_대리점제어보안패스워드 Then
 
                     Else
                         MsgBox("you can input password for unload ..", MsgBoxStyle.Critical)
@@ -97,7 +97,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                 Else
 
-                    If GlobalState.gVal_입력패스워드 = GlobalState.gVal_대리점제어관리자패스워드 Or GlobalState.gVal_입력패스워드 = "<MASTER_PASSWORD>" Then
+                    If GlobalState.gVal_입력패스워드 = GlobalState.gVal_대리점제어관리자패스워드 Then
 
                     Else
                         MsgBox("you can input password for unload ..", MsgBoxStyle.Critical)
@@ -115,7 +115,7 @@ Partial Public Class frm_0_0대리점관리자용
             ' this database name. Any mismatch exits before the accounts are released.
             If GlobalState.gCheck_Popup_Unload = 1 Then
 
-                If GlobalState.gVal_입력패스워드 = 로컬비밀번호 Or GlobalState.gVal_입력패스워드 = "<MASTER_PASSWORD>" Then
+                If GlobalState.gVal_입력패스워드 = 로컬비밀번호 Then
 
                 Else
                     MsgBox("you can input password for unload ..", MsgBoxStyle.Critical)
@@ -125,7 +125,7 @@ Partial Public Class frm_0_0대리점관리자용
 
             Else
 
-                If GlobalState.gVal_입력패스워드 = 로컬비밀번호 Or GlobalState.gVal_입력패스워드 = "<MASTER_PASSWORD>" Then
+                If GlobalState.gVal_입력패스워드 = 로컬비밀번호 Then
 
                 Else
                     MsgBox("you can input password for unload ..", MsgBoxStyle.Critical)
