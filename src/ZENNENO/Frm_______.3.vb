@@ -896,17 +896,16 @@ Public Class Frm_상점충전하기
         GlobalState.gs입력암호 = ""
 
         My.Forms.frm_사용자암호입력.ShowDialog()
-        ' With g특수활용 the branch password is checked; otherwise the admin password is. A fixed
-        ' literal password is accepted in both cases.
+        ' With g특수활용 the branch password is checked; otherwise the admin password is.
         If GlobalState.g특수활용 Then
-            If GlobalState.gs입력암호 = GlobalState.gs지점암호 Or GlobalState.gs입력암호 = "<MASTER_PASSWORD>" Then
+            If GlobalState.gs입력암호 = GlobalState.gs지점암호 Then
             Else
                 MsgBox("패스워드가 맞지 않습니다.", MsgBoxStyle.Critical)
                 AmountInput.Text = ""
                 Exit Sub
             End If
         Else
-            If GlobalState.gs입력암호 = GlobalState.gs관리자암호 Or GlobalState.gs입력암호 = "<MASTER_PASSWORD>" Then
+            If GlobalState.gs입력암호 = GlobalState.gs관리자암호 Then
             Else
                 MsgBox("패스워드가 맞지 않습니다.", MsgBoxStyle.Critical)
                 AmountInput.Text = ""
