@@ -40,9 +40,10 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
 
-        ' Both branches are empty, so logging and broadcasting run whatever ExecuteSQL returns.
+        ' When ExecuteSQL returns -1, logging and broadcasting are skipped.
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
         Else
+            Exit Sub
         End If
 
         App.Configuration.RecordLoader.InsertLogEntryWithPrefix("근무_콜과거순서로만보기", 변경내용, "LGT_MEM_RIDER_INFO", AppGlobals.GlobalState.DatabaseName, I_배달기사_콜과거순서로만보기, "", t)
@@ -128,6 +129,7 @@ Partial Public Class frm_0_0대리점관리자용
         End If
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(전송구문) <> -1 Then
         Else
+            Exit Sub
         End If
 
         ' The second argument is the raw 0/1, and the logged value is the global
@@ -212,6 +214,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
         Else
+            Exit Sub
         End If
 
         ' The log value is passed as 0 for both on and off, so the direction of the change is only
@@ -286,10 +289,10 @@ Partial Public Class frm_0_0대리점관리자용
         End If
 
 
-        ' The result is not checked, so the log entry and broadcast happen even when the update
-        ' fails.
+        ' When the update fails, the log entry and broadcast are skipped.
         If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.SqlText) <> -1 Then
         Else
+            Exit Sub
         End If
 
         App.Configuration.RecordLoader.InsertLogEntryWithPrefix("문자수신허용여부", 변경내용, "LGT_MEM_RIDER_INFO", AppGlobals.GlobalState.DatabaseName, I_배달기사_메세지전송허용여부, "", t)
