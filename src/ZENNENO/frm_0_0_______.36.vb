@@ -78,9 +78,9 @@ Partial Public Class frm_0_0대리점관리자용
         GlobalState.sSql = GlobalState.sSql + " " + CStr(GlobalState.iCALLDELAY_ACCEPT_MINUTE) + ","
         GlobalState.sSql = GlobalState.sSql + " " + CStr(GlobalState.iCALLDELAY_ACCEPT) + ","
         GlobalState.sSql = GlobalState.sSql + " '" + Replace(GlobalState.DatabaseName, "'", "''") + "')"
-        ' The result is not checked, so the driver push and the log entry still run when the
-        ' insert returns -1.
+        ' When the insert returns -1, the driver push and the log entry are skipped.
         If ServerRegistry.Database.ExecuteSQL(GlobalState.sSql) = -1 Then
+            Exit Sub
         Else
         End If
 
