@@ -142,4 +142,36 @@ Public Class StartAndMainScreenTests
         End Try
     End Sub
 
+    ' The main screen's one-touch pickup box saves the agency's one-touch setting: ON stores 1, OFF
+    ' clears it, and the store-charge setting of the same member stays as it was. The screen cannot be
+    ' created (above), so its click handler runs on an instance made without its constructor, given
+    ' the two boxes the save reads.
+    <Fact>
+    Public Sub TheOneTouchBoxSavesTheOneTouchSettingOnAndOff()
+        AfterLogin()
+        Dim member As String = Unique("MT")
+        AppGlobals.GlobalState.DatabaseName = member
+        Exec("insert into t_Member (MT_ID, ONE_TOUCH_SELECT_ORDER, BEFORE_CHARGE) values (@p0, NULL, '0, ')", member)
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(ZENNENO.frm_0_0대리점관리자용)), ZENNENO.frm_0_0대리점관리자용)
+        GC.SuppressFinalize(main)
+        Try
+            main.ActiveCheck = New CheckBox()
+            main.CheckBoxEight = New CheckBox()
+            Dim click As Reflection.MethodInfo = GetType(ZENNENO.frm_0_0대리점관리자용).GetMethod("Ck_원터치콜잡기_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Dim stored As Func(Of Object()) = Function() Rows("select ONE_TOUCH_SELECT_ORDER, BEFORE_CHARGE from t_Member where MT_ID = @p0", member).Rows(0).ItemArray
+
+            main.CheckBoxEight.Checked = True
+            Answering(DialogResult.Yes, Sub() click.Invoke(main, New Object() {main.CheckBoxEight, EventArgs.Empty}))
+            Assert.Equal("원터치콜잡기 기능을 ON 하시겠습니까?", Shown(0))
+            Assert.Equal(New Object() {"1", "0, "}, stored())
+
+            main.CheckBoxEight.Checked = False
+            Answering(DialogResult.Yes, Sub() click.Invoke(main, New Object() {main.CheckBoxEight, EventArgs.Empty}))
+            Assert.Equal("원터치콜잡기 기능을 OFF 하시겠습니까?", Shown(0))
+            Assert.Equal(New Object() {DBNull.Value, "0, "}, stored())
+        Finally
+            Exec("delete from t_Member where MT_ID = @p0", member)
+        End Try
+    End Sub
+
 End Class
