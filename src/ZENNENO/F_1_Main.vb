@@ -196,6 +196,8 @@ Partial Public Class frm_0_0대리점관리자용
             Exit Sub
         End If
         If Defaults.RetryCount <> 1 Then
+            _isMonitoring = False
+            감시상태변경()
             Exit Sub
         End If
 
@@ -240,10 +242,14 @@ Partial Public Class frm_0_0대리점관리자용
         If ServerRegistry.Server01.GetOneValue(sSQL) <> Trim("" & 상태) Then
             GlobalState.IsPartialSlipPending = True
             부분전표가들어왔을경우처리()
+            _isMonitoring = False
+            감시상태변경()
             Exit Sub
         End If
         If _rowValues(6) = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(671834), MsgBoxStyle.Critical)
+            _isMonitoring = False
+            감시상태변경()
             Exit Sub
         End If
         If 전표내용변경20191010(StringTable.StringTable.GetResourceString(671914)) Then
