@@ -151,7 +151,7 @@ Partial Public Class frm_0_0대리점관리자용
 
                 통합가상계좌_삭제후_다시기록한다_20210405()
 
-                MsgBox("통합가상계좌_삭제후_다시기록한다_20210405 완료", MsgBoxStyle.Critical)
+                MsgBox("통합가상계좌_삭제후_다시기록한다_20210405 완료", MsgBoxStyle.Information)
         End Select
 
     End Sub
