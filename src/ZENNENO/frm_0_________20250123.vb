@@ -176,7 +176,7 @@ Partial Class frm_0_0_기사관리_2025_01
         For intLoop = 0 To 8
             StatusLabels(intLoop).BackColor = Color.White
         Next intLoop
-        MsgBox("기사 일괄변경을 완료하였습니다.", MsgBoxStyle.Critical)
+        MsgBox("기사 일괄변경을 완료하였습니다.", MsgBoxStyle.Information)
         Call 기사_기본자료읽기()
         GetTabControl01().SelectedIndex = 0
         Exit Sub
