@@ -424,6 +424,35 @@ Public Class DriverManagementTests
         End Using
     End Sub
 
+    ' The one-touch call save: a No puts back the saved "not in use" box; a yes whose write is
+    ' refused (its statement is hidden, so the server refuses it) says so and tells no terminal.
+    <Fact>
+    Public Sub SavingOneTouchCalls_NoRestoresTheSavedBox_AndAFailedWriteSaysSoAndTellsNoTerminal()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.기사_사용함.Checked = True
+            form.기사_사용안함.Checked = False
+            run.Answer = DialogResult.No
+
+            form.btn_설정저장_원투터치.PerformClick()
+
+            Assert.True(form.기사_사용안함.Checked)
+            Assert.False(form.기사_사용함.Checked)
+            run.Messages.Clear()
+            run.Answer = DialogResult.Yes
+            ' The push goes to "etc/" and the screen's store code, which stays empty here.
+            Dim start As New Diagnostics.ProcessStartInfo("mosquitto_sub", "-h 127.0.0.1 -p 1883 -C 1 -W 5 -t etc/") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            Using subscriber As Diagnostics.Process = Diagnostics.Process.Start(start)
+                Threading.Thread.Sleep(1000)   ' until it has subscribed
+                form.btn_설정저장_원투터치.PerformClick()
+                Assert.True(subscriber.WaitForExit(10000))
+                Assert.Equal("", subscriber.StandardOutput.ReadToEnd().Trim())
+            End Using
+            Assert.Contains("저장하지 못했습니다.", run.Messages)
+        End Using
+    End Sub
+
     ' "Select all" ticks and selects every listed driver and locks the single-driver inputs for a
     ' batch change; a second click clears them and opens the inputs again.
     <Fact>
