@@ -70,7 +70,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End If
         If Me._currentRecord.TimeSurchargeFlag = 1 Then
             If Me._currentRecord.RegionCode < Me._currentRecord.CustomerName Then
-                If S_현재시간 > Me._currentRecord.CustomerName Or S_현재시간 < Me._currentRecord.RegionCode Then
+                If S_현재시간 >= Me._currentRecord.CustomerName Or S_현재시간 < Me._currentRecord.RegionCode Then
                     AppSession.CommissionState.TierFlag = 1
                     AppSession.CommissionState.SettlementRound = 1
                     AppSession.CommissionState.SettlementLimit = AppSession.CommissionState.SettlementLimit + Me._currentRecord.Total
