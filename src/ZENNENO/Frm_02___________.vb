@@ -130,6 +130,7 @@ Public Class Frm_02_대리점_통계_계산서
     ''' until it is shown again.
     ''' </summary>
     Private Sub Frm_02_대리점_통계_계산서_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         Me.Hide()
         e.Cancel = True
     End Sub
