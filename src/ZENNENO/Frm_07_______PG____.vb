@@ -150,6 +150,7 @@ Public Class Frm_07_통계_상점_PG충전내역
     ''' grids survive until it is shown again.
     ''' </summary>
     Private Sub Frm_07_통계_상점_PG충전내역_FromClosing_감추기(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         Me.Hide()
         e.Cancel = True
     End Sub
