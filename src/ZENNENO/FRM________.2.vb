@@ -76,6 +76,7 @@ Public Class FRM_관리자일별통계
 
 
     Private Sub FRM_관리자일별통계_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         Me.Hide()
         e.Cancel = True
     End Sub
