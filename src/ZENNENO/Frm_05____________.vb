@@ -164,6 +164,7 @@ Public Class Frm_05_통계_원천고용산재내역
     ''' filters and agency choice for the next time it is shown.
     ''' </summary>
     Private Sub Frm_05_통계_원천고용산재내역_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         Me.Hide()
         e.Cancel = True
     End Sub
