@@ -488,6 +488,7 @@ Public Class Frm_02_통계_상점_통계_계산서
     ''' its grid contents and dates.
     ''' </summary>
     Private Sub Frm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         Me.Hide()
         e.Cancel = True
     End Sub
