@@ -60,6 +60,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             Call BrowserScriptHelper.InvokeScriptPair(웹브라우져, p_목적지_위도, CityCode)
         Else
         End If
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         e.Cancel = True
         Me.Hide()
     End Sub
