@@ -689,7 +689,8 @@ Public Class OrderEntryTests
     End Sub
 
     ' Closing the order screen only hides it for the next order: the instance stays, and the
-    ' search text, tax/discount choices and typed destination are cleared.
+    ' search text, tax/discount choices and typed destination are cleared. The program's exit
+    ' (Application.Exit) is not held up by it.
     <Fact>
     Public Sub ClosingTheOrderScreen_HidesItAndClearsTheOrderInputs()
         Using run As New ScreenRun
@@ -706,6 +707,10 @@ Public Class OrderEntryTests
             Assert.Equal("", form.GetSearchBox.Text)
             Assert.Equal("", form.GetNoteTextBox.Text)
             Assert.False(form.includeTaxCheckBox.Checked)
+
+            Dim exiting As New FormClosingEventArgs(CloseReason.ApplicationExitCall, False)
+            GetType(Form).GetMethod("OnFormClosing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {exiting})
+            Assert.False(exiting.Cancel)
         End Using
     End Sub
 
@@ -755,6 +760,25 @@ Public Class OrderEntryTests
             Assert.True(form.GetNoteTextBox.Enabled)
             Assert.False(form.GetSuggestionList.Visible)
             Assert.Equal(0, AppGlobals.GlobalState.선택된위도)
+        End Using
+    End Sub
+
+    ' A store's set-up reads the district prefixes of the login's city: the first four
+    ' characters of each district, without an error box.
+    <Fact>
+    Public Sub TheDistrictPrefixes_AreReadForTheLoginsCity()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            db.ExecuteSQL("insert into dan_bj_gugun (city, gugun) values ('서울 tsdo_store', '강남구역삼')")
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(form)
+            run.Messages.Clear()
+
+            form.배달가능동_동앞지역_읽어오기()
+            db.ExecuteSQL("delete from dan_bj_gugun where city = '서울 tsdo_store'")
+
+            Assert.DoesNotContain("주문처리 디비 오류", run.Messages)
+            Assert.Equal("강남구역", CStr(form.GetDataGridView4.Rows(0).Cells(0).Value))
         End Using
     End Sub
 End Class
