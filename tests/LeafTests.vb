@@ -114,4 +114,17 @@ Public Class LeafDialogTests
         Assert.True(AppGlobals.GlobalState.PolygonModified)
         Assert.Equal(7000L, AppGlobals.GlobalState.SelectedFare)
     End Sub
+
+    ' The calendar's step buttons go on from the date they wrote: two days up from 5 March give
+    ' 7 March.
+    <Fact>
+    Public Sub TheCalendarsDayStepsGoOnFromTheWrittenDate()
+        Using dialog As New ZENNENO.frm달력Sub
+            dialog.Show()
+            dialog.DateTextBox.Text = "20260305"
+            dialog.DayUpButton.PerformClick()
+            dialog.DayUpButton.PerformClick()
+            Assert.Equal("20260307", dialog.DateTextBox.Text)
+        End Using
+    End Sub
 End Class
