@@ -103,7 +103,7 @@ Partial Public Class frm_41_퀵심부름_2023
 		
 		AppGlobals.GlobalState.IsConfirmed2 = False '안드로이드 콜중복실행 방지
 		S_SQL = ""
-		S_SQL = S_SQL & "" & CustomerName & ""
+		S_SQL = S_SQL & "" & Replace(CustomerName, "'", "''") & ""
 		S_메모 = MemoText
 		If AreaFilter.Trim() <> "" Then S_메모 = S_메모 & "" & AreaFilter.Trim() & ""
 		If DeliveryMemo.Trim() <> "" Then S_메모 = S_메모 & "" & DeliveryMemo.Trim() & ""
