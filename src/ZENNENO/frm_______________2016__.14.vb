@@ -358,7 +358,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             ' not including, RegionCode.
             If _currentRouteInfo.RegionCode < _currentRouteInfo.CustomerName Then
 
-                If S_현재시간 > _currentRouteInfo.CustomerName Or S_현재시간 < _currentRouteInfo.RegionCode Then
+                If S_현재시간 >= _currentRouteInfo.CustomerName Or S_현재시간 < _currentRouteInfo.RegionCode Then
                     AppSession.CommissionState.TierFlag = 1
                     AppSession.CommissionState.ChangeFlag = 1
                     AppSession.CommissionState.ChangeAmount = CInt(AppSession.CommissionState.ChangeAmount + _currentRouteInfo.Total)
