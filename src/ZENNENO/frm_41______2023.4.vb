@@ -228,6 +228,7 @@ Partial Public Class frm_41_퀵심부름_2023
             End If
         End While
 
+        RemoveHandler Me.WebBrowserMain.DocumentCompleted, AddressOf OnPageDocumentCompleted
         FlagValue12 = False
     End Sub
     '지도 로딩후 종료
