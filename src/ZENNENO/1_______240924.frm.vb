@@ -134,7 +134,7 @@ Partial Public Class frm_1_메세지전송_240924
         query = ""
         query &= StringTable.StringTable.GetResourceString(1090504)
         query = query & StringTable.StringTable.GetResourceString(1090564) & GlobalState.UserId & StringTable.StringTable.GetResourceString(1090588)
-        query = query & StringTable.StringTable.GetResourceString(1090614) & SelectedRecipient & StringTable.StringTable.GetResourceString(1090638)
+        query = query & StringTable.StringTable.GetResourceString(1090614) & Replace(SelectedRecipient, "'", "''") & StringTable.StringTable.GetResourceString(1090638)
         query &= StringTable.StringTable.GetResourceString(1090664)
         query &= StringTable.StringTable.GetResourceString(1090706)
         request = StringTable.StringTable.GetResourceString(1090778) & query
