@@ -1104,9 +1104,10 @@ End Class
 <Collection("Screens")>
 Public Class MessageScreenTests
 
-    ' Opening reads the stores that wrote to the agency's inbox, newest first, into the store list.
+    ' Opening reads the stores that wrote to the agency's inbox, newest first, into the store list;
+    ' a reread that finds none empties the list (no store of the earlier read stays selectable).
     <Fact>
-    Public Sub OpeningListsTheStoresThatWroteToTheAgencyNewestFirst()
+    Public Sub OpeningListsTheStoresThatWroteToTheAgencyNewestFirst_AndARereadFindingNoneEmptiesIt()
         AfterLogin()
         Dim agency As String = Unique("AG")
         AppGlobals.GlobalState.DatabaseName = agency
@@ -1120,6 +1121,9 @@ Public Class MessageScreenTests
             Answering(DialogResult.OK, Sub() form.Show())
             Dim names As String() = form.ContactGrid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
             Assert.Equal({"Beta Chicken", "Alpha Pizza"}, names)
+            Exec("delete from Tbl_Client_Message_Inbox where PCCode = @p0", "PC-" & agency)
+            Answering(DialogResult.OK, Sub() form.SendButton2.PerformClick())
+            Assert.Equal(0, form.ContactGrid.RowCount)
         Finally
             form.Dispose()
             Exec("delete from Tbl_Client_Message_Inbox where PCCode in (@p0, 'PC-OTHER')", "PC-" & agency)
@@ -1148,6 +1152,25 @@ Public Class MessageScreenTests
         Finally
             form.Dispose()
             Exec("delete from Tbl_Client_Message_Inbox where PCCode = @p0", "PC-" & agency)
+        End Try
+    End Sub
+
+    ' A press on the check column of the office list ticks the office pressed, not the current row.
+    <Fact>
+    Public Sub PressingTheOfficeListsCheckColumn_TicksThePressedRow()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        Dim form As ZENNENO.frm_1_메세지전송_240924 = DefaultInstance(Of ZENNENO.frm_1_메세지전송_240924)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.AttachmentGrid.RowCount = 2
+            form.AttachmentGrid.CurrentCell = form.AttachmentGrid.Rows(0).Cells(0)
+            Dim press As New DataGridViewCellMouseEventArgs(0, 1, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+            GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.AttachmentGrid, New Object() {press})
+            Assert.True(CBool(form.AttachmentGrid.Rows(1).Cells(0).Value))
+            Assert.False(CBool(form.AttachmentGrid.Rows(0).Cells(0).Value))
+        Finally
+            form.Dispose()
         End Try
     End Sub
 
