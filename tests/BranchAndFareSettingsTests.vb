@@ -897,6 +897,36 @@ Public Class BranchAndFareScreenJobTests
     End Sub
 
     <Fact>
+    Public Sub TheStoreSurchargeSearchWithoutAMatchEmptiesTheList_AStoreSavedUnroundedShowsUnrounded()
+        AppGlobals.GlobalState.DatabaseName = "할증대리점"
+        Using form As New ZENNENO.frm_0_설정_할증설정하기_2020
+            CountMessages(Sub() form.Show())
+            ' The agency's stores as the store read leaves them (its SQL is a hidden string).
+            Dim stores As New DataTable()
+            stores.Columns.Add("상점명")
+            stores.Columns.Add("상점그룹")
+            stores.Rows.Add("가게하나", "")
+            stores.Rows.Add("가게둘", "")
+            form.DBG_상점명_ORG.DataSource = stores
+            System.Windows.Forms.Application.DoEvents()
+            form.btn_전체보기.PerformClick()
+            Dim onKeyUp = GetType(System.Windows.Forms.Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            form.TXT_상점검색.Text = "가게"
+            onKeyUp.Invoke(form.TXT_상점검색, New Object() {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.D)})
+            Assert.Equal(2, form.DBG_상점명.RowCount)
+            form.TXT_상점검색.Text = "없는집"
+            onKeyUp.Invoke(form.TXT_상점검색, New Object() {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.D)})
+            Assert.Equal(0, form.DBG_상점명.RowCount)
+
+            ' A store whose rounding is off is stored with 0 and shown with the box unticked again.
+            form.GetRoundingCheckBox().Checked = False
+            form.상점_읽은내용_변수에저장()
+            form.상점_읽은내용을_화면에표시하기()
+            Assert.False(form.GetRoundingCheckBox().Checked)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheSurchargeMethodSettingsKeepTheMethodsTabAndTheEditButtonUnlocksTheRates()
         ' The method is read through hidden SQL; the user named by a hidden (empty) string gets method 3.
         AppGlobals.GlobalState.DatabaseName = "방식대리점"
