@@ -237,7 +237,7 @@ Namespace ZENNENO
                 ' added again.
                 If 중복주소검색(chstr주소) = False Then
                     ' The code must parse as a Long; otherwise this row is reported and skipped.
-                    If Not Long.TryParse(GetDetailGrid().Rows(i).Cells("상점코드").Value.ToString, 상점코드값) Then
+                    If Not Long.TryParse(GetDetailGrid().Rows(i).Cells("상점직영코드").Value.ToString, 상점코드값) Then
                         MsgBox("상점 주소 Error", MsgBoxStyle.Critical)
                         Continue For
                     End If
@@ -249,7 +249,7 @@ Namespace ZENNENO
                     ' position.
                     GlobalState.Sql문자열 = GlobalState.Sql문자열 & " values ('" & Replace(GetRatePlanComboBox().Text, "'", "''") & "', " & 상점코드값 & ", "
                     GlobalState.Sql문자열 = GlobalState.Sql문자열 & "'" & GlobalState.DatabaseName & "', " & "'" & GlobalState.DatabaseName & "', "
-                    GlobalState.Sql문자열 = GlobalState.Sql문자열 & "'" & Replace(CStr(GetDetailGrid().Rows(i).Cells("상점코드").Value), "'", "''") & "', "
+                    GlobalState.Sql문자열 = GlobalState.Sql문자열 & "'" & Replace(CStr(GetDetailGrid().Rows(i).Cells("상점직영코드").Value), "'", "''") & "', "
                     GlobalState.Sql문자열 = GlobalState.Sql문자열 & "'', '', '', '', '', '')"
 
                     ' A failed insert is reported but does not stop the remaining rows.
