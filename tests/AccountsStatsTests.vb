@@ -389,24 +389,31 @@ Public Class CardRegistrationTests
     End Sub
 
     ' KICC registration: a business number of other than ten digits is refused; a full one is
-    ' checked against the KICC registrations and sent, and the gateway's refusal is reported.
+    ' checked against the KICC registrations and saved under the agency, the server time in WRITEDAY.
     <Fact>
-    Public Sub KiccRegistrationRefusesAShortNumberAndReportsTheRefusedSave()
+    Public Sub KiccRegistrationRefusesAShortNumberAndSavesAFullOne()
         AfterLogin()
         ' The view strips separators from these with a hidden string (Replace("") throws), so they are empty.
         AppGlobals.GlobalState.DriverMobile = ""
         AppGlobals.GlobalState.EmergencyMobile = ""
         AppGlobals.GlobalState.BusinessNumber = ""
-        AppGlobals.GlobalState.DatabaseName = Unique("AG")
-        Using form As New ZENNENO.frm_카드접수_KICC
-            Answering(DialogResult.OK, Sub() form.Show())
-            form.GetTextBoxSix().Text = "123" : form.GetExpiryBox().Text = "45" : form.GetCardNumberBox().Text = "678"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
-            Assert.StartsWith("사업자번호앞-중간-뒤", Shown(0))
-            form.GetCardNumberBox().Text = "67890"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
-            Assert.StartsWith("정보 저장에 실패했습니다", Shown(0))
-        End Using
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Try
+            Using form As New ZENNENO.frm_카드접수_KICC
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.GetTextBoxSix().Text = "123" : form.GetExpiryBox().Text = "45" : form.GetCardNumberBox().Text = "678"
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
+                Assert.StartsWith("사업자번호앞-중간-뒤", Shown(0))
+                form.GetCardNumberBox().Text = "67890"
+                Assert.Equal(0, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
+                Dim saved As DataTable = Rows("select WRITEDAY from SJ_KICC_CreditCard_Sign where Txt_SaUpJa_No = @p0", agency)
+                Assert.Equal(1, saved.Rows.Count)
+                Assert.True(IsDate(saved.Rows(0)(0)))
+            End Using
+        Finally
+            Exec("delete from SJ_KICC_CreditCard_Sign where Txt_SaUpJa_No = @p0", agency)
+        End Try
     End Sub
 
 End Class
