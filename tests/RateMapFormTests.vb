@@ -9,7 +9,8 @@ Imports System.Windows.Forms
 Public Class RateMapFormTests
 
     ' Picking a region in the region list reads the agencies' map addresses that contain it
-    ' (대리점별지역읽기) into the agency region grid, ordered by address, the manager code hidden.
+    ' (대리점별지역읽기) into the agency region grid, ordered by address, the manager code hidden;
+    ' switching the map mode saves it (지도설정_설정저장하기).
     <Fact>
     Public Sub PickingARegionListsTheAgencyAddressesInItByAddress()
         AfterLogin()
@@ -29,8 +30,15 @@ Public Class RateMapFormTests
             Assert.Equal({"S1", "S2"}, rows.Select(Function(r) r(0)).ToArray())
             Assert.Equal("서울 " & region & " 가동", rows(0)(2))
             Assert.False(form.detailGrid.Columns(4).Visible)
+
+            ' Switching from the store maps back to the global map, answered Yes, stores the mode.
+            AppGlobals.GlobalState.MapSettingMode = 1
+            Assert.Equal(1, Answering(DialogResult.Yes, Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.manualCheckBox, New Object() {EventArgs.Empty})))
+            Assert.Equal({"0"}, ScreenKit.Rows("select 전역지도보기 from 거리요금설정 where 거리요금제_2015보기 = '지도'").Rows.Cast(Of Data.DataRow)().Select(Function(r) CStr(r(0))).ToArray())
         Finally
             form.Dispose()
+            AppGlobals.GlobalState.MapSettingMode = 0
+            Exec("delete from 거리요금설정 where 거리요금제_2015보기 = '지도'")
             Exec("delete from 상점지정_테이블 where 대리점별칭 = @p0", agency)
         End Try
     End Sub
