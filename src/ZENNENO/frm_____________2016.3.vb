@@ -244,17 +244,20 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         DataAccess2.ServerRegistry.Database.GetReader(dbConn, s, dbRead)
 
 
+        Try
         If dbRead.Read Then
 
             ' The balance is the sum of deposits minus withdrawals. For example, rows of 50,000 in
-            ' / 0 out and 0 in / 20,000 out give 30,000.
-            _driverBalance = Val(dbRead("SUM1"))
+            ' / 0 out and 0 in / 20,000 out give 30,000. A driver with no rows gets a NULL sum and
+            ' keeps 0.
+            If Not IsDBNull(dbRead("SUM1")) Then _driverBalance = Val(dbRead("SUM1"))
             GetPhoneLabel().Text = Format(_driverBalance, "#,##0")
             GetBankLabel().Text = Format(_driverBalance, "#,##0")
 
         End If
-
+        Finally
         DataAccess2.ServerRegistry.Database.CloseReader(dbConn, dbRead)
+        End Try
 
     End Sub
 
