@@ -377,7 +377,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
 
         If GlobalState.gIsFranchise = True Then
-            CompMobile = GlobalState.gFr_Bupal
+            CompMobile = Replace(GlobalState.gFr_Bupal, "'", "''")
         End If
 
         ' The flag was set by the caller just before this call.
