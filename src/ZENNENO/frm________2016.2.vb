@@ -289,6 +289,7 @@ Partial Public Class frm_기사충전하기_2016
 
         DataAccess2.ServerRegistry.Database.GetReader(conn, sql, reader)
 
+        Try
         If reader.Read Then
             _balance = CLng(Val(reader("기사잔액")))
             DateLabel.Text = Format(_balance, "#,##0")
@@ -296,8 +297,9 @@ Partial Public Class frm_기사충전하기_2016
 
         End If
 
-
+        Finally
         DataAccess2.ServerRegistry.Database.CloseReader(conn, reader)
+        End Try
 
     End Sub
     Public Sub 가불_내역보기()
@@ -329,7 +331,7 @@ Partial Public Class frm_기사충전하기_2016
         ChargeGrid.DataSource = _advanceDataTable '데이터셋 을 그리드와 바인드 시킨다..
 
 
-        rowCount = SummaryGrid.RowCount
+        rowCount = ChargeGrid.RowCount
 
         If rowCount < 1 Then
             Exit Sub
