@@ -248,9 +248,9 @@ Partial Public Class frm_기사충전하기_2016
             lH_Sum = lH_Sum + lAmount_p
         Next
 
-        ' The two sums are separated by " / ". "#,###" shows zero as empty text, so 12000
-        ' and 0 give "12,000 / ".
-        GetPointLabel().Text = Format(lCsum, "#,###") & " / " & Format(lH_Sum, "#,###")
+        ' The two sums are separated by " / ". "#,##0" shows zero as "0", so 12000
+        ' and 0 give "12,000 / 0".
+        GetPointLabel().Text = Format(lCsum, "#,##0") & " / " & Format(lH_Sum, "#,##0")
 
     End Sub
 
