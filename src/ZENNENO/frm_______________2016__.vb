@@ -108,6 +108,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             Application.DoEvents()
             If count > 500 Then Exit Do
         Loop
+        RemoveHandler _mapBrowser.DocumentCompleted, AddressOf OnDocumentCompleted
         _isArchived = False
     End Sub
 
