@@ -53,6 +53,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             System.Windows.Forms.Application.DoEvents()
             If timeout > 500 Then Exit While
         End While
+        RemoveHandler _mapBrowser.DocumentCompleted, AddressOf OnMapDocumentCompleted
         ' Cleared so the next call starts waiting from False again.
         _isArchived = False
 
