@@ -198,6 +198,7 @@ Public Class frm_A_배달지역_설정_2025
                 Exit Do
             End If
         Loop
+        RemoveHandler m_oWebControl.DocumentCompleted, AddressOf m_oWebControl_DocumentCompleted
         m_isCompleted = False
     End Sub
 
