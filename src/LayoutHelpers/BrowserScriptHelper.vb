@@ -210,6 +210,7 @@ Module BrowserScriptHelper
                 Exit While
             End If
         End While
+        RemoveHandler frm_QuetDiem.DocumentCompleted, AddressOf TALMETRA_DocumentCompleted
 
         TALMETRA_Completed = False
     End Sub
