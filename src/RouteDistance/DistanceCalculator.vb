@@ -106,6 +106,7 @@ Namespace RouteDistance
                 Application.DoEvents()
                 If waitCount > 500 Then Exit Do
             Loop
+            RemoveHandler loadingBrowser.DocumentCompleted, AddressOf OnDocumentCompleted
         End Sub
 
         Private Sub OnDocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs)
