@@ -573,7 +573,7 @@ Public Class Frm_상점충전하기
 
 
         ' The charge total t1 is written followed by the advance total t2, separated by " / ".
-        TotalBalanceLabel.Text = Format(t1, "#,###") & " / " & Format(t2, "#,###")
+        TotalBalanceLabel.Text = Format(t1, "#,##0") & " / " & Format(t2, "#,##0")
     End Sub
     Public Sub 상점_충전_잔액_원본_읽어오기()
         Dim cnn1 As SqlConnection
