@@ -282,8 +282,8 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         GetChargeGrid().DataSource = _advanceFinalBalanceTable
         Dim iCount As Integer
 
-        iCount = GetDriverGrid().RowCount
-        ' Column sizing and formatting only run when the driver grid has rows.
+        iCount = GetChargeGrid().RowCount
+        ' Column sizing and formatting only run when the charge grid has rows.
         If iCount < 1 Then Exit Sub
 
         Call dbg충전내역size조정()
