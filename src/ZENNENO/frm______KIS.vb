@@ -465,7 +465,7 @@ Public Class frm_카드접수_KIS
         TEL2 = ""
         TEL3 = ""
 
-
+        Stel = Stel.Trim()
         If Len(Stel.Trim) < 11 Then
 
             Exit Sub
