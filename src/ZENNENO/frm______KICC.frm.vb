@@ -185,7 +185,7 @@ Partial Public Class frm_카드접수_KICC
     TEL3 = ""
 
     '010 1234 5678
-
+    Stel = Stel.Trim()
     If Len(Stel.Trim) < 11 Then Exit Sub
 
     Select Case Len(Stel.Trim)
