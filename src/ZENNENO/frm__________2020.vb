@@ -461,8 +461,8 @@ Public Class frm_카드_충전_올랫_2020
         TEL1 = ""
         TEL2 = ""
         TEL3 = ""
-        ' Length is taken after Trim but Mid counts from the untrimmed Stel, so the input must not
-        ' carry leading spaces or the parts shift.
+        ' Stel is trimmed first, so the length and the Mid positions count the same text.
+        Stel = Stel.Trim()
         Select Case Len(Stel.Trim)
             Case Is < 11
             Case 11
