@@ -351,6 +351,27 @@ Public Class CardRegistrationTests
         End Using
     End Sub
 
+    ' The card intake check (ActionButton2) takes the zip code from the box the address search fills,
+    ' so with every entry made it reaches the question.
+    <Fact>
+    Public Sub KcpIntakeTakesTheZipCodeTheAddressSearchFilled()
+        Using form As ZENNENO.frm_카드접수_KCP_CALL25 = OpenKcp()
+            AppGlobals.GlobalState.c_Ret_Found = True
+            AppGlobals.GlobalState.c_Ret_ZipNo = "04524"
+            AppGlobals.GlobalState.c_Ret_Address = "Seoul-ro 1"
+            form.카드_주소검색_결과처리()
+            form.GetKeyInputBox1().Text = "123" : form.GetKeyInputBox2().Text = "45" : form.GetKeyInputBox6().Text = "67890"
+            form.GetCardNumberInput().Text = "1234567" : form.GetInstallmentInput().Text = "1234567"
+            form.GetKeyInputBox3().Text = "1" : form.GetKeyInputBox5().Text = "1" : form.GetEntryTextBox1().Text = "1"
+            form.GetMerchantInput().Text = "1" : form.GetBirthDateBox().Text = "1" : form.GetMemoBox().Text = "1"
+            form.GetInstallmentCombo().Items.Add("Kim") : form.GetInstallmentCombo().Text = "Kim"
+            form.GetOptionCheckBox().Checked = True
+            ' The button stands on the input tab, which is not shown, so its click is raised directly.
+            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.ActionButton2, New Object() {EventArgs.Empty})))
+            Assert.StartsWith("아래의 내용으로 접수처리", Shown(0))
+        End Using
+    End Sub
+
     ' KS-NET registration: each missing or malformed entry is refused with its own message, and
     ' nothing is registered until the question is answered OK.
     <Fact>
