@@ -20,11 +20,12 @@ Public Class SectionRatePreviewTests
         Dim form As ZENNENO.frm_0_통계_구간요금설정보기 = DefaultInstance(Of ZENNENO.frm_0_통계_구간요금설정보기)()
         Try
             Answering(DialogResult.OK, Sub() form.Show())
-            ' The rows are written by index up to RowCount, the last one being the grid's new-row line.
+            ' One row per triple, then the grid's new-row line.
             Dim grid As DataGridView = form.dbg구간별거리요금설정
-            Assert.Equal(2, grid.RowCount)
+            Assert.Equal(3, grid.RowCount)
             Assert.Equal({"0", "5", "3000"}, grid.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)).ToArray())
-            ' (Under Mono the values written into the new-row line do not stay, so row 1 is not read.)
+            Assert.Equal({"5", "10", "4500"}, grid.Rows(1).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)).ToArray())
+            Assert.True(grid.Rows(2).IsNewRow)
             Assert.Equal("10,000", form.lab대리점할증.Text)   ' rounds x limit
             Assert.Equal("", form.LAB추가할증.Text)
             form.btn확인.PerformClick()
