@@ -648,9 +648,18 @@ Public Class UserPermissionSettingsTests
             form.cmb사용서버.Text = ""
             Assert.Equal(1, Answering(DialogResult.OK, Sub() form.but변경저장.PerformClick()))
             Assert.StartsWith("자료를 입력하는 항목은", Shown(0))
+
+            ' A new user is added with who entered it.
+            form.cmd새로입력.PerformClick()
+            form.txTID.Text = user & "N"
+            form.TXT암호.Text = "pw3"
+            form.cmb사용서버.Text = "봉양"
+            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.but변경저장.PerformClick()))
+            Dim added As DataTable = Rows("select 사용자암호, 사용서버, 입력자 from 사용자권한 where 사용자ID = @p0", user & "N")
+            Assert.Equal({"pw3", "봉양", AppGlobals.GlobalState.CurrentUser}, added.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
         Finally
             form.Dispose()
-            Exec("delete from 사용자권한 where 사용자번호 = @p0", number)
+            Exec("delete from 사용자권한 where 사용자번호 = @p0 or 사용자ID = @p1", number, user & "N")
         End Try
     End Sub
 
