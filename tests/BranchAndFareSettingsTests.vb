@@ -75,10 +75,12 @@ Public Class NameAndUserDialogTests
         Dim team As String = Unique("팀")
         AppGlobals.GlobalState.업체명 = store
         AppGlobals.GlobalState.DatabaseName = team
+        Dim taken As String = Unique("상점")
         Assert.Equal(1L, Sql("insert into 업체정보 (조합명, 진단팀명) values ('" & store & "', '" & team & "')"))
+        Assert.Equal(1L, Sql("insert into 업체정보 (조합명, 진단팀명) values ('" & taken & "', '" & team & "')"))
         Using dialog As New ZENNENO.frm_상호변경
             dialog.Show()
-            For Each typed As String In {"  ", "a/b", "free name"}
+            For Each typed As String In {"  ", "a/b", taken}
                 dialog.txt상호변경.Text = typed
                 Assert.Equal(1, CountMessages(Sub() dialog.btn신청하기.PerformClick()))
                 Assert.False(dialog.IsDisposed)
@@ -93,6 +95,21 @@ Public Class NameAndUserDialogTests
         End Using
         Assert.False(AppGlobals.GlobalState.ChangeConfirmed)
         Assert.Equal("0", Value("select count(*) from 신청업체 where 업체명 = '" & store & "'"))
+
+        ' A name no other store of the team has is requested, and the dialog closes.
+        Try
+            Using dialog As New ZENNENO.frm_상호변경
+                dialog.Show()
+                dialog.txt상호변경.Text = "free name"
+                Assert.Equal(0, CountMessages(Sub() dialog.btn신청하기.PerformClick()))
+                Assert.True(dialog.IsDisposed)
+            End Using
+            Assert.Equal("free name", Value("select 변경업체명 from 신청업체 where 업체명 = '" & store & "'"))
+        Finally
+            Sql("delete from 신청업체 where 업체명 = '" & store & "'")
+            Sql("delete from 상호변경이력 where 이전업체명 = '" & store & "'")
+            Sql("delete from 업체정보 where 진단팀명 = '" & team & "'")
+        End Try
     End Sub
 
     <Fact>
