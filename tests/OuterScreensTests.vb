@@ -733,12 +733,15 @@ Public Class AgencyDriverRefusalTests
         Exec(member, "m2", "Beta Chicken", s2, agency)
         Exec("insert into CallTaxiStore (CLS_Code, CLS_MCH_Code1, CLS_Name) values (0, @p0, 'Alpha Pizza')", s1)
         Exec("insert into CallTaxiStore (CLS_Code, CLS_MCH_Code1, CLS_Name) values (0, @p0, 'Beta Chicken')", s2)
+        ' Driver Kim, the first listed, already refuses Beta Chicken.
+        Exec("insert into CH_Reject (ListUp, Mem_SidoCode, Store, Mem_Code, Store_SidoCode, Chk) values ('대리점', @p0, @p1, 'd2', @p0, 1)", agency, s2)
         Dim form As ZENNENO.frm_0_설정_E_기사거부_대리점에서_등록 = DefaultInstance(Of ZENNENO.frm_0_설정_E_기사거부_대리점에서_등록)()
         Try
             Answering(DialogResult.OK, Sub() form.Show())
             Assert.Equal({"Driver Kim", "Driver Lee"}, GridText(form.DriverListGrid).Select(Function(r) r(1)).ToArray())
             Dim stores As String() = GridText(form.ShopSettingsGrid).Select(Function(r) r(1)).ToArray()
             Assert.Equal({s1, s2}, stores.OrderBy(Function(s) s).ToArray())
+            Assert.Equal({s2}, GridText(form.ShopSettingsGrid).Where(Function(r) r(0) = "True").Select(Function(r) r(1)).ToArray())
 
             form.DriverListGrid.CurrentCell = form.DriverListGrid.Rows(1).Cells(0)
             Dim row As Integer = Array.IndexOf(stores, s2)
@@ -747,7 +750,7 @@ Public Class AgencyDriverRefusalTests
             Answering(DialogResult.OK, Sub() form.SaveSettingsButton.PerformClick())
             Assert.Contains("설정이 되었습니다.", Shown)
 
-            Dim saved As DataTable = Rows("select Mem_Code, Store, ListUp, Chk from CH_Reject where Mem_SidoCode = @p0", agency)
+            Dim saved As DataTable = Rows("select Mem_Code, Store, ListUp, Chk from CH_Reject where Mem_SidoCode = @p0 and Mem_Code = 'd1'", agency)
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal({"d1", s2, "대리점", "1"}, saved.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
         Finally
