@@ -587,6 +587,18 @@ Public Class FareAndDeliverySettingsTests
         Try
             Assert.Equal(0, Answering(System.Windows.Forms.DialogResult.OK, Sub() form.Show()))
             Assert.Equal({"10 삼성동 2500", "11 역삼동 3000"}, GridText(form.RegionGrid).Select(Function(r) String.Join(" ", r.Take(3))).ToArray())
+
+            ' A shop's area, picked in the shop's list, is deleted from the table that list shows.
+            Exec("insert into ARS지역설정 (CODE, AREA, PRICE, 대리점명, 업종명) values (12, @p0, '3500', @p1, @p2)", "대치동", agency, "Shop " & agency)
+            form.ShopNameComboBox.Items.Add("Shop " & agency)
+            form.ShopNameComboBox.SelectedItem = "Shop " & agency
+            Assert.Equal("Shop " & agency, form.ShopNameComboBox.Text)
+            form.ReloadButton.PerformClick()
+            Assert.Equal({"12 대치동 3500"}, GridText(form.ShopRegionGrid).Select(Function(r) String.Join(" ", r.Take(3))).ToArray())
+            form.ShopRegionGrid.Rows(0).Selected = True
+            Assert.Equal(1, Answering(System.Windows.Forms.DialogResult.Yes, Sub() form.ShopRegionDeleteButton.PerformClick()))
+            Assert.Empty(GridText(form.ShopRegionGrid))
+            Assert.Equal(0, Rows("select * from ARS지역설정 where 업종명 = @p0", "Shop " & agency).Rows.Count)
         Finally
             form.Dispose()
             Exec("delete from ARS지역설정 where 대리점명 = @p0", agency)
