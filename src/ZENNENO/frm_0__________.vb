@@ -258,6 +258,7 @@ Public Class frm_0_설정_사용권한설정
         개인사용권한자료읽어오기()
     End Sub
     Private Sub dbg사용자관리_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles dbg사용자관리.ColumnWidthChanged
+        If e.Column.Index > UBound(int칼럼폭) Then Exit Sub
         int칼럼폭(e.Column.Index) = dbg사용자관리.Columns(e.Column.Index).Width
         GridSize저장하기()
     End Sub
