@@ -589,6 +589,25 @@ Public Class StorePositionTests
         Finally
             form.Dispose()
         End Try
+
+        ' Closing the window without saving hands nothing back either.
+        form = DefaultInstance(Of ZENNENO.frm_0_설정_상점위치지정)()
+        Try
+            Dim lat3 As String = "37:5", lng3 As String = "127:0", addr3 As String = "Elsewhere"
+            Using timer As New Timer With {.Interval = 50}
+                AddHandler timer.Tick, Sub()
+                                           If form.Visible Then
+                                               timer.Stop()
+                                               form.Close()
+                                           End If
+                                       End Sub
+                timer.Start()
+                form.시작(lat3, lng3, addr3)
+            End Using
+            Assert.Equal({"37:5", "127:0", "Elsewhere"}, {lat3, lng3, addr3})
+        Finally
+            form.Dispose()
+        End Try
     End Sub
 
 End Class
