@@ -333,6 +333,35 @@ Public Class NameAndUserDialogTests
     End Sub
 
     <Fact>
+    Public Sub TheSettingsFormSavesARestaurantsEditedDeliveryHoursForThisClientOnly()
+        Dim client As String = Unique("client"), other As String = Unique("client")
+        AppGlobals.GlobalState.DatabaseName = client
+        AppGlobals.GlobalState.StoreId = 0
+        AppGlobals.GlobalState.DeliveryTimeEnabled = 1
+        Dim hours As String = "select cast(DeliveryTimeAvailable as varchar(5)) + '|' + cast(DeliveryTimeFrom_Hour as varchar(5)) + '|' + cast(DeliveryTimeTo_Hour as varchar(5)) + '|' + cast(DeliveryTimeTo_Min as varchar(5)) from BasicSettings where ClientCode = '"
+        Try
+            For Each code As String In {client, other}
+                Assert.Equal(1L, Sql("insert into BasicSettings (ClientCode, DeliveryTimeAvailable, DeliveryTimeFrom_Hour, DeliveryTimeFrom_Min, DeliveryTimeTo_Hour, DeliveryTimeTo_Min, Delivery_OperationTime) values ('" & code & "', 0, 7, 0, 5, 59, 1)"))
+            Next
+            Using form As New ZENNENO.frm_환경설정
+                form.Show()
+                form.TypeComboBox.SelectedItem = "음식점"
+                form.DeliveryTimeCheckBox.Checked = True
+                form.StartHourNumeric.Value = 9
+                form.EndHourNumeric.Value = 22
+                form.EndMinuteNumeric.Value = 30
+                form.EnteredPasswordTextBox.Text = "0212345678"
+                CountMessages(Sub() form.FourthButton.PerformClick())
+            End Using
+            Assert.Equal("1|9|22|30", Value(hours & client & "'"))
+            Assert.Equal("0|7|5|59", Value(hours & other & "'"))
+        Finally
+            AppGlobals.GlobalState.DeliveryTimeEnabled = 0
+            Sql("delete from BasicSettings where ClientCode in ('" & client & "', '" & other & "')")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheAdminContactsFormListsTheShopsContactsAndSavesAnEditedPhone_KeepingTheEmails()
         Dim shop As Integer = New Random().Next(100000, 900000000)
         AppGlobals.GlobalState.DatabaseName = CStr(shop)
