@@ -281,7 +281,14 @@ Loop_Start2:
                 Naddress = sArry(Nx)
                 saLat = ""
                 saLng = ""
-                RemoteDataCache.QueryLookupService(Naddress + "," + txtAddress.Text, saLat, saLng)
+                Try
+                    RemoteDataCache.QueryLookupService(Naddress + "," + txtAddress.Text, saLat, saLng)
+                Catch ex As Exception
+                    saLatRet = sPrevLat
+                    saLngRet = sPrevLng
+                    MsgBox(ex.Message, vbCritical)
+                    Exit Sub
+                End Try
                 If "" & saLat <> "" And "" & saLng <> "" Then
                     saLatRet = MAPCoordinate520(saLat)
                     saLngRet = MAPCoordinate520(saLng)
