@@ -37,9 +37,12 @@ Partial Public Class frm_0_0대리점관리자용
         _isMonitoring = True
         Call 감시상태변경()
 
-        ' Only a selected status code of 2 can proceed; this exit leaves monitoring on.
+        ' Only a selected status code of 2 can proceed; like the level check, this exit resumes
+        ' monitoring.
         If _selectedStatusCode <> 2 Then
             MsgBox(StringTable.StringTable.GetResourceString(723532), MsgBoxStyle.Critical)
+            _isMonitoring = False
+            Call 감시상태변경()
             Exit Sub
         End If
         ' Accounts below level 2 are refused, and monitoring is turned off again.
@@ -124,6 +127,8 @@ Partial Public Class frm_0_0대리점관리자용
 
         If _selectedStatusCode <> 2 Then
             MsgBox(StringTable.StringTable.GetResourceString(724338), MsgBoxStyle.Critical)
+            _isMonitoring = False
+            Call 감시상태변경()
             Exit Sub
         End If
         If _accountLevel < 2 Then
