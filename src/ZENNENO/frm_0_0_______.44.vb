@@ -19,13 +19,13 @@ Partial Public Class frm_0_0대리점관리자용
 		
 		If GlobalState.m_User_Authorized Then
 			
-			If GlobalState.m_화면암호 = strUserPassword Or GlobalState.m_화면암호 = "<MASTER_PASSWORD_1>" Then
+			If GlobalState.m_화면암호 = strUserPassword Then
 			Else
 				MsgBox("잘못된 암호 입니다.", MsgBoxStyle.Critical)
 				Exit Sub
 			End If
 		Else
-			If GlobalState.m_화면암호 = strUserPassword Or GlobalState.m_화면암호 = "<MASTER_PASSWORD_2>" Then
+			If GlobalState.m_화면암호 = strUserPassword Then
 			Else
 				MsgBox("잘못된 암호 입니다.", MsgBoxStyle.Critical)
 				Exit Sub
@@ -88,13 +88,13 @@ Partial Public Class frm_0_0대리점관리자용
 		
 		If GlobalState.m_User_Authorized Then
 			
-			If GlobalState.m_화면암호 = strUserPassword Or GlobalState.m_화면암호 = "<MASTER_PASSWORD_1>" Then
+			If GlobalState.m_화면암호 = strUserPassword Then
 			Else
 				MsgBox("잘못된 암호 입니다.", MsgBoxStyle.Critical)
 				Exit Sub
 			End If
 		Else
-			If GlobalState.m_화면암호 = strUserPassword Or GlobalState.m_화면암호 = "<MASTER_PASSWORD_2>" Then
+			If GlobalState.m_화면암호 = strUserPassword Then
 			Else
 				MsgBox("잘못된 암호 입니다.", MsgBoxStyle.Critical)
 				Exit Sub
