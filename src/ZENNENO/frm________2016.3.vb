@@ -67,7 +67,7 @@ Partial Public Class frm_기사충전하기_2016
         frm_사용자암호입력.ShowDialog()
         If gb_대표노드 = True Then
             If gb_대표기사 = 1 Then
-                If gb_PW = g_대표노드암호 Or gb_PW = "MASTER_PASSWORD_PLACEHOLDER" Then
+                If gb_PW = g_대표노드암호 Then
 
                 Else
                     MsgBox("암호가 맞지 않습니다. 변경후 다시입력하십시오...", vbCritical)
@@ -75,7 +75,7 @@ Partial Public Class frm_기사충전하기_2016
                     Exit Sub
                 End If
             Else
-                If gb_PW = g_대리점노드암호 Or gb_PW = "MASTER_PASSWORD_PLACEHOLDER" Then
+                If gb_PW = g_대리점노드암호 Then
 
                 Else
                     MsgBox("암호가 맞지 않습니다. 변경후 다시입력하십시오...", vbCritical)
@@ -85,7 +85,7 @@ Partial Public Class frm_기사충전하기_2016
             End If
         Else
             If gb_대표기사 = 1 Then
-                If gb_PW = g_대표노드암호 Or gb_PW = "MASTER_PASSWORD_PLACEHOLDER" Then
+                If gb_PW = g_대표노드암호 Then
 
                 Else
                     MsgBox("암호가 맞지 않습니다. 변경후 다시입력하십시오...", vbCritical)
@@ -93,7 +93,7 @@ Partial Public Class frm_기사충전하기_2016
                     Exit Sub
                 End If
             Else
-                If gb_PW = g_차단암호 Or gb_PW = "MASTER_PASSWORD_PLACEHOLDER" Then
+                If gb_PW = g_차단암호 Then
 
                 Else
                     MsgBox("암호가 맞지 않습니다. 변경후 다시입력하십시오...", vbCritical)
