@@ -20,24 +20,24 @@ Partial Public Class frm_0_0대리점관리자용
         If checkMode = 0 Then
             If GlobalState.g_bEngineering Then
                 If GlobalState.g_Gunsetmode = 1 Then
-                    If Not GlobalState.사용자암호 = GlobalState.g_ManagerPassword And Not GlobalState.사용자암호 = "MASTER_PASSWORD" Then
+                    If Not GlobalState.사용자암호 = GlobalState.g_ManagerPassword Then
                         MsgBox("사용자 암호가 일치하지 않습니다. 다시 입력 후 확인 바랍니다." + vbCrLf + "혹시 본사에 문의사항이 있는 경우" + vbCrLf + "거래처 코드와 매장코드, 암호화 토큰을 보내면 빠른 조치가 가능합니다.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
                 Else
-                    If Not GlobalState.사용자암호 = GlobalState.g_StorePassword And Not GlobalState.사용자암호 = "MASTER_PASSWORD" Then
+                    If Not GlobalState.사용자암호 = GlobalState.g_StorePassword Then
                         MsgBox("사용자 암호가 일치하지 않습니다. 다시 입력 후 확인 바랍니다." + vbCrLf + "혹시 본사에 문의사항이 있는 경우" + vbCrLf + "거래처 코드와 매장코드, 암호화 토큰을 보내면 빠른 조치가 가능합니다.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
                 End If
             Else
                 If GlobalState.g_Gunsetmode = 1 Then
-                    If Not GlobalState.사용자암호 = GlobalState.g_ManagerPassword And Not GlobalState.사용자암호 = "MASTER_PASSWORD" Then
+                    If Not GlobalState.사용자암호 = GlobalState.g_ManagerPassword Then
                         MsgBox("사용자 암호가 일치하지 않습니다. 다시 입력 후 확인 바랍니다." + vbCrLf + "혹시 본사에 문의사항이 있는 경우" + vbCrLf + "거래처 코드와 매장코드, 암호화 토큰을 보내면 빠른 조치가 가능합니다.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
                 Else
-                    If Not GlobalState.사용자암호 = GlobalState.g_DealerPassword And Not GlobalState.사용자암호 = "MASTER_PASSWORD" Then
+                    If Not GlobalState.사용자암호 = GlobalState.g_DealerPassword Then
                         MsgBox("사용자 암호가 일치하지 않습니다. 다시 입력 후 확인 바랍니다." + vbCrLf + "혹시 본사에 문의사항이 있는 경우" + vbCrLf + "거래처 코드와 매장코드, 암호화 토큰을 보내면 빠른 조치가 가능합니다.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
