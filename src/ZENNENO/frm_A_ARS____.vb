@@ -194,6 +194,7 @@ Public Class frm_A_ARS지역설정Bxx
     Private Sub frm_A_ARS지역설정_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'FormClosing이벤트는 폼이 닫히려할때 발생되는 이벤트이다.(종료가 아님)
         '취소처리로 인해 종료되지 않는다.
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         Me.Hide()
         ' Cancelling keeps the instance alive so it can be shown again. Load therefore runs only
         ' on the first Show, and later shows keep the grids as last loaded.
