@@ -150,6 +150,7 @@ Partial Public Class frm_41_퀵심부름_2023
     End Sub
 
     Private Sub CancelCloseAndHide(sender As Object, e As FormClosingEventArgs)
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         e.Cancel = True
 
         CallId = 0
