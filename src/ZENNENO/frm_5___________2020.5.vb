@@ -346,13 +346,14 @@ Partial Public Class frm_5_상점_거리요금제설정2020
         _mapBrowser.Navigate(sUrl)
         Dim nWait As Integer = 0
         ' Waits at most about 5 seconds (500 polls of 10 ms). DoEvents lets DocumentCompleted run
-        ' on this thread; on timeout the handler stays attached.
+        ' on this thread; the handler is detached after it.
         Do While Not _documentLoaded
             nWait = nWait + 1
             Threading.Thread.Sleep(10)
             Application.DoEvents()
             If nWait > 500 Then Exit Do
         Loop
+        RemoveHandler _mapBrowser.DocumentCompleted, AddressOf OnBrowserDocumentCompleted
         _documentLoaded = False
     End Sub
 
