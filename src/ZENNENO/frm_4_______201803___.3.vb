@@ -47,6 +47,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
             End If
 
         Loop
+        RemoveHandler _browser.DocumentCompleted, AddressOf OnBrowserDocumentCompleted
 
         _isCancelled = False
 
