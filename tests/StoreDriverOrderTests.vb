@@ -856,10 +856,11 @@ Public Class QuickErrandTests
     End Sub
 
     ' The main screen's quick-errand menu shows the default instance: the title names the login's
-    ' store and the customers of the store's customer table are listed in index order.
+    ' store and the customers of the store's customer table are listed in index order. An exception
+    ' that the load leaves goes to a handler, as in the program (Mono's default ends the program).
     <Fact>
     Public Sub OpeningQuickErrands_ListsTheStoreCustomersUnderTheStoreTitle()
-        Using run As New ScreenRun
+        Using run As New ScreenRun, handlerErrors As New HandlerExceptionLog()
             CreateCustomerTable()
             Dim form = My.Forms.frm_41_퀵심부름_2023
             run.Open(form)
