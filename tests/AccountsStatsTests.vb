@@ -351,6 +351,27 @@ Public Class CardRegistrationTests
         End Using
     End Sub
 
+    ' The card intake check (ActionButton2) takes the zip code from the box the address search fills,
+    ' so with every entry made it reaches the question.
+    <Fact>
+    Public Sub KcpIntakeTakesTheZipCodeTheAddressSearchFilled()
+        Using form As ZENNENO.frm_카드접수_KCP_CALL25 = OpenKcp()
+            AppGlobals.GlobalState.c_Ret_Found = True
+            AppGlobals.GlobalState.c_Ret_ZipNo = "04524"
+            AppGlobals.GlobalState.c_Ret_Address = "Seoul-ro 1"
+            form.카드_주소검색_결과처리()
+            form.GetKeyInputBox1().Text = "123" : form.GetKeyInputBox2().Text = "45" : form.GetKeyInputBox6().Text = "67890"
+            form.GetCardNumberInput().Text = "1234567" : form.GetInstallmentInput().Text = "1234567"
+            form.GetKeyInputBox3().Text = "1" : form.GetKeyInputBox5().Text = "1" : form.GetEntryTextBox1().Text = "1"
+            form.GetMerchantInput().Text = "1" : form.GetBirthDateBox().Text = "1" : form.GetMemoBox().Text = "1"
+            form.GetInstallmentCombo().Items.Add("Kim") : form.GetInstallmentCombo().Text = "Kim"
+            form.GetOptionCheckBox().Checked = True
+            ' The button stands on the input tab, which is not shown, so its click is raised directly.
+            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.ActionButton2, New Object() {EventArgs.Empty})))
+            Assert.StartsWith("아래의 내용으로 접수처리", Shown(0))
+        End Using
+    End Sub
+
     ' KS-NET registration: each missing or malformed entry is refused with its own message, and
     ' nothing is registered until the question is answered OK.
     <Fact>
@@ -389,24 +410,31 @@ Public Class CardRegistrationTests
     End Sub
 
     ' KICC registration: a business number of other than ten digits is refused; a full one is
-    ' checked against the KICC registrations and sent, and the gateway's refusal is reported.
+    ' checked against the KICC registrations and saved under the agency, the server time in WRITEDAY.
     <Fact>
-    Public Sub KiccRegistrationRefusesAShortNumberAndReportsTheRefusedSave()
+    Public Sub KiccRegistrationRefusesAShortNumberAndSavesAFullOne()
         AfterLogin()
         ' The view strips separators from these with a hidden string (Replace("") throws), so they are empty.
         AppGlobals.GlobalState.DriverMobile = ""
         AppGlobals.GlobalState.EmergencyMobile = ""
         AppGlobals.GlobalState.BusinessNumber = ""
-        AppGlobals.GlobalState.DatabaseName = Unique("AG")
-        Using form As New ZENNENO.frm_카드접수_KICC
-            Answering(DialogResult.OK, Sub() form.Show())
-            form.GetTextBoxSix().Text = "123" : form.GetExpiryBox().Text = "45" : form.GetCardNumberBox().Text = "678"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
-            Assert.StartsWith("사업자번호앞-중간-뒤", Shown(0))
-            form.GetCardNumberBox().Text = "67890"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
-            Assert.StartsWith("정보 저장에 실패했습니다", Shown(0))
-        End Using
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Try
+            Using form As New ZENNENO.frm_카드접수_KICC
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.GetTextBoxSix().Text = "123" : form.GetExpiryBox().Text = "45" : form.GetCardNumberBox().Text = "678"
+                Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
+                Assert.StartsWith("사업자번호앞-중간-뒤", Shown(0))
+                form.GetCardNumberBox().Text = "67890"
+                Assert.Equal(0, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
+                Dim saved As DataTable = Rows("select WRITEDAY from SJ_KICC_CreditCard_Sign where Txt_SaUpJa_No = @p0", agency)
+                Assert.Equal(1, saved.Rows.Count)
+                Assert.True(IsDate(saved.Rows(0)(0)))
+            End Using
+        Finally
+            Exec("delete from SJ_KICC_CreditCard_Sign where Txt_SaUpJa_No = @p0", agency)
+        End Try
     End Sub
 
 End Class
@@ -1104,9 +1132,10 @@ End Class
 <Collection("Screens")>
 Public Class MessageScreenTests
 
-    ' Opening reads the stores that wrote to the agency's inbox, newest first, into the store list.
+    ' Opening reads the stores that wrote to the agency's inbox, newest first, into the store list;
+    ' a reread that finds none empties the list (no store of the earlier read stays selectable).
     <Fact>
-    Public Sub OpeningListsTheStoresThatWroteToTheAgencyNewestFirst()
+    Public Sub OpeningListsTheStoresThatWroteToTheAgencyNewestFirst_AndARereadFindingNoneEmptiesIt()
         AfterLogin()
         Dim agency As String = Unique("AG")
         AppGlobals.GlobalState.DatabaseName = agency
@@ -1120,6 +1149,9 @@ Public Class MessageScreenTests
             Answering(DialogResult.OK, Sub() form.Show())
             Dim names As String() = form.ContactGrid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
             Assert.Equal({"Beta Chicken", "Alpha Pizza"}, names)
+            Exec("delete from Tbl_Client_Message_Inbox where PCCode = @p0", "PC-" & agency)
+            Answering(DialogResult.OK, Sub() form.SendButton2.PerformClick())
+            Assert.Equal(0, form.ContactGrid.RowCount)
         Finally
             form.Dispose()
             Exec("delete from Tbl_Client_Message_Inbox where PCCode in (@p0, 'PC-OTHER')", "PC-" & agency)
@@ -1148,6 +1180,25 @@ Public Class MessageScreenTests
         Finally
             form.Dispose()
             Exec("delete from Tbl_Client_Message_Inbox where PCCode = @p0", "PC-" & agency)
+        End Try
+    End Sub
+
+    ' A press on the check column of the office list ticks the office pressed, not the current row.
+    <Fact>
+    Public Sub PressingTheOfficeListsCheckColumn_TicksThePressedRow()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        Dim form As ZENNENO.frm_1_메세지전송_240924 = DefaultInstance(Of ZENNENO.frm_1_메세지전송_240924)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.AttachmentGrid.RowCount = 2
+            form.AttachmentGrid.CurrentCell = form.AttachmentGrid.Rows(0).Cells(0)
+            Dim press As New DataGridViewCellMouseEventArgs(0, 1, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+            GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.AttachmentGrid, New Object() {press})
+            Assert.True(CBool(form.AttachmentGrid.Rows(1).Cells(0).Value))
+            Assert.False(CBool(form.AttachmentGrid.Rows(0).Cells(0).Value))
+        Finally
+            form.Dispose()
         End Try
     End Sub
 

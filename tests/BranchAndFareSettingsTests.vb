@@ -75,10 +75,12 @@ Public Class NameAndUserDialogTests
         Dim team As String = Unique("팀")
         AppGlobals.GlobalState.업체명 = store
         AppGlobals.GlobalState.DatabaseName = team
+        Dim taken As String = Unique("상점")
         Assert.Equal(1L, Sql("insert into 업체정보 (조합명, 진단팀명) values ('" & store & "', '" & team & "')"))
+        Assert.Equal(1L, Sql("insert into 업체정보 (조합명, 진단팀명) values ('" & taken & "', '" & team & "')"))
         Using dialog As New ZENNENO.frm_상호변경
             dialog.Show()
-            For Each typed As String In {"  ", "a/b", "free name"}
+            For Each typed As String In {"  ", "a/b", taken}
                 dialog.txt상호변경.Text = typed
                 Assert.Equal(1, CountMessages(Sub() dialog.btn신청하기.PerformClick()))
                 Assert.False(dialog.IsDisposed)
@@ -93,6 +95,21 @@ Public Class NameAndUserDialogTests
         End Using
         Assert.False(AppGlobals.GlobalState.ChangeConfirmed)
         Assert.Equal("0", Value("select count(*) from 신청업체 where 업체명 = '" & store & "'"))
+
+        ' A name no other store of the team has is requested, and the dialog closes.
+        Try
+            Using dialog As New ZENNENO.frm_상호변경
+                dialog.Show()
+                dialog.txt상호변경.Text = "free name"
+                Assert.Equal(0, CountMessages(Sub() dialog.btn신청하기.PerformClick()))
+                Assert.True(dialog.IsDisposed)
+            End Using
+            Assert.Equal("free name", Value("select 변경업체명 from 신청업체 where 업체명 = '" & store & "'"))
+        Finally
+            Sql("delete from 신청업체 where 업체명 = '" & store & "'")
+            Sql("delete from 상호변경이력 where 이전업체명 = '" & store & "'")
+            Sql("delete from 업체정보 where 진단팀명 = '" & team & "'")
+        End Try
     End Sub
 
     <Fact>
@@ -313,6 +330,35 @@ Public Class NameAndUserDialogTests
             Assert.False(form.IsDisposed)
         End Using
         Assert.NotEqual("after", AppGlobals.GlobalState.CurrentUser)
+    End Sub
+
+    <Fact>
+    Public Sub TheSettingsFormSavesARestaurantsEditedDeliveryHoursForThisClientOnly()
+        Dim client As String = Unique("client"), other As String = Unique("client")
+        AppGlobals.GlobalState.DatabaseName = client
+        AppGlobals.GlobalState.StoreId = 0
+        AppGlobals.GlobalState.DeliveryTimeEnabled = 1
+        Dim hours As String = "select cast(DeliveryTimeAvailable as varchar(5)) + '|' + cast(DeliveryTimeFrom_Hour as varchar(5)) + '|' + cast(DeliveryTimeTo_Hour as varchar(5)) + '|' + cast(DeliveryTimeTo_Min as varchar(5)) from BasicSettings where ClientCode = '"
+        Try
+            For Each code As String In {client, other}
+                Assert.Equal(1L, Sql("insert into BasicSettings (ClientCode, DeliveryTimeAvailable, DeliveryTimeFrom_Hour, DeliveryTimeFrom_Min, DeliveryTimeTo_Hour, DeliveryTimeTo_Min, Delivery_OperationTime) values ('" & code & "', 0, 7, 0, 5, 59, 1)"))
+            Next
+            Using form As New ZENNENO.frm_환경설정
+                form.Show()
+                form.TypeComboBox.SelectedItem = "음식점"
+                form.DeliveryTimeCheckBox.Checked = True
+                form.StartHourNumeric.Value = 9
+                form.EndHourNumeric.Value = 22
+                form.EndMinuteNumeric.Value = 30
+                form.EnteredPasswordTextBox.Text = "0212345678"
+                CountMessages(Sub() form.FourthButton.PerformClick())
+            End Using
+            Assert.Equal("1|9|22|30", Value(hours & client & "'"))
+            Assert.Equal("0|7|5|59", Value(hours & other & "'"))
+        Finally
+            AppGlobals.GlobalState.DeliveryTimeEnabled = 0
+            Sql("delete from BasicSettings where ClientCode in ('" & client & "', '" & other & "')")
+        End Try
     End Sub
 
     <Fact>
@@ -570,6 +616,18 @@ Public Class FareAndDeliverySettingsTests
         Try
             Assert.Equal(0, Answering(System.Windows.Forms.DialogResult.OK, Sub() form.Show()))
             Assert.Equal({"10 삼성동 2500", "11 역삼동 3000"}, GridText(form.RegionGrid).Select(Function(r) String.Join(" ", r.Take(3))).ToArray())
+
+            ' A shop's area, picked in the shop's list, is deleted from the table that list shows.
+            Exec("insert into ARS지역설정 (CODE, AREA, PRICE, 대리점명, 업종명) values (12, @p0, '3500', @p1, @p2)", "대치동", agency, "Shop " & agency)
+            form.ShopNameComboBox.Items.Add("Shop " & agency)
+            form.ShopNameComboBox.SelectedItem = "Shop " & agency
+            Assert.Equal("Shop " & agency, form.ShopNameComboBox.Text)
+            form.ReloadButton.PerformClick()
+            Assert.Equal({"12 대치동 3500"}, GridText(form.ShopRegionGrid).Select(Function(r) String.Join(" ", r.Take(3))).ToArray())
+            form.ShopRegionGrid.Rows(0).Selected = True
+            Assert.Equal(1, Answering(System.Windows.Forms.DialogResult.Yes, Sub() form.ShopRegionDeleteButton.PerformClick()))
+            Assert.Empty(GridText(form.ShopRegionGrid))
+            Assert.Equal(0, Rows("select * from ARS지역설정 where 업종명 = @p0", "Shop " & agency).Rows.Count)
         Finally
             form.Dispose()
             Exec("delete from ARS지역설정 where 대리점명 = @p0", agency)
@@ -893,6 +951,36 @@ Public Class BranchAndFareScreenJobTests
             Assert.True(form.P_할인할증2020.Enabled)
             form.btn상점설정나가기_A.PerformClick()
             Assert.True(form.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheStoreSurchargeSearchWithoutAMatchEmptiesTheList_AStoreSavedUnroundedShowsUnrounded()
+        AppGlobals.GlobalState.DatabaseName = "할증대리점"
+        Using form As New ZENNENO.frm_0_설정_할증설정하기_2020
+            CountMessages(Sub() form.Show())
+            ' The agency's stores as the store read leaves them (its SQL is a hidden string).
+            Dim stores As New DataTable()
+            stores.Columns.Add("상점명")
+            stores.Columns.Add("상점그룹")
+            stores.Rows.Add("가게하나", "")
+            stores.Rows.Add("가게둘", "")
+            form.DBG_상점명_ORG.DataSource = stores
+            System.Windows.Forms.Application.DoEvents()
+            form.btn_전체보기.PerformClick()
+            Dim onKeyUp = GetType(System.Windows.Forms.Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            form.TXT_상점검색.Text = "가게"
+            onKeyUp.Invoke(form.TXT_상점검색, New Object() {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.D)})
+            Assert.Equal(2, form.DBG_상점명.RowCount)
+            form.TXT_상점검색.Text = "없는집"
+            onKeyUp.Invoke(form.TXT_상점검색, New Object() {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.D)})
+            Assert.Equal(0, form.DBG_상점명.RowCount)
+
+            ' A store whose rounding is off is stored with 0 and shown with the box unticked again.
+            form.GetRoundingCheckBox().Checked = False
+            form.상점_읽은내용_변수에저장()
+            form.상점_읽은내용을_화면에표시하기()
+            Assert.False(form.GetRoundingCheckBox().Checked)
         End Using
     End Sub
 

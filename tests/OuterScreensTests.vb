@@ -20,11 +20,12 @@ Public Class SectionRatePreviewTests
         Dim form As ZENNENO.frm_0_통계_구간요금설정보기 = DefaultInstance(Of ZENNENO.frm_0_통계_구간요금설정보기)()
         Try
             Answering(DialogResult.OK, Sub() form.Show())
-            ' The rows are written by index up to RowCount, the last one being the grid's new-row line.
+            ' One row per triple, then the grid's new-row line.
             Dim grid As DataGridView = form.dbg구간별거리요금설정
-            Assert.Equal(2, grid.RowCount)
+            Assert.Equal(3, grid.RowCount)
             Assert.Equal({"0", "5", "3000"}, grid.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)).ToArray())
-            ' (Under Mono the values written into the new-row line do not stay, so row 1 is not read.)
+            Assert.Equal({"5", "10", "4500"}, grid.Rows(1).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)).ToArray())
+            Assert.True(grid.Rows(2).IsNewRow)
             Assert.Equal("10,000", form.lab대리점할증.Text)   ' rounds x limit
             Assert.Equal("", form.LAB추가할증.Text)
             form.btn확인.PerformClick()
@@ -588,6 +589,25 @@ Public Class StorePositionTests
         Finally
             form.Dispose()
         End Try
+
+        ' Closing the window without saving hands nothing back either.
+        form = DefaultInstance(Of ZENNENO.frm_0_설정_상점위치지정)()
+        Try
+            Dim lat3 As String = "37:5", lng3 As String = "127:0", addr3 As String = "Elsewhere"
+            Using timer As New Timer With {.Interval = 50}
+                AddHandler timer.Tick, Sub()
+                                           If form.Visible Then
+                                               timer.Stop()
+                                               form.Close()
+                                           End If
+                                       End Sub
+                timer.Start()
+                form.시작(lat3, lng3, addr3)
+            End Using
+            Assert.Equal({"37:5", "127:0", "Elsewhere"}, {lat3, lng3, addr3})
+        Finally
+            form.Dispose()
+        End Try
     End Sub
 
 End Class
@@ -647,9 +667,18 @@ Public Class UserPermissionSettingsTests
             form.cmb사용서버.Text = ""
             Assert.Equal(1, Answering(DialogResult.OK, Sub() form.but변경저장.PerformClick()))
             Assert.StartsWith("자료를 입력하는 항목은", Shown(0))
+
+            ' A new user is added with who entered it.
+            form.cmd새로입력.PerformClick()
+            form.txTID.Text = user & "N"
+            form.TXT암호.Text = "pw3"
+            form.cmb사용서버.Text = "봉양"
+            Assert.Equal(0, Answering(DialogResult.OK, Sub() form.but변경저장.PerformClick()))
+            Dim added As DataTable = Rows("select 사용자암호, 사용서버, 입력자 from 사용자권한 where 사용자ID = @p0", user & "N")
+            Assert.Equal({"pw3", "봉양", AppGlobals.GlobalState.CurrentUser}, added.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
         Finally
             form.Dispose()
-            Exec("delete from 사용자권한 where 사용자번호 = @p0", number)
+            Exec("delete from 사용자권한 where 사용자번호 = @p0 or 사용자ID = @p1", number, user & "N")
         End Try
     End Sub
 
@@ -723,12 +752,15 @@ Public Class AgencyDriverRefusalTests
         Exec(member, "m2", "Beta Chicken", s2, agency)
         Exec("insert into CallTaxiStore (CLS_Code, CLS_MCH_Code1, CLS_Name) values (0, @p0, 'Alpha Pizza')", s1)
         Exec("insert into CallTaxiStore (CLS_Code, CLS_MCH_Code1, CLS_Name) values (0, @p0, 'Beta Chicken')", s2)
+        ' Driver Kim, the first listed, already refuses Beta Chicken.
+        Exec("insert into CH_Reject (ListUp, Mem_SidoCode, Store, Mem_Code, Store_SidoCode, Chk) values ('대리점', @p0, @p1, 'd2', @p0, 1)", agency, s2)
         Dim form As ZENNENO.frm_0_설정_E_기사거부_대리점에서_등록 = DefaultInstance(Of ZENNENO.frm_0_설정_E_기사거부_대리점에서_등록)()
         Try
             Answering(DialogResult.OK, Sub() form.Show())
             Assert.Equal({"Driver Kim", "Driver Lee"}, GridText(form.DriverListGrid).Select(Function(r) r(1)).ToArray())
             Dim stores As String() = GridText(form.ShopSettingsGrid).Select(Function(r) r(1)).ToArray()
             Assert.Equal({s1, s2}, stores.OrderBy(Function(s) s).ToArray())
+            Assert.Equal({s2}, GridText(form.ShopSettingsGrid).Where(Function(r) r(0) = "True").Select(Function(r) r(1)).ToArray())
 
             form.DriverListGrid.CurrentCell = form.DriverListGrid.Rows(1).Cells(0)
             Dim row As Integer = Array.IndexOf(stores, s2)
@@ -737,7 +769,7 @@ Public Class AgencyDriverRefusalTests
             Answering(DialogResult.OK, Sub() form.SaveSettingsButton.PerformClick())
             Assert.Contains("설정이 되었습니다.", Shown)
 
-            Dim saved As DataTable = Rows("select Mem_Code, Store, ListUp, Chk from CH_Reject where Mem_SidoCode = @p0", agency)
+            Dim saved As DataTable = Rows("select Mem_Code, Store, ListUp, Chk from CH_Reject where Mem_SidoCode = @p0 and Mem_Code = 'd1'", agency)
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal({"d1", s2, "대리점", "1"}, saved.Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
         Finally

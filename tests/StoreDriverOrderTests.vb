@@ -424,6 +424,35 @@ Public Class DriverManagementTests
         End Using
     End Sub
 
+    ' The one-touch call save: a No puts back the saved "not in use" box; a yes whose write is
+    ' refused (its statement is hidden, so the server refuses it) says so and tells no terminal.
+    <Fact>
+    Public Sub SavingOneTouchCalls_NoRestoresTheSavedBox_AndAFailedWriteSaysSoAndTellsNoTerminal()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            form.기사_사용함.Checked = True
+            form.기사_사용안함.Checked = False
+            run.Answer = DialogResult.No
+
+            form.btn_설정저장_원투터치.PerformClick()
+
+            Assert.True(form.기사_사용안함.Checked)
+            Assert.False(form.기사_사용함.Checked)
+            run.Messages.Clear()
+            run.Answer = DialogResult.Yes
+            ' The push goes to "etc/" and the screen's store code, which stays empty here.
+            Dim start As New Diagnostics.ProcessStartInfo("mosquitto_sub", "-h 127.0.0.1 -p 1883 -C 1 -W 5 -t etc/") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            Using subscriber As Diagnostics.Process = Diagnostics.Process.Start(start)
+                Threading.Thread.Sleep(1000)   ' until it has subscribed
+                form.btn_설정저장_원투터치.PerformClick()
+                Assert.True(subscriber.WaitForExit(10000))
+                Assert.Equal("", subscriber.StandardOutput.ReadToEnd().Trim())
+            End Using
+            Assert.Contains("저장하지 못했습니다.", run.Messages)
+        End Using
+    End Sub
+
     ' "Select all" ticks and selects every listed driver and locks the single-driver inputs for a
     ' batch change; a second click clears them and opens the inputs again.
     <Fact>
@@ -660,7 +689,8 @@ Public Class OrderEntryTests
     End Sub
 
     ' Closing the order screen only hides it for the next order: the instance stays, and the
-    ' search text, tax/discount choices and typed destination are cleared.
+    ' search text, tax/discount choices and typed destination are cleared. The program's exit
+    ' (Application.Exit) is not held up by it.
     <Fact>
     Public Sub ClosingTheOrderScreen_HidesItAndClearsTheOrderInputs()
         Using run As New ScreenRun
@@ -677,6 +707,10 @@ Public Class OrderEntryTests
             Assert.Equal("", form.GetSearchBox.Text)
             Assert.Equal("", form.GetNoteTextBox.Text)
             Assert.False(form.includeTaxCheckBox.Checked)
+
+            Dim exiting As New FormClosingEventArgs(CloseReason.ApplicationExitCall, False)
+            GetType(Form).GetMethod("OnFormClosing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {exiting})
+            Assert.False(exiting.Cancel)
         End Using
     End Sub
 
@@ -726,6 +760,25 @@ Public Class OrderEntryTests
             Assert.True(form.GetNoteTextBox.Enabled)
             Assert.False(form.GetSuggestionList.Visible)
             Assert.Equal(0, AppGlobals.GlobalState.선택된위도)
+        End Using
+    End Sub
+
+    ' A store's set-up reads the district prefixes of the login's city: the first four
+    ' characters of each district, without an error box.
+    <Fact>
+    Public Sub TheDistrictPrefixes_AreReadForTheLoginsCity()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            db.ExecuteSQL("insert into dan_bj_gugun (city, gugun) values ('서울 tsdo_store', '강남구역삼')")
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(form)
+            run.Messages.Clear()
+
+            form.배달가능동_동앞지역_읽어오기()
+            db.ExecuteSQL("delete from dan_bj_gugun where city = '서울 tsdo_store'")
+
+            Assert.DoesNotContain("주문처리 디비 오류", run.Messages)
+            Assert.Equal("강남구역", CStr(form.GetDataGridView4.Rows(0).Cells(0).Value))
         End Using
     End Sub
 End Class
@@ -803,10 +856,11 @@ Public Class QuickErrandTests
     End Sub
 
     ' The main screen's quick-errand menu shows the default instance: the title names the login's
-    ' store and the customers of the store's customer table are listed in index order.
+    ' store and the customers of the store's customer table are listed in index order. An exception
+    ' that the load leaves goes to a handler, as in the program (Mono's default ends the program).
     <Fact>
     Public Sub OpeningQuickErrands_ListsTheStoreCustomersUnderTheStoreTitle()
-        Using run As New ScreenRun
+        Using run As New ScreenRun, handlerErrors As New HandlerExceptionLog()
             CreateCustomerTable()
             Dim form = My.Forms.frm_41_퀵심부름_2023
             run.Open(form)

@@ -573,7 +573,7 @@ Public Class Frm_상점충전하기
 
 
         ' The charge total t1 is written followed by the advance total t2, separated by " / ".
-        TotalBalanceLabel.Text = Format(t1, "#,###") & " / " & Format(t2, "#,###")
+        TotalBalanceLabel.Text = Format(t1, "#,##0") & " / " & Format(t2, "#,##0")
     End Sub
     Public Sub 상점_충전_잔액_원본_읽어오기()
         Dim cnn1 As SqlConnection
@@ -896,17 +896,16 @@ Public Class Frm_상점충전하기
         GlobalState.gs입력암호 = ""
 
         My.Forms.frm_사용자암호입력.ShowDialog()
-        ' With g특수활용 the branch password is checked; otherwise the admin password is. A fixed
-        ' literal password is accepted in both cases.
+        ' With g특수활용 the branch password is checked; otherwise the admin password is.
         If GlobalState.g특수활용 Then
-            If GlobalState.gs입력암호 = GlobalState.gs지점암호 Or GlobalState.gs입력암호 = "<MASTER_PASSWORD>" Then
+            If GlobalState.gs입력암호 = GlobalState.gs지점암호 Then
             Else
                 MsgBox("패스워드가 맞지 않습니다.", MsgBoxStyle.Critical)
                 AmountInput.Text = ""
                 Exit Sub
             End If
         Else
-            If GlobalState.gs입력암호 = GlobalState.gs관리자암호 Or GlobalState.gs입력암호 = "<MASTER_PASSWORD>" Then
+            If GlobalState.gs입력암호 = GlobalState.gs관리자암호 Then
             Else
                 MsgBox("패스워드가 맞지 않습니다.", MsgBoxStyle.Critical)
                 AmountInput.Text = ""

@@ -103,7 +103,7 @@ Partial Public Class frm_41_퀵심부름_2023
 		
 		AppGlobals.GlobalState.IsConfirmed2 = False '안드로이드 콜중복실행 방지
 		S_SQL = ""
-		S_SQL = S_SQL & "" & CustomerName & ""
+		S_SQL = S_SQL & "" & Replace(CustomerName, "'", "''") & ""
 		S_메모 = MemoText
 		If AreaFilter.Trim() <> "" Then S_메모 = S_메모 & "" & AreaFilter.Trim() & ""
 		If DeliveryMemo.Trim() <> "" Then S_메모 = S_메모 & "" & DeliveryMemo.Trim() & ""
@@ -185,7 +185,7 @@ Partial Public Class frm_41_퀵심부름_2023
 		
 		DropoffCompany = ""
 		S_SQL = "update 고객관리 set "
-		S_SQL = S_SQL & ",고객메모='" & Replace(DeliveryTime, "'", "''") & "'"
+		S_SQL = S_SQL & "고객메모='" & Replace(DeliveryTime, "'", "''") & "'"
 		S_SQL = S_SQL & "" & DeliveryLocation & ""
 		S_SQL = S_SQL & ",고객전화='" & Replace(S_전화, "'", "''") & "'"
 		S_SQL = S_SQL & "" & MemoText & ""

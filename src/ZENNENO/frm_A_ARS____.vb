@@ -105,7 +105,7 @@ Public Class frm_A_ARS지역설정Bxx
 
         GlobalState.SqlText = ""
         Dim sSql As String
-        sSql = "UPDATE 상점별배달지역설정"
+        sSql = "UPDATE ARS지역설정"
         sSql = sSql & " SET CODE = " & Me.ShopCodeNumericUpDown.Value & ","
         sSql = sSql & " AREA = '" & SqlQuote(ShopDestinationTextBox.Text) & "',"
         sSql = sSql & " PRICE = '" & SqlQuote(ShopFeeTextBox.Text) & "'"
@@ -147,7 +147,7 @@ Public Class frm_A_ARS지역설정Bxx
         '상점신규가입
         GlobalState.SqlText = ""
         Dim sSql As String
-        sSql = "INSERT INTO 상점별배달지역설정(CODE,AREA,PRICE,대리점명,업종명"
+        sSql = "INSERT INTO ARS지역설정(CODE,AREA,PRICE,대리점명,업종명"
         sSql = sSql & ") VALUES ("
         sSql = sSql & "" & Me.ShopCodeNumericUpDown.Value & ","
         sSql = sSql & "'" & SqlQuote(ShopDestinationTextBox.Text) & "',"
@@ -194,6 +194,7 @@ Public Class frm_A_ARS지역설정Bxx
     Private Sub frm_A_ARS지역설정_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'FormClosing이벤트는 폼이 닫히려할때 발생되는 이벤트이다.(종료가 아님)
         '취소처리로 인해 종료되지 않는다.
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         Me.Hide()
         ' Cancelling keeps the instance alive so it can be shown again. Load therefore runs only
         ' on the first Show, and later shows keep the grids as last loaded.
@@ -467,7 +468,7 @@ Public Class frm_A_ARS지역설정Bxx
             If ShopRegionGrid.Rows(x).Selected = True Then
                 lng맥스번호a = ShopRegionGrid.Rows(x).Cells("NO").Value
                 GlobalState.SqlText = ""
-                sSql = "delete 상점별배달지역설정"
+                sSql = "delete ARS지역설정"
 
                 GlobalState.SqlText = sSql + " WHERE NO=" & lng맥스번호a
 

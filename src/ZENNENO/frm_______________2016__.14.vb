@@ -101,6 +101,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             ' Both coordinates must be present. A single missing value counts as not found.
             If Not (lat = "") And Not (lng = "") Then
 
+                Err.Clear()
+
                 DetailAddress = CStr(MAPCoordinate520(lat))
 
                 DestinationCoordinate = CStr(MAPCoordinate520(lng))
@@ -165,6 +167,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
                     Call 초기화면버턴누른효과(0, 1)
                     Exit Sub
                 End If
+
+                If Err.Number <> 0 Then Exit For
 
                 B_좌표찾기성공 = True
                 Exit For
@@ -354,7 +358,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             ' not including, RegionCode.
             If _currentRouteInfo.RegionCode < _currentRouteInfo.CustomerName Then
 
-                If S_현재시간 > _currentRouteInfo.CustomerName Or S_현재시간 < _currentRouteInfo.RegionCode Then
+                If S_현재시간 >= _currentRouteInfo.CustomerName Or S_현재시간 < _currentRouteInfo.RegionCode Then
                     AppSession.CommissionState.TierFlag = 1
                     AppSession.CommissionState.ChangeFlag = 1
                     AppSession.CommissionState.ChangeAmount = CInt(AppSession.CommissionState.ChangeAmount + _currentRouteInfo.Total)
