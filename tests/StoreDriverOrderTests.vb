@@ -770,15 +770,18 @@ Public Class OrderEntryTests
         Using run As New ScreenRun
             Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
             db.ExecuteSQL("insert into dan_bj_gugun (city, gugun) values ('서울 tsdo_store', '강남구역삼')")
-            Dim form = My.Forms.frm_4_대리점주문_201803_통합
-            run.Open(form)
-            run.Messages.Clear()
+            Try
+                Dim form = My.Forms.frm_4_대리점주문_201803_통합
+                run.Open(form)
+                run.Messages.Clear()
 
-            form.배달가능동_동앞지역_읽어오기()
-            db.ExecuteSQL("delete from dan_bj_gugun where city = '서울 tsdo_store'")
+                form.배달가능동_동앞지역_읽어오기()
 
-            Assert.DoesNotContain("주문처리 디비 오류", run.Messages)
-            Assert.Equal("강남구역", CStr(form.GetDataGridView4.Rows(0).Cells(0).Value))
+                Assert.DoesNotContain("주문처리 디비 오류", run.Messages)
+                Assert.Equal("강남구역", CStr(form.GetDataGridView4.Rows(0).Cells(0).Value))
+            Finally
+                db.ExecuteSQL("delete from dan_bj_gugun where city = '서울 tsdo_store'")
+            End Try
         End Using
     End Sub
 End Class

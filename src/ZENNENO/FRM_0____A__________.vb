@@ -451,8 +451,8 @@ Public Class FRM_0_통계_A_고용보험수납리스트
         s_시작일자 = s_시작
         s_종료일자 = s_종료
 
-        ' Only rows 3 to 10 that exist are refreshed; rows whose name starts with "--" are skipped, as in the
-        ' click handler.
+        ' Only rows 3 to 10 that exist are refreshed; rows whose name starts with "--" are skipped,
+        ' as in the click handler.
         For i_행 As Integer = 3 To Math.Min(10, Me.DBG_서버명.RowCount - 1)
             If Mid(Me.DBG_서버명.Rows(i_행).Cells(0).Value.ToString, 1, 2) = "--" Then
             Else

@@ -557,7 +557,8 @@ Public Class Frm_02_대리점_통계_계산서
             대리점합계 = 대리점합계 + _셀숫자(DealerStatsGrid5.Rows(j).Cells(13).Value)
             ' Hidden column 12 is rebuilt after the copy loop as source column 11 plus source
             ' column 13, replacing the value copied there. For example, 1,000 and 250 give 1,250.
-            ' Empty source cells count as 0; other values must hold numeric text or the conversion raises an error.
+            ' Empty source cells count as 0; other values must hold numeric text or the conversion
+            ' raises an error.
             Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(12).Value = _셀숫자(DealerStatsGrid5.Rows(j).Cells(11).Value) + _셀숫자(DealerStatsGrid5.Rows(j).Cells(13).Value)
             Me.DealerStatisticsGrid.Rows(j + 숫자).Cells(21).Value = ""
         Next

@@ -501,7 +501,8 @@ Partial Public Class frm_0_0_상점관리A
     End Sub
 
     Private Sub OnGridCellMouseDown(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        ' Clicks on the column header row (RowIndex -1) or the row header (ColumnIndex -1) are ignored.
+        ' Clicks on the column header row (RowIndex -1) or the row header (ColumnIndex -1) are
+        ' ignored.
         If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
 
         If SupplierCombo.Text = "사업자선택" Then

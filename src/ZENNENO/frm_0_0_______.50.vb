@@ -169,8 +169,9 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
     Public Sub 해당_전표취소_선택()
         Dim Florea_flag As Boolean = False
-        ' Until the save, runtime errors do not stop this method; execution carries on at the next statement. Each
-        ' refusal below therefore clears _isMonitoring, calls 감시상태변경 and exits on its own.
+        ' Until the save, runtime errors do not stop this method; execution carries on at the next
+        ' statement. Each refusal below therefore clears _isMonitoring, calls 감시상태변경 and exits on
+        ' its own.
         On Error Resume Next
 
         _isMonitoring = True

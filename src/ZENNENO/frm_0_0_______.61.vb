@@ -243,8 +243,8 @@ Partial Public Class frm_0_0대리점관리자용
 		Dim 선택 As String
 		
 		
-		' Only when the form says "0" and OriginalFields(12) does not are field 10 and the account date
-		' rewritten with the current time. OriginalFields must hold at least 13 entries.
+		' Only when the form says "0" and OriginalFields(12) does not are field 10 and the account
+		' date rewritten with the current time. OriginalFields must hold at least 13 entries.
 		If YearComboBox().Text = "판매기사" Then
 			CurrentFields(12) = "0"
 			

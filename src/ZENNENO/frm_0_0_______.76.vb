@@ -413,8 +413,8 @@ Partial Public Class frm_0_0대리점관리자용
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
-        ' Any exception in the Try is shown to the user, and refresh is still turned back on. Exit Sub
-        ' inside the Try skips this line, so a rejected row leaves SlipRefreshEnabled as it was.
+        ' Any exception in the Try is shown to the user, and refresh is still turned back on. Exit
+        ' Sub inside the Try skips this line, so a rejected row leaves SlipRefreshEnabled as it was.
         AppGlobals.GlobalState.SlipRefreshEnabled = True
 
     End Sub

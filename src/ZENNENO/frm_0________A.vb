@@ -126,8 +126,8 @@ Public Class frm_0_통계_공유전표A
           VoucherGrid.Rows(rowIndex).Cells("col상태2").Style.BackColor = Color.LightYellow
 
 
-          ' Matches the loaded value "입" or an earlier "입대기". This case then replaces the cell with "입대기" or
-          ' "출대기", so the cell no longer holds the original group.
+          ' Matches the loaded value "입" or an earlier "입대기". This case then replaces the cell with
+          ' "입대기" or "출대기", so the cell no longer holds the original group.
           If VoucherGrid.Rows(rowIndex).Cells("col접수그룹").Value = "입" OrElse VoucherGrid.Rows(rowIndex).Cells("col접수그룹").Value = "입대기" Then
             VoucherGrid.Rows(rowIndex).Cells("col접수그룹").Value = "입대기"
             VoucherGrid.Rows(rowIndex).Cells("col상태").Style.BackColor = Color.Cyan
@@ -408,8 +408,8 @@ Public Class frm_0_통계_공유전표A
   End Sub
 
   ''' <summary>
-  ''' Same colour layout as 선별하기, but col상태2 is read as text and matched against status codes and labels.
-  ''' Unlisted labels leave the row unchanged.
+  ''' Same colour layout as 선별하기, but col상태2 is read as text and matched against status codes
+  ''' and labels. Unlisted labels leave the row unchanged.
   ''' </summary>
   Sub 선별하기2()
 

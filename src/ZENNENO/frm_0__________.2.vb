@@ -241,7 +241,8 @@ Loop_Start2:
         sArry = OldAddress.Split(",")
         ix = sArry.Length
         Dim sPrevLat As String = saLatRet, sPrevLng As String = saLngRet
-        ' Cleared first, so a lookup that finds nothing leaves both empty and triggers the message below.
+        ' Cleared first, so a lookup that finds nothing leaves both empty and triggers the message
+        ' below.
         saLatRet = ""
         saLngRet = ""
 

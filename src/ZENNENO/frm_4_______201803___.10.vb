@@ -89,8 +89,8 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
     Private Sub HideOnClosing(sender As Object, e As FormClosingEventArgs)
 
-        ' Cancelling a user close keeps the form instance for reuse. The state below is reset and the
-        ' form is hidden instead of disposed.
+        ' Cancelling a user close keeps the form instance for reuse. The state below is reset and
+        ' the form is hidden instead of disposed.
         If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
         e.Cancel = True
         ResultCount = 0
