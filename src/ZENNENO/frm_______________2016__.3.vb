@@ -68,7 +68,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         str_edit_juso_juso_choose = txt_guyek_search.Text
 
         ' From here on, any error (missing column, null cell, failed cast) moves to the next
-        ' statement, so a bad row is partly filled or skipped instead of stopping the loop.
+        ' statement, so a bad row is skipped instead of stopping the loop.
         On Error Resume Next
         grd_choose_adding.RowCount = 0
 
@@ -85,6 +85,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         ' The bound comes from int_juso_guyek_count, which 전체가나다_주소즐겨찾기_읽어오기 sets, so that load
         ' must run first. A count of zero leaves the list empty.
         For i = 0 To int_juso_guyek_count - 1
+            Err.Clear()
 
             str_temp = GetSourceGrid().Rows(i).Cells("doro_name").Value.ToString
             ' All spaces are removed, so the typed text matches regardless of spacing: "Main St
@@ -108,7 +109,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
             ' InStr returns the start position for an empty search string, so empty keypad text
             ' lists every row that has a road name.
-            If InStr(s_address, str_edit_juso_juso_choose) > 0 Then
+            If Err.Number = 0 And InStr(s_address, str_edit_juso_juso_choose) > 0 Then
 
                 ' int_row tracks the index of the row just added. It must go up only after a
                 ' match, or values land in the wrong row.
