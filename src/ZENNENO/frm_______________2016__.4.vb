@@ -194,19 +194,19 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         S입력전화번호 = Trim(Replace(S입력전화번호, StringTable.StringTable.GetResourceString(1262076), ""))
         S입력전화번호 = Trim(Replace(S입력전화번호, StringTable.StringTable.GetResourceString(1262082), ""))
 
-        ' Length picks the grouping. For 11 characters, the first two decide between a 2-4-4 and a
+        ' Length picks the grouping. For 10 characters, the first two decide between a 2-4-4 and a
         ' 3-3-4 split. Any other length, including empty, is returned with only the removals
         ' applied.
         Select Case Len(S입력전화번호)
-            Case 10
+            Case 9
                 S입력전화번호 = Mid(S입력전화번호, 1, 2) & StringTable.StringTable.GetResourceString(1262088) & Mid(S입력전화번호, 3, 3) & StringTable.StringTable.GetResourceString(1262094) & Mid(S입력전화번호, 6, 4)
-            Case 11
+            Case 10
                 If Mid(S입력전화번호, 1, 2) = StringTable.StringTable.GetResourceString(1262100) Then
                     S입력전화번호 = Mid(S입력전화번호, 1, 2) & StringTable.StringTable.GetResourceString(1262108) & Mid(S입력전화번호, 3, 4) & StringTable.StringTable.GetResourceString(1262114) & Mid(S입력전화번호, 7, 4)
                 Else
                     S입력전화번호 = Mid(S입력전화번호, 1, 3) & StringTable.StringTable.GetResourceString(1262120) & Mid(S입력전화번호, 4, 3) & StringTable.StringTable.GetResourceString(1262126) & Mid(S입력전화번호, 7, 4)
                 End If
-            Case 12
+            Case 11
                 S입력전화번호 = Mid(S입력전화번호, 1, 3) & StringTable.StringTable.GetResourceString(1262132) & Mid(S입력전화번호, 4, 4) & StringTable.StringTable.GetResourceString(1262138) & Mid(S입력전화번호, 8, 4)
             Case Else
         End Select
@@ -324,6 +324,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             itemWidth = CInt(gr.MeasureString(str, fnt).Width) + vertScrollBarWidth
             If maxWidth < itemWidth Then maxWidth = itemWidth
         Next
+        gr.Dispose()
         cbo.DropDownWidth = maxWidth
         '==================================================================================
 
