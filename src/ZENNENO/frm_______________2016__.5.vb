@@ -193,7 +193,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             DestinationCoordinate = DestinationGrid.CurrentRow.Cells(4).Value.ToString '상세주소
             GlobalState.도착지아이디 = DestinationGrid.CurrentRow.Cells(2).Value '도착지아이디
             _calculatedFee = DestinationGrid.CurrentRow.Cells(1).Value '목적지금액
-            _cacheTimestamp = DestinationGrid.CurrentRow.Cells(1).Value
+            _cacheTimestamp = DestinationGrid.CurrentRow.Cells(2).Value
             _originalSequence = DestinationGrid.CurrentRow.Cells(2).Value
             _lastSearchText = DestinationGrid.CurrentRow.Cells(3).Value.ToString
             _destinationCode = DestinationGrid.CurrentRow.Cells(4).Value.ToString
@@ -224,7 +224,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
         IsDestinationMode = False
 
-        On Error Resume Next
+        On Error GoTo 카드선택오류
         If (ShortCodeTextBox).Text = "" Then Exit Sub
 
         If GlobalState.DistanceFareBase = 0 Then Exit Sub
@@ -262,7 +262,11 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         GlobalState.IsConfirmed2 = False
         거리요금제선택2()
         제일처음_기본화면설정하기20150515()
+        Exit Sub
 
+카드선택오류:
+        GlobalState.IsConfirmed2 = False
+        MsgBox(Err.Description, vbCritical)
     End Sub
 
 
@@ -455,7 +459,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         s쿼리 = s쿼리 & StringTable.StringTable.GetResourceString(1262978)
 
         If Database.GetDatatable(s쿼리, _dataAdapter, _apartmentTable) = False Then
-
+            _rowCount = GetLocationGrid.RowCount
+            Exit Sub
         Else
             GetLocationGrid.DataSource = _apartmentTable   'datareader
         End If
