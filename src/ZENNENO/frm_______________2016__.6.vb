@@ -240,7 +240,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         ListMode = 1
 
         ' Any runtime error, such as a null cell or an empty name, skips that statement. It does
-        ' not stop the filter, so the list can be partly filled.
+        ' not stop the filter, so the list can be partly filled; a row whose name is empty or
+        ' cannot be read is left out.
         On Error Resume Next
         Call 초기화시_도착지_금액_목적지_변수정리()
 
@@ -255,7 +256,9 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         ' Walks _rowCount source rows, not the grid's own count, so _rowCount must not exceed
         ' GetLocationGrid's row count.
         For ii = 0 To _rowCount - 1
+            a_자음 = ""
             a_자음 = Me.GetLocationGrid.Rows(ii).Cells(2).Value.ToString()
+            If a_자음 = "" Then Continue For
             ' Code 16 keeps every row whose first character is outside the ㄱ to ㅎ range.
             If i_가나다_코드 = 16 Then
                 If (a_자음.Substring(0, 1) > "ㅎ" Or a_자음.Substring(0, 1) < "ㄱ") Then
