@@ -384,7 +384,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
                 GetDealerPanel.Top = GetLocationGrid2.Top - 1 + LayoutOffset
                 ' Example with LayoutOffset 10 and apartments: the grid top becomes 130+10+53+10 =
                 ' 203, and the panel top above is 140−1+10 = 149.
-                GetLocationGrid2.Top = GetLocationGrid2.Top + y값 + LayoutOffset
+                GetLocationGrid2.Top = GetLocationGrid2.Top + y값
                 ' Example: a 600 px tab with offset 10 gives 600−210−10 = 380 px.
                 GetLocationGrid2.Height = MainTabControl.Height - 210 - LayoutOffset
 
