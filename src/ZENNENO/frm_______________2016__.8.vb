@@ -16,9 +16,9 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
         IsDestinationMode = False
 
-        ' From here on, a failing statement is skipped and the routine carries on with the next
-        ' one.
-        On Error Resume Next
+        ' From here on, a failing statement shows its error and ends the routine without saving or
+        ' resetting the screen.
+        On Error GoTo 오류종료
 
         Call 목적지추가내용_선결제_쿠폰결제_목적지추가확인_거리요금제()
 
@@ -73,7 +73,10 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Call 제일처음_기본화면설정하기20150515()
 
         CategoryListPanel.Visible = False
+        Exit Sub
 
+오류종료:
+        MsgBox(Err.Description, vbCritical)
     End Sub
 
     Private Sub AddNoteButtonClick(sender As Object, e As EventArgs)
@@ -368,7 +371,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
         ' The text must start with one resource character and, once another is removed, end with
         ' another. That switches to lot-number map mode with ListSelectionIndex 1.
-        If Mid(TextBox_지번위치검색.Text, 1, 1) = StringTable.StringTable.GetResourceString(1265504) And Mid(s_변환문자, Len(s_변환문자), 1) = StringTable.StringTable.GetResourceString(1265510) Then
+        If Len(s_변환문자) > 0 AndAlso Mid(TextBox_지번위치검색.Text, 1, 1) = StringTable.StringTable.GetResourceString(1265504) AndAlso Mid(s_변환문자, Len(s_변환문자), 1) = StringTable.StringTable.GetResourceString(1265510) Then
             ListSelectionIndex = 1
             CategoryListPanel.Visible = False
             GetDealerPanel.Visible = False
@@ -564,9 +567,9 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
                 i_자를위치 = i_길이
             End If
 
-            ' Only the entry at index 0 gets the opening connector, and every later entry gets the
-            ' joining one.
-            If i_index = 0 Then
+            ' Only the first entry added to the condition gets the opening connector, and every
+            ' later entry gets the joining one.
+            If s_조건 = "" Then
                 s_연결 = StringTable.StringTable.GetResourceString(1265650)
             Else
                 s_연결 = StringTable.StringTable.GetResourceString(1265668)
@@ -579,9 +582,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
         Next
 
-        s_조건 &= StringTable.StringTable.GetResourceString(1265716)
-
         If s_조건 <> "" Then
+            s_조건 &= StringTable.StringTable.GetResourceString(1265716)
             Call 아파트읽어오기(s_조건, i_index)
         End If
 
