@@ -59,7 +59,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
             temp_제외후갯수 = 0
             temp_수정위치 = 0
-            temp_수정위치 = Len(Trim(temp1))
+            temp1 = Trim(temp1)
+            temp_수정위치 = Len(temp1)
             '맨끝글자가 |면 하나줄인다.
             If temp_수정위치 > 0 Then
                 If Mid(temp1, temp_수정위치, 1) = "|" Then
@@ -87,7 +88,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             End If
 
 
-            If I = 0 Then
+            If temp2 = "" Then
                 Temp_배달가능지역 = ""
             Else
                 Temp_배달가능지역 = ","
@@ -100,7 +101,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Next
 
         ' '없음' is always appended, so the list is never empty and rows tagged '없음' are included.
-        temp2 = temp2 & ",'없음'"
+        If temp2 <> "" Then temp2 = temp2 & ","
+        temp2 = temp2 & "'없음'"
         If temp2 = "" Then
         Else
 
@@ -184,7 +186,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             End If
 
 
-            If I = 0 Then
+            If temp2 = "" Then
                 Temp_배달가능지역 = ""
             Else
                 Temp_배달가능지역 = ","
@@ -196,7 +198,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
         Next
 
-        temp2 = temp2 & ",'없음'"
+        If temp2 <> "" Then temp2 = temp2 & ","
+        temp2 = temp2 & "'없음'"
         If temp2 = "" Then
         Else
 
@@ -227,7 +230,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
         a_strsql = ""
         a_strsql = "select 등급요금,할증여부,오픈시간내요금,오픈시간내요금_정액할증,기본배달건수,비활성거리할증_추가지역명,비활성거리할증_추가지역할증금액,비활성거리할증_추가지역할증금액_화물 "
-        a_strsql = a_strsql & ",전화번호,업체명,식당1_양식2,시조_Lat,시조_Lng,배달문구,앱_턴OnOff from " & gSon_Order_Setup_Seoul & " "
+        a_strsql = a_strsql & ",전화번호,업체명,식당1_양식2,시조_Lat,시조_Lng,배달문구,앱_턴OnOff,대리점코드,업체코드 from " & gSon_Order_Setup_Seoul & " "
         ' Single quotes are doubled so the codes stay inside the SQL string literals.
         a_strsql = a_strsql & "where  대리점코드='" & Replace(GlobalState.Text_대리점코드, "'", "''") & "' and 업체코드='" & Replace(Trim(GlobalState.lbl_업체코드), "'", "''") & "' "
 
@@ -244,7 +247,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             txt_업체변경_기타비용 = Val(grs222.Item("오픈시간내요금_정액할증"))
 
 
-            txt_업체변경_화물추가동네 = Val(grs222.Item("비활성거리할증_추가지역명"))
+            txt_업체변경_화물추가동네 = Val(grs222.Item("비활성거리할증_추가지역할증금액_화물"))
 
             txt_대리점코드 = grs222.Item("대리점코드")
             txt_업체코드 = grs222.Item("업체코드")
