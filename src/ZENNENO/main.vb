@@ -125,11 +125,12 @@ Namespace ZENNENO
             AppGlobals.GlobalState.sendstring += StringTable.StringTable.GetResourceString(798764)
             AppGlobals.GlobalState.sendstring += StringTable.StringTable.GetResourceString(798782) & Replace(AppGlobals.GlobalState.CurrentBranch, "'", "''") & StringTable.StringTable.GetResourceString(798802)
             Dim mRecordAffected As Long = DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.sendstring)
-            ' ExecuteSQL returning -1 is taken as success. Here a failure only shows a message;
-            ' the log, push and refresh below still run.
-            If mRecordAffected = -1 Then
+            ' ExecuteSQL returns -1 on failure. Then a message is shown and the method ends
+            ' before the log, push and refresh below.
+            If Not mRecordAffected = -1 Then
             Else
                 MsgBox("잠시 서버 처리실패.. 다시 시도 바람.", MsgBoxStyle.Critical)
+                Exit Sub
             End If
 
             ' The logged value is the combo text followed by the stored number, such as "선택0".
@@ -154,13 +155,12 @@ Namespace ZENNENO
         Private Sub SaveCallDelaySetting(e As Object, g As EventArgs)
 
 
-            ' Text is converted to Integer implicitly. Text that is not a number raises an
-            ' exception here, before the prompt appears.
-            Me._assignTimeLimit = Me.GetAmountInput.TextNoComma
+            ' Text is converted to Integer with Val, so empty or non-numeric text gives 0.
+            Me._assignTimeLimit = CInt(Val(Me.GetAmountInput.TextNoComma))
 
             If MsgBox("설정하시겠습니까??", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                Me._assignTimeLimit = Me.GetAmountInput.TextNoComma
+                Me._assignTimeLimit = CInt(Val(Me.GetAmountInput.TextNoComma))
                 AppGlobals.GlobalState.Frm_0_Show_Row_9_OLD = Me._assignTimeLimit
 
             Else
@@ -180,9 +180,8 @@ Namespace ZENNENO
             End If
 
             Me._assignTimeLimit = iiiiXoldd
-            ' The old value is overwritten with the combined number, which includes the 1000 when
-            ' the box is checked.
-            AppGlobals.GlobalState.Frm_0_Show_Row_9_OLD = iiiiXoldd
+            ' The old value keeps the typed limit, without the 1000 added for the checkbox.
+            AppGlobals.GlobalState.Frm_0_Show_Row_9_OLD = CInt(Val(Me.GetAmountInput.TextNoComma))
 
             AppGlobals.GlobalState.sendstring = ""
             AppGlobals.GlobalState.sendstring += "UPDATE 상점 SET"
