@@ -845,6 +845,35 @@ Public Class OrderLocationChangeTests
             Assert.Equal("10", form.txt_guyek_search.Text)
         End Using
     End Sub
+
+    ' Picking the group of other initials (code 16) lists the places whose name starts outside ㄱ
+    ' to ㅎ; a place whose name is empty or missing is left out of the list.
+    <Fact>
+    Public Sub PickingAnInitialGroup_ListsItsPlaces_AndLeavesOutThoseWithoutAName()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.SkipForDay = True
+            Dim form = My.Forms.frm_대리점_상점_주문위치변경_2016통합
+            run.Open(form)
+            Dim places As New System.Data.DataTable
+            For c = 0 To 12
+                places.Columns.Add("c" & c)
+            Next
+            For Each name In {"A", "ㄴ", Nothing, ""}
+                Dim row = places.Rows.Add()
+                For c = 0 To 12
+                    row(c) = name & c
+                Next
+                row(2) = If(name, CObj(DBNull.Value))
+            Next
+            form.GetLocationGrid.DataSource = places
+            GetType(ZENNENO.frm_대리점_상점_주문위치변경_2016통합).GetField("_rowCount", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, form.GetLocationGrid.RowCount)
+
+            form.동선택후_아파트즐겨찾기_DATA배치를_가나다로_변경하기(16)
+
+            Assert.Equal(1, form.GetLocationGrid2.RowCount)
+            Assert.Equal("A3", form.GetLocationGrid2.Rows(0).Cells(1).Value)
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
