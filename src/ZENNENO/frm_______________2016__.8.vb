@@ -539,7 +539,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
             TextBox_지번위치검색.Items.Add(s_지역배열(i_index))
 
             s_항목 = s_지역배열(i_index)
-            s_지역 = Replace(s_항목, StringTable.StringTable.GetResourceString(1265614), "")
+            s_지역 = Trim(Replace(s_항목, StringTable.StringTable.GetResourceString(1265614), ""))
 
             i_길이 = 0
             s_끝글자 = ""
