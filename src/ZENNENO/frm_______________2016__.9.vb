@@ -158,7 +158,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
             temp_제외후갯수 = 0
             temp_수정위치 = 0
-            temp_수정위치 = Len(Trim(temp1))
+            temp1 = Trim(temp1)
+            temp_수정위치 = Len(temp1)
             '맨끝글자가 |면 하나줄인다.
             If temp_수정위치 > 0 Then
                 If Mid(temp1, temp_수정위치, 1) = "|" Then
