@@ -200,7 +200,7 @@ Namespace ZENNENO
             Dim mRecordAffected62 As Long = DataAccess2.ServerRegistry.Database.ExecuteSQL(AppGlobals.GlobalState.sendstring)
             ' CallDelaySetting changes only after a successful update. On failure the method ends
             ' before logging and pushing.
-            If mRecordAffected62 = -1 Then
+            If Not mRecordAffected62 = -1 Then
                 AppGlobals.GlobalState.CallDelaySetting = iiiiXoldd
             Else
                 MsgBox("잠시 서버 처리실패.. 다시 시도 바람.", MsgBoxStyle.Critical)
