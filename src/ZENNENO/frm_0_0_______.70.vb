@@ -190,7 +190,7 @@ Partial Class frm_0_0대리점관리자용
         ' Yes stores the typed value in the field, the global and the database. No puts the
         ' global's value back in the box.
         If MsgBox("원클릭 가배정허용시간 설정변경하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            _assignTimeLimit = AmountInput().TextNoComma
+            _assignTimeLimit = CInt(Val(AmountInput().TextNoComma))
             GlobalState.기사_원클릭가배정허용시간 = _assignTimeLimit
             기사_원클릭가배정허용시간_저장하기(_assignTimeLimit)
         Else
