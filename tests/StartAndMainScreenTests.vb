@@ -174,4 +174,55 @@ Public Class StartAndMainScreenTests
         End Try
     End Sub
 
+    ' The main screen's distance setting save: when the update fails (this database has no such
+    ' column), the failure message is shown and the save ends there, before the log entry, the
+    ' push to the drivers and the refresh. The handler runs on an instance made without its
+    ' constructor, as above, given the two boxes it reads.
+    <Fact>
+    Public Sub AFailedDistanceSettingSaveShowsTheFailureAndGoesNoFurther()
+        AfterLogin()
+        Dim branch As String = AppGlobals.GlobalState.CurrentBranch
+        AppGlobals.GlobalState.CurrentBranch = Unique("BR")
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(ZENNENO.frm_0_0대리점관리자용)), ZENNENO.frm_0_0대리점관리자용)
+        GC.SuppressFinalize(main)
+        Try
+            main.StatusComboBox3 = New ComboBox With {.Text = "선택"}
+            main.RateInput = New NumberInputControl.NumberInput()
+            Dim save As Reflection.MethodInfo = GetType(ZENNENO.frm_0_0대리점관리자용).GetMethod("SaveDistanceSettings", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+
+            Answering(DialogResult.OK, Sub() save.Invoke(main, New Object() {Nothing, EventArgs.Empty}))
+            Assert.Equal({"잠시 서버 처리실패.. 다시 시도 바람."}, Shown.ToArray())
+        Finally
+            AppGlobals.GlobalState.CurrentBranch = branch
+        End Try
+    End Sub
+
+    ' The assignment time limit prompt: a limit saved with the box ticked (stored with 1000 added)
+    ' is what the box shows again when the prompt is later answered No, without the 1000, and an
+    ' empty box does not stop the prompt. The update fails here (no such column), so the save ends
+    ' at the failure message.
+    <Fact>
+    Public Sub TheTimeLimitPromptAnsweredNoShowsTheLimitLastConfirmed()
+        AfterLogin()
+        Dim last As Integer = AppGlobals.GlobalState.Frm_0_Show_Row_9_OLD
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(ZENNENO.frm_0_0대리점관리자용)), ZENNENO.frm_0_0대리점관리자용)
+        GC.SuppressFinalize(main)
+        Try
+            main.AmountInput = New NumberInputControl.NumberInput()
+            main.ActiveCheckBox12 = New CheckBox With {.Checked = True}
+            Dim save As Reflection.MethodInfo = GetType(ZENNENO.frm_0_0대리점관리자용).GetMethod("SaveCallDelaySetting", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+
+            main.AmountInput.Text = "30"
+            Answering(DialogResult.Yes, Sub() save.Invoke(main, New Object() {Nothing, EventArgs.Empty}))
+            Assert.Equal({"설정하시겠습니까??", "잠시 서버 처리실패.. 다시 시도 바람."}, Shown.ToArray())
+
+            main.AmountInput.Text = ""
+            Answering(DialogResult.No, Sub() save.Invoke(main, New Object() {Nothing, EventArgs.Empty}))
+            Assert.Equal({"설정하시겠습니까??"}, Shown.ToArray())
+            Assert.Equal("30", main.AmountInput.TextNoComma)
+        Finally
+            AppGlobals.GlobalState.Frm_0_Show_Row_9_OLD = last
+        End Try
+    End Sub
+
 End Class
