@@ -874,6 +874,26 @@ Public Class OrderLocationChangeTests
             Assert.Equal("A3", form.GetLocationGrid2.Rows(0).Cells(1).Value)
         End Using
     End Sub
+
+    ' Confirming the destination (the step both order paths take first) regroups the number in the
+    ' location input; a ten-digit number and an eleven-digit mobile number keep every digit, in the
+    ' box and in the destination handed on.
+    <Fact>
+    Public Sub ConfirmingTheDestination_KeepsEveryDigitOfATenOrElevenDigitNumber()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.SkipForDay = True
+            Dim form = My.Forms.frm_대리점_상점_주문위치변경_2016통합
+            run.Open(form)
+
+            For Each number As String In {"0311234567", "01012345678"}
+                form.LocationInput.Text = number
+                form.목적지추가내용_선결제_쿠폰결제_목적지추가확인_거리요금제()
+
+                Assert.Equal(number, form.LocationInput.Text)
+                Assert.Contains(number, AppGlobals.GlobalState.CustomerDestination)
+            Next
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
