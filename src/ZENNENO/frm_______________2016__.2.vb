@@ -402,6 +402,8 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         bSuccess = DataAccess2.ServerRegistry.Database.GetDatatable(s_쿼리, _dataAdapter, _apartmentTable)
 
         If bSuccess = False Then
+            _rowCount = GetLocationGrid().RowCount
+            Exit Sub
         Else
             GetLocationGrid().DataSource = _apartmentTable
         End If
