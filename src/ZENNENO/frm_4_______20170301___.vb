@@ -73,11 +73,12 @@ Partial Public Class frm_4_대리점주문_201803_통합
         sql &= StringTable.StringTable.GetResourceString(1121038)
         ' When the query fails, the grid keeps its previous DataSource.
         If Not DataAccess2.ServerRegistry.Database.GetDatatable(sql, _dongDataAdapter, _dongDataTable) Then
+            GridRowCount = GetDataGridView2().RowCount
+            Exit Sub
         Else
             GetDataGridView2().DataSource = _dongDataTable
         End If
-        ' The columns are hidden even when the query fails, so the grid must already hold columns
-        ' with these names.
+        ' The columns are hidden only after a good read, so the grid holds columns with these names.
         GetDataGridView2().Columns(StringTable.StringTable.GetResourceString(1121084)).Visible = False
         GetDataGridView2().Columns(StringTable.StringTable.GetResourceString(1121094)).Visible = False
         GetDataGridView2().Columns(StringTable.StringTable.GetResourceString(1121106)).Visible = False
