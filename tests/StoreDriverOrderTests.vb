@@ -894,6 +894,21 @@ Public Class OrderLocationChangeTests
             Next
         End Using
     End Sub
+
+    ' An apartment read that fails before the place list was ever filled (here the hidden query
+    ' text makes every read fail) leaves the list empty instead of throwing.
+    <Fact>
+    Public Sub AFailedFirstApartmentRead_LeavesThePlaceListEmpty()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.SkipForDay = True
+            Dim form = My.Forms.frm_대리점_상점_주문위치변경_2016통합
+            run.Open(form)
+
+            form.아파트읽어오기("역삼", 0)
+
+            Assert.Equal(0, form.GetLocationGrid.RowCount)
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
