@@ -15,9 +15,9 @@ Partial Public Class frm_4_대리점주문_201803_통합
         Dim Ii As Integer
 
         SearchMode = 1
-        ' With this in effect, a failing statement (an empty cell, a region shorter than one
-        ' character, an index past the arrays) is skipped and the next line runs, so a bad row can
-        ' leave a partly filled grid row instead of stopping the method.
+        ' With this in effect, a failing statement (an empty cell, an index past the arrays) is
+        ' skipped and the next line runs, so a bad row can leave a partly filled grid row instead
+        ' of stopping the method. A row whose region is empty or cannot be read is left out.
         On Error Resume Next
 
         초기화시_도착지_금액_목적지_변수정리()
@@ -35,7 +35,9 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
         ' The copy stops once more than 20 rows match, so at most 21 stores are listed.
         For Ii = 0 To GridRowCount - 1
+            해당_지역1 = ""
             해당_지역1 = GetDataGridView2().Rows(Ii).Cells("지역").Value.ToString
+            If 해당_지역1 = "" Then Continue For
             ' Every code but 16 reads both index i_가나다_코드 and i_가나다_코드 + 1 of InitialConsonants
             ' and _koreanGroupLabels, so the code must stay below the last index of both arrays.
             If i_가나다_코드 = 16 Then
