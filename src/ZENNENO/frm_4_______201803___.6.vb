@@ -313,9 +313,12 @@ Partial Public Class frm_4_대리점주문_201803_통합
         _favoriteAddressId = i_가나다_코드
         i_index = 0
         i_순번 = 0
-        ' ZoneRateCount is taken as the number of source rows in GetOrderGrid.
+        ' ZoneRateCount is taken as the number of source rows in GetOrderGrid. A row whose address
+        ' is empty or cannot be read is left out.
         For i_index = 0 To ZoneRateCount - 1
+            s_주소입력_상세 = ""
             s_주소입력_상세 = GetOrderGrid().Rows(i_index).Cells(StringTable.StringTable.GetResourceString(1121638)).Value.ToString()
+            If s_주소입력_상세 = "" Then Continue For
 
             n_X = GetOrderGrid().Rows(i_index).Cells(StringTable.StringTable.GetResourceString(1121646)).Value
             ' Example: a stored 3000 with round 1 and limit 500 shows 3500. It is shown in red
