@@ -314,7 +314,8 @@ Partial Public Class frm_4_대리점주문_201803_통합
         If GetNoteTextBox().Text.Trim = "" Then Exit Sub
 
         _cardSelectionCancelled = False
-        On Error Resume Next
+        ' A failing statement shows its error and ends the routine without resetting the screen.
+        On Error GoTo 일반선택오류
 
         Call 목적지추가내용_선결제_쿠폰결제_목적지추가확인_거리요금제()
         If _destinationConfirmed = False Then
@@ -370,7 +371,10 @@ Partial Public Class frm_4_대리점주문_201803_통합
         GetAllowDiscountCheckBox().Checked = False
 
         GetFooterPanel().Visible = False
+        Exit Sub
 
+일반선택오류:
+        MsgBox(Err.Description, vbCritical)
     End Sub
 
 End Class
