@@ -253,9 +253,9 @@ Partial Public Class frm_4_대리점주문_201803_통합
                 S두번째문자길이 = i아파트이름길이
             End If
 
-            ' Only the first entry gets the leading separator; every later entry uses the joining
-            ' one.
-            If i호실 = 0 Then
+            ' Only the first entry added gets the leading separator; every later entry uses the
+            ' joining one.
+            If s아파트 = "" Then
                 s구분 = StringTable.StringTable.GetResourceString(1120354)
 
             Else
@@ -268,10 +268,9 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
         Next i호실
 
-        s아파트 = s아파트 & StringTable.StringTable.GetResourceString(1120420)
-
         ' After the For loop, i호실 equals the item count, so that count is what gets passed here.
         If s아파트 <> "" Then
+            s아파트 = s아파트 & StringTable.StringTable.GetResourceString(1120420)
             아파트읽어오기(s아파트, i호실)
         End If
 
