@@ -42,7 +42,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
             GetDataGridView3().Rows(인덱스).Cells(0).Value = 문자열
             GetDataGridView3().Rows(인덱스).Cells(1).Value = 문자열.Trim.Length
 
-            앞문자열 = Replace(문자열, "동", "")
+            앞문자열 = Trim(Replace(문자열, "동", ""))
 
             토탈문자열길이 = 0
             잘린문자열 = ""
@@ -75,7 +75,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
                 뒷인덱스 = 토탈문자열길이
             End If
 
-            If 인덱스 = 0 Then
+            If 뒷문자열 = "" Then
                 구분자 = ""
             Else
                 구분자 = "or"
