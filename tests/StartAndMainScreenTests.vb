@@ -142,6 +142,18 @@ Public Class StartAndMainScreenTests
         End Try
     End Sub
 
+    ' The main screen cannot be created (above), so its handlers run on an instance made without its
+    ' constructor; each test hands it the boxes its handler reads.
+    Private Shared Function MainScreenWithoutConstructor() As ZENNENO.frm_0_0대리점관리자용
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(ZENNENO.frm_0_0대리점관리자용)), ZENNENO.frm_0_0대리점관리자용)
+        GC.SuppressFinalize(main)
+        Return main
+    End Function
+
+    Private Shared Function MainScreenHandler(name As String) As Reflection.MethodInfo
+        Return GetType(ZENNENO.frm_0_0대리점관리자용).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+    End Function
+
     ' The main screen's one-touch pickup box saves the agency's one-touch setting: ON stores 1, OFF
     ' clears it, and the store-charge setting of the same member stays as it was. The screen cannot be
     ' created (above), so its click handler runs on an instance made without its constructor, given
@@ -152,12 +164,11 @@ Public Class StartAndMainScreenTests
         Dim member As String = Unique("MT")
         AppGlobals.GlobalState.DatabaseName = member
         Exec("insert into t_Member (MT_ID, ONE_TOUCH_SELECT_ORDER, BEFORE_CHARGE) values (@p0, NULL, '0, ')", member)
-        Dim main As ZENNENO.frm_0_0대리점관리자용 = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(ZENNENO.frm_0_0대리점관리자용)), ZENNENO.frm_0_0대리점관리자용)
-        GC.SuppressFinalize(main)
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
         Try
             main.ActiveCheck = New CheckBox()
             main.CheckBoxEight = New CheckBox()
-            Dim click As Reflection.MethodInfo = GetType(ZENNENO.frm_0_0대리점관리자용).GetMethod("Ck_원터치콜잡기_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Dim click As Reflection.MethodInfo = MainScreenHandler("Ck_원터치콜잡기_Click")
             Dim stored As Func(Of Object()) = Function() Rows("select ONE_TOUCH_SELECT_ORDER, BEFORE_CHARGE from t_Member where MT_ID = @p0", member).Rows(0).ItemArray
 
             main.CheckBoxEight.Checked = True
@@ -183,12 +194,11 @@ Public Class StartAndMainScreenTests
         AfterLogin()
         Dim branch As String = AppGlobals.GlobalState.CurrentBranch
         AppGlobals.GlobalState.CurrentBranch = Unique("BR")
-        Dim main As ZENNENO.frm_0_0대리점관리자용 = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(ZENNENO.frm_0_0대리점관리자용)), ZENNENO.frm_0_0대리점관리자용)
-        GC.SuppressFinalize(main)
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
         Try
             main.StatusComboBox3 = New ComboBox With {.Text = "선택"}
             main.RateInput = New NumberInputControl.NumberInput()
-            Dim save As Reflection.MethodInfo = GetType(ZENNENO.frm_0_0대리점관리자용).GetMethod("SaveDistanceSettings", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Dim save As Reflection.MethodInfo = MainScreenHandler("SaveDistanceSettings")
 
             Answering(DialogResult.OK, Sub() save.Invoke(main, New Object() {Nothing, EventArgs.Empty}))
             Assert.Equal({"잠시 서버 처리실패.. 다시 시도 바람."}, Shown.ToArray())
@@ -205,12 +215,11 @@ Public Class StartAndMainScreenTests
     Public Sub TheTimeLimitPromptAnsweredNoShowsTheLimitLastConfirmed()
         AfterLogin()
         Dim last As Integer = AppGlobals.GlobalState.Frm_0_Show_Row_9_OLD
-        Dim main As ZENNENO.frm_0_0대리점관리자용 = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(ZENNENO.frm_0_0대리점관리자용)), ZENNENO.frm_0_0대리점관리자용)
-        GC.SuppressFinalize(main)
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
         Try
             main.AmountInput = New NumberInputControl.NumberInput()
             main.ActiveCheckBox12 = New CheckBox With {.Checked = True}
-            Dim save As Reflection.MethodInfo = GetType(ZENNENO.frm_0_0대리점관리자용).GetMethod("SaveCallDelaySetting", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Dim save As Reflection.MethodInfo = MainScreenHandler("SaveCallDelaySetting")
 
             main.AmountInput.Text = "30"
             Answering(DialogResult.Yes, Sub() save.Invoke(main, New Object() {Nothing, EventArgs.Empty}))
