@@ -141,7 +141,9 @@ Friend Module ScreenKit
 
     ' The program's folder as the screens name it (My.Application.Info.DirectoryPath of the program).
     Friend Function ProgramFolder() As String
-        Return Forms2.FormRegistry.AppPaths.Info.DirectoryPath
+        Dim myProject As Type = GetType(ZENNENO.DBClass).Assembly.GetType("My.MyProject")
+        Dim application As Object = myProject.GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
+        Return application.Info.DirectoryPath
     End Function
 
     Friend Sub Pump(milliseconds As Integer)

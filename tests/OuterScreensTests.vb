@@ -1,6 +1,6 @@
 ' Tests of the jobs of the outer settings, statistics and charging screens (issues 13 and 14) that
 ' the program opens: each is opened under the name its caller uses (the aliases of
-' src/My/MyForms.Aliases*.vb, Forms2.FormRegistry, or its own default instance), after a good login.
+' src/My/MyForms.Aliases*.vb, or its own default instance), after a good login.
 ' Needs stubs/start-services running (the SQL Server replacement with src/Database/schema.sql) and a
 ' display (xvfb-run). The shared pieces (ScreenKit) are in AccountsStatsTests.vb.
 Imports System.Data
@@ -48,7 +48,7 @@ Public Class SectionRatePreviewTests
 End Class
 
 ' The main screen's menu opens the branch agency registration (Frm_1_0_2_대리점등록, the alias of
-' FRM_0_설정_지사대리점등록; also Forms2.FormRegistry.GetSecondaryDialog()).
+' FRM_0_설정_지사대리점등록, its default instance).
 <Collection("Screens")>
 Public Class BranchAgencyRegistrationTests
 
@@ -59,7 +59,7 @@ Public Class BranchAgencyRegistrationTests
         Exec("insert into SFTS_IDX_HGK (ID, JID, MC) values (@p0, 'J2', 'South')", id + 1)
         Exec("insert into SFTS_IDX_DAEK (ID, DAECID, DMC, HGID) values (@p0, 'D1', 'Agency One', @p1)", id, id)
         Try
-            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = Forms2.FormRegistry.GetSecondaryDialog()
+            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = DefaultInstance(Of ZENNENO.FRM_0_설정_지사대리점등록)()
                 Answering(DialogResult.OK, Sub() form.Show())
                 Dim branches As List(Of String()) = GridText(form.BranchGrid)
                 Dim south As Integer = branches.FindIndex(Function(r) r(0) = CStr(id + 1))
@@ -81,7 +81,7 @@ Public Class BranchAgencyRegistrationTests
         Exec("insert into SFTS_IDX_HGK (ID, JID, MC) values (@p0, 'J1', 'North')", id)
         Exec("insert into SFTS_IDX_DAEK (ID, DAECID, DMC, HGID) values (@p0, 'D1', 'Agency One', @p1)", id, id)
         Try
-            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = Forms2.FormRegistry.GetSecondaryDialog()
+            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = DefaultInstance(Of ZENNENO.FRM_0_설정_지사대리점등록)()
                 Answering(DialogResult.OK, Sub() form.Show())
                 Dim doubleClick = GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                 Dim branch As Integer = GridText(form.BranchGrid).FindIndex(Function(r) r(0) = CStr(id))
@@ -253,7 +253,7 @@ Public Class AgencyChargingTests
 
 End Class
 
-' The branch screen opens the business registration (Forms2.FormRegistry.GetPrimaryDialog(),
+' The branch screen opens the business registration (the default instance of
 ' Frm_0_설정_사업자등록증). A store with no registration row opens on an empty form; saving checks
 ' each entry in turn and names the first one missing.
 <Collection("Screens")>
@@ -263,7 +263,7 @@ Public Class BusinessRegistrationTests
     Public Sub SavingNamesTheFirstMissingOrMalformedEntry()
         AfterLogin()
         AppGlobals.GlobalState.G_대리점명 = Unique("AG")
-        Using form As ZENNENO.Frm_0_설정_사업자등록증 = Forms2.FormRegistry.GetPrimaryDialog()
+        Using form As ZENNENO.Frm_0_설정_사업자등록증 = DefaultInstance(Of ZENNENO.Frm_0_설정_사업자등록증)()
             Assert.Equal(0, Answering(DialogResult.OK, Sub() form.Show()))   ' no registration row: an empty form
             Assert.Equal(AppGlobals.GlobalState.G_대리점명, form.LAB_대리점명.Text)
             Dim save As Func(Of String) =

@@ -28,6 +28,13 @@ Namespace My
                 End Get
             End Property
 
+            ' The per-driver call list (frm_0_0대리점관리자용): the driver call statistics screen.
+            Public ReadOnly Property 기사콜리스트 As Global.ZENNENO.frm_0_통계_기사콜통계정산
+                Get
+                    Return Me.frm_0_통계_기사콜통계정산
+                End Get
+            End Property
+
         End Class
     End Module
 
