@@ -17,7 +17,7 @@ Public Class ResidentNumberTests
     Public Sub EveryNumberIsRejectedWhileTheDigitTableIsHidden()
         ' The ten allowed characters come from the hidden string table (empty), so no character
         ' survives the filter and the length check fails without throwing.
-        Assert.False(S3KX5SyF17hiZ4s990q.ResidentNumberChecker.IsValidIdNumber("800101-1234560"))
+        Assert.False(ResidentNumbers.ResidentNumberChecker.IsValidIdNumber("800101-1234560"))
     End Sub
 End Class
 

@@ -154,7 +154,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         ' 13 is the 6-digit front plus the 7-digit back.
         If STR주민번호.Length = 13 Then
-            If S3KX5SyF17hiZ4s990q.ResidentNumberChecker.IsValidIdNumber(STR주민번호) Then
+            If ResidentNumbers.ResidentNumberChecker.IsValidIdNumber(STR주민번호) Then
                 GetRegistrantIdTextBox().Text = STR주민번호
                 ' CellValues must already hold at least one element, or this assignment throws. It
                 ' is written only on a valid number.

@@ -204,7 +204,7 @@ ErrHandler:
             Exit Sub
         End If
         If sTmp.Length = 13 Then
-            If S3KX5SyF17hiZ4s990q.IdNumberValidator.IsValidIdNumber(sTmp) = True Then
+            If ResidentNumbers.IdNumberValidator.IsValidIdNumber(sTmp) = True Then
                 ' Only a number that passes validation is copied to the code box and
                 ' CurrentFields(0). CurrentFields must already hold at least one element.
                 GetTextBoxCode().Text = sTmp

@@ -1,4 +1,4 @@
-Namespace S3KX5SyF17hiZ4s990q
+Namespace ResidentNumbers
 ''' <summary>
 ''' The resident registration number check under the name the main screen calls it by.
 ''' </summary>

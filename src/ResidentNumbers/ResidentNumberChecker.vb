@@ -1,4 +1,4 @@
-Namespace S3KX5SyF17hiZ4s990q
+Namespace ResidentNumbers
 Module ResidentNumberChecker
 
     Private Function FilterAllowedChars(ByVal strArg As String) As String
