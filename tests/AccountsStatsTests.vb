@@ -469,7 +469,7 @@ Public Class BranchDepositHistoryTests
 End Class
 
 ' The main screen's statistics menu opens the store PG charge statistics
-' (Frm_0_0________.5.vb: Frm_07_통계_상점_PG충전내역.ShowDialog()).
+' (frm_0_0대리점관리자용.ManagementMenuNavigation.vb: Frm_07_통계_상점_PG충전내역.ShowDialog()).
 <Collection("Screens")>
 Public Class StorePgChargeStatisticsTests
 
@@ -526,7 +526,7 @@ Public Class StorePgChargeStatisticsTests
 
 End Class
 
-' The main screen's order grid (menu case 6, frm_0_0_______.52.vb) hands the store and its company
+' The main screen's order grid (menu case 6, frm_0_0대리점관리자용.SlipGridCellActions.vb) hands the store and its company
 ' through GlobalState.gs_MainOrderNo / gs_MainOrderIndex and opens the store notice screen.
 <Collection("Screens")>
 Public Class StoreNoticeTests
@@ -564,7 +564,7 @@ Public Class StoreNoticeTests
 
 End Class
 
-' The main screen's notice check (frm_0_0_______.cs.2.vb) hands the link and its title on and shows
+' The main screen's notice check (frm_0_0대리점관리자용.AgencyListAndUrgentNotice.vb) hands the link and its title on and shows
 ' FRM_0_Url공지전달.
 <Collection("Screens")>
 Public Class NoticeLinkTests
@@ -677,7 +677,7 @@ End Class
 
 ' The main screen's settings menu opens the virtual-account charging screen when virtual accounts
 ' are in use (RetryCount 1): WindowWidth 1 for drivers, 2 for the agency's stores
-' (Frm_0_0________.5.vb, OnMenuItemSelected).
+' (frm_0_0대리점관리자용.ManagementMenuNavigation.vb, OnMenuItemSelected).
 <Collection("Screens")>
 Public Class VirtualAccountChargingTests
 
@@ -828,7 +828,7 @@ Public Class VirtualAccountChargingTests
 End Class
 
 ' The main screen's statistics menu opens the moving-settlement history
-' (Frm_0_0________.5.vb: Frm_06_이동정산_입출내역.ShowDialog()).
+' (frm_0_0대리점관리자용.ManagementMenuNavigation.vb: Frm_06_이동정산_입출내역.ShowDialog()).
 <Collection("Screens")>
 Public Class MovingSettlementTests
 
@@ -886,7 +886,7 @@ Public Class MovingSettlementTests
 End Class
 
 ' The main screen's statistics menu opens the store deposit/withdrawal history
-' (Frm_0_0________.5.vb: Frm_00_통계_상점입출상세내역.ShowDialog()).
+' (frm_0_0대리점관리자용.ManagementMenuNavigation.vb: Frm_00_통계_상점입출상세내역.ShowDialog()).
 <Collection("Screens")>
 Public Class StoreHistoryStatisticsTests
 
@@ -1009,7 +1009,7 @@ Public Class StoreBannerTests
 
 End Class
 
-' The main screen's settings open the branch's driver refusals (frm_0_0_______.76.vb:
+' The main screen's settings open the branch's driver refusals (frm_0_0대리점관리자용.MenuButtonAndSlipActions.vb:
 ' frm_E_기사거부_지사에서_등록_2019.ShowDialog()).
 <Collection("Screens")>
 Public Class DriverRefusalTests
@@ -1076,7 +1076,7 @@ Public Class DriverRefusalTests
 
 End Class
 
-' The main screen's menu opens the agency position form (Frm_0_0________.5.vb:
+' The main screen's menu opens the agency position form (frm_0_0대리점관리자용.ManagementMenuNavigation.vb:
 ' Frm_1_5_1_대리점별좌표옵션.ShowDialog(), the alias of frm_0_설정_대리점위치지정).
 <Collection("Screens")>
 Public Class AgencyPositionTests
@@ -1130,7 +1130,7 @@ Public Class AgencyPositionTests
 
 End Class
 
-' The main screen opens the message screen (frm_0_0_______.11.vb: frm_1_메세지전송_240924.ShowDialog()).
+' The main screen opens the message screen (frm_0_0대리점관리자용.DelaySettingsAndNotices.vb: frm_1_메세지전송_240924.ShowDialog()).
 <Collection("Screens")>
 Public Class MessageScreenTests
 
@@ -1207,7 +1207,7 @@ Public Class MessageScreenTests
 End Class
 
 ' The main and store screens open the store charging when virtual accounts are not in use
-' (frm_0_0_______.16.vb: Frm_상점충전하기.ShowDialog()).
+' (frm_0_0대리점관리자용.AgencyChargeAndDeduction.vb: Frm_상점충전하기.ShowDialog()).
 <Collection("Screens")>
 Public Class StoreChargingTests
 
@@ -1293,7 +1293,7 @@ Public Class StoreChargingTests
 
 End Class
 
-' The main screen's statistics menu (Frm_0_0________.5.vb) opens these with ShowDialog(). Each opens
+' The main screen's statistics menu (frm_0_0대리점관리자용.ManagementMenuNavigation.vb) opens these with ShowDialog(). Each opens
 ' on today for the agency, hides the agency picker from an ordinary agency, and refuses a period of
 ' more than a year with a message. Their readings run through placeholder or hidden SQL, so what they
 ' read is not checked here.
@@ -1417,7 +1417,7 @@ Public Class KisRegistrationTests
 
 End Class
 
-' Driver management readies the virtual-account allocation (frm_0_0_______.65.vb: My.Forms.
+' Driver management readies the virtual-account allocation (frm_0_0대리점관리자용.DriverAuthFieldBinding.vb: My.Forms.
 ' Frm_상점_기사_가상계좌할당하기2021); its bank list comes from the KICC bank allocation form.
 <Collection("Screens")>
 Public Class VirtualAccountAllocationTests
@@ -1465,7 +1465,7 @@ Public Class VirtualAccountAllocationTests
 
 End Class
 
-' The main screen opens the combined account history (Frm_0_0________.5.vb:88). Its first Load
+' The main screen opens the combined account history (frm_0_0대리점관리자용.ManagementMenuNavigation.vb:88). Its first Load
 ' handler sets up the month's daily view from the month list, which only the second one fills: on
 ' opening the set up stops at the empty month ("-01" is no date) and the screen goes on. With the
 ' month in the list, the set up lists it from its first day, in the bottom row.

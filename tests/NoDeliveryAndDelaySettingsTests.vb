@@ -1,5 +1,5 @@
 ' The store's no-delivery areas, which the main screen shows inside its own detail panel
-' (frm_0_0_______.48.vb OnToggleOverlayClick: frm_배달불가동설정.배달불가동_설정_시작(), its PictureBox3
+' (frm_0_0대리점관리자용.FormResetAndBalanceDisplay.vb OnToggleOverlayClick: frm_배달불가동설정.배달불가동_설정_시작(), its PictureBox3
 ' panel into the detail panel); a plain form stands for that panel. (The delay settings, which it shows
 ' the same way, are in OuterScreensTests.vb: DelaySettingsTests.) Needs stubs/start-services running
 ' (the SQL Server replacement on 127.0.0.1:1433) and a display (xvfb-run). The shared pieces are in

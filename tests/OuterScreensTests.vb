@@ -179,7 +179,7 @@ Public Class BranchReceptionStatisticsTests
 End Class
 
 ' The main screen's settings menu opens the agency point charging when virtual accounts are not in
-' use (Frm_0_0________.5.vb: frm_대리점충전하기.ShowDialog()).
+' use (frm_0_0대리점관리자용.ManagementMenuNavigation.vb: frm_대리점충전하기.ShowDialog()).
 <Collection("Screens")>
 Public Class AgencyChargingTests
 
@@ -613,7 +613,7 @@ Public Class StorePositionTests
 End Class
 
 ' The main screen's dispatch list opens a driver's call counts for the period
-' (frm_0_0_______.10.vb:159: gprog_대리점.기사콜통계내역보기, the alias of frm_0_통계_기사콜통계정산).
+' (frm_0_0대리점관리자용.TabMoveAndAccountCharges.vb:159: gprog_대리점.기사콜통계내역보기, the alias of frm_0_통계_기사콜통계정산).
 <Collection("Screens")>
 Public Class DriverCallStatisticsTests
 
@@ -862,7 +862,7 @@ Public Class DriverPenaltyTests
 End Class
 
 ' The main screen's settings menu opens the driver charging when virtual accounts are not in use
-' (Frm_0_0________.5.vb:173: frm_기사충전하기_2016.ShowDialog()). Charging checks its amount first,
+' (frm_0_0대리점관리자용.ManagementMenuNavigation.vb:173: frm_기사충전하기_2016.ShowDialog()). Charging checks its amount first,
 ' then that a driver and a charge kind are chosen, before it asks for the password.
 <Collection("Screens")>
 Public Class DriverChargingTests
@@ -957,7 +957,7 @@ Public Class DriverChargingTests
 
 End Class
 
-' The main screen's delay button shows the delay settings' panel (frm_0_0_______.11.vb:85:
+' The main screen's delay button shows the delay settings' panel (frm_0_0대리점관리자용.DelaySettingsAndNotices.vb:85:
 ' frm_지연시간설정.pan_시간설정 into SecondPanel, then 시간설정_start()). The step buttons move the
 ' agency's delay by 10, 1 or 5 minutes in the chosen direction, kept within fast (0) and relaxed
 ' (100); applying asks to save the shown delay.

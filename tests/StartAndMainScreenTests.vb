@@ -113,7 +113,7 @@ Public Class StartAndMainScreenTests
     ' Behind the licence check: the main screen opens as the login opens it after a good code, with
     ' the servers pointed at the database as the login's settings read points them, and shows its
     ' tab pages.
-    <Fact(Skip:="The main screen cannot be created while the hidden strings are empty: its field initializers (ZENNENO/frm_0_0_______.vb, _selectedDate and _cutoffDate) pass a hidden string to DateAdd as the interval.")>
+    <Fact(Skip:="The main screen cannot be created while the hidden strings are empty: its field initializers (ZENNENO/frm_0_0대리점관리자용.vb, _selectedDate and _cutoffDate) pass a hidden string to DateAdd as the interval.")>
     Public Sub TheMainScreenOpensBehindTheLicenceCheckAndShowsItsTabs()
         ServerLauncher.ServerSetup.Configure()
         Dim handlerErrors As New HandlerExceptionLog()

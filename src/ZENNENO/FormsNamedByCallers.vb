@@ -4,7 +4,7 @@
 ' aliases at the end of this file.
 Namespace ZENNENO
 
-    ' The reception board the main screen keeps in step with its driver list (0_0________LOAD.VB,
+    ' The reception board the main screen keeps in step with its driver list (frm_0_0대리점관리자용.DriverAssignmentLoad.vb,
     ' 기사배정읽어오기_갱신_20210109 as frm_DriverBoard): the read table and the driver grid rows.
     Public Class frm_2_택배전산접수_C
         Inherits Form
