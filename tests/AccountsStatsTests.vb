@@ -1389,7 +1389,7 @@ Public Class StatisticsPeriodTests
 
 End Class
 
-' Store management opens the KIS card registration (frm_0_0_____A.18.vb: frm_카드접수_KIS.ShowDialog())
+' Store management opens the KIS card registration (frm_0_0_상점관리A.KisRegistration.vb: frm_카드접수_KIS.ShowDialog())
 ' with the branch's name, address and number in GlobalState. The gateway is a billing service.
 <Collection("Screens")>
 Public Class KisRegistrationTests

@@ -540,7 +540,7 @@ Public Class AgencySharingSettingsTests
 End Class
 
 ' Store management asks for a store's position through My.Forms.frm_주소좌표검색.시작(latitude,
-' longitude, address) (frm_0_0_____A.16.vb; the alias of frm_0_설정_상점위치지정), which shows the
+' longitude, address) (frm_0_0_상점관리A.ExtraInfoAndGpsLookup.vb; the alias of frm_0_설정_상점위치지정), which shows the
 ' map modally and hands the confirmed position back.
 <Collection("Screens")>
 Public Class StorePositionTests
