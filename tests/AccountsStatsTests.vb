@@ -1443,7 +1443,7 @@ Public Class VirtualAccountAllocationTests
 
     ' Clicking the bank list reads the KICC accounts left per bank: the known banks with accounts
     ' are offered.
-    <Fact(Skip:="App/DataAccess/ReportBuilder.4.vb:208: ConfigureSecondaryServer, which the count query runs first (FRM_가상계좌_은행별할당KICC_XX.vb:35), points Server11 (DatabaseGateway) at the server its hidden strings name and nothing points it back at the settings, so the query fails with '은행별 할당건수 읽어오는 중 오류'")>
+    <Fact(Skip:="App/DataAccess/ReportBuilder.RevenueEntries.vb:208: ConfigureSecondaryServer, which the count query runs first (FRM_가상계좌_은행별할당KICC_XX.vb:35), points Server11 (DatabaseGateway) at the server its hidden strings name and nothing points it back at the settings, so the query fails with '은행별 할당건수 읽어오는 중 오류'")>
     Public Sub TheBankListOffersTheKnownBanksWithAccountsLeft()
         AfterLogin()
         Dim account As String = Unique("VA")

@@ -1003,7 +1003,7 @@ Public Class DelaySettingsTests
 
 End Class
 
-' The store distance-fare settings open the distance's delivery areas (______.2.vb:356:
+' The store distance-fare settings open the distance's delivery areas (frm_5_상점_거리요금제설정2020.MapDisplay.vb:356:
 ' frm_거리요금재추가설정.ShowDialog()). It names the chosen district; the bulk-category button shows
 ' the category choice in place of delete and add, and leaving the change without Yes puts them back.
 <Collection("Screens")>
