@@ -215,7 +215,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Private ExtraDepositText As String = ""
 
     ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
-    ' The view creates its controls in the types of the first commit's fields (0_0_1__________.vb), which
+    ' The view creates its controls in the types of the first commit's fields (Frm_0_0_1_추가지출_옵션설정.vb), which
     ' name them: ConfirmButton Btn_닫기, ExportButton Btn_설정검색 (ends the row of the filters that
     ' 설정내용보기_202507 reads), HelpButton btn_전체보기_상점기사 (beside the search box over the list),
     ' ResetButton btn_설정내용_엑셀출력, GetResetButton btn_A_일수_계산 (between the withdrawal period

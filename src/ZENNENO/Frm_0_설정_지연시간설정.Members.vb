@@ -1,5 +1,5 @@
 ' Members that the code of Frm_0_설정_지연시간설정 uses under other names. InitializeComponent
-' (_________.2.Designer.vb) creates the controls below under these names; the code reaches them
+' (Frm_0_설정_지연시간설정.Designer.vb) creates the controls below under these names; the code reaches them
 ' through the Get accessors. The main screen moves pan_시간설정 into its own panel.
 Namespace ZENNENO
 Partial Public Class Frm_0_설정_지연시간설정

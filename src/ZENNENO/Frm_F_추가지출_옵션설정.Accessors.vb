@@ -172,7 +172,7 @@ Partial Class Frm_F_추가지출_옵션설정
         AddHandler RateInput.TextChanged, AddressOf OnDayCountChanged
         AddHandler DetailGrid.CellMouseDown, AddressOf OnGridCellMouseDown
         AddHandler ExpenseGrid2.CellMouseClick, AddressOf OnGridRowSelected
-        ' ConfirmButton2 is Btn_검색하기 of the first commit's fields (Frm_F__________.vb): it sits in the
+        ' ConfirmButton2 is Btn_검색하기 of the first commit's fields (Frm_F_추가지출_옵션설정.vb): it sits in the
         ' row of the search boxes that 설정내용보기_20240813 reads, as on Frm_0_0_1_추가지출_옵션설정.
         AddHandler ConfirmButton2.Click, AddressOf OnShowSettingsRequested
         AddHandler SaveSettingButton.Click, AddressOf OnOpenFolderClick

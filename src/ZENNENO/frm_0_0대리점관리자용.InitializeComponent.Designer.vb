@@ -2900,7 +2900,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.pnlDelaySetting.Name = "pnlDelaySetting"
         Me.MainTabControl.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainTabControl.Multiline = True
-        ' DealerManagement/0_0_______.2.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.DispatchRuleCheckBoxes.Designer.vb
         Dim page1 As New System.Windows.Forms.TabPage()
         page1.Name = "page1"
         page1.Text = "DetailPanel3"
@@ -2962,7 +2962,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow1_2893.Controls.Add(Me.RefreshButton3)
         Me.FooterPanel6.Size = New System.Drawing.Size(300, 150)
         flow1_2893.Controls.Add(Me.FooterPanel6)
-        ' DealerManagement/0_0_______.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.SettingsActionButtons.Designer.vb
         Dim page2 As New System.Windows.Forms.TabPage()
         page2.Name = "page2"
         page2.Text = "AmountInput1"
@@ -3033,7 +3033,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow2_3003.Controls.Add(Me.TypeComboBox2)
         Me.ValueLabel.AutoSize = True
         flow2_3003.Controls.Add(Me.ValueLabel)
-        ' DealerManagement/Frm_0_0________.2.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.FunctionTabControls.Designer.vb
         Me.TabControl5.TabPages.Add(Me.TabPage_Function5_0)
         Dim page3 As New System.Windows.Forms.TabPage()
         page3.Name = "page3"
@@ -3154,7 +3154,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.dgvDealer.Size = New System.Drawing.Size(640, 300)
         flow3_3094.Controls.Add(Me.dgvDealer)
         flow3_3094.Controls.Add(Me.btnBack)
-        ' DealerManagement/frm_0_0_______.10.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.FloatingFundCommandPanel.Designer.vb
         Me.dgv_1_부동자금금액반영내역.Columns.Add(Me.Col_IndexNo)
         Me.dgv_1_부동자금금액반영내역.Columns.Add(Me.Col_대리점아이디)
         Me.dgv_1_부동자금금액반영내역.Columns.Add(Me.Col_자금이동구분)
@@ -3209,7 +3209,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow4_3163.Controls.Add(Me.btn_PROC_클립보드_전체복사)
         Me.ckb_PermitReadMode_2_부동자금금액반영내역.AutoSize = True
         flow4_3163.Controls.Add(Me.ckb_PermitReadMode_2_부동자금금액반영내역)
-        ' DealerManagement/frm_0_0_______.11.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.GenericGridColumns.Designer.vb
         menuBar.Items.Add(Me.MenuItem12)
         Dim page5 As New System.Windows.Forms.TabPage()
         page5.Name = "page5"
@@ -3230,7 +3230,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow5_3203.Controls.Add(Me.Label34)
         Me.Label42.AutoSize = True
         flow5_3203.Controls.Add(Me.Label42)
-        ' DealerManagement/frm_0_0_______.12.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.ColumnsAndNumberInputs.Designer.vb
         Dim page6 As New System.Windows.Forms.TabPage()
         page6.Name = "page6"
         page6.Text = "Panel01"
@@ -3263,7 +3263,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow6_3221.Controls.Add(Me.NumberInput02)
         flow6_3221.Controls.Add(Me.NumberInput03)
         flow6_3221.Controls.Add(Me.NumberInput04)
-        ' DealerManagement/frm_0_0_______.13.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.SerialQuoteListControls.Designer.vb
         Me.ContextMenuStrip2.Items.Add(Me.시리얼복사ToolStripMenuItem)
         Me.ContextMenuStrip2.Items.Add(Me.handmade다중실행ToolStripMenuItem)
         Me.ContextMenuStrip2.Items.Add(Me.handmade폴더열기ToolStripMenuItem)
@@ -3298,8 +3298,8 @@ Partial Public Class frm_0_0대리점관리자용
         flow7_3261.Controls.Add(Me.만료)
         Me.Label그룹9.AutoSize = True
         flow7_3261.Controls.Add(Me.Label그룹9)
-        ' DealerManagement/frm_0_0_______.14.Designer.vb
-        ' DealerManagement/frm_0_0_______.15.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.GetDataColumns.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.SplitterAndSearchBoxes.Designer.vb
         Dim page8 As New System.Windows.Forms.TabPage()
         page8.Name = "page8"
         page8.Text = "DragPanel"
@@ -3323,7 +3323,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow8_3290.Controls.Add(Me.ManagerLabel)
         Me.ScrollPanel.Size = New System.Drawing.Size(300, 150)
         flow8_3290.Controls.Add(Me.ScrollPanel)
-        ' DealerManagement/frm_0_0_______.16.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.ItemsGridPanel.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.MainTabPage)
         Me.ItemsGrid.Columns.Add(Me.SelectColumn2)
         Dim flow8_3312 As New System.Windows.Forms.FlowLayoutPanel()
@@ -3374,7 +3374,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow8_3312.Controls.Add(Me.RemarkLabel)
         Me.ItemsGrid.Size = New System.Drawing.Size(640, 300)
         flow8_3312.Controls.Add(Me.ItemsGrid)
-        ' DealerManagement/frm_0_0_______.17.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.DetailTabInputs.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.MainTab)
         Me.MainTabControl.TabPages.Add(Me.DetailTab3)
         Dim flow8_3363 As New System.Windows.Forms.FlowLayoutPanel()
@@ -3418,7 +3418,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow8_3363.Controls.Add(Me.StatusLabel8)
         Me.SidePanel3.Size = New System.Drawing.Size(300, 150)
         flow8_3363.Controls.Add(Me.SidePanel3)
-        ' DealerManagement/frm_0_0_______.18.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.AmountInputOptions.Designer.vb
         Dim page9 As New System.Windows.Forms.TabPage()
         page9.Name = "page9"
         page9.Text = "DetailPanel5"
@@ -3464,7 +3464,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow9_3409.Controls.Add(Me.ModifiedLabel)
         Me.CountLabel8.AutoSize = True
         flow9_3409.Controls.Add(Me.CountLabel8)
-        ' DealerManagement/frm_0_0_______.19.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.DriverAppOptionCheckBoxes.Designer.vb
         Dim page10 As New System.Windows.Forms.TabPage()
         page10.Name = "page10"
         page10.Text = "ContentPanel3"
@@ -3509,7 +3509,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow10_3455.Controls.Add(Me.CheckBoxFourteen)
         Me.CheckBoxFifteen.AutoSize = True
         flow10_3455.Controls.Add(Me.CheckBoxFifteen)
-        ' DealerManagement/frm_0_0_______.2.designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.GridsTimersAndWorkers.Designer.vb
         Dim page11 As New System.Windows.Forms.TabPage()
         page11.Name = "page11"
         page11.Text = "mainPanel2"
@@ -3537,7 +3537,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow11_3500.Controls.Add(Me.amountLabel3)
         Me.footerPanel2.Size = New System.Drawing.Size(300, 150)
         flow11_3500.Controls.Add(Me.footerPanel2)
-        ' DealerManagement/frm_0_0_______.20.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.ActionButtonSet.Designer.vb
         Dim page12 As New System.Windows.Forms.TabPage()
         page12.Name = "page12"
         page12.Text = "ActionButton01"
@@ -3565,7 +3565,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow12_3528.Controls.Add(Me.ActionButton21)
         flow12_3528.Controls.Add(Me.ActionButton22)
         flow12_3528.Controls.Add(Me.ActionButton23)
-        ' DealerManagement/frm_0_0_______.3.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.MainGridAndLabels.Designer.vb
         Me.mainGrid.Columns.Add(Me.nameColumn7)
         Me.mainGrid.Columns.Add(Me.codeColumn3)
         Me.mainGrid.Columns.Add(Me.phoneColumn4)
@@ -3617,7 +3617,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow13_3564.Controls.Add(Me.exportButton3)
         Me.mainGrid.Size = New System.Drawing.Size(640, 300)
         flow13_3564.Controls.Add(Me.mainGrid)
-        ' DealerManagement/frm_0_0_______.4.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.PictureButtons.Designer.vb
         Dim page14 As New System.Windows.Forms.TabPage()
         page14.Name = "page14"
         page14.Text = "firstPicture"
@@ -3652,7 +3652,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow14_3608.Controls.Add(Me.codeLabel5)
         flow14_3608.Controls.Add(Me.remarksTextBox2)
         flow14_3608.Controls.Add(Me.discountInput)
-        ' DealerManagement/frm_0_0_______.5.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.DriverGridAndInputs.Designer.vb
         Me.gridResults.Columns.Add(Me.columnSelect)
         Dim page15 As New System.Windows.Forms.TabPage()
         page15.Name = "page15"
@@ -3710,7 +3710,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow15_3644.Controls.Add(Me.textBoxSearch)
         flow15_3644.Controls.Add(Me.pictureBoxLogo)
         flow15_3644.Controls.Add(Me.pictureBoxPreview)
-        ' DealerManagement/frm_0_0_______.6.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.VirtualAccountInputs.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.firstTabPage)
         Dim flow15_3698 As New System.Windows.Forms.FlowLayoutPanel()
         flow15_3698.Dock = System.Windows.Forms.DockStyle.Fill
@@ -3744,7 +3744,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow15_3698.Controls.Add(Me.fourthPanel)
         Me.titleLabel6.AutoSize = True
         flow15_3698.Controls.Add(Me.titleLabel6)
-        ' DealerManagement/frm_0_0_______.7.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.SettingsTabAndColumns.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.settingsTab)
         Dim flow15_3732 As New System.Windows.Forms.FlowLayoutPanel()
         flow15_3732.Dock = System.Windows.Forms.DockStyle.Fill
@@ -3758,7 +3758,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow15_3732.Controls.Add(Me.activeCheckBox4)
         Me.memoTextBox.Size = New System.Drawing.Size(300, 120)
         flow15_3732.Controls.Add(Me.memoTextBox)
-        ' DealerManagement/frm_0_0_______.8.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.ShopSearchAndVoucherPanel.Designer.vb
         menuBar.Items.Add(Me.printMenuItem2)
         Dim page16 As New System.Windows.Forms.TabPage()
         page16.Name = "page16"
@@ -3802,7 +3802,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow16_3750.Controls.Add(Me.quantityInput2)
         flow16_3750.Controls.Add(Me.searchHintBox)
         flow16_3750.Controls.Add(Me.applyButton2)
-        ' DealerManagement/frm_0_0_______.9.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.PhoneMaskAndOptions.Designer.vb
         Dim page17 As New System.Windows.Forms.TabPage()
         page17.Name = "page17"
         page17.Text = "GridPanel2"
@@ -3856,7 +3856,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow17_3793.Controls.Add(Me.DiscountCheckBox)
         Me.ApprovedCheckBox2.AutoSize = True
         flow17_3793.Controls.Add(Me.ApprovedCheckBox2)
-        ' DealerManagement/frm_0_0_______.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.SummaryLabelsAndTimers.Designer.vb
         Dim page18 As New System.Windows.Forms.TabPage()
         page18.Name = "page18"
         page18.Text = "FirstPanel"
@@ -3916,7 +3916,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.FifteenthLabel.AutoSize = True
         flow18_3847.Controls.Add(Me.FifteenthLabel)
         flow18_3847.Controls.Add(Me.FourthButton)
-        ' DealerManagement/frm_0_0_______.vb
+        ' DealerManagement/frm_0_0대리점관리자용.ShopGridAndSettingsButtons.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.detailTab2)
         Me.shopGrid.Columns.Add(Me.nameColumn2)
         Me.shopGrid.Columns.Add(Me.enabledColumn)
@@ -3948,7 +3948,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow18_3911.Controls.Add(Me.totalLabel4)
         flow18_3911.Controls.Add(Me.statisticsButton)
         flow18_3911.Controls.Add(Me.barcodePicture)
-        ' DealerManagement/frm_0_0________.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.MarkerAndPhoneSearch.Designer.vb
         Dim page19 As New System.Windows.Forms.TabPage()
         page19.Name = "page19"
         page19.Text = "dgv_휴대폰검색"
@@ -3981,7 +3981,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow19_3939.Controls.Add(Me.lb_건수)
         Me.lb_안내.AutoSize = True
         flow19_3939.Controls.Add(Me.lb_안내)
-        ' DealerManagement/frm_0________.Designer.vb
+        ' DealerManagement/frm_0_0대리점관리자용.LetteredTabControls.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.TabPageA)
         Me.MainTabControl.TabPages.Add(Me.TabPageB)
         Dim flow19_3970 As New System.Windows.Forms.FlowLayoutPanel()
@@ -4058,7 +4058,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow19_3970.Controls.Add(Me.LabelM)
         Me.LabelN.AutoSize = True
         flow19_3970.Controls.Add(Me.LabelN)
-        ' ZENNENO/0._______.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.DealerGridAndToolbar.Designer.vb
         Me.gridContextMenu.Items.Add(Me.exportMenuItem2)
         Me.gridContextMenu.Items.Add(Me.printMenuItem)
         Dim page20 As New System.Windows.Forms.TabPage()
@@ -4178,7 +4178,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow21_4101.Controls.Add(Me.CheckBox1)
         Me.agreeCheck.AutoSize = True
         flow21_4101.Controls.Add(Me.agreeCheck)
-        ' ZENNENO/_frm_0_0_______.vb
+        ' ZENNENO/frm_0_0대리점관리자용.DriverFormControls.Designer.vb
         Dim page22 As New System.Windows.Forms.TabPage()
         page22.Name = "page22"
         page22.Text = "Panel2"
@@ -4227,7 +4227,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow22_4167.Controls.Add(Me.TextBox4)
         flow22_4167.Controls.Add(Me.TextBox52)
         flow22_4167.Controls.Add(Me.TextBox6)
-        ' ZENNENO/frm_0_0_______.10.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.ChargeSearchGrids.Designer.vb
         Dim page23 As New System.Windows.Forms.TabPage()
         page23.Name = "page23"
         page23.Text = "SearchPanel"
@@ -4255,7 +4255,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow23_4216.Controls.Add(Me.AgencyGrid)
         Me.SummaryLabel.AutoSize = True
         flow23_4216.Controls.Add(Me.SummaryLabel)
-        ' ZENNENO/frm_0_0_______.11.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.DriverAuthControls.Designer.vb
         Dim page24 As New System.Windows.Forms.TabPage()
         page24.Name = "page24"
         page24.Text = "GetButtonPanel4"
@@ -4307,7 +4307,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow24_4244.Controls.Add(Me.GetHelpButton)
         Me.GetChartPanel.Size = New System.Drawing.Size(300, 150)
         flow24_4244.Controls.Add(Me.GetChartPanel)
-        ' ZENNENO/frm_0_0_______.12.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.DriverFieldInputs.Designer.vb
         Dim page25 As New System.Windows.Forms.TabPage()
         page25.Name = "page25"
         page25.Text = "Panel1"
@@ -4374,7 +4374,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.Label20.AutoSize = True
         flow25_4296.Controls.Add(Me.Label20)
         flow25_4296.Controls.Add(Me.Button42)
-        ' ZENNENO/frm_0_0_______.13.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.DriverDetailInputs.Designer.vb
         Dim page26 As New System.Windows.Forms.TabPage()
         page26.Name = "page26"
         page26.Text = "Panel13"
@@ -4439,7 +4439,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow26_4363.Controls.Add(Me.TextBox7)
         Me.Label21.AutoSize = True
         flow26_4363.Controls.Add(Me.Label21)
-        ' ZENNENO/frm_0_0_______.14.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.SampleSearchControls.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.tabPage_spi)
         Dim flow26_4425 As New System.Windows.Forms.FlowLayoutPanel()
         flow26_4425.Dock = System.Windows.Forms.DockStyle.Fill
@@ -4508,7 +4508,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow26_4425.Controls.Add(Me.label_cost_deposit_discount)
         Me.checkBox_receipt.AutoSize = True
         flow26_4425.Controls.Add(Me.checkBox_receipt)
-        ' ZENNENO/frm_0_0_______.2.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.DispatchGridsAndTimers.Designer.vb
         Dim page27 As New System.Windows.Forms.TabPage()
         page27.Name = "page27"
         page27.Text = "ContentPanel2"
@@ -4545,7 +4545,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow27_4497.Controls.Add(Me.HistoryGrid2)
         Me.SummaryGrid3.Size = New System.Drawing.Size(640, 300)
         flow27_4497.Controls.Add(Me.SummaryGrid3)
-        ' ZENNENO/frm_0_0_______.2.vb
+        ' ZENNENO/frm_0_0대리점관리자용.ContactLabelsAndWorker.vb
         Dim page28 As New System.Windows.Forms.TabPage()
         page28.Name = "page28"
         page28.Text = "StatusLabel6"
@@ -4592,7 +4592,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow28_4534.Controls.Add(Me.SearchLabel)
         Me.ResultLabel.AutoSize = True
         flow28_4534.Controls.Add(Me.ResultLabel)
-        ' ZENNENO/frm_0_0_______.3.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.CommandTabAndPictures.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.tp_명령어)
         Me.MainTabControl.TabPages.Add(Me.tp_상세)
         Me.MainTabControl.TabPages.Add(Me.tp_설정)
@@ -4633,7 +4633,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow28_4580.Controls.Add(Me.pic_출력)
         flow28_4580.Controls.Add(Me.pic_도움말)
         flow28_4580.Controls.Add(Me.pic_종료)
-        ' ZENNENO/frm_0_0_______.3.vb
+        ' ZENNENO/frm_0_0대리점관리자용.InitialLoadAndClosing.vb
         Dim page29 As New System.Windows.Forms.TabPage()
         page29.Name = "page29"
         page29.Text = "Btn_상점충전"
@@ -4660,7 +4660,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow29_4622.Controls.Add(Me.Btn_기사관리_2025)
         Me.dbg_대리점_읽어두기_2025.Size = New System.Drawing.Size(640, 300)
         flow29_4622.Controls.Add(Me.dbg_대리점_읽어두기_2025)
-        ' ZENNENO/frm_0_0_______.4.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.MainTabsAndOptions.Designer.vb
         Me.MainTabs.TabPages.Add(Me.FirstTabPage2)
         Me.MainTabs.TabPages.Add(Me.SecondTabPage)
         Me.MainTabs.TabPages.Add(Me.ThirdTabPage)
@@ -4713,7 +4713,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow30_4655.Controls.Add(Me.NoteLabel)
         Me.VersionLabel.AutoSize = True
         flow30_4655.Controls.Add(Me.VersionLabel)
-        ' ZENNENO/frm_0_0_______.5.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.MessageOptionsAndGrids.Designer.vb
         Dim page31 As New System.Windows.Forms.TabPage()
         page31.Name = "page31"
         page31.Text = "ButtonPanel"
@@ -4760,7 +4760,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.RememberCheck.AutoSize = True
         flow31_4702.Controls.Add(Me.RememberCheck)
         flow31_4702.Controls.Add(Me.ApplyButton)
-        ' ZENNENO/frm_0_0_______.6.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.CallViewOptionBoxes.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.detailTab)
         Dim flow31_4746 As New System.Windows.Forms.FlowLayoutPanel()
         flow31_4746.Dock = System.Windows.Forms.DockStyle.Fill
@@ -4801,7 +4801,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow31_4746.Controls.Add(Me.quantityInput)
         Me.priceLabel.AutoSize = True
         flow31_4746.Controls.Add(Me.priceLabel)
-        ' ZENNENO/frm_0_0_______.7.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.CoolPanelAndMenus.Designer.vb
         menuBar.Items.Add(Me.oneCoolStripMenuItem)
         menuBar.Items.Add(Me.separator1ToolStripMenuItem)
         menuBar.Items.Add(Me.twoToolStripMenuItem)
@@ -4844,7 +4844,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow32_4796.Controls.Add(Me.ImagePictureBox)
         flow32_4796.Controls.Add(Me.SpacerButton)
         flow32_4796.Controls.Add(Me.cool_Label5)
-        ' ZENNENO/frm_0_0_______.8.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.MenuItemsAndLimits.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.DetailTabPage)
         menuBar.Items.Add(Me.FileMenuItem)
         menuBar.Items.Add(Me.EditMenuItem)
@@ -4886,7 +4886,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow32_4836.Controls.Add(Me.RefreshButton)
         Me.FooterLabel.AutoSize = True
         flow32_4836.Controls.Add(Me.FooterLabel)
-        ' ZENNENO/frm_0_0_______.9.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.NoticeAndFilterFields.Designer.vb
         Dim page33 As New System.Windows.Forms.TabPage()
         page33.Name = "page33"
         page33.Text = "mainPanel"
@@ -4938,7 +4938,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow33_4875.Controls.Add(Me.autoRefreshCheckBox)
         Me.selectAllCheckBox.AutoSize = True
         flow33_4875.Controls.Add(Me.selectAllCheckBox)
-        ' ZENNENO/frm_0_0_______.Designer.vb
+        ' ZENNENO/frm_0_0대리점관리자용.Designer.vb
         Me.MainTabControl.TabPages.Add(Me.GeneralTab)
         Me.MainTabControl.TabPages.Add(Me.DetailsTab)
         Me.MainTabControl.TabPages.Add(Me.HistoryTab)

@@ -1,6 +1,6 @@
 ' Members that the code of frm_0_설정_상점_배달불가설정_거리요금제설정2020 uses under other names.
 ' The view creates its controls in the order and of the types of the first commit's fields
-' (frm_0_____________________2020.vb), which name what each control is: SearchBox txt_대리점_동검색,
+' (frm_0_설정_상점_배달불가설정_거리요금제설정2020.vb), which name what each control is: SearchBox txt_대리점_동검색,
 ' StoreGrid DBG_대리점_동명, SearchBox2 txt_대리점_상점검색, BaseFeeGrid DBG_상점배달가능여부.
 ' InitializeComponent creates the controls below under these names; the code reaches them through
 ' the accessors.

@@ -1,5 +1,5 @@
 ' Members that the code of frm_0_설정_지정요금제_지도_2015 uses under other names. InitializeComponent
-' (_________2015.Designer.vb) creates the controls below under these names; the code reaches them
+' (frm_0_설정_지정요금제_지도_2015.Designer.vb) creates the controls below under these names; the code reaches them
 ' through the Get accessors. Where the view holds no control for a name the code reads, a plain
 ' control of that kind stands for it, and the column indexes and SQL fragments that no file holds
 ' are declared with the columns the code shows and hides and empty text.

@@ -1243,7 +1243,7 @@ Partial Class frm__0_설정_방식_할증설정하기
     End Sub
 
     ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
-    ' Each tab's buttons are told apart by the first commit's fields (____________.vb): the view adds
+    ' Each tab's buttons are told apart by the first commit's fields (frm__0_설정_방식_할증설정하기.vb): the view adds
     ' each container's children in the reverse order of those declarations, so Button4/Button5 are
     ' btn설정저장/btn설정취소 (their creation also lines up with the declarations by type), Button7/Button8
     ' btn상점설정저장하기/btn상점설정나가기, SaveButton/CancelButton their _A copies on the totals tab, and

@@ -123,7 +123,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
     Const cGS_스케쥴링_대리점_전체항목_출금취소 As String = "출금취소"
     Const cGS_스케쥴링_대리점_전체항목_상점환불 As String = "상점환불"
 
-    ' Formats, column names and SQL parts of the store detail views (frm____________.vb).
+    ' Formats, column names and SQL parts of the store detail views (frm_통합가상계좌_입출내역보기2018.StoreDriverDetailView.vb).
     Const g_says_comma_format As String = "#,##0"
     Const sz_날짜포맷_기본 As String = "yyyy-MM-dd"
     Const sz_Day As String = "d"
