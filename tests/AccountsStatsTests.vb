@@ -1,5 +1,5 @@
-' Tests of the jobs of the virtual-account, charging, settlement and card screens (issue 8) and of the
-' statistics, message, location, icon and tray-notice screens (issue 10). Each screen is opened as its
+' Tests of the jobs of the virtual-account, charging, settlement and card screens and of the
+' statistics, message, location, icon and tray-notice screens. Each screen is opened as its
 ' caller opens it after a good login (the servers pointed at the database of the settings, as the
 ' login does), its job is run through its own controls, and what it leaves is read back.
 ' Needs stubs/start-services running (the SQL Server replacement on 127.0.0.1:1433 with

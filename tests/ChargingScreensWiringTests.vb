@@ -1,5 +1,5 @@
-' Tests of the charging screens' handlers wired for issue 14: each job is run through the control
-' that now runs it, on the screen opened as the program opens it, after a good login.
+' Tests of the charging screens' handlers: each job is run through the control
+' that runs it, on the screen opened as the program opens it, after a good login.
 ' Needs a display (xvfb-run). The shared pieces (ScreenKit) are in AccountsStatsTests.vb.
 Imports System.Windows.Forms
 

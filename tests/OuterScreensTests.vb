@@ -1,4 +1,4 @@
-' Tests of the jobs of the outer settings, statistics and charging screens (issues 13 and 14) that
+' Tests of the jobs of the outer settings, statistics and charging screens that
 ' the program opens: each is opened under the name its caller uses (the aliases of
 ' src/My/MyForms.Aliases*.vb, or its own default instance), after a good login.
 ' Needs stubs/start-services running (the SQL Server replacement with src/Database/schema.sql) and a

@@ -1,4 +1,4 @@
-' The designated-rate map settings screen (frm_0_설정_지정요금제_지도_2015, issue 13), opened as its
+' The designated-rate map settings screen (frm_0_설정_지정요금제_지도_2015), opened as its
 ' default instance after a good login. Needs stubs/start-services running (the SQL Server replacement
 ' on 127.0.0.1:1433) and a display (xvfb-run). The shared pieces (ScreenKit) are in
 ' AccountsStatsTests.vb. Its maps (WebBrowser) never load here: opening waits on them as long as its

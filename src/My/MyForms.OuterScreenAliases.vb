@@ -1,7 +1,7 @@
 Namespace My
 
     ' Names under which the screens open forms of the outer statistics, charging and virtual
-    ' account group (issue 14) that are declared under other names. Each returns the default
+    ' account group that are declared under other names. Each returns the default
     ' instance of the form it stands for.
     Partial Friend Module MyProject
         Partial Friend Class MyForms
