@@ -624,7 +624,7 @@ Public Class DriverCallStatisticsTests
         AfterLogin()
         Dim form As ZENNENO.frm_0_통계_기사콜통계정산 = DefaultInstance(Of ZENNENO.frm_0_통계_기사콜통계정산)()
         Try
-            Answering(DialogResult.OK, Sub() ZENNENO.FormAliases14.gprog_대리점.기사콜통계내역보기("2026-01-01 00:00:00", "2026-01-02 00:00:00", "Kim", "AG1"))
+            Answering(DialogResult.OK, Sub() ZENNENO.FormAliasesAccountsStatistics.gprog_대리점.기사콜통계내역보기("2026-01-01 00:00:00", "2026-01-02 00:00:00", "Kim", "AG1"))
             Assert.True(form.Visible)
             Assert.Equal("Kim 콜수통계내역", form.lab기사명.Text)
             Assert.Empty(GridText(form.dbg기사통계))

@@ -30,7 +30,7 @@ End Namespace
 Namespace ZENNENO
 
     ' The same forms under the bare names the screens call them by, as default instances.
-    Friend Module FormAliases14
+    Friend Module FormAliasesAccountsStatistics
 
         ' Driver management (frm_0_0_기사관리_2025_01) allocates a driver's virtual account here.
         Friend ReadOnly Property frm_가상계좌 As FRM_WC_가상계좌_은행별할당
