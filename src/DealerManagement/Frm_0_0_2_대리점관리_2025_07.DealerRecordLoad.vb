@@ -370,7 +370,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         OptionDigitOne = FirstCheckFlag Mod 10
 
         ' "\" is integer division, so OptionDigitTwo is the hundreds digit, e.g. 160 gives 1.
-        OptionDigitTwo = CInt((FirstCheckFlag \ 100) Mod 10)
+        OptionDigitTwo = (FirstCheckFlag \ 100) Mod 10
 
 
         ' Digit 2 checks box 2 and leaves box 1 as it was. Every other value except 1 unchecks box
