@@ -210,7 +210,7 @@ Public Class CardAmountEntryTests
             form.Digit0Button.PerformClick()
             form.ConfirmPaymentButton.PerformClick()
             Assert.True(AppGlobals.GlobalState.IsConfirmed)
-            Assert.Equal(12500L, CLng(AppGlobals.GlobalState.PaymentAmount))
+            Assert.Equal(12500L, AppGlobals.GlobalState.PaymentAmount)
         End Using
     End Sub
 
@@ -227,7 +227,7 @@ Public Class CardAmountEntryTests
                 Assert.True(form.ConfirmPaymentButton.Enabled)
                 form.CancelPaymentButton.PerformClick()
                 Assert.False(AppGlobals.GlobalState.IsConfirmed)
-                Assert.Equal(0L, CLng(AppGlobals.GlobalState.PaymentAmount))
+                Assert.Equal(0L, AppGlobals.GlobalState.PaymentAmount)
             End Using
         Finally
             AppGlobals.GlobalState.PrepaidMode = 0

@@ -352,7 +352,7 @@ Public Class DriverManagementTests
             Assert.Equal("사무실콜을 핸드폰으로 돌리시겠습니까?", run.Messages.First())
             Assert.True(form.chk_기사_전체기사콜보기.Checked)
             Assert.Equal(1, AppGlobals.GlobalState.FSharedrate)
-            Assert.Equal("핸드폰콜", CStr(db.GetOneValue("select 전체콜수신 from dgt기사 where 기사명 = '" & ScreenRun.LoginStore & "'")))
+            Assert.Equal("핸드폰콜", db.GetOneValue("select 전체콜수신 from dgt기사 where 기사명 = '" & ScreenRun.LoginStore & "'"))
             db.ExecuteSQL("delete from dgt기사")
         End Using
     End Sub
@@ -372,7 +372,7 @@ Public Class DriverManagementTests
 
             form.btn_대리점포인트유지잔액_저장.PerformClick()
 
-            Assert.Equal("50000", CStr(db.GetOneValue("select L_대리점포인트유지잔액 from 법인이_직원에게_합당한_권한리스트관리 where 사원코드 = '" & ScreenRun.LoginStore & "'")))
+            Assert.Equal("50000", db.GetOneValue("select L_대리점포인트유지잔액 from 법인이_직원에게_합당한_권한리스트관리 where 사원코드 = '" & ScreenRun.LoginStore & "'"))
         End Using
     End Sub
 
@@ -393,7 +393,7 @@ Public Class DriverManagementTests
 
             Assert.True(form.CHK_콜남은시간순서로보기.Checked)
             Assert.Equal(1, AppGlobals.GlobalState.remainingTimeSort)
-            Assert.Equal("1", CStr(db.GetOneValue("select I_배달기사_콜_남은시간순서로만보기 from 법인이_직원에게_합당한_권한리스트관리 where 사원코드 = '" & ScreenRun.LoginStore & "'")))
+            Assert.Equal("1", db.GetOneValue("select I_배달기사_콜_남은시간순서로만보기 from 법인이_직원에게_합당한_권한리스트관리 where 사원코드 = '" & ScreenRun.LoginStore & "'"))
         End Using
     End Sub
 
@@ -586,7 +586,7 @@ Public Class DriverManagementTests
 
             form.기사_해당기사_요금구간설정_내용기록()
 
-            Assert.Equal("20-50-40-60-10-30-", CStr(db.GetOneValue("select charfld1 from financecd where mcode = 'tier_user'")))
+            Assert.Equal("20-50-40-60-10-30-", db.GetOneValue("select charfld1 from financecd where mcode = 'tier_user'"))
             Assert.Contains("저장되었습니다.", run.Messages)
             db.ExecuteSQL("delete from financecd")
             AppGlobals.GlobalState.CurrentUser = ""
@@ -1066,13 +1066,13 @@ Public Class QuickErrandTests
             form.GetInputTextBox01.Text = "01055556666"
             form.CustomerInfoSaveButton.PerformClick()
             Assert.StartsWith("우측 고객명단에 존재합니다 !!", run.Messages.Last())
-            Assert.Equal("0", CStr(db.GetOneValue("select count(*) from 거래처G")))
+            Assert.Equal("0", db.GetOneValue("select count(*) from 거래처G"))
 
             form.GetInputTextBox01.Text = "01077778888"
             form.CustomerInfoSaveButton.PerformClick()
 
             Assert.Contains("고객명단 추가완료 !!", run.Messages)
-            Assert.Equal("0212345678", CStr(db.GetOneValue("select 호출명칭 from 거래처G where 회원사명 = N'한빛상사' and 자료구분0_상점1_고객2 = 2 and 고객사내코드 = '" & ScreenRun.LoginStore & "'")))
+            Assert.Equal("0212345678", db.GetOneValue("select 호출명칭 from 거래처G where 회원사명 = N'한빛상사' and 자료구분0_상점1_고객2 = 2 and 고객사내코드 = '" & ScreenRun.LoginStore & "'"))
         End Using
     End Sub
 
