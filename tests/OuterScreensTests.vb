@@ -1,6 +1,6 @@
-' Tests of the jobs of the outer settings, statistics and charging screens (issues 13 and 14) that
+' Tests of the jobs of the outer settings, statistics and charging screens that
 ' the program opens: each is opened under the name its caller uses (the aliases of
-' src/My/MyForms.Aliases*.vb, Forms2.FormRegistry, or its own default instance), after a good login.
+' src/My/MyForms.Aliases*.vb, or its own default instance), after a good login.
 ' Needs stubs/start-services running (the SQL Server replacement with src/Database/schema.sql) and a
 ' display (xvfb-run). The shared pieces (ScreenKit) are in AccountsStatsTests.vb.
 Imports System.Data
@@ -48,7 +48,7 @@ Public Class SectionRatePreviewTests
 End Class
 
 ' The main screen's menu opens the branch agency registration (Frm_1_0_2_대리점등록, the alias of
-' FRM_0_설정_지사대리점등록; also Forms2.FormRegistry.GetSecondaryDialog()).
+' FRM_0_설정_지사대리점등록, its default instance).
 <Collection("Screens")>
 Public Class BranchAgencyRegistrationTests
 
@@ -59,7 +59,7 @@ Public Class BranchAgencyRegistrationTests
         Exec("insert into SFTS_IDX_HGK (ID, JID, MC) values (@p0, 'J2', 'South')", id + 1)
         Exec("insert into SFTS_IDX_DAEK (ID, DAECID, DMC, HGID) values (@p0, 'D1', 'Agency One', @p1)", id, id)
         Try
-            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = Forms2.FormRegistry.GetSecondaryDialog()
+            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = DefaultInstance(Of ZENNENO.FRM_0_설정_지사대리점등록)()
                 Answering(DialogResult.OK, Sub() form.Show())
                 Dim branches As List(Of String()) = GridText(form.BranchGrid)
                 Dim south As Integer = branches.FindIndex(Function(r) r(0) = CStr(id + 1))
@@ -81,7 +81,7 @@ Public Class BranchAgencyRegistrationTests
         Exec("insert into SFTS_IDX_HGK (ID, JID, MC) values (@p0, 'J1', 'North')", id)
         Exec("insert into SFTS_IDX_DAEK (ID, DAECID, DMC, HGID) values (@p0, 'D1', 'Agency One', @p1)", id, id)
         Try
-            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = Forms2.FormRegistry.GetSecondaryDialog()
+            Using form As ZENNENO.FRM_0_설정_지사대리점등록 = DefaultInstance(Of ZENNENO.FRM_0_설정_지사대리점등록)()
                 Answering(DialogResult.OK, Sub() form.Show())
                 Dim doubleClick = GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                 Dim branch As Integer = GridText(form.BranchGrid).FindIndex(Function(r) r(0) = CStr(id))
@@ -179,7 +179,7 @@ Public Class BranchReceptionStatisticsTests
 End Class
 
 ' The main screen's settings menu opens the agency point charging when virtual accounts are not in
-' use (Frm_0_0________.5.vb: frm_대리점충전하기.ShowDialog()).
+' use (frm_0_0대리점관리자용.ManagementMenuNavigation.vb: frm_대리점충전하기.ShowDialog()).
 <Collection("Screens")>
 Public Class AgencyChargingTests
 
@@ -253,7 +253,7 @@ Public Class AgencyChargingTests
 
 End Class
 
-' The branch screen opens the business registration (Forms2.FormRegistry.GetPrimaryDialog(),
+' The branch screen opens the business registration (the default instance of
 ' Frm_0_설정_사업자등록증). A store with no registration row opens on an empty form; saving checks
 ' each entry in turn and names the first one missing.
 <Collection("Screens")>
@@ -263,7 +263,7 @@ Public Class BusinessRegistrationTests
     Public Sub SavingNamesTheFirstMissingOrMalformedEntry()
         AfterLogin()
         AppGlobals.GlobalState.G_대리점명 = Unique("AG")
-        Using form As ZENNENO.Frm_0_설정_사업자등록증 = Forms2.FormRegistry.GetPrimaryDialog()
+        Using form As ZENNENO.Frm_0_설정_사업자등록증 = DefaultInstance(Of ZENNENO.Frm_0_설정_사업자등록증)()
             Assert.Equal(0, Answering(DialogResult.OK, Sub() form.Show()))   ' no registration row: an empty form
             Assert.Equal(AppGlobals.GlobalState.G_대리점명, form.LAB_대리점명.Text)
             Dim save As Func(Of String) =
@@ -540,7 +540,7 @@ Public Class AgencySharingSettingsTests
 End Class
 
 ' Store management asks for a store's position through My.Forms.frm_주소좌표검색.시작(latitude,
-' longitude, address) (frm_0_0_____A.16.vb; the alias of frm_0_설정_상점위치지정), which shows the
+' longitude, address) (frm_0_0_상점관리A.ExtraInfoAndGpsLookup.vb; the alias of frm_0_설정_상점위치지정), which shows the
 ' map modally and hands the confirmed position back.
 <Collection("Screens")>
 Public Class StorePositionTests
@@ -613,7 +613,7 @@ Public Class StorePositionTests
 End Class
 
 ' The main screen's dispatch list opens a driver's call counts for the period
-' (frm_0_0_______.10.vb:159: gprog_대리점.기사콜통계내역보기, the alias of frm_0_통계_기사콜통계정산).
+' (frm_0_0대리점관리자용.TabMoveAndAccountCharges.vb:159: gprog_대리점.기사콜통계내역보기, the alias of frm_0_통계_기사콜통계정산).
 <Collection("Screens")>
 Public Class DriverCallStatisticsTests
 
@@ -624,7 +624,7 @@ Public Class DriverCallStatisticsTests
         AfterLogin()
         Dim form As ZENNENO.frm_0_통계_기사콜통계정산 = DefaultInstance(Of ZENNENO.frm_0_통계_기사콜통계정산)()
         Try
-            Answering(DialogResult.OK, Sub() ZENNENO.FormAliases14.gprog_대리점.기사콜통계내역보기("2026-01-01 00:00:00", "2026-01-02 00:00:00", "Kim", "AG1"))
+            Answering(DialogResult.OK, Sub() ZENNENO.FormAliasesAccountsStatistics.gprog_대리점.기사콜통계내역보기("2026-01-01 00:00:00", "2026-01-02 00:00:00", "Kim", "AG1"))
             Assert.True(form.Visible)
             Assert.Equal("Kim 콜수통계내역", form.lab기사명.Text)
             Assert.Empty(GridText(form.dbg기사통계))
@@ -862,7 +862,7 @@ Public Class DriverPenaltyTests
 End Class
 
 ' The main screen's settings menu opens the driver charging when virtual accounts are not in use
-' (Frm_0_0________.5.vb:173: frm_기사충전하기_2016.ShowDialog()). Charging checks its amount first,
+' (frm_0_0대리점관리자용.ManagementMenuNavigation.vb:173: frm_기사충전하기_2016.ShowDialog()). Charging checks its amount first,
 ' then that a driver and a charge kind are chosen, before it asks for the password.
 <Collection("Screens")>
 Public Class DriverChargingTests
@@ -957,7 +957,7 @@ Public Class DriverChargingTests
 
 End Class
 
-' The main screen's delay button shows the delay settings' panel (frm_0_0_______.11.vb:85:
+' The main screen's delay button shows the delay settings' panel (frm_0_0대리점관리자용.DelaySettingsAndNotices.vb:85:
 ' frm_지연시간설정.pan_시간설정 into SecondPanel, then 시간설정_start()). The step buttons move the
 ' agency's delay by 10, 1 or 5 minutes in the chosen direction, kept within fast (0) and relaxed
 ' (100); applying asks to save the shown delay.
@@ -1003,7 +1003,7 @@ Public Class DelaySettingsTests
 
 End Class
 
-' The store distance-fare settings open the distance's delivery areas (______.2.vb:356:
+' The store distance-fare settings open the distance's delivery areas (frm_5_상점_거리요금제설정2020.MapDisplay.vb:356:
 ' frm_거리요금재추가설정.ShowDialog()). It names the chosen district; the bulk-category button shows
 ' the category choice in place of delete and add, and leaving the change without Yes puts them back.
 <Collection("Screens")>

@@ -1,7 +1,7 @@
 Namespace My
 
     ' Names under which the screens open forms of the outer statistics, charging and virtual
-    ' account group (issue 14) that are declared under other names. Each returns the default
+    ' account group that are declared under other names. Each returns the default
     ' instance of the form it stands for.
     Partial Friend Module MyProject
         Partial Friend Class MyForms
@@ -30,7 +30,7 @@ End Namespace
 Namespace ZENNENO
 
     ' The same forms under the bare names the screens call them by, as default instances.
-    Friend Module FormAliases14
+    Friend Module FormAliasesAccountsStatistics
 
         ' Driver management (frm_0_0_기사관리_2025_01) allocates a driver's virtual account here.
         Friend ReadOnly Property frm_가상계좌 As FRM_WC_가상계좌_은행별할당
