@@ -601,10 +601,10 @@ Public Class DriverManagementTests
             AppGlobals.GlobalState.DestinationDistanceMode = 0
             Dim form = My.Forms.frm_0_0_기사관리_2025_01
             run.Open(form)
-            form.GetApprovedCheckBox.Checked = False
+            form.GetDestinationDistanceCheckBox.Checked = False
             run.Answer = DialogResult.Yes
 
-            ScreenRun.Raise(form.GetApprovedCheckBox, "OnClick", EventArgs.Empty)
+            ScreenRun.Raise(form.GetDestinationDistanceCheckBox, "OnClick", EventArgs.Empty)
 
             Assert.Equal(0, AppGlobals.GlobalState.DestinationDistanceMode)
         End Using

@@ -261,19 +261,19 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         ' _flag28 and _remainingTimeSortText are set on every path, Yes or No, so they always
         ' match the checkbox and remainingTimeSort after this handler runs.
-        If GetActiveCheckBox2().Checked Then
+        If GetRemainingTimeOrderCheckBox().Checked Then
 
             result = MsgBox(StringTable.StringTable.GetResourceString(350032), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
 
             If result Then
-                GetActiveCheckBox2().Checked = True
+                GetRemainingTimeOrderCheckBox().Checked = True
 
                 AppGlobals.GlobalState.remainingTimeSort = 1
                 Call 기사_콜_남은시간순서로만보기(1)
                 _flag28 = True
                 _remainingTimeSortText = StringTable.StringTable.GetResourceString(350146)
             Else
-                GetActiveCheckBox2().Checked = False
+                GetRemainingTimeOrderCheckBox().Checked = False
                 AppGlobals.GlobalState.remainingTimeSort = 0
                 _flag28 = False
                 ' The text is cleared to an empty string whenever the sort is off, whether the
@@ -287,14 +287,14 @@ Partial Public Class frm_0_0_기사관리_2025_01
             result = MsgBox(StringTable.StringTable.GetResourceString(350156), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
 
             If result Then
-                GetActiveCheckBox2().Checked = False
+                GetRemainingTimeOrderCheckBox().Checked = False
 
                 AppGlobals.GlobalState.remainingTimeSort = 0
                 Call 기사_콜_남은시간순서로만보기(0)
                 _flag28 = False
                 _remainingTimeSortText = ""
             Else
-                GetActiveCheckBox2().Checked = True
+                GetRemainingTimeOrderCheckBox().Checked = True
                 AppGlobals.GlobalState.remainingTimeSort = 1
                 _flag28 = True
                 _remainingTimeSortText = StringTable.StringTable.GetResourceString(350292)

@@ -175,7 +175,7 @@ Namespace ZENNENO
             Capacity = 0
             Call BIT_연산하기_저장_합산구하기_20180820()
 
-            If GetExpiredCheckBox().Checked = True Then
+            If GetMessageSendAllowedCheckBox().Checked = True Then
                 ExpiredText = "전체문자"
             Else
                 ExpiredText = ""

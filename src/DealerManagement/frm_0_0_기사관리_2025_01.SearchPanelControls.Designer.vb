@@ -22,7 +22,7 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend WithEvents SearchHintBox As TextBoxHint
     Friend WithEvents SortComboBox As ComboBox
     Friend WithEvents SortLabel As Label
-    Friend WithEvents ActiveCheckBox2 As CheckBox
+    Friend WithEvents RemainingTimeOrderCheckBox As CheckBox
     Friend WithEvents RetiredCheckBox As CheckBox
     Friend WithEvents LicenseCheckBox As CheckBox
     Friend WithEvents InsuredCheckBox As CheckBox

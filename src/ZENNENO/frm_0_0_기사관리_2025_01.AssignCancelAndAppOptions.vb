@@ -249,17 +249,17 @@ Namespace ZENNENO
 
             ' Checked is the state the user just clicked to. "No" puts the box back and sets the
             ' global to match, without saving.
-            If GetApprovedCheckBox().Checked = True Then
+            If GetDestinationDistanceCheckBox().Checked = True Then
 
                 If MsgBox(StringTable.StringTable.GetResourceString(347552), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                    GetApprovedCheckBox().Checked = True
+                    GetDestinationDistanceCheckBox().Checked = True
 
                     Call 기사_기사앱_목적지거리표시(1)
 
                 Else
 
-                    GetApprovedCheckBox().Checked = False
+                    GetDestinationDistanceCheckBox().Checked = False
                     AppGlobals.GlobalState.DestinationDistanceMode = 0
 
                 End If
@@ -268,13 +268,13 @@ Namespace ZENNENO
 
                 If MsgBox(StringTable.StringTable.GetResourceString(347656), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                    GetApprovedCheckBox().Checked = False
+                    GetDestinationDistanceCheckBox().Checked = False
 
                     Call 기사_기사앱_목적지거리표시(0)
 
                 Else
 
-                    GetApprovedCheckBox().Checked = True
+                    GetDestinationDistanceCheckBox().Checked = True
                     AppGlobals.GlobalState.DestinationDistanceMode = 1
 
                 End If

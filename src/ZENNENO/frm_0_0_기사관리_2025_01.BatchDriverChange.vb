@@ -152,7 +152,7 @@ Namespace ZENNENO
 
             '콜당 차감금액 합산보기설정
             S_콜당차감금액합산보기설정 = ""
-            If ActiveCheckBox2.Checked = True Then
+            If RemainingTimeOrderCheckBox.Checked = True Then
                 S_콜당차감금액합산보기설정 = "1"
             Else
                 S_콜당차감금액합산보기설정 = "0"

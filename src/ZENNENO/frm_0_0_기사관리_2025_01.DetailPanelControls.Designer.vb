@@ -17,7 +17,7 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend WithEvents SearchPanel As Panel
     Friend WithEvents ActiveCheckBox As CheckBox
     Friend WithEvents DetailPanel As Panel
-    Friend WithEvents ExpiredCheckBox As CheckBox
+    Friend WithEvents MessageSendAllowedCheckBox As CheckBox
     Friend WithEvents SaveButton As Button
     Friend WithEvents HeaderLabel As Label
 

@@ -71,29 +71,29 @@ Partial Public Class frm_0_0_기사관리_2025_01
         End If
     End Sub
 
-    Private Sub ExpiredCheckBox_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MessageSendAllowedCheckBox_Click(sender As System.Object, e As System.EventArgs)
         Dim chk As Boolean
 
         ' Message permission uses the opposite convention to Wi-Fi: ticked means 1 and unticked
         ' means 0. Only a "Yes" answer writes to the database.
-        If ExpiredCheckBox.Checked = True Then
+        If MessageSendAllowedCheckBox.Checked = True Then
             chk = MsgBox(StringTable.StringTable.GetResourceString(339446), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
             If chk = True Then
-                ExpiredCheckBox.Checked = True
+                MessageSendAllowedCheckBox.Checked = True
                 AppGlobals.GlobalState.기사_메세지전송허용값 = 1      '2018-08-22
                 기사_메세지전송허용여부(1)
             Else
-                ExpiredCheckBox.Checked = False
+                MessageSendAllowedCheckBox.Checked = False
                 AppGlobals.GlobalState.기사_메세지전송허용값 = 0      '2018-08-22
             End If
         Else
             chk = MsgBox(StringTable.StringTable.GetResourceString(339550), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
             If chk = True Then
-                ExpiredCheckBox.Checked = False
+                MessageSendAllowedCheckBox.Checked = False
                 AppGlobals.GlobalState.기사_메세지전송허용값 = 0      '2018-08-22
                 기사_메세지전송허용여부(0)
             Else
-                ExpiredCheckBox.Checked = True
+                MessageSendAllowedCheckBox.Checked = True
                 AppGlobals.GlobalState.기사_메세지전송허용값 = 1      '2018-08-22
             End If
         End If

@@ -336,9 +336,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         ' Val of an empty or non-numeric value is 0, which leaves the box unchecked.
         If Val(ExpiryValue) <> 0 Then
-            GetExpiredCheckBox().Checked = True
+            GetMessageSendAllowedCheckBox().Checked = True
         Else
-            GetExpiredCheckBox().Checked = False
+            GetMessageSendAllowedCheckBox().Checked = False
         End If
 
         ' Starts empty, so a driver with no memo ends up unchecked.

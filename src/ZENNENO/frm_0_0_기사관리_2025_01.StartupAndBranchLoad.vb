@@ -439,24 +439,24 @@ Partial Public Class frm_0_0_기사관리_2025_01
         End If
 
         If GlobalState.i_총판_0_통계_콜사용차단 = 1 Then
-            ExpiredCheckBox().Checked = True
+            MessageSendAllowedCheckBox().Checked = True
         Else
-            ExpiredCheckBox().Checked = False
+            MessageSendAllowedCheckBox().Checked = False
         End If
 
 
         '''콜화면제한사용
         If GlobalState.remainingTimeSort = 1 Then
-            GetActiveCheckBox2().Checked = True
+            GetRemainingTimeOrderCheckBox().Checked = True
         Else
-            GetActiveCheckBox2().Checked = False
+            GetRemainingTimeOrderCheckBox().Checked = False
 
         End If
         '  콜화면제한거리
         If GlobalState.i_콜화면제한거리 = 1 Then
-            GetApprovedCheckBox().Checked = True        '거리 2020.06.11
+            GetDestinationDistanceCheckBox().Checked = True        '거리 2020.06.11
         Else
-            GetApprovedCheckBox().Checked = False       '전체콜 0
+            GetDestinationDistanceCheckBox().Checked = False       '전체콜 0
         End If
         CType(GetWageInput(), TextBox).Text = GlobalState.depositBalance
         If GlobalState.ownCallSelected = 1 Then

@@ -25,7 +25,7 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend WithEvents JobLabel As System.Windows.Forms.Label
     Friend WithEvents AltInputControl As System.Windows.Forms.TextBox
     Friend WithEvents AgeInput As NumberInputControl.NumberInput
-    Friend WithEvents ApprovedCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents DestinationDistanceCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox8 As System.Windows.Forms.CheckBox
     Friend WithEvents MonthComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents KeywordTextBox As System.Windows.Forms.TextBox
@@ -277,8 +277,8 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend Function GetAgeInput() As NumberInputControl.NumberInput
         Return AgeInput
     End Function
-    Friend Function GetApprovedCheckBox() As System.Windows.Forms.CheckBox
-        Return ApprovedCheckBox
+    Friend Function GetDestinationDistanceCheckBox() As System.Windows.Forms.CheckBox
+        Return DestinationDistanceCheckBox
     End Function
     Friend Function GetCheckBox8() As System.Windows.Forms.CheckBox
         Return CheckBox8
@@ -691,14 +691,14 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend Function GetLabel8() As System.Windows.Forms.Label
         Return Label8
     End Function
-    Friend Function GetExpiredCheckBox() As System.Windows.Forms.CheckBox
-        Return ExpiredCheckBox
+    Friend Function GetMessageSendAllowedCheckBox() As System.Windows.Forms.CheckBox
+        Return MessageSendAllowedCheckBox
     End Function
     Friend Function GetPanel2() As System.Windows.Forms.Panel
         Return Panel2
     End Function
-    Friend Function GetActiveCheckBox2() As System.Windows.Forms.CheckBox
-        Return ActiveCheckBox2
+    Friend Function GetRemainingTimeOrderCheckBox() As System.Windows.Forms.CheckBox
+        Return RemainingTimeOrderCheckBox
     End Function
     Friend Function GetLicenseCheckBox() As System.Windows.Forms.CheckBox
         Return LicenseCheckBox
@@ -861,7 +861,7 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.JobLabel = New System.Windows.Forms.Label()
         Me.AltInputControl = New System.Windows.Forms.TextBox()
         Me.AgeInput = New NumberInputControl.NumberInput()
-        Me.ApprovedCheckBox = New System.Windows.Forms.CheckBox()
+        Me.DestinationDistanceCheckBox = New System.Windows.Forms.CheckBox()
         Me.CheckBox8 = New System.Windows.Forms.CheckBox()
         Me.MonthComboBox = New System.Windows.Forms.ComboBox()
         Me.KeywordTextBox = New System.Windows.Forms.TextBox()
@@ -1682,11 +1682,11 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.AgeInput.Location = New System.Drawing.Point(958, 652)
         Me.AgeInput.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.AgeInput)
-        Me.ApprovedCheckBox.Name = "ApprovedCheckBox"
-        Me.ApprovedCheckBox.Text = "ApprovedCheckBox"
-        Me.ApprovedCheckBox.Location = New System.Drawing.Point(8, 680)
-        Me.ApprovedCheckBox.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.ApprovedCheckBox)
+        Me.DestinationDistanceCheckBox.Name = "DestinationDistanceCheckBox"
+        Me.DestinationDistanceCheckBox.Text = "ApprovedCheckBox"
+        Me.DestinationDistanceCheckBox.Location = New System.Drawing.Point(8, 680)
+        Me.DestinationDistanceCheckBox.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.DestinationDistanceCheckBox)
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Text = "CheckBox8"
         Me.CheckBox8.Location = New System.Drawing.Point(198, 680)
@@ -2329,7 +2329,7 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.SearchHintBox = Me.B_txt_기사_일차감
         Me.SortComboBox = Me.B_cmb_기사_배달대행차감유형
         Me.SortLabel = Me.B08_목적지변경
-        Me.ActiveCheckBox2 = Me.CHK_콜남은시간순서로보기
+        Me.RemainingTimeOrderCheckBox = Me.CHK_콜남은시간순서로보기
         Me.RetiredCheckBox = Me.B_CHK_기사원천징수사용여부
         Me.LicenseCheckBox = Me.CHK_POS연동대기보기
         Me.InsuredCheckBox = Me.CHK_완료콜안보이기
@@ -2369,7 +2369,7 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.SearchPanel = Me.Panel6
         Me.ActiveCheckBox = Me.Chk_기사와이파이사용여부
         Me.DetailPanel = Me.P_기사메세지전송허용
-        Me.ExpiredCheckBox = Me.CHK_기사메세지전송허용
+        Me.MessageSendAllowedCheckBox = Me.CHK_기사메세지전송허용
         Me.SaveButton = Me.btn_기사_이름변경
         Me.HeaderLabel = Me.lab__기사_성명
         Me.FilterPanel = Me.P_기사정보
@@ -2419,13 +2419,13 @@ Partial Class frm_0_0_기사관리_2025_01
         AddHandler Me.CHK_기사_기사픽업강제여부.Click, AddressOf Me.OnForcedPickupToggled
         AddHandler Me.btn_기사_콜지연시간기록.Click, AddressOf Me.OnCallDelayLogButtonClick
         AddHandler Me.Chk_기사와이파이사용여부.Click, AddressOf Me.OnWifiCheckChanged
-        AddHandler Me.ExpiredCheckBox.Click, AddressOf Me.ExpiredCheckBox_Click
+        AddHandler Me.MessageSendAllowedCheckBox.Click, AddressOf Me.MessageSendAllowedCheckBox_Click
         AddHandler Me.btn_기사_이름변경.Click, AddressOf Me.OnRenameDriverClick
         AddHandler Me.PhoneMaskedTextBox.Click, AddressOf Me.OnPhoneNumberClick
         AddHandler Me.CheckBox02.Click, AddressOf Me.OnCheckBox02Click
         AddHandler Me.btn_배정취소허용초.Click, AddressOf Me.HandleCancelPolicyClick
         AddHandler Me.btn_기사_원클릭_가배정허용시간.Click, AddressOf Me.OnOneClickTimeChanged
-        AddHandler Me.ApprovedCheckBox.Click, AddressOf Me.OnDistanceToggleClick
+        AddHandler Me.DestinationDistanceCheckBox.Click, AddressOf Me.OnDistanceToggleClick
         AddHandler Me.CHK_지역지사_기사보기고정.Click, AddressOf Me.ToggleFixedDriverView
         AddHandler Me.Btn_기사배달시간일괄설정.Click, AddressOf Me.OpenDeliveryTimeBatchSettings
         AddHandler Me.Btn_선택기사_강제로그아웃.Click, AddressOf Me.ProcessSelectedRecords
