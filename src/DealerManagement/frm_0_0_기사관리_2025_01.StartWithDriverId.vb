@@ -13,11 +13,11 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Friend WithEvents ValueLabel As System.Windows.Forms.Label
     Friend WithEvents UnitLabel As System.Windows.Forms.Label
     Friend WithEvents ManagementTab As System.Windows.Forms.TabPage
-    Friend WithEvents DetailLabel As System.Windows.Forms.Label
-    Friend WithEvents RemarkLabel As System.Windows.Forms.Label
+    Friend WithEvents InUseImageLabel As System.Windows.Forms.Label
+    Friend WithEvents AllowedImageLabel As System.Windows.Forms.Label
     Friend WithEvents LicenseLabel As System.Windows.Forms.Label
-    Friend WithEvents RatingLabel As System.Windows.Forms.Label
-    Friend WithEvents JoinDateLabel As System.Windows.Forms.Label
+    Friend WithEvents UnusedImageLabel As System.Windows.Forms.Label
+    Friend WithEvents NotAllowedImageLabel As System.Windows.Forms.Label
     Friend WithEvents DriverTimeChangeLabel As System.Windows.Forms.Label
     Friend WithEvents CountLabel As System.Windows.Forms.Label
     Friend WithEvents NewDriverButton As System.Windows.Forms.Button

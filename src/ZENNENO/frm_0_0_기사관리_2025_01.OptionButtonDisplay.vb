@@ -68,33 +68,33 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' key that matches no case is ignored.
         Select Case S_버턴
             Case StringTable.StringTable.GetResourceString(373540)
-                ' Unlike the other settings, 0 shows the DetailLabel image here and 1 shows the
+                ' Unlike the other settings, 0 shows the InUseImageLabel image here and 1 shows the
                 ' LicenseLabel image.
                 If BulkMode = 0 Then
-                    GetHeaderLabel().Image = DetailLabel().Image
+                    GetHeaderLabel().Image = InUseImageLabel().Image
                 Else
                     GetHeaderLabel().Image = LicenseLabel().Image
                 End If
                 _intValue70 = BulkMode
             Case StringTable.StringTable.GetResourceString(373560)
                 If _editedRegion = 0 Then
-                    GetSummaryLabel().Image = JoinDateLabel().Image
+                    GetSummaryLabel().Image = NotAllowedImageLabel().Image
                 Else
-                    GetSummaryLabel().Image = DetailLabel().Image
+                    GetSummaryLabel().Image = InUseImageLabel().Image
                 End If
                 _intValue72 = _editedRegion
             Case StringTable.StringTable.GetResourceString(373584)
                 If _editedBranch = 0 Then
-                    GetReasonLabel().Image = JoinDateLabel().Image
+                    GetReasonLabel().Image = NotAllowedImageLabel().Image
                 Else
-                    GetReasonLabel().Image = DetailLabel().Image
+                    GetReasonLabel().Image = InUseImageLabel().Image
                 End If
                 _intValue73 = _editedBranch
             Case StringTable.StringTable.GetResourceString(373604)
                 If _editedStartDay = 0 Then
-                    GetPageLabel().Image = JoinDateLabel().Image
+                    GetPageLabel().Image = NotAllowedImageLabel().Image
                 Else
-                    GetPageLabel().Image = DetailLabel().Image
+                    GetPageLabel().Image = InUseImageLabel().Image
                 End If
                 _articleSortIndex = _editedStartDay
                 ' Start-day and overtime exclude each other. With start-day on, overtime is
@@ -103,7 +103,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 If _editedStartDay = 1 Then
                     If _editedOvertime = 1 Then
                         _editedOvertime = 0
-                        SubtitleLabel2().Image = JoinDateLabel().Image
+                        SubtitleLabel2().Image = NotAllowedImageLabel().Image
                     End If
                     GetDayTextBox().Enabled = True
                     GetAltInputControl().Enabled = False
@@ -114,9 +114,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 End If
             Case StringTable.StringTable.GetResourceString(373622)
                 If _editedOvertime = 0 Then
-                    SubtitleLabel2().Image = JoinDateLabel().Image
+                    SubtitleLabel2().Image = NotAllowedImageLabel().Image
                 Else
-                    SubtitleLabel2().Image = DetailLabel().Image
+                    SubtitleLabel2().Image = InUseImageLabel().Image
                 End If
                 _billingSortIndex = _editedOvertime
                 ' Mirror of start-day: with overtime on, start-day is cleared, the day box is
@@ -124,7 +124,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 If _editedOvertime = 1 Then
                     If _editedStartDay = 1 Then
                         _editedStartDay = 0
-                        GetPageLabel().Image = JoinDateLabel().Image
+                        GetPageLabel().Image = NotAllowedImageLabel().Image
                     End If
                     GetDayTextBox().Enabled = False
                     GetAltInputControl().Enabled = True
@@ -134,50 +134,50 @@ Partial Public Class frm_0_0_기사관리_2025_01
                     GetAltInputControl().Enabled = False
                 End If
             Case StringTable.StringTable.GetResourceString(373640)
-                ' The dispatch-reject, level and night-mode buttons use the RatingLabel image for
-                ' off, not JoinDateLabel.
+                ' The dispatch-reject, level and night-mode buttons use the UnusedImageLabel image for
+                ' off, not NotAllowedImageLabel.
                 If _dispatchRejectState = 0 Then
-                    GetPhoneLabel3().Image = RatingLabel().Image
+                    GetPhoneLabel3().Image = UnusedImageLabel().Image
                 Else
-                    GetPhoneLabel3().Image = DetailLabel().Image
+                    GetPhoneLabel3().Image = InUseImageLabel().Image
                 End If
                 _intValue78 = _dispatchRejectState
             Case StringTable.StringTable.GetResourceString(373660)
                 If _editedLevel = 0 Then
-                    GetAgeLabel().Image = RatingLabel().Image
+                    GetAgeLabel().Image = UnusedImageLabel().Image
                 Else
-                    GetAgeLabel().Image = DetailLabel().Image
+                    GetAgeLabel().Image = InUseImageLabel().Image
                 End If
                 _intValue79 = _editedLevel
             Case StringTable.StringTable.GetResourceString(373686)
                 If _distanceLimitState = 0 Then
-                    GetCountLabel3().Image = JoinDateLabel().Image
+                    GetCountLabel3().Image = NotAllowedImageLabel().Image
                     GetNumberInput1().Text = _distanceLimitState
                 Else
-                    GetCountLabel3().Image = DetailLabel().Image
+                    GetCountLabel3().Image = InUseImageLabel().Image
                     GetNumberInput1().Text = _distanceLimitValue
                 End If
                 _intValue80 = _distanceLimitState
                 _articleGroupIndex = _distanceLimitValue
             Case StringTable.StringTable.GetResourceString(373706)
                 If _articleFilterIndex = 0 Then
-                    GetExpiryLabel().Image = JoinDateLabel().Image
+                    GetExpiryLabel().Image = NotAllowedImageLabel().Image
                 Else
-                    GetExpiryLabel().Image = DetailLabel().Image
+                    GetExpiryLabel().Image = InUseImageLabel().Image
                 End If
                 _contractGroupIndex = _articleFilterIndex
             Case StringTable.StringTable.GetResourceString(373728)
                 If IsNightMode = 0 Then
-                    GetLicenseLabel().Image = RatingLabel().Image
+                    GetLicenseLabel().Image = UnusedImageLabel().Image
                 Else
-                    GetLicenseLabel().Image = DetailLabel().Image
+                    GetLicenseLabel().Image = InUseImageLabel().Image
                 End If
                 _savedNightMode = IsNightMode
             Case StringTable.StringTable.GetResourceString(373748)
                 If IsWeekendMode = 0 Then
-                    GetWeekendLabel().Image = JoinDateLabel().Image
+                    GetWeekendLabel().Image = NotAllowedImageLabel().Image
                 Else
-                    GetWeekendLabel().Image = DetailLabel().Image
+                    GetWeekendLabel().Image = InUseImageLabel().Image
                 End If
                 _intValue84 = IsWeekendMode
         End Select
@@ -190,7 +190,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
             Case StringTable.StringTable.GetResourceString(373768)
                 If BulkMode = 1 Then
                     BulkMode = 0
-                    GetHeaderLabel().Image = DetailLabel().Image
+                    GetHeaderLabel().Image = InUseImageLabel().Image
                 Else
                     BulkMode = 1
                     GetHeaderLabel().Image = LicenseLabel().Image
@@ -199,28 +199,28 @@ Partial Public Class frm_0_0_기사관리_2025_01
             Case StringTable.StringTable.GetResourceString(373788)
                 If _editedRegion = 1 Then
                     _editedRegion = 0
-                    GetSummaryLabel().Image = JoinDateLabel().Image
+                    GetSummaryLabel().Image = NotAllowedImageLabel().Image
                 Else
                     _editedRegion = 1
-                    GetSummaryLabel().Image = DetailLabel().Image
+                    GetSummaryLabel().Image = InUseImageLabel().Image
                 End If
                 _intValue72 = _editedRegion
             Case StringTable.StringTable.GetResourceString(373812)
                 If _editedBranch = 1 Then
                     _editedBranch = 0
-                    GetReasonLabel().Image = JoinDateLabel().Image
+                    GetReasonLabel().Image = NotAllowedImageLabel().Image
                 Else
                     _editedBranch = 1
-                    GetReasonLabel().Image = DetailLabel().Image
+                    GetReasonLabel().Image = InUseImageLabel().Image
                 End If
                 _intValue73 = _editedBranch
             Case StringTable.StringTable.GetResourceString(373832)
                 If _editedStartDay = 1 Then
                     _editedStartDay = 0
-                    GetPageLabel().Image = JoinDateLabel().Image
+                    GetPageLabel().Image = NotAllowedImageLabel().Image
                 Else
                     _editedStartDay = 1
-                    GetPageLabel().Image = DetailLabel().Image
+                    GetPageLabel().Image = InUseImageLabel().Image
                 End If
                 _articleSortIndex = _editedStartDay
                 ' The same mutual exclusion as in the display routine: turning start-day on forces
@@ -228,7 +228,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 If _editedStartDay = 1 Then
                     If _editedOvertime = 1 Then
                         _editedOvertime = 0
-                        SubtitleLabel2().Image = JoinDateLabel().Image
+                        SubtitleLabel2().Image = NotAllowedImageLabel().Image
                     End If
                     GetDayTextBox().Enabled = True
                     GetAltInputControl().Enabled = False
@@ -240,17 +240,17 @@ Partial Public Class frm_0_0_기사관리_2025_01
             Case StringTable.StringTable.GetResourceString(373850)
                 If _editedOvertime = 1 Then
                     _editedOvertime = 0
-                    SubtitleLabel2().Image = JoinDateLabel().Image
+                    SubtitleLabel2().Image = NotAllowedImageLabel().Image
                 Else
                     _editedOvertime = 1
-                    SubtitleLabel2().Image = DetailLabel().Image
+                    SubtitleLabel2().Image = InUseImageLabel().Image
                 End If
                 _billingSortIndex = _editedOvertime
                 ' Turning overtime on forces start-day off and swaps which input accepts entry.
                 If _editedOvertime = 1 Then
                     If _editedStartDay = 1 Then
                         _editedStartDay = 0
-                        GetPageLabel().Image = JoinDateLabel().Image
+                        GetPageLabel().Image = NotAllowedImageLabel().Image
                     End If
                     GetDayTextBox().Enabled = False
                     GetAltInputControl().Enabled = True
@@ -262,56 +262,56 @@ Partial Public Class frm_0_0_기사관리_2025_01
             Case StringTable.StringTable.GetResourceString(373868)
                 If _dispatchRejectState = 1 Then
                     _dispatchRejectState = 0
-                    GetPhoneLabel3().Image = RatingLabel().Image
+                    GetPhoneLabel3().Image = UnusedImageLabel().Image
                 Else
                     _dispatchRejectState = 1
-                    GetPhoneLabel3().Image = DetailLabel().Image
+                    GetPhoneLabel3().Image = InUseImageLabel().Image
                 End If
                 _intValue78 = _dispatchRejectState
             Case StringTable.StringTable.GetResourceString(373888)
                 If _editedLevel = 1 Then
                     _editedLevel = 0
-                    GetAgeLabel().Image = RatingLabel().Image
+                    GetAgeLabel().Image = UnusedImageLabel().Image
                 Else
                     _editedLevel = 1
-                    GetAgeLabel().Image = DetailLabel().Image
+                    GetAgeLabel().Image = InUseImageLabel().Image
                 End If
                 _intValue79 = _editedLevel
             Case StringTable.StringTable.GetResourceString(373914)
                 If _distanceLimitState = 1 Then
                     _distanceLimitState = 0
-                    GetCountLabel3().Image = JoinDateLabel().Image
+                    GetCountLabel3().Image = NotAllowedImageLabel().Image
                 Else
                     _distanceLimitState = 1
-                    GetCountLabel3().Image = DetailLabel().Image
+                    GetCountLabel3().Image = InUseImageLabel().Image
                     GetNumberInput1().Text = _distanceLimitValue
                 End If
                 _intValue80 = _distanceLimitState
             Case StringTable.StringTable.GetResourceString(373934)
                 If _articleFilterIndex = 1 Then
                     _articleFilterIndex = 0
-                    GetExpiryLabel().Image = JoinDateLabel().Image
+                    GetExpiryLabel().Image = NotAllowedImageLabel().Image
                 Else
                     _articleFilterIndex = 1
-                    GetExpiryLabel().Image = DetailLabel().Image
+                    GetExpiryLabel().Image = InUseImageLabel().Image
                 End If
                 _contractGroupIndex = _articleFilterIndex
             Case StringTable.StringTable.GetResourceString(373956)
                 If IsNightMode = 1 Then
                     IsNightMode = 0
-                    GetLicenseLabel().Image = RatingLabel().Image
+                    GetLicenseLabel().Image = UnusedImageLabel().Image
                 Else
                     IsNightMode = 1
-                    GetLicenseLabel().Image = DetailLabel().Image
+                    GetLicenseLabel().Image = InUseImageLabel().Image
                 End If
                 _savedNightMode = IsNightMode
             Case StringTable.StringTable.GetResourceString(373976)
                 If IsWeekendMode = 1 Then
                     IsWeekendMode = 0
-                    GetWeekendLabel().Image = JoinDateLabel().Image
+                    GetWeekendLabel().Image = NotAllowedImageLabel().Image
                 Else
                     IsWeekendMode = 1
-                    GetWeekendLabel().Image = DetailLabel().Image
+                    GetWeekendLabel().Image = InUseImageLabel().Image
                 End If
                 _intValue84 = IsWeekendMode
         End Select

@@ -2345,11 +2345,11 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.ValueLabel = Me.Label13
         Me.UnitLabel = Me.Label15
         Me.ManagementTab = Me.TabPage3
-        Me.DetailLabel = Me.LS_사용
-        Me.RemarkLabel = Me.LS_가능
+        Me.InUseImageLabel = Me.LS_사용
+        Me.AllowedImageLabel = Me.LS_가능
         Me.LicenseLabel = Me.LS_중지
-        Me.RatingLabel = Me.LS_미사용
-        Me.JoinDateLabel = Me.LS_불가
+        Me.UnusedImageLabel = Me.LS_미사용
+        Me.NotAllowedImageLabel = Me.LS_불가
         Me.DriverTimeChangeLabel = Me.L_기사시간변경
         Me.CountLabel = Me.Label4
         Me.NewDriverButton = Me.Btn_기사신규
