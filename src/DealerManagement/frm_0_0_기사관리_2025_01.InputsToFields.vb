@@ -143,7 +143,7 @@ Namespace ZENNENO
             ' Line breaks are removed so digits split across lines join into one number. For
             ' example, "12", CRLF, "34" gives 1234.
             BranchCode = CLng(Val(Replace(GetKeywordTextBox().Text, vbCrLf, "", 1, -1)))
-            CourierName = GetGradeComboBox2().Text
+            CourierName = GetAccountNameComboBox().Text
 
             If GetCheckBox01().Checked = True Then
                 BlockedFlag = 1

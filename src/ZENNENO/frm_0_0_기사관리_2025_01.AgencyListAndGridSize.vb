@@ -381,7 +381,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         End If
         ' When KeySTS is set, the grade combo is disabled again after every click.
         If GlobalState.KeySTS = True Then
-            GetGradeComboBox2().Enabled = False
+            GetAccountNameComboBox().Enabled = False
         End If
     End Sub
 End Class

@@ -417,7 +417,7 @@ SaveError:
             GetDriverNameBox().Enabled = True
             FilterPanel.Enabled = True
             ThumbnailPictureBox.Enabled = True
-            GetGradeComboBox2().Enabled = True
+            GetAccountNameComboBox().Enabled = True
             HasSelectedRow = False
         End If
 

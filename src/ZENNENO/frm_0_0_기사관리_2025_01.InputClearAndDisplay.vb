@@ -46,10 +46,10 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         ' A registered account shows its name and locks the box.
         If AppGlobals.GlobalState.IsAccountRegistered = True Then
-            GetGradeComboBox2().Text = AppGlobals.GlobalState.AccountName
-            GetGradeComboBox2().Enabled = False
+            GetAccountNameComboBox().Text = AppGlobals.GlobalState.AccountName
+            GetAccountNameComboBox().Enabled = False
         Else
-            GetGradeComboBox2().Text = "계정미등록완료"
+            GetAccountNameComboBox().Text = "계정미등록완료"
         End If
 
         GetAgeInput().Text = CStr(0)
@@ -274,7 +274,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' method runs.
         GetAgeInput().Text = CStr(ChargeAmount)
         GetKeywordTextBox().Text = Format(BranchCode, StringTable.StringTable.GetResourceString(365058))
-        GetGradeComboBox2().Text = CourierName
+        GetAccountNameComboBox().Text = CourierName
 
         Call 기사인증_기사_변수내용을text로옮기기()
 

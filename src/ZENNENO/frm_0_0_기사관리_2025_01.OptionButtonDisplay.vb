@@ -36,7 +36,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Private Sub InitializeComboBoxes()
         ' Run this once only. Each call adds another DrawItem handler to every combo, so each
         ' extra call paints every item one more time.
-        Dim combos As ComboBox() = {GetGradeComboBox2(), GetYearComboBox(), GetTeamComboBox(), GetMonthComboBox(), GetSkillComboBox(), GetStatusComboBox2(), GetExtraComboBox1(), GetTechnicianCombo(), SortComboBox(), BranchComboBox(), GradeComboBox(), TypeComboBox(), GetExtraComboBox2(), StatusComboBox()}
+        Dim combos As ComboBox() = {GetAccountNameComboBox(), GetYearComboBox(), GetTeamComboBox(), GetMonthComboBox(), GetSkillComboBox(), GetStatusComboBox2(), GetExtraComboBox1(), GetTechnicianCombo(), SortComboBox(), BranchComboBox(), GradeComboBox(), TypeComboBox(), GetExtraComboBox2(), StatusComboBox()}
         For Each combo As ComboBox In combos
             ' DropDownList stops free typing, so only listed items can be chosen.
             combo.DropDownStyle = ComboBoxStyle.DropDownList

@@ -14,7 +14,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         ' The delete only runs while the grade combo box has focus, so a menu click from elsewhere
         ' does nothing.
-        If GetGradeComboBox2().Focused = True Then
+        If GetAccountNameComboBox().Focused = True Then
         Else
             Exit Sub
         End If
@@ -53,7 +53,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
                         AppGlobals.GlobalState.S_SQL = ""
                         ' Single quotes are doubled so the text stays inside the SQL string
                         ' literal, for example a'b becomes a''b.
-                        AppGlobals.GlobalState.S_SQL = StringTable.StringTable.GetResourceString(337302) & Replace(GetGradeComboBox2().Text, "'", "''") & StringTable.StringTable.GetResourceString(337358)
+                        AppGlobals.GlobalState.S_SQL = StringTable.StringTable.GetResourceString(337302) & Replace(GetAccountNameComboBox().Text, "'", "''") & StringTable.StringTable.GetResourceString(337358)
 
                         AppGlobals.GlobalState.S_SQL = AppGlobals.GlobalState.S_SQL &
                             StringTable.StringTable.GetResourceString(337368) & DriverId
@@ -304,13 +304,13 @@ Partial Public Class frm_0_0_기사관리_2025_01
             GetNameLabel().Enabled = True
             GetAddressLabel().Enabled = True
             GetAgeInput().Enabled = True
-            GetGradeComboBox2().Enabled = True
+            GetAccountNameComboBox().Enabled = True
         End If
 
         ' Must stay after the enabling above so the rename lock always wins.
         If AppGlobals.GlobalState.B_기사명수정금지 = True Then
 
-            GetGradeComboBox2().Enabled = False
+            GetAccountNameComboBox().Enabled = False
 
 
         End If
@@ -414,7 +414,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
             FilterPanel.Enabled = False
             ThumbnailPictureBox.Enabled = False
 
-            GetGradeComboBox2().Enabled = True
+            GetAccountNameComboBox().Enabled = True
 
             HasSelectedRow = True
 
@@ -425,7 +425,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
             FilterPanel.Enabled = True
             ThumbnailPictureBox.Enabled = True
 
-            GetGradeComboBox2().Enabled = True
+            GetAccountNameComboBox().Enabled = True
 
             HasSelectedRow = False
         End If
@@ -433,7 +433,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' Must stay last so the rename lock overrides both branches.
         If AppGlobals.GlobalState.B_기사명수정금지 = True Then
 
-            GetGradeComboBox2().Enabled = False
+            GetAccountNameComboBox().Enabled = False
 
 
         End If

@@ -3,7 +3,7 @@
 Namespace ZENNENO
 Partial Class frm_0_0_기사관리_2025_01
 
-    Friend WithEvents GradeComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents AccountNameComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents CheckBox03 As System.Windows.Forms.CheckBox
     Friend WithEvents AvailableCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents FirstCheckBox As System.Windows.Forms.CheckBox
@@ -199,8 +199,8 @@ Partial Class frm_0_0_기사관리_2025_01
             Return chk_기사_콜과거순서로만보기
         End Get
     End Property
-    Friend Function GetGradeComboBox2() As System.Windows.Forms.ComboBox
-        Return GradeComboBox2
+    Friend Function GetAccountNameComboBox() As System.Windows.Forms.ComboBox
+        Return AccountNameComboBox
     End Function
     Friend Function GetCheckBox03() As System.Windows.Forms.CheckBox
         Return CheckBox03
@@ -839,7 +839,7 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.Btn_종료 = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Btn_출금계좌등록_저장 = New System.Windows.Forms.Button()
-        Me.GradeComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.AccountNameComboBox = New System.Windows.Forms.ComboBox()
         Me.CheckBox03 = New System.Windows.Forms.CheckBox()
         Me.AvailableCheckBox = New System.Windows.Forms.CheckBox()
         Me.FirstCheckBox = New System.Windows.Forms.CheckBox()
@@ -1584,10 +1584,10 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.Btn_출금계좌등록_저장.Location = New System.Drawing.Point(198, 568)
         Me.Btn_출금계좌등록_저장.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.Btn_출금계좌등록_저장)
-        Me.GradeComboBox2.Name = "GradeComboBox2"
-        Me.GradeComboBox2.Location = New System.Drawing.Point(388, 568)
-        Me.GradeComboBox2.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.GradeComboBox2)
+        Me.AccountNameComboBox.Name = "AccountNameComboBox"
+        Me.AccountNameComboBox.Location = New System.Drawing.Point(388, 568)
+        Me.AccountNameComboBox.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.AccountNameComboBox)
         Me.CheckBox03.Name = "CheckBox03"
         Me.CheckBox03.Text = "CheckBox03"
         Me.CheckBox03.Location = New System.Drawing.Point(578, 568)
