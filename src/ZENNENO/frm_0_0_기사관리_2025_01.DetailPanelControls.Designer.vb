@@ -18,7 +18,7 @@ Partial Class frm_0_0_기사관리_2025_01
     Friend WithEvents ActiveCheckBox As CheckBox
     Friend WithEvents DetailPanel As Panel
     Friend WithEvents MessageSendAllowedCheckBox As CheckBox
-    Friend WithEvents SaveButton As Button
+    Friend WithEvents RenameDriverButton As Button
     Friend WithEvents HeaderLabel As Label
 
     Private Sub HandleDoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
@@ -44,7 +44,7 @@ Partial Class frm_0_0_기사관리_2025_01
     ''' Text on a MaskedTextBox depends on TextMaskFormat and may include the mask's literals and
     ''' prompt characters.
     ''' </summary>
-    Friend WithEvents PhoneMaskedTextBox As MaskedTextBox
+    Friend WithEvents JoinDateMaskedTextBox As MaskedTextBox
     Friend WithEvents RegionComboBox As ComboBox
     Friend WithEvents GradeComboBox As ComboBox
     Friend WithEvents TotalLabel As Label

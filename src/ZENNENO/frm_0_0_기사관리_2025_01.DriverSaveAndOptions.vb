@@ -184,12 +184,12 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 AppGlobals.GlobalState.실행_SQL문 = StringTable.StringTable.GetResourceString(340036) & I_기사_마스터Key
 
                 If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.실행_SQL문) <> -1 Then
-                    SaveButton.Text = StringTable.StringTable.GetResourceString(340138)
-                    SaveButton.BackColor = Color.SkyBlue
+                    RenameDriverButton.Text = StringTable.StringTable.GetResourceString(340138)
+                    RenameDriverButton.BackColor = Color.SkyBlue
                 Else
 
-                    SaveButton.BackColor = Color.Yellow
-                    SaveButton.Text = StringTable.StringTable.GetResourceString(340152)
+                    RenameDriverButton.BackColor = Color.Yellow
+                    RenameDriverButton.Text = StringTable.StringTable.GetResourceString(340152)
                     MsgBox(StringTable.StringTable.GetResourceString(340160) & AppGlobals.GlobalState.실행_SQL문 & StringTable.StringTable.GetResourceString(340190), vbCritical)
                 End If
 
@@ -203,8 +203,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
                 End If
 
-                SaveButton.BackColor = Color.Yellow
-                SaveButton.Text = StringTable.StringTable.GetResourceString(340476)
+                RenameDriverButton.BackColor = Color.Yellow
+                RenameDriverButton.Text = StringTable.StringTable.GetResourceString(340476)
             End If
 
             기사_기본자료읽기()
@@ -232,7 +232,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     End Sub
 
     Private Sub OnPhoneNumberClick(sender As System.Object, e As System.EventArgs)
-        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(PhoneMaskedTextBox, StringTable.StringTable.GetResourceString(340832))
+        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(JoinDateMaskedTextBox, StringTable.StringTable.GetResourceString(340832))
     End Sub
 
     Public Sub 기사_자료저장하기_2017()

@@ -274,7 +274,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
             Memo = GetTextBox1.Text
         End If
         '20160718/////////////////////////////////////////////////////////////
-        Affiliation = PhoneMaskedTextBox.Text
+        Affiliation = JoinDateMaskedTextBox.Text
 
         ' Each numeric becomes exactly two digits: Str(100 + 7) gives " 107", and Trim then
         ' Mid(,2,2) gives "07". So 3, 12, 45 and 9 give "03124509". Values from 0 to 99 keep their

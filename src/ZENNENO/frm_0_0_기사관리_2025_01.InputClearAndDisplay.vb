@@ -21,7 +21,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         SearchTextBox().Text = ""
         기사입력_기사명().Text = ""
         기사입력_입사일시().Text = Format(Now, "yyyy-MM-dd HH:mm")
-        PhoneMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
+        JoinDateMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
         GetRegionComboBox().Text = _driverCode
         기사입력_관리센터().Text = AppGlobals.GlobalState.CenterName
         기사입력_총무확인일시().Text = ""
@@ -85,7 +85,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Sub 기사인증_초기화()
 
         GetBirthDateBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
-        PhoneMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
+        JoinDateMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
         GetComboBox1().Text = ""
         GetComboBox2().Text = ""
 

@@ -15,7 +15,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' the previously selected courier are neither shown nor saved for this one.
         If ResultsGrid.CurrentRow Is Nothing Then Exit Sub
         On Error GoTo ReadFailed
-        SaveButton.Visible = True
+        RenameDriverButton.Visible = True
 
         Dim k As Integer
         ' Cells 1 through 23 go to array slots 0 through 22, and column 0 is not copied. Both
@@ -44,11 +44,11 @@ Partial Public Class frm_0_0_기사관리_2025_01
         AppGlobals.GlobalState.iRider_대상_기사_출금계좌_배달대행시용장사금지 = ResultsGrid.CurrentRow.Cells(StringTable.StringTable.GetResourceString(380032)).Value
 
         If AppGlobals.GlobalState.iRider_대상_기사_출금계좌_배달대행시용장사금지 = 1 Then
-            SaveButton.Text = StringTable.StringTable.GetResourceString(380054)
-            SaveButton.BackColor = Color.SkyBlue
+            RenameDriverButton.Text = StringTable.StringTable.GetResourceString(380054)
+            RenameDriverButton.BackColor = Color.SkyBlue
         Else
-            SaveButton.BackColor = Color.Yellow
-            SaveButton.Text = StringTable.StringTable.GetResourceString(380068)
+            RenameDriverButton.BackColor = Color.Yellow
+            RenameDriverButton.Text = StringTable.StringTable.GetResourceString(380068)
         End If
 
         BlockedFlag = ResultsGrid.CurrentRow.Cells(StringTable.StringTable.GetResourceString(380080)).Value
@@ -294,7 +294,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         Exit Sub
 
 ReadFailed:
-        SaveButton.Visible = False
+        RenameDriverButton.Visible = False
         MsgBox(Err.Description, vbCritical)
         Resume ClearInputs
 ClearInputs:

@@ -59,7 +59,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
             End If
         End If
 
-        PhoneMaskedTextBox().Text = Affiliation
+        JoinDateMaskedTextBox().Text = Affiliation
 
 
         Dim s_생년월일 As String = ""

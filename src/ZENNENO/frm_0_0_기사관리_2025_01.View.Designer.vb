@@ -2370,7 +2370,7 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.ActiveCheckBox = Me.Chk_기사와이파이사용여부
         Me.DetailPanel = Me.P_기사메세지전송허용
         Me.MessageSendAllowedCheckBox = Me.CHK_기사메세지전송허용
-        Me.SaveButton = Me.btn_기사_이름변경
+        Me.RenameDriverButton = Me.btn_기사_이름변경
         Me.HeaderLabel = Me.lab__기사_성명
         Me.FilterPanel = Me.P_기사정보
         Me.NameLabel = Me.분2
@@ -2381,7 +2381,7 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.RegistrationLabel = Me.Label33
         Me.RateNumeric = Me.N_기사인증_기사_근무종료시
         Me.QuantityNumeric = Me.N_기사인증_기사_근무시작시
-        Me.PhoneMaskedTextBox = Me.msk_기사인증_기사_입사일
+        Me.JoinDateMaskedTextBox = Me.msk_기사인증_기사_입사일
         Me.RegionComboBox = Me.Cmb_기사인증_기사_차량번호
         Me.GradeComboBox = Me.Cmb_기사인증_기사_배달통사이즈
         Me.TotalLabel = Me.Lab_기사_입사일
@@ -2421,7 +2421,7 @@ Partial Class frm_0_0_기사관리_2025_01
         AddHandler Me.Chk_기사와이파이사용여부.Click, AddressOf Me.OnWifiCheckChanged
         AddHandler Me.MessageSendAllowedCheckBox.Click, AddressOf Me.MessageSendAllowedCheckBox_Click
         AddHandler Me.btn_기사_이름변경.Click, AddressOf Me.OnRenameDriverClick
-        AddHandler Me.PhoneMaskedTextBox.Click, AddressOf Me.OnPhoneNumberClick
+        AddHandler Me.JoinDateMaskedTextBox.Click, AddressOf Me.OnPhoneNumberClick
         AddHandler Me.CheckBox02.Click, AddressOf Me.OnCheckBox02Click
         AddHandler Me.btn_배정취소허용초.Click, AddressOf Me.HandleCancelPolicyClick
         AddHandler Me.btn_기사_원클릭_가배정허용시간.Click, AddressOf Me.OnOneClickTimeChanged
