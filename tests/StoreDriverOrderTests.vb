@@ -313,7 +313,7 @@ Public Class DriverManagementTests
             Assert.True(form.Visible)
             Assert.Equal(0, form.ResultsGrid.RowCount)
             Assert.True(form.GetDetailPanel.Enabled)
-            Assert.True(form.FilterPanel.Enabled)
+            Assert.True(form.DriverInfoPanel.Enabled)
         End Using
     End Sub
 

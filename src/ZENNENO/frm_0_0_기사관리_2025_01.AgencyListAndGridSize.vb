@@ -374,7 +374,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
             AllSelected = True
             GetDetailPanel().Enabled = True
             GetActionPanel().Enabled = True
-            FilterPanel().Enabled = True
+            DriverInfoPanel().Enabled = True
             기사_전체기사선택20160328()
             기사_선택된_배달원자료_읽어오기()
             ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Selected = True

@@ -204,7 +204,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         GetDetailPanel().Enabled = True
         GetCancelButton().Enabled = True
-        FilterPanel.Enabled = True
+        DriverInfoPanel.Enabled = True
 
         If GetSearchTextBox2().Text <> "" Then
 

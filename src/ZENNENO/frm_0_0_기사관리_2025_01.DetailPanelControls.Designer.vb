@@ -27,7 +27,7 @@ Partial Class frm_0_0_기사관리_2025_01
     Private Sub HandleRunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
     End Sub
 
-    Friend WithEvents FilterPanel As Panel
+    Friend WithEvents DriverInfoPanel As Panel
     Friend WithEvents NameLabel As Label
     Friend WithEvents PhoneLabel As Label
     ''' <summary>

@@ -415,7 +415,7 @@ SaveError:
             기사_입력항목을clear하기() '입력항목을 clear해준다.
             GetDetailPanel().Enabled = True
             GetDriverNameBox().Enabled = True
-            FilterPanel.Enabled = True
+            DriverInfoPanel.Enabled = True
             ThumbnailPictureBox.Enabled = True
             GetAccountNameComboBox().Enabled = True
             HasSelectedRow = False

@@ -253,7 +253,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         GetDetailPanel().Enabled = True
         D_btn_배달원수정.Enabled = True
-        FilterPanel.Enabled = True
+        DriverInfoPanel.Enabled = True
         ThumbnailPictureBox.Enabled = True
 
 
@@ -298,7 +298,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
             GetDetailPanel().Enabled = False
             D_btn_배달원수정.Enabled = False
-            FilterPanel.Enabled = False
+            DriverInfoPanel.Enabled = False
             ThumbnailPictureBox.Enabled = False
 
             GetNameLabel().Enabled = True
@@ -411,7 +411,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
             GetDetailPanel().Enabled = False
             D_btn_배달원수정.Enabled = False
-            FilterPanel.Enabled = False
+            DriverInfoPanel.Enabled = False
             ThumbnailPictureBox.Enabled = False
 
             GetAccountNameComboBox().Enabled = True
@@ -422,7 +422,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
             GetDetailPanel().Enabled = True
             D_btn_배달원수정.Enabled = True
-            FilterPanel.Enabled = True
+            DriverInfoPanel.Enabled = True
             ThumbnailPictureBox.Enabled = True
 
             GetAccountNameComboBox().Enabled = True

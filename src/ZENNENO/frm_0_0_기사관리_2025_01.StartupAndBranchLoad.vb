@@ -343,7 +343,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         GetDetailPanel().Enabled = True
         GetInputPanel().Enabled = True
-        FilterPanel().Enabled = True
+        DriverInfoPanel().Enabled = True
         GetAccountNameComboBox().Enabled = True
 
         기사_입력항목을clear하기()

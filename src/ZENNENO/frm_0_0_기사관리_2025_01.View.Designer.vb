@@ -2372,7 +2372,7 @@ Partial Class frm_0_0_기사관리_2025_01
         Me.MessageSendAllowedCheckBox = Me.CHK_기사메세지전송허용
         Me.RenameDriverButton = Me.btn_기사_이름변경
         Me.HeaderLabel = Me.lab__기사_성명
-        Me.FilterPanel = Me.P_기사정보
+        Me.DriverInfoPanel = Me.P_기사정보
         Me.NameLabel = Me.분2
         Me.PhoneLabel = Me.Label31
         Me.AgeNumeric = Me.N_기사인증_기사_근무종료분
