@@ -993,11 +993,11 @@ Public Class BranchAndFareScreenJobTests
             ' Method 3 lists the stores of t_MemberSangse; no read-failure message.
             Assert.Equal(0, CountMessages(Sub() form.Show()))
             Assert.Equal(1, form.GetTabControl1().TabPages.Count)
-            Assert.True(form.GetCloseButton().Visible)
+            Assert.True(form.GetEditRatesButton().Visible)
             Assert.False(form.GetLimitUpDown().Enabled)
-            form.CloseButton.PerformClick()
+            form.EditRatesButton.PerformClick()
             Assert.True(form.GetLimitUpDown().Enabled)
-            Assert.False(form.GetCloseButton().Visible)
+            Assert.False(form.GetEditRatesButton().Visible)
             Assert.True(form.GetSaveButton2().Visible)
         End Using
     End Sub
@@ -1110,12 +1110,12 @@ Public Class BranchAndFareScreenJobTests
             form.GetMaxInput().Text = "500"
             form.GetSurchargeCheckBox().Checked = True
 
-            Assert.Equal(1, CountMessages(Sub() form.CloseButton2.PerformClick(), System.Windows.Forms.DialogResult.No))
+            Assert.Equal(1, CountMessages(Sub() form.CancelSelectionButton.PerformClick(), System.Windows.Forms.DialogResult.No))
             Assert.Equal("500", form.GetMaxInput().TextNoComma)
             Assert.True(form.GetSurchargeCheckBox().Checked)
             Assert.True(grid.Rows(0).Selected)
 
-            Assert.Equal(1, CountMessages(Sub() form.CloseButton2.PerformClick(), System.Windows.Forms.DialogResult.Yes))
+            Assert.Equal(1, CountMessages(Sub() form.CancelSelectionButton.PerformClick(), System.Windows.Forms.DialogResult.Yes))
             Assert.Equal("0", form.GetMaxInput().TextNoComma)
             Assert.False(form.GetSurchargeCheckBox().Checked)
             Assert.Equal(0, grid.SelectedRows.Count)

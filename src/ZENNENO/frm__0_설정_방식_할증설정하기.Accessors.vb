@@ -3,7 +3,7 @@
 Namespace ZENNENO
 Partial Class frm__0_설정_방식_할증설정하기
 
-    Friend WithEvents CancelButton2 As System.Windows.Forms.Button
+    Friend WithEvents SaveRatesButton2 As System.Windows.Forms.Button
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
@@ -14,9 +14,9 @@ Partial Class frm__0_설정_방식_할증설정하기
     Friend WithEvents ActiveCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents AmountInput As NumberInputControl.NumberInput
     Friend WithEvents AmountLabel As System.Windows.Forms.Label
-    Friend WithEvents AmountTextBox As TextBoxHint
+    Friend WithEvents StoreSearchBox As TextBoxHint
     Friend WithEvents AmountUpDown As System.Windows.Forms.NumericUpDown
-    Friend WithEvents ApplyButton As System.Windows.Forms.Button
+    Friend WithEvents SelectAllButton2 As System.Windows.Forms.Button
     Friend WithEvents ApplyButton2 As System.Windows.Forms.Button
     Friend WithEvents BaseInput As NumberInputControl.NumberInput
     Friend WithEvents Button4 As System.Windows.Forms.Button
@@ -26,10 +26,10 @@ Partial Class frm__0_설정_방식_할증설정하기
     Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
     Friend WithEvents ButtonPanel2 As System.Windows.Forms.Panel
     Friend WithEvents CancelButton As System.Windows.Forms.Button
-    Friend WithEvents CancelButton3 As System.Windows.Forms.Button
+    Friend WithEvents SelectAllButton As System.Windows.Forms.Button
     Friend WithEvents CaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents CloseButton As System.Windows.Forms.Button
-    Friend WithEvents CloseButton2 As System.Windows.Forms.Button
+    Friend WithEvents EditRatesButton As System.Windows.Forms.Button
+    Friend WithEvents CancelSelectionButton As System.Windows.Forms.Button
     Friend WithEvents CodeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents ConfirmButton As System.Windows.Forms.Button
@@ -55,7 +55,7 @@ Partial Class frm__0_설정_방식_할증설정하기
     Friend WithEvents IndexColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents InputPanel As System.Windows.Forms.Panel
     Friend WithEvents LabelColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents LanguageComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents StoreSelectComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents LimitInput As NumberInputControl.NumberInput
     Friend WithEvents LimitUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents MaximumCheckBox As System.Windows.Forms.CheckBox
@@ -91,9 +91,9 @@ Partial Class frm__0_설정_방식_할증설정하기
     Friend WithEvents RateLabel As System.Windows.Forms.Label
     Friend WithEvents RateLabel2 As System.Windows.Forms.Label
     Friend WithEvents RateUpDown As System.Windows.Forms.NumericUpDown
-    Friend WithEvents ResetButton As System.Windows.Forms.Button
+    Friend WithEvents EditRatesButton2 As System.Windows.Forms.Button
     Friend WithEvents RoundCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents RuleGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents StoreListGrid As System.Windows.Forms.DataGridView
     Friend WithEvents SaveButton As System.Windows.Forms.Button
     Friend WithEvents SaveButton2 As System.Windows.Forms.Button
     Friend WithEvents SelectColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
@@ -146,16 +146,16 @@ Partial Class frm__0_설정_방식_할증설정하기
         Return AmountLabel
     End Function
 
-    Friend Function GetAmountTextBox() As TextBoxHint
-        Return AmountTextBox
+    Friend Function GetStoreSearchBox() As TextBoxHint
+        Return StoreSearchBox
     End Function
 
     Friend Function GetAmountUpDown() As System.Windows.Forms.NumericUpDown
         Return AmountUpDown
     End Function
 
-    Friend Function GetApplyButton() As System.Windows.Forms.Button
-        Return ApplyButton
+    Friend Function GetSelectAllButton2() As System.Windows.Forms.Button
+        Return SelectAllButton2
     End Function
 
     Friend Function GetApplyButton2() As System.Windows.Forms.Button
@@ -210,12 +210,12 @@ Partial Class frm__0_설정_방식_할증설정하기
         Return CancelButton
     End Function
 
-    Friend Function GetCancelButton2() As System.Windows.Forms.Button
-        Return CancelButton2
+    Friend Function GetSaveRatesButton2() As System.Windows.Forms.Button
+        Return SaveRatesButton2
     End Function
 
-    Friend Function GetCancelButton3() As System.Windows.Forms.Button
-        Return CancelButton3
+    Friend Function GetSelectAllButton() As System.Windows.Forms.Button
+        Return SelectAllButton
     End Function
 
     Friend Function GetCaptionLabel() As System.Windows.Forms.Label
@@ -234,12 +234,12 @@ Partial Class frm__0_설정_방식_할증설정하기
         Return CheckBox3
     End Function
 
-    Friend Function GetCloseButton() As System.Windows.Forms.Button
-        Return CloseButton
+    Friend Function GetEditRatesButton() As System.Windows.Forms.Button
+        Return EditRatesButton
     End Function
 
-    Friend Function GetCloseButton2() As System.Windows.Forms.Button
-        Return CloseButton2
+    Friend Function GetCancelSelectionButton() As System.Windows.Forms.Button
+        Return CancelSelectionButton
     End Function
 
     Friend Function GetCodeColumn() As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -398,8 +398,8 @@ Partial Class frm__0_설정_방식_할증설정하기
         Return LabelColumn
     End Function
 
-    Friend Function GetLanguageComboBox() As System.Windows.Forms.ComboBox
-        Return LanguageComboBox
+    Friend Function GetStoreSelectComboBox() As System.Windows.Forms.ComboBox
+        Return StoreSelectComboBox
     End Function
 
     Friend Function GetLimitInput() As NumberInputControl.NumberInput
@@ -542,16 +542,16 @@ Partial Class frm__0_설정_방식_할증설정하기
         Return RateUpDown
     End Function
 
-    Friend Function GetResetButton() As System.Windows.Forms.Button
-        Return ResetButton
+    Friend Function GetEditRatesButton2() As System.Windows.Forms.Button
+        Return EditRatesButton2
     End Function
 
     Friend Function GetRoundCheckBox() As System.Windows.Forms.CheckBox
         Return RoundCheckBox
     End Function
 
-    Friend Function GetRuleGrid() As System.Windows.Forms.DataGridView
-        Return RuleGrid
+    Friend Function GetStoreListGrid() As System.Windows.Forms.DataGridView
+        Return StoreListGrid
     End Function
 
     Friend Function GetSaveButton() As System.Windows.Forms.Button
@@ -702,16 +702,16 @@ Partial Class frm__0_설정_방식_할증설정하기
         AmountLabel = value
     End Sub
 
-    Friend Sub SetAmountTextBox(value As TextBoxHint)
-        AmountTextBox = value
+    Friend Sub SetStoreSearchBox(value As TextBoxHint)
+        StoreSearchBox = value
     End Sub
 
     Friend Sub SetAmountUpDown(value As System.Windows.Forms.NumericUpDown)
         AmountUpDown = value
     End Sub
 
-    Friend Sub SetApplyButton(value As System.Windows.Forms.Button)
-        ApplyButton = value
+    Friend Sub SetSelectAllButton2(value As System.Windows.Forms.Button)
+        SelectAllButton2 = value
     End Sub
 
     Friend Sub SetApplyButton2(value As System.Windows.Forms.Button)
@@ -762,12 +762,12 @@ Partial Class frm__0_설정_방식_할증설정하기
         CancelButton = value
     End Sub
 
-    Friend Sub SetCancelButton2(value As System.Windows.Forms.Button)
-        CancelButton2 = value
+    Friend Sub SetSaveRatesButton2(value As System.Windows.Forms.Button)
+        SaveRatesButton2 = value
     End Sub
 
-    Friend Sub SetCancelButton3(value As System.Windows.Forms.Button)
-        CancelButton3 = value
+    Friend Sub SetSelectAllButton(value As System.Windows.Forms.Button)
+        SelectAllButton = value
     End Sub
 
     Friend Sub SetCaptionLabel(value As System.Windows.Forms.Label)
@@ -786,12 +786,12 @@ Partial Class frm__0_설정_방식_할증설정하기
         CheckBox3 = value
     End Sub
 
-    Friend Sub SetCloseButton(value As System.Windows.Forms.Button)
-        CloseButton = value
+    Friend Sub SetEditRatesButton(value As System.Windows.Forms.Button)
+        EditRatesButton = value
     End Sub
 
-    Friend Sub SetCloseButton2(value As System.Windows.Forms.Button)
-        CloseButton2 = value
+    Friend Sub SetCancelSelectionButton(value As System.Windows.Forms.Button)
+        CancelSelectionButton = value
     End Sub
 
     Friend Sub SetCodeColumn(value As System.Windows.Forms.DataGridViewTextBoxColumn)
@@ -954,8 +954,8 @@ Partial Class frm__0_설정_방식_할증설정하기
         LabelColumn = value
     End Sub
 
-    Friend Sub SetLanguageComboBox(value As System.Windows.Forms.ComboBox)
-        LanguageComboBox = value
+    Friend Sub SetStoreSelectComboBox(value As System.Windows.Forms.ComboBox)
+        StoreSelectComboBox = value
     End Sub
 
     Friend Sub SetLimitInput(value As NumberInputControl.NumberInput)
@@ -1098,8 +1098,8 @@ Partial Class frm__0_설정_방식_할증설정하기
         RateUpDown = value
     End Sub
 
-    Friend Sub SetResetButton(value As System.Windows.Forms.Button)
-        ResetButton = value
+    Friend Sub SetEditRatesButton2(value As System.Windows.Forms.Button)
+        EditRatesButton2 = value
     End Sub
 
     Friend Sub SetResultGrid(value As System.Windows.Forms.DataGridView)
@@ -1110,8 +1110,8 @@ Partial Class frm__0_설정_방식_할증설정하기
         RoundCheckBox = value
     End Sub
 
-    Friend Sub SetRuleGrid(value As System.Windows.Forms.DataGridView)
-        RuleGrid = value
+    Friend Sub SetStoreListGrid(value As System.Windows.Forms.DataGridView)
+        StoreListGrid = value
     End Sub
 
     Friend Sub SetSaveButton(value As System.Windows.Forms.Button)
@@ -1247,7 +1247,7 @@ Partial Class frm__0_설정_방식_할증설정하기
     ' each container's children in the reverse order of those declarations, so Button4/Button5 are
     ' btn설정저장/btn설정취소 (their creation also lines up with the declarations by type), Button7/Button8
     ' btn상점설정저장하기/btn상점설정나가기, SaveButton/CancelButton their _A copies on the totals tab, and
-    ' ApplyButton2/CloseButton2 btn_그룹선택/btn_선택취소. CancelButton3 and ApplyButton sit on the
+    ' ApplyButton2/CancelSelectionButton btn_그룹선택/btn_선택취소. SelectAllButton and SelectAllButton2 sit on the
     ' header of the check-box grid under them: the select-all buttons (btn모두선택, btn시간할증모두선택).
     Private Sub WireHandlers()
         AddHandler Me.Load, AddressOf HandleFormLoad
@@ -1263,23 +1263,23 @@ Partial Class frm__0_설정_방식_할증설정하기
         AddHandler Button8.Click, AddressOf OnCloseClicked
         AddHandler CancelButton.Click, AddressOf OnCancelClick
         AddHandler Button5.Click, AddressOf OnCloseButtonClick
-        AddHandler CloseButton.Click, AddressOf EnableEditing
+        AddHandler EditRatesButton.Click, AddressOf EnableEditing
         AddHandler SaveButton2.Click, AddressOf OnSaveSelectedRates
-        AddHandler ResetButton.Click, AddressOf OnEditModeEnter
-        AddHandler CancelButton2.Click, AddressOf OnEditModeSave
+        AddHandler EditRatesButton2.Click, AddressOf OnEditModeEnter
+        AddHandler SaveRatesButton2.Click, AddressOf OnEditModeSave
         AddHandler Button7.Click, AddressOf SaveSurcharges
         AddHandler SaveButton.Click, AddressOf SaveSelectedRows
         AddHandler Button4.Click, AddressOf ApplyToAllRows
-        AddHandler CloseButton2.Click, AddressOf OnClearRatesClicked
+        AddHandler CancelSelectionButton.Click, AddressOf OnClearRatesClicked
         AddHandler ModeComboBox.SelectedIndexChanged, AddressOf OnFirstComboChanged
         AddHandler TypeComboBox.SelectedIndexChanged, AddressOf OnSecondComboChanged
-        AddHandler LanguageComboBox.SelectedIndexChanged, AddressOf OnSearchSelectRows
-        AddHandler AmountTextBox.KeyUp, AddressOf OnSearchKeyUp
+        AddHandler StoreSelectComboBox.SelectedIndexChanged, AddressOf OnSearchSelectRows
+        AddHandler StoreSearchBox.KeyUp, AddressOf OnSearchKeyUp
         AddHandler GetTotalsGrid().CellMouseClick, AddressOf OnCellMouseClickShowStore
         AddHandler GetTotalsGrid().CellMouseDown, AddressOf OnCellMouseDown
         AddHandler SurchargeGrid.CellMouseDown, AddressOf OnGridCellMouseDown
-        AddHandler CancelButton3.MouseClick, AddressOf OnToggleAllRowsA
-        AddHandler ApplyButton.MouseClick, AddressOf OnToggleAllRowsB
+        AddHandler SelectAllButton.MouseClick, AddressOf OnToggleAllRowsA
+        AddHandler SelectAllButton2.MouseClick, AddressOf OnToggleAllRowsB
     End Sub
 
 End Class

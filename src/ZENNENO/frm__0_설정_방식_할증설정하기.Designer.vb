@@ -60,7 +60,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         SetDescriptionLabel(New System.Windows.Forms.Label())
         SetStatusLabel(New System.Windows.Forms.Label())
         SetSectionPanel(New System.Windows.Forms.Panel())
-        SetCancelButton3(New System.Windows.Forms.Button())
+        SetSelectAllButton(New System.Windows.Forms.Button())
         SetDetailGrid(New System.Windows.Forms.DataGridView())
         SetEnabledColumn(New System.Windows.Forms.DataGridViewCheckBoxColumn())
         SetValueColumn2(New System.Windows.Forms.DataGridViewTextBoxColumn())
@@ -81,8 +81,8 @@ Partial Class frm__0_설정_방식_할증설정하기
         SetEnableCheckBox(New System.Windows.Forms.CheckBox())
         SetInputPanel(New System.Windows.Forms.Panel())
         SetAmountLabel(New System.Windows.Forms.Label())
-        SetCancelButton2(New System.Windows.Forms.Button())
-        SetResetButton(New System.Windows.Forms.Button())
+        SetSaveRatesButton2(New System.Windows.Forms.Button())
+        SetEditRatesButton2(New System.Windows.Forms.Button())
         SetCheckBox3(New System.Windows.Forms.CheckBox())
         SetNumericUpDown9(New System.Windows.Forms.NumericUpDown())
         SetNumericUpDown7(New System.Windows.Forms.NumericUpDown())
@@ -106,10 +106,10 @@ Partial Class frm__0_설정_방식_할증설정하기
         SetDetailsTab(New System.Windows.Forms.TabPage())
         SetShopDataGrid(New System.Windows.Forms.DataGridView())
         SetStatusLabel2(New System.Windows.Forms.Label())
-        SetLanguageComboBox(New System.Windows.Forms.ComboBox())
-        SetApplyButton(New System.Windows.Forms.Button())
-        SetCloseButton2(New System.Windows.Forms.Button())
-        SetAmountTextBox(New TextBoxHint())
+        SetStoreSelectComboBox(New System.Windows.Forms.ComboBox())
+        SetSelectAllButton2(New System.Windows.Forms.Button())
+        SetCancelSelectionButton(New System.Windows.Forms.Button())
+        SetStoreSearchBox(New TextBoxHint())
         SetRateGrid(New System.Windows.Forms.DataGridView())
         SetDescriptionLabel2(New System.Windows.Forms.Label())
         SetSaveButton(New System.Windows.Forms.Button())
@@ -122,7 +122,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         SetSurchargeCheckBox(New System.Windows.Forms.CheckBox())
         SetHeaderPanel2(New System.Windows.Forms.Panel())
         SetSaveButton2(New System.Windows.Forms.Button())
-        SetCloseButton(New System.Windows.Forms.Button())
+        SetEditRatesButton(New System.Windows.Forms.Button())
         SetActiveCheckBox(New System.Windows.Forms.CheckBox())
         SetRateUpDown(New System.Windows.Forms.NumericUpDown())
         SetAmountUpDown(New System.Windows.Forms.NumericUpDown())
@@ -156,7 +156,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         SetDiscountColumn(New System.Windows.Forms.DataGridViewTextBoxColumn())
         SetLabelColumn(New System.Windows.Forms.DataGridViewTextBoxColumn())
         SetImageList1(New System.Windows.Forms.ImageList(Me._components))
-        SetRuleGrid(New System.Windows.Forms.DataGridView())
+        SetStoreListGrid(New System.Windows.Forms.DataGridView())
         SetSuffixLabel2(New System.Windows.Forms.Label())
         CType(GetNumericUpDown2(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetNumericUpDown3(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -195,7 +195,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         CType(GetLimitUpDown(), System.ComponentModel.ISupportInitialize).BeginInit()
         GetFooterPanel2().SuspendLayout()
         CType(GetTotalsGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(GetRuleGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(GetStoreListGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'lblHelp9
@@ -555,7 +555,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         GetGridPanel().Controls.Add(GetUnitLabel())
         GetGridPanel().Controls.Add(GetLabel7())
         GetGridPanel().Controls.Add(GetCheckBox2())
-        GetGridPanel().Controls.Add(GetApplyButton())
+        GetGridPanel().Controls.Add(GetSelectAllButton2())
         GetGridPanel().Controls.Add(GetSurchargeGrid2())
         GetGridPanel().Controls.Add(GetButton2())
         GetGridPanel().Controls.Add(GetButtonPanel())
@@ -576,12 +576,12 @@ Partial Class frm__0_설정_방식_할증설정하기
         '
         'Button1
         '
-        GetApplyButton().Location = New System.Drawing.Point(5, 96)
-        GetApplyButton().Name = "Button1"
-        GetApplyButton().Size = New System.Drawing.Size(68, 22)
-        GetApplyButton().TabIndex = 173
-        GetApplyButton().Text = "▼ 접기"
-        GetApplyButton().UseVisualStyleBackColor = True
+        GetSelectAllButton2().Location = New System.Drawing.Point(5, 96)
+        GetSelectAllButton2().Name = "Button1"
+        GetSelectAllButton2().Size = New System.Drawing.Size(68, 22)
+        GetSelectAllButton2().TabIndex = 173
+        GetSelectAllButton2().Text = "▼ 접기"
+        GetSelectAllButton2().UseVisualStyleBackColor = True
         '
         'dgvDiscountZone_A001
         '
@@ -693,7 +693,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         GetTailPanel().Controls.Add(GetCheckBox1())
         GetTailPanel().Controls.Add(GetComboBox1())
         GetTailPanel().Controls.Add(GetButton3())
-        GetTailPanel().Controls.Add(GetCancelButton3())
+        GetTailPanel().Controls.Add(GetSelectAllButton())
         GetTailPanel().Controls.Add(GetLabel5())
         GetTailPanel().Controls.Add(GetDetailGrid())
         GetTailPanel().Controls.Add(GetHeaderPanel2())
@@ -702,12 +702,12 @@ Partial Class frm__0_설정_방식_할증설정하기
         GetTailPanel().Size = New System.Drawing.Size(418, 472)
         GetTailPanel().TabIndex = 58
         '
-        GetCancelButton3().Location = New System.Drawing.Point(4, 94)
-        GetCancelButton3().Name = ""
-        GetCancelButton3().Size = New System.Drawing.Size(68, 22)
-        GetCancelButton3().TabIndex = 173
-        GetCancelButton3().Text = ""
-        GetCancelButton3().UseVisualStyleBackColor = True
+        GetSelectAllButton().Location = New System.Drawing.Point(4, 94)
+        GetSelectAllButton().Name = ""
+        GetSelectAllButton().Size = New System.Drawing.Size(68, 22)
+        GetSelectAllButton().TabIndex = 173
+        GetSelectAllButton().Text = ""
+        GetSelectAllButton().UseVisualStyleBackColor = True
         '
         GetDetailGrid().AllowUserToAddRows = False
         GetDetailGrid().AllowUserToResizeRows = False
@@ -938,8 +938,8 @@ Partial Class frm__0_설정_방식_할증설정하기
         '
         GetInputPanel().BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         GetInputPanel().Controls.Add(GetAmountLabel())
-        GetInputPanel().Controls.Add(GetCancelButton2())
-        GetInputPanel().Controls.Add(GetResetButton())
+        GetInputPanel().Controls.Add(GetSaveRatesButton2())
+        GetInputPanel().Controls.Add(GetEditRatesButton2())
         GetInputPanel().Controls.Add(GetCheckBox3())
         GetInputPanel().Controls.Add(GetNumericUpDown9())
         GetInputPanel().Controls.Add(GetNumericUpDown7())
@@ -963,23 +963,23 @@ Partial Class frm__0_설정_방식_할증설정하기
         '
         'Button27
         '
-        GetCancelButton2().BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        GetCancelButton2().Location = New System.Drawing.Point(332, 42)
-        GetCancelButton2().Name = "Button27"
-        GetCancelButton2().Size = New System.Drawing.Size(95, 24)
-        GetCancelButton2().TabIndex = 7
-        GetCancelButton2().Text = "일반취소로 변경"
-        GetCancelButton2().UseVisualStyleBackColor = False
-        GetCancelButton2().Visible = False
+        GetSaveRatesButton2().BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        GetSaveRatesButton2().Location = New System.Drawing.Point(332, 42)
+        GetSaveRatesButton2().Name = "Button27"
+        GetSaveRatesButton2().Size = New System.Drawing.Size(95, 24)
+        GetSaveRatesButton2().TabIndex = 7
+        GetSaveRatesButton2().Text = "일반취소로 변경"
+        GetSaveRatesButton2().UseVisualStyleBackColor = False
+        GetSaveRatesButton2().Visible = False
         '
         'Button28
         '
-        GetResetButton().Location = New System.Drawing.Point(332, 42)
-        GetResetButton().Name = "Button28"
-        GetResetButton().Size = New System.Drawing.Size(95, 24)
-        GetResetButton().TabIndex = 6
-        GetResetButton().Text = "취소요금 설정"
-        GetResetButton().UseVisualStyleBackColor = True
+        GetEditRatesButton2().Location = New System.Drawing.Point(332, 42)
+        GetEditRatesButton2().Name = "Button28"
+        GetEditRatesButton2().Size = New System.Drawing.Size(95, 24)
+        GetEditRatesButton2().TabIndex = 6
+        GetEditRatesButton2().Text = "취소요금 설정"
+        GetEditRatesButton2().UseVisualStyleBackColor = True
         '
         'CheckBox29
         '
@@ -1227,10 +1227,10 @@ Partial Class frm__0_설정_방식_할증설정하기
         GetDetailsTab().BackColor = System.Drawing.Color.White
         GetDetailsTab().Controls.Add(GetShopDataGrid())
         GetDetailsTab().Controls.Add(GetStatusLabel2())
-        GetDetailsTab().Controls.Add(GetLanguageComboBox())
+        GetDetailsTab().Controls.Add(GetStoreSelectComboBox())
         GetDetailsTab().Controls.Add(GetApplyButton2())
-        GetDetailsTab().Controls.Add(GetCloseButton2())
-        GetDetailsTab().Controls.Add(GetAmountTextBox())
+        GetDetailsTab().Controls.Add(GetCancelSelectionButton())
+        GetDetailsTab().Controls.Add(GetStoreSearchBox())
         GetDetailsTab().Controls.Add(GetRateGrid())
         GetDetailsTab().Controls.Add(GetDescriptionLabel())
         GetDetailsTab().Controls.Add(GetSaveButton())
@@ -1269,14 +1269,14 @@ Partial Class frm__0_설정_방식_할증설정하기
         '
         'cboCalFilter_0101
         '
-        GetLanguageComboBox().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        GetLanguageComboBox().Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        GetLanguageComboBox().FormattingEnabled = True
-        GetLanguageComboBox().Items.AddRange(New Object() {"여정요금", "대기요금", "할증미터요금", "심야할증요금", "토요할증요금", "고속화도로 추가요금", "하차지 추가요금 1", "하차지 추가요금 2", "하차지 추가요금 3", "하차지 추가요금 4", "주말 할증요금", "주말 심야할중요금", ""})
-        GetLanguageComboBox().Location = New System.Drawing.Point(578, 94)
-        GetLanguageComboBox().Name = "cboCalFilter_0101"
-        GetLanguageComboBox().Size = New System.Drawing.Size(124, 21)
-        GetLanguageComboBox().TabIndex = 376
+        GetStoreSelectComboBox().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        GetStoreSelectComboBox().Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        GetStoreSelectComboBox().FormattingEnabled = True
+        GetStoreSelectComboBox().Items.AddRange(New Object() {"여정요금", "대기요금", "할증미터요금", "심야할증요금", "토요할증요금", "고속화도로 추가요금", "하차지 추가요금 1", "하차지 추가요금 2", "하차지 추가요금 3", "하차지 추가요금 4", "주말 할증요금", "주말 심야할중요금", ""})
+        GetStoreSelectComboBox().Location = New System.Drawing.Point(578, 94)
+        GetStoreSelectComboBox().Name = "cboCalFilter_0101"
+        GetStoreSelectComboBox().Size = New System.Drawing.Size(124, 21)
+        GetStoreSelectComboBox().TabIndex = 376
         '
         'btn0101save
         '
@@ -1290,25 +1290,25 @@ Partial Class frm__0_설정_방식_할증설정하기
         '
         'btn0101cancle
         '
-        GetCloseButton2().BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        GetCloseButton2().Location = New System.Drawing.Point(383, 90)
-        GetCloseButton2().Name = "btn0101cancle"
-        GetCloseButton2().Size = New System.Drawing.Size(100, 27)
-        GetCloseButton2().TabIndex = 21
-        GetCloseButton2().Text = "해당존 해제"
-        GetCloseButton2().UseVisualStyleBackColor = False
+        GetCancelSelectionButton().BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        GetCancelSelectionButton().Location = New System.Drawing.Point(383, 90)
+        GetCancelSelectionButton().Name = "btn0101cancle"
+        GetCancelSelectionButton().Size = New System.Drawing.Size(100, 27)
+        GetCancelSelectionButton().TabIndex = 21
+        GetCancelSelectionButton().Text = "해당존 해제"
+        GetCancelSelectionButton().UseVisualStyleBackColor = False
         '
         'Txt_Title_0101
         '
-        GetAmountTextBox().BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        GetAmountTextBox().Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        GetAmountTextBox().HintDetails.HintFadeSpeed = 0
-        GetAmountTextBox().HintDetails.HintText = "존명칭을 입력해 주세요"
-        GetAmountTextBox().ImeMode = System.Windows.Forms.ImeMode.Hangul
-        GetAmountTextBox().Location = New System.Drawing.Point(99, 7)
-        GetAmountTextBox().Name = "Txt_Title_0101"
-        GetAmountTextBox().Size = New System.Drawing.Size(267, 22)
-        GetAmountTextBox().TabIndex = 20
+        GetStoreSearchBox().BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        GetStoreSearchBox().Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        GetStoreSearchBox().HintDetails.HintFadeSpeed = 0
+        GetStoreSearchBox().HintDetails.HintText = "존명칭을 입력해 주세요"
+        GetStoreSearchBox().ImeMode = System.Windows.Forms.ImeMode.Hangul
+        GetStoreSearchBox().Location = New System.Drawing.Point(99, 7)
+        GetStoreSearchBox().Name = "Txt_Title_0101"
+        GetStoreSearchBox().Size = New System.Drawing.Size(267, 22)
+        GetStoreSearchBox().TabIndex = 20
         '
         'dgvZone_0101
         '
@@ -1418,7 +1418,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         '
         GetHeaderPanel().BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         GetHeaderPanel().Controls.Add(GetSaveButton2())
-        GetHeaderPanel().Controls.Add(GetCloseButton())
+        GetHeaderPanel().Controls.Add(GetEditRatesButton())
         GetHeaderPanel().Controls.Add(GetActiveCheckBox())
         GetHeaderPanel().Controls.Add(GetRateUpDown())
         GetHeaderPanel().Controls.Add(GetAmountUpDown())
@@ -1445,12 +1445,12 @@ Partial Class frm__0_설정_방식_할증설정하기
         '
         'Button20
         '
-        GetCloseButton().Location = New System.Drawing.Point(336, 23)
-        GetCloseButton().Name = "Button20"
-        GetCloseButton().Size = New System.Drawing.Size(95, 52)
-        GetCloseButton().TabIndex = 6
-        GetCloseButton().Text = "취소요금 설정"
-        GetCloseButton().UseVisualStyleBackColor = True
+        GetEditRatesButton().Location = New System.Drawing.Point(336, 23)
+        GetEditRatesButton().Name = "Button20"
+        GetEditRatesButton().Size = New System.Drawing.Size(95, 52)
+        GetEditRatesButton().TabIndex = 6
+        GetEditRatesButton().Text = "취소요금 설정"
+        GetEditRatesButton().UseVisualStyleBackColor = True
         '
         'CheckBox17
         '
@@ -1767,7 +1767,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         '
         'dgvAddCaption
         '
-        GetRuleGrid().AllowUserToAddRows = False
+        GetStoreListGrid().AllowUserToAddRows = False
         DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle9.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle9.Font = New System.Drawing.Font("맑은 고딕", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1775,8 +1775,8 @@ Partial Class frm__0_설정_방식_할증설정하기
         DataGridViewCellStyle9.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle9.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle9.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        GetRuleGrid().ColumnHeadersDefaultCellStyle = DataGridViewCellStyle9
-        GetRuleGrid().ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        GetStoreListGrid().ColumnHeadersDefaultCellStyle = DataGridViewCellStyle9
+        GetStoreListGrid().ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle10.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle10.Font = New System.Drawing.Font("맑은 고딕", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1784,9 +1784,9 @@ Partial Class frm__0_설정_방식_할증설정하기
         DataGridViewCellStyle10.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle10.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        GetRuleGrid().DefaultCellStyle = DataGridViewCellStyle10
-        GetRuleGrid().Location = New System.Drawing.Point(401, 7)
-        GetRuleGrid().Name = "dgvAddCaption"
+        GetStoreListGrid().DefaultCellStyle = DataGridViewCellStyle10
+        GetStoreListGrid().Location = New System.Drawing.Point(401, 7)
+        GetStoreListGrid().Name = "dgvAddCaption"
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle2.Font = New System.Drawing.Font("맑은 고딕", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1794,12 +1794,12 @@ Partial Class frm__0_설정_방식_할증설정하기
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        GetRuleGrid().RowHeadersDefaultCellStyle = DataGridViewCellStyle2
-        GetRuleGrid().RowHeadersVisible = False
-        GetRuleGrid().RowTemplate.Height = 23
-        GetRuleGrid().Size = New System.Drawing.Size(484, 41)
-        GetRuleGrid().TabIndex = 58
-        GetRuleGrid().Visible = False
+        GetStoreListGrid().RowHeadersDefaultCellStyle = DataGridViewCellStyle2
+        GetStoreListGrid().RowHeadersVisible = False
+        GetStoreListGrid().RowTemplate.Height = 23
+        GetStoreListGrid().Size = New System.Drawing.Size(484, 41)
+        GetStoreListGrid().TabIndex = 58
+        GetStoreListGrid().Visible = False
         '
         'Label63
         '
@@ -1819,7 +1819,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(160, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(246, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(883, 584)
-        Me.Controls.Add(GetRuleGrid())
+        Me.Controls.Add(GetStoreListGrid())
         Me.Controls.Add(GetSuffixLabel2())
         Me.Controls.Add(GetTabControl1())
         Me.KeyPreview = True
@@ -1879,7 +1879,7 @@ Partial Class frm__0_설정_방식_할증설정하기
         GetFooterPanel2().ResumeLayout(False)
         GetFooterPanel2().PerformLayout()
         CType(GetTotalsGrid(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(GetRuleGrid(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(GetStoreListGrid(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub

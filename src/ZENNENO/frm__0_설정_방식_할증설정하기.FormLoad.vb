@@ -8,7 +8,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
     Private Sub HandleFormLoad(sender As Object, e As EventArgs)
         m_sDealerId = AppGlobals.GlobalState.DatabaseName
         m_bIsSave = False
-        GetCloseButton().Visible = True
+        GetEditRatesButton().Visible = True
         GetSaveButton2().Visible = False
 
         Dim oFdr As SqlClient.SqlDataReader = Nothing
@@ -103,9 +103,9 @@ Partial Public Class frm__0_설정_방식_할증설정하기
                     GetTabControl1().TabPages.RemoveAt(1)
 
                 Case 3
-                    Dim combo As ComboBox = GetLanguageComboBox()
+                    Dim combo As ComboBox = GetStoreSelectComboBox()
                     Call App.Configuration.RecordLoader.PopulateComboWithLookup(combo)
-                    Call SetLanguageComboBox(combo)
+                    Call SetStoreSelectComboBox(combo)
                     Call 상점자료읽기()
                     ' Removing index 1 and then index 0 leaves the tab that began at index 2.
                     If GetTabControl1().TabPages.Count > 1 Then GetTabControl1().TabPages.RemoveAt(1)

@@ -68,7 +68,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
                 ' controls unchanged.
                 If n일반상점건수 < 1 Then Exit Sub
 
-                Me.GetAmountTextBox().Text = ""
+                Me.GetStoreSearchBox().Text = ""
                 Call 상점원본_복사하기()
 
                 Me.GetMaxInput().Text = ""
@@ -173,13 +173,13 @@ Partial Public Class frm__0_설정_방식_할증설정하기
                 Call 변경표시하기()
 
             Case Else
-                Me.GetRuleGrid().DataSource = ItemTable
-                n일반상점건수 = Me.GetRuleGrid().RowCount
+                Me.GetStoreListGrid().DataSource = ItemTable
+                n일반상점건수 = Me.GetStoreListGrid().RowCount
 
                 Dim SR, ER As Integer
                 ' The two side grids get the same row count as the rule grid, so index SR points
                 ' to the same store in all three grids.
-                ER = Me.GetRuleGrid().RowCount
+                ER = Me.GetStoreListGrid().RowCount
 
                 Me.GetDetailGrid().RowCount = ER
                 Me.GetSurchargeGrid2().RowCount = ER
@@ -189,8 +189,8 @@ Partial Public Class frm__0_설정_방식_할증설정하기
                 Dim Temp2 As String
 
                 For SR = 0 To ER - 1
-                    Temp1 = Me.GetRuleGrid().Rows(SR).Cells("상호").Value.ToString
-                    Temp2 = Me.GetRuleGrid().Rows(SR).Cells("memNumberOnly").Value.ToString
+                    Temp1 = Me.GetStoreListGrid().Rows(SR).Cells("상호").Value.ToString
+                    Temp2 = Me.GetStoreListGrid().Rows(SR).Cells("memNumberOnly").Value.ToString
 
 
                     Me.GetSurchargeGrid2().Rows(SR).Cells(1).Value = Temp2
@@ -207,7 +207,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
                         End If
                     Else
                         If MethodType = 2 Then
-                            If Me.GetRuleGrid().Rows(SR).Cells("특판상점더블클릭광고반영").Value = 0 Then
+                            If Me.GetStoreListGrid().Rows(SR).Cells("특판상점더블클릭광고반영").Value = 0 Then
                                 Me.GetDetailGrid().Rows(SR).Cells(0).Value = False
                             Else
                                 Me.GetDetailGrid().Rows(SR).Cells(0).Value = True
@@ -223,7 +223,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
                         End If
                     Else
                         If MethodType = 2 Then
-                            If Me.GetRuleGrid().Rows(SR).Cells("Flag_할증합산").Value = 0 Then
+                            If Me.GetStoreListGrid().Rows(SR).Cells("Flag_할증합산").Value = 0 Then
                                 Me.GetSurchargeGrid2().Rows(SR).Cells(0).Value = False
                             Else
                                 Me.GetSurchargeGrid2().Rows(SR).Cells(0).Value = True
@@ -426,7 +426,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
         Me.GetRateUpDown().Enabled = False
         Me.GetAmountUpDown().Enabled = False
 
-        Me.GetCloseButton().Visible = True
+        Me.GetEditRatesButton().Visible = True
         Me.GetSaveButton2().Visible = False
 
         Dim S_할증합산 As String = ""
@@ -476,20 +476,20 @@ Partial Public Class frm__0_설정_방식_할증설정하기
 
         ' The combo text is either a command or a shop name. The command branches do not exit, so
         ' the name match below still runs, and the selection adds to rows already selected.
-        If Me.GetLanguageComboBox().Text = "" Then Exit Sub
-        If Me.GetLanguageComboBox().Text = "#+전체선택" Then
+        If Me.GetStoreSelectComboBox().Text = "" Then Exit Sub
+        If Me.GetStoreSelectComboBox().Text = "#+전체선택" Then
             For SR = 0 To Me.GetTotalsGrid().RowCount - 1
                 Me.GetTotalsGrid().Rows(SR).Selected = True
             Next
         End If
 
-        If Me.GetLanguageComboBox().Text = "#-전체선택해제" Then
+        If Me.GetStoreSelectComboBox().Text = "#-전체선택해제" Then
             For SR = 0 To Me.GetTotalsGrid().RowCount - 1
                 Me.GetTotalsGrid().Rows(SR).Selected = False
             Next
         End If
 
-        S찾는내용 = Me.GetLanguageComboBox().Text.Trim
+        S찾는내용 = Me.GetStoreSelectComboBox().Text.Trim
 
         For SR = 0 To Me.GetTotalsGrid().RowCount - 1
             If Me.GetTotalsGrid().Rows(SR).Cells("상호").Value.ToString.Trim = S찾는내용 Then

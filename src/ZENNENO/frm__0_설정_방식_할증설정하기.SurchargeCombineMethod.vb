@@ -59,7 +59,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
         If e.KeyCode = Keys.ProcessKey Then
 
         Else
-            _currentGroupName = GetAmountTextBox().Text
+            _currentGroupName = GetStoreSearchBox().Text
         End If
         상점원본_복사하기()
 
@@ -73,7 +73,7 @@ Partial Public Class frm__0_설정_방식_할증설정하기
         GetStepUpDown().Enabled = True
         GetRateUpDown().Enabled = True
         GetAmountUpDown().Enabled = True
-        GetCloseButton().Visible = False
+        GetEditRatesButton().Visible = False
         GetSaveButton2().Visible = True
     End Sub
 

@@ -372,8 +372,8 @@ Partial Public Class frm__0_설정_방식_할증설정하기
         NumericUpDown9.Enabled = True
         NumericUpDown7.Enabled = True
 
-        ResetButton.Visible = False
-        CancelButton2.Visible = True
+        EditRatesButton2.Visible = False
+        SaveRatesButton2.Visible = True
 
     End Sub
 
@@ -386,8 +386,8 @@ Partial Public Class frm__0_설정_방식_할증설정하기
         NumericUpDown9.Enabled = False
         NumericUpDown7.Enabled = False
 
-        ResetButton.Visible = True
-        CancelButton2.Visible = False
+        EditRatesButton2.Visible = True
+        SaveRatesButton2.Visible = False
 
         Dim val_값7, val_값9, val_값6, val_값8 As Integer
         Dim val_변경내용 As String = ""
