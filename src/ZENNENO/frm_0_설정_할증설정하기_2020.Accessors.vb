@@ -89,11 +89,11 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return DescriptionLabel2
     End Function
 
-    Private Function GetEnableSurchargeCheckBox() As System.Windows.Forms.CheckBox
+    Private Function GetSurchargePercentCheckBox() As System.Windows.Forms.CheckBox
         Return CHK_할증_배달요금프로적용
     End Function
 
-    Private Function GetEnableSurchargeCheckBox2() As System.Windows.Forms.CheckBox
+    Private Function GetAgencyDefaultCheckBox() As System.Windows.Forms.CheckBox
         Return CHK_대리점기본으로설정
     End Function
 
@@ -133,7 +133,7 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return MinimumAmountLabel
     End Function
 
-    Private Function GetModeComboBox() As System.Windows.Forms.ComboBox
+    Private Function GetStoreGroupComboBox() As System.Windows.Forms.ComboBox
         Return cmb_상점_그룹
     End Function
 
@@ -213,7 +213,7 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return PercentInput
     End Function
 
-    Private Function GetPriceGrid() As System.Windows.Forms.DataGridView
+    Private Function GetAgencyDefaultSettingsGrid() As System.Windows.Forms.DataGridView
         Return DBG_대리점_기본설정읽어오기
     End Function
 
@@ -221,7 +221,7 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return P_할증퍼센트보기
     End Function
 
-    Private Function GetReasonTextBox() As ZENNENO.TextBoxHint
+    Private Function GetStoreSearchBox() As ZENNENO.TextBoxHint
         Return TXT_상점검색
     End Function
 
@@ -237,7 +237,7 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return RoundUpCheck
     End Function
 
-    Private Function GetRulesGrid2() As System.Windows.Forms.DataGridView
+    Private Function GetAgencyDefaultGrid() As System.Windows.Forms.DataGridView
         Return DBG_대리점기본
     End Function
 
@@ -265,7 +265,7 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return DBG_상점명
     End Function
 
-    Private Function GetSurchargeGrid2() As System.Windows.Forms.DataGridView
+    Private Function GetSurchargeSourceGrid() As System.Windows.Forms.DataGridView
         Return DBG_상점명_ORG
     End Function
 
@@ -301,7 +301,7 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return ValueLabel
     End Function
 
-    Private Sub SetModeComboBox(value As System.Windows.Forms.ComboBox)
+    Private Sub SetStoreGroupComboBox(value As System.Windows.Forms.ComboBox)
         cmb_상점_그룹 = value
     End Sub
 

@@ -265,7 +265,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
         ' While this box is checked, clicking a row keeps the entered values and does not load
         ' that shop's settings.
-        If GetEnableSurchargeCheckBox2().Checked = True Then Exit Sub
+        If GetAgencyDefaultCheckBox().Checked = True Then Exit Sub
 
 
         해당상점_설정자료읽어오기(a1)

@@ -5,26 +5,26 @@ Partial Public Class frm_0_설정_할증설정하기_2020
     Dim in_Mem_IMEmod_2 As Boolean
 
     ''' <summary>
-    ''' Rebuilds the view grid from GetSurchargeGrid2. Row 0 is always the summary row, and shop
+    ''' Rebuilds the view grid from GetSurchargeSourceGrid. Row 0 is always the summary row, and shop
     ''' rows follow from row 1. An empty group name keeps every shop.
     ''' </summary>
     Sub 상점읽기(s_그룹명 As String)
 
-        GetReasonTextBox().Text = "" '상점명 검색란 클리어
+        GetStoreSearchBox().Text = "" '상점명 검색란 클리어
         GetSurchargeGrid().RowCount = 1 '보기영역 초기화
         ' Column count comes from the source grid so that the cell copies below line up index for
         ' index.
-        GetSurchargeGrid().ColumnCount = GetSurchargeGrid2().ColumnCount '보기영역 컬럼수 초기화
+        GetSurchargeGrid().ColumnCount = GetSurchargeSourceGrid().ColumnCount '보기영역 컬럼수 초기화
         GetSurchargeGrid().Rows(0).Cells(0).Value = "[기본할증]" '첫번째 로우는 기본 할증으로 구분한다.
         GetSurchargeGrid().Rows(0).Cells(1).Value = ""
         GetSurchargeGrid().Rows(0).Cells(0).Style.BackColor = Color.Yellow
-        ' Row 0 takes its values from the first row of GetRulesGrid2 only when that grid has rows.
+        ' Row 0 takes its values from the first row of GetAgencyDefaultGrid only when that grid has rows.
         ' Otherwise it keeps just the label.
-        If GetRulesGrid2().RowCount > 0 Then
+        If GetAgencyDefaultGrid().RowCount > 0 Then
             '\\ 기본할증 내용을 삽입한다.
             For i As Integer = 0 To GetSurchargeGrid().ColumnCount - 1
-                GetSurchargeGrid().Columns(i).Name = GetSurchargeGrid2().Columns(i).Name
-                GetSurchargeGrid().Rows(0).Cells(i).Value = GetRulesGrid2().Rows(0).Cells(i).Value
+                GetSurchargeGrid().Columns(i).Name = GetSurchargeSourceGrid().Columns(i).Name
+                GetSurchargeGrid().Rows(0).Cells(i).Value = GetAgencyDefaultGrid().Rows(0).Cells(i).Value
                 GetSurchargeGrid().Rows(0).Cells(i).Style.BackColor = Color.Yellow
                 ' Column 0 is skipped here because it gets width 250 after the shop rows are
                 ' filled.
@@ -35,24 +35,24 @@ Partial Public Class frm_0_설정_할증설정하기_2020
                 End If
             Next
         End If
-        ' This overwrites the label copied in from GetRulesGrid2 row 0, so row 0 always reads
+        ' This overwrites the label copied in from GetAgencyDefaultGrid row 0, so row 0 always reads
         ' "[전체상점]".
         GetSurchargeGrid().Rows(0).Cells(0).Value = "[전체상점]" '첫번째 로우는 기본 할증으로 구분한다.
         GetSurchargeGrid().Rows(0).Cells(1).Value = ""
 
         Dim end_j As Integer = 0
-        If GetSurchargeGrid2().RowCount > 0 Then
+        If GetSurchargeSourceGrid().RowCount > 0 Then
 
             ' Starts at 1 so row 0 is not overwritten. With 3 matching shops, RowCount ends at 4.
             end_j = 1
-            For i As Integer = 0 To GetSurchargeGrid2().RowCount - 1
+            For i As Integer = 0 To GetSurchargeSourceGrid().RowCount - 1
                 ' Every source row must hold a 상점그룹 value, because ToString is called on it.
-                If (s_그룹명 = "") Or (s_그룹명 = GetSurchargeGrid2().Rows(i).Cells("상점그룹").Value.ToString) Then
+                If (s_그룹명 = "") Or (s_그룹명 = GetSurchargeSourceGrid().Rows(i).Cells("상점그룹").Value.ToString) Then
 
                     '\\ 기본할증 내용을 삽입한다.
                     GetSurchargeGrid().RowCount = end_j + 1
-                    For j As Integer = 0 To GetSurchargeGrid2().ColumnCount - 1
-                        GetSurchargeGrid().Rows(end_j).Cells(j).Value = GetSurchargeGrid2().Rows(i).Cells(j).Value
+                    For j As Integer = 0 To GetSurchargeSourceGrid().ColumnCount - 1
+                        GetSurchargeGrid().Rows(end_j).Cells(j).Value = GetSurchargeSourceGrid().Rows(i).Cells(j).Value
                     Next
                     end_j = end_j + 1
                 End If
@@ -71,21 +71,21 @@ Partial Public Class frm_0_설정_할증설정하기_2020
     Private Sub OnResetClick(sender As Object, e As EventArgs)
         ' The empty-text guards in the group handlers skip a cleared box, so the full reload
         ' happens here.
-        GetModeComboBox().Text = "" '상점그룹 선택란 클리어
+        GetStoreGroupComboBox().Text = "" '상점그룹 선택란 클리어
         상점읽기("")
     End Sub
 
     Private Sub OnGroupTextChanged(sender As Object, e As EventArgs)
-        If (GetModeComboBox().Text = "") Then Exit Sub
-        상점읽기(GetModeComboBox().Text)
+        If (GetStoreGroupComboBox().Text = "") Then Exit Sub
+        상점읽기(GetStoreGroupComboBox().Text)
     End Sub
 
     Private Sub OnGroupLeave(sender As Object, e As EventArgs)
         ' Leaving the box does not reload when its text still equals _currentStoreName.
-        If (_currentStoreName = GetModeComboBox().Text) Then Exit Sub
-        If (GetModeComboBox().Text = "") Then Exit Sub
+        If (_currentStoreName = GetStoreGroupComboBox().Text) Then Exit Sub
+        If (GetStoreGroupComboBox().Text = "") Then Exit Sub
 
-        상점읽기(GetModeComboBox().Text)
+        상점읽기(GetStoreGroupComboBox().Text)
 
     End Sub
 
@@ -102,21 +102,21 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         ' composition is not treated as input.
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         If e.KeyCode = Keys.V And e.Control Then
-            GetReasonTextBox().Focus()
-            GetReasonTextBox().HintDetails.HintText = "Paste 금지"
+            GetStoreSearchBox().Focus()
+            GetStoreSearchBox().HintDetails.HintText = "Paste 금지"
             Exit Sub
         End If
         ' _lastInputText must already hold a string the first time this runs. Example: last "ab",
         ' now "abcde" gives 5 - 2 = 3 > 2, so the input is rejected.
-        If GetReasonTextBox().Text.Length - _lastInputText.Length > 2 Then
-            GetReasonTextBox().Focus()
-            GetReasonTextBox().HintDetails.HintText = "복붙금지_다시입력요"
+        If GetStoreSearchBox().Text.Length - _lastInputText.Length > 2 Then
+            GetStoreSearchBox().Focus()
+            GetStoreSearchBox().HintDetails.HintText = "복붙금지_다시입력요"
 
             Exit Sub
         End If
         ' Enter searches again without updating _lastInputText. Only KeyUp moves that baseline.
         If e.KeyCode = Keys.Enter Then
-            Call 상점검색(GetReasonTextBox().Text)
+            Call 상점검색(GetStoreSearchBox().Text)
         End If
 
     End Sub
@@ -126,8 +126,8 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
         ' The baseline is updated on every non-IME key release, so normal typing grows by at most
         ' a few characters between checks.
-        _lastInputText = GetReasonTextBox().Text
-        Call 상점검색(GetReasonTextBox().Text)
+        _lastInputText = GetStoreSearchBox().Text
+        Call 상점검색(GetStoreSearchBox().Text)
 
 
     End Sub
@@ -140,11 +140,11 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         Dim 누적로우 = 0
         GetSurchargeGrid().Rows.Clear()
 
-        For i As Integer = 0 To GetSurchargeGrid2().RowCount - 1
-            If (GetSurchargeGrid2().Rows(i).Cells(0).Value.ToString.IndexOf(S_상점명) >= 0) Then
+        For i As Integer = 0 To GetSurchargeSourceGrid().RowCount - 1
+            If (GetSurchargeSourceGrid().Rows(i).Cells(0).Value.ToString.IndexOf(S_상점명) >= 0) Then
                 GetSurchargeGrid().RowCount = 누적로우 + 1
-                For j As Integer = 0 To GetSurchargeGrid2().ColumnCount - 1
-                    GetSurchargeGrid().Rows(누적로우).Cells(j).Value = GetSurchargeGrid2().Rows(i).Cells(j).Value
+                For j As Integer = 0 To GetSurchargeSourceGrid().ColumnCount - 1
+                    GetSurchargeGrid().Rows(누적로우).Cells(j).Value = GetSurchargeSourceGrid().Rows(i).Cells(j).Value
                 Next
                 누적로우 = 누적로우 + 1
             End If

@@ -135,7 +135,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
 
     Private Sub OnSurchargeCheckChanged(sender As System.Object, e As System.EventArgs)
-        If Me.GetEnableSurchargeCheckBox2().Checked = True Then
+        If Me.GetAgencyDefaultCheckBox().Checked = True Then
             Me.GetSettingsPanel().Enabled = False
         Else
             Me.GetSettingsPanel().Enabled = True
@@ -183,7 +183,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
 
     Private Sub OnSurchargeDisplayMouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
-        If Me.GetEnableSurchargeCheckBox().Checked = True Then
+        If Me.GetSurchargePercentCheckBox().Checked = True Then
             할증퍼센트_금액표시(True)
         Else
             할증퍼센트_금액표시(False)
@@ -267,20 +267,20 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
         If DataAccess2.ServerRegistry.Database.GetDatatable(strSql01, Me._settingsAdapter, Me._settingsTable) = False Then
         End If
-        Me.GetRulesGrid2().DataSource = Me._settingsTable
+        Me.GetAgencyDefaultGrid().DataSource = Me._settingsTable
         bHasRows = True
-        If Me.GetRulesGrid2().RowCount = 0 Then bHasRows = False
+        If Me.GetAgencyDefaultGrid().RowCount = 0 Then bHasRows = False
 
         If DataAccess2.ServerRegistry.Database.GetDatatable(strSql02, Me._agencyDataAdapter, Me._agencyDataTable) = False Then
             MessageBox.Show(StringTable.StringTable.GetResourceString(1475762))
             Exit Sub
         End If
-        Me.GetSurchargeGrid2().DataSource = Me._agencyDataTable
+        Me.GetSurchargeSourceGrid().DataSource = Me._agencyDataTable
         상점읽기("")
         Dim strSql_Loz As String
-        Dim cbMode As ComboBox = Me.GetModeComboBox()
+        Dim cbMode As ComboBox = Me.GetStoreGroupComboBox()
         App.Configuration.RecordLoader.PopulateComboWithOptions(cbMode)
-        Me.SetModeComboBox(cbMode)
+        Me.SetStoreGroupComboBox(cbMode)
         Call 대리점기본설정_읽어오기()
         Me.Show()
 
@@ -325,11 +325,11 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         If DataAccess2.ServerRegistry.Database.GetDatatable(strSql, Me._agencyAdapter, Me._agencyTable) = False Then
         End If
 
-        Me.GetPriceGrid().DataSource = Me._agencyTable
+        Me.GetAgencyDefaultSettingsGrid().DataSource = Me._agencyTable
 
-        If Me.GetPriceGrid().RowCount > 0 Then
+        If Me.GetAgencyDefaultSettingsGrid().RowCount > 0 Then
             For ix = 0 To Me.GetSurchargeGrid().ColumnCount - 1
-                Me.GetSurchargeGrid().Rows(0).Cells(ix).Value = Me.GetPriceGrid().Rows(0).Cells(ix).Value
+                Me.GetSurchargeGrid().Rows(0).Cells(ix).Value = Me.GetAgencyDefaultSettingsGrid().Rows(0).Cells(ix).Value
             Next
         End If
 

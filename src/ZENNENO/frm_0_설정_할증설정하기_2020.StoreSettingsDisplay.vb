@@ -73,9 +73,9 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
         ' Flags 39 and 40 are saved as "1" or "0" and are read as "greater than zero".
         If Val(_surchargeValues(39)) > 0 Then
-            GetEnableSurchargeCheckBox.Checked = True
+            GetSurchargePercentCheckBox.Checked = True
         Else
-            GetEnableSurchargeCheckBox.Checked = False
+            GetSurchargePercentCheckBox.Checked = False
             GetRatePanel.Visible = False
         End If
 
@@ -87,9 +87,9 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         End If
 
 
-        ' This must run after the block that sets GetEnableSurchargeCheckBox, because the
+        ' This must run after the block that sets GetSurchargePercentCheckBox, because the
         ' rate/amount display follows that box's final state.
-        If GetEnableSurchargeCheckBox.Checked = True Then
+        If GetSurchargePercentCheckBox.Checked = True Then
             할증퍼센트_금액표시(True)
         Else
             할증퍼센트_금액표시(False)
@@ -177,7 +177,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         End If
 
         '할증 정보 저장
-        If GetEnableSurchargeCheckBox.Checked = True Then
+        If GetSurchargePercentCheckBox.Checked = True Then
             _surchargeValues(39) = "1"
         Else
             _surchargeValues(39) = "0"
