@@ -13,17 +13,17 @@ Partial Class frm_0_설정_할증설정하기_2020
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
     Friend WithEvents NumericUpDown7 As System.Windows.Forms.NumericUpDown
     Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
-    Friend WithEvents NumberInput1 As NumberInputControl.NumberInput
+    Friend WithEvents CardWeekdayHolidayNightRateInput As NumberInputControl.NumberInput
     Friend WithEvents NumericUpDown8 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents NumberInput2 As NumberInputControl.NumberInput
+    Friend WithEvents CardWeekdayNightRateInput As NumberInputControl.NumberInput
     Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
-    Friend WithEvents NumberInput3 As NumberInputControl.NumberInput
+    Friend WithEvents SundayHolidayLateNightRateInput As NumberInputControl.NumberInput
     Friend WithEvents NumericUpDown9 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown10 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents NumberInput4 As NumberInputControl.NumberInput
+    Friend WithEvents SaturdayNightRateInput As NumberInputControl.NumberInput
     Friend WithEvents NumericUpDown11 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown12 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents NumberInput5 As NumberInputControl.NumberInput
+    Friend WithEvents WeekdayHolidayNightRateInput As NumberInputControl.NumberInput
     Friend WithEvents NumericUpDown13 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown14 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown15 As System.Windows.Forms.NumericUpDown

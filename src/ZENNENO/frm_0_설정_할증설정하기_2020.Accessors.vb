@@ -7,10 +7,10 @@ Partial Class frm_0_설정_할증설정하기_2020
     Friend WithEvents AmountCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents AmountInput As NumberInputControl.NumberInput
     Friend WithEvents AutoApplyCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents BaseFeeInput As NumberInputControl.NumberInput
+    Friend WithEvents InstantSurchargeAmountInput As NumberInputControl.NumberInput
     Friend WithEvents CancelButton As System.Windows.Forms.Button
     Friend WithEvents CardNightBaseInput As System.Windows.Forms.NumericUpDown
-    Friend WithEvents DayCountInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents WeekdayNightEndHourInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents DescriptionLabel2 As System.Windows.Forms.Label
     Friend WithEvents EndHourInput2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents FeeInput24 As System.Windows.Forms.NumericUpDown
@@ -19,11 +19,11 @@ Partial Class frm_0_설정_할증설정하기_2020
     Friend WithEvents HourInput15 As System.Windows.Forms.NumericUpDown
     Friend WithEvents LimitInput2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents MaximumAmountLabel As System.Windows.Forms.Label
-    Friend WithEvents MinimumAmountInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents WeekdayNightStartMinuteInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents MinimumAmountLabel As System.Windows.Forms.Label
     Friend WithEvents MultiplierInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents NoteLabel3 As System.Windows.Forms.Label
-    Friend WithEvents NumberInput22 As NumberInputControl.NumberInput
+    Friend WithEvents CardSaturdayNightRateInput As NumberInputControl.NumberInput
     Friend WithEvents NumberInput33 As NumberInputControl.NumberInput
     Friend WithEvents NumericUpDown02 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown19 As System.Windows.Forms.NumericUpDown
@@ -36,18 +36,18 @@ Partial Class frm_0_설정_할증설정하기_2020
     Friend WithEvents NumericUpDown39 As System.Windows.Forms.NumericUpDown
     Friend WithEvents OffsetInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents PercentCaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents PercentInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents WeekdayNightEndMinuteInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents RoundingCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents RoundingCheckBox2 As System.Windows.Forms.CheckBox
-    Friend WithEvents RoundUpCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents InstantSurchargeCheck As System.Windows.Forms.CheckBox
     Friend WithEvents SecondaryFeeInput As NumberInputControl.NumberInput
     Friend WithEvents StepInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents SuffixLabel As System.Windows.Forms.Label
     Friend WithEvents SurchargeAmountInput As NumberInputControl.NumberInput
     Friend WithEvents SurchargeRateInput As System.Windows.Forms.NumericUpDown
-    Friend WithEvents SurchargeRateInput2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents WeekdayNightStartHourInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents TargetLabel As System.Windows.Forms.Label
-    Friend WithEvents TertiaryFeeInput As NumberInputControl.NumberInput
+    Friend WithEvents WeekdayNightRateInput As NumberInputControl.NumberInput
     Friend WithEvents ThresholdInput As NumberInputControl.NumberInput
     Friend WithEvents TypeLabel As System.Windows.Forms.Label
     Friend WithEvents UnitLabel As System.Windows.Forms.Label
@@ -69,8 +69,8 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return AutoApplyCheckBox
     End Function
 
-    Friend Function GetBaseFeeInput() As NumberInputControl.NumberInput
-        Return BaseFeeInput
+    Friend Function GetInstantSurchargeAmountInput() As NumberInputControl.NumberInput
+        Return InstantSurchargeAmountInput
     End Function
 
     Friend Function GetCancelButton() As System.Windows.Forms.Button
@@ -81,8 +81,8 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return CardNightBaseInput
     End Function
 
-    Friend Function GetDayCountInput() As System.Windows.Forms.NumericUpDown
-        Return DayCountInput
+    Friend Function GetWeekdayNightEndHourInput() As System.Windows.Forms.NumericUpDown
+        Return WeekdayNightEndHourInput
     End Function
 
     Friend Function GetDescriptionLabel2() As System.Windows.Forms.Label
@@ -125,8 +125,8 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return MaximumAmountLabel
     End Function
 
-    Friend Function GetMinimumAmountInput() As System.Windows.Forms.NumericUpDown
-        Return MinimumAmountInput
+    Friend Function GetWeekdayNightStartMinuteInput() As System.Windows.Forms.NumericUpDown
+        Return WeekdayNightStartMinuteInput
     End Function
 
     Friend Function GetMinimumAmountLabel() As System.Windows.Forms.Label
@@ -145,8 +145,8 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return NoteLabel3
     End Function
 
-    Friend Function GetNumberInput22() As NumberInputControl.NumberInput
-        Return NumberInput22
+    Friend Function GetCardSaturdayNightRateInput() As NumberInputControl.NumberInput
+        Return CardSaturdayNightRateInput
     End Function
 
     Friend Function GetNumberInput33() As NumberInputControl.NumberInput
@@ -209,8 +209,8 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return PercentCaptionLabel
     End Function
 
-    Friend Function GetPercentInput() As System.Windows.Forms.NumericUpDown
-        Return PercentInput
+    Friend Function GetWeekdayNightEndMinuteInput() As System.Windows.Forms.NumericUpDown
+        Return WeekdayNightEndMinuteInput
     End Function
 
     Private Function GetAgencyDefaultSettingsGrid() As System.Windows.Forms.DataGridView
@@ -233,8 +233,8 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return RoundingCheckBox2
     End Function
 
-    Friend Function GetRoundUpCheck() As System.Windows.Forms.CheckBox
-        Return RoundUpCheck
+    Friend Function GetInstantSurchargeCheck() As System.Windows.Forms.CheckBox
+        Return InstantSurchargeCheck
     End Function
 
     Private Function GetAgencyDefaultGrid() As System.Windows.Forms.DataGridView
@@ -273,16 +273,16 @@ Partial Class frm_0_설정_할증설정하기_2020
         Return SurchargeRateInput
     End Function
 
-    Friend Function GetSurchargeRateInput2() As System.Windows.Forms.NumericUpDown
-        Return SurchargeRateInput2
+    Friend Function GetWeekdayNightStartHourInput() As System.Windows.Forms.NumericUpDown
+        Return WeekdayNightStartHourInput
     End Function
 
     Friend Function GetTargetLabel() As System.Windows.Forms.Label
         Return TargetLabel
     End Function
 
-    Friend Function GetTertiaryFeeInput() As NumberInputControl.NumberInput
-        Return TertiaryFeeInput
+    Friend Function GetWeekdayNightRateInput() As NumberInputControl.NumberInput
+        Return WeekdayNightRateInput
     End Function
 
     Friend Function GetThresholdInput() As NumberInputControl.NumberInput

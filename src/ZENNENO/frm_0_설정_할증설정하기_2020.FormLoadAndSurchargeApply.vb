@@ -88,12 +88,12 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
                 ' These four inputs are the first entries of the end-hour, afternoon, night and
                 ' late-night groups set up in OnFormLoad. Every selected row gets the same values.
-                eve_start = Val(GetSurchargeRateInput2().Value)
+                eve_start = Val(GetWeekdayNightStartHourInput().Value)
                 ' Val returns a Double, so storing it in an Integer rounds any fraction to even.
                 ' For example, 12.5 becomes 12 and 13.5 becomes 14.
-                eve_endvalue = Val(GetMinimumAmountInput().Value)
-                pet_start = Val(GetDayCountInput().Value)
-                pet_endvalue = Val(GetPercentInput().Value)
+                eve_endvalue = Val(GetWeekdayNightStartMinuteInput().Value)
+                pet_start = Val(GetWeekdayNightEndHourInput().Value)
+                pet_endvalue = Val(GetWeekdayNightEndMinuteInput().Value)
 
                 G_SQL = StringTable.StringTable.GetResourceString(1468468)
 
@@ -147,11 +147,11 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         _startHourInputs = {NumericUpDown4(), NumericUpDown3(), GetNumericUpDown39()}
         _holidayRateBoxes = {NumericUpDown2(), NumericUpDown1(), GetNumericUpDown39()}
 
-        _endHourInputs = {GetSurchargeRateInput2(), GetEndHourInput2(), NumericUpDown8(), NumericUpDown7(), NumericUpDown6(), NumericUpDown5(), GetNumericUpDown21()}
-        _afternoonRateBoxes = {GetMinimumAmountInput(), GetNumericUpDown19(), GetNumericUpDown18(), GetNumericUpDown16(), GetAfternoonRateInput5(), GetNumericUpDown13(), GetNumericUpDown29()}
+        _endHourInputs = {GetWeekdayNightStartHourInput(), GetEndHourInput2(), NumericUpDown8(), NumericUpDown7(), NumericUpDown6(), NumericUpDown5(), GetNumericUpDown21()}
+        _afternoonRateBoxes = {GetWeekdayNightStartMinuteInput(), GetNumericUpDown19(), GetNumericUpDown18(), GetNumericUpDown16(), GetAfternoonRateInput5(), GetNumericUpDown13(), GetNumericUpDown29()}
 
-        _nightRateBoxes = {GetDayCountInput(), NumericUpDown14(), NumericUpDown13(), NumericUpDown12(), NumericUpDown11(), NumericUpDown10(), GetNumericUpDown23()}
-        _lateNightRateBoxes = {GetPercentInput(), GetNumericUpDown02(), NumericUpDown18(), NumericUpDown17(), NumericUpDown16(), NumericUpDown15(), GetNumericUpDown25()}
+        _nightRateBoxes = {GetWeekdayNightEndHourInput(), NumericUpDown14(), NumericUpDown13(), NumericUpDown12(), NumericUpDown11(), NumericUpDown10(), GetNumericUpDown23()}
+        _lateNightRateBoxes = {GetWeekdayNightEndMinuteInput(), GetNumericUpDown02(), NumericUpDown18(), NumericUpDown17(), NumericUpDown16(), NumericUpDown15(), GetNumericUpDown25()}
 
         ' The database name is used as the agency code in the update's WHERE text.
         _agencyCode = DatabaseName

@@ -231,7 +231,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
             If (GetSurchargeGrid().Rows(i).Selected = True) Then
                 ' Indexes 33 and 34 are written here, so _surchargeValues must hold at least 35
                 ' entries.
-                Dim baseFeeText As String = GetBaseFeeInput().TextNoComma
+                Dim baseFeeText As String = GetInstantSurchargeAmountInput().TextNoComma
                 Dim parsedBaseFee As Decimal
                 ' Parsing uses the invariant culture with NumberStyles.Number. For example, "1500"
                 ' is stored trimmed, while "abc" is stored as an empty string.
@@ -241,7 +241,7 @@ Partial Public Class frm_0_설정_할증설정하기_2020
                     _surchargeValues(33) = ""
                 End If
 
-                If (GetRoundUpCheck().Checked) Then
+                If (GetInstantSurchargeCheck().Checked) Then
                     ' Stored as the text "1" or "0" because it is concatenated straight into the
                     ' SQL.
                     _surchargeValues(34) = ("1")

@@ -30,43 +30,43 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         GetSurchargeRateInput.Value = Val(Mid(_surchargeValues(9) + "0000", 1, 2))
         GetNumericUpDown39.Value = Val(Mid(_surchargeValues(9) + "0000", 3, 2))
         CType(GetNumberInput33, TextBox).Text = _surchargeValues(10)
-        CType(GetTertiaryFeeInput, TextBox).Text = _surchargeValues(11)
-        GetSurchargeRateInput2.Value = Val(Mid(_surchargeValues(12) + "0000", 1, 2))
-        GetMinimumAmountInput.Value = Val(Mid(_surchargeValues(12) + "0000", 3, 2))
-        GetDayCountInput.Value = Val(Mid(_surchargeValues(13) + "0000", 1, 2))
-        GetPercentInput.Value = Val(Mid(_surchargeValues(13) + "0000", 3, 2))
-        CType(NumberInput5, TextBox).Text = _surchargeValues(14)
+        CType(GetWeekdayNightRateInput, TextBox).Text = _surchargeValues(11)
+        GetWeekdayNightStartHourInput.Value = Val(Mid(_surchargeValues(12) + "0000", 1, 2))
+        GetWeekdayNightStartMinuteInput.Value = Val(Mid(_surchargeValues(12) + "0000", 3, 2))
+        GetWeekdayNightEndHourInput.Value = Val(Mid(_surchargeValues(13) + "0000", 1, 2))
+        GetWeekdayNightEndMinuteInput.Value = Val(Mid(_surchargeValues(13) + "0000", 3, 2))
+        CType(WeekdayHolidayNightRateInput, TextBox).Text = _surchargeValues(14)
         GetHourInput15.Value = Val(Mid(_surchargeValues(15) + "0000", 1, 2))
         GetNumericUpDown19.Value = Val(Mid(_surchargeValues(15) + "0000", 3, 2))
         NumericUpDown14.Value = Val(Mid(_surchargeValues(16) + "0000", 1, 2))
         GetNumericUpDown02.Value = Val(Mid(_surchargeValues(16) + "0000", 3, 2))
-        CType(NumberInput4, TextBox).Text = _surchargeValues(17)
+        CType(SaturdayNightRateInput, TextBox).Text = _surchargeValues(17)
         NumericUpDown8.Value = Val(Mid(_surchargeValues(18) + "0000", 1, 2))
         GetNumericUpDown18.Value = Val(Mid(_surchargeValues(18) + "0000", 3, 2))
         NumericUpDown13.Value = Val(Mid(_surchargeValues(19) + "0000", 1, 2))
         NumericUpDown18.Value = Val(Mid(_surchargeValues(19) + "0000", 3, 2))
-        CType(NumberInput3, TextBox).Text = _surchargeValues(20)
+        CType(SundayHolidayLateNightRateInput, TextBox).Text = _surchargeValues(20)
         NumericUpDown7.Value = Val(Mid(_surchargeValues(21) + "0000", 1, 2))
         GetNumericUpDown16.Value = Val(Mid(_surchargeValues(21) + "0000", 3, 2))
         NumericUpDown12.Value = Val(Mid(_surchargeValues(22) + "0000", 1, 2))
         NumericUpDown17.Value = Val(Mid(_surchargeValues(22) + "0000", 3, 2))
-        CType(NumberInput2, TextBox).Text = _surchargeValues(23)
+        CType(CardWeekdayNightRateInput, TextBox).Text = _surchargeValues(23)
         NumericUpDown6.Value = Val(Mid(_surchargeValues(24) + "0000", 1, 2))
         GetFeeInput24.Value = Val(Mid(_surchargeValues(24) + "0000", 3, 2))
         NumericUpDown11.Value = Val(Mid(_surchargeValues(25) + "0000", 1, 2))
         NumericUpDown16.Value = Val(Mid(_surchargeValues(25) + "0000", 3, 2))
-        CType(NumberInput1, TextBox).Text = _surchargeValues(26)
+        CType(CardWeekdayHolidayNightRateInput, TextBox).Text = _surchargeValues(26)
         NumericUpDown5.Value = Val(Mid(_surchargeValues(27) + "0000", 1, 2))
         GetNumericUpDown13.Value = Val(Mid(_surchargeValues(27) + "0000", 3, 2))
         NumericUpDown10.Value = Val(Mid(_surchargeValues(28) + "0000", 1, 2))
         NumericUpDown15.Value = Val(Mid(_surchargeValues(28) + "0000", 3, 2))
-        CType(GetNumberInput22, TextBox).Text = _surchargeValues(29)
+        CType(GetCardSaturdayNightRateInput, TextBox).Text = _surchargeValues(29)
         GetNumericUpDown21.Value = Val(Mid(_surchargeValues(30) + "0000", 1, 2))
         GetNumericUpDown29.Value = Val(Mid(_surchargeValues(30) + "0000", 3, 2))
         GetNumericUpDown23.Value = Val(Mid(_surchargeValues(31) + "0000", 1, 2))
         GetNumericUpDown25.Value = Val(Mid(_surchargeValues(31) + "0000", 3, 2))
-        CType(GetBaseFeeInput, TextBox).Text = _surchargeValues(33)
-        If Val(_surchargeValues(34)) = 1 Then GetRoundUpCheck.Checked = True Else GetRoundUpCheck.Checked = False
+        CType(GetInstantSurchargeAmountInput, TextBox).Text = _surchargeValues(33)
+        If Val(_surchargeValues(34)) = 1 Then GetInstantSurchargeCheck.Checked = True Else GetInstantSurchargeCheck.Checked = False
         CType(GetAmountInput, TextBox).Text = _surchargeValues(37)
         If Val(_surchargeValues(38)) = 1 Then GetAutoApplyCheckBox.Checked = True Else GetAutoApplyCheckBox.Checked = False
 
@@ -137,34 +137,34 @@ Partial Public Class frm_0_설정_할증설정하기_2020
         _surchargeValues(8) = Mid(Str(100 + GetNumericUpDown34.Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown35.Value).Trim, 2, 2)
         _surchargeValues(9) = Mid(Str(100 + GetSurchargeRateInput.Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown39.Value).Trim, 2, 2)
         _surchargeValues(10) = GetNumberInput33.TextNoComma
-        _surchargeValues(11) = GetTertiaryFeeInput.TextNoComma
-        _surchargeValues(12) = Mid(Str(100 + GetSurchargeRateInput2.Value).Trim, 2, 2) + Mid(Str(100 + GetMinimumAmountInput.Value).Trim, 2, 2)
-        _surchargeValues(13) = Mid(Str(100 + GetDayCountInput.Value).Trim, 2, 2) + Mid(Str(100 + GetPercentInput.Value).Trim, 2, 2)
-        _surchargeValues(14) = NumberInput5.TextNoComma
+        _surchargeValues(11) = GetWeekdayNightRateInput.TextNoComma
+        _surchargeValues(12) = Mid(Str(100 + GetWeekdayNightStartHourInput.Value).Trim, 2, 2) + Mid(Str(100 + GetWeekdayNightStartMinuteInput.Value).Trim, 2, 2)
+        _surchargeValues(13) = Mid(Str(100 + GetWeekdayNightEndHourInput.Value).Trim, 2, 2) + Mid(Str(100 + GetWeekdayNightEndMinuteInput.Value).Trim, 2, 2)
+        _surchargeValues(14) = WeekdayHolidayNightRateInput.TextNoComma
         _surchargeValues(15) = Mid(Str(100 + GetHourInput15.Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown19.Value).Trim, 2, 2)
         _surchargeValues(16) = Mid(Str(100 + NumericUpDown14.Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown02.Value).Trim, 2, 2)
-        _surchargeValues(17) = NumberInput4.TextNoComma
+        _surchargeValues(17) = SaturdayNightRateInput.TextNoComma
         _surchargeValues(18) = Mid(Str(100 + NumericUpDown8.Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown18.Value).Trim, 2, 2)
         _surchargeValues(19) = Mid(Str(100 + NumericUpDown13.Value).Trim, 2, 2) + Mid(Str(100 + NumericUpDown18.Value).Trim, 2, 2)
-        _surchargeValues(20) = NumberInput3.TextNoComma
+        _surchargeValues(20) = SundayHolidayLateNightRateInput.TextNoComma
         _surchargeValues(21) = Mid(Str(100 + NumericUpDown7.Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown16.Value).Trim, 2, 2)
 
         _surchargeValues(22) = Mid(Str(100 + NumericUpDown12.Value).Trim, 2, 2) + Mid(Str(100 + NumericUpDown17.Value).Trim, 2, 2)
-        _surchargeValues(23) = NumberInput2.TextNoComma
+        _surchargeValues(23) = CardWeekdayNightRateInput.TextNoComma
         _surchargeValues(24) = Mid(Str(100 + NumericUpDown6.Value).Trim, 2, 2) + Mid(Str(100 + GetFeeInput24.Value).Trim, 2, 2)
         _surchargeValues(25) = Mid(Str(100 + NumericUpDown11.Value).Trim, 2, 2) + Mid(Str(100 + NumericUpDown16.Value).Trim, 2, 2)
 
 
-        _surchargeValues(26) = NumberInput1.TextNoComma
+        _surchargeValues(26) = CardWeekdayHolidayNightRateInput.TextNoComma
         _surchargeValues(27) = Mid(Str(100 + NumericUpDown5.Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown13.Value).Trim, 2, 2)
         _surchargeValues(28) = Mid(Str(100 + NumericUpDown10.Value).Trim, 2, 2) + Mid(Str(100 + NumericUpDown15.Value).Trim, 2, 2)
-        _surchargeValues(29) = GetNumberInput22.TextNoComma
+        _surchargeValues(29) = GetCardSaturdayNightRateInput.TextNoComma
 
         _surchargeValues(30) = Mid(Str(100 + GetNumericUpDown21.Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown29.Value).Trim, 2, 2)
         _surchargeValues(31) = Mid(Str(100 + GetNumericUpDown23.Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown25.Value).Trim, 2, 2)
-        _surchargeValues(33) = GetBaseFeeInput.TextNoComma
+        _surchargeValues(33) = GetInstantSurchargeAmountInput.TextNoComma
 
-        If GetRoundUpCheck.Checked = True Then
+        If GetInstantSurchargeCheck.Checked = True Then
             _surchargeValues(34) = "1"
         Else
             _surchargeValues(34) = "2"

@@ -14,28 +14,28 @@ Partial Public Class frm_0_설정_할증설정하기_2020
 
 
         ' Rate fields are stored as the input's text without thousands separators.
-        _surchargeValues(11) = GetTertiaryFeeInput().TextNoComma
+        _surchargeValues(11) = GetWeekdayNightRateInput().TextNoComma
         ' Each pair field packs two numeric inputs into four digits. Adding 100 and taking
         ' characters 2–3 zero-pads each value, so 22 and 6 give "22" + "06" = "2206". This is only
         ' correct for values 0–99.
-        _surchargeValues(12) = Mid(Str(100 + GetSurchargeRateInput2().Value).Trim, 2, 2) + Mid(Str(100 + GetMinimumAmountInput().Value).Trim, 2, 2)
-        _surchargeValues(13) = Mid(Str(100 + GetDayCountInput().Value).Trim, 2, 2) + Mid(Str(100 + GetPercentInput().Value).Trim, 2, 2)
-        _surchargeValues(14) = NumberInput5().TextNoComma
+        _surchargeValues(12) = Mid(Str(100 + GetWeekdayNightStartHourInput().Value).Trim, 2, 2) + Mid(Str(100 + GetWeekdayNightStartMinuteInput().Value).Trim, 2, 2)
+        _surchargeValues(13) = Mid(Str(100 + GetWeekdayNightEndHourInput().Value).Trim, 2, 2) + Mid(Str(100 + GetWeekdayNightEndMinuteInput().Value).Trim, 2, 2)
+        _surchargeValues(14) = WeekdayHolidayNightRateInput().TextNoComma
         _surchargeValues(15) = Mid(Str(100 + GetHolidayNightBaseInput().Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown19().Value).Trim, 2, 2)
         _surchargeValues(16) = Mid(Str(100 + NumericUpDown14().Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown02().Value).Trim, 2, 2)
-        _surchargeValues(17) = NumberInput4().TextNoComma
+        _surchargeValues(17) = SaturdayNightRateInput().TextNoComma
         _surchargeValues(18) = Mid(Str(100 + NumericUpDown8().Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown18().Value).Trim, 2, 2)
         _surchargeValues(19) = Mid(Str(100 + NumericUpDown13().Value).Trim, 2, 2) + Mid(Str(100 + NumericUpDown18().Value).Trim, 2, 2)
-        _surchargeValues(20) = NumberInput3().TextNoComma
+        _surchargeValues(20) = SundayHolidayLateNightRateInput().TextNoComma
         _surchargeValues(21) = Mid(Str(100 + NumericUpDown7().Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown16().Value).Trim, 2, 2)
         _surchargeValues(22) = Mid(Str(100 + NumericUpDown12().Value).Trim, 2, 2) + Mid(Str(100 + NumericUpDown17().Value).Trim, 2, 2)
-        _surchargeValues(23) = NumberInput2().TextNoComma
+        _surchargeValues(23) = CardWeekdayNightRateInput().TextNoComma
         _surchargeValues(24) = Mid(Str(100 + NumericUpDown6().Value).Trim, 2, 2) + Mid(Str(100 + GetCardNightBaseInput().Value).Trim, 2, 2)
         _surchargeValues(25) = Mid(Str(100 + NumericUpDown11().Value).Trim, 2, 2) + Mid(Str(100 + NumericUpDown16().Value).Trim, 2, 2)
-        _surchargeValues(26) = NumberInput1().TextNoComma
+        _surchargeValues(26) = CardWeekdayHolidayNightRateInput().TextNoComma
         _surchargeValues(27) = Mid(Str(100 + NumericUpDown5().Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown13().Value).Trim, 2, 2)
         _surchargeValues(28) = Mid(Str(100 + NumericUpDown10().Value).Trim, 2, 2) + Mid(Str(100 + NumericUpDown15().Value).Trim, 2, 2)
-        _surchargeValues(29) = GetNumberInput22().TextNoComma
+        _surchargeValues(29) = GetCardSaturdayNightRateInput().TextNoComma
         _surchargeValues(30) = Mid(Str(100 + GetNumericUpDown21().Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown29().Value).Trim, 2, 2)
         _surchargeValues(31) = Mid(Str(100 + GetNumericUpDown23().Value).Trim, 2, 2) + Mid(Str(100 + GetNumericUpDown25().Value).Trim, 2, 2)
 

@@ -16,15 +16,15 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.NumericUpDown5 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown6 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown7 = New System.Windows.Forms.NumericUpDown()
-        Me.NumberInput1 = New NumberInputControl.NumberInput()
+        Me.CardWeekdayHolidayNightRateInput = New NumberInputControl.NumberInput()
         Me.NumericUpDown8 = New System.Windows.Forms.NumericUpDown()
-        Me.NumberInput2 = New NumberInputControl.NumberInput()
-        Me.NumberInput3 = New NumberInputControl.NumberInput()
+        Me.CardWeekdayNightRateInput = New NumberInputControl.NumberInput()
+        Me.SundayHolidayLateNightRateInput = New NumberInputControl.NumberInput()
         Me.NumericUpDown10 = New System.Windows.Forms.NumericUpDown()
-        Me.NumberInput4 = New NumberInputControl.NumberInput()
+        Me.SaturdayNightRateInput = New NumberInputControl.NumberInput()
         Me.NumericUpDown11 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown12 = New System.Windows.Forms.NumericUpDown()
-        Me.NumberInput5 = New NumberInputControl.NumberInput()
+        Me.WeekdayHolidayNightRateInput = New NumberInputControl.NumberInput()
         Me.NumericUpDown13 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown14 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown15 = New System.Windows.Forms.NumericUpDown()
@@ -53,10 +53,10 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.AmountCaptionLabel = New System.Windows.Forms.Label()
         Me.AmountInput = New NumberInputControl.NumberInput()
         Me.AutoApplyCheckBox = New System.Windows.Forms.CheckBox()
-        Me.BaseFeeInput = New NumberInputControl.NumberInput()
+        Me.InstantSurchargeAmountInput = New NumberInputControl.NumberInput()
         Me.CancelButton = New System.Windows.Forms.Button()
         Me.CardNightBaseInput = New System.Windows.Forms.NumericUpDown()
-        Me.DayCountInput = New System.Windows.Forms.NumericUpDown()
+        Me.WeekdayNightEndHourInput = New System.Windows.Forms.NumericUpDown()
         Me.DescriptionLabel2 = New System.Windows.Forms.Label()
         Me.EndHourInput2 = New System.Windows.Forms.NumericUpDown()
         Me.FeeInput24 = New System.Windows.Forms.NumericUpDown()
@@ -65,11 +65,11 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.HourInput15 = New System.Windows.Forms.NumericUpDown()
         Me.LimitInput2 = New System.Windows.Forms.NumericUpDown()
         Me.MaximumAmountLabel = New System.Windows.Forms.Label()
-        Me.MinimumAmountInput = New System.Windows.Forms.NumericUpDown()
+        Me.WeekdayNightStartMinuteInput = New System.Windows.Forms.NumericUpDown()
         Me.MinimumAmountLabel = New System.Windows.Forms.Label()
         Me.MultiplierInput = New System.Windows.Forms.NumericUpDown()
         Me.NoteLabel3 = New System.Windows.Forms.Label()
-        Me.NumberInput22 = New NumberInputControl.NumberInput()
+        Me.CardSaturdayNightRateInput = New NumberInputControl.NumberInput()
         Me.NumberInput33 = New NumberInputControl.NumberInput()
         Me.NumericUpDown02 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown19 = New System.Windows.Forms.NumericUpDown()
@@ -82,18 +82,18 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.NumericUpDown39 = New System.Windows.Forms.NumericUpDown()
         Me.OffsetInput = New System.Windows.Forms.NumericUpDown()
         Me.PercentCaptionLabel = New System.Windows.Forms.Label()
-        Me.PercentInput = New System.Windows.Forms.NumericUpDown()
+        Me.WeekdayNightEndMinuteInput = New System.Windows.Forms.NumericUpDown()
         Me.RoundingCheckBox = New System.Windows.Forms.CheckBox()
         Me.RoundingCheckBox2 = New System.Windows.Forms.CheckBox()
-        Me.RoundUpCheck = New System.Windows.Forms.CheckBox()
+        Me.InstantSurchargeCheck = New System.Windows.Forms.CheckBox()
         Me.SecondaryFeeInput = New NumberInputControl.NumberInput()
         Me.StepInput = New System.Windows.Forms.NumericUpDown()
         Me.SuffixLabel = New System.Windows.Forms.Label()
         Me.SurchargeAmountInput = New NumberInputControl.NumberInput()
         Me.SurchargeRateInput = New System.Windows.Forms.NumericUpDown()
-        Me.SurchargeRateInput2 = New System.Windows.Forms.NumericUpDown()
+        Me.WeekdayNightStartHourInput = New System.Windows.Forms.NumericUpDown()
         Me.TargetLabel = New System.Windows.Forms.Label()
-        Me.TertiaryFeeInput = New NumberInputControl.NumberInput()
+        Me.WeekdayNightRateInput = New NumberInputControl.NumberInput()
         Me.ThresholdInput = New NumberInputControl.NumberInput()
         Me.TypeLabel = New System.Windows.Forms.Label()
         Me.UnitLabel = New System.Windows.Forms.Label()
@@ -150,11 +150,11 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.NumericUpDown7.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
         Me.ViewPanel.Controls.Add(Me.NumericUpDown7)
         '
-        'NumberInput1
+        'CardWeekdayHolidayNightRateInput
         '
-        Me.NumberInput1.Name = "NumberInput1"
-        Me.NumberInput1.Size = New System.Drawing.Size(100, 23)
-        Me.ViewPanel.Controls.Add(Me.NumberInput1)
+        Me.CardWeekdayHolidayNightRateInput.Name = "CardWeekdayHolidayNightRateInput"
+        Me.CardWeekdayHolidayNightRateInput.Size = New System.Drawing.Size(100, 23)
+        Me.ViewPanel.Controls.Add(Me.CardWeekdayHolidayNightRateInput)
         '
         'NumericUpDown8
         '
@@ -163,17 +163,17 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.NumericUpDown8.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
         Me.ViewPanel.Controls.Add(Me.NumericUpDown8)
         '
-        'NumberInput2
+        'CardWeekdayNightRateInput
         '
-        Me.NumberInput2.Name = "NumberInput2"
-        Me.NumberInput2.Size = New System.Drawing.Size(100, 23)
-        Me.ViewPanel.Controls.Add(Me.NumberInput2)
+        Me.CardWeekdayNightRateInput.Name = "CardWeekdayNightRateInput"
+        Me.CardWeekdayNightRateInput.Size = New System.Drawing.Size(100, 23)
+        Me.ViewPanel.Controls.Add(Me.CardWeekdayNightRateInput)
         '
-        'NumberInput3
+        'SundayHolidayLateNightRateInput
         '
-        Me.NumberInput3.Name = "NumberInput3"
-        Me.NumberInput3.Size = New System.Drawing.Size(100, 23)
-        Me.ViewPanel.Controls.Add(Me.NumberInput3)
+        Me.SundayHolidayLateNightRateInput.Name = "SundayHolidayLateNightRateInput"
+        Me.SundayHolidayLateNightRateInput.Size = New System.Drawing.Size(100, 23)
+        Me.ViewPanel.Controls.Add(Me.SundayHolidayLateNightRateInput)
         '
         'NumericUpDown10
         '
@@ -182,11 +182,11 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.NumericUpDown10.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
         Me.ViewPanel.Controls.Add(Me.NumericUpDown10)
         '
-        'NumberInput4
+        'SaturdayNightRateInput
         '
-        Me.NumberInput4.Name = "NumberInput4"
-        Me.NumberInput4.Size = New System.Drawing.Size(100, 23)
-        Me.ViewPanel.Controls.Add(Me.NumberInput4)
+        Me.SaturdayNightRateInput.Name = "SaturdayNightRateInput"
+        Me.SaturdayNightRateInput.Size = New System.Drawing.Size(100, 23)
+        Me.ViewPanel.Controls.Add(Me.SaturdayNightRateInput)
         '
         'NumericUpDown11
         '
@@ -202,11 +202,11 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.NumericUpDown12.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
         Me.ViewPanel.Controls.Add(Me.NumericUpDown12)
         '
-        'NumberInput5
+        'WeekdayHolidayNightRateInput
         '
-        Me.NumberInput5.Name = "NumberInput5"
-        Me.NumberInput5.Size = New System.Drawing.Size(100, 23)
-        Me.ViewPanel.Controls.Add(Me.NumberInput5)
+        Me.WeekdayHolidayNightRateInput.Name = "WeekdayHolidayNightRateInput"
+        Me.WeekdayHolidayNightRateInput.Size = New System.Drawing.Size(100, 23)
+        Me.ViewPanel.Controls.Add(Me.WeekdayHolidayNightRateInput)
         '
         'NumericUpDown13
         '
@@ -405,11 +405,11 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.AutoApplyCheckBox.Text = "AutoApplyCheckBox"
         Me.ViewPanel.Controls.Add(Me.AutoApplyCheckBox)
         '
-        'BaseFeeInput
+        'InstantSurchargeAmountInput
         '
-        Me.BaseFeeInput.Name = "BaseFeeInput"
-        Me.BaseFeeInput.Size = New System.Drawing.Size(100, 23)
-        Me.ViewPanel.Controls.Add(Me.BaseFeeInput)
+        Me.InstantSurchargeAmountInput.Name = "InstantSurchargeAmountInput"
+        Me.InstantSurchargeAmountInput.Size = New System.Drawing.Size(100, 23)
+        Me.ViewPanel.Controls.Add(Me.InstantSurchargeAmountInput)
         '
         'CancelButton
         '
@@ -425,12 +425,12 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.CardNightBaseInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
         Me.ViewPanel.Controls.Add(Me.CardNightBaseInput)
         '
-        'DayCountInput
+        'WeekdayNightEndHourInput
         '
-        Me.DayCountInput.Name = "DayCountInput"
-        Me.DayCountInput.Size = New System.Drawing.Size(100, 23)
-        Me.DayCountInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
-        Me.ViewPanel.Controls.Add(Me.DayCountInput)
+        Me.WeekdayNightEndHourInput.Name = "WeekdayNightEndHourInput"
+        Me.WeekdayNightEndHourInput.Size = New System.Drawing.Size(100, 23)
+        Me.WeekdayNightEndHourInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
+        Me.ViewPanel.Controls.Add(Me.WeekdayNightEndHourInput)
         '
         'DescriptionLabel2
         '
@@ -488,12 +488,12 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.MaximumAmountLabel.Text = "MaximumAmountLabel"
         Me.ViewPanel.Controls.Add(Me.MaximumAmountLabel)
         '
-        'MinimumAmountInput
+        'WeekdayNightStartMinuteInput
         '
-        Me.MinimumAmountInput.Name = "MinimumAmountInput"
-        Me.MinimumAmountInput.Size = New System.Drawing.Size(100, 23)
-        Me.MinimumAmountInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
-        Me.ViewPanel.Controls.Add(Me.MinimumAmountInput)
+        Me.WeekdayNightStartMinuteInput.Name = "WeekdayNightStartMinuteInput"
+        Me.WeekdayNightStartMinuteInput.Size = New System.Drawing.Size(100, 23)
+        Me.WeekdayNightStartMinuteInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
+        Me.ViewPanel.Controls.Add(Me.WeekdayNightStartMinuteInput)
         '
         'MinimumAmountLabel
         '
@@ -516,11 +516,11 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.NoteLabel3.Text = "NoteLabel3"
         Me.ViewPanel.Controls.Add(Me.NoteLabel3)
         '
-        'NumberInput22
+        'CardSaturdayNightRateInput
         '
-        Me.NumberInput22.Name = "NumberInput22"
-        Me.NumberInput22.Size = New System.Drawing.Size(100, 23)
-        Me.ViewPanel.Controls.Add(Me.NumberInput22)
+        Me.CardSaturdayNightRateInput.Name = "CardSaturdayNightRateInput"
+        Me.CardSaturdayNightRateInput.Size = New System.Drawing.Size(100, 23)
+        Me.ViewPanel.Controls.Add(Me.CardSaturdayNightRateInput)
         '
         'NumberInput33
         '
@@ -605,12 +605,12 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.PercentCaptionLabel.Text = "PercentCaptionLabel"
         Me.ViewPanel.Controls.Add(Me.PercentCaptionLabel)
         '
-        'PercentInput
+        'WeekdayNightEndMinuteInput
         '
-        Me.PercentInput.Name = "PercentInput"
-        Me.PercentInput.Size = New System.Drawing.Size(100, 23)
-        Me.PercentInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
-        Me.ViewPanel.Controls.Add(Me.PercentInput)
+        Me.WeekdayNightEndMinuteInput.Name = "WeekdayNightEndMinuteInput"
+        Me.WeekdayNightEndMinuteInput.Size = New System.Drawing.Size(100, 23)
+        Me.WeekdayNightEndMinuteInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
+        Me.ViewPanel.Controls.Add(Me.WeekdayNightEndMinuteInput)
         '
         'RoundingCheckBox
         '
@@ -626,12 +626,12 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.RoundingCheckBox2.Text = "RoundingCheckBox2"
         Me.ViewPanel.Controls.Add(Me.RoundingCheckBox2)
         '
-        'RoundUpCheck
+        'InstantSurchargeCheck
         '
-        Me.RoundUpCheck.Name = "RoundUpCheck"
-        Me.RoundUpCheck.Size = New System.Drawing.Size(160, 23)
-        Me.RoundUpCheck.Text = "RoundUpCheck"
-        Me.ViewPanel.Controls.Add(Me.RoundUpCheck)
+        Me.InstantSurchargeCheck.Name = "InstantSurchargeCheck"
+        Me.InstantSurchargeCheck.Size = New System.Drawing.Size(160, 23)
+        Me.InstantSurchargeCheck.Text = "InstantSurchargeCheck"
+        Me.ViewPanel.Controls.Add(Me.InstantSurchargeCheck)
         '
         'SecondaryFeeInput
         '
@@ -666,12 +666,12 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.SurchargeRateInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
         Me.ViewPanel.Controls.Add(Me.SurchargeRateInput)
         '
-        'SurchargeRateInput2
+        'WeekdayNightStartHourInput
         '
-        Me.SurchargeRateInput2.Name = "SurchargeRateInput2"
-        Me.SurchargeRateInput2.Size = New System.Drawing.Size(100, 23)
-        Me.SurchargeRateInput2.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
-        Me.ViewPanel.Controls.Add(Me.SurchargeRateInput2)
+        Me.WeekdayNightStartHourInput.Name = "WeekdayNightStartHourInput"
+        Me.WeekdayNightStartHourInput.Size = New System.Drawing.Size(100, 23)
+        Me.WeekdayNightStartHourInput.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
+        Me.ViewPanel.Controls.Add(Me.WeekdayNightStartHourInput)
         '
         'TargetLabel
         '
@@ -680,11 +680,11 @@ Partial Class frm_0_설정_할증설정하기_2020
         Me.TargetLabel.Text = "TargetLabel"
         Me.ViewPanel.Controls.Add(Me.TargetLabel)
         '
-        'TertiaryFeeInput
+        'WeekdayNightRateInput
         '
-        Me.TertiaryFeeInput.Name = "TertiaryFeeInput"
-        Me.TertiaryFeeInput.Size = New System.Drawing.Size(100, 23)
-        Me.ViewPanel.Controls.Add(Me.TertiaryFeeInput)
+        Me.WeekdayNightRateInput.Name = "WeekdayNightRateInput"
+        Me.WeekdayNightRateInput.Size = New System.Drawing.Size(100, 23)
+        Me.ViewPanel.Controls.Add(Me.WeekdayNightRateInput)
         '
         'ThresholdInput
         '
