@@ -46,10 +46,10 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         TextBox10.Text = ""
         TextBox11.Text = ""
         TextBox6.Text = ""
-        GetCodeBox().Text = ""
-        GetNameBox().Text = 계약서작성일
+        GetContactEmailBox().Text = ""
+        GetContractDateBox().Text = 계약서작성일
 
-        GetAutoCheck().Checked = False
+        GetTaxInvoiceCheck().Checked = False
         TextBox8.Text = ""
 
         ' Lets the cleared controls repaint before the query blocks the UI thread.
@@ -99,13 +99,13 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
             TextBox10.Text = str_종목
             TextBox11.Text = str_우편번호
             TextBox6.Text = str_담당자전화
-            GetCodeBox().Text = 담당자이메일
-            GetNameBox().Text = 계약서작성일
+            GetContactEmailBox().Text = 담당자이메일
+            GetContractDateBox().Text = 계약서작성일
 
             If int_세금계산서 = 1 Then
-                GetAutoCheck().Checked = True
+                GetTaxInvoiceCheck().Checked = True
             Else
-                GetAutoCheck().Checked = False
+                GetTaxInvoiceCheck().Checked = False
             End If
             TextBox8.Text = str_세금계산서메모
 
@@ -189,7 +189,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
         Dim int_세금계산서 As Integer = 0
         ' Stored as 1 or 0, which is the same value the load reads back to set the check box.
-        If GetAutoCheck().Checked = True Then
+        If GetTaxInvoiceCheck().Checked = True Then
             int_세금계산서 = 1
         Else
             int_세금계산서 = 0
@@ -225,8 +225,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294126) & EscapeSql(TextBox10.Text.Trim) & StringTable.StringTable.GetResourceString(294134)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294144) & EscapeSql(TextBox11.Text.Trim) & StringTable.StringTable.GetResourceString(294152)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294162) & EscapeSql(TextBox6.Text.Trim) & StringTable.StringTable.GetResourceString(294170)
-        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294180) & EscapeSql(GetCodeBox().Text.Trim) & StringTable.StringTable.GetResourceString(294188)
-        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294198) & EscapeSql(GetNameBox().Text.Trim) & StringTable.StringTable.GetResourceString(294206)
+        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294180) & EscapeSql(GetContactEmailBox().Text.Trim) & StringTable.StringTable.GetResourceString(294188)
+        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294198) & EscapeSql(GetContractDateBox().Text.Trim) & StringTable.StringTable.GetResourceString(294206)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294218) & EscapeSql(TextBox8.Text.Trim) & StringTable.StringTable.GetResourceString(294226)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294234)
 
@@ -315,7 +315,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
             ' The entered text replaces the memo and the automatic option is cleared before
             ' saving. _isAdmin is set even when the save stops at a validation message.
             TextBox8.Text = str_비밀번호
-            GetAutoCheck().Checked = False
+            GetTaxInvoiceCheck().Checked = False
             사업자등록_내용저장하기()
             _isAdmin = True
         End If

@@ -220,9 +220,9 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		get_TextBox10().Text = ""
 		get_TextBox11().Text = ""
 		get_TextBox6().Text = ""
-		GetCodeBox().Text = ""
-		GetNameBox().Text = ""
-		GetAutoCheck().Checked = False
+		GetContactEmailBox().Text = ""
+		GetContractDateBox().Text = ""
+		GetTaxInvoiceCheck().Checked = False
 		get_TextBox8().Text = ""
 	End Sub
 End Class

@@ -7,7 +7,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents ActiveCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents AmountInput As NumberInputControl.NumberInput
     Friend WithEvents AmountInput2 As NumberInputControl.NumberInput
-    Friend WithEvents AutoCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents TaxInvoiceCheck As System.Windows.Forms.CheckBox
     Friend WithEvents AutoRenewCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents BlockReasonTextBox As System.Windows.Forms.TextBox
     Friend WithEvents BlockedLabel As System.Windows.Forms.Label
@@ -17,7 +17,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents CHK밴사용 As System.Windows.Forms.CheckBox
     Friend WithEvents CHK사업자등록관리자비밀번호 As System.Windows.Forms.CheckBox
     Friend WithEvents CategoryComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents CodeBox As System.Windows.Forms.TextBox
+    Friend WithEvents ContactEmailBox As System.Windows.Forms.TextBox
     Friend WithEvents CodeLabel2 As System.Windows.Forms.Label
     Friend WithEvents CodeTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
@@ -88,7 +88,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents ListPanel As System.Windows.Forms.Panel
     Friend WithEvents MailAddressTextBox As System.Windows.Forms.TextBox
     Friend WithEvents MarkAsACheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents NameBox As System.Windows.Forms.TextBox
+    Friend WithEvents ContractDateBox As System.Windows.Forms.TextBox
     Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents NinthNumberInput As NumberInputControl.NumberInput
     Friend WithEvents NoteBox As System.Windows.Forms.TextBox
@@ -180,8 +180,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return msk계약종료일자
     End Function
 
-    Private Function GetAutoCheck() As System.Windows.Forms.CheckBox
-        Return AutoCheck
+    Private Function GetTaxInvoiceCheck() As System.Windows.Forms.CheckBox
+        Return TaxInvoiceCheck
     End Function
 
     Private Function GetAutoRenewCheckBox() As System.Windows.Forms.CheckBox
@@ -216,8 +216,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return CategoryComboBox
     End Function
 
-    Private Function GetCodeBox() As System.Windows.Forms.TextBox
-        Return CodeBox
+    Private Function GetContactEmailBox() As System.Windows.Forms.TextBox
+        Return ContactEmailBox
     End Function
 
     Private Function GetCodeLabel2() As System.Windows.Forms.Label
@@ -516,8 +516,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return MarkAsACheckBox
     End Function
 
-    Private Function GetNameBox() As System.Windows.Forms.TextBox
-        Return NameBox
+    Private Function GetContractDateBox() As System.Windows.Forms.TextBox
+        Return ContractDateBox
     End Function
 
     Private Function GetNameTextBox() As System.Windows.Forms.TextBox

@@ -43,14 +43,14 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.TextBox8 = New System.Windows.Forms.TextBox()
         Me.TextBox9 = New System.Windows.Forms.TextBox()
         Me.BlockReasonTextBox = New System.Windows.Forms.TextBox()
-        Me.CodeBox = New System.Windows.Forms.TextBox()
+        Me.ContactEmailBox = New System.Windows.Forms.TextBox()
         Me.CodeTextBox = New System.Windows.Forms.TextBox()
         Me.CompanyTextBox = New System.Windows.Forms.TextBox()
         Me.DealerCodeBox = New System.Windows.Forms.TextBox()
         Me.DealerNameBox = New System.Windows.Forms.TextBox()
         Me.EmailTextBox = New System.Windows.Forms.TextBox()
         Me.MailAddressTextBox = New System.Windows.Forms.TextBox()
-        Me.NameBox = New System.Windows.Forms.TextBox()
+        Me.ContractDateBox = New System.Windows.Forms.TextBox()
         Me.NameTextBox = New System.Windows.Forms.TextBox()
         Me.NoteBox = New System.Windows.Forms.TextBox()
         Me.OwnerTextBox = New System.Windows.Forms.TextBox()
@@ -117,7 +117,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.ThirdComboBox = New System.Windows.Forms.ComboBox()
         Me.TypeComboBox = New System.Windows.Forms.ComboBox()
         Me.ActiveCheckBox = New System.Windows.Forms.CheckBox()
-        Me.AutoCheck = New System.Windows.Forms.CheckBox()
+        Me.TaxInvoiceCheck = New System.Windows.Forms.CheckBox()
         Me.AutoRenewCheckBox = New System.Windows.Forms.CheckBox()
         Me.CHK밴사용 = New System.Windows.Forms.CheckBox()
         Me.CHK사업자등록관리자비밀번호 = New System.Windows.Forms.CheckBox()
@@ -469,12 +469,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.BlockReasonTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.BlockReasonTextBox)
         '
-        ' CodeBox
+        ' ContactEmailBox
         '
-        Me.CodeBox.Location = New System.Drawing.Point(640, 640)
-        Me.CodeBox.Name = "CodeBox"
-        Me.CodeBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.CodeBox)
+        Me.ContactEmailBox.Location = New System.Drawing.Point(640, 640)
+        Me.ContactEmailBox.Name = "ContactEmailBox"
+        Me.ContactEmailBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.ContactEmailBox)
         '
         ' CodeTextBox
         '
@@ -518,12 +518,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.MailAddressTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.MailAddressTextBox)
         '
-        ' NameBox
+        ' ContractDateBox
         '
-        Me.NameBox.Location = New System.Drawing.Point(482, 670)
-        Me.NameBox.Name = "NameBox"
-        Me.NameBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.NameBox)
+        Me.ContractDateBox.Location = New System.Drawing.Point(482, 670)
+        Me.ContractDateBox.Name = "ContractDateBox"
+        Me.ContractDateBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.ContractDateBox)
         '
         ' NameTextBox
         '
@@ -988,13 +988,13 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.ActiveCheckBox.Text = "ActiveCheckBox"
         Me.Controls.Add(Me.ActiveCheckBox)
         '
-        ' AutoCheck
+        ' TaxInvoiceCheck
         '
-        Me.AutoCheck.Location = New System.Drawing.Point(660, 880)
-        Me.AutoCheck.Name = "AutoCheck"
-        Me.AutoCheck.Size = New System.Drawing.Size(170, 22)
-        Me.AutoCheck.Text = "AutoCheck"
-        Me.Controls.Add(Me.AutoCheck)
+        Me.TaxInvoiceCheck.Location = New System.Drawing.Point(660, 880)
+        Me.TaxInvoiceCheck.Name = "TaxInvoiceCheck"
+        Me.TaxInvoiceCheck.Size = New System.Drawing.Size(170, 22)
+        Me.TaxInvoiceCheck.Text = "AutoCheck"
+        Me.Controls.Add(Me.TaxInvoiceCheck)
         '
         ' AutoRenewCheckBox
         '
