@@ -134,7 +134,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		' A DisplayLimit of 0 counts as unset and becomes 55. The value is written back to global
 		' state, so later calls keep 55 or whatever was set there.
 		If AppGlobals.GlobalState.DisplayLimit = 0 Then AppGlobals.GlobalState.DisplayLimit = 55
-		QuantityInput().Text = CStr(AppGlobals.GlobalState.DisplayLimit)
+		BranchInChargeInput().Text = CStr(AppGlobals.GlobalState.DisplayLimit)
 
 		' The checks run in order, so head office wins over branch and branch wins over dealer. If
 		' no flag is 1, pn stays 0, no case below matches, and the user and branch fields stay as
@@ -149,7 +149,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		End If
 
 		' These two are disabled for every access level, including pn 0.
-		QuantityInput().Enabled = False
+		BranchInChargeInput().Enabled = False
 		ActiveCheckBox().Enabled = False
 
 		' Levels 3 and 5 fill the same user and branch values as level 1. They differ only in
@@ -199,7 +199,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 				AgencyNameTextBox().Text = ""
 				GetInfoLabel14().Text = StringTable.StringTable.GetResourceString(294778)
 				GetGridPanel().BackgroundImage = GetTopPanel().BackgroundImage
-				QuantityInput().Text = ""
+				BranchInChargeInput().Text = ""
 				GetWriterCodeInput().Text = ""
 				ActiveCheckBox().Checked = False
 		End Select

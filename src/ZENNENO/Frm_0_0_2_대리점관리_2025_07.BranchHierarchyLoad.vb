@@ -85,7 +85,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         End If
 
 
-        CType(Me.QuantityInput(), TextBox).Text = GlobalState.BranchCode
+        CType(Me.BranchInChargeInput(), TextBox).Text = GlobalState.BranchCode
         AgencyNameTextBox().Text = OwnerName
 
         If ClassCode = 1 And OwnerName <> "" Then
@@ -133,7 +133,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         End If
 
 
-        CType(Me.GetQuantityInput2(), TextBox).Text = GlobalState.MonthlyTarget
+        CType(Me.GetBusinessNumberInput(), TextBox).Text = GlobalState.MonthlyTarget
 
         CType(Me.DiscountInput(), TextBox).Text = PaymentMode
 

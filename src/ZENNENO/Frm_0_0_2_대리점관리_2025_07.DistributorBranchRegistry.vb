@@ -13,9 +13,9 @@ Namespace ZENNENO
             PhoneNumber = RepresentativeContactTextBox.Text.Trim '2-종목
             Address = RealBusinessNumberTextBox.Text.Trim '7번째는 재입고사용여부
             IsActive = 1
-            SalesAmount = Val(QuantityInput.TextNoComma)
+            SalesAmount = Val(BranchInChargeInput.TextNoComma)
             CreditLimit3 = Val(PhoneNumberInput.TextNoComma)
-            MonthlyTarget = Val(GetQuantityInput2.TextNoComma)
+            MonthlyTarget = Val(GetBusinessNumberInput.TextNoComma)
 
             Dim changeLog As String
             changeLog = ""
@@ -92,7 +92,7 @@ Namespace ZENNENO
             sql = sql & "" & " 이름명 = '" & Replace(GetTextBox5.Text, "'", "''") & "'," & vbCrLf
             sql = sql & ""
 
-            sql = sql & "" & " 담당지점 = '" & Replace(QuantityInput.TextNoComma, "'", "''") & "'," & vbCrLf
+            sql = sql & "" & " 담당지점 = '" & Replace(BranchInChargeInput.TextNoComma, "'", "''") & "'," & vbCrLf
             sql = sql & ""
 
             sql = sql & "" & " 대표자명 = '" & Replace(AgencyNameTextBox.Text, "'", "''") & "'," & vbCrLf
@@ -131,7 +131,7 @@ Namespace ZENNENO
                 sql = sql & "" & " 재입고등록창고사용여부 = '" & "" & "'," & vbCrLf
             End If
 
-            sql = sql & "" & " 사업자번호 = '" & Replace(GetQuantityInput2.TextNoComma, "'", "''") & "'," & vbCrLf
+            sql = sql & "" & " 사업자번호 = '" & Replace(GetBusinessNumberInput.TextNoComma, "'", "''") & "'," & vbCrLf
             sql = sql & "" & " 실사업자번호 = '" & Replace(RealBusinessNumberTextBox.Text, "'", "''") & "'," & vbCrLf
 
 

@@ -109,8 +109,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents PhoneNumberTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PhoneTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PriceUpDown As System.Windows.Forms.NumericUpDown
-    Friend WithEvents QuantityInput As NumberInputControl.NumberInput
-    Friend WithEvents QuantityInput2 As NumberInputControl.NumberInput
+    Friend WithEvents BranchInChargeInput As NumberInputControl.NumberInput
+    Friend WithEvents BusinessNumberInput As NumberInputControl.NumberInput
     Friend WithEvents QuantityUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents QuotaLabel As System.Windows.Forms.Label
     Friend WithEvents QuotaPanel As System.Windows.Forms.Panel
@@ -600,8 +600,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return QuantityUpDown
     End Function
 
-    Friend Function GetQuantityInput2() As NumberInputControl.NumberInput
-        Return QuantityInput2
+    Friend Function GetBusinessNumberInput() As NumberInputControl.NumberInput
+        Return BusinessNumberInput
     End Function
 
     Private Function GetQuotaLabel() As System.Windows.Forms.Label

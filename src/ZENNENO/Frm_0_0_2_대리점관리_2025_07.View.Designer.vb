@@ -87,8 +87,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.NinthNumberInput = New NumberInputControl.NumberInput()
         Me.NumberInput3 = New NumberInputControl.NumberInput()
         Me.PhoneNumberInput = New NumberInputControl.NumberInput()
-        Me.QuantityInput = New NumberInputControl.NumberInput()
-        Me.QuantityInput2 = New NumberInputControl.NumberInput()
+        Me.BranchInChargeInput = New NumberInputControl.NumberInput()
+        Me.BusinessNumberInput = New NumberInputControl.NumberInput()
         Me.RateInput = New NumberInputControl.NumberInput()
         Me.SecondNumberInput = New NumberInputControl.NumberInput()
         Me.SeventhNumberInput = New NumberInputControl.NumberInput()
@@ -777,19 +777,19 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.PhoneNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.PhoneNumberInput)
         '
-        ' QuantityInput
+        ' BranchInChargeInput
         '
-        Me.QuantityInput.Location = New System.Drawing.Point(400, 790)
-        Me.QuantityInput.Name = "QuantityInput"
-        Me.QuantityInput.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.QuantityInput)
+        Me.BranchInChargeInput.Location = New System.Drawing.Point(400, 790)
+        Me.BranchInChargeInput.Name = "BranchInChargeInput"
+        Me.BranchInChargeInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.BranchInChargeInput)
         '
-        ' QuantityInput2
+        ' BusinessNumberInput
         '
-        Me.QuantityInput2.Location = New System.Drawing.Point(498, 790)
-        Me.QuantityInput2.Name = "QuantityInput2"
-        Me.QuantityInput2.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.QuantityInput2)
+        Me.BusinessNumberInput.Location = New System.Drawing.Point(498, 790)
+        Me.BusinessNumberInput.Name = "BusinessNumberInput"
+        Me.BusinessNumberInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.BusinessNumberInput)
         '
         ' RateInput
         '
