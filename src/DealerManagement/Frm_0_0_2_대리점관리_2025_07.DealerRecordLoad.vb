@@ -498,27 +498,27 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         ' branch blanks the four option controls.
         If ExtraOptionsEnabled = 1 Then
 
-            ThirdComboBox().Text = ContactName2
-            GetDiscountInput2().Text = ContactPhone
+            MonthEndAmountComboBox().Text = ContactName2
+            GetReceivablesInput().Text = ContactPhone
 
             ContactStatus = StringTable.StringTable.GetResourceString(292400)
 
             GetRegionCombo().Text = ExtraOptionOne
-            EighthNumberInput().Text = ExtraOptionTwo
+            PerformanceInput().Text = ExtraOptionTwo
             GetStatusCombo().Text = ExtraOptionThree
-            SeventhNumberInput().Text = ExtraOptionFour
+            OtherAmountInput().Text = ExtraOptionFour
 
         Else
 
-            ThirdComboBox().Text = ContactName2
-            GetDiscountInput2().Text = ContactPhone
+            MonthEndAmountComboBox().Text = ContactName2
+            GetReceivablesInput().Text = ContactPhone
 
             ContactStatus = StringTable.StringTable.GetResourceString(292410)
 
             GetRegionCombo().Text = ""
-            EighthNumberInput().Text = ""
+            PerformanceInput().Text = ""
             GetStatusCombo().Text = ""
-            SeventhNumberInput().Text = ""
+            OtherAmountInput().Text = ""
 
         End If
 

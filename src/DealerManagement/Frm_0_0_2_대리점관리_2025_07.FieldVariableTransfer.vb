@@ -360,8 +360,8 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         AreaCode = Val(SecondNumberInput().TextNoComma)
         BranchCode = Val("0" & FourthNumberInput().TextNoComma)
         RegionCode = Val("0" & GetNinthNumberInput().TextNoComma)
-        Discount = Val("0" & GetEighthNumberInput().TextNoComma)
-        Bonus = Val("0" & GetSeventhNumberInput().TextNoComma)
+        Discount = Val("0" & GetPerformanceInput().TextNoComma)
+        Bonus = Val("0" & GetOtherAmountInput().TextNoComma)
         FourthButtonState = Val("0" & SixthNumberInput().TextNoComma)
 
         ContactName = RepresentativeTextBox().Text

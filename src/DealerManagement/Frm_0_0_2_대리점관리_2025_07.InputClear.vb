@@ -124,8 +124,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		SecondNumberInput().Text = StringTable.StringTable.GetResourceString(294708)
 		FourthNumberInput().Text = StringTable.StringTable.GetResourceString(294714)
 		GetNinthNumberInput().Text = StringTable.StringTable.GetResourceString(294720)
-		GetEighthNumberInput().Text = StringTable.StringTable.GetResourceString(294726)
-		GetSeventhNumberInput().Text = StringTable.StringTable.GetResourceString(294732)
+		GetPerformanceInput().Text = StringTable.StringTable.GetResourceString(294726)
+		GetOtherAmountInput().Text = StringTable.StringTable.GetResourceString(294732)
 
 		Call 해당버턴_설정하기(StringTable.StringTable.GetResourceString(294738), 1)
 

@@ -10,8 +10,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         AreaCode = CInt(Val(Me.SecondNumberInput().TextNoComma))
         BranchCode = CInt(Val(StringTable.StringTable.GetResourceString(281608) & Me.FourthNumberInput().TextNoComma))
         RegionCode = CInt(Val(StringTable.StringTable.GetResourceString(281614) & Me.GetNinthNumberInput().TextNoComma))
-        Discount = CInt(Val(StringTable.StringTable.GetResourceString(281620) & Me.GetEighthNumberInput().TextNoComma))
-        Bonus = CInt(Val(StringTable.StringTable.GetResourceString(281626) & Me.GetSeventhNumberInput().TextNoComma))
+        Discount = CInt(Val(StringTable.StringTable.GetResourceString(281620) & Me.GetPerformanceInput().TextNoComma))
+        Bonus = CInt(Val(StringTable.StringTable.GetResourceString(281626) & Me.GetOtherAmountInput().TextNoComma))
 
         ' Set by any field that differs from its saved value; the UPDATE and the reload run only
         ' when at least one field changed.
@@ -120,8 +120,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.SecondNumberInput().Text = Me.AreaCode
         Me.FourthNumberInput().Text = Me.BranchCode
         Me.GetNinthNumberInput().Text = Me.RegionCode
-        Me.GetEighthNumberInput().Text = Me.Discount
-        Me.GetSeventhNumberInput().Text = Me.Bonus
+        Me.GetPerformanceInput().Text = Me.Discount
+        Me.GetOtherAmountInput().Text = Me.Bonus
 
     End Sub
 

@@ -47,9 +47,9 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents DealerNameBox As System.Windows.Forms.TextBox
     Friend WithEvents DetailPanel2 As System.Windows.Forms.Panel
     Friend WithEvents DiscountInput As NumberInputControl.NumberInput
-    Friend WithEvents DiscountInput2 As NumberInputControl.NumberInput
+    Friend WithEvents ReceivablesInput As NumberInputControl.NumberInput
     Friend WithEvents DiscountUpDown As System.Windows.Forms.NumericUpDown
-    Friend WithEvents EighthNumberInput As NumberInputControl.NumberInput
+    Friend WithEvents PerformanceInput As NumberInputControl.NumberInput
     Friend WithEvents EleventhLabel As System.Windows.Forms.Label
     Friend WithEvents EmailTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ExemptCheckBox As System.Windows.Forms.CheckBox
@@ -126,7 +126,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents SecondCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents SecondComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents SecondNumberInput As NumberInputControl.NumberInput
-    Friend WithEvents SeventhNumberInput As NumberInputControl.NumberInput
+    Friend WithEvents OtherAmountInput As NumberInputControl.NumberInput
     Friend WithEvents SixthNumberInput As NumberInputControl.NumberInput
     Friend WithEvents SpecInput As NumberInputControl.NumberInput
     Friend WithEvents StatusCombo As System.Windows.Forms.ComboBox
@@ -142,7 +142,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend TextBox15 As System.Windows.Forms.TextBox
     Friend TextBox5 As System.Windows.Forms.TextBox
     Friend TextBox7 As System.Windows.Forms.TextBox
-    Friend WithEvents ThirdComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents MonthEndAmountComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ThirdNumberInput As NumberInputControl.NumberInput
     Friend WithEvents TitleLabel4 As System.Windows.Forms.Label
     Friend WithEvents TopPanel As System.Windows.Forms.Panel
@@ -344,16 +344,16 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return DiscountUpDown
     End Function
 
-    Private Function GetDiscountInput2() As NumberInputControl.NumberInput
-        Return DiscountInput2
+    Private Function GetReceivablesInput() As NumberInputControl.NumberInput
+        Return ReceivablesInput
     End Function
 
     Private Function GetEditButton() As System.Windows.Forms.Button
         Return btn_대리점명
     End Function
 
-    Friend Function GetEighthNumberInput() As NumberInputControl.NumberInput
-        Return EighthNumberInput
+    Friend Function GetPerformanceInput() As NumberInputControl.NumberInput
+        Return PerformanceInput
     End Function
 
     Private Function GetEleventhLabel() As System.Windows.Forms.Label
@@ -664,8 +664,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return SecondNumberInput
     End Function
 
-    Friend Function GetSeventhNumberInput() As NumberInputControl.NumberInput
-        Return SeventhNumberInput
+    Friend Function GetOtherAmountInput() As NumberInputControl.NumberInput
+        Return OtherAmountInput
     End Function
 
     Private Function GetSixthNumberInput() As NumberInputControl.NumberInput

@@ -85,9 +85,9 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     End Sub
 
     Private Sub OnClearInputsClick(sender As Object, e As EventArgs)
-        CType(EighthNumberInput(), TextBox).Text = ""
-        CType(SeventhNumberInput(), TextBox).Text = ""
-        CType(GetDiscountInput2(), TextBox).Text = ""
+        CType(PerformanceInput(), TextBox).Text = ""
+        CType(OtherAmountInput(), TextBox).Text = ""
+        CType(GetReceivablesInput(), TextBox).Text = ""
 
         남은퍼센트_계산()
     End Sub
@@ -97,15 +97,15 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Dim 정수금액 As Integer = 0
         ' Val reads only the leading number, so non-numeric text gives 0, and Fix drops any
         ' fraction before the amount is scaled.
-        Dim 방문전금액 As Integer = CInt(Fix(Val(ThirdComboBox().Text)))
+        Dim 방문전금액 As Integer = CInt(Fix(Val(MonthEndAmountComboBox().Text)))
 
         Select Case AppGlobals.GlobalState.WER120_SEL_MODE
             Case "4월", "10월", StringTable.StringTable.GetResourceString(289762)
-                정수금액 = CInt((Val(방문전금액) * 100) - 200 - Val(GetDiscountInput2().TextNoComma) * 100 - Val(EighthNumberInput().TextNoComma) * 100 - Val(SeventhNumberInput().TextNoComma) * 100)
+                정수금액 = CInt((Val(방문전금액) * 100) - 200 - Val(GetReceivablesInput().TextNoComma) * 100 - Val(PerformanceInput().TextNoComma) * 100 - Val(OtherAmountInput().TextNoComma) * 100)
 
                 ContactStatus = "4월 10월은 -200"
             Case Else
-                정수금액 = CInt((Val(방문전금액) * 100) - 220 - Val(GetDiscountInput2().TextNoComma) * 100 - Val(EighthNumberInput().TextNoComma) * 100 - Val(SeventhNumberInput().TextNoComma) * 100)
+                정수금액 = CInt((Val(방문전금액) * 100) - 220 - Val(GetReceivablesInput().TextNoComma) * 100 - Val(PerformanceInput().TextNoComma) * 100 - Val(OtherAmountInput().TextNoComma) * 100)
                 ContactStatus = "4월 10월 아니면 -220"
         End Select
 
@@ -152,14 +152,14 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     ''' </summary>
     Private Sub btn_BUT_Click(sender As Object, e As EventArgs)
         Dim 정수금액 As Integer = 0
-        Dim 방문전금액 As Integer = CInt(Fix(Val(ThirdComboBox().Text)))
+        Dim 방문전금액 As Integer = CInt(Fix(Val(MonthEndAmountComboBox().Text)))
 
         Select Case AppGlobals.GlobalState.WER120_SEL_MODE
             Case "4월", "10월", StringTable.StringTable.GetResourceString(289854)
-                정수금액 = CInt((Val(방문전금액) * 100) - 200 - Val(GetDiscountInput2().TextNoComma) * 100 - Val(EighthNumberInput().TextNoComma) * 100 - Val(SeventhNumberInput().TextNoComma) * 100)
+                정수금액 = CInt((Val(방문전금액) * 100) - 200 - Val(GetReceivablesInput().TextNoComma) * 100 - Val(PerformanceInput().TextNoComma) * 100 - Val(OtherAmountInput().TextNoComma) * 100)
                 ContactStatus = "4월 10월은 -200"
             Case Else
-                정수금액 = CInt((Val(방문전금액) * 100) - 220 - Val(GetDiscountInput2().TextNoComma) * 100 - Val(EighthNumberInput().TextNoComma) * 100 - Val(SeventhNumberInput().TextNoComma) * 100)
+                정수금액 = CInt((Val(방문전금액) * 100) - 220 - Val(GetReceivablesInput().TextNoComma) * 100 - Val(PerformanceInput().TextNoComma) * 100 - Val(OtherAmountInput().TextNoComma) * 100)
                 ContactStatus = "4월 10월 아니면 -220"
         End Select
 
@@ -169,12 +169,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Else
             ' ContactStatus still holds the deduction note chosen above and is written into the
             ' row with these values.
-            ContactName2 = ThirdComboBox().Text                 '월마감금액
-            ContactPhone = GetDiscountInput2().TextNoComma       '외상매출금
+            ContactName2 = MonthEndAmountComboBox().Text                 '월마감금액
+            ContactPhone = GetReceivablesInput().TextNoComma       '외상매출금
             ExtraOptionOne = GetRegionCombo().Text.Trim()
-            ExtraOptionTwo = EighthNumberInput().TextNoComma     '실적
+            ExtraOptionTwo = PerformanceInput().TextNoComma     '실적
             ExtraOptionThree = GetStatusCombo().Text
-            ExtraOptionFour = SeventhNumberInput().TextNoComma   '기타
+            ExtraOptionFour = OtherAmountInput().TextNoComma   '기타
 
             Dim SQL As String = ""
             Dim DR As SqlDataReader = Nothing

@@ -78,8 +78,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.AmountInput2 = New NumberInputControl.NumberInput()
         Me.CommissionInput = New NumberInputControl.NumberInput()
         Me.DiscountInput = New NumberInputControl.NumberInput()
-        Me.DiscountInput2 = New NumberInputControl.NumberInput()
-        Me.EighthNumberInput = New NumberInputControl.NumberInput()
+        Me.ReceivablesInput = New NumberInputControl.NumberInput()
+        Me.PerformanceInput = New NumberInputControl.NumberInput()
         Me.FifthNumberInput = New NumberInputControl.NumberInput()
         Me.FirstNumberInput = New NumberInputControl.NumberInput()
         Me.FourthNumberInput = New NumberInputControl.NumberInput()
@@ -91,7 +91,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.BusinessNumberInput = New NumberInputControl.NumberInput()
         Me.RateInput = New NumberInputControl.NumberInput()
         Me.SecondNumberInput = New NumberInputControl.NumberInput()
-        Me.SeventhNumberInput = New NumberInputControl.NumberInput()
+        Me.OtherAmountInput = New NumberInputControl.NumberInput()
         Me.SixthNumberInput = New NumberInputControl.NumberInput()
         Me.SpecInput = New NumberInputControl.NumberInput()
         Me.StockInput = New NumberInputControl.NumberInput()
@@ -114,7 +114,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.RegionComboBox = New System.Windows.Forms.ComboBox()
         Me.SecondComboBox = New System.Windows.Forms.ComboBox()
         Me.StatusCombo = New System.Windows.Forms.ComboBox()
-        Me.ThirdComboBox = New System.Windows.Forms.ComboBox()
+        Me.MonthEndAmountComboBox = New System.Windows.Forms.ComboBox()
         Me.TypeComboBox = New System.Windows.Forms.ComboBox()
         Me.ActiveCheckBox = New System.Windows.Forms.CheckBox()
         Me.TaxInvoiceCheck = New System.Windows.Forms.CheckBox()
@@ -714,19 +714,19 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.DiscountInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.DiscountInput)
         '
-        ' DiscountInput2
+        ' ReceivablesInput
         '
-        Me.DiscountInput2.Location = New System.Drawing.Point(874, 760)
-        Me.DiscountInput2.Name = "DiscountInput2"
-        Me.DiscountInput2.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.DiscountInput2)
+        Me.ReceivablesInput.Location = New System.Drawing.Point(874, 760)
+        Me.ReceivablesInput.Name = "ReceivablesInput"
+        Me.ReceivablesInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.ReceivablesInput)
         '
-        ' EighthNumberInput
+        ' PerformanceInput
         '
-        Me.EighthNumberInput.Location = New System.Drawing.Point(972, 760)
-        Me.EighthNumberInput.Name = "EighthNumberInput"
-        Me.EighthNumberInput.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.EighthNumberInput)
+        Me.PerformanceInput.Location = New System.Drawing.Point(972, 760)
+        Me.PerformanceInput.Name = "PerformanceInput"
+        Me.PerformanceInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.PerformanceInput)
         '
         ' FifthNumberInput
         '
@@ -805,12 +805,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.SecondNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.SecondNumberInput)
         '
-        ' SeventhNumberInput
+        ' OtherAmountInput
         '
-        Me.SeventhNumberInput.Location = New System.Drawing.Point(792, 790)
-        Me.SeventhNumberInput.Name = "SeventhNumberInput"
-        Me.SeventhNumberInput.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.SeventhNumberInput)
+        Me.OtherAmountInput.Location = New System.Drawing.Point(792, 790)
+        Me.OtherAmountInput.Name = "OtherAmountInput"
+        Me.OtherAmountInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.OtherAmountInput)
         '
         ' SixthNumberInput
         '
@@ -966,12 +966,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.StatusCombo.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.StatusCombo)
         '
-        ' ThirdComboBox
+        ' MonthEndAmountComboBox
         '
-        Me.ThirdComboBox.Location = New System.Drawing.Point(166, 880)
-        Me.ThirdComboBox.Name = "ThirdComboBox"
-        Me.ThirdComboBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.ThirdComboBox)
+        Me.MonthEndAmountComboBox.Location = New System.Drawing.Point(166, 880)
+        Me.MonthEndAmountComboBox.Name = "MonthEndAmountComboBox"
+        Me.MonthEndAmountComboBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.MonthEndAmountComboBox)
         '
         ' TypeComboBox
         '
@@ -1643,9 +1643,9 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         AddHandler TextBox4.KeyDown, AddressOf OnPartFiveKeyDown
         AddHandler CHK밴사용.Click, AddressOf OnFirstFlagToggled
         AddHandler ConfirmCheckBox2.Click, AddressOf OnSecondFlagToggled
-        AddHandler SeventhNumberInput.KeyUp, AddressOf OnAmountKeyUp
-        AddHandler DiscountInput2.KeyUp, AddressOf OnDiscountKeyUp
-        AddHandler EighthNumberInput.KeyUp, AddressOf OnQuantityKeyUp
+        AddHandler OtherAmountInput.KeyUp, AddressOf OnAmountKeyUp
+        AddHandler ReceivablesInput.KeyUp, AddressOf OnDiscountKeyUp
+        AddHandler PerformanceInput.KeyUp, AddressOf OnQuantityKeyUp
         AddHandler SecondComboBox.TextChanged, AddressOf OnOptionChanged
         AddHandler ActiveCheckBox.Click, AddressOf ConfirmVirtualAccountUncheck
         AddHandler btn_부가세적립_적용.Click, AddressOf OnVatAccrualRequested
