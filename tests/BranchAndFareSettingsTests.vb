@@ -1011,13 +1011,13 @@ Public Class BranchAndFareScreenJobTests
             form.OwnerTextBox.Text = "김대표"
             form.CodeTextBox.Text = "A1"
             form.ActiveCheckBox.Checked = True
-            form.DiscountUpDown.Value = 30
+            form.LimitAmountUpDown.Value = 30
             CountMessages(Sub() form.but신규.PerformClick())
             Assert.Equal("", form.NameTextBox.Text)
             Assert.Equal("", form.OwnerTextBox.Text)
             Assert.Equal("", form.CodeTextBox.Text)
             Assert.False(form.ActiveCheckBox.Checked)
-            Assert.Equal(10D, form.DiscountUpDown.Value)
+            Assert.Equal(10D, form.LimitAmountUpDown.Value)
             Assert.Equal(2D, form.LimitUpDown.Value)
             form.btn종료.PerformClick()
             Assert.True(form.IsDisposed)

@@ -124,10 +124,10 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
 
         ' Val reads the leading number and gives 0 for empty or non-numeric text, for example
         ' "12abc" gives 12 and "" gives 0.
-        GetDiscountInput().Value = Val(ButtonTexts(23)) '한도금액
+        GetLimitAmountUpDown().Value = Val(ButtonTexts(23)) '한도금액
         GetPriceInput().Value = Val(ButtonTexts(24))   '토각비율
         GetLimitInput().Value = Val(ButtonTexts(25))   ' -%적용
-        GetQuantityInput().Value = Val(ButtonTexts(26))   ' 건당수수료
+        GetPerCaseFeeUpDown().Value = Val(ButtonTexts(26))   ' 건당수수료
 
         GetRemarksTextBox().Text = ButtonTexts(27)
         GetDealerNameBox().Text = ButtonTexts(28)
@@ -277,10 +277,10 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         ButtonTexts(22) = GetSearchTextBox2().Text
 
 
-        ButtonTexts(23) = GetDiscountInput().Value '한도금액
+        ButtonTexts(23) = GetLimitAmountUpDown().Value '한도금액
         ButtonTexts(24) = GetPriceInput().Value   '토각비율
         ButtonTexts(25) = GetLimitInput().Value  ' -%적용
-        ButtonTexts(26) = GetQuantityInput().Value  ' 건당수수료
+        ButtonTexts(26) = GetPerCaseFeeUpDown().Value  ' 건당수수료
 
         ButtonTexts(27) = GetRemarksTextBox().Text
         ButtonTexts(28) = GetDealerNameBox().Text

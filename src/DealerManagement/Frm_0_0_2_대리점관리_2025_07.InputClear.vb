@@ -50,10 +50,10 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
 		GetSearchTextBox2().Text = ""
 
-		GetDiscountInput().Value = 10
+		GetLimitAmountUpDown().Value = 10
 		GetPriceInput().Value = 0
 		GetLimitInput().Value = 2
-		GetQuantityInput().Value = 0
+		GetPerCaseFeeUpDown().Value = 0
 
 		GetRemarksTextBox().Text = ""
 		GetDealerNameBox().Text = ""

@@ -48,7 +48,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents DetailPanel2 As System.Windows.Forms.Panel
     Friend WithEvents DiscountInput As NumberInputControl.NumberInput
     Friend WithEvents ReceivablesInput As NumberInputControl.NumberInput
-    Friend WithEvents DiscountUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LimitAmountUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents PerformanceInput As NumberInputControl.NumberInput
     Friend WithEvents EleventhLabel As System.Windows.Forms.Label
     Friend WithEvents EmailTextBox As System.Windows.Forms.TextBox
@@ -111,7 +111,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents PriceUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents BranchInChargeInput As NumberInputControl.NumberInput
     Friend WithEvents BusinessNumberInput As NumberInputControl.NumberInput
-    Friend WithEvents QuantityUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents PerCaseFeeUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents QuotaLabel As System.Windows.Forms.Label
     Friend WithEvents QuotaPanel As System.Windows.Forms.Panel
     Friend WithEvents RateInput As NumberInputControl.NumberInput
@@ -340,8 +340,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return DetailPanel2
     End Function
 
-    Private Function GetDiscountInput() As System.Windows.Forms.NumericUpDown
-        Return DiscountUpDown
+    Private Function GetLimitAmountUpDown() As System.Windows.Forms.NumericUpDown
+        Return LimitAmountUpDown
     End Function
 
     Private Function GetReceivablesInput() As NumberInputControl.NumberInput
@@ -596,8 +596,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return PriceUpDown
     End Function
 
-    Private Function GetQuantityInput() As System.Windows.Forms.NumericUpDown
-        Return QuantityUpDown
+    Private Function GetPerCaseFeeUpDown() As System.Windows.Forms.NumericUpDown
+        Return PerCaseFeeUpDown
     End Function
 
     Friend Function GetBusinessNumberInput() As NumberInputControl.NumberInput

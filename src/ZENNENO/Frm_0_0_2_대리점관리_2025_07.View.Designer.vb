@@ -97,10 +97,10 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.StockInput = New NumberInputControl.NumberInput()
         Me.ThirdNumberInput = New NumberInputControl.NumberInput()
         Me.WriterCodeInput = New NumberInputControl.NumberInput()
-        Me.DiscountUpDown = New System.Windows.Forms.NumericUpDown()
+        Me.LimitAmountUpDown = New System.Windows.Forms.NumericUpDown()
         Me.LimitUpDown = New System.Windows.Forms.NumericUpDown()
         Me.PriceUpDown = New System.Windows.Forms.NumericUpDown()
-        Me.QuantityUpDown = New System.Windows.Forms.NumericUpDown()
+        Me.PerCaseFeeUpDown = New System.Windows.Forms.NumericUpDown()
         Me.BranchComboBox = New System.Windows.Forms.ComboBox()
         Me.CategoryComboBox = New System.Windows.Forms.ComboBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
@@ -847,12 +847,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.WriterCodeInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.WriterCodeInput)
         '
-        ' DiscountUpDown
+        ' LimitAmountUpDown
         '
-        Me.DiscountUpDown.Location = New System.Drawing.Point(8, 820)
-        Me.DiscountUpDown.Name = "DiscountUpDown"
-        Me.DiscountUpDown.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.DiscountUpDown)
+        Me.LimitAmountUpDown.Location = New System.Drawing.Point(8, 820)
+        Me.LimitAmountUpDown.Name = "LimitAmountUpDown"
+        Me.LimitAmountUpDown.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.LimitAmountUpDown)
         '
         ' LimitUpDown
         '
@@ -868,12 +868,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.PriceUpDown.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.PriceUpDown)
         '
-        ' QuantityUpDown
+        ' PerCaseFeeUpDown
         '
-        Me.QuantityUpDown.Location = New System.Drawing.Point(482, 820)
-        Me.QuantityUpDown.Name = "QuantityUpDown"
-        Me.QuantityUpDown.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.QuantityUpDown)
+        Me.PerCaseFeeUpDown.Location = New System.Drawing.Point(482, 820)
+        Me.PerCaseFeeUpDown.Name = "PerCaseFeeUpDown"
+        Me.PerCaseFeeUpDown.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.PerCaseFeeUpDown)
         '
         ' BranchComboBox
         '
