@@ -381,7 +381,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
             Case 1
                 GetConfirmCheckBox1().Checked = True
             Case 2
-                GetConfirmCheckBox2().Checked = True
+                GetDirectTradeCheckBox().Checked = True
             Case 3
                 GetConfirmCheckBox1().Checked = False
             Case 4
@@ -395,11 +395,11 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         ' above. Only 1 checks box 2; every other value unchecks it.
         Select Case OptionDigitTwo
             Case 0
-                GetConfirmCheckBox2().Checked = False
+                GetDirectTradeCheckBox().Checked = False
             Case 1
-                GetConfirmCheckBox2().Checked = True
+                GetDirectTradeCheckBox().Checked = True
             Case Else
-                GetConfirmCheckBox2().Checked = False
+                GetDirectTradeCheckBox().Checked = False
         End Select
 
 

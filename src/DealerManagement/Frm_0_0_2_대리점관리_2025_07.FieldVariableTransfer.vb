@@ -11,7 +11,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         GetFaxTextBox().Text = ButtonTexts(0)
         GetRemarkTextBox().Text = ButtonTexts(1)
         GetOwnerTextBox().Text = ButtonTexts(2)
-        GetEmailTextBox().Text = ButtonTexts(3)
+        GetAdminPasswordTextBox().Text = ButtonTexts(3)
         GetAddressTextBox().Text = ButtonTexts(4)
         GetDateMaskedTextBox().Text = ButtonTexts(5)
         GetPhoneTextBox().Text = ButtonTexts(6)
@@ -167,7 +167,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
             GetDealerComboBox().Text = SelectedItemText
         End If
 
-        StockInput().Text = StockCount
+        StoreCountInput().Text = StockCount
         LimitInput().Text = Branch
         RegionComboBox().Text = DealerCode
         GetFirstNumberInput().Text = PhoneNumber
@@ -223,7 +223,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         ButtonTexts(0) = GetFaxTextBox().Text
         ButtonTexts(1) = GetRemarkTextBox().Text
         ButtonTexts(2) = GetOwnerTextBox().Text
-        ButtonTexts(3) = GetEmailTextBox().Text
+        ButtonTexts(3) = GetAdminPasswordTextBox().Text
         ButtonTexts(4) = GetAddressTextBox().Text
         ButtonTexts(5) = GetDateMaskedTextBox().Text
         ButtonTexts(6) = GetPhoneTextBox().Text
@@ -324,7 +324,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         ' Val returns a Double, and assigning it to an integer field rounds half to even: "2.5"
         ' stores 2 and "3.5" stores 4. A value too large for the field raises OverflowException.
         CreditLimit2 = Val(CommissionInput().TextNoComma)
-        StockCount = Val(StockInput().TextNoComma)
+        StockCount = Val(StoreCountInput().TextNoComma)
         Branch = Val(LimitInput().TextNoComma)
         DealerCode = RegionComboBox().Text
         ' Unlike the Val lines, this converts the text to Long implicitly, so empty or non-numeric

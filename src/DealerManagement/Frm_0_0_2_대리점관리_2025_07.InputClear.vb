@@ -21,7 +21,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		GetFaxTextBox().Text = ""
 		GetRemarkTextBox().Text = ""
 		GetOwnerTextBox().Text = ""
-		GetEmailTextBox().Text = ""
+		GetAdminPasswordTextBox().Text = ""
 		GetMailAddressTextBox().Text = ""
 
 		GetDateMaskedTextBox().Text = Format(Now, StringTable.StringTable.GetResourceString(294322))
@@ -95,7 +95,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		PhoneTextBox().Text = ""
 		RepresentativeTextBox().Text = ""
 		CommissionInput().Text = ""
-		StockInput().Text = ""
+		StoreCountInput().Text = ""
 		LimitInput().Text = CStr(0)
 
 		RegionComboBox().Text = StringTable.StringTable.GetResourceString(294508)

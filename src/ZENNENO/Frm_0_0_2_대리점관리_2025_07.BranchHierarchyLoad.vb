@@ -159,7 +159,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         End If
 
 
-        EmailTextBox().Text = GlobalState.CommonAdminPassword
+        AdminPasswordTextBox().Text = GlobalState.CommonAdminPassword
 
     End Sub
 

@@ -26,7 +26,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents CommissionInput As NumberInputControl.NumberInput
     Friend WithEvents CompanyTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ConfirmCheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents ConfirmCheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents DirectTradeCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ContentPanel10 As System.Windows.Forms.Panel
     Friend WithEvents ContentPanel11 As System.Windows.Forms.Panel
     Friend WithEvents ContentPanel12 As System.Windows.Forms.Panel
@@ -51,7 +51,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents LimitAmountUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents PerformanceInput As NumberInputControl.NumberInput
     Friend WithEvents EleventhLabel As System.Windows.Forms.Label
-    Friend WithEvents EmailTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AdminPasswordTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ExemptCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ExemptPanel As System.Windows.Forms.Panel
     Friend WithEvents ExtraButton As System.Windows.Forms.Button
@@ -131,7 +131,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents SpecInput As NumberInputControl.NumberInput
     Friend WithEvents StatusCombo As System.Windows.Forms.ComboBox
     Friend WithEvents StatusLabel5 As System.Windows.Forms.Label
-    Friend WithEvents StockInput As NumberInputControl.NumberInput
+    Friend WithEvents StoreCountInput As NumberInputControl.NumberInput
     Friend WithEvents SupplyPriceCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents TXT_BP_CODE As System.Windows.Forms.TextBox
     Friend TextBox10 As System.Windows.Forms.TextBox
@@ -248,8 +248,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return ConfirmCheckBox1
     End Function
 
-    Private Function GetConfirmCheckBox2() As System.Windows.Forms.CheckBox
-        Return ConfirmCheckBox2
+    Private Function GetDirectTradeCheckBox() As System.Windows.Forms.CheckBox
+        Return DirectTradeCheckBox
     End Function
 
     Private Function GetContentPanel10() As System.Windows.Forms.Panel
@@ -360,8 +360,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return EleventhLabel
     End Function
 
-    Private Function GetEmailTextBox() As System.Windows.Forms.TextBox
-        Return EmailTextBox
+    Private Function GetAdminPasswordTextBox() As System.Windows.Forms.TextBox
+        Return AdminPasswordTextBox
     End Function
 
     Private Function GetExemptPanel() As System.Windows.Forms.Panel

@@ -78,7 +78,7 @@ Namespace ZENNENO
         End Sub
 
         Private Sub SaveDealerRecord(sender As Object, e As EventArgs)
-            If CHK사업자등록관리자비밀번호.Checked And (EmailTextBox.Text.Trim() = "") Then
+            If CHK사업자등록관리자비밀번호.Checked And (AdminPasswordTextBox.Text.Trim() = "") Then
                 MsgBox("사업자 관리자를 활성화하시려면 비밀번호는 반드시 입력하셔야합니다.", MsgBoxStyle.Critical)
                 Return
             End If
@@ -93,7 +93,7 @@ Namespace ZENNENO
             End If
 
             GlobalState.G_SQL = "Update 회사정보 Set"
-            GlobalState.G_SQL = GlobalState.G_SQL & " 사업자등록관리자비밀번호='" & Replace(EmailTextBox.Text.Trim(), "'", "''") & "'"
+            GlobalState.G_SQL = GlobalState.G_SQL & " 사업자등록관리자비밀번호='" & Replace(AdminPasswordTextBox.Text.Trim(), "'", "''") & "'"
             GlobalState.G_SQL &= " Where"
             GlobalState.G_SQL = GlobalState.G_SQL & "     사업자_일련번호=" & BaseAmount & " "
 
@@ -113,7 +113,7 @@ Namespace ZENNENO
 
         Private Sub ApplyLevelChange(sender As Object, e As EventArgs)
 
-            CurrentCommissionRate = CInt(Val(StockInput.TextNoComma))
+            CurrentCommissionRate = CInt(Val(StoreCountInput.TextNoComma))
 
             If PreviousCommissionRate = CurrentCommissionRate Then
                 Return
@@ -167,7 +167,7 @@ Namespace ZENNENO
                 I_van사용종류 = 0
             End If
 
-            If GetConfirmCheckBox2.Checked = True Then
+            If GetDirectTradeCheckBox.Checked = True Then
                 I_van사용종류 = I_van사용종류 + 100
             End If
 
@@ -199,24 +199,24 @@ Namespace ZENNENO
         End Sub
 
         Private Sub OnSecondFlagToggled(sender As Object, e As EventArgs)
-            If GetConfirmCheckBox2.Checked = True Then
+            If GetDirectTradeCheckBox.Checked = True Then
 
 
                 If MsgBox("해제시, 직거래 불가입니다." & vbCrLf & "정말로 해제하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    GetConfirmCheckBox2.Checked = True
+                    GetDirectTradeCheckBox.Checked = True
 
                     Van_사용여부_대리점_상점_세팅하기(4)
                 Else
-                    GetConfirmCheckBox2.Checked = False
+                    GetDirectTradeCheckBox.Checked = False
                 End If
 
             Else
                 If MsgBox("체크시, 직거래 사용됩니다." & vbCrLf & "정말로 선택하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    GetConfirmCheckBox2.Checked = False
+                    GetDirectTradeCheckBox.Checked = False
 
                     Van_사용여부_대리점_상점_세팅하기(0)
                 Else
-                    GetConfirmCheckBox2.Checked = True
+                    GetDirectTradeCheckBox.Checked = True
 
                 End If
 

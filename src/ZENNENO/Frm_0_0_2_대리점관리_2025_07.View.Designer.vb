@@ -48,7 +48,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.CompanyTextBox = New System.Windows.Forms.TextBox()
         Me.DealerCodeBox = New System.Windows.Forms.TextBox()
         Me.DealerNameBox = New System.Windows.Forms.TextBox()
-        Me.EmailTextBox = New System.Windows.Forms.TextBox()
+        Me.AdminPasswordTextBox = New System.Windows.Forms.TextBox()
         Me.MailAddressTextBox = New System.Windows.Forms.TextBox()
         Me.ContractDateBox = New System.Windows.Forms.TextBox()
         Me.NameTextBox = New System.Windows.Forms.TextBox()
@@ -94,7 +94,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.OtherAmountInput = New NumberInputControl.NumberInput()
         Me.SixthNumberInput = New NumberInputControl.NumberInput()
         Me.SpecInput = New NumberInputControl.NumberInput()
-        Me.StockInput = New NumberInputControl.NumberInput()
+        Me.StoreCountInput = New NumberInputControl.NumberInput()
         Me.ThirdNumberInput = New NumberInputControl.NumberInput()
         Me.WriterCodeInput = New NumberInputControl.NumberInput()
         Me.LimitAmountUpDown = New System.Windows.Forms.NumericUpDown()
@@ -122,7 +122,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.CHK밴사용 = New System.Windows.Forms.CheckBox()
         Me.CHK사업자등록관리자비밀번호 = New System.Windows.Forms.CheckBox()
         Me.ConfirmCheckBox1 = New System.Windows.Forms.CheckBox()
-        Me.ConfirmCheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.DirectTradeCheckBox = New System.Windows.Forms.CheckBox()
         Me.CreditLimitCheckBox = New System.Windows.Forms.CheckBox()
         Me.ExemptCheckBox = New System.Windows.Forms.CheckBox()
         Me.FirstCheckBox = New System.Windows.Forms.CheckBox()
@@ -504,12 +504,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.DealerNameBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.DealerNameBox)
         '
-        ' EmailTextBox
+        ' AdminPasswordTextBox
         '
-        Me.EmailTextBox.Location = New System.Drawing.Point(166, 670)
-        Me.EmailTextBox.Name = "EmailTextBox"
-        Me.EmailTextBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.EmailTextBox)
+        Me.AdminPasswordTextBox.Location = New System.Drawing.Point(166, 670)
+        Me.AdminPasswordTextBox.Name = "AdminPasswordTextBox"
+        Me.AdminPasswordTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.AdminPasswordTextBox)
         '
         ' MailAddressTextBox
         '
@@ -826,12 +826,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.SpecInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.SpecInput)
         '
-        ' StockInput
+        ' StoreCountInput
         '
-        Me.StockInput.Location = New System.Drawing.Point(1086, 790)
-        Me.StockInput.Name = "StockInput"
-        Me.StockInput.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.StockInput)
+        Me.StoreCountInput.Location = New System.Drawing.Point(1086, 790)
+        Me.StoreCountInput.Name = "StoreCountInput"
+        Me.StoreCountInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.StoreCountInput)
         '
         ' ThirdNumberInput
         '
@@ -1028,13 +1028,13 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.ConfirmCheckBox1.Text = "ConfirmCheckBox1"
         Me.Controls.Add(Me.ConfirmCheckBox1)
         '
-        ' ConfirmCheckBox2
+        ' DirectTradeCheckBox
         '
-        Me.ConfirmCheckBox2.Location = New System.Drawing.Point(186, 910)
-        Me.ConfirmCheckBox2.Name = "ConfirmCheckBox2"
-        Me.ConfirmCheckBox2.Size = New System.Drawing.Size(170, 22)
-        Me.ConfirmCheckBox2.Text = "ConfirmCheckBox2"
-        Me.Controls.Add(Me.ConfirmCheckBox2)
+        Me.DirectTradeCheckBox.Location = New System.Drawing.Point(186, 910)
+        Me.DirectTradeCheckBox.Name = "DirectTradeCheckBox"
+        Me.DirectTradeCheckBox.Size = New System.Drawing.Size(170, 22)
+        Me.DirectTradeCheckBox.Text = "ConfirmCheckBox2"
+        Me.Controls.Add(Me.DirectTradeCheckBox)
         '
         ' CreditLimitCheckBox
         '
@@ -1642,7 +1642,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         AddHandler TextBox5.KeyDown, AddressOf OnPartFourKeyDown
         AddHandler TextBox4.KeyDown, AddressOf OnPartFiveKeyDown
         AddHandler CHK밴사용.Click, AddressOf OnFirstFlagToggled
-        AddHandler ConfirmCheckBox2.Click, AddressOf OnSecondFlagToggled
+        AddHandler DirectTradeCheckBox.Click, AddressOf OnSecondFlagToggled
         AddHandler OtherAmountInput.KeyUp, AddressOf OnAmountKeyUp
         AddHandler ReceivablesInput.KeyUp, AddressOf OnDiscountKeyUp
         AddHandler PerformanceInput.KeyUp, AddressOf OnQuantityKeyUp
