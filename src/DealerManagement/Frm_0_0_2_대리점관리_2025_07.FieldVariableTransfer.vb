@@ -160,11 +160,11 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         ' or negative shows item 0, which needs at least one item. SelectedIndex is read back on
         ' save, and -1 for no selection reloads as item 0.
         If Grade > 0 Then
-            SelectedItemText = GetDealerComboBox().Items(Grade)
-            GetDealerComboBox().Text = SelectedItemText
+            SelectedItemText = GetVatAccrualComboBox().Items(Grade)
+            GetVatAccrualComboBox().Text = SelectedItemText
         Else
-            SelectedItemText = GetDealerComboBox().Items(0)
-            GetDealerComboBox().Text = SelectedItemText
+            SelectedItemText = GetVatAccrualComboBox().Items(0)
+            GetVatAccrualComboBox().Text = SelectedItemText
         End If
 
         StoreCountInput().Text = StockCount
@@ -320,7 +320,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         End If
 
         ComboText = GetNoteBox().Text
-        Grade = GetDealerComboBox().SelectedIndex
+        Grade = GetVatAccrualComboBox().SelectedIndex
         ' Val returns a Double, and assigning it to an integer field rounds half to even: "2.5"
         ' stores 2 and "3.5" stores 4. A value too large for the field raises OverflowException.
         CreditLimit2 = Val(CommissionInput().TextNoComma)

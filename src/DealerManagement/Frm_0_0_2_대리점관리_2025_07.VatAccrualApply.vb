@@ -13,13 +13,13 @@ Public Sub 부가세적립_적용하기()
 
 
   If _dealerKey.Trim = "" Then Exit Sub
-  If GetDealerComboBox().Text = StringTable.StringTable.GetResourceString(304042) Then Exit Sub
+  If GetVatAccrualComboBox().Text = StringTable.StringTable.GetResourceString(304042) Then Exit Sub
 
-  If MsgBox(StringTable.StringTable.GetResourceString(304050) & GetDealerComboBox().Text & StringTable.StringTable.GetResourceString(304066), Microsoft.VisualBasic.MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+  If MsgBox(StringTable.StringTable.GetResourceString(304050) & GetVatAccrualComboBox().Text & StringTable.StringTable.GetResourceString(304066), Microsoft.VisualBasic.MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
 
   ls_sql = ""
   ls_sql = StringTable.StringTable.GetResourceString(304148)
-  ls_sql = ls_sql & StringTable.StringTable.GetResourceString(304188) & GetDealerComboBox().Text.Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(304216)
+  ls_sql = ls_sql & StringTable.StringTable.GetResourceString(304188) & GetVatAccrualComboBox().Text.Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(304216)
   ls_sql = ls_sql & StringTable.StringTable.GetResourceString(304232) & _dealerKey & StringTable.StringTable.GetResourceString(304274)
 
   If DataAccess2.ServerRegistry.Database.ExecuteSQL(ls_sql) = -1 Then
@@ -29,11 +29,11 @@ Public Sub 부가세적립_적용하기()
 
   ln_일련번호 = 0
   ls_안내문구 = StringTable.StringTable.GetResourceString(304344)
-  App.Configuration.RecordLoader.InsertLogEntryWithPrefix(StringTable.StringTable.GetResourceString(304330), CStr(_partnerShareRate), GetDealerComboBox().Text.Trim, _dealerKey, ln_일련번호, ls_안내문구, "")
+  App.Configuration.RecordLoader.InsertLogEntryWithPrefix(StringTable.StringTable.GetResourceString(304330), CStr(_partnerShareRate), GetVatAccrualComboBox().Text.Trim, _dealerKey, ln_일련번호, ls_안내문구, "")
 
   ls_sql2 = ""
   ls_sql2 = StringTable.StringTable.GetResourceString(304358)
-  ls_sql2 = ls_sql2 & StringTable.StringTable.GetResourceString(304400) & GetDealerComboBox().SelectedIndex & StringTable.StringTable.GetResourceString(304436)
+  ls_sql2 = ls_sql2 & StringTable.StringTable.GetResourceString(304400) & GetVatAccrualComboBox().SelectedIndex & StringTable.StringTable.GetResourceString(304436)
   ls_sql2 = ls_sql2 & StringTable.StringTable.GetResourceString(304450) & BaseAmount & StringTable.StringTable.GetResourceString(304490)
 
   If DataAccess2.ServerRegistry.Database.ExecuteSQL(ls_sql2) = -1 Then
@@ -42,7 +42,7 @@ Public Sub 부가세적립_적용하기()
   End If
 
 
-  Grade = GetDealerComboBox().SelectedIndex
+  Grade = GetVatAccrualComboBox().SelectedIndex
   _partnerShareRate = Grade
 
   GetDealerGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(304546)).Value = Grade

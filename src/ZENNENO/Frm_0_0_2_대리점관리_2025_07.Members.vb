@@ -42,7 +42,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents CreditLimitCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents DateLabel As System.Windows.Forms.Label
     Friend WithEvents DealerCodeBox As System.Windows.Forms.TextBox
-    Friend WithEvents DealerComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents VatAccrualComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents DealerComboBox2 As System.Windows.Forms.ComboBox
     Friend WithEvents DealerNameBox As System.Windows.Forms.TextBox
     Friend WithEvents DetailPanel2 As System.Windows.Forms.Panel
@@ -316,8 +316,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return DealerCodeBox
     End Function
 
-    Private Function GetDealerComboBox() As System.Windows.Forms.ComboBox
-        Return DealerComboBox
+    Private Function GetVatAccrualComboBox() As System.Windows.Forms.ComboBox
+        Return VatAccrualComboBox
     End Function
 
     Private Function GetDealerComboBox2() As System.Windows.Forms.ComboBox

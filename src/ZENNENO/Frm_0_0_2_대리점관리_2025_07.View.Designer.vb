@@ -106,7 +106,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.ComboBox2 = New System.Windows.Forms.ComboBox()
         Me.ComboBox3 = New System.Windows.Forms.ComboBox()
-        Me.DealerComboBox = New System.Windows.Forms.ComboBox()
+        Me.VatAccrualComboBox = New System.Windows.Forms.ComboBox()
         Me.DealerComboBox2 = New System.Windows.Forms.ComboBox()
         Me.GradeComboBox = New System.Windows.Forms.ComboBox()
         Me.PeriodComboBox = New System.Windows.Forms.ComboBox()
@@ -910,12 +910,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.ComboBox3.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.ComboBox3)
         '
-        ' DealerComboBox
+        ' VatAccrualComboBox
         '
-        Me.DealerComboBox.Location = New System.Drawing.Point(166, 850)
-        Me.DealerComboBox.Name = "DealerComboBox"
-        Me.DealerComboBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.DealerComboBox)
+        Me.VatAccrualComboBox.Location = New System.Drawing.Point(166, 850)
+        Me.VatAccrualComboBox.Name = "VatAccrualComboBox"
+        Me.VatAccrualComboBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.VatAccrualComboBox)
         '
         ' DealerComboBox2
         '
