@@ -40,17 +40,17 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         str_사업장주소 = ""
         TextBox5.Text = ""
         TextBox4.Text = ""
-        TextBox7.Text = ""
-        TextBox9.Text = ""
-        TextBox12.Text = ""
-        TextBox10.Text = ""
-        TextBox11.Text = ""
-        TextBox6.Text = ""
+        RepresentativeNameTextBox.Text = ""
+        BusinessRegistrationNumberTextBox.Text = ""
+        BusinessTypeTextBox.Text = ""
+        BusinessItemTextBox.Text = ""
+        PostalCodeTextBox.Text = ""
+        ContactPhoneTextBox.Text = ""
         GetContactEmailBox().Text = ""
         GetContractDateBox().Text = 계약서작성일
 
         GetTaxInvoiceCheck().Checked = False
-        TextBox8.Text = ""
+        TaxInvoiceMemoTextBox.Text = ""
 
         ' Lets the cleared controls repaint before the query blocks the UI thread.
         Application.DoEvents()
@@ -93,12 +93,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
             str_사업장주소 = str_사업장주소 & StringTable.StringTable.GetResourceString(293126)
             TextBox5.Text = Mid(str_사업장주소, 1, 6).Trim
             TextBox4.Text = Mid(str_사업장주소, 7, 7).Trim
-            TextBox7.Text = str_대표자
-            TextBox9.Text = str_사업자등록번호
-            TextBox12.Text = str_업태
-            TextBox10.Text = str_종목
-            TextBox11.Text = str_우편번호
-            TextBox6.Text = str_담당자전화
+            RepresentativeNameTextBox.Text = str_대표자
+            BusinessRegistrationNumberTextBox.Text = str_사업자등록번호
+            BusinessTypeTextBox.Text = str_업태
+            BusinessItemTextBox.Text = str_종목
+            PostalCodeTextBox.Text = str_우편번호
+            ContactPhoneTextBox.Text = str_담당자전화
             GetContactEmailBox().Text = 담당자이메일
             GetContractDateBox().Text = 계약서작성일
 
@@ -107,7 +107,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
             Else
                 GetTaxInvoiceCheck().Checked = False
             End If
-            TextBox8.Text = str_세금계산서메모
+            TaxInvoiceMemoTextBox.Text = str_세금계산서메모
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -124,34 +124,34 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     ''' </summary>
     Public Sub 사업자등록_내용저장하기()
 
-        If TextBox7.Text = "" Then
+        If RepresentativeNameTextBox.Text = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(293156), MsgBoxStyle.Critical)
-            TextBox7.Focus()
+            RepresentativeNameTextBox.Focus()
             Exit Sub
         End If
 
-        If TextBox9.Text = "" Then
+        If BusinessRegistrationNumberTextBox.Text = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(293180), MsgBoxStyle.Critical)
-            TextBox9.Focus()
+            BusinessRegistrationNumberTextBox.Focus()
             Exit Sub
         End If
 
-        If TextBox12.Text.Trim = "" Then
+        If BusinessTypeTextBox.Text.Trim = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(293204), MsgBoxStyle.Critical)
-            TextBox12.Focus()
+            BusinessTypeTextBox.Focus()
             Exit Sub
         End If
 
 
-        If TextBox10.Text.Trim = "" Then
+        If BusinessItemTextBox.Text.Trim = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(293224), MsgBoxStyle.Critical)
-            TextBox10.Focus()
+            BusinessItemTextBox.Focus()
             Exit Sub
         End If
 
-        If TextBox11.Text.Trim = "" Then
+        If PostalCodeTextBox.Text.Trim = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(293246), MsgBoxStyle.Critical)
-            TextBox11.Focus()
+            PostalCodeTextBox.Focus()
             Exit Sub
         End If
 
@@ -218,16 +218,16 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(293998)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294018) & EscapeSql(AppGlobals.GlobalState.AgencyCode) & StringTable.StringTable.GetResourceString(294026)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294036) & EscapeSql(TextBox1.Text.Trim) & EscapeSql(TextBox2.Text.Trim) & EscapeSql(TextBox3.Text.Trim) & StringTable.StringTable.GetResourceString(294044)
-        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294054) & EscapeSql(TextBox7.Text.Trim) & StringTable.StringTable.GetResourceString(294062)
-        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294072) & EscapeSql(TextBox9.Text.Trim) & StringTable.StringTable.GetResourceString(294080)
+        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294054) & EscapeSql(RepresentativeNameTextBox.Text.Trim) & StringTable.StringTable.GetResourceString(294062)
+        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294072) & EscapeSql(BusinessRegistrationNumberTextBox.Text.Trim) & StringTable.StringTable.GetResourceString(294080)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294090) & EscapeSql(TextBox5.Text.Trim) & EscapeSql(TextBox4.Text.Trim) & StringTable.StringTable.GetResourceString(294098)
-        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294108) & EscapeSql(TextBox12.Text.Trim) & StringTable.StringTable.GetResourceString(294116)
-        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294126) & EscapeSql(TextBox10.Text.Trim) & StringTable.StringTable.GetResourceString(294134)
-        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294144) & EscapeSql(TextBox11.Text.Trim) & StringTable.StringTable.GetResourceString(294152)
-        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294162) & EscapeSql(TextBox6.Text.Trim) & StringTable.StringTable.GetResourceString(294170)
+        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294108) & EscapeSql(BusinessTypeTextBox.Text.Trim) & StringTable.StringTable.GetResourceString(294116)
+        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294126) & EscapeSql(BusinessItemTextBox.Text.Trim) & StringTable.StringTable.GetResourceString(294134)
+        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294144) & EscapeSql(PostalCodeTextBox.Text.Trim) & StringTable.StringTable.GetResourceString(294152)
+        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294162) & EscapeSql(ContactPhoneTextBox.Text.Trim) & StringTable.StringTable.GetResourceString(294170)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294180) & EscapeSql(GetContactEmailBox().Text.Trim) & StringTable.StringTable.GetResourceString(294188)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294198) & EscapeSql(GetContractDateBox().Text.Trim) & StringTable.StringTable.GetResourceString(294206)
-        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294218) & EscapeSql(TextBox8.Text.Trim) & StringTable.StringTable.GetResourceString(294226)
+        str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294218) & EscapeSql(TaxInvoiceMemoTextBox.Text.Trim) & StringTable.StringTable.GetResourceString(294226)
         str_Sql = str_Sql & StringTable.StringTable.GetResourceString(294234)
 
         ' A result of -1 counts as failure. The success message shows only otherwise.
@@ -260,7 +260,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
     Private Sub OnPartThreeKeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Or TextBox3.Text.Length = 5 Then
-            TextBox7.Focus()
+            RepresentativeNameTextBox.Focus()
         End If
     End Sub
 
@@ -272,7 +272,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
     Private Sub OnPartFiveKeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Or TextBox4.Text.Length = 7 Then
-            TextBox6.Focus()
+            ContactPhoneTextBox.Focus()
         End If
     End Sub
 
@@ -314,7 +314,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Else
             ' The entered text replaces the memo and the automatic option is cleared before
             ' saving. _isAdmin is set even when the save stops at a validation message.
-            TextBox8.Text = str_비밀번호
+            TaxInvoiceMemoTextBox.Text = str_비밀번호
             GetTaxInvoiceCheck().Checked = False
             사업자등록_내용저장하기()
             _isAdmin = True

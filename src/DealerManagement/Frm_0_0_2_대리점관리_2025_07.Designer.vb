@@ -171,7 +171,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents Button37 As System.Windows.Forms.Button
     Friend WithEvents Button41 As System.Windows.Forms.Button
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend TextBox8 As System.Windows.Forms.TextBox
+    Friend TaxInvoiceMemoTextBox As System.Windows.Forms.TextBox
     Friend WithEvents Button28 As System.Windows.Forms.Button
     Friend WithEvents TXT_A지사명 As System.Windows.Forms.TextBox
     Friend WithEvents Num_A총판수수료 As NumberInputControl.NumberInput
@@ -356,8 +356,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents p_상점개별설정_2025 As System.Windows.Forms.Panel
     Friend WithEvents Label104 As System.Windows.Forms.Label
-    Friend TextBox9 As System.Windows.Forms.TextBox
-    Friend TextBox6 As System.Windows.Forms.TextBox
+    Friend BusinessRegistrationNumberTextBox As System.Windows.Forms.TextBox
+    Friend ContactPhoneTextBox As System.Windows.Forms.TextBox
     Friend WithEvents Label102 As System.Windows.Forms.Label
     Friend WithEvents Label103 As System.Windows.Forms.Label
     Friend WithEvents Label97 As System.Windows.Forms.Label

@@ -214,16 +214,16 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		get_TextBox3().Text = ""
 		get_TextBox5().Text = ""
 		get_TextBox4().Text = ""
-		get_TextBox7().Text = ""
-		get_TextBox9().Text = ""
-		get_TextBox12().Text = ""
-		get_TextBox10().Text = ""
-		get_TextBox11().Text = ""
-		get_TextBox6().Text = ""
+		get_RepresentativeNameTextBox().Text = ""
+		get_BusinessRegistrationNumberTextBox().Text = ""
+		get_BusinessTypeTextBox().Text = ""
+		get_BusinessItemTextBox().Text = ""
+		get_PostalCodeTextBox().Text = ""
+		get_ContactPhoneTextBox().Text = ""
 		GetContactEmailBox().Text = ""
 		GetContractDateBox().Text = ""
 		GetTaxInvoiceCheck().Checked = False
-		get_TextBox8().Text = ""
+		get_TaxInvoiceMemoTextBox().Text = ""
 	End Sub
 End Class
 End Namespace

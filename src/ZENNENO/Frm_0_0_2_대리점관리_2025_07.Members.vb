@@ -134,14 +134,14 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents StoreCountInput As NumberInputControl.NumberInput
     Friend WithEvents SupplyPriceCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents TXT_BP_CODE As System.Windows.Forms.TextBox
-    Friend TextBox10 As System.Windows.Forms.TextBox
-    Friend TextBox11 As System.Windows.Forms.TextBox
-    Friend TextBox12 As System.Windows.Forms.TextBox
+    Friend BusinessItemTextBox As System.Windows.Forms.TextBox
+    Friend PostalCodeTextBox As System.Windows.Forms.TextBox
+    Friend BusinessTypeTextBox As System.Windows.Forms.TextBox
     Friend TextBox13 As System.Windows.Forms.TextBox
     Friend TextBox14 As System.Windows.Forms.TextBox
     Friend TextBox15 As System.Windows.Forms.TextBox
     Friend TextBox5 As System.Windows.Forms.TextBox
-    Friend TextBox7 As System.Windows.Forms.TextBox
+    Friend RepresentativeNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents MonthEndAmountComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ThirdNumberInput As NumberInputControl.NumberInput
     Friend WithEvents TitleLabel4 As System.Windows.Forms.Label
@@ -757,16 +757,16 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return TextBox1
     End Function
 
-    Private Function get_TextBox10() As System.Windows.Forms.TextBox
-        Return TextBox10
+    Private Function get_BusinessItemTextBox() As System.Windows.Forms.TextBox
+        Return BusinessItemTextBox
     End Function
 
-    Private Function get_TextBox11() As System.Windows.Forms.TextBox
-        Return TextBox11
+    Private Function get_PostalCodeTextBox() As System.Windows.Forms.TextBox
+        Return PostalCodeTextBox
     End Function
 
-    Private Function get_TextBox12() As System.Windows.Forms.TextBox
-        Return TextBox12
+    Private Function get_BusinessTypeTextBox() As System.Windows.Forms.TextBox
+        Return BusinessTypeTextBox
     End Function
 
     Private Function get_TextBox13() As System.Windows.Forms.TextBox
@@ -797,20 +797,20 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return TextBox5
     End Function
 
-    Private Function get_TextBox6() As System.Windows.Forms.TextBox
-        Return TextBox6
+    Private Function get_ContactPhoneTextBox() As System.Windows.Forms.TextBox
+        Return ContactPhoneTextBox
     End Function
 
-    Private Function get_TextBox7() As System.Windows.Forms.TextBox
-        Return TextBox7
+    Private Function get_RepresentativeNameTextBox() As System.Windows.Forms.TextBox
+        Return RepresentativeNameTextBox
     End Function
 
-    Private Function get_TextBox8() As System.Windows.Forms.TextBox
-        Return TextBox8
+    Private Function get_TaxInvoiceMemoTextBox() As System.Windows.Forms.TextBox
+        Return TaxInvoiceMemoTextBox
     End Function
 
-    Private Function get_TextBox9() As System.Windows.Forms.TextBox
-        Return TextBox9
+    Private Function get_BusinessRegistrationNumberTextBox() As System.Windows.Forms.TextBox
+        Return BusinessRegistrationNumberTextBox
     End Function
 
     Private Function 버턴_총판() As System.Windows.Forms.Button

@@ -39,9 +39,9 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.TextBox3 = New System.Windows.Forms.TextBox()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
-        Me.TextBox6 = New System.Windows.Forms.TextBox()
-        Me.TextBox8 = New System.Windows.Forms.TextBox()
-        Me.TextBox9 = New System.Windows.Forms.TextBox()
+        Me.ContactPhoneTextBox = New System.Windows.Forms.TextBox()
+        Me.TaxInvoiceMemoTextBox = New System.Windows.Forms.TextBox()
+        Me.BusinessRegistrationNumberTextBox = New System.Windows.Forms.TextBox()
         Me.BlockReasonTextBox = New System.Windows.Forms.TextBox()
         Me.ContactEmailBox = New System.Windows.Forms.TextBox()
         Me.CodeTextBox = New System.Windows.Forms.TextBox()
@@ -63,14 +63,14 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.RepresentativeContactTextBox = New System.Windows.Forms.TextBox()
         Me.SearchTextBox2 = New System.Windows.Forms.TextBox()
         Me.TXT_BP_CODE = New System.Windows.Forms.TextBox()
-        Me.TextBox10 = New System.Windows.Forms.TextBox()
-        Me.TextBox11 = New System.Windows.Forms.TextBox()
-        Me.TextBox12 = New System.Windows.Forms.TextBox()
+        Me.BusinessItemTextBox = New System.Windows.Forms.TextBox()
+        Me.PostalCodeTextBox = New System.Windows.Forms.TextBox()
+        Me.BusinessTypeTextBox = New System.Windows.Forms.TextBox()
         Me.TextBox13 = New System.Windows.Forms.TextBox()
         Me.TextBox14 = New System.Windows.Forms.TextBox()
         Me.TextBox15 = New System.Windows.Forms.TextBox()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
-        Me.TextBox7 = New System.Windows.Forms.TextBox()
+        Me.RepresentativeNameTextBox = New System.Windows.Forms.TextBox()
         Me.ZipTextBox = New System.Windows.Forms.TextBox()
         Me.msk등록일자 = New System.Windows.Forms.MaskedTextBox()
         Me.msk계약종료일자 = New System.Windows.Forms.MaskedTextBox()
@@ -441,26 +441,26 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.TextBox4.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox4)
         '
-        ' TextBox6
+        ' ContactPhoneTextBox
         '
-        Me.TextBox6.Location = New System.Drawing.Point(8, 640)
-        Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox6)
+        Me.ContactPhoneTextBox.Location = New System.Drawing.Point(8, 640)
+        Me.ContactPhoneTextBox.Name = "ContactPhoneTextBox"
+        Me.ContactPhoneTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.ContactPhoneTextBox)
         '
-        ' TextBox8
+        ' TaxInvoiceMemoTextBox
         '
-        Me.TextBox8.Location = New System.Drawing.Point(166, 640)
-        Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox8)
+        Me.TaxInvoiceMemoTextBox.Location = New System.Drawing.Point(166, 640)
+        Me.TaxInvoiceMemoTextBox.Name = "TaxInvoiceMemoTextBox"
+        Me.TaxInvoiceMemoTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.TaxInvoiceMemoTextBox)
         '
-        ' TextBox9
+        ' BusinessRegistrationNumberTextBox
         '
-        Me.TextBox9.Location = New System.Drawing.Point(324, 640)
-        Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox9)
+        Me.BusinessRegistrationNumberTextBox.Location = New System.Drawing.Point(324, 640)
+        Me.BusinessRegistrationNumberTextBox.Name = "BusinessRegistrationNumberTextBox"
+        Me.BusinessRegistrationNumberTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.BusinessRegistrationNumberTextBox)
         '
         ' BlockReasonTextBox
         '
@@ -609,26 +609,26 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.TXT_BP_CODE.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TXT_BP_CODE)
         '
-        ' TextBox10
+        ' BusinessItemTextBox
         '
-        Me.TextBox10.Location = New System.Drawing.Point(8, 730)
-        Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox10)
+        Me.BusinessItemTextBox.Location = New System.Drawing.Point(8, 730)
+        Me.BusinessItemTextBox.Name = "BusinessItemTextBox"
+        Me.BusinessItemTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.BusinessItemTextBox)
         '
-        ' TextBox11
+        ' PostalCodeTextBox
         '
-        Me.TextBox11.Location = New System.Drawing.Point(166, 730)
-        Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox11)
+        Me.PostalCodeTextBox.Location = New System.Drawing.Point(166, 730)
+        Me.PostalCodeTextBox.Name = "PostalCodeTextBox"
+        Me.PostalCodeTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.PostalCodeTextBox)
         '
-        ' TextBox12
+        ' BusinessTypeTextBox
         '
-        Me.TextBox12.Location = New System.Drawing.Point(324, 730)
-        Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox12)
+        Me.BusinessTypeTextBox.Location = New System.Drawing.Point(324, 730)
+        Me.BusinessTypeTextBox.Name = "BusinessTypeTextBox"
+        Me.BusinessTypeTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.BusinessTypeTextBox)
         '
         ' TextBox13
         '
@@ -658,12 +658,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.TextBox5.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox5)
         '
-        ' TextBox7
+        ' RepresentativeNameTextBox
         '
-        Me.TextBox7.Location = New System.Drawing.Point(1114, 730)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox7)
+        Me.RepresentativeNameTextBox.Location = New System.Drawing.Point(1114, 730)
+        Me.RepresentativeNameTextBox.Name = "RepresentativeNameTextBox"
+        Me.RepresentativeNameTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.RepresentativeNameTextBox)
         '
         ' ZipTextBox
         '
