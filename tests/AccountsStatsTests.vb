@@ -388,22 +388,22 @@ Public Class CardRegistrationTests
                     Return Shown(0)
                 End Function
 
-            form.GetDateTextBox().Text = "123" : form.GetCustomerNameTextBox().Text = "45" : form.GetCardNumberTextBox().Text = "6789"
+            form.GetBusinessNumberPart1TextBox().Text = "123" : form.GetBusinessNumberPart2TextBox().Text = "45" : form.GetBusinessNumberPart3TextBox().Text = "6789"
             Assert.StartsWith("사업자번호앞-중간-뒤", press())
-            form.GetCardNumberTextBox().Text = "67890"
-            form.GetApprovalTextBox().Text = "8001"
+            form.GetBusinessNumberPart3TextBox().Text = "67890"
+            form.GetResidentNumberPart1TextBox().Text = "8001"
             Assert.StartsWith("대표자[생년월일]앞 6자리", press())
-            form.GetApprovalTextBox().Text = "800101"
+            form.GetResidentNumberPart1TextBox().Text = "800101"
             Assert.StartsWith("사업자명을 입력하세요", press())
-            form.GetCardField2().Text = "Store One"
+            form.GetBusinessNameBox().Text = "Store One"
             Assert.StartsWith("도로명+건물명+번지", press())
-            form.GetCardField3().Text = "Seoul-ro 1"
+            form.GetBusinessAddressBox().Text = "Seoul-ro 1"
             Assert.StartsWith("전화번호를 입력하세요", press())
-            form.GetPaymentAmountTextBox().Text = "010"
+            form.GetPhonePart1TextBox().Text = "010"
             Assert.StartsWith("이메일을 입력하세요", press())
-            form.GetInstallmentTextBox().Text = "me"
+            form.GetMobilePart1TextBox().Text = "me"
             Assert.StartsWith("은행을 입력하세요", press())
-            form.GetSearchTextBox().Text = "Bank"
+            form.GetBankTextBox().Text = "Bank"
             Assert.StartsWith("KS-NET은 카드사고유번호(CATID)가 필요합니다", press())
             form.GetAgreeCheckBox2().Checked = True
             Assert.StartsWith("카드사 KS-NET KEY업데이트를 진행 하시겠습니까?", press())

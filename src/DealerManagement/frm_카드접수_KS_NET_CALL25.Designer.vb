@@ -11,26 +11,26 @@ Partial Class frm_카드접수_KS_NET_CALL25
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_카드접수_KS_NET_CALL25))
         Me.SetMainTabControl(New System.Windows.Forms.TabControl())
         Me.SetCardTabPage(New System.Windows.Forms.TabPage())
-        Me.SetConfirmCheckBox(New System.Windows.Forms.CheckBox())
-        Me.SetAgreeCheckBox(New System.Windows.Forms.CheckBox())
+        Me.SetFullResidentNumberCheckBox(New System.Windows.Forms.CheckBox())
+        Me.SetBirthDateCheckBox(New System.Windows.Forms.CheckBox())
         Me.SetTitleLabel(New System.Windows.Forms.Label())
         Me.SetHeaderLabel(New System.Windows.Forms.Label())
         Me.SetFooterLabel(New System.Windows.Forms.Label())
         Me.SetNoticeLabel(New System.Windows.Forms.Label())
-        Me.SetStatusLabel(New System.Windows.Forms.Label())
+        Me.SetResidentNumberSeparatorLabel(New System.Windows.Forms.Label())
         Me.SetStatusLabel2(New System.Windows.Forms.Label())
         Me.SetAmountLabel(New System.Windows.Forms.Label())
-        Me.SetCardNumberTextBox(New System.Windows.Forms.TextBox())
-        Me.SetCustomerNameTextBox(New System.Windows.Forms.TextBox())
-        Me.SetPhoneTextBox(New System.Windows.Forms.TextBox())
-        Me.SetAddressTextBox(New System.Windows.Forms.TextBox())
-        Me.SetMemoTextBox(New System.Windows.Forms.TextBox())
-        Me.SetReceiptTextBox(New System.Windows.Forms.TextBox())
-        Me.SetNameTextBox(New System.Windows.Forms.TextBox())
-        Me.SetApprovalTextBox(New System.Windows.Forms.TextBox())
-        Me.SetInstallmentTextBox(New System.Windows.Forms.TextBox())
-        Me.SetPaymentAmountTextBox(New System.Windows.Forms.TextBox())
-        Me.SetDateTextBox(New System.Windows.Forms.TextBox())
+        Me.SetBusinessNumberPart3TextBox(New System.Windows.Forms.TextBox())
+        Me.SetBusinessNumberPart2TextBox(New System.Windows.Forms.TextBox())
+        Me.SetMobilePart3TextBox(New System.Windows.Forms.TextBox())
+        Me.SetPhonePart3TextBox(New System.Windows.Forms.TextBox())
+        Me.SetMobilePart2TextBox(New System.Windows.Forms.TextBox())
+        Me.SetPhonePart2TextBox(New System.Windows.Forms.TextBox())
+        Me.SetResidentNumberPart2TextBox(New System.Windows.Forms.TextBox())
+        Me.SetResidentNumberPart1TextBox(New System.Windows.Forms.TextBox())
+        Me.SetMobilePart1TextBox(New System.Windows.Forms.TextBox())
+        Me.SetPhonePart1TextBox(New System.Windows.Forms.TextBox())
+        Me.SetBusinessNumberPart1TextBox(New System.Windows.Forms.TextBox())
         Me.SetAgreeCheckBox2(New System.Windows.Forms.CheckBox())
         Me.SetMessageLabel(New System.Windows.Forms.Label())
         Me.SetDetailPanel(New System.Windows.Forms.Panel())
@@ -44,9 +44,9 @@ Partial Class frm_카드접수_KS_NET_CALL25
         Me.SetBalanceLabel(New System.Windows.Forms.Label())
         Me.SetFeeLabel(New System.Windows.Forms.Label())
         Me.SetReceiptDateLabel(New System.Windows.Forms.Label())
-        Me.SetSearchTextBox(New System.Windows.Forms.TextBox())
-        Me.SetCardField3(New System.Windows.Forms.TextBox())
-        Me.SetCardField2(New System.Windows.Forms.TextBox())
+        Me.SetBankTextBox(New System.Windows.Forms.TextBox())
+        Me.SetBusinessAddressBox(New System.Windows.Forms.TextBox())
+        Me.SetBusinessNameBox(New System.Windows.Forms.TextBox())
         Me.SetCardFieldLabel2(New System.Windows.Forms.Label())
         Me.SetFieldLabel3(New System.Windows.Forms.Label())
         Me.SetFieldLabel4(New System.Windows.Forms.Label())
@@ -56,8 +56,8 @@ Partial Class frm_카드접수_KS_NET_CALL25
         Me.SetFieldLabel8(New System.Windows.Forms.Label())
         Me.SetFieldLabel9(New System.Windows.Forms.Label())
         Me.SetTabImageList(New System.Windows.Forms.ImageList(Me._components))
-        Me.SetInputPanel(New System.Windows.Forms.Panel())
-        Me.SetFieldLabel10(New System.Windows.Forms.Label())
+        Me.SetCardRegistrationPanel(New System.Windows.Forms.Panel())
+        Me.SetCardRegistrationCountLabel(New System.Windows.Forms.Label())
         Me.SetNotesBox(New System.Windows.Forms.RichTextBox())
         Me.SetNotesLabel(New System.Windows.Forms.Label())
         Me.SetSummaryBox(New System.Windows.Forms.RichTextBox())
@@ -65,13 +65,13 @@ Partial Class frm_카드접수_KS_NET_CALL25
         Me.SetClickLabel(New System.Windows.Forms.Label())
         Me.SetClickLabel2(New System.Windows.Forms.Label())
         Me.SetClickLabel3(New System.Windows.Forms.Label())
-        Me.SetSubmitButton(New System.Windows.Forms.Button())
+        Me.SetRefreshButton(New System.Windows.Forms.Button())
         Me.SetKeyInputBox(New System.Windows.Forms.TextBox())
-        Me.SetPreviewBrowser(New System.Windows.Forms.WebBrowser())
+        Me.SetCustomerMapBrowser(New System.Windows.Forms.WebBrowser())
         Me.GetMainTabControl().SuspendLayout()
         Me.GetCardTabPage().SuspendLayout()
         Me.GetDetailPanel().SuspendLayout()
-        Me.GetInputPanel().SuspendLayout()
+        Me.GetCardRegistrationPanel().SuspendLayout()
         Me.SuspendLayout()
         '
         'sbTab
@@ -90,26 +90,26 @@ Partial Class frm_카드접수_KS_NET_CALL25
         'sbTab1
         '
         Me.GetCardTabPage().BackColor = System.Drawing.Color.Ivory
-        Me.GetCardTabPage().Controls.Add(Me.GetConfirmCheckBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetAgreeCheckBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetFullResidentNumberCheckBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetBirthDateCheckBox())
         Me.GetCardTabPage().Controls.Add(Me.GetTitleLabel())
         Me.GetCardTabPage().Controls.Add(Me.GetHeaderLabel())
         Me.GetCardTabPage().Controls.Add(Me.GetFooterLabel())
         Me.GetCardTabPage().Controls.Add(Me.GetNoticeLabel())
-        Me.GetCardTabPage().Controls.Add(Me.GetStatusLabel())
+        Me.GetCardTabPage().Controls.Add(Me.GetResidentNumberSeparatorLabel())
         Me.GetCardTabPage().Controls.Add(Me.GetStatusLabel2())
         Me.GetCardTabPage().Controls.Add(Me.GetAmountLabel())
-        Me.GetCardTabPage().Controls.Add(Me.GetCardNumberTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetCustomerNameTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetPhoneTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetAddressTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetMemoTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetReceiptTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetNameTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetApprovalTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetInstallmentTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetPaymentAmountTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetDateTextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetBusinessNumberPart3TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetBusinessNumberPart2TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetMobilePart3TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetPhonePart3TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetMobilePart2TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetPhonePart2TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetResidentNumberPart2TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetResidentNumberPart1TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetMobilePart1TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetPhonePart1TextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetBusinessNumberPart1TextBox())
         Me.GetCardTabPage().Controls.Add(Me.GetAgreeCheckBox2())
         Me.GetCardTabPage().Controls.Add(Me.GetMessageLabel())
         Me.GetCardTabPage().Controls.Add(Me.GetDetailPanel())
@@ -119,9 +119,9 @@ Partial Class frm_카드접수_KS_NET_CALL25
         Me.GetCardTabPage().Controls.Add(Me.GetBalanceLabel())
         Me.GetCardTabPage().Controls.Add(Me.GetFeeLabel())
         Me.GetCardTabPage().Controls.Add(Me.GetReceiptDateLabel())
-        Me.GetCardTabPage().Controls.Add(Me.GetSearchTextBox())
-        Me.GetCardTabPage().Controls.Add(Me.GetCardField3())
-        Me.GetCardTabPage().Controls.Add(Me.GetCardField2())
+        Me.GetCardTabPage().Controls.Add(Me.GetBankTextBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetBusinessAddressBox())
+        Me.GetCardTabPage().Controls.Add(Me.GetBusinessNameBox())
         Me.GetCardTabPage().Controls.Add(Me.GetCardFieldLabel2())
         Me.GetCardTabPage().Controls.Add(Me.GetFieldLabel3())
         Me.GetCardTabPage().Controls.Add(Me.GetFieldLabel4())
@@ -139,25 +139,25 @@ Partial Class frm_카드접수_KS_NET_CALL25
         '
         'CHK_미결제
         '
-        Me.GetConfirmCheckBox().AutoSize = True
-        Me.GetConfirmCheckBox().Location = New System.Drawing.Point(394, 283)
-        Me.GetConfirmCheckBox().Name = "CHK_미결제"
-        Me.GetConfirmCheckBox().Size = New System.Drawing.Size(72, 16)
-        Me.GetConfirmCheckBox().TabIndex = 72
-        Me.GetConfirmCheckBox().Text = "미수금 OFF"
-        Me.GetConfirmCheckBox().UseVisualStyleBackColor = True
+        Me.GetFullResidentNumberCheckBox().AutoSize = True
+        Me.GetFullResidentNumberCheckBox().Location = New System.Drawing.Point(394, 283)
+        Me.GetFullResidentNumberCheckBox().Name = "CHK_미결제"
+        Me.GetFullResidentNumberCheckBox().Size = New System.Drawing.Size(72, 16)
+        Me.GetFullResidentNumberCheckBox().TabIndex = 72
+        Me.GetFullResidentNumberCheckBox().Text = "미수금 OFF"
+        Me.GetFullResidentNumberCheckBox().UseVisualStyleBackColor = True
         '
         'CHK_잔회
         '
-        Me.GetAgreeCheckBox().AutoSize = True
-        Me.GetAgreeCheckBox().Checked = True
-        Me.GetAgreeCheckBox().CheckState = System.Windows.Forms.CheckState.Checked
-        Me.GetAgreeCheckBox().Location = New System.Drawing.Point(316, 283)
-        Me.GetAgreeCheckBox().Name = "CHK_잔회"
-        Me.GetAgreeCheckBox().Size = New System.Drawing.Size(72, 16)
-        Me.GetAgreeCheckBox().TabIndex = 71
-        Me.GetAgreeCheckBox().Text = "잔회 ON"
-        Me.GetAgreeCheckBox().UseVisualStyleBackColor = True
+        Me.GetBirthDateCheckBox().AutoSize = True
+        Me.GetBirthDateCheckBox().Checked = True
+        Me.GetBirthDateCheckBox().CheckState = System.Windows.Forms.CheckState.Checked
+        Me.GetBirthDateCheckBox().Location = New System.Drawing.Point(316, 283)
+        Me.GetBirthDateCheckBox().Name = "CHK_잔회"
+        Me.GetBirthDateCheckBox().Size = New System.Drawing.Size(72, 16)
+        Me.GetBirthDateCheckBox().TabIndex = 71
+        Me.GetBirthDateCheckBox().Text = "잔회 ON"
+        Me.GetBirthDateCheckBox().UseVisualStyleBackColor = True
         '
         'Label102
         '
@@ -197,13 +197,13 @@ Partial Class frm_카드접수_KS_NET_CALL25
         '
         'Label2
         '
-        Me.GetStatusLabel().AutoSize = True
-        Me.GetStatusLabel().Location = New System.Drawing.Point(201, 284)
-        Me.GetStatusLabel().Name = "Label2"
-        Me.GetStatusLabel().Size = New System.Drawing.Size(11, 12)
-        Me.GetStatusLabel().TabIndex = 65
-        Me.GetStatusLabel().Text = ""
-        Me.GetStatusLabel().Visible = False
+        Me.GetResidentNumberSeparatorLabel().AutoSize = True
+        Me.GetResidentNumberSeparatorLabel().Location = New System.Drawing.Point(201, 284)
+        Me.GetResidentNumberSeparatorLabel().Name = "Label2"
+        Me.GetResidentNumberSeparatorLabel().Size = New System.Drawing.Size(11, 12)
+        Me.GetResidentNumberSeparatorLabel().TabIndex = 65
+        Me.GetResidentNumberSeparatorLabel().Text = ""
+        Me.GetResidentNumberSeparatorLabel().Visible = False
         '
         'Label4
         '
@@ -225,94 +225,94 @@ Partial Class frm_카드접수_KS_NET_CALL25
         '
         'txt_ipaddr
         '
-        Me.GetCardNumberTextBox().Location = New System.Drawing.Point(261, 121)
-        Me.GetCardNumberTextBox().Name = "txt_ipaddr"
-        Me.GetCardNumberTextBox().Size = New System.Drawing.Size(129, 21)
-        Me.GetCardNumberTextBox().TabIndex = 37
-        Me.GetCardNumberTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetBusinessNumberPart3TextBox().Location = New System.Drawing.Point(261, 121)
+        Me.GetBusinessNumberPart3TextBox().Name = "txt_ipaddr"
+        Me.GetBusinessNumberPart3TextBox().Size = New System.Drawing.Size(129, 21)
+        Me.GetBusinessNumberPart3TextBox().TabIndex = 37
+        Me.GetBusinessNumberPart3TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_조회수
         '
-        Me.GetCustomerNameTextBox().Location = New System.Drawing.Point(195, 120)
-        Me.GetCustomerNameTextBox().Name = "txt_조회수"
-        Me.GetCustomerNameTextBox().Size = New System.Drawing.Size(42, 21)
-        Me.GetCustomerNameTextBox().TabIndex = 36
-        Me.GetCustomerNameTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetBusinessNumberPart2TextBox().Location = New System.Drawing.Point(195, 120)
+        Me.GetBusinessNumberPart2TextBox().Name = "txt_조회수"
+        Me.GetBusinessNumberPart2TextBox().Size = New System.Drawing.Size(42, 21)
+        Me.GetBusinessNumberPart2TextBox().TabIndex = 36
+        Me.GetBusinessNumberPart2TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_물품사용자
         '
-        Me.GetPhoneTextBox().Location = New System.Drawing.Point(296, 217)
-        Me.GetPhoneTextBox().Name = "txt_물품사용자"
-        Me.GetPhoneTextBox().Size = New System.Drawing.Size(94, 21)
-        Me.GetPhoneTextBox().TabIndex = 44
-        Me.GetPhoneTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetMobilePart3TextBox().Location = New System.Drawing.Point(296, 217)
+        Me.GetMobilePart3TextBox().Name = "txt_물품사용자"
+        Me.GetMobilePart3TextBox().Size = New System.Drawing.Size(94, 21)
+        Me.GetMobilePart3TextBox().TabIndex = 44
+        Me.GetMobilePart3TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_출고일
         '
-        Me.GetAddressTextBox().Location = New System.Drawing.Point(296, 185)
-        Me.GetAddressTextBox().Name = "txt_출고일"
-        Me.GetAddressTextBox().Size = New System.Drawing.Size(94, 21)
-        Me.GetAddressTextBox().TabIndex = 41
-        Me.GetAddressTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetPhonePart3TextBox().Location = New System.Drawing.Point(296, 185)
+        Me.GetPhonePart3TextBox().Name = "txt_출고일"
+        Me.GetPhonePart3TextBox().Size = New System.Drawing.Size(94, 21)
+        Me.GetPhonePart3TextBox().TabIndex = 41
+        Me.GetPhonePart3TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_물품주소
         '
-        Me.GetMemoTextBox().Location = New System.Drawing.Point(203, 217)
-        Me.GetMemoTextBox().Name = "txt_물품주소"
-        Me.GetMemoTextBox().Size = New System.Drawing.Size(76, 21)
-        Me.GetMemoTextBox().TabIndex = 43
-        Me.GetMemoTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetMobilePart2TextBox().Location = New System.Drawing.Point(203, 217)
+        Me.GetMobilePart2TextBox().Name = "txt_물품주소"
+        Me.GetMobilePart2TextBox().Size = New System.Drawing.Size(76, 21)
+        Me.GetMobilePart2TextBox().TabIndex = 43
+        Me.GetMobilePart2TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_건물
         '
-        Me.GetReceiptTextBox().Location = New System.Drawing.Point(203, 185)
-        Me.GetReceiptTextBox().Name = "txt_건물"
-        Me.GetReceiptTextBox().Size = New System.Drawing.Size(75, 21)
-        Me.GetReceiptTextBox().TabIndex = 40
-        Me.GetReceiptTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetPhonePart2TextBox().Location = New System.Drawing.Point(203, 185)
+        Me.GetPhonePart2TextBox().Name = "txt_건물"
+        Me.GetPhonePart2TextBox().Size = New System.Drawing.Size(75, 21)
+        Me.GetPhonePart2TextBox().TabIndex = 40
+        Me.GetPhonePart2TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_설치일
         '
-        Me.GetNameTextBox().Location = New System.Drawing.Point(213, 280)
-        Me.GetNameTextBox().MaxLength = 7
-        Me.GetNameTextBox().Name = "txt_설치일"
-        Me.GetNameTextBox().Size = New System.Drawing.Size(71, 21)
-        Me.GetNameTextBox().TabIndex = 47
-        Me.GetNameTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.GetNameTextBox().Visible = False
+        Me.GetResidentNumberPart2TextBox().Location = New System.Drawing.Point(213, 280)
+        Me.GetResidentNumberPart2TextBox().MaxLength = 7
+        Me.GetResidentNumberPart2TextBox().Name = "txt_설치일"
+        Me.GetResidentNumberPart2TextBox().Size = New System.Drawing.Size(71, 21)
+        Me.GetResidentNumberPart2TextBox().TabIndex = 47
+        Me.GetResidentNumberPart2TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetResidentNumberPart2TextBox().Visible = False
         '
         'txt_사용자
         '
-        Me.GetApprovalTextBox().Location = New System.Drawing.Point(132, 280)
-        Me.GetApprovalTextBox().MaxLength = 6
-        Me.GetApprovalTextBox().Name = "txt_사용자"
-        Me.GetApprovalTextBox().Size = New System.Drawing.Size(68, 21)
-        Me.GetApprovalTextBox().TabIndex = 46
-        Me.GetApprovalTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetResidentNumberPart1TextBox().Location = New System.Drawing.Point(132, 280)
+        Me.GetResidentNumberPart1TextBox().MaxLength = 6
+        Me.GetResidentNumberPart1TextBox().Name = "txt_사용자"
+        Me.GetResidentNumberPart1TextBox().Size = New System.Drawing.Size(68, 21)
+        Me.GetResidentNumberPart1TextBox().TabIndex = 46
+        Me.GetResidentNumberPart1TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_설치확인
         '
-        Me.GetInstallmentTextBox().Location = New System.Drawing.Point(132, 217)
-        Me.GetInstallmentTextBox().Name = "txt_설치확인"
-        Me.GetInstallmentTextBox().Size = New System.Drawing.Size(57, 21)
-        Me.GetInstallmentTextBox().TabIndex = 42
-        Me.GetInstallmentTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetMobilePart1TextBox().Location = New System.Drawing.Point(132, 217)
+        Me.GetMobilePart1TextBox().Name = "txt_설치확인"
+        Me.GetMobilePart1TextBox().Size = New System.Drawing.Size(57, 21)
+        Me.GetMobilePart1TextBox().TabIndex = 42
+        Me.GetMobilePart1TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_대표자
         '
-        Me.GetPaymentAmountTextBox().Location = New System.Drawing.Point(132, 185)
-        Me.GetPaymentAmountTextBox().Name = "txt_대표자"
-        Me.GetPaymentAmountTextBox().Size = New System.Drawing.Size(57, 21)
-        Me.GetPaymentAmountTextBox().TabIndex = 39
-        Me.GetPaymentAmountTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetPhonePart1TextBox().Location = New System.Drawing.Point(132, 185)
+        Me.GetPhonePart1TextBox().Name = "txt_대표자"
+        Me.GetPhonePart1TextBox().Size = New System.Drawing.Size(57, 21)
+        Me.GetPhonePart1TextBox().TabIndex = 39
+        Me.GetPhonePart1TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_대표번호
         '
-        Me.GetDateTextBox().Location = New System.Drawing.Point(132, 120)
-        Me.GetDateTextBox().Name = "txt_대표번호"
-        Me.GetDateTextBox().Size = New System.Drawing.Size(46, 21)
-        Me.GetDateTextBox().TabIndex = 35
-        Me.GetDateTextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetBusinessNumberPart1TextBox().Location = New System.Drawing.Point(132, 120)
+        Me.GetBusinessNumberPart1TextBox().Name = "txt_대표번호"
+        Me.GetBusinessNumberPart1TextBox().Size = New System.Drawing.Size(46, 21)
+        Me.GetBusinessNumberPart1TextBox().TabIndex = 35
+        Me.GetBusinessNumberPart1TextBox().TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txt_설치금액
         '
@@ -459,27 +459,27 @@ Partial Class frm_카드접수_KS_NET_CALL25
         '
         'txt_가동날짜
         '
-        Me.GetSearchTextBox().ImeMode = System.Windows.Forms.ImeMode.Hangul
-        Me.GetSearchTextBox().Location = New System.Drawing.Point(132, 248)
-        Me.GetSearchTextBox().Name = "txt_가동날짜"
-        Me.GetSearchTextBox().Size = New System.Drawing.Size(258, 21)
-        Me.GetSearchTextBox().TabIndex = 45
+        Me.GetBankTextBox().ImeMode = System.Windows.Forms.ImeMode.Hangul
+        Me.GetBankTextBox().Location = New System.Drawing.Point(132, 248)
+        Me.GetBankTextBox().Name = "txt_가동날짜"
+        Me.GetBankTextBox().Size = New System.Drawing.Size(258, 21)
+        Me.GetBankTextBox().TabIndex = 45
         '
         'txt_신상
         '
-        Me.GetCardField3().ImeMode = System.Windows.Forms.ImeMode.Hangul
-        Me.GetCardField3().Location = New System.Drawing.Point(132, 152)
-        Me.GetCardField3().Name = "txt_신상"
-        Me.GetCardField3().Size = New System.Drawing.Size(258, 21)
-        Me.GetCardField3().TabIndex = 38
+        Me.GetBusinessAddressBox().ImeMode = System.Windows.Forms.ImeMode.Hangul
+        Me.GetBusinessAddressBox().Location = New System.Drawing.Point(132, 152)
+        Me.GetBusinessAddressBox().Name = "txt_신상"
+        Me.GetBusinessAddressBox().Size = New System.Drawing.Size(258, 21)
+        Me.GetBusinessAddressBox().TabIndex = 38
         '
         'txt_상호
         '
-        Me.GetCardField2().ImeMode = System.Windows.Forms.ImeMode.Hangul
-        Me.GetCardField2().Location = New System.Drawing.Point(132, 89)
-        Me.GetCardField2().Name = "txt_상호"
-        Me.GetCardField2().Size = New System.Drawing.Size(258, 21)
-        Me.GetCardField2().TabIndex = 34
+        Me.GetBusinessNameBox().ImeMode = System.Windows.Forms.ImeMode.Hangul
+        Me.GetBusinessNameBox().Location = New System.Drawing.Point(132, 89)
+        Me.GetBusinessNameBox().Name = "txt_상호"
+        Me.GetBusinessNameBox().Size = New System.Drawing.Size(258, 21)
+        Me.GetBusinessNameBox().TabIndex = 34
         '
         'RichTextBox4
         '
@@ -572,22 +572,22 @@ Partial Class frm_카드접수_KS_NET_CALL25
         '
         'Panel4
         '
-        Me.GetInputPanel().Controls.Add(Me.GetFieldLabel10())
-        Me.GetInputPanel().Location = New System.Drawing.Point(315, 8)
-        Me.GetInputPanel().Name = "Panel4"
-        Me.GetInputPanel().Size = New System.Drawing.Size(350, 34)
-        Me.GetInputPanel().TabIndex = 71
+        Me.GetCardRegistrationPanel().Controls.Add(Me.GetCardRegistrationCountLabel())
+        Me.GetCardRegistrationPanel().Location = New System.Drawing.Point(315, 8)
+        Me.GetCardRegistrationPanel().Name = "Panel4"
+        Me.GetCardRegistrationPanel().Size = New System.Drawing.Size(350, 34)
+        Me.GetCardRegistrationPanel().TabIndex = 71
         '
         'Label19
         '
-        Me.GetFieldLabel10().Font = New System.Drawing.Font("굴림체", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetFieldLabel10().ForeColor = System.Drawing.Color.Red
-        Me.GetFieldLabel10().Location = New System.Drawing.Point(8, 6)
-        Me.GetFieldLabel10().Name = "Label19"
-        Me.GetFieldLabel10().Size = New System.Drawing.Size(337, 24)
-        Me.GetFieldLabel10().TabIndex = 0
-        Me.GetFieldLabel10().Text = "※ 주요공지 및 메모 ※"
-        Me.GetFieldLabel10().TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.GetCardRegistrationCountLabel().Font = New System.Drawing.Font("굴림체", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetCardRegistrationCountLabel().ForeColor = System.Drawing.Color.Red
+        Me.GetCardRegistrationCountLabel().Location = New System.Drawing.Point(8, 6)
+        Me.GetCardRegistrationCountLabel().Name = "Label19"
+        Me.GetCardRegistrationCountLabel().Size = New System.Drawing.Size(337, 24)
+        Me.GetCardRegistrationCountLabel().TabIndex = 0
+        Me.GetCardRegistrationCountLabel().Text = "※ 주요공지 및 메모 ※"
+        Me.GetCardRegistrationCountLabel().TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'RichTextBox5
         '
@@ -663,12 +663,12 @@ Partial Class frm_카드접수_KS_NET_CALL25
         '
         'Button5
         '
-        Me.GetSubmitButton().Location = New System.Drawing.Point(581, 31)
-        Me.GetSubmitButton().Name = "Button5"
-        Me.GetSubmitButton().Size = New System.Drawing.Size(162, 75)
-        Me.GetSubmitButton().TabIndex = 5
-        Me.GetSubmitButton().Text = "조회"
-        Me.GetSubmitButton().UseVisualStyleBackColor = True
+        Me.GetRefreshButton().Location = New System.Drawing.Point(581, 31)
+        Me.GetRefreshButton().Name = "Button5"
+        Me.GetRefreshButton().Size = New System.Drawing.Size(162, 75)
+        Me.GetRefreshButton().TabIndex = 5
+        Me.GetRefreshButton().Text = "조회"
+        Me.GetRefreshButton().UseVisualStyleBackColor = True
         '
         'txt_입력500
         '
@@ -682,23 +682,23 @@ Partial Class frm_카드접수_KS_NET_CALL25
         '
         'WebBrowser1
         '
-        Me.GetPreviewBrowser().Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.GetCustomerMapBrowser().Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left, System.Windows.Forms.AnchorStyles)
-        Me.GetPreviewBrowser().IsWebBrowserContextMenuEnabled = False
-        Me.GetPreviewBrowser().Location = New System.Drawing.Point(5, 5)
-        Me.GetPreviewBrowser().MinimumSize = New System.Drawing.Size(20, 20)
-        Me.GetPreviewBrowser().Name = "WebBrowser1"
-        Me.GetPreviewBrowser().ScrollBarsEnabled = False
-        Me.GetPreviewBrowser().Size = New System.Drawing.Size(374, 472)
-        Me.GetPreviewBrowser().TabIndex = 176
-        Me.GetPreviewBrowser().WebBrowserShortcutsEnabled = False
+        Me.GetCustomerMapBrowser().IsWebBrowserContextMenuEnabled = False
+        Me.GetCustomerMapBrowser().Location = New System.Drawing.Point(5, 5)
+        Me.GetCustomerMapBrowser().MinimumSize = New System.Drawing.Size(20, 20)
+        Me.GetCustomerMapBrowser().Name = "WebBrowser1"
+        Me.GetCustomerMapBrowser().ScrollBarsEnabled = False
+        Me.GetCustomerMapBrowser().Size = New System.Drawing.Size(374, 472)
+        Me.GetCustomerMapBrowser().TabIndex = 176
+        Me.GetCustomerMapBrowser().WebBrowserShortcutsEnabled = False
         '
         'frm_카드접수_KS_NET_CALL25
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(678, 626)
-        Me.Controls.Add(Me.GetInputPanel())
+        Me.Controls.Add(Me.GetCardRegistrationPanel())
         Me.Controls.Add(Me.GetMainTabControl())
         Me.KeyPreview = True
         Me.Name = "frm_카드접수_KS_NET_CALL25"
@@ -708,7 +708,7 @@ Partial Class frm_카드접수_KS_NET_CALL25
         Me.GetCardTabPage().PerformLayout()
         Me.GetDetailPanel().ResumeLayout(False)
         Me.GetDetailPanel().PerformLayout()
-        Me.GetInputPanel().ResumeLayout(False)
+        Me.GetCardRegistrationPanel().ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

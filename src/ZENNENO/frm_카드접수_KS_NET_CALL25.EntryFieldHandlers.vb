@@ -103,31 +103,31 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         Me.Close()
     End Sub
 
-    Private Sub HandleCardNoKeyUp(sender As Object, e As KeyEventArgs) Handles DateTextBox.KeyUp
+    Private Sub HandleCardNoKeyUp(sender As Object, e As KeyEventArgs) Handles BusinessNumberPart1TextBox.KeyUp
         ' This runs on KeyUp, so the length already includes the key just typed: a third character
         ' moves focus. Any later key in a field that still holds 3 or more characters moves focus
         ' again.
-        If Len(GetDateTextBox.Text) > 2 Then GetCustomerNameTextBox.Focus()
+        If Len(GetBusinessNumberPart1TextBox.Text) > 2 Then GetBusinessNumberPart2TextBox.Focus()
     End Sub
 
-    Private Sub HandleField2KeyUp(sender As Object, e As KeyEventArgs) Handles CustomerNameTextBox.KeyUp
-        If Len(GetCustomerNameTextBox.Text) > 1 Then GetCardNumberTextBox.Focus()
+    Private Sub HandleField2KeyUp(sender As Object, e As KeyEventArgs) Handles BusinessNumberPart2TextBox.KeyUp
+        If Len(GetBusinessNumberPart2TextBox.Text) > 1 Then GetBusinessNumberPart3TextBox.Focus()
     End Sub
 
     Private Sub HandleEmptyClick(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub HandleField3KeyUp(sender As Object, e As KeyEventArgs) Handles CardNumberTextBox.KeyUp
-        ' Focus moves once the card number has 5 or more characters.
-        If Len(GetCardNumberTextBox.Text) > 4 Then _businessAddressBox.Focus()
+    Private Sub HandleField3KeyUp(sender As Object, e As KeyEventArgs) Handles BusinessNumberPart3TextBox.KeyUp
+        ' Focus moves once the business number's last part has 5 or more characters.
+        If Len(GetBusinessNumberPart3TextBox.Text) > 4 Then _businessAddressBox.Focus()
     End Sub
 
     Private Sub HandleEmptyEvent(sender As Object, e As EventArgs)
 
     End Sub
 
-    Private Sub HandleField4KeyUp(sender As Object, e As KeyEventArgs) Handles PaymentAmountTextBox.KeyUp
-        If Len(GetPaymentAmountTextBox.Text) > 2 Then GetReceiptTextBox.Focus()
+    Private Sub HandleField4KeyUp(sender As Object, e As KeyEventArgs) Handles PhonePart1TextBox.KeyUp
+        If Len(GetPhonePart1TextBox.Text) > 2 Then GetPhonePart2TextBox.Focus()
     End Sub
 
 End Class

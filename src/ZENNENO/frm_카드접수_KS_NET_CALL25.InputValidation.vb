@@ -13,10 +13,10 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         ConnectionText = AppGlobals.GlobalState.DatabaseName & StringTable.StringTable.GetResourceString(1450324) & AppGlobals.GlobalState.ConnectionSuffix
         TerminalId = AppGlobals.GlobalState.TerminalKey
         BranchNo = AppGlobals.GlobalState.BranchNumber
-        CardNo = GetCardField2().Text
+        CardNo = GetBusinessNameBox().Text
 
         '입력값 점검
-        BusinessRegNo = Trim(GetDateTextBox().Text) & Trim(GetCustomerNameTextBox().Text) & Trim(GetCardNumberTextBox().Text)
+        BusinessRegNo = Trim(GetBusinessNumberPart1TextBox().Text) & Trim(GetBusinessNumberPart2TextBox().Text) & Trim(GetBusinessNumberPart3TextBox().Text)
 
         ' The three boxes are trimmed and joined, so only the total length is checked: 3+2+5
         ' characters passes, and so does any other split that adds up to 10.
@@ -25,26 +25,26 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
             Exit Sub
         End If
 
-        Amount = GetCardField2().Text
+        Amount = GetBusinessNameBox().Text
 
-        OwnerName = GetSearchTextBox().Text
+        OwnerName = GetBankTextBox().Text
 
         ' When checked, 6 and 7 characters are joined with "-" into 14 characters. Otherwise only
         ' the 6-digit front part is stored.
-        If GetConfirmCheckBox().Checked = True Then
-            If Len(GetApprovalTextBox().Text.Trim) <> 6 Then
+        If GetFullResidentNumberCheckBox().Checked = True Then
+            If Len(GetResidentNumberPart1TextBox().Text.Trim) <> 6 Then
                 MsgBox("대표자주민번호 앞 숫자를 확인하세요", MsgBoxStyle.Critical)
                 Exit Sub
             End If
-            If Len(GetNameTextBox().Text.Trim) <> 7 Then
+            If Len(GetResidentNumberPart2TextBox().Text.Trim) <> 7 Then
                 MsgBox("대표자주민번호 뒤 숫자를 확인하세요", MsgBoxStyle.Critical)
                 Exit Sub
             End If
 
-            CardNumber = GetApprovalTextBox().Text.Trim + "-" + GetNameTextBox().Text.Trim
+            CardNumber = GetResidentNumberPart1TextBox().Text.Trim + "-" + GetResidentNumberPart2TextBox().Text.Trim
 
         Else
-            CardNumber = Trim(GetApprovalTextBox().Text)
+            CardNumber = Trim(GetResidentNumberPart1TextBox().Text)
             If Len(CardNumber) <> 6 Then
                 MsgBox("대표자[생년월일]앞 6자리로 입력하세요!!", MsgBoxStyle.Critical)
                 Exit Sub
@@ -54,39 +54,39 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
 
         ' Parts are joined with "-" even when empty. The phone and e-mail checks below pass if any
         ' one part is filled.
-        CardCompany = GetPaymentAmountTextBox().Text + "-" + GetReceiptTextBox().Text + "-" + GetAddressTextBox().Text
-        ApprovalTime = GetInstallmentTextBox().Text + "-" + GetMemoTextBox().Text + "-" + GetPhoneTextBox().Text
+        CardCompany = GetPhonePart1TextBox().Text + "-" + GetPhonePart2TextBox().Text + "-" + GetPhonePart3TextBox().Text
+        ApprovalTime = GetMobilePart1TextBox().Text + "-" + GetMobilePart2TextBox().Text + "-" + GetMobilePart3TextBox().Text
 
-        Memo2 = GetCardField3().Text
+        Memo2 = GetBusinessAddressBox().Text
 
-        If GetCardField2().Text = "" Then
+        If GetBusinessNameBox().Text = "" Then
             MsgBox("사업자명을 입력하세요.", MsgBoxStyle.Critical)
-            GetCardField2().Focus()
+            GetBusinessNameBox().Focus()
             Exit Sub
         End If
 
-        If GetCardField3().Text = "" Then
+        If GetBusinessAddressBox().Text = "" Then
             MsgBox("도로명+건물명+번지를 입력하세요!!", MsgBoxStyle.Critical)
-            GetCardField3().Focus()
+            GetBusinessAddressBox().Focus()
             Exit Sub
         End If
 
         '전화번호 입력점검
-        If Trim(GetPaymentAmountTextBox().Text) + Trim(GetReceiptTextBox().Text) + Trim(GetAddressTextBox().Text) = "" Then
+        If Trim(GetPhonePart1TextBox().Text) + Trim(GetPhonePart2TextBox().Text) + Trim(GetPhonePart3TextBox().Text) = "" Then
             MsgBox("전화번호를 입력하세요!!", MsgBoxStyle.Critical)
-            GetPaymentAmountTextBox().Focus()
+            GetPhonePart1TextBox().Focus()
             Exit Sub
         End If
 
-        If Trim(GetInstallmentTextBox().Text) + Trim(GetMemoTextBox().Text) + Trim(GetPhoneTextBox().Text) = "" Then
+        If Trim(GetMobilePart1TextBox().Text) + Trim(GetMobilePart2TextBox().Text) + Trim(GetMobilePart3TextBox().Text) = "" Then
             MsgBox("이메일을 입력하세요!!", MsgBoxStyle.Critical)
-            GetInstallmentTextBox().Focus()
+            GetMobilePart1TextBox().Focus()
             Exit Sub
         End If
 
-        If GetSearchTextBox().Text = "" Then
+        If GetBankTextBox().Text = "" Then
             MsgBox("은행을 입력하세요.", MsgBoxStyle.Critical)
-            GetSearchTextBox().Focus()
+            GetBankTextBox().Focus()
             Exit Sub
         End If
 

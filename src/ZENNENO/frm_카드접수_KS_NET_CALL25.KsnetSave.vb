@@ -193,20 +193,20 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
 
     End Sub
 
-    Private Sub OnFirstOptionMouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ConfirmCheckBox.MouseUp
+    Private Sub OnFirstOptionMouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles FullResidentNumberCheckBox.MouseUp
         ' The two mouse-up handlers keep the boxes mutually exclusive. Checking one clears the
         ' other and swaps which terminal-ID fields are shown. A click that leaves the box
         ' unchecked changes nothing.
-        If GetConfirmCheckBox().Checked = True Then
-            GetAgreeCheckBox().Checked = False
-            GetNameTextBox().Visible = True : GetStatusLabel().Visible = True : GetSecondTerminalTextBox().Visible = False
+        If GetFullResidentNumberCheckBox().Checked = True Then
+            GetBirthDateCheckBox().Checked = False
+            GetResidentNumberPart2TextBox().Visible = True : GetResidentNumberSeparatorLabel().Visible = True : GetSecondTerminalTextBox().Visible = False
         End If
     End Sub
 
-    Private Sub OnSecondOptionMouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles AgreeCheckBox.MouseUp
-        If GetAgreeCheckBox().Checked = True Then
-            GetConfirmCheckBox().Checked = False
-            GetNameTextBox().Visible = False : GetSecondTerminalTextBox().Visible = True : GetStatusLabel().Visible = False
+    Private Sub OnSecondOptionMouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles BirthDateCheckBox.MouseUp
+        If GetBirthDateCheckBox().Checked = True Then
+            GetFullResidentNumberCheckBox().Checked = False
+            GetResidentNumberPart2TextBox().Visible = False : GetSecondTerminalTextBox().Visible = True : GetResidentNumberSeparatorLabel().Visible = False
         End If
     End Sub
 

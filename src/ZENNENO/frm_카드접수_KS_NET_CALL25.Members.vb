@@ -4,26 +4,26 @@ Partial Class frm_카드접수_KS_NET_CALL25
     ' The controls InitializeComponent creates through the Set accessors, and the accessors the code reads them by.
     Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
     Friend WithEvents CardTabPage As System.Windows.Forms.TabPage
-    Friend WithEvents ConfirmCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents AgreeCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FullResidentNumberCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents BirthDateCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents HeaderLabel As System.Windows.Forms.Label
     Friend WithEvents FooterLabel As System.Windows.Forms.Label
     Friend WithEvents NoticeLabel As System.Windows.Forms.Label
-    Friend WithEvents StatusLabel As System.Windows.Forms.Label
+    Friend WithEvents ResidentNumberSeparatorLabel As System.Windows.Forms.Label
     Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
     Friend WithEvents AmountLabel As System.Windows.Forms.Label
-    Friend WithEvents CardNumberTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents CustomerNameTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents PhoneTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents AddressTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents MemoTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents ReceiptTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents ApprovalTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents InstallmentTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents PaymentAmountTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents DateTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BusinessNumberPart3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BusinessNumberPart2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MobilePart3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PhonePart3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MobilePart2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PhonePart2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ResidentNumberPart2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ResidentNumberPart1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MobilePart1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PhonePart1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BusinessNumberPart1TextBox As System.Windows.Forms.TextBox
     Friend WithEvents AgreeCheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents MessageLabel As System.Windows.Forms.Label
     Friend WithEvents DetailPanel As System.Windows.Forms.Panel
@@ -37,7 +37,7 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend WithEvents BalanceLabel As System.Windows.Forms.Label
     Friend WithEvents FeeLabel As System.Windows.Forms.Label
     Friend WithEvents ReceiptDateLabel As System.Windows.Forms.Label
-    Friend WithEvents SearchTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BankTextBox As System.Windows.Forms.TextBox
     Friend WithEvents FieldLabel3 As System.Windows.Forms.Label
     Friend WithEvents FieldLabel4 As System.Windows.Forms.Label
     Friend WithEvents FieldLabel5 As System.Windows.Forms.Label
@@ -52,7 +52,7 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend WithEvents ClickLabel As System.Windows.Forms.Label
     Friend WithEvents ClickLabel2 As System.Windows.Forms.Label
     Friend WithEvents ClickLabel3 As System.Windows.Forms.Label
-    Friend WithEvents SubmitButton As System.Windows.Forms.Button
+    Friend WithEvents RefreshButton As System.Windows.Forms.Button
     Friend WithEvents KeyInputBox As System.Windows.Forms.TextBox
     Friend Function GetMainTabControl() As System.Windows.Forms.TabControl
         Return MainTabControl
@@ -66,17 +66,17 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend Sub SetCardTabPage(ByVal value As System.Windows.Forms.TabPage)
         CardTabPage = value
     End Sub
-    Friend Function GetConfirmCheckBox() As System.Windows.Forms.CheckBox
-        Return ConfirmCheckBox
+    Friend Function GetFullResidentNumberCheckBox() As System.Windows.Forms.CheckBox
+        Return FullResidentNumberCheckBox
     End Function
-    Friend Sub SetConfirmCheckBox(ByVal value As System.Windows.Forms.CheckBox)
-        ConfirmCheckBox = value
+    Friend Sub SetFullResidentNumberCheckBox(ByVal value As System.Windows.Forms.CheckBox)
+        FullResidentNumberCheckBox = value
     End Sub
-    Friend Function GetAgreeCheckBox() As System.Windows.Forms.CheckBox
-        Return AgreeCheckBox
+    Friend Function GetBirthDateCheckBox() As System.Windows.Forms.CheckBox
+        Return BirthDateCheckBox
     End Function
-    Friend Sub SetAgreeCheckBox(ByVal value As System.Windows.Forms.CheckBox)
-        AgreeCheckBox = value
+    Friend Sub SetBirthDateCheckBox(ByVal value As System.Windows.Forms.CheckBox)
+        BirthDateCheckBox = value
     End Sub
     Friend Function GetTitleLabel() As System.Windows.Forms.Label
         Return TitleLabel
@@ -102,11 +102,11 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend Sub SetNoticeLabel(ByVal value As System.Windows.Forms.Label)
         NoticeLabel = value
     End Sub
-    Friend Function GetStatusLabel() As System.Windows.Forms.Label
-        Return StatusLabel
+    Friend Function GetResidentNumberSeparatorLabel() As System.Windows.Forms.Label
+        Return ResidentNumberSeparatorLabel
     End Function
-    Friend Sub SetStatusLabel(ByVal value As System.Windows.Forms.Label)
-        StatusLabel = value
+    Friend Sub SetResidentNumberSeparatorLabel(ByVal value As System.Windows.Forms.Label)
+        ResidentNumberSeparatorLabel = value
     End Sub
     Friend Function GetStatusLabel2() As System.Windows.Forms.Label
         Return StatusLabel2
@@ -120,71 +120,71 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend Sub SetAmountLabel(ByVal value As System.Windows.Forms.Label)
         AmountLabel = value
     End Sub
-    Friend Function GetCardNumberTextBox() As System.Windows.Forms.TextBox
-        Return CardNumberTextBox
+    Friend Function GetBusinessNumberPart3TextBox() As System.Windows.Forms.TextBox
+        Return BusinessNumberPart3TextBox
     End Function
-    Friend Sub SetCardNumberTextBox(ByVal value As System.Windows.Forms.TextBox)
-        CardNumberTextBox = value
+    Friend Sub SetBusinessNumberPart3TextBox(ByVal value As System.Windows.Forms.TextBox)
+        BusinessNumberPart3TextBox = value
     End Sub
-    Friend Function GetCustomerNameTextBox() As System.Windows.Forms.TextBox
-        Return CustomerNameTextBox
+    Friend Function GetBusinessNumberPart2TextBox() As System.Windows.Forms.TextBox
+        Return BusinessNumberPart2TextBox
     End Function
-    Friend Sub SetCustomerNameTextBox(ByVal value As System.Windows.Forms.TextBox)
-        CustomerNameTextBox = value
+    Friend Sub SetBusinessNumberPart2TextBox(ByVal value As System.Windows.Forms.TextBox)
+        BusinessNumberPart2TextBox = value
     End Sub
-    Friend Function GetPhoneTextBox() As System.Windows.Forms.TextBox
-        Return PhoneTextBox
+    Friend Function GetMobilePart3TextBox() As System.Windows.Forms.TextBox
+        Return MobilePart3TextBox
     End Function
-    Friend Sub SetPhoneTextBox(ByVal value As System.Windows.Forms.TextBox)
-        PhoneTextBox = value
+    Friend Sub SetMobilePart3TextBox(ByVal value As System.Windows.Forms.TextBox)
+        MobilePart3TextBox = value
     End Sub
-    Friend Function GetAddressTextBox() As System.Windows.Forms.TextBox
-        Return AddressTextBox
+    Friend Function GetPhonePart3TextBox() As System.Windows.Forms.TextBox
+        Return PhonePart3TextBox
     End Function
-    Friend Sub SetAddressTextBox(ByVal value As System.Windows.Forms.TextBox)
-        AddressTextBox = value
+    Friend Sub SetPhonePart3TextBox(ByVal value As System.Windows.Forms.TextBox)
+        PhonePart3TextBox = value
     End Sub
-    Friend Function GetMemoTextBox() As System.Windows.Forms.TextBox
-        Return MemoTextBox
+    Friend Function GetMobilePart2TextBox() As System.Windows.Forms.TextBox
+        Return MobilePart2TextBox
     End Function
-    Friend Sub SetMemoTextBox(ByVal value As System.Windows.Forms.TextBox)
-        MemoTextBox = value
+    Friend Sub SetMobilePart2TextBox(ByVal value As System.Windows.Forms.TextBox)
+        MobilePart2TextBox = value
     End Sub
-    Friend Function GetReceiptTextBox() As System.Windows.Forms.TextBox
-        Return ReceiptTextBox
+    Friend Function GetPhonePart2TextBox() As System.Windows.Forms.TextBox
+        Return PhonePart2TextBox
     End Function
-    Friend Sub SetReceiptTextBox(ByVal value As System.Windows.Forms.TextBox)
-        ReceiptTextBox = value
+    Friend Sub SetPhonePart2TextBox(ByVal value As System.Windows.Forms.TextBox)
+        PhonePart2TextBox = value
     End Sub
-    Friend Function GetNameTextBox() As System.Windows.Forms.TextBox
-        Return NameTextBox
+    Friend Function GetResidentNumberPart2TextBox() As System.Windows.Forms.TextBox
+        Return ResidentNumberPart2TextBox
     End Function
-    Friend Sub SetNameTextBox(ByVal value As System.Windows.Forms.TextBox)
-        NameTextBox = value
+    Friend Sub SetResidentNumberPart2TextBox(ByVal value As System.Windows.Forms.TextBox)
+        ResidentNumberPart2TextBox = value
     End Sub
-    Friend Function GetApprovalTextBox() As System.Windows.Forms.TextBox
-        Return ApprovalTextBox
+    Friend Function GetResidentNumberPart1TextBox() As System.Windows.Forms.TextBox
+        Return ResidentNumberPart1TextBox
     End Function
-    Friend Sub SetApprovalTextBox(ByVal value As System.Windows.Forms.TextBox)
-        ApprovalTextBox = value
+    Friend Sub SetResidentNumberPart1TextBox(ByVal value As System.Windows.Forms.TextBox)
+        ResidentNumberPart1TextBox = value
     End Sub
-    Friend Function GetInstallmentTextBox() As System.Windows.Forms.TextBox
-        Return InstallmentTextBox
+    Friend Function GetMobilePart1TextBox() As System.Windows.Forms.TextBox
+        Return MobilePart1TextBox
     End Function
-    Friend Sub SetInstallmentTextBox(ByVal value As System.Windows.Forms.TextBox)
-        InstallmentTextBox = value
+    Friend Sub SetMobilePart1TextBox(ByVal value As System.Windows.Forms.TextBox)
+        MobilePart1TextBox = value
     End Sub
-    Friend Function GetPaymentAmountTextBox() As System.Windows.Forms.TextBox
-        Return PaymentAmountTextBox
+    Friend Function GetPhonePart1TextBox() As System.Windows.Forms.TextBox
+        Return PhonePart1TextBox
     End Function
-    Friend Sub SetPaymentAmountTextBox(ByVal value As System.Windows.Forms.TextBox)
-        PaymentAmountTextBox = value
+    Friend Sub SetPhonePart1TextBox(ByVal value As System.Windows.Forms.TextBox)
+        PhonePart1TextBox = value
     End Sub
-    Friend Function GetDateTextBox() As System.Windows.Forms.TextBox
-        Return DateTextBox
+    Friend Function GetBusinessNumberPart1TextBox() As System.Windows.Forms.TextBox
+        Return BusinessNumberPart1TextBox
     End Function
-    Friend Sub SetDateTextBox(ByVal value As System.Windows.Forms.TextBox)
-        DateTextBox = value
+    Friend Sub SetBusinessNumberPart1TextBox(ByVal value As System.Windows.Forms.TextBox)
+        BusinessNumberPart1TextBox = value
     End Sub
     Friend Function GetAgreeCheckBox2() As System.Windows.Forms.CheckBox
         Return AgreeCheckBox2
@@ -264,22 +264,22 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend Sub SetReceiptDateLabel(ByVal value As System.Windows.Forms.Label)
         ReceiptDateLabel = value
     End Sub
-    Friend Function GetSearchTextBox() As System.Windows.Forms.TextBox
-        Return SearchTextBox
+    Friend Function GetBankTextBox() As System.Windows.Forms.TextBox
+        Return BankTextBox
     End Function
-    Friend Sub SetSearchTextBox(ByVal value As System.Windows.Forms.TextBox)
-        SearchTextBox = value
+    Friend Sub SetBankTextBox(ByVal value As System.Windows.Forms.TextBox)
+        BankTextBox = value
     End Sub
-    Friend Function GetCardField3() As System.Windows.Forms.TextBox
+    Friend Function GetBusinessAddressBox() As System.Windows.Forms.TextBox
         Return _businessAddressBox
     End Function
-    Friend Sub SetCardField3(ByVal value As System.Windows.Forms.TextBox)
+    Friend Sub SetBusinessAddressBox(ByVal value As System.Windows.Forms.TextBox)
         _businessAddressBox = value
     End Sub
-    Friend Function GetCardField2() As System.Windows.Forms.TextBox
+    Friend Function GetBusinessNameBox() As System.Windows.Forms.TextBox
         Return _businessNameBox
     End Function
-    Friend Sub SetCardField2(ByVal value As System.Windows.Forms.TextBox)
+    Friend Sub SetBusinessNameBox(ByVal value As System.Windows.Forms.TextBox)
         _businessNameBox = value
     End Sub
     Friend Function GetCardFieldLabel2() As System.Windows.Forms.Label
@@ -336,16 +336,16 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend Sub SetTabImageList(ByVal value As System.Windows.Forms.ImageList)
         TabImageList = value
     End Sub
-    Friend Function GetInputPanel() As System.Windows.Forms.Panel
+    Friend Function GetCardRegistrationPanel() As System.Windows.Forms.Panel
         Return _cardRegistrationPanel
     End Function
-    Friend Sub SetInputPanel(ByVal value As System.Windows.Forms.Panel)
+    Friend Sub SetCardRegistrationPanel(ByVal value As System.Windows.Forms.Panel)
         _cardRegistrationPanel = value
     End Sub
-    Friend Function GetFieldLabel10() As System.Windows.Forms.Label
+    Friend Function GetCardRegistrationCountLabel() As System.Windows.Forms.Label
         Return _cardRegistrationCountLabel
     End Function
-    Friend Sub SetFieldLabel10(ByVal value As System.Windows.Forms.Label)
+    Friend Sub SetCardRegistrationCountLabel(ByVal value As System.Windows.Forms.Label)
         _cardRegistrationCountLabel = value
     End Sub
     Friend Function GetNotesBox() As System.Windows.Forms.RichTextBox
@@ -390,11 +390,11 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend Sub SetClickLabel3(ByVal value As System.Windows.Forms.Label)
         ClickLabel3 = value
     End Sub
-    Friend Function GetSubmitButton() As System.Windows.Forms.Button
-        Return SubmitButton
+    Friend Function GetRefreshButton() As System.Windows.Forms.Button
+        Return RefreshButton
     End Function
-    Friend Sub SetSubmitButton(ByVal value As System.Windows.Forms.Button)
-        SubmitButton = value
+    Friend Sub SetRefreshButton(ByVal value As System.Windows.Forms.Button)
+        RefreshButton = value
     End Sub
     Friend Function GetKeyInputBox() As System.Windows.Forms.TextBox
         Return KeyInputBox
@@ -402,10 +402,10 @@ Partial Class frm_카드접수_KS_NET_CALL25
     Friend Sub SetKeyInputBox(ByVal value As System.Windows.Forms.TextBox)
         KeyInputBox = value
     End Sub
-    Friend Function GetPreviewBrowser() As System.Windows.Forms.WebBrowser
+    Friend Function GetCustomerMapBrowser() As System.Windows.Forms.WebBrowser
         Return _customerMapBrowser
     End Function
-    Friend Sub SetPreviewBrowser(ByVal value As System.Windows.Forms.WebBrowser)
+    Friend Sub SetCustomerMapBrowser(ByVal value As System.Windows.Forms.WebBrowser)
         _customerMapBrowser = value
     End Sub
     ' The box the second option shows in place of the resident number's back part.

@@ -8,27 +8,27 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
     Private Sub EmptyHandler1(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub ReceiptTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ReceiptTextBox.KeyUp
-        ' Moves focus on once the box holds 4 or more characters. Focus order is Receipt, Address,
-        ' Installment, Memo, Phone, Search.
-        If Len(GetReceiptTextBox().Text) > 3 Then GetAddressTextBox().Focus()
+    Private Sub PhonePart2TextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PhonePart2TextBox.KeyUp
+        ' Moves focus on once the box holds 4 or more characters. Focus order is PhonePart2, PhonePart3,
+        ' MobilePart1, MobilePart2, MobilePart3, Bank.
+        If Len(GetPhonePart2TextBox().Text) > 3 Then GetPhonePart3TextBox().Focus()
     End Sub
 
-    Private Sub AddressTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AddressTextBox.KeyUp
-        If Len(GetAddressTextBox().Text) > 3 Then GetInstallmentTextBox().Focus()
+    Private Sub PhonePart3TextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PhonePart3TextBox.KeyUp
+        If Len(GetPhonePart3TextBox().Text) > 3 Then GetMobilePart1TextBox().Focus()
     End Sub
 
-    Private Sub InstallmentTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles InstallmentTextBox.KeyUp
-        ' The installment box advances at 3 characters, one fewer than its neighbours.
-        If Len(GetInstallmentTextBox().Text) > 2 Then GetMemoTextBox().Focus()
+    Private Sub MobilePart1TextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MobilePart1TextBox.KeyUp
+        ' The first mobile box advances at 3 characters, one fewer than its neighbours.
+        If Len(GetMobilePart1TextBox().Text) > 2 Then GetMobilePart2TextBox().Focus()
     End Sub
 
-    Private Sub MemoTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MemoTextBox.KeyUp
-        If Len(GetMemoTextBox().Text) > 3 Then GetPhoneTextBox().Focus()
+    Private Sub MobilePart2TextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MobilePart2TextBox.KeyUp
+        If Len(GetMobilePart2TextBox().Text) > 3 Then GetMobilePart3TextBox().Focus()
     End Sub
 
-    Private Sub PhoneTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PhoneTextBox.KeyUp
-        If Len(GetPhoneTextBox().Text) > 3 Then GetSearchTextBox().Focus()
+    Private Sub MobilePart3TextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MobilePart3TextBox.KeyUp
+        If Len(GetMobilePart3TextBox().Text) > 3 Then GetBankTextBox().Focus()
     End Sub
 
     Private Sub SubmitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
@@ -87,8 +87,8 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
     Private Sub MainTabControl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MainTabControl.SelectedIndexChanged
         Select Case GetMainTabControl().SelectedIndex
             Case 0
-                GetInputPanel().Visible = True
-                GetFieldLabel10().Text = StringTable.StringTable.GetResourceString(1444304)
+                GetCardRegistrationPanel().Visible = True
+                GetCardRegistrationCountLabel().Text = StringTable.StringTable.GetResourceString(1444304)
             Case 1
                 ' Setting SelectedIndex back to 0 raises this event again, so choosing tab 1 ends
                 ' up running the Case 0 branch.
@@ -104,15 +104,15 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
     ''' Every field is cleared first, so a session value of an unexpected length leaves its fields
     ''' empty rather than stale.
     ''' </summary>
-    Private Sub RefreshButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SubmitButton.Click
+    Private Sub RefreshButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
 
-        GetCardField3().Text = AppGlobals.GlobalState.AgentCode
-        GetPaymentAmountTextBox().Text = ""
-        GetReceiptTextBox().Text = ""
-        GetAddressTextBox().Text = ""
-        GetInstallmentTextBox().Text = ""
-        GetMemoTextBox().Text = ""
-        GetPhoneTextBox().Text = ""
+        GetBusinessAddressBox().Text = AppGlobals.GlobalState.AgentCode
+        GetPhonePart1TextBox().Text = ""
+        GetPhonePart2TextBox().Text = ""
+        GetPhonePart3TextBox().Text = ""
+        GetMobilePart1TextBox().Text = ""
+        GetMobilePart2TextBox().Text = ""
+        GetMobilePart3TextBox().Text = ""
 
         ' PhoneNumber1 is split by total length, assuming a one-character separator between
         ' groups. 11 chars use positions 1-2, 4-6, 8-11. 12 use 1-3, 5-7, 9-12. 13 use 1-3, 5-8,
@@ -120,21 +120,21 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         If AppGlobals.GlobalState.PhoneNumber1 <> "" Then
             Select Case AppGlobals.GlobalState.PhoneNumber1.Length - 11
                 Case 0
-                    GetPaymentAmountTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 1, 2)
-                    GetReceiptTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 4, 3)
-                    GetAddressTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 8, 4)
+                    GetPhonePart1TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 1, 2)
+                    GetPhonePart2TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 4, 3)
+                    GetPhonePart3TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 8, 4)
                     Exit Select
 
                 Case 1
-                    GetPaymentAmountTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 1, 3)
-                    GetReceiptTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 5, 3)
-                    GetAddressTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 9, 4)
+                    GetPhonePart1TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 1, 3)
+                    GetPhonePart2TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 5, 3)
+                    GetPhonePart3TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 9, 4)
                     Exit Select
 
                 Case 2
-                    GetPaymentAmountTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 1, 3)
-                    GetReceiptTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 5, 4)
-                    GetAddressTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 10, 4)
+                    GetPhonePart1TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 1, 3)
+                    GetPhonePart2TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 5, 4)
+                    GetPhonePart3TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber1, 10, 4)
                     Exit Select
 
                 Case 3
@@ -142,25 +142,25 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         End If
 
         ' PhoneNumber2 follows the same length-based split as PhoneNumber1, filling the
-        ' Installment, Memo and Phone boxes.
+        ' three mobile boxes.
         If AppGlobals.GlobalState.PhoneNumber2 <> "" Then
             Select Case AppGlobals.GlobalState.PhoneNumber2.Length - 11
                 Case 0
-                    GetInstallmentTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 1, 2)
-                    GetMemoTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 4, 3)
-                    GetPhoneTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 8, 4)
+                    GetMobilePart1TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 1, 2)
+                    GetMobilePart2TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 4, 3)
+                    GetMobilePart3TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 8, 4)
                     Exit Select
 
                 Case 1
-                    GetInstallmentTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 1, 3)
-                    GetMemoTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 5, 3)
-                    GetPhoneTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 9, 4)
+                    GetMobilePart1TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 1, 3)
+                    GetMobilePart2TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 5, 3)
+                    GetMobilePart3TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 9, 4)
                     Exit Select
 
                 Case 2
-                    GetInstallmentTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 1, 3)
-                    GetMemoTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 5, 4)
-                    GetPhoneTextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 10, 4)
+                    GetMobilePart1TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 1, 3)
+                    GetMobilePart2TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 5, 4)
+                    GetMobilePart3TextBox().Text = Mid(AppGlobals.GlobalState.PhoneNumber2, 10, 4)
                     Exit Select
 
                 Case 3
@@ -170,33 +170,33 @@ Partial Public Class frm_카드접수_KS_NET_CALL25
         ' Only a 10-character business number is split, as 3-2-5 at positions 1-3, 4-5 and 6-10.
         ' Any other length clears the three boxes.
         If AppGlobals.GlobalState.BusinessRegistrationNumber.Length = 10 Then
-            GetDateTextBox().Text = Mid(AppGlobals.GlobalState.BusinessRegistrationNumber, 1, 3)
-            GetCustomerNameTextBox().Text = Mid(AppGlobals.GlobalState.BusinessRegistrationNumber, 4, 2)
-            GetCardNumberTextBox().Text = Mid(AppGlobals.GlobalState.BusinessRegistrationNumber, 6, 5)
+            GetBusinessNumberPart1TextBox().Text = Mid(AppGlobals.GlobalState.BusinessRegistrationNumber, 1, 3)
+            GetBusinessNumberPart2TextBox().Text = Mid(AppGlobals.GlobalState.BusinessRegistrationNumber, 4, 2)
+            GetBusinessNumberPart3TextBox().Text = Mid(AppGlobals.GlobalState.BusinessRegistrationNumber, 6, 5)
         Else
-            GetDateTextBox().Text = ""
-            GetCustomerNameTextBox().Text = ""
-            GetCardNumberTextBox().Text = ""
+            GetBusinessNumberPart1TextBox().Text = ""
+            GetBusinessNumberPart2TextBox().Text = ""
+            GetBusinessNumberPart3TextBox().Text = ""
         End If
 
-        GetSearchTextBox().Text = ""
-        GetApprovalTextBox().Text = ""
-        GetNameTextBox().Text = ""
+        GetBankTextBox().Text = ""
+        GetResidentNumberPart1TextBox().Text = ""
+        GetResidentNumberPart2TextBox().Text = ""
 
         ' Script in the page shown by the preview browser reaches this object through
         ' window.external.
-        GetPreviewBrowser().ObjectForScripting = New ScriptInterface
+        GetCustomerMapBrowser().ObjectForScripting = New ScriptInterface
 
         AppGlobals.GlobalState.FeeType = 1
 
         GetTotalLabel().Text = AppGlobals.GlobalState.RequestAmount
         GetCardFieldLabel2().Text = AppGlobals.GlobalState.RequestAmountText
 
-        GetCardField2().Text = AppGlobals.GlobalState.RequestAmount
+        GetBusinessNameBox().Text = AppGlobals.GlobalState.RequestAmount
 
 
-        GetApprovalTextBox().Text = ""
-        GetNameTextBox().Text = ""
+        GetResidentNumberPart1TextBox().Text = ""
+        GetResidentNumberPart2TextBox().Text = ""
 
 
         _residentNumber = AppGlobals.GlobalState.ResidentNumber
