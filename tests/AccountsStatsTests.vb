@@ -296,9 +296,9 @@ Public Class CardRegistrationTests
 
     Private Shared Sub FillTheRest(form As ZENNENO.frm_카드접수_KCP_CALL25)
         form.GetTextBox11().Text = "Store One"
-        form.GetTextBox6().Text = "010"
-        form.GetTextBox3().Text = "1234"
-        form.GetTextBox1().Text = "5678"
+        form.GetKcpMobilePart1TextBox().Text = "010"
+        form.GetKcpMobilePart2TextBox().Text = "1234"
+        form.GetKcpMobilePart3TextBox().Text = "5678"
         form.GetCheckBox1().Checked = True
     End Sub
 
@@ -308,12 +308,12 @@ Public Class CardRegistrationTests
         AppGlobals.GlobalState.LastBusinessNumber = ""
         Using form As ZENNENO.frm_카드접수_KCP_CALL25 = OpenKcp()
             ' The phone number and the business number are split into their boxes.
-            Assert.Equal({"031", "123", "4567"}, {form.GetTextBox7().Text, form.GetTextBox4().Text, form.GetTextBox2().Text})
-            Assert.Equal({"123", "45", "67890"}, {form.GetTextBox8().Text, form.GetReferenceInput().Text, form.GetTerminalInput().Text})
+            Assert.Equal({"031", "123", "4567"}, {form.GetKcpPhonePart1TextBox().Text, form.GetKcpPhonePart2TextBox().Text, form.GetKcpPhonePart3TextBox().Text})
+            Assert.Equal({"123", "45", "67890"}, {form.GetKcpBusinessNumberPart1TextBox().Text, form.GetKcpBusinessNumberPart2Input().Text, form.GetKcpBusinessNumberPart3Input().Text})
             Assert.Equal("Seoul-ro 1", form.GetTextBox10().Text)
             FillTheRest(form)
 
-            Dim boxes As Integer = Answering(DialogResult.OK, Sub() form.Button1.PerformClick())
+            Dim boxes As Integer = Answering(DialogResult.OK, Sub() form.KcpSubmitButton.PerformClick())
 
             Assert.Equal(1, boxes) ' only the "register?" question: every input check passed
             Assert.Equal(0, AppGlobals.GlobalState.InfoReg)
@@ -330,30 +330,30 @@ Public Class CardRegistrationTests
             AppGlobals.GlobalState.InfoReg = 7
 
             ' A business number of other than ten digits.
-            form.GetTerminalInput().Text = "6789"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+            form.GetKcpBusinessNumberPart3Input().Text = "6789"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.KcpSubmitButton.PerformClick()))
             Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
 
             ' An expiry (birth date) shorter than six characters.
-            form.GetTerminalInput().Text = "67890"
+            form.GetKcpBusinessNumberPart3Input().Text = "67890"
             form.GetTextBox5().Text = "8001"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.KcpSubmitButton.PerformClick()))
             Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
 
             ' The agreement box left unchecked.
             form.GetTextBox5().Text = "800101"
             form.GetCheckBox1().Checked = False
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.KcpSubmitButton.PerformClick()))
             Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
 
             ' All filled, but the question answered Cancel.
             form.GetCheckBox1().Checked = True
-            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() form.Button1.PerformClick()))
+            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() form.KcpSubmitButton.PerformClick()))
             Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
         End Using
     End Sub
 
-    ' The card intake check (ActionButton2) takes the zip code from the box the address search fills,
+    ' The card intake check (ValidateInputButton) takes the zip code from the box the address search fills,
     ' so with every entry made it reaches the question.
     <Fact>
     Public Sub KcpIntakeTakesTheZipCodeTheAddressSearchFilled()
@@ -366,10 +366,10 @@ Public Class CardRegistrationTests
             form.GetCardNumberInput().Text = "1234567" : form.GetInstallmentInput().Text = "1234567"
             form.GetKeyInputBox3().Text = "1" : form.GetKeyInputBox5().Text = "1" : form.GetEntryTextBox1().Text = "1"
             form.GetMerchantInput().Text = "1" : form.GetBirthDateBox().Text = "1" : form.GetMemoBox().Text = "1"
-            form.GetInstallmentCombo().Items.Add("Kim") : form.GetInstallmentCombo().Text = "Kim"
+            form.GetCustomerNameCombo().Items.Add("Kim") : form.GetCustomerNameCombo().Text = "Kim"
             form.GetOptionCheckBox().Checked = True
             ' The button stands on the input tab, which is not shown, so its click is raised directly.
-            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.ActionButton2, New Object() {EventArgs.Empty})))
+            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.ValidateInputButton, New Object() {EventArgs.Empty})))
             Assert.StartsWith("아래의 내용으로 접수처리", Shown(0))
         End Using
     End Sub

@@ -13,7 +13,7 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.PlainLabel2 = New System.Windows.Forms.Label
         Me.ClickableLabel3 = New System.Windows.Forms.Label
         Me.ClickableLabel4 = New System.Windows.Forms.Label
-        Me.PlainTextBox1 = New System.Windows.Forms.TextBox
+        Me.SearchedAddressTextBox = New System.Windows.Forms.TextBox
         Me.ClickableLabel5 = New System.Windows.Forms.Label
         Me.ClickableLabel6 = New System.Windows.Forms.Label
         Me.ClickableLabel7 = New System.Windows.Forms.Label
@@ -21,11 +21,11 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.ClickableLabel8 = New System.Windows.Forms.Label
         Me.PlainLabel3 = New System.Windows.Forms.Label
         Me.PlainLabel4 = New System.Windows.Forms.Label
-        Me.ActionButton1 = New System.Windows.Forms.Button
-        Me.ActionButton2 = New System.Windows.Forms.Button
+        Me.CloseButton = New System.Windows.Forms.Button
+        Me.ValidateInputButton = New System.Windows.Forms.Button
         Me.PlainLabel5 = New System.Windows.Forms.Label
         Me.PaintPanel = New System.Windows.Forms.Panel
-        Me.AmountTextBox = New System.Windows.Forms.TextBox
+        Me.ZipCodeTextBox = New System.Windows.Forms.TextBox
         Me.SubmitButton = New System.Windows.Forms.Button
         Me.SubtitleLabel = New System.Windows.Forms.Label
         Me.NoteLabel = New System.Windows.Forms.Label
@@ -54,7 +54,7 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.NoticeLabel = New System.Windows.Forms.Label
         Me.ResultLabel2 = New System.Windows.Forms.Label
         Me.CardTypeLabel = New System.Windows.Forms.Label
-        Me.InstallmentCombo = New System.Windows.Forms.ComboBox
+        Me.CustomerNameCombo = New System.Windows.Forms.ComboBox
         Me.HeaderLabel = New System.Windows.Forms.Label
         Me.ApprovalNumberInput = New System.Windows.Forms.TextBox
         Me.ConfirmLabel = New System.Windows.Forms.Label
@@ -65,25 +65,25 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.SlipInput = New System.Windows.Forms.TextBox
         Me.MainTabs = New System.Windows.Forms.TabControl
         Me.ResultTab = New System.Windows.Forms.TabPage
-        Me.AgreeCheckBox = New System.Windows.Forms.CheckBox
-        Me.PrintCheckBox = New System.Windows.Forms.CheckBox
+        Me.PersonalTypeCheckBox = New System.Windows.Forms.CheckBox
+        Me.CorporateTypeCheckBox = New System.Windows.Forms.CheckBox
         Me.ErrorLabel = New System.Windows.Forms.Label
         Me.TimeLabel = New System.Windows.Forms.Label
         Me.AmountLabel = New System.Windows.Forms.Label
         Me.PrintLabel = New System.Windows.Forms.Label
         Me.StampLabel = New System.Windows.Forms.Label
         Me.FooterLabel = New System.Windows.Forms.Label
-        Me.TerminalInput = New System.Windows.Forms.TextBox
-        Me.ReferenceInput = New System.Windows.Forms.TextBox
-        Me.TextBox1 = New System.Windows.Forms.TextBox
-        Me.TextBox2 = New System.Windows.Forms.TextBox
-        Me.TextBox3 = New System.Windows.Forms.TextBox
-        Me.TextBox4 = New System.Windows.Forms.TextBox
+        Me.KcpBusinessNumberPart3Input = New System.Windows.Forms.TextBox
+        Me.KcpBusinessNumberPart2Input = New System.Windows.Forms.TextBox
+        Me.KcpMobilePart3TextBox = New System.Windows.Forms.TextBox
+        Me.KcpPhonePart3TextBox = New System.Windows.Forms.TextBox
+        Me.KcpMobilePart2TextBox = New System.Windows.Forms.TextBox
+        Me.KcpPhonePart2TextBox = New System.Windows.Forms.TextBox
         Me.RemarkTextBox = New System.Windows.Forms.TextBox
         Me.TextBox5 = New System.Windows.Forms.TextBox
-        Me.TextBox6 = New System.Windows.Forms.TextBox
-        Me.TextBox7 = New System.Windows.Forms.TextBox
-        Me.TextBox8 = New System.Windows.Forms.TextBox
+        Me.KcpMobilePart1TextBox = New System.Windows.Forms.TextBox
+        Me.KcpPhonePart1TextBox = New System.Windows.Forms.TextBox
+        Me.KcpBusinessNumberPart1TextBox = New System.Windows.Forms.TextBox
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.Panel1 = New System.Windows.Forms.Panel
@@ -92,8 +92,8 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.RichTextBox1 = New System.Windows.Forms.RichTextBox
         Me.RichTextBox2 = New System.Windows.Forms.RichTextBox
         Me.Label4 = New System.Windows.Forms.Label
-        Me.Button1 = New System.Windows.Forms.Button
-        Me.Button2 = New System.Windows.Forms.Button
+        Me.KcpSubmitButton = New System.Windows.Forms.Button
+        Me.KcpCloseButton = New System.Windows.Forms.Button
         Me.Label5 = New System.Windows.Forms.Label
         Me.Label6 = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
@@ -111,7 +111,7 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.InputTab = New System.Windows.Forms.TabPage
         Me.FooterPanel = New System.Windows.Forms.Panel
         Me.BrowserView = New System.Windows.Forms.WebBrowser
-        Me.CancelButton = New System.Windows.Forms.Button
+        Me.AddressSearchButton = New System.Windows.Forms.Button
         Me.ResultLabel = New System.Windows.Forms.Label
         Me.InputTextBox = New System.Windows.Forms.TextBox
         Me.TabIcons = New System.Windows.Forms.ImageList(Me.components)
@@ -195,14 +195,14 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.ClickableLabel4.Text = "주문자_전화 1"
         Me.ClickableLabel4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'PlainTextBox1
+        'SearchedAddressTextBox
         '
-        Me.PlainTextBox1.Enabled = False
-        Me.PlainTextBox1.ImeMode = System.Windows.Forms.ImeMode.Hangul
-        Me.PlainTextBox1.Location = New System.Drawing.Point(132, 86)
-        Me.PlainTextBox1.Name = "txt_UserName"
-        Me.PlainTextBox1.Size = New System.Drawing.Size(170, 21)
-        Me.PlainTextBox1.TabIndex = 1
+        Me.SearchedAddressTextBox.Enabled = False
+        Me.SearchedAddressTextBox.ImeMode = System.Windows.Forms.ImeMode.Hangul
+        Me.SearchedAddressTextBox.Location = New System.Drawing.Point(132, 86)
+        Me.SearchedAddressTextBox.Name = "txt_UserName"
+        Me.SearchedAddressTextBox.Size = New System.Drawing.Size(170, 21)
+        Me.SearchedAddressTextBox.TabIndex = 1
         '
         'ClickableLabel5
         '
@@ -274,24 +274,24 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.PlainLabel4.Text = "고객정보 확인바랍니다 !!!"
         Me.PlainLabel4.Visible = False
         '
-        'ActionButton1
+        'CloseButton
         '
-        Me.ActionButton1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ActionButton1.Location = New System.Drawing.Point(486, 534)
-        Me.ActionButton1.Name = "btn_MakeOrder"
-        Me.ActionButton1.Size = New System.Drawing.Size(127, 31)
-        Me.ActionButton1.TabIndex = 18
-        Me.ActionButton1.Text = "큰수 입력 및 CALL"
-        Me.ActionButton1.UseVisualStyleBackColor = False
+        Me.CloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.CloseButton.Location = New System.Drawing.Point(486, 534)
+        Me.CloseButton.Name = "btn_MakeOrder"
+        Me.CloseButton.Size = New System.Drawing.Size(127, 31)
+        Me.CloseButton.TabIndex = 18
+        Me.CloseButton.Text = "큰수 입력 및 CALL"
+        Me.CloseButton.UseVisualStyleBackColor = False
         '
-        'ActionButton2
+        'ValidateInputButton
         '
-        Me.ActionButton2.Location = New System.Drawing.Point(657, 534)
-        Me.ActionButton2.Name = "btn_auto"
-        Me.ActionButton2.Size = New System.Drawing.Size(124, 31)
-        Me.ActionButton2.TabIndex = 19
-        Me.ActionButton2.Text = "전송→자동콜"
-        Me.ActionButton2.UseVisualStyleBackColor = True
+        Me.ValidateInputButton.Location = New System.Drawing.Point(657, 534)
+        Me.ValidateInputButton.Name = "btn_auto"
+        Me.ValidateInputButton.Size = New System.Drawing.Size(124, 31)
+        Me.ValidateInputButton.TabIndex = 19
+        Me.ValidateInputButton.Text = "전송→자동콜"
+        Me.ValidateInputButton.UseVisualStyleBackColor = True
         '
         'PlainLabel5
         '
@@ -308,7 +308,7 @@ Partial Class frm_카드접수_KCP_CALL25
         'PaintPanel
         '
         Me.PaintPanel.BackColor = System.Drawing.Color.White
-        Me.PaintPanel.Controls.Add(Me.AmountTextBox)
+        Me.PaintPanel.Controls.Add(Me.ZipCodeTextBox)
         Me.PaintPanel.Controls.Add(Me.SubmitButton)
         Me.PaintPanel.Controls.Add(Me.SubtitleLabel)
         Me.PaintPanel.Controls.Add(Me.NoteLabel)
@@ -322,15 +322,15 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.PaintPanel.Size = New System.Drawing.Size(782, 223)
         Me.PaintPanel.TabIndex = 29
         '
-        'AmountTextBox
+        'ZipCodeTextBox
         '
-        Me.AmountTextBox.ImeMode = System.Windows.Forms.ImeMode.Hangul
-        Me.AmountTextBox.Location = New System.Drawing.Point(538, 184)
-        Me.AmountTextBox.Name = "txt_Kind"
-        Me.AmountTextBox.Size = New System.Drawing.Size(146, 21)
-        Me.AmountTextBox.TabIndex = 0
-        Me.AmountTextBox.Visible = False
-        Me.AmountTextBox.WordWrap = False
+        Me.ZipCodeTextBox.ImeMode = System.Windows.Forms.ImeMode.Hangul
+        Me.ZipCodeTextBox.Location = New System.Drawing.Point(538, 184)
+        Me.ZipCodeTextBox.Name = "txt_Kind"
+        Me.ZipCodeTextBox.Size = New System.Drawing.Size(146, 21)
+        Me.ZipCodeTextBox.TabIndex = 0
+        Me.ZipCodeTextBox.Visible = False
+        Me.ZipCodeTextBox.WordWrap = False
         '
         'SubmitButton
         '
@@ -593,16 +593,16 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.CardTypeLabel.Text = "환자 진단名"
         Me.CardTypeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'InstallmentCombo
+        'CustomerNameCombo
         '
-        Me.InstallmentCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.InstallmentCombo.Font = New System.Drawing.Font("굴림", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.InstallmentCombo.FormattingEnabled = True
-        Me.InstallmentCombo.Items.AddRange(New Object() {"운동능력 %", "청각장애 %", "시각장애 %", "언어장애 %", "지적장애 %", "뇌병변장애 %", "정신장애 %", "전신성장애 %", "간장애 %", "신장장애 %", "호흡기장애 %"})
-        Me.InstallmentCombo.Location = New System.Drawing.Point(519, 216)
-        Me.InstallmentCombo.Name = "cbo_condition"
-        Me.InstallmentCombo.Size = New System.Drawing.Size(257, 23)
-        Me.InstallmentCombo.TabIndex = 14
+        Me.CustomerNameCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CustomerNameCombo.Font = New System.Drawing.Font("굴림", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.CustomerNameCombo.FormattingEnabled = True
+        Me.CustomerNameCombo.Items.AddRange(New Object() {"운동능력 %", "청각장애 %", "시각장애 %", "언어장애 %", "지적장애 %", "뇌병변장애 %", "정신장애 %", "전신성장애 %", "간장애 %", "신장장애 %", "호흡기장애 %"})
+        Me.CustomerNameCombo.Location = New System.Drawing.Point(519, 216)
+        Me.CustomerNameCombo.Name = "cbo_condition"
+        Me.CustomerNameCombo.Size = New System.Drawing.Size(257, 23)
+        Me.CustomerNameCombo.TabIndex = 14
         '
         'HeaderLabel
         '
@@ -697,31 +697,31 @@ Partial Class frm_카드접수_KCP_CALL25
         'ResultTab
         '
         Me.ResultTab.BackColor = System.Drawing.Color.Ivory
-        Me.ResultTab.Controls.Add(Me.AgreeCheckBox)
-        Me.ResultTab.Controls.Add(Me.PrintCheckBox)
+        Me.ResultTab.Controls.Add(Me.PersonalTypeCheckBox)
+        Me.ResultTab.Controls.Add(Me.CorporateTypeCheckBox)
         Me.ResultTab.Controls.Add(Me.ErrorLabel)
         Me.ResultTab.Controls.Add(Me.TimeLabel)
         Me.ResultTab.Controls.Add(Me.AmountLabel)
         Me.ResultTab.Controls.Add(Me.PrintLabel)
         Me.ResultTab.Controls.Add(Me.StampLabel)
         Me.ResultTab.Controls.Add(Me.FooterLabel)
-        Me.ResultTab.Controls.Add(Me.TerminalInput)
-        Me.ResultTab.Controls.Add(Me.ReferenceInput)
-        Me.ResultTab.Controls.Add(Me.TextBox1)
-        Me.ResultTab.Controls.Add(Me.TextBox2)
-        Me.ResultTab.Controls.Add(Me.TextBox3)
-        Me.ResultTab.Controls.Add(Me.TextBox4)
+        Me.ResultTab.Controls.Add(Me.KcpBusinessNumberPart3Input)
+        Me.ResultTab.Controls.Add(Me.KcpBusinessNumberPart2Input)
+        Me.ResultTab.Controls.Add(Me.KcpMobilePart3TextBox)
+        Me.ResultTab.Controls.Add(Me.KcpPhonePart3TextBox)
+        Me.ResultTab.Controls.Add(Me.KcpMobilePart2TextBox)
+        Me.ResultTab.Controls.Add(Me.KcpPhonePart2TextBox)
         Me.ResultTab.Controls.Add(Me.RemarkTextBox)
         Me.ResultTab.Controls.Add(Me.TextBox5)
-        Me.ResultTab.Controls.Add(Me.TextBox6)
-        Me.ResultTab.Controls.Add(Me.TextBox7)
-        Me.ResultTab.Controls.Add(Me.TextBox8)
+        Me.ResultTab.Controls.Add(Me.KcpMobilePart1TextBox)
+        Me.ResultTab.Controls.Add(Me.KcpPhonePart1TextBox)
+        Me.ResultTab.Controls.Add(Me.KcpBusinessNumberPart1TextBox)
         Me.ResultTab.Controls.Add(Me.CheckBox1)
         Me.ResultTab.Controls.Add(Me.Label1)
         Me.ResultTab.Controls.Add(Me.Panel1)
         Me.ResultTab.Controls.Add(Me.Label4)
-        Me.ResultTab.Controls.Add(Me.Button1)
-        Me.ResultTab.Controls.Add(Me.Button2)
+        Me.ResultTab.Controls.Add(Me.KcpSubmitButton)
+        Me.ResultTab.Controls.Add(Me.KcpCloseButton)
         Me.ResultTab.Controls.Add(Me.Label5)
         Me.ResultTab.Controls.Add(Me.Label6)
         Me.ResultTab.Controls.Add(Me.Label7)
@@ -743,29 +743,29 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.ResultTab.Text = "배송지"
         Me.ResultTab.UseVisualStyleBackColor = True
         '
-        'AgreeCheckBox
+        'PersonalTypeCheckBox
         '
-        Me.AgreeCheckBox.AutoSize = True
-        Me.AgreeCheckBox.Location = New System.Drawing.Point(271, 557)
-        Me.AgreeCheckBox.Name = "chk_sheet_num3"
-        Me.AgreeCheckBox.Size = New System.Drawing.Size(72, 16)
-        Me.AgreeCheckBox.TabIndex = 72
-        Me.AgreeCheckBox.Text = "입력 확인"
-        Me.AgreeCheckBox.UseVisualStyleBackColor = True
-        Me.AgreeCheckBox.Visible = False
+        Me.PersonalTypeCheckBox.AutoSize = True
+        Me.PersonalTypeCheckBox.Location = New System.Drawing.Point(271, 557)
+        Me.PersonalTypeCheckBox.Name = "chk_sheet_num3"
+        Me.PersonalTypeCheckBox.Size = New System.Drawing.Size(72, 16)
+        Me.PersonalTypeCheckBox.TabIndex = 72
+        Me.PersonalTypeCheckBox.Text = "입력 확인"
+        Me.PersonalTypeCheckBox.UseVisualStyleBackColor = True
+        Me.PersonalTypeCheckBox.Visible = False
         '
-        'PrintCheckBox
+        'CorporateTypeCheckBox
         '
-        Me.PrintCheckBox.AutoSize = True
-        Me.PrintCheckBox.Checked = True
-        Me.PrintCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.PrintCheckBox.Location = New System.Drawing.Point(247, 553)
-        Me.PrintCheckBox.Name = "chk_sheet_num2"
-        Me.PrintCheckBox.Size = New System.Drawing.Size(72, 16)
-        Me.PrintCheckBox.TabIndex = 71
-        Me.PrintCheckBox.Text = "미입력OK"
-        Me.PrintCheckBox.UseVisualStyleBackColor = True
-        Me.PrintCheckBox.Visible = False
+        Me.CorporateTypeCheckBox.AutoSize = True
+        Me.CorporateTypeCheckBox.Checked = True
+        Me.CorporateTypeCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CorporateTypeCheckBox.Location = New System.Drawing.Point(247, 553)
+        Me.CorporateTypeCheckBox.Name = "chk_sheet_num2"
+        Me.CorporateTypeCheckBox.Size = New System.Drawing.Size(72, 16)
+        Me.CorporateTypeCheckBox.TabIndex = 71
+        Me.CorporateTypeCheckBox.Text = "미입력OK"
+        Me.CorporateTypeCheckBox.UseVisualStyleBackColor = True
+        Me.CorporateTypeCheckBox.Visible = False
         '
         'ErrorLabel
         '
@@ -821,53 +821,53 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.FooterLabel.TabIndex = 66
         Me.FooterLabel.Text = "-"
         '
-        'TerminalInput
+        'KcpBusinessNumberPart3Input
         '
-        Me.TerminalInput.Location = New System.Drawing.Point(261, 121)
-        Me.TerminalInput.Name = "txt_SheetZipCode3"
-        Me.TerminalInput.Size = New System.Drawing.Size(129, 21)
-        Me.TerminalInput.TabIndex = 37
-        Me.TerminalInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.KcpBusinessNumberPart3Input.Location = New System.Drawing.Point(261, 121)
+        Me.KcpBusinessNumberPart3Input.Name = "txt_SheetZipCode3"
+        Me.KcpBusinessNumberPart3Input.Size = New System.Drawing.Size(129, 21)
+        Me.KcpBusinessNumberPart3Input.TabIndex = 37
+        Me.KcpBusinessNumberPart3Input.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'ReferenceInput
+        'KcpBusinessNumberPart2Input
         '
-        Me.ReferenceInput.Location = New System.Drawing.Point(195, 120)
-        Me.ReferenceInput.Name = "txt_SheetZipCode2"
-        Me.ReferenceInput.Size = New System.Drawing.Size(42, 21)
-        Me.ReferenceInput.TabIndex = 36
-        Me.ReferenceInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.KcpBusinessNumberPart2Input.Location = New System.Drawing.Point(195, 120)
+        Me.KcpBusinessNumberPart2Input.Name = "txt_SheetZipCode2"
+        Me.KcpBusinessNumberPart2Input.Size = New System.Drawing.Size(42, 21)
+        Me.KcpBusinessNumberPart2Input.TabIndex = 36
+        Me.KcpBusinessNumberPart2Input.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextBox1
+        'KcpMobilePart3TextBox
         '
-        Me.TextBox1.Location = New System.Drawing.Point(296, 217)
-        Me.TextBox1.Name = "txt_SheetAddress3"
-        Me.TextBox1.Size = New System.Drawing.Size(94, 21)
-        Me.TextBox1.TabIndex = 44
-        Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.KcpMobilePart3TextBox.Location = New System.Drawing.Point(296, 217)
+        Me.KcpMobilePart3TextBox.Name = "txt_SheetAddress3"
+        Me.KcpMobilePart3TextBox.Size = New System.Drawing.Size(94, 21)
+        Me.KcpMobilePart3TextBox.TabIndex = 44
+        Me.KcpMobilePart3TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextBox2
+        'KcpPhonePart3TextBox
         '
-        Me.TextBox2.Location = New System.Drawing.Point(296, 185)
-        Me.TextBox2.Name = "txt_SheetAddress2"
-        Me.TextBox2.Size = New System.Drawing.Size(94, 21)
-        Me.TextBox2.TabIndex = 41
-        Me.TextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.KcpPhonePart3TextBox.Location = New System.Drawing.Point(296, 185)
+        Me.KcpPhonePart3TextBox.Name = "txt_SheetAddress2"
+        Me.KcpPhonePart3TextBox.Size = New System.Drawing.Size(94, 21)
+        Me.KcpPhonePart3TextBox.TabIndex = 41
+        Me.KcpPhonePart3TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextBox3
+        'KcpMobilePart2TextBox
         '
-        Me.TextBox3.Location = New System.Drawing.Point(203, 217)
-        Me.TextBox3.Name = "txt_SheetAddress1"
-        Me.TextBox3.Size = New System.Drawing.Size(76, 21)
-        Me.TextBox3.TabIndex = 43
-        Me.TextBox3.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.KcpMobilePart2TextBox.Location = New System.Drawing.Point(203, 217)
+        Me.KcpMobilePart2TextBox.Name = "txt_SheetAddress1"
+        Me.KcpMobilePart2TextBox.Size = New System.Drawing.Size(76, 21)
+        Me.KcpMobilePart2TextBox.TabIndex = 43
+        Me.KcpMobilePart2TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextBox4
+        'KcpPhonePart2TextBox
         '
-        Me.TextBox4.Location = New System.Drawing.Point(203, 185)
-        Me.TextBox4.Name = "txt_SheetReiever3"
-        Me.TextBox4.Size = New System.Drawing.Size(75, 21)
-        Me.TextBox4.TabIndex = 40
-        Me.TextBox4.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.KcpPhonePart2TextBox.Location = New System.Drawing.Point(203, 185)
+        Me.KcpPhonePart2TextBox.Name = "txt_SheetReiever3"
+        Me.KcpPhonePart2TextBox.Size = New System.Drawing.Size(75, 21)
+        Me.KcpPhonePart2TextBox.TabIndex = 40
+        Me.KcpPhonePart2TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'RemarkTextBox
         '
@@ -888,29 +888,29 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.TextBox5.TabIndex = 46
         Me.TextBox5.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextBox6
+        'KcpMobilePart1TextBox
         '
-        Me.TextBox6.Location = New System.Drawing.Point(132, 217)
-        Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(57, 21)
-        Me.TextBox6.TabIndex = 42
-        Me.TextBox6.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.KcpMobilePart1TextBox.Location = New System.Drawing.Point(132, 217)
+        Me.KcpMobilePart1TextBox.Name = "KcpMobilePart1TextBox"
+        Me.KcpMobilePart1TextBox.Size = New System.Drawing.Size(57, 21)
+        Me.KcpMobilePart1TextBox.TabIndex = 42
+        Me.KcpMobilePart1TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextBox7
+        'KcpPhonePart1TextBox
         '
-        Me.TextBox7.Location = New System.Drawing.Point(132, 185)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(57, 21)
-        Me.TextBox7.TabIndex = 39
-        Me.TextBox7.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.KcpPhonePart1TextBox.Location = New System.Drawing.Point(132, 185)
+        Me.KcpPhonePart1TextBox.Name = "KcpPhonePart1TextBox"
+        Me.KcpPhonePart1TextBox.Size = New System.Drawing.Size(57, 21)
+        Me.KcpPhonePart1TextBox.TabIndex = 39
+        Me.KcpPhonePart1TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextBox8
+        'KcpBusinessNumberPart1TextBox
         '
-        Me.TextBox8.Location = New System.Drawing.Point(132, 120)
-        Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(46, 21)
-        Me.TextBox8.TabIndex = 35
-        Me.TextBox8.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.KcpBusinessNumberPart1TextBox.Location = New System.Drawing.Point(132, 120)
+        Me.KcpBusinessNumberPart1TextBox.Name = "KcpBusinessNumberPart1TextBox"
+        Me.KcpBusinessNumberPart1TextBox.Size = New System.Drawing.Size(46, 21)
+        Me.KcpBusinessNumberPart1TextBox.TabIndex = 35
+        Me.KcpBusinessNumberPart1TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'CheckBox1
         '
@@ -1006,24 +1006,24 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.Label4.TabIndex = 61
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Button1
+        'KcpSubmitButton
         '
-        Me.Button1.Location = New System.Drawing.Point(534, 538)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(124, 31)
-        Me.Button1.TabIndex = 49
-        Me.Button1.Text = "전송→자동콜"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.KcpSubmitButton.Location = New System.Drawing.Point(534, 538)
+        Me.KcpSubmitButton.Name = "KcpSubmitButton"
+        Me.KcpSubmitButton.Size = New System.Drawing.Size(124, 31)
+        Me.KcpSubmitButton.TabIndex = 49
+        Me.KcpSubmitButton.Text = "전송→자동콜"
+        Me.KcpSubmitButton.UseVisualStyleBackColor = True
         '
-        'Button2
+        'KcpCloseButton
         '
-        Me.Button2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button2.Location = New System.Drawing.Point(398, 538)
-        Me.Button2.Name = "btn_small_send_location"
-        Me.Button2.Size = New System.Drawing.Size(127, 31)
-        Me.Button2.TabIndex = 48
-        Me.Button2.Text = "적은 배송지 입력"
-        Me.Button2.UseVisualStyleBackColor = False
+        Me.KcpCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.KcpCloseButton.Location = New System.Drawing.Point(398, 538)
+        Me.KcpCloseButton.Name = "btn_small_send_location"
+        Me.KcpCloseButton.Size = New System.Drawing.Size(127, 31)
+        Me.KcpCloseButton.TabIndex = 48
+        Me.KcpCloseButton.Text = "적은 배송지 입력"
+        Me.KcpCloseButton.UseVisualStyleBackColor = False
         '
         'Label5
         '
@@ -1163,8 +1163,8 @@ Partial Class frm_카드접수_KCP_CALL25
         '
         Me.InputTab.BackColor = System.Drawing.Color.Honeydew
         Me.InputTab.Controls.Add(Me.FooterPanel)
-        Me.InputTab.Controls.Add(Me.CancelButton)
-        Me.InputTab.Controls.Add(Me.InstallmentCombo)
+        Me.InputTab.Controls.Add(Me.AddressSearchButton)
+        Me.InputTab.Controls.Add(Me.CustomerNameCombo)
         Me.InputTab.Controls.Add(Me.PlainLabel5)
         Me.InputTab.Controls.Add(Me.MessageLabel)
         Me.InputTab.Controls.Add(Me.ClickableLabel1)
@@ -1199,7 +1199,7 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.InputTab.Controls.Add(Me.KeyPressBox1)
         Me.InputTab.Controls.Add(Me.InputTextBox)
         Me.InputTab.Controls.Add(Me.KeyInputBox5)
-        Me.InputTab.Controls.Add(Me.PlainTextBox1)
+        Me.InputTab.Controls.Add(Me.SearchedAddressTextBox)
         Me.InputTab.Controls.Add(Me.KeyInputBox3)
         Me.InputTab.Controls.Add(Me.ApprovalNumberInput)
         Me.InputTab.Controls.Add(Me.KeyInputBox1)
@@ -1209,9 +1209,9 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.InputTab.Controls.Add(Me.PaintPanel)
         Me.InputTab.Controls.Add(Me.SlipInput)
         Me.InputTab.Controls.Add(Me.EntryTextBox1)
-        Me.InputTab.Controls.Add(Me.ActionButton2)
+        Me.InputTab.Controls.Add(Me.ValidateInputButton)
         Me.InputTab.Controls.Add(Me.PlainLabel2)
-        Me.InputTab.Controls.Add(Me.ActionButton1)
+        Me.InputTab.Controls.Add(Me.CloseButton)
         Me.InputTab.Controls.Add(Me.PlainLabel3)
         Me.InputTab.Controls.Add(Me.PlainLabel4)
         Me.InputTab.Location = New System.Drawing.Point(4, 39)
@@ -1247,14 +1247,14 @@ Partial Class frm_카드접수_KCP_CALL25
         Me.BrowserView.TabIndex = 176
         Me.BrowserView.WebBrowserShortcutsEnabled = False
         '
-        'CancelButton
+        'AddressSearchButton
         '
-        Me.CancelButton.Location = New System.Drawing.Point(308, 87)
-        Me.CancelButton.Name = "btn_alta_reload"
-        Me.CancelButton.Size = New System.Drawing.Size(71, 22)
-        Me.CancelButton.TabIndex = 33
-        Me.CancelButton.Text = "자동콜"
-        Me.CancelButton.UseVisualStyleBackColor = True
+        Me.AddressSearchButton.Location = New System.Drawing.Point(308, 87)
+        Me.AddressSearchButton.Name = "btn_alta_reload"
+        Me.AddressSearchButton.Size = New System.Drawing.Size(71, 22)
+        Me.AddressSearchButton.TabIndex = 33
+        Me.AddressSearchButton.Text = "자동콜"
+        Me.AddressSearchButton.UseVisualStyleBackColor = True
         '
         'ResultLabel
         '

@@ -59,17 +59,17 @@ Partial Public Class frm_카드접수_KCP_CALL25
         ' When nothing was found, the zip and address boxes keep their earlier values.
         If GlobalState.c_Ret_Found = False Then
         Else
-            GetAmountTextBox().Text = GlobalState.c_Ret_ZipNo
-            GetPlainTextBox1().Text = GlobalState.c_Ret_Address
+            GetZipCodeTextBox().Text = GlobalState.c_Ret_ZipNo
+            GetSearchedAddressTextBox().Text = GlobalState.c_Ret_Address
             GetInputTextBox().Focus()
         End If
     End Sub
 
-    Private Sub ShowAddressSearchPage(e As Object, g As EventArgs) Handles CancelButton.Click
+    Private Sub ShowAddressSearchPage(e As Object, g As EventArgs) Handles AddressSearchButton.Click
         ' The footer panel stays visible while the search page is shown. The result handler hides
         ' it again.
         GetFooterPanel().Visible = True
-        Dim yourString As String = GetPlainTextBox1().Text.Trim
+        Dim yourString As String = GetSearchedAddressTextBox().Text.Trim
         GetBrowserView().BringToFront()
         GetBrowserView().ScrollBarsEnabled = False
         ' The keyword is URL-encoded with the system default code page. The view's current size is
@@ -93,7 +93,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
         End Select
     End Sub
 
-    Private Sub OnCancelClick(e As Object, g As EventArgs) Handles Button2.Click
+    Private Sub OnCancelClick(e As Object, g As EventArgs) Handles KcpCloseButton.Click
         Me.Close()
     End Sub
 
@@ -105,12 +105,12 @@ Partial Public Class frm_카드접수_KCP_CALL25
         ' Every split box is cleared first, so a number with an unmatched length leaves them empty
         ' instead of holding stale values.
         GetTextBox10().Text = GlobalState.c_RecordName
-        GetTextBox7().Text = ""
-        GetTextBox4().Text = ""
-        GetTextBox2().Text = ""
-        GetTextBox6().Text = ""
-        GetTextBox3().Text = ""
-        GetTextBox1().Text = ""
+        GetKcpPhonePart1TextBox().Text = ""
+        GetKcpPhonePart2TextBox().Text = ""
+        GetKcpPhonePart3TextBox().Text = ""
+        GetKcpMobilePart1TextBox().Text = ""
+        GetKcpMobilePart2TextBox().Text = ""
+        GetKcpMobilePart3TextBox().Text = ""
 
         Dim inputCardNumTemp As String = GlobalState.c_CardNumber
         ' Hyphens are removed so that only the digit count decides the split below.
@@ -125,21 +125,21 @@ Partial Public Class frm_카드접수_KCP_CALL25
             ' above.
             Select Case inputCardNumTemp.Length
                 Case 13 - 4
-                    GetTextBox7().Text = Mid(inputCardNumTemp, 1, 2)
-                    GetTextBox4().Text = Mid(inputCardNumTemp, 3, 3)
-                    GetTextBox2().Text = Mid(inputCardNumTemp, 6, 4)
+                    GetKcpPhonePart1TextBox().Text = Mid(inputCardNumTemp, 1, 2)
+                    GetKcpPhonePart2TextBox().Text = Mid(inputCardNumTemp, 3, 3)
+                    GetKcpPhonePart3TextBox().Text = Mid(inputCardNumTemp, 6, 4)
                 Case 13 - 3
-                    GetTextBox7().Text = Mid(inputCardNumTemp, 1, 3)
-                    GetTextBox4().Text = Mid(inputCardNumTemp, 4, 3)
-                    GetTextBox2().Text = Mid(inputCardNumTemp, 7, 4)
+                    GetKcpPhonePart1TextBox().Text = Mid(inputCardNumTemp, 1, 3)
+                    GetKcpPhonePart2TextBox().Text = Mid(inputCardNumTemp, 4, 3)
+                    GetKcpPhonePart3TextBox().Text = Mid(inputCardNumTemp, 7, 4)
                 Case 13 - 2
-                    GetTextBox7().Text = Mid(inputCardNumTemp, 1, 3)
-                    GetTextBox4().Text = Mid(inputCardNumTemp, 4, 4)
-                    GetTextBox2().Text = Mid(inputCardNumTemp, 8, 4)
+                    GetKcpPhonePart1TextBox().Text = Mid(inputCardNumTemp, 1, 3)
+                    GetKcpPhonePart2TextBox().Text = Mid(inputCardNumTemp, 4, 4)
+                    GetKcpPhonePart3TextBox().Text = Mid(inputCardNumTemp, 8, 4)
                 Case 13 - 1
-                    GetTextBox7().Text = Mid(inputCardNumTemp, 1, 4)
-                    GetTextBox4().Text = Mid(inputCardNumTemp, 5, 4)
-                    GetTextBox2().Text = Mid(inputCardNumTemp, 9, 4)
+                    GetKcpPhonePart1TextBox().Text = Mid(inputCardNumTemp, 1, 4)
+                    GetKcpPhonePart2TextBox().Text = Mid(inputCardNumTemp, 5, 4)
+                    GetKcpPhonePart3TextBox().Text = Mid(inputCardNumTemp, 9, 4)
                 Case 13 + 1
             End Select
 
@@ -152,21 +152,21 @@ Partial Public Class frm_카드접수_KCP_CALL25
             ' not stripped of hyphens or trimmed first.
             Select Case inputAccountNumTemp.Length
                 Case 13 - 4
-                    GetTextBox6().Text = Mid(inputAccountNumTemp, 1, 2)
-                    GetTextBox3().Text = Mid(inputAccountNumTemp, 3, 3)
-                    GetTextBox1().Text = Mid(inputAccountNumTemp, 6, 4)
+                    GetKcpMobilePart1TextBox().Text = Mid(inputAccountNumTemp, 1, 2)
+                    GetKcpMobilePart2TextBox().Text = Mid(inputAccountNumTemp, 3, 3)
+                    GetKcpMobilePart3TextBox().Text = Mid(inputAccountNumTemp, 6, 4)
                 Case 13 - 3
-                    GetTextBox6().Text = Mid(inputAccountNumTemp, 1, 3)
-                    GetTextBox3().Text = Mid(inputAccountNumTemp, 4, 3)
-                    GetTextBox1().Text = Mid(inputAccountNumTemp, 7, 4)
+                    GetKcpMobilePart1TextBox().Text = Mid(inputAccountNumTemp, 1, 3)
+                    GetKcpMobilePart2TextBox().Text = Mid(inputAccountNumTemp, 4, 3)
+                    GetKcpMobilePart3TextBox().Text = Mid(inputAccountNumTemp, 7, 4)
                 Case 13 - 2
-                    GetTextBox6().Text = Mid(inputAccountNumTemp, 1, 3)
-                    GetTextBox3().Text = Mid(inputAccountNumTemp, 4, 4)
-                    GetTextBox1().Text = Mid(inputAccountNumTemp, 8, 4)
+                    GetKcpMobilePart1TextBox().Text = Mid(inputAccountNumTemp, 1, 3)
+                    GetKcpMobilePart2TextBox().Text = Mid(inputAccountNumTemp, 4, 4)
+                    GetKcpMobilePart3TextBox().Text = Mid(inputAccountNumTemp, 8, 4)
                 Case 13 - 1
-                    GetTextBox6().Text = Mid(inputAccountNumTemp, 1, 4)
-                    GetTextBox3().Text = Mid(inputAccountNumTemp, 5, 4)
-                    GetTextBox1().Text = Mid(inputAccountNumTemp, 9, 4)
+                    GetKcpMobilePart1TextBox().Text = Mid(inputAccountNumTemp, 1, 4)
+                    GetKcpMobilePart2TextBox().Text = Mid(inputAccountNumTemp, 5, 4)
+                    GetKcpMobilePart3TextBox().Text = Mid(inputAccountNumTemp, 9, 4)
                 Case 13 + 1
             End Select
         End If
@@ -180,13 +180,13 @@ Partial Public Class frm_카드접수_KCP_CALL25
         End If
         ' Only a 10-character value is split, as 3/2/5. Any other length clears the three boxes.
         If GlobalState.c_ValidDateYYMM.Length = 10 Then
-            GetTextBox8().Text = Mid(GlobalState.c_ValidDateYYMM, 1, 3)
-            GetReferenceInput().Text = Mid(GlobalState.c_ValidDateYYMM, 4, 2)
-            GetTerminalInput().Text = Mid(GlobalState.c_ValidDateYYMM, 6, 5)
+            GetKcpBusinessNumberPart1TextBox().Text = Mid(GlobalState.c_ValidDateYYMM, 1, 3)
+            GetKcpBusinessNumberPart2Input().Text = Mid(GlobalState.c_ValidDateYYMM, 4, 2)
+            GetKcpBusinessNumberPart3Input().Text = Mid(GlobalState.c_ValidDateYYMM, 6, 5)
         Else
-            GetTextBox8().Text = ""
-            GetReferenceInput().Text = ""
-            GetTerminalInput().Text = ""
+            GetKcpBusinessNumberPart1TextBox().Text = ""
+            GetKcpBusinessNumberPart2Input().Text = ""
+            GetKcpBusinessNumberPart3Input().Text = ""
 
         End If
 
@@ -275,26 +275,26 @@ Partial Public Class frm_카드접수_KCP_CALL25
         CardCompany = GetKeyInputBox3().Text & StringTable.StringTable.GetResourceString(1420122) & GetKeyInputBox4().Text & StringTable.StringTable.GetResourceString(1420128) & GetKeyInputBox7().Text
         Amount = GetKeyInputBox5().Text & StringTable.StringTable.GetResourceString(1420134) & GetPlainTextBox2().Text & StringTable.StringTable.GetResourceString(1420140) & GetAmountInput().Text
 
-        InstallmentMonths = GetAmountTextBox().Text
-        AddressLine = GetPlainTextBox1().Text
+        InstallmentMonths = GetZipCodeTextBox().Text
+        AddressLine = GetSearchedAddressTextBox().Text
         CardNumberMasked = GetInputTextBox().Text
-        BuyerName = GetInstallmentCombo().Text
+        BuyerName = GetCustomerNameCombo().Text
         BirthDate = GetBirthDateBox().Text
         AccountNumber = GetMerchantInput().Text
         ApprovalPassword = GetApprovalPasswordBox().Text
         Memo = GetMemoBox().Text
 
-        If GetAmountTextBox().Text = "" Then
+        If GetZipCodeTextBox().Text = "" Then
             MsgBox("우편번호가 입력되지 않았습니다." & vbCrLf &
                "우편번호는 직접타이핑을 하면 안되고, 우편번호조회 버튼을 클릭해서 선택해야 합니다.", 16)
-            GetAmountTextBox().Focus()
+            GetZipCodeTextBox().Focus()
             Exit Sub
         End If
 
-        If GetPlainTextBox1().Text = "" Then
+        If GetSearchedAddressTextBox().Text = "" Then
             MsgBox("우편번호가 입력되지 않았습니다." & vbCrLf &
                "주소를 입력해주십시오. 우편번호조회 버튼을 클릭해서 주소를 입력해야 합니다.", 16)
-            GetPlainTextBox1().Focus()
+            GetSearchedAddressTextBox().Focus()
             Exit Sub
         End If
 
@@ -343,9 +343,9 @@ Partial Public Class frm_카드접수_KCP_CALL25
             Exit Sub
         End If
 
-        If GetInstallmentCombo().Text.Trim = "" Then
+        If GetCustomerNameCombo().Text.Trim = "" Then
             MsgBox("입력하실 고객명이 없습니다.", 16)
-            GetInstallmentCombo().Focus()
+            GetCustomerNameCombo().Focus()
             Exit Sub
         End If
 

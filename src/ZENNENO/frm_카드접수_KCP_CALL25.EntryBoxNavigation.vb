@@ -27,7 +27,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub OnValidateInputClick(sender As Object, e As EventArgs) Handles ActionButton2.Click
+    Private Sub OnValidateInputClick(sender As Object, e As EventArgs) Handles ValidateInputButton.Click
         자료변수입력점검()
     End Sub
 
@@ -190,19 +190,19 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub OnCloseClick(sender As Object, e As EventArgs) Handles ActionButton1.Click
+    Private Sub OnCloseClick(sender As Object, e As EventArgs) Handles CloseButton.Click
         Me.Close()
     End Sub
 
-    Private Sub AdvanceFromEntryBox11(sender As Object, e As KeyEventArgs) Handles TextBox8.KeyUp
-        If Len(GetTextBox8.Text) > 2 Then
-            GetReferenceInput.Focus()
+    Private Sub AdvanceFromEntryBox11(sender As Object, e As KeyEventArgs) Handles KcpBusinessNumberPart1TextBox.KeyUp
+        If Len(GetKcpBusinessNumberPart1TextBox.Text) > 2 Then
+            GetKcpBusinessNumberPart2Input.Focus()
         End If
     End Sub
 
-    Private Sub AdvanceFromEntryBox12(sender As Object, e As KeyEventArgs) Handles ReferenceInput.KeyUp
-        If Len(GetReferenceInput.Text) > 1 Then
-            GetTerminalInput.Focus()
+    Private Sub AdvanceFromEntryBox12(sender As Object, e As KeyEventArgs) Handles KcpBusinessNumberPart2Input.KeyUp
+        If Len(GetKcpBusinessNumberPart2Input.Text) > 1 Then
+            GetKcpBusinessNumberPart3Input.Focus()
         End If
     End Sub
 
@@ -210,8 +210,8 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub AdvanceFromEntryBox13(sender As Object, e As KeyEventArgs) Handles TerminalInput.KeyUp
-        If Len(GetTerminalInput.Text) > 4 Then
+    Private Sub AdvanceFromEntryBox13(sender As Object, e As KeyEventArgs) Handles KcpBusinessNumberPart3Input.KeyUp
+        If Len(GetKcpBusinessNumberPart3Input.Text) > 4 Then
             GetTextBox10.Focus()
         End If
     End Sub
@@ -220,9 +220,9 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub AdvanceFromEntryBox14(sender As Object, e As KeyEventArgs) Handles TextBox7.KeyUp
-        If Len(GetTextBox7.Text) > 2 Then
-            GetTextBox4.Focus()
+    Private Sub AdvanceFromEntryBox14(sender As Object, e As KeyEventArgs) Handles KcpPhonePart1TextBox.KeyUp
+        If Len(GetKcpPhonePart1TextBox.Text) > 2 Then
+            GetKcpPhonePart2TextBox.Focus()
         End If
     End Sub
 
@@ -230,29 +230,29 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub AdvanceFromEntryBox15(sender As Object, e As KeyEventArgs) Handles TextBox4.KeyUp
-        If Len(GetTextBox4.Text) > 3 Then
-            GetTextBox2.Focus()
+    Private Sub AdvanceFromEntryBox15(sender As Object, e As KeyEventArgs) Handles KcpPhonePart2TextBox.KeyUp
+        If Len(GetKcpPhonePart2TextBox.Text) > 3 Then
+            GetKcpPhonePart3TextBox.Focus()
         End If
     End Sub
-    Private Sub AdvanceFromEntryBox16(sender As Object, e As KeyEventArgs) Handles TextBox2.KeyUp
-        If Len(GetTextBox2.Text) > 3 Then
-            GetTextBox6.Focus()
+    Private Sub AdvanceFromEntryBox16(sender As Object, e As KeyEventArgs) Handles KcpPhonePart3TextBox.KeyUp
+        If Len(GetKcpPhonePart3TextBox.Text) > 3 Then
+            GetKcpMobilePart1TextBox.Focus()
         End If
     End Sub
-    Private Sub AdvanceFromEntryBox17(sender As Object, e As KeyEventArgs) Handles TextBox6.KeyUp
-        If Len(GetTextBox6.Text) > 2 Then
-            GetTextBox3.Focus()
+    Private Sub AdvanceFromEntryBox17(sender As Object, e As KeyEventArgs) Handles KcpMobilePart1TextBox.KeyUp
+        If Len(GetKcpMobilePart1TextBox.Text) > 2 Then
+            GetKcpMobilePart2TextBox.Focus()
         End If
     End Sub
-    Private Sub AdvanceFromEntryBox18(sender As Object, e As KeyEventArgs) Handles TextBox3.KeyUp
-        If Len(GetTextBox3.Text) > 3 Then
-            GetTextBox1.Focus()
+    Private Sub AdvanceFromEntryBox18(sender As Object, e As KeyEventArgs) Handles KcpMobilePart2TextBox.KeyUp
+        If Len(GetKcpMobilePart2TextBox.Text) > 3 Then
+            GetKcpMobilePart3TextBox.Focus()
         End If
     End Sub
 
-    Private Sub AdvanceFromEntryBox19(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyUp
-        If Len(GetTextBox1.Text) > 3 Then
+    Private Sub AdvanceFromEntryBox19(sender As Object, e As KeyEventArgs) Handles KcpMobilePart3TextBox.KeyUp
+        If Len(GetKcpMobilePart3TextBox.Text) > 3 Then
             GetTextBox9.Focus()
         End If
     End Sub
@@ -261,7 +261,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
     ''' The reservation type is set to 5 before the check is called, so the shared state already
     ''' holds it when the check starts.
     ''' </summary>
-    Private Sub OnSubmitClick(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub OnSubmitClick(sender As Object, e As EventArgs) Handles KcpSubmitButton.Click
         AppGlobals.GlobalState._lstr예약구분 = 5
         자료변수입력점검_KCP()
     End Sub

@@ -110,10 +110,10 @@ Partial Public Class frm_카드접수_KCP_CALL25
 
     End Sub
 
-    Private Sub OnPersonalTypeClick(sender As Object, e As MouseEventArgs) Handles AgreeCheckBox.MouseClick
-        If Me.GetAgreeCheckBox().Checked = True Then
+    Private Sub OnPersonalTypeClick(sender As Object, e As MouseEventArgs) Handles PersonalTypeCheckBox.MouseClick
+        If Me.GetPersonalTypeCheckBox().Checked = True Then
 
-            Me.GetPrintCheckBox().Checked = False
+            Me.GetCorporateTypeCheckBox().Checked = False
 
             Me.GetRemarkTextBox().Visible = True
             Me.GetDisagreePanel().Visible = False
@@ -121,10 +121,10 @@ Partial Public Class frm_카드접수_KCP_CALL25
         End If
     End Sub
 
-    Private Sub OnCorporateTypeClick(sender As Object, e As MouseEventArgs) Handles PrintCheckBox.MouseClick
-        If Me.GetPrintCheckBox().Checked = True Then
+    Private Sub OnCorporateTypeClick(sender As Object, e As MouseEventArgs) Handles CorporateTypeCheckBox.MouseClick
+        If Me.GetCorporateTypeCheckBox().Checked = True Then
 
-            Me.GetAgreeCheckBox().Checked = False
+            Me.GetPersonalTypeCheckBox().Checked = False
 
             Me.GetRemarkTextBox().Visible = False
             Me.GetDisagreePanel().Visible = True
@@ -144,7 +144,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
         CustomerAddress = AppGlobals.GlobalState.SelectedAddress
         PaymentAmount = AppGlobals.GlobalState.SelectedId
         CardNumberPart1 = Me.GetTextBox11().Text
-        CardNumberPart2 = Trim(Me.GetTextBox8().Text) & Trim(Me.GetReferenceInput().Text) & Trim(Me.GetTerminalInput().Text)
+        CardNumberPart2 = Trim(Me.GetKcpBusinessNumberPart1TextBox().Text) & Trim(Me.GetKcpBusinessNumberPart2Input().Text) & Trim(Me.GetKcpBusinessNumberPart3Input().Text)
         If Len(CardNumberPart2) <> 10 Then
             MsgBox(StringTable.StringTable.GetResourceString(1424014), MsgBoxStyle.Critical)
             Exit Sub
@@ -157,8 +157,8 @@ Partial Public Class frm_카드접수_KCP_CALL25
             Exit Sub
         End If
 
-        CardCompany = Me.GetTextBox7().Text & StringTable.StringTable.GetResourceString(1424128) & Me.GetTextBox4().Text & StringTable.StringTable.GetResourceString(1424134) & Me.GetTextBox2().Text
-        Amount = Me.GetTextBox6().Text & StringTable.StringTable.GetResourceString(1424140) & Me.GetTextBox3().Text & StringTable.StringTable.GetResourceString(1424146) & Me.GetTextBox1().Text
+        CardCompany = Me.GetKcpPhonePart1TextBox().Text & StringTable.StringTable.GetResourceString(1424128) & Me.GetKcpPhonePart2TextBox().Text & StringTable.StringTable.GetResourceString(1424134) & Me.GetKcpPhonePart3TextBox().Text
+        Amount = Me.GetKcpMobilePart1TextBox().Text & StringTable.StringTable.GetResourceString(1424140) & Me.GetKcpMobilePart2TextBox().Text & StringTable.StringTable.GetResourceString(1424146) & Me.GetKcpMobilePart3TextBox().Text
         AddressLine = Me.GetTextBox10().Text
 
 
@@ -175,15 +175,15 @@ Partial Public Class frm_카드접수_KCP_CALL25
         End If
 
 
-        If Trim(Me.GetTextBox7().Text) & Trim(Me.GetTextBox4().Text) & Trim(Me.GetTextBox2().Text) = "" Then
+        If Trim(Me.GetKcpPhonePart1TextBox().Text) & Trim(Me.GetKcpPhonePart2TextBox().Text) & Trim(Me.GetKcpPhonePart3TextBox().Text) = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(1424240), MsgBoxStyle.Critical)
-            Me.GetTextBox7().Focus()
+            Me.GetKcpPhonePart1TextBox().Focus()
             Exit Sub
         End If
 
-        If Trim(Me.GetTextBox6().Text) & Trim(Me.GetTextBox3().Text) & Trim(Me.GetTextBox1().Text) = "" Then
+        If Trim(Me.GetKcpMobilePart1TextBox().Text) & Trim(Me.GetKcpMobilePart2TextBox().Text) & Trim(Me.GetKcpMobilePart3TextBox().Text) = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(1424278), MsgBoxStyle.Critical)
-            Me.GetTextBox6().Focus()
+            Me.GetKcpMobilePart1TextBox().Focus()
             Exit Sub
         End If
 

@@ -9,7 +9,7 @@ Partial Class frm_카드접수_KCP_CALL25
     Friend WithEvents PlainLabel2 As System.Windows.Forms.Label
     Friend WithEvents ClickableLabel3 As System.Windows.Forms.Label
     Friend WithEvents ClickableLabel4 As System.Windows.Forms.Label
-    Friend WithEvents PlainTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents SearchedAddressTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ClickableLabel5 As System.Windows.Forms.Label
     Friend WithEvents ClickableLabel6 As System.Windows.Forms.Label
     Friend WithEvents ClickableLabel7 As System.Windows.Forms.Label
@@ -17,11 +17,11 @@ Partial Class frm_카드접수_KCP_CALL25
     Friend WithEvents ClickableLabel8 As System.Windows.Forms.Label
     Friend WithEvents PlainLabel3 As System.Windows.Forms.Label
     Friend WithEvents PlainLabel4 As System.Windows.Forms.Label
-    Friend WithEvents ActionButton1 As System.Windows.Forms.Button
-    Friend WithEvents ActionButton2 As System.Windows.Forms.Button
+    Friend WithEvents CloseButton As System.Windows.Forms.Button
+    Friend WithEvents ValidateInputButton As System.Windows.Forms.Button
     Friend WithEvents PlainLabel5 As System.Windows.Forms.Label
     Friend WithEvents PaintPanel As System.Windows.Forms.Panel
-    Friend WithEvents AmountTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ZipCodeTextBox As System.Windows.Forms.TextBox
     Friend WithEvents SubmitButton As System.Windows.Forms.Button
     Friend WithEvents SubtitleLabel As System.Windows.Forms.Label
     Friend WithEvents NoteLabel As System.Windows.Forms.Label
@@ -49,7 +49,7 @@ Partial Class frm_카드접수_KCP_CALL25
     Friend WithEvents NoticeLabel As System.Windows.Forms.Label
     Friend WithEvents ResultLabel2 As System.Windows.Forms.Label
     Friend WithEvents CardTypeLabel As System.Windows.Forms.Label
-    Friend WithEvents InstallmentCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents CustomerNameCombo As System.Windows.Forms.ComboBox
     Friend WithEvents HeaderLabel As System.Windows.Forms.Label
     Friend WithEvents ApprovalNumberInput As System.Windows.Forms.TextBox
     Friend WithEvents ConfirmLabel As System.Windows.Forms.Label
@@ -60,30 +60,30 @@ Partial Class frm_카드접수_KCP_CALL25
     Friend WithEvents SlipInput As System.Windows.Forms.TextBox
     Friend WithEvents MainTabs As System.Windows.Forms.TabControl
     Friend WithEvents ResultTab As System.Windows.Forms.TabPage
-    Friend WithEvents PrintCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents CorporateTypeCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ErrorLabel As System.Windows.Forms.Label
     Friend WithEvents TimeLabel As System.Windows.Forms.Label
     Friend WithEvents AmountLabel As System.Windows.Forms.Label
     Friend WithEvents PrintLabel As System.Windows.Forms.Label
     Friend WithEvents StampLabel As System.Windows.Forms.Label
     Friend WithEvents FooterLabel As System.Windows.Forms.Label
-    Friend WithEvents TerminalInput As System.Windows.Forms.TextBox
-    Friend WithEvents ReferenceInput As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents KcpBusinessNumberPart3Input As System.Windows.Forms.TextBox
+    Friend WithEvents KcpBusinessNumberPart2Input As System.Windows.Forms.TextBox
+    Friend WithEvents KcpMobilePart3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents KcpPhonePart3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents KcpMobilePart2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents KcpPhonePart2TextBox As System.Windows.Forms.TextBox
     Friend WithEvents RemarkTextBox As System.Windows.Forms.TextBox
     Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents KcpMobilePart1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents KcpPhonePart1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents KcpBusinessNumberPart1TextBox As System.Windows.Forms.TextBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
     Friend WithEvents RichTextBox2 As System.Windows.Forms.RichTextBox
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents KcpCloseButton As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
@@ -100,21 +100,21 @@ Partial Class frm_카드접수_KCP_CALL25
     Friend WithEvents InputTab As System.Windows.Forms.TabPage
     Friend WithEvents FooterPanel As System.Windows.Forms.Panel
     Friend WithEvents BrowserView As System.Windows.Forms.WebBrowser
-    Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents AddressSearchButton As System.Windows.Forms.Button
     Friend WithEvents ResultLabel As System.Windows.Forms.Label
     Friend WithEvents InputTextBox As System.Windows.Forms.TextBox
     Friend WithEvents TabIcons As System.Windows.Forms.ImageList
     Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
 
     ' Accessors under which the code reads the controls.
-    Friend Function GetAgreeCheckBox() As System.Windows.Forms.CheckBox
-        Return AgreeCheckBox
+    Friend Function GetPersonalTypeCheckBox() As System.Windows.Forms.CheckBox
+        Return PersonalTypeCheckBox
     End Function
     Friend Function GetAmountInput() As System.Windows.Forms.TextBox
         Return AmountInput
     End Function
-    Friend Function GetAmountTextBox() As System.Windows.Forms.TextBox
-        Return AmountTextBox
+    Friend Function GetZipCodeTextBox() As System.Windows.Forms.TextBox
+        Return ZipCodeTextBox
     End Function
     Friend Function GetBrowserView() As System.Windows.Forms.WebBrowser
         Return BrowserView
@@ -134,8 +134,8 @@ Partial Class frm_카드접수_KCP_CALL25
     Friend Function GetInputTextBox() As System.Windows.Forms.TextBox
         Return InputTextBox
     End Function
-    Friend Function GetInstallmentCombo() As System.Windows.Forms.ComboBox
-        Return InstallmentCombo
+    Friend Function GetCustomerNameCombo() As System.Windows.Forms.ComboBox
+        Return CustomerNameCombo
     End Function
     Friend Function GetInstallmentInput() As System.Windows.Forms.TextBox
         Return InstallmentInput
@@ -182,17 +182,17 @@ Partial Class frm_카드접수_KCP_CALL25
     Friend Function GetPlainLabel5() As System.Windows.Forms.Label
         Return PlainLabel5
     End Function
-    Friend Function GetPlainTextBox1() As System.Windows.Forms.TextBox
-        Return PlainTextBox1
+    Friend Function GetSearchedAddressTextBox() As System.Windows.Forms.TextBox
+        Return SearchedAddressTextBox
     End Function
     Friend Function GetPlainTextBox2() As System.Windows.Forms.TextBox
         Return PlainTextBox2
     End Function
-    Friend Function GetPrintCheckBox() As System.Windows.Forms.CheckBox
-        Return PrintCheckBox
+    Friend Function GetCorporateTypeCheckBox() As System.Windows.Forms.CheckBox
+        Return CorporateTypeCheckBox
     End Function
-    Friend Function GetReferenceInput() As System.Windows.Forms.TextBox
-        Return ReferenceInput
+    Friend Function GetKcpBusinessNumberPart2Input() As System.Windows.Forms.TextBox
+        Return KcpBusinessNumberPart2Input
     End Function
     Friend Function GetRemarkTextBox() As System.Windows.Forms.TextBox
         Return RemarkTextBox
@@ -206,11 +206,11 @@ Partial Class frm_카드접수_KCP_CALL25
     Friend Function GetRichTextBox3() As System.Windows.Forms.RichTextBox
         Return RichTextBox3
     End Function
-    Friend Function GetTerminalInput() As System.Windows.Forms.TextBox
-        Return TerminalInput
+    Friend Function GetKcpBusinessNumberPart3Input() As System.Windows.Forms.TextBox
+        Return KcpBusinessNumberPart3Input
     End Function
-    Friend Function GetTextBox1() As System.Windows.Forms.TextBox
-        Return TextBox1
+    Friend Function GetKcpMobilePart3TextBox() As System.Windows.Forms.TextBox
+        Return KcpMobilePart3TextBox
     End Function
     Friend Function GetTextBox10() As System.Windows.Forms.TextBox
         Return TextBox10
@@ -218,26 +218,26 @@ Partial Class frm_카드접수_KCP_CALL25
     Friend Function GetTextBox11() As System.Windows.Forms.TextBox
         Return TextBox11
     End Function
-    Friend Function GetTextBox2() As System.Windows.Forms.TextBox
-        Return TextBox2
+    Friend Function GetKcpPhonePart3TextBox() As System.Windows.Forms.TextBox
+        Return KcpPhonePart3TextBox
     End Function
-    Friend Function GetTextBox3() As System.Windows.Forms.TextBox
-        Return TextBox3
+    Friend Function GetKcpMobilePart2TextBox() As System.Windows.Forms.TextBox
+        Return KcpMobilePart2TextBox
     End Function
-    Friend Function GetTextBox4() As System.Windows.Forms.TextBox
-        Return TextBox4
+    Friend Function GetKcpPhonePart2TextBox() As System.Windows.Forms.TextBox
+        Return KcpPhonePart2TextBox
     End Function
     Friend Function GetTextBox5() As System.Windows.Forms.TextBox
         Return TextBox5
     End Function
-    Friend Function GetTextBox6() As System.Windows.Forms.TextBox
-        Return TextBox6
+    Friend Function GetKcpMobilePart1TextBox() As System.Windows.Forms.TextBox
+        Return KcpMobilePart1TextBox
     End Function
-    Friend Function GetTextBox7() As System.Windows.Forms.TextBox
-        Return TextBox7
+    Friend Function GetKcpPhonePart1TextBox() As System.Windows.Forms.TextBox
+        Return KcpPhonePart1TextBox
     End Function
-    Friend Function GetTextBox8() As System.Windows.Forms.TextBox
-        Return TextBox8
+    Friend Function GetKcpBusinessNumberPart1TextBox() As System.Windows.Forms.TextBox
+        Return KcpBusinessNumberPart1TextBox
     End Function
     Friend Function GetTextBox9() As System.Windows.Forms.TextBox
         Return TextBox9

@@ -43,7 +43,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
     Friend WithEvents StoreNameLabel As System.Windows.Forms.Label
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
     Friend WithEvents rch동의서1 As System.Windows.Forms.RichTextBox
-    Friend WithEvents AgreeCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents PersonalTypeCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     ''' <summary>
     ''' Business number, phone, mobile and resident number are each split across separate text
@@ -61,7 +61,7 @@ Partial Public Class frm_카드접수_KCP_CALL25
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label45 As System.Windows.Forms.Label
     Friend WithEvents Label44 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents KcpSubmitButton As System.Windows.Forms.Button
     Friend WithEvents CardRegistrationCountPanel As System.Windows.Forms.Panel
     Friend WithEvents CardRegistrationCountLabel As System.Windows.Forms.Label
     Friend WithEvents MapSearchButton As System.Windows.Forms.Button
