@@ -425,10 +425,10 @@ Public Class CardRegistrationTests
         Try
             Using form As New ZENNENO.frm_카드접수_KICC
                 Answering(DialogResult.OK, Sub() form.Show())
-                form.GetTextBoxSix().Text = "123" : form.GetExpiryBox().Text = "45" : form.GetCardNumberBox().Text = "678"
+                form.GetBusinessNumberPart1Box().Text = "123" : form.GetBusinessNumberPart2Box().Text = "45" : form.GetBusinessNumberPart3Box().Text = "678"
                 Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
                 Assert.StartsWith("사업자번호앞-중간-뒤", Shown(0))
-                form.GetCardNumberBox().Text = "67890"
+                form.GetBusinessNumberPart3Box().Text = "67890"
                 Assert.Equal(0, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
                 Dim saved As DataTable = Rows("select WRITEDAY from SJ_KICC_CreditCard_Sign where Txt_SaUpJa_No = @p0", agency)
                 Assert.Equal(1, saved.Rows.Count)

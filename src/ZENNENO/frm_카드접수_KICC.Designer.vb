@@ -22,17 +22,17 @@ Partial Class frm_카드접수_KICC
         Me.labelTen = New System.Windows.Forms.Label
         Me.statusLabel = New System.Windows.Forms.Label
         Me.dateLabel = New System.Windows.Forms.Label
-        Me.cardNumberBox = New System.Windows.Forms.TextBox
-        Me.expiryBox = New System.Windows.Forms.TextBox
-        Me.cvcBox = New System.Windows.Forms.TextBox
-        Me.pinBox = New System.Windows.Forms.TextBox
-        Me.amountBox = New System.Windows.Forms.TextBox
-        Me.nameBox = New System.Windows.Forms.TextBox
+        Me.businessNumberPart3Box = New System.Windows.Forms.TextBox
+        Me.businessNumberPart2Box = New System.Windows.Forms.TextBox
+        Me.emergencyMobilePart3Box = New System.Windows.Forms.TextBox
+        Me.mobilePart3Box = New System.Windows.Forms.TextBox
+        Me.emergencyMobilePart2Box = New System.Windows.Forms.TextBox
+        Me.mobilePart2Box = New System.Windows.Forms.TextBox
         Me.textBoxThree = New System.Windows.Forms.TextBox
         Me.memoBox = New System.Windows.Forms.TextBox
-        Me.installmentBox = New System.Windows.Forms.TextBox
-        Me.phoneBox = New System.Windows.Forms.TextBox
-        Me.emailBox2 = New System.Windows.Forms.TextBox
+        Me.emergencyMobilePart1Box = New System.Windows.Forms.TextBox
+        Me.mobilePart1Box = New System.Windows.Forms.TextBox
+        Me.businessNumberPart1Box = New System.Windows.Forms.TextBox
         Me.agreeCheck = New System.Windows.Forms.CheckBox
         Me.infoLabel = New System.Windows.Forms.Label
         Me.buttonPanel = New System.Windows.Forms.Panel
@@ -90,17 +90,17 @@ Partial Class frm_카드접수_KICC
         Me.firstTab.Controls.Add(Me.labelTen)
         Me.firstTab.Controls.Add(Me.statusLabel)
         Me.firstTab.Controls.Add(Me.dateLabel)
-        Me.firstTab.Controls.Add(Me.cardNumberBox)
-        Me.firstTab.Controls.Add(Me.expiryBox)
-        Me.firstTab.Controls.Add(Me.cvcBox)
-        Me.firstTab.Controls.Add(Me.pinBox)
-        Me.firstTab.Controls.Add(Me.amountBox)
-        Me.firstTab.Controls.Add(Me.nameBox)
+        Me.firstTab.Controls.Add(Me.businessNumberPart3Box)
+        Me.firstTab.Controls.Add(Me.businessNumberPart2Box)
+        Me.firstTab.Controls.Add(Me.emergencyMobilePart3Box)
+        Me.firstTab.Controls.Add(Me.mobilePart3Box)
+        Me.firstTab.Controls.Add(Me.emergencyMobilePart2Box)
+        Me.firstTab.Controls.Add(Me.mobilePart2Box)
         Me.firstTab.Controls.Add(Me.textBoxThree)
         Me.firstTab.Controls.Add(Me.memoBox)
-        Me.firstTab.Controls.Add(Me.installmentBox)
-        Me.firstTab.Controls.Add(Me.phoneBox)
-        Me.firstTab.Controls.Add(Me.emailBox2)
+        Me.firstTab.Controls.Add(Me.emergencyMobilePart1Box)
+        Me.firstTab.Controls.Add(Me.mobilePart1Box)
+        Me.firstTab.Controls.Add(Me.businessNumberPart1Box)
         Me.firstTab.Controls.Add(Me.agreeCheck)
         Me.firstTab.Controls.Add(Me.infoLabel)
         Me.firstTab.Controls.Add(Me.buttonPanel)
@@ -210,42 +210,42 @@ Partial Class frm_카드접수_KICC
         Me.dateLabel.Size = New System.Drawing.Size(11, 12)
         Me.dateLabel.TabIndex = 66
         Me.dateLabel.Text = ":"
-        'cardNumberBox
-        Me.cardNumberBox.Location = New System.Drawing.Point(261, 121)
-        Me.cardNumberBox.Name = "TB_R_ID_BUY_NO"
-        Me.cardNumberBox.Size = New System.Drawing.Size(129, 21)
-        Me.cardNumberBox.TabIndex = 37
-        Me.cardNumberBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'expiryBox
-        Me.expiryBox.Location = New System.Drawing.Point(195, 120)
-        Me.expiryBox.Name = "TB_R_ID_PANNO"
-        Me.expiryBox.Size = New System.Drawing.Size(42, 21)
-        Me.expiryBox.TabIndex = 36
-        Me.expiryBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'cvcBox
-        Me.cvcBox.Location = New System.Drawing.Point(296, 217)
-        Me.cvcBox.Name = "TB_R_ID_MAXLTIME"
-        Me.cvcBox.Size = New System.Drawing.Size(94, 21)
-        Me.cvcBox.TabIndex = 44
-        Me.cvcBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'pinBox
-        Me.pinBox.Location = New System.Drawing.Point(296, 185)
-        Me.pinBox.Name = "TB_R_ID_SOLD"
-        Me.pinBox.Size = New System.Drawing.Size(94, 21)
-        Me.pinBox.TabIndex = 41
-        Me.pinBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'amountBox
-        Me.amountBox.Location = New System.Drawing.Point(203, 217)
-        Me.amountBox.Name = "TB_R_ID_Bill"
-        Me.amountBox.Size = New System.Drawing.Size(76, 21)
-        Me.amountBox.TabIndex = 43
-        Me.amountBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'nameBox
-        Me.nameBox.Location = New System.Drawing.Point(203, 185)
-        Me.nameBox.Name = "TB_R_ID_CUSTMAME"
-        Me.nameBox.Size = New System.Drawing.Size(75, 21)
-        Me.nameBox.TabIndex = 40
-        Me.nameBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'businessNumberPart3Box
+        Me.businessNumberPart3Box.Location = New System.Drawing.Point(261, 121)
+        Me.businessNumberPart3Box.Name = "TB_R_ID_BUY_NO"
+        Me.businessNumberPart3Box.Size = New System.Drawing.Size(129, 21)
+        Me.businessNumberPart3Box.TabIndex = 37
+        Me.businessNumberPart3Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'businessNumberPart2Box
+        Me.businessNumberPart2Box.Location = New System.Drawing.Point(195, 120)
+        Me.businessNumberPart2Box.Name = "TB_R_ID_PANNO"
+        Me.businessNumberPart2Box.Size = New System.Drawing.Size(42, 21)
+        Me.businessNumberPart2Box.TabIndex = 36
+        Me.businessNumberPart2Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'emergencyMobilePart3Box
+        Me.emergencyMobilePart3Box.Location = New System.Drawing.Point(296, 217)
+        Me.emergencyMobilePart3Box.Name = "TB_R_ID_MAXLTIME"
+        Me.emergencyMobilePart3Box.Size = New System.Drawing.Size(94, 21)
+        Me.emergencyMobilePart3Box.TabIndex = 44
+        Me.emergencyMobilePart3Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'mobilePart3Box
+        Me.mobilePart3Box.Location = New System.Drawing.Point(296, 185)
+        Me.mobilePart3Box.Name = "TB_R_ID_SOLD"
+        Me.mobilePart3Box.Size = New System.Drawing.Size(94, 21)
+        Me.mobilePart3Box.TabIndex = 41
+        Me.mobilePart3Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'emergencyMobilePart2Box
+        Me.emergencyMobilePart2Box.Location = New System.Drawing.Point(203, 217)
+        Me.emergencyMobilePart2Box.Name = "TB_R_ID_Bill"
+        Me.emergencyMobilePart2Box.Size = New System.Drawing.Size(76, 21)
+        Me.emergencyMobilePart2Box.TabIndex = 43
+        Me.emergencyMobilePart2Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'mobilePart2Box
+        Me.mobilePart2Box.Location = New System.Drawing.Point(203, 185)
+        Me.mobilePart2Box.Name = "TB_R_ID_CUSTMAME"
+        Me.mobilePart2Box.Size = New System.Drawing.Size(75, 21)
+        Me.mobilePart2Box.TabIndex = 40
+        Me.mobilePart2Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         'textBoxThree
         Me.textBoxThree.Location = New System.Drawing.Point(261, 552)
         Me.textBoxThree.MaxLength = 7
@@ -261,24 +261,24 @@ Partial Class frm_카드접수_KICC
         Me.memoBox.Size = New System.Drawing.Size(147, 21)
         Me.memoBox.TabIndex = 46
         Me.memoBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'installmentBox
-        Me.installmentBox.Location = New System.Drawing.Point(132, 217)
-        Me.installmentBox.Name = "TB_R_ID_Delv_dATE"
-        Me.installmentBox.Size = New System.Drawing.Size(57, 21)
-        Me.installmentBox.TabIndex = 42
-        Me.installmentBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'phoneBox
-        Me.phoneBox.Location = New System.Drawing.Point(132, 185)
-        Me.phoneBox.Name = "TB_R_ID_CUST_NAME"
-        Me.phoneBox.Size = New System.Drawing.Size(57, 21)
-        Me.phoneBox.TabIndex = 39
-        Me.phoneBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'emailBox2
-        Me.emailBox2.Location = New System.Drawing.Point(132, 120)
-        Me.emailBox2.Name = "TB_R_ID_CUST_PHONE"
-        Me.emailBox2.Size = New System.Drawing.Size(46, 21)
-        Me.emailBox2.TabIndex = 35
-        Me.emailBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'emergencyMobilePart1Box
+        Me.emergencyMobilePart1Box.Location = New System.Drawing.Point(132, 217)
+        Me.emergencyMobilePart1Box.Name = "TB_R_ID_Delv_dATE"
+        Me.emergencyMobilePart1Box.Size = New System.Drawing.Size(57, 21)
+        Me.emergencyMobilePart1Box.TabIndex = 42
+        Me.emergencyMobilePart1Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'mobilePart1Box
+        Me.mobilePart1Box.Location = New System.Drawing.Point(132, 185)
+        Me.mobilePart1Box.Name = "TB_R_ID_CUST_NAME"
+        Me.mobilePart1Box.Size = New System.Drawing.Size(57, 21)
+        Me.mobilePart1Box.TabIndex = 39
+        Me.mobilePart1Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'businessNumberPart1Box
+        Me.businessNumberPart1Box.Location = New System.Drawing.Point(132, 120)
+        Me.businessNumberPart1Box.Name = "TB_R_ID_CUST_PHONE"
+        Me.businessNumberPart1Box.Size = New System.Drawing.Size(46, 21)
+        Me.businessNumberPart1Box.TabIndex = 35
+        Me.businessNumberPart1Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         'agreeCheck
         Me.agreeCheck.AutoSize = True
         Me.agreeCheck.Font = New System.Drawing.Font("Malgun Gothic", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))

@@ -56,29 +56,29 @@ Partial Public Class frm_카드접수_KICC
     End Sub
 
     ''' <summary>
-    ''' Focus chain: txt_BOX1 to expiryBox to cardNumberBox to businessAddressBox. Each step's
-    ''' threshold is the field's length minus one.
+    ''' Focus chain: txt_BOX1 to businessNumberPart2Box to businessNumberPart3Box to
+    ''' businessAddressBox. Each step's threshold is the field's length minus one.
     ''' </summary>
-    Private Sub HandleFieldOneKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles emailBox2.KeyUp
+    Private Sub HandleFieldOneKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles businessNumberPart1Box.KeyUp
         ' KeyUp fires after the character is already in Text, so "> 2" moves focus once the field
         ' holds 3 characters. Any key released while the field is full also moves focus, including
         ' arrows and Backspace that leave at least 3.
         If Len(txt_BOX1.Text) > 2 Then
-            expiryBox.Focus()
+            businessNumberPart2Box.Focus()
         End If
     End Sub
-    Private Sub HandleFieldTwoKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles expiryBox.KeyUp
-        If Len(expiryBox.Text) > 1 Then
-            cardNumberBox.Focus()
+    Private Sub HandleFieldTwoKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles businessNumberPart2Box.KeyUp
+        If Len(businessNumberPart2Box.Text) > 1 Then
+            businessNumberPart3Box.Focus()
         End If
     End Sub
 
     Private Sub HandleNoopThree(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub HandleFieldThreeKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cardNumberBox.KeyUp
+    Private Sub HandleFieldThreeKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles businessNumberPart3Box.KeyUp
         ' "> 4" means focus leaves after the fifth character.
-        If Len(cardNumberBox.Text) > 4 Then
+        If Len(businessNumberPart3Box.Text) > 4 Then
             businessAddressBox.Focus()
         End If
     End Sub
@@ -87,43 +87,43 @@ Partial Public Class frm_카드접수_KICC
     End Sub
 
     ''' <summary>
-    ''' Second focus chain: phoneBox, nameBox, pinBox, m_txtbox8, amountBox, cvcBox, then
-    ''' m_txtbox11.
+    ''' Second focus chain: mobilePart1Box, mobilePart2Box, mobilePart3Box, m_txtbox8,
+    ''' emergencyMobilePart2Box, emergencyMobilePart3Box, then m_txtbox11.
     ''' </summary>
-    Private Sub HandleFieldFourKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles phoneBox.KeyUp
-        If Len(phoneBox.Text) > 2 Then
-            nameBox.Focus()
+    Private Sub HandleFieldFourKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mobilePart1Box.KeyUp
+        If Len(mobilePart1Box.Text) > 2 Then
+            mobilePart2Box.Focus()
         End If
     End Sub
 
     Private Sub HandleNoopFive(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub HandleFieldFiveKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nameBox.KeyUp
-        If Len(nameBox.Text) > 3 Then
-            pinBox.Focus()
+    Private Sub HandleFieldFiveKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mobilePart2Box.KeyUp
+        If Len(mobilePart2Box.Text) > 3 Then
+            mobilePart3Box.Focus()
         End If
     End Sub
-    Private Sub HandleFieldSixKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles pinBox.KeyUp
-        If Len(pinBox.Text) > 3 Then
+    Private Sub HandleFieldSixKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mobilePart3Box.KeyUp
+        If Len(mobilePart3Box.Text) > 3 Then
             m_txtbox8.Focus()
         End If
     End Sub
 
-    Private Sub HandleFieldSevenKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles installmentBox.KeyUp
+    Private Sub HandleFieldSevenKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles emergencyMobilePart1Box.KeyUp
         If Len(m_txtbox8.Text) > 2 Then
-            amountBox.Focus()
+            emergencyMobilePart2Box.Focus()
         End If
     End Sub
 
-    Private Sub HandleFieldEightKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles amountBox.KeyUp
-        If Len(amountBox.Text) > 3 Then
-            cvcBox.Focus()
+    Private Sub HandleFieldEightKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles emergencyMobilePart2Box.KeyUp
+        If Len(emergencyMobilePart2Box.Text) > 3 Then
+            emergencyMobilePart3Box.Focus()
         End If
     End Sub
 
-    Private Sub HandleFieldNineKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cvcBox.KeyUp
-        If Len(cvcBox.Text) > 3 Then
+    Private Sub HandleFieldNineKeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles emergencyMobilePart3Box.KeyUp
+        If Len(emergencyMobilePart3Box.Text) > 3 Then
             m_txtbox11.Focus()
         End If
     End Sub

@@ -11,13 +11,13 @@ Partial Public Class frm_카드접수_KICC
     ''''변수 초기화
     GetTextBoxOne().Text = AppGlobals.GlobalState.DriverPage
 
-    GetPhoneBox().Text = ""
-    GetNameBox().Text = ""
-    GetPinBox().Text = ""
+    GetMobilePart1Box().Text = ""
+    GetMobilePart2Box().Text = ""
+    GetMobilePart3Box().Text = ""
 
-    GetTextBoxFive().Text = ""
-    GetAmountBox().Text = ""
-    GetCvcBox().Text = ""
+    GetEmergencyMobilePart1Box().Text = ""
+    GetEmergencyMobilePart2Box().Text = ""
+    GetEmergencyMobilePart3Box().Text = ""
     GetTextBoxFour().Text = ""
 
 
@@ -30,21 +30,21 @@ Partial Public Class frm_카드접수_KICC
 
       Select Case mobileNumber.Length
         Case 9
-          GetPhoneBox().Text = Mid(mobileNumber, 1, 2)
-          GetNameBox().Text = Mid(mobileNumber, 3, 3)
-          GetPinBox().Text = Mid(mobileNumber, 6, 4)
+          GetMobilePart1Box().Text = Mid(mobileNumber, 1, 2)
+          GetMobilePart2Box().Text = Mid(mobileNumber, 3, 3)
+          GetMobilePart3Box().Text = Mid(mobileNumber, 6, 4)
         Case 10
-          GetPhoneBox().Text = Mid(mobileNumber, 1, 3)
-          GetNameBox().Text = Mid(mobileNumber, 4, 3)
-          GetPinBox().Text = Mid(mobileNumber, 7, 4)
+          GetMobilePart1Box().Text = Mid(mobileNumber, 1, 3)
+          GetMobilePart2Box().Text = Mid(mobileNumber, 4, 3)
+          GetMobilePart3Box().Text = Mid(mobileNumber, 7, 4)
         Case 11
-          GetPhoneBox().Text = Mid(mobileNumber, 1, 3)
-          GetNameBox().Text = Mid(mobileNumber, 4, 4)
-          GetPinBox().Text = Mid(mobileNumber, 8, 4)
+          GetMobilePart1Box().Text = Mid(mobileNumber, 1, 3)
+          GetMobilePart2Box().Text = Mid(mobileNumber, 4, 4)
+          GetMobilePart3Box().Text = Mid(mobileNumber, 8, 4)
         Case 12
-          GetPhoneBox().Text = Mid(mobileNumber, 1, 4)
-          GetNameBox().Text = Mid(mobileNumber, 5, 4)
-          GetPinBox().Text = Mid(mobileNumber, 9, 4)
+          GetMobilePart1Box().Text = Mid(mobileNumber, 1, 4)
+          GetMobilePart2Box().Text = Mid(mobileNumber, 5, 4)
+          GetMobilePart3Box().Text = Mid(mobileNumber, 9, 4)
         Case 14
 
       End Select
@@ -60,21 +60,21 @@ Partial Public Class frm_카드접수_KICC
 
       Select Case mobileNumber02.Length
         Case 9
-          GetTextBoxFive().Text = Mid(mobileNumber02, 1, 2)
-          GetAmountBox().Text = Mid(mobileNumber02, 3, 3)
-          GetCvcBox().Text = Mid(mobileNumber02, 6, 4)
+          GetEmergencyMobilePart1Box().Text = Mid(mobileNumber02, 1, 2)
+          GetEmergencyMobilePart2Box().Text = Mid(mobileNumber02, 3, 3)
+          GetEmergencyMobilePart3Box().Text = Mid(mobileNumber02, 6, 4)
         Case 10
-          GetTextBoxFive().Text = Mid(mobileNumber02, 1, 3)
-          GetAmountBox().Text = Mid(mobileNumber02, 4, 3)
-          GetCvcBox().Text = Mid(mobileNumber02, 7, 4)
+          GetEmergencyMobilePart1Box().Text = Mid(mobileNumber02, 1, 3)
+          GetEmergencyMobilePart2Box().Text = Mid(mobileNumber02, 4, 3)
+          GetEmergencyMobilePart3Box().Text = Mid(mobileNumber02, 7, 4)
         Case 11
-          GetTextBoxFive().Text = Mid(mobileNumber02, 1, 3)
-          GetAmountBox().Text = Mid(mobileNumber02, 4, 4)
-          GetCvcBox().Text = Mid(mobileNumber02, 8, 4)
+          GetEmergencyMobilePart1Box().Text = Mid(mobileNumber02, 1, 3)
+          GetEmergencyMobilePart2Box().Text = Mid(mobileNumber02, 4, 4)
+          GetEmergencyMobilePart3Box().Text = Mid(mobileNumber02, 8, 4)
         Case 12
-          GetTextBoxFive().Text = Mid(mobileNumber02, 1, 4)
-          GetAmountBox().Text = Mid(mobileNumber02, 5, 4)
-          GetCvcBox().Text = Mid(mobileNumber02, 9, 4)
+          GetEmergencyMobilePart1Box().Text = Mid(mobileNumber02, 1, 4)
+          GetEmergencyMobilePart2Box().Text = Mid(mobileNumber02, 5, 4)
+          GetEmergencyMobilePart3Box().Text = Mid(mobileNumber02, 9, 4)
         Case 14
 
       End Select
@@ -87,14 +87,14 @@ Partial Public Class frm_카드접수_KICC
 
     If AppGlobals.GlobalState.BusinessNumber.Length = 10 Then
 
-      GetTextBoxSix().Text = Mid(AppGlobals.GlobalState.BusinessNumber, 1, 3)
-      GetExpiryBox().Text = Mid(AppGlobals.GlobalState.BusinessNumber, 4, 2)
-      GetCardNumberBox().Text = Mid(AppGlobals.GlobalState.BusinessNumber, 6, 5)
+      GetBusinessNumberPart1Box().Text = Mid(AppGlobals.GlobalState.BusinessNumber, 1, 3)
+      GetBusinessNumberPart2Box().Text = Mid(AppGlobals.GlobalState.BusinessNumber, 4, 2)
+      GetBusinessNumberPart3Box().Text = Mid(AppGlobals.GlobalState.BusinessNumber, 6, 5)
 
     Else
-      GetTextBoxSix().Text = ""
-      GetExpiryBox().Text = ""
-      GetCardNumberBox().Text = ""
+      GetBusinessNumberPart1Box().Text = ""
+      GetBusinessNumberPart2Box().Text = ""
+      GetBusinessNumberPart3Box().Text = ""
 
     End If
 

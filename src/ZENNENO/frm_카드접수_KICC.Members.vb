@@ -15,17 +15,17 @@ Partial Class frm_카드접수_KICC
     Friend WithEvents labelTen As System.Windows.Forms.Label
     Friend WithEvents statusLabel As System.Windows.Forms.Label
     Friend WithEvents dateLabel As System.Windows.Forms.Label
-    Friend WithEvents cardNumberBox As System.Windows.Forms.TextBox
-    Friend WithEvents expiryBox As System.Windows.Forms.TextBox
-    Friend WithEvents cvcBox As System.Windows.Forms.TextBox
-    Friend WithEvents pinBox As System.Windows.Forms.TextBox
-    Friend WithEvents amountBox As System.Windows.Forms.TextBox
-    Friend WithEvents nameBox As System.Windows.Forms.TextBox
+    Friend WithEvents businessNumberPart3Box As System.Windows.Forms.TextBox
+    Friend WithEvents businessNumberPart2Box As System.Windows.Forms.TextBox
+    Friend WithEvents emergencyMobilePart3Box As System.Windows.Forms.TextBox
+    Friend WithEvents mobilePart3Box As System.Windows.Forms.TextBox
+    Friend WithEvents emergencyMobilePart2Box As System.Windows.Forms.TextBox
+    Friend WithEvents mobilePart2Box As System.Windows.Forms.TextBox
     Friend WithEvents textBoxThree As System.Windows.Forms.TextBox
     Friend WithEvents memoBox As System.Windows.Forms.TextBox
-    Friend WithEvents installmentBox As System.Windows.Forms.TextBox
-    Friend WithEvents phoneBox As System.Windows.Forms.TextBox
-    Friend WithEvents emailBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents emergencyMobilePart1Box As System.Windows.Forms.TextBox
+    Friend WithEvents mobilePart1Box As System.Windows.Forms.TextBox
+    Friend WithEvents businessNumberPart1Box As System.Windows.Forms.TextBox
     Friend WithEvents agreeCheck As System.Windows.Forms.CheckBox
     Friend WithEvents infoLabel As System.Windows.Forms.Label
     Friend WithEvents buttonPanel As System.Windows.Forms.Panel
@@ -50,9 +50,8 @@ Partial Class frm_카드접수_KICC
     Friend WithEvents labelEight As System.Windows.Forms.Label
     Friend WithEvents icons As System.Windows.Forms.ImageList
     Friend WithEvents labelTwelve As System.Windows.Forms.Label
-    ' Accessors under which the code reads the boxes: the business number row (emailBox2, expiryBox,
-    ' cardNumberBox), the mobile row (phoneBox, nameBox, pinBox) and the emergency row (installmentBox,
-    ' amountBox, cvcBox).
+    ' Accessors under which the code reads the boxes: the business number row (businessNumberPart1Box
+    ' to 3), the mobile row (mobilePart1Box to 3) and the emergency row (emergencyMobilePart1Box to 3).
     Friend Function GetMainTabs() As System.Windows.Forms.TabControl
         Return mainTabs
     End Function
@@ -68,35 +67,35 @@ Partial Class frm_카드접수_KICC
     Friend Function GetTextBoxFour() As System.Windows.Forms.TextBox
         Return textBoxFour
     End Function
-    Friend Function GetTextBoxFive() As System.Windows.Forms.TextBox
-        Return installmentBox
+    Friend Function GetEmergencyMobilePart1Box() As System.Windows.Forms.TextBox
+        Return emergencyMobilePart1Box
     End Function
-    Friend Function GetTextBoxSix() As System.Windows.Forms.TextBox
-        Return emailBox2
+    Friend Function GetBusinessNumberPart1Box() As System.Windows.Forms.TextBox
+        Return businessNumberPart1Box
     End Function
     Friend Function GetTextBoxSeven() As System.Windows.Forms.TextBox
         Return approvalBox
     End Function
-    Friend Function GetExpiryBox() As System.Windows.Forms.TextBox
-        Return expiryBox
+    Friend Function GetBusinessNumberPart2Box() As System.Windows.Forms.TextBox
+        Return businessNumberPart2Box
     End Function
-    Friend Function GetCardNumberBox() As System.Windows.Forms.TextBox
-        Return cardNumberBox
+    Friend Function GetBusinessNumberPart3Box() As System.Windows.Forms.TextBox
+        Return businessNumberPart3Box
     End Function
-    Friend Function GetPhoneBox() As System.Windows.Forms.TextBox
-        Return phoneBox
+    Friend Function GetMobilePart1Box() As System.Windows.Forms.TextBox
+        Return mobilePart1Box
     End Function
-    Friend Function GetNameBox() As System.Windows.Forms.TextBox
-        Return nameBox
+    Friend Function GetMobilePart2Box() As System.Windows.Forms.TextBox
+        Return mobilePart2Box
     End Function
-    Friend Function GetPinBox() As System.Windows.Forms.TextBox
-        Return pinBox
+    Friend Function GetMobilePart3Box() As System.Windows.Forms.TextBox
+        Return mobilePart3Box
     End Function
-    Friend Function GetAmountBox() As System.Windows.Forms.TextBox
-        Return amountBox
+    Friend Function GetEmergencyMobilePart2Box() As System.Windows.Forms.TextBox
+        Return emergencyMobilePart2Box
     End Function
-    Friend Function GetCvcBox() As System.Windows.Forms.TextBox
-        Return cvcBox
+    Friend Function GetEmergencyMobilePart3Box() As System.Windows.Forms.TextBox
+        Return emergencyMobilePart3Box
     End Function
     Friend Function GetMemoBox() As System.Windows.Forms.TextBox
         Return memoBox
@@ -116,12 +115,12 @@ Partial Class frm_카드접수_KICC
     ' The first box of each number row, and the box after the business number, under the focus chain's names.
     Friend ReadOnly Property txt_BOX1 As System.Windows.Forms.TextBox
         Get
-            Return emailBox2
+            Return businessNumberPart1Box
         End Get
     End Property
     Friend ReadOnly Property m_txtbox8 As System.Windows.Forms.TextBox
         Get
-            Return installmentBox
+            Return emergencyMobilePart1Box
         End Get
     End Property
     Friend ReadOnly Property m_txtbox11 As System.Windows.Forms.TextBox
@@ -148,7 +147,7 @@ Partial Class frm_카드접수_KICC
     ''' application when it is complete and not registered yet.
     ''' </summary>
     Public Sub 자료변수입력점검_KICC()
-        _businessNumber = Trim(GetTextBoxSix().Text) & Trim(GetExpiryBox().Text) & Trim(GetCardNumberBox().Text)
+        _businessNumber = Trim(GetBusinessNumberPart1Box().Text) & Trim(GetBusinessNumberPart2Box().Text) & Trim(GetBusinessNumberPart3Box().Text)
         If Len(_businessNumber) <> 10 Then
             MsgBox("사업자번호앞-중간-뒤 를 정확히 입력하시오!!", MsgBoxStyle.Critical)
             Exit Sub
