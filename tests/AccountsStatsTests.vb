@@ -848,7 +848,7 @@ Public Class MovingSettlementTests
             Using form As New ZENNENO.Frm_06_이동정산_입출내역
                 Answering(DialogResult.OK, Sub() form.Show())
                 Assert.False(form.BranchDealerPanel.Visible)
-                Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick())
+                Answering(DialogResult.OK, Sub() form.SearchButton.PerformClick())
                 Dim grid As DataGridView = form.UnsettledGrid
                 Assert.Equal(2, grid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
                 Assert.Equal("Shop A[S1]", grid.Rows(0).Cells("사업장명[사업장ID]").Value.ToString().Trim())
@@ -873,7 +873,7 @@ Public Class MovingSettlementTests
         Try
             Using form As New ZENNENO.Frm_06_이동정산_입출내역
                 Answering(DialogResult.OK, Sub() form.Show())
-                Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick())
+                Answering(DialogResult.OK, Sub() form.SearchButton.PerformClick())
                 MouseDownOnCell(form.UnsettledGrid, 0, 0, MouseButtons.Right)
                 Assert.Equal(1, Answering(DialogResult.No, Sub() form.DepositMenuItem.PerformClick()))
                 Assert.EndsWith("SP - 3,000 금액으로 복원하시겠습니까?", Shown(0))

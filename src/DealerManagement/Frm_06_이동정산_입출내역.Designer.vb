@@ -35,10 +35,10 @@ Partial Class Frm_06_이동정산_입출내역
         Dim DataGridViewCellStyle25 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle26 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle27 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
-        Me.SearchButton = New System.Windows.Forms.Button
+        Me.ExcelSaveButton = New System.Windows.Forms.Button
         Me.StartMaskBox = New System.Windows.Forms.MaskedTextBox
         Me.EndMaskBox = New System.Windows.Forms.MaskedTextBox
-        Me.ConfirmButton = New System.Windows.Forms.Button
+        Me.SearchButton = New System.Windows.Forms.Button
         Me.TotalLabel = New System.Windows.Forms.Label
         Me.ResultPanel = New System.Windows.Forms.Panel
         Me.SecondLabel = New System.Windows.Forms.Label
@@ -66,14 +66,14 @@ Partial Class Frm_06_이동정산_입출내역
         Me.RefreshGrid = New System.Windows.Forms.DataGridView
         Me.HistoryGrid = New System.Windows.Forms.DataGridView
         Me.SummaryGrid = New System.Windows.Forms.DataGridView
-        Me.AmountBox = New System.Windows.Forms.TextBox
+        Me.DeliveryDriverBox = New System.Windows.Forms.TextBox
         Me.UnsettledGrid = New System.Windows.Forms.DataGridView
-        Me.MemoBox = New System.Windows.Forms.TextBox
+        Me.RecipientBox = New System.Windows.Forms.TextBox
         Me.SelectionGrid = New System.Windows.Forms.DataGridView
-        Me.DateBox = New System.Windows.Forms.TextBox
+        Me.ProductCodeBox = New System.Windows.Forms.TextBox
         Me.BalanceLabel = New System.Windows.Forms.Label
         Me.CountLabel = New System.Windows.Forms.Label
-        Me.CancelButton = New System.Windows.Forms.Button
+        Me.ClearFiltersButton = New System.Windows.Forms.Button
         Me.CodeBox = New System.Windows.Forms.TextBox
         Me.NoteLabel = New System.Windows.Forms.Label
         Me.TitleLabel = New System.Windows.Forms.Label
@@ -103,14 +103,14 @@ Partial Class Frm_06_이동정산_입출내역
         Me.ReceivableContextMenu.SuspendLayout()
         Me.SuspendLayout()
         '
-        'SearchButton
+        'ExcelSaveButton
         '
-        Me.SearchButton.Location = New System.Drawing.Point(8, 5)
-        Me.SearchButton.Name = "Btn_엑셀저장"
-        Me.SearchButton.Size = New System.Drawing.Size(71, 25)
-        Me.SearchButton.TabIndex = 150
-        Me.SearchButton.Text = "엑셀저장"
-        Me.SearchButton.UseVisualStyleBackColor = True
+        Me.ExcelSaveButton.Location = New System.Drawing.Point(8, 5)
+        Me.ExcelSaveButton.Name = "Btn_엑셀저장"
+        Me.ExcelSaveButton.Size = New System.Drawing.Size(71, 25)
+        Me.ExcelSaveButton.TabIndex = 150
+        Me.ExcelSaveButton.Text = "엑셀저장"
+        Me.ExcelSaveButton.UseVisualStyleBackColor = True
         '
         'StartMaskBox
         '
@@ -128,15 +128,15 @@ Partial Class Frm_06_이동정산_입출내역
         Me.EndMaskBox.Size = New System.Drawing.Size(73, 21)
         Me.EndMaskBox.TabIndex = 149
         '
-        'ConfirmButton
+        'SearchButton
         '
-        Me.ConfirmButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ConfirmButton.Location = New System.Drawing.Point(302, 5)
-        Me.ConfirmButton.Name = "Btn_조회"
-        Me.ConfirmButton.Size = New System.Drawing.Size(105, 25)
-        Me.ConfirmButton.TabIndex = 148
-        Me.ConfirmButton.Text = "재고 검색"
-        Me.ConfirmButton.UseVisualStyleBackColor = False
+        Me.SearchButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.SearchButton.Location = New System.Drawing.Point(302, 5)
+        Me.SearchButton.Name = "Btn_조회"
+        Me.SearchButton.Size = New System.Drawing.Size(105, 25)
+        Me.SearchButton.TabIndex = 148
+        Me.SearchButton.Text = "재고 검색"
+        Me.SearchButton.UseVisualStyleBackColor = False
         '
         'TotalLabel
         '
@@ -158,14 +158,14 @@ Partial Class Frm_06_이동정산_입출내역
         Me.ResultPanel.Controls.Add(Me.FilterGrid)
         Me.ResultPanel.Controls.Add(Me.FooterPanel)
         Me.ResultPanel.Controls.Add(Me.SummaryGrid)
-        Me.ResultPanel.Controls.Add(Me.AmountBox)
+        Me.ResultPanel.Controls.Add(Me.DeliveryDriverBox)
         Me.ResultPanel.Controls.Add(Me.UnsettledGrid)
-        Me.ResultPanel.Controls.Add(Me.MemoBox)
+        Me.ResultPanel.Controls.Add(Me.RecipientBox)
         Me.ResultPanel.Controls.Add(Me.SelectionGrid)
-        Me.ResultPanel.Controls.Add(Me.DateBox)
+        Me.ResultPanel.Controls.Add(Me.ProductCodeBox)
         Me.ResultPanel.Controls.Add(Me.BalanceLabel)
         Me.ResultPanel.Controls.Add(Me.CountLabel)
-        Me.ResultPanel.Controls.Add(Me.CancelButton)
+        Me.ResultPanel.Controls.Add(Me.ClearFiltersButton)
         Me.ResultPanel.Controls.Add(Me.CodeBox)
         Me.ResultPanel.Controls.Add(Me.NoteLabel)
         Me.ResultPanel.Controls.Add(Me.TitleLabel)
@@ -586,13 +586,13 @@ Partial Class Frm_06_이동정산_입출내역
         Me.SummaryGrid.Size = New System.Drawing.Size(716, 706)
         Me.SummaryGrid.TabIndex = 324
         '
-        'AmountBox
+        'DeliveryDriverBox
         '
-        Me.AmountBox.Font = New System.Drawing.Font("돋움체", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.AmountBox.Location = New System.Drawing.Point(620, 37)
-        Me.AmountBox.Name = "MT_2_Sum"
-        Me.AmountBox.Size = New System.Drawing.Size(141, 22)
-        Me.AmountBox.TabIndex = 321
+        Me.DeliveryDriverBox.Font = New System.Drawing.Font("돋움체", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.DeliveryDriverBox.Location = New System.Drawing.Point(620, 37)
+        Me.DeliveryDriverBox.Name = "MT_2_Sum"
+        Me.DeliveryDriverBox.Size = New System.Drawing.Size(141, 22)
+        Me.DeliveryDriverBox.TabIndex = 321
         '
         'UnsettledGrid
         '
@@ -632,13 +632,13 @@ Partial Class Frm_06_이동정산_입출내역
         Me.UnsettledGrid.Size = New System.Drawing.Size(716, 241)
         Me.UnsettledGrid.TabIndex = 313
         '
-        'MemoBox
+        'RecipientBox
         '
-        Me.MemoBox.Font = New System.Drawing.Font("돋움체", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.MemoBox.Location = New System.Drawing.Point(362, 38)
-        Me.MemoBox.Name = "MT_3_Sum"
-        Me.MemoBox.Size = New System.Drawing.Size(141, 22)
-        Me.MemoBox.TabIndex = 320
+        Me.RecipientBox.Font = New System.Drawing.Font("돋움체", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.RecipientBox.Location = New System.Drawing.Point(362, 38)
+        Me.RecipientBox.Name = "MT_3_Sum"
+        Me.RecipientBox.Size = New System.Drawing.Size(141, 22)
+        Me.RecipientBox.TabIndex = 320
         '
         'SelectionGrid
         '
@@ -682,13 +682,13 @@ Partial Class Frm_06_이동정산_입출내역
         Me.SelectionGrid.Size = New System.Drawing.Size(780, 994)
         Me.SelectionGrid.TabIndex = 149
         '
-        'DateBox
+        'ProductCodeBox
         '
-        Me.DateBox.Font = New System.Drawing.Font("돋움체", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.DateBox.Location = New System.Drawing.Point(105, 36)
-        Me.DateBox.Name = "DGV_IOLIST_LNG"
-        Me.DateBox.Size = New System.Drawing.Size(141, 22)
-        Me.DateBox.TabIndex = 319
+        Me.ProductCodeBox.Font = New System.Drawing.Font("돋움체", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.ProductCodeBox.Location = New System.Drawing.Point(105, 36)
+        Me.ProductCodeBox.Name = "DGV_IOLIST_LNG"
+        Me.ProductCodeBox.Size = New System.Drawing.Size(141, 22)
+        Me.ProductCodeBox.TabIndex = 319
         '
         'BalanceLabel
         '
@@ -710,15 +710,15 @@ Partial Class Frm_06_이동정산_입출내역
         Me.CountLabel.Text = "MT 4" & Global.Microsoft.VisualBasic.ChrW(9) & "대야생변"
         Me.CountLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'CancelButton
+        'ClearFiltersButton
         '
-        Me.CancelButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.CancelButton.Location = New System.Drawing.Point(261, 64)
-        Me.CancelButton.Name = "dgv_탱크2"
-        Me.CancelButton.Size = New System.Drawing.Size(242, 23)
-        Me.CancelButton.TabIndex = 307
-        Me.CancelButton.Text = "재고량"
-        Me.CancelButton.UseVisualStyleBackColor = False
+        Me.ClearFiltersButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ClearFiltersButton.Location = New System.Drawing.Point(261, 64)
+        Me.ClearFiltersButton.Name = "dgv_탱크2"
+        Me.ClearFiltersButton.Size = New System.Drawing.Size(242, 23)
+        Me.ClearFiltersButton.TabIndex = 307
+        Me.ClearFiltersButton.Text = "재고량"
+        Me.ClearFiltersButton.UseVisualStyleBackColor = False
         '
         'CodeBox
         '
@@ -861,10 +861,10 @@ Partial Class Frm_06_이동정산_입출내역
         Me.Controls.Add(Me.ExportButton)
         Me.Controls.Add(Me.PrintButton)
         Me.Controls.Add(Me.ResultPanel)
-        Me.Controls.Add(Me.SearchButton)
+        Me.Controls.Add(Me.ExcelSaveButton)
         Me.Controls.Add(Me.StartMaskBox)
         Me.Controls.Add(Me.EndMaskBox)
-        Me.Controls.Add(Me.ConfirmButton)
+        Me.Controls.Add(Me.SearchButton)
         Me.Controls.Add(Me.TotalLabel)
         Me.Name = "Frm_06_이동정산_입출내역"
         Me.Text = "MT_04_MT At MT"
@@ -888,10 +888,10 @@ Partial Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Friend WithEvents SearchButton As System.Windows.Forms.Button
+    Friend WithEvents ExcelSaveButton As System.Windows.Forms.Button
     Friend WithEvents StartMaskBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents EndMaskBox As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents ConfirmButton As System.Windows.Forms.Button
+    Friend WithEvents SearchButton As System.Windows.Forms.Button
     Friend WithEvents TotalLabel As System.Windows.Forms.Label
     Friend WithEvents ResultPanel As System.Windows.Forms.Panel
     Friend WithEvents SecondLabel As System.Windows.Forms.Label
@@ -919,14 +919,14 @@ Partial Class Frm_06_이동정산_입출내역
     Friend WithEvents RefreshGrid As System.Windows.Forms.DataGridView
     Friend WithEvents HistoryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents SummaryGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents AmountBox As System.Windows.Forms.TextBox
+    Friend WithEvents DeliveryDriverBox As System.Windows.Forms.TextBox
     Friend WithEvents UnsettledGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents MemoBox As System.Windows.Forms.TextBox
+    Friend WithEvents RecipientBox As System.Windows.Forms.TextBox
     Friend WithEvents SelectionGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents DateBox As System.Windows.Forms.TextBox
+    Friend WithEvents ProductCodeBox As System.Windows.Forms.TextBox
     Friend WithEvents BalanceLabel As System.Windows.Forms.Label
     Friend WithEvents CountLabel As System.Windows.Forms.Label
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents ClearFiltersButton As System.Windows.Forms.Button
     Friend WithEvents CodeBox As System.Windows.Forms.TextBox
     Friend WithEvents NoteLabel As System.Windows.Forms.Label
     Friend WithEvents TitleLabel As System.Windows.Forms.Label

@@ -137,7 +137,7 @@ Partial Public Class Frm_06_이동정산_입출내역
         App.Configuration.RecordLoader.ExportGridToExcel(GetSummaryGrid, My.Application.Info.DirectoryPath & "\미차감내역.xls", True)
     End Sub
 
-    Private Sub OnOpenGridFolderClick(ByVal sender As Object, ByVal e As EventArgs) Handles SearchButton.Click
+    Private Sub OnOpenGridFolderClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExcelSaveButton.Click
         App.Configuration.RecordLoader.ExportGridToExcel(GetSelectionGrid, My.Application.Info.DirectoryPath & "\당일출금.xls", True)
     End Sub
 

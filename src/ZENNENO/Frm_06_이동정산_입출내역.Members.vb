@@ -2,20 +2,20 @@ Namespace ZENNENO
 Partial Class Frm_06_이동정산_입출내역
 
     ' Accessors under which the code reads the controls of the view.
-    Friend Function GetAmountBox() As System.Windows.Forms.TextBox
-        Return AmountBox
+    Friend Function GetDeliveryDriverBox() As System.Windows.Forms.TextBox
+        Return DeliveryDriverBox
     End Function
     Friend Function GetCodeBox() As System.Windows.Forms.TextBox
         Return CodeBox
     End Function
-    Friend Function GetDateBox() As System.Windows.Forms.TextBox
-        Return DateBox
+    Friend Function GetProductCodeBox() As System.Windows.Forms.TextBox
+        Return ProductCodeBox
     End Function
     Friend Function GetEndMaskBox() As System.Windows.Forms.MaskedTextBox
         Return EndMaskBox
     End Function
-    Friend Function GetMemoBox() As System.Windows.Forms.TextBox
-        Return MemoBox
+    Friend Function GetRecipientBox() As System.Windows.Forms.TextBox
+        Return RecipientBox
     End Function
     Friend Function GetRefreshTimer() As System.Windows.Forms.Timer
         Return RefreshTimer

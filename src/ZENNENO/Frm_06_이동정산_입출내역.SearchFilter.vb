@@ -20,29 +20,29 @@ Partial Public Class Frm_06_이동정산_입출내역
         Dim sCriteria = ""
         Dim iCriteria = ""
 
-        If GetDateBox().Text.Trim = "" And
-            GetMemoBox().Text.Trim = "" And
-            GetAmountBox().Text.Trim = "" And
+        If GetProductCodeBox().Text.Trim = "" And
+            GetRecipientBox().Text.Trim = "" And
+            GetDeliveryDriverBox().Text.Trim = "" And
             GetCodeBox().Text.Trim = "" Then
 
             sCriteria = ""
         Else
 
 
-            If GetDateBox().Text.Trim <> "" Then
-                sCriteria += iCriteria + " ([DH_단품코드] like " + ControlChars.Quote + "%" + GetDateBox().Text.Trim + "%" + ControlChars.Quote + ") "
+            If GetProductCodeBox().Text.Trim <> "" Then
+                sCriteria += iCriteria + " ([DH_단품코드] like " + ControlChars.Quote + "%" + GetProductCodeBox().Text.Trim + "%" + ControlChars.Quote + ") "
                 iCriteria = " and "
             Else
 
             End If
-            If GetMemoBox().Text.Trim <> "" Then
-                sCriteria += iCriteria + " ([DH_수취인] like " + ControlChars.Quote + "%" + GetMemoBox().Text.Trim + "%" + ControlChars.Quote + ") "
+            If GetRecipientBox().Text.Trim <> "" Then
+                sCriteria += iCriteria + " ([DH_수취인] like " + ControlChars.Quote + "%" + GetRecipientBox().Text.Trim + "%" + ControlChars.Quote + ") "
                 iCriteria = " and "
             Else
 
             End If
-            If GetAmountBox().Text.Trim <> "" Then
-                sCriteria += iCriteria + " ([DH_배송기사] like " + ControlChars.Quote + "%" + GetAmountBox().Text.Trim + "%" + ControlChars.Quote + ") "
+            If GetDeliveryDriverBox().Text.Trim <> "" Then
+                sCriteria += iCriteria + " ([DH_배송기사] like " + ControlChars.Quote + "%" + GetDeliveryDriverBox().Text.Trim + "%" + ControlChars.Quote + ") "
                 iCriteria = " and "
             Else
 
@@ -75,22 +75,22 @@ Partial Public Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private Sub OnNameSearchKeyDown(sender As Object, e As KeyEventArgs) Handles MemoBox.KeyDown
+    Private Sub OnNameSearchKeyDown(sender As Object, e As KeyEventArgs) Handles RecipientBox.KeyDown
         If e.KeyCode = Keys.ProcessKey Then
             Return
         End If
 
         If e.KeyCode = Keys.Enter Then
-            _itemName = GetMemoBox().Text.Trim
+            _itemName = GetRecipientBox().Text.Trim
 
             이동정산_검색내역_옮기기()
         Else
 
-            If GetMemoBox().Text.Length > 1 Then
+            If GetRecipientBox().Text.Length > 1 Then
 
                 If _isExporting Or e.KeyCode = Keys.Enter Then
-                    If _itemName <> GetMemoBox().Text.Trim Then
-                        _itemName = GetMemoBox().Text.Trim
+                    If _itemName <> GetRecipientBox().Text.Trim Then
+                        _itemName = GetRecipientBox().Text.Trim
                         이동정산_검색내역_옮기기()
                     End If
                 End If
@@ -171,10 +171,10 @@ Partial Public Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private Sub OnClearFiltersClick(sender As Object, e As EventArgs) Handles CancelButton.Click
-        GetDateBox().Text = ""
-        GetMemoBox().Text = ""
-        GetAmountBox().Text = ""
+    Private Sub OnClearFiltersClick(sender As Object, e As EventArgs) Handles ClearFiltersButton.Click
+        GetProductCodeBox().Text = ""
+        GetRecipientBox().Text = ""
+        GetDeliveryDriverBox().Text = ""
         GetCodeBox().Text = ""
         _isLoading = False
 
@@ -471,18 +471,18 @@ ErrHandler:
         MsgBox("오류 " & Err.Description, vbCritical)
     End Sub
 
-    Private Sub OnPrimaryFilterKeyDown(sender As Object, e As KeyEventArgs) Handles DateBox.KeyDown
+    Private Sub OnPrimaryFilterKeyDown(sender As Object, e As KeyEventArgs) Handles ProductCodeBox.KeyDown
 
         Dim 조건목록 As New Dictionary(Of TextBox, String)
         조건목록.Add(GetCodeBox(), "[DH_단품코드]")
-        조건목록.Add(GetMemoBox(), "[DH_수취인]")
-        조건목록.Add(GetDateBox(), "[DH_배송기사]")
+        조건목록.Add(GetRecipientBox(), "[DH_수취인]")
+        조건목록.Add(GetProductCodeBox(), "[DH_배송기사]")
 
         If e.KeyCode = Keys.ProcessKey Then
             Return
         End If
 
-        If e.KeyCode = Keys.Enter OrElse GetDateBox().Text.Length > 1 Then
+        If e.KeyCode = Keys.Enter OrElse GetProductCodeBox().Text.Length > 1 Then
             FilterGrid_MultiTextbox_20250806(GetSelectionGrid(),
                      _bindingSource,
                      조건목록, 2)
@@ -493,8 +493,8 @@ ErrHandler:
 
         Dim 조건목록 As New Dictionary(Of TextBox, String)
         조건목록.Add(GetCodeBox(), "[단품코드]")
-        조건목록.Add(GetMemoBox(), "[업체]")
-        조건목록.Add(GetDateBox(), "[배송기사]")
+        조건목록.Add(GetRecipientBox(), "[업체]")
+        조건목록.Add(GetProductCodeBox(), "[배송기사]")
 
 
         If e.KeyCode = Keys.ProcessKey Then

@@ -207,7 +207,7 @@ Partial Public Class Frm_06_이동정산_입출내역
 
     End Sub
 
-    Private Sub OnRefreshClick(sender As Object, e As EventArgs) Handles ConfirmButton.Click
+    Private Sub OnRefreshClick(sender As Object, e As EventArgs) Handles SearchButton.Click
 
         ' DoEvents lets the label and panel paint before the loads block the UI thread.
         SummaryLabel.Text = "Waiting..."
