@@ -9,33 +9,33 @@ Partial Class frm_가상계좌_기사충전하기_2016
     Friend WithEvents AmountLabel As System.Windows.Forms.Label
     Friend WithEvents AmountInput As NumberInputControl.NumberInput
     Friend WithEvents SubmitButton As System.Windows.Forms.Button
-    Friend WithEvents StatusLabel As System.Windows.Forms.Label
+    Friend WithEvents EmployeeCodeLabel As System.Windows.Forms.Label
     Friend WithEvents HistoryGrid2 As System.Windows.Forms.DataGridView
     Friend WithEvents DateColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents AmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DescriptionColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents ReloadButton As System.Windows.Forms.Button
     Friend WithEvents DriverGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents DriverNameLabel As System.Windows.Forms.Label
+    Friend WithEvents AgencyNameLabel As System.Windows.Forms.Label
     Friend WithEvents ConfirmButton As System.Windows.Forms.Button
-    Friend WithEvents ResidentNumberBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents StartDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ResidentNumberLabel As System.Windows.Forms.Label
-    Friend WithEvents PhoneNumberBox As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents PhoneLabel As System.Windows.Forms.Label
+    Friend WithEvents EndDateBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents DriverBalanceLabel As System.Windows.Forms.Label
     Friend WithEvents BalanceLabel2 As System.Windows.Forms.Label
     Friend WithEvents DepositLabel As System.Windows.Forms.Label
     Friend WithEvents ExpiryLabel As System.Windows.Forms.Label
-    Friend WithEvents BankLabel As System.Windows.Forms.Label
+    Friend WithEvents DriverBalanceLabel2 As System.Windows.Forms.Label
     Friend WithEvents BankNameLabel As System.Windows.Forms.Label
-    Friend WithEvents FeeLabel As System.Windows.Forms.Label
-    Friend WithEvents TotalLabel As System.Windows.Forms.Label
-    Friend WithEvents NoticeLabel As System.Windows.Forms.Label
-    Friend WithEvents CardNumberLabel As System.Windows.Forms.Label
+    Friend WithEvents SellingOutLabel As System.Windows.Forms.Label
+    Friend WithEvents PointOutLabel As System.Windows.Forms.Label
+    Friend WithEvents PointInLabel As System.Windows.Forms.Label
+    Friend WithEvents SellingInLabel As System.Windows.Forms.Label
     Friend WithEvents ReceiptLabel As System.Windows.Forms.Label
-    Friend WithEvents MemoLabel As System.Windows.Forms.Label
+    Friend WithEvents PreviousClosingDateLabel As System.Windows.Forms.Label
     Friend WithEvents DateLabel As System.Windows.Forms.Label
     Friend WithEvents TimeLabel As System.Windows.Forms.Label
-    Friend WithEvents ChargeTypeBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CarNumberBox As System.Windows.Forms.ComboBox
     Friend WithEvents PaymentGrid As System.Windows.Forms.DataGridView
     Friend WithEvents RefreshButton As System.Windows.Forms.Button
     Friend WithEvents CountLabel As System.Windows.Forms.Label
@@ -46,7 +46,7 @@ Partial Class frm_가상계좌_기사충전하기_2016
     Friend WithEvents BalanceLabel As System.Windows.Forms.Label
     Friend WithEvents HistoryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DetailGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents NoteLabel As System.Windows.Forms.Label
+    Friend WithEvents EmployeeCodeLabel2 As System.Windows.Forms.Label
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -70,33 +70,33 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.AmountLabel = New System.Windows.Forms.Label()
         Me.AmountInput = New NumberInputControl.NumberInput()
         Me.SubmitButton = New System.Windows.Forms.Button()
-        Me.StatusLabel = New System.Windows.Forms.Label()
+        Me.EmployeeCodeLabel = New System.Windows.Forms.Label()
         Me.HistoryGrid2 = New System.Windows.Forms.DataGridView()
         Me.DateColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.AmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DescriptionColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.CancelButton = New System.Windows.Forms.Button()
+        Me.ReloadButton = New System.Windows.Forms.Button()
         Me.DriverGrid = New System.Windows.Forms.DataGridView()
-        Me.DriverNameLabel = New System.Windows.Forms.Label()
+        Me.AgencyNameLabel = New System.Windows.Forms.Label()
         Me.ConfirmButton = New System.Windows.Forms.Button()
-        Me.ResidentNumberBox = New System.Windows.Forms.MaskedTextBox()
+        Me.StartDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.ResidentNumberLabel = New System.Windows.Forms.Label()
-        Me.PhoneNumberBox = New System.Windows.Forms.MaskedTextBox()
-        Me.PhoneLabel = New System.Windows.Forms.Label()
+        Me.EndDateBox = New System.Windows.Forms.MaskedTextBox()
+        Me.DriverBalanceLabel = New System.Windows.Forms.Label()
         Me.BalanceLabel2 = New System.Windows.Forms.Label()
         Me.DepositLabel = New System.Windows.Forms.Label()
         Me.ExpiryLabel = New System.Windows.Forms.Label()
-        Me.BankLabel = New System.Windows.Forms.Label()
+        Me.DriverBalanceLabel2 = New System.Windows.Forms.Label()
         Me.BankNameLabel = New System.Windows.Forms.Label()
-        Me.FeeLabel = New System.Windows.Forms.Label()
-        Me.TotalLabel = New System.Windows.Forms.Label()
-        Me.NoticeLabel = New System.Windows.Forms.Label()
-        Me.CardNumberLabel = New System.Windows.Forms.Label()
+        Me.SellingOutLabel = New System.Windows.Forms.Label()
+        Me.PointOutLabel = New System.Windows.Forms.Label()
+        Me.PointInLabel = New System.Windows.Forms.Label()
+        Me.SellingInLabel = New System.Windows.Forms.Label()
         Me.ReceiptLabel = New System.Windows.Forms.Label()
-        Me.MemoLabel = New System.Windows.Forms.Label()
+        Me.PreviousClosingDateLabel = New System.Windows.Forms.Label()
         Me.DateLabel = New System.Windows.Forms.Label()
         Me.TimeLabel = New System.Windows.Forms.Label()
-        Me.ChargeTypeBox = New System.Windows.Forms.ComboBox()
+        Me.CarNumberBox = New System.Windows.Forms.ComboBox()
         Me.PaymentGrid = New System.Windows.Forms.DataGridView()
         Me.RefreshButton = New System.Windows.Forms.Button()
         Me.CountLabel = New System.Windows.Forms.Label()
@@ -107,7 +107,7 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.BalanceLabel = New System.Windows.Forms.Label()
         Me.HistoryGrid = New System.Windows.Forms.DataGridView()
         Me.DetailGrid = New System.Windows.Forms.DataGridView()
-        Me.NoteLabel = New System.Windows.Forms.Label()
+        Me.EmployeeCodeLabel2 = New System.Windows.Forms.Label()
         Me.ChargePanel.SuspendLayout()
         CType(Me.HistoryGrid2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DriverGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -126,7 +126,7 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.ChargePanel.Controls.Add(Me.AmountLabel)
         Me.ChargePanel.Controls.Add(Me.AmountInput)
         Me.ChargePanel.Controls.Add(Me.SubmitButton)
-        Me.ChargePanel.Controls.Add(Me.StatusLabel)
+        Me.ChargePanel.Controls.Add(Me.EmployeeCodeLabel)
         Me.ChargePanel.Location = New System.Drawing.Point(528, 9)
         Me.ChargePanel.Name = "상단_검색창"
         Me.ChargePanel.Size = New System.Drawing.Size(459, 63)
@@ -198,15 +198,15 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.SubmitButton.Text = "검 색"
         Me.SubmitButton.UseVisualStyleBackColor = False
         '
-        'StatusLabel
+        'EmployeeCodeLabel
         '
-        Me.StatusLabel.BackColor = System.Drawing.Color.White
-        Me.StatusLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.StatusLabel.Location = New System.Drawing.Point(87, 7)
-        Me.StatusLabel.Name = ""
-        Me.StatusLabel.Size = New System.Drawing.Size(106, 21)
-        Me.StatusLabel.TabIndex = 88
-        Me.StatusLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.EmployeeCodeLabel.BackColor = System.Drawing.Color.White
+        Me.EmployeeCodeLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EmployeeCodeLabel.Location = New System.Drawing.Point(87, 7)
+        Me.EmployeeCodeLabel.Name = ""
+        Me.EmployeeCodeLabel.Size = New System.Drawing.Size(106, 21)
+        Me.EmployeeCodeLabel.TabIndex = 88
+        Me.EmployeeCodeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'HistoryGrid2
         '
@@ -274,16 +274,16 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.DescriptionColumn.ReadOnly = True
         Me.DescriptionColumn.Width = 85
         '
-        'CancelButton
+        'ReloadButton
         '
-        Me.CancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.CancelButton.Location = New System.Drawing.Point(151, 585)
-        Me.CancelButton.Name = "Btn_search"
-        Me.CancelButton.Size = New System.Drawing.Size(104, 27)
-        Me.CancelButton.TabIndex = 114
-        Me.CancelButton.Text = "업체검색"
-        Me.CancelButton.UseVisualStyleBackColor = True
-        Me.CancelButton.Visible = False
+        Me.ReloadButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ReloadButton.Location = New System.Drawing.Point(151, 585)
+        Me.ReloadButton.Name = "Btn_search"
+        Me.ReloadButton.Size = New System.Drawing.Size(104, 27)
+        Me.ReloadButton.TabIndex = 114
+        Me.ReloadButton.Text = "업체검색"
+        Me.ReloadButton.UseVisualStyleBackColor = True
+        Me.ReloadButton.Visible = False
         '
         'DriverGrid
         '
@@ -329,17 +329,17 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.DriverGrid.Size = New System.Drawing.Size(674, 431)
         Me.DriverGrid.TabIndex = 113
         '
-        'DriverNameLabel
+        'AgencyNameLabel
         '
-        Me.DriverNameLabel.BackColor = System.Drawing.Color.White
-        Me.DriverNameLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.DriverNameLabel.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.DriverNameLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.DriverNameLabel.Location = New System.Drawing.Point(127, 15)
-        Me.DriverNameLabel.Name = "lbl_건수"
-        Me.DriverNameLabel.Size = New System.Drawing.Size(181, 21)
-        Me.DriverNameLabel.TabIndex = 102
-        Me.DriverNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.AgencyNameLabel.BackColor = System.Drawing.Color.White
+        Me.AgencyNameLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.AgencyNameLabel.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.AgencyNameLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.AgencyNameLabel.Location = New System.Drawing.Point(127, 15)
+        Me.AgencyNameLabel.Name = "lbl_건수"
+        Me.AgencyNameLabel.Size = New System.Drawing.Size(181, 21)
+        Me.AgencyNameLabel.TabIndex = 102
+        Me.AgencyNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'ConfirmButton
         '
@@ -352,15 +352,15 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.ConfirmButton.Text = "Log hide"
         Me.ConfirmButton.UseVisualStyleBackColor = False
         '
-        'ResidentNumberBox
+        'StartDateBox
         '
-        Me.ResidentNumberBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ResidentNumberBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.ResidentNumberBox.Location = New System.Drawing.Point(315, 630)
-        Me.ResidentNumberBox.Mask = "다.자동"
-        Me.ResidentNumberBox.Name = "TB_검색어"
-        Me.ResidentNumberBox.Size = New System.Drawing.Size(95, 25)
-        Me.ResidentNumberBox.TabIndex = 108
+        Me.StartDateBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.StartDateBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.StartDateBox.Location = New System.Drawing.Point(315, 630)
+        Me.StartDateBox.Mask = "다.자동"
+        Me.StartDateBox.Name = "TB_검색어"
+        Me.StartDateBox.Size = New System.Drawing.Size(95, 25)
+        Me.StartDateBox.TabIndex = 108
         '
         'ResidentNumberLabel
         '
@@ -372,25 +372,25 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.ResidentNumberLabel.TabIndex = 111
         Me.ResidentNumberLabel.Text = "검색"
         '
-        'PhoneNumberBox
+        'EndDateBox
         '
-        Me.PhoneNumberBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.PhoneNumberBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.PhoneNumberBox.Location = New System.Drawing.Point(443, 630)
-        Me.PhoneNumberBox.Mask = "다.자동"
-        Me.PhoneNumberBox.Name = "lbl_기사수"
-        Me.PhoneNumberBox.Size = New System.Drawing.Size(91, 25)
-        Me.PhoneNumberBox.TabIndex = 110
+        Me.EndDateBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.EndDateBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.EndDateBox.Location = New System.Drawing.Point(443, 630)
+        Me.EndDateBox.Mask = "다.자동"
+        Me.EndDateBox.Name = "lbl_기사수"
+        Me.EndDateBox.Size = New System.Drawing.Size(91, 25)
+        Me.EndDateBox.TabIndex = 110
         '
-        'PhoneLabel
+        'DriverBalanceLabel
         '
-        Me.PhoneLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.PhoneLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PhoneLabel.Location = New System.Drawing.Point(414, 15)
-        Me.PhoneLabel.Name = "Label7"
-        Me.PhoneLabel.Size = New System.Drawing.Size(101, 21)
-        Me.PhoneLabel.TabIndex = 105
-        Me.PhoneLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.DriverBalanceLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.DriverBalanceLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DriverBalanceLabel.Location = New System.Drawing.Point(414, 15)
+        Me.DriverBalanceLabel.Name = "Label7"
+        Me.DriverBalanceLabel.Size = New System.Drawing.Size(101, 21)
+        Me.DriverBalanceLabel.TabIndex = 105
+        Me.DriverBalanceLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BalanceLabel2
         '
@@ -425,16 +425,16 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.ExpiryLabel.Text = "관리업체 리스트"
         Me.ExpiryLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'BankLabel
+        'DriverBalanceLabel2
         '
-        Me.BankLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.BankLabel.BackColor = System.Drawing.Color.White
-        Me.BankLabel.Location = New System.Drawing.Point(888, 355)
-        Me.BankLabel.Name = "lbl_위약금_금지기간"
-        Me.BankLabel.Size = New System.Drawing.Size(128, 27)
-        Me.BankLabel.TabIndex = 123
-        Me.BankLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.BankLabel.Visible = False
+        Me.DriverBalanceLabel2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DriverBalanceLabel2.BackColor = System.Drawing.Color.White
+        Me.DriverBalanceLabel2.Location = New System.Drawing.Point(888, 355)
+        Me.DriverBalanceLabel2.Name = "lbl_위약금_금지기간"
+        Me.DriverBalanceLabel2.Size = New System.Drawing.Size(128, 27)
+        Me.DriverBalanceLabel2.TabIndex = 123
+        Me.DriverBalanceLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.DriverBalanceLabel2.Visible = False
         '
         'BankNameLabel
         '
@@ -448,49 +448,49 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.BankNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.BankNameLabel.Visible = False
         '
-        'FeeLabel
+        'SellingOutLabel
         '
-        Me.FeeLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.FeeLabel.BackColor = System.Drawing.Color.White
-        Me.FeeLabel.Location = New System.Drawing.Point(722, 355)
-        Me.FeeLabel.Name = "Label23"
-        Me.FeeLabel.Size = New System.Drawing.Size(104, 27)
-        Me.FeeLabel.TabIndex = 124
-        Me.FeeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.FeeLabel.Visible = False
+        Me.SellingOutLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.SellingOutLabel.BackColor = System.Drawing.Color.White
+        Me.SellingOutLabel.Location = New System.Drawing.Point(722, 355)
+        Me.SellingOutLabel.Name = "Label23"
+        Me.SellingOutLabel.Size = New System.Drawing.Size(104, 27)
+        Me.SellingOutLabel.TabIndex = 124
+        Me.SellingOutLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.SellingOutLabel.Visible = False
         '
-        'TotalLabel
+        'PointOutLabel
         '
-        Me.TotalLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.TotalLabel.BackColor = System.Drawing.Color.White
-        Me.TotalLabel.Location = New System.Drawing.Point(659, 355)
-        Me.TotalLabel.Name = "Label2"
-        Me.TotalLabel.Size = New System.Drawing.Size(57, 27)
-        Me.TotalLabel.TabIndex = 126
-        Me.TotalLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.TotalLabel.Visible = False
+        Me.PointOutLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PointOutLabel.BackColor = System.Drawing.Color.White
+        Me.PointOutLabel.Location = New System.Drawing.Point(659, 355)
+        Me.PointOutLabel.Name = "Label2"
+        Me.PointOutLabel.Size = New System.Drawing.Size(57, 27)
+        Me.PointOutLabel.TabIndex = 126
+        Me.PointOutLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.PointOutLabel.Visible = False
         '
-        'NoticeLabel
+        'PointInLabel
         '
-        Me.NoticeLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.NoticeLabel.BackColor = System.Drawing.Color.White
-        Me.NoticeLabel.Location = New System.Drawing.Point(451, 355)
-        Me.NoticeLabel.Name = "Label3"
-        Me.NoticeLabel.Size = New System.Drawing.Size(54, 27)
-        Me.NoticeLabel.TabIndex = 125
-        Me.NoticeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.NoticeLabel.Visible = False
+        Me.PointInLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PointInLabel.BackColor = System.Drawing.Color.White
+        Me.PointInLabel.Location = New System.Drawing.Point(451, 355)
+        Me.PointInLabel.Name = "Label3"
+        Me.PointInLabel.Size = New System.Drawing.Size(54, 27)
+        Me.PointInLabel.TabIndex = 125
+        Me.PointInLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.PointInLabel.Visible = False
         '
-        'CardNumberLabel
+        'SellingInLabel
         '
-        Me.CardNumberLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.CardNumberLabel.BackColor = System.Drawing.Color.White
-        Me.CardNumberLabel.Location = New System.Drawing.Point(511, 355)
-        Me.CardNumberLabel.Name = "Label4"
-        Me.CardNumberLabel.Size = New System.Drawing.Size(131, 27)
-        Me.CardNumberLabel.TabIndex = 118
-        Me.CardNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.CardNumberLabel.Visible = False
+        Me.SellingInLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.SellingInLabel.BackColor = System.Drawing.Color.White
+        Me.SellingInLabel.Location = New System.Drawing.Point(511, 355)
+        Me.SellingInLabel.Name = "Label4"
+        Me.SellingInLabel.Size = New System.Drawing.Size(131, 27)
+        Me.SellingInLabel.TabIndex = 118
+        Me.SellingInLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.SellingInLabel.Visible = False
         '
         'ReceiptLabel
         '
@@ -504,16 +504,16 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.ReceiptLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.ReceiptLabel.Visible = False
         '
-        'MemoLabel
+        'PreviousClosingDateLabel
         '
-        Me.MemoLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.MemoLabel.BackColor = System.Drawing.Color.White
-        Me.MemoLabel.Location = New System.Drawing.Point(840, 322)
-        Me.MemoLabel.Name = "Label13"
-        Me.MemoLabel.Size = New System.Drawing.Size(175, 24)
-        Me.MemoLabel.TabIndex = 119
-        Me.MemoLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.MemoLabel.Visible = False
+        Me.PreviousClosingDateLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PreviousClosingDateLabel.BackColor = System.Drawing.Color.White
+        Me.PreviousClosingDateLabel.Location = New System.Drawing.Point(840, 322)
+        Me.PreviousClosingDateLabel.Name = "Label13"
+        Me.PreviousClosingDateLabel.Size = New System.Drawing.Size(175, 24)
+        Me.PreviousClosingDateLabel.TabIndex = 119
+        Me.PreviousClosingDateLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.PreviousClosingDateLabel.Visible = False
         '
         'DateLabel
         '
@@ -538,18 +538,18 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.TimeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.TimeLabel.Visible = False
         '
-        'ChargeTypeBox
+        'CarNumberBox
         '
-        Me.ChargeTypeBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ChargeTypeBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.ChargeTypeBox.FormattingEnabled = True
-        Me.ChargeTypeBox.Items.AddRange(New Object() {"신규 등록순", "신규 최대순", "기존건 최대순"})
-        Me.ChargeTypeBox.Location = New System.Drawing.Point(41, 588)
-        Me.ChargeTypeBox.Name = "rdo_검색_월"
-        Me.ChargeTypeBox.Size = New System.Drawing.Size(80, 21)
-        Me.ChargeTypeBox.TabIndex = 127
-        Me.ChargeTypeBox.Text = "신규 등록순"
-        Me.ChargeTypeBox.Visible = False
+        Me.CarNumberBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CarNumberBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.CarNumberBox.FormattingEnabled = True
+        Me.CarNumberBox.Items.AddRange(New Object() {"신규 등록순", "신규 최대순", "기존건 최대순"})
+        Me.CarNumberBox.Location = New System.Drawing.Point(41, 588)
+        Me.CarNumberBox.Name = "rdo_검색_월"
+        Me.CarNumberBox.Size = New System.Drawing.Size(80, 21)
+        Me.CarNumberBox.TabIndex = 127
+        Me.CarNumberBox.Text = "신규 등록순"
+        Me.CarNumberBox.Visible = False
         '
         'PaymentGrid
         '
@@ -673,15 +673,15 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.DetailGrid.TabIndex = 133
         Me.DetailGrid.Visible = False
         '
-        'NoteLabel
+        'EmployeeCodeLabel2
         '
-        Me.NoteLabel.BackColor = System.Drawing.Color.White
-        Me.NoteLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.NoteLabel.Location = New System.Drawing.Point(127, 44)
-        Me.NoteLabel.Name = "Label15"
-        Me.NoteLabel.Size = New System.Drawing.Size(181, 21)
-        Me.NoteLabel.TabIndex = 88
-        Me.NoteLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.EmployeeCodeLabel2.BackColor = System.Drawing.Color.White
+        Me.EmployeeCodeLabel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EmployeeCodeLabel2.Location = New System.Drawing.Point(127, 44)
+        Me.EmployeeCodeLabel2.Name = "Label15"
+        Me.EmployeeCodeLabel2.Size = New System.Drawing.Size(181, 21)
+        Me.EmployeeCodeLabel2.TabIndex = 88
+        Me.EmployeeCodeLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'frm_가상계좌_기사충전하기_2016
         '
@@ -695,31 +695,31 @@ Partial Class frm_가상계좌_기사충전하기_2016
         Me.Controls.Add(Me.ConfirmButton2)
         Me.Controls.Add(Me.StatusLabel2)
         Me.Controls.Add(Me.RefreshButton)
-        Me.Controls.Add(Me.NoteLabel)
+        Me.Controls.Add(Me.EmployeeCodeLabel2)
         Me.Controls.Add(Me.PaymentGrid)
-        Me.Controls.Add(Me.ChargeTypeBox)
-        Me.Controls.Add(Me.BankLabel)
+        Me.Controls.Add(Me.CarNumberBox)
+        Me.Controls.Add(Me.DriverBalanceLabel2)
         Me.Controls.Add(Me.BankNameLabel)
-        Me.Controls.Add(Me.FeeLabel)
-        Me.Controls.Add(Me.TotalLabel)
-        Me.Controls.Add(Me.NoticeLabel)
-        Me.Controls.Add(Me.CardNumberLabel)
+        Me.Controls.Add(Me.SellingOutLabel)
+        Me.Controls.Add(Me.PointOutLabel)
+        Me.Controls.Add(Me.PointInLabel)
+        Me.Controls.Add(Me.SellingInLabel)
         Me.Controls.Add(Me.ReceiptLabel)
-        Me.Controls.Add(Me.MemoLabel)
+        Me.Controls.Add(Me.PreviousClosingDateLabel)
         Me.Controls.Add(Me.DateLabel)
         Me.Controls.Add(Me.CountLabel)
         Me.Controls.Add(Me.TimeLabel)
         Me.Controls.Add(Me.ChargePanel)
         Me.Controls.Add(Me.HistoryGrid2)
-        Me.Controls.Add(Me.CancelButton)
+        Me.Controls.Add(Me.ReloadButton)
         Me.Controls.Add(Me.DriverGrid)
-        Me.Controls.Add(Me.DriverNameLabel)
+        Me.Controls.Add(Me.AgencyNameLabel)
         Me.Controls.Add(Me.ConfirmButton)
-        Me.Controls.Add(Me.ResidentNumberBox)
+        Me.Controls.Add(Me.StartDateBox)
         Me.Controls.Add(Me.ResidentNumberLabel)
-        Me.Controls.Add(Me.PhoneNumberBox)
+        Me.Controls.Add(Me.EndDateBox)
         Me.Controls.Add(Me.BalanceLabel)
-        Me.Controls.Add(Me.PhoneLabel)
+        Me.Controls.Add(Me.DriverBalanceLabel)
         Me.Controls.Add(Me.BalanceLabel2)
         Me.Controls.Add(Me.BalanceCaptionLabel)
         Me.Controls.Add(Me.DepositLabel)

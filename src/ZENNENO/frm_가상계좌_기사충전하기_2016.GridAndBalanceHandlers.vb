@@ -9,7 +9,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         기사잔액읽어오기()
     End Sub
 
-    Private Sub OnReloadButtonClick(sender As Object, e As EventArgs) Handles CancelButton.Click
+    Private Sub OnReloadButtonClick(sender As Object, e As EventArgs) Handles ReloadButton.Click
         기본내용읽기()
     End Sub
 
@@ -21,9 +21,9 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         ' _searchDate must be set before 포인트내역보기 and 기사잔액읽어오기 below, because both build their
         ' queries from it. An empty cell would throw here, which On Error Resume Next skips.
         _searchDate = GetHistoryGrid2().CurrentRow.Cells("사원코드").Value.ToString
-        GetStatusLabel().Text = _searchDate
-        GetNoteLabel().Text = _searchDate
-        GetDriverNameLabel().Text = AppGlobals.GlobalState.DatabaseName
+        GetEmployeeCodeLabel().Text = _searchDate
+        GetEmployeeCodeLabel2().Text = _searchDate
+        GetAgencyNameLabel().Text = AppGlobals.GlobalState.DatabaseName
         GetPeriodComboBox().Text = "사원코드"
 
 
@@ -40,10 +40,10 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         ' Keeps the first 10 characters of the server date, the yyyy-MM-dd part, so both date
         ' boxes start on the server's today.
         Dim S As String = Strings.Left(S오늘, 10)
-        GetResidentNumberBox().Text = S
-        GetPhoneNumberBox().Text = S
-        GetStatusLabel().Text = ""
-        GetNoteLabel().Text = ""
+        GetStartDateBox().Text = S
+        GetEndDateBox().Text = S
+        GetEmployeeCodeLabel().Text = ""
+        GetEmployeeCodeLabel2().Text = ""
         GetPeriodComboBox().Text = "관리자"
         GetAccountNumberBox().Text = ""
 
@@ -64,10 +64,10 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
     End Sub
 
 
-    Private Sub OnStartDateButtonClick(sender As Object, e As EventArgs) Handles ResidentNumberBox.Click
-        Dim box As MaskedTextBox = GetResidentNumberBox()
+    Private Sub OnStartDateButtonClick(sender As Object, e As EventArgs) Handles StartDateBox.Click
+        Dim box As MaskedTextBox = GetStartDateBox()
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(box, "지급일자")
-        SetResidentNumberBox(box)
+        SetStartDateBox(box)
         포인트내역보기()
         기사잔액읽어오기()
     End Sub
@@ -80,10 +80,10 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnEndDateButtonClick(sender As Object, e As EventArgs) Handles PhoneNumberBox.Click
-        Dim box As MaskedTextBox = GetPhoneNumberBox()
+    Private Sub OnEndDateButtonClick(sender As Object, e As EventArgs) Handles EndDateBox.Click
+        Dim box As MaskedTextBox = GetEndDateBox()
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(box, "지급일자")
-        SetPhoneNumberBox(box)
+        SetEndDateBox(box)
         포인트내역보기()
         기사잔액읽어오기()
     End Sub
@@ -234,8 +234,8 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
 
 
-        GetPhoneLabel().Text = ""
-        GetBankLabel().Text = ""
+        GetDriverBalanceLabel().Text = ""
+        GetDriverBalanceLabel2().Text = ""
 
         ' The balance and both labels are reset first, so an empty read leaves 0 and blank labels
         ' instead of the previous driver's balance.
@@ -251,8 +251,8 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
             ' / 0 out and 0 in / 20,000 out give 30,000. A driver with no rows gets a NULL sum and
             ' keeps 0.
             If Not IsDBNull(dbRead("SUM1")) Then _driverBalance = Val(dbRead("SUM1"))
-            GetPhoneLabel().Text = Format(_driverBalance, "#,##0")
-            GetBankLabel().Text = Format(_driverBalance, "#,##0")
+            GetDriverBalanceLabel().Text = Format(_driverBalance, "#,##0")
+            GetDriverBalanceLabel2().Text = Format(_driverBalance, "#,##0")
 
         End If
         Finally

@@ -33,11 +33,11 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
     Friend Function GetPaymentGrid() As System.Windows.Forms.DataGridView
         Return PaymentGrid
     End Function
-    Friend Function GetResidentNumberBox() As System.Windows.Forms.MaskedTextBox
-        Return ResidentNumberBox
+    Friend Function GetStartDateBox() As System.Windows.Forms.MaskedTextBox
+        Return StartDateBox
     End Function
-    Friend Function GetPhoneNumberBox() As System.Windows.Forms.MaskedTextBox
-        Return PhoneNumberBox
+    Friend Function GetEndDateBox() As System.Windows.Forms.MaskedTextBox
+        Return EndDateBox
     End Function
     Friend Function GetAccountNumberBox() As System.Windows.Forms.TextBox
         Return AccountNumberBox
@@ -45,53 +45,53 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
     Friend Function GetChargePanel() As System.Windows.Forms.Panel
         Return ChargePanel
     End Function
-    Friend Function GetChargeTypeBox() As System.Windows.Forms.ComboBox
-        Return ChargeTypeBox
+    Friend Function GetCarNumberBox() As System.Windows.Forms.ComboBox
+        Return CarNumberBox
     End Function
-    Friend Function GetStatusLabel() As System.Windows.Forms.Label
-        Return StatusLabel
+    Friend Function GetEmployeeCodeLabel() As System.Windows.Forms.Label
+        Return EmployeeCodeLabel
     End Function
     Friend Function GetStatusLabel2() As System.Windows.Forms.Label
         Return StatusLabel2
     End Function
-    Friend Function GetNoteLabel() As System.Windows.Forms.Label
-        Return NoteLabel
+    Friend Function GetEmployeeCodeLabel2() As System.Windows.Forms.Label
+        Return EmployeeCodeLabel2
     End Function
-    Friend Function GetBankLabel() As System.Windows.Forms.Label
-        Return BankLabel
+    Friend Function GetDriverBalanceLabel2() As System.Windows.Forms.Label
+        Return DriverBalanceLabel2
     End Function
-    Friend Function GetPhoneLabel() As System.Windows.Forms.Label
-        Return PhoneLabel
+    Friend Function GetDriverBalanceLabel() As System.Windows.Forms.Label
+        Return DriverBalanceLabel
     End Function
     Friend Function GetDateLabel() As System.Windows.Forms.Label
         Return DateLabel
     End Function
-    Friend Function GetMemoLabel() As System.Windows.Forms.Label
-        Return MemoLabel
+    Friend Function GetPreviousClosingDateLabel() As System.Windows.Forms.Label
+        Return PreviousClosingDateLabel
     End Function
     Friend Function GetBalanceLabel() As System.Windows.Forms.Label
         Return BalanceLabel
     End Function
-    Friend Function GetDriverNameLabel() As System.Windows.Forms.Label
-        Return DriverNameLabel
+    Friend Function GetAgencyNameLabel() As System.Windows.Forms.Label
+        Return AgencyNameLabel
     End Function
-    Friend Function GetFeeLabel() As System.Windows.Forms.Label
-        Return FeeLabel
+    Friend Function GetSellingOutLabel() As System.Windows.Forms.Label
+        Return SellingOutLabel
     End Function
-    Friend Function GetCardNumberLabel() As System.Windows.Forms.Label
-        Return CardNumberLabel
+    Friend Function GetSellingInLabel() As System.Windows.Forms.Label
+        Return SellingInLabel
     End Function
-    Friend Function GetTotalLabel() As System.Windows.Forms.Label
-        Return TotalLabel
+    Friend Function GetPointOutLabel() As System.Windows.Forms.Label
+        Return PointOutLabel
     End Function
-    Friend Function GetNoticeLabel() As System.Windows.Forms.Label
-        Return NoticeLabel
+    Friend Function GetPointInLabel() As System.Windows.Forms.Label
+        Return PointInLabel
     End Function
-    Friend Sub SetResidentNumberBox(box As System.Windows.Forms.MaskedTextBox)
-        ResidentNumberBox = box
+    Friend Sub SetStartDateBox(box As System.Windows.Forms.MaskedTextBox)
+        StartDateBox = box
     End Sub
-    Friend Sub SetPhoneNumberBox(box As System.Windows.Forms.MaskedTextBox)
-        PhoneNumberBox = box
+    Friend Sub SetEndDateBox(box As System.Windows.Forms.MaskedTextBox)
+        EndDateBox = box
     End Sub
 End Class
 End Namespace

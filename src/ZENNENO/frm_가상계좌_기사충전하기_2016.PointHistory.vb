@@ -49,13 +49,13 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         '기기번호 입력 여부 확인
         If AppGlobals.GlobalState.DatabaseName = "" Then Exit Sub
 
-        If Not IsDate(GetResidentNumberBox.Text) Or Not IsDate(GetPhoneNumberBox.Text) Then
+        If Not IsDate(GetStartDateBox.Text) Or Not IsDate(GetEndDateBox.Text) Then
             MsgBox("조회 날짜를 확인하세요.", vbCritical)
             Exit Sub
         End If
 
-        Dim new_date As Date = CDate(GetResidentNumberBox.Text) ''변경된 날짜를 날짜타입변환후 대입
-        Dim new_date2 As Date = CDate(GetPhoneNumberBox.Text)
+        Dim new_date As Date = CDate(GetStartDateBox.Text) ''변경된 날짜를 날짜타입변환후 대입
+        Dim new_date2 As Date = CDate(GetEndDateBox.Text)
 
 
         Dim LastDate As Integer = DateDiff(DateInterval.Day, new_date, new_date2)
@@ -63,7 +63,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         If LastDate > 31 Then
             MsgBox("최대 31일까지만 조회가 가능합니다.", vbCritical)
             new_date2 = DateAdd("d", +1, new_date)
-            GetPhoneNumberBox.Text = new_date2
+            GetEndDateBox.Text = new_date2
         End If
 
         Dim s_Sdate As String = new_date & "0000"
@@ -107,14 +107,14 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
         DataAccess2.ServerRegistry.Database.CloseReader(conn, myReader)
 
-        GetNoticeLabel.Text = Format(pa, "#,##0")
-        GetTotalLabel.Text = Format(Out_Point_I, "#,##0")
-        GetCardNumberLabel.Text = Format(In_Selling_I, "#,##0")
-        GetFeeLabel.Text = Format(Out_Selling_I, "#,##0")
+        GetPointInLabel.Text = Format(pa, "#,##0")
+        GetPointOutLabel.Text = Format(Out_Point_I, "#,##0")
+        GetSellingInLabel.Text = Format(In_Selling_I, "#,##0")
+        GetSellingOutLabel.Text = Format(Out_Selling_I, "#,##0")
 
-        If GetChargeTypeBox.Text = "" Then
+        If GetCarNumberBox.Text = "" Then
         Else
-            Sel2 = Sel2 + " and A.CarNo1='" & Replace(GetChargeTypeBox.Text, "'", "''") & "' "
+            Sel2 = Sel2 + " and A.CarNo1='" & Replace(GetCarNumberBox.Text, "'", "''") & "' "
         End If
 
         Sel1 = ""
@@ -176,9 +176,9 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
 
         If Hour(Now) >= 0 And Hour(Now) <= 7 Then
-            WW_DAY = GetResidentNumberBox.Text + " 07:00:01"
+            WW_DAY = GetStartDateBox.Text + " 07:00:01"
         Else
-            WW_DAY = GetResidentNumberBox.Text + " 07:00:00"
+            WW_DAY = GetStartDateBox.Text + " 07:00:00"
         End If
 
         ssql = "SELECT  max(JobQend) as jobQend   FROM MG01  Where JobQend < '" + Replace(WW_DAY, "'", "''") + "' "
@@ -197,13 +197,13 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
         ssql2 = ssql2 & "" & AppGlobals.GlobalState.DatabaseName & "" & _searchDate & "" & ssql
         ssql2 = ssql2 + ""
 
-        GetMemoLabel.Text = ""
+        GetPreviousClosingDateLabel.Text = ""
         GetDateLabel.Text = ""
 
         DataAccess2.ServerRegistry.Database.GetReader(conn, ssql2, myReader)
 
         If myReader.Read Then
-            GetMemoLabel.Text = Format(myReader("JobQend"), "yyyy-MM-dd")
+            GetPreviousClosingDateLabel.Text = Format(myReader("JobQend"), "yyyy-MM-dd")
             GetDateLabel.Text = Format(myReader("JobQend"), "yyyy-MM-dd")
         End If
 

@@ -21,7 +21,7 @@ Partial Public Class frm_가상계좌_기사충전하기_2016
 
         ' A row must have been picked earlier, which sets _searchDate, and the status label must
         ' be filled.
-        If _searchDate = "" Or GetStatusLabel().Text = "" Then
+        If _searchDate = "" Or GetEmployeeCodeLabel().Text = "" Then
             MsgBox(StringTable.StringTable.GetResourceString(77940), vbCritical)
             Exit Sub
         End If
