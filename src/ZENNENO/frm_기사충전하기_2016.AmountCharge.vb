@@ -15,7 +15,7 @@ Partial Public Class frm_기사충전하기_2016
             Exit Sub
         End If
 
-        Dim 충전사유 As String = StringTable.StringTable.GetResourceString(1251262) + GetAmountBox().Text
+        Dim 충전사유 As String = StringTable.StringTable.GetResourceString(1251262) + GetChargeReasonBox().Text
         Dim Return_Value As Long = 0
         Dim Result_Message As String = ""
         If AppSettings.Defaults.RetryCount = 1 Then

@@ -19,28 +19,28 @@ Partial Class frm_기사충전하기_2016
         Dim DataGridViewCellStyle7 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.ChargePanel = New System.Windows.Forms.Panel()
         Me.PeriodComboBox = New System.Windows.Forms.ComboBox()
-        Me.AmountBox = New System.Windows.Forms.TextBox()
+        Me.ChargeReasonBox = New System.Windows.Forms.TextBox()
         Me.InfoLabel = New System.Windows.Forms.Label()
         Me.BalanceLabel = New System.Windows.Forms.Label()
         Me.AmountInput = New NumberInputControl.NumberInput()
         Me.ChargeButton = New System.Windows.Forms.Button()
-        Me.TimeLabel = New System.Windows.Forms.Label()
+        Me.DriverIdLabel = New System.Windows.Forms.Label()
         Me.DriverGrid = New System.Windows.Forms.DataGridView()
         Me.AmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DateColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.NoteColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.CancelButton = New System.Windows.Forms.Button()
+        Me.ReloadButton = New System.Windows.Forms.Button()
         Me.SummaryGrid = New System.Windows.Forms.DataGridView()
         Me.NameLabel = New System.Windows.Forms.Label()
         Me.RefreshButton = New System.Windows.Forms.Button()
-        Me.CardNumberBox = New System.Windows.Forms.MaskedTextBox()
+        Me.StartDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.CardLabel = New System.Windows.Forms.Label()
-        Me.PinBox = New System.Windows.Forms.MaskedTextBox()
-        Me.DateLabel = New System.Windows.Forms.Label()
+        Me.EndDateBox = New System.Windows.Forms.MaskedTextBox()
+        Me.DriverBalanceLabel = New System.Windows.Forms.Label()
         Me.FeeLabel = New System.Windows.Forms.Label()
         Me.TotalLabel = New System.Windows.Forms.Label()
         Me.PointLabel2 = New System.Windows.Forms.Label()
-        Me.CodeLabel = New System.Windows.Forms.Label()
+        Me.DriverBalanceLabel2 = New System.Windows.Forms.Label()
         Me.PhoneLabel = New System.Windows.Forms.Label()
         Me.AddressLabel = New System.Windows.Forms.Label()
         Me.MemoLabel = New System.Windows.Forms.Label()
@@ -55,13 +55,13 @@ Partial Class frm_기사충전하기_2016
         Me.CloseButton = New System.Windows.Forms.Button()
         Me.HeaderLabel = New System.Windows.Forms.Label()
         Me.PointLabel = New System.Windows.Forms.Label()
-        Me.ChargeButton2 = New System.Windows.Forms.Button()
+        Me.ExportButton = New System.Windows.Forms.Button()
         Me.ChargeGrid = New System.Windows.Forms.DataGridView()
         Me.CompanyLabel = New System.Windows.Forms.Label()
         Me.EndDateLabel = New System.Windows.Forms.Label()
         Me.HistoryGrid = New System.Windows.Forms.DataGridView()
         Me.ReportGrid = New System.Windows.Forms.DataGridView()
-        Me.TotalLabel2 = New System.Windows.Forms.Label()
+        Me.DriverIdLabel2 = New System.Windows.Forms.Label()
         Me.ChargePanel.SuspendLayout()
         CType(Me.DriverGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.SummaryGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -75,12 +75,12 @@ Partial Class frm_기사충전하기_2016
         '
         Me.ChargePanel.BackColor = System.Drawing.SystemColors.ButtonHighlight
         Me.ChargePanel.Controls.Add(Me.PeriodComboBox)
-        Me.ChargePanel.Controls.Add(Me.AmountBox)
+        Me.ChargePanel.Controls.Add(Me.ChargeReasonBox)
         Me.ChargePanel.Controls.Add(Me.InfoLabel)
         Me.ChargePanel.Controls.Add(Me.BalanceLabel)
         Me.ChargePanel.Controls.Add(Me.AmountInput)
         Me.ChargePanel.Controls.Add(Me.ChargeButton)
-        Me.ChargePanel.Controls.Add(Me.TimeLabel)
+        Me.ChargePanel.Controls.Add(Me.DriverIdLabel)
         Me.ChargePanel.Location = New System.Drawing.Point(528, 9)
         Me.ChargePanel.Name = "m_pnlCpInfo"
         Me.ChargePanel.Size = New System.Drawing.Size(459, 63)
@@ -96,12 +96,12 @@ Partial Class frm_기사충전하기_2016
         Me.PeriodComboBox.Size = New System.Drawing.Size(75, 20)
         Me.PeriodComboBox.TabIndex = 133
         '
-        'AmountBox
+        'ChargeReasonBox
         '
-        Me.AmountBox.Location = New System.Drawing.Point(87, 35)
-        Me.AmountBox.Name = "m_Fname"
-        Me.AmountBox.Size = New System.Drawing.Size(269, 21)
-        Me.AmountBox.TabIndex = 55
+        Me.ChargeReasonBox.Location = New System.Drawing.Point(87, 35)
+        Me.ChargeReasonBox.Name = "m_Fname"
+        Me.ChargeReasonBox.Size = New System.Drawing.Size(269, 21)
+        Me.ChargeReasonBox.TabIndex = 55
         '
         'InfoLabel
         '
@@ -152,15 +152,15 @@ Partial Class frm_기사충전하기_2016
         Me.ChargeButton.Text = "확인"
         Me.ChargeButton.UseVisualStyleBackColor = False
         '
-        'TimeLabel
+        'DriverIdLabel
         '
-        Me.TimeLabel.BackColor = System.Drawing.Color.White
-        Me.TimeLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TimeLabel.Location = New System.Drawing.Point(87, 7)
-        Me.TimeLabel.Name = "m_lblFname"
-        Me.TimeLabel.Size = New System.Drawing.Size(106, 21)
-        Me.TimeLabel.TabIndex = 88
-        Me.TimeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.DriverIdLabel.BackColor = System.Drawing.Color.White
+        Me.DriverIdLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DriverIdLabel.Location = New System.Drawing.Point(87, 7)
+        Me.DriverIdLabel.Name = "m_lblFname"
+        Me.DriverIdLabel.Size = New System.Drawing.Size(106, 21)
+        Me.DriverIdLabel.TabIndex = 88
+        Me.DriverIdLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'DriverGrid
         '
@@ -228,16 +228,16 @@ Partial Class frm_기사충전하기_2016
         Me.NoteColumn.ReadOnly = True
         Me.NoteColumn.Width = 85
         '
-        'CancelButton
+        'ReloadButton
         '
-        Me.CancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.CancelButton.Location = New System.Drawing.Point(151, 585)
-        Me.CancelButton.Name = "BtnDebtSel"
-        Me.CancelButton.Size = New System.Drawing.Size(104, 27)
-        Me.CancelButton.TabIndex = 114
-        Me.CancelButton.Text = "체크삭제"
-        Me.CancelButton.UseVisualStyleBackColor = True
-        Me.CancelButton.Visible = False
+        Me.ReloadButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ReloadButton.Location = New System.Drawing.Point(151, 585)
+        Me.ReloadButton.Name = "BtnDebtSel"
+        Me.ReloadButton.Size = New System.Drawing.Size(104, 27)
+        Me.ReloadButton.TabIndex = 114
+        Me.ReloadButton.Text = "체크삭제"
+        Me.ReloadButton.UseVisualStyleBackColor = True
+        Me.ReloadButton.Visible = False
         '
         'SummaryGrid
         '
@@ -306,15 +306,15 @@ Partial Class frm_기사충전하기_2016
         Me.RefreshButton.Text = "새로 조회"
         Me.RefreshButton.UseVisualStyleBackColor = False
         '
-        'CardNumberBox
+        'StartDateBox
         '
-        Me.CardNumberBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.CardNumberBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.CardNumberBox.Location = New System.Drawing.Point(315, 630)
-        Me.CardNumberBox.Mask = "9999/99/99"
-        Me.CardNumberBox.Name = "m_txtAllocPayDt2"
-        Me.CardNumberBox.Size = New System.Drawing.Size(95, 25)
-        Me.CardNumberBox.TabIndex = 108
+        Me.StartDateBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.StartDateBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.StartDateBox.Location = New System.Drawing.Point(315, 630)
+        Me.StartDateBox.Mask = "9999/99/99"
+        Me.StartDateBox.Name = "m_txtAllocPayDt2"
+        Me.StartDateBox.Size = New System.Drawing.Size(95, 25)
+        Me.StartDateBox.TabIndex = 108
         '
         'CardLabel
         '
@@ -326,25 +326,25 @@ Partial Class frm_기사충전하기_2016
         Me.CardLabel.TabIndex = 111
         Me.CardLabel.Text = "~~"
         '
-        'PinBox
+        'EndDateBox
         '
-        Me.PinBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.PinBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.PinBox.Location = New System.Drawing.Point(443, 630)
-        Me.PinBox.Mask = "9999/99/99"
-        Me.PinBox.Name = "m_txtAllocPayDt1"
-        Me.PinBox.Size = New System.Drawing.Size(91, 25)
-        Me.PinBox.TabIndex = 110
+        Me.EndDateBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.EndDateBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.EndDateBox.Location = New System.Drawing.Point(443, 630)
+        Me.EndDateBox.Mask = "9999/99/99"
+        Me.EndDateBox.Name = "m_txtAllocPayDt1"
+        Me.EndDateBox.Size = New System.Drawing.Size(91, 25)
+        Me.EndDateBox.TabIndex = 110
         '
-        'DateLabel
+        'DriverBalanceLabel
         '
-        Me.DateLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.DateLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.DateLabel.Location = New System.Drawing.Point(414, 15)
-        Me.DateLabel.Name = "m_lblRegDivCd"
-        Me.DateLabel.Size = New System.Drawing.Size(101, 21)
-        Me.DateLabel.TabIndex = 105
-        Me.DateLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.DriverBalanceLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.DriverBalanceLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DriverBalanceLabel.Location = New System.Drawing.Point(414, 15)
+        Me.DriverBalanceLabel.Name = "m_lblRegDivCd"
+        Me.DriverBalanceLabel.Size = New System.Drawing.Size(101, 21)
+        Me.DriverBalanceLabel.TabIndex = 105
+        Me.DriverBalanceLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'FeeLabel
         '
@@ -379,16 +379,16 @@ Partial Class frm_기사충전하기_2016
         Me.PointLabel2.Text = "CMS"
         Me.PointLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'CodeLabel
+        'DriverBalanceLabel2
         '
-        Me.CodeLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.CodeLabel.BackColor = System.Drawing.Color.White
-        Me.CodeLabel.Location = New System.Drawing.Point(888, 355)
-        Me.CodeLabel.Name = "m_lblFcont"
-        Me.CodeLabel.Size = New System.Drawing.Size(128, 27)
-        Me.CodeLabel.TabIndex = 123
-        Me.CodeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.CodeLabel.Visible = False
+        Me.DriverBalanceLabel2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DriverBalanceLabel2.BackColor = System.Drawing.Color.White
+        Me.DriverBalanceLabel2.Location = New System.Drawing.Point(888, 355)
+        Me.DriverBalanceLabel2.Name = "m_lblFcont"
+        Me.DriverBalanceLabel2.Size = New System.Drawing.Size(128, 27)
+        Me.DriverBalanceLabel2.TabIndex = 123
+        Me.DriverBalanceLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.DriverBalanceLabel2.Visible = False
         '
         'PhoneLabel
         '
@@ -550,16 +550,16 @@ Partial Class frm_기사충전하기_2016
         Me.PointLabel.TabIndex = 130
         Me.PointLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'ChargeButton2
+        'ExportButton
         '
-        Me.ChargeButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ChargeButton2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ChargeButton2.Location = New System.Drawing.Point(890, 629)
-        Me.ChargeButton2.Name = "m_btnSlipNm"
-        Me.ChargeButton2.Size = New System.Drawing.Size(98, 27)
-        Me.ChargeButton2.TabIndex = 131
-        Me.ChargeButton2.Text = "수정하기"
-        Me.ChargeButton2.UseVisualStyleBackColor = False
+        Me.ExportButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ExportButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ExportButton.Location = New System.Drawing.Point(890, 629)
+        Me.ExportButton.Name = "m_btnSlipNm"
+        Me.ExportButton.Size = New System.Drawing.Size(98, 27)
+        Me.ExportButton.TabIndex = 131
+        Me.ExportButton.Text = "수정하기"
+        Me.ExportButton.UseVisualStyleBackColor = False
         '
         'ChargeGrid
         '
@@ -627,15 +627,15 @@ Partial Class frm_기사충전하기_2016
         Me.ReportGrid.TabIndex = 133
         Me.ReportGrid.Visible = False
         '
-        'TotalLabel2
+        'DriverIdLabel2
         '
-        Me.TotalLabel2.BackColor = System.Drawing.Color.White
-        Me.TotalLabel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TotalLabel2.Location = New System.Drawing.Point(127, 44)
-        Me.TotalLabel2.Name = "Label19"
-        Me.TotalLabel2.Size = New System.Drawing.Size(181, 21)
-        Me.TotalLabel2.TabIndex = 88
-        Me.TotalLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.DriverIdLabel2.BackColor = System.Drawing.Color.White
+        Me.DriverIdLabel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DriverIdLabel2.Location = New System.Drawing.Point(127, 44)
+        Me.DriverIdLabel2.Name = "Label19"
+        Me.DriverIdLabel2.Size = New System.Drawing.Size(181, 21)
+        Me.DriverIdLabel2.TabIndex = 88
+        Me.DriverIdLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'frm_기사충전하기_2016
         '
@@ -646,13 +646,13 @@ Partial Class frm_기사충전하기_2016
         Me.Controls.Add(Me.ReportGrid)
         Me.Controls.Add(Me.HistoryGrid)
         Me.Controls.Add(Me.ChargeGrid)
-        Me.Controls.Add(Me.ChargeButton2)
+        Me.Controls.Add(Me.ExportButton)
         Me.Controls.Add(Me.PointLabel)
         Me.Controls.Add(Me.CloseButton)
-        Me.Controls.Add(Me.TotalLabel2)
+        Me.Controls.Add(Me.DriverIdLabel2)
         Me.Controls.Add(Me.HistoryGrid2)
         Me.Controls.Add(Me.RegionComboBox)
-        Me.Controls.Add(Me.CodeLabel)
+        Me.Controls.Add(Me.DriverBalanceLabel2)
         Me.Controls.Add(Me.PhoneLabel)
         Me.Controls.Add(Me.AddressLabel)
         Me.Controls.Add(Me.MemoLabel)
@@ -665,15 +665,15 @@ Partial Class frm_기사충전하기_2016
         Me.Controls.Add(Me.VehicleLabel)
         Me.Controls.Add(Me.ChargePanel)
         Me.Controls.Add(Me.DriverGrid)
-        Me.Controls.Add(Me.CancelButton)
+        Me.Controls.Add(Me.ReloadButton)
         Me.Controls.Add(Me.SummaryGrid)
         Me.Controls.Add(Me.NameLabel)
         Me.Controls.Add(Me.RefreshButton)
-        Me.Controls.Add(Me.CardNumberBox)
+        Me.Controls.Add(Me.StartDateBox)
         Me.Controls.Add(Me.CardLabel)
-        Me.Controls.Add(Me.PinBox)
+        Me.Controls.Add(Me.EndDateBox)
         Me.Controls.Add(Me.EndDateLabel)
-        Me.Controls.Add(Me.DateLabel)
+        Me.Controls.Add(Me.DriverBalanceLabel)
         Me.Controls.Add(Me.FeeLabel)
         Me.Controls.Add(Me.CompanyLabel)
         Me.Controls.Add(Me.TotalLabel)
@@ -696,28 +696,28 @@ Partial Class frm_기사충전하기_2016
 
     Friend WithEvents ChargePanel As System.Windows.Forms.Panel
     Friend WithEvents PeriodComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents AmountBox As System.Windows.Forms.TextBox
+    Friend WithEvents ChargeReasonBox As System.Windows.Forms.TextBox
     Friend WithEvents InfoLabel As System.Windows.Forms.Label
     Friend WithEvents BalanceLabel As System.Windows.Forms.Label
     Friend WithEvents AmountInput As NumberInputControl.NumberInput
     Friend WithEvents ChargeButton As System.Windows.Forms.Button
-    Friend WithEvents TimeLabel As System.Windows.Forms.Label
+    Friend WithEvents DriverIdLabel As System.Windows.Forms.Label
     Friend WithEvents DriverGrid As System.Windows.Forms.DataGridView
     Friend WithEvents AmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DateColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents NoteColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents ReloadButton As System.Windows.Forms.Button
     Friend WithEvents SummaryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents NameLabel As System.Windows.Forms.Label
     Friend WithEvents RefreshButton As System.Windows.Forms.Button
-    Friend WithEvents CardNumberBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents StartDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents CardLabel As System.Windows.Forms.Label
-    Friend WithEvents PinBox As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents DateLabel As System.Windows.Forms.Label
+    Friend WithEvents EndDateBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents DriverBalanceLabel As System.Windows.Forms.Label
     Friend WithEvents FeeLabel As System.Windows.Forms.Label
     Friend WithEvents TotalLabel As System.Windows.Forms.Label
     Friend WithEvents PointLabel2 As System.Windows.Forms.Label
-    Friend WithEvents CodeLabel As System.Windows.Forms.Label
+    Friend WithEvents DriverBalanceLabel2 As System.Windows.Forms.Label
     Friend WithEvents PhoneLabel As System.Windows.Forms.Label
     Friend WithEvents AddressLabel As System.Windows.Forms.Label
     Friend WithEvents MemoLabel As System.Windows.Forms.Label
@@ -732,13 +732,13 @@ Partial Class frm_기사충전하기_2016
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents HeaderLabel As System.Windows.Forms.Label
     Friend WithEvents PointLabel As System.Windows.Forms.Label
-    Friend WithEvents ChargeButton2 As System.Windows.Forms.Button
+    Friend WithEvents ExportButton As System.Windows.Forms.Button
     Friend WithEvents ChargeGrid As System.Windows.Forms.DataGridView
     Friend WithEvents CompanyLabel As System.Windows.Forms.Label
     Friend WithEvents EndDateLabel As System.Windows.Forms.Label
     Friend WithEvents HistoryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ReportGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents TotalLabel2 As System.Windows.Forms.Label
+    Friend WithEvents DriverIdLabel2 As System.Windows.Forms.Label
 
 End Class
 End Namespace

@@ -35,8 +35,8 @@ Partial Public Class frm_기사충전하기_2016
         ' history and balance are reloaded below.
         _lastFilterText = DriverGrid.CurrentRow.Cells("가맹비/전합").Value.ToString
 
-        TimeLabel.Text = _lastFilterText
-        TotalLabel2.Text = _lastFilterText
+        DriverIdLabel.Text = _lastFilterText
+        DriverIdLabel2.Text = _lastFilterText
 
         NameLabel.Text = AppGlobals.GlobalState.DatabaseName
         PeriodComboBox.Text = StringTable.StringTable.GetResourceString(1246774)
@@ -61,13 +61,13 @@ Partial Public Class frm_기사충전하기_2016
         ' The first 10 characters take the date part of the server time, so both date boxes start
         ' on the server's day rather than the local clock.
         Dim today As String = Strings.Left(serverDateTime, 10)
-        CardNumberBox.Text = today
+        StartDateBox.Text = today
 
-        PinBox.Text = today
-        TimeLabel.Text = ""
-        TotalLabel2.Text = ""
+        EndDateBox.Text = today
+        DriverIdLabel.Text = ""
+        DriverIdLabel2.Text = ""
         PeriodComboBox.Text = "기사"
-        AmountBox.Text = ""
+        ChargeReasonBox.Text = ""
 
         ' Widths are loaded before 기본내용읽기 so 가불_내역보기 can apply them when it binds ChargeGrid.
         GridSize읽어오기()
@@ -87,10 +87,10 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnDateFieldValidated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CardNumberBox.Click
+    Private Sub OnDateFieldValidated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartDateBox.Click
 
 
-        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(CardNumberBox, "기사 입출금")
+        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(StartDateBox, "기사 입출금")
 
         포인트내역보기()
 
@@ -108,8 +108,8 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnPaymentFieldValidated(ByVal sender As Object, ByVal e As System.EventArgs) Handles PinBox.Click
-        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(PinBox, "기사 잔액")
+    Private Sub OnPaymentFieldValidated(ByVal sender As Object, ByVal e As System.EventArgs) Handles EndDateBox.Click
+        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(EndDateBox, "기사 잔액")
 
         포인트내역보기()
 
@@ -145,7 +145,7 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnReloadButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+    Private Sub OnReloadButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReloadButton.Click
         기본내용읽기()
     End Sub
 
@@ -249,7 +249,7 @@ Partial Public Class frm_기사충전하기_2016
 
     End Sub
 
-    Private Sub OnExportClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChargeButton2.Click
+    Private Sub OnExportClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportButton.Click
 
         App.Configuration.RecordLoader.ExportGridToExcel(SummaryGrid, My.Application.Info.DirectoryPath & "\포인트내역.xls", True)
 
@@ -279,8 +279,8 @@ Partial Public Class frm_기사충전하기_2016
         sql &= StringTable.StringTable.GetResourceString(1247212)
 
 
-        DateLabel.Text = ""
-        CodeLabel.Text = ""
+        DriverBalanceLabel.Text = ""
+        DriverBalanceLabel2.Text = ""
 
 
         ' Balance and labels are cleared first, so a driver with no row shows blank labels and a
@@ -292,8 +292,8 @@ Partial Public Class frm_기사충전하기_2016
         Try
         If reader.Read Then
             _balance = CLng(Val(reader("기사잔액")))
-            DateLabel.Text = Format(_balance, "#,##0")
-            CodeLabel.Text = Format(_balance, "#,##0")
+            DriverBalanceLabel.Text = Format(_balance, "#,##0")
+            DriverBalanceLabel2.Text = Format(_balance, "#,##0")
 
         End If
 

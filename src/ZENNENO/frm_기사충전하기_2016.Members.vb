@@ -27,8 +27,8 @@ Partial Public Class frm_기사충전하기_2016
     Friend Function GetAmountInput() As NumberInputControl.NumberInput
         Return AmountInput
     End Function
-    Friend Function GetAmountBox() As System.Windows.Forms.TextBox
-        Return AmountBox
+    Friend Function GetChargeReasonBox() As System.Windows.Forms.TextBox
+        Return ChargeReasonBox
     End Function
     Friend Function GetPeriodComboBox() As System.Windows.Forms.ComboBox
         Return PeriodComboBox
@@ -36,11 +36,11 @@ Partial Public Class frm_기사충전하기_2016
     Friend Function GetRegionComboBox() As System.Windows.Forms.ComboBox
         Return RegionComboBox
     End Function
-    Friend Function GetCardNumberBox() As System.Windows.Forms.MaskedTextBox
-        Return CardNumberBox
+    Friend Function GetStartDateBox() As System.Windows.Forms.MaskedTextBox
+        Return StartDateBox
     End Function
-    Friend Function GetPinBox() As System.Windows.Forms.MaskedTextBox
-        Return PinBox
+    Friend Function GetEndDateBox() As System.Windows.Forms.MaskedTextBox
+        Return EndDateBox
     End Function
     Friend Function GetAddressLabel() As System.Windows.Forms.Label
         Return AddressLabel
@@ -63,8 +63,8 @@ Partial Public Class frm_기사충전하기_2016
     Friend Function GetStatusLabel() As System.Windows.Forms.Label
         Return StatusLabel
     End Function
-    Friend Function GetTimeLabel() As System.Windows.Forms.Label
-        Return TimeLabel
+    Friend Function GetDriverIdLabel() As System.Windows.Forms.Label
+        Return DriverIdLabel
     End Function
 End Class
 End Namespace

@@ -54,17 +54,17 @@ Partial Class frm_기사충전하기_2016
         If AppGlobals.GlobalState.DatabaseName = "" Then
             Exit Sub
         End If
-        If Not IsDate(GetCardNumberBox.Text) Or Not IsDate(GetPinBox.Text) Then
+        If Not IsDate(GetStartDateBox.Text) Or Not IsDate(GetEndDateBox.Text) Then
             MsgBox("날짜 형식이 올바르지 않습니다.", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        startDate = CDate(GetCardNumberBox.Text)
-        endDate = CDate(GetPinBox.Text)
+        startDate = CDate(GetStartDateBox.Text)
+        endDate = CDate(GetEndDateBox.Text)
         dayCount = CInt(DateDiff(DateInterval.Day, startDate, endDate))
         If dayCount > 31 Then
             MsgBox(StringTable.StringTable.GetResourceString(1244516), MsgBoxStyle.Critical)
             endDate = DateAdd(StringTable.StringTable.GetResourceString(1244568), 1, startDate)
-            GetPinBox.Text = CStr(endDate)
+            GetEndDateBox.Text = CStr(endDate)
         End If
         Dim dateFilter, sql As String
         Dim startText As String = CStr(startDate) & StringTable.StringTable.GetResourceString(1244574)
@@ -152,9 +152,9 @@ Partial Class frm_기사충전하기_2016
         conn = New SqlConnection()
         Dim dateFilter, sql, startText As String
         If Hour(Now) >= 0 And Hour(Now) <= 7 Then
-            startText = CStr(CDate(GetCardNumberBox.Text)) & StringTable.StringTable.GetResourceString(1246262)
+            startText = CStr(CDate(GetStartDateBox.Text)) & StringTable.StringTable.GetResourceString(1246262)
         Else
-            startText = CStr(CDate(GetCardNumberBox.Text)) & StringTable.StringTable.GetResourceString(1246284)
+            startText = CStr(CDate(GetStartDateBox.Text)) & StringTable.StringTable.GetResourceString(1246284)
         End If
         dateFilter = StringTable.StringTable.GetResourceString(1246306) & startText & StringTable.StringTable.GetResourceString(1246334)
         recordCount = 0

@@ -17,7 +17,7 @@ Partial Public Class frm_기사충전하기_2016
             Exit Sub
         End If
 
-        If _lastFilterText = "" Or GetTimeLabel().Text = "" Then
+        If _lastFilterText = "" Or GetDriverIdLabel().Text = "" Then
             MsgBox("기사아이디 또는 충전분류를 선택해 주세요...", vbCritical)
             Exit Sub
         End If
@@ -263,7 +263,7 @@ Partial Public Class frm_기사충전하기_2016
             MsgBox("충전금액을 입력하십시오...", vbCritical)
             Exit Sub
         End If
-        strNT = "가불충전_" & GetAmountBox().Text
+        strNT = "가불충전_" & GetChargeReasonBox().Text
 
 
         Dim lPoint As Long
