@@ -707,7 +707,7 @@ Public Class VirtualAccountChargingTests
         Exec("insert into carmaster (CompCode, Name, Area, CarType) values (@p0, 'Car1', 'North', 'Van')", agency)
         Try
             Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(1, agency)
-                Assert.Equal("30,000", form.GetNameLabel().Text)
+                Assert.Equal("30,000", form.GetBalanceLabel().Text)
                 Assert.Equal("", form.GetAmountInput().Text)
                 Assert.Equal({"Car1(North Van)"}, Listed(form))
             End Using

@@ -195,9 +195,9 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         GetAmountInput().Text = ""
         App.DataAccess.ReportBuilder.ReadDifference(ChargeLimit, _chargedAmount, _agencyBalance, AppGlobals.GlobalState.DatabaseName)
 
-        GetStatusLabel2().Text = Format(ChargeLimit - CurrentBalance, StringTable.StringTable.GetResourceString(53314))
-        GetTotalLabel().Text = Format(_chargedAmount, StringTable.StringTable.GetResourceString(53342))
-        GetNoticeLabel().Text = Format(_agencyBalance, StringTable.StringTable.GetResourceString(53370))
+        GetRemainingLimitLabel().Text = Format(ChargeLimit - CurrentBalance, StringTable.StringTable.GetResourceString(53314))
+        GetChargedAmountLabel().Text = Format(_chargedAmount, StringTable.StringTable.GetResourceString(53342))
+        GetAgencyBalanceLabel().Text = Format(_agencyBalance, StringTable.StringTable.GetResourceString(53370))
 
         Me.Text = AppGlobals.GlobalState.DatabaseName + StringTable.StringTable.GetResourceString(53398) + Format(ChargeLimit, StringTable.StringTable.GetResourceString(53418))
 

@@ -230,9 +230,9 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
 
         ' Shows the limit minus the current balance, e.g. 100000 - 30000 = 70000.
-        GetStatusLabel2().Text = Format$(ChargeLimit - CurrentBalance, StringTable.StringTable.GetResourceString(47658))
-        GetTotalLabel().Text = Format$(_chargedAmount, StringTable.StringTable.GetResourceString(47686))
-        GetNoticeLabel().Text = Format$(_agencyBalance, StringTable.StringTable.GetResourceString(47714))
+        GetRemainingLimitLabel().Text = Format$(ChargeLimit - CurrentBalance, StringTable.StringTable.GetResourceString(47658))
+        GetChargedAmountLabel().Text = Format$(_chargedAmount, StringTable.StringTable.GetResourceString(47686))
+        GetAgencyBalanceLabel().Text = Format$(_agencyBalance, StringTable.StringTable.GetResourceString(47714))
         Me.Text = AppGlobals.GlobalState.DatabaseName + StringTable.StringTable.GetResourceString(47742) + Format$(ChargeLimit, StringTable.StringTable.GetResourceString(47762))
 
     End Sub

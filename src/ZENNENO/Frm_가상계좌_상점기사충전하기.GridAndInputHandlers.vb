@@ -124,10 +124,10 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         ' 1234567 shows as "1,234,567".
         If rs.Read Then
             _pendingAmount = Val(rs.Item("충전_잔액"))
-            DateLabel2.Text = Format(_pendingAmount, "#,###,###,###,##0")
+            ChargeBalanceLabel.Text = Format(_pendingAmount, "#,###,###,###,##0")
         Else
             _pendingAmount = 0
-            DateLabel2.Text = Format(_pendingAmount, "#,###,###,###,##0")
+            ChargeBalanceLabel.Text = Format(_pendingAmount, "#,###,###,###,##0")
         End If
         Finally
             If rs IsNot Nothing Then
@@ -151,7 +151,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
     End Sub
 
     Private Sub HandleAccountCommitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdate2_KeyNo.Click
-        Call DatePicking.DatePickerHelper.PickDateIntoMaskedBox(AccountNumberBox, StringTable.StringTable.GetResourceString(45100))
+        Call DatePicking.DatePickerHelper.PickDateIntoMaskedBox(StartDateBox, StringTable.StringTable.GetResourceString(45100))
         기본내용읽기()
     End Sub
 
@@ -164,7 +164,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
     End Sub
 
     Private Sub HandleAmountCommitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtComCompanyTax_RS.Click
-        Call DatePicking.DatePickerHelper.PickDateIntoMaskedBox(PhoneNumberBox, StringTable.StringTable.GetResourceString(45114))
+        Call DatePicking.DatePickerHelper.PickDateIntoMaskedBox(EndDateBox, StringTable.StringTable.GetResourceString(45114))
         기본내용읽기()
     End Sub
 
@@ -189,8 +189,8 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         ' previous value and the labels and reloads still run.
         On Error Resume Next
         AgentCode = ChargeGrid.CurrentRow.Cells(0).Value.ToString()
-        TotalLabel2.Text = AgentCode
-        DescriptionLabel.Text = AgentCode
+        AgentCodeLabel.Text = AgentCode
+        AgentCodeLabel2.Text = AgentCode
         ' Two spaces do not equal "정  산", so the settlement state is cleared, and the white
         ' background is set right after.
         BankComboBox.Text = "  "

@@ -64,18 +64,18 @@ Partial Class Frm_가상계좌_상점기사충전하기
     Friend Function GetLogGrid() As System.Windows.Forms.DataGridView
         Return dgr_Ready3
     End Function
-    Friend Function GetAccountNumberBox() As System.Windows.Forms.MaskedTextBox
+    Friend Function GetStartDateBox() As System.Windows.Forms.MaskedTextBox
         Return txtdate2_KeyNo
     End Function
-    Friend ReadOnly Property AccountNumberBox As System.Windows.Forms.MaskedTextBox
+    Friend ReadOnly Property StartDateBox As System.Windows.Forms.MaskedTextBox
         Get
             Return txtdate2_KeyNo
         End Get
     End Property
-    Friend Function GetPhoneNumberBox() As System.Windows.Forms.MaskedTextBox
+    Friend Function GetEndDateBox() As System.Windows.Forms.MaskedTextBox
         Return txtComCompanyTax_RS
     End Function
-    Friend ReadOnly Property PhoneNumberBox As System.Windows.Forms.MaskedTextBox
+    Friend ReadOnly Property EndDateBox As System.Windows.Forms.MaskedTextBox
         Get
             Return txtComCompanyTax_RS
         End Get
@@ -108,41 +108,41 @@ Partial Class Frm_가상계좌_상점기사충전하기
     Friend Function GetReceiptCheckBox() As System.Windows.Forms.CheckBox
         Return Label64
     End Function
-    Friend Function GetTotalLabel() As System.Windows.Forms.Label
+    Friend Function GetChargedAmountLabel() As System.Windows.Forms.Label
         Return Label6
     End Function
-    Friend Function GetStatusLabel2() As System.Windows.Forms.Label
+    Friend Function GetRemainingLimitLabel() As System.Windows.Forms.Label
         Return Label5
     End Function
-    Friend Function GetNoticeLabel() As System.Windows.Forms.Label
+    Friend Function GetAgencyBalanceLabel() As System.Windows.Forms.Label
         Return Label7
     End Function
-    Friend ReadOnly Property DateLabel2 As System.Windows.Forms.Label
+    Friend ReadOnly Property ChargeBalanceLabel As System.Windows.Forms.Label
         Get
             Return Label12
         End Get
     End Property
-    Friend Function GetNameLabel() As System.Windows.Forms.Label
+    Friend Function GetBalanceLabel() As System.Windows.Forms.Label
         Return CheckBox2
     End Function
     Friend Function GetAmountLabel() As System.Windows.Forms.Label
         Return Label60
     End Function
-    Friend Function GetInfoLabel() As System.Windows.Forms.Label
+    Friend Function GetNameCaptionLabel() As System.Windows.Forms.Label
         Return Label2
     End Function
-    Friend Function GetLimitLabel() As System.Windows.Forms.Label
+    Friend Function GetSelectionCaptionLabel() As System.Windows.Forms.Label
         Return Label1
     End Function
-    Friend Function GetFeeLabel() As System.Windows.Forms.Label
+    Friend Function GetPhoneCaptionLabel() As System.Windows.Forms.Label
         Return Label4
     End Function
-    Friend ReadOnly Property TotalLabel2 As System.Windows.Forms.Label
+    Friend ReadOnly Property AgentCodeLabel As System.Windows.Forms.Label
         Get
             Return Label3
         End Get
     End Property
-    Friend ReadOnly Property DescriptionLabel As System.Windows.Forms.Label
+    Friend ReadOnly Property AgentCodeLabel2 As System.Windows.Forms.Label
         Get
             Return Label21
         End Get

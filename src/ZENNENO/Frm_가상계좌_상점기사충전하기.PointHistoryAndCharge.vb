@@ -13,13 +13,13 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
 
         If DatabaseName = "" Then Exit Sub
 
-        If Not IsDate(GetAccountNumberBox().Text) Or Not IsDate(GetPhoneNumberBox().Text) Then
+        If Not IsDate(GetStartDateBox().Text) Or Not IsDate(GetEndDateBox().Text) Then
             MsgBox("날짜를 다시 확인해 주세요....!!!", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
-        Dim usedate1 As Date = GetAccountNumberBox().Text
-        Dim usedate2 As Date = GetPhoneNumberBox().Text
+        Dim usedate1 As Date = GetStartDateBox().Text
+        Dim usedate2 As Date = GetEndDateBox().Text
 
         Dim mm2 As Integer = DateDiff(DateInterval.Day, usedate1, usedate2)
 
@@ -28,7 +28,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         If mm2 > 31 Then
             MsgBox("백일내역은 최대 1개월까지 가능 합니다...!!!", MsgBoxStyle.Critical)
             usedate2 = DateAdd("D", 1, usedate1)
-            GetPhoneNumberBox().Text = usedate2
+            GetEndDateBox().Text = usedate2
         End If
 
         Dim Sgrpdate1 As String = usedate1 & " 00:00:00"
@@ -116,9 +116,9 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         If WindowWidth = 1 Then
 
             Me.BackColor = Color.FromArgb(255, 230, 230)
-            GetInfoLabel().Text = "지역명 :"
-            GetLimitLabel().Text = "지역 선택"
-            GetFeeLabel().Text = "지역 전화"
+            GetNameCaptionLabel().Text = "지역명 :"
+            GetSelectionCaptionLabel().Text = "지역 선택"
+            GetPhoneCaptionLabel().Text = "지역 전화"
             StatusMessage = "지역"
 
         Else
@@ -148,9 +148,9 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
             If UserType = 1 Then Me.Close()
 
             Me.BackColor = Color.FromArgb(210, 255, 210)
-            GetInfoLabel().Text = "대리점명 :"
-            GetLimitLabel().Text = "대리점"
-            GetFeeLabel().Text = "대리점 전화"
+            GetNameCaptionLabel().Text = "대리점명 :"
+            GetSelectionCaptionLabel().Text = "대리점"
+            GetPhoneCaptionLabel().Text = "대리점 전화"
 
             GetChargeGrid().Columns(0).Name = "이름"
             StatusMessage = "대리점"
@@ -162,8 +162,8 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         ' that date.
         Dim mSaleDate As String = Microsoft.VisualBasic.Left(msAddate, 10)
 
-        GetAccountNumberBox().Text = mSaleDate
-        GetPhoneNumberBox().Text = mSaleDate
+        GetStartDateBox().Text = mSaleDate
+        GetEndDateBox().Text = mSaleDate
 
         GetTotalLabel2().Text = ""
         GetDescriptionLabel().Text = ""
@@ -176,7 +176,7 @@ Partial Public Class Frm_가상계좌_상점기사충전하기
         ' The stored value is in units of 10,000, so a stored 3 shows as 30,000.
         CurrentBalance = Val(GetOneValue(msg1)) * 10000
 
-        GetNameLabel().Text = Format(CurrentBalance, "#,##0")
+        GetBalanceLabel().Text = Format(CurrentBalance, "#,##0")
 
         대리점_기본설정_읽어오기_20190110()
 
