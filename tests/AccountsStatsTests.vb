@@ -811,10 +811,10 @@ Public Class VirtualAccountChargingTests
         Try
             Using form As New ZENNENO.Frm_01_가상계좌_대리점_상점_기사충전하기
                 Answering(DialogResult.OK, Sub() form.Show())
-                form.GetPhoneTextBox().Text = first
+                form.GetDriverAgencySearchTextBox().Text = first
                 form.기사_대리점_검색내역_옮기기()
                 Assert.Equal({first}, GridText(form.GetDriverGrid()).Select(Function(row) row(0)).ToArray())
-                form.GetSearchTextBox().Text = second.Substring(0, 4)
+                form.GetStoreAgencySearchTextBox().Text = second.Substring(0, 4)
                 form.상점_대리점_검색내역_옮기기()
                 Assert.Equal({second}, GridText(form.GetShopGrid()).Select(Function(row) row(0)).ToArray())
                 Assert.Equal(2, GridText(form.HistoryGrid).Count)

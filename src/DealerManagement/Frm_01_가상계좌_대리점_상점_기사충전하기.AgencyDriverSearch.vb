@@ -3,15 +3,15 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
     Inherits Form
 
 
-    Private Sub OnAgencySearchKeyDown(sender As Object, e As KeyEventArgs) Handles PhoneTextBox.KeyDown
+    Private Sub OnAgencySearchKeyDown(sender As Object, e As KeyEventArgs) Handles DriverAgencySearchTextBox.KeyDown
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         If e.KeyCode = Keys.Enter Then
-            _lastAgencySearch = GetPhoneTextBox.Text.Trim
+            _lastAgencySearch = GetDriverAgencySearchTextBox.Text.Trim
             기사_대리점_검색내역_옮기기()
         Else
-            If GetPhoneTextBox.Text.Length > 1 Or (e.KeyCode = Keys.Enter And GetPhoneTextBox.Text.Trim <> "") Then
-                If _lastAgencySearch <> GetPhoneTextBox.Text.Trim Then
-                    _lastAgencySearch = GetPhoneTextBox.Text.Trim
+            If GetDriverAgencySearchTextBox.Text.Length > 1 Or (e.KeyCode = Keys.Enter And GetDriverAgencySearchTextBox.Text.Trim <> "") Then
+                If _lastAgencySearch <> GetDriverAgencySearchTextBox.Text.Trim Then
+                    _lastAgencySearch = GetDriverAgencySearchTextBox.Text.Trim
                     기사_대리점_검색내역_옮기기()
                 End If
             End If
@@ -22,23 +22,23 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         GetDriverGrid.SuspendLayout()
         Dim 검색작업1 As String = ""
         Dim 검색작업2 As String = ""
-        If GetPhoneTextBox.Text.Trim <> "" Then 검색작업1 = "S_대리점명 like '%" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetPhoneTextBox.Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
+        If GetDriverAgencySearchTextBox.Text.Trim <> "" Then 검색작업1 = "S_대리점명 like '%" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetDriverAgencySearchTextBox.Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
         _agencyBindingSource.Filter = 검색작업1
         GetDriverGrid.DataSource = _agencyBindingSource
         GetDriverGrid.ResumeLayout()
 
     End Sub
 
-    Private Sub OnDriverSearchKeyDown(sender As Object, e As KeyEventArgs) Handles AccountTextBox.KeyDown
+    Private Sub OnDriverSearchKeyDown(sender As Object, e As KeyEventArgs) Handles DriverSearchTextBox.KeyDown
 
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         If e.KeyCode = Keys.Enter Then
-            _agencyFilterText = GetAccountTextBox.Text.Trim
+            _agencyFilterText = GetDriverSearchTextBox.Text.Trim
             기사_검색내역_옮기기()
         Else
-            If GetAccountTextBox.Text.Length > 1 Or (e.KeyCode = Keys.Enter And GetAccountTextBox.Text.Trim <> "") Then
-                If _agencyFilterText <> GetAccountTextBox.Text.Trim Then
-                    _agencyFilterText = GetAccountTextBox.Text.Trim
+            If GetDriverSearchTextBox.Text.Length > 1 Or (e.KeyCode = Keys.Enter And GetDriverSearchTextBox.Text.Trim <> "") Then
+                If _agencyFilterText <> GetDriverSearchTextBox.Text.Trim Then
+                    _agencyFilterText = GetDriverSearchTextBox.Text.Trim
                     기사_검색내역_옮기기()
                 End If
             End If
@@ -49,7 +49,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         GetRecordGrid.SuspendLayout()
         Dim 검색작업1 As String = ""
         Dim 검색작업2 As String = ""
-        If GetAccountTextBox.Text.Trim <> "" Then 검색작업1 = "S_기사명 like '%" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetAccountTextBox.Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
+        If GetDriverSearchTextBox.Text.Trim <> "" Then 검색작업1 = "S_기사명 like '%" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetDriverSearchTextBox.Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
         _driverBindingSource.Filter = 검색작업1
         GetRecordGrid.DataSource = _driverBindingSource
         GetRecordGrid.Columns(0).Width = 350
@@ -66,7 +66,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
     End Sub
 
     Private Sub OnDriverSearchCleared(sender As Object, e As EventArgs) Handles AgentEditButton.Click
-        GetAccountTextBox.Text = ""
+        GetDriverSearchTextBox.Text = ""
         기사_검색내역_옮기기()
     End Sub
 

@@ -9,9 +9,9 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
     Friend WithEvents ConfirmButton As System.Windows.Forms.Button
     Friend WithEvents ResultsGrid As System.Windows.Forms.DataGridView
     Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
-    Friend WithEvents PhoneMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents StartDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents BalanceLabel As System.Windows.Forms.Label
-    Friend WithEvents AccountMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents EndDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents NoticeLabel As System.Windows.Forms.Label
     Friend WithEvents RefreshButton As System.Windows.Forms.Button

@@ -36,9 +36,9 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Me.NoticeLabel = New System.Windows.Forms.Label()
         Me.ResultsGrid = New System.Windows.Forms.DataGridView()
         Me.CancelButton = New System.Windows.Forms.Button()
-        Me.PhoneMaskBox = New System.Windows.Forms.MaskedTextBox()
+        Me.StartDateMaskBox = New System.Windows.Forms.MaskedTextBox()
         Me.BalanceLabel = New System.Windows.Forms.Label()
-        Me.AccountMaskBox = New System.Windows.Forms.MaskedTextBox()
+        Me.EndDateMaskBox = New System.Windows.Forms.MaskedTextBox()
         Me.RefreshButton = New System.Windows.Forms.Button()
         Me.PrintButton = New System.Windows.Forms.Button()
         Me.AgentLabel = New System.Windows.Forms.Label()
@@ -57,20 +57,20 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Me.MainTabs = New System.Windows.Forms.TabControl()
         Me.AccountTab = New System.Windows.Forms.TabPage()
         Me.ShopGrid = New System.Windows.Forms.DataGridView()
-        Me.ShopUrlTextBox = New System.Windows.Forms.TextBox()
+        Me.StoreAgencySearchTextBox = New System.Windows.Forms.TextBox()
         Me.ShopAddButton = New System.Windows.Forms.Button()
         Me.ShopUrlLabel = New System.Windows.Forms.Label()
         Me.ShopNameLabel = New System.Windows.Forms.Label()
         Me.ShopEditButton = New System.Windows.Forms.Button()
-        Me.AmountTextBox = New System.Windows.Forms.TextBox()
+        Me.StoreSearchTextBox = New System.Windows.Forms.TextBox()
         Me.ChargeTab = New System.Windows.Forms.TabPage()
         Me.DriverGrid = New System.Windows.Forms.DataGridView()
-        Me.PhoneTextBox = New System.Windows.Forms.TextBox()
+        Me.DriverAgencySearchTextBox = New System.Windows.Forms.TextBox()
         Me.AgentAddButton = New System.Windows.Forms.Button()
         Me.AgentUrlLabel = New System.Windows.Forms.Label()
         Me.AmountLabel = New System.Windows.Forms.Label()
         Me.AgentEditButton = New System.Windows.Forms.Button()
-        Me.AccountTextBox = New System.Windows.Forms.TextBox()
+        Me.DriverSearchTextBox = New System.Windows.Forms.TextBox()
         Me.RecordGrid = New System.Windows.Forms.DataGridView()
         Me.ImageTab = New System.Windows.Forms.TabPage()
         Me.HistoryGrid = New System.Windows.Forms.DataGridView()
@@ -259,15 +259,15 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Me.CancelButton.Text = "조회(F2)"
         Me.CancelButton.UseVisualStyleBackColor = False
         '
-        'PhoneMaskBox
+        'StartDateMaskBox
         '
-        Me.PhoneMaskBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.PhoneMaskBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.PhoneMaskBox.Location = New System.Drawing.Point(314, 740)
-        Me.PhoneMaskBox.Mask = "### #### ####"
-        Me.PhoneMaskBox.Name = "mTxt전화번호"
-        Me.PhoneMaskBox.Size = New System.Drawing.Size(95, 25)
-        Me.PhoneMaskBox.TabIndex = 91
+        Me.StartDateMaskBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.StartDateMaskBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.StartDateMaskBox.Location = New System.Drawing.Point(314, 740)
+        Me.StartDateMaskBox.Mask = "### #### ####"
+        Me.StartDateMaskBox.Name = "mTxt전화번호"
+        Me.StartDateMaskBox.Size = New System.Drawing.Size(95, 25)
+        Me.StartDateMaskBox.TabIndex = 91
         '
         'BalanceLabel
         '
@@ -279,15 +279,15 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Me.BalanceLabel.TabIndex = 94
         Me.BalanceLabel.Text = "이름"
         '
-        'AccountMaskBox
+        'EndDateMaskBox
         '
-        Me.AccountMaskBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.AccountMaskBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.AccountMaskBox.Location = New System.Drawing.Point(442, 740)
-        Me.AccountMaskBox.Mask = ">?<?????????"
-        Me.AccountMaskBox.Name = "mTxt이름"
-        Me.AccountMaskBox.Size = New System.Drawing.Size(91, 25)
-        Me.AccountMaskBox.TabIndex = 93
+        Me.EndDateMaskBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.EndDateMaskBox.Font = New System.Drawing.Font("돋움", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.EndDateMaskBox.Location = New System.Drawing.Point(442, 740)
+        Me.EndDateMaskBox.Mask = ">?<?????????"
+        Me.EndDateMaskBox.Name = "mTxt이름"
+        Me.EndDateMaskBox.Size = New System.Drawing.Size(91, 25)
+        Me.EndDateMaskBox.TabIndex = 93
         '
         'RefreshButton
         '
@@ -464,12 +464,12 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         'AccountTab
         '
         Me.AccountTab.Controls.Add(Me.ShopGrid)
-        Me.AccountTab.Controls.Add(Me.ShopUrlTextBox)
+        Me.AccountTab.Controls.Add(Me.StoreAgencySearchTextBox)
         Me.AccountTab.Controls.Add(Me.ShopAddButton)
         Me.AccountTab.Controls.Add(Me.ShopUrlLabel)
         Me.AccountTab.Controls.Add(Me.ShopNameLabel)
         Me.AccountTab.Controls.Add(Me.ShopEditButton)
-        Me.AccountTab.Controls.Add(Me.AmountTextBox)
+        Me.AccountTab.Controls.Add(Me.StoreSearchTextBox)
         Me.AccountTab.Controls.Add(Me.ResultsGrid)
         Me.AccountTab.Location = New System.Drawing.Point(4, 39)
         Me.AccountTab.Name = "Tab_01_회원구분_일반"
@@ -522,13 +522,13 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Me.ShopGrid.Size = New System.Drawing.Size(367, 571)
         Me.ShopGrid.TabIndex = 147
         '
-        'ShopUrlTextBox
+        'StoreAgencySearchTextBox
         '
-        Me.ShopUrlTextBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.ShopUrlTextBox.Location = New System.Drawing.Point(138, 4)
-        Me.ShopUrlTextBox.Name = "txt가맹점간편Url"
-        Me.ShopUrlTextBox.Size = New System.Drawing.Size(174, 22)
-        Me.ShopUrlTextBox.TabIndex = 148
+        Me.StoreAgencySearchTextBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.StoreAgencySearchTextBox.Location = New System.Drawing.Point(138, 4)
+        Me.StoreAgencySearchTextBox.Name = "txt가맹점간편Url"
+        Me.StoreAgencySearchTextBox.Size = New System.Drawing.Size(174, 22)
+        Me.StoreAgencySearchTextBox.TabIndex = 148
         '
         'ShopAddButton
         '
@@ -572,23 +572,23 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Me.ShopEditButton.Text = "수정/삭제"
         Me.ShopEditButton.UseVisualStyleBackColor = False
         '
-        'AmountTextBox
+        'StoreSearchTextBox
         '
-        Me.AmountTextBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.AmountTextBox.Location = New System.Drawing.Point(513, 6)
-        Me.AmountTextBox.Name = "txt가맹점간편명칭"
-        Me.AmountTextBox.Size = New System.Drawing.Size(194, 22)
-        Me.AmountTextBox.TabIndex = 144
+        Me.StoreSearchTextBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.StoreSearchTextBox.Location = New System.Drawing.Point(513, 6)
+        Me.StoreSearchTextBox.Name = "txt가맹점간편명칭"
+        Me.StoreSearchTextBox.Size = New System.Drawing.Size(194, 22)
+        Me.StoreSearchTextBox.TabIndex = 144
         '
         'ChargeTab
         '
         Me.ChargeTab.Controls.Add(Me.DriverGrid)
-        Me.ChargeTab.Controls.Add(Me.PhoneTextBox)
+        Me.ChargeTab.Controls.Add(Me.DriverAgencySearchTextBox)
         Me.ChargeTab.Controls.Add(Me.AgentAddButton)
         Me.ChargeTab.Controls.Add(Me.AgentUrlLabel)
         Me.ChargeTab.Controls.Add(Me.AmountLabel)
         Me.ChargeTab.Controls.Add(Me.AgentEditButton)
-        Me.ChargeTab.Controls.Add(Me.AccountTextBox)
+        Me.ChargeTab.Controls.Add(Me.DriverSearchTextBox)
         Me.ChargeTab.Controls.Add(Me.RecordGrid)
         Me.ChargeTab.Location = New System.Drawing.Point(4, 39)
         Me.ChargeTab.Name = "Tab_02_회원구분_기사"
@@ -641,13 +641,13 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Me.DriverGrid.Size = New System.Drawing.Size(367, 571)
         Me.DriverGrid.TabIndex = 151
         '
-        'PhoneTextBox
+        'DriverAgencySearchTextBox
         '
-        Me.PhoneTextBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.PhoneTextBox.Location = New System.Drawing.Point(136, 5)
-        Me.PhoneTextBox.Name = "txt가맹점Url"
-        Me.PhoneTextBox.Size = New System.Drawing.Size(174, 22)
-        Me.PhoneTextBox.TabIndex = 152
+        Me.DriverAgencySearchTextBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.DriverAgencySearchTextBox.Location = New System.Drawing.Point(136, 5)
+        Me.DriverAgencySearchTextBox.Name = "txt가맹점Url"
+        Me.DriverAgencySearchTextBox.Size = New System.Drawing.Size(174, 22)
+        Me.DriverAgencySearchTextBox.TabIndex = 152
         '
         'AgentAddButton
         '
@@ -691,13 +691,13 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Me.AgentEditButton.Text = "수정/삭제"
         Me.AgentEditButton.UseVisualStyleBackColor = False
         '
-        'AccountTextBox
+        'DriverSearchTextBox
         '
-        Me.AccountTextBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.AccountTextBox.Location = New System.Drawing.Point(481, 6)
-        Me.AccountTextBox.Name = "txt가맹점명"
-        Me.AccountTextBox.Size = New System.Drawing.Size(214, 22)
-        Me.AccountTextBox.TabIndex = 147
+        Me.DriverSearchTextBox.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.DriverSearchTextBox.Location = New System.Drawing.Point(481, 6)
+        Me.DriverSearchTextBox.Name = "txt가맹점명"
+        Me.DriverSearchTextBox.Size = New System.Drawing.Size(214, 22)
+        Me.DriverSearchTextBox.TabIndex = 147
         '
         'RecordGrid
         '
@@ -854,9 +854,9 @@ Partial Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Me.Controls.Add(Me.RefreshButton)
         Me.Controls.Add(Me.RechargePanel)
         Me.Controls.Add(Me.CancelButton)
-        Me.Controls.Add(Me.PhoneMaskBox)
+        Me.Controls.Add(Me.StartDateMaskBox)
         Me.Controls.Add(Me.BalanceLabel)
-        Me.Controls.Add(Me.AccountMaskBox)
+        Me.Controls.Add(Me.EndDateMaskBox)
         Me.Controls.Add(Me.CodeLabel)
         Me.Controls.Add(Me.AgentLabel)
         Me.Name = "Frm_01_가상계좌_대리점_상점_기사충전하기"

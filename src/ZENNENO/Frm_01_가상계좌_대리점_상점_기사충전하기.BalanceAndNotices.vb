@@ -136,7 +136,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         End If
         Dim asFROM As DateTime
         Dim asTo As DateTime
-        If Not DateTime.TryParse(PhoneMaskBox.Text, asFROM) OrElse Not DateTime.TryParse(AccountMaskBox.Text, asTo) Then
+        If Not DateTime.TryParse(StartDateMaskBox.Text, asFROM) OrElse Not DateTime.TryParse(EndDateMaskBox.Text, asTo) Then
             MsgBox("조회 날짜를 확인하세요.", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -144,7 +144,7 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         If asRangeDay > 31 Then
             MsgBox(StringTable.StringTable.GetResourceString(30474), MsgBoxStyle.Critical)
             asTo = DateAdd(StringTable.StringTable.GetResourceString(30526), 1, asFROM)
-            AccountMaskBox.Text = asTo
+            EndDateMaskBox.Text = asTo
         Else
 
         End If

@@ -107,8 +107,8 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub HandleAccountMaskChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PhoneMaskBox.Click
-        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(PhoneMaskBox, "dtp 시작 일자")
+    Private Sub HandleAccountMaskChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartDateMaskBox.Click
+        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(StartDateMaskBox, "dtp 시작 일자")
         기본내용읽기()
     End Sub
 
@@ -120,8 +120,8 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     End Sub
 
-    Private Sub HandlePhoneMaskChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AccountMaskBox.Click
-        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(AccountMaskBox, "dtp 종료 일자")
+    Private Sub HandlePhoneMaskChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EndDateMaskBox.Click
+        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(EndDateMaskBox, "dtp 종료 일자")
         기본내용읽기()
     End Sub
 

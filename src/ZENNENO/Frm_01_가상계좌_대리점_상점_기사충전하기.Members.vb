@@ -7,19 +7,19 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
     Friend WithEvents NameTitleLabel As System.Windows.Forms.Label
     Friend WithEvents NameValueLabel As System.Windows.Forms.Label
     Friend WithEvents ShopGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents ShopUrlTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents StoreAgencySearchTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ShopAddButton As System.Windows.Forms.Button
     Friend WithEvents ShopUrlLabel As System.Windows.Forms.Label
     Friend WithEvents ShopNameLabel As System.Windows.Forms.Label
     Friend WithEvents ShopEditButton As System.Windows.Forms.Button
-    Friend WithEvents AmountTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents StoreSearchTextBox As System.Windows.Forms.TextBox
     Friend WithEvents DriverGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents PhoneTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DriverAgencySearchTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AgentAddButton As System.Windows.Forms.Button
     Friend WithEvents AgentUrlLabel As System.Windows.Forms.Label
     Friend WithEvents AmountLabel As System.Windows.Forms.Label
     Friend WithEvents AgentEditButton As System.Windows.Forms.Button
-    Friend WithEvents AccountTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DriverSearchTextBox As System.Windows.Forms.TextBox
     Friend WithEvents RecordGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ImageTab As System.Windows.Forms.TabPage
     Friend WithEvents HistoryTab As System.Windows.Forms.TabPage
@@ -49,17 +49,17 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
     Friend Function GetDriverGrid() As System.Windows.Forms.DataGridView
         Return DriverGrid
     End Function
-    Friend Function GetSearchTextBox() As System.Windows.Forms.TextBox
-        Return ShopUrlTextBox
+    Friend Function GetStoreAgencySearchTextBox() As System.Windows.Forms.TextBox
+        Return StoreAgencySearchTextBox
     End Function
-    Friend Function GetAmountTextBox() As System.Windows.Forms.TextBox
-        Return AmountTextBox
+    Friend Function GetStoreSearchTextBox() As System.Windows.Forms.TextBox
+        Return StoreSearchTextBox
     End Function
-    Friend Function GetAccountTextBox() As System.Windows.Forms.TextBox
-        Return AccountTextBox
+    Friend Function GetDriverSearchTextBox() As System.Windows.Forms.TextBox
+        Return DriverSearchTextBox
     End Function
-    Friend Function GetPhoneTextBox() As System.Windows.Forms.TextBox
-        Return PhoneTextBox
+    Friend Function GetDriverAgencySearchTextBox() As System.Windows.Forms.TextBox
+        Return DriverAgencySearchTextBox
     End Function
     Friend Function GetNoticeLabel() As System.Windows.Forms.Label
         Return NoticeLabel

@@ -165,8 +165,8 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         str_Date = DataAccess2.ServerRegistry.Database.GetSqlDateTime()
         ' Keeps only the first ten characters of the server date-time text for both mask boxes.
         Str_month = Strings.Left(str_Date, 10)
-        PhoneMaskBox().Text = Str_month
-        AccountMaskBox().Text = Str_month
+        StartDateMaskBox().Text = Str_month
+        EndDateMaskBox().Text = Str_month
         CType(AmountInput(), TextBox).Text = ""
         InputTextBox().Text = ""
 
@@ -252,19 +252,19 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Application.DoEvents()
     End Sub
 
-    Private Sub OnStoreSearchKeyUp(sender As Object, e As KeyEventArgs) Handles ShopUrlTextBox.KeyUp
+    Private Sub OnStoreSearchKeyUp(sender As Object, e As KeyEventArgs) Handles StoreAgencySearchTextBox.KeyUp
         ' Key-ups during IME composition are ignored because the text is still incomplete.
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         ' Enter always applies the current text, even if it matches the last search.
         If e.KeyCode = Keys.Enter Then
-            _lastStoreSearch = GetSearchTextBox().Text.Trim
+            _lastStoreSearch = GetStoreAgencySearchTextBox().Text.Trim
             상점_대리점_검색내역_옮기기()
-        ElseIf (GetSearchTextBox().Text.Length > 1 Or (e.KeyCode = Keys.Enter And GetSearchTextBox().Text.Trim <> "")) Then
+        ElseIf (GetStoreAgencySearchTextBox().Text.Length > 1 Or (e.KeyCode = Keys.Enter And GetStoreAgencySearchTextBox().Text.Trim <> "")) Then
             ' Without Enter, filtering starts only when the box holds two or more characters and
             ' the trimmed text differs from the last search. Repeated key-ups with the same text
             ' do not filter again.
-            If _lastStoreSearch <> GetSearchTextBox().Text.Trim Then
-                _lastStoreSearch = GetSearchTextBox().Text.Trim
+            If _lastStoreSearch <> GetStoreAgencySearchTextBox().Text.Trim Then
+                _lastStoreSearch = GetStoreAgencySearchTextBox().Text.Trim
                 상점_대리점_검색내역_옮기기()
             End If
         End If
@@ -276,10 +276,10 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Dim SQL As String
         SQL = ""
         ' Empty text leaves the filter empty, and an empty filter shows every row.
-        If GetSearchTextBox().Text.Trim = "" Then
+        If GetStoreAgencySearchTextBox().Text.Trim = "" Then
         Else
             ' A trailing % makes this a starts-with match: "ab" gives S_대리점명 like 'ab%'.
-            Str_Filter = "S_대리점명 like '" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetSearchTextBox().Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
+            Str_Filter = "S_대리점명 like '" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetStoreAgencySearchTextBox().Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
         End If
         _agencyStoreBindingSource.Filter = Str_Filter
         GetShopGrid().DataSource = _agencyStoreBindingSource
@@ -380,14 +380,14 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Application.DoEvents()
     End Sub
 
-    Private Sub OnDriverSearchKeyUp(sender As Object, e As KeyEventArgs) Handles AmountTextBox.KeyUp
+    Private Sub OnDriverSearchKeyUp(sender As Object, e As KeyEventArgs) Handles StoreSearchTextBox.KeyUp
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         If e.KeyCode = Keys.Enter Then
-            _lastDriverSearch = GetAmountTextBox().Text.Trim
+            _lastDriverSearch = GetStoreSearchTextBox().Text.Trim
             상점_검색내역_옮기기()
-        ElseIf (GetAmountTextBox().Text.Length > 1 Or (e.KeyCode = Keys.Enter And GetAmountTextBox().Text.Trim <> "")) Then
-            If _lastDriverSearch <> GetAmountTextBox().Text.Trim Then
-                _lastDriverSearch = GetAmountTextBox().Text.Trim
+        ElseIf (GetStoreSearchTextBox().Text.Length > 1 Or (e.KeyCode = Keys.Enter And GetStoreSearchTextBox().Text.Trim <> "")) Then
+            If _lastDriverSearch <> GetStoreSearchTextBox().Text.Trim Then
+                _lastDriverSearch = GetStoreSearchTextBox().Text.Trim
                 상점_검색내역_옮기기()
             End If
         End If
@@ -400,9 +400,9 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
         Dim SQL As String
         SQL = ""
         ' Empty text clears the filter, and a non-empty one matches shop names that start with it.
-        If GetAmountTextBox().Text.Trim = "" Then
+        If GetStoreSearchTextBox().Text.Trim = "" Then
         Else
-            Str_Filter = "S_상점명칭 like '" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetAmountTextBox().Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
+            Str_Filter = "S_상점명칭 like '" & SqlQuote(System.Text.RegularExpressions.Regex.Replace(GetStoreSearchTextBox().Text.Trim, "[\[\]*%]", "[$0]")) & "%'"
         End If
         _storeBindingSource.Filter = Str_Filter
         ResultsGrid().DataSource = _storeBindingSource
@@ -412,13 +412,13 @@ Partial Public Class Frm_01_가상계좌_대리점_상점_기사충전하기
 
     Private Sub OnClearStoreSearch(sender As Object, e As EventArgs) Handles ShopEditButton.Click
         ' Clearing the box before filtering again produces an empty filter, so all rows return.
-        GetAmountTextBox().Text = ""
+        GetStoreSearchTextBox().Text = ""
         상점_검색내역_옮기기()
     End Sub
 
     Private Sub OnClearAgencySearch(sender As Object, e As EventArgs) Handles ShopAddButton.Click
         ' With the box emptied, the agency grid filter is cleared.
-        GetSearchTextBox().Text = ""
+        GetStoreAgencySearchTextBox().Text = ""
         상점_대리점_검색내역_옮기기()
     End Sub
 
