@@ -19,7 +19,7 @@ Namespace ZENNENO
             Me.TitleLabel = New System.Windows.Forms.Label()
             Me.ExpenseGrid2 = New System.Windows.Forms.DataGridView()
             Me.OptionsPanel = New System.Windows.Forms.Panel()
-            Me.ApplyCheckBox = New System.Windows.Forms.CheckBox()
+            Me.InUsePauseCheckBox = New System.Windows.Forms.CheckBox()
             Me.CancelOptionButton = New System.Windows.Forms.Button()
             Me.SearchCloseButton = New System.Windows.Forms.Button()
             Me.SearchTextBox = New System.Windows.Forms.TextBox()
@@ -45,14 +45,14 @@ Namespace ZENNENO
             Me.ModeCombo = New System.Windows.Forms.ComboBox()
             Me.StatusLabel = New System.Windows.Forms.Label()
             Me.SaveButton = New System.Windows.Forms.Button()
-            Me.RateInput = New NumberInputControl.NumberInput()
+            Me.DayCountInput = New NumberInputControl.NumberInput()
             Me.BodyPanel = New System.Windows.Forms.Panel()
             Me.TotalLabel2 = New System.Windows.Forms.Label()
             Me.CurrencyLabel = New System.Windows.Forms.Label()
-            Me.CurrencyCombo = New System.Windows.Forms.ComboBox()
+            Me.DepositAgentCombo = New System.Windows.Forms.ComboBox()
             Me.AmountInput = New NumberInputControl.NumberInput()
-            Me.DateMaskBox = New System.Windows.Forms.MaskedTextBox()
-            Me.TimeMaskBox = New System.Windows.Forms.MaskedTextBox()
+            Me.StartDateMaskBox = New System.Windows.Forms.MaskedTextBox()
+            Me.EndDateMaskBox = New System.Windows.Forms.MaskedTextBox()
             Me.CaptionLabel = New System.Windows.Forms.Label()
             Me.SubtitleLabel = New System.Windows.Forms.Label()
             Me.CategoryCombo = New System.Windows.Forms.ComboBox()
@@ -80,7 +80,7 @@ Namespace ZENNENO
             Me.CloseButton = New System.Windows.Forms.Button()
             Me.ApplyButton = New System.Windows.Forms.Button()
             Me.PeriodCombo = New System.Windows.Forms.ComboBox()
-            Me.UnitCombo = New System.Windows.Forms.ComboBox()
+            Me.BaseAgencyCombo = New System.Windows.Forms.ComboBox()
             Me.HelpInfoButton = New System.Windows.Forms.Button()
             Me.SettingsTabs = New System.Windows.Forms.TabControl()
             Me.GeneralTab = New System.Windows.Forms.TabPage()
@@ -160,7 +160,7 @@ Namespace ZENNENO
             Me.ExpenseGrid2.Size = New System.Drawing.Size(656, 274)
             Me.ExpenseGrid2.TabIndex = 1
             Me.OptionsPanel.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
-            Me.OptionsPanel.Controls.Add(Me.ApplyCheckBox)
+            Me.OptionsPanel.Controls.Add(Me.InUsePauseCheckBox)
             Me.OptionsPanel.Controls.Add(Me.CancelOptionButton)
             Me.OptionsPanel.Controls.Add(Me.SearchCloseButton)
             Me.OptionsPanel.Controls.Add(Me.SearchTextBox)
@@ -175,11 +175,11 @@ Namespace ZENNENO
             Me.OptionsPanel.Controls.Add(Me.ModeCombo)
             Me.OptionsPanel.Controls.Add(Me.StatusLabel)
             Me.OptionsPanel.Controls.Add(Me.SaveButton)
-            Me.OptionsPanel.Controls.Add(Me.RateInput)
+            Me.OptionsPanel.Controls.Add(Me.DayCountInput)
             Me.OptionsPanel.Controls.Add(Me.BodyPanel)
             Me.OptionsPanel.Controls.Add(Me.AmountInput)
-            Me.OptionsPanel.Controls.Add(Me.DateMaskBox)
-            Me.OptionsPanel.Controls.Add(Me.TimeMaskBox)
+            Me.OptionsPanel.Controls.Add(Me.StartDateMaskBox)
+            Me.OptionsPanel.Controls.Add(Me.EndDateMaskBox)
             Me.OptionsPanel.Controls.Add(Me.CaptionLabel)
             Me.OptionsPanel.Controls.Add(Me.SubtitleLabel)
             Me.OptionsPanel.Controls.Add(Me.CategoryCombo)
@@ -209,17 +209,17 @@ Namespace ZENNENO
             Me.OptionsPanel.Name = StringTable.StringTable.GetResourceString(843190)
             Me.OptionsPanel.Size = New System.Drawing.Size(909, 601)
             Me.OptionsPanel.TabIndex = 5
-            Me.ApplyCheckBox.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
-            Me.ApplyCheckBox.AutoSize = True
-            Me.ApplyCheckBox.Enabled = False
-            Me.ApplyCheckBox.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(843216), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-            Me.ApplyCheckBox.ForeColor = System.Drawing.Color.Red
-            Me.ApplyCheckBox.Location = New System.Drawing.Point(714, 323)
-            Me.ApplyCheckBox.Name = StringTable.StringTable.GetResourceString(843224)
-            Me.ApplyCheckBox.Size = New System.Drawing.Size(171, 16)
-            Me.ApplyCheckBox.TabIndex = 417
-            Me.ApplyCheckBox.Text = StringTable.StringTable.GetResourceString(843252)
-            Me.ApplyCheckBox.UseVisualStyleBackColor = True
+            Me.InUsePauseCheckBox.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
+            Me.InUsePauseCheckBox.AutoSize = True
+            Me.InUsePauseCheckBox.Enabled = False
+            Me.InUsePauseCheckBox.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(843216), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            Me.InUsePauseCheckBox.ForeColor = System.Drawing.Color.Red
+            Me.InUsePauseCheckBox.Location = New System.Drawing.Point(714, 323)
+            Me.InUsePauseCheckBox.Name = StringTable.StringTable.GetResourceString(843224)
+            Me.InUsePauseCheckBox.Size = New System.Drawing.Size(171, 16)
+            Me.InUsePauseCheckBox.TabIndex = 417
+            Me.InUsePauseCheckBox.Text = StringTable.StringTable.GetResourceString(843252)
+            Me.InUsePauseCheckBox.UseVisualStyleBackColor = True
             Me.CancelOptionButton.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
             Me.CancelOptionButton.BackColor = System.Drawing.Color.FromArgb(230, 255, 230)
             Me.CancelOptionButton.Location = New System.Drawing.Point(564, 562)
@@ -434,27 +434,27 @@ Namespace ZENNENO
             Me.SaveButton.TabIndex = 391
             Me.SaveButton.Text = StringTable.StringTable.GetResourceString(844336)
             Me.SaveButton.UseVisualStyleBackColor = False
-            Me.RateInput.AcceptsReturn = True
-            Me.RateInput.AcceptsTab = True
-            Me.RateInput.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
-            Me.RateInput.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
-            Me.RateInput.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(844348), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-            Me.RateInput.Location = New System.Drawing.Point(663, 412)
-            Me.RateInput.MaxLength = 12
-            Me.RateInput.Name = StringTable.StringTable.GetResourceString(844356)
-            Me.RateInput.Size = New System.Drawing.Size(50, 25)
-            Me.RateInput.TabIndex = 390
-            Me.RateInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-            Me.RateInput.TextNoComma = ""
-            Me.RateInput.Use1000Comma = True
-            Me.RateInput.UseEnterKey = False
-            Me.RateInput.UseFloatBelowZeroSize = 2
-            Me.RateInput.UseFloatInput = False
-            Me.RateInput.UseMinusInput = True
+            Me.DayCountInput.AcceptsReturn = True
+            Me.DayCountInput.AcceptsTab = True
+            Me.DayCountInput.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
+            Me.DayCountInput.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
+            Me.DayCountInput.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(844348), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            Me.DayCountInput.Location = New System.Drawing.Point(663, 412)
+            Me.DayCountInput.MaxLength = 12
+            Me.DayCountInput.Name = StringTable.StringTable.GetResourceString(844356)
+            Me.DayCountInput.Size = New System.Drawing.Size(50, 25)
+            Me.DayCountInput.TabIndex = 390
+            Me.DayCountInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.DayCountInput.TextNoComma = ""
+            Me.DayCountInput.Use1000Comma = True
+            Me.DayCountInput.UseEnterKey = False
+            Me.DayCountInput.UseFloatBelowZeroSize = 2
+            Me.DayCountInput.UseFloatInput = False
+            Me.DayCountInput.UseMinusInput = True
             Me.BodyPanel.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
             Me.BodyPanel.Controls.Add(Me.TotalLabel2)
             Me.BodyPanel.Controls.Add(Me.CurrencyLabel)
-            Me.BodyPanel.Controls.Add(Me.CurrencyCombo)
+            Me.BodyPanel.Controls.Add(Me.DepositAgentCombo)
             Me.BodyPanel.Location = New System.Drawing.Point(559, 318)
             Me.BodyPanel.Name = StringTable.StringTable.GetResourceString(844374)
             Me.BodyPanel.Size = New System.Drawing.Size(139, 27)
@@ -470,14 +470,14 @@ Namespace ZENNENO
             Me.CurrencyLabel.Size = New System.Drawing.Size(29, 16)
             Me.CurrencyLabel.TabIndex = 0
             Me.CurrencyLabel.Text = StringTable.StringTable.GetResourceString(844456)
-            Me.CurrencyCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.CurrencyCombo.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(844464), 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-            Me.CurrencyCombo.FormattingEnabled = True
-            Me.CurrencyCombo.Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(844472), StringTable.StringTable.GetResourceString(844478), StringTable.StringTable.GetResourceString(844484), StringTable.StringTable.GetResourceString(844490), StringTable.StringTable.GetResourceString(844496), StringTable.StringTable.GetResourceString(844502), StringTable.StringTable.GetResourceString(844508), StringTable.StringTable.GetResourceString(844514), StringTable.StringTable.GetResourceString(844520), StringTable.StringTable.GetResourceString(844526), StringTable.StringTable.GetResourceString(844534), StringTable.StringTable.GetResourceString(844542), StringTable.StringTable.GetResourceString(844550), StringTable.StringTable.GetResourceString(844558), StringTable.StringTable.GetResourceString(844566), StringTable.StringTable.GetResourceString(844574), StringTable.StringTable.GetResourceString(844582), StringTable.StringTable.GetResourceString(844590), StringTable.StringTable.GetResourceString(844598), StringTable.StringTable.GetResourceString(844606), StringTable.StringTable.GetResourceString(844614), StringTable.StringTable.GetResourceString(844622), StringTable.StringTable.GetResourceString(844630), StringTable.StringTable.GetResourceString(844638), StringTable.StringTable.GetResourceString(844646), StringTable.StringTable.GetResourceString(844654), StringTable.StringTable.GetResourceString(844662), StringTable.StringTable.GetResourceString(844670), StringTable.StringTable.GetResourceString(844678), StringTable.StringTable.GetResourceString(844686), StringTable.StringTable.GetResourceString(844694)})
-            Me.CurrencyCombo.Location = New System.Drawing.Point(32, 2)
-            Me.CurrencyCombo.Name = StringTable.StringTable.GetResourceString(844702)
-            Me.CurrencyCombo.Size = New System.Drawing.Size(49, 23)
-            Me.CurrencyCombo.TabIndex = 27
+            Me.DepositAgentCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+            Me.DepositAgentCombo.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(844464), 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            Me.DepositAgentCombo.FormattingEnabled = True
+            Me.DepositAgentCombo.Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(844472), StringTable.StringTable.GetResourceString(844478), StringTable.StringTable.GetResourceString(844484), StringTable.StringTable.GetResourceString(844490), StringTable.StringTable.GetResourceString(844496), StringTable.StringTable.GetResourceString(844502), StringTable.StringTable.GetResourceString(844508), StringTable.StringTable.GetResourceString(844514), StringTable.StringTable.GetResourceString(844520), StringTable.StringTable.GetResourceString(844526), StringTable.StringTable.GetResourceString(844534), StringTable.StringTable.GetResourceString(844542), StringTable.StringTable.GetResourceString(844550), StringTable.StringTable.GetResourceString(844558), StringTable.StringTable.GetResourceString(844566), StringTable.StringTable.GetResourceString(844574), StringTable.StringTable.GetResourceString(844582), StringTable.StringTable.GetResourceString(844590), StringTable.StringTable.GetResourceString(844598), StringTable.StringTable.GetResourceString(844606), StringTable.StringTable.GetResourceString(844614), StringTable.StringTable.GetResourceString(844622), StringTable.StringTable.GetResourceString(844630), StringTable.StringTable.GetResourceString(844638), StringTable.StringTable.GetResourceString(844646), StringTable.StringTable.GetResourceString(844654), StringTable.StringTable.GetResourceString(844662), StringTable.StringTable.GetResourceString(844670), StringTable.StringTable.GetResourceString(844678), StringTable.StringTable.GetResourceString(844686), StringTable.StringTable.GetResourceString(844694)})
+            Me.DepositAgentCombo.Location = New System.Drawing.Point(32, 2)
+            Me.DepositAgentCombo.Name = StringTable.StringTable.GetResourceString(844702)
+            Me.DepositAgentCombo.Size = New System.Drawing.Size(49, 23)
+            Me.DepositAgentCombo.TabIndex = 27
             Me.AmountInput.AcceptsReturn = True
             Me.AmountInput.AcceptsTab = True
             Me.AmountInput.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
@@ -494,22 +494,22 @@ Namespace ZENNENO
             Me.AmountInput.UseFloatBelowZeroSize = 2
             Me.AmountInput.UseFloatInput = False
             Me.AmountInput.UseMinusInput = True
-            Me.DateMaskBox.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
-            Me.DateMaskBox.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(844762), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-            Me.DateMaskBox.Location = New System.Drawing.Point(359, 412)
-            Me.DateMaskBox.Mask = StringTable.StringTable.GetResourceString(844770)
-            Me.DateMaskBox.Name = StringTable.StringTable.GetResourceString(844794)
-            Me.DateMaskBox.Size = New System.Drawing.Size(139, 25)
-            Me.DateMaskBox.TabIndex = 382
-            Me.DateMaskBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-            Me.TimeMaskBox.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
-            Me.TimeMaskBox.BackColor = System.Drawing.Color.FromArgb(235, 255, 255)
-            Me.TimeMaskBox.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(844812), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-            Me.TimeMaskBox.Location = New System.Drawing.Point(559, 412)
-            Me.TimeMaskBox.Mask = StringTable.StringTable.GetResourceString(844820)
-            Me.TimeMaskBox.Name = StringTable.StringTable.GetResourceString(844844)
-            Me.TimeMaskBox.Size = New System.Drawing.Size(101, 25)
-            Me.TimeMaskBox.TabIndex = 383
+            Me.StartDateMaskBox.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
+            Me.StartDateMaskBox.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(844762), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            Me.StartDateMaskBox.Location = New System.Drawing.Point(359, 412)
+            Me.StartDateMaskBox.Mask = StringTable.StringTable.GetResourceString(844770)
+            Me.StartDateMaskBox.Name = StringTable.StringTable.GetResourceString(844794)
+            Me.StartDateMaskBox.Size = New System.Drawing.Size(139, 25)
+            Me.StartDateMaskBox.TabIndex = 382
+            Me.StartDateMaskBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+            Me.EndDateMaskBox.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
+            Me.EndDateMaskBox.BackColor = System.Drawing.Color.FromArgb(235, 255, 255)
+            Me.EndDateMaskBox.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(844812), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            Me.EndDateMaskBox.Location = New System.Drawing.Point(559, 412)
+            Me.EndDateMaskBox.Mask = StringTable.StringTable.GetResourceString(844820)
+            Me.EndDateMaskBox.Name = StringTable.StringTable.GetResourceString(844844)
+            Me.EndDateMaskBox.Size = New System.Drawing.Size(101, 25)
+            Me.EndDateMaskBox.TabIndex = 383
             Me.CaptionLabel.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
             Me.CaptionLabel.BackColor = System.Drawing.SystemColors.Control
             Me.CaptionLabel.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(844862), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -803,17 +803,17 @@ Namespace ZENNENO
             Me.PeriodCombo.Size = New System.Drawing.Size(245, 24)
             Me.PeriodCombo.TabIndex = 339
             Me.PeriodCombo.Visible = False
-            Me.UnitCombo.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
-            Me.UnitCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-            Me.UnitCombo.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(845930), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-            Me.UnitCombo.FormattingEnabled = True
-            Me.UnitCombo.ImeMode = System.Windows.Forms.ImeMode.Hangul
-            Me.UnitCombo.Location = New System.Drawing.Point(387, 4)
-            Me.UnitCombo.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-            Me.UnitCombo.Name = StringTable.StringTable.GetResourceString(845938)
-            Me.UnitCombo.Size = New System.Drawing.Size(238, 24)
-            Me.UnitCombo.TabIndex = 337
-            Me.UnitCombo.Visible = False
+            Me.BaseAgencyCombo.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
+            Me.BaseAgencyCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+            Me.BaseAgencyCombo.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(845930), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+            Me.BaseAgencyCombo.FormattingEnabled = True
+            Me.BaseAgencyCombo.ImeMode = System.Windows.Forms.ImeMode.Hangul
+            Me.BaseAgencyCombo.Location = New System.Drawing.Point(387, 4)
+            Me.BaseAgencyCombo.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+            Me.BaseAgencyCombo.Name = StringTable.StringTable.GetResourceString(845938)
+            Me.BaseAgencyCombo.Size = New System.Drawing.Size(238, 24)
+            Me.BaseAgencyCombo.TabIndex = 337
+            Me.BaseAgencyCombo.Visible = False
             Me.HelpInfoButton.BackColor = System.Drawing.Color.FromArgb(192, 255, 255)
             Me.HelpInfoButton.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(845960), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
             Me.HelpInfoButton.ForeColor = System.Drawing.Color.FromArgb(64, 64, 64)
@@ -1001,7 +1001,7 @@ Namespace ZENNENO
             Me.Controls.Add(Me.SaveSettingButton)
             Me.Controls.Add(Me.SettingsTabs)
             Me.Controls.Add(Me.PeriodCombo)
-            Me.Controls.Add(Me.UnitCombo)
+            Me.Controls.Add(Me.BaseAgencyCombo)
             Me.Controls.Add(Me.HelpInfoButton)
             Me.Name = StringTable.StringTable.GetResourceString(846724)
             Me.Text = StringTable.StringTable.GetResourceString(846758)
@@ -1033,7 +1033,7 @@ Namespace ZENNENO
         Friend WithEvents TitleLabel As System.Windows.Forms.Label
         Friend WithEvents ExpenseGrid2 As System.Windows.Forms.DataGridView
         Friend WithEvents OptionsPanel As System.Windows.Forms.Panel
-        Friend WithEvents ApplyCheckBox As System.Windows.Forms.CheckBox
+        Friend WithEvents InUsePauseCheckBox As System.Windows.Forms.CheckBox
         Friend WithEvents CancelOptionButton As System.Windows.Forms.Button
         Friend WithEvents SearchCloseButton As System.Windows.Forms.Button
         Friend WithEvents SearchTextBox As System.Windows.Forms.TextBox
@@ -1059,14 +1059,14 @@ Namespace ZENNENO
         Friend WithEvents ModeCombo As System.Windows.Forms.ComboBox
         Friend WithEvents StatusLabel As System.Windows.Forms.Label
         Friend WithEvents SaveButton As System.Windows.Forms.Button
-        Friend WithEvents RateInput As NumberInputControl.NumberInput
+        Friend WithEvents DayCountInput As NumberInputControl.NumberInput
         Friend WithEvents BodyPanel As System.Windows.Forms.Panel
         Friend WithEvents TotalLabel2 As System.Windows.Forms.Label
         Friend WithEvents CurrencyLabel As System.Windows.Forms.Label
-        Friend WithEvents CurrencyCombo As System.Windows.Forms.ComboBox
+        Friend WithEvents DepositAgentCombo As System.Windows.Forms.ComboBox
         Friend WithEvents AmountInput As NumberInputControl.NumberInput
-        Friend WithEvents DateMaskBox As System.Windows.Forms.MaskedTextBox
-        Friend WithEvents TimeMaskBox As System.Windows.Forms.MaskedTextBox
+        Friend WithEvents StartDateMaskBox As System.Windows.Forms.MaskedTextBox
+        Friend WithEvents EndDateMaskBox As System.Windows.Forms.MaskedTextBox
         Friend WithEvents CaptionLabel As System.Windows.Forms.Label
         Friend WithEvents SubtitleLabel As System.Windows.Forms.Label
         Friend WithEvents CategoryCombo As System.Windows.Forms.ComboBox
@@ -1094,7 +1094,7 @@ Namespace ZENNENO
         Friend WithEvents CloseButton As System.Windows.Forms.Button
         Friend WithEvents ApplyButton As System.Windows.Forms.Button
         Friend WithEvents PeriodCombo As System.Windows.Forms.ComboBox
-        Friend WithEvents UnitCombo As System.Windows.Forms.ComboBox
+        Friend WithEvents BaseAgencyCombo As System.Windows.Forms.ComboBox
         Friend WithEvents HelpInfoButton As System.Windows.Forms.Button
         Friend WithEvents SettingsTabs As System.Windows.Forms.TabControl
         Friend WithEvents GeneralTab As System.Windows.Forms.TabPage

@@ -83,7 +83,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
 
     Public Sub 입력항목을clear하기()
         CategoryCombo.Text = "전  액"
-        CurrencyCombo.Text = "지급 보류"
+        DepositAgentCombo.Text = "지급 보류"
         ' Mode 0 closes the dialog instead of clearing. Modes 2 and 3 put the same two texts into
         ' PeriodCombo and TypeCombo in opposite order.
         Select Case _actionMode
@@ -99,14 +99,14 @@ Partial Public Class Frm_F_추가지출_옵션설정
                 PeriodCombo.Text = "지급 보류"
         End Select
         ' Fourteen digits of the current time, for example 20240131093005.
-        DateMaskBox.Text = Format(Now, "yyyyMMddHHmmss")
-        TimeMaskBox.Text = "작성사원"
+        StartDateMaskBox.Text = Format(Now, "yyyyMMddHHmmss")
+        EndDateMaskBox.Text = "작성사원"
         CType(AmountInput, System.Windows.Forms.TextBox).Text = ""
         NoteTextBox.Text = ""
         TypeSelectCombo.Text = ""
         ModeCombo.Text = ""
         AmountTextBox.Text = StringTable.StringTable.GetResourceString(847076)
-        CType(RateInput, System.Windows.Forms.TextBox).Text = ""
+        CType(DayCountInput, System.Windows.Forms.TextBox).Text = ""
 
         _lastRefreshTicks = 0
         _lastSearchKey = ""
@@ -185,12 +185,12 @@ Partial Public Class Frm_F_추가지출_옵션설정
     ''' The day count is recomputed after each pick so it follows the new date.
     ''' </summary>
     Private Sub OnStartDateClick(sender As Object, e As System.EventArgs)
-        DatePickerHelper.PickDateIntoMaskedBoxAlternate(DateMaskBox, StringTable.StringTable.GetResourceString(847162))
+        DatePickerHelper.PickDateIntoMaskedBoxAlternate(StartDateMaskBox, StringTable.StringTable.GetResourceString(847162))
         일수계산하기(0)
     End Sub
 
     Private Sub OnEndDateClick(sender As Object, e As System.EventArgs)
-        DatePickerHelper.PickDateIntoMaskedBoxAlternate(TimeMaskBox, StringTable.StringTable.GetResourceString(847174))
+        DatePickerHelper.PickDateIntoMaskedBoxAlternate(EndDateMaskBox, StringTable.StringTable.GetResourceString(847174))
         일수계산하기(0)
     End Sub
 End Class

@@ -17,8 +17,8 @@ Partial Class Frm_F_추가지출_옵션설정
         Return AmountTextBox
     End Function
 
-    Friend Function GetApplyCheckBox() As System.Windows.Forms.CheckBox
-        Return ApplyCheckBox
+    Friend Function GetInUsePauseCheckBox() As System.Windows.Forms.CheckBox
+        Return InUsePauseCheckBox
     End Function
 
     Friend Function GetBodyPanel() As System.Windows.Forms.Panel
@@ -37,8 +37,8 @@ Partial Class Frm_F_추가지출_옵션설정
         Return ConfirmButton
     End Function
 
-    Friend Function GetCurrencyCombo() As System.Windows.Forms.ComboBox
-        Return CurrencyCombo
+    Friend Function GetDepositAgentCombo() As System.Windows.Forms.ComboBox
+        Return DepositAgentCombo
     End Function
 
     Friend Function GetDetailGrid() As System.Windows.Forms.DataGridView
@@ -93,8 +93,8 @@ Partial Class Frm_F_추가지출_옵션설정
         Return PeriodCombo
     End Function
 
-    Friend Function GetRateInput() As NumberInputControl.NumberInput
-        Return RateInput
+    Friend Function GetDayCountInput() As NumberInputControl.NumberInput
+        Return DayCountInput
     End Function
 
     Friend Function GetReasonCombo() As System.Windows.Forms.ComboBox
@@ -117,8 +117,8 @@ Partial Class Frm_F_추가지출_옵션설정
         Return TitleLabel
     End Function
 
-    Friend Function GetUnitCombo() As System.Windows.Forms.ComboBox
-        Return UnitCombo
+    Friend Function GetBaseAgencyCombo() As System.Windows.Forms.ComboBox
+        Return BaseAgencyCombo
     End Function
 
     Friend Function GetUnitLabel() As System.Windows.Forms.Label
@@ -147,7 +147,7 @@ Partial Class Frm_F_추가지출_옵션설정
     ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
     Private Sub WireHandlers()
         ' The view holds a single check box, the pause-in-use check that the reset clears.
-        _pauseInUseCheckBox = ApplyCheckBox
+        _pauseInUseCheckBox = InUsePauseCheckBox
         AddHandler Me.Load, AddressOf OnSettingsLoad
         AddHandler CancelButton2.Click, AddressOf OnCancelClick
         AddHandler CloseButton.Click, AddressOf OnCloseClick
@@ -163,13 +163,13 @@ Partial Class Frm_F_추가지출_옵션설정
         AddHandler TypeCombo.SelectedIndexChanged, AddressOf TransactionTypeChanged
         AddHandler AccountCombo.SelectedIndexChanged, AddressOf AgentNameChanged
         AddHandler ModeCombo.TextChanged, AddressOf OnDeductionTextChanged
-        AddHandler UnitCombo.SelectedIndexChanged, AddressOf OnTargetTextChanged
+        AddHandler BaseAgencyCombo.SelectedIndexChanged, AddressOf OnTargetTextChanged
         AddHandler PeriodCombo.SelectedIndexChanged, AddressOf OnAgencyChanged
-        AddHandler DateMaskBox.Click, AddressOf OnStartDateClick
-        AddHandler TimeMaskBox.Click, AddressOf OnEndDateClick
+        AddHandler StartDateMaskBox.Click, AddressOf OnStartDateClick
+        AddHandler EndDateMaskBox.Click, AddressOf OnEndDateClick
         AddHandler StartDateBox.MouseDown, AddressOf OnFirstMaskMouseDown
         AddHandler EndDateBox.MouseDown, AddressOf OnSecondMaskMouseDown
-        AddHandler RateInput.TextChanged, AddressOf OnDayCountChanged
+        AddHandler DayCountInput.TextChanged, AddressOf OnDayCountChanged
         AddHandler DetailGrid.CellMouseDown, AddressOf OnGridCellMouseDown
         AddHandler ExpenseGrid2.CellMouseClick, AddressOf OnGridRowSelected
         ' ConfirmButton2 is Btn_검색하기 of the first commit's fields (Frm_F_추가지출_옵션설정.vb): it sits in the

@@ -30,7 +30,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
         sSql = sSql & StringTable.StringTable.GetResourceString(856058)
         sSql = sSql & StringTable.StringTable.GetResourceString(856094)
 
-        GetUnitCombo().Items.Clear()
+        GetBaseAgencyCombo().Items.Clear()
         AccountCombo.Items.Clear()
         SortCombo.Items.Clear()
 
@@ -46,7 +46,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
                     ' Admins also get the unit list; everyone gets the account and sort lists.
                     If B_관리자여부 = True Then
 
-                        GetUnitCombo().Items.Add(a)
+                        GetBaseAgencyCombo().Items.Add(a)
 
                         AccountCombo.Items.Add(a)
 
@@ -70,7 +70,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
             DataAccess2.ServerRegistry.Server01.CloseReader(MyConnection, MyReader)
 
 
-            GetUnitCombo().Text = AppGlobals.GlobalState.DatabaseName
+            GetBaseAgencyCombo().Text = AppGlobals.GlobalState.DatabaseName
 
             _baseCode = AppGlobals.GlobalState.DatabaseName
 
@@ -243,7 +243,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
 
         End If
         ' The checkbox and flag are set before the update runs and stay set even if it fails.
-        GetApplyCheckBox().Checked = True
+        GetInUsePauseCheckBox().Checked = True
         _isDeductionChecked = True
         AppGlobals.GlobalState.gQuery = ""
         AppGlobals.GlobalState.gQuery = StringTable.StringTable.GetResourceString(856952)

@@ -219,9 +219,9 @@ Partial Public Class Frm_F_추가지출_옵션설정
                     Exit Sub
                 End If
 
-                CurrencyCombo.Items.Clear()
+                DepositAgentCombo.Items.Clear()
                 For i = 0 To GetExpenseGrid().RowCount - 1
-                    CurrencyCombo.Items.Add(GetExpenseGrid().Rows(i).Cells(0).Value.ToString.Trim)
+                    DepositAgentCombo.Items.Add(GetExpenseGrid().Rows(i).Cells(0).Value.ToString.Trim)
                 Next
                 DBG명단에_자료넣기()
 

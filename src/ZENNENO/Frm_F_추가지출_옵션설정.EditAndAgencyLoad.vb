@@ -23,17 +23,17 @@ Partial Public Class Frm_F_추가지출_옵션설정
         Dim nRow As Integer = 0
 
         If i_계산종류 = 0 Then
-            If TimeMaskBox.Text = "" Then
+            If EndDateMaskBox.Text = "" Then
                 Exit Sub
             End If
-            nRow = DateDiff("d", DateMaskBox.Text, TimeMaskBox.Text) + 1
-            GetRateInput().Text = nRow
+            nRow = DateDiff("d", StartDateMaskBox.Text, EndDateMaskBox.Text) + 1
+            GetDayCountInput().Text = nRow
             Exit Sub
         End If
 
         '거래기간을 입력했을경우
-        If Val(GetRateInput().TextNoComma) > 0 Then
-            TimeMaskBox.Text = Format(DateAdd("d", Val(GetRateInput().TextNoComma) - 1, DateMaskBox.Text), "yyyy-MM-dd")
+        If Val(GetDayCountInput().TextNoComma) > 0 Then
+            EndDateMaskBox.Text = Format(DateAdd("d", Val(GetDayCountInput().TextNoComma) - 1, StartDateMaskBox.Text), "yyyy-MM-dd")
         End If
     End Sub
 
@@ -53,9 +53,9 @@ Partial Public Class Frm_F_추가지출_옵션설정
     Private Sub OnTargetTextChanged(sender As Object, e As EventArgs)
         ' The global name and _baseCode change only when the selection differs. The data reload
         ' below runs on every text change.
-        If GetUnitCombo().Text <> GlobalState.DatabaseName Then
-            GlobalState.DatabaseName = GetUnitCombo().Text
-            GetUnitCombo().Text = GlobalState.DatabaseName
+        If GetBaseAgencyCombo().Text <> GlobalState.DatabaseName Then
+            GlobalState.DatabaseName = GetBaseAgencyCombo().Text
+            GetBaseAgencyCombo().Text = GlobalState.DatabaseName
             _baseCode = GlobalState.DatabaseName
         End If
         대상자료읽어오기19()
@@ -86,7 +86,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
         Dim sSql As String
         Dim sData As String
         Dim nRow As Integer
-        GetUnitCombo().Items.Clear()
+        GetBaseAgencyCombo().Items.Clear()
         AccountCombo.Items.Clear()
         SortCombo.Items.Clear()
 
@@ -112,7 +112,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
                     ' Prefixing "" turns a DBNull agency into an empty string, so a null row adds
                     ' a blank item instead of failing.
                     sData = "" & myDR("대리점")
-                    GetUnitCombo().Items.Add(sData)
+                    GetBaseAgencyCombo().Items.Add(sData)
                     AccountCombo.Items.Add(sData)
                     SortCombo.Items.Add(sData)
                 Loop
@@ -128,7 +128,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
             ' entry below.
             Exit Sub
         End If
-        GetUnitCombo().Items.Add(GlobalState.DatabaseName)
+        GetBaseAgencyCombo().Items.Add(GlobalState.DatabaseName)
         SortCombo.Items.Add(GlobalState.DatabaseName)
 
     End Sub
@@ -221,12 +221,12 @@ Partial Public Class Frm_F_추가지출_옵션설정
             GetReasonCombo().Items.Add(StringTable.StringTable.GetResourceString(848388))
             GetFixedAmountRadio().Visible = True
             GetPeriodCombo().Visible = True
-            GetUnitCombo().Visible = True
+            GetBaseAgencyCombo().Visible = True
             GetHelpButton().Visible = True
             대리점읽어오기()
             ' The reload cleared the combo items, so this restores the target last chosen in
             ' OnTargetTextChanged.
-            GetUnitCombo().Text = _baseCode
+            GetBaseAgencyCombo().Text = _baseCode
             Exit Sub
         End If
         CategoryCombo.Items.Add(StringTable.StringTable.GetResourceString(848398))
@@ -250,13 +250,13 @@ Partial Public Class Frm_F_추가지출_옵션설정
             GetFixedAmountRadio().Visible = True
         End If
         If GlobalState.gBool_전체권한 Or ReportBuilder.FailedCount = 1 Then
-            GetUnitCombo().Visible = True
+            GetBaseAgencyCombo().Visible = True
             GetHelpButton().Visible = True
             센터대리점읽기_20181128_2(True)
             CategoryCombo.Items.Add(StringTable.StringTable.GetResourceString(848644))
             GetReasonCombo().Items.Add(StringTable.StringTable.GetResourceString(848664))
         Else
-            GetUnitCombo().Visible = False
+            GetBaseAgencyCombo().Visible = False
             GetHelpButton().Visible = False
             ' Without full rights, the only account offered is the current database name.
             AccountCombo.Items.Clear()
@@ -306,14 +306,14 @@ Partial Public Class Frm_F_추가지출_옵션설정
         출금처_내용만들기(_cellValues(5), sSource, sData)
         PeriodCombo.Text = sSource
         TypeCombo.Text = sData
-        DateMaskBox.Text = _cellValues(8) '시작일
-        TimeMaskBox.Text = _cellValues(9) '종료일
+        StartDateMaskBox.Text = _cellValues(8) '시작일
+        EndDateMaskBox.Text = _cellValues(9) '종료일
         ' The dates are kept as loaded, separately from the editable boxes.
-        _itemNotes(8) = DateMaskBox.Text
-        _itemNotes(9) = TimeMaskBox.Text
-        GetCurrencyCombo().Text = _cellValues(10)
+        _itemNotes(8) = StartDateMaskBox.Text
+        _itemNotes(9) = EndDateMaskBox.Text
+        GetDepositAgentCombo().Text = _cellValues(10)
         NoteTextBox.Text = _cellValues(11)
-        GetRateInput().Text = _cellValues(12)
+        GetDayCountInput().Text = _cellValues(12)
         월자동차감설정확인()
         LimitInput.Text = _cellValues(14)
 
@@ -327,14 +327,14 @@ Partial Public Class Frm_F_추가지출_옵션설정
             If _cellValues(3) <> _cellValues(13) Then
                 기사To기사_입금기사명_items_입력하기_230421(_cellValues(13))
             End If
-            CurrencyCombo.Text = _cellValues(17)
+            DepositAgentCombo.Text = _cellValues(17)
             AccountCombo.Text = _cellValues(13)
             GetHeaderPanel().Visible = True
         Else
             GetModeCombo().Text = _cellValues(13)
             GetHeaderPanel().Visible = False
         End If
-        CurrencyCombo.Text = _cellValues(17)
+        DepositAgentCombo.Text = _cellValues(17)
 
         ' The footer appears only for this exact combination. The sort list is then cut down to
         ' the current account alone.
@@ -352,10 +352,10 @@ Partial Public Class Frm_F_추가지출_옵션설정
         ' counts as checked.
         _isDeductionChecked = False
         If _cellValues(CheckFlagIndex) = "1" Then
-            GetApplyCheckBox().Checked = True
+            GetInUsePauseCheckBox().Checked = True
             _isDeductionChecked = True
         Else
-            GetApplyCheckBox().Checked = False
+            GetInUsePauseCheckBox().Checked = False
         End If
 
     End Sub

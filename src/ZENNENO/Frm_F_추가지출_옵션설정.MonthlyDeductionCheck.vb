@@ -16,11 +16,11 @@ Partial Public Class Frm_F_추가지출_옵션설정
         _cellValues(5) = Mid(PeriodCombo.Text.Trim, 1, 1) + Mid(TypeCombo.Text.Trim, 1, 1)
         _cellValues(6) = _extraKind
         _cellValues(7) = _extraDetail
-        _cellValues(8) = DateMaskBox.Text
-        _cellValues(9) = TimeMaskBox.Text
-        _cellValues(10) = GetCurrencyCombo.Text
+        _cellValues(8) = StartDateMaskBox.Text
+        _cellValues(9) = EndDateMaskBox.Text
+        _cellValues(10) = GetDepositAgentCombo.Text
         _cellValues(11) = NoteTextBox.Text
-        _cellValues(12) = GetRateInput.TextNoComma
+        _cellValues(12) = GetDayCountInput.TextNoComma
 
         If GetModeCombo.Text = StringTable.StringTable.GetResourceString(848848) Then
             _cellValues(13) = SortCombo.Text
@@ -57,12 +57,12 @@ Partial Public Class Frm_F_추가지출_옵션설정
         End Select
 
         If PeriodCombo.Text = StringTable.StringTable.GetResourceString(848966) And TypeCombo.Text = StringTable.StringTable.GetResourceString(848974) Then
-            _cellValues(17) = CurrencyCombo.Text
+            _cellValues(17) = DepositAgentCombo.Text
         Else
             _cellValues(17) = ""
         End If
 
-        If GetApplyCheckBox.Checked = True Then
+        If GetInUsePauseCheckBox.Checked = True Then
             _cellValues(CheckFlagIndex) = StringTable.StringTable.GetResourceString(848982)
         Else
             _cellValues(CheckFlagIndex) = StringTable.StringTable.GetResourceString(848988)

@@ -16,7 +16,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
         '!! T2F 인 경우 기사명 적은 상태로하기
 
         If TypeCombo.Text = "T2F" And PeriodCombo.Text = "방문수령" Then
-            If AccountCombo.Text = "" Or CurrencyCombo.Text = "" Then
+            If AccountCombo.Text = "" Or DepositAgentCombo.Text = "" Then
                 MsgBox("기사명들을 확인해 주세요....", MsgBoxStyle.Critical)
                 Return
             End If
@@ -44,7 +44,7 @@ Partial Public Class Frm_F_추가지출_옵션설정
             strSql_check0215 += vbCrLf & "FROM FMS0215 "
             ' Single quotes are doubled so a name containing an apostrophe stays inside the SQL
             ' literal.
-            strSql_check0215 = strSql_check0215 & vbCrLf & "WHERE F_manager_name = '" & Replace(AccountCombo.Text, "'", "''") & "' " & vbCrLf & "AND PAN_F_manager_name = '" & Replace(CurrencyCombo.Text, "'", "''") & "' "
+            strSql_check0215 = strSql_check0215 & vbCrLf & "WHERE F_manager_name = '" & Replace(AccountCombo.Text, "'", "''") & "' " & vbCrLf & "AND PAN_F_manager_name = '" & Replace(DepositAgentCombo.Text, "'", "''") & "' "
             strSql_check0215 += StringTable.StringTable.GetResourceString(851970)
 
             sql_result0215 = DataAccess2.ServerRegistry.Database.GetOneValue(strSql_check0215)
@@ -338,17 +338,17 @@ Partial Public Class Frm_F_추가지출_옵션설정
         ' Rows are read back through the grid; column 0 is manager_name.
         ExpenseGrid.DataSource = _agentTransferTable
 
-        ' With no rows, CurrencyCombo keeps the names from the previous agent.
+        ' With no rows, DepositAgentCombo keeps the names from the previous agent.
         If ExpenseGrid.RowCount < 1 Then
 
 
         Else
 
             ' Cleared first so names from a previously chosen agent are not mixed in.
-            CurrencyCombo.Items.Clear()
+            DepositAgentCombo.Items.Clear()
 
             For i As Integer = 0 To ExpenseGrid.RowCount - 1
-                CurrencyCombo.Items.Add(ExpenseGrid.Rows(i).Cells(0).Value.ToString.Trim)
+                DepositAgentCombo.Items.Add(ExpenseGrid.Rows(i).Cells(0).Value.ToString.Trim)
             Next
 
             GetModeCombo.Text = StringTable.StringTable.GetResourceString(853280)
@@ -384,10 +384,10 @@ Partial Public Class Frm_F_추가지출_옵션설정
             GetDetailGrid.Columns(0).Width = 235
 
 
-            CurrencyCombo.Items.Clear()
+            DepositAgentCombo.Items.Clear()
 
             For i As Integer = 0 To GetDetailGrid.RowCount - 1
-                CurrencyCombo.Items.Add(GetDetailGrid.Rows(i).Cells(0).Value.ToString.Trim)
+                DepositAgentCombo.Items.Add(GetDetailGrid.Rows(i).Cells(0).Value.ToString.Trim)
             Next
 
         End If
