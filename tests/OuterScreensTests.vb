@@ -976,10 +976,10 @@ Public Class DelaySettingsTests
             host.Show()
             Answering(DialogResult.OK, Sub() form.시간설정_start())
             Assert.Equal("20분", form.DelayValueLabel.Text)
-            click(form.DelayOption05)                     ' +10
+            click(form.TenMinuteStepPicture)                     ' +10
             Assert.Equal("30분", form.DelayValueLabel.Text)
-            click(form.DelayOption04)                     ' downwards
-            click(form.DelayOption02)                     ' -5
+            click(form.MinusDirectionPicture)                     ' downwards
+            click(form.FiveMinuteStepPicture)                     ' -5
             Assert.Equal("25분", form.DelayValueLabel.Text)
 
             Assert.Equal(1, Answering(DialogResult.No, Sub() form.ApplyButton.PerformClick()))
@@ -987,12 +987,12 @@ Public Class DelaySettingsTests
             Assert.Equal(20, AppGlobals.GlobalState.DelayLevel)   ' not saved on No
 
             For i As Integer = 1 To 3
-                click(form.DelayOption05)                 ' -10, three times
+                click(form.TenMinuteStepPicture)                 ' -10, three times
             Next
             Assert.Equal("빠른배정", form.DelayValueLabel.Text)
-            click(form.DelayOption01)                     ' upwards
+            click(form.PlusDirectionPicture)                     ' upwards
             For i As Integer = 1 To 11
-                click(form.DelayOption05)
+                click(form.TenMinuteStepPicture)
             Next
             Assert.Equal("여유배정", form.DelayValueLabel.Text)
         Finally

@@ -14,7 +14,7 @@ Partial Public Class Frm_0_설정_지연시간설정
     ''' The lookup must run before the update, because an empty lookup result stops the handler
     ''' before anything is written.
     ''' </summary>
-    Private Sub SaveDelayTimeClick(ByVal e As Object, ByVal g As System.EventArgs) Handles Btn_test.Click
+    Private Sub SaveDelayTimeClick(ByVal e As Object, ByVal g As System.EventArgs) Handles SaveAssignArrivalButton.Click
         Dim DBConn As New SqlConnection
         Dim DataReader As SqlDataReader = Nothing
         Dim SQLQuery As String

@@ -8,7 +8,7 @@ Partial Public Class Frm_0_설정_지연시간설정
 
 
     '===============================================================================================
-    Private Sub OnOptionTagSelected(sender As Object, e As EventArgs) Handles DelayOption01.Click, DelayOption02.Click, DelayOption03.Click, DelayOption04.Click, DelayOption05.Click, DelayOption06.Click
+    Private Sub OnOptionTagSelected(sender As Object, e As EventArgs) Handles PlusDirectionPicture.Click, FiveMinuteStepPicture.Click, ReservationTogglePicture.Click, MinusDirectionPicture.Click, TenMinuteStepPicture.Click, OneMinuteStepPicture.Click
         ' The action depends on the sender control's Name. A control renamed in the designer falls
         ' through to Case Else and does nothing.
         Dim MODEStr As String = sender.Name
@@ -19,14 +19,14 @@ Partial Public Class Frm_0_설정_지연시간설정
                 ' redraws the current delay through the display routine.
                 If GB_예약선택 = True Then
                     GB_예약선택 = False
-                    GetDelayOption03.BackgroundImage = GetDelayOption28.BackgroundImage
-                    GetIconPicture.BackgroundImage = GetZoomPicture.BackgroundImage
+                    GetReservationTogglePicture.BackgroundImage = GetDelayOption28.BackgroundImage
+                    GetReservationMarkPicture.BackgroundImage = GetReservationOffMarkPicture.BackgroundImage
                     상점_지연시간표시(_currentDelay)
                     GetDelayValueLabel.BackColor = Color.FromArgb(235, 255, 255)
                 Else
                     GB_예약선택 = True
-                    GetDelayOption03.BackgroundImage = Panel46.BackgroundImage
-                    GetIconPicture.BackgroundImage = GetThumbnailPicture.BackgroundImage
+                    GetReservationTogglePicture.BackgroundImage = Panel46.BackgroundImage
+                    GetReservationMarkPicture.BackgroundImage = GetReservationOnMarkPicture.BackgroundImage
                     GetDelayValueLabel.BackColor = Color.FromArgb(255, 230, 255)
                     GetDelayValueLabel.Text = "배정시간"
                 End If
@@ -46,34 +46,34 @@ Partial Public Class Frm_0_설정_지연시간설정
                 _currentDelay = 1
                 상점_지연시간표시(_currentDelay)
             Case "MODE_00"
-                GetDelayOption04.BackgroundImage = GetDelayOption19.BackgroundImage
-                GetPreviewPicture.BackgroundImage = GetOverlayPicture.BackgroundImage
-                GetPausePicture.BackgroundImage = GetOverlayPicture.BackgroundImage
-                GetPlayPicture.BackgroundImage = GetOverlayPicture.BackgroundImage
+                GetMinusDirectionPicture.BackgroundImage = GetDelayOption19.BackgroundImage
+                GetPreviewPicture.BackgroundImage = GetMinusSignPicture.BackgroundImage
+                GetPausePicture.BackgroundImage = GetMinusSignPicture.BackgroundImage
+                GetPlayPicture.BackgroundImage = GetMinusSignPicture.BackgroundImage
                 ' This sets the step direction to down, without toggling. The step buttons
                 ' multiply their step by GI_시간PLUS.
                 GI_시간PLUS = -1
-                GetDelayOption01.BackgroundImage = Panel60.BackgroundImage
+                GetPlusDirectionPicture.BackgroundImage = Panel60.BackgroundImage
             Case "Command_00"
-                GetDelayOption01.BackgroundImage = GetDelayOption24.BackgroundImage
-                GetPreviewPicture.BackgroundImage = GetBackgroundPicture.BackgroundImage
-                GetPausePicture.BackgroundImage = GetBackgroundPicture.BackgroundImage
-                GetPlayPicture.BackgroundImage = GetBackgroundPicture.BackgroundImage
+                GetPlusDirectionPicture.BackgroundImage = GetDelayOption24.BackgroundImage
+                GetPreviewPicture.BackgroundImage = GetPlusSignPicture.BackgroundImage
+                GetPausePicture.BackgroundImage = GetPlusSignPicture.BackgroundImage
+                GetPlayPicture.BackgroundImage = GetPlusSignPicture.BackgroundImage
                 GI_시간PLUS = 1
-                GetDelayOption04.BackgroundImage = GetDelayOption25.BackgroundImage
+                GetMinusDirectionPicture.BackgroundImage = GetDelayOption25.BackgroundImage
             Case "Command0"
-                GetDelayOption05.BackgroundImage = GetDelayOption20.BackgroundImage
+                GetTenMinuteStepPicture.BackgroundImage = GetDelayOption20.BackgroundImage
                 ' Each step is GI_시간PLUS times 10, 1 or 5. For example, 30 with a direction of -1
                 ' and the 5-minute button gives 25. Going down from 3 by 10 gives -7, which the
                 ' display routine clamps to 0.
                 _currentDelay = _currentDelay + GI_시간PLUS * 10
                 상점_지연시간표시(_currentDelay)
             Case "Command1"
-                GetDelayOption06.BackgroundImage = GetDelayOption21.BackgroundImage
+                GetOneMinuteStepPicture.BackgroundImage = GetDelayOption21.BackgroundImage
                 _currentDelay = _currentDelay + GI_시간PLUS * 1
                 상점_지연시간표시(_currentDelay)
             Case "Command2"
-                GetDelayOption02.BackgroundImage = GetDelayOption23.BackgroundImage
+                GetFiveMinuteStepPicture.BackgroundImage = GetDelayOption23.BackgroundImage
                 _currentDelay = _currentDelay + GI_시간PLUS * 5
                 상점_지연시간표시(_currentDelay)
             Case Else
@@ -83,24 +83,24 @@ Partial Public Class Frm_0_설정_지연시간설정
 
     End Sub
     '==============================================================================================================
-    Private Sub OnOptionMouseClick(sender As Object, e As MouseEventArgs) Handles DelayOption01.MouseDown, DelayOption02.MouseDown, DelayOption03.MouseDown, DelayOption04.MouseDown, DelayOption05.MouseDown, DelayOption06.MouseDown
+    Private Sub OnOptionMouseClick(sender As Object, e As MouseEventArgs) Handles PlusDirectionPicture.MouseDown, FiveMinuteStepPicture.MouseDown, ReservationTogglePicture.MouseDown, MinusDirectionPicture.MouseDown, TenMinuteStepPicture.MouseDown, OneMinuteStepPicture.MouseDown
         Dim MODEStr As String = sender.Name
 
         Select Case MODEStr
             Case "GB_예약선택"
                 ' A mouse click swaps in the pressed image for the control that was clicked.
-                GetDelayOption03.BackgroundImage = GetDelayOption16.BackgroundImage
+                GetReservationTogglePicture.BackgroundImage = GetDelayOption16.BackgroundImage
             Case "MODE_00"
-                GetDelayOption04.BackgroundImage = GetDelayOption13.BackgroundImage
+                GetMinusDirectionPicture.BackgroundImage = GetDelayOption13.BackgroundImage
 
             Case "Command_00"
-                GetDelayOption01.BackgroundImage = GetDelayOption18.BackgroundImage
+                GetPlusDirectionPicture.BackgroundImage = GetDelayOption18.BackgroundImage
             Case "Command0"
-                GetDelayOption05.BackgroundImage = GetDelayOption14.BackgroundImage
+                GetTenMinuteStepPicture.BackgroundImage = GetDelayOption14.BackgroundImage
             Case "Command1"
-                GetDelayOption06.BackgroundImage = GetDelayOption15.BackgroundImage
+                GetOneMinuteStepPicture.BackgroundImage = GetDelayOption15.BackgroundImage
             Case "Command2"
-                GetDelayOption02.BackgroundImage = GetDelayOption17.BackgroundImage
+                GetFiveMinuteStepPicture.BackgroundImage = GetDelayOption17.BackgroundImage
 
             Case "pc77"
                 GetHoverPicture.BackgroundImage = GetFramePicture.BackgroundImage
@@ -110,7 +110,7 @@ Partial Public Class Frm_0_설정_지연시간설정
         End Select
     End Sub
     '==============================================================================================================
-    Private Sub OnOptionEnter(sender As Object, e As EventArgs) Handles DelayOption01.MouseEnter, DelayOption02.MouseEnter, DelayOption03.MouseEnter, DelayOption04.MouseEnter, DelayOption05.MouseEnter, DelayOption06.MouseEnter
+    Private Sub OnOptionEnter(sender As Object, e As EventArgs) Handles PlusDirectionPicture.MouseEnter, FiveMinuteStepPicture.MouseEnter, ReservationTogglePicture.MouseEnter, MinusDirectionPicture.MouseEnter, TenMinuteStepPicture.MouseEnter, OneMinuteStepPicture.MouseEnter
         ' Entering one of these controls moves focus to the cancel button, so the option control
         ' itself never keeps focus.
         GetCancelButton.Focus()
@@ -119,17 +119,17 @@ Partial Public Class Frm_0_설정_지연시간설정
 
         Select Case MODEStr
             Case "GB_예약선택"
-                GetDelayOption03.BackgroundImage = GetDelayOption10.BackgroundImage
+                GetReservationTogglePicture.BackgroundImage = GetDelayOption10.BackgroundImage
             Case "MODE_00"
-                GetDelayOption04.BackgroundImage = GetDelayOption08.BackgroundImage
+                GetMinusDirectionPicture.BackgroundImage = GetDelayOption08.BackgroundImage
             Case "Command_00"
-                GetDelayOption01.BackgroundImage = GetDelayOption12.BackgroundImage
+                GetPlusDirectionPicture.BackgroundImage = GetDelayOption12.BackgroundImage
             Case "Command0"
-                GetDelayOption05.BackgroundImage = GetDelayOption09.BackgroundImage
+                GetTenMinuteStepPicture.BackgroundImage = GetDelayOption09.BackgroundImage
             Case "Command1"
-                GetDelayOption06.BackgroundImage = GetDelayOption07.BackgroundImage
+                GetOneMinuteStepPicture.BackgroundImage = GetDelayOption07.BackgroundImage
             Case "Command2"
-                GetDelayOption02.BackgroundImage = GetDelayOption11.BackgroundImage
+                GetFiveMinuteStepPicture.BackgroundImage = GetDelayOption11.BackgroundImage
 
             Case "pc77"
                 GetHoverPicture.BackgroundImage = GetTitlePicture.BackgroundImage
@@ -140,35 +140,35 @@ Partial Public Class Frm_0_설정_지연시간설정
 
     End Sub
     '==================================================================================================
-    Private Sub OnOptionHover(sender As Object, e As EventArgs) Handles DelayOption01.MouseLeave, DelayOption02.MouseLeave, DelayOption03.MouseLeave, DelayOption04.MouseLeave, DelayOption05.MouseLeave, DelayOption06.MouseLeave
+    Private Sub OnOptionHover(sender As Object, e As EventArgs) Handles PlusDirectionPicture.MouseLeave, FiveMinuteStepPicture.MouseLeave, ReservationTogglePicture.MouseLeave, MinusDirectionPicture.MouseLeave, TenMinuteStepPicture.MouseLeave, OneMinuteStepPicture.MouseLeave
         Dim MODEStr As String = sender.Name
 
         Select Case MODEStr
             Case "GB_예약선택"
                 If GB_예약선택 = True Then
 
-                    GetDelayOption03.BackgroundImage = Panel46.BackgroundImage
+                    GetReservationTogglePicture.BackgroundImage = Panel46.BackgroundImage
 
                 Else
-                    GetDelayOption03.BackgroundImage = GetDelayOption28.BackgroundImage
+                    GetReservationTogglePicture.BackgroundImage = GetDelayOption28.BackgroundImage
                 End If
 
             ' When the pointer leaves a preset button, the two direction arrows are redrawn to
             ' match the sign of GI_시간PLUS.
             Case "MODE_1", "MODE_2"
                 If GI_시간PLUS > 0 Then
-                    GetDelayOption04.BackgroundImage = GetDelayOption25.BackgroundImage
-                    GetDelayOption01.BackgroundImage = GetDelayOption24.BackgroundImage
+                    GetMinusDirectionPicture.BackgroundImage = GetDelayOption25.BackgroundImage
+                    GetPlusDirectionPicture.BackgroundImage = GetDelayOption24.BackgroundImage
                 Else
-                    GetDelayOption04.BackgroundImage = GetDelayOption19.BackgroundImage
-                    GetDelayOption01.BackgroundImage = Panel60.BackgroundImage
+                    GetMinusDirectionPicture.BackgroundImage = GetDelayOption19.BackgroundImage
+                    GetPlusDirectionPicture.BackgroundImage = Panel60.BackgroundImage
                 End If
             Case "Command0"
-                GetDelayOption05.BackgroundImage = GetDelayOption26.BackgroundImage
+                GetTenMinuteStepPicture.BackgroundImage = GetDelayOption26.BackgroundImage
             Case "Command1"
-                GetDelayOption06.BackgroundImage = GetDelayOption27.BackgroundImage
+                GetOneMinuteStepPicture.BackgroundImage = GetDelayOption27.BackgroundImage
             Case "Command2"
-                GetDelayOption02.BackgroundImage = GetDelayOption29.BackgroundImage
+                GetFiveMinuteStepPicture.BackgroundImage = GetDelayOption29.BackgroundImage
             Case "MODE_0"
                 GetHoverPicture.BackgroundImage = GetSelectionPicture.BackgroundImage
             Case "MODE_10"
@@ -186,7 +186,7 @@ Partial Public Class Frm_0_설정_지연시간설정
 
     End Sub
     '===================================================================================================
-    Private Sub 배정도착_체크됨(sender As Object, e As MouseEventArgs) Handles AssignRadio.MouseClick, DefaultRadioButton.MouseClick
+    Private Sub 배정도착_체크됨(sender As Object, e As MouseEventArgs) Handles AssignRadio.MouseClick, ArrivalRadioButton.MouseClick
         상점_지연시간표시(_currentDelay)
     End Sub
     '=====================================================================================================
@@ -238,19 +238,19 @@ Partial Public Class Frm_0_설정_지연시간설정
     Private Sub ToggleDelayDirection(sender As Object, e As EventArgs)
         ' This flips the step direction between +1 and -1 and swaps the arrow images to match.
         If GI_시간PLUS > 0 Then
-            GetDelayOption04.BackgroundImage = GetDelayOption19.BackgroundImage
-            GetPreviewPicture.BackgroundImage = GetOverlayPicture.BackgroundImage
-            GetPausePicture.BackgroundImage = GetOverlayPicture.BackgroundImage
-            GetPlayPicture.BackgroundImage = GetOverlayPicture.BackgroundImage
+            GetMinusDirectionPicture.BackgroundImage = GetDelayOption19.BackgroundImage
+            GetPreviewPicture.BackgroundImage = GetMinusSignPicture.BackgroundImage
+            GetPausePicture.BackgroundImage = GetMinusSignPicture.BackgroundImage
+            GetPlayPicture.BackgroundImage = GetMinusSignPicture.BackgroundImage
             GI_시간PLUS = -1
-            GetDelayOption01.BackgroundImage = Panel60.BackgroundImage
+            GetPlusDirectionPicture.BackgroundImage = Panel60.BackgroundImage
         Else
-            GetDelayOption01.BackgroundImage = GetDelayOption24.BackgroundImage
-            GetPreviewPicture.BackgroundImage = GetBackgroundPicture.BackgroundImage
-            GetPausePicture.BackgroundImage = GetBackgroundPicture.BackgroundImage
-            GetPlayPicture.BackgroundImage = GetBackgroundPicture.BackgroundImage
+            GetPlusDirectionPicture.BackgroundImage = GetDelayOption24.BackgroundImage
+            GetPreviewPicture.BackgroundImage = GetPlusSignPicture.BackgroundImage
+            GetPausePicture.BackgroundImage = GetPlusSignPicture.BackgroundImage
+            GetPlayPicture.BackgroundImage = GetPlusSignPicture.BackgroundImage
             GI_시간PLUS = 1
-            GetDelayOption04.BackgroundImage = GetDelayOption25.BackgroundImage
+            GetMinusDirectionPicture.BackgroundImage = GetDelayOption25.BackgroundImage
         End If
 
     End Sub
@@ -316,8 +316,8 @@ Partial Public Class Frm_0_설정_지연시간설정
         _currentDelay = AppGlobals.GlobalState.DelayLevel
         상점_지연시간표시(_currentDelay)
         GI_시간PLUS = 1
-        GetDelayOption04.BackgroundImage = GetDelayOption25.BackgroundImage
-        GetDelayOption01.BackgroundImage = GetDelayOption24.BackgroundImage
+        GetMinusDirectionPicture.BackgroundImage = GetDelayOption25.BackgroundImage
+        GetPlusDirectionPicture.BackgroundImage = GetDelayOption24.BackgroundImage
         Dim Mydr As SqlDataReader = Nothing
         Dim connection As New SqlConnection
         Dim sSql As String = ""
@@ -330,11 +330,11 @@ Partial Public Class Frm_0_설정_지연시간설정
         ' replaced with "예". Either branch leaves exactly one of the two radio buttons checked.
         If _configKey <> "Nothing" Then
             _configKey = "예"
-            GetDefaultRadioButton.Checked = True
+            GetArrivalRadioButton.Checked = True
             R_상점표시배정.Checked = False
         Else
             R_상점표시배정.Checked = True
-            GetDefaultRadioButton.Checked = False
+            GetArrivalRadioButton.Checked = False
         End If
     End Sub
     '================================================================================================

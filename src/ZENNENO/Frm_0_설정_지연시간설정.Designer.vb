@@ -16,19 +16,19 @@ Partial Class Frm_0_설정_지연시간설정
         Me.ApplyButton = New System.Windows.Forms.Button()
         Me.CancelButton = New System.Windows.Forms.Button()
         Me.DelayLabel2 = New System.Windows.Forms.Label()
-        Me.DelayOption01 = New System.Windows.Forms.PictureBox()
+        Me.PlusDirectionPicture = New System.Windows.Forms.PictureBox()
         Me.PlayPicture = New System.Windows.Forms.PictureBox()
         Me.PausePicture = New System.Windows.Forms.PictureBox()
         Me.PreviewPicture = New System.Windows.Forms.PictureBox()
-        Me.DelayOption04 = New System.Windows.Forms.PictureBox()
-        Me.DelayOption02 = New System.Windows.Forms.PictureBox()
-        Me.DelayOption05 = New System.Windows.Forms.PictureBox()
-        Me.DelayOption06 = New System.Windows.Forms.PictureBox()
+        Me.MinusDirectionPicture = New System.Windows.Forms.PictureBox()
+        Me.FiveMinuteStepPicture = New System.Windows.Forms.PictureBox()
+        Me.TenMinuteStepPicture = New System.Windows.Forms.PictureBox()
+        Me.OneMinuteStepPicture = New System.Windows.Forms.PictureBox()
         Me.DelayValueLabel = New System.Windows.Forms.Label()
         Me.HoverPicture = New System.Windows.Forms.PictureBox()
         Me.ActivePicture = New System.Windows.Forms.PictureBox()
-        Me.IconPicture = New System.Windows.Forms.PictureBox()
-        Me.DelayOption03 = New System.Windows.Forms.PictureBox()
+        Me.ReservationMarkPicture = New System.Windows.Forms.PictureBox()
+        Me.ReservationTogglePicture = New System.Windows.Forms.PictureBox()
         Me.DelayOption07 = New System.Windows.Forms.PictureBox()
         Me.DelayOption08 = New System.Windows.Forms.PictureBox()
         Me.DelayOption09 = New System.Windows.Forms.PictureBox()
@@ -53,10 +53,10 @@ Partial Class Frm_0_설정_지연시간설정
         Me.DelayOption28 = New System.Windows.Forms.PictureBox()
         Me.DelayOption29 = New System.Windows.Forms.PictureBox()
         Me.DisplayPicture = New System.Windows.Forms.PictureBox()
-        Me.ThumbnailPicture = New System.Windows.Forms.PictureBox()
-        Me.ZoomPicture = New System.Windows.Forms.PictureBox()
-        Me.BackgroundPicture = New System.Windows.Forms.PictureBox()
-        Me.OverlayPicture = New System.Windows.Forms.PictureBox()
+        Me.ReservationOnMarkPicture = New System.Windows.Forms.PictureBox()
+        Me.ReservationOffMarkPicture = New System.Windows.Forms.PictureBox()
+        Me.PlusSignPicture = New System.Windows.Forms.PictureBox()
+        Me.MinusSignPicture = New System.Windows.Forms.PictureBox()
         Me.ButtonPanel = New System.Windows.Forms.Panel()
         Me.ScalePicture = New System.Windows.Forms.PictureBox()
         Me.BorderPicture = New System.Windows.Forms.PictureBox()
@@ -71,26 +71,26 @@ Partial Class Frm_0_설정_지연시간설정
         Me.CursorPicture = New System.Windows.Forms.PictureBox()
         Me.SelectionPicture = New System.Windows.Forms.PictureBox()
         Me.ValueLabel = New System.Windows.Forms.Label()
-        Me.DefaultRadioButton = New System.Windows.Forms.RadioButton()
+        Me.ArrivalRadioButton = New System.Windows.Forms.RadioButton()
         Me.AssignRadio = New System.Windows.Forms.RadioButton()
         Me.R_상점표시배정 = Me.AssignRadio
         Me.DelayLabel = New System.Windows.Forms.Label()
         Me.OptionPanel = New System.Windows.Forms.Panel()
-        Me.Btn_test = New System.Windows.Forms.Button()
+        Me.SaveAssignArrivalButton = New System.Windows.Forms.Button()
         Me.ContentPanel.SuspendLayout()
         CType(Me.DelayValueInput, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DelayOption01, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PlusDirectionPicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PlayPicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PausePicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PreviewPicture, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DelayOption04, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DelayOption02, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DelayOption05, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DelayOption06, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MinusDirectionPicture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.FiveMinuteStepPicture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TenMinuteStepPicture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.OneMinuteStepPicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.HoverPicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ActivePicture, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.IconPicture, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DelayOption03, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ReservationMarkPicture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ReservationTogglePicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DelayOption07, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DelayOption08, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DelayOption09, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -115,10 +115,10 @@ Partial Class Frm_0_설정_지연시간설정
         CType(Me.DelayOption28, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DelayOption29, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DisplayPicture, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ThumbnailPicture, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ZoomPicture, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.BackgroundPicture, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.OverlayPicture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ReservationOnMarkPicture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ReservationOffMarkPicture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PlusSignPicture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MinusSignPicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ScalePicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BorderPicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LogoPicture, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -147,14 +147,14 @@ Partial Class Frm_0_설정_지연시간설정
         Me.ContentPanel.Controls.Add(Me.ApplyButton)
         Me.ContentPanel.Controls.Add(Me.CancelButton)
         Me.ContentPanel.Controls.Add(Me.DelayLabel2)
-        Me.ContentPanel.Controls.Add(Me.DelayOption01)
+        Me.ContentPanel.Controls.Add(Me.PlusDirectionPicture)
         Me.ContentPanel.Controls.Add(Me.PlayPicture)
         Me.ContentPanel.Controls.Add(Me.PausePicture)
         Me.ContentPanel.Controls.Add(Me.PreviewPicture)
-        Me.ContentPanel.Controls.Add(Me.DelayOption04)
-        Me.ContentPanel.Controls.Add(Me.DelayOption02)
-        Me.ContentPanel.Controls.Add(Me.DelayOption05)
-        Me.ContentPanel.Controls.Add(Me.DelayOption06)
+        Me.ContentPanel.Controls.Add(Me.MinusDirectionPicture)
+        Me.ContentPanel.Controls.Add(Me.FiveMinuteStepPicture)
+        Me.ContentPanel.Controls.Add(Me.TenMinuteStepPicture)
+        Me.ContentPanel.Controls.Add(Me.OneMinuteStepPicture)
         Me.ContentPanel.Controls.Add(Me.DelayValueLabel)
         Me.ContentPanel.Location = New System.Drawing.Point(12, 4)
         Me.ContentPanel.Name = "Panel1"
@@ -240,15 +240,15 @@ Partial Class Frm_0_설정_지연시간설정
         Me.DelayLabel2.Text = "FFC  HOT MELTING MACHINE"
         Me.DelayLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'DelayOption01
+        'PlusDirectionPicture
         '
-        Me.DelayOption01.BackgroundImage = CType(resources.GetObject("TbMANUFACTURER.BackgroundImage"), System.Drawing.Image)
-        Me.DelayOption01.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.DelayOption01.Location = New System.Drawing.Point(199, 58)
-        Me.DelayOption01.Name = "Command_00"
-        Me.DelayOption01.Size = New System.Drawing.Size(57, 55)
-        Me.DelayOption01.TabIndex = 1
-        Me.DelayOption01.TabStop = False
+        Me.PlusDirectionPicture.BackgroundImage = CType(resources.GetObject("TbMANUFACTURER.BackgroundImage"), System.Drawing.Image)
+        Me.PlusDirectionPicture.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PlusDirectionPicture.Location = New System.Drawing.Point(199, 58)
+        Me.PlusDirectionPicture.Name = "Command_00"
+        Me.PlusDirectionPicture.Size = New System.Drawing.Size(57, 55)
+        Me.PlusDirectionPicture.TabIndex = 1
+        Me.PlusDirectionPicture.TabStop = False
         '
         'PlayPicture
         '
@@ -280,45 +280,45 @@ Partial Class Frm_0_설정_지연시간설정
         Me.PreviewPicture.TabIndex = 1
         Me.PreviewPicture.TabStop = False
         '
-        'DelayOption04
+        'MinusDirectionPicture
         '
-        Me.DelayOption04.BackgroundImage = CType(resources.GetObject("PcqUP6ShDq.BackgroundImage"), System.Drawing.Image)
-        Me.DelayOption04.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.DelayOption04.Location = New System.Drawing.Point(199, 113)
-        Me.DelayOption04.Name = "MODE_00"
-        Me.DelayOption04.Size = New System.Drawing.Size(57, 55)
-        Me.DelayOption04.TabIndex = 1
-        Me.DelayOption04.TabStop = False
+        Me.MinusDirectionPicture.BackgroundImage = CType(resources.GetObject("PcqUP6ShDq.BackgroundImage"), System.Drawing.Image)
+        Me.MinusDirectionPicture.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.MinusDirectionPicture.Location = New System.Drawing.Point(199, 113)
+        Me.MinusDirectionPicture.Name = "MODE_00"
+        Me.MinusDirectionPicture.Size = New System.Drawing.Size(57, 55)
+        Me.MinusDirectionPicture.TabIndex = 1
+        Me.MinusDirectionPicture.TabStop = False
         '
-        'DelayOption02
+        'FiveMinuteStepPicture
         '
-        Me.DelayOption02.BackgroundImage = CType(resources.GetObject("ubcmF8YhY6.BackgroundImage"), System.Drawing.Image)
-        Me.DelayOption02.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.DelayOption02.Location = New System.Drawing.Point(337, 58)
-        Me.DelayOption02.Name = "Command2"
-        Me.DelayOption02.Size = New System.Drawing.Size(80, 110)
-        Me.DelayOption02.TabIndex = 1
-        Me.DelayOption02.TabStop = False
+        Me.FiveMinuteStepPicture.BackgroundImage = CType(resources.GetObject("ubcmF8YhY6.BackgroundImage"), System.Drawing.Image)
+        Me.FiveMinuteStepPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.FiveMinuteStepPicture.Location = New System.Drawing.Point(337, 58)
+        Me.FiveMinuteStepPicture.Name = "Command2"
+        Me.FiveMinuteStepPicture.Size = New System.Drawing.Size(80, 110)
+        Me.FiveMinuteStepPicture.TabIndex = 1
+        Me.FiveMinuteStepPicture.TabStop = False
         '
-        'DelayOption05
+        'TenMinuteStepPicture
         '
-        Me.DelayOption05.BackgroundImage = CType(resources.GetObject("ZUPlP5N1Bb.BackgroundImage"), System.Drawing.Image)
-        Me.DelayOption05.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.DelayOption05.Location = New System.Drawing.Point(417, 58)
-        Me.DelayOption05.Name = "Command0"
-        Me.DelayOption05.Size = New System.Drawing.Size(80, 110)
-        Me.DelayOption05.TabIndex = 1
-        Me.DelayOption05.TabStop = False
+        Me.TenMinuteStepPicture.BackgroundImage = CType(resources.GetObject("ZUPlP5N1Bb.BackgroundImage"), System.Drawing.Image)
+        Me.TenMinuteStepPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.TenMinuteStepPicture.Location = New System.Drawing.Point(417, 58)
+        Me.TenMinuteStepPicture.Name = "Command0"
+        Me.TenMinuteStepPicture.Size = New System.Drawing.Size(80, 110)
+        Me.TenMinuteStepPicture.TabIndex = 1
+        Me.TenMinuteStepPicture.TabStop = False
         '
-        'DelayOption06
+        'OneMinuteStepPicture
         '
-        Me.DelayOption06.BackgroundImage = CType(resources.GetObject("3D1FF2vcC3.BackgroundImage"), System.Drawing.Image)
-        Me.DelayOption06.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.DelayOption06.Location = New System.Drawing.Point(257, 58)
-        Me.DelayOption06.Name = "Command1"
-        Me.DelayOption06.Size = New System.Drawing.Size(80, 110)
-        Me.DelayOption06.TabIndex = 1
-        Me.DelayOption06.TabStop = False
+        Me.OneMinuteStepPicture.BackgroundImage = CType(resources.GetObject("3D1FF2vcC3.BackgroundImage"), System.Drawing.Image)
+        Me.OneMinuteStepPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.OneMinuteStepPicture.Location = New System.Drawing.Point(257, 58)
+        Me.OneMinuteStepPicture.Name = "Command1"
+        Me.OneMinuteStepPicture.Size = New System.Drawing.Size(80, 110)
+        Me.OneMinuteStepPicture.TabIndex = 1
+        Me.OneMinuteStepPicture.TabStop = False
         '
         'DelayValueLabel
         '
@@ -354,25 +354,25 @@ Partial Class Frm_0_설정_지연시간설정
         Me.ActivePicture.TabIndex = 1
         Me.ActivePicture.TabStop = False
         '
-        'IconPicture
+        'ReservationMarkPicture
         '
-        Me.IconPicture.BackgroundImage = CType(resources.GetObject("mjsh7gt8xr.BackgroundImage"), System.Drawing.Image)
-        Me.IconPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.IconPicture.Location = New System.Drawing.Point(25, 558)
-        Me.IconPicture.Name = "mjsh7gt8xr"
-        Me.IconPicture.Size = New System.Drawing.Size(15, 16)
-        Me.IconPicture.TabIndex = 1
-        Me.IconPicture.TabStop = False
+        Me.ReservationMarkPicture.BackgroundImage = CType(resources.GetObject("mjsh7gt8xr.BackgroundImage"), System.Drawing.Image)
+        Me.ReservationMarkPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.ReservationMarkPicture.Location = New System.Drawing.Point(25, 558)
+        Me.ReservationMarkPicture.Name = "mjsh7gt8xr"
+        Me.ReservationMarkPicture.Size = New System.Drawing.Size(15, 16)
+        Me.ReservationMarkPicture.TabIndex = 1
+        Me.ReservationMarkPicture.TabStop = False
         '
-        'DelayOption03
+        'ReservationTogglePicture
         '
-        Me.DelayOption03.BackgroundImage = CType(resources.GetObject("6eLjt6CjdR.BackgroundImage"), System.Drawing.Image)
-        Me.DelayOption03.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.DelayOption03.Location = New System.Drawing.Point(126, 788)
-        Me.DelayOption03.Name = "GB_예약선택"
-        Me.DelayOption03.Size = New System.Drawing.Size(150, 50)
-        Me.DelayOption03.TabIndex = 1
-        Me.DelayOption03.TabStop = False
+        Me.ReservationTogglePicture.BackgroundImage = CType(resources.GetObject("6eLjt6CjdR.BackgroundImage"), System.Drawing.Image)
+        Me.ReservationTogglePicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.ReservationTogglePicture.Location = New System.Drawing.Point(126, 788)
+        Me.ReservationTogglePicture.Name = "GB_예약선택"
+        Me.ReservationTogglePicture.Size = New System.Drawing.Size(150, 50)
+        Me.ReservationTogglePicture.TabIndex = 1
+        Me.ReservationTogglePicture.TabStop = False
         '
         'DelayOption07
         '
@@ -614,45 +614,45 @@ Partial Class Frm_0_설정_지연시간설정
         Me.DisplayPicture.TabIndex = 1
         Me.DisplayPicture.TabStop = False
         '
-        'ThumbnailPicture
+        'ReservationOnMarkPicture
         '
-        Me.ThumbnailPicture.BackgroundImage = CType(resources.GetObject("bdEqadejT1.BackgroundImage"), System.Drawing.Image)
-        Me.ThumbnailPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.ThumbnailPicture.Location = New System.Drawing.Point(25, 527)
-        Me.ThumbnailPicture.Name = "bdEqadejT1"
-        Me.ThumbnailPicture.Size = New System.Drawing.Size(15, 16)
-        Me.ThumbnailPicture.TabIndex = 1
-        Me.ThumbnailPicture.TabStop = False
+        Me.ReservationOnMarkPicture.BackgroundImage = CType(resources.GetObject("bdEqadejT1.BackgroundImage"), System.Drawing.Image)
+        Me.ReservationOnMarkPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.ReservationOnMarkPicture.Location = New System.Drawing.Point(25, 527)
+        Me.ReservationOnMarkPicture.Name = "bdEqadejT1"
+        Me.ReservationOnMarkPicture.Size = New System.Drawing.Size(15, 16)
+        Me.ReservationOnMarkPicture.TabIndex = 1
+        Me.ReservationOnMarkPicture.TabStop = False
         '
-        'ZoomPicture
+        'ReservationOffMarkPicture
         '
-        Me.ZoomPicture.BackgroundImage = CType(resources.GetObject("0KncbwXA8Y.BackgroundImage"), System.Drawing.Image)
-        Me.ZoomPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.ZoomPicture.Location = New System.Drawing.Point(62, 558)
-        Me.ZoomPicture.Name = "0KncbwXA8Y"
-        Me.ZoomPicture.Size = New System.Drawing.Size(15, 16)
-        Me.ZoomPicture.TabIndex = 1
-        Me.ZoomPicture.TabStop = False
+        Me.ReservationOffMarkPicture.BackgroundImage = CType(resources.GetObject("0KncbwXA8Y.BackgroundImage"), System.Drawing.Image)
+        Me.ReservationOffMarkPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.ReservationOffMarkPicture.Location = New System.Drawing.Point(62, 558)
+        Me.ReservationOffMarkPicture.Name = "0KncbwXA8Y"
+        Me.ReservationOffMarkPicture.Size = New System.Drawing.Size(15, 16)
+        Me.ReservationOffMarkPicture.TabIndex = 1
+        Me.ReservationOffMarkPicture.TabStop = False
         '
-        'BackgroundPicture
+        'PlusSignPicture
         '
-        Me.BackgroundPicture.BackgroundImage = CType(resources.GetObject("L8pvnvoLmh.BackgroundImage"), System.Drawing.Image)
-        Me.BackgroundPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.BackgroundPicture.Location = New System.Drawing.Point(101, 527)
-        Me.BackgroundPicture.Name = "L8pvnvoLmh"
-        Me.BackgroundPicture.Size = New System.Drawing.Size(25, 26)
-        Me.BackgroundPicture.TabIndex = 1
-        Me.BackgroundPicture.TabStop = False
+        Me.PlusSignPicture.BackgroundImage = CType(resources.GetObject("L8pvnvoLmh.BackgroundImage"), System.Drawing.Image)
+        Me.PlusSignPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.PlusSignPicture.Location = New System.Drawing.Point(101, 527)
+        Me.PlusSignPicture.Name = "L8pvnvoLmh"
+        Me.PlusSignPicture.Size = New System.Drawing.Size(25, 26)
+        Me.PlusSignPicture.TabIndex = 1
+        Me.PlusSignPicture.TabStop = False
         '
-        'OverlayPicture
+        'MinusSignPicture
         '
-        Me.OverlayPicture.BackgroundImage = CType(resources.GetObject("W3H2x7mL26.BackgroundImage"), System.Drawing.Image)
-        Me.OverlayPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.OverlayPicture.Location = New System.Drawing.Point(142, 527)
-        Me.OverlayPicture.Name = "W3H2x7mL26"
-        Me.OverlayPicture.Size = New System.Drawing.Size(25, 25)
-        Me.OverlayPicture.TabIndex = 1
-        Me.OverlayPicture.TabStop = False
+        Me.MinusSignPicture.BackgroundImage = CType(resources.GetObject("W3H2x7mL26.BackgroundImage"), System.Drawing.Image)
+        Me.MinusSignPicture.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.MinusSignPicture.Location = New System.Drawing.Point(142, 527)
+        Me.MinusSignPicture.Name = "W3H2x7mL26"
+        Me.MinusSignPicture.Size = New System.Drawing.Size(25, 25)
+        Me.MinusSignPicture.TabIndex = 1
+        Me.MinusSignPicture.TabStop = False
         '
         'ButtonPanel
         '
@@ -792,17 +792,17 @@ Partial Class Frm_0_설정_지연시간설정
         Me.ValueLabel.TabIndex = 3
         Me.ValueLabel.Text = "completed"
         '
-        'DefaultRadioButton
+        'ArrivalRadioButton
         '
-        Me.DefaultRadioButton.AutoSize = True
-        Me.DefaultRadioButton.Checked = True
-        Me.DefaultRadioButton.Location = New System.Drawing.Point(8, 18)
-        Me.DefaultRadioButton.Name = "yOBpSTYtEv"
-        Me.DefaultRadioButton.Size = New System.Drawing.Size(47, 16)
-        Me.DefaultRadioButton.TabIndex = 125
-        Me.DefaultRadioButton.TabStop = True
-        Me.DefaultRadioButton.Text = "양품"
-        Me.DefaultRadioButton.UseVisualStyleBackColor = True
+        Me.ArrivalRadioButton.AutoSize = True
+        Me.ArrivalRadioButton.Checked = True
+        Me.ArrivalRadioButton.Location = New System.Drawing.Point(8, 18)
+        Me.ArrivalRadioButton.Name = "yOBpSTYtEv"
+        Me.ArrivalRadioButton.Size = New System.Drawing.Size(47, 16)
+        Me.ArrivalRadioButton.TabIndex = 125
+        Me.ArrivalRadioButton.TabStop = True
+        Me.ArrivalRadioButton.Text = "양품"
+        Me.ArrivalRadioButton.UseVisualStyleBackColor = True
         '
         'AssignRadio
         '
@@ -826,24 +826,24 @@ Partial Class Frm_0_설정_지연시간설정
         'OptionPanel
         '
         Me.OptionPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.OptionPanel.Controls.Add(Me.Btn_test)
+        Me.OptionPanel.Controls.Add(Me.SaveAssignArrivalButton)
         Me.OptionPanel.Controls.Add(Me.AssignRadio)
         Me.OptionPanel.Controls.Add(Me.DelayLabel)
-        Me.OptionPanel.Controls.Add(Me.DefaultRadioButton)
+        Me.OptionPanel.Controls.Add(Me.ArrivalRadioButton)
         Me.OptionPanel.Location = New System.Drawing.Point(336, 170)
         Me.OptionPanel.Name = "D8JNvzq5ny"
         Me.OptionPanel.Size = New System.Drawing.Size(120, 53)
         Me.OptionPanel.TabIndex = 4
         '
-        'Btn_test
+        'SaveAssignArrivalButton
         '
-        Me.Btn_test.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Btn_test.Location = New System.Drawing.Point(67, 16)
-        Me.Btn_test.Name = "t6Dv7FxL4H"
-        Me.Btn_test.Size = New System.Drawing.Size(38, 35)
-        Me.Btn_test.TabIndex = 127
-        Me.Btn_test.Text = "1"
-        Me.Btn_test.UseVisualStyleBackColor = False
+        Me.SaveAssignArrivalButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.SaveAssignArrivalButton.Location = New System.Drawing.Point(67, 16)
+        Me.SaveAssignArrivalButton.Name = "t6Dv7FxL4H"
+        Me.SaveAssignArrivalButton.Size = New System.Drawing.Size(38, 35)
+        Me.SaveAssignArrivalButton.TabIndex = 127
+        Me.SaveAssignArrivalButton.Text = "1"
+        Me.SaveAssignArrivalButton.UseVisualStyleBackColor = False
         '
         'Frm_0_설정_지연시간설정
         '
@@ -852,14 +852,14 @@ Partial Class Frm_0_설정_지연시간설정
         Me.ClientSize = New System.Drawing.Size(881, 970)
         Me.Controls.Add(Me.ValueLabel)
         Me.Controls.Add(Me.ButtonPanel)
-        Me.Controls.Add(Me.IconPicture)
-        Me.Controls.Add(Me.OverlayPicture)
-        Me.Controls.Add(Me.BackgroundPicture)
-        Me.Controls.Add(Me.ZoomPicture)
-        Me.Controls.Add(Me.ThumbnailPicture)
+        Me.Controls.Add(Me.ReservationMarkPicture)
+        Me.Controls.Add(Me.MinusSignPicture)
+        Me.Controls.Add(Me.PlusSignPicture)
+        Me.Controls.Add(Me.ReservationOffMarkPicture)
+        Me.Controls.Add(Me.ReservationOnMarkPicture)
         Me.Controls.Add(Me.DisplayPicture)
         Me.Controls.Add(Me.DelayOption24)
-        Me.Controls.Add(Me.DelayOption03)
+        Me.Controls.Add(Me.ReservationTogglePicture)
         Me.Controls.Add(Me.DelayOption18)
         Me.Controls.Add(Me.HoverPicture)
         Me.Controls.Add(Me.DelayOption12)
@@ -901,18 +901,18 @@ Partial Class Frm_0_설정_지연시간설정
         Me.Text = "설정 > 양품중량"
         Me.ContentPanel.ResumeLayout(False)
         CType(Me.DelayValueInput, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DelayOption01, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PlusDirectionPicture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PlayPicture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PausePicture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PreviewPicture, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DelayOption04, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DelayOption02, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DelayOption05, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DelayOption06, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MinusDirectionPicture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.FiveMinuteStepPicture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TenMinuteStepPicture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.OneMinuteStepPicture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.HoverPicture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ActivePicture, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.IconPicture, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DelayOption03, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ReservationMarkPicture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ReservationTogglePicture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DelayOption07, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DelayOption08, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DelayOption09, System.ComponentModel.ISupportInitialize).EndInit()
@@ -937,10 +937,10 @@ Partial Class Frm_0_설정_지연시간설정
         CType(Me.DelayOption28, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DelayOption29, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DisplayPicture, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ThumbnailPicture, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ZoomPicture, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.BackgroundPicture, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.OverlayPicture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ReservationOnMarkPicture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ReservationOffMarkPicture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PlusSignPicture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MinusSignPicture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ScalePicture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BorderPicture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LogoPicture, System.ComponentModel.ISupportInitialize).EndInit()

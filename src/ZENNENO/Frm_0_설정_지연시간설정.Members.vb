@@ -12,19 +12,19 @@ Partial Public Class Frm_0_설정_지연시간설정
     Friend WithEvents ApplyButton As System.Windows.Forms.Button
     Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
     Friend WithEvents DelayLabel2 As System.Windows.Forms.Label
-    Friend WithEvents DelayOption01 As System.Windows.Forms.PictureBox
+    Friend WithEvents PlusDirectionPicture As System.Windows.Forms.PictureBox
     Friend WithEvents PlayPicture As System.Windows.Forms.PictureBox
     Friend WithEvents PausePicture As System.Windows.Forms.PictureBox
     Friend WithEvents PreviewPicture As System.Windows.Forms.PictureBox
-    Friend WithEvents DelayOption04 As System.Windows.Forms.PictureBox
-    Friend WithEvents DelayOption02 As System.Windows.Forms.PictureBox
-    Friend WithEvents DelayOption05 As System.Windows.Forms.PictureBox
-    Friend WithEvents DelayOption06 As System.Windows.Forms.PictureBox
+    Friend WithEvents MinusDirectionPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents FiveMinuteStepPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents TenMinuteStepPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents OneMinuteStepPicture As System.Windows.Forms.PictureBox
     Friend WithEvents DelayValueLabel As System.Windows.Forms.Label
     Friend WithEvents HoverPicture As System.Windows.Forms.PictureBox
     Friend WithEvents ActivePicture As System.Windows.Forms.PictureBox
-    Friend WithEvents IconPicture As System.Windows.Forms.PictureBox
-    Friend WithEvents DelayOption03 As System.Windows.Forms.PictureBox
+    Friend WithEvents ReservationMarkPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents ReservationTogglePicture As System.Windows.Forms.PictureBox
     Friend WithEvents DelayOption07 As System.Windows.Forms.PictureBox
     Friend WithEvents DelayOption08 As System.Windows.Forms.PictureBox
     Friend WithEvents DelayOption09 As System.Windows.Forms.PictureBox
@@ -49,10 +49,10 @@ Partial Public Class Frm_0_설정_지연시간설정
     Friend WithEvents DelayOption28 As System.Windows.Forms.PictureBox
     Friend WithEvents DelayOption29 As System.Windows.Forms.PictureBox
     Friend WithEvents DisplayPicture As System.Windows.Forms.PictureBox
-    Friend WithEvents ThumbnailPicture As System.Windows.Forms.PictureBox
-    Friend WithEvents ZoomPicture As System.Windows.Forms.PictureBox
-    Friend WithEvents BackgroundPicture As System.Windows.Forms.PictureBox
-    Friend WithEvents OverlayPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents ReservationOnMarkPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents ReservationOffMarkPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents PlusSignPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents MinusSignPicture As System.Windows.Forms.PictureBox
     Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
     Friend WithEvents ScalePicture As System.Windows.Forms.PictureBox
     Friend WithEvents BorderPicture As System.Windows.Forms.PictureBox
@@ -67,11 +67,11 @@ Partial Public Class Frm_0_설정_지연시간설정
     Friend WithEvents CursorPicture As System.Windows.Forms.PictureBox
     Friend WithEvents SelectionPicture As System.Windows.Forms.PictureBox
     Friend WithEvents ValueLabel As System.Windows.Forms.Label
-    Friend WithEvents DefaultRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents ArrivalRadioButton As System.Windows.Forms.RadioButton
     Friend WithEvents AssignRadio As System.Windows.Forms.RadioButton
     Friend WithEvents DelayLabel As System.Windows.Forms.Label
     Friend WithEvents OptionPanel As System.Windows.Forms.Panel
-    Friend WithEvents Btn_test As System.Windows.Forms.Button
+    Friend WithEvents SaveAssignArrivalButton As System.Windows.Forms.Button
 
     ' Image holders the direction and reservation toggles read; the view has none under these names.
     Private ReadOnly Panel46 As New System.Windows.Forms.Panel
@@ -83,32 +83,32 @@ Partial Public Class Frm_0_설정_지연시간설정
         End Get
     End Property
 
-    Private Function GetDelayOption03() As System.Windows.Forms.PictureBox
-        Return DelayOption03
+    Private Function GetReservationTogglePicture() As System.Windows.Forms.PictureBox
+        Return ReservationTogglePicture
     End Function
 
     Private Function GetDelayOption28() As System.Windows.Forms.PictureBox
         Return DelayOption28
     End Function
 
-    Private Function GetIconPicture() As System.Windows.Forms.PictureBox
-        Return IconPicture
+    Private Function GetReservationMarkPicture() As System.Windows.Forms.PictureBox
+        Return ReservationMarkPicture
     End Function
 
-    Private Function GetZoomPicture() As System.Windows.Forms.PictureBox
-        Return ZoomPicture
+    Private Function GetReservationOffMarkPicture() As System.Windows.Forms.PictureBox
+        Return ReservationOffMarkPicture
     End Function
 
     Private Function GetDelayValueLabel() As System.Windows.Forms.Label
         Return DelayValueLabel
     End Function
 
-    Private Function GetThumbnailPicture() As System.Windows.Forms.PictureBox
-        Return ThumbnailPicture
+    Private Function GetReservationOnMarkPicture() As System.Windows.Forms.PictureBox
+        Return ReservationOnMarkPicture
     End Function
 
-    Private Function GetDelayOption04() As System.Windows.Forms.PictureBox
-        Return DelayOption04
+    Private Function GetMinusDirectionPicture() As System.Windows.Forms.PictureBox
+        Return MinusDirectionPicture
     End Function
 
     Private Function GetDelayOption19() As System.Windows.Forms.PictureBox
@@ -119,8 +119,8 @@ Partial Public Class Frm_0_설정_지연시간설정
         Return PreviewPicture
     End Function
 
-    Private Function GetOverlayPicture() As System.Windows.Forms.PictureBox
-        Return OverlayPicture
+    Private Function GetMinusSignPicture() As System.Windows.Forms.PictureBox
+        Return MinusSignPicture
     End Function
 
     Private Function GetPausePicture() As System.Windows.Forms.PictureBox
@@ -131,40 +131,40 @@ Partial Public Class Frm_0_설정_지연시간설정
         Return PlayPicture
     End Function
 
-    Private Function GetDelayOption01() As System.Windows.Forms.PictureBox
-        Return DelayOption01
+    Private Function GetPlusDirectionPicture() As System.Windows.Forms.PictureBox
+        Return PlusDirectionPicture
     End Function
 
     Private Function GetDelayOption24() As System.Windows.Forms.PictureBox
         Return DelayOption24
     End Function
 
-    Private Function GetBackgroundPicture() As System.Windows.Forms.PictureBox
-        Return BackgroundPicture
+    Private Function GetPlusSignPicture() As System.Windows.Forms.PictureBox
+        Return PlusSignPicture
     End Function
 
     Private Function GetDelayOption25() As System.Windows.Forms.PictureBox
         Return DelayOption25
     End Function
 
-    Private Function GetDelayOption05() As System.Windows.Forms.PictureBox
-        Return DelayOption05
+    Private Function GetTenMinuteStepPicture() As System.Windows.Forms.PictureBox
+        Return TenMinuteStepPicture
     End Function
 
     Private Function GetDelayOption20() As System.Windows.Forms.PictureBox
         Return DelayOption20
     End Function
 
-    Private Function GetDelayOption06() As System.Windows.Forms.PictureBox
-        Return DelayOption06
+    Private Function GetOneMinuteStepPicture() As System.Windows.Forms.PictureBox
+        Return OneMinuteStepPicture
     End Function
 
     Private Function GetDelayOption21() As System.Windows.Forms.PictureBox
         Return DelayOption21
     End Function
 
-    Private Function GetDelayOption02() As System.Windows.Forms.PictureBox
-        Return DelayOption02
+    Private Function GetFiveMinuteStepPicture() As System.Windows.Forms.PictureBox
+        Return FiveMinuteStepPicture
     End Function
 
     Private Function GetDelayOption23() As System.Windows.Forms.PictureBox
@@ -271,8 +271,8 @@ Partial Public Class Frm_0_설정_지연시간설정
         Return DelayValueInput
     End Function
 
-    Private Function GetDefaultRadioButton() As System.Windows.Forms.RadioButton
-        Return DefaultRadioButton
+    Private Function GetArrivalRadioButton() As System.Windows.Forms.RadioButton
+        Return ArrivalRadioButton
     End Function
 
     Private Function GetAssignRadio() As System.Windows.Forms.RadioButton
