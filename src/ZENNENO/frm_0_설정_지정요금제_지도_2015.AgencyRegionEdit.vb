@@ -89,20 +89,20 @@ Namespace ZENNENO
         Private Sub 대리점별지역DataGridView_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles detailGrid.SelectionChanged
             업체별지역읽기()
         End Sub
-        Private Sub SelectGridRow(sender As Object, e As DataGridViewCellMouseEventArgs) Handles historyGrid.CellMouseClick
+        Private Sub SelectGridRow(sender As Object, e As DataGridViewCellMouseEventArgs) Handles agencyGrid.CellMouseClick
             ' A click on the column header gives row index -1, which would fail on Rows(-1).
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
-            GetHistoryGrid().CurrentCell = GetHistoryGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
+            GetAgencyGrid().CurrentCell = GetAgencyGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
 
             ' A missing column or null cell skips only that assignment, so the fields it would
             ' have set keep their earlier values.
             On Error Resume Next
 
-            GetNameBox().Text = GetHistoryGrid().CurrentRow.Cells("대리점사업자명").Value.ToString
-            _editingRateId = GetHistoryGrid().CurrentRow.Cells("대리점코드").Value()
-            _agencyId = GetHistoryGrid().CurrentRow.Cells("상점코드").Value()
+            GetNameBox().Text = GetAgencyGrid().CurrentRow.Cells("대리점사업자명").Value.ToString
+            _editingRateId = GetAgencyGrid().CurrentRow.Cells("대리점코드").Value()
+            _agencyId = GetAgencyGrid().CurrentRow.Cells("상점코드").Value()
             GetStoreCodeTextBox().Text = _agencyId
-            _companyCode = GetHistoryGrid().CurrentRow.Cells("대리점지도주소").Value()
+            _companyCode = GetAgencyGrid().CurrentRow.Cells("대리점지도주소").Value()
 
         End Sub
 
@@ -307,9 +307,9 @@ Namespace ZENNENO
 
             ' The list is reloaded whether or not the deletion was confirmed.
             If MsgBox("자료를 삭제하시겠습니까 ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                For i = 0 To GetHistoryGrid().RowCount - 1
-                    If GetHistoryGrid().Rows(i).Selected = True Then
-                        Code업체직영 = GetHistoryGrid().Rows(i).Cells("상점코드").Value
+                For i = 0 To GetAgencyGrid().RowCount - 1
+                    If GetAgencyGrid().Rows(i).Selected = True Then
+                        Code업체직영 = GetAgencyGrid().Rows(i).Cells("상점코드").Value
 
                         ' The store code comes from the text box and applies to every selected
                         ' row; only the class code changes from row to row.

@@ -51,7 +51,7 @@ Private Sub InitializeComponent()
         Me.nextButton = New System.Windows.Forms.Button
         Me.previousButton = New System.Windows.Forms.Button
         Me.okButton = New System.Windows.Forms.Button
-        Me.historyGrid = New System.Windows.Forms.DataGridView
+        Me.agencyGrid = New System.Windows.Forms.DataGridView
         Me.okButton2 = New System.Windows.Forms.Button
         Me.cancelButton = New System.Windows.Forms.Button
         Me.resetButton = New System.Windows.Forms.Button
@@ -129,7 +129,7 @@ Private Sub InitializeComponent()
         Me.sidePanel.SuspendLayout()
         CType(Me.detailGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.summaryGrid2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.historyGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.agencyGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.secondTabPage.SuspendLayout()
         CType(Me.pageGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.contentPanel2.SuspendLayout()
@@ -174,7 +174,7 @@ Private Sub InitializeComponent()
         Me.firstTabPage.Controls.Add(Me.nextButton)
         Me.firstTabPage.Controls.Add(Me.previousButton)
         Me.firstTabPage.Controls.Add(Me.okButton)
-        Me.firstTabPage.Controls.Add(Me.historyGrid)
+        Me.firstTabPage.Controls.Add(Me.agencyGrid)
         Me.firstTabPage.Controls.Add(Me.okButton2)
         Me.firstTabPage.Controls.Add(Me.cancelButton)
         Me.firstTabPage.Controls.Add(Me.resetButton)
@@ -381,13 +381,13 @@ Private Sub InitializeComponent()
         Me.okButton.TabIndex = 27
         Me.okButton.Text = ">>"
         Me.okButton.UseVisualStyleBackColor = False
-        'historyGrid
-        Me.historyGrid.AllowUserToAddRows = False
-        Me.historyGrid.AllowUserToResizeRows = False
-        Me.historyGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        'agencyGrid
+        Me.agencyGrid.AllowUserToAddRows = False
+        Me.agencyGrid.AllowUserToResizeRows = False
+        Me.agencyGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.historyGrid.BackgroundColor = System.Drawing.Color.White
+        Me.agencyGrid.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle5.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -395,8 +395,8 @@ Private Sub InitializeComponent()
         DataGridViewCellStyle5.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.historyGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle5
-        Me.historyGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.agencyGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle5
+        Me.agencyGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle6.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -404,11 +404,11 @@ Private Sub InitializeComponent()
         DataGridViewCellStyle6.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle6.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.historyGrid.DefaultCellStyle = DataGridViewCellStyle6
-        Me.historyGrid.GridColor = System.Drawing.SystemColors.AppWorkspace
-        Me.historyGrid.Location = New System.Drawing.Point(545, 3)
-        Me.historyGrid.Name = "dgrid_2015"
-        Me.historyGrid.ReadOnly = True
+        Me.agencyGrid.DefaultCellStyle = DataGridViewCellStyle6
+        Me.agencyGrid.GridColor = System.Drawing.SystemColors.AppWorkspace
+        Me.agencyGrid.Location = New System.Drawing.Point(545, 3)
+        Me.agencyGrid.Name = "dgrid_2015"
+        Me.agencyGrid.ReadOnly = True
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle7.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle7.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -416,12 +416,12 @@ Private Sub InitializeComponent()
         DataGridViewCellStyle7.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle7.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle7.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.historyGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle7
-        Me.historyGrid.RowHeadersVisible = False
-        Me.historyGrid.RowTemplate.Height = 23
-        Me.historyGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.historyGrid.Size = New System.Drawing.Size(677, 482)
-        Me.historyGrid.TabIndex = 16
+        Me.agencyGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle7
+        Me.agencyGrid.RowHeadersVisible = False
+        Me.agencyGrid.RowTemplate.Height = 23
+        Me.agencyGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.agencyGrid.Size = New System.Drawing.Size(677, 482)
+        Me.agencyGrid.TabIndex = 16
         'okButton2
         Me.okButton2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.okButton2.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1125,7 +1125,7 @@ Private Sub InitializeComponent()
         Me.sidePanel.PerformLayout()
         CType(Me.detailGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.summaryGrid2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.historyGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.agencyGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.secondTabPage.ResumeLayout(False)
         CType(Me.pageGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.contentPanel2.ResumeLayout(False)

@@ -28,7 +28,7 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
     Friend WithEvents nextButton As System.Windows.Forms.Button
     Friend WithEvents previousButton As System.Windows.Forms.Button
     Friend WithEvents okButton As System.Windows.Forms.Button
-    Friend WithEvents historyGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents agencyGrid As System.Windows.Forms.DataGridView
     Friend WithEvents okButton2 As System.Windows.Forms.Button
     Friend Shadows WithEvents cancelButton As System.Windows.Forms.Button
     Friend WithEvents resetButton As System.Windows.Forms.Button
@@ -216,8 +216,8 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
         Return mapBrowser2
     End Function
 
-    Private Function GetHistoryGrid() As System.Windows.Forms.DataGridView
-        Return historyGrid
+    Private Function GetAgencyGrid() As System.Windows.Forms.DataGridView
+        Return agencyGrid
     End Function
 
     Private Function GetMainGrid() As System.Windows.Forms.DataGridView

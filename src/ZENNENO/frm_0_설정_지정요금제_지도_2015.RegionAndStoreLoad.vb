@@ -36,28 +36,28 @@ Partial Public Class frm_0_설정_지정요금제_지도_2015
             MessageBox.Show("데이터를 처리하는 도중 오류가 발생하였습니다")
         Else
 
-            GetHistoryGrid().DataSource = _regionTable
-            GetHistoryGrid().Columns(0).Width = 120
-            GetHistoryGrid().Columns(1).Width = 180
-            GetHistoryGrid().Columns(2).Width = 80
+            GetAgencyGrid().DataSource = _regionTable
+            GetAgencyGrid().Columns(0).Width = 120
+            GetAgencyGrid().Columns(1).Width = 180
+            GetAgencyGrid().Columns(2).Width = 80
 
             ' Assumes the result has at least six columns. Columns 3 to 5 stay bound but hidden so
             ' their values can still be read.
-            GetHistoryGrid().Columns(3).Visible = False
-            GetHistoryGrid().Columns(4).Visible = False
-            GetHistoryGrid().Columns(5).Visible = False
-            GetHistoryGrid().ClearSelection()
+            GetAgencyGrid().Columns(3).Visible = False
+            GetAgencyGrid().Columns(4).Visible = False
+            GetAgencyGrid().Columns(5).Visible = False
+            GetAgencyGrid().ClearSelection()
 
-            If GetHistoryGrid().RowCount > 0 Then
+            If GetAgencyGrid().RowCount > 0 Then
                 Dim ii As Integer
-                For ii = 0 To GetHistoryGrid().RowCount - 1
+                For ii = 0 To GetAgencyGrid().RowCount - 1
                     ' Rows whose tariff id is 0 but whose layer id is non-empty are tinted pink.
                     ' Only the three visible columns are coloured.
-                    If GetHistoryGrid().Rows(ii).Cells(COL_CT_ID).Value = 0 And GetHistoryGrid().Rows(ii).Cells(COL_LAYER_ID).Value.ToString <> "" Then
+                    If GetAgencyGrid().Rows(ii).Cells(COL_CT_ID).Value = 0 And GetAgencyGrid().Rows(ii).Cells(COL_LAYER_ID).Value.ToString <> "" Then
 
-                        GetHistoryGrid().Rows(ii).Cells(0).Style.BackColor = Color.FromArgb(255, 192, 192)
-                        GetHistoryGrid().Rows(ii).Cells(1).Style.BackColor = Color.FromArgb(255, 192, 192)
-                        GetHistoryGrid().Rows(ii).Cells(2).Style.BackColor = Color.FromArgb(255, 192, 192)
+                        GetAgencyGrid().Rows(ii).Cells(0).Style.BackColor = Color.FromArgb(255, 192, 192)
+                        GetAgencyGrid().Rows(ii).Cells(1).Style.BackColor = Color.FromArgb(255, 192, 192)
+                        GetAgencyGrid().Rows(ii).Cells(2).Style.BackColor = Color.FromArgb(255, 192, 192)
                     Else
 
                     End If
@@ -193,14 +193,14 @@ DeleteError:
 
         ' After the reload, the first row whose column 1 matches the name box is selected and
         ' scrolled into view.
-        GetHistoryGrid().ClearSelection()
-        If GetHistoryGrid().RowCount > 0 Then
+        GetAgencyGrid().ClearSelection()
+        If GetAgencyGrid().RowCount > 0 Then
             Dim ii As Integer
-            For ii = 0 To GetHistoryGrid().RowCount - 1
-                If GetNameBox().Text = GetHistoryGrid().Rows(ii).Cells(1).Value.ToString.Trim Then
+            For ii = 0 To GetAgencyGrid().RowCount - 1
+                If GetNameBox().Text = GetAgencyGrid().Rows(ii).Cells(1).Value.ToString.Trim Then
 
-                    GetHistoryGrid().Rows(ii).Selected = True
-                    GetHistoryGrid().FirstDisplayedScrollingRowIndex = ii
+                    GetAgencyGrid().Rows(ii).Selected = True
+                    GetAgencyGrid().FirstDisplayedScrollingRowIndex = ii
 
                     Exit Sub
                 End If

@@ -286,10 +286,10 @@ SettingsError:
 
         On Error GoTo DeleteError
 
-        For i = 0 To GetHistoryGrid().RowCount - 1
-            If GetHistoryGrid().Rows(i).Selected = True Then
+        For i = 0 To GetAgencyGrid().RowCount - 1
+            If GetAgencyGrid().Rows(i).Selected = True Then
                 _editingRateId = 0
-                _editingRateId = CLng(GetHistoryGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(951640)).Value)
+                _editingRateId = CLng(GetAgencyGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(951640)).Value)
 
                 If _editingRateId <> 0 Then
                     _deleteId = _editingRateId
