@@ -15,7 +15,7 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents FilterTextBox As System.Windows.Forms.TextBox
     Friend WithEvents CodeLabel2 As System.Windows.Forms.Label
     Friend WithEvents AddressLabel As System.Windows.Forms.Label
-    Friend WithEvents KeywordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BusinessNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ManagerLabel As System.Windows.Forms.Label
     Friend WithEvents ScrollPanel As System.Windows.Forms.Panel
 End Class

@@ -9,8 +9,8 @@ Partial Public Class frm_0_0대리점관리자용
     Friend WithEvents DetailPanel As System.Windows.Forms.Panel
     Friend WithEvents NameTextBox5 As System.Windows.Forms.TextBox
     Friend WithEvents CodeTextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents AddressTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents EmailTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MemberPhoneTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MemberIdTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AgencyGrid As System.Windows.Forms.DataGridView
     Friend WithEvents SummaryLabel As System.Windows.Forms.Label
     Friend WithEvents SelectColumn As System.Windows.Forms.DataGridViewCheckBoxColumn

@@ -181,10 +181,10 @@ Partial Public Class frm_0_0대리점관리자용
 
             Case StringTable.StringTable.GetResourceString(754264)
                 '대리점
-                If Me.KeywordTextBox().Text.Length > 1 Then
+                If Me.BusinessNameTextBox().Text.Length > 1 Then
                     If _isSearchPending Then
-                        If _agencySearchText <> Me.KeywordTextBox().Text.Trim Then
-                            _agencySearchText = Me.KeywordTextBox().Text.Trim
+                        If _agencySearchText <> Me.BusinessNameTextBox().Text.Trim Then
+                            _agencySearchText = Me.BusinessNameTextBox().Text.Trim
                             대리점충전_검색내역_옮기기()
                         End If
                     End If
@@ -276,14 +276,14 @@ Partial Public Class frm_0_0대리점관리자용
     Private Sub OnAgencySearchKeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.ProcessKey Then Return
         If e.KeyCode = Keys.Enter Then
-            _agencySearchText = Me.KeywordTextBox().Text.Trim
+            _agencySearchText = Me.BusinessNameTextBox().Text.Trim
             대리점충전_검색내역_옮기기()
 
         Else
-            If Me.KeywordTextBox().Text.Length > 1 Then
+            If Me.BusinessNameTextBox().Text.Length > 1 Then
                 If _isSearchPending Or e.KeyCode = Keys.Enter Then
-                    If _agencySearchText <> Me.KeywordTextBox().Text.Trim Then
-                        _agencySearchText = Me.KeywordTextBox().Text.Trim
+                    If _agencySearchText <> Me.BusinessNameTextBox().Text.Trim Then
+                        _agencySearchText = Me.BusinessNameTextBox().Text.Trim
                         대리점충전_검색내역_옮기기()
                     End If
                 End If
@@ -295,14 +295,14 @@ Partial Public Class frm_0_0대리점관리자용
     Private Sub OnAgencyNameKeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.ProcessKey Then Return
         If e.KeyCode = Keys.Enter Then
-            _agencyNameFilter = Me.EmailTextBox().Text.Trim
+            _agencyNameFilter = Me.MemberIdTextBox().Text.Trim
             대리점충전_검색내역_옮기기()
 
         Else
-            If Me.EmailTextBox().Text.Length > 1 Then
+            If Me.MemberIdTextBox().Text.Length > 1 Then
                 If _isSearchPending Or e.KeyCode = Keys.Enter Then
-                    If _agencyNameFilter <> Me.EmailTextBox().Text.Trim Then
-                        _agencyNameFilter = Me.EmailTextBox().Text.Trim
+                    If _agencyNameFilter <> Me.MemberIdTextBox().Text.Trim Then
+                        _agencyNameFilter = Me.MemberIdTextBox().Text.Trim
                         대리점충전_검색내역_옮기기()
                     End If
                 End If
@@ -314,14 +314,14 @@ Partial Public Class frm_0_0대리점관리자용
     Private Sub OnAgencyCodeKeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.ProcessKey Then Return
         If e.KeyCode = Keys.Enter Then
-            _agencyCodeFilter = Me.AddressTextBox().Text.Trim
+            _agencyCodeFilter = Me.MemberPhoneTextBox().Text.Trim
             대리점충전_검색내역_옮기기()
 
         Else
-            If Me.AddressTextBox().Text.Length > 1 Then
+            If Me.MemberPhoneTextBox().Text.Length > 1 Then
                 If _isSearchPending Or e.KeyCode = Keys.Enter Then
-                    If _agencyCodeFilter <> Me.AddressTextBox().Text.Trim Then
-                        _agencyCodeFilter = Me.AddressTextBox().Text.Trim
+                    If _agencyCodeFilter <> Me.MemberPhoneTextBox().Text.Trim Then
+                        _agencyCodeFilter = Me.MemberPhoneTextBox().Text.Trim
                         대리점충전_검색내역_옮기기()
                     End If
                 End If

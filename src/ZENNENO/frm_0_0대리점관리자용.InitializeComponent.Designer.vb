@@ -450,7 +450,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.FilterTextBox = New System.Windows.Forms.TextBox()
         Me.CodeLabel2 = New System.Windows.Forms.Label()
         Me.AddressLabel = New System.Windows.Forms.Label()
-        Me.KeywordTextBox = New System.Windows.Forms.TextBox()
+        Me.BusinessNameTextBox = New System.Windows.Forms.TextBox()
         Me.ManagerLabel = New System.Windows.Forms.Label()
         Me.ScrollPanel = New System.Windows.Forms.Panel()
         Me.ConfirmButton4 = New System.Windows.Forms.Button()
@@ -989,8 +989,8 @@ Partial Public Class frm_0_0대리점관리자용
         Me.DetailPanel = New System.Windows.Forms.Panel()
         Me.NameTextBox5 = New System.Windows.Forms.TextBox()
         Me.CodeTextBox2 = New System.Windows.Forms.TextBox()
-        Me.AddressTextBox = New System.Windows.Forms.TextBox()
-        Me.EmailTextBox = New System.Windows.Forms.TextBox()
+        Me.MemberPhoneTextBox = New System.Windows.Forms.TextBox()
+        Me.MemberIdTextBox = New System.Windows.Forms.TextBox()
         Me.AgencyGrid = New System.Windows.Forms.DataGridView()
         Me.SummaryLabel = New System.Windows.Forms.Label()
         Me.SelectColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
@@ -1844,7 +1844,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.FilterTextBox.Name = "FilterTextBox"
         Me.CodeLabel2.Name = "CodeLabel2"
         Me.AddressLabel.Name = "AddressLabel"
-        Me.KeywordTextBox.Name = "KeywordTextBox"
+        Me.BusinessNameTextBox.Name = "BusinessNameTextBox"
         Me.ManagerLabel.Name = "ManagerLabel"
         Me.ScrollPanel.Name = "ScrollPanel"
         Me.ConfirmButton4.Name = "ConfirmButton4"
@@ -2372,8 +2372,8 @@ Partial Public Class frm_0_0대리점관리자용
         Me.DetailPanel.Name = "DetailPanel"
         Me.NameTextBox5.Name = "NameTextBox5"
         Me.CodeTextBox2.Name = "CodeTextBox2"
-        Me.AddressTextBox.Name = "AddressTextBox"
-        Me.EmailTextBox.Name = "EmailTextBox"
+        Me.MemberPhoneTextBox.Name = "MemberPhoneTextBox"
+        Me.MemberIdTextBox.Name = "MemberIdTextBox"
         Me.AgencyGrid.Name = "AgencyGrid"
         Me.SummaryLabel.Name = "SummaryLabel"
         Me.SelectColumn.Name = "SelectColumn"
@@ -3318,7 +3318,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow8_3290.Controls.Add(Me.CodeLabel2)
         Me.AddressLabel.AutoSize = True
         flow8_3290.Controls.Add(Me.AddressLabel)
-        flow8_3290.Controls.Add(Me.KeywordTextBox)
+        flow8_3290.Controls.Add(Me.BusinessNameTextBox)
         Me.ManagerLabel.AutoSize = True
         flow8_3290.Controls.Add(Me.ManagerLabel)
         Me.ScrollPanel.Size = New System.Drawing.Size(300, 150)
@@ -4249,8 +4249,8 @@ Partial Public Class frm_0_0대리점관리자용
         flow23_4216.Controls.Add(Me.DetailPanel)
         flow23_4216.Controls.Add(Me.NameTextBox5)
         flow23_4216.Controls.Add(Me.CodeTextBox2)
-        flow23_4216.Controls.Add(Me.AddressTextBox)
-        flow23_4216.Controls.Add(Me.EmailTextBox)
+        flow23_4216.Controls.Add(Me.MemberPhoneTextBox)
+        flow23_4216.Controls.Add(Me.MemberIdTextBox)
         Me.AgencyGrid.Size = New System.Drawing.Size(640, 300)
         flow23_4216.Controls.Add(Me.AgencyGrid)
         Me.SummaryLabel.AutoSize = True

@@ -20,18 +20,18 @@ Partial Public Class frm_0_0대리점관리자용
 
         ' With every text box empty, both status boxes unchecked and no row selection, the filter
         ' stays empty and the grid shows all rows.
-        If (EmailTextBox.Text.Trim = "" And AddressTextBox.Text.Trim = "" And PhoneTextBox.Text.Trim = "" And KeywordTextBox.Text.Trim = "") And (ActiveCheckBox2.Checked = False And DefaultCheckBox.Checked = False) And _dealerAllChecked = False Then
+        If (MemberIdTextBox.Text.Trim = "" And MemberPhoneTextBox.Text.Trim = "" And PhoneTextBox.Text.Trim = "" And BusinessNameTextBox.Text.Trim = "") And (ActiveCheckBox2.Checked = False And DefaultCheckBox.Checked = False) And _dealerAllChecked = False Then
             msg = ""
         Else
-            If EmailTextBox.Text.Trim <> "" Then
-                msg = msg + msg2 + "DW_M_ID Like '%" + EmailTextBox.Text.Trim + "%'"
+            If MemberIdTextBox.Text.Trim <> "" Then
+                msg = msg + msg2 + "DW_M_ID Like '%" + MemberIdTextBox.Text.Trim + "%'"
                 msg2 = " And "
             Else
             End If
 
 
-            If AddressTextBox.Text.Trim <> "" Then
-                msg = msg + msg2 + "DW_M_Tel Like '%" + AddressTextBox.Text.Trim + "%'"
+            If MemberPhoneTextBox.Text.Trim <> "" Then
+                msg = msg + msg2 + "DW_M_Tel Like '%" + MemberPhoneTextBox.Text.Trim + "%'"
                 msg2 = " And "
             Else
             End If
@@ -44,8 +44,8 @@ Partial Public Class frm_0_0대리점관리자용
             End If
 
 
-            If KeywordTextBox.Text.Trim <> "" Then
-                msg = msg + msg2 + "DW_M_Business_NM Like '%" + KeywordTextBox.Text.Trim + "%'"
+            If BusinessNameTextBox.Text.Trim <> "" Then
+                msg = msg + msg2 + "DW_M_Business_NM Like '%" + BusinessNameTextBox.Text.Trim + "%'"
                 msg2 = " And "
             Else
             End If
@@ -128,7 +128,7 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
 
     Private Sub ResetDealerSearch(sender As Object, e As EventArgs)
-        EmailTextBox.Text = "" : AddressTextBox.Text = "" : PhoneTextBox.Text = "" : KeywordTextBox.Text = ""
+        MemberIdTextBox.Text = "" : MemberPhoneTextBox.Text = "" : PhoneTextBox.Text = "" : BusinessNameTextBox.Text = ""
         ActiveCheckBox2.Checked = False : DefaultCheckBox.Checked = False
 
         ' Clearing this flag drops the selected-row clause from the next filter.

@@ -57,9 +57,9 @@ Partial Public Class frm_0_0대리점관리자용
         AddHandler Me.NameTextBox5.KeyDown, AddressOf OnDriverFilterKeyDown
         AddHandler Me.nameTextBox.KeyDown, AddressOf OnStoreFilterKeyDown
         AddHandler Me.CodeTextBox2.KeyUp, AddressOf 상점전화번호_KeyUp
-        AddHandler Me.KeywordTextBox.KeyDown, AddressOf OnAgencySearchKeyDown
-        AddHandler Me.EmailTextBox.KeyDown, AddressOf OnAgencyNameKeyDown
-        AddHandler Me.AddressTextBox.KeyDown, AddressOf OnAgencyCodeKeyDown
+        AddHandler Me.BusinessNameTextBox.KeyDown, AddressOf OnAgencySearchKeyDown
+        AddHandler Me.MemberIdTextBox.KeyDown, AddressOf OnAgencyNameKeyDown
+        AddHandler Me.MemberPhoneTextBox.KeyDown, AddressOf OnAgencyCodeKeyDown
         AddHandler Me.PhoneTextBox.KeyDown, AddressOf OnAgencyCodeSearchKeyDown
         AddHandler Me.nameHintBox.KeyDown, AddressOf OnShopSearchKeyDown
         AddHandler Me.nameHintBox.KeyUp, AddressOf OnShopSearchTextKeyUp
