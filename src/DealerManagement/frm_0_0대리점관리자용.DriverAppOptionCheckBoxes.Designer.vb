@@ -11,7 +11,7 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents CheckBoxSix As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxSeven As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxEight As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBoxNine As System.Windows.Forms.CheckBox
+    Friend WithEvents BatchAssignCancelAllowedCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxTen As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxEleven As System.Windows.Forms.CheckBox
     Friend WithEvents NoteLabel4 As System.Windows.Forms.Label

@@ -8,7 +8,7 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents LogoPictureBox5 As System.Windows.Forms.PictureBox
     Friend WithEvents MainTabPage As System.Windows.Forms.TabPage
     Friend WithEvents TitleLabel8 As System.Windows.Forms.Label
-    Friend WithEvents QuantityInput4 As NumberInputControl.NumberInput
+    Friend WithEvents AssignCancelSecondsInput As NumberInputControl.NumberInput
     Friend WithEvents SearchButton7 As System.Windows.Forms.Button
     Friend WithEvents PrintButton7 As System.Windows.Forms.Button
     Friend WithEvents ToolbarPanel4 As System.Windows.Forms.Panel
@@ -18,14 +18,14 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents CodeLabel4 As System.Windows.Forms.Label
     Friend WithEvents FooterPanel4 As System.Windows.Forms.Panel
     Friend WithEvents NameLabel5 As System.Windows.Forms.Label
-    Friend WithEvents PriceInput As NumberInputControl.NumberInput
+    Friend WithEvents BatchAssignCancelSecondsInput As NumberInputControl.NumberInput
     Friend WithEvents TotalLabel10 As System.Windows.Forms.Label
     Friend WithEvents ButtonPanel3 As System.Windows.Forms.Panel
     Friend WithEvents ResetButton4 As System.Windows.Forms.Button
     Friend WithEvents DateLabel6 As System.Windows.Forms.Label
     Friend WithEvents CloseButton10 As System.Windows.Forms.Button
     Friend WithEvents ShowAllCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents ReadOnlyCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents AssignCancelAllowedCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents SubtitleLabel4 As System.Windows.Forms.Label
     Friend WithEvents NoteTextBox As System.Windows.Forms.TextBox
     Friend WithEvents RemarkLabel As System.Windows.Forms.Label

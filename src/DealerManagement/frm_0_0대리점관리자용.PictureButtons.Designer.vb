@@ -23,6 +23,6 @@ Partial Class frm_0_0대리점관리자용
     Friend WithEvents statusComboBox2 As System.Windows.Forms.ComboBox
     Friend WithEvents codeLabel5 As System.Windows.Forms.Label
     Friend WithEvents remarksTextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents discountInput As NumberInputControl.NumberInput
+    Friend WithEvents TentativeAssignTimeInput As NumberInputControl.NumberInput
 End Class
 End Namespace

@@ -306,8 +306,8 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetDiscountInput2() As NumberInputControl.NumberInput
         Return DiscountInput2
     End Function
-    Friend Function GetDiscountInput4() As NumberInputControl.NumberInput
-        Return discountInput
+    Friend Function GetTentativeAssignTimeInput() As NumberInputControl.NumberInput
+        Return TentativeAssignTimeInput
     End Function
     Friend Function GetDriverGrid() As DataGridView
         Return ItemsGrid
@@ -642,8 +642,8 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetQuantityInput() As NumberInputControl.NumberInput
         Return quantityInput
     End Function
-    Friend Function GetQuantityInput3() As NumberInputControl.NumberInput
-        Return QuantityInput4
+    Friend Function GetAssignCancelSecondsInput() As NumberInputControl.NumberInput
+        Return AssignCancelSecondsInput
     End Function
     Friend Function GetQuantityInput5() As NumberInputControl.NumberInput
         Return QuantityInput5
@@ -660,8 +660,8 @@ Partial Public Class frm_0_0대리점관리자용
     Friend Function GetRateInput() As NumberInputControl.NumberInput
         Return RateInput
     End Function
-    Friend Function GetReadOnlyCheckBox2() As CheckBox
-        Return ReadOnlyCheckBox
+    Friend Function GetAssignCancelAllowedCheckBox() As CheckBox
+        Return AssignCancelAllowedCheckBox
     End Function
     Friend Function GetReadOnlyCheckBox3() As CheckBox
         Return ReadOnlyCheckBox3

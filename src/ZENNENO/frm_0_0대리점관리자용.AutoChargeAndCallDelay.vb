@@ -270,32 +270,32 @@ Partial Public Class frm_0_0대리점관리자용
     End Sub
     Public Sub 기사_배정취소_허용초단위_내용기록하기_2025일괄()
 
-        If CheckBoxNine.Checked = True Then
+        If BatchAssignCancelAllowedCheckBox.Checked = True Then
 
 
             If MsgBox("기사배정취소를 허용하겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                CheckBoxNine.Checked = True
+                BatchAssignCancelAllowedCheckBox.Checked = True
                 ' CInt throws InvalidCastException on empty or non-numeric text, unlike the Val
                 ' parse used for the delay seconds.
-                GlobalState.g배정취소1회한_시간_연속발생가능_2025_전체 = CInt(PriceInput.TextNoComma)
+                GlobalState.g배정취소1회한_시간_연속발생가능_2025_전체 = CInt(BatchAssignCancelSecondsInput.TextNoComma)
                 기사_기사배정취소허용여부_저장하기_2025전체(GlobalState.g배정취소1회한_시간_연속발생가능_2025_전체)
 
             Else
-                CheckBoxNine.Checked = False
+                BatchAssignCancelAllowedCheckBox.Checked = False
                 GlobalState.g배정취소1회한_시간_연속발생가능_2025_전체 = 0
             End If
         Else
 
             If MsgBox("기사배정취소 허용을 금지하겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                CheckBoxNine.Checked = False
+                BatchAssignCancelAllowedCheckBox.Checked = False
                 GlobalState.g배정취소1회한_시간_연속발생가능_2025_전체 = 0
                 기사_기사배정취소허용여부_저장하기_2025전체(0)
 
             Else
-                ' On No, the box is re-checked and the seconds are re-read from PriceInput without
+                ' On No, the box is re-checked and the seconds are re-read from BatchAssignCancelSecondsInput without
                 ' saving.
-                CheckBoxNine.Checked = True
-                GlobalState.g배정취소1회한_시간_연속발생가능_2025_전체 = CInt(Val(PriceInput.TextNoComma))
+                BatchAssignCancelAllowedCheckBox.Checked = True
+                GlobalState.g배정취소1회한_시간_연속발생가능_2025_전체 = CInt(Val(BatchAssignCancelSecondsInput.TextNoComma))
             End If
         End If
 

@@ -363,19 +363,19 @@ Namespace ZENNENO
 
             Dim B_실행여부 As Boolean
 
-            If GetReadOnlyCheckBox2().Checked Then
+            If GetAssignCancelAllowedCheckBox().Checked Then
 
                 B_실행여부 = MsgBox(StringTable.StringTable.GetResourceString(626418), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
 
                 If B_실행여부 Then
 
-                    GetReadOnlyCheckBox2().Checked = True
-                    AppGlobals.GlobalState.I_배정취소허용초 = GetQuantityInput3().TextNoComma
+                    GetAssignCancelAllowedCheckBox().Checked = True
+                    AppGlobals.GlobalState.I_배정취소허용초 = GetAssignCancelSecondsInput().TextNoComma
 
                     기사_기사배정취소허용여부_저장하기(AppGlobals.GlobalState.I_배정취소허용초)
 
                 Else
-                    GetReadOnlyCheckBox2().Checked = False
+                    GetAssignCancelAllowedCheckBox().Checked = False
                     AppGlobals.GlobalState.I_배정취소허용초 = 0
 
                 End If
@@ -385,16 +385,16 @@ Namespace ZENNENO
 
                 If B_실행여부 Then
 
-                    GetReadOnlyCheckBox2().Checked = False
+                    GetAssignCancelAllowedCheckBox().Checked = False
 
                     AppGlobals.GlobalState.I_배정취소허용초 = 0
                     기사_기사배정취소허용여부_저장하기(0)
 
                 Else
 
-                    GetReadOnlyCheckBox2().Checked = True
+                    GetAssignCancelAllowedCheckBox().Checked = True
 
-                    AppGlobals.GlobalState.I_배정취소허용초 = GetQuantityInput3().TextNoComma
+                    AppGlobals.GlobalState.I_배정취소허용초 = GetAssignCancelSecondsInput().TextNoComma
 
                 End If
 

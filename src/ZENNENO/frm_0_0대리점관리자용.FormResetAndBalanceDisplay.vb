@@ -104,11 +104,11 @@ Partial Public Class frm_0_0대리점관리자용
         ' Only a positive value is written to the input. Zero or a negative value clears the box
         ' and unchecks it.
         If GlobalState.환경설정값_DM_RT > 0 Then
-            Me.GetReadOnlyCheckBox2().Checked = True
-            Me.GetQuantityInput3().Text = GlobalState.환경설정값_DM_RT
+            Me.GetAssignCancelAllowedCheckBox().Checked = True
+            Me.GetAssignCancelSecondsInput().Text = GlobalState.환경설정값_DM_RT
         Else
-            Me.GetReadOnlyCheckBox2().Checked = False
-            Me.GetQuantityInput3().Text = ""
+            Me.GetAssignCancelAllowedCheckBox().Checked = False
+            Me.GetAssignCancelSecondsInput().Text = ""
         End If
         가배정표시_20240716()
 

@@ -459,7 +459,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.LogoPictureBox5 = New System.Windows.Forms.PictureBox()
         Me.MainTabPage = New System.Windows.Forms.TabPage()
         Me.TitleLabel8 = New System.Windows.Forms.Label()
-        Me.QuantityInput4 = New NumberInputControl.NumberInput()
+        Me.AssignCancelSecondsInput = New NumberInputControl.NumberInput()
         Me.SearchButton7 = New System.Windows.Forms.Button()
         Me.PrintButton7 = New System.Windows.Forms.Button()
         Me.ToolbarPanel4 = New System.Windows.Forms.Panel()
@@ -469,14 +469,14 @@ Partial Public Class frm_0_0대리점관리자용
         Me.CodeLabel4 = New System.Windows.Forms.Label()
         Me.FooterPanel4 = New System.Windows.Forms.Panel()
         Me.NameLabel5 = New System.Windows.Forms.Label()
-        Me.PriceInput = New NumberInputControl.NumberInput()
+        Me.BatchAssignCancelSecondsInput = New NumberInputControl.NumberInput()
         Me.TotalLabel10 = New System.Windows.Forms.Label()
         Me.ButtonPanel3 = New System.Windows.Forms.Panel()
         Me.ResetButton4 = New System.Windows.Forms.Button()
         Me.DateLabel6 = New System.Windows.Forms.Label()
         Me.CloseButton10 = New System.Windows.Forms.Button()
         Me.ShowAllCheckBox = New System.Windows.Forms.CheckBox()
-        Me.ReadOnlyCheckBox = New System.Windows.Forms.CheckBox()
+        Me.AssignCancelAllowedCheckBox = New System.Windows.Forms.CheckBox()
         Me.SubtitleLabel4 = New System.Windows.Forms.Label()
         Me.NoteTextBox = New System.Windows.Forms.TextBox()
         Me.RemarkLabel = New System.Windows.Forms.Label()
@@ -545,7 +545,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.CheckBoxSix = New System.Windows.Forms.CheckBox()
         Me.CheckBoxSeven = New System.Windows.Forms.CheckBox()
         Me.CheckBoxEight = New System.Windows.Forms.CheckBox()
-        Me.CheckBoxNine = New System.Windows.Forms.CheckBox()
+        Me.BatchAssignCancelAllowedCheckBox = New System.Windows.Forms.CheckBox()
         Me.CheckBoxTen = New System.Windows.Forms.CheckBox()
         Me.CheckBoxEleven = New System.Windows.Forms.CheckBox()
         Me.NoteLabel4 = New System.Windows.Forms.Label()
@@ -640,7 +640,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.statusComboBox2 = New System.Windows.Forms.ComboBox()
         Me.codeLabel5 = New System.Windows.Forms.Label()
         Me.remarksTextBox2 = New System.Windows.Forms.TextBox()
-        Me.discountInput = New NumberInputControl.NumberInput()
+        Me.TentativeAssignTimeInput = New NumberInputControl.NumberInput()
         Me.panelHeader = New System.Windows.Forms.Panel()
         Me.checkBoxActive = New System.Windows.Forms.CheckBox()
         Me.panelContent = New System.Windows.Forms.Panel()
@@ -1853,7 +1853,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.LogoPictureBox5.Name = "LogoPictureBox5"
         Me.MainTabPage.Name = "MainTabPage"
         Me.TitleLabel8.Name = "TitleLabel8"
-        Me.QuantityInput4.Name = "QuantityInput4"
+        Me.AssignCancelSecondsInput.Name = "AssignCancelSecondsInput"
         Me.SearchButton7.Name = "SearchButton7"
         Me.PrintButton7.Name = "PrintButton7"
         Me.ToolbarPanel4.Name = "ToolbarPanel4"
@@ -1863,14 +1863,14 @@ Partial Public Class frm_0_0대리점관리자용
         Me.CodeLabel4.Name = "CodeLabel4"
         Me.FooterPanel4.Name = "FooterPanel4"
         Me.NameLabel5.Name = "NameLabel5"
-        Me.PriceInput.Name = "PriceInput"
+        Me.BatchAssignCancelSecondsInput.Name = "BatchAssignCancelSecondsInput"
         Me.TotalLabel10.Name = "TotalLabel10"
         Me.ButtonPanel3.Name = "ButtonPanel3"
         Me.ResetButton4.Name = "ResetButton4"
         Me.DateLabel6.Name = "DateLabel6"
         Me.CloseButton10.Name = "CloseButton10"
         Me.ShowAllCheckBox.Name = "ShowAllCheckBox"
-        Me.ReadOnlyCheckBox.Name = "ReadOnlyCheckBox"
+        Me.AssignCancelAllowedCheckBox.Name = "AssignCancelAllowedCheckBox"
         Me.SubtitleLabel4.Name = "SubtitleLabel4"
         Me.NoteTextBox.Name = "NoteTextBox"
         Me.RemarkLabel.Name = "RemarkLabel"
@@ -1939,7 +1939,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.CheckBoxSix.Name = "CheckBoxSix"
         Me.CheckBoxSeven.Name = "CheckBoxSeven"
         Me.CheckBoxEight.Name = "CheckBoxEight"
-        Me.CheckBoxNine.Name = "CheckBoxNine"
+        Me.BatchAssignCancelAllowedCheckBox.Name = "BatchAssignCancelAllowedCheckBox"
         Me.CheckBoxTen.Name = "CheckBoxTen"
         Me.CheckBoxEleven.Name = "CheckBoxEleven"
         Me.NoteLabel4.Name = "NoteLabel4"
@@ -2027,7 +2027,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.statusComboBox2.Name = "statusComboBox2"
         Me.codeLabel5.Name = "codeLabel5"
         Me.remarksTextBox2.Name = "remarksTextBox2"
-        Me.discountInput.Name = "discountInput"
+        Me.TentativeAssignTimeInput.Name = "TentativeAssignTimeInput"
         Me.panelHeader.Name = "panelHeader"
         Me.checkBoxActive.Name = "checkBoxActive"
         Me.panelContent.Name = "panelContent"
@@ -3339,7 +3339,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow8_3312.Controls.Add(Me.LogoPictureBox5)
         Me.TitleLabel8.AutoSize = True
         flow8_3312.Controls.Add(Me.TitleLabel8)
-        flow8_3312.Controls.Add(Me.QuantityInput4)
+        flow8_3312.Controls.Add(Me.AssignCancelSecondsInput)
         flow8_3312.Controls.Add(Me.SearchButton7)
         flow8_3312.Controls.Add(Me.PrintButton7)
         Me.HeaderPanel.Size = New System.Drawing.Size(300, 150)
@@ -3354,7 +3354,7 @@ Partial Public Class frm_0_0대리점관리자용
         flow8_3312.Controls.Add(Me.FooterPanel4)
         Me.NameLabel5.AutoSize = True
         flow8_3312.Controls.Add(Me.NameLabel5)
-        flow8_3312.Controls.Add(Me.PriceInput)
+        flow8_3312.Controls.Add(Me.BatchAssignCancelSecondsInput)
         Me.TotalLabel10.AutoSize = True
         flow8_3312.Controls.Add(Me.TotalLabel10)
         Me.ButtonPanel3.Size = New System.Drawing.Size(300, 150)
@@ -3365,8 +3365,8 @@ Partial Public Class frm_0_0대리점관리자용
         flow8_3312.Controls.Add(Me.CloseButton10)
         Me.ShowAllCheckBox.AutoSize = True
         flow8_3312.Controls.Add(Me.ShowAllCheckBox)
-        Me.ReadOnlyCheckBox.AutoSize = True
-        flow8_3312.Controls.Add(Me.ReadOnlyCheckBox)
+        Me.AssignCancelAllowedCheckBox.AutoSize = True
+        flow8_3312.Controls.Add(Me.AssignCancelAllowedCheckBox)
         Me.SubtitleLabel4.AutoSize = True
         flow8_3312.Controls.Add(Me.SubtitleLabel4)
         flow8_3312.Controls.Add(Me.NoteTextBox)
@@ -3492,8 +3492,8 @@ Partial Public Class frm_0_0대리점관리자용
         flow10_3455.Controls.Add(Me.CheckBoxSeven)
         Me.CheckBoxEight.AutoSize = True
         flow10_3455.Controls.Add(Me.CheckBoxEight)
-        Me.CheckBoxNine.AutoSize = True
-        flow10_3455.Controls.Add(Me.CheckBoxNine)
+        Me.BatchAssignCancelAllowedCheckBox.AutoSize = True
+        flow10_3455.Controls.Add(Me.BatchAssignCancelAllowedCheckBox)
         Me.CheckBoxTen.AutoSize = True
         flow10_3455.Controls.Add(Me.CheckBoxTen)
         Me.CheckBoxEleven.AutoSize = True
@@ -3651,7 +3651,7 @@ Partial Public Class frm_0_0대리점관리자용
         Me.codeLabel5.AutoSize = True
         flow14_3608.Controls.Add(Me.codeLabel5)
         flow14_3608.Controls.Add(Me.remarksTextBox2)
-        flow14_3608.Controls.Add(Me.discountInput)
+        flow14_3608.Controls.Add(Me.TentativeAssignTimeInput)
         ' DealerManagement/frm_0_0대리점관리자용.DriverGridAndInputs.Designer.vb
         Me.gridResults.Columns.Add(Me.columnSelect)
         Dim page15 As New System.Windows.Forms.TabPage()

@@ -404,7 +404,7 @@ Partial Public Class frm_0_0대리점관리자용
             GetActiveCheckBox12().Checked = False
         End If
 
-        CType(GetDiscountInput4(), TextBox).Text = xxxGa
+        CType(GetTentativeAssignTimeInput(), TextBox).Text = xxxGa
         CType(GetAmountInput(), TextBox).Text = xxxGa
 
     End Sub

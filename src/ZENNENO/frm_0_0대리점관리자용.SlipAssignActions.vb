@@ -339,9 +339,9 @@ Partial Class frm_0_0대리점관리자용
         If MsgBox("원클릭 가배정 허용시간을 변경하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' CInt raises an exception for text that is not a whole number within Integer range.
             Try
-                Me._assignTimeLimit = CInt(Me.GetDiscountInput4.TextNoComma)
+                Me._assignTimeLimit = CInt(Me.GetTentativeAssignTimeInput.TextNoComma)
             Catch ex As Exception
-                Me.GetDiscountInput4.Text = AppGlobals.GlobalState.oneClickMaxMinutes
+                Me.GetTentativeAssignTimeInput.Text = AppGlobals.GlobalState.oneClickMaxMinutes
                 Exit Sub
             End Try
             AppGlobals.GlobalState.oneClickMaxMinutes = Me._assignTimeLimit
@@ -349,7 +349,7 @@ Partial Class frm_0_0대리점관리자용
         Else
 
             ' Declining restores the box to the value currently in use.
-            Me.GetDiscountInput4.Text = AppGlobals.GlobalState.oneClickMaxMinutes
+            Me.GetTentativeAssignTimeInput.Text = AppGlobals.GlobalState.oneClickMaxMinutes
 
         End If
 
