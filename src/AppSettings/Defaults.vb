@@ -23,10 +23,10 @@ Module Defaults
     Public ProxyPassword As String = ""
     Public UpdateUrl As String = ""
     Public Checksum As String = ""
-    Public LogFilePath As String = ""
-    Public CacheFolder As String = ""
-    Public UserAgent As String = ""
-    Public Theme As String = ""
-    Public Language As String = ""
+    Public VirtualBankName As String = ""
+    Public VirtualAccountUsage As String = ""
+    Public WithdrawBank As String = ""
+    Public WithdrawAccountNumber As String = ""
+    Public VirtualAccountNumber As String = ""
 End Module
 End Namespace

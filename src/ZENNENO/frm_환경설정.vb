@@ -284,11 +284,11 @@ Public Partial Class frm_환경설정
             AgencyContactLabel.Visible = True
             AgencyContactTextBox.Visible = True
             If Defaults.RetryCount > 0 Then
-                VirtualBankNameLabel.Text = Defaults.LogFilePath
-                VirtualAccountNumberLabel.Text = Defaults.CacheFolder
-                WithdrawBankLabel.Text = Defaults.UserAgent
-                WithdrawAccountLabel.Text = Defaults.Theme
-                WithdrawDepositorLabel.Text = Defaults.Language
+                VirtualBankNameLabel.Text = Defaults.VirtualBankName
+                VirtualAccountNumberLabel.Text = Defaults.VirtualAccountUsage
+                WithdrawBankLabel.Text = Defaults.WithdrawBank
+                WithdrawAccountLabel.Text = Defaults.WithdrawAccountNumber
+                WithdrawDepositorLabel.Text = Defaults.VirtualAccountNumber
             End If
         Else
             BankSettingsPanel.Top = 159
