@@ -304,8 +304,8 @@ Namespace ZENNENO
             Dim strSearchWord1 As String = ""
             Dim strSearchWord2 As String = ""
             Dim strAddress As String = ContentLookup.ContentFetcher.GetAddressInfo(s_searchword, "", "", "", "", "", "")
-            strSearchWord1 = Accounting.ChangeLogger.ExtractValue(strAddress, StringTable.StringTable.GetResourceString(1162320), "")
-            strSearchWord2 = Accounting.ChangeLogger.ExtractValue(strAddress, StringTable.StringTable.GetResourceString(1162354), "")
+            strSearchWord1 = Accounting.LookupResultReader.ExtractValue(strAddress, StringTable.StringTable.GetResourceString(1162320), "")
+            strSearchWord2 = Accounting.LookupResultReader.ExtractValue(strAddress, StringTable.StringTable.GetResourceString(1162354), "")
 
             If strSearchWord1 = "" Or strSearchWord2 = "" Then
                 MsgBox(StringTable.StringTable.GetResourceString(1162388), MsgBoxStyle.Critical)
