@@ -86,7 +86,7 @@ Public Class StoreManagementTests
 
             Assert.Equal(ScreenRun.LoginStore, form.GetCategoryCombo2.Text)
             Assert.Contains("자료 조회중 오류입니다.", run.Messages)
-            Assert.Equal(0, form.GetProductGrid.RowCount)
+            Assert.Equal(0, form.GetStoreGrid.RowCount)
             ' The load went on past the combos: the name box is locked and two tabs are taken out.
             Assert.False(form.NameBox.Enabled)
             Assert.Null(form.GetMainTabControl.TabPages("tbp5264"))
@@ -187,7 +187,7 @@ Public Class StoreManagementTests
         Using run As New ScreenRun
             Dim form = My.Forms.frm_0_0_상점관리A
             run.Open(form)
-            Dim grid = form.GetProductGrid
+            Dim grid = form.GetStoreGrid
             If grid.ColumnCount = 0 Then grid.Columns.Add("선택", "선택")
             grid.Rows.Add(False)
             grid.Rows.Add(False)
@@ -246,7 +246,7 @@ Public Class StoreManagementTests
         Using run As New ScreenRun
             Dim form = My.Forms.frm_0_0_상점관리A
             run.Open(form)
-            Dim grid = form.GetProductGrid
+            Dim grid = form.GetStoreGrid
             If grid.ColumnCount = 0 Then grid.Columns.Add("선택", "선택")
             grid.Rows.Add(False)
             ScreenRun.Raise(form.Btn_상점신규, "OnClick", EventArgs.Empty)

@@ -19,7 +19,7 @@ Partial Public Class frm_0_0_상점관리A
             GetNameTextBox3.Text = _fieldValues(0)
             NameBox.Text = _fieldValues(1)
             CodeBox.Text = _fieldValues(2)
-            SecondaryPhoneInput.Text = _fieldValues(3)
+            MobilePhoneInput.Text = _fieldValues(3)
             PhoneInput.Text = _fieldValues(4)
             GetSearchBox2.Text = _fieldValues(5)
             BarcodeBox.Text = _fieldValues(6)
@@ -52,7 +52,7 @@ Partial Public Class frm_0_0_상점관리A
 
         ' The string converts implicitly to Decimal. Non-numeric text, or a value outside the
         ' control's Minimum..Maximum, raises an exception here.
-        GetStockUpDown.Value = _fieldValues(18)
+        GetVersionUpDown.Value = _fieldValues(18)
 
         If _fieldValues(19) = "사용" Then
             GetActiveCheck3.Checked = True
@@ -271,17 +271,17 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         If _hasOptionA = 1 Then
-            ActiveCheckBox2.Checked = True
+            DeliveryTimeSettingCheckBox.Checked = True
         Else
-            ActiveCheckBox2.Checked = False
+            DeliveryTimeSettingCheckBox.Checked = False
         End If
 
         ' Each value must lie within its control's Minimum..Maximum, or assigning Value raises an
         ' exception.
-        MinimumUpDown.Value = _filterMode
-        PriceUpDown.Value = m_int_주간쿠폰비율
-        MaximumUpDown.Value = _itemCount
-        QuantityUpDown.Value = _bundleCount
+        OrderStartHourUpDown.Value = _filterMode
+        OrderStartMinuteUpDown.Value = m_int_주간쿠폰비율
+        OrderEndHourUpDown.Value = _itemCount
+        OrderEndMinuteUpDown.Value = _bundleCount
 
         If _bundleLimit = 1 Then
             m_int_날라리쿠폰2 = 1
@@ -297,9 +297,9 @@ Partial Public Class frm_0_0_상점관리A
         상태에따라_입금계좌사용_보이기()
 
         If _evidenceFlag = 1 Then
-            FeaturedCheckBox.Checked = True
+            ExpenseEvidenceCheckBox.Checked = True
         Else
-            FeaturedCheckBox.Checked = False
+            ExpenseEvidenceCheckBox.Checked = False
         End If
 
         ' Role 3 accepts the send times "10:00" and "11:30", while other roles accept "1" and "2".

@@ -125,7 +125,7 @@ Partial Public Class frm_0_0_상점관리A
 
         sTEMP상점ID = ""
 
-        If GetProductGrid().RowCount > 0 Then
+        If GetStoreGrid().RowCount > 0 Then
         Else
             MsgBox("상점 자료가 없습니다.", MsgBoxStyle.Critical)
             MainTabs.SelectedIndex = 0
@@ -133,8 +133,8 @@ Partial Public Class frm_0_0_상점관리A
             Exit Sub
         End If
 
-        For i = 0 To GetProductGrid().RowCount - 1
-            If GetProductGrid().Rows(i).Cells(0).Value = True Then
+        For i = 0 To GetStoreGrid().RowCount - 1
+            If GetStoreGrid().Rows(i).Cells(0).Value = True Then
                 nCheckCnt = nCheckCnt + 1
             End If
 
@@ -151,11 +151,11 @@ Partial Public Class frm_0_0_상점관리A
 
         sLog업데이트메모 = "상점일괄변경"
 
-        For i = 0 To GetProductGrid().RowCount - 1
+        For i = 0 To GetStoreGrid().RowCount - 1
 
-            If GetProductGrid().Rows(i).Cells("cSELECT").Value = True Then
-                sTEMP상점ID = GetProductGrid().Rows(i).Cells("상점ID").Value.ToString.Trim
-                iTEMP금액 = Val(GetProductGrid().Rows(i).Cells("정기결제금액").Value.ToString)
+            If GetStoreGrid().Rows(i).Cells("cSELECT").Value = True Then
+                sTEMP상점ID = GetStoreGrid().Rows(i).Cells("상점ID").Value.ToString.Trim
+                iTEMP금액 = Val(GetStoreGrid().Rows(i).Cells("정기결제금액").Value.ToString)
 
                 상점일괄변경_선택상점변경하기(sTEMP상점ID, iTEMP금액, sLog업데이트메모 + sTEMP상점ID)
             End If
@@ -177,7 +177,7 @@ Partial Public Class frm_0_0_상점관리A
 
         GlobalState.SqlQuery = "UPDATE  " & CommonModule.TABLE_CHURCH_STORES & " SET "
 
-        If FeaturedCheckBox().Checked = True Then
+        If ExpenseEvidenceCheckBox().Checked = True Then
             sTitle = "[사용]"
             GlobalState.SqlQuery = GlobalState.SqlQuery & "     Calc_TaxRefund_YN = 'Y', "
             GlobalState.SqlQuery = GlobalState.SqlQuery & "     Calc_NumberGubunCode = '1',"
@@ -207,34 +207,34 @@ Partial Public Class frm_0_0_상점관리A
 
     Private Sub OnQuantityInputKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If Fix(QuantityInput.TextNoComma) > 0 Then
-            FeaturedCheckBox().Checked = False
+            ExpenseEvidenceCheckBox().Checked = False
         End If
     End Sub
 
     Private Sub OnEvidenceToggleClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim iTEMP_seq As Long
 
-        If GetProductGrid().SelectedRows.Count > 1 Then
+        If GetStoreGrid().SelectedRows.Count > 1 Then
             MsgBox("상점은 1개씩 변경하세요.", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
-        If FeaturedCheckBox().Checked = True Then
+        If ExpenseEvidenceCheckBox().Checked = True Then
             If MsgBox("지출증빙사용하시겠습니까? 사용시 현금영수증번호는 저장후 발급됩니다.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                FeaturedCheckBox().Checked = True
+                ExpenseEvidenceCheckBox().Checked = True
                 _evidenceFlag = 1
                 Call 상점_지출증빙_저장하기()
             Else
-                FeaturedCheckBox().Checked = False
+                ExpenseEvidenceCheckBox().Checked = False
                 _evidenceFlag = 0
             End If
         Else
             If MsgBox("지출증빙 사용해제하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                FeaturedCheckBox().Checked = False
+                ExpenseEvidenceCheckBox().Checked = False
                 _evidenceFlag = 0
                 Call 상점_지출증빙_저장하기()
             Else
-                FeaturedCheckBox().Checked = True
+                ExpenseEvidenceCheckBox().Checked = True
                 _evidenceFlag = 1
             End If
         End If
@@ -256,7 +256,7 @@ Partial Public Class frm_0_0_상점관리A
     Private Sub OnVatToggleClick(ByVal sender As Object, ByVal e As System.EventArgs)
         If GetActiveCheckBox().Checked = True Then '부가세사용합의
             If MsgBox("부가세 사용합의를 해지하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                FeaturedCheckBox().Checked = False
+                ExpenseEvidenceCheckBox().Checked = False
                 _evidenceFlag = 0
                 _branchNumber = 10
             Else

@@ -222,7 +222,7 @@ Namespace ZENNENO
                 cell = CallByName(row, StringTable.StringTable.GetResourceString(412332), CallType.Get, e.ColumnIndex)
                 ' A right click moves the current cell to the clicked one, so later actions apply
                 ' to that row.
-                GetProductGrid.CurrentCell = cell
+                GetStoreGrid.CurrentCell = cell
             End If
         End Sub
 
@@ -238,7 +238,7 @@ Namespace ZENNENO
                 _allSelected = True
                 상점_전체선택_또는_전체취소_20160706(-1)
                 상점_선택된_상점자료_읽어오기()
-                GetProductGrid.CurrentRow.Selected = True
+                GetStoreGrid.CurrentRow.Selected = True
             End If
         End Sub
 
@@ -269,7 +269,7 @@ Namespace ZENNENO
             NameBox.Enabled = True
             NameBox.BackColor = Color.FromArgb(255, 230, 230)
             CodeBox.Text = ""
-            SecondaryPhoneInput.Text = ""
+            MobilePhoneInput.Text = ""
             PhoneInput.Text = ""
             GetSearchBox2.Text = Format(Now, StringTable.StringTable.GetResourceString(412346))
             UnitCombo.Text = StringTable.StringTable.GetResourceString(412370)
@@ -291,7 +291,7 @@ Namespace ZENNENO
             GetBarcodeBox2.Text = ""
             GetDiscountCheckBox.Checked = False
             GetActiveCheck2.Checked = False
-            GetActiveCheckBox4.Checked = False
+            GetKakaoLinkCheckBox.Checked = False
             GetQuantityTextBox.Visible = False
             GetStatusLabel4.Visible = False
             GetQuantityTextBox.Text = ""
@@ -301,7 +301,7 @@ Namespace ZENNENO
         Public Sub 상점_전체선택_또는_전체취소_20160706(i_row As Integer)
             Dim i As Integer
             ' On an empty grid, neither flag changes.
-            If GetProductGrid.RowCount < 1 Then
+            If GetStoreGrid.RowCount < 1 Then
             Else
                 If Not _allSelected Then
                     _allSelected = True
@@ -320,17 +320,17 @@ Namespace ZENNENO
                     GetSupplierCombo.Enabled = True
                     GetSaveButton.Enabled = True
                 End If
-                For i = 0 To GetProductGrid.RowCount - 1
+                For i = 0 To GetStoreGrid.RowCount - 1
                     ' The row given by i_row is always checked and selected, whatever the toggle
                     ' result. -1 matches no row.
                     If i_row = i Then
                         ' Column 0 is the check column. The field list further down starts at
                         ' column 1 for this reason.
-                        GetProductGrid.Rows(i).Cells(0).Value = True
-                        GetProductGrid.Rows(i).Selected = True
+                        GetStoreGrid.Rows(i).Cells(0).Value = True
+                        GetStoreGrid.Rows(i).Selected = True
                     Else
-                        GetProductGrid.Rows(i).Cells(0).Value = _allSelected
-                        GetProductGrid.Rows(i).Selected = _allSelected
+                        GetStoreGrid.Rows(i).Cells(0).Value = _allSelected
+                        GetStoreGrid.Rows(i).Selected = _allSelected
                     End If
                 Next
             End If
@@ -348,7 +348,7 @@ Namespace ZENNENO
             Dim sql As String
             ' The query runs only when the grid is empty. Otherwise the existing columns are
             ' reused.
-            If GetProductGrid.RowCount > 0 Then
+            If GetStoreGrid.RowCount > 0 Then
             Else
                 sql = ""
                 상점_SQL_항목_20170424(sql)
@@ -357,14 +357,14 @@ Namespace ZENNENO
                 If Not ServerRegistry.Server01.GetDatatable(sql, _dataAdapter, _deliveryDataTable) Then
                     Exit Sub
                 End If
-                GetProductGrid.DataSource = _deliveryDataTable
+                GetStoreGrid.DataSource = _deliveryDataTable
             End If
             CategoryComboBox.Items.Clear()
             Try
                 ' _fieldLabels must hold at least ColumnCount (54) entries. An exception in this
                 ' loop is swallowed, which leaves a partial list and skips the balance read.
                 For i = 1 To ColumnCount
-                    _fieldLabels(i - 1) = GetProductGrid.Columns(i).Name
+                    _fieldLabels(i - 1) = GetStoreGrid.Columns(i).Name
                     CategoryComboBox.Items.Add(_fieldLabels(i - 1))
                 Next
                 상점_상점잔액읽어오기()

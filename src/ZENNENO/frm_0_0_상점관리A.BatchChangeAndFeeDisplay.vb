@@ -19,7 +19,7 @@ Partial Public Class frm_0_0_상점관리A
         Dim 상점코드 As Long
 
 
-        If (GetProductGrid.RowCount > 0) Then
+        If (GetStoreGrid.RowCount > 0) Then
 
         Else
 
@@ -34,8 +34,8 @@ Partial Public Class frm_0_0_상점관리A
 
         ' Counting stops as soon as a second checked row is found, because the only rule enforced
         ' is that a batch change needs at least two checked stores.
-        For iRorw = 0 To GetProductGrid.RowCount - 1 '행방향
-            If (GetProductGrid.Rows(iRorw).Cells(0).Value = True) Then
+        For iRorw = 0 To GetStoreGrid.RowCount - 1 '행방향
+            If (GetStoreGrid.Rows(iRorw).Cells(0).Value = True) Then
 
                 iICnt = iICnt + 1
 
@@ -85,13 +85,13 @@ Partial Public Class frm_0_0_상점관리A
             Exit Sub
         End If
 
-        For iRorw = 0 To GetProductGrid.RowCount - 1 '행방향
-            If (GetProductGrid.Rows(iRorw).Cells(StringTable.StringTable.GetResourceString(439280)).Value = True) Then
+        For iRorw = 0 To GetStoreGrid.RowCount - 1 '행방향
+            If (GetStoreGrid.Rows(iRorw).Cells(StringTable.StringTable.GetResourceString(439280)).Value = True) Then
 
                 ' Both the name and code cells must hold a value, or ToString on Nothing throws.
                 ' Val turns non-numeric text into 0, so such a row is passed with store code 0.
-                S_선택된대리점명 = GetProductGrid.Rows(iRorw).Cells(StringTable.StringTable.GetResourceString(439294)).Value.ToString.Trim
-                상점코드 = CLng(Val(GetProductGrid.Rows(iRorw).Cells(StringTable.StringTable.GetResourceString(439302)).Value.ToString))
+                S_선택된대리점명 = GetStoreGrid.Rows(iRorw).Cells(StringTable.StringTable.GetResourceString(439294)).Value.ToString.Trim
+                상점코드 = CLng(Val(GetStoreGrid.Rows(iRorw).Cells(StringTable.StringTable.GetResourceString(439302)).Value.ToString))
 
                 상점일괄변경_선택상점변경하기(S_선택된대리점명, 상점코드, sICommaStr)
 
@@ -177,7 +177,7 @@ Partial Public Class frm_0_0_상점관리A
 
         '  계산서 발행 상점으로 분류 
 
-        If (GetActiveCheckBox2.Checked = True) Then
+        If (GetDeliveryTimeSettingCheckBox.Checked = True) Then
 
             ' 배달 요금에 포함하여 계산서 발행 
             AddFeeFlag = 1
@@ -382,17 +382,17 @@ Partial Public Class frm_0_0_상점관리A
         If SearchClickCount > 2 Then
             Select Case 선택이름
                 Case StringTable.StringTable.GetResourceString(441502)
-                    GetSearchButton.Text = StringTable.StringTable.GetResourceString(441516)
-                    GetSearchButton.BackColor = System.Drawing.Color.FromArgb(225, 255, 225)
-                    GetSearchButton.Enabled = True
+                    GetKcpPaymentInfoButton.Text = StringTable.StringTable.GetResourceString(441516)
+                    GetKcpPaymentInfoButton.BackColor = System.Drawing.Color.FromArgb(225, 255, 225)
+                    GetKcpPaymentInfoButton.Enabled = True
                 Case StringTable.StringTable.GetResourceString(441530)
-                    GetCloseButton.Text = StringTable.StringTable.GetResourceString(441546)
-                    GetCloseButton.BackColor = System.Drawing.Color.FromArgb(225, 255, 225)
-                    GetCloseButton.Enabled = True
+                    GetKiccPaymentInfoButton.Text = StringTable.StringTable.GetResourceString(441546)
+                    GetKiccPaymentInfoButton.BackColor = System.Drawing.Color.FromArgb(225, 255, 225)
+                    GetKiccPaymentInfoButton.Enabled = True
                 Case StringTable.StringTable.GetResourceString(441560)
-                    GetFirstButton.Text = StringTable.StringTable.GetResourceString(441574)
-                    GetFirstButton.BackColor = System.Drawing.Color.FromArgb(225, 255, 225)
-                    GetFirstButton.Enabled = True
+                    GetKisPaymentInfoButton.Text = StringTable.StringTable.GetResourceString(441574)
+                    GetKisPaymentInfoButton.BackColor = System.Drawing.Color.FromArgb(225, 255, 225)
+                    GetKisPaymentInfoButton.Enabled = True
             End Select
         End If
     End Sub
@@ -504,7 +504,7 @@ Partial Public Class frm_0_0_상점관리A
         AgencyCode = 대리점코드
 
         Address = BarcodeBox.Text
-        BusinessNumber = SecondaryPhoneInput.Text
+        BusinessNumber = MobilePhoneInput.Text
         Memo = PhoneInput.Text
 
 

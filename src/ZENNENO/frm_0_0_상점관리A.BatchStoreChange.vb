@@ -155,7 +155,7 @@ Partial Public Class frm_0_0_상점관리A
             AddVatFlag = 0
         End If
 
-        If GetActiveCheckBox2().Checked = True Then
+        If GetDeliveryTimeSettingCheckBox().Checked = True Then
             AddFeeFlag = 1
         Else
             AddFeeFlag = 0

@@ -157,19 +157,19 @@ Partial Public Class frm_0_0_상점관리A
 
         Dim row As Integer = 0
 
-        For row = 0 To ProductGrid.RowCount - 1
+        For row = 0 To StoreGrid.RowCount - 1
 
             ' Val gives 0 for non-numeric text, so only cells that read exactly 1 are highlighted.
-            If Val(ProductGrid.Rows(row).Cells(StringTable.StringTable.GetResourceString(410200)).Value.ToString) = 1 Then
+            If Val(StoreGrid.Rows(row).Cells(StringTable.StringTable.GetResourceString(410200)).Value.ToString) = 1 Then
 
-                ProductGrid.Rows(row).Cells(StringTable.StringTable.GetResourceString(410210)).Style.BackColor = Color.LightPink
+                StoreGrid.Rows(row).Cells(StringTable.StringTable.GetResourceString(410210)).Style.BackColor = Color.LightPink
 
             End If
 
         Next row
 
         ' Clearing the selection keeps the selection colour from hiding the pink rows.
-        ProductGrid.ClearSelection()
+        StoreGrid.ClearSelection()
 
     End Sub
 
@@ -339,14 +339,14 @@ Partial Public Class frm_0_0_상점관리A
         Dim CountRow As Integer = 0
 
 
-        CountRow = ProductGrid.RowCount
+        CountRow = StoreGrid.RowCount
         For row = 0 To CountRow - 1
-            If ProductGrid.Rows(row).Selected = True Then
+            If StoreGrid.Rows(row).Selected = True Then
 
                 ' The id is stored in the field before each call. Afterwards the field holds the
                 ' last selected row's id.
                 _selectedStoreId = 0
-                _selectedStoreId = CLng(Val(ProductGrid.Rows(row).Cells(StringTable.StringTable.GetResourceString(411304)).Value.ToString))
+                _selectedStoreId = CLng(Val(StoreGrid.Rows(row).Cells(StringTable.StringTable.GetResourceString(411304)).Value.ToString))
                 If _selectedStoreId <> 0 Then 상점_추가입력정보만변경하기()
 
             End If

@@ -22,8 +22,8 @@ Partial Public Class frm_0_0_상점관리A
         ' With no current row, pNowRow stays -1 and the grid updates below are skipped.
         Dim pNowRow As Integer = -1
 
-        pNowRow = GetProductGrid().CurrentRow.Index
-        If pNowRow >= 1 Then pNowRow = GetProductGrid().CurrentRow.Index
+        pNowRow = GetStoreGrid().CurrentRow.Index
+        If pNowRow >= 1 Then pNowRow = GetStoreGrid().CurrentRow.Index
 
         GlobalState.gstrCD = _fieldValues(1)
         GlobalState.CardMerchantId = _fieldValues(15)
@@ -106,23 +106,23 @@ Partial Public Class frm_0_0_상점관리A
             If DataAccess2.ServerRegistry.Server01.ExecuteSQL(GlobalState.CardSql) <> -1 Then
                 If GlobalState.CardPgType = 5 Or GlobalState.CardPgType = 6 Or GlobalState.CardPgType = 4 Then
                     '//결재방법
-                    GetProductGrid().Rows(pNowRow).Cells(StringTable.StringTable.GetResourceString(428066)).Value = pPInX
+                    GetStoreGrid().Rows(pNowRow).Cells(StringTable.StringTable.GetResourceString(428066)).Value = pPInX
                 Else
-                    GetProductGrid().Rows(pNowRow).Cells(StringTable.StringTable.GetResourceString(428084)).Value = 1
+                    GetStoreGrid().Rows(pNowRow).Cells(StringTable.StringTable.GetResourceString(428084)).Value = 1
                 End If
                 '1=(현금영수증)
                 Select Case CheckDigit
                     '//카드승인번호
-                    Case 1, 4 : GetProductGrid().Rows(pNowRow).Cells(StringTable.StringTable.GetResourceString(428100)).Value = GlobalState.CardApprovalNo
-                    Case 2 : GetProductGrid().Rows(pNowRow).Cells(StringTable.StringTable.GetResourceString(428118)).Value = GlobalState.KisApprovalNo
+                    Case 1, 4 : GetStoreGrid().Rows(pNowRow).Cells(StringTable.StringTable.GetResourceString(428100)).Value = GlobalState.CardApprovalNo
+                    Case 2 : GetStoreGrid().Rows(pNowRow).Cells(StringTable.StringTable.GetResourceString(428118)).Value = GlobalState.KisApprovalNo
                 End Select
             Else
                 MsgBox(StringTable.StringTable.GetResourceString(428136), vbCritical)
                 Exit Sub
             End If
         End If
-        GetProductGrid().Rows(pNowRow).Selected = True
-        GetProductGrid().CurrentCell = GetProductGrid().Rows(pNowRow).Cells(0) '//////////////////////////
+        GetStoreGrid().Rows(pNowRow).Selected = True
+        GetStoreGrid().CurrentCell = GetStoreGrid().Rows(pNowRow).Cells(0) '//////////////////////////
         상점_선택된_상점자료_읽어오기()
 
     End Sub
@@ -132,10 +132,10 @@ Partial Public Class frm_0_0_상점관리A
 
     Public Sub 상점_0_관리프로그램시작()
         If CheckDigit = 1 Then
-            GetSearchButton().Text = StringTable.StringTable.GetResourceString(428176)
+            GetKcpPaymentInfoButton().Text = StringTable.StringTable.GetResourceString(428176)
             GetSaveButton4().Text = StringTable.StringTable.GetResourceString(428194)
             GetSaveButton4().Visible = False
-            GetSearchButton().BackColor = Drawing.Color.Yellow
+            GetKcpPaymentInfoButton().BackColor = Drawing.Color.Yellow
         End If
         Call 상점_기본폼을초기화시키기()
         Call 상점_1_Activated()

@@ -87,14 +87,14 @@ Partial Public Class frm_0_0_상점관리A
             GetInfoLabel2().Visible = False
         End If
 
-        If ActiveCheckBox2().Checked = True Then
-            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419810) & MinimumUpDown().Value & StringTable.StringTable.GetResourceString(419842) & PriceUpDown().Value & StringTable.StringTable.GetResourceString(419848) & MaximumUpDown().Value & StringTable.StringTable.GetResourceString(419856) & QuantityUpDown().Value & StringTable.StringTable.GetResourceString(419862)
+        If DeliveryTimeSettingCheckBox().Checked = True Then
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419810) & OrderStartHourUpDown().Value & StringTable.StringTable.GetResourceString(419842) & OrderStartMinuteUpDown().Value & StringTable.StringTable.GetResourceString(419848) & OrderEndHourUpDown().Value & StringTable.StringTable.GetResourceString(419856) & OrderEndMinuteUpDown().Value & StringTable.StringTable.GetResourceString(419862)
         Else
             _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419874)
         End If
 
-        If ActiveCheckBox2().Checked = True Then
-            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419930) & MinimumUpDown().Value & StringTable.StringTable.GetResourceString(419962) & PriceUpDown().Value & StringTable.StringTable.GetResourceString(419968) & MaximumUpDown().Value & StringTable.StringTable.GetResourceString(419976) & QuantityUpDown().Value & StringTable.StringTable.GetResourceString(419982)
+        If DeliveryTimeSettingCheckBox().Checked = True Then
+            _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419930) & OrderStartHourUpDown().Value & StringTable.StringTable.GetResourceString(419962) & OrderStartMinuteUpDown().Value & StringTable.StringTable.GetResourceString(419968) & OrderEndHourUpDown().Value & StringTable.StringTable.GetResourceString(419976) & OrderEndMinuteUpDown().Value & StringTable.StringTable.GetResourceString(419982)
         Else
             _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(419994)
         End If
@@ -131,13 +131,13 @@ Partial Public Class frm_0_0_상점관리A
             _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420260)
         End If
 
-        If FeaturedCheckBox().Checked Then
+        If ExpenseEvidenceCheckBox().Checked Then
             _evidenceFlag = 1
         Else
             _evidenceFlag = 0
         End If
 
-        If FeaturedCheckBox().Checked Then
+        If ExpenseEvidenceCheckBox().Checked Then
             _evidenceFlag = 1
             _exportFilePath = _exportFilePath & StringTable.StringTable.GetResourceString(420294)
         Else

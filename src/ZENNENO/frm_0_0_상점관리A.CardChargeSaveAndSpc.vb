@@ -167,15 +167,15 @@ Partial Public Class frm_0_0_상점관리A
     ''' matches, the combo text stays empty.
     ''' </summary>
     Public Sub SPC브랜드별_상점코드_표시하기()
-        GetCategoryComboBox2().Text = ""
+        GetSpcBrandComboBox().Text = ""
         Dim i As Integer
-        For i = 0 To GetCategoryComboBox2().Items.Count - 1
-            If GetCategoryComboBox2().Items(i).IndexOf(BrandStoreCode) >= 0 Then
-                GetCategoryComboBox2().Text = GetCategoryComboBox2().Items(i)
+        For i = 0 To GetSpcBrandComboBox().Items.Count - 1
+            If GetSpcBrandComboBox().Items(i).IndexOf(BrandStoreCode) >= 0 Then
+                GetSpcBrandComboBox().Text = GetSpcBrandComboBox().Items(i)
                 Exit For
             End If
         Next
-        GetSearchTextBox().Text = LabelText.Trim
+        GetSpcStoreCodeTextBox().Text = LabelText.Trim
         ' Lets the combo box and search box repaint before the caller continues.
         System.Windows.Forms.Application.DoEvents()
 

@@ -54,7 +54,7 @@ Partial Public Class frm_0_0_상점관리A
         strSQL = strSQL & StringTable.StringTable.GetResourceString(429950) & bn & StringTable.StringTable.GetResourceString(429986)
         ' _hasOptionA is refreshed from the checkbox here, so it holds the on-screen state after
         ' every save.
-        If Me.ActiveCheckBox2.Checked = True Then
+        If Me.DeliveryTimeSettingCheckBox.Checked = True Then
             Me._hasOptionA = 1
         Else
             Me._hasOptionA = 0
@@ -87,7 +87,7 @@ Partial Public Class frm_0_0_상점관리A
 
         End If
         '-------------------------------------------
-        If Me.FeaturedCheckBox.Checked = True Then
+        If Me.ExpenseEvidenceCheckBox.Checked = True Then
             strSQL = strSQL & StringTable.StringTable.GetResourceString(430538)
         Else
             strSQL = strSQL & StringTable.StringTable.GetResourceString(430570)
@@ -148,11 +148,11 @@ Partial Public Class frm_0_0_상점관리A
                 _fieldValues(6) = AppGlobals.GlobalState.건물주소
 
                 ' nCurrPos is the grid row that is updated and reselected after the save.
-                If GetProductGrid.CurrentRow Is Nothing Then nCurrPos = -1 Else nCurrPos = GetProductGrid.CurrentRow.Index
+                If GetStoreGrid.CurrentRow Is Nothing Then nCurrPos = -1 Else nCurrPos = GetStoreGrid.CurrentRow.Index
                 If nCurrPos < 1 Then
 
                 Else
-                    nCurrPos = GetProductGrid.CurrentRow.Index
+                    nCurrPos = GetStoreGrid.CurrentRow.Index
                 End If
                 _fieldValues(33) = AppGlobals.GlobalState.경도좌표
                 _fieldValues(34) = AppGlobals.GlobalState.위도좌표
@@ -176,14 +176,14 @@ Partial Public Class frm_0_0_상점관리A
                 If nCurrPos >= 0 Then
                     ' The grid row is updated in place, so the list shows the new address and
                     ' coordinates without a reload. Two cells receive the same building address.
-                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431040)).Value = AppGlobals.GlobalState.건물주소
-                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431048)).Value = AppGlobals.GlobalState.건물주소
-                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431056)).Value = AppGlobals.GlobalState.경도좌표
-                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431068)).Value = AppGlobals.GlobalState.위도좌표
+                    GetStoreGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431040)).Value = AppGlobals.GlobalState.건물주소
+                    GetStoreGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431048)).Value = AppGlobals.GlobalState.건물주소
+                    GetStoreGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431056)).Value = AppGlobals.GlobalState.경도좌표
+                    GetStoreGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431068)).Value = AppGlobals.GlobalState.위도좌표
                     ' DoEvents lets the grid process pending messages before the row is reselected.
                     Application.DoEvents()
-                    GetProductGrid.Rows(nCurrPos).Selected = True
-                    GetProductGrid.CurrentCell = GetProductGrid.Rows(nCurrPos).Cells(0)
+                    GetStoreGrid.Rows(nCurrPos).Selected = True
+                    GetStoreGrid.CurrentCell = GetStoreGrid.Rows(nCurrPos).Cells(0)
                 End If
                 ' The selected store is read again, so the arrays match what was just saved.
                 Call 상점_선택된_상점자료_읽어오기()
@@ -275,10 +275,10 @@ Partial Public Class frm_0_0_상점관리A
         ' This one flag sets both checkboxes together.
         If Me.AddFeeFlag = 1 Then
             Me.GetTaxableCheck.Checked = True
-            Me.GetActiveCheckBox2.Checked = True
+            Me.GetDeliveryTimeSettingCheckBox.Checked = True
         Else
             Me.GetTaxableCheck.Checked = False
-            Me.GetActiveCheckBox2.Checked = False
+            Me.GetDeliveryTimeSettingCheckBox.Checked = False
         End If
     End Sub
 End Class

@@ -18,7 +18,7 @@ Partial Public Class frm_0_0_상점관리A
 
         CodeBox.Text = ""
 
-        SecondaryPhoneInput.Text = ""
+        MobilePhoneInput.Text = ""
         PhoneInput.Text = ""
 
         ' The registration date starts as the current time in yyyy-MM-dd HH:mm form.
@@ -72,7 +72,7 @@ Partial Public Class frm_0_0_상점관리A
         GetNotesBox().Text = ""
         NotesTextBox.Text = ""
 
-        GetActiveCheckBox4().Checked = False
+        GetKakaoLinkCheckBox().Checked = False
 
         GetQuantityTextBox().Visible = False
         GetStatusLabel4().Visible = False
@@ -84,9 +84,9 @@ Partial Public Class frm_0_0_상점관리A
 
         GetInstallAddressBox().Text = ""
         SearchBox.Text = ""
-        GetSearchTextBox().Text = ""
+        GetSpcStoreCodeTextBox().Text = ""
 
-        GetCategoryComboBox2().Text = ""
+        GetSpcBrandComboBox().Text = ""
         GetSixthTextBox().Text = ""
         GetFifthTextBox().Text = ""
         GetNameLabel5().Text = ""
@@ -104,7 +104,7 @@ Partial Public Class frm_0_0_상점관리A
             GetSupplierCombo().Text = "직접" '220727
             _borderWidth = 0 '240419
             ' The string "0" is converted to the Decimal value 0.
-            GetStockUpDown().Value = "0" '220727
+            GetVersionUpDown().Value = "0" '220727
 
             GetActiveCheck3().Checked = False
             GetQuantityInput4().Text = ""
@@ -124,7 +124,7 @@ Partial Public Class frm_0_0_상점관리A
 
             _checkTwoState = 0
             _checkOneState = 0
-            ActiveCheckBox2.Checked = False
+            DeliveryTimeSettingCheckBox.Checked = False
             _cardUseFlag = 0
             AutoSaveCheckBox.Checked = False
             PriceInput2.Text = ""

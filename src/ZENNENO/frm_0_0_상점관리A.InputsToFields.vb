@@ -41,7 +41,7 @@ Partial Public Class frm_0_0_상점관리A
         _fieldValues(1) = _fieldValues(1).Replace(StringTable.StringTable.GetResourceString(429126), "")
 
         _fieldValues(2) = Me.CodeBox().Text
-        _fieldValues(3) = Me.SecondaryPhoneInput().Text
+        _fieldValues(3) = Me.MobilePhoneInput().Text
         _fieldValues(4) = Me.PhoneInput().Text
         _fieldValues(5) = Me.GetSearchBox2().Text
         _fieldValues(6) = Me.BarcodeBox().Text
@@ -72,7 +72,7 @@ Partial Public Class frm_0_0_상점관리A
             _fieldValues(17) = StringTable.StringTable.GetResourceString(429144)
         End If
 
-        _fieldValues(18) = CStr(Me.GetStockUpDown().Value)
+        _fieldValues(18) = CStr(Me.GetVersionUpDown().Value)
 
         If (Me.GetActiveCheck3().Checked = True) Then
             _fieldValues(19) = StringTable.StringTable.GetResourceString(429150)
@@ -251,7 +251,7 @@ Partial Public Class frm_0_0_상점관리A
         _addressText = Me.GetSixthTextBox().Text.Trim
         _businessType = Me.GetFifthTextBox().Text
 
-        If (Me.ActiveCheckBox2().Checked = True) Then
+        If (Me.DeliveryTimeSettingCheckBox().Checked = True) Then
             _hasOptionA = 1
         Else
             _hasOptionA = 0
@@ -259,10 +259,10 @@ Partial Public Class frm_0_0_상점관리A
 
         ' NumericUpDown.Value is Decimal, and Convert.ToInt32 rounds it to the nearest integer,
         ' ties to even.
-        _filterMode = Convert.ToInt32(Me.MinimumUpDown().Value)
-        _priceLevel = Convert.ToInt32(Me.PriceUpDown().Value)
-        _itemCount = Convert.ToInt32(Me.MaximumUpDown().Value)
-        _bundleCount = Convert.ToInt32(Me.QuantityUpDown().Value)
+        _filterMode = Convert.ToInt32(Me.OrderStartHourUpDown().Value)
+        _priceLevel = Convert.ToInt32(Me.OrderStartMinuteUpDown().Value)
+        _itemCount = Convert.ToInt32(Me.OrderEndHourUpDown().Value)
+        _bundleCount = Convert.ToInt32(Me.OrderEndMinuteUpDown().Value)
 
         If (Me.AutoSaveCheckBox().Checked = True) Then
             _bundleFee = 1
@@ -376,11 +376,11 @@ Partial Public Class frm_0_0_상점관리A
         find_idx = -1
 
         ' With zero rows the loop does not run.
-        Dim ucount_id = Me.GetProductGrid().RowCount - 1
+        Dim ucount_id = Me.GetStoreGrid().RowCount - 1
         For i = 0 To ucount_id Step 1
             ' The cell Value is an Object compared with a Long, so late binding performs the
             ' comparison.
-            If Me.GetProductGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(429788)).Value = Me._selectedStoreId Then
+            If Me.GetStoreGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(429788)).Value = Me._selectedStoreId Then
                 find_idx = i
                 Exit For
             End If
@@ -391,10 +391,10 @@ Partial Public Class frm_0_0_상점관리A
         If find_idx < 0 Then
             Exit Sub
         End If
-        Me.GetProductGrid().Rows(find_idx).Selected = True
+        Me.GetStoreGrid().Rows(find_idx).Selected = True
         ' Setting CurrentCell makes the row current, not only highlighted, before the details are
         ' read.
-        Me.GetProductGrid().CurrentCell = Me.GetProductGrid().Rows(find_idx).Cells(0)
+        Me.GetStoreGrid().CurrentCell = Me.GetStoreGrid().Rows(find_idx).Cells(0)
 
         상점_선택된_상점자료_읽어오기()
 

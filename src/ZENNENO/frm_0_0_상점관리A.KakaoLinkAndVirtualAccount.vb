@@ -101,12 +101,12 @@ Partial Public Class frm_0_0_상점관리A
     ''' 0, so a stale number is not saved later.
     ''' </summary>
     Private Sub OnKakaoLinkCheckChanged(sender As Object, e As EventArgs)
-        If GetActiveCheckBox4().Checked = True Then
+        If GetKakaoLinkCheckBox().Checked = True Then
             GlobalState.카카오연동순위 = 1
             GetQuantityTextBox().Visible = True
             GetStatusLabel4().Visible = True
         Else
-            GetActiveCheckBox4().Checked = False
+            GetKakaoLinkCheckBox().Checked = False
             GetQuantityTextBox().Visible = False
             GetStatusLabel4().Visible = False
 
@@ -224,20 +224,20 @@ Partial Public Class frm_0_0_상점관리A
         Dim int_최종건수 As Integer = -1
 
         ' Layout is suspended so the grid is not redrawn once per row.
-        GetProductGrid().SuspendLayout()
+        GetStoreGrid().SuspendLayout()
 
         _allSelected2 = False
 
-        For int_Count As Integer = 0 To GetProductGrid().RowCount - 1
+        For int_Count As Integer = 0 To GetStoreGrid().RowCount - 1
 
-            If GetProductGrid().Rows(int_Count).Cells(0).Value = True Then
+            If GetStoreGrid().Rows(int_Count).Cells(0).Value = True Then
                 int_선택된건수 += 1
                 int_최종건수 = int_Count
-                GetProductGrid().Rows(int_Count).Selected = True
+                GetStoreGrid().Rows(int_Count).Selected = True
 
                 _allSelected2 = True
             Else
-                GetProductGrid().Rows(int_Count).Selected = False
+                GetStoreGrid().Rows(int_Count).Selected = False
             End If
 
         Next
@@ -264,7 +264,7 @@ Partial Public Class frm_0_0_상점관리A
 
         End If
 
-        GetProductGrid().ResumeLayout()
+        GetStoreGrid().ResumeLayout()
 
         If int_선택된건수 = 1 Then
             I_최종CHECK라인 = int_최종건수

@@ -54,11 +54,11 @@ Partial Public Class frm_0_0_상점관리A
 
         Dim curRow As Integer = 0
         ' Needs a current grid row; with none, CurrentRow is Nothing and this throws.
-        curRow = GetProductGrid().CurrentRow.Index
+        curRow = GetStoreGrid().CurrentRow.Index
         If curRow < 1 Then
 
         Else
-            curRow = GetProductGrid().CurrentRow.Index
+            curRow = GetStoreGrid().CurrentRow.Index
         End If
 
         ' Modal, so the registration display below refreshes only after the dialog returns.
@@ -173,18 +173,18 @@ Partial Public Class frm_0_0_상점관리A
         RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(435204), CStr(RegistrationType), CStr(I_설정), StoreCode, _selectedStoreId, GlobalState.CurrentUser)
 
         curRow = -1
-        If GetProductGrid().CurrentRow IsNot Nothing Then curRow = GetProductGrid().CurrentRow.Index
+        If GetStoreGrid().CurrentRow IsNot Nothing Then curRow = GetStoreGrid().CurrentRow.Index
         If curRow < 1 Then
 
         Else
-            curRow = GetProductGrid().CurrentRow.Index
+            curRow = GetStoreGrid().CurrentRow.Index
         End If
 
 
         ' The grid cell changes only when the update does not return -1, so a failed save leaves
         ' the old value shown.
         If ServerRegistry.Database.ExecuteSQL(strSql) <> -1 Then
-            If curRow >= 0 Then GetProductGrid().Rows(curRow).Cells(StringTable.StringTable.GetResourceString(435222)).Value = I_설정
+            If curRow >= 0 Then GetStoreGrid().Rows(curRow).Cells(StringTable.StringTable.GetResourceString(435222)).Value = I_설정
         End If
 
     End Sub
@@ -380,9 +380,9 @@ Partial Public Class frm_0_0_상점관리A
             '12. 에러 처리
             RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(436774), StringTable.StringTable.GetResourceString(436790), StoreCode, StringTable.StringTable.GetResourceString(436836), 0, StringTable.StringTable.GetResourceString(436852)) '''20230901
 
-            GetSearchButton().Text = StringTable.StringTable.GetResourceString(436868)
-            GetSearchButton().BackColor = Color.FromArgb(225, 255, 225)
-            GetSearchButton().Enabled = True
+            GetKcpPaymentInfoButton().Text = StringTable.StringTable.GetResourceString(436868)
+            GetKcpPaymentInfoButton().BackColor = Color.FromArgb(225, 255, 225)
+            GetKcpPaymentInfoButton().Enabled = True
             Exit Sub
         End Try
 
@@ -412,27 +412,27 @@ Partial Public Class frm_0_0_상점관리A
         Select Case EditMode
             Case 0
 
-                GetSearchButton().Text = StringTable.StringTable.GetResourceString(436894)
-                GetSearchButton().BackColor = Color.FromArgb(225, 255, 225)
-                GetSearchButton().Enabled = True
+                GetKcpPaymentInfoButton().Text = StringTable.StringTable.GetResourceString(436894)
+                GetKcpPaymentInfoButton().BackColor = Color.FromArgb(225, 255, 225)
+                GetKcpPaymentInfoButton().Enabled = True
 
             Case 1
 
-                GetSearchButton().Text = StringTable.StringTable.GetResourceString(436908)
-                GetSearchButton().BackColor = Color.FromArgb(255, 128, 0)
-                GetSearchButton().Enabled = False
+                GetKcpPaymentInfoButton().Text = StringTable.StringTable.GetResourceString(436908)
+                GetKcpPaymentInfoButton().BackColor = Color.FromArgb(255, 128, 0)
+                GetKcpPaymentInfoButton().Enabled = False
 
             Case 2
 
-                GetSearchButton().Text = StringTable.StringTable.GetResourceString(436926)
-                GetSearchButton().BackColor = Color.FromArgb(225, 255, 225)
-                GetSearchButton().Enabled = True
+                GetKcpPaymentInfoButton().Text = StringTable.StringTable.GetResourceString(436926)
+                GetKcpPaymentInfoButton().BackColor = Color.FromArgb(225, 255, 225)
+                GetKcpPaymentInfoButton().Enabled = True
 
             Case 9
 
-                GetSearchButton().Text = StringTable.StringTable.GetResourceString(436950)
-                GetSearchButton().BackColor = Color.FromArgb(225, 255, 225)
-                GetSearchButton().Enabled = True
+                GetKcpPaymentInfoButton().Text = StringTable.StringTable.GetResourceString(436950)
+                GetKcpPaymentInfoButton().BackColor = Color.FromArgb(225, 255, 225)
+                GetKcpPaymentInfoButton().Enabled = True
         End Select
 
 

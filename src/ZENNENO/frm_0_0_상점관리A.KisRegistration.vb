@@ -82,7 +82,7 @@ Partial Public Class frm_0_0_상점관리A
                 GetFilterBox().Text = GetFilterCombo().Text
                 GetSortBox().Text = RegionComboBox().Text
                 GetPriceInput().Text = TaxInput().Text
-                GetActiveCheckBox2().Checked = GetTaxableCheck().Checked
+                GetDeliveryTimeSettingCheckBox().Checked = GetTaxableCheck().Checked
                 GetTypeBox().Text = GetCategoryCombo().Text
                 GetBarcodeBox3().Text = GetBarcodeBox().Text
                 GetQuantityInput2().Text = GetQuantityInput3().Text
@@ -129,7 +129,7 @@ Partial Public Class frm_0_0_상점관리A
                 Else
                     GetFifthCheckBox().Checked = False
                 End If
-                GetSeventhCheckBox().Checked = FeaturedCheckBox().Checked
+                GetSeventhCheckBox().Checked = ExpenseEvidenceCheckBox().Checked
                 GetSixthCheckBox().Checked = TaxableCheckBox().Checked
                 AmountInput02.Text = AmountInput01.Text
                 GetMemoBox().Text = StringTable.StringTable.GetResourceString(437386)
@@ -187,11 +187,11 @@ Partial Public Class frm_0_0_상점관리A
         인덱스번호 = 0
 
 
-        인덱스번호 = GetProductGrid().CurrentRow.Index
+        인덱스번호 = GetStoreGrid().CurrentRow.Index
         If 인덱스번호 < 1 Then
 
         Else
-            인덱스번호 = GetProductGrid().CurrentRow.Index
+            인덱스번호 = GetStoreGrid().CurrentRow.Index
         End If
 
         frm_카드접수_KIS.ShowDialog()
@@ -268,9 +268,9 @@ Partial Public Class frm_0_0_상점관리A
 
             ' A failed read shows the same waiting state as status 2 and leaves the button
             ' enabled. The result codes in global state keep their previous values.
-            GetFirstButton().Text = "KIS 문자발송 중입니다. 잠시만 기다리세요."
-            GetFirstButton().BackColor = Color.FromArgb(225, 255, 225)
-            GetFirstButton().Enabled = True
+            GetKisPaymentInfoButton().Text = "KIS 문자발송 중입니다. 잠시만 기다리세요."
+            GetKisPaymentInfoButton().BackColor = Color.FromArgb(225, 255, 225)
+            GetKisPaymentInfoButton().Enabled = True
 
 
             Exit Sub
@@ -284,21 +284,21 @@ Partial Public Class frm_0_0_상점관리A
 
         Select Case _columnCount
             Case 0
-                GetFirstButton().Text = "잘못된 입력값입니다. 사업자프로그램을 다시 초기화해주세요."
-                GetFirstButton().BackColor = Color.FromArgb(225, 255, 225)
-                GetFirstButton().Enabled = True
+                GetKisPaymentInfoButton().Text = "잘못된 입력값입니다. 사업자프로그램을 다시 초기화해주세요."
+                GetKisPaymentInfoButton().BackColor = Color.FromArgb(225, 255, 225)
+                GetKisPaymentInfoButton().Enabled = True
             Case 1
-                GetFirstButton().Text = "KIS 등록이 완료되었습니다.이제 단번호로 문자가 발송됩니다."
-                GetFirstButton().BackColor = Color.FromArgb(255, 128, 0)
-                GetFirstButton().Enabled = False
+                GetKisPaymentInfoButton().Text = "KIS 등록이 완료되었습니다.이제 단번호로 문자가 발송됩니다."
+                GetKisPaymentInfoButton().BackColor = Color.FromArgb(255, 128, 0)
+                GetKisPaymentInfoButton().Enabled = False
             Case 2
-                GetFirstButton().Text = "KIS 문자발송 중입니다. 잠시만 기다리세요."
-                GetFirstButton().BackColor = Color.FromArgb(225, 255, 225)
-                GetFirstButton().Enabled = True
+                GetKisPaymentInfoButton().Text = "KIS 문자발송 중입니다. 잠시만 기다리세요."
+                GetKisPaymentInfoButton().BackColor = Color.FromArgb(225, 255, 225)
+                GetKisPaymentInfoButton().Enabled = True
             Case 9
-                GetFirstButton().Text = StringTable.StringTable.GetResourceString(438140)
-                GetFirstButton().BackColor = Color.FromArgb(225, 255, 225)
-                GetFirstButton().Enabled = True
+                GetKisPaymentInfoButton().Text = StringTable.StringTable.GetResourceString(438140)
+                GetKisPaymentInfoButton().BackColor = Color.FromArgb(225, 255, 225)
+                GetKisPaymentInfoButton().Enabled = True
         End Select
 
         GetFirstTextBox().Text = KISCode
@@ -383,10 +383,10 @@ Partial Public Class frm_0_0_상점관리A
             Dim 인덱스번호 As Integer
             ' This selects the first row whose value matches the name kept before the change, then
             ' stops. With no match, the reloaded grid keeps its own selection.
-            For 인덱스번호 = 0 To GetProductGrid().RowCount - 1
+            For 인덱스번호 = 0 To GetStoreGrid().RowCount - 1
                 '변경한 상점을 찾아서 표시해주기.....
-                If GetProductGrid().Rows(인덱스번호).Cells(StringTable.StringTable.GetResourceString(438644)).Value.ToString.Trim = AppGlobals.GlobalState.NameBeforeChange Then
-                    GetProductGrid().Rows(인덱스번호).Selected = True
+                If GetStoreGrid().Rows(인덱스번호).Cells(StringTable.StringTable.GetResourceString(438644)).Value.ToString.Trim = AppGlobals.GlobalState.NameBeforeChange Then
+                    GetStoreGrid().Rows(인덱스번호).Selected = True
 
                     Exit Sub
                 End If
@@ -435,10 +435,10 @@ Partial Public Class frm_0_0_상점관리A
         상점_기본자료읽기()
 
         Dim 인덱스번호 As Integer
-        For 인덱스번호 = 0 To GetProductGrid().RowCount - 1
+        For 인덱스번호 = 0 To GetStoreGrid().RowCount - 1
             '변경한 상점을 찾아서 표시해주기.....
-            If GetProductGrid().Rows(인덱스번호).Cells(StringTable.StringTable.GetResourceString(439070)).Value.ToString.Trim = AppGlobals.GlobalState.NameBeforeChange Then
-                GetProductGrid().Rows(인덱스번호).Selected = True
+            If GetStoreGrid().Rows(인덱스번호).Cells(StringTable.StringTable.GetResourceString(439070)).Value.ToString.Trim = AppGlobals.GlobalState.NameBeforeChange Then
+                GetStoreGrid().Rows(인덱스번호).Selected = True
 
                 Exit Sub
             End If

@@ -283,7 +283,7 @@ Partial Public Class frm_0_0_상점관리A
             MessageBox.Show("자료 조회중 오류입니다.")
         Else
             _storeBindingSource.DataSource = m_dt상점관리
-            GetProductGrid.DataSource = _storeBindingSource
+            GetStoreGrid.DataSource = _storeBindingSource
             ' The filter is applied to the new binding before shading and column setup, because
             ' the shading pass walks the rows the grid currently shows.
             Call 상점_필터적용()
@@ -346,7 +346,7 @@ Partial Public Class frm_0_0_상점관리A
         Dim rowStyle As System.Drawing.Color
         Dim nCount2 As Integer
 
-        If GetProductGrid.RowCount = 0 Then
+        If GetStoreGrid.RowCount = 0 Then
             Exit Sub
         End If
 
@@ -355,8 +355,8 @@ Partial Public Class frm_0_0_상점관리A
         ' nNo flips sign each time sales_code differs from the previous row, so consecutive rows
         ' with the same code share one shade and groups alternate. For codes A, A, B, C the shades
         ' are white, white, light gray, white; the first row is always white.
-        For nRowCount = 0 To (GetProductGrid.RowCount - 1)
-            xRow = GetProductGrid.Rows(nRowCount)
+        For nRowCount = 0 To (GetStoreGrid.RowCount - 1)
+            xRow = GetStoreGrid.Rows(nRowCount)
 
             ' This requires a sales_code column in the result; a DBNull value becomes an empty
             ' string.
@@ -374,7 +374,7 @@ Partial Public Class frm_0_0_상점관리A
                 xRow.Cells(nCount2).Style.BackColor = rowStyle
             Next
 
-            If GetProductGrid.Columns.Contains("yes_no_cnt") = True Then
+            If GetStoreGrid.Columns.Contains("yes_no_cnt") = True Then
                 xRow.Cells("yes_no_cnt").Style.BackColor = rowStyle
             End If
 
@@ -407,25 +407,25 @@ Partial Public Class frm_0_0_상점관리A
 
         Dim field As String
         For Each field In fields
-            If GetProductGrid.Columns.Contains(field) = True Then
-                GetProductGrid.Columns(field).Visible = False
+            If GetStoreGrid.Columns.Contains(field) = True Then
+                GetStoreGrid.Columns(field).Visible = False
             End If
         Next
 
-        If GetProductGrid.Columns.Contains("nDisplay_sales_name") Then
-            With GetProductGrid.Columns("nDisplay_sales_name")
+        If GetStoreGrid.Columns.Contains("nDisplay_sales_name") Then
+            With GetStoreGrid.Columns("nDisplay_sales_name")
                 .Visible = True
                 ' DisplayIndex 1 puts the display name right after the check column.
                 .DisplayIndex = 1
             End With
         End If
 
-        With GetProductGrid.Columns(0)
+        With GetStoreGrid.Columns(0)
             .Width = GetRefreshButton.Width
             .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         End With
 
-        GetProductGrid.ClearSelection()
+        GetStoreGrid.ClearSelection()
 
     End Sub
 
@@ -512,16 +512,16 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         Dim nRow As Integer
-        GetProductGrid.CurrentCell = GetProductGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        GetStoreGrid.CurrentCell = GetStoreGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
         nRow = e.RowIndex
 
         ' A click in column 0 toggles the row's check. When the helper leaves nCurrentRow below
         ' zero, no row is loaded and the method stops.
         If e.ColumnIndex = 0 Then
-            If GetProductGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True Then
-                GetProductGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
+            If GetStoreGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True Then
+                GetStoreGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
             Else
-                GetProductGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True
+                GetStoreGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True
             End If
             Dim nCurrentRow As Integer
 
@@ -540,7 +540,7 @@ Partial Public Class frm_0_0_상점관리A
         _allSelected2 = False
         _allSelected = True
 
-        GetProductGrid.CurrentCell = GetProductGrid.Rows(nRow).Cells(0)
+        GetStoreGrid.CurrentCell = GetStoreGrid.Rows(nRow).Cells(0)
 
         상점_전체선택_또는_전체취소_20160706(nRow)
         GetCodeLabel3.Enabled = True
@@ -550,7 +550,7 @@ Partial Public Class frm_0_0_상점관리A
 
         ' The clicked column stays selected on the row that was finally loaded, which differs from
         ' the clicked row when a check toggle picked another one.
-        GetProductGrid.Rows(nRow).Cells(e.ColumnIndex).Selected = True
+        GetStoreGrid.Rows(nRow).Cells(e.ColumnIndex).Selected = True
 
         System.Windows.Forms.Application.DoEvents()
 

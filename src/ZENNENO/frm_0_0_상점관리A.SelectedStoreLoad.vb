@@ -24,21 +24,21 @@ Namespace ZENNENO
             UsePointFlag = 0
             RequestNote = ""
             For gi_loop As Integer = 1 To ColumnCount
-                _fieldValues(gi_loop - 1) = GetProductGrid().CurrentRow.Cells(gi_loop).Value.ToString
-                OriginalValues(gi_loop - 1) = GetProductGrid().CurrentRow.Cells(gi_loop).Value.ToString
+                _fieldValues(gi_loop - 1) = GetStoreGrid().CurrentRow.Cells(gi_loop).Value.ToString
+                OriginalValues(gi_loop - 1) = GetStoreGrid().CurrentRow.Cells(gi_loop).Value.ToString
             Next
 
             AppGlobals.GlobalState.IsModified = False
 
             _categoryCode = _fieldValues(15)
 
-            _selectedStoreId = Val(GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(448948)).Value.ToString)
+            _selectedStoreId = Val(GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(448948)).Value.ToString)
 
             GetNameLabel5().Text = AppGlobals.GlobalState.ServiceTitle & StringTable.StringTable.GetResourceString(448958) & _selectedStoreId
 
-            OperatorId = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(448964)).Value.ToString
+            OperatorId = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(448964)).Value.ToString
 
-            _branchNumber = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(448972)).Value
+            _branchNumber = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(448972)).Value
 
             If _branchNumber > 0 Then
                 GetActiveCheckBox().Checked = True
@@ -46,9 +46,9 @@ Namespace ZENNENO
                 GetActiveCheckBox().Checked = False
             End If
 
-            _groupUid = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(448992)).Value.ToString.Trim
-            _posLinkState = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449002)).Value
-            _payoutDay = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449020)).Value
+            _groupUid = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(448992)).Value.ToString.Trim
+            _posLinkState = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449002)).Value
+            _payoutDay = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449020)).Value
 
             If _payoutDay = 1 Then
                 GetTaxCheckBox().Checked = True
@@ -63,8 +63,8 @@ Namespace ZENNENO
 
             _originalChainFlag = _posLinkState
 
-            Dim gh_SAM연동여부_X As String = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449038)).Value.ToString
-            Dim gs_SAM터미널아이디 As String = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449046)).Value.ToString
+            Dim gh_SAM연동여부_X As String = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449038)).Value.ToString
+            Dim gs_SAM터미널아이디 As String = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449046)).Value.ToString
 
             If _posLinkState = 1 Then
                 ck_샘연동제외.Checked = True
@@ -72,8 +72,8 @@ Namespace ZENNENO
                 Call SPC_상점정보읽고기록하기_20200526()
             Else
                 ck_샘연동제외.Checked = False
-                GetCategoryComboBox2().Text = ""
-                GetSearchTextBox().Text = ""
+                GetSpcBrandComboBox().Text = ""
+                GetSpcStoreCodeTextBox().Text = ""
             End If
 
 
@@ -135,13 +135,13 @@ Namespace ZENNENO
 
 
             If AppGlobals.GlobalState.CardLinkOption = 1 Then
-                GetActiveCheckBox4().Checked = True
+                GetKakaoLinkCheckBox().Checked = True
                 GetQuantityTextBox().Visible = True
                 GetStatusLabel4().Visible = True
 
                 GetQuantityTextBox().Text = AppGlobals.GlobalState.DeliveryCardFeeText
             Else
-                GetActiveCheckBox4().Checked = False
+                GetKakaoLinkCheckBox().Checked = False
                 GetQuantityTextBox().Visible = False
                 GetStatusLabel4().Visible = False
 
@@ -149,36 +149,36 @@ Namespace ZENNENO
             End If
 
 
-            AppGlobals.GlobalState.PreviousMemo = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449138)).Value.ToString
+            AppGlobals.GlobalState.PreviousMemo = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449138)).Value.ToString
 
-            AppGlobals.GlobalState.BusinessMode = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449152)).Value.ToString
+            AppGlobals.GlobalState.BusinessMode = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449152)).Value.ToString
 
-            AppGlobals.GlobalState.TradeMode = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449160)).Value
+            AppGlobals.GlobalState.TradeMode = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449160)).Value
 
 
             RegistrationType = AppGlobals.GlobalState.TradeMode
 
-            _gridRowHeight = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449178)).Value
+            _gridRowHeight = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449178)).Value
 
-            _gridHeight = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449198)).Value
-
-
-            _menuIndex = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449216)).Value
-
-            _cardUseFlag = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449240)).Value
-            _bundleLimit = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449260)).Value
+            _gridHeight = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449198)).Value
 
 
-            _checkOneState = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449280)).Value
+            _menuIndex = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449216)).Value
+
+            _cardUseFlag = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449240)).Value
+            _bundleLimit = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449260)).Value
 
 
-            _hasOptionA = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449300)).Value
+            _checkOneState = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449280)).Value
 
 
-            _filterMode = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449328)).Value
-            _salesSlipPartnerCode = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449352)).Value
-            _itemCount = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449374)).Value
-            _bundleCount = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449398)).Value
+            _hasOptionA = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449300)).Value
+
+
+            _filterMode = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449328)).Value
+            _salesSlipPartnerCode = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449352)).Value
+            _itemCount = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449374)).Value
+            _bundleCount = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449398)).Value
 
 
             If _hasOptionA = 0 Then
@@ -213,25 +213,25 @@ Namespace ZENNENO
 
             positem = Long.Parse(StringTable.StringTable.GetResourceString(449666) + DataAccess2.ServerRegistry.Server01.GetOneValue(gs_temp))
 
-            _evidenceFlag = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449672)).Value
-            FeaturedCheckBox.Enabled = True
+            _evidenceFlag = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449672)).Value
+            ExpenseEvidenceCheckBox.Enabled = True
 
-            _evidenceFlag = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449684)).Value
-            _contactPhone = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449696)).Value.ToString.Trim
+            _evidenceFlag = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449684)).Value
+            _contactPhone = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449696)).Value.ToString.Trim
 
-            _categoryCode2 = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449710)).Value
-            _batchSize = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449728)).Value
-            _salesUseType = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449750)).Value.ToString
-            _agencyCodeValue = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449772)).Value
+            _categoryCode2 = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449710)).Value
+            _batchSize = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449728)).Value
+            _salesUseType = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449750)).Value.ToString
+            _agencyCodeValue = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449772)).Value
 
             _branchCode = _batchSize
             _branchText = _salesUseType
             _noteLength = _agencyCodeValue
-            _businessId = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449790)).Value.ToString
+            _businessId = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449790)).Value.ToString
 
             _reportFooter = _businessId
 
-            _reportPath = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449812)).Value.ToString
+            _reportPath = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449812)).Value.ToString
             Dim pass_temp As String = _reportPath
 
             Dim gc_공제실행 As Boolean = False
@@ -247,17 +247,17 @@ Namespace ZENNENO
             _creditCents = _checkThreeState
 
 
-            _addressText = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449854)).Value.ToString
+            _addressText = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449854)).Value.ToString
 
             _representativeName = _addressText
-            _businessType = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449868)).Value.ToString
+            _businessType = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449868)).Value.ToString
 
             _backupPath = _businessType
 
-            _changeMode = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449886)).Value
+            _changeMode = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449886)).Value
             Call 상점_변수_내용을text로옮기기()
 
-            _checkFiveState = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449904)).Value
+            _checkFiveState = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449904)).Value
 
             _delayMinutes = _checkFiveState
 
@@ -315,8 +315,8 @@ Namespace ZENNENO
 
             AppGlobals.GlobalState.CurrentGroupUid = _groupUid
 
-            _bundleFee = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449944)).Value
-            _bundleDiscount = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449962)).Value
+            _bundleFee = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449944)).Value
+            _bundleDiscount = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449962)).Value
 
             If _bundleFee = 1 Then
                 AutoSaveCheckBox.Checked = True
@@ -325,7 +325,7 @@ Namespace ZENNENO
             End If
             CType(PriceInput2, TextBox).Text = _bundleDiscount
 
-            _bizRegNumber = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449980)).Value.ToString.Trim
+            _bizRegNumber = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449980)).Value.ToString.Trim
             If _bizRegNumber.Length = 10 Then
                 GetOwnerBox().Text = Mid(_bizRegNumber, 1, 3)
                 GetRemarkBox().Text = Mid(_bizRegNumber, 4, 2)
@@ -338,14 +338,14 @@ Namespace ZENNENO
             End If
 
 
-            _bundleDiscount = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449998)).Value
+            _bundleDiscount = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449998)).Value
 
 
-            _dayCount = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(450016)).Value
-            FeeDisplayMode = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(450036)).Value
+            _dayCount = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(450016)).Value
+            FeeDisplayMode = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(450036)).Value
 
 
-            _pointRate = GetProductGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(450062)).Value
+            _pointRate = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(450062)).Value
 
             If _pointRate = 0 Then
                 _pointRate = 1

@@ -17,31 +17,31 @@ Partial Public Class frm_0_0_상점관리A
     Public Sub SPC브랜드종류_기록하기20200526()
         ' The list starts with an empty entry, which OnSaveClick treats as no brand chosen and
         ' rejects.
-        GetCategoryComboBox2().Items.Clear()
-        GetCategoryComboBox2().Items.Add("")
-        GetCategoryComboBox2().Items.Add("GF")
-        GetCategoryComboBox2().Items.Add("BT")
-        GetCategoryComboBox2().Items.Add("GN")
-        GetCategoryComboBox2().Items.Add("DJ")
-        GetCategoryComboBox2().Items.Add("WW")
-        GetCategoryComboBox2().Items.Add("XW")
-        GetCategoryComboBox2().Items.Add("YF")
-        GetCategoryComboBox2().Items.Add("TJ")
-        GetCategoryComboBox2().Items.Add("MV")
-        GetCategoryComboBox2().Items.Add("WE")
-        GetCategoryComboBox2().Items.Add("KR")
-        GetCategoryComboBox2().Items.Add("HV")
-        GetCategoryComboBox2().Items.Add("LN")
-        GetCategoryComboBox2().Items.Add("LP")
-        GetCategoryComboBox2().Items.Add("BX")
-        GetCategoryComboBox2().Items.Add("ZH")
-        GetCategoryComboBox2().Items.Add("HN")
-        GetCategoryComboBox2().Items.Add("RM")
-        GetCategoryComboBox2().Items.Add("WH")
-        GetCategoryComboBox2().Items.Add("PU")
-        GetCategoryComboBox2().Items.Add("HG")
-        GetCategoryComboBox2().Items.Add("CN")
-        GetCategoryComboBox2().Items.Add("PK")
+        GetSpcBrandComboBox().Items.Clear()
+        GetSpcBrandComboBox().Items.Add("")
+        GetSpcBrandComboBox().Items.Add("GF")
+        GetSpcBrandComboBox().Items.Add("BT")
+        GetSpcBrandComboBox().Items.Add("GN")
+        GetSpcBrandComboBox().Items.Add("DJ")
+        GetSpcBrandComboBox().Items.Add("WW")
+        GetSpcBrandComboBox().Items.Add("XW")
+        GetSpcBrandComboBox().Items.Add("YF")
+        GetSpcBrandComboBox().Items.Add("TJ")
+        GetSpcBrandComboBox().Items.Add("MV")
+        GetSpcBrandComboBox().Items.Add("WE")
+        GetSpcBrandComboBox().Items.Add("KR")
+        GetSpcBrandComboBox().Items.Add("HV")
+        GetSpcBrandComboBox().Items.Add("LN")
+        GetSpcBrandComboBox().Items.Add("LP")
+        GetSpcBrandComboBox().Items.Add("BX")
+        GetSpcBrandComboBox().Items.Add("ZH")
+        GetSpcBrandComboBox().Items.Add("HN")
+        GetSpcBrandComboBox().Items.Add("RM")
+        GetSpcBrandComboBox().Items.Add("WH")
+        GetSpcBrandComboBox().Items.Add("PU")
+        GetSpcBrandComboBox().Items.Add("HG")
+        GetSpcBrandComboBox().Items.Add("CN")
+        GetSpcBrandComboBox().Items.Add("PK")
 
 
     End Sub
@@ -136,40 +136,40 @@ Partial Public Class frm_0_0_상점관리A
             Exit Sub
         End If
 
-        If GetCategoryComboBox2().Text = "" Then
+        If GetSpcBrandComboBox().Text = "" Then
             MsgBox("TALMETRA 상점 브랜드를 선택하세요.", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         Dim n As Integer
-        n = GetCategoryComboBox2().Text.IndexOf("-")
-        If n < 0 Then n = GetCategoryComboBox2().Text.Length
+        n = GetSpcBrandComboBox().Text.IndexOf("-")
+        If n < 0 Then n = GetSpcBrandComboBox().Text.Length
         ' The dash, or the end of the text when there is no dash, must sit at index 2 or later, so
         ' the brand has at least two characters. For
         ' example, "GF - name" gives an index of 3, and Mid(…,1,3).Trim() gives "GF".
         If n > 1 Then
-            _storeBrand = Mid(GetCategoryComboBox2().Text, 1, n).Trim()
+            _storeBrand = Mid(GetSpcBrandComboBox().Text, 1, n).Trim()
         Else
             MsgBox("TALMETRA 상점 브랜드 형식이 이상합니다!", MsgBoxStyle.Critical)
             _storeBrand = ""
             Exit Sub
         End If
 
-        If GetSearchTextBox().Text = "" Then
+        If GetSpcStoreCodeTextBox().Text = "" Then
             MsgBox("거래처번호를 입력하세요.", MsgBoxStyle.Critical)
             LabelText = ""
             Exit Sub
         End If
-        LabelText = GetSearchTextBox().Text.Trim()
+        LabelText = GetSpcStoreCodeTextBox().Text.Trim()
 
         '통신규약 테스트
-        If GetCommunicationCheckBox().Checked = False Then
+        If GetSpcUsageCheckBox().Checked = False Then
             If MsgBox("P/OUT번호가 아직 입력되지 않았습니다." + vbCrLf + "그래도 계속 하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
 
-        If GetCommunicationCheckBox().Checked = True Then
+        If GetSpcUsageCheckBox().Checked = True Then
             _communicationFlag = 1
         Else
             _communicationFlag = 0

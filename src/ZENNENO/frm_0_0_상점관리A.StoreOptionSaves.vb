@@ -26,7 +26,7 @@ Partial Public Class frm_0_0_상점관리A
         Dim J2 As Integer
         Dim Ga0 As Integer
 
-        Ga0 = ProductGrid.RowCount
+        Ga0 = StoreGrid.RowCount
 
 
         Dim I As Integer
@@ -39,11 +39,11 @@ Partial Public Class frm_0_0_상점관리A
 
         For [In] = 0 To Ga0 - 1
 
-            If ProductGrid.Rows([In]).Selected = True Then
+            If StoreGrid.Rows([In]).Selected = True Then
                 ' Val turns non-numeric text into 0, so a row with a non-numeric ID cell yields
                 ' store ID 0.
                 Err.Clear()
-                B = ProductGrid.Rows([In]).Cells(StringTable.StringTable.GetResourceString(412476)).Value.ToString
+                B = StoreGrid.Rows([In]).Cells(StringTable.StringTable.GetResourceString(412476)).Value.ToString
                 If Err.Number <> 0 Then Continue For
                 _selectedStoreId = Val(B)
 
@@ -125,7 +125,7 @@ Partial Public Class frm_0_0_상점관리A
     End Sub
 
     Public Sub 상점_자료엑셀저장()
-        RecordLoader.g_CSV_DoExport(ProductGrid, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(412884), True)
+        RecordLoader.g_CSV_DoExport(StoreGrid, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(412884), True)
     End Sub
 
     Public Sub 상점_프로그램_종료점()
@@ -157,24 +157,24 @@ Partial Public Class frm_0_0_상점관리A
 
         Dim I_변경여부 As Boolean
 
-        If ActiveCheckBox2.Checked = True Then
+        If DeliveryTimeSettingCheckBox.Checked = True Then
             I_변경여부 = MsgBox(StringTable.StringTable.GetResourceString(413090), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
             If I_변경여부 = True Then
-                ActiveCheckBox2.Checked = True
+                DeliveryTimeSettingCheckBox.Checked = True
                 상점_자료저장하기_2017()
             Else
                 _suppressConfirmCheck = True
-                ActiveCheckBox2.Checked = False
+                DeliveryTimeSettingCheckBox.Checked = False
                 _suppressConfirmCheck = False
             End If
         Else
             I_변경여부 = MsgBox(StringTable.StringTable.GetResourceString(413202), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
             If I_변경여부 = True Then
-                ActiveCheckBox2.Checked = False
+                DeliveryTimeSettingCheckBox.Checked = False
                 상점_자료저장하기_2017()
             Else
                 _suppressConfirmCheck = True
-                ActiveCheckBox2.Checked = True
+                DeliveryTimeSettingCheckBox.Checked = True
                 _suppressConfirmCheck = False
             End If
         End If

@@ -215,12 +215,12 @@ Partial Public Class frm_0_0_상점관리A
             Exit Sub
         End If
 
-        SetRowNo = GetProductGrid.CurrentRow.Index
+        SetRowNo = GetStoreGrid.CurrentRow.Index
 
         If SetRowNo < 0 Then
             Exit Sub
         Else
-            SetRowNo = GetProductGrid.CurrentRow.Index
+            SetRowNo = GetStoreGrid.CurrentRow.Index
         End If
 
         If (Val(_fieldValues(38)) = 4) Then
@@ -258,8 +258,8 @@ Partial Public Class frm_0_0_상점관리A
 
             If new_make Then
                 SetRowNo = -1
-                For i = 0 To Me.GetProductGrid.RowCount - 1
-                    If GetProductGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(427534)).Value = _selectedStoreId Then
+                For i = 0 To Me.GetStoreGrid.RowCount - 1
+                    If GetStoreGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(427534)).Value = _selectedStoreId Then
                         SetRowNo = i
                         Exit For
                     End If
@@ -267,7 +267,7 @@ Partial Public Class frm_0_0_상점관리A
                 If SetRowNo < 0 Then Exit Sub
             End If
 
-            With Me.GetProductGrid
+            With Me.GetStoreGrid
                 .Rows(SetRowNo).Selected = True
                 .CurrentCell = .Rows(SetRowNo).Cells(0)
                 Call 상점_선택된_상점자료_읽어오기()
@@ -280,7 +280,7 @@ Partial Public Class frm_0_0_상점관리A
 
     Private Sub OnCardApplyClick(ByVal sender As Object, ByVal e As System.EventArgs)
         If EditMode = 1 Then
-            If Me.GetSearchButton.Text.Trim <> StringTable.StringTable.GetResourceString(427544) Then
+            If Me.GetKcpPaymentInfoButton.Text.Trim <> StringTable.StringTable.GetResourceString(427544) Then
                 MsgBox(StringTable.StringTable.GetResourceString(427556), MsgBoxStyle.Critical)
                 Exit Sub
 

@@ -198,7 +198,7 @@ Namespace ZENNENO
                 strq = strq & StringTable.StringTable.GetResourceString(458524) & FeeDisplayMode & StringTable.StringTable.GetResourceString(458554)
             End If
 
-            If FeaturedCheckBox().Checked Then
+            If ExpenseEvidenceCheckBox().Checked Then
                 strq = strq & StringTable.StringTable.GetResourceString(458562)
 
             Else

@@ -284,7 +284,7 @@ Partial Public Class frm_0_0_상점관리A
         ' Width changes made before the stored widths are loaded are ignored, so they neither
         ' change the array nor trigger a save.
         If _gridSizeLoaded = False Then Exit Sub
-        _columnWidths(e.Column.Index) = GetProductGrid.Columns(e.Column.Index).Width
+        _columnWidths(e.Column.Index) = GetStoreGrid.Columns(e.Column.Index).Width
 
         ' grid 저장
 
@@ -300,7 +300,7 @@ Partial Public Class frm_0_0_상점관리A
             ' Any width under 50, including a zero left by an unread entry, is replaced with 100
             ' before it is applied.
             If _columnWidths(ii) < 50 Then _columnWidths(ii) = 100
-            GetProductGrid.Columns(ii).Width = _columnWidths(ii)
+            GetStoreGrid.Columns(ii).Width = _columnWidths(ii)
         Next
     End Sub
 

@@ -153,7 +153,7 @@ Partial Public Class frm_0_0_상점관리A
         NameBox.Enabled = True
         ImagePanel.Enabled = False
         GetTaxCheckBox2.Enabled = False
-        GetSearchButton.Enabled = False
+        GetKcpPaymentInfoButton.Enabled = False
         GetInfoLabel.Enabled = False
         FooterLabel.Enabled = False
         GetCommentTextBox.Enabled = False
@@ -175,7 +175,7 @@ Partial Public Class frm_0_0_상점관리A
     End Sub
     Public Sub 상점_배달_화면세팅20160811()
         ' The search button follows the form's own Enabled state instead of a fixed value.
-        GetSearchButton.Enabled = Me.Enabled
+        GetKcpPaymentInfoButton.Enabled = Me.Enabled
         NameTextBox2.Enabled = False
         CodeTextBox.Enabled = False
         GetKeywordTextBox.Enabled = False
@@ -387,9 +387,9 @@ Partial Public Class frm_0_0_상점관리A
             ServerRegistry.Server01.CloseReader(oCN_20240502, DR)
             RecordLoader.InsertLogEntry("<LOG_KEY>", "PRERROR_99", StoreCode, "Database.GetReader(OCN, QRY, DR)", 0, "0")
 
-            GetCloseButton.Text = "자체등록"
-            GetCloseButton.BackColor = Color.FromArgb(225, 255, 225)
-            GetCloseButton.Enabled = True
+            GetKiccPaymentInfoButton.Text = "자체등록"
+            GetKiccPaymentInfoButton.BackColor = Color.FromArgb(225, 255, 225)
+            GetKiccPaymentInfoButton.Enabled = True
 
             Exit Sub
         End Try
@@ -405,22 +405,22 @@ Partial Public Class frm_0_0_상점관리A
         Select Case _kiccStatus
 
             Case 0
-                GetCloseButton.Text = "가맹점등록"
-                GetCloseButton.BackColor = Color.FromArgb(225, 255, 225)
-                GetCloseButton.Enabled = True
+                GetKiccPaymentInfoButton.Text = "가맹점등록"
+                GetKiccPaymentInfoButton.BackColor = Color.FromArgb(225, 255, 225)
+                GetKiccPaymentInfoButton.Enabled = True
             Case 1
 
-                GetCloseButton.Text = "승인완료"
-                GetCloseButton.BackColor = Color.FromArgb(255, 128, 0)
-                GetCloseButton.Enabled = False
+                GetKiccPaymentInfoButton.Text = "승인완료"
+                GetKiccPaymentInfoButton.BackColor = Color.FromArgb(255, 128, 0)
+                GetKiccPaymentInfoButton.Enabled = False
             Case 2
-                GetCloseButton.Text = "진행중"
-                GetCloseButton.BackColor = Color.FromArgb(225, 255, 225)
-                GetCloseButton.Enabled = True
+                GetKiccPaymentInfoButton.Text = "진행중"
+                GetKiccPaymentInfoButton.BackColor = Color.FromArgb(225, 255, 225)
+                GetKiccPaymentInfoButton.Enabled = True
             Case 9
-                GetCloseButton.Text = "중지가맹점"
-                GetCloseButton.BackColor = Color.FromArgb(225, 255, 225)
-                GetCloseButton.Enabled = True
+                GetKiccPaymentInfoButton.Text = "중지가맹점"
+                GetKiccPaymentInfoButton.BackColor = Color.FromArgb(225, 255, 225)
+                GetKiccPaymentInfoButton.Enabled = True
         End Select
 
         GetNoteBox.Text = M_No

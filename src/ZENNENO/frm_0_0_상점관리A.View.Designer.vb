@@ -223,17 +223,17 @@ Partial Class frm_0_0_상점관리A
     Private m_S_종료시간 As String
     Private m_S_진행단계 As String
 
-    Friend ReadOnly Property ProductGrid As System.Windows.Forms.DataGridView
+    Friend ReadOnly Property StoreGrid As System.Windows.Forms.DataGridView
         Get
             Return dbg_상점_상점관리
         End Get
     End Property
-    Friend ReadOnly Property ActiveCheckBox2 As System.Windows.Forms.CheckBox
+    Friend ReadOnly Property DeliveryTimeSettingCheckBox As System.Windows.Forms.CheckBox
         Get
             Return chk_상점_배달시간설정
         End Get
     End Property
-    Friend ReadOnly Property FeaturedCheckBox As System.Windows.Forms.CheckBox
+    Friend ReadOnly Property ExpenseEvidenceCheckBox As System.Windows.Forms.CheckBox
         Get
             Return CHK_지출증빙
         End Get
@@ -243,7 +243,7 @@ Partial Class frm_0_0_상점관리A
             Return tab_상점관리
         End Get
     End Property
-    Friend ReadOnly Property SecondaryPhoneInput As InputTel
+    Friend ReadOnly Property MobilePhoneInput As InputTel
         Get
             Return txt_상점_휴대전화
         End Get
@@ -253,45 +253,45 @@ Partial Class frm_0_0_상점관리A
             Return txt_상점_전화번호
         End Get
     End Property
-    Friend ReadOnly Property MinimumUpDown As System.Windows.Forms.NumericUpDown
+    Friend ReadOnly Property OrderStartHourUpDown As System.Windows.Forms.NumericUpDown
         Get
             Return N_상점_주문시간시작시
         End Get
     End Property
-    Friend ReadOnly Property PriceUpDown As System.Windows.Forms.NumericUpDown
+    Friend ReadOnly Property OrderStartMinuteUpDown As System.Windows.Forms.NumericUpDown
         Get
             Return N_상점_주문시간시작분
         End Get
     End Property
-    Friend ReadOnly Property MaximumUpDown As System.Windows.Forms.NumericUpDown
+    Friend ReadOnly Property OrderEndHourUpDown As System.Windows.Forms.NumericUpDown
         Get
             Return N_상점_주문종료시간시
         End Get
     End Property
-    Friend ReadOnly Property QuantityUpDown As System.Windows.Forms.NumericUpDown
+    Friend ReadOnly Property OrderEndMinuteUpDown As System.Windows.Forms.NumericUpDown
         Get
             Return N_상점_주문종료시간분
         End Get
     End Property
-    Friend Function GetCategoryComboBox2() As System.Windows.Forms.ComboBox
+    Friend Function GetSpcBrandComboBox() As System.Windows.Forms.ComboBox
         Return CMB_SPC브랜드
     End Function
-    Friend Function GetSearchTextBox() As System.Windows.Forms.TextBox
+    Friend Function GetSpcStoreCodeTextBox() As System.Windows.Forms.TextBox
         Return TXT_SPC_상점코드
     End Function
-    Friend Function GetCommunicationCheckBox() As System.Windows.Forms.CheckBox
+    Friend Function GetSpcUsageCheckBox() As System.Windows.Forms.CheckBox
         Return CHK_SPC사용여부
     End Function
-    Friend Function GetFirstButton() As System.Windows.Forms.Button
+    Friend Function GetKisPaymentInfoButton() As System.Windows.Forms.Button
         Return btn_결제정보_KIS
     End Function
-    Friend Function GetCloseButton() As System.Windows.Forms.Button
+    Friend Function GetKiccPaymentInfoButton() As System.Windows.Forms.Button
         Return btn_결제정보_KICC
     End Function
-    Friend Function GetSearchButton() As System.Windows.Forms.Button
+    Friend Function GetKcpPaymentInfoButton() As System.Windows.Forms.Button
         Return btn_결제정보_KCP
     End Function
-    Friend Function GetProductGrid() As System.Windows.Forms.DataGridView
+    Friend Function GetStoreGrid() As System.Windows.Forms.DataGridView
         Return dbg_상점_상점관리
     End Function
     Friend Function GetCategoryCombo() As System.Windows.Forms.ComboBox
@@ -324,7 +324,7 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetEnabledCheck() As System.Windows.Forms.CheckBox
         Return EnabledCheck
     End Function
-    Friend Function GetActiveCheckBox2() As System.Windows.Forms.CheckBox
+    Friend Function GetDeliveryTimeSettingCheckBox() As System.Windows.Forms.CheckBox
         Return chk_상점_배달시간설정
     End Function
     Friend Function GetDiscountCheckBox() As System.Windows.Forms.CheckBox
@@ -423,7 +423,7 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetPriceInput() As NumberInputControl.NumberInput
         Return PriceInput
     End Function
-    Friend Function GetActiveCheckBox4() As System.Windows.Forms.CheckBox
+    Friend Function GetKakaoLinkCheckBox() As System.Windows.Forms.CheckBox
         Return CHK_카카오연동코드
     End Function
     Friend Function GetStatusLabel4() As System.Windows.Forms.Label
@@ -522,7 +522,7 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetSearchBox3() As System.Windows.Forms.TextBox
         Return SearchBox3
     End Function
-    Friend Function GetStockUpDown() As System.Windows.Forms.NumericUpDown
+    Friend Function GetVersionUpDown() As System.Windows.Forms.NumericUpDown
         Return num_상점_버전
     End Function
     Friend Function GetResidenceTypeCombo() As System.Windows.Forms.ComboBox
