@@ -269,33 +269,33 @@ Partial Public Class frm_0_0_상점관리A
     Public Sub 상점_PGM_배정대기표시()
         FeeDisplayMode = AppGlobals.GlobalState.화면_배달요금_추가요금합산_표시_색
 
-        ' Only 1 and 11 show the InfoLabel05 image. The value 10 and every other value show
-        ' InfoLabel07.
+        ' Only 1 and 11 show the UsedImageLabel image. The value 10 and every other value show
+        ' UnusedImageLabel.
         Select Case FeeDisplayMode
             Case 1
-                InfoLabel11.Image = InfoLabel05.Image
+                ProgramSumDisplayLabel.Image = UsedImageLabel.Image
 
             Case 11
-                InfoLabel11.Image = InfoLabel05.Image
+                ProgramSumDisplayLabel.Image = UsedImageLabel.Image
 
             Case 10
-                InfoLabel11.Image = InfoLabel07.Image
+                ProgramSumDisplayLabel.Image = UnusedImageLabel.Image
 
             Case Else
-                InfoLabel11.Image = InfoLabel07.Image
+                ProgramSumDisplayLabel.Image = UnusedImageLabel.Image
 
         End Select
 
 
         PendingSwitchFlag = AppGlobals.GlobalState.화면_배정대기_코드전환_색
 
-        ' Only 1 shows the InfoLabel05 image, and every other value shows InfoLabel07.
+        ' Only 1 shows the UsedImageLabel image, and every other value shows UnusedImageLabel.
         Select Case PendingSwitchFlag
             Case 1
-                InfoLabel14.Image = InfoLabel05.Image
+                AssignWaitSwitchLabel.Image = UsedImageLabel.Image
 
             Case Else
-                InfoLabel14.Image = InfoLabel07.Image
+                AssignWaitSwitchLabel.Image = UnusedImageLabel.Image
 
         End Select
     End Sub

@@ -273,13 +273,13 @@ Partial Public Class frm_0_0_상점관리A
             S_구분자 = ", "
             S_UPDATE항목_누적 = S_UPDATE항목_누적 & ", " & m_발주서인쇄메세지사용유무_0_아니오_1_예 & "=" & "" & Is_발주서인쇄메세지사용유무_0_아니오_1_예 & ""
         End If
-        S_식단가d1조사 = AmountInput02.TextNoComma
+        S_식단가d1조사 = BatchDistanceFareOptionInput.TextNoComma
         Dim R_식단가d1조사_비율값 As Single = 0
         If Single.TryParse(S_식단가d1조사, R_식단가d1조사_비율값) = True Then
         Else
             R_식단가d1조사_비율값 = 1
         End If
-        If InfoLabel23.BackColor = Color.FromArgb(&HC0, &HFF, &HC0) Then
+        If DistanceFareOptionLabel.BackColor = Color.FromArgb(&HC0, &HFF, &HC0) Then
             S_UPDATE항목_내역 = S_UPDATE항목_내역 & S_구분자 & "" & m_S_식단가d1조사 & "=" & "" & R_식단가d1조사_비율값 & ""
             S_구분자 = ", "
             S_UPDATE항목_누적 = S_UPDATE항목_누적 & ", " & m_S_식단가d1조사 & "=" & "" & R_식단가d1조사_비율값 & ""

@@ -190,78 +190,78 @@ Partial Public Class frm_0_0_상점관리A
         Select Case S_버턴
             '통신사
             Case "KT인터넷_2"
-                ' This button works the reverse way from the others: off shows InfoLabel05's
-                ' image, which the other buttons use for on, and on shows InfoLabel06's image.
+                ' This button works the reverse way from the others: off shows UsedImageLabel's
+                ' image, which the other buttons use for on, and on shows StoppedImageLabel's image.
                 If _borderWidth = 0 Then
-                    InfoLabel08.Image = InfoLabel05.Image
+                    SuspendUseLabel.Image = UsedImageLabel.Image
                 Else
-                    InfoLabel08.Image = InfoLabel06.Image
+                    SuspendUseLabel.Image = StoppedImageLabel.Image
                 End If
                 _savedOptionOne = _borderWidth
             Case "SKT_2"
                 If _gridRowHeight = 0 Then
-                    InfoLabel19.Image = GetFooterLabel5().Image
+                    NoCoordinateDestinationCallLabel.Image = GetFooterLabel5().Image
                 Else
-                    InfoLabel19.Image = InfoLabel05.Image
+                    NoCoordinateDestinationCallLabel.Image = UsedImageLabel.Image
                 End If
                 _hourCount = _gridRowHeight
             Case "LGustar_2"
                 If _marginTop = 0 Then
-                    InfoLabel18.Image = GetFooterLabel5().Image
+                    DestinationChangeLabel.Image = GetFooterLabel5().Image
                 Else
-                    InfoLabel18.Image = InfoLabel05.Image
+                    DestinationChangeLabel.Image = UsedImageLabel.Image
                 End If
                 _minuteCount = _marginTop
             Case "KTmos_2"
                 If VG_상점_KTM설정 = 0 Then
-                    InfoLabel17.Image = GetFooterLabel5().Image
+                    TimeChangeLabel.Image = GetFooterLabel5().Image
                 Else
-                    InfoLabel17.Image = InfoLabel05.Image
+                    TimeChangeLabel.Image = UsedImageLabel.Image
                 End If
                 _grandTotalCents = VG_상점_KTM설정
                 '주택담당'
             Case "KT인터넷_7"
                 If _checkOneState = 0 Then
-                    InfoLabel20.Image = InfoLabel07.Image
+                    CustomerPhoneRequiredLabel.Image = UnusedImageLabel.Image
                 Else
-                    InfoLabel20.Image = InfoLabel05.Image
+                    CustomerPhoneRequiredLabel.Image = UsedImageLabel.Image
                 End If
                 _paidCents = _checkOneState
             Case "SKT_7"
                 If _checkTwoState = 0 Then
-                    InfoLabel10.Image = InfoLabel07.Image
+                    PrepaymentAmountRequiredLabel.Image = UnusedImageLabel.Image
                 Else
-                    InfoLabel10.Image = InfoLabel05.Image
+                    PrepaymentAmountRequiredLabel.Image = UsedImageLabel.Image
                 End If
                 _dueCents = _checkTwoState
             Case "KTM_7"
                 If _checkThreeState = 0 Then
-                    InfoLabel09.Image = GetFooterLabel5().Image
+                    DriverAssignCallCancelLabel.Image = GetFooterLabel5().Image
                 Else
-                    InfoLabel09.Image = InfoLabel05.Image
+                    DriverAssignCallCancelLabel.Image = UsedImageLabel.Image
                 End If
                 _creditCents = _checkThreeState
             '인터넷'
             Case "KT인터넷인터넷_7"
                 If _cardUseFlag = 0 Then
-                    InfoLabel16.Image = GetFooterLabel5().Image
+                    CallPaymentAmountRequiredLabel.Image = GetFooterLabel5().Image
                 Else
-                    InfoLabel16.Image = InfoLabel05.Image
+                    CallPaymentAmountRequiredLabel.Image = UsedImageLabel.Image
                 End If
                 _debitCents = _cardUseFlag
                 '전자서명/개통대리'
             Case "전자서명_7"
                 If _checkFiveState = 0 Then
-                    InfoLabel15.Image = InfoLabel07.Image
+                    CashPaymentAutoChargeLabel.Image = UnusedImageLabel.Image
                 Else
-                    InfoLabel15.Image = InfoLabel05.Image
+                    CashPaymentAutoChargeLabel.Image = UsedImageLabel.Image
                 End If
                 _delayMinutes = _checkFiveState
             Case "개통대리_7"
                 If PendingSwitchFlag = 0 Then
-                    InfoLabel14.Image = InfoLabel07.Image
+                    AssignWaitSwitchLabel.Image = UnusedImageLabel.Image
                 Else
-                    InfoLabel14.Image = InfoLabel05.Image
+                    AssignWaitSwitchLabel.Image = UsedImageLabel.Image
                 End If
                 _closeCount = PendingSwitchFlag
             ' Unlike the other options, repainting this one also writes the global SmsSendSetting,
@@ -269,24 +269,24 @@ Partial Public Class frm_0_0_상점관리A
             Case "SMS발송"
                 If _checkSixState = 0 Then
                     AppGlobals.GlobalState.SmsSendSetting = 0
-                    InfoLabel13.Image = InfoLabel07.Image
+                    SurchargeAreaStoreViewLabel.Image = UnusedImageLabel.Image
                 Else
                     AppGlobals.GlobalState.SmsSendSetting = 1
-                    InfoLabel13.Image = InfoLabel05.Image
+                    SurchargeAreaStoreViewLabel.Image = UsedImageLabel.Image
                 End If
                 _durationMinutes = _checkSixState
             Case "서비스_소개"
                 If _dayCount = 0 Then
-                    InfoLabel12.Image = GetFooterLabel5().Image
+                    PackingDoneLabel.Image = GetFooterLabel5().Image
                 Else
-                    InfoLabel12.Image = InfoLabel05.Image
+                    PackingDoneLabel.Image = UsedImageLabel.Image
                 End If
                 _dayOfWeek = _dayCount
             Case "OTT설정_7"
                 If FeeDisplayMode = 0 Then
-                    InfoLabel11.Image = GetFooterLabel5().Image
+                    ProgramSumDisplayLabel.Image = GetFooterLabel5().Image
                 Else
-                    InfoLabel11.Image = InfoLabel05.Image
+                    ProgramSumDisplayLabel.Image = UsedImageLabel.Image
                 End If
                 _endIndex = FeeDisplayMode
         End Select
@@ -304,10 +304,10 @@ Partial Public Class frm_0_0_상점관리A
                 If _borderWidth = 1 Then '켜져 있으면
                     _borderWidth = 0
                     '해당 이벤트 건은 Off'
-                    InfoLabel08.Image = InfoLabel05.Image
+                    SuspendUseLabel.Image = UsedImageLabel.Image
                 Else '꺼져있으면'
                     _borderWidth = 1 '켜져있음
-                    InfoLabel08.Image = InfoLabel06.Image
+                    SuspendUseLabel.Image = StoppedImageLabel.Image
 
                 End If
 
@@ -315,75 +315,75 @@ Partial Public Class frm_0_0_상점관리A
             Case "SKT_2"
                 If _gridRowHeight = 1 Then '켜져 있으면
                     _gridRowHeight = 0
-                    InfoLabel19.Image = GetFooterLabel5().Image
+                    NoCoordinateDestinationCallLabel.Image = GetFooterLabel5().Image
                 Else
                     _gridRowHeight = 1
-                    InfoLabel19.Image = InfoLabel05.Image
+                    NoCoordinateDestinationCallLabel.Image = UsedImageLabel.Image
                 End If
                 _hourCount = _gridRowHeight
             Case "LGustar_2"
                 If _marginTop = 1 Then '켜져 있으면
                     _marginTop = 0 '꺼지고'
-                    InfoLabel18.Image = GetFooterLabel5().Image
+                    DestinationChangeLabel.Image = GetFooterLabel5().Image
                 Else
                     _marginTop = 1 '켜지고'
-                    InfoLabel18.Image = InfoLabel05.Image
+                    DestinationChangeLabel.Image = UsedImageLabel.Image
                 End If
                 _minuteCount = _marginTop
             Case "KTmos_2"
                 If VG_상점_KTM설정 = 1 Then '켜져 있으면
                     VG_상점_KTM설정 = 0 '꺼지고'
-                    InfoLabel17.Image = GetFooterLabel5().Image
+                    TimeChangeLabel.Image = GetFooterLabel5().Image
                 Else
                     VG_상점_KTM설정 = 1 '켜지고'
-                    InfoLabel17.Image = InfoLabel05.Image
+                    TimeChangeLabel.Image = UsedImageLabel.Image
                 End If
                 _grandTotalCents = VG_상점_KTM설정
             Case "KT인터넷_7"
                 If _checkOneState = 1 Then '켜져 있으면
                     _checkOneState = 0 '꺼지고'
 
-                    InfoLabel20.Image = InfoLabel07.Image
+                    CustomerPhoneRequiredLabel.Image = UnusedImageLabel.Image
                 Else
                     _checkOneState = 1 '켜지고'
 
-                    InfoLabel20.Image = InfoLabel05.Image
+                    CustomerPhoneRequiredLabel.Image = UsedImageLabel.Image
                 End If
                 _paidCents = _checkOneState '1이면 설정 -  '0이면 미설정'
             Case "SKT_7"
                 If _checkTwoState = 1 Then '켜져 있으면
                     _checkTwoState = 0 '꺼지고'
-                    InfoLabel10.Image = InfoLabel07.Image
+                    PrepaymentAmountRequiredLabel.Image = UnusedImageLabel.Image
                 Else
                     _checkTwoState = 1 '켜지고'
-                    InfoLabel10.Image = InfoLabel05.Image
+                    PrepaymentAmountRequiredLabel.Image = UsedImageLabel.Image
                 End If
                 _dueCents = _checkTwoState '1이면 설정 -  '0이면 미설정'
             Case "KTM_7"
                 If _checkThreeState = 1 Then '켜져 있으면
                     _checkThreeState = 0 '꺼지고'
-                    InfoLabel09.Image = GetFooterLabel5().Image
+                    DriverAssignCallCancelLabel.Image = GetFooterLabel5().Image
                 Else
                     _checkThreeState = 1 '켜지고'
-                    InfoLabel09.Image = InfoLabel05.Image
+                    DriverAssignCallCancelLabel.Image = UsedImageLabel.Image
                 End If
                 _creditCents = _checkThreeState '1이면 설정 -  '0이면 미설정'
             Case "KT인터넷인터넷_7"
                 If _cardUseFlag = 1 Then '켜져 있으면
                     _cardUseFlag = 0 '꺼지고'
-                    InfoLabel16.Image = GetFooterLabel5().Image
+                    CallPaymentAmountRequiredLabel.Image = GetFooterLabel5().Image
                 Else
                     _cardUseFlag = 1 '켜지고'
-                    InfoLabel16.Image = InfoLabel05.Image
+                    CallPaymentAmountRequiredLabel.Image = UsedImageLabel.Image
                 End If
                 _debitCents = _cardUseFlag '1이면 설정 -  '0이면 미설정'
             Case "전자서명_7"
                 If _checkFiveState = 1 Then '켜져 있으면
                     _checkFiveState = 0 '꺼지고'
-                    InfoLabel15.Image = InfoLabel07.Image
+                    CashPaymentAutoChargeLabel.Image = UnusedImageLabel.Image
                 Else
                     _checkFiveState = 1 '켜지고'
-                    InfoLabel15.Image = InfoLabel05.Image
+                    CashPaymentAutoChargeLabel.Image = UsedImageLabel.Image
                 End If
                 _delayMinutes = _checkFiveState '1이면 설정 -  '0이면 미설정'
             ' The confirmation that follows may undo this toggle, so the flag is final only after
@@ -391,10 +391,10 @@ Partial Public Class frm_0_0_상점관리A
             Case "개통대리_7"
                 If PendingSwitchFlag = 1 Then '켜져 있으면
                     PendingSwitchFlag = 0 '꺼지고'
-                    InfoLabel14.Image = InfoLabel07.Image
+                    AssignWaitSwitchLabel.Image = UnusedImageLabel.Image
                 Else
                     PendingSwitchFlag = 1 '켜지고'
-                    InfoLabel14.Image = InfoLabel05.Image
+                    AssignWaitSwitchLabel.Image = UsedImageLabel.Image
                 End If
                 _closeCount = PendingSwitchFlag '1이면 설정 -  '0이면 미설정'
                 '배정'
@@ -403,12 +403,12 @@ Partial Public Class frm_0_0_상점관리A
                 If _checkSixState = 1 Then '켜져 있으면
                     AppGlobals.GlobalState.SmsSendSetting = 0
                     _checkSixState = 0 '꺼지고'
-                    InfoLabel13.Image = InfoLabel07.Image
+                    SurchargeAreaStoreViewLabel.Image = UnusedImageLabel.Image
                 Else
                     _checkSixState = 1 '켜지고'
                     AppGlobals.GlobalState.SmsSendSetting = 1
 
-                    InfoLabel13.Image = InfoLabel05.Image
+                    SurchargeAreaStoreViewLabel.Image = UsedImageLabel.Image
                 End If
                 ' The map refresh call that follows runs after both the flag and SmsSendSetting
                 ' have been updated.
@@ -417,19 +417,19 @@ Partial Public Class frm_0_0_상점관리A
             Case "서비스_소개"
                 If _dayCount = 1 Then '켜져 있으면
                     _dayCount = 0 '꺼지고'
-                    InfoLabel12.Image = GetFooterLabel5().Image
+                    PackingDoneLabel.Image = GetFooterLabel5().Image
                 Else
                     _dayCount = 1 '켜지고'
-                    InfoLabel12.Image = InfoLabel05.Image
+                    PackingDoneLabel.Image = UsedImageLabel.Image
                 End If
                 _dayOfWeek = _dayCount '1이면 설정 -  '0이면 미설정'
             Case "OTT설정_7"
                 If FeeDisplayMode = 1 Then '켜져 있으면
                     FeeDisplayMode = 0 '꺼지고'
-                    InfoLabel11.Image = GetFooterLabel5().Image
+                    ProgramSumDisplayLabel.Image = GetFooterLabel5().Image
                 Else
                     FeeDisplayMode = 1 '켜지고'
-                    InfoLabel11.Image = InfoLabel05.Image
+                    ProgramSumDisplayLabel.Image = UsedImageLabel.Image
                 End If
                 _endIndex = FeeDisplayMode '1이면 설정 -  '0이면 미설정'
         End Select

@@ -339,8 +339,8 @@ Partial Public Class frm_0_0_상점관리A
 
         ' The Val result is always replaced. Text that parses keeps its value ("2.5" gives 2.5),
         ' and any other text ends as 1.
-        amountText = Me.AmountInput01().TextNoComma
-        _amountFactor = CSng(Val(Me.AmountInput01().TextNoComma))
+        amountText = Me.DistanceFareOptionInput().TextNoComma
+        _amountFactor = CSng(Val(Me.DistanceFareOptionInput().TextNoComma))
         ' Return ends the sub, so any step added later must go above this line.
         If Single.TryParse(amountText, _amountFactor) Then Return
         _amountFactor = 1

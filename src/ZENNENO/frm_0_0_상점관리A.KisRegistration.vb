@@ -131,7 +131,7 @@ Partial Public Class frm_0_0_상점관리A
                 End If
                 GetSeventhCheckBox().Checked = ExpenseEvidenceCheckBox().Checked
                 GetSixthCheckBox().Checked = TaxableCheckBox().Checked
-                AmountInput02.Text = AmountInput01.Text
+                BatchDistanceFareOptionInput.Text = DistanceFareOptionInput.Text
                 GetMemoBox().Text = StringTable.StringTable.GetResourceString(437386)
         End Select
 

@@ -105,11 +105,11 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         If blsw = True Then
-            ContentPanel02.Visible = True
+            BranchSelectPanel.Visible = True
             GetBranchComboBox.Items.Clear()
             RecordLoader.FillComboFromQuery(GetBranchComboBox, GlobalState.g_str_sales_code)
         Else
-            ContentPanel02.Visible = False
+            BranchSelectPanel.Visible = False
         End If
 
         ' The store code starts as the current database name and is replaced when another store is
@@ -124,9 +124,9 @@ Partial Public Class frm_0_0_상점관리A
         If blsw = True Then
             RecordLoader.FillComboFromGrid(GetCategoryCombo2, My.Forms.frm_0_0대리점관리자용.StoreGrid)
             GetCategoryCombo2.Text = StoreCode
-            ContentPanel01.Visible = True
+            AgencySelectPanel.Visible = True
         Else
-            ContentPanel01.Visible = False
+            AgencySelectPanel.Visible = False
             GetCategoryCombo2.Items.Clear()
             GetCategoryCombo2.Items.Add(StoreCode)
             GetCategoryCombo2.SelectedIndex = 0
@@ -161,21 +161,21 @@ Partial Public Class frm_0_0_상점관리A
         상점_기본폼을초기화시키기()
 
         ' _checkSixState mirrors the GPRS switch and _dayCount mirrors the SIM switch as 1 or 0;
-        ' InfoLabel05's image marks on and InfoLabel07's marks off.
+        ' UsedImageLabel's image marks on and UnusedImageLabel's marks off.
         If GlobalState.g_sales_Sw_GPRS = 1 Then
             _checkSixState = 1
-            InfoLabel13.Image = InfoLabel05.Image
+            SurchargeAreaStoreViewLabel.Image = UsedImageLabel.Image
         Else
             _checkSixState = 0
-            InfoLabel13.Image = InfoLabel07.Image
+            SurchargeAreaStoreViewLabel.Image = UnusedImageLabel.Image
         End If
 
         If GlobalState.g_sales_Sw_SIM = 1 Then
             _dayCount = 1
-            InfoLabel12.Image = InfoLabel05.Image
+            PackingDoneLabel.Image = UsedImageLabel.Image
         Else
             _dayCount = 0
-            InfoLabel12.Image = InfoLabel07.Image
+            PackingDoneLabel.Image = UnusedImageLabel.Image
         End If
 
         ' The order of these 18 labels fixes the day mapping used by ToggleSeatColor: element n is
@@ -184,7 +184,7 @@ Partial Public Class frm_0_0_상점관리A
         ColorCells = New Label(17) {GetActionLabel2, GetFooterLabel2, GetReasonLabel, GetWarningLabel,
       GetCodeHintLabel, GetTaxLabel2, GetUnitLabel, GetLabel08, GetCodeLabel2, GetStockLabel4,
       GetPriceLabel, GetNameLabel3, GetFifteenthLabel, GetFourteenthLabel, GetThirteenthLabel,
-      GetTwelfthLabel, GetEleventhLabel, InfoLabel23}
+      GetTwelfthLabel, GetEleventhLabel, DistanceFareOptionLabel}
 
         '==============================
         '   상점설정 표시 
@@ -466,9 +466,9 @@ Partial Public Class frm_0_0_상점관리A
         If ReportBuilder.FailedCount = 1 Or GlobalState.g_str_Sales_Class_G2 = 1 Then
             Call RecordLoader.FillComboFromSecondaryQuery(GetCategoryCombo2, StoreCode)
             GetCategoryCombo2.Text = StoreCode
-            ContentPanel01.Visible = True
+            AgencySelectPanel.Visible = True
         Else
-            ContentPanel01.Visible = False
+            AgencySelectPanel.Visible = False
         End If
     End Sub
 

@@ -353,7 +353,7 @@ Namespace ZENNENO
 
             _opacityValue = _pointRate   '// 현재 설정값
 
-            CType(AmountInput01, TextBox).Text = _pointRate
+            CType(DistanceFareOptionInput, TextBox).Text = _pointRate
 
             Call 상점_추가_출금_옵션읽어오기()
 

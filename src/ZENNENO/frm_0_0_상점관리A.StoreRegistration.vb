@@ -162,13 +162,13 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         Dim 후불제사용_인수 As Integer = 0
-        ' InfoLabel20 takes the image of InfoLabel05 or InfoLabel07 to show the current state.
+        ' CustomerPhoneRequiredLabel takes the image of UsedImageLabel or UnusedImageLabel to show the current state.
         If _checkOneState = 1 Then
             후불제사용_인수 = 1
-            InfoLabel20.Image = InfoLabel05.Image
+            CustomerPhoneRequiredLabel.Image = UsedImageLabel.Image
         Else
             후불제사용_인수 = 0
-            InfoLabel20.Image = InfoLabel07.Image
+            CustomerPhoneRequiredLabel.Image = UnusedImageLabel.Image
         End If
 
         GlobalState.LastSql = ""
