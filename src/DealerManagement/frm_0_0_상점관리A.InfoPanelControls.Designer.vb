@@ -24,10 +24,10 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents CustomerPhoneRequiredLabel As Label
     Friend WithEvents InfoLabel21 As Label
     Friend WithEvents InfoLabel22 As Label
-    Friend WithEvents ActionButton01 As Button
-    Friend WithEvents ActionButton02 As Button
-    Friend WithEvents ActionButton03 As Button
-    Friend WithEvents ActionButton04 As Button
+    Friend WithEvents StoreExcelButton As Button
+    Friend WithEvents StoreNewButton As Button
+    Friend WithEvents StoreDeleteButton As Button
+    Friend WithEvents StoreSaveButton As Button
     Friend WithEvents DistanceFareOptionInput As NumberInputControl.NumberInput
     Friend WithEvents InfoLabel24 As Label
     Friend WithEvents BatchDistanceFareOptionInput As NumberInputControl.NumberInput

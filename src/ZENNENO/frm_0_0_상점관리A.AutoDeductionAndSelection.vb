@@ -249,7 +249,7 @@ Namespace ZENNENO
         End Sub
 
         Public Sub 상점_선택수정일경우다른항목지우기()
-            ThumbnailPictureBox.Enabled = False
+            DeletePictureBox.Enabled = False
             FooterPanel.Enabled = False
             GetDetailPanel3.Enabled = False
             GetFooterLabel.Enabled = False
@@ -308,7 +308,7 @@ Namespace ZENNENO
                     상점_선택수정일경우다른항목지우기()
                     _allSelected2 = True
                 Else
-                    ThumbnailPictureBox.Enabled = True
+                    DeletePictureBox.Enabled = True
                     _allSelected2 = False
                     GetCodeLabel3.Enabled = True
                     DiscountCheckBox.Enabled = True

@@ -246,7 +246,7 @@ Partial Public Class frm_0_0_상점관리A
         If _allSelected2 = False Then
             상점_입력항목을clear하기(False)
 
-            ThumbnailPictureBox().Enabled = True
+            DeletePictureBox().Enabled = True
             _allSelected2 = False
             GetCodeLabel3().Visible = True
             DiscountCheckBox().Visible = True

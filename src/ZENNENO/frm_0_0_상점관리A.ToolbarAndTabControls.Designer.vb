@@ -15,22 +15,22 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents SearchTextBox As System.Windows.Forms.TextBox
     Friend WithEvents CategoryComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents SaveButton As System.Windows.Forms.Button
-    Friend WithEvents DeleteButton As System.Windows.Forms.Button
+    Friend WithEvents ExcelButton As System.Windows.Forms.Button
     Friend WithEvents ConfirmButton As System.Windows.Forms.Button
     Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents InfoLabel As System.Windows.Forms.Label
     Friend WithEvents ActiveCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents TaxCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents GridContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents EditMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExportMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ToQuickErrandMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToDeliveryAgencyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
-    Friend WithEvents ImagePictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents ThumbnailPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents PreviewPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents IconPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents DetailsGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents ExcelPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents DeletePictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents SavePictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ClosePictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents DeliveryOperationGroupBox As System.Windows.Forms.GroupBox
     ''' <summary>
     ''' Matches BackgroundWorker.DoWork, which runs on a pool thread, so a body here must not touch
     ''' these controls; hand results back through e.Result.
@@ -44,15 +44,15 @@ Partial Class frm_0_0_상점관리A
     Private Sub OnWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
 
     End Sub
-    Friend WithEvents SidePanel As System.Windows.Forms.Panel
+    Friend WithEvents KakaoOrderCodePanel As System.Windows.Forms.Panel
     Friend WithEvents FooterPanel As System.Windows.Forms.Panel
     Friend WithEvents DescriptionLabel As System.Windows.Forms.Label
-    Friend WithEvents StatusLabel As System.Windows.Forms.Label
-    Friend WithEvents TotalLabel2 As System.Windows.Forms.Label
+    Friend WithEvents VirtualAccountNumberLabel As System.Windows.Forms.Label
+    Friend WithEvents VirtualAccountBankLabel As System.Windows.Forms.Label
     Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
     Friend WithEvents GeneralTabPage As System.Windows.Forms.TabPage
     Friend WithEvents SettingsTabPage As System.Windows.Forms.TabPage
     Friend WithEvents IconImageList As System.Windows.Forms.ImageList
-    Friend WithEvents ToolbarPanel As System.Windows.Forms.Panel
+    Friend WithEvents BundleCallPanel As System.Windows.Forms.Panel
 End Class
 End Namespace
