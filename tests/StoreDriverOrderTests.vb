@@ -84,7 +84,7 @@ Public Class StoreManagementTests
             Dim form = My.Forms.frm_0_0_상점관리A
             run.Open(form)
 
-            Assert.Equal(ScreenRun.LoginStore, form.GetCategoryCombo2.Text)
+            Assert.Equal(ScreenRun.LoginStore, form.GetStoreCombo.Text)
             Assert.Contains("자료 조회중 오류입니다.", run.Messages)
             Assert.Equal(0, form.GetStoreGrid.RowCount)
             ' The load went on past the combos: the name box is locked and two tabs are taken out.
@@ -109,7 +109,7 @@ Public Class StoreManagementTests
             Assert.Equal("", form.NameBox.Text)
             Assert.True(form.NameBox.Enabled)
             Assert.Equal(ScreenRun.LoginStore, form.TitleLabel.Text)
-            Assert.Equal(Format(Now, "yyyy-MM-dd"), Left(form.GetSearchBox2.Text, 10))
+            Assert.Equal(Format(Now, "yyyy-MM-dd"), Left(form.GetRegistrationDateBox.Text, 10))
             Assert.False(form.AddButton.Visible)
             Assert.True(AppGlobals.GlobalState.ActionCodeChanged)
         End Using
@@ -168,13 +168,13 @@ Public Class StoreManagementTests
             form.CHK_카카오연동코드.Checked = False
 
             form.CHK_카카오연동코드.Checked = True
-            Assert.True(form.GetQuantityTextBox.Visible)
+            Assert.True(form.GetKakaoLinkCodeTextBox.Visible)
             Assert.Equal(1, AppGlobals.GlobalState.카카오연동순위)
 
-            form.GetQuantityTextBox.Text = "K123"
+            form.GetKakaoLinkCodeTextBox.Text = "K123"
             form.CHK_카카오연동코드.Checked = False
-            Assert.False(form.GetQuantityTextBox.Visible)
-            Assert.Equal("", form.GetQuantityTextBox.Text)
+            Assert.False(form.GetKakaoLinkCodeTextBox.Visible)
+            Assert.Equal("", form.GetKakaoLinkCodeTextBox.Text)
             Assert.Equal(0, AppGlobals.GlobalState.카카오연동순위)
         End Using
     End Sub

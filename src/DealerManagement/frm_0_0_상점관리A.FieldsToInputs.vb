@@ -21,8 +21,8 @@ Partial Public Class frm_0_0_상점관리A
             CodeBox.Text = _fieldValues(2)
             MobilePhoneInput.Text = _fieldValues(3)
             PhoneInput.Text = _fieldValues(4)
-            GetSearchBox2.Text = _fieldValues(5)
-            BarcodeBox.Text = _fieldValues(6)
+            GetRegistrationDateBox.Text = _fieldValues(5)
+            AddressBox.Text = _fieldValues(6)
             GetSearchBox3.Text = _fieldValues(7)
             TitleLabel.Text = _fieldValues(8)
             GetSortCombo3.Text = _fieldValues(9)
@@ -343,13 +343,13 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         tbx_메모.Text = m_str_로그인문자
-        SearchBox.Text = LabelText
+        BusinessNumber3Box.Text = LabelText
 
         ' When the flag is not 1, the panel is hidden and the linked name and code boxes keep
         ' their previous text.
         If _batchSize = 1 Then
             GetCategoryCombo.Text = ""
-            GetBarcodeBox.Text = _agencyName
+            GetAddressBox.Text = _agencyName
             GetQuantityInput3.Text = _agencyCodeValue
             GetItemPanel.Visible = True
         Else

@@ -271,9 +271,9 @@ Namespace ZENNENO
             CodeBox.Text = ""
             MobilePhoneInput.Text = ""
             PhoneInput.Text = ""
-            GetSearchBox2.Text = Format(Now, StringTable.StringTable.GetResourceString(412346))
+            GetRegistrationDateBox.Text = Format(Now, StringTable.StringTable.GetResourceString(412346))
             UnitCombo.Text = StringTable.StringTable.GetResourceString(412370)
-            BarcodeBox.Text = ""
+            AddressBox.Text = ""
             GetSearchBox3.Text = ""
             OptionCheckBox.Checked = False
             TitleLabel.Text = StoreCode
@@ -292,9 +292,9 @@ Namespace ZENNENO
             GetDiscountCheckBox.Checked = False
             GetActiveCheck2.Checked = False
             GetKakaoLinkCheckBox.Checked = False
-            GetQuantityTextBox.Visible = False
+            GetKakaoLinkCodeTextBox.Visible = False
             GetStatusLabel4.Visible = False
-            GetQuantityTextBox.Text = ""
+            GetKakaoLinkCodeTextBox.Text = ""
             GlobalState.SelectedEditMode = 0
         End Sub
 

@@ -503,7 +503,7 @@ Partial Public Class frm_0_0_상점관리A
         ContactName = AppGlobals.GlobalState.ManagerName
         AgencyCode = 대리점코드
 
-        Address = BarcodeBox.Text
+        Address = AddressBox.Text
         BusinessNumber = MobilePhoneInput.Text
         Memo = PhoneInput.Text
 

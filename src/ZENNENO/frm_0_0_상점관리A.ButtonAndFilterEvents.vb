@@ -59,7 +59,7 @@ Partial Public Class frm_0_0_상점관리A
     End Sub
 
     Private Sub OnPrimaryMaskedBoxChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        DatePickerHelper.PickDateIntoMaskedBox(SearchBox2, StringTable.StringTable.GetResourceString(409756))
+        DatePickerHelper.PickDateIntoMaskedBox(RegistrationDateBox, StringTable.StringTable.GetResourceString(409756))
     End Sub
 
     Private Sub OnTypeFilterChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

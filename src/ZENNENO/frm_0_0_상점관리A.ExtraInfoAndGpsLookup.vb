@@ -104,7 +104,7 @@ Partial Public Class frm_0_0_상점관리A
         ' Errors in this routine are not raised; execution continues with the next statement.
         On Error Resume Next
         Dim nCurrPos As Integer = 0
-        _fieldValues(6) = BarcodeBox.Text
+        _fieldValues(6) = AddressBox.Text
         ' An empty address clears both coordinates before the search form opens.
         If Trim(_fieldValues(6)) = "" Then
             _fieldValues(33) = ""
@@ -130,7 +130,7 @@ Partial Public Class frm_0_0_상점관리A
                 _fieldValues(33) = AppGlobals.GlobalState.경도좌표
                 GetNotesBox.Text = AppGlobals.GlobalState.위도좌표
                 _fieldValues(34) = AppGlobals.GlobalState.위도좌표
-                BarcodeBox.Text = AppGlobals.GlobalState.건물주소
+                AddressBox.Text = AppGlobals.GlobalState.건물주소
                 _fieldValues(6) = AppGlobals.GlobalState.건물주소
             Else
                 If MsgBox(StringTable.StringTable.GetResourceString(430672), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
@@ -144,7 +144,7 @@ Partial Public Class frm_0_0_상점관리A
                 ' _fieldValues(6) is overwritten below.
                 Call App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(430788), OriginalValues(6), AppGlobals.GlobalState.건물주소, AppGlobals.GlobalState.SlipDate, _selectedStoreId, _fieldValues(6))
 
-                BarcodeBox.Text = AppGlobals.GlobalState.건물주소
+                AddressBox.Text = AppGlobals.GlobalState.건물주소
                 _fieldValues(6) = AppGlobals.GlobalState.건물주소
 
                 ' nCurrPos is the grid row that is updated and reselected after the save.
@@ -160,7 +160,7 @@ Partial Public Class frm_0_0_상점관리A
                 '------------------------------------------
                 GetCodeBox2.Text = _fieldValues(33)
                 GetNotesBox.Text = _fieldValues(34)
-                BarcodeBox.Text = _fieldValues(6)
+                AddressBox.Text = _fieldValues(6)
                 '-----------------------------
 
                 Dim strSQL As String = ""

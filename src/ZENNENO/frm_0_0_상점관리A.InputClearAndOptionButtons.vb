@@ -22,9 +22,9 @@ Partial Public Class frm_0_0_상점관리A
         PhoneInput.Text = ""
 
         ' The registration date starts as the current time in yyyy-MM-dd HH:mm form.
-        GetSearchBox2().Text = Format(Now, "yyyy-MM-dd HH:mm") '등록일
+        GetRegistrationDateBox().Text = Format(Now, "yyyy-MM-dd HH:mm") '등록일
         UnitCombo.Text = ""
-        BarcodeBox.Text = ""
+        AddressBox.Text = ""
         GetSearchBox3().Text = ""
 
         OptionCheckBox.Checked = False
@@ -63,10 +63,10 @@ Partial Public Class frm_0_0_상점관리A
             OriginalValues(i) = ""
         Next
 
-        GetOwnerBox().Text = ""
+        GetBusinessNumber1Box().Text = ""
 
-        GetRemarkBox().Text = ""
-        GetSearchBox().Text = ""
+        GetBusinessNumber2Box().Text = ""
+        GetBusinessNumber3Box().Text = ""
         GetCodeBox2().Text = ""
 
         GetNotesBox().Text = ""
@@ -74,16 +74,16 @@ Partial Public Class frm_0_0_상점관리A
 
         GetKakaoLinkCheckBox().Checked = False
 
-        GetQuantityTextBox().Visible = False
+        GetKakaoLinkCodeTextBox().Visible = False
         GetStatusLabel4().Visible = False
-        GetQuantityTextBox().Text = ""
+        GetKakaoLinkCodeTextBox().Text = ""
         AppGlobals.GlobalState.LineSelection = 0
         통합가상계좌_항목_초기화() '230512
 
         GetContractNumberBox().Text = ""
 
         GetInstallAddressBox().Text = ""
-        SearchBox.Text = ""
+        BusinessNumber3Box.Text = ""
         GetSpcStoreCodeTextBox().Text = ""
 
         GetSpcBrandComboBox().Text = ""
@@ -155,7 +155,7 @@ Partial Public Class frm_0_0_상점관리A
             GetTaxCheckBox().Checked = True
             _checkFiveState = 0
             GetCategoryCombo().Text = ""
-            GetBarcodeBox().Text = ""
+            GetAddressBox().Text = ""
             GetQuantityInput3().Text = ""
             GetActiveCheck().Checked = False
             GetCancelButton2().Visible = False

@@ -43,8 +43,8 @@ Partial Public Class frm_0_0_상점관리A
         _fieldValues(2) = Me.CodeBox().Text
         _fieldValues(3) = Me.MobilePhoneInput().Text
         _fieldValues(4) = Me.PhoneInput().Text
-        _fieldValues(5) = Me.GetSearchBox2().Text
-        _fieldValues(6) = Me.BarcodeBox().Text
+        _fieldValues(5) = Me.GetRegistrationDateBox().Text
+        _fieldValues(6) = Me.AddressBox().Text
         _fieldValues(8) = Me.TitleLabel().Text
         _fieldValues(9) = Me.GetSortCombo3().Text
 
@@ -280,9 +280,9 @@ Partial Public Class frm_0_0_상점관리A
 
         ' Each part is cut to 3, 2 and 5 characters, so the code is at most 10 characters long.
         ' Longer box text is silently truncated.
-        _composedCode = Mid(Me.GetOwnerBox().Text & StringTable.StringTable.GetResourceString(429654), 1, 3)
-        _composedCode &= Mid(Me.GetRemarkBox().Text & StringTable.StringTable.GetResourceString(429668), 1, 2)
-        _composedCode &= Mid(Me.GetSearchBox().Text & StringTable.StringTable.GetResourceString(429682), 1, 5)
+        _composedCode = Mid(Me.GetBusinessNumber1Box().Text & StringTable.StringTable.GetResourceString(429654), 1, 3)
+        _composedCode &= Mid(Me.GetBusinessNumber2Box().Text & StringTable.StringTable.GetResourceString(429668), 1, 2)
+        _composedCode &= Mid(Me.GetBusinessNumber3Box().Text & StringTable.StringTable.GetResourceString(429682), 1, 5)
 
         ' Roles 3 and 2 always get fixed contact texts. Every other role takes the category combo
         ' text, whatever the check box state.
@@ -320,7 +320,7 @@ Partial Public Class frm_0_0_상점관리A
 
         If (Me.GetCategoryCombo().Text = StringTable.StringTable.GetResourceString(429744)) Then
             _batchSize = 1
-            _linkedCode = Me.GetBarcodeBox().Text
+            _linkedCode = Me.GetAddressBox().Text
             ' Empty or non-numeric text gives 0 instead of raising out of this sub. Negative values
             ' are clamped to 0.
             If Not Integer.TryParse(Me.GetQuantityInput3().TextNoComma, _agencyCodeValue) Then _agencyCodeValue = 0
@@ -351,8 +351,8 @@ Partial Public Class frm_0_0_상점관리A
 
     End Sub
 
-    Private Sub BarcodeBox_MouseClick(sender As Object, e As MouseEventArgs)
-        Dim box As MaskedTextBox = Me.GetBarcodeBox()
+    Private Sub AddressBox_MouseClick(sender As Object, e As MouseEventArgs)
+        Dim box As MaskedTextBox = Me.GetAddressBox()
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(box, StringTable.StringTable.GetResourceString(429774))
         Me.SetBarcodeBox2(box)
     End Sub

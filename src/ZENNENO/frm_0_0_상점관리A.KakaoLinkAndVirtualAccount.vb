@@ -103,14 +103,14 @@ Partial Public Class frm_0_0_상점관리A
     Private Sub OnKakaoLinkCheckChanged(sender As Object, e As EventArgs)
         If GetKakaoLinkCheckBox().Checked = True Then
             GlobalState.카카오연동순위 = 1
-            GetQuantityTextBox().Visible = True
+            GetKakaoLinkCodeTextBox().Visible = True
             GetStatusLabel4().Visible = True
         Else
             GetKakaoLinkCheckBox().Checked = False
-            GetQuantityTextBox().Visible = False
+            GetKakaoLinkCodeTextBox().Visible = False
             GetStatusLabel4().Visible = False
 
-            GetQuantityTextBox().Text = ""
+            GetKakaoLinkCodeTextBox().Text = ""
             GlobalState.카카오연동순위 = 0
         End If
     End Sub
@@ -123,7 +123,7 @@ Partial Public Class frm_0_0_상점관리A
     ''' </summary>
     Public Sub 카카오연동_기록하기_20180914()
 
-        GlobalState.카카오연동번호 = GetQuantityTextBox().Text.ToUpper
+        GlobalState.카카오연동번호 = GetKakaoLinkCodeTextBox().Text.ToUpper
 
 
         ' A number is accepted only if it contains "+82" and is 13 characters long after trimming,
@@ -132,7 +132,7 @@ Partial Public Class frm_0_0_상점관리A
         If GlobalState.카카오연동번호.IndexOf("+82") >= 0 And GlobalState.카카오연동번호.Trim().Length = 13 Then
 
         Else
-            GetQuantityTextBox().Text = ""
+            GetKakaoLinkCodeTextBox().Text = ""
             GlobalState.카카오연동순위 = 0
         End If
 

@@ -84,7 +84,7 @@ Partial Public Class frm_0_0_상점관리A
                 GetPriceInput().Text = TaxInput().Text
                 GetDeliveryTimeSettingCheckBox().Checked = GetTaxableCheck().Checked
                 GetTypeBox().Text = GetCategoryCombo().Text
-                GetBarcodeBox3().Text = GetBarcodeBox().Text
+                GetBarcodeBox3().Text = GetAddressBox().Text
                 GetQuantityInput2().Text = GetQuantityInput3().Text
                 GetUnitBox().Text = GetUnitCombo().Text
                 If _marginTop = 1 Then

@@ -122,14 +122,14 @@ Partial Public Class frm_0_0_상점관리A
         blsw = ReportBuilder.FailedCount = 1 Or GlobalState.g_str_Sales_Class_G2 = 1
 
         If blsw = True Then
-            RecordLoader.FillComboFromGrid(GetCategoryCombo2, My.Forms.frm_0_0대리점관리자용.StoreGrid)
-            GetCategoryCombo2.Text = StoreCode
+            RecordLoader.FillComboFromGrid(GetStoreCombo, My.Forms.frm_0_0대리점관리자용.StoreGrid)
+            GetStoreCombo.Text = StoreCode
             AgencySelectPanel.Visible = True
         Else
             AgencySelectPanel.Visible = False
-            GetCategoryCombo2.Items.Clear()
-            GetCategoryCombo2.Items.Add(StoreCode)
-            GetCategoryCombo2.SelectedIndex = 0
+            GetStoreCombo.Items.Clear()
+            GetStoreCombo.Items.Add(StoreCode)
+            GetStoreCombo.SelectedIndex = 0
         End If
 
         Call InitializeComboBoxes()
@@ -240,7 +240,7 @@ Partial Public Class frm_0_0_상점관리A
     Private Sub OnStoreComboChanged(sender As Object, e As System.EventArgs)
         Dim cmb상점_이름 As String
 
-        cmb상점_이름 = GetCategoryCombo2.Text
+        cmb상점_이름 = GetStoreCombo.Text
 
         ' The store is reloaded only when the combo text differs from the last loaded name, so
         ' repeated change events for the same text do nothing.
@@ -261,7 +261,7 @@ Partial Public Class frm_0_0_상점관리A
     Public Sub 상점_기본자료읽기()
 
         ' With an empty store code nothing is queried, and the grid keeps its previous rows.
-        If GetCategoryCombo2.Text.Trim = "" Then Exit Sub
+        If GetStoreCombo.Text.Trim = "" Then Exit Sub
 
         Dim sSql As StringBuilder
         Dim strSalesSelect_start As String
@@ -273,7 +273,7 @@ Partial Public Class frm_0_0_상점관리A
 
         sSql.AppendLine("SELECT " + strSalesSelect_start)
         sSql.AppendLine("FROM tb_sales_basic")
-        sSql.AppendLine("WHERE sales_code = '" & GetCategoryCombo2.Text.Trim.Replace("'", "''") & "' ")
+        sSql.AppendLine("WHERE sales_code = '" & GetStoreCombo.Text.Trim.Replace("'", "''") & "' ")
         ' Only rows with sales_status '1' are listed.
         sSql.AppendLine("AND sales_status = '1'")
 
@@ -464,8 +464,8 @@ Partial Public Class frm_0_0_상점관리A
         StoreCode = GetBranchComboBox.Text
 
         If ReportBuilder.FailedCount = 1 Or GlobalState.g_str_Sales_Class_G2 = 1 Then
-            Call RecordLoader.FillComboFromSecondaryQuery(GetCategoryCombo2, StoreCode)
-            GetCategoryCombo2.Text = StoreCode
+            Call RecordLoader.FillComboFromSecondaryQuery(GetStoreCombo, StoreCode)
+            GetStoreCombo.Text = StoreCode
             AgencySelectPanel.Visible = True
         Else
             AgencySelectPanel.Visible = False

@@ -136,16 +136,16 @@ Namespace ZENNENO
 
             If AppGlobals.GlobalState.CardLinkOption = 1 Then
                 GetKakaoLinkCheckBox().Checked = True
-                GetQuantityTextBox().Visible = True
+                GetKakaoLinkCodeTextBox().Visible = True
                 GetStatusLabel4().Visible = True
 
-                GetQuantityTextBox().Text = AppGlobals.GlobalState.DeliveryCardFeeText
+                GetKakaoLinkCodeTextBox().Text = AppGlobals.GlobalState.DeliveryCardFeeText
             Else
                 GetKakaoLinkCheckBox().Checked = False
-                GetQuantityTextBox().Visible = False
+                GetKakaoLinkCodeTextBox().Visible = False
                 GetStatusLabel4().Visible = False
 
-                GetQuantityTextBox().Text = ""
+                GetKakaoLinkCodeTextBox().Text = ""
             End If
 
 
@@ -327,14 +327,14 @@ Namespace ZENNENO
 
             _bizRegNumber = GetStoreGrid().CurrentRow.Cells(StringTable.StringTable.GetResourceString(449980)).Value.ToString.Trim
             If _bizRegNumber.Length = 10 Then
-                GetOwnerBox().Text = Mid(_bizRegNumber, 1, 3)
-                GetRemarkBox().Text = Mid(_bizRegNumber, 4, 2)
-                GetSearchBox().Text = Mid(_bizRegNumber, 6, 5)
+                GetBusinessNumber1Box().Text = Mid(_bizRegNumber, 1, 3)
+                GetBusinessNumber2Box().Text = Mid(_bizRegNumber, 4, 2)
+                GetBusinessNumber3Box().Text = Mid(_bizRegNumber, 6, 5)
             Else
                 _bizRegNumber = ""
-                GetOwnerBox().Text = ""
-                GetRemarkBox().Text = ""
-                GetSearchBox().Text = ""
+                GetBusinessNumber1Box().Text = ""
+                GetBusinessNumber2Box().Text = ""
+                GetBusinessNumber3Box().Text = ""
             End If
 
 

@@ -316,22 +316,22 @@ Partial Public Class frm_0_0_상점관리A
 
     Private Sub FocusNextOnFirstPart(sender As Object, e As KeyEventArgs)
         ' Moves focus on once the box holds three characters or more.
-        If OwnerBox.Text.Length > 2 Then
-            RemarkBox.Focus()
+        If BusinessNumber1Box.Text.Length > 2 Then
+            BusinessNumber2Box.Focus()
         End If
     End Sub
 
     Private Sub FocusNextOnSecondPart(sender As Object, e As KeyEventArgs)
         ' Moves focus on at two characters or more.
-        If RemarkBox.Text.Length > 1 Then
-            SearchBox.Focus()
+        If BusinessNumber2Box.Text.Length > 1 Then
+            BusinessNumber3Box.Focus()
         End If
     End Sub
 
     Private Sub FocusNextOnThirdPart(sender As Object, e As KeyEventArgs)
         ' Moves focus on at five characters or more.
-        If SearchBox.Text.Length > 4 Then
-            BarcodeBox.Focus()
+        If BusinessNumber3Box.Text.Length > 4 Then
+            AddressBox.Focus()
         End If
     End Sub
 

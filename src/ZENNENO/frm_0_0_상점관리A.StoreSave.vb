@@ -234,9 +234,9 @@ Partial Public Class frm_0_0_상점관리A
             End If
         End If
 
-        If GetOwnerBox.Text.Trim = "" Or GetRemarkBox.Text.Trim = "" Or GetSearchBox.Text.Trim = "" Or (GetOwnerBox.Text.Trim & GetRemarkBox.Text.Trim & GetSearchBox.Text.Trim).Length <> 10 Then
+        If GetBusinessNumber1Box.Text.Trim = "" Or GetBusinessNumber2Box.Text.Trim = "" Or GetBusinessNumber3Box.Text.Trim = "" Or (GetBusinessNumber1Box.Text.Trim & GetBusinessNumber2Box.Text.Trim & GetBusinessNumber3Box.Text.Trim).Length <> 10 Then
             MsgBox(StringTable.StringTable.GetResourceString(427398), MsgBoxStyle.Critical)
-            GetOwnerBox.Focus()
+            GetBusinessNumber1Box.Focus()
             Exit Sub
         End If
 

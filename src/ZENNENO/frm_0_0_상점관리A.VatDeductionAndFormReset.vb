@@ -185,16 +185,16 @@ Partial Public Class frm_0_0_상점관리A
         GetMemoTextBox.Enabled = False
 
 
-        ' Without either flag, GetCategoryCombo2 is pinned to this store's code and locked, and
+        ' Without either flag, GetStoreCombo is pinned to this store's code and locked, and
         ' the server selector is hidden.
         If ReportBuilder.FailedCount = 1 Or ReportBuilder.FuelSupportFlag = 1 Then
             GetSaveButton2.Visible = True
-            GetCategoryCombo2.Visible = True
+            GetStoreCombo.Visible = True
         Else
             GetCommentTextBox.Enabled = False
             GetMemoTextBox.Enabled = False
-            GetCategoryCombo2.Text = StoreCode
-            GetCategoryCombo2.Enabled = False
+            GetStoreCombo.Text = StoreCode
+            GetStoreCombo.Enabled = False
             GetStoreServerComboBox.Visible = False
         End If
 
@@ -282,7 +282,7 @@ Partial Public Class frm_0_0_상점관리A
             GetDiscountCheckBox.Enabled = True
             GetStoreServerComboBox.Visible = True
             GetSaveButton2.Visible = True
-            GetCategoryCombo2.Visible = True
+            GetStoreCombo.Visible = True
             GetStoreServerComboBox.Visible = True
         Else
             NameTextBox2.Enabled = False
@@ -299,12 +299,12 @@ Partial Public Class frm_0_0_상점관리A
             ' whichever layout ran.
             If ReportBuilder.FailedCount = 1 Or ReportBuilder.FuelSupportFlag = 1 Then
                 GetSaveButton2.Visible = True
-                GetCategoryCombo2.Visible = True
+                GetStoreCombo.Visible = True
             Else
                 GetCommentTextBox.Enabled = False
                 GetMemoTextBox.Enabled = False
-                GetCategoryCombo2.Text = StoreCode
-                GetCategoryCombo2.Enabled = False
+                GetStoreCombo.Text = StoreCode
+                GetStoreCombo.Enabled = False
                 GetStoreServerComboBox.Visible = False
             End If
         End If

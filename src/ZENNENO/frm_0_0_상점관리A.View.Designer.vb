@@ -13,30 +13,30 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents StatusBox As System.Windows.Forms.ComboBox
     Friend WithEvents AddButton As System.Windows.Forms.Button
     Friend WithEvents CodeTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents CategoryCombo2 As System.Windows.Forms.ComboBox
+    Friend WithEvents StoreCombo As System.Windows.Forms.ComboBox
     Friend WithEvents EnabledCheck As System.Windows.Forms.CheckBox
     Friend WithEvents DiscountCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents NameTextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents SortCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents BarcodeBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents AddressBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents MemoTextBox As System.Windows.Forms.TextBox
     Friend WithEvents FooterLabel5 As System.Windows.Forms.PictureBox
-    Friend WithEvents QuantityTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents KakaoLinkCodeTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PriceInput2 As NumberInputControl.NumberInput
     Friend WithEvents SecondCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents CommentTextBox As System.Windows.Forms.TextBox
     Friend WithEvents BarcodeBox2 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents DescriptionTextBox As System.Windows.Forms.TextBox
     Friend WithEvents StockTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents SearchBox As System.Windows.Forms.TextBox
+    Friend WithEvents BusinessNumber3Box As System.Windows.Forms.TextBox
     Friend WithEvents FooterLabel As System.Windows.Forms.Label
     Friend WithEvents QuantityInput4 As NumberInputControl.NumberInput
     Friend WithEvents CodeLabel5 As System.Windows.Forms.Label
     Friend WithEvents UnitCombo As System.Windows.Forms.ComboBox
     Friend WithEvents KeywordTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ActiveCheckBox3 As System.Windows.Forms.CheckBox
-    Friend WithEvents OwnerBox As System.Windows.Forms.TextBox
-    Friend WithEvents RemarkBox As System.Windows.Forms.TextBox
+    Friend WithEvents BusinessNumber1Box As System.Windows.Forms.TextBox
+    Friend WithEvents BusinessNumber2Box As System.Windows.Forms.TextBox
     Friend WithEvents DiscountInput2 As NumberInputControl.NumberInput
     Friend WithEvents InfoLabel2 As System.Windows.Forms.Label
     Friend WithEvents DiscountInput As NumberInputControl.NumberInput
@@ -62,7 +62,7 @@ Partial Class frm_0_0_상점관리A
     Friend WithEvents BannerPanel As System.Windows.Forms.Panel
     Friend WithEvents DetailPanel As System.Windows.Forms.Panel
     Friend WithEvents CodeLabel3 As System.Windows.Forms.Label
-    Friend WithEvents SearchBox2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents RegistrationDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ActiveCheck3 As System.Windows.Forms.CheckBox
     Friend WithEvents BarcodeTextBox As System.Windows.Forms.TextBox
     Friend WithEvents CodeBox2 As System.Windows.Forms.TextBox
@@ -318,8 +318,8 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetCodeTextBox() As System.Windows.Forms.TextBox
         Return CodeTextBox
     End Function
-    Friend Function GetCategoryCombo2() As System.Windows.Forms.ComboBox
-        Return CategoryCombo2
+    Friend Function GetStoreCombo() As System.Windows.Forms.ComboBox
+        Return StoreCombo
     End Function
     Friend Function GetEnabledCheck() As System.Windows.Forms.CheckBox
         Return EnabledCheck
@@ -339,8 +339,8 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetSortCombo() As System.Windows.Forms.ComboBox
         Return SortCombo
     End Function
-    Friend Function GetBarcodeBox() As System.Windows.Forms.MaskedTextBox
-        Return BarcodeBox
+    Friend Function GetAddressBox() As System.Windows.Forms.MaskedTextBox
+        Return AddressBox
     End Function
     Friend Function GetMemoTextBox() As System.Windows.Forms.TextBox
         Return MemoTextBox
@@ -348,8 +348,8 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetFooterLabel5() As System.Windows.Forms.PictureBox
         Return FooterLabel5
     End Function
-    Friend Function GetQuantityTextBox() As System.Windows.Forms.TextBox
-        Return QuantityTextBox
+    Friend Function GetKakaoLinkCodeTextBox() As System.Windows.Forms.TextBox
+        Return KakaoLinkCodeTextBox
     End Function
     Friend Function GetPriceInput2() As NumberInputControl.NumberInput
         Return PriceInput2
@@ -372,8 +372,8 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetStockTextBox() As System.Windows.Forms.TextBox
         Return StockTextBox
     End Function
-    Friend Function GetSearchBox() As System.Windows.Forms.TextBox
-        Return SearchBox
+    Friend Function GetBusinessNumber3Box() As System.Windows.Forms.TextBox
+        Return BusinessNumber3Box
     End Function
     Friend Function GetFooterLabel() As System.Windows.Forms.Label
         Return FooterLabel
@@ -393,11 +393,11 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetActiveCheckBox3() As System.Windows.Forms.CheckBox
         Return ActiveCheckBox3
     End Function
-    Friend Function GetOwnerBox() As System.Windows.Forms.TextBox
-        Return OwnerBox
+    Friend Function GetBusinessNumber1Box() As System.Windows.Forms.TextBox
+        Return BusinessNumber1Box
     End Function
-    Friend Function GetRemarkBox() As System.Windows.Forms.TextBox
-        Return RemarkBox
+    Friend Function GetBusinessNumber2Box() As System.Windows.Forms.TextBox
+        Return BusinessNumber2Box
     End Function
     Friend Function GetDiscountInput2() As NumberInputControl.NumberInput
         Return DiscountInput2
@@ -456,8 +456,8 @@ Partial Class frm_0_0_상점관리A
     Friend Function GetCodeLabel3() As System.Windows.Forms.Label
         Return CodeLabel3
     End Function
-    Friend Function GetSearchBox2() As System.Windows.Forms.MaskedTextBox
-        Return SearchBox2
+    Friend Function GetRegistrationDateBox() As System.Windows.Forms.MaskedTextBox
+        Return RegistrationDateBox
     End Function
     Friend Function GetActiveCheck3() As System.Windows.Forms.CheckBox
         Return ActiveCheck3
@@ -858,30 +858,30 @@ Partial Class frm_0_0_상점관리A
         Me.StatusBox = New System.Windows.Forms.ComboBox()
         Me.AddButton = New System.Windows.Forms.Button()
         Me.CodeTextBox = New System.Windows.Forms.TextBox()
-        Me.CategoryCombo2 = New System.Windows.Forms.ComboBox()
+        Me.StoreCombo = New System.Windows.Forms.ComboBox()
         Me.EnabledCheck = New System.Windows.Forms.CheckBox()
         Me.DiscountCheckBox = New System.Windows.Forms.CheckBox()
         Me.NameTextBox2 = New System.Windows.Forms.TextBox()
         Me.SortCombo = New System.Windows.Forms.ComboBox()
-        Me.BarcodeBox = New System.Windows.Forms.MaskedTextBox()
+        Me.AddressBox = New System.Windows.Forms.MaskedTextBox()
         Me.MemoTextBox = New System.Windows.Forms.TextBox()
         Me.FooterLabel5 = New System.Windows.Forms.PictureBox()
-        Me.QuantityTextBox = New System.Windows.Forms.TextBox()
+        Me.KakaoLinkCodeTextBox = New System.Windows.Forms.TextBox()
         Me.PriceInput2 = New NumberInputControl.NumberInput()
         Me.SecondCheckBox = New System.Windows.Forms.CheckBox()
         Me.CommentTextBox = New System.Windows.Forms.TextBox()
         Me.BarcodeBox2 = New System.Windows.Forms.MaskedTextBox()
         Me.DescriptionTextBox = New System.Windows.Forms.TextBox()
         Me.StockTextBox = New System.Windows.Forms.TextBox()
-        Me.SearchBox = New System.Windows.Forms.TextBox()
+        Me.BusinessNumber3Box = New System.Windows.Forms.TextBox()
         Me.FooterLabel = New System.Windows.Forms.Label()
         Me.QuantityInput4 = New NumberInputControl.NumberInput()
         Me.CodeLabel5 = New System.Windows.Forms.Label()
         Me.UnitCombo = New System.Windows.Forms.ComboBox()
         Me.KeywordTextBox = New System.Windows.Forms.TextBox()
         Me.ActiveCheckBox3 = New System.Windows.Forms.CheckBox()
-        Me.OwnerBox = New System.Windows.Forms.TextBox()
-        Me.RemarkBox = New System.Windows.Forms.TextBox()
+        Me.BusinessNumber1Box = New System.Windows.Forms.TextBox()
+        Me.BusinessNumber2Box = New System.Windows.Forms.TextBox()
         Me.DiscountInput2 = New NumberInputControl.NumberInput()
         Me.InfoLabel2 = New System.Windows.Forms.Label()
         Me.DiscountInput = New NumberInputControl.NumberInput()
@@ -907,7 +907,7 @@ Partial Class frm_0_0_상점관리A
         Me.BannerPanel = New System.Windows.Forms.Panel()
         Me.DetailPanel = New System.Windows.Forms.Panel()
         Me.CodeLabel3 = New System.Windows.Forms.Label()
-        Me.SearchBox2 = New System.Windows.Forms.MaskedTextBox()
+        Me.RegistrationDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.ActiveCheck3 = New System.Windows.Forms.CheckBox()
         Me.BarcodeTextBox = New System.Windows.Forms.TextBox()
         Me.CodeBox2 = New System.Windows.Forms.TextBox()
@@ -1494,10 +1494,10 @@ Partial Class frm_0_0_상점관리A
         Me.CodeTextBox.Location = New System.Drawing.Point(768, 456)
         Me.CodeTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeTextBox)
-        Me.CategoryCombo2.Name = "CategoryCombo2"
-        Me.CategoryCombo2.Location = New System.Drawing.Point(958, 456)
-        Me.CategoryCombo2.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.CategoryCombo2)
+        Me.StoreCombo.Name = "StoreCombo"
+        Me.StoreCombo.Location = New System.Drawing.Point(958, 456)
+        Me.StoreCombo.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.StoreCombo)
         Me.EnabledCheck.Name = "EnabledCheck"
         Me.EnabledCheck.Text = "EnabledCheck"
         Me.EnabledCheck.Location = New System.Drawing.Point(8, 484)
@@ -1516,10 +1516,10 @@ Partial Class frm_0_0_상점관리A
         Me.SortCombo.Location = New System.Drawing.Point(578, 484)
         Me.SortCombo.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.SortCombo)
-        Me.BarcodeBox.Name = "BarcodeBox"
-        Me.BarcodeBox.Location = New System.Drawing.Point(768, 484)
-        Me.BarcodeBox.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.BarcodeBox)
+        Me.AddressBox.Name = "AddressBox"
+        Me.AddressBox.Location = New System.Drawing.Point(768, 484)
+        Me.AddressBox.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.AddressBox)
         Me.MemoTextBox.Name = "MemoTextBox"
         Me.MemoTextBox.Location = New System.Drawing.Point(958, 484)
         Me.MemoTextBox.Size = New System.Drawing.Size(182, 24)
@@ -1528,10 +1528,10 @@ Partial Class frm_0_0_상점관리A
         Me.FooterLabel5.Location = New System.Drawing.Point(8, 512)
         Me.FooterLabel5.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.FooterLabel5)
-        Me.QuantityTextBox.Name = "QuantityTextBox"
-        Me.QuantityTextBox.Location = New System.Drawing.Point(198, 512)
-        Me.QuantityTextBox.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.QuantityTextBox)
+        Me.KakaoLinkCodeTextBox.Name = "KakaoLinkCodeTextBox"
+        Me.KakaoLinkCodeTextBox.Location = New System.Drawing.Point(198, 512)
+        Me.KakaoLinkCodeTextBox.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.KakaoLinkCodeTextBox)
         Me.PriceInput2.Name = "PriceInput2"
         Me.PriceInput2.Location = New System.Drawing.Point(388, 512)
         Me.PriceInput2.Size = New System.Drawing.Size(182, 24)
@@ -1557,10 +1557,10 @@ Partial Class frm_0_0_상점관리A
         Me.StockTextBox.Location = New System.Drawing.Point(198, 540)
         Me.StockTextBox.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.StockTextBox)
-        Me.SearchBox.Name = "SearchBox"
-        Me.SearchBox.Location = New System.Drawing.Point(388, 540)
-        Me.SearchBox.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.SearchBox)
+        Me.BusinessNumber3Box.Name = "BusinessNumber3Box"
+        Me.BusinessNumber3Box.Location = New System.Drawing.Point(388, 540)
+        Me.BusinessNumber3Box.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.BusinessNumber3Box)
         Me.FooterLabel.Name = "FooterLabel"
         Me.FooterLabel.Text = "FooterLabel"
         Me.FooterLabel.Location = New System.Drawing.Point(578, 540)
@@ -1588,14 +1588,14 @@ Partial Class frm_0_0_상점관리A
         Me.ActiveCheckBox3.Location = New System.Drawing.Point(388, 568)
         Me.ActiveCheckBox3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.ActiveCheckBox3)
-        Me.OwnerBox.Name = "OwnerBox"
-        Me.OwnerBox.Location = New System.Drawing.Point(578, 568)
-        Me.OwnerBox.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.OwnerBox)
-        Me.RemarkBox.Name = "RemarkBox"
-        Me.RemarkBox.Location = New System.Drawing.Point(768, 568)
-        Me.RemarkBox.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.RemarkBox)
+        Me.BusinessNumber1Box.Name = "BusinessNumber1Box"
+        Me.BusinessNumber1Box.Location = New System.Drawing.Point(578, 568)
+        Me.BusinessNumber1Box.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.BusinessNumber1Box)
+        Me.BusinessNumber2Box.Name = "BusinessNumber2Box"
+        Me.BusinessNumber2Box.Location = New System.Drawing.Point(768, 568)
+        Me.BusinessNumber2Box.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.BusinessNumber2Box)
         Me.DiscountInput2.Name = "DiscountInput2"
         Me.DiscountInput2.Location = New System.Drawing.Point(958, 568)
         Me.DiscountInput2.Size = New System.Drawing.Size(182, 24)
@@ -1702,10 +1702,10 @@ Partial Class frm_0_0_상점관리A
         Me.CodeLabel3.Location = New System.Drawing.Point(8, 708)
         Me.CodeLabel3.Size = New System.Drawing.Size(182, 24)
         Me.Controls.Add(Me.CodeLabel3)
-        Me.SearchBox2.Name = "SearchBox2"
-        Me.SearchBox2.Location = New System.Drawing.Point(198, 708)
-        Me.SearchBox2.Size = New System.Drawing.Size(182, 24)
-        Me.Controls.Add(Me.SearchBox2)
+        Me.RegistrationDateBox.Name = "RegistrationDateBox"
+        Me.RegistrationDateBox.Location = New System.Drawing.Point(198, 708)
+        Me.RegistrationDateBox.Size = New System.Drawing.Size(182, 24)
+        Me.Controls.Add(Me.RegistrationDateBox)
         Me.ActiveCheck3.Name = "ActiveCheck3"
         Me.ActiveCheck3.Text = "ActiveCheck3"
         Me.ActiveCheck3.Location = New System.Drawing.Point(388, 708)
@@ -2314,12 +2314,12 @@ Partial Class frm_0_0_상점관리A
         AddHandler Me.btn_상점_지도위치지정.Click, AddressOf Me.OnShowShopMapClicked
         AddHandler Me.Btn_SPC사용여부저장.Click, AddressOf Me.OnSaveClick
         AddHandler Me.btn_결제정보_KCP.Click, AddressOf Me.OnCardApplyClick
-        AddHandler Me.BarcodeBox.MouseClick, AddressOf Me.BarcodeBox_MouseClick
+        AddHandler Me.AddressBox.MouseClick, AddressOf Me.AddressBox_MouseClick
         AddHandler Me.btn_결제정보_KICC.Click, AddressOf Me.kicc_btn_Click
         AddHandler Me.KICC신청.Click, AddressOf Me.OnConfirmReceptionClick
         AddHandler Me.Btn_선택항목_일괄변경.Click, AddressOf Me.OnBatchChangeClick
         AddHandler Me.Btn_PGM합산표시_설정.Click, AddressOf Me.OnFeeDisplayConfirm
-        AddHandler Me.CategoryCombo2.SelectedIndexChanged, AddressOf Me.OnStoreComboChanged
+        AddHandler Me.StoreCombo.SelectedIndexChanged, AddressOf Me.OnStoreComboChanged
         AddHandler Me.NameTextBox.TextChanged, AddressOf Me.OnFilterTextChanged
         AddHandler Me.CategoryComboBox.SelectedIndexChanged, AddressOf Me.OnFilterChanged
         AddHandler Me.cmb_상점_서버선택.SelectedIndexChanged, AddressOf Me.OnStoreNameChanged
@@ -2327,7 +2327,7 @@ Partial Class frm_0_0_상점관리A
         AddHandler Me.CancelButton.Click, AddressOf Me.OnCloseConfirm
         AddHandler Me.Btn_상점신규.Click, AddressOf Me.OnClearButtonClick
         AddHandler Me.btn_상점_검색.Click, AddressOf Me.OnReloadButtonClick
-        AddHandler Me.SearchBox2.Click, AddressOf Me.OnPrimaryMaskedBoxChanged
+        AddHandler Me.RegistrationDateBox.Click, AddressOf Me.OnPrimaryMaskedBoxChanged
         AddHandler Me.BarcodeBox2.Click, AddressOf Me.OnSecondaryMaskedBoxChanged
         AddHandler Me.BarcodeBox4.Click, AddressOf Me.FormatMaskedInput
         AddHandler Me.ShopSelector.SelectedIndexChanged, AddressOf Me.OnOptionTypeChanged
@@ -2335,9 +2335,9 @@ Partial Class frm_0_0_상점관리A
         AddHandler Me.btn_상점_상호변경.Click, AddressOf Me.SaveStoreNameChange
         AddHandler Me.chk_상점_배달시간설정.Click, AddressOf Me.ConfirmCheckedChanged
         AddHandler Me.cmb_상점_일월콜제한설정.SelectedIndexChanged, AddressOf Me.CallLimitChanged
-        AddHandler Me.OwnerBox.KeyUp, AddressOf Me.FocusNextOnFirstPart
-        AddHandler Me.RemarkBox.KeyUp, AddressOf Me.FocusNextOnSecondPart
-        AddHandler Me.SearchBox.KeyUp, AddressOf Me.FocusNextOnThirdPart
+        AddHandler Me.BusinessNumber1Box.KeyUp, AddressOf Me.FocusNextOnFirstPart
+        AddHandler Me.BusinessNumber2Box.KeyUp, AddressOf Me.FocusNextOnSecondPart
+        AddHandler Me.BusinessNumber3Box.KeyUp, AddressOf Me.FocusNextOnThirdPart
         AddHandler Me.CHK_카카오연동코드.CheckedChanged, AddressOf Me.OnKakaoLinkCheckChanged
         AddHandler Me.Btn_가상계좌충전.Click, AddressOf Me.OnDepositHistoryClick
         AddHandler Me.btn_통합가상계좌_번호_신청.Click, AddressOf Me.ConfirmClick
