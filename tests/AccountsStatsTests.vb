@@ -296,9 +296,9 @@ Public Class CardRegistrationTests
 
     Private Shared Sub FillTheRest(form As ZENNENO.frm_카드접수_KCP_CALL25)
         form.GetTextBox11().Text = "Store One"
-        form.GetTextBox6().Text = "010"
-        form.GetTextBox3().Text = "1234"
-        form.GetTextBox1().Text = "5678"
+        form.GetKcpMobilePart1TextBox().Text = "010"
+        form.GetKcpMobilePart2TextBox().Text = "1234"
+        form.GetKcpMobilePart3TextBox().Text = "5678"
         form.GetCheckBox1().Checked = True
     End Sub
 
@@ -308,12 +308,12 @@ Public Class CardRegistrationTests
         AppGlobals.GlobalState.LastBusinessNumber = ""
         Using form As ZENNENO.frm_카드접수_KCP_CALL25 = OpenKcp()
             ' The phone number and the business number are split into their boxes.
-            Assert.Equal({"031", "123", "4567"}, {form.GetTextBox7().Text, form.GetTextBox4().Text, form.GetTextBox2().Text})
-            Assert.Equal({"123", "45", "67890"}, {form.GetTextBox8().Text, form.GetReferenceInput().Text, form.GetTerminalInput().Text})
+            Assert.Equal({"031", "123", "4567"}, {form.GetKcpPhonePart1TextBox().Text, form.GetKcpPhonePart2TextBox().Text, form.GetKcpPhonePart3TextBox().Text})
+            Assert.Equal({"123", "45", "67890"}, {form.GetKcpBusinessNumberPart1TextBox().Text, form.GetKcpBusinessNumberPart2Input().Text, form.GetKcpBusinessNumberPart3Input().Text})
             Assert.Equal("Seoul-ro 1", form.GetTextBox10().Text)
             FillTheRest(form)
 
-            Dim boxes As Integer = Answering(DialogResult.OK, Sub() form.Button1.PerformClick())
+            Dim boxes As Integer = Answering(DialogResult.OK, Sub() form.KcpSubmitButton.PerformClick())
 
             Assert.Equal(1, boxes) ' only the "register?" question: every input check passed
             Assert.Equal(0, AppGlobals.GlobalState.InfoReg)
@@ -330,30 +330,30 @@ Public Class CardRegistrationTests
             AppGlobals.GlobalState.InfoReg = 7
 
             ' A business number of other than ten digits.
-            form.GetTerminalInput().Text = "6789"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+            form.GetKcpBusinessNumberPart3Input().Text = "6789"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.KcpSubmitButton.PerformClick()))
             Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
 
             ' An expiry (birth date) shorter than six characters.
-            form.GetTerminalInput().Text = "67890"
+            form.GetKcpBusinessNumberPart3Input().Text = "67890"
             form.GetTextBox5().Text = "8001"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.KcpSubmitButton.PerformClick()))
             Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
 
             ' The agreement box left unchecked.
             form.GetTextBox5().Text = "800101"
             form.GetCheckBox1().Checked = False
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.Button1.PerformClick()))
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.KcpSubmitButton.PerformClick()))
             Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
 
             ' All filled, but the question answered Cancel.
             form.GetCheckBox1().Checked = True
-            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() form.Button1.PerformClick()))
+            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() form.KcpSubmitButton.PerformClick()))
             Assert.Equal(7, AppGlobals.GlobalState.InfoReg)
         End Using
     End Sub
 
-    ' The card intake check (ActionButton2) takes the zip code from the box the address search fills,
+    ' The card intake check (ValidateInputButton) takes the zip code from the box the address search fills,
     ' so with every entry made it reaches the question.
     <Fact>
     Public Sub KcpIntakeTakesTheZipCodeTheAddressSearchFilled()
@@ -366,10 +366,10 @@ Public Class CardRegistrationTests
             form.GetCardNumberInput().Text = "1234567" : form.GetInstallmentInput().Text = "1234567"
             form.GetKeyInputBox3().Text = "1" : form.GetKeyInputBox5().Text = "1" : form.GetEntryTextBox1().Text = "1"
             form.GetMerchantInput().Text = "1" : form.GetBirthDateBox().Text = "1" : form.GetMemoBox().Text = "1"
-            form.GetInstallmentCombo().Items.Add("Kim") : form.GetInstallmentCombo().Text = "Kim"
+            form.GetCustomerNameCombo().Items.Add("Kim") : form.GetCustomerNameCombo().Text = "Kim"
             form.GetOptionCheckBox().Checked = True
             ' The button stands on the input tab, which is not shown, so its click is raised directly.
-            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.ActionButton2, New Object() {EventArgs.Empty})))
+            Assert.Equal(1, Answering(DialogResult.Cancel, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.ValidateInputButton, New Object() {EventArgs.Empty})))
             Assert.StartsWith("아래의 내용으로 접수처리", Shown(0))
         End Using
     End Sub
@@ -388,22 +388,22 @@ Public Class CardRegistrationTests
                     Return Shown(0)
                 End Function
 
-            form.GetDateTextBox().Text = "123" : form.GetCustomerNameTextBox().Text = "45" : form.GetCardNumberTextBox().Text = "6789"
+            form.GetBusinessNumberPart1TextBox().Text = "123" : form.GetBusinessNumberPart2TextBox().Text = "45" : form.GetBusinessNumberPart3TextBox().Text = "6789"
             Assert.StartsWith("사업자번호앞-중간-뒤", press())
-            form.GetCardNumberTextBox().Text = "67890"
-            form.GetApprovalTextBox().Text = "8001"
+            form.GetBusinessNumberPart3TextBox().Text = "67890"
+            form.GetResidentNumberPart1TextBox().Text = "8001"
             Assert.StartsWith("대표자[생년월일]앞 6자리", press())
-            form.GetApprovalTextBox().Text = "800101"
+            form.GetResidentNumberPart1TextBox().Text = "800101"
             Assert.StartsWith("사업자명을 입력하세요", press())
-            form.GetCardField2().Text = "Store One"
+            form.GetBusinessNameBox().Text = "Store One"
             Assert.StartsWith("도로명+건물명+번지", press())
-            form.GetCardField3().Text = "Seoul-ro 1"
+            form.GetBusinessAddressBox().Text = "Seoul-ro 1"
             Assert.StartsWith("전화번호를 입력하세요", press())
-            form.GetPaymentAmountTextBox().Text = "010"
+            form.GetPhonePart1TextBox().Text = "010"
             Assert.StartsWith("이메일을 입력하세요", press())
-            form.GetInstallmentTextBox().Text = "me"
+            form.GetMobilePart1TextBox().Text = "me"
             Assert.StartsWith("은행을 입력하세요", press())
-            form.GetSearchTextBox().Text = "Bank"
+            form.GetBankTextBox().Text = "Bank"
             Assert.StartsWith("KS-NET은 카드사고유번호(CATID)가 필요합니다", press())
             form.GetAgreeCheckBox2().Checked = True
             Assert.StartsWith("카드사 KS-NET KEY업데이트를 진행 하시겠습니까?", press())
@@ -425,10 +425,10 @@ Public Class CardRegistrationTests
         Try
             Using form As New ZENNENO.frm_카드접수_KICC
                 Answering(DialogResult.OK, Sub() form.Show())
-                form.GetTextBoxSix().Text = "123" : form.GetExpiryBox().Text = "45" : form.GetCardNumberBox().Text = "678"
+                form.GetBusinessNumberPart1Box().Text = "123" : form.GetBusinessNumberPart2Box().Text = "45" : form.GetBusinessNumberPart3Box().Text = "678"
                 Assert.Equal(1, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
                 Assert.StartsWith("사업자번호앞-중간-뒤", Shown(0))
-                form.GetCardNumberBox().Text = "67890"
+                form.GetBusinessNumberPart3Box().Text = "67890"
                 Assert.Equal(0, Answering(DialogResult.OK, Sub() form.submitButton.PerformClick()))
                 Dim saved As DataTable = Rows("select WRITEDAY from SJ_KICC_CreditCard_Sign where Txt_SaUpJa_No = @p0", agency)
                 Assert.Equal(1, saved.Rows.Count)
@@ -707,7 +707,7 @@ Public Class VirtualAccountChargingTests
         Exec("insert into carmaster (CompCode, Name, Area, CarType) values (@p0, 'Car1', 'North', 'Van')", agency)
         Try
             Using form As ZENNENO.Frm_가상계좌_상점기사충전하기 = Open(1, agency)
-                Assert.Equal("30,000", form.GetNameLabel().Text)
+                Assert.Equal("30,000", form.GetBalanceLabel().Text)
                 Assert.Equal("", form.GetAmountInput().Text)
                 Assert.Equal({"Car1(North Van)"}, Listed(form))
             End Using
@@ -811,10 +811,10 @@ Public Class VirtualAccountChargingTests
         Try
             Using form As New ZENNENO.Frm_01_가상계좌_대리점_상점_기사충전하기
                 Answering(DialogResult.OK, Sub() form.Show())
-                form.GetPhoneTextBox().Text = first
+                form.GetDriverAgencySearchTextBox().Text = first
                 form.기사_대리점_검색내역_옮기기()
                 Assert.Equal({first}, GridText(form.GetDriverGrid()).Select(Function(row) row(0)).ToArray())
-                form.GetSearchTextBox().Text = second.Substring(0, 4)
+                form.GetStoreAgencySearchTextBox().Text = second.Substring(0, 4)
                 form.상점_대리점_검색내역_옮기기()
                 Assert.Equal({second}, GridText(form.GetShopGrid()).Select(Function(row) row(0)).ToArray())
                 Assert.Equal(2, GridText(form.HistoryGrid).Count)
@@ -848,7 +848,7 @@ Public Class MovingSettlementTests
             Using form As New ZENNENO.Frm_06_이동정산_입출내역
                 Answering(DialogResult.OK, Sub() form.Show())
                 Assert.False(form.BranchDealerPanel.Visible)
-                Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick())
+                Answering(DialogResult.OK, Sub() form.SearchButton.PerformClick())
                 Dim grid As DataGridView = form.UnsettledGrid
                 Assert.Equal(2, grid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
                 Assert.Equal("Shop A[S1]", grid.Rows(0).Cells("사업장명[사업장ID]").Value.ToString().Trim())
@@ -873,7 +873,7 @@ Public Class MovingSettlementTests
         Try
             Using form As New ZENNENO.Frm_06_이동정산_입출내역
                 Answering(DialogResult.OK, Sub() form.Show())
-                Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick())
+                Answering(DialogResult.OK, Sub() form.SearchButton.PerformClick())
                 MouseDownOnCell(form.UnsettledGrid, 0, 0, MouseButtons.Right)
                 Assert.Equal(1, Answering(DialogResult.No, Sub() form.DepositMenuItem.PerformClick()))
                 Assert.EndsWith("SP - 3,000 금액으로 복원하시겠습니까?", Shown(0))

@@ -84,9 +84,9 @@ Public Class StoreManagementTests
             Dim form = My.Forms.frm_0_0_상점관리A
             run.Open(form)
 
-            Assert.Equal(ScreenRun.LoginStore, form.GetCategoryCombo2.Text)
+            Assert.Equal(ScreenRun.LoginStore, form.GetStoreCombo.Text)
             Assert.Contains("자료 조회중 오류입니다.", run.Messages)
-            Assert.Equal(0, form.GetProductGrid.RowCount)
+            Assert.Equal(0, form.GetStoreGrid.RowCount)
             ' The load went on past the combos: the name box is locked and two tabs are taken out.
             Assert.False(form.NameBox.Enabled)
             Assert.Null(form.GetMainTabControl.TabPages("tbp5264"))
@@ -109,7 +109,7 @@ Public Class StoreManagementTests
             Assert.Equal("", form.NameBox.Text)
             Assert.True(form.NameBox.Enabled)
             Assert.Equal(ScreenRun.LoginStore, form.TitleLabel.Text)
-            Assert.Equal(Format(Now, "yyyy-MM-dd"), Left(form.GetSearchBox2.Text, 10))
+            Assert.Equal(Format(Now, "yyyy-MM-dd"), Left(form.GetRegistrationDateBox.Text, 10))
             Assert.False(form.AddButton.Visible)
             Assert.True(AppGlobals.GlobalState.ActionCodeChanged)
         End Using
@@ -168,13 +168,13 @@ Public Class StoreManagementTests
             form.CHK_카카오연동코드.Checked = False
 
             form.CHK_카카오연동코드.Checked = True
-            Assert.True(form.GetQuantityTextBox.Visible)
+            Assert.True(form.GetKakaoLinkCodeTextBox.Visible)
             Assert.Equal(1, AppGlobals.GlobalState.카카오연동순위)
 
-            form.GetQuantityTextBox.Text = "K123"
+            form.GetKakaoLinkCodeTextBox.Text = "K123"
             form.CHK_카카오연동코드.Checked = False
-            Assert.False(form.GetQuantityTextBox.Visible)
-            Assert.Equal("", form.GetQuantityTextBox.Text)
+            Assert.False(form.GetKakaoLinkCodeTextBox.Visible)
+            Assert.Equal("", form.GetKakaoLinkCodeTextBox.Text)
             Assert.Equal(0, AppGlobals.GlobalState.카카오연동순위)
         End Using
     End Sub
@@ -187,7 +187,7 @@ Public Class StoreManagementTests
         Using run As New ScreenRun
             Dim form = My.Forms.frm_0_0_상점관리A
             run.Open(form)
-            Dim grid = form.GetProductGrid
+            Dim grid = form.GetStoreGrid
             If grid.ColumnCount = 0 Then grid.Columns.Add("선택", "선택")
             grid.Rows.Add(False)
             grid.Rows.Add(False)
@@ -246,7 +246,7 @@ Public Class StoreManagementTests
         Using run As New ScreenRun
             Dim form = My.Forms.frm_0_0_상점관리A
             run.Open(form)
-            Dim grid = form.GetProductGrid
+            Dim grid = form.GetStoreGrid
             If grid.ColumnCount = 0 Then grid.Columns.Add("선택", "선택")
             grid.Rows.Add(False)
             ScreenRun.Raise(form.Btn_상점신규, "OnClick", EventArgs.Empty)
@@ -313,7 +313,7 @@ Public Class DriverManagementTests
             Assert.True(form.Visible)
             Assert.Equal(0, form.ResultsGrid.RowCount)
             Assert.True(form.GetDetailPanel.Enabled)
-            Assert.True(form.FilterPanel.Enabled)
+            Assert.True(form.DriverInfoPanel.Enabled)
         End Using
     End Sub
 
@@ -601,10 +601,10 @@ Public Class DriverManagementTests
             AppGlobals.GlobalState.DestinationDistanceMode = 0
             Dim form = My.Forms.frm_0_0_기사관리_2025_01
             run.Open(form)
-            form.GetApprovedCheckBox.Checked = False
+            form.GetDestinationDistanceCheckBox.Checked = False
             run.Answer = DialogResult.Yes
 
-            ScreenRun.Raise(form.GetApprovedCheckBox, "OnClick", EventArgs.Empty)
+            ScreenRun.Raise(form.GetDestinationDistanceCheckBox, "OnClick", EventArgs.Empty)
 
             Assert.Equal(0, AppGlobals.GlobalState.DestinationDistanceMode)
         End Using

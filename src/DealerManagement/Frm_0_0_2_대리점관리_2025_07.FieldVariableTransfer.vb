@@ -11,7 +11,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         GetFaxTextBox().Text = ButtonTexts(0)
         GetRemarkTextBox().Text = ButtonTexts(1)
         GetOwnerTextBox().Text = ButtonTexts(2)
-        GetEmailTextBox().Text = ButtonTexts(3)
+        GetAdminPasswordTextBox().Text = ButtonTexts(3)
         GetAddressTextBox().Text = ButtonTexts(4)
         GetDateMaskedTextBox().Text = ButtonTexts(5)
         GetPhoneTextBox().Text = ButtonTexts(6)
@@ -124,10 +124,10 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
 
         ' Val reads the leading number and gives 0 for empty or non-numeric text, for example
         ' "12abc" gives 12 and "" gives 0.
-        GetDiscountInput().Value = Val(ButtonTexts(23)) '한도금액
+        GetLimitAmountUpDown().Value = Val(ButtonTexts(23)) '한도금액
         GetPriceInput().Value = Val(ButtonTexts(24))   '토각비율
         GetLimitInput().Value = Val(ButtonTexts(25))   ' -%적용
-        GetQuantityInput().Value = Val(ButtonTexts(26))   ' 건당수수료
+        GetPerCaseFeeUpDown().Value = Val(ButtonTexts(26))   ' 건당수수료
 
         GetRemarksTextBox().Text = ButtonTexts(27)
         GetDealerNameBox().Text = ButtonTexts(28)
@@ -160,14 +160,14 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         ' or negative shows item 0, which needs at least one item. SelectedIndex is read back on
         ' save, and -1 for no selection reloads as item 0.
         If Grade > 0 Then
-            SelectedItemText = GetDealerComboBox().Items(Grade)
-            GetDealerComboBox().Text = SelectedItemText
+            SelectedItemText = GetVatAccrualComboBox().Items(Grade)
+            GetVatAccrualComboBox().Text = SelectedItemText
         Else
-            SelectedItemText = GetDealerComboBox().Items(0)
-            GetDealerComboBox().Text = SelectedItemText
+            SelectedItemText = GetVatAccrualComboBox().Items(0)
+            GetVatAccrualComboBox().Text = SelectedItemText
         End If
 
-        StockInput().Text = StockCount
+        StoreCountInput().Text = StockCount
         LimitInput().Text = Branch
         RegionComboBox().Text = DealerCode
         GetFirstNumberInput().Text = PhoneNumber
@@ -223,7 +223,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         ButtonTexts(0) = GetFaxTextBox().Text
         ButtonTexts(1) = GetRemarkTextBox().Text
         ButtonTexts(2) = GetOwnerTextBox().Text
-        ButtonTexts(3) = GetEmailTextBox().Text
+        ButtonTexts(3) = GetAdminPasswordTextBox().Text
         ButtonTexts(4) = GetAddressTextBox().Text
         ButtonTexts(5) = GetDateMaskedTextBox().Text
         ButtonTexts(6) = GetPhoneTextBox().Text
@@ -277,10 +277,10 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         ButtonTexts(22) = GetSearchTextBox2().Text
 
 
-        ButtonTexts(23) = GetDiscountInput().Value '한도금액
+        ButtonTexts(23) = GetLimitAmountUpDown().Value '한도금액
         ButtonTexts(24) = GetPriceInput().Value   '토각비율
         ButtonTexts(25) = GetLimitInput().Value  ' -%적용
-        ButtonTexts(26) = GetQuantityInput().Value  ' 건당수수료
+        ButtonTexts(26) = GetPerCaseFeeUpDown().Value  ' 건당수수료
 
         ButtonTexts(27) = GetRemarksTextBox().Text
         ButtonTexts(28) = GetDealerNameBox().Text
@@ -320,11 +320,11 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         End If
 
         ComboText = GetNoteBox().Text
-        Grade = GetDealerComboBox().SelectedIndex
+        Grade = GetVatAccrualComboBox().SelectedIndex
         ' Val returns a Double, and assigning it to an integer field rounds half to even: "2.5"
         ' stores 2 and "3.5" stores 4. A value too large for the field raises OverflowException.
         CreditLimit2 = Val(CommissionInput().TextNoComma)
-        StockCount = Val(StockInput().TextNoComma)
+        StockCount = Val(StoreCountInput().TextNoComma)
         Branch = Val(LimitInput().TextNoComma)
         DealerCode = RegionComboBox().Text
         ' Unlike the Val lines, this converts the text to Long implicitly, so empty or non-numeric
@@ -360,8 +360,8 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         AreaCode = Val(SecondNumberInput().TextNoComma)
         BranchCode = Val("0" & FourthNumberInput().TextNoComma)
         RegionCode = Val("0" & GetNinthNumberInput().TextNoComma)
-        Discount = Val("0" & GetEighthNumberInput().TextNoComma)
-        Bonus = Val("0" & GetSeventhNumberInput().TextNoComma)
+        Discount = Val("0" & GetPerformanceInput().TextNoComma)
+        Bonus = Val("0" & GetOtherAmountInput().TextNoComma)
         FourthButtonState = Val("0" & SixthNumberInput().TextNoComma)
 
         ContactName = RepresentativeTextBox().Text

@@ -21,7 +21,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		GetFaxTextBox().Text = ""
 		GetRemarkTextBox().Text = ""
 		GetOwnerTextBox().Text = ""
-		GetEmailTextBox().Text = ""
+		GetAdminPasswordTextBox().Text = ""
 		GetMailAddressTextBox().Text = ""
 
 		GetDateMaskedTextBox().Text = Format(Now, StringTable.StringTable.GetResourceString(294322))
@@ -50,10 +50,10 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
 		GetSearchTextBox2().Text = ""
 
-		GetDiscountInput().Value = 10
+		GetLimitAmountUpDown().Value = 10
 		GetPriceInput().Value = 0
 		GetLimitInput().Value = 2
-		GetQuantityInput().Value = 0
+		GetPerCaseFeeUpDown().Value = 0
 
 		GetRemarksTextBox().Text = ""
 		GetDealerNameBox().Text = ""
@@ -95,7 +95,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		PhoneTextBox().Text = ""
 		RepresentativeTextBox().Text = ""
 		CommissionInput().Text = ""
-		StockInput().Text = ""
+		StoreCountInput().Text = ""
 		LimitInput().Text = CStr(0)
 
 		RegionComboBox().Text = StringTable.StringTable.GetResourceString(294508)
@@ -124,8 +124,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		SecondNumberInput().Text = StringTable.StringTable.GetResourceString(294708)
 		FourthNumberInput().Text = StringTable.StringTable.GetResourceString(294714)
 		GetNinthNumberInput().Text = StringTable.StringTable.GetResourceString(294720)
-		GetEighthNumberInput().Text = StringTable.StringTable.GetResourceString(294726)
-		GetSeventhNumberInput().Text = StringTable.StringTable.GetResourceString(294732)
+		GetPerformanceInput().Text = StringTable.StringTable.GetResourceString(294726)
+		GetOtherAmountInput().Text = StringTable.StringTable.GetResourceString(294732)
 
 		Call 해당버턴_설정하기(StringTable.StringTable.GetResourceString(294738), 1)
 
@@ -134,7 +134,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		' A DisplayLimit of 0 counts as unset and becomes 55. The value is written back to global
 		' state, so later calls keep 55 or whatever was set there.
 		If AppGlobals.GlobalState.DisplayLimit = 0 Then AppGlobals.GlobalState.DisplayLimit = 55
-		QuantityInput().Text = CStr(AppGlobals.GlobalState.DisplayLimit)
+		BranchInChargeInput().Text = CStr(AppGlobals.GlobalState.DisplayLimit)
 
 		' The checks run in order, so head office wins over branch and branch wins over dealer. If
 		' no flag is 1, pn stays 0, no case below matches, and the user and branch fields stay as
@@ -149,7 +149,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		End If
 
 		' These two are disabled for every access level, including pn 0.
-		QuantityInput().Enabled = False
+		BranchInChargeInput().Enabled = False
 		ActiveCheckBox().Enabled = False
 
 		' Levels 3 and 5 fill the same user and branch values as level 1. They differ only in
@@ -199,7 +199,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 				AgencyNameTextBox().Text = ""
 				GetInfoLabel14().Text = StringTable.StringTable.GetResourceString(294778)
 				GetGridPanel().BackgroundImage = GetTopPanel().BackgroundImage
-				QuantityInput().Text = ""
+				BranchInChargeInput().Text = ""
 				GetWriterCodeInput().Text = ""
 				ActiveCheckBox().Checked = False
 		End Select
@@ -214,16 +214,16 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 		get_TextBox3().Text = ""
 		get_TextBox5().Text = ""
 		get_TextBox4().Text = ""
-		get_TextBox7().Text = ""
-		get_TextBox9().Text = ""
-		get_TextBox12().Text = ""
-		get_TextBox10().Text = ""
-		get_TextBox11().Text = ""
-		get_TextBox6().Text = ""
-		GetCodeBox().Text = ""
-		GetNameBox().Text = ""
-		GetAutoCheck().Checked = False
-		get_TextBox8().Text = ""
+		get_RepresentativeNameTextBox().Text = ""
+		get_BusinessRegistrationNumberTextBox().Text = ""
+		get_BusinessTypeTextBox().Text = ""
+		get_BusinessItemTextBox().Text = ""
+		get_PostalCodeTextBox().Text = ""
+		get_ContactPhoneTextBox().Text = ""
+		GetContactEmailBox().Text = ""
+		GetContractDateBox().Text = ""
+		GetTaxInvoiceCheck().Checked = False
+		get_TaxInvoiceMemoTextBox().Text = ""
 	End Sub
 End Class
 End Namespace

@@ -143,7 +143,7 @@ Namespace ZENNENO
             ' Line breaks are removed so digits split across lines join into one number. For
             ' example, "12", CRLF, "34" gives 1234.
             BranchCode = CLng(Val(Replace(GetKeywordTextBox().Text, vbCrLf, "", 1, -1)))
-            CourierName = GetGradeComboBox2().Text
+            CourierName = GetAccountNameComboBox().Text
 
             If GetCheckBox01().Checked = True Then
                 BlockedFlag = 1
@@ -175,7 +175,7 @@ Namespace ZENNENO
             Capacity = 0
             Call BIT_연산하기_저장_합산구하기_20180820()
 
-            If GetExpiredCheckBox().Checked = True Then
+            If GetMessageSendAllowedCheckBox().Checked = True Then
                 ExpiredText = "전체문자"
             Else
                 ExpiredText = ""

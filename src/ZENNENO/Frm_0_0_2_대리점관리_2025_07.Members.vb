@@ -7,7 +7,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents ActiveCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents AmountInput As NumberInputControl.NumberInput
     Friend WithEvents AmountInput2 As NumberInputControl.NumberInput
-    Friend WithEvents AutoCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents TaxInvoiceCheck As System.Windows.Forms.CheckBox
     Friend WithEvents AutoRenewCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents BlockReasonTextBox As System.Windows.Forms.TextBox
     Friend WithEvents BlockedLabel As System.Windows.Forms.Label
@@ -17,7 +17,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents CHK밴사용 As System.Windows.Forms.CheckBox
     Friend WithEvents CHK사업자등록관리자비밀번호 As System.Windows.Forms.CheckBox
     Friend WithEvents CategoryComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents CodeBox As System.Windows.Forms.TextBox
+    Friend WithEvents ContactEmailBox As System.Windows.Forms.TextBox
     Friend WithEvents CodeLabel2 As System.Windows.Forms.Label
     Friend WithEvents CodeTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
@@ -26,7 +26,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents CommissionInput As NumberInputControl.NumberInput
     Friend WithEvents CompanyTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ConfirmCheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents ConfirmCheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents DirectTradeCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ContentPanel10 As System.Windows.Forms.Panel
     Friend WithEvents ContentPanel11 As System.Windows.Forms.Panel
     Friend WithEvents ContentPanel12 As System.Windows.Forms.Panel
@@ -42,16 +42,16 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents CreditLimitCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents DateLabel As System.Windows.Forms.Label
     Friend WithEvents DealerCodeBox As System.Windows.Forms.TextBox
-    Friend WithEvents DealerComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents VatAccrualComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents DealerComboBox2 As System.Windows.Forms.ComboBox
     Friend WithEvents DealerNameBox As System.Windows.Forms.TextBox
     Friend WithEvents DetailPanel2 As System.Windows.Forms.Panel
     Friend WithEvents DiscountInput As NumberInputControl.NumberInput
-    Friend WithEvents DiscountInput2 As NumberInputControl.NumberInput
-    Friend WithEvents DiscountUpDown As System.Windows.Forms.NumericUpDown
-    Friend WithEvents EighthNumberInput As NumberInputControl.NumberInput
+    Friend WithEvents ReceivablesInput As NumberInputControl.NumberInput
+    Friend WithEvents LimitAmountUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents PerformanceInput As NumberInputControl.NumberInput
     Friend WithEvents EleventhLabel As System.Windows.Forms.Label
-    Friend WithEvents EmailTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AdminPasswordTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ExemptCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ExemptPanel As System.Windows.Forms.Panel
     Friend WithEvents ExtraButton As System.Windows.Forms.Button
@@ -88,7 +88,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents ListPanel As System.Windows.Forms.Panel
     Friend WithEvents MailAddressTextBox As System.Windows.Forms.TextBox
     Friend WithEvents MarkAsACheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents NameBox As System.Windows.Forms.TextBox
+    Friend WithEvents ContractDateBox As System.Windows.Forms.TextBox
     Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents NinthNumberInput As NumberInputControl.NumberInput
     Friend WithEvents NoteBox As System.Windows.Forms.TextBox
@@ -109,9 +109,9 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents PhoneNumberTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PhoneTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PriceUpDown As System.Windows.Forms.NumericUpDown
-    Friend WithEvents QuantityInput As NumberInputControl.NumberInput
-    Friend WithEvents QuantityInput2 As NumberInputControl.NumberInput
-    Friend WithEvents QuantityUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BranchInChargeInput As NumberInputControl.NumberInput
+    Friend WithEvents BusinessNumberInput As NumberInputControl.NumberInput
+    Friend WithEvents PerCaseFeeUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents QuotaLabel As System.Windows.Forms.Label
     Friend WithEvents QuotaPanel As System.Windows.Forms.Panel
     Friend WithEvents RateInput As NumberInputControl.NumberInput
@@ -126,23 +126,23 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Friend WithEvents SecondCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents SecondComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents SecondNumberInput As NumberInputControl.NumberInput
-    Friend WithEvents SeventhNumberInput As NumberInputControl.NumberInput
+    Friend WithEvents OtherAmountInput As NumberInputControl.NumberInput
     Friend WithEvents SixthNumberInput As NumberInputControl.NumberInput
     Friend WithEvents SpecInput As NumberInputControl.NumberInput
     Friend WithEvents StatusCombo As System.Windows.Forms.ComboBox
     Friend WithEvents StatusLabel5 As System.Windows.Forms.Label
-    Friend WithEvents StockInput As NumberInputControl.NumberInput
+    Friend WithEvents StoreCountInput As NumberInputControl.NumberInput
     Friend WithEvents SupplyPriceCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents TXT_BP_CODE As System.Windows.Forms.TextBox
-    Friend TextBox10 As System.Windows.Forms.TextBox
-    Friend TextBox11 As System.Windows.Forms.TextBox
-    Friend TextBox12 As System.Windows.Forms.TextBox
+    Friend BusinessItemTextBox As System.Windows.Forms.TextBox
+    Friend PostalCodeTextBox As System.Windows.Forms.TextBox
+    Friend BusinessTypeTextBox As System.Windows.Forms.TextBox
     Friend TextBox13 As System.Windows.Forms.TextBox
     Friend TextBox14 As System.Windows.Forms.TextBox
     Friend TextBox15 As System.Windows.Forms.TextBox
     Friend TextBox5 As System.Windows.Forms.TextBox
-    Friend TextBox7 As System.Windows.Forms.TextBox
-    Friend WithEvents ThirdComboBox As System.Windows.Forms.ComboBox
+    Friend RepresentativeNameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MonthEndAmountComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ThirdNumberInput As NumberInputControl.NumberInput
     Friend WithEvents TitleLabel4 As System.Windows.Forms.Label
     Friend WithEvents TopPanel As System.Windows.Forms.Panel
@@ -180,8 +180,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return msk계약종료일자
     End Function
 
-    Private Function GetAutoCheck() As System.Windows.Forms.CheckBox
-        Return AutoCheck
+    Private Function GetTaxInvoiceCheck() As System.Windows.Forms.CheckBox
+        Return TaxInvoiceCheck
     End Function
 
     Private Function GetAutoRenewCheckBox() As System.Windows.Forms.CheckBox
@@ -216,8 +216,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return CategoryComboBox
     End Function
 
-    Private Function GetCodeBox() As System.Windows.Forms.TextBox
-        Return CodeBox
+    Private Function GetContactEmailBox() As System.Windows.Forms.TextBox
+        Return ContactEmailBox
     End Function
 
     Private Function GetCodeLabel2() As System.Windows.Forms.Label
@@ -248,8 +248,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return ConfirmCheckBox1
     End Function
 
-    Private Function GetConfirmCheckBox2() As System.Windows.Forms.CheckBox
-        Return ConfirmCheckBox2
+    Private Function GetDirectTradeCheckBox() As System.Windows.Forms.CheckBox
+        Return DirectTradeCheckBox
     End Function
 
     Private Function GetContentPanel10() As System.Windows.Forms.Panel
@@ -316,8 +316,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return DealerCodeBox
     End Function
 
-    Private Function GetDealerComboBox() As System.Windows.Forms.ComboBox
-        Return DealerComboBox
+    Private Function GetVatAccrualComboBox() As System.Windows.Forms.ComboBox
+        Return VatAccrualComboBox
     End Function
 
     Private Function GetDealerComboBox2() As System.Windows.Forms.ComboBox
@@ -340,28 +340,28 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return DetailPanel2
     End Function
 
-    Private Function GetDiscountInput() As System.Windows.Forms.NumericUpDown
-        Return DiscountUpDown
+    Private Function GetLimitAmountUpDown() As System.Windows.Forms.NumericUpDown
+        Return LimitAmountUpDown
     End Function
 
-    Private Function GetDiscountInput2() As NumberInputControl.NumberInput
-        Return DiscountInput2
+    Private Function GetReceivablesInput() As NumberInputControl.NumberInput
+        Return ReceivablesInput
     End Function
 
     Private Function GetEditButton() As System.Windows.Forms.Button
         Return btn_대리점명
     End Function
 
-    Friend Function GetEighthNumberInput() As NumberInputControl.NumberInput
-        Return EighthNumberInput
+    Friend Function GetPerformanceInput() As NumberInputControl.NumberInput
+        Return PerformanceInput
     End Function
 
     Private Function GetEleventhLabel() As System.Windows.Forms.Label
         Return EleventhLabel
     End Function
 
-    Private Function GetEmailTextBox() As System.Windows.Forms.TextBox
-        Return EmailTextBox
+    Private Function GetAdminPasswordTextBox() As System.Windows.Forms.TextBox
+        Return AdminPasswordTextBox
     End Function
 
     Private Function GetExemptPanel() As System.Windows.Forms.Panel
@@ -516,8 +516,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return MarkAsACheckBox
     End Function
 
-    Private Function GetNameBox() As System.Windows.Forms.TextBox
-        Return NameBox
+    Private Function GetContractDateBox() As System.Windows.Forms.TextBox
+        Return ContractDateBox
     End Function
 
     Private Function GetNameTextBox() As System.Windows.Forms.TextBox
@@ -596,12 +596,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return PriceUpDown
     End Function
 
-    Private Function GetQuantityInput() As System.Windows.Forms.NumericUpDown
-        Return QuantityUpDown
+    Private Function GetPerCaseFeeUpDown() As System.Windows.Forms.NumericUpDown
+        Return PerCaseFeeUpDown
     End Function
 
-    Friend Function GetQuantityInput2() As NumberInputControl.NumberInput
-        Return QuantityInput2
+    Friend Function GetBusinessNumberInput() As NumberInputControl.NumberInput
+        Return BusinessNumberInput
     End Function
 
     Private Function GetQuotaLabel() As System.Windows.Forms.Label
@@ -664,8 +664,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return SecondNumberInput
     End Function
 
-    Friend Function GetSeventhNumberInput() As NumberInputControl.NumberInput
-        Return SeventhNumberInput
+    Friend Function GetOtherAmountInput() As NumberInputControl.NumberInput
+        Return OtherAmountInput
     End Function
 
     Private Function GetSixthNumberInput() As NumberInputControl.NumberInput
@@ -757,16 +757,16 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return TextBox1
     End Function
 
-    Private Function get_TextBox10() As System.Windows.Forms.TextBox
-        Return TextBox10
+    Private Function get_BusinessItemTextBox() As System.Windows.Forms.TextBox
+        Return BusinessItemTextBox
     End Function
 
-    Private Function get_TextBox11() As System.Windows.Forms.TextBox
-        Return TextBox11
+    Private Function get_PostalCodeTextBox() As System.Windows.Forms.TextBox
+        Return PostalCodeTextBox
     End Function
 
-    Private Function get_TextBox12() As System.Windows.Forms.TextBox
-        Return TextBox12
+    Private Function get_BusinessTypeTextBox() As System.Windows.Forms.TextBox
+        Return BusinessTypeTextBox
     End Function
 
     Private Function get_TextBox13() As System.Windows.Forms.TextBox
@@ -797,20 +797,20 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Return TextBox5
     End Function
 
-    Private Function get_TextBox6() As System.Windows.Forms.TextBox
-        Return TextBox6
+    Private Function get_ContactPhoneTextBox() As System.Windows.Forms.TextBox
+        Return ContactPhoneTextBox
     End Function
 
-    Private Function get_TextBox7() As System.Windows.Forms.TextBox
-        Return TextBox7
+    Private Function get_RepresentativeNameTextBox() As System.Windows.Forms.TextBox
+        Return RepresentativeNameTextBox
     End Function
 
-    Private Function get_TextBox8() As System.Windows.Forms.TextBox
-        Return TextBox8
+    Private Function get_TaxInvoiceMemoTextBox() As System.Windows.Forms.TextBox
+        Return TaxInvoiceMemoTextBox
     End Function
 
-    Private Function get_TextBox9() As System.Windows.Forms.TextBox
-        Return TextBox9
+    Private Function get_BusinessRegistrationNumberTextBox() As System.Windows.Forms.TextBox
+        Return BusinessRegistrationNumberTextBox
     End Function
 
     Private Function 버턴_총판() As System.Windows.Forms.Button

@@ -39,18 +39,18 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.TextBox3 = New System.Windows.Forms.TextBox()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
-        Me.TextBox6 = New System.Windows.Forms.TextBox()
-        Me.TextBox8 = New System.Windows.Forms.TextBox()
-        Me.TextBox9 = New System.Windows.Forms.TextBox()
+        Me.ContactPhoneTextBox = New System.Windows.Forms.TextBox()
+        Me.TaxInvoiceMemoTextBox = New System.Windows.Forms.TextBox()
+        Me.BusinessRegistrationNumberTextBox = New System.Windows.Forms.TextBox()
         Me.BlockReasonTextBox = New System.Windows.Forms.TextBox()
-        Me.CodeBox = New System.Windows.Forms.TextBox()
+        Me.ContactEmailBox = New System.Windows.Forms.TextBox()
         Me.CodeTextBox = New System.Windows.Forms.TextBox()
         Me.CompanyTextBox = New System.Windows.Forms.TextBox()
         Me.DealerCodeBox = New System.Windows.Forms.TextBox()
         Me.DealerNameBox = New System.Windows.Forms.TextBox()
-        Me.EmailTextBox = New System.Windows.Forms.TextBox()
+        Me.AdminPasswordTextBox = New System.Windows.Forms.TextBox()
         Me.MailAddressTextBox = New System.Windows.Forms.TextBox()
-        Me.NameBox = New System.Windows.Forms.TextBox()
+        Me.ContractDateBox = New System.Windows.Forms.TextBox()
         Me.NameTextBox = New System.Windows.Forms.TextBox()
         Me.NoteBox = New System.Windows.Forms.TextBox()
         Me.OwnerTextBox = New System.Windows.Forms.TextBox()
@@ -63,14 +63,14 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.RepresentativeContactTextBox = New System.Windows.Forms.TextBox()
         Me.SearchTextBox2 = New System.Windows.Forms.TextBox()
         Me.TXT_BP_CODE = New System.Windows.Forms.TextBox()
-        Me.TextBox10 = New System.Windows.Forms.TextBox()
-        Me.TextBox11 = New System.Windows.Forms.TextBox()
-        Me.TextBox12 = New System.Windows.Forms.TextBox()
+        Me.BusinessItemTextBox = New System.Windows.Forms.TextBox()
+        Me.PostalCodeTextBox = New System.Windows.Forms.TextBox()
+        Me.BusinessTypeTextBox = New System.Windows.Forms.TextBox()
         Me.TextBox13 = New System.Windows.Forms.TextBox()
         Me.TextBox14 = New System.Windows.Forms.TextBox()
         Me.TextBox15 = New System.Windows.Forms.TextBox()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
-        Me.TextBox7 = New System.Windows.Forms.TextBox()
+        Me.RepresentativeNameTextBox = New System.Windows.Forms.TextBox()
         Me.ZipTextBox = New System.Windows.Forms.TextBox()
         Me.msk등록일자 = New System.Windows.Forms.MaskedTextBox()
         Me.msk계약종료일자 = New System.Windows.Forms.MaskedTextBox()
@@ -78,8 +78,8 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.AmountInput2 = New NumberInputControl.NumberInput()
         Me.CommissionInput = New NumberInputControl.NumberInput()
         Me.DiscountInput = New NumberInputControl.NumberInput()
-        Me.DiscountInput2 = New NumberInputControl.NumberInput()
-        Me.EighthNumberInput = New NumberInputControl.NumberInput()
+        Me.ReceivablesInput = New NumberInputControl.NumberInput()
+        Me.PerformanceInput = New NumberInputControl.NumberInput()
         Me.FifthNumberInput = New NumberInputControl.NumberInput()
         Me.FirstNumberInput = New NumberInputControl.NumberInput()
         Me.FourthNumberInput = New NumberInputControl.NumberInput()
@@ -87,26 +87,26 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.NinthNumberInput = New NumberInputControl.NumberInput()
         Me.NumberInput3 = New NumberInputControl.NumberInput()
         Me.PhoneNumberInput = New NumberInputControl.NumberInput()
-        Me.QuantityInput = New NumberInputControl.NumberInput()
-        Me.QuantityInput2 = New NumberInputControl.NumberInput()
+        Me.BranchInChargeInput = New NumberInputControl.NumberInput()
+        Me.BusinessNumberInput = New NumberInputControl.NumberInput()
         Me.RateInput = New NumberInputControl.NumberInput()
         Me.SecondNumberInput = New NumberInputControl.NumberInput()
-        Me.SeventhNumberInput = New NumberInputControl.NumberInput()
+        Me.OtherAmountInput = New NumberInputControl.NumberInput()
         Me.SixthNumberInput = New NumberInputControl.NumberInput()
         Me.SpecInput = New NumberInputControl.NumberInput()
-        Me.StockInput = New NumberInputControl.NumberInput()
+        Me.StoreCountInput = New NumberInputControl.NumberInput()
         Me.ThirdNumberInput = New NumberInputControl.NumberInput()
         Me.WriterCodeInput = New NumberInputControl.NumberInput()
-        Me.DiscountUpDown = New System.Windows.Forms.NumericUpDown()
+        Me.LimitAmountUpDown = New System.Windows.Forms.NumericUpDown()
         Me.LimitUpDown = New System.Windows.Forms.NumericUpDown()
         Me.PriceUpDown = New System.Windows.Forms.NumericUpDown()
-        Me.QuantityUpDown = New System.Windows.Forms.NumericUpDown()
+        Me.PerCaseFeeUpDown = New System.Windows.Forms.NumericUpDown()
         Me.BranchComboBox = New System.Windows.Forms.ComboBox()
         Me.CategoryComboBox = New System.Windows.Forms.ComboBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.ComboBox2 = New System.Windows.Forms.ComboBox()
         Me.ComboBox3 = New System.Windows.Forms.ComboBox()
-        Me.DealerComboBox = New System.Windows.Forms.ComboBox()
+        Me.VatAccrualComboBox = New System.Windows.Forms.ComboBox()
         Me.DealerComboBox2 = New System.Windows.Forms.ComboBox()
         Me.GradeComboBox = New System.Windows.Forms.ComboBox()
         Me.PeriodComboBox = New System.Windows.Forms.ComboBox()
@@ -114,15 +114,15 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.RegionComboBox = New System.Windows.Forms.ComboBox()
         Me.SecondComboBox = New System.Windows.Forms.ComboBox()
         Me.StatusCombo = New System.Windows.Forms.ComboBox()
-        Me.ThirdComboBox = New System.Windows.Forms.ComboBox()
+        Me.MonthEndAmountComboBox = New System.Windows.Forms.ComboBox()
         Me.TypeComboBox = New System.Windows.Forms.ComboBox()
         Me.ActiveCheckBox = New System.Windows.Forms.CheckBox()
-        Me.AutoCheck = New System.Windows.Forms.CheckBox()
+        Me.TaxInvoiceCheck = New System.Windows.Forms.CheckBox()
         Me.AutoRenewCheckBox = New System.Windows.Forms.CheckBox()
         Me.CHK밴사용 = New System.Windows.Forms.CheckBox()
         Me.CHK사업자등록관리자비밀번호 = New System.Windows.Forms.CheckBox()
         Me.ConfirmCheckBox1 = New System.Windows.Forms.CheckBox()
-        Me.ConfirmCheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.DirectTradeCheckBox = New System.Windows.Forms.CheckBox()
         Me.CreditLimitCheckBox = New System.Windows.Forms.CheckBox()
         Me.ExemptCheckBox = New System.Windows.Forms.CheckBox()
         Me.FirstCheckBox = New System.Windows.Forms.CheckBox()
@@ -441,26 +441,26 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.TextBox4.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox4)
         '
-        ' TextBox6
+        ' ContactPhoneTextBox
         '
-        Me.TextBox6.Location = New System.Drawing.Point(8, 640)
-        Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox6)
+        Me.ContactPhoneTextBox.Location = New System.Drawing.Point(8, 640)
+        Me.ContactPhoneTextBox.Name = "ContactPhoneTextBox"
+        Me.ContactPhoneTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.ContactPhoneTextBox)
         '
-        ' TextBox8
+        ' TaxInvoiceMemoTextBox
         '
-        Me.TextBox8.Location = New System.Drawing.Point(166, 640)
-        Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox8)
+        Me.TaxInvoiceMemoTextBox.Location = New System.Drawing.Point(166, 640)
+        Me.TaxInvoiceMemoTextBox.Name = "TaxInvoiceMemoTextBox"
+        Me.TaxInvoiceMemoTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.TaxInvoiceMemoTextBox)
         '
-        ' TextBox9
+        ' BusinessRegistrationNumberTextBox
         '
-        Me.TextBox9.Location = New System.Drawing.Point(324, 640)
-        Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox9)
+        Me.BusinessRegistrationNumberTextBox.Location = New System.Drawing.Point(324, 640)
+        Me.BusinessRegistrationNumberTextBox.Name = "BusinessRegistrationNumberTextBox"
+        Me.BusinessRegistrationNumberTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.BusinessRegistrationNumberTextBox)
         '
         ' BlockReasonTextBox
         '
@@ -469,12 +469,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.BlockReasonTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.BlockReasonTextBox)
         '
-        ' CodeBox
+        ' ContactEmailBox
         '
-        Me.CodeBox.Location = New System.Drawing.Point(640, 640)
-        Me.CodeBox.Name = "CodeBox"
-        Me.CodeBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.CodeBox)
+        Me.ContactEmailBox.Location = New System.Drawing.Point(640, 640)
+        Me.ContactEmailBox.Name = "ContactEmailBox"
+        Me.ContactEmailBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.ContactEmailBox)
         '
         ' CodeTextBox
         '
@@ -504,12 +504,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.DealerNameBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.DealerNameBox)
         '
-        ' EmailTextBox
+        ' AdminPasswordTextBox
         '
-        Me.EmailTextBox.Location = New System.Drawing.Point(166, 670)
-        Me.EmailTextBox.Name = "EmailTextBox"
-        Me.EmailTextBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.EmailTextBox)
+        Me.AdminPasswordTextBox.Location = New System.Drawing.Point(166, 670)
+        Me.AdminPasswordTextBox.Name = "AdminPasswordTextBox"
+        Me.AdminPasswordTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.AdminPasswordTextBox)
         '
         ' MailAddressTextBox
         '
@@ -518,12 +518,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.MailAddressTextBox.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.MailAddressTextBox)
         '
-        ' NameBox
+        ' ContractDateBox
         '
-        Me.NameBox.Location = New System.Drawing.Point(482, 670)
-        Me.NameBox.Name = "NameBox"
-        Me.NameBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.NameBox)
+        Me.ContractDateBox.Location = New System.Drawing.Point(482, 670)
+        Me.ContractDateBox.Name = "ContractDateBox"
+        Me.ContractDateBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.ContractDateBox)
         '
         ' NameTextBox
         '
@@ -609,26 +609,26 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.TXT_BP_CODE.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TXT_BP_CODE)
         '
-        ' TextBox10
+        ' BusinessItemTextBox
         '
-        Me.TextBox10.Location = New System.Drawing.Point(8, 730)
-        Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox10)
+        Me.BusinessItemTextBox.Location = New System.Drawing.Point(8, 730)
+        Me.BusinessItemTextBox.Name = "BusinessItemTextBox"
+        Me.BusinessItemTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.BusinessItemTextBox)
         '
-        ' TextBox11
+        ' PostalCodeTextBox
         '
-        Me.TextBox11.Location = New System.Drawing.Point(166, 730)
-        Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox11)
+        Me.PostalCodeTextBox.Location = New System.Drawing.Point(166, 730)
+        Me.PostalCodeTextBox.Name = "PostalCodeTextBox"
+        Me.PostalCodeTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.PostalCodeTextBox)
         '
-        ' TextBox12
+        ' BusinessTypeTextBox
         '
-        Me.TextBox12.Location = New System.Drawing.Point(324, 730)
-        Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox12)
+        Me.BusinessTypeTextBox.Location = New System.Drawing.Point(324, 730)
+        Me.BusinessTypeTextBox.Name = "BusinessTypeTextBox"
+        Me.BusinessTypeTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.BusinessTypeTextBox)
         '
         ' TextBox13
         '
@@ -658,12 +658,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.TextBox5.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.TextBox5)
         '
-        ' TextBox7
+        ' RepresentativeNameTextBox
         '
-        Me.TextBox7.Location = New System.Drawing.Point(1114, 730)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.TextBox7)
+        Me.RepresentativeNameTextBox.Location = New System.Drawing.Point(1114, 730)
+        Me.RepresentativeNameTextBox.Name = "RepresentativeNameTextBox"
+        Me.RepresentativeNameTextBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.RepresentativeNameTextBox)
         '
         ' ZipTextBox
         '
@@ -714,19 +714,19 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.DiscountInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.DiscountInput)
         '
-        ' DiscountInput2
+        ' ReceivablesInput
         '
-        Me.DiscountInput2.Location = New System.Drawing.Point(874, 760)
-        Me.DiscountInput2.Name = "DiscountInput2"
-        Me.DiscountInput2.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.DiscountInput2)
+        Me.ReceivablesInput.Location = New System.Drawing.Point(874, 760)
+        Me.ReceivablesInput.Name = "ReceivablesInput"
+        Me.ReceivablesInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.ReceivablesInput)
         '
-        ' EighthNumberInput
+        ' PerformanceInput
         '
-        Me.EighthNumberInput.Location = New System.Drawing.Point(972, 760)
-        Me.EighthNumberInput.Name = "EighthNumberInput"
-        Me.EighthNumberInput.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.EighthNumberInput)
+        Me.PerformanceInput.Location = New System.Drawing.Point(972, 760)
+        Me.PerformanceInput.Name = "PerformanceInput"
+        Me.PerformanceInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.PerformanceInput)
         '
         ' FifthNumberInput
         '
@@ -777,19 +777,19 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.PhoneNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.PhoneNumberInput)
         '
-        ' QuantityInput
+        ' BranchInChargeInput
         '
-        Me.QuantityInput.Location = New System.Drawing.Point(400, 790)
-        Me.QuantityInput.Name = "QuantityInput"
-        Me.QuantityInput.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.QuantityInput)
+        Me.BranchInChargeInput.Location = New System.Drawing.Point(400, 790)
+        Me.BranchInChargeInput.Name = "BranchInChargeInput"
+        Me.BranchInChargeInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.BranchInChargeInput)
         '
-        ' QuantityInput2
+        ' BusinessNumberInput
         '
-        Me.QuantityInput2.Location = New System.Drawing.Point(498, 790)
-        Me.QuantityInput2.Name = "QuantityInput2"
-        Me.QuantityInput2.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.QuantityInput2)
+        Me.BusinessNumberInput.Location = New System.Drawing.Point(498, 790)
+        Me.BusinessNumberInput.Name = "BusinessNumberInput"
+        Me.BusinessNumberInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.BusinessNumberInput)
         '
         ' RateInput
         '
@@ -805,12 +805,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.SecondNumberInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.SecondNumberInput)
         '
-        ' SeventhNumberInput
+        ' OtherAmountInput
         '
-        Me.SeventhNumberInput.Location = New System.Drawing.Point(792, 790)
-        Me.SeventhNumberInput.Name = "SeventhNumberInput"
-        Me.SeventhNumberInput.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.SeventhNumberInput)
+        Me.OtherAmountInput.Location = New System.Drawing.Point(792, 790)
+        Me.OtherAmountInput.Name = "OtherAmountInput"
+        Me.OtherAmountInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.OtherAmountInput)
         '
         ' SixthNumberInput
         '
@@ -826,12 +826,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.SpecInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.SpecInput)
         '
-        ' StockInput
+        ' StoreCountInput
         '
-        Me.StockInput.Location = New System.Drawing.Point(1086, 790)
-        Me.StockInput.Name = "StockInput"
-        Me.StockInput.Size = New System.Drawing.Size(90, 22)
-        Me.Controls.Add(Me.StockInput)
+        Me.StoreCountInput.Location = New System.Drawing.Point(1086, 790)
+        Me.StoreCountInput.Name = "StoreCountInput"
+        Me.StoreCountInput.Size = New System.Drawing.Size(90, 22)
+        Me.Controls.Add(Me.StoreCountInput)
         '
         ' ThirdNumberInput
         '
@@ -847,12 +847,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.WriterCodeInput.Size = New System.Drawing.Size(90, 22)
         Me.Controls.Add(Me.WriterCodeInput)
         '
-        ' DiscountUpDown
+        ' LimitAmountUpDown
         '
-        Me.DiscountUpDown.Location = New System.Drawing.Point(8, 820)
-        Me.DiscountUpDown.Name = "DiscountUpDown"
-        Me.DiscountUpDown.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.DiscountUpDown)
+        Me.LimitAmountUpDown.Location = New System.Drawing.Point(8, 820)
+        Me.LimitAmountUpDown.Name = "LimitAmountUpDown"
+        Me.LimitAmountUpDown.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.LimitAmountUpDown)
         '
         ' LimitUpDown
         '
@@ -868,12 +868,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.PriceUpDown.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.PriceUpDown)
         '
-        ' QuantityUpDown
+        ' PerCaseFeeUpDown
         '
-        Me.QuantityUpDown.Location = New System.Drawing.Point(482, 820)
-        Me.QuantityUpDown.Name = "QuantityUpDown"
-        Me.QuantityUpDown.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.QuantityUpDown)
+        Me.PerCaseFeeUpDown.Location = New System.Drawing.Point(482, 820)
+        Me.PerCaseFeeUpDown.Name = "PerCaseFeeUpDown"
+        Me.PerCaseFeeUpDown.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.PerCaseFeeUpDown)
         '
         ' BranchComboBox
         '
@@ -910,12 +910,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.ComboBox3.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.ComboBox3)
         '
-        ' DealerComboBox
+        ' VatAccrualComboBox
         '
-        Me.DealerComboBox.Location = New System.Drawing.Point(166, 850)
-        Me.DealerComboBox.Name = "DealerComboBox"
-        Me.DealerComboBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.DealerComboBox)
+        Me.VatAccrualComboBox.Location = New System.Drawing.Point(166, 850)
+        Me.VatAccrualComboBox.Name = "VatAccrualComboBox"
+        Me.VatAccrualComboBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.VatAccrualComboBox)
         '
         ' DealerComboBox2
         '
@@ -966,12 +966,12 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.StatusCombo.Size = New System.Drawing.Size(150, 22)
         Me.Controls.Add(Me.StatusCombo)
         '
-        ' ThirdComboBox
+        ' MonthEndAmountComboBox
         '
-        Me.ThirdComboBox.Location = New System.Drawing.Point(166, 880)
-        Me.ThirdComboBox.Name = "ThirdComboBox"
-        Me.ThirdComboBox.Size = New System.Drawing.Size(150, 22)
-        Me.Controls.Add(Me.ThirdComboBox)
+        Me.MonthEndAmountComboBox.Location = New System.Drawing.Point(166, 880)
+        Me.MonthEndAmountComboBox.Name = "MonthEndAmountComboBox"
+        Me.MonthEndAmountComboBox.Size = New System.Drawing.Size(150, 22)
+        Me.Controls.Add(Me.MonthEndAmountComboBox)
         '
         ' TypeComboBox
         '
@@ -988,13 +988,13 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.ActiveCheckBox.Text = "ActiveCheckBox"
         Me.Controls.Add(Me.ActiveCheckBox)
         '
-        ' AutoCheck
+        ' TaxInvoiceCheck
         '
-        Me.AutoCheck.Location = New System.Drawing.Point(660, 880)
-        Me.AutoCheck.Name = "AutoCheck"
-        Me.AutoCheck.Size = New System.Drawing.Size(170, 22)
-        Me.AutoCheck.Text = "AutoCheck"
-        Me.Controls.Add(Me.AutoCheck)
+        Me.TaxInvoiceCheck.Location = New System.Drawing.Point(660, 880)
+        Me.TaxInvoiceCheck.Name = "TaxInvoiceCheck"
+        Me.TaxInvoiceCheck.Size = New System.Drawing.Size(170, 22)
+        Me.TaxInvoiceCheck.Text = "AutoCheck"
+        Me.Controls.Add(Me.TaxInvoiceCheck)
         '
         ' AutoRenewCheckBox
         '
@@ -1028,13 +1028,13 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         Me.ConfirmCheckBox1.Text = "ConfirmCheckBox1"
         Me.Controls.Add(Me.ConfirmCheckBox1)
         '
-        ' ConfirmCheckBox2
+        ' DirectTradeCheckBox
         '
-        Me.ConfirmCheckBox2.Location = New System.Drawing.Point(186, 910)
-        Me.ConfirmCheckBox2.Name = "ConfirmCheckBox2"
-        Me.ConfirmCheckBox2.Size = New System.Drawing.Size(170, 22)
-        Me.ConfirmCheckBox2.Text = "ConfirmCheckBox2"
-        Me.Controls.Add(Me.ConfirmCheckBox2)
+        Me.DirectTradeCheckBox.Location = New System.Drawing.Point(186, 910)
+        Me.DirectTradeCheckBox.Name = "DirectTradeCheckBox"
+        Me.DirectTradeCheckBox.Size = New System.Drawing.Size(170, 22)
+        Me.DirectTradeCheckBox.Text = "ConfirmCheckBox2"
+        Me.Controls.Add(Me.DirectTradeCheckBox)
         '
         ' CreditLimitCheckBox
         '
@@ -1642,10 +1642,10 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
         AddHandler TextBox5.KeyDown, AddressOf OnPartFourKeyDown
         AddHandler TextBox4.KeyDown, AddressOf OnPartFiveKeyDown
         AddHandler CHK밴사용.Click, AddressOf OnFirstFlagToggled
-        AddHandler ConfirmCheckBox2.Click, AddressOf OnSecondFlagToggled
-        AddHandler SeventhNumberInput.KeyUp, AddressOf OnAmountKeyUp
-        AddHandler DiscountInput2.KeyUp, AddressOf OnDiscountKeyUp
-        AddHandler EighthNumberInput.KeyUp, AddressOf OnQuantityKeyUp
+        AddHandler DirectTradeCheckBox.Click, AddressOf OnSecondFlagToggled
+        AddHandler OtherAmountInput.KeyUp, AddressOf OnAmountKeyUp
+        AddHandler ReceivablesInput.KeyUp, AddressOf OnDiscountKeyUp
+        AddHandler PerformanceInput.KeyUp, AddressOf OnQuantityKeyUp
         AddHandler SecondComboBox.TextChanged, AddressOf OnOptionChanged
         AddHandler ActiveCheckBox.Click, AddressOf ConfirmVirtualAccountUncheck
         AddHandler btn_부가세적립_적용.Click, AddressOf OnVatAccrualRequested

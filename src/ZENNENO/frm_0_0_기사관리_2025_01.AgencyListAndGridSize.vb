@@ -374,14 +374,14 @@ Partial Public Class frm_0_0_기사관리_2025_01
             AllSelected = True
             GetDetailPanel().Enabled = True
             GetActionPanel().Enabled = True
-            FilterPanel().Enabled = True
+            DriverInfoPanel().Enabled = True
             기사_전체기사선택20160328()
             기사_선택된_배달원자료_읽어오기()
             ResultsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex).Selected = True
         End If
         ' When KeySTS is set, the grade combo is disabled again after every click.
         If GlobalState.KeySTS = True Then
-            GetGradeComboBox2().Enabled = False
+            GetAccountNameComboBox().Enabled = False
         End If
     End Sub
 End Class

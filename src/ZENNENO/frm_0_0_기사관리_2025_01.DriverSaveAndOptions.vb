@@ -71,29 +71,29 @@ Partial Public Class frm_0_0_기사관리_2025_01
         End If
     End Sub
 
-    Private Sub ExpiredCheckBox_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MessageSendAllowedCheckBox_Click(sender As System.Object, e As System.EventArgs)
         Dim chk As Boolean
 
         ' Message permission uses the opposite convention to Wi-Fi: ticked means 1 and unticked
         ' means 0. Only a "Yes" answer writes to the database.
-        If ExpiredCheckBox.Checked = True Then
+        If MessageSendAllowedCheckBox.Checked = True Then
             chk = MsgBox(StringTable.StringTable.GetResourceString(339446), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
             If chk = True Then
-                ExpiredCheckBox.Checked = True
+                MessageSendAllowedCheckBox.Checked = True
                 AppGlobals.GlobalState.기사_메세지전송허용값 = 1      '2018-08-22
                 기사_메세지전송허용여부(1)
             Else
-                ExpiredCheckBox.Checked = False
+                MessageSendAllowedCheckBox.Checked = False
                 AppGlobals.GlobalState.기사_메세지전송허용값 = 0      '2018-08-22
             End If
         Else
             chk = MsgBox(StringTable.StringTable.GetResourceString(339550), MsgBoxStyle.YesNo) = MsgBoxResult.Yes
             If chk = True Then
-                ExpiredCheckBox.Checked = False
+                MessageSendAllowedCheckBox.Checked = False
                 AppGlobals.GlobalState.기사_메세지전송허용값 = 0      '2018-08-22
                 기사_메세지전송허용여부(0)
             Else
-                ExpiredCheckBox.Checked = True
+                MessageSendAllowedCheckBox.Checked = True
                 AppGlobals.GlobalState.기사_메세지전송허용값 = 1      '2018-08-22
             End If
         End If
@@ -184,12 +184,12 @@ Partial Public Class frm_0_0_기사관리_2025_01
                 AppGlobals.GlobalState.실행_SQL문 = StringTable.StringTable.GetResourceString(340036) & I_기사_마스터Key
 
                 If DataAccess2.ServerRegistry.Server01.ExecuteSQL(AppGlobals.GlobalState.실행_SQL문) <> -1 Then
-                    SaveButton.Text = StringTable.StringTable.GetResourceString(340138)
-                    SaveButton.BackColor = Color.SkyBlue
+                    RenameDriverButton.Text = StringTable.StringTable.GetResourceString(340138)
+                    RenameDriverButton.BackColor = Color.SkyBlue
                 Else
 
-                    SaveButton.BackColor = Color.Yellow
-                    SaveButton.Text = StringTable.StringTable.GetResourceString(340152)
+                    RenameDriverButton.BackColor = Color.Yellow
+                    RenameDriverButton.Text = StringTable.StringTable.GetResourceString(340152)
                     MsgBox(StringTable.StringTable.GetResourceString(340160) & AppGlobals.GlobalState.실행_SQL문 & StringTable.StringTable.GetResourceString(340190), vbCritical)
                 End If
 
@@ -203,8 +203,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
                 End If
 
-                SaveButton.BackColor = Color.Yellow
-                SaveButton.Text = StringTable.StringTable.GetResourceString(340476)
+                RenameDriverButton.BackColor = Color.Yellow
+                RenameDriverButton.Text = StringTable.StringTable.GetResourceString(340476)
             End If
 
             기사_기본자료읽기()
@@ -232,7 +232,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     End Sub
 
     Private Sub OnPhoneNumberClick(sender As System.Object, e As System.EventArgs)
-        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(PhoneMaskedTextBox, StringTable.StringTable.GetResourceString(340832))
+        DatePicking.DatePickerHelper.PickDateIntoMaskedBox(JoinDateMaskedTextBox, StringTable.StringTable.GetResourceString(340832))
     End Sub
 
     Public Sub 기사_자료저장하기_2017()
@@ -415,9 +415,9 @@ SaveError:
             기사_입력항목을clear하기() '입력항목을 clear해준다.
             GetDetailPanel().Enabled = True
             GetDriverNameBox().Enabled = True
-            FilterPanel.Enabled = True
+            DriverInfoPanel.Enabled = True
             ThumbnailPictureBox.Enabled = True
-            GetGradeComboBox2().Enabled = True
+            GetAccountNameComboBox().Enabled = True
             HasSelectedRow = False
         End If
 

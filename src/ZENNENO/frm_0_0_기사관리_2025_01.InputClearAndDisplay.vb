@@ -21,7 +21,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         SearchTextBox().Text = ""
         기사입력_기사명().Text = ""
         기사입력_입사일시().Text = Format(Now, "yyyy-MM-dd HH:mm")
-        PhoneMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
+        JoinDateMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
         GetRegionComboBox().Text = _driverCode
         기사입력_관리센터().Text = AppGlobals.GlobalState.CenterName
         기사입력_총무확인일시().Text = ""
@@ -46,10 +46,10 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         ' A registered account shows its name and locks the box.
         If AppGlobals.GlobalState.IsAccountRegistered = True Then
-            GetGradeComboBox2().Text = AppGlobals.GlobalState.AccountName
-            GetGradeComboBox2().Enabled = False
+            GetAccountNameComboBox().Text = AppGlobals.GlobalState.AccountName
+            GetAccountNameComboBox().Enabled = False
         Else
-            GetGradeComboBox2().Text = "계정미등록완료"
+            GetAccountNameComboBox().Text = "계정미등록완료"
         End If
 
         GetAgeInput().Text = CStr(0)
@@ -85,7 +85,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
     Sub 기사인증_초기화()
 
         GetBirthDateBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
-        PhoneMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
+        JoinDateMaskedTextBox().Text = Format(Now, "yyyy-MM-dd HH:mm")
         GetComboBox1().Text = ""
         GetComboBox2().Text = ""
 
@@ -274,7 +274,7 @@ Partial Public Class frm_0_0_기사관리_2025_01
         ' method runs.
         GetAgeInput().Text = CStr(ChargeAmount)
         GetKeywordTextBox().Text = Format(BranchCode, StringTable.StringTable.GetResourceString(365058))
-        GetGradeComboBox2().Text = CourierName
+        GetAccountNameComboBox().Text = CourierName
 
         Call 기사인증_기사_변수내용을text로옮기기()
 
@@ -336,9 +336,9 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
         ' Val of an empty or non-numeric value is 0, which leaves the box unchecked.
         If Val(ExpiryValue) <> 0 Then
-            GetExpiredCheckBox().Checked = True
+            GetMessageSendAllowedCheckBox().Checked = True
         Else
-            GetExpiredCheckBox().Checked = False
+            GetMessageSendAllowedCheckBox().Checked = False
         End If
 
         ' Starts empty, so a driver with no memo ends up unchecked.

@@ -54,7 +54,7 @@ Partial Public Class frm_0_0_상점관리A
         strSQL = strSQL & StringTable.StringTable.GetResourceString(429950) & bn & StringTable.StringTable.GetResourceString(429986)
         ' _hasOptionA is refreshed from the checkbox here, so it holds the on-screen state after
         ' every save.
-        If Me.ActiveCheckBox2.Checked = True Then
+        If Me.DeliveryTimeSettingCheckBox.Checked = True Then
             Me._hasOptionA = 1
         Else
             Me._hasOptionA = 0
@@ -87,7 +87,7 @@ Partial Public Class frm_0_0_상점관리A
 
         End If
         '-------------------------------------------
-        If Me.FeaturedCheckBox.Checked = True Then
+        If Me.ExpenseEvidenceCheckBox.Checked = True Then
             strSQL = strSQL & StringTable.StringTable.GetResourceString(430538)
         Else
             strSQL = strSQL & StringTable.StringTable.GetResourceString(430570)
@@ -104,7 +104,7 @@ Partial Public Class frm_0_0_상점관리A
         ' Errors in this routine are not raised; execution continues with the next statement.
         On Error Resume Next
         Dim nCurrPos As Integer = 0
-        _fieldValues(6) = BarcodeBox.Text
+        _fieldValues(6) = AddressBox.Text
         ' An empty address clears both coordinates before the search form opens.
         If Trim(_fieldValues(6)) = "" Then
             _fieldValues(33) = ""
@@ -130,7 +130,7 @@ Partial Public Class frm_0_0_상점관리A
                 _fieldValues(33) = AppGlobals.GlobalState.경도좌표
                 GetNotesBox.Text = AppGlobals.GlobalState.위도좌표
                 _fieldValues(34) = AppGlobals.GlobalState.위도좌표
-                BarcodeBox.Text = AppGlobals.GlobalState.건물주소
+                AddressBox.Text = AppGlobals.GlobalState.건물주소
                 _fieldValues(6) = AppGlobals.GlobalState.건물주소
             Else
                 If MsgBox(StringTable.StringTable.GetResourceString(430672), MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
@@ -144,15 +144,15 @@ Partial Public Class frm_0_0_상점관리A
                 ' _fieldValues(6) is overwritten below.
                 Call App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(430788), OriginalValues(6), AppGlobals.GlobalState.건물주소, AppGlobals.GlobalState.SlipDate, _selectedStoreId, _fieldValues(6))
 
-                BarcodeBox.Text = AppGlobals.GlobalState.건물주소
+                AddressBox.Text = AppGlobals.GlobalState.건물주소
                 _fieldValues(6) = AppGlobals.GlobalState.건물주소
 
                 ' nCurrPos is the grid row that is updated and reselected after the save.
-                If GetProductGrid.CurrentRow Is Nothing Then nCurrPos = -1 Else nCurrPos = GetProductGrid.CurrentRow.Index
+                If GetStoreGrid.CurrentRow Is Nothing Then nCurrPos = -1 Else nCurrPos = GetStoreGrid.CurrentRow.Index
                 If nCurrPos < 1 Then
 
                 Else
-                    nCurrPos = GetProductGrid.CurrentRow.Index
+                    nCurrPos = GetStoreGrid.CurrentRow.Index
                 End If
                 _fieldValues(33) = AppGlobals.GlobalState.경도좌표
                 _fieldValues(34) = AppGlobals.GlobalState.위도좌표
@@ -160,7 +160,7 @@ Partial Public Class frm_0_0_상점관리A
                 '------------------------------------------
                 GetCodeBox2.Text = _fieldValues(33)
                 GetNotesBox.Text = _fieldValues(34)
-                BarcodeBox.Text = _fieldValues(6)
+                AddressBox.Text = _fieldValues(6)
                 '-----------------------------
 
                 Dim strSQL As String = ""
@@ -176,14 +176,14 @@ Partial Public Class frm_0_0_상점관리A
                 If nCurrPos >= 0 Then
                     ' The grid row is updated in place, so the list shows the new address and
                     ' coordinates without a reload. Two cells receive the same building address.
-                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431040)).Value = AppGlobals.GlobalState.건물주소
-                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431048)).Value = AppGlobals.GlobalState.건물주소
-                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431056)).Value = AppGlobals.GlobalState.경도좌표
-                    GetProductGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431068)).Value = AppGlobals.GlobalState.위도좌표
+                    GetStoreGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431040)).Value = AppGlobals.GlobalState.건물주소
+                    GetStoreGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431048)).Value = AppGlobals.GlobalState.건물주소
+                    GetStoreGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431056)).Value = AppGlobals.GlobalState.경도좌표
+                    GetStoreGrid.Rows(nCurrPos).Cells(StringTable.StringTable.GetResourceString(431068)).Value = AppGlobals.GlobalState.위도좌표
                     ' DoEvents lets the grid process pending messages before the row is reselected.
                     Application.DoEvents()
-                    GetProductGrid.Rows(nCurrPos).Selected = True
-                    GetProductGrid.CurrentCell = GetProductGrid.Rows(nCurrPos).Cells(0)
+                    GetStoreGrid.Rows(nCurrPos).Selected = True
+                    GetStoreGrid.CurrentCell = GetStoreGrid.Rows(nCurrPos).Cells(0)
                 End If
                 ' The selected store is read again, so the arrays match what was just saved.
                 Call 상점_선택된_상점자료_읽어오기()
@@ -275,10 +275,10 @@ Partial Public Class frm_0_0_상점관리A
         ' This one flag sets both checkboxes together.
         If Me.AddFeeFlag = 1 Then
             Me.GetTaxableCheck.Checked = True
-            Me.GetActiveCheckBox2.Checked = True
+            Me.GetDeliveryTimeSettingCheckBox.Checked = True
         Else
             Me.GetTaxableCheck.Checked = False
-            Me.GetActiveCheckBox2.Checked = False
+            Me.GetDeliveryTimeSettingCheckBox.Checked = False
         End If
     End Sub
 End Class

@@ -41,10 +41,10 @@ Partial Public Class frm_0_0_상점관리A
         _fieldValues(1) = _fieldValues(1).Replace(StringTable.StringTable.GetResourceString(429126), "")
 
         _fieldValues(2) = Me.CodeBox().Text
-        _fieldValues(3) = Me.SecondaryPhoneInput().Text
+        _fieldValues(3) = Me.MobilePhoneInput().Text
         _fieldValues(4) = Me.PhoneInput().Text
-        _fieldValues(5) = Me.GetSearchBox2().Text
-        _fieldValues(6) = Me.BarcodeBox().Text
+        _fieldValues(5) = Me.GetRegistrationDateBox().Text
+        _fieldValues(6) = Me.AddressBox().Text
         _fieldValues(8) = Me.TitleLabel().Text
         _fieldValues(9) = Me.GetSortCombo3().Text
 
@@ -72,7 +72,7 @@ Partial Public Class frm_0_0_상점관리A
             _fieldValues(17) = StringTable.StringTable.GetResourceString(429144)
         End If
 
-        _fieldValues(18) = CStr(Me.GetStockUpDown().Value)
+        _fieldValues(18) = CStr(Me.GetVersionUpDown().Value)
 
         If (Me.GetActiveCheck3().Checked = True) Then
             _fieldValues(19) = StringTable.StringTable.GetResourceString(429150)
@@ -251,7 +251,7 @@ Partial Public Class frm_0_0_상점관리A
         _addressText = Me.GetSixthTextBox().Text.Trim
         _businessType = Me.GetFifthTextBox().Text
 
-        If (Me.ActiveCheckBox2().Checked = True) Then
+        If (Me.DeliveryTimeSettingCheckBox().Checked = True) Then
             _hasOptionA = 1
         Else
             _hasOptionA = 0
@@ -259,10 +259,10 @@ Partial Public Class frm_0_0_상점관리A
 
         ' NumericUpDown.Value is Decimal, and Convert.ToInt32 rounds it to the nearest integer,
         ' ties to even.
-        _filterMode = Convert.ToInt32(Me.MinimumUpDown().Value)
-        _priceLevel = Convert.ToInt32(Me.PriceUpDown().Value)
-        _itemCount = Convert.ToInt32(Me.MaximumUpDown().Value)
-        _bundleCount = Convert.ToInt32(Me.QuantityUpDown().Value)
+        _filterMode = Convert.ToInt32(Me.OrderStartHourUpDown().Value)
+        _priceLevel = Convert.ToInt32(Me.OrderStartMinuteUpDown().Value)
+        _itemCount = Convert.ToInt32(Me.OrderEndHourUpDown().Value)
+        _bundleCount = Convert.ToInt32(Me.OrderEndMinuteUpDown().Value)
 
         If (Me.AutoSaveCheckBox().Checked = True) Then
             _bundleFee = 1
@@ -280,9 +280,9 @@ Partial Public Class frm_0_0_상점관리A
 
         ' Each part is cut to 3, 2 and 5 characters, so the code is at most 10 characters long.
         ' Longer box text is silently truncated.
-        _composedCode = Mid(Me.GetOwnerBox().Text & StringTable.StringTable.GetResourceString(429654), 1, 3)
-        _composedCode &= Mid(Me.GetRemarkBox().Text & StringTable.StringTable.GetResourceString(429668), 1, 2)
-        _composedCode &= Mid(Me.GetSearchBox().Text & StringTable.StringTable.GetResourceString(429682), 1, 5)
+        _composedCode = Mid(Me.GetBusinessNumber1Box().Text & StringTable.StringTable.GetResourceString(429654), 1, 3)
+        _composedCode &= Mid(Me.GetBusinessNumber2Box().Text & StringTable.StringTable.GetResourceString(429668), 1, 2)
+        _composedCode &= Mid(Me.GetBusinessNumber3Box().Text & StringTable.StringTable.GetResourceString(429682), 1, 5)
 
         ' Roles 3 and 2 always get fixed contact texts. Every other role takes the category combo
         ' text, whatever the check box state.
@@ -320,7 +320,7 @@ Partial Public Class frm_0_0_상점관리A
 
         If (Me.GetCategoryCombo().Text = StringTable.StringTable.GetResourceString(429744)) Then
             _batchSize = 1
-            _linkedCode = Me.GetBarcodeBox().Text
+            _linkedCode = Me.GetAddressBox().Text
             ' Empty or non-numeric text gives 0 instead of raising out of this sub. Negative values
             ' are clamped to 0.
             If Not Integer.TryParse(Me.GetQuantityInput3().TextNoComma, _agencyCodeValue) Then _agencyCodeValue = 0
@@ -339,8 +339,8 @@ Partial Public Class frm_0_0_상점관리A
 
         ' The Val result is always replaced. Text that parses keeps its value ("2.5" gives 2.5),
         ' and any other text ends as 1.
-        amountText = Me.AmountInput01().TextNoComma
-        _amountFactor = CSng(Val(Me.AmountInput01().TextNoComma))
+        amountText = Me.DistanceFareOptionInput().TextNoComma
+        _amountFactor = CSng(Val(Me.DistanceFareOptionInput().TextNoComma))
         ' Return ends the sub, so any step added later must go above this line.
         If Single.TryParse(amountText, _amountFactor) Then Return
         _amountFactor = 1
@@ -351,8 +351,8 @@ Partial Public Class frm_0_0_상점관리A
 
     End Sub
 
-    Private Sub BarcodeBox_MouseClick(sender As Object, e As MouseEventArgs)
-        Dim box As MaskedTextBox = Me.GetBarcodeBox()
+    Private Sub AddressBox_MouseClick(sender As Object, e As MouseEventArgs)
+        Dim box As MaskedTextBox = Me.GetAddressBox()
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(box, StringTable.StringTable.GetResourceString(429774))
         Me.SetBarcodeBox2(box)
     End Sub
@@ -376,11 +376,11 @@ Partial Public Class frm_0_0_상점관리A
         find_idx = -1
 
         ' With zero rows the loop does not run.
-        Dim ucount_id = Me.GetProductGrid().RowCount - 1
+        Dim ucount_id = Me.GetStoreGrid().RowCount - 1
         For i = 0 To ucount_id Step 1
             ' The cell Value is an Object compared with a Long, so late binding performs the
             ' comparison.
-            If Me.GetProductGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(429788)).Value = Me._selectedStoreId Then
+            If Me.GetStoreGrid().Rows(i).Cells(StringTable.StringTable.GetResourceString(429788)).Value = Me._selectedStoreId Then
                 find_idx = i
                 Exit For
             End If
@@ -391,10 +391,10 @@ Partial Public Class frm_0_0_상점관리A
         If find_idx < 0 Then
             Exit Sub
         End If
-        Me.GetProductGrid().Rows(find_idx).Selected = True
+        Me.GetStoreGrid().Rows(find_idx).Selected = True
         ' Setting CurrentCell makes the row current, not only highlighted, before the details are
         ' read.
-        Me.GetProductGrid().CurrentCell = Me.GetProductGrid().Rows(find_idx).Cells(0)
+        Me.GetStoreGrid().CurrentCell = Me.GetStoreGrid().Rows(find_idx).Cells(0)
 
         상점_선택된_상점자료_읽어오기()
 

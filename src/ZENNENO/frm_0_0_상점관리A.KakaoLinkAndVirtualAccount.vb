@@ -101,16 +101,16 @@ Partial Public Class frm_0_0_상점관리A
     ''' 0, so a stale number is not saved later.
     ''' </summary>
     Private Sub OnKakaoLinkCheckChanged(sender As Object, e As EventArgs)
-        If GetActiveCheckBox4().Checked = True Then
+        If GetKakaoLinkCheckBox().Checked = True Then
             GlobalState.카카오연동순위 = 1
-            GetQuantityTextBox().Visible = True
+            GetKakaoLinkCodeTextBox().Visible = True
             GetStatusLabel4().Visible = True
         Else
-            GetActiveCheckBox4().Checked = False
-            GetQuantityTextBox().Visible = False
+            GetKakaoLinkCheckBox().Checked = False
+            GetKakaoLinkCodeTextBox().Visible = False
             GetStatusLabel4().Visible = False
 
-            GetQuantityTextBox().Text = ""
+            GetKakaoLinkCodeTextBox().Text = ""
             GlobalState.카카오연동순위 = 0
         End If
     End Sub
@@ -123,7 +123,7 @@ Partial Public Class frm_0_0_상점관리A
     ''' </summary>
     Public Sub 카카오연동_기록하기_20180914()
 
-        GlobalState.카카오연동번호 = GetQuantityTextBox().Text.ToUpper
+        GlobalState.카카오연동번호 = GetKakaoLinkCodeTextBox().Text.ToUpper
 
 
         ' A number is accepted only if it contains "+82" and is 13 characters long after trimming,
@@ -132,7 +132,7 @@ Partial Public Class frm_0_0_상점관리A
         If GlobalState.카카오연동번호.IndexOf("+82") >= 0 And GlobalState.카카오연동번호.Trim().Length = 13 Then
 
         Else
-            GetQuantityTextBox().Text = ""
+            GetKakaoLinkCodeTextBox().Text = ""
             GlobalState.카카오연동순위 = 0
         End If
 
@@ -224,20 +224,20 @@ Partial Public Class frm_0_0_상점관리A
         Dim int_최종건수 As Integer = -1
 
         ' Layout is suspended so the grid is not redrawn once per row.
-        GetProductGrid().SuspendLayout()
+        GetStoreGrid().SuspendLayout()
 
         _allSelected2 = False
 
-        For int_Count As Integer = 0 To GetProductGrid().RowCount - 1
+        For int_Count As Integer = 0 To GetStoreGrid().RowCount - 1
 
-            If GetProductGrid().Rows(int_Count).Cells(0).Value = True Then
+            If GetStoreGrid().Rows(int_Count).Cells(0).Value = True Then
                 int_선택된건수 += 1
                 int_최종건수 = int_Count
-                GetProductGrid().Rows(int_Count).Selected = True
+                GetStoreGrid().Rows(int_Count).Selected = True
 
                 _allSelected2 = True
             Else
-                GetProductGrid().Rows(int_Count).Selected = False
+                GetStoreGrid().Rows(int_Count).Selected = False
             End If
 
         Next
@@ -246,7 +246,7 @@ Partial Public Class frm_0_0_상점관리A
         If _allSelected2 = False Then
             상점_입력항목을clear하기(False)
 
-            ThumbnailPictureBox().Enabled = True
+            DeletePictureBox().Enabled = True
             _allSelected2 = False
             GetCodeLabel3().Visible = True
             DiscountCheckBox().Visible = True
@@ -264,7 +264,7 @@ Partial Public Class frm_0_0_상점관리A
 
         End If
 
-        GetProductGrid().ResumeLayout()
+        GetStoreGrid().ResumeLayout()
 
         If int_선택된건수 = 1 Then
             I_최종CHECK라인 = int_최종건수

@@ -105,11 +105,11 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         If blsw = True Then
-            ContentPanel02.Visible = True
+            BranchSelectPanel.Visible = True
             GetBranchComboBox.Items.Clear()
             RecordLoader.FillComboFromQuery(GetBranchComboBox, GlobalState.g_str_sales_code)
         Else
-            ContentPanel02.Visible = False
+            BranchSelectPanel.Visible = False
         End If
 
         ' The store code starts as the current database name and is replaced when another store is
@@ -122,14 +122,14 @@ Partial Public Class frm_0_0_상점관리A
         blsw = ReportBuilder.FailedCount = 1 Or GlobalState.g_str_Sales_Class_G2 = 1
 
         If blsw = True Then
-            RecordLoader.FillComboFromGrid(GetCategoryCombo2, My.Forms.frm_0_0대리점관리자용.StoreGrid)
-            GetCategoryCombo2.Text = StoreCode
-            ContentPanel01.Visible = True
+            RecordLoader.FillComboFromGrid(GetStoreCombo, My.Forms.frm_0_0대리점관리자용.StoreGrid)
+            GetStoreCombo.Text = StoreCode
+            AgencySelectPanel.Visible = True
         Else
-            ContentPanel01.Visible = False
-            GetCategoryCombo2.Items.Clear()
-            GetCategoryCombo2.Items.Add(StoreCode)
-            GetCategoryCombo2.SelectedIndex = 0
+            AgencySelectPanel.Visible = False
+            GetStoreCombo.Items.Clear()
+            GetStoreCombo.Items.Add(StoreCode)
+            GetStoreCombo.SelectedIndex = 0
         End If
 
         Call InitializeComboBoxes()
@@ -161,21 +161,21 @@ Partial Public Class frm_0_0_상점관리A
         상점_기본폼을초기화시키기()
 
         ' _checkSixState mirrors the GPRS switch and _dayCount mirrors the SIM switch as 1 or 0;
-        ' InfoLabel05's image marks on and InfoLabel07's marks off.
+        ' UsedImageLabel's image marks on and UnusedImageLabel's marks off.
         If GlobalState.g_sales_Sw_GPRS = 1 Then
             _checkSixState = 1
-            InfoLabel13.Image = InfoLabel05.Image
+            SurchargeAreaStoreViewLabel.Image = UsedImageLabel.Image
         Else
             _checkSixState = 0
-            InfoLabel13.Image = InfoLabel07.Image
+            SurchargeAreaStoreViewLabel.Image = UnusedImageLabel.Image
         End If
 
         If GlobalState.g_sales_Sw_SIM = 1 Then
             _dayCount = 1
-            InfoLabel12.Image = InfoLabel05.Image
+            PackingDoneLabel.Image = UsedImageLabel.Image
         Else
             _dayCount = 0
-            InfoLabel12.Image = InfoLabel07.Image
+            PackingDoneLabel.Image = UnusedImageLabel.Image
         End If
 
         ' The order of these 18 labels fixes the day mapping used by ToggleSeatColor: element n is
@@ -184,7 +184,7 @@ Partial Public Class frm_0_0_상점관리A
         ColorCells = New Label(17) {GetActionLabel2, GetFooterLabel2, GetReasonLabel, GetWarningLabel,
       GetCodeHintLabel, GetTaxLabel2, GetUnitLabel, GetLabel08, GetCodeLabel2, GetStockLabel4,
       GetPriceLabel, GetNameLabel3, GetFifteenthLabel, GetFourteenthLabel, GetThirteenthLabel,
-      GetTwelfthLabel, GetEleventhLabel, InfoLabel23}
+      GetTwelfthLabel, GetEleventhLabel, DistanceFareOptionLabel}
 
         '==============================
         '   상점설정 표시 
@@ -240,7 +240,7 @@ Partial Public Class frm_0_0_상점관리A
     Private Sub OnStoreComboChanged(sender As Object, e As System.EventArgs)
         Dim cmb상점_이름 As String
 
-        cmb상점_이름 = GetCategoryCombo2.Text
+        cmb상점_이름 = GetStoreCombo.Text
 
         ' The store is reloaded only when the combo text differs from the last loaded name, so
         ' repeated change events for the same text do nothing.
@@ -261,7 +261,7 @@ Partial Public Class frm_0_0_상점관리A
     Public Sub 상점_기본자료읽기()
 
         ' With an empty store code nothing is queried, and the grid keeps its previous rows.
-        If GetCategoryCombo2.Text.Trim = "" Then Exit Sub
+        If GetStoreCombo.Text.Trim = "" Then Exit Sub
 
         Dim sSql As StringBuilder
         Dim strSalesSelect_start As String
@@ -273,7 +273,7 @@ Partial Public Class frm_0_0_상점관리A
 
         sSql.AppendLine("SELECT " + strSalesSelect_start)
         sSql.AppendLine("FROM tb_sales_basic")
-        sSql.AppendLine("WHERE sales_code = '" & GetCategoryCombo2.Text.Trim.Replace("'", "''") & "' ")
+        sSql.AppendLine("WHERE sales_code = '" & GetStoreCombo.Text.Trim.Replace("'", "''") & "' ")
         ' Only rows with sales_status '1' are listed.
         sSql.AppendLine("AND sales_status = '1'")
 
@@ -283,7 +283,7 @@ Partial Public Class frm_0_0_상점관리A
             MessageBox.Show("자료 조회중 오류입니다.")
         Else
             _storeBindingSource.DataSource = m_dt상점관리
-            GetProductGrid.DataSource = _storeBindingSource
+            GetStoreGrid.DataSource = _storeBindingSource
             ' The filter is applied to the new binding before shading and column setup, because
             ' the shading pass walks the rows the grid currently shows.
             Call 상점_필터적용()
@@ -346,7 +346,7 @@ Partial Public Class frm_0_0_상점관리A
         Dim rowStyle As System.Drawing.Color
         Dim nCount2 As Integer
 
-        If GetProductGrid.RowCount = 0 Then
+        If GetStoreGrid.RowCount = 0 Then
             Exit Sub
         End If
 
@@ -355,8 +355,8 @@ Partial Public Class frm_0_0_상점관리A
         ' nNo flips sign each time sales_code differs from the previous row, so consecutive rows
         ' with the same code share one shade and groups alternate. For codes A, A, B, C the shades
         ' are white, white, light gray, white; the first row is always white.
-        For nRowCount = 0 To (GetProductGrid.RowCount - 1)
-            xRow = GetProductGrid.Rows(nRowCount)
+        For nRowCount = 0 To (GetStoreGrid.RowCount - 1)
+            xRow = GetStoreGrid.Rows(nRowCount)
 
             ' This requires a sales_code column in the result; a DBNull value becomes an empty
             ' string.
@@ -374,7 +374,7 @@ Partial Public Class frm_0_0_상점관리A
                 xRow.Cells(nCount2).Style.BackColor = rowStyle
             Next
 
-            If GetProductGrid.Columns.Contains("yes_no_cnt") = True Then
+            If GetStoreGrid.Columns.Contains("yes_no_cnt") = True Then
                 xRow.Cells("yes_no_cnt").Style.BackColor = rowStyle
             End If
 
@@ -407,25 +407,25 @@ Partial Public Class frm_0_0_상점관리A
 
         Dim field As String
         For Each field In fields
-            If GetProductGrid.Columns.Contains(field) = True Then
-                GetProductGrid.Columns(field).Visible = False
+            If GetStoreGrid.Columns.Contains(field) = True Then
+                GetStoreGrid.Columns(field).Visible = False
             End If
         Next
 
-        If GetProductGrid.Columns.Contains("nDisplay_sales_name") Then
-            With GetProductGrid.Columns("nDisplay_sales_name")
+        If GetStoreGrid.Columns.Contains("nDisplay_sales_name") Then
+            With GetStoreGrid.Columns("nDisplay_sales_name")
                 .Visible = True
                 ' DisplayIndex 1 puts the display name right after the check column.
                 .DisplayIndex = 1
             End With
         End If
 
-        With GetProductGrid.Columns(0)
+        With GetStoreGrid.Columns(0)
             .Width = GetRefreshButton.Width
             .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         End With
 
-        GetProductGrid.ClearSelection()
+        GetStoreGrid.ClearSelection()
 
     End Sub
 
@@ -464,11 +464,11 @@ Partial Public Class frm_0_0_상점관리A
         StoreCode = GetBranchComboBox.Text
 
         If ReportBuilder.FailedCount = 1 Or GlobalState.g_str_Sales_Class_G2 = 1 Then
-            Call RecordLoader.FillComboFromSecondaryQuery(GetCategoryCombo2, StoreCode)
-            GetCategoryCombo2.Text = StoreCode
-            ContentPanel01.Visible = True
+            Call RecordLoader.FillComboFromSecondaryQuery(GetStoreCombo, StoreCode)
+            GetStoreCombo.Text = StoreCode
+            AgencySelectPanel.Visible = True
         Else
-            ContentPanel01.Visible = False
+            AgencySelectPanel.Visible = False
         End If
     End Sub
 
@@ -512,16 +512,16 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         Dim nRow As Integer
-        GetProductGrid.CurrentCell = GetProductGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        GetStoreGrid.CurrentCell = GetStoreGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
         nRow = e.RowIndex
 
         ' A click in column 0 toggles the row's check. When the helper leaves nCurrentRow below
         ' zero, no row is loaded and the method stops.
         If e.ColumnIndex = 0 Then
-            If GetProductGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True Then
-                GetProductGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
+            If GetStoreGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True Then
+                GetStoreGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
             Else
-                GetProductGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True
+                GetStoreGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = True
             End If
             Dim nCurrentRow As Integer
 
@@ -540,7 +540,7 @@ Partial Public Class frm_0_0_상점관리A
         _allSelected2 = False
         _allSelected = True
 
-        GetProductGrid.CurrentCell = GetProductGrid.Rows(nRow).Cells(0)
+        GetStoreGrid.CurrentCell = GetStoreGrid.Rows(nRow).Cells(0)
 
         상점_전체선택_또는_전체취소_20160706(nRow)
         GetCodeLabel3.Enabled = True
@@ -550,7 +550,7 @@ Partial Public Class frm_0_0_상점관리A
 
         ' The clicked column stays selected on the row that was finally loaded, which differs from
         ' the clicked row when a check toggle picked another one.
-        GetProductGrid.Rows(nRow).Cells(e.ColumnIndex).Selected = True
+        GetStoreGrid.Rows(nRow).Cells(e.ColumnIndex).Selected = True
 
         System.Windows.Forms.Application.DoEvents()
 
