@@ -988,7 +988,7 @@ Public Class QuickErrandTests
             form.GetCommentBox.Text = "도착고객"
             form.GetInputTextBox01.Text = "01012345678"
             form.StatusLabel2.Text = "4,500"
-            form.QuickErrandButton03.PerformClick()
+            form.MediumCargoButton.PerformClick()
 
             form.NewInputButton.PerformClick()
 
@@ -997,7 +997,7 @@ Public Class QuickErrandTests
             Assert.Equal("", form.GetCommentBox.Text)
             Assert.Equal("", form.GetInputTextBox01.Text)
             Assert.Equal("", form.StatusLabel2.Text)
-            Assert.Equal(Drawing.Color.White, form.QuickErrandButton03.BackColor)
+            Assert.Equal(Drawing.Color.White, form.MediumCargoButton.BackColor)
         End Using
     End Sub
 
@@ -1084,20 +1084,20 @@ Public Class QuickErrandTests
             Dim form As New ZENNENO.frm_41_퀵심부름_2023
             run.Open(form)
 
-            form.QuickErrandButton03.PerformClick()
-            form.QuickErrandButton11.PerformClick()
-            form.QuickErrandButton10.PerformClick()
-            form.QuickErrandButton09.PerformClick()
-            form.QuickErrandButton08.PerformClick()
+            form.MediumCargoButton.PerformClick()
+            form.LargeCargoButton.PerformClick()
+            form.DesignatedDispatchButton.PerformClick()
+            form.OneWayButton.PerformClick()
+            form.PickupBusinessNameButton.PerformClick()
 
-            Assert.Equal(Drawing.Color.Yellow, form.QuickErrandButton11.BackColor)
-            Assert.Equal(Drawing.Color.White, form.QuickErrandButton03.BackColor)
-            Assert.Equal(Drawing.Color.Yellow, form.QuickErrandButton10.BackColor)
-            Assert.Equal(Drawing.Color.White, form.QuickErrandButton14.BackColor)
-            Assert.Equal(Drawing.Color.Yellow, form.QuickErrandButton09.BackColor)
-            Assert.Equal(Drawing.Color.White, form.QuickErrandButton13.BackColor)
-            Assert.Equal(Drawing.Color.Yellow, form.QuickErrandButton08.BackColor)
-            Assert.Equal(Drawing.Color.White, form.QuickErrandButton12.BackColor)
+            Assert.Equal(Drawing.Color.Yellow, form.LargeCargoButton.BackColor)
+            Assert.Equal(Drawing.Color.White, form.MediumCargoButton.BackColor)
+            Assert.Equal(Drawing.Color.Yellow, form.DesignatedDispatchButton.BackColor)
+            Assert.Equal(Drawing.Color.White, form.DirectDispatchButton.BackColor)
+            Assert.Equal(Drawing.Color.Yellow, form.OneWayButton.BackColor)
+            Assert.Equal(Drawing.Color.White, form.RoundTripButton.BackColor)
+            Assert.Equal(Drawing.Color.Yellow, form.PickupBusinessNameButton.BackColor)
+            Assert.Equal(Drawing.Color.White, form.RecipientButton.BackColor)
         End Using
     End Sub
 End Class

@@ -2,26 +2,26 @@ Namespace ZENNENO
 Partial Class frm_41_퀵심부름_2023
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents QuickErrandButton01 As Button
-    Friend WithEvents QuickErrandButton02 As Button
-    Friend WithEvents QuickErrandButton03 As Button
-    Friend WithEvents QuickErrandButton04 As Button
-    Friend WithEvents QuickErrandButton05 As Button
-    Friend WithEvents QuickErrandButton06 As Button
-    Friend WithEvents QuickErrandButton07 As Button
-    Friend WithEvents QuickErrandButton08 As Button
-    Friend WithEvents QuickErrandButton09 As Button
-    Friend WithEvents QuickErrandButton10 As Button
-    Friend WithEvents QuickErrandButton11 As Button
-    Friend WithEvents QuickErrandButton12 As Button
-    Friend WithEvents QuickErrandButton13 As Button
-    Friend WithEvents QuickErrandButton14 As Button
-    Friend WithEvents QuickErrandButton15 As Button
-    Friend WithEvents QuickErrandButton16 As Button
-    Friend WithEvents QuickErrandButton17 As Button
-    Friend WithEvents QuickErrandButton18 As Button
-    Friend WithEvents QuickErrandButton19 As Button
-    Friend WithEvents QuickErrandButton20 As Button
+    Friend WithEvents SmallCargoButton As Button
+    Friend WithEvents FreeCompetitionButton As Button
+    Friend WithEvents MediumCargoButton As Button
+    Friend WithEvents PersonInChargeButton As Button
+    Friend WithEvents CombinedLoadButton As Button
+    Friend WithEvents SameDayDispatchButton As Button
+    Friend WithEvents HandCargoButton As Button
+    Friend WithEvents PickupBusinessNameButton As Button
+    Friend WithEvents OneWayButton As Button
+    Friend WithEvents DesignatedDispatchButton As Button
+    Friend WithEvents LargeCargoButton As Button
+    Friend WithEvents RecipientButton As Button
+    Friend WithEvents RoundTripButton As Button
+    Friend WithEvents DirectDispatchButton As Button
+    Friend WithEvents CargoDeliveryButton As Button
+    Friend WithEvents ContractVehicleButton As Button
+    Friend WithEvents ViaButton As Button
+    Friend WithEvents CircuitDeliveryButton As Button
+    Friend WithEvents PhoneCallButton As Button
+    Friend WithEvents PickupPhoneButton As Button
     Friend WithEvents QuickErrandButton21 As Button
     Friend WithEvents QuickErrandButton22 As Button
     Friend WithEvents QuickErrandButton23 As Button

@@ -62,23 +62,23 @@ Partial Public Class frm_41_퀵심부름_2023
                 ' CustomerPhone1 holds the chosen cargo type. 해당내용_임시보관하기 saves it as
                 ' SavedDeliveryOption.
                 CustomerPhone1 = "화물전달"
-                GetActionButton15().BackColor = Color.Yellow
+                GetCargoDeliveryButton().BackColor = Color.Yellow
                 DeliveryOptionLabel = "화물전달"
             Case "소화물_버튼"
                 CustomerPhone1 = "소화물"
-                CloseButton().BackColor = Color.Yellow
+                GetSmallCargoButton().BackColor = Color.Yellow
                 DeliveryOptionLabel = "화물전달"
             Case "중화물_버튼"
                 CustomerPhone1 = "중화물"
-                GetActionButton03().BackColor = Color.Yellow
+                GetMediumCargoButton().BackColor = Color.Yellow
                 DeliveryOptionLabel = "화물전달"
             Case "손화물_버튼"
                 CustomerPhone1 = "손화물"
-                GetActionButton07().BackColor = Color.Yellow
+                GetHandCargoButton().BackColor = Color.Yellow
                 DeliveryOptionLabel = "화물전달"
             Case "대형화물_버튼"
                 CustomerPhone1 = "대형화물"
-                GetActionButton11().BackColor = Color.Yellow
+                GetLargeCargoButton().BackColor = Color.Yellow
                 DeliveryOptionLabel = "화물전달"
 
         End Select
@@ -88,11 +88,11 @@ Partial Public Class frm_41_퀵심부름_2023
     ''' Besides the colours, this also clears DetailFilter, so any cargo click discards that filter.
     ''' </summary>
     Public Sub 배송버턴_초기화()
-        GetActionButton15().BackColor = Color.White
-        CloseButton().BackColor = Color.White
-        GetActionButton03().BackColor = Color.White
-        GetActionButton07().BackColor = Color.White
-        GetActionButton11().BackColor = Color.White
+        GetCargoDeliveryButton().BackColor = Color.White
+        GetSmallCargoButton().BackColor = Color.White
+        GetMediumCargoButton().BackColor = Color.White
+        GetHandCargoButton().BackColor = Color.White
+        GetLargeCargoButton().BackColor = Color.White
         DetailFilter = ""
     End Sub
 
@@ -106,36 +106,36 @@ Partial Public Class frm_41_퀵심부름_2023
         Select Case gubun
             Case "직접배차_버튼"
                 CustomerPhone2 = "직접배차"
-                GetActionButton14().BackColor = Color.Yellow
+                GetDirectDispatchButton().BackColor = Color.Yellow
                 DispatchOptionLabel = "❶직접배차"
             Case "지정배차_버튼"
                 CustomerPhone2 = "지정배차"
-                GetActionButton10().BackColor = Color.Yellow
+                GetDesignatedDispatchButton().BackColor = Color.Yellow
                 DispatchOptionLabel = "❷지정배차"
             Case "자유경쟁_버튼"
                 ' The button is named 자유경쟁, but the stored value is 자유배차, matching the label
                 ' below.
                 CustomerPhone2 = "자유배차"
-                GetActionButton02().BackColor = Color.Yellow
+                GetFreeCompetitionButton().BackColor = Color.Yellow
                 DispatchOptionLabel = "❸자유배차"
             Case "지입차사용_버튼"
                 CustomerPhone2 = "지입차사용"
-                PrintButton().BackColor = Color.Yellow
+                GetContractVehicleButton().BackColor = Color.Yellow
                 DispatchOptionLabel = "❹지입차사용"
             Case "당일배차_버튼"
                 CustomerPhone2 = "당일배차"
-                GetActionButton06().BackColor = Color.Yellow
+                GetSameDayDispatchButton().BackColor = Color.Yellow
                 DispatchOptionLabel = "❺당일배차"
         End Select
 
     End Sub
     Public Sub 배차버턴_초기화()
 
-        GetActionButton14().BackColor = Color.White
-        GetActionButton10().BackColor = Color.White
-        GetActionButton02().BackColor = Color.White
-        PrintButton().BackColor = Color.White
-        GetActionButton06().BackColor = Color.White
+        GetDirectDispatchButton().BackColor = Color.White
+        GetDesignatedDispatchButton().BackColor = Color.White
+        GetFreeCompetitionButton().BackColor = Color.White
+        GetContractVehicleButton().BackColor = Color.White
+        GetSameDayDispatchButton().BackColor = Color.White
     End Sub
 
     ''' <summary>
@@ -148,39 +148,39 @@ Partial Public Class frm_41_퀵심부름_2023
         Select Case gubun
             Case "왕복_버튼"
                 CustomerPhone3 = "왕복"
-                GetActionButton13().BackColor = Color.Yellow
+                GetRoundTripButton().BackColor = Color.Yellow
                 DeliveryKindLabel = "왕복"
             Case "편도_버튼"
                 CustomerPhone3 = "편도"
-                GetActionButton09().BackColor = Color.Yellow
+                GetOneWayButton().BackColor = Color.Yellow
                 DeliveryKindLabel = "편도"
             Case "경유_버튼"
                 CustomerPhone3 = "경유"
-                BackButton2().BackColor = Color.Yellow
+                GetViaButton().BackColor = Color.Yellow
                 DeliveryKindLabel = "경유"
             Case "합짐_버튼"
                 CustomerPhone3 = "합짐"
-                GetActionButton05().BackColor = Color.Yellow
+                GetCombinedLoadButton().BackColor = Color.Yellow
                 DeliveryKindLabel = "합짐"
             Case "순회배송_버튼"
                 CustomerPhone3 = "순회배송"
                 DeliveryKindLabel = "순회배송"
-                ResetButton2().BackColor = Color.Yellow
+                GetCircuitDeliveryButton().BackColor = Color.Yellow
         End Select
     End Sub
     Public Sub 배달종류_초기화()
-        GetActionButton13().BackColor = Color.White
-        GetActionButton09().BackColor = Color.White
-        BackButton2().BackColor = Color.White
-        GetActionButton05().BackColor = Color.White
-        ResetButton2().BackColor = Color.White
+        GetRoundTripButton().BackColor = Color.White
+        GetOneWayButton().BackColor = Color.White
+        GetViaButton().BackColor = Color.White
+        GetCombinedLoadButton().BackColor = Color.White
+        GetCircuitDeliveryButton().BackColor = Color.White
     End Sub
     Public Sub 배달결제_초기화()
-        GetActionButton12().BackColor = Color.White
-        GetActionButton08().BackColor = Color.White
-        GetActionButton04().BackColor = Color.White
-        HelpButton().BackColor = Color.White
-        SubmitButton().BackColor = Color.White
+        GetRecipientButton().BackColor = Color.White
+        GetPickupBusinessNameButton().BackColor = Color.White
+        GetPersonInChargeButton().BackColor = Color.White
+        GetPickupPhoneButton().BackColor = Color.White
+        GetPhoneCallButton().BackColor = Color.White
     End Sub
     ''' <summary>
     ''' Confirmation-target selection. CustomerPhone4 takes only 인수자, 출발지 or 통화, so PaymentNote is
@@ -196,24 +196,24 @@ Partial Public Class frm_41_퀵심부름_2023
                 CustomerPhone4 = "인수자"
                 ' Cleared so that a note left by an earlier matching choice does not carry over.
                 PaymentNote = ""
-                GetActionButton12().BackColor = Color.Yellow
+                GetRecipientButton().BackColor = Color.Yellow
             Case "출발지상호_버튼"
                 CustomerPhone4 = "출발지"
                 PaymentNote = "출발지상호와매칭"
-                GetActionButton08().BackColor = Color.Yellow
+                GetPickupBusinessNameButton().BackColor = Color.Yellow
             Case "담당자_버튼"
                 ' Shares CustomerPhone4 with 인수자_버튼; only PaymentNote differs.
                 CustomerPhone4 = "인수자"
                 PaymentNote = "출발지담당자와매칭"
-                GetActionButton04().BackColor = Color.Yellow
+                GetPersonInChargeButton().BackColor = Color.Yellow
             Case "출발지전화_버튼"
                 CustomerPhone4 = "출발지"
                 PaymentNote = "출발지전화와매칭"
-                HelpButton().BackColor = Color.Yellow
+                GetPickupPhoneButton().BackColor = Color.Yellow
             Case "통화_버튼"
                 CustomerPhone4 = "통화"
                 PaymentNote = ""
-                SubmitButton().BackColor = Color.Yellow
+                GetPhoneCallButton().BackColor = Color.Yellow
         End Select
     End Sub
 

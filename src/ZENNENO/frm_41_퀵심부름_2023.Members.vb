@@ -470,176 +470,176 @@ Partial Public Class frm_41_퀵심부름_2023
         End Set
     End Property
 
-    Friend Property CloseButton As Button
+    Friend Property GetSmallCargoButton As Button
         Get
-            Return QuickErrandButton01
+            Return SmallCargoButton
         End Get
         Set(value As Button)
-            QuickErrandButton01 = value
+            SmallCargoButton = value
         End Set
     End Property
 
-    Friend Property PrintButton As Button
+    Friend Property GetContractVehicleButton As Button
         Get
-            Return QuickErrandButton16
+            Return ContractVehicleButton
         End Get
         Set(value As Button)
-            QuickErrandButton16 = value
+            ContractVehicleButton = value
         End Set
     End Property
 
-    Friend Property BackButton2 As Button
+    Friend Property GetViaButton As Button
         Get
-            Return QuickErrandButton17
+            Return ViaButton
         End Get
         Set(value As Button)
-            QuickErrandButton17 = value
+            ViaButton = value
         End Set
     End Property
 
-    Friend Property ResetButton2 As Button
+    Friend Property GetCircuitDeliveryButton As Button
         Get
-            Return QuickErrandButton18
+            Return CircuitDeliveryButton
         End Get
         Set(value As Button)
-            QuickErrandButton18 = value
+            CircuitDeliveryButton = value
         End Set
     End Property
 
-    Friend Property SubmitButton As Button
+    Friend Property GetPhoneCallButton As Button
         Get
-            Return QuickErrandButton19
+            Return PhoneCallButton
         End Get
         Set(value As Button)
-            QuickErrandButton19 = value
+            PhoneCallButton = value
         End Set
     End Property
 
     Private GS_GOOGLE_ADD_URL As String = ""
     Private Const GL_DBServer_NowDateTimeString As String = "GETDATE()"
-    Friend Property GetActionButton02 As Button
+    Friend Property GetFreeCompetitionButton As Button
         Get
-            Return QuickErrandButton02
+            Return FreeCompetitionButton
         End Get
         Set(value As Button)
-            QuickErrandButton02 = value
+            FreeCompetitionButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton03 As Button
+    Friend Property GetMediumCargoButton As Button
         Get
-            Return QuickErrandButton03
+            Return MediumCargoButton
         End Get
         Set(value As Button)
-            QuickErrandButton03 = value
+            MediumCargoButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton04 As Button
+    Friend Property GetPersonInChargeButton As Button
         Get
-            Return QuickErrandButton04
+            Return PersonInChargeButton
         End Get
         Set(value As Button)
-            QuickErrandButton04 = value
+            PersonInChargeButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton05 As Button
+    Friend Property GetCombinedLoadButton As Button
         Get
-            Return QuickErrandButton05
+            Return CombinedLoadButton
         End Get
         Set(value As Button)
-            QuickErrandButton05 = value
+            CombinedLoadButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton06 As Button
+    Friend Property GetSameDayDispatchButton As Button
         Get
-            Return QuickErrandButton06
+            Return SameDayDispatchButton
         End Get
         Set(value As Button)
-            QuickErrandButton06 = value
+            SameDayDispatchButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton07 As Button
+    Friend Property GetHandCargoButton As Button
         Get
-            Return QuickErrandButton07
+            Return HandCargoButton
         End Get
         Set(value As Button)
-            QuickErrandButton07 = value
+            HandCargoButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton08 As Button
+    Friend Property GetPickupBusinessNameButton As Button
         Get
-            Return QuickErrandButton08
+            Return PickupBusinessNameButton
         End Get
         Set(value As Button)
-            QuickErrandButton08 = value
+            PickupBusinessNameButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton09 As Button
+    Friend Property GetOneWayButton As Button
         Get
-            Return QuickErrandButton09
+            Return OneWayButton
         End Get
         Set(value As Button)
-            QuickErrandButton09 = value
+            OneWayButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton10 As Button
+    Friend Property GetDesignatedDispatchButton As Button
         Get
-            Return QuickErrandButton10
+            Return DesignatedDispatchButton
         End Get
         Set(value As Button)
-            QuickErrandButton10 = value
+            DesignatedDispatchButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton11 As Button
+    Friend Property GetLargeCargoButton As Button
         Get
-            Return QuickErrandButton11
+            Return LargeCargoButton
         End Get
         Set(value As Button)
-            QuickErrandButton11 = value
+            LargeCargoButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton12 As Button
+    Friend Property GetRecipientButton As Button
         Get
-            Return QuickErrandButton12
+            Return RecipientButton
         End Get
         Set(value As Button)
-            QuickErrandButton12 = value
+            RecipientButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton13 As Button
+    Friend Property GetRoundTripButton As Button
         Get
-            Return QuickErrandButton13
+            Return RoundTripButton
         End Get
         Set(value As Button)
-            QuickErrandButton13 = value
+            RoundTripButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton14 As Button
+    Friend Property GetDirectDispatchButton As Button
         Get
-            Return QuickErrandButton14
+            Return DirectDispatchButton
         End Get
         Set(value As Button)
-            QuickErrandButton14 = value
+            DirectDispatchButton = value
         End Set
     End Property
 
-    Friend Property GetActionButton15 As Button
+    Friend Property GetCargoDeliveryButton As Button
         Get
-            Return QuickErrandButton15
+            Return CargoDeliveryButton
         End Get
         Set(value As Button)
-            QuickErrandButton15 = value
+            CargoDeliveryButton = value
         End Set
     End Property
 
@@ -657,13 +657,13 @@ Partial Public Class frm_41_퀵심부름_2023
     Friend WithEvents CancelButton3 As Button
     Friend SearchTextBox As TextBox
 
-    ''' <summary>The fifth confirmation-target button; it hides the form's HelpButton flag, which this form does not use.</summary>
-    Friend Shadows Property HelpButton As Button
+    ''' <summary>The fifth confirmation-target button.</summary>
+    Friend Property GetPickupPhoneButton As Button
         Get
-            Return QuickErrandButton20
+            Return PickupPhoneButton
         End Get
         Set(value As Button)
-            QuickErrandButton20 = value
+            PickupPhoneButton = value
         End Set
     End Property
 

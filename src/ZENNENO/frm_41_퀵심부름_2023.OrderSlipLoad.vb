@@ -112,27 +112,27 @@ Partial Public Class frm_41_퀵심부름_2023
             Case "대기"
 
                 CustomerPhone1 = "대기"
-                GetActionButton15.BackColor = Color.Yellow
+                GetCargoDeliveryButton.BackColor = Color.Yellow
 
             Case "콜발생"
 
                 CustomerPhone1 = "콜발생"
-                CloseButton.BackColor = Color.Yellow
+                GetSmallCargoButton.BackColor = Color.Yellow
 
             Case "바로"
 
                 CustomerPhone1 = "바로"
-                GetActionButton03.BackColor = Color.Yellow
+                GetMediumCargoButton.BackColor = Color.Yellow
 
             Case "선택"
 
                 CustomerPhone1 = "선택"
-                GetActionButton07.BackColor = Color.Yellow
+                GetHandCargoButton.BackColor = Color.Yellow
 
             Case "예약"
 
                 CustomerPhone1 = "예약"
-                GetActionButton11.BackColor = Color.Yellow
+                GetLargeCargoButton.BackColor = Color.Yellow
 
         End Select
 
@@ -144,27 +144,27 @@ Partial Public Class frm_41_퀵심부름_2023
             Case "24시"
 
                 CustomerPhone2 = "24시"
-                GetActionButton14.BackColor = Color.Yellow
+                GetDirectDispatchButton.BackColor = Color.Yellow
 
             Case "전국"
 
                 CustomerPhone2 = "전국"
-                GetActionButton10.BackColor = Color.Yellow
+                GetDesignatedDispatchButton.BackColor = Color.Yellow
 
             Case "수도"
 
                 CustomerPhone2 = "수도"
-                GetActionButton02.BackColor = Color.Yellow
+                GetFreeCompetitionButton.BackColor = Color.Yellow
 
             Case "서울"
 
                 CustomerPhone2 = "서울"
-                PrintButton.BackColor = Color.Yellow
+                GetContractVehicleButton.BackColor = Color.Yellow
 
             Case "지방"
 
                 CustomerPhone2 = "지방"
-                GetActionButton06.BackColor = Color.Yellow
+                GetSameDayDispatchButton.BackColor = Color.Yellow
 
         End Select
 
@@ -178,32 +178,32 @@ Partial Public Class frm_41_퀵심부름_2023
             Case "전체발생"
 
                 CustomerPhone4 = "전체발생"
-                GetActionButton12.BackColor = Color.Yellow
+                GetRecipientButton.BackColor = Color.Yellow
                 PaymentNote = "전체발생"
 
 
             Case "구간제한"
 
                 CustomerPhone4 = "구간제한"
-                GetActionButton08.BackColor = Color.Yellow
+                GetPickupBusinessNameButton.BackColor = Color.Yellow
                 PaymentNote = "구간배차"
 
             Case "최초선착"
 
                 CustomerPhone4 = "최초선착"
-                GetActionButton04.BackColor = Color.Yellow
+                GetPersonInChargeButton.BackColor = Color.Yellow
                 PaymentNote = "선착순"
 
             Case "등업발생"
 
                 CustomerPhone4 = "등업발생"
-                HelpButton.BackColor = Color.Yellow
+                GetPickupPhoneButton.BackColor = Color.Yellow
                 PaymentNote = "급상승"
 
             Case "전국확산"
 
                 CustomerPhone4 = "전국확산"
-                SubmitButton.BackColor = Color.Yellow
+                GetPhoneCallButton.BackColor = Color.Yellow
                 PaymentNote = "원콜"
 
         End Select
@@ -215,27 +215,27 @@ Partial Public Class frm_41_퀵심부름_2023
             Case "퀵서비스"
 
                 CustomerPhone3 = "퀵서비스"
-                GetActionButton13.BackColor = Color.Yellow
+                GetRoundTripButton.BackColor = Color.Yellow
 
             Case "대리운전"
 
                 CustomerPhone3 = "대리운전"
-                GetActionButton09.BackColor = Color.Yellow
+                GetOneWayButton.BackColor = Color.Yellow
 
             Case "심부름센터"
 
                 CustomerPhone3 = "심부름센터"
-                BackButton2.BackColor = Color.Yellow
+                GetViaButton.BackColor = Color.Yellow
 
             Case "택배"
 
                 CustomerPhone3 = "택배"
-                GetActionButton05.BackColor = Color.Yellow
+                GetCombinedLoadButton.BackColor = Color.Yellow
 
             Case "포장이사"
 
                 CustomerPhone3 = "포장이사"
-                ResetButton2.BackColor = Color.Yellow
+                GetCircuitDeliveryButton.BackColor = Color.Yellow
 
         End Select
 

@@ -6,26 +6,26 @@ Partial Public Class frm_41_퀵심부름_2023
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeState()
         Me.Components = New System.ComponentModel.Container()
-        Me.QuickErrandButton01 = New Button()
-        Me.QuickErrandButton02 = New Button()
-        Me.QuickErrandButton03 = New Button()
-        Me.QuickErrandButton04 = New Button()
-        Me.QuickErrandButton05 = New Button()
-        Me.QuickErrandButton06 = New Button()
-        Me.QuickErrandButton07 = New Button()
-        Me.QuickErrandButton08 = New Button()
-        Me.QuickErrandButton09 = New Button()
-        Me.QuickErrandButton10 = New Button()
-        Me.QuickErrandButton11 = New Button()
-        Me.QuickErrandButton12 = New Button()
-        Me.QuickErrandButton13 = New Button()
-        Me.QuickErrandButton14 = New Button()
-        Me.QuickErrandButton15 = New Button()
-        Me.QuickErrandButton16 = New Button()
-        Me.QuickErrandButton17 = New Button()
-        Me.QuickErrandButton18 = New Button()
-        Me.QuickErrandButton19 = New Button()
-        Me.QuickErrandButton20 = New Button()
+        Me.SmallCargoButton = New Button()
+        Me.FreeCompetitionButton = New Button()
+        Me.MediumCargoButton = New Button()
+        Me.PersonInChargeButton = New Button()
+        Me.CombinedLoadButton = New Button()
+        Me.SameDayDispatchButton = New Button()
+        Me.HandCargoButton = New Button()
+        Me.PickupBusinessNameButton = New Button()
+        Me.OneWayButton = New Button()
+        Me.DesignatedDispatchButton = New Button()
+        Me.LargeCargoButton = New Button()
+        Me.RecipientButton = New Button()
+        Me.RoundTripButton = New Button()
+        Me.DirectDispatchButton = New Button()
+        Me.CargoDeliveryButton = New Button()
+        Me.ContractVehicleButton = New Button()
+        Me.ViaButton = New Button()
+        Me.CircuitDeliveryButton = New Button()
+        Me.PhoneCallButton = New Button()
+        Me.PickupPhoneButton = New Button()
         Me.QuickErrandButton21 = New Button()
         Me.QuickErrandButton22 = New Button()
         Me.QuickErrandButton23 = New Button()
@@ -477,106 +477,106 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.OrderGrid = New DataGridView()
         Me.CanvasPanel = New System.Windows.Forms.Panel()
         Me.SuspendLayout()
-        Me.QuickErrandButton01.Name = "소화물_버튼"
-        Me.QuickErrandButton01.Text = "소화물"
-        Me.QuickErrandButton01.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton01.Location = New System.Drawing.Point(4, 4)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton01)
-        Me.QuickErrandButton02.Name = "자유경쟁_버튼"
-        Me.QuickErrandButton02.Text = "자유경쟁"
-        Me.QuickErrandButton02.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton02.Location = New System.Drawing.Point(83, 4)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton02)
-        Me.QuickErrandButton03.Name = "중화물_버튼"
-        Me.QuickErrandButton03.Text = "중화물"
-        Me.QuickErrandButton03.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton03.Location = New System.Drawing.Point(162, 4)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton03)
-        Me.QuickErrandButton04.Name = "담당자_버튼"
-        Me.QuickErrandButton04.Text = "담당자"
-        Me.QuickErrandButton04.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton04.Location = New System.Drawing.Point(241, 4)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton04)
-        Me.QuickErrandButton05.Name = "합짐_버튼"
-        Me.QuickErrandButton05.Text = "합짐"
-        Me.QuickErrandButton05.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton05.Location = New System.Drawing.Point(320, 4)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton05)
-        Me.QuickErrandButton06.Name = "당일배차_버튼"
-        Me.QuickErrandButton06.Text = "당일배차"
-        Me.QuickErrandButton06.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton06.Location = New System.Drawing.Point(4, 38)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton06)
-        Me.QuickErrandButton07.Name = "손화물_버튼"
-        Me.QuickErrandButton07.Text = "손화물"
-        Me.QuickErrandButton07.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton07.Location = New System.Drawing.Point(83, 38)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton07)
-        Me.QuickErrandButton08.Name = "출발지상호_버튼"
-        Me.QuickErrandButton08.Text = "출발지상호"
-        Me.QuickErrandButton08.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton08.Location = New System.Drawing.Point(162, 38)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton08)
-        Me.QuickErrandButton09.Name = "편도_버튼"
-        Me.QuickErrandButton09.Text = "편도"
-        Me.QuickErrandButton09.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton09.Location = New System.Drawing.Point(241, 38)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton09)
-        Me.QuickErrandButton10.Name = "지정배차_버튼"
-        Me.QuickErrandButton10.Text = "지정배차"
-        Me.QuickErrandButton10.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton10.Location = New System.Drawing.Point(320, 38)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton10)
-        Me.QuickErrandButton11.Name = "대형화물_버튼"
-        Me.QuickErrandButton11.Text = "대형화물"
-        Me.QuickErrandButton11.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton11.Location = New System.Drawing.Point(4, 72)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton11)
-        Me.QuickErrandButton12.Name = "인수자_버튼"
-        Me.QuickErrandButton12.Text = "인수자"
-        Me.QuickErrandButton12.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton12.Location = New System.Drawing.Point(83, 72)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton12)
-        Me.QuickErrandButton13.Name = "왕복_버튼"
-        Me.QuickErrandButton13.Text = "왕복"
-        Me.QuickErrandButton13.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton13.Location = New System.Drawing.Point(162, 72)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton13)
-        Me.QuickErrandButton14.Name = "직접배차_버튼"
-        Me.QuickErrandButton14.Text = "직접배차"
-        Me.QuickErrandButton14.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton14.Location = New System.Drawing.Point(241, 72)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton14)
-        Me.QuickErrandButton15.Name = "화물전달_버튼"
-        Me.QuickErrandButton15.Text = "화물전달"
-        Me.QuickErrandButton15.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton15.Location = New System.Drawing.Point(320, 72)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton15)
-        Me.QuickErrandButton16.Name = "지입차사용_버튼"
-        Me.QuickErrandButton16.Text = "지입차사용"
-        Me.QuickErrandButton16.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton16.Location = New System.Drawing.Point(4, 106)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton16)
-        Me.QuickErrandButton17.Name = "경유_버튼"
-        Me.QuickErrandButton17.Text = "경유"
-        Me.QuickErrandButton17.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton17.Location = New System.Drawing.Point(83, 106)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton17)
-        Me.QuickErrandButton18.Name = "순회배송_버튼"
-        Me.QuickErrandButton18.Text = "순회배송"
-        Me.QuickErrandButton18.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton18.Location = New System.Drawing.Point(162, 106)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton18)
-        Me.QuickErrandButton19.Name = "통화_버튼"
-        Me.QuickErrandButton19.Text = "통화"
-        Me.QuickErrandButton19.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton19.Location = New System.Drawing.Point(241, 106)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton19)
-        Me.QuickErrandButton20.Name = "출발지전화_버튼"
-        Me.QuickErrandButton20.Text = "출발지전화"
-        Me.QuickErrandButton20.Size = New System.Drawing.Size(75, 30)
-        Me.QuickErrandButton20.Location = New System.Drawing.Point(320, 106)
-        Me.QuickErrandPanel01.Controls.Add(Me.QuickErrandButton20)
+        Me.SmallCargoButton.Name = "소화물_버튼"
+        Me.SmallCargoButton.Text = "소화물"
+        Me.SmallCargoButton.Size = New System.Drawing.Size(75, 30)
+        Me.SmallCargoButton.Location = New System.Drawing.Point(4, 4)
+        Me.QuickErrandPanel01.Controls.Add(Me.SmallCargoButton)
+        Me.FreeCompetitionButton.Name = "자유경쟁_버튼"
+        Me.FreeCompetitionButton.Text = "자유경쟁"
+        Me.FreeCompetitionButton.Size = New System.Drawing.Size(75, 30)
+        Me.FreeCompetitionButton.Location = New System.Drawing.Point(83, 4)
+        Me.QuickErrandPanel01.Controls.Add(Me.FreeCompetitionButton)
+        Me.MediumCargoButton.Name = "중화물_버튼"
+        Me.MediumCargoButton.Text = "중화물"
+        Me.MediumCargoButton.Size = New System.Drawing.Size(75, 30)
+        Me.MediumCargoButton.Location = New System.Drawing.Point(162, 4)
+        Me.QuickErrandPanel01.Controls.Add(Me.MediumCargoButton)
+        Me.PersonInChargeButton.Name = "담당자_버튼"
+        Me.PersonInChargeButton.Text = "담당자"
+        Me.PersonInChargeButton.Size = New System.Drawing.Size(75, 30)
+        Me.PersonInChargeButton.Location = New System.Drawing.Point(241, 4)
+        Me.QuickErrandPanel01.Controls.Add(Me.PersonInChargeButton)
+        Me.CombinedLoadButton.Name = "합짐_버튼"
+        Me.CombinedLoadButton.Text = "합짐"
+        Me.CombinedLoadButton.Size = New System.Drawing.Size(75, 30)
+        Me.CombinedLoadButton.Location = New System.Drawing.Point(320, 4)
+        Me.QuickErrandPanel01.Controls.Add(Me.CombinedLoadButton)
+        Me.SameDayDispatchButton.Name = "당일배차_버튼"
+        Me.SameDayDispatchButton.Text = "당일배차"
+        Me.SameDayDispatchButton.Size = New System.Drawing.Size(75, 30)
+        Me.SameDayDispatchButton.Location = New System.Drawing.Point(4, 38)
+        Me.QuickErrandPanel01.Controls.Add(Me.SameDayDispatchButton)
+        Me.HandCargoButton.Name = "손화물_버튼"
+        Me.HandCargoButton.Text = "손화물"
+        Me.HandCargoButton.Size = New System.Drawing.Size(75, 30)
+        Me.HandCargoButton.Location = New System.Drawing.Point(83, 38)
+        Me.QuickErrandPanel01.Controls.Add(Me.HandCargoButton)
+        Me.PickupBusinessNameButton.Name = "출발지상호_버튼"
+        Me.PickupBusinessNameButton.Text = "출발지상호"
+        Me.PickupBusinessNameButton.Size = New System.Drawing.Size(75, 30)
+        Me.PickupBusinessNameButton.Location = New System.Drawing.Point(162, 38)
+        Me.QuickErrandPanel01.Controls.Add(Me.PickupBusinessNameButton)
+        Me.OneWayButton.Name = "편도_버튼"
+        Me.OneWayButton.Text = "편도"
+        Me.OneWayButton.Size = New System.Drawing.Size(75, 30)
+        Me.OneWayButton.Location = New System.Drawing.Point(241, 38)
+        Me.QuickErrandPanel01.Controls.Add(Me.OneWayButton)
+        Me.DesignatedDispatchButton.Name = "지정배차_버튼"
+        Me.DesignatedDispatchButton.Text = "지정배차"
+        Me.DesignatedDispatchButton.Size = New System.Drawing.Size(75, 30)
+        Me.DesignatedDispatchButton.Location = New System.Drawing.Point(320, 38)
+        Me.QuickErrandPanel01.Controls.Add(Me.DesignatedDispatchButton)
+        Me.LargeCargoButton.Name = "대형화물_버튼"
+        Me.LargeCargoButton.Text = "대형화물"
+        Me.LargeCargoButton.Size = New System.Drawing.Size(75, 30)
+        Me.LargeCargoButton.Location = New System.Drawing.Point(4, 72)
+        Me.QuickErrandPanel01.Controls.Add(Me.LargeCargoButton)
+        Me.RecipientButton.Name = "인수자_버튼"
+        Me.RecipientButton.Text = "인수자"
+        Me.RecipientButton.Size = New System.Drawing.Size(75, 30)
+        Me.RecipientButton.Location = New System.Drawing.Point(83, 72)
+        Me.QuickErrandPanel01.Controls.Add(Me.RecipientButton)
+        Me.RoundTripButton.Name = "왕복_버튼"
+        Me.RoundTripButton.Text = "왕복"
+        Me.RoundTripButton.Size = New System.Drawing.Size(75, 30)
+        Me.RoundTripButton.Location = New System.Drawing.Point(162, 72)
+        Me.QuickErrandPanel01.Controls.Add(Me.RoundTripButton)
+        Me.DirectDispatchButton.Name = "직접배차_버튼"
+        Me.DirectDispatchButton.Text = "직접배차"
+        Me.DirectDispatchButton.Size = New System.Drawing.Size(75, 30)
+        Me.DirectDispatchButton.Location = New System.Drawing.Point(241, 72)
+        Me.QuickErrandPanel01.Controls.Add(Me.DirectDispatchButton)
+        Me.CargoDeliveryButton.Name = "화물전달_버튼"
+        Me.CargoDeliveryButton.Text = "화물전달"
+        Me.CargoDeliveryButton.Size = New System.Drawing.Size(75, 30)
+        Me.CargoDeliveryButton.Location = New System.Drawing.Point(320, 72)
+        Me.QuickErrandPanel01.Controls.Add(Me.CargoDeliveryButton)
+        Me.ContractVehicleButton.Name = "지입차사용_버튼"
+        Me.ContractVehicleButton.Text = "지입차사용"
+        Me.ContractVehicleButton.Size = New System.Drawing.Size(75, 30)
+        Me.ContractVehicleButton.Location = New System.Drawing.Point(4, 106)
+        Me.QuickErrandPanel01.Controls.Add(Me.ContractVehicleButton)
+        Me.ViaButton.Name = "경유_버튼"
+        Me.ViaButton.Text = "경유"
+        Me.ViaButton.Size = New System.Drawing.Size(75, 30)
+        Me.ViaButton.Location = New System.Drawing.Point(83, 106)
+        Me.QuickErrandPanel01.Controls.Add(Me.ViaButton)
+        Me.CircuitDeliveryButton.Name = "순회배송_버튼"
+        Me.CircuitDeliveryButton.Text = "순회배송"
+        Me.CircuitDeliveryButton.Size = New System.Drawing.Size(75, 30)
+        Me.CircuitDeliveryButton.Location = New System.Drawing.Point(162, 106)
+        Me.QuickErrandPanel01.Controls.Add(Me.CircuitDeliveryButton)
+        Me.PhoneCallButton.Name = "통화_버튼"
+        Me.PhoneCallButton.Text = "통화"
+        Me.PhoneCallButton.Size = New System.Drawing.Size(75, 30)
+        Me.PhoneCallButton.Location = New System.Drawing.Point(241, 106)
+        Me.QuickErrandPanel01.Controls.Add(Me.PhoneCallButton)
+        Me.PickupPhoneButton.Name = "출발지전화_버튼"
+        Me.PickupPhoneButton.Text = "출발지전화"
+        Me.PickupPhoneButton.Size = New System.Drawing.Size(75, 30)
+        Me.PickupPhoneButton.Location = New System.Drawing.Point(320, 106)
+        Me.QuickErrandPanel01.Controls.Add(Me.PickupPhoneButton)
         Me.QuickErrandButton21.Name = "QuickErrandButton21"
         Me.QuickErrandButton21.Text = "QuickErrand"
         Me.QuickErrandButton21.Size = New System.Drawing.Size(75, 30)
@@ -2604,26 +2604,26 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.OrderHistoryTabs.TabPages.Add(Me.ErrandTab)
         Me.OrderHistoryTabs.TabPages.Add(Me.TabPage1)
         Me.OrderHistoryTabs.TabPages.Add(Me.TabPage2)
-        AddHandler Me.QuickErrandButton15.Click, AddressOf OnDeliveryButtonClick
-        AddHandler Me.QuickErrandButton01.Click, AddressOf OnDeliveryButtonClick
-        AddHandler Me.QuickErrandButton03.Click, AddressOf OnDeliveryButtonClick
-        AddHandler Me.QuickErrandButton07.Click, AddressOf OnDeliveryButtonClick
-        AddHandler Me.QuickErrandButton11.Click, AddressOf OnDeliveryButtonClick
-        AddHandler Me.QuickErrandButton14.Click, AddressOf OnDispatchButtonClick
-        AddHandler Me.QuickErrandButton10.Click, AddressOf OnDispatchButtonClick
-        AddHandler Me.QuickErrandButton02.Click, AddressOf OnDispatchButtonClick
-        AddHandler Me.QuickErrandButton16.Click, AddressOf OnDispatchButtonClick
-        AddHandler Me.QuickErrandButton06.Click, AddressOf OnDispatchButtonClick
-        AddHandler Me.QuickErrandButton13.Click, AddressOf OnDeliveryKindButtonClick
-        AddHandler Me.QuickErrandButton09.Click, AddressOf OnDeliveryKindButtonClick
-        AddHandler Me.QuickErrandButton17.Click, AddressOf OnDeliveryKindButtonClick
-        AddHandler Me.QuickErrandButton05.Click, AddressOf OnDeliveryKindButtonClick
-        AddHandler Me.QuickErrandButton18.Click, AddressOf OnDeliveryKindButtonClick
-        AddHandler Me.QuickErrandButton12.Click, AddressOf OnPaymentButtonClick
-        AddHandler Me.QuickErrandButton08.Click, AddressOf OnPaymentButtonClick
-        AddHandler Me.QuickErrandButton04.Click, AddressOf OnPaymentButtonClick
-        AddHandler Me.QuickErrandButton20.Click, AddressOf OnPaymentButtonClick
-        AddHandler Me.QuickErrandButton19.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.CargoDeliveryButton.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.SmallCargoButton.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.MediumCargoButton.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.HandCargoButton.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.LargeCargoButton.Click, AddressOf OnDeliveryButtonClick
+        AddHandler Me.DirectDispatchButton.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.DesignatedDispatchButton.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.FreeCompetitionButton.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.ContractVehicleButton.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.SameDayDispatchButton.Click, AddressOf OnDispatchButtonClick
+        AddHandler Me.RoundTripButton.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.OneWayButton.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.ViaButton.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.CombinedLoadButton.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.CircuitDeliveryButton.Click, AddressOf OnDeliveryKindButtonClick
+        AddHandler Me.RecipientButton.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.PickupBusinessNameButton.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.PersonInChargeButton.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.PickupPhoneButton.Click, AddressOf OnPaymentButtonClick
+        AddHandler Me.PhoneCallButton.Click, AddressOf OnPaymentButtonClick
         AddHandler Me.CustomerMobileTextBox.LostFocus, AddressOf Q_검색단어_LostFocus
         AddHandler Me.CustomerMobileTextBox.KeyUp, AddressOf OnCustomerKeyUp
         AddHandler Me.ExistingCustomerSearchBox.KeyPress, AddressOf OnStartAddressKeyPress
