@@ -987,7 +987,7 @@ Public Class QuickErrandTests
             form.GetAddressBox.Text = "서울 강남구 역삼동 1"
             form.GetCommentBox.Text = "도착고객"
             form.GetInputTextBox01.Text = "01012345678"
-            form.StatusLabel2.Text = "4,500"
+            form.TotalAmountLabel.Text = "4,500"
             form.MediumCargoButton.PerformClick()
 
             form.NewInputButton.PerformClick()
@@ -996,7 +996,7 @@ Public Class QuickErrandTests
             Assert.Equal("", form.GetAddressBox.Text)
             Assert.Equal("", form.GetCommentBox.Text)
             Assert.Equal("", form.GetInputTextBox01.Text)
-            Assert.Equal("", form.StatusLabel2.Text)
+            Assert.Equal("", form.TotalAmountLabel.Text)
             Assert.Equal(Drawing.Color.White, form.MediumCargoButton.BackColor)
         End Using
     End Sub
@@ -1032,13 +1032,13 @@ Public Class QuickErrandTests
         Using run As New ScreenRun
             Dim form As New ZENNENO.frm_41_퀵심부름_2023
             run.Open(form)
-            form.OrderAmountInput.Text = "3,000"
-            form.DeliveryChargeInput.Text = "0"
-            form.CommissionInput.Text = "1500"
+            form.DistanceSurchargeInput.Text = "3,000"
+            form.WaitingSurchargeInput.Text = "0"
+            form.OtherSurchargeInput.Text = "1500"
 
-            ScreenRun.Raise(form.CommissionInput, "OnKeyUp", New KeyEventArgs(Keys.D0))
+            ScreenRun.Raise(form.OtherSurchargeInput, "OnKeyUp", New KeyEventArgs(Keys.D0))
 
-            Assert.Equal("4,500", form.StatusLabel2.Text)
+            Assert.Equal("4,500", form.TotalAmountLabel.Text)
         End Using
     End Sub
 

@@ -59,26 +59,26 @@ Partial Public Class frm_41_퀵심부름_2023
     Private Sub RecalculateTotal(sender As Object, e As KeyEventArgs)
 
         '심부름접수 비용합산
-        Dim 합계금액 As Long = CLng(Val(Me.CountInput.TextNoComma) + Val(Me.QuantityInput2.TextNoComma) + Val(Me.WeightInput2.TextNoComma))
+        Dim 합계금액 As Long = CLng(Val(Me.GetDistanceSurchargeInput.TextNoComma) + Val(Me.GetWaitingSurchargeInput.TextNoComma) + Val(Me.GetOtherSurchargeInput.TextNoComma))
         ChargeAmount = 합계금액
         ExtraFilterText = ""
-        Me.StatusLabel2.Text = Format(합계금액, "#,##0")
-        If Val(Me.CountInput.TextNoComma) + Val(Me.QuantityInput2.TextNoComma) + Val(Me.WeightInput2.TextNoComma) > 0 Then
+        Me.TotalAmountLabel.Text = Format(합계금액, "#,##0")
+        If Val(Me.GetDistanceSurchargeInput.TextNoComma) + Val(Me.GetWaitingSurchargeInput.TextNoComma) + Val(Me.GetOtherSurchargeInput.TextNoComma) > 0 Then
             ' The breakdown lists only charges above zero. For the example above it reads "합산:
             ' 4,500   거리할증: 3,000원   기타할증: 1,500원".
-            ExtraFilterText = "합산: " & Format(Val(Me.CountInput.TextNoComma) + Val(Me.QuantityInput2.TextNoComma) + Val(Me.WeightInput2.TextNoComma), "#,##0")
+            ExtraFilterText = "합산: " & Format(Val(Me.GetDistanceSurchargeInput.TextNoComma) + Val(Me.GetWaitingSurchargeInput.TextNoComma) + Val(Me.GetOtherSurchargeInput.TextNoComma), "#,##0")
 
         End If
-        If Val(Me.CountInput.TextNoComma) > 0 Then
-            ExtraFilterText = ExtraFilterText + "   거리할증: " + Format(Val(Me.CountInput.TextNoComma), "#,##0") + "원"
+        If Val(Me.GetDistanceSurchargeInput.TextNoComma) > 0 Then
+            ExtraFilterText = ExtraFilterText + "   거리할증: " + Format(Val(Me.GetDistanceSurchargeInput.TextNoComma), "#,##0") + "원"
 
         End If
-        If Val(Me.QuantityInput2.TextNoComma) > 0 Then
-            ExtraFilterText = ExtraFilterText + "   대기할증: " + Format(Val(Me.QuantityInput2.TextNoComma), "#,##0") + "원"
+        If Val(Me.GetWaitingSurchargeInput.TextNoComma) > 0 Then
+            ExtraFilterText = ExtraFilterText + "   대기할증: " + Format(Val(Me.GetWaitingSurchargeInput.TextNoComma), "#,##0") + "원"
 
         End If
-        If Val(Me.WeightInput2.TextNoComma) > 0 Then
-            ExtraFilterText = ExtraFilterText + "   기타할증: " + Format(Val(Me.WeightInput2.TextNoComma), "#,##0") + "원"
+        If Val(Me.GetOtherSurchargeInput.TextNoComma) > 0 Then
+            ExtraFilterText = ExtraFilterText + "   기타할증: " + Format(Val(Me.GetOtherSurchargeInput.TextNoComma), "#,##0") + "원"
 
         End If
 

@@ -42,29 +42,29 @@ Partial Public Class frm_41_퀵심부름_2023
             Exit Sub
         End If
 
-        Dim extraTotal As Long = Val(CountInput().TextNoComma) + Val(QuantityInput2().TextNoComma) + Val(WeightInput2().TextNoComma)
+        Dim extraTotal As Long = Val(GetDistanceSurchargeInput().TextNoComma) + Val(GetWaitingSurchargeInput().TextNoComma) + Val(GetOtherSurchargeInput().TextNoComma)
         ChargeAmount = extraTotal
         ExtraFilterText = ""
-        StatusLabel2().Text = Format(extraTotal, StringTable.StringTable.GetResourceString(1166374))
-        If Val(CountInput().TextNoComma) + Val(QuantityInput2().TextNoComma) + Val(WeightInput2().TextNoComma) > 0 Then
-            ExtraFilterText = StringTable.StringTable.GetResourceString(1166400) & Format(Val(CountInput().TextNoComma) + Val(QuantityInput2().TextNoComma) + Val(WeightInput2().TextNoComma), StringTable.StringTable.GetResourceString(1166414))
+        TotalAmountLabel().Text = Format(extraTotal, StringTable.StringTable.GetResourceString(1166374))
+        If Val(GetDistanceSurchargeInput().TextNoComma) + Val(GetWaitingSurchargeInput().TextNoComma) + Val(GetOtherSurchargeInput().TextNoComma) > 0 Then
+            ExtraFilterText = StringTable.StringTable.GetResourceString(1166400) & Format(Val(GetDistanceSurchargeInput().TextNoComma) + Val(GetWaitingSurchargeInput().TextNoComma) + Val(GetOtherSurchargeInput().TextNoComma), StringTable.StringTable.GetResourceString(1166414))
         End If
-        If Val(CountInput().TextNoComma) > 0 Then
-            ExtraFilterText = ExtraFilterText & StringTable.StringTable.GetResourceString(1166438) & Format(Val(CountInput().TextNoComma), StringTable.StringTable.GetResourceString(1166454)) & StringTable.StringTable.GetResourceString(1166478)
+        If Val(GetDistanceSurchargeInput().TextNoComma) > 0 Then
+            ExtraFilterText = ExtraFilterText & StringTable.StringTable.GetResourceString(1166438) & Format(Val(GetDistanceSurchargeInput().TextNoComma), StringTable.StringTable.GetResourceString(1166454)) & StringTable.StringTable.GetResourceString(1166478)
         End If
-        If Val(QuantityInput2().TextNoComma) > 0 Then
-            ExtraFilterText = ExtraFilterText & StringTable.StringTable.GetResourceString(1166484) & Format(Val(QuantityInput2().TextNoComma), StringTable.StringTable.GetResourceString(1166498)) & StringTable.StringTable.GetResourceString(1166522)
+        If Val(GetWaitingSurchargeInput().TextNoComma) > 0 Then
+            ExtraFilterText = ExtraFilterText & StringTable.StringTable.GetResourceString(1166484) & Format(Val(GetWaitingSurchargeInput().TextNoComma), StringTable.StringTable.GetResourceString(1166498)) & StringTable.StringTable.GetResourceString(1166522)
         End If
-        If Val(WeightInput2().TextNoComma) > 0 Then
-            ExtraFilterText = ExtraFilterText & StringTable.StringTable.GetResourceString(1166528) & Format(Val(WeightInput2().TextNoComma), StringTable.StringTable.GetResourceString(1166542)) & StringTable.StringTable.GetResourceString(1166566)
+        If Val(GetOtherSurchargeInput().TextNoComma) > 0 Then
+            ExtraFilterText = ExtraFilterText & StringTable.StringTable.GetResourceString(1166528) & Format(Val(GetOtherSurchargeInput().TextNoComma), StringTable.StringTable.GetResourceString(1166542)) & StringTable.StringTable.GetResourceString(1166566)
         End If
 
-        FeeSummary = StringTable.StringTable.GetResourceString(1166572) & CountInput().Text & StringTable.StringTable.GetResourceString(1166588) & QuantityInput2().Text & StringTable.StringTable.GetResourceString(1166606) & WeightInput2().Text & StringTable.StringTable.GetResourceString(1166624) & DistanceInput().Text & StringTable.StringTable.GetResourceString(1166644)
+        FeeSummary = StringTable.StringTable.GetResourceString(1166572) & GetDistanceSurchargeInput().Text & StringTable.StringTable.GetResourceString(1166588) & GetWaitingSurchargeInput().Text & StringTable.StringTable.GetResourceString(1166606) & GetOtherSurchargeInput().Text & StringTable.StringTable.GetResourceString(1166624) & GetDeliveryFeeInput().Text & StringTable.StringTable.GetResourceString(1166644)
 
-        CallId = CLng(Val(DistanceInput().TextNoComma))
+        CallId = CLng(Val(GetDeliveryFeeInput().TextNoComma))
         If CallId = 0 Then
             MsgBox(StringTable.StringTable.GetResourceString(1166652), MsgBoxStyle.Critical)
-            DistanceInput().Focus()
+            GetDeliveryFeeInput().Focus()
             Exit Sub
         End If
         If DeliveryPhone = "" Or DeliveryContact = "" Then

@@ -143,10 +143,10 @@ Partial Class frm_41_퀵심부름_2023
     Friend WithEvents DeliveryFeeInput As NumberInputControl.NumberInput
     Friend WithEvents Caption44 As System.Windows.Forms.Label
     Friend WithEvents Panel31 As System.Windows.Forms.Panel
-    Friend WithEvents CommissionInput As NumberInputControl.NumberInput
+    Friend WithEvents OtherSurchargeInput As NumberInputControl.NumberInput
     Friend WithEvents Caption47 As System.Windows.Forms.Label
     Friend WithEvents Panel30 As System.Windows.Forms.Panel
-    Friend WithEvents DeliveryChargeInput As NumberInputControl.NumberInput
+    Friend WithEvents WaitingSurchargeInput As NumberInputControl.NumberInput
     Friend WithEvents Caption46 As System.Windows.Forms.Label
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents Panel28 As System.Windows.Forms.Panel
@@ -154,7 +154,7 @@ Partial Class frm_41_퀵심부름_2023
     Friend WithEvents Caption48 As System.Windows.Forms.Label
     Friend WithEvents Caption41 As System.Windows.Forms.Label
     Friend WithEvents Panel27 As System.Windows.Forms.Panel
-    Friend WithEvents OrderAmountInput As NumberInputControl.NumberInput
+    Friend WithEvents DistanceSurchargeInput As NumberInputControl.NumberInput
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents ReservationTimePanel As System.Windows.Forms.Panel
     ''' <summary>

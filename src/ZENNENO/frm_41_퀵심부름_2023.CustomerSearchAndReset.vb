@@ -74,11 +74,11 @@ Partial Public Class frm_41_퀵심부름_2023
         GetNoteBox.Text = ""
         DetailBox.Text = ""
 
-        CType(CountInput, TextBox).Text = ""
-        CType(QuantityInput2, TextBox).Text = ""
-        CType(WeightInput2, TextBox).Text = ""
-        CType(DistanceInput, TextBox).Text = ""
-        StatusLabel2.Text = ""
+        CType(GetDistanceSurchargeInput, TextBox).Text = ""
+        CType(GetWaitingSurchargeInput, TextBox).Text = ""
+        CType(GetOtherSurchargeInput, TextBox).Text = ""
+        CType(GetDeliveryFeeInput, TextBox).Text = ""
+        TotalAmountLabel.Text = ""
         GetNotesRichTextBox.Text = ""
         GetHintBox.Text = ""
 

@@ -82,7 +82,7 @@ Partial Public Class frm_41_퀵심부름_2023
 		i_요금 = BaseFare + i_추가요금
 		
 		If i_요금 > 0 Then
-			DistanceInput().Text = i_요금
+			GetDeliveryFeeInput().Text = i_요금
 		End If
 	End Sub
 	

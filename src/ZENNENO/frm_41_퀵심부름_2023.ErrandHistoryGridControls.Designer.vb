@@ -3,7 +3,7 @@ Partial Class frm_41_퀵심부름_2023
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents ErrandGrid As DataGridView
-    Friend WithEvents StatusLabel2 As Label
+    Friend WithEvents TotalAmountLabel As Label
     Friend WithEvents HeaderPanel2 As Panel
     Friend WithEvents ConfirmButton2 As Button
     Friend WithEvents CancelButton4 As Button

@@ -290,34 +290,34 @@ Partial Public Class frm_41_퀵심부름_2023
         End Set
     End Property
 
-    Friend Property CountInput As NumberInputControl.NumberInput
+    Friend Property GetDistanceSurchargeInput As NumberInputControl.NumberInput
         Get
-            Return OrderAmountInput
+            Return DistanceSurchargeInput
         End Get
         Set(value As NumberInputControl.NumberInput)
-            OrderAmountInput = value
+            DistanceSurchargeInput = value
         End Set
     End Property
 
-    Friend Property QuantityInput2 As NumberInputControl.NumberInput
+    Friend Property GetWaitingSurchargeInput As NumberInputControl.NumberInput
         Get
-            Return DeliveryChargeInput
+            Return WaitingSurchargeInput
         End Get
         Set(value As NumberInputControl.NumberInput)
-            DeliveryChargeInput = value
+            WaitingSurchargeInput = value
         End Set
     End Property
 
-    Friend Property WeightInput2 As NumberInputControl.NumberInput
+    Friend Property GetOtherSurchargeInput As NumberInputControl.NumberInput
         Get
-            Return CommissionInput
+            Return OtherSurchargeInput
         End Get
         Set(value As NumberInputControl.NumberInput)
-            CommissionInput = value
+            OtherSurchargeInput = value
         End Set
     End Property
 
-    Friend Property DistanceInput As NumberInputControl.NumberInput
+    Friend Property GetDeliveryFeeInput As NumberInputControl.NumberInput
         Get
             Return DeliveryFeeInput
         End Get

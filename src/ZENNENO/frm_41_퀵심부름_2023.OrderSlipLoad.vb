@@ -77,30 +77,30 @@ Partial Public Class frm_41_퀵심부름_2023
 
         Dim Str_금액 As String = ""
         bRet = App.Configuration.RecordLoader.TryExtractBetween(Str_주문내용, "금액", "금액", Str_금액)
-        CountInput.Text = Str_금액
+        GetDistanceSurchargeInput.Text = Str_금액
 
         Dim Str_수수료 As String = ""
         bRet = App.Configuration.RecordLoader.TryExtractBetween(Str_주문내용, "금액", "수수료", Str_수수료)
-        QuantityInput2.Text = Str_수수료
+        GetWaitingSurchargeInput.Text = Str_수수료
 
         Dim Str_할인금액 As String = ""
         bRet = App.Configuration.RecordLoader.TryExtractBetween(Str_주문내용, "금액", "할인금액", Str_할인금액)
-        WeightInput2.Text = Str_할인금액
+        GetOtherSurchargeInput.Text = Str_할인금액
 
         Dim Str_추가금액 As String = ""
         bRet = App.Configuration.RecordLoader.TryExtractBetween(Str_주문내용, "금액", "추가금액", Str_추가금액)
-        DistanceInput.Text = Str_추가금액
+        GetDeliveryFeeInput.Text = Str_추가금액
 
         ' Joins amount, fee, discount and extra with hyphens, e.g. 12000, 3000, 0, 500 gives
         ' "12000-3000-0-500".
-        FeeSummary = CountInput.TextNoComma + "-" + QuantityInput2.TextNoComma + "-" + WeightInput2.TextNoComma + "-" + DistanceInput.TextNoComma
+        FeeSummary = GetDistanceSurchargeInput.TextNoComma + "-" + GetWaitingSurchargeInput.TextNoComma + "-" + GetOtherSurchargeInput.TextNoComma + "-" + GetDeliveryFeeInput.TextNoComma
 
         ' Val turns empty or non-numeric text into 0. The discount is added like the other three,
         ' e.g. 12000 + 3000 + 0 + 500 = 15500.
-        Dim n_공급가액 As Long = Val(CountInput.TextNoComma) + Val(QuantityInput2.TextNoComma) + Val(WeightInput2.TextNoComma) + Val(DistanceInput.TextNoComma)
+        Dim n_공급가액 As Long = Val(GetDistanceSurchargeInput.TextNoComma) + Val(GetWaitingSurchargeInput.TextNoComma) + Val(GetOtherSurchargeInput.TextNoComma) + Val(GetDeliveryFeeInput.TextNoComma)
 
         ' 15500 is shown as "15,500".
-        StatusLabel2.Text = Format(n_공급가액, "#,##0")
+        TotalAmountLabel.Text = Format(n_공급가액, "#,##0")
 
         배송버턴_초기화()
 

@@ -116,7 +116,7 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.DropoffMapSearchButton = New System.Windows.Forms.Button()
         Me.CountLabel2 = New System.Windows.Forms.Label()
         Me.ErrandGrid = New DataGridView()
-        Me.StatusLabel2 = New Label()
+        Me.TotalAmountLabel = New Label()
         Me.HeaderPanel2 = New Panel()
         Me.ConfirmButton2 = New Button()
         Me.CancelButton4 = New Button()
@@ -341,10 +341,10 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.DeliveryFeeInput = New NumberInputControl.NumberInput()
         Me.Caption44 = New System.Windows.Forms.Label()
         Me.Panel31 = New System.Windows.Forms.Panel()
-        Me.CommissionInput = New NumberInputControl.NumberInput()
+        Me.OtherSurchargeInput = New NumberInputControl.NumberInput()
         Me.Caption47 = New System.Windows.Forms.Label()
         Me.Panel30 = New System.Windows.Forms.Panel()
-        Me.DeliveryChargeInput = New NumberInputControl.NumberInput()
+        Me.WaitingSurchargeInput = New NumberInputControl.NumberInput()
         Me.Caption46 = New System.Windows.Forms.Label()
         Me.Label43 = New System.Windows.Forms.Label()
         Me.Panel28 = New System.Windows.Forms.Panel()
@@ -352,7 +352,7 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.Caption48 = New System.Windows.Forms.Label()
         Me.Caption41 = New System.Windows.Forms.Label()
         Me.Panel27 = New System.Windows.Forms.Panel()
-        Me.OrderAmountInput = New NumberInputControl.NumberInput()
+        Me.DistanceSurchargeInput = New NumberInputControl.NumberInput()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.ReservationTimePanel = New System.Windows.Forms.Panel()
         Me.ReservationDateBox = New System.Windows.Forms.MaskedTextBox()
@@ -1002,12 +1002,12 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.ErrandGrid.Size = New System.Drawing.Size(480, 220)
         Me.ErrandGrid.Location = New System.Drawing.Point(549, 1752)
         Me.ErrandPanel.Controls.Add(Me.ErrandGrid)
-        Me.StatusLabel2.Name = "StatusLabel2"
-        Me.StatusLabel2.Text = "Status"
-        Me.StatusLabel2.AutoSize = True
-        Me.StatusLabel2.Size = New System.Drawing.Size(100, 20)
-        Me.StatusLabel2.Location = New System.Drawing.Point(1033, 1752)
-        Me.ErrandPanel.Controls.Add(Me.StatusLabel2)
+        Me.TotalAmountLabel.Name = "TotalAmountLabel"
+        Me.TotalAmountLabel.Text = "Status"
+        Me.TotalAmountLabel.AutoSize = True
+        Me.TotalAmountLabel.Size = New System.Drawing.Size(100, 20)
+        Me.TotalAmountLabel.Location = New System.Drawing.Point(1033, 1752)
+        Me.ErrandPanel.Controls.Add(Me.TotalAmountLabel)
         Me.HeaderPanel2.Name = "HeaderPanel2"
         Me.HeaderPanel2.Size = New System.Drawing.Size(320, 40)
         Me.HeaderPanel2.Location = New System.Drawing.Point(4, 1976)
@@ -1996,10 +1996,10 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.Panel31.Size = New System.Drawing.Size(320, 40)
         Me.Panel31.Location = New System.Drawing.Point(4, 5730)
         Me.ErrandPanel.Controls.Add(Me.Panel31)
-        Me.CommissionInput.Name = "CommissionInput"
-        Me.CommissionInput.Size = New System.Drawing.Size(100, 23)
-        Me.CommissionInput.Location = New System.Drawing.Point(328, 5730)
-        Me.ErrandPanel.Controls.Add(Me.CommissionInput)
+        Me.OtherSurchargeInput.Name = "OtherSurchargeInput"
+        Me.OtherSurchargeInput.Size = New System.Drawing.Size(100, 23)
+        Me.OtherSurchargeInput.Location = New System.Drawing.Point(328, 5730)
+        Me.ErrandPanel.Controls.Add(Me.OtherSurchargeInput)
         Me.Caption47.Name = "Caption47"
         Me.Caption47.Text = "Caption47"
         Me.Caption47.AutoSize = True
@@ -2010,10 +2010,10 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.Panel30.Size = New System.Drawing.Size(320, 40)
         Me.Panel30.Location = New System.Drawing.Point(536, 5730)
         Me.ErrandPanel.Controls.Add(Me.Panel30)
-        Me.DeliveryChargeInput.Name = "DeliveryChargeInput"
-        Me.DeliveryChargeInput.Size = New System.Drawing.Size(100, 23)
-        Me.DeliveryChargeInput.Location = New System.Drawing.Point(860, 5730)
-        Me.ErrandPanel.Controls.Add(Me.DeliveryChargeInput)
+        Me.WaitingSurchargeInput.Name = "WaitingSurchargeInput"
+        Me.WaitingSurchargeInput.Size = New System.Drawing.Size(100, 23)
+        Me.WaitingSurchargeInput.Location = New System.Drawing.Point(860, 5730)
+        Me.ErrandPanel.Controls.Add(Me.WaitingSurchargeInput)
         Me.Caption46.Name = "Caption46"
         Me.Caption46.Text = "Caption46"
         Me.Caption46.AutoSize = True
@@ -2052,10 +2052,10 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.Panel27.Size = New System.Drawing.Size(320, 40)
         Me.Panel27.Location = New System.Drawing.Point(640, 5774)
         Me.ErrandPanel.Controls.Add(Me.Panel27)
-        Me.OrderAmountInput.Name = "OrderAmountInput"
-        Me.OrderAmountInput.Size = New System.Drawing.Size(100, 23)
-        Me.OrderAmountInput.Location = New System.Drawing.Point(964, 5774)
-        Me.ErrandPanel.Controls.Add(Me.OrderAmountInput)
+        Me.DistanceSurchargeInput.Name = "DistanceSurchargeInput"
+        Me.DistanceSurchargeInput.Size = New System.Drawing.Size(100, 23)
+        Me.DistanceSurchargeInput.Location = New System.Drawing.Point(964, 5774)
+        Me.ErrandPanel.Controls.Add(Me.DistanceSurchargeInput)
         Me.Label40.Name = "Label40"
         Me.Label40.Text = "Label40"
         Me.Label40.AutoSize = True
@@ -2633,9 +2633,9 @@ Partial Public Class frm_41_퀵심부름_2023
         AddHandler Me.CustomerLandlineBox.KeyPress, AddressOf OnDestinationKeyPress
         AddHandler Me.PickupAddressBox.KeyPress, AddressOf OnPickupKeyPress
         AddHandler Me.DropoffAddressBox.KeyPress, AddressOf DepartureKeyPress
-        AddHandler Me.OrderAmountInput.KeyUp, AddressOf RecalculateTotal
-        AddHandler Me.DeliveryChargeInput.KeyUp, AddressOf RecalculateTotal
-        AddHandler Me.CommissionInput.KeyUp, AddressOf RecalculateTotal
+        AddHandler Me.DistanceSurchargeInput.KeyUp, AddressOf RecalculateTotal
+        AddHandler Me.WaitingSurchargeInput.KeyUp, AddressOf RecalculateTotal
+        AddHandler Me.OtherSurchargeInput.KeyUp, AddressOf RecalculateTotal
         AddHandler Me.SearchBox.KeyPress, AddressOf ArrivalKeyPress
         AddHandler Me.PickupCustomerRadio.CheckedChanged, AddressOf OnDepartureTabChecked
         AddHandler Me.DropoffCustomerRadio.CheckedChanged, AddressOf OnArrivalTabChecked
