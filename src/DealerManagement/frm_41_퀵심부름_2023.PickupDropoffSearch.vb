@@ -215,7 +215,7 @@ Namespace ZENNENO
         Private Sub OnRouteCellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs)
             GetContentPanel2.Visible = False
             If IndexValue12 = 0 Then '출발
-                GetPreviewBrowser2.Visible = False
+                GetSenderMapBrowser.Visible = False
                 If DestinationLatitude <> "" And DestinationLongitude <> "" Then
                     Q_심부름_퀵_Q_도착지_지도표시_20230602(IndexValue12 + 1)
                 Else

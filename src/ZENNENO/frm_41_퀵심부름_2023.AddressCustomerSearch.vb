@@ -9,15 +9,15 @@ Partial Public Class frm_41_퀵심부름_2023
     Public Sub 심부름_출발지_검색초기화()
 
         Dim 주소 As String = ""
-        GetPreviewBrowser2.BringToFront()
+        GetSenderMapBrowser.BringToFront()
 
-        GetPreviewBrowser2.ScrollBarsEnabled = False
+        GetSenderMapBrowser.ScrollBarsEnabled = False
         ' Encoding.Default is the system ANSI code page, so the map page has to decode the address
         ' in that same code page. The address is always empty here, so the map opens with no
         ' query. WIDTH and HEIGHT pass the browser's pixel size so the page can fit it.
-        GetPreviewBrowser2.Navigate("https://maps.example/kakaoMapApi/getAddress.html?address=" & System.Web.HttpUtility.UrlEncode(주소.Trim, System.Text.Encoding.Default) & "&WIDTH=" & GetPreviewBrowser2.Width & "&HEIGHT=" & GetPreviewBrowser2.Height)
-        GetPreviewBrowser2.Visible = True
-        GetDocumentBrowser.Visible = False
+        GetSenderMapBrowser.Navigate("https://maps.example/kakaoMapApi/getAddress.html?address=" & System.Web.HttpUtility.UrlEncode(주소.Trim, System.Text.Encoding.Default) & "&WIDTH=" & GetSenderMapBrowser.Width & "&HEIGHT=" & GetSenderMapBrowser.Height)
+        GetSenderMapBrowser.Visible = True
+        GetPickupLocationBrowser.Visible = False
         Exit Sub
     End Sub
 
@@ -31,7 +31,7 @@ Partial Public Class frm_41_퀵심부름_2023
 
         GetPreviewBrowser.Navigate("https://maps.example/kakaoMapApi/getAddress.html?address=" & System.Web.HttpUtility.UrlEncode(주소.Trim, System.Text.Encoding.Default) & "&WIDTH=" & GetPreviewBrowser.Width & "&HEIGHT=" & GetPreviewBrowser.Height)
         GetPreviewBrowser.Visible = True
-        GetReportBrowser.Visible = False
+        GetDestinationLocationBrowser.Visible = False
         Exit Sub
     End Sub
 

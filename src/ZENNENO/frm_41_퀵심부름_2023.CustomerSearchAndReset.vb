@@ -117,8 +117,8 @@ Partial Public Class frm_41_퀵심부름_2023
 
 
         ' The browsers are hidden last, after every input is cleared.
-        GetDocumentBrowser.Visible = False
-        GetReportBrowser.Visible = False
+        GetPickupLocationBrowser.Visible = False
+        GetDestinationLocationBrowser.Visible = False
     End Sub
 
     Sub 심부름_Q_고객DB읽어오기()
@@ -434,8 +434,8 @@ Partial Public Class frm_41_퀵심부름_2023
     ''' </summary>
     Sub 심부름_초기화면_위치지정20160809()
 
-        GetPreviewBrowser2.Top = 167
-        GetPreviewBrowser2.Left = 3
+        GetSenderMapBrowser.Top = 167
+        GetSenderMapBrowser.Left = 3
 
         '20160809
         GetPreviewBrowser.Top = 167
@@ -445,11 +445,11 @@ Partial Public Class frm_41_퀵심부름_2023
         GetContentPanel2.Top = 138
         GetContentPanel2.Left = 0
         GetContentPanel2.BringToFront()
-        GetReportBrowser.Top = 211
-        GetDocumentBrowser.Top = 211
+        GetDestinationLocationBrowser.Top = 211
+        GetPickupLocationBrowser.Top = 211
 
-        GetReportBrowser.Left = 5
-        GetDocumentBrowser.Left = 5
+        GetDestinationLocationBrowser.Left = 5
+        GetPickupLocationBrowser.Left = 5
 
 
         GetClearButton2.Text = GetContentPanel2.Top

@@ -24,15 +24,15 @@ Partial Public Class frm_41_퀵심부름_2023
 				Call PreviewBrowser().BringToFront()
 				PreviewBrowser().Visible = True
 			Case 1
-				GetPreviewBrowser2().Visible = False
-				Call GetDocumentBrowser().Navigate(GS_GOOGLE_ADD_URL & "" & "web00_20230225.html?category=search" _
+				GetSenderMapBrowser().Visible = False
+				Call GetPickupLocationBrowser().Navigate(GS_GOOGLE_ADD_URL & "" & "web00_20230225.html?category=search" _
 												  & "&sx=" & MAPNormalizeCoordinates(DestinationLatitude) _
 												  & "&sy=" & MAPNormalizeCoordinates(DestinationLongitude) _
-												   & "&view_control=0" & "&map_width=" & (GetDocumentBrowser().Width - 20) & "&map_height=" & (GetDocumentBrowser().Height - 25))
+												   & "&view_control=0" & "&map_width=" & (GetPickupLocationBrowser().Width - 20) & "&map_height=" & (GetPickupLocationBrowser().Height - 25))
 				
 				
-				Call GetDocumentBrowser().BringToFront()
-				GetDocumentBrowser().Visible = True
+				Call GetPickupLocationBrowser().BringToFront()
+				GetPickupLocationBrowser().Visible = True
 			Case 2
 				GetPreviewBrowser().Visible = False
 				i_거리 = 0
@@ -40,16 +40,16 @@ Partial Public Class frm_41_퀵심부름_2023
 					DistanceText = "" & Fix(MapGetDistance(MAPNormalizeCoordinates(DestinationLatitude), MAPNormalizeCoordinates(DestinationLongitude), MAPNormalizeCoordinates(DestinationLongitude2), MAPNormalizeCoordinates(ContactPhone)))
 					i_거리 = Val(DistanceText)
 					s_거리 = Format((i_거리 / 1000), "0.00")
-					Call LayoutHelpers.BrowserScriptHelper.NavigateToPopup(GetReportBrowser(), DestinationLatitude, DestinationLongitude, DestinationLongitude2, ContactPhone, s_거리, True)
+					Call LayoutHelpers.BrowserScriptHelper.NavigateToPopup(GetDestinationLocationBrowser(), DestinationLatitude, DestinationLongitude, DestinationLongitude2, ContactPhone, s_거리, True)
 				Else
-					Call GetReportBrowser().Navigate(GS_GOOGLE_ADD_URL & "" & "web00_20230225.html?category=search" _
+					Call GetDestinationLocationBrowser().Navigate(GS_GOOGLE_ADD_URL & "" & "web00_20230225.html?category=search" _
 													  & "&sx=" & MAPNormalizeCoordinates(DestinationLongitude2) _
 													  & "&sy=" & MAPNormalizeCoordinates(ContactPhone) _
-													   & "&view_control=0" & "&map_width=" & (GetReportBrowser().Width - 20) & "&map_height=" & (GetReportBrowser().Height - 25))
+													   & "&view_control=0" & "&map_width=" & (GetDestinationLocationBrowser().Width - 20) & "&map_height=" & (GetDestinationLocationBrowser().Height - 25))
 					
 				End If
-				Call GetReportBrowser().BringToFront()
-				GetReportBrowser().Visible = True
+				Call GetDestinationLocationBrowser().BringToFront()
+				GetDestinationLocationBrowser().Visible = True
 				If i_거리 > 0 Then
 					Call 거리요금산정하기(i_거리)
 				End If

@@ -263,7 +263,7 @@ Partial Public Class frm_41_퀵심부름_2023
         Return DropoffAddressBox
     End Function
 
-    Friend Property GetPreviewBrowser2 As System.Windows.Forms.WebBrowser
+    Friend Property GetSenderMapBrowser As System.Windows.Forms.WebBrowser
         Get
             Return SenderMapBrowser
         End Get
@@ -272,7 +272,7 @@ Partial Public Class frm_41_퀵심부름_2023
         End Set
     End Property
 
-    Friend Property GetDocumentBrowser As System.Windows.Forms.WebBrowser
+    Friend Property GetPickupLocationBrowser As System.Windows.Forms.WebBrowser
         Get
             Return PickupLocationBrowser
         End Get
@@ -281,7 +281,7 @@ Partial Public Class frm_41_퀵심부름_2023
         End Set
     End Property
 
-    Friend Property GetReportBrowser As System.Windows.Forms.WebBrowser
+    Friend Property GetDestinationLocationBrowser As System.Windows.Forms.WebBrowser
         Get
             Return DestinationLocationBrowser
         End Get

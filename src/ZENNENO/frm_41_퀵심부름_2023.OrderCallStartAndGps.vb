@@ -217,9 +217,9 @@ Partial Public Class frm_41_퀵심부름_2023
                                 True)
 
         GetPreviewBrowser().ObjectForScripting = New ScriptInterface
-        GetPreviewBrowser2().ObjectForScripting = New ScriptInterface
-        GetDocumentBrowser().ObjectForScripting = New ScriptInterface
-        GetReportBrowser().ObjectForScripting = New ScriptInterface
+        GetSenderMapBrowser().ObjectForScripting = New ScriptInterface
+        GetPickupLocationBrowser().ObjectForScripting = New ScriptInterface
+        GetDestinationLocationBrowser().ObjectForScripting = New ScriptInterface
 
 
         심부름_Q_고객DB읽어오기()  '20160127
@@ -389,13 +389,13 @@ Partial Public Class frm_41_퀵심부름_2023
     End Sub
 
     Private Sub MoveBoxUp(sender As Object, e As EventArgs)
-        GetPreviewBrowser2().Top = GetPreviewBrowser2().Top + 1
-        GetClearButton2().Text = GetPreviewBrowser2().Top
+        GetSenderMapBrowser().Top = GetSenderMapBrowser().Top + 1
+        GetClearButton2().Text = GetSenderMapBrowser().Top
     End Sub
 
     Private Sub MoveBoxDown(sender As Object, e As EventArgs)
-        GetPreviewBrowser2().Top = GetPreviewBrowser2().Top - 1
-        GetCloseButton2().Text = GetPreviewBrowser2().Top
+        GetSenderMapBrowser().Top = GetSenderMapBrowser().Top - 1
+        GetCloseButton2().Text = GetSenderMapBrowser().Top
     End Sub
 End Class
 End Namespace

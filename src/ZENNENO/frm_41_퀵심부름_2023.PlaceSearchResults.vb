@@ -18,7 +18,7 @@ Partial Public Class frm_41_퀵심부름_2023
         If AppGlobals.GlobalState.B_심부름_직접검색_명칭검색 = True Then
             If AppGlobals.GlobalState.G_심부름번호 = 0 Then
                 Call 심부름_출발지_검색초기화()
-                GetPreviewBrowser2().Visible = False
+                GetSenderMapBrowser().Visible = False
             Else
                 Call 심부름_도착지_검색초기화()
                 GetPreviewBrowser().Visible = False
