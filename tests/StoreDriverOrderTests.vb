@@ -629,7 +629,7 @@ Public Class OrderEntryTests
             Assert.Equal(0, form.GetMainTabControl.SelectedIndex)
             Assert.True(form.GetButtonPanel.Visible)
             Assert.True(form.OrderPanel.Visible)
-            Assert.False(form.GetPeriodWeekRadio.Enabled)
+            Assert.False(form.GetDelay20Radio.Enabled)
             Assert.Equal("", form.GetSearchBox.Text)
         End Using
     End Sub

@@ -22,15 +22,15 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
         ' Every choice is re-enabled first because the Select below only disables, so a previous
         ' call's state would otherwise remain.
-        GetStatusAllRadio().Enabled = True
-        GetRadioButton1().Enabled = True
-        GetStatusOpenRadio().Enabled = True
-        GetTypeRetailRadio().Enabled = True
-        GetPeriodWeekRadio().Enabled = True
-        GetStatusClosedRadio().Enabled = True
-        GetTypeWholesaleRadio().Enabled = True
-        GetPeriodMonthRadio().Enabled = True
-        GetPeriodYearRadio().Enabled = True
+        GetDelayImmediateRadio().Enabled = True
+        GetDelay5Radio().Enabled = True
+        GetDelay10Radio().Enabled = True
+        GetDelay15Radio().Enabled = True
+        GetDelay20Radio().Enabled = True
+        GetDelay25Radio().Enabled = True
+        GetDelay30Radio().Enabled = True
+        GetDelay40Radio().Enabled = True
+        GetDelay50Radio().Enabled = True
 
         ' Values outside 1 to 59, including 0, match no case and leave all choices enabled.
         Select Case DefaultDeliveryTime
@@ -39,61 +39,61 @@ Partial Public Class frm_4_대리점주문_201803_통합
                 ' This is the only band where _cardOptionEnabled affects which choices are
                 ' enabled.
                 If _cardOptionEnabled = True Then
-                    GetStatusAllRadio().Enabled = True
+                    GetDelayImmediateRadio().Enabled = True
                 Else
-                    GetStatusAllRadio().Enabled = False
+                    GetDelayImmediateRadio().Enabled = False
                 End If
 
 
             Case 6 To 10
-                GetStatusAllRadio().Enabled = False
-                GetStatusOpenRadio().Enabled = False
-                GetRadioButton1().Enabled = False
+                GetDelayImmediateRadio().Enabled = False
+                GetDelay10Radio().Enabled = False
+                GetDelay5Radio().Enabled = False
 
             Case 11 To 15
-                GetStatusAllRadio().Enabled = False
-                GetStatusOpenRadio().Enabled = False
-                GetRadioButton1().Enabled = False
+                GetDelayImmediateRadio().Enabled = False
+                GetDelay10Radio().Enabled = False
+                GetDelay5Radio().Enabled = False
 
             Case 16 To 20
-                GetStatusAllRadio().Enabled = False
-                GetStatusOpenRadio().Enabled = False
-                GetTypeRetailRadio().Enabled = False
-                GetRadioButton1().Enabled = False
+                GetDelayImmediateRadio().Enabled = False
+                GetDelay10Radio().Enabled = False
+                GetDelay15Radio().Enabled = False
+                GetDelay5Radio().Enabled = False
 
             Case 21 To 25
-                GetStatusAllRadio().Enabled = False
-                GetStatusOpenRadio().Enabled = False
-                GetTypeRetailRadio().Enabled = False
-                GetPeriodWeekRadio().Enabled = False
-                GetRadioButton1().Enabled = False
+                GetDelayImmediateRadio().Enabled = False
+                GetDelay10Radio().Enabled = False
+                GetDelay15Radio().Enabled = False
+                GetDelay20Radio().Enabled = False
+                GetDelay5Radio().Enabled = False
 
             Case 26 To 30
-                GetStatusAllRadio().Enabled = False
-                GetStatusOpenRadio().Enabled = False
-                GetTypeRetailRadio().Enabled = False
-                GetPeriodWeekRadio().Enabled = False
-                GetStatusClosedRadio().Enabled = False
-                GetRadioButton1().Enabled = False
+                GetDelayImmediateRadio().Enabled = False
+                GetDelay10Radio().Enabled = False
+                GetDelay15Radio().Enabled = False
+                GetDelay20Radio().Enabled = False
+                GetDelay25Radio().Enabled = False
+                GetDelay5Radio().Enabled = False
 
             Case 31 To 40
-                GetStatusAllRadio().Enabled = False
-                GetStatusOpenRadio().Enabled = False
-                GetTypeRetailRadio().Enabled = False
-                GetPeriodWeekRadio().Enabled = False
-                GetStatusClosedRadio().Enabled = False
-                GetTypeWholesaleRadio().Enabled = False
-                GetRadioButton1().Enabled = False
+                GetDelayImmediateRadio().Enabled = False
+                GetDelay10Radio().Enabled = False
+                GetDelay15Radio().Enabled = False
+                GetDelay20Radio().Enabled = False
+                GetDelay25Radio().Enabled = False
+                GetDelay30Radio().Enabled = False
+                GetDelay5Radio().Enabled = False
 
             Case 41 To 59
-                GetStatusAllRadio().Enabled = False
-                GetStatusOpenRadio().Enabled = False
-                GetTypeRetailRadio().Enabled = False
-                GetPeriodWeekRadio().Enabled = False
-                GetStatusClosedRadio().Enabled = False
-                GetTypeWholesaleRadio().Enabled = False
-                GetPeriodMonthRadio().Enabled = False
-                GetRadioButton1().Enabled = False
+                GetDelayImmediateRadio().Enabled = False
+                GetDelay10Radio().Enabled = False
+                GetDelay15Radio().Enabled = False
+                GetDelay20Radio().Enabled = False
+                GetDelay25Radio().Enabled = False
+                GetDelay30Radio().Enabled = False
+                GetDelay40Radio().Enabled = False
+                GetDelay5Radio().Enabled = False
 
         End Select
 
@@ -113,29 +113,29 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
         ' Only the exact values 0, 1, 5, 10, 15, 20, 25, 30, 40 and 50 change a radio button. Any
         ' other value leaves the current checks as they are. A value of 1 unchecks
-        ' GetStatusAllRadio instead of checking it.
+        ' GetDelayImmediateRadio instead of checking it.
         Select Case AppGlobals.GlobalState.SelectedDelay
             Case 0
-                GetStatusAllRadio().Checked = True
+                GetDelayImmediateRadio().Checked = True
             Case 1
-                GetStatusAllRadio().Checked = False
+                GetDelayImmediateRadio().Checked = False
 
             Case 5
-                GetRadioButton1().Checked = True
+                GetDelay5Radio().Checked = True
             Case 10
-                GetStatusOpenRadio().Checked = True
+                GetDelay10Radio().Checked = True
             Case 15
-                GetTypeRetailRadio().Checked = True
+                GetDelay15Radio().Checked = True
             Case 20
-                GetPeriodWeekRadio().Checked = True
+                GetDelay20Radio().Checked = True
             Case 25
-                GetStatusClosedRadio().Checked = True
+                GetDelay25Radio().Checked = True
             Case 30
-                GetTypeWholesaleRadio().Checked = True
+                GetDelay30Radio().Checked = True
             Case 40
-                GetPeriodMonthRadio().Checked = True
+                GetDelay40Radio().Checked = True
             Case 50
-                GetPeriodYearRadio().Checked = True
+                GetDelay50Radio().Checked = True
 
         End Select
 
@@ -159,39 +159,39 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
 
             Case 1
-                GetStatusAllRadio().Checked = True
+                GetDelayImmediateRadio().Checked = True
                 DefaultDeliveryTime = 1
 
             Case 2, 3, 4, 5
-                GetRadioButton1().Checked = True
+                GetDelay5Radio().Checked = True
                 DefaultDeliveryTime = 5
 
             Case 6, 7, 8, 9, 10
-                GetStatusOpenRadio().Checked = True
+                GetDelay10Radio().Checked = True
                 DefaultDeliveryTime = 10
 
             Case 11, 12, 13, 14, 15
-                GetTypeRetailRadio().Checked = True
+                GetDelay15Radio().Checked = True
                 DefaultDeliveryTime = 15
 
             Case 16, 17, 18, 19, 20
-                GetPeriodWeekRadio().Checked = True
+                GetDelay20Radio().Checked = True
                 DefaultDeliveryTime = 20
 
             Case 21, 22, 23, 24, 25
-                GetStatusClosedRadio().Checked = True
+                GetDelay25Radio().Checked = True
                 DefaultDeliveryTime = 25
 
             Case 26, 27, 28, 29, 30
-                GetTypeWholesaleRadio().Checked = True
+                GetDelay30Radio().Checked = True
                 DefaultDeliveryTime = 30
 
             Case 31, 32, 33, 34, 35, 36, 37, 38, 39, 40
-                GetPeriodMonthRadio().Checked = True
+                GetDelay40Radio().Checked = True
                 DefaultDeliveryTime = 40
 
             Case 41, 42, 43, 44, 45, 46, 47, 48, 49, 50, 51, 52, 53, 54, 55, 56, 57, 58, 59
-                GetPeriodYearRadio().Checked = True
+                GetDelay50Radio().Checked = True
                 DefaultDeliveryTime = 50
         End Select
 

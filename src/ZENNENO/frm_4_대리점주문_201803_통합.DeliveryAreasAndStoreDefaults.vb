@@ -228,15 +228,15 @@ Partial Public Class frm_4_대리점주문_201803_통합
         If AppGlobals.GlobalState.BaseDelayLevel = 0 Then
 
             GetMainPanel().Enabled = False
-            GetStatusAllRadio().Enabled = False
-            GetRadioButton1().Enabled = False
-            GetStatusOpenRadio().Enabled = False
-            GetTypeRetailRadio().Enabled = False
-            GetPeriodWeekRadio().Enabled = False
-            GetStatusClosedRadio().Enabled = False
-            GetTypeWholesaleRadio().Enabled = False
-            GetPeriodMonthRadio().Enabled = False
-            GetPeriodYearRadio().Enabled = False
+            GetDelayImmediateRadio().Enabled = False
+            GetDelay5Radio().Enabled = False
+            GetDelay10Radio().Enabled = False
+            GetDelay15Radio().Enabled = False
+            GetDelay20Radio().Enabled = False
+            GetDelay25Radio().Enabled = False
+            GetDelay30Radio().Enabled = False
+            GetDelay40Radio().Enabled = False
+            GetDelay50Radio().Enabled = False
         Else
             GetMainPanel().Enabled = True
         End If

@@ -111,7 +111,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End Set
     End Property
 
-    Friend Property GetStatusAllRadio As System.Windows.Forms.RadioButton
+    Friend Property GetDelayImmediateRadio As System.Windows.Forms.RadioButton
         Get
             Return R지연즉시
         End Get
@@ -147,7 +147,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End Set
     End Property
 
-    Friend Property GetRadioButton1 As RadioButton
+    Friend Property GetDelay5Radio As RadioButton
         Get
             Return R지연5
         End Get
@@ -156,7 +156,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End Set
     End Property
 
-    Friend Property GetStatusOpenRadio As System.Windows.Forms.RadioButton
+    Friend Property GetDelay10Radio As System.Windows.Forms.RadioButton
         Get
             Return R지연10
         End Get
@@ -183,7 +183,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End Set
     End Property
 
-    Friend Property GetTypeRetailRadio As System.Windows.Forms.RadioButton
+    Friend Property GetDelay15Radio As System.Windows.Forms.RadioButton
         Get
             Return R지연15
         End Get
@@ -192,7 +192,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End Set
     End Property
 
-    Friend Property GetPeriodWeekRadio As System.Windows.Forms.RadioButton
+    Friend Property GetDelay20Radio As System.Windows.Forms.RadioButton
         Get
             Return R지연20
         End Get
@@ -201,7 +201,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End Set
     End Property
 
-    Friend Property GetStatusClosedRadio As System.Windows.Forms.RadioButton
+    Friend Property GetDelay25Radio As System.Windows.Forms.RadioButton
         Get
             Return R지연25
         End Get
@@ -219,7 +219,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End Set
     End Property
 
-    Friend Property GetTypeWholesaleRadio As System.Windows.Forms.RadioButton
+    Friend Property GetDelay30Radio As System.Windows.Forms.RadioButton
         Get
             Return R지연30
         End Get
@@ -228,7 +228,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End Set
     End Property
 
-    Friend Property GetPeriodMonthRadio As System.Windows.Forms.RadioButton
+    Friend Property GetDelay40Radio As System.Windows.Forms.RadioButton
         Get
             Return R지연40
         End Get
@@ -246,7 +246,7 @@ Partial Public Class frm_4_대리점주문_201803_통합
         End Set
     End Property
 
-    Friend Property GetPeriodYearRadio As System.Windows.Forms.RadioButton
+    Friend Property GetDelay50Radio As System.Windows.Forms.RadioButton
         Get
             Return R지연50
         End Get

@@ -89,15 +89,15 @@ Partial Public Class frm_4_대리점주문_201803_통합
         Call StatusMonitor.StatusProbe.Start()
 
         GetMainPanel().Enabled = False
-        GetStatusAllRadio().Enabled = False
-        GetStatusOpenRadio().Enabled = False
-        GetRadioButton1().Enabled = False
-        GetTypeRetailRadio().Enabled = False
-        GetPeriodWeekRadio().Enabled = False
-        GetStatusClosedRadio().Enabled = False
-        GetTypeWholesaleRadio().Enabled = False
-        GetPeriodMonthRadio().Enabled = False
-        GetPeriodYearRadio().Enabled = False
+        GetDelayImmediateRadio().Enabled = False
+        GetDelay10Radio().Enabled = False
+        GetDelay5Radio().Enabled = False
+        GetDelay15Radio().Enabled = False
+        GetDelay20Radio().Enabled = False
+        GetDelay25Radio().Enabled = False
+        GetDelay30Radio().Enabled = False
+        GetDelay40Radio().Enabled = False
+        GetDelay50Radio().Enabled = False
 
         GetCloseButton3().Text = StringTable.StringTable.GetResourceString(1130018)
         GetPrintButton2().Text = StringTable.StringTable.GetResourceString(1130034)
