@@ -129,20 +129,20 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
                 End If
 
-                Dim Str_date As String = ComboBox1.Text
+                Dim Str_date As String = DestinationDongComboBox.Text
 
                 If StoreCodeTextBox.Text.Trim = "" Then
                     If LocationInput.Text.Trim = "" Then
-                        g_DANGOL_DESSND = Str_date & "ㅡ목적지추가 " & TextBox7.Text & Str_방식12
+                        g_DANGOL_DESSND = Str_date & "ㅡ목적지추가 " & DestinationLotNumberTextBox.Text & Str_방식12
                     Else
-                        g_DANGOL_DESSND = Str_date & "ㅡ목적지추가 " & TextBox7.Text & "ㅡ" & LocationInput.Text.Trim & "ㅡ" & Str_방식12
+                        g_DANGOL_DESSND = Str_date & "ㅡ목적지추가 " & DestinationLotNumberTextBox.Text & "ㅡ" & LocationInput.Text.Trim & "ㅡ" & Str_방식12
                     End If
 
                 Else
                     If LocationInput.Text.Trim = "" Then
-                        g_DANGOL_DESSND = Str_date & "ㅡ목적지추가 " & TextBox7.Text & "ㅡ" & Trim(StoreCodeTextBox.Text) & Str_방식12
+                        g_DANGOL_DESSND = Str_date & "ㅡ목적지추가 " & DestinationLotNumberTextBox.Text & "ㅡ" & Trim(StoreCodeTextBox.Text) & Str_방식12
                     Else
-                        g_DANGOL_DESSND = Str_date & "ㅡ목적지추가 " & TextBox7.Text & "ㅡ" & Trim(StoreCodeTextBox.Text) & "ㅡ" & LocationInput.Text.Trim & "ㅡ" & Str_방식12
+                        g_DANGOL_DESSND = Str_date & "ㅡ목적지추가 " & DestinationLotNumberTextBox.Text & "ㅡ" & Trim(StoreCodeTextBox.Text) & "ㅡ" & LocationInput.Text.Trim & "ㅡ" & Str_방식12
                     End If
 
                 End If
@@ -167,15 +167,15 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
 
                 If StoreCodeTextBox.Text.Trim = "" Then
                     If LocationInput.Text.Trim = "" Then
-                        g_DANGOL_DESSND = TextBox7.Text & Str_방식33
+                        g_DANGOL_DESSND = DestinationLotNumberTextBox.Text & Str_방식33
                     Else
-                        g_DANGOL_DESSND = TextBox7.Text & "ㅡ" & LocationInput.Text.Trim & Str_방식33
+                        g_DANGOL_DESSND = DestinationLotNumberTextBox.Text & "ㅡ" & LocationInput.Text.Trim & Str_방식33
                     End If
                 Else
                     If LocationInput.Text.Trim = "" Then
-                        g_DANGOL_DESSND = TextBox7.Text & "ㅡ" & Trim(StoreCodeTextBox.Text) & Str_방식33
+                        g_DANGOL_DESSND = DestinationLotNumberTextBox.Text & "ㅡ" & Trim(StoreCodeTextBox.Text) & Str_방식33
                     Else
-                        g_DANGOL_DESSND = TextBox7.Text & "ㅡ" & Trim(StoreCodeTextBox.Text) & "ㅡ" & LocationInput.Text.Trim & Str_방식33
+                        g_DANGOL_DESSND = DestinationLotNumberTextBox.Text & "ㅡ" & Trim(StoreCodeTextBox.Text) & "ㅡ" & LocationInput.Text.Trim & Str_방식33
                     End If
 
 
@@ -232,7 +232,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         ' Checked means use the chosen neighbourhood plus the resolved address (type 0). Otherwise
         ' the last searched address is used (type 1).
         If ActiveCheckBox.Checked = True Then
-            g_DestAddr = ComboBox1.Text & " " & ResolvedAddress
+            g_DestAddr = DestinationDongComboBox.Text & " " & ResolvedAddress
             g_DAUM_ADDR_TYPE = 0
             g_DEST_NAME = 1
 
@@ -254,12 +254,12 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         g_ADD_MARK_Dong_USE = False
 
         ' An empty selection or "실명특정" never carries a surcharge mark.
-        If ComboBox1.Text = "" Or ComboBox1.Text = "실명특정" Then
+        If DestinationDongComboBox.Text = "" Or DestinationDongComboBox.Text = "실명특정" Then
 
         Else
-            Str_동명 = Trim(ComboBox1.Text)
+            Str_동명 = Trim(DestinationDongComboBox.Text)
 
-            Int_str_Len = Len(Trim(ComboBox1.Text))
+            Int_str_Len = Len(Trim(DestinationDongComboBox.Text))
 
             ' Requires at least one character before the trailing "*", so a lone "*" is not
             ' treated as a marked neighbourhood.
@@ -292,7 +292,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Panel_외부주소.Visible = True
         지역선택버턴자동조절(40)
 
-        TextBox7.Visible = True
+        DestinationLotNumberTextBox.Visible = True
 
         GetDayRadio().Checked = True
 
@@ -302,7 +302,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     End Sub
 
     ''' <summary>
-    ''' The first ComboBox1 item found anywhere in the address wins, in list order. The lot number
+    ''' The first DestinationDongComboBox item found anywhere in the address wins, in list order. The lot number
     ''' is the rest of the address from that point, with every copy of the name removed and trimmed.
     ''' For example, "강남구 역삼동 123-4" with item "역삼동" gives "역삼동" and "123-4". If nothing matches,
     ''' both outputs stay empty.
@@ -315,11 +315,11 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Dim InstrLacation222 As Integer
         Dim aa_str As String
 
-        For S_아이템 = 0 To ComboBox1.Items.Count - 1
-            InstrLacation222 = InStr(S_주소, ComboBox1.Items(S_아이템))
+        For S_아이템 = 0 To DestinationDongComboBox.Items.Count - 1
+            InstrLacation222 = InStr(S_주소, DestinationDongComboBox.Items(S_아이템))
 
             If InstrLacation222 > 0 Then
-                S_구분된동이름 = ComboBox1.Items(S_아이템)
+                S_구분된동이름 = DestinationDongComboBox.Items(S_아이템)
 
                 aa_str = ""
                 S_구분된번지 = Trim(Replace(Mid(S_주소, InstrLacation222, Len(S_주소) - InstrLacation222 + 1), S_구분된동이름, aa_str))
@@ -338,7 +338,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Public Sub 동이름_주소_번지구분하기()
         IsComboUpdating = True
 
-        ComboBox1.Text = g_DES_DONG
+        DestinationDongComboBox.Text = g_DES_DONG
 
 
         Dim InstrLacation222 As Integer
@@ -347,7 +347,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Dim aa_str As String
         aa_str = ""
         g_DEST_BEONJI = Trim(Replace(Mid(g_DestFullAddr, InstrLacation222, Len(g_DestFullAddr) - InstrLacation222 + 1), g_DES_DONG, aa_str))
-        TextBox7.Text = g_DEST_BEONJI
+        DestinationLotNumberTextBox.Text = g_DEST_BEONJI
     End Sub
     Public Sub wwwmap지도위치정하기(ByVal I_설정 As Integer)
 

@@ -317,7 +317,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Friend WithEvents cbo동구분 As ComboBox
     Friend WithEvents DongComboBox As ComboBox
     Friend WithEvents GetAreaComboBox As ComboBox
-    Friend WithEvents ComboBox1 As ComboBox
+    Friend WithEvents DestinationDongComboBox As ComboBox
     Friend WithEvents RegionComboBox As ComboBox
     Friend WithEvents cmb_지역선택 As ComboBox
     Friend WithEvents TextBox_지번위치검색 As ComboBox
@@ -330,7 +330,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
     Friend WithEvents DestinationAmountTextBox As TextBox
     Friend WithEvents AddressTextBox As TextBox
     Friend WithEvents GetRegionInput As TextBox
-    Friend WithEvents TextBox7 As TextBox
+    Friend WithEvents DestinationLotNumberTextBox As TextBox
     Friend WithEvents txt출발지_상호 As TextBox
     Friend WithEvents tbID As TextBox
     Friend WithEvents TextBox_동선택 As TextBox

@@ -131,7 +131,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Me.cbo동구분 = New ComboBox()
         Me.DongComboBox = New ComboBox()
         Me.GetAreaComboBox = New ComboBox()
-        Me.ComboBox1 = New ComboBox()
+        Me.DestinationDongComboBox = New ComboBox()
         Me.RegionComboBox = New ComboBox()
         Me.cmb_지역선택 = New ComboBox()
         Me.TextBox_지번위치검색 = New ComboBox()
@@ -144,7 +144,7 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Me.DestinationAmountTextBox = New TextBox()
         Me.AddressTextBox = New TextBox()
         Me.GetRegionInput = New TextBox()
-        Me.TextBox7 = New TextBox()
+        Me.DestinationLotNumberTextBox = New TextBox()
         Me.txt출발지_상호 = New TextBox()
         Me.tbID = New TextBox()
         Me.TextBox_동선택 = New TextBox()
@@ -778,10 +778,10 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Me.GetAreaComboBox.Size = New System.Drawing.Size(150, 23)
         Me.GetAreaComboBox.Location = New System.Drawing.Point(866, 4926)
         Me.Controls.Add(Me.GetAreaComboBox)
-        Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(150, 23)
-        Me.ComboBox1.Location = New System.Drawing.Point(1020, 4926)
-        Me.Controls.Add(Me.ComboBox1)
+        Me.DestinationDongComboBox.Name = "DestinationDongComboBox"
+        Me.DestinationDongComboBox.Size = New System.Drawing.Size(150, 23)
+        Me.DestinationDongComboBox.Location = New System.Drawing.Point(1020, 4926)
+        Me.Controls.Add(Me.DestinationDongComboBox)
         Me.RegionComboBox.Name = "RegionComboBox"
         Me.RegionComboBox.Size = New System.Drawing.Size(150, 23)
         Me.RegionComboBox.Location = New System.Drawing.Point(404, 4953)
@@ -831,10 +831,10 @@ Partial Public Class frm_대리점_상점_주문위치변경_2016통합
         Me.GetRegionInput.Size = New System.Drawing.Size(150, 23)
         Me.GetRegionInput.Location = New System.Drawing.Point(558, 5007)
         Me.Controls.Add(Me.GetRegionInput)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(150, 23)
-        Me.TextBox7.Location = New System.Drawing.Point(712, 5007)
-        Me.Controls.Add(Me.TextBox7)
+        Me.DestinationLotNumberTextBox.Name = "DestinationLotNumberTextBox"
+        Me.DestinationLotNumberTextBox.Size = New System.Drawing.Size(150, 23)
+        Me.DestinationLotNumberTextBox.Location = New System.Drawing.Point(712, 5007)
+        Me.Controls.Add(Me.DestinationLotNumberTextBox)
         Me.txt출발지_상호.Name = "txt출발지_상호"
         Me.txt출발지_상호.Size = New System.Drawing.Size(150, 23)
         Me.txt출발지_상호.Location = New System.Drawing.Point(866, 5007)
