@@ -7,7 +7,7 @@ Partial Class Frm_지연시간_전체설정
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_지연시간_전체설정))
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.MainPanel = New System.Windows.Forms.Panel()
-        Me.ButtonApply = New System.Windows.Forms.Button()
+        Me.ButtonClose = New System.Windows.Forms.Button()
         Me.HoverPicture01 = New System.Windows.Forms.PictureBox()
         Me.HoverPicture02 = New System.Windows.Forms.PictureBox()
         Me.HoverPicture03 = New System.Windows.Forms.PictureBox()
@@ -70,25 +70,25 @@ Partial Class Frm_지연시간_전체설정
         Me.PictureBox33 = New System.Windows.Forms.PictureBox()
         Me.PictureBox34 = New System.Windows.Forms.PictureBox()
         Me.PictureBox35 = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxHeader = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxLogo = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxStepOne = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxStepTwo = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxStepThree = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxStatus = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxArrow = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxWarning = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxDelayIcon = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxSeparator = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxFooter = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxSpinner = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxCheckMark = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxCancelIcon = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxPreview = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxHelp = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxBanner = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxSelectAll = New System.Windows.Forms.PictureBox()
-        Me.PictureBoxEmpty = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay30Unselected = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay30Pressed = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay30Hover = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay20Selected = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay20Unselected = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay20Pressed = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay20Hover = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay15Selected = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay15Unselected = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay15Pressed = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay15Hover = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay10Selected = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay10Unselected = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay10Pressed = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay10Hover = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay05Selected = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay05Unselected = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay05Pressed = New System.Windows.Forms.PictureBox()
+        Me.PictureBoxDelay05Hover = New System.Windows.Forms.PictureBox()
         Me.PanelDeliveryOptions = New System.Windows.Forms.Panel()
         Me.PictureBoxFrame = New System.Windows.Forms.PictureBox()
         Me.LabelTitle = New System.Windows.Forms.Label()
@@ -96,11 +96,11 @@ Partial Class Frm_지연시간_전체설정
         Me.PictureBoxDivider = New System.Windows.Forms.PictureBox()
         Me.PictureBoxHighlight = New System.Windows.Forms.PictureBox()
         Me.PictureBoxShadow = New System.Windows.Forms.PictureBox()
-        Me.DataGridViewDelayList = New System.Windows.Forms.DataGridView()
+        Me.DataGridViewAgencyList = New System.Windows.Forms.DataGridView()
         Me.CheckBoxColumnSelect = New System.Windows.Forms.DataGridViewCheckBoxColumn()
-        Me.TextColumnDelayMinutes = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.TextColumnDelayReason = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.ButtonSave = New System.Windows.Forms.Button()
+        Me.TextColumnAgencyName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.TextColumnAgencyId = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ButtonSelectAll = New System.Windows.Forms.Button()
         Me.LabelCount = New System.Windows.Forms.Label()
         Me.MainPanel.SuspendLayout()
         CType(Me.HoverPicture01, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -160,39 +160,39 @@ Partial Class Frm_지연시간_전체설정
         CType(Me.PictureBox33, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox34, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox35, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxHeader, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxLogo, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxStepOne, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxStepTwo, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxStepThree, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxStatus, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxArrow, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxWarning, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxDelayIcon, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxSeparator, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxFooter, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxSpinner, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxCheckMark, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxCancelIcon, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxPreview, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxHelp, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxBanner, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxSelectAll, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBoxEmpty, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay30Unselected, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay30Pressed, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay30Hover, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay20Selected, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay20Unselected, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay20Pressed, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay20Hover, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay15Selected, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay15Unselected, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay15Pressed, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay15Hover, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay10Selected, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay10Unselected, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay10Pressed, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay10Hover, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay05Selected, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay05Unselected, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay05Pressed, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBoxDelay05Hover, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelDeliveryOptions.SuspendLayout()
         CType(Me.PictureBoxFrame, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxNotice, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxDivider, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxHighlight, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBoxShadow, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DataGridViewDelayList, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataGridViewAgencyList, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'MainPanel
         '
         Me.MainPanel.BackColor = System.Drawing.Color.White
         Me.MainPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.MainPanel.Controls.Add(Me.ButtonApply)
+        Me.MainPanel.Controls.Add(Me.ButtonClose)
         Me.MainPanel.Controls.Add(Me.HoverPicture01)
         Me.MainPanel.Controls.Add(Me.HoverPicture02)
         Me.MainPanel.Controls.Add(Me.HoverPicture03)
@@ -211,14 +211,14 @@ Partial Class Frm_지연시간_전체설정
         Me.MainPanel.Size = New System.Drawing.Size(332, 341)
         Me.MainPanel.TabIndex = 148
         '
-        'ButtonApply
+        'ButtonClose
         '
-        Me.ButtonApply.BackgroundImage = CType(resources.GetObject("Button1.BackgroundImage"), System.Drawing.Image)
-        Me.ButtonApply.Location = New System.Drawing.Point(243, 188)
-        Me.ButtonApply.Name = "Button1"
-        Me.ButtonApply.Size = New System.Drawing.Size(77, 70)
-        Me.ButtonApply.TabIndex = 165
-        Me.ButtonApply.UseVisualStyleBackColor = True
+        Me.ButtonClose.BackgroundImage = CType(resources.GetObject("Button1.BackgroundImage"), System.Drawing.Image)
+        Me.ButtonClose.Location = New System.Drawing.Point(243, 188)
+        Me.ButtonClose.Name = "Button1"
+        Me.ButtonClose.Size = New System.Drawing.Size(77, 70)
+        Me.ButtonClose.TabIndex = 165
+        Me.ButtonClose.UseVisualStyleBackColor = True
         '
         'HoverPicture01
         '
@@ -783,176 +783,176 @@ Partial Class Frm_지연시간_전체설정
         Me.PictureBox35.TabIndex = 259
         Me.PictureBox35.TabStop = False
         '
-        'PictureBoxHeader
+        'PictureBoxDelay30Unselected
         '
-        Me.PictureBoxHeader.Image = CType(resources.GetObject("PictureBox276.Image"), System.Drawing.Image)
-        Me.PictureBoxHeader.Location = New System.Drawing.Point(338, 155)
-        Me.PictureBoxHeader.Name = "PictureBox276"
-        Me.PictureBoxHeader.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxHeader.TabIndex = 260
-        Me.PictureBoxHeader.TabStop = False
+        Me.PictureBoxDelay30Unselected.Image = CType(resources.GetObject("PictureBox276.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay30Unselected.Location = New System.Drawing.Point(338, 155)
+        Me.PictureBoxDelay30Unselected.Name = "PictureBox276"
+        Me.PictureBoxDelay30Unselected.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay30Unselected.TabIndex = 260
+        Me.PictureBoxDelay30Unselected.TabStop = False
         '
-        'PictureBoxLogo
+        'PictureBoxDelay30Pressed
         '
-        Me.PictureBoxLogo.Image = CType(resources.GetObject("PictureBox277.Image"), System.Drawing.Image)
-        Me.PictureBoxLogo.Location = New System.Drawing.Point(338, 79)
-        Me.PictureBoxLogo.Name = "PictureBox277"
-        Me.PictureBoxLogo.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxLogo.TabIndex = 258
-        Me.PictureBoxLogo.TabStop = False
+        Me.PictureBoxDelay30Pressed.Image = CType(resources.GetObject("PictureBox277.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay30Pressed.Location = New System.Drawing.Point(338, 79)
+        Me.PictureBoxDelay30Pressed.Name = "PictureBox277"
+        Me.PictureBoxDelay30Pressed.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay30Pressed.TabIndex = 258
+        Me.PictureBoxDelay30Pressed.TabStop = False
         '
-        'PictureBoxStepOne
+        'PictureBoxDelay30Hover
         '
-        Me.PictureBoxStepOne.Image = CType(resources.GetObject("PictureBox278.Image"), System.Drawing.Image)
-        Me.PictureBoxStepOne.Location = New System.Drawing.Point(338, 3)
-        Me.PictureBoxStepOne.Name = "PictureBox278"
-        Me.PictureBoxStepOne.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxStepOne.TabIndex = 257
-        Me.PictureBoxStepOne.TabStop = False
+        Me.PictureBoxDelay30Hover.Image = CType(resources.GetObject("PictureBox278.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay30Hover.Location = New System.Drawing.Point(338, 3)
+        Me.PictureBoxDelay30Hover.Name = "PictureBox278"
+        Me.PictureBoxDelay30Hover.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay30Hover.TabIndex = 257
+        Me.PictureBoxDelay30Hover.TabStop = False
         '
-        'PictureBoxStepTwo
+        'PictureBoxDelay20Selected
         '
-        Me.PictureBoxStepTwo.Image = CType(resources.GetObject("PictureBox279.Image"), System.Drawing.Image)
-        Me.PictureBoxStepTwo.Location = New System.Drawing.Point(255, 231)
-        Me.PictureBoxStepTwo.Name = "PictureBox279"
-        Me.PictureBoxStepTwo.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxStepTwo.TabIndex = 255
-        Me.PictureBoxStepTwo.TabStop = False
+        Me.PictureBoxDelay20Selected.Image = CType(resources.GetObject("PictureBox279.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay20Selected.Location = New System.Drawing.Point(255, 231)
+        Me.PictureBoxDelay20Selected.Name = "PictureBox279"
+        Me.PictureBoxDelay20Selected.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay20Selected.TabIndex = 255
+        Me.PictureBoxDelay20Selected.TabStop = False
         '
-        'PictureBoxStepThree
+        'PictureBoxDelay20Unselected
         '
-        Me.PictureBoxStepThree.Image = CType(resources.GetObject("PictureBox270.Image"), System.Drawing.Image)
-        Me.PictureBoxStepThree.Location = New System.Drawing.Point(255, 155)
-        Me.PictureBoxStepThree.Name = "PictureBox270"
-        Me.PictureBoxStepThree.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxStepThree.TabIndex = 256
-        Me.PictureBoxStepThree.TabStop = False
+        Me.PictureBoxDelay20Unselected.Image = CType(resources.GetObject("PictureBox270.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay20Unselected.Location = New System.Drawing.Point(255, 155)
+        Me.PictureBoxDelay20Unselected.Name = "PictureBox270"
+        Me.PictureBoxDelay20Unselected.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay20Unselected.TabIndex = 256
+        Me.PictureBoxDelay20Unselected.TabStop = False
         '
-        'PictureBoxStatus
+        'PictureBoxDelay20Pressed
         '
-        Me.PictureBoxStatus.Image = CType(resources.GetObject("PictureBox271.Image"), System.Drawing.Image)
-        Me.PictureBoxStatus.Location = New System.Drawing.Point(255, 79)
-        Me.PictureBoxStatus.Name = "PictureBox271"
-        Me.PictureBoxStatus.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxStatus.TabIndex = 254
-        Me.PictureBoxStatus.TabStop = False
+        Me.PictureBoxDelay20Pressed.Image = CType(resources.GetObject("PictureBox271.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay20Pressed.Location = New System.Drawing.Point(255, 79)
+        Me.PictureBoxDelay20Pressed.Name = "PictureBox271"
+        Me.PictureBoxDelay20Pressed.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay20Pressed.TabIndex = 254
+        Me.PictureBoxDelay20Pressed.TabStop = False
         '
-        'PictureBoxArrow
+        'PictureBoxDelay20Hover
         '
-        Me.PictureBoxArrow.Image = CType(resources.GetObject("PictureBox272.Image"), System.Drawing.Image)
-        Me.PictureBoxArrow.Location = New System.Drawing.Point(255, 3)
-        Me.PictureBoxArrow.Name = "PictureBox272"
-        Me.PictureBoxArrow.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxArrow.TabIndex = 253
-        Me.PictureBoxArrow.TabStop = False
+        Me.PictureBoxDelay20Hover.Image = CType(resources.GetObject("PictureBox272.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay20Hover.Location = New System.Drawing.Point(255, 3)
+        Me.PictureBoxDelay20Hover.Name = "PictureBox272"
+        Me.PictureBoxDelay20Hover.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay20Hover.TabIndex = 253
+        Me.PictureBoxDelay20Hover.TabStop = False
         '
-        'PictureBoxWarning
+        'PictureBoxDelay15Selected
         '
-        Me.PictureBoxWarning.Image = CType(resources.GetObject("PictureBox273.Image"), System.Drawing.Image)
-        Me.PictureBoxWarning.Location = New System.Drawing.Point(172, 231)
-        Me.PictureBoxWarning.Name = "PictureBox273"
-        Me.PictureBoxWarning.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxWarning.TabIndex = 251
-        Me.PictureBoxWarning.TabStop = False
+        Me.PictureBoxDelay15Selected.Image = CType(resources.GetObject("PictureBox273.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay15Selected.Location = New System.Drawing.Point(172, 231)
+        Me.PictureBoxDelay15Selected.Name = "PictureBox273"
+        Me.PictureBoxDelay15Selected.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay15Selected.TabIndex = 251
+        Me.PictureBoxDelay15Selected.TabStop = False
         '
-        'PictureBoxDelayIcon
+        'PictureBoxDelay15Unselected
         '
-        Me.PictureBoxDelayIcon.Image = CType(resources.GetObject("PictureBox274.Image"), System.Drawing.Image)
-        Me.PictureBoxDelayIcon.Location = New System.Drawing.Point(172, 155)
-        Me.PictureBoxDelayIcon.Name = "PictureBox274"
-        Me.PictureBoxDelayIcon.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxDelayIcon.TabIndex = 252
-        Me.PictureBoxDelayIcon.TabStop = False
+        Me.PictureBoxDelay15Unselected.Image = CType(resources.GetObject("PictureBox274.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay15Unselected.Location = New System.Drawing.Point(172, 155)
+        Me.PictureBoxDelay15Unselected.Name = "PictureBox274"
+        Me.PictureBoxDelay15Unselected.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay15Unselected.TabIndex = 252
+        Me.PictureBoxDelay15Unselected.TabStop = False
         '
-        'PictureBoxSeparator
+        'PictureBoxDelay15Pressed
         '
-        Me.PictureBoxSeparator.Image = CType(resources.GetObject("PictureBox213.Image"), System.Drawing.Image)
-        Me.PictureBoxSeparator.Location = New System.Drawing.Point(172, 79)
-        Me.PictureBoxSeparator.Name = "PictureBox213"
-        Me.PictureBoxSeparator.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxSeparator.TabIndex = 250
-        Me.PictureBoxSeparator.TabStop = False
+        Me.PictureBoxDelay15Pressed.Image = CType(resources.GetObject("PictureBox213.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay15Pressed.Location = New System.Drawing.Point(172, 79)
+        Me.PictureBoxDelay15Pressed.Name = "PictureBox213"
+        Me.PictureBoxDelay15Pressed.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay15Pressed.TabIndex = 250
+        Me.PictureBoxDelay15Pressed.TabStop = False
         '
-        'PictureBoxFooter
+        'PictureBoxDelay15Hover
         '
-        Me.PictureBoxFooter.Image = CType(resources.GetObject("PictureBox212.Image"), System.Drawing.Image)
-        Me.PictureBoxFooter.Location = New System.Drawing.Point(172, 3)
-        Me.PictureBoxFooter.Name = "PictureBox212"
-        Me.PictureBoxFooter.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxFooter.TabIndex = 249
-        Me.PictureBoxFooter.TabStop = False
+        Me.PictureBoxDelay15Hover.Image = CType(resources.GetObject("PictureBox212.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay15Hover.Location = New System.Drawing.Point(172, 3)
+        Me.PictureBoxDelay15Hover.Name = "PictureBox212"
+        Me.PictureBoxDelay15Hover.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay15Hover.TabIndex = 249
+        Me.PictureBoxDelay15Hover.TabStop = False
         '
-        'PictureBoxSpinner
+        'PictureBoxDelay10Selected
         '
-        Me.PictureBoxSpinner.Image = CType(resources.GetObject("PictureBox214.Image"), System.Drawing.Image)
-        Me.PictureBoxSpinner.Location = New System.Drawing.Point(89, 231)
-        Me.PictureBoxSpinner.Name = "PictureBox214"
-        Me.PictureBoxSpinner.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxSpinner.TabIndex = 247
-        Me.PictureBoxSpinner.TabStop = False
+        Me.PictureBoxDelay10Selected.Image = CType(resources.GetObject("PictureBox214.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay10Selected.Location = New System.Drawing.Point(89, 231)
+        Me.PictureBoxDelay10Selected.Name = "PictureBox214"
+        Me.PictureBoxDelay10Selected.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay10Selected.TabIndex = 247
+        Me.PictureBoxDelay10Selected.TabStop = False
         '
-        'PictureBoxCheckMark
+        'PictureBoxDelay10Unselected
         '
-        Me.PictureBoxCheckMark.Image = CType(resources.GetObject("PictureBox215.Image"), System.Drawing.Image)
-        Me.PictureBoxCheckMark.Location = New System.Drawing.Point(89, 155)
-        Me.PictureBoxCheckMark.Name = "PictureBox215"
-        Me.PictureBoxCheckMark.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxCheckMark.TabIndex = 248
-        Me.PictureBoxCheckMark.TabStop = False
+        Me.PictureBoxDelay10Unselected.Image = CType(resources.GetObject("PictureBox215.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay10Unselected.Location = New System.Drawing.Point(89, 155)
+        Me.PictureBoxDelay10Unselected.Name = "PictureBox215"
+        Me.PictureBoxDelay10Unselected.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay10Unselected.TabIndex = 248
+        Me.PictureBoxDelay10Unselected.TabStop = False
         '
-        'PictureBoxCancelIcon
+        'PictureBoxDelay10Pressed
         '
-        Me.PictureBoxCancelIcon.Image = CType(resources.GetObject("PictureBox216.Image"), System.Drawing.Image)
-        Me.PictureBoxCancelIcon.Location = New System.Drawing.Point(89, 79)
-        Me.PictureBoxCancelIcon.Name = "PictureBox216"
-        Me.PictureBoxCancelIcon.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxCancelIcon.TabIndex = 246
-        Me.PictureBoxCancelIcon.TabStop = False
+        Me.PictureBoxDelay10Pressed.Image = CType(resources.GetObject("PictureBox216.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay10Pressed.Location = New System.Drawing.Point(89, 79)
+        Me.PictureBoxDelay10Pressed.Name = "PictureBox216"
+        Me.PictureBoxDelay10Pressed.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay10Pressed.TabIndex = 246
+        Me.PictureBoxDelay10Pressed.TabStop = False
         '
-        'PictureBoxPreview
+        'PictureBoxDelay10Hover
         '
-        Me.PictureBoxPreview.Image = CType(resources.GetObject("PictureBox217.Image"), System.Drawing.Image)
-        Me.PictureBoxPreview.Location = New System.Drawing.Point(89, 3)
-        Me.PictureBoxPreview.Name = "PictureBox217"
-        Me.PictureBoxPreview.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxPreview.TabIndex = 245
-        Me.PictureBoxPreview.TabStop = False
+        Me.PictureBoxDelay10Hover.Image = CType(resources.GetObject("PictureBox217.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay10Hover.Location = New System.Drawing.Point(89, 3)
+        Me.PictureBoxDelay10Hover.Name = "PictureBox217"
+        Me.PictureBoxDelay10Hover.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay10Hover.TabIndex = 245
+        Me.PictureBoxDelay10Hover.TabStop = False
         '
-        'PictureBoxHelp
+        'PictureBoxDelay05Selected
         '
-        Me.PictureBoxHelp.Image = CType(resources.GetObject("PictureBox218.Image"), System.Drawing.Image)
-        Me.PictureBoxHelp.Location = New System.Drawing.Point(6, 231)
-        Me.PictureBoxHelp.Name = "PictureBox218"
-        Me.PictureBoxHelp.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxHelp.TabIndex = 242
-        Me.PictureBoxHelp.TabStop = False
+        Me.PictureBoxDelay05Selected.Image = CType(resources.GetObject("PictureBox218.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay05Selected.Location = New System.Drawing.Point(6, 231)
+        Me.PictureBoxDelay05Selected.Name = "PictureBox218"
+        Me.PictureBoxDelay05Selected.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay05Selected.TabIndex = 242
+        Me.PictureBoxDelay05Selected.TabStop = False
         '
-        'PictureBoxBanner
+        'PictureBoxDelay05Unselected
         '
-        Me.PictureBoxBanner.Image = CType(resources.GetObject("PictureBox219.Image"), System.Drawing.Image)
-        Me.PictureBoxBanner.Location = New System.Drawing.Point(6, 155)
-        Me.PictureBoxBanner.Name = "PictureBox219"
-        Me.PictureBoxBanner.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxBanner.TabIndex = 241
-        Me.PictureBoxBanner.TabStop = False
+        Me.PictureBoxDelay05Unselected.Image = CType(resources.GetObject("PictureBox219.Image"), System.Drawing.Image)
+        Me.PictureBoxDelay05Unselected.Location = New System.Drawing.Point(6, 155)
+        Me.PictureBoxDelay05Unselected.Name = "PictureBox219"
+        Me.PictureBoxDelay05Unselected.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay05Unselected.TabIndex = 241
+        Me.PictureBoxDelay05Unselected.TabStop = False
         '
-        'PictureBoxSelectAll
+        'PictureBoxDelay05Pressed
         '
-        Me.PictureBoxSelectAll.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1403108)), System.Drawing.Image)
-        Me.PictureBoxSelectAll.Location = New System.Drawing.Point(6, 79)
-        Me.PictureBoxSelectAll.Name = StringTable.StringTable.GetResourceString(1403154)
-        Me.PictureBoxSelectAll.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxSelectAll.TabIndex = 244
-        Me.PictureBoxSelectAll.TabStop = False
+        Me.PictureBoxDelay05Pressed.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1403108)), System.Drawing.Image)
+        Me.PictureBoxDelay05Pressed.Location = New System.Drawing.Point(6, 79)
+        Me.PictureBoxDelay05Pressed.Name = StringTable.StringTable.GetResourceString(1403154)
+        Me.PictureBoxDelay05Pressed.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay05Pressed.TabIndex = 244
+        Me.PictureBoxDelay05Pressed.TabStop = False
         '
-        'PictureBoxEmpty
+        'PictureBoxDelay05Hover
         '
-        Me.PictureBoxEmpty.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1403188)), System.Drawing.Image)
-        Me.PictureBoxEmpty.Location = New System.Drawing.Point(6, 3)
-        Me.PictureBoxEmpty.Name = StringTable.StringTable.GetResourceString(1403234)
-        Me.PictureBoxEmpty.Size = New System.Drawing.Size(77, 70)
-        Me.PictureBoxEmpty.TabIndex = 243
-        Me.PictureBoxEmpty.TabStop = False
+        Me.PictureBoxDelay05Hover.Image = CType(resources.GetObject(StringTable.StringTable.GetResourceString(1403188)), System.Drawing.Image)
+        Me.PictureBoxDelay05Hover.Location = New System.Drawing.Point(6, 3)
+        Me.PictureBoxDelay05Hover.Name = StringTable.StringTable.GetResourceString(1403234)
+        Me.PictureBoxDelay05Hover.Size = New System.Drawing.Size(77, 70)
+        Me.PictureBoxDelay05Hover.TabIndex = 243
+        Me.PictureBoxDelay05Hover.TabStop = False
         '
         'PanelDeliveryOptions
         '
@@ -1011,25 +1011,25 @@ Partial Class Frm_지연시간_전체설정
         Me.PanelDeliveryOptions.Controls.Add(Me.PictureBox34)
         Me.PanelDeliveryOptions.Controls.Add(Me.PictureBox18)
         Me.PanelDeliveryOptions.Controls.Add(Me.PictureBox35)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxHeader)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxLogo)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxStepOne)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxStepTwo)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxStepThree)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxStatus)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxArrow)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxWarning)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelayIcon)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxSeparator)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxFooter)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxSpinner)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxCheckMark)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxCancelIcon)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxPreview)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxHelp)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxBanner)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxSelectAll)
-        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxEmpty)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay30Unselected)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay30Pressed)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay30Hover)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay20Selected)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay20Unselected)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay20Pressed)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay20Hover)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay15Selected)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay15Unselected)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay15Pressed)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay15Hover)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay10Selected)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay10Unselected)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay10Pressed)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay10Hover)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay05Selected)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay05Unselected)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay05Pressed)
+        Me.PanelDeliveryOptions.Controls.Add(Me.PictureBoxDelay05Hover)
         Me.PanelDeliveryOptions.Location = New System.Drawing.Point(372, 400)
         Me.PanelDeliveryOptions.Name = "Panel1"
         Me.PanelDeliveryOptions.Size = New System.Drawing.Size(1295, 390)
@@ -1090,11 +1090,11 @@ Partial Class Frm_지연시간_전체설정
         Me.PictureBoxShadow.TabIndex = 312
         Me.PictureBoxShadow.TabStop = False
         '
-        'DataGridViewDelayList
+        'DataGridViewAgencyList
         '
-        Me.DataGridViewDelayList.AllowUserToAddRows = False
-        Me.DataGridViewDelayList.AllowUserToResizeRows = False
-        Me.DataGridViewDelayList.BackgroundColor = System.Drawing.Color.White
+        Me.DataGridViewAgencyList.AllowUserToAddRows = False
+        Me.DataGridViewAgencyList.AllowUserToResizeRows = False
+        Me.DataGridViewAgencyList.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle1.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1102,16 +1102,16 @@ Partial Class Frm_지연시간_전체설정
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.DataGridViewDelayList.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
-        Me.DataGridViewDelayList.ColumnHeadersHeight = 28
-        Me.DataGridViewDelayList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.CheckBoxColumnSelect, Me.TextColumnDelayMinutes, Me.TextColumnDelayReason})
-        Me.DataGridViewDelayList.Location = New System.Drawing.Point(9, 30)
-        Me.DataGridViewDelayList.Name = "dgv8Ch"
-        Me.DataGridViewDelayList.RowHeadersVisible = False
-        Me.DataGridViewDelayList.RowTemplate.Height = 23
-        Me.DataGridViewDelayList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DataGridViewDelayList.Size = New System.Drawing.Size(342, 668)
-        Me.DataGridViewDelayList.TabIndex = 310
+        Me.DataGridViewAgencyList.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.DataGridViewAgencyList.ColumnHeadersHeight = 28
+        Me.DataGridViewAgencyList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.CheckBoxColumnSelect, Me.TextColumnAgencyName, Me.TextColumnAgencyId})
+        Me.DataGridViewAgencyList.Location = New System.Drawing.Point(9, 30)
+        Me.DataGridViewAgencyList.Name = "dgv8Ch"
+        Me.DataGridViewAgencyList.RowHeadersVisible = False
+        Me.DataGridViewAgencyList.RowTemplate.Height = 23
+        Me.DataGridViewAgencyList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGridViewAgencyList.Size = New System.Drawing.Size(342, 668)
+        Me.DataGridViewAgencyList.TabIndex = 310
         '
         'CheckBoxColumnSelect
         '
@@ -1121,28 +1121,28 @@ Partial Class Frm_지연시간_전체설정
         Me.CheckBoxColumnSelect.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         Me.CheckBoxColumnSelect.Width = 70
         '
-        'TextColumnDelayMinutes
+        'TextColumnAgencyName
         '
-        Me.TextColumnDelayMinutes.HeaderText = "적외선센서"
-        Me.TextColumnDelayMinutes.Name = "Column13"
-        Me.TextColumnDelayMinutes.Width = 250
+        Me.TextColumnAgencyName.HeaderText = "적외선센서"
+        Me.TextColumnAgencyName.Name = "Column13"
+        Me.TextColumnAgencyName.Width = 250
         '
-        'TextColumnDelayReason
+        'TextColumnAgencyId
         '
-        Me.TextColumnDelayReason.HeaderText = "권역번호"
-        Me.TextColumnDelayReason.Name = "Column14"
-        Me.TextColumnDelayReason.Visible = False
-        Me.TextColumnDelayReason.Width = 70
+        Me.TextColumnAgencyId.HeaderText = "권역번호"
+        Me.TextColumnAgencyId.Name = "Column14"
+        Me.TextColumnAgencyId.Visible = False
+        Me.TextColumnAgencyId.Width = 70
         '
-        'ButtonSave
+        'ButtonSelectAll
         '
-        Me.ButtonSave.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ButtonSave.Location = New System.Drawing.Point(9, 32)
-        Me.ButtonSave.Name = "Btn입력_8ch"
-        Me.ButtonSave.Size = New System.Drawing.Size(71, 26)
-        Me.ButtonSave.TabIndex = 311
-        Me.ButtonSave.Text = "입력(&E)"
-        Me.ButtonSave.UseVisualStyleBackColor = False
+        Me.ButtonSelectAll.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ButtonSelectAll.Location = New System.Drawing.Point(9, 32)
+        Me.ButtonSelectAll.Name = "Btn입력_8ch"
+        Me.ButtonSelectAll.Size = New System.Drawing.Size(71, 26)
+        Me.ButtonSelectAll.TabIndex = 311
+        Me.ButtonSelectAll.Text = "입력(&E)"
+        Me.ButtonSelectAll.UseVisualStyleBackColor = False
         '
         'LabelCount
         '
@@ -1164,8 +1164,8 @@ Partial Class Frm_지연시간_전체설정
         Me.ClientSize = New System.Drawing.Size(712, 706)
         Me.ControlBox = False
         Me.Controls.Add(Me.LabelCount)
-        Me.Controls.Add(Me.ButtonSave)
-        Me.Controls.Add(Me.DataGridViewDelayList)
+        Me.Controls.Add(Me.ButtonSelectAll)
+        Me.Controls.Add(Me.DataGridViewAgencyList)
         Me.Controls.Add(Me.PanelDeliveryOptions)
         Me.Controls.Add(Me.MainPanel)
         Me.Name = "Frm_지연시간_전체설정"
@@ -1230,25 +1230,25 @@ Partial Class Frm_지연시간_전체설정
         CType(Me.PictureBox33, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox34, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox35, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxHeader, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxLogo, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxStepOne, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxStepTwo, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxStepThree, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxStatus, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxArrow, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxWarning, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxDelayIcon, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxSeparator, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxFooter, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxSpinner, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxCheckMark, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxCancelIcon, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxPreview, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxHelp, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxBanner, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxSelectAll, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBoxEmpty, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay30Unselected, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay30Pressed, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay30Hover, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay20Selected, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay20Unselected, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay20Pressed, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay20Hover, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay15Selected, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay15Unselected, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay15Pressed, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay15Hover, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay10Selected, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay10Unselected, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay10Pressed, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay10Hover, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay05Selected, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay05Unselected, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay05Pressed, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBoxDelay05Hover, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelDeliveryOptions.ResumeLayout(False)
         Me.PanelDeliveryOptions.PerformLayout()
         CType(Me.PictureBoxFrame, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1256,7 +1256,7 @@ Partial Class Frm_지연시간_전체설정
         CType(Me.PictureBoxDivider, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxHighlight, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxShadow, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DataGridViewDelayList, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataGridViewAgencyList, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub

@@ -21,33 +21,33 @@ Partial Public Class Frm_지연시간_전체설정
                 End If
             Case "PIC_지연시간5"
                 If GlobalState.DelayLevel = 5 Then
-                    Pic_Leave.Image = GetPictureBoxHelp.Image
+                    Pic_Leave.Image = GetPictureBoxDelay05Selected.Image
                 Else
-                    Pic_Leave.Image = GetPictureBoxBanner.Image
+                    Pic_Leave.Image = GetPictureBoxDelay05Unselected.Image
                 End If
             Case "PIC_지연시간10"
                 If GlobalState.DelayLevel = 10 Then
                     Pic_Leave.Image = PIC_지연선택3.Image
                 Else
-                    Pic_Leave.Image = GetPictureBoxCheckMark.Image
+                    Pic_Leave.Image = GetPictureBoxDelay10Unselected.Image
                 End If
             Case "PIC_지연시간15"
                 If GlobalState.DelayLevel = 15 Then
-                    Pic_Leave.Image = GetPictureBoxWarning.Image
+                    Pic_Leave.Image = GetPictureBoxDelay15Selected.Image
                 Else
-                    Pic_Leave.Image = GetPictureBoxDelayIcon.Image
+                    Pic_Leave.Image = GetPictureBoxDelay15Unselected.Image
                 End If
             Case "PIC_지연시간20"
                 If GlobalState.DelayLevel = 20 Then
-                    Pic_Leave.Image = GetPictureBoxStepTwo.Image
+                    Pic_Leave.Image = GetPictureBoxDelay20Selected.Image
                 Else
-                    Pic_Leave.Image = GetPictureBoxStepThree.Image
+                    Pic_Leave.Image = GetPictureBoxDelay20Unselected.Image
                 End If
             Case "PIC_지연시간30"
                 If GlobalState.DelayLevel = 30 Then
                     Pic_Leave.Image = GetPictureBox35.Image
                 Else
-                    Pic_Leave.Image = GetPictureBoxHeader.Image
+                    Pic_Leave.Image = GetPictureBoxDelay30Unselected.Image
                 End If
             Case "PIC_지연시간40"
                 If GlobalState.DelayLevel = 40 Then
@@ -211,14 +211,14 @@ Partial Public Class Frm_지연시간_전체설정
             _allSelected = True
         End If
 
-        GetDataGridViewDelayList.ClearSelection()
-        If GetDataGridViewDelayList.RowCount > 0 Then
+        GetDataGridViewAgencyList.ClearSelection()
+        If GetDataGridViewAgencyList.RowCount > 0 Then
 
-            For vn_당월전체선택 = 0 To GetDataGridViewDelayList.RowCount - 1
-                GetDataGridViewDelayList.Rows(vn_당월전체선택).Cells(0).Selected = _allSelected
+            For vn_당월전체선택 = 0 To GetDataGridViewAgencyList.RowCount - 1
+                GetDataGridViewAgencyList.Rows(vn_당월전체선택).Cells(0).Selected = _allSelected
                 ' Pending messages, including clicks, run between rows.
                 System.Windows.Forms.Application.DoEvents()
-                GetDataGridViewDelayList.Rows(vn_당월전체선택).Cells(0).Value = _allSelected
+                GetDataGridViewAgencyList.Rows(vn_당월전체선택).Cells(0).Value = _allSelected
             Next
         Else
             Exit Sub

@@ -5,7 +5,7 @@ Namespace ZENNENO
 Partial Public Class Frm_지연시간_전체설정
 
     Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents ButtonApply As System.Windows.Forms.Button
+    Friend WithEvents ButtonClose As System.Windows.Forms.Button
     Friend WithEvents HoverPicture01 As System.Windows.Forms.PictureBox
     Friend WithEvents HoverPicture02 As System.Windows.Forms.PictureBox
     Friend WithEvents HoverPicture03 As System.Windows.Forms.PictureBox
@@ -67,25 +67,25 @@ Partial Public Class Frm_지연시간_전체설정
     Friend WithEvents PictureBox33 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox34 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox35 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxHeader As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxLogo As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxStepOne As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxStepTwo As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxStepThree As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxStatus As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxArrow As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxWarning As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxDelayIcon As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxSeparator As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxFooter As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxSpinner As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxCheckMark As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxCancelIcon As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxPreview As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxHelp As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBanner As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxSelectAll As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxEmpty As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay30Unselected As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay30Pressed As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay30Hover As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay20Selected As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay20Unselected As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay20Pressed As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay20Hover As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay15Selected As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay15Unselected As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay15Pressed As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay15Hover As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay10Selected As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay10Unselected As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay10Pressed As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay10Hover As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay05Selected As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay05Unselected As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay05Pressed As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxDelay05Hover As System.Windows.Forms.PictureBox
     Friend WithEvents PanelDeliveryOptions As System.Windows.Forms.Panel
     Friend WithEvents PictureBoxFrame As System.Windows.Forms.PictureBox
     Friend WithEvents LabelTitle As System.Windows.Forms.Label
@@ -93,15 +93,15 @@ Partial Public Class Frm_지연시간_전체설정
     Friend WithEvents PictureBoxDivider As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBoxHighlight As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBoxShadow As System.Windows.Forms.PictureBox
-    Friend WithEvents DataGridViewDelayList As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewAgencyList As System.Windows.Forms.DataGridView
     Friend WithEvents CheckBoxColumnSelect As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents TextColumnDelayMinutes As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents TextColumnDelayReason As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents ButtonSave As System.Windows.Forms.Button
+    Friend WithEvents TextColumnAgencyName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnAgencyId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ButtonSelectAll As System.Windows.Forms.Button
     Friend WithEvents LabelCount As System.Windows.Forms.Label
 
-    Private Function GetDataGridViewDelayList() As DataGridView
-        Return DataGridViewDelayList
+    Private Function GetDataGridViewAgencyList() As DataGridView
+        Return DataGridViewAgencyList
     End Function
 
     Private Function GetHoverPicture04() As PictureBox
@@ -180,78 +180,78 @@ Partial Public Class Frm_지연시간_전체설정
         Return PictureBox35
     End Function
 
-    Private Function GetPictureBoxBanner() As PictureBox
-        Return PictureBoxBanner
+    Private Function GetPictureBoxDelay05Unselected() As PictureBox
+        Return PictureBoxDelay05Unselected
     End Function
 
-    Private Function GetPictureBoxCancelIcon() As PictureBox
-        Return PictureBoxCancelIcon
+    Private Function GetPictureBoxDelay10Pressed() As PictureBox
+        Return PictureBoxDelay10Pressed
     End Function
 
-    Private Function GetPictureBoxCheckMark() As PictureBox
-        Return PictureBoxCheckMark
+    Private Function GetPictureBoxDelay10Unselected() As PictureBox
+        Return PictureBoxDelay10Unselected
     End Function
 
-    Private Function GetPictureBoxDelayIcon() As PictureBox
-        Return PictureBoxDelayIcon
+    Private Function GetPictureBoxDelay15Unselected() As PictureBox
+        Return PictureBoxDelay15Unselected
     End Function
 
-    Private Function GetPictureBoxEmpty() As PictureBox
-        Return PictureBoxEmpty
+    Private Function GetPictureBoxDelay05Hover() As PictureBox
+        Return PictureBoxDelay05Hover
     End Function
 
-    Private Function GetPictureBoxFooter() As PictureBox
-        Return PictureBoxFooter
+    Private Function GetPictureBoxDelay15Hover() As PictureBox
+        Return PictureBoxDelay15Hover
     End Function
 
-    Private Function GetPictureBoxHeader() As PictureBox
-        Return PictureBoxHeader
+    Private Function GetPictureBoxDelay30Unselected() As PictureBox
+        Return PictureBoxDelay30Unselected
     End Function
 
-    Private Function GetPictureBoxHelp() As PictureBox
-        Return PictureBoxHelp
+    Private Function GetPictureBoxDelay05Selected() As PictureBox
+        Return PictureBoxDelay05Selected
     End Function
 
-    Private Function GetPictureBoxLogo() As PictureBox
-        Return PictureBoxLogo
+    Private Function GetPictureBoxDelay30Pressed() As PictureBox
+        Return PictureBoxDelay30Pressed
     End Function
 
-    Private Function GetPictureBoxPreview() As PictureBox
-        Return PictureBoxPreview
+    Private Function GetPictureBoxDelay10Hover() As PictureBox
+        Return PictureBoxDelay10Hover
     End Function
 
-    Private Function GetPictureBoxSelectAll() As PictureBox
-        Return PictureBoxSelectAll
+    Private Function GetPictureBoxDelay05Pressed() As PictureBox
+        Return PictureBoxDelay05Pressed
     End Function
 
-    Private Function GetPictureBoxStatus() As PictureBox
-        Return PictureBoxStatus
+    Private Function GetPictureBoxDelay20Pressed() As PictureBox
+        Return PictureBoxDelay20Pressed
     End Function
 
-    Private Function GetPictureBoxStepOne() As PictureBox
-        Return PictureBoxStepOne
+    Private Function GetPictureBoxDelay30Hover() As PictureBox
+        Return PictureBoxDelay30Hover
     End Function
 
-    Private Function GetPictureBoxStepThree() As PictureBox
-        Return PictureBoxStepThree
+    Private Function GetPictureBoxDelay20Unselected() As PictureBox
+        Return PictureBoxDelay20Unselected
     End Function
 
-    Private Function GetPictureBoxStepTwo() As PictureBox
-        Return PictureBoxStepTwo
+    Private Function GetPictureBoxDelay20Selected() As PictureBox
+        Return PictureBoxDelay20Selected
     End Function
 
-    Private Function GetPictureBoxWarning() As PictureBox
-        Return PictureBoxWarning
+    Private Function GetPictureBoxDelay15Selected() As PictureBox
+        Return PictureBoxDelay15Selected
     End Function
 
     ' The pressed images of the 15 and 100 minute buttons and the idle image of the 20 minute button stand in
     ' the picture columns of those buttons, as the other Get accessors of each column show.
     Private Function GetPictureBoxMDown15() As PictureBox
-        Return PictureBoxSeparator
+        Return PictureBoxDelay15Pressed
     End Function
 
     Private Function GetPictureBoxCheck20() As PictureBox
-        Return PictureBoxArrow
+        Return PictureBoxDelay20Hover
     End Function
 
     Private Function GetPictureBoxMDown100() As PictureBox
@@ -260,7 +260,7 @@ Partial Public Class Frm_지연시간_전체설정
 
     ' The selected images of the 10 and 100 minute buttons.
     Private Function PIC_지연선택3() As PictureBox
-        Return PictureBoxSpinner
+        Return PictureBoxDelay10Selected
     End Function
 
     Private Function PIC_지연선택8() As PictureBox
@@ -269,22 +269,22 @@ Partial Public Class Frm_지연시간_전체설정
 
     ' The main form fills the agency list through this (check, name, ID).
     Friend Function 대리점리스트표시() As DataGridView
-        Return DataGridViewDelayList
+        Return DataGridViewAgencyList
     End Function
     ' Hooks the handlers that nothing wired: the nine delay buttons of the main panel, the agency grid,
     ' the select-all and close buttons and the form's Load. AgencyNameGrid names the same grid.
     Private Sub WireHandlers()
-        AgencyNameGrid = DataGridViewDelayList
+        AgencyNameGrid = DataGridViewAgencyList
         For Each pic As PictureBox In New PictureBox() {HoverPicture01, HoverPicture02, HoverPicture03, HoverPicture06, HoverPicture07, HoverPicture08, HoverPicture09, HoverPicture10, HoverPicture11}
             AddHandler pic.MouseClick, AddressOf PictureMouseClick
             AddHandler pic.MouseDown, AddressOf PictureMouseDown
             AddHandler pic.MouseEnter, AddressOf PictureEnter
             AddHandler pic.MouseLeave, AddressOf PictureLeave
         Next
-        AddHandler DataGridViewDelayList.CellClick, AddressOf ToggleCheckBoxCell
-        AddHandler DataGridViewDelayList.CellMouseClick, AddressOf OnCellMouseClick
-        AddHandler ButtonSave.Click, AddressOf 전체선택_Click
-        AddHandler ButtonApply.Click, AddressOf OnCloseClicked
+        AddHandler DataGridViewAgencyList.CellClick, AddressOf ToggleCheckBoxCell
+        AddHandler DataGridViewAgencyList.CellMouseClick, AddressOf OnCellMouseClick
+        AddHandler ButtonSelectAll.Click, AddressOf 전체선택_Click
+        AddHandler ButtonClose.Click, AddressOf OnCloseClicked
         AddHandler Me.Load, AddressOf OnLoadEvent
         AddHandler Me.Load, AddressOf OnFormLoadResetSelection
     End Sub

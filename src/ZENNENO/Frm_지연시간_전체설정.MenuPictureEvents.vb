@@ -61,8 +61,8 @@ Partial Public Class Frm_지연시간_전체설정
 
         ' This tests the same rows that the loop below acts on: rows whose first cell is True.
         Dim 체크여부 As Boolean = False
-        For 행번호 As Integer = 0 To GetDataGridViewDelayList().RowCount - 1
-            If GetDataGridViewDelayList().Rows(행번호).Cells(0).Value = True Then 체크여부 = True
+        For 행번호 As Integer = 0 To GetDataGridViewAgencyList().RowCount - 1
+            If GetDataGridViewAgencyList().Rows(행번호).Cells(0).Value = True Then 체크여부 = True
         Next
         If 체크여부 Then
         Else
@@ -89,7 +89,7 @@ Partial Public Class Frm_지연시간_전체설정
                 End If
 
             Case "pic배달지연5분선택"
-                Pic_MClick.Image = Me.GetPictureBoxEmpty().Image
+                Pic_MClick.Image = Me.GetPictureBoxDelay05Hover().Image
                 If GlobalState.DelayLevel = 5 Then
                     If MsgBox("배달지연 5분설정을 취소하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         GlobalState.DelayLevel = 0
@@ -104,7 +104,7 @@ Partial Public Class Frm_지연시간_전체설정
 
 
             Case "pic배달지연10분선택"
-                Pic_MClick.Image = Me.GetPictureBoxPreview().Image
+                Pic_MClick.Image = Me.GetPictureBoxDelay10Hover().Image
                 If GlobalState.DelayLevel = 10 Then
                     If MsgBox("배달지연 10분설정을 취소하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         GlobalState.DelayLevel = 0
@@ -118,7 +118,7 @@ Partial Public Class Frm_지연시간_전체설정
                 End If
 
             Case "pic배달지연15분선택"
-                Pic_MClick.Image = Me.GetPictureBoxFooter().Image
+                Pic_MClick.Image = Me.GetPictureBoxDelay15Hover().Image
                 If GlobalState.DelayLevel = 15 Then
                     If MsgBox("배달지연 15분설정을 취소하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         GlobalState.DelayLevel = 0
@@ -146,7 +146,7 @@ Partial Public Class Frm_지연시간_전체설정
                 End If
 
             Case "pic배달지연30분선택"
-                Pic_MClick.Image = Me.GetPictureBoxStepOne().Image
+                Pic_MClick.Image = Me.GetPictureBoxDelay30Hover().Image
                 If GlobalState.DelayLevel = 30 Then
                     If MsgBox("배달지연 30분설정을 취소하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         GlobalState.DelayLevel = 0
@@ -201,11 +201,11 @@ Partial Public Class Frm_지연시간_전체설정
         ' This runs after every branch, including No answers and unmatched names.
         Call P_배달지연버턴설정()
         임시시간 = GlobalState.선택사번
-        For 번호 As Integer = 0 To GetDataGridViewDelayList().RowCount - 1
+        For 번호 As Integer = 0 To GetDataGridViewAgencyList().RowCount - 1
 
-            If GetDataGridViewDelayList().Rows(번호).Cells(0).Value = True Then
-                GlobalState.선택사번 = GetDataGridViewDelayList().Rows(번호).Cells("사번").Value
-                지연시간 = GetDataGridViewDelayList().Rows(번호).Cells("배달지연시간").Value.ToString
+            If GetDataGridViewAgencyList().Rows(번호).Cells(0).Value = True Then
+                GlobalState.선택사번 = GetDataGridViewAgencyList().Rows(번호).Cells("사번").Value
+                지연시간 = GetDataGridViewAgencyList().Rows(번호).Cells("배달지연시간").Value.ToString
                 ' This call runs with 선택사번 set to this row's 사번, once per checked row.
                 Call DealerPanelImages.ImageSwitcher.InitializeShiftLog()
             End If
@@ -225,15 +225,15 @@ Partial Public Class Frm_지연시간_전체설정
             Case "pic배달지연설명선택"
                 Pic_MDown.Image = GetPictureBox25().Image
             Case "pic배달지연5분선택"
-                Pic_MDown.Image = GetPictureBoxSelectAll().Image
+                Pic_MDown.Image = GetPictureBoxDelay05Pressed().Image
             Case "pic배달지연10분선택"
-                Pic_MDown.Image = GetPictureBoxCancelIcon().Image
+                Pic_MDown.Image = GetPictureBoxDelay10Pressed().Image
             Case "pic배달지연15분선택"
                 Pic_MDown.Image = GetPictureBoxMDown15().Image
             Case "pic배달지연20분선택"
-                Pic_MDown.Image = GetPictureBoxStatus().Image
+                Pic_MDown.Image = GetPictureBoxDelay20Pressed().Image
             Case "pic배달지연30분선택"
-                Pic_MDown.Image = GetPictureBoxLogo().Image
+                Pic_MDown.Image = GetPictureBoxDelay30Pressed().Image
             Case "pic배달지연40분선택"
                 Pic_MDown.Image = GetPictureBox21().Image
             Case "pic배달지연100분선택"
@@ -278,15 +278,15 @@ Partial Public Class Frm_지연시간_전체설정
             Case "pic배달지연설명선택"
                 Pic_Enter.Image = GetPictureBox26().Image
             Case "pic배달지연5분선택"
-                Pic_Enter.Image = GetPictureBoxEmpty().Image
+                Pic_Enter.Image = GetPictureBoxDelay05Hover().Image
             Case "pic배달지연10분선택"
-                Pic_Enter.Image = GetPictureBoxPreview().Image
+                Pic_Enter.Image = GetPictureBoxDelay10Hover().Image
             Case "pic배달지연15분선택"
-                Pic_Enter.Image = GetPictureBoxFooter().Image
+                Pic_Enter.Image = GetPictureBoxDelay15Hover().Image
             Case "pic배달지연20분선택"
                 Pic_Enter.Image = GetPictureBoxCheck20().Image
             Case "pic배달지연30분선택"
-                Pic_Enter.Image = GetPictureBoxStepOne().Image
+                Pic_Enter.Image = GetPictureBoxDelay30Hover().Image
             Case "pic배달지연40분선택"
                 Pic_Enter.Image = GetPictureBox22().Image
             Case "pic배달지연100분선택"
