@@ -1138,7 +1138,7 @@ Public Class BranchAndFareScreenJobTests
             stores.Rows.Add("가게둘")
             form.ExpenseGrid.DataSource = stores
             System.Windows.Forms.Application.DoEvents()
-            CountMessages(Sub() form.HelpButton.PerformClick())
+            CountMessages(Sub() form.ShowAllButton.PerformClick())
             Assert.Equal(New String() {"가게하나", "가게둘"},
                          form.DetailGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
         End Using
@@ -1157,10 +1157,10 @@ Public Class BranchAndFareScreenJobTests
             stores.Rows.Add("가게하나")
             form.ExpenseGrid.DataSource = stores
             System.Windows.Forms.Application.DoEvents()
-            CountMessages(Sub() form.HelpButton.PerformClick())
+            CountMessages(Sub() form.ShowAllButton.PerformClick())
             form.ExpenseGrid.DataSource = stores.Clone()
             System.Windows.Forms.Application.DoEvents()
-            CountMessages(Sub() form.HelpButton.PerformClick())
+            CountMessages(Sub() form.ShowAllButton.PerformClick())
             Assert.Equal(0, form.DetailGrid.RowCount)
         End Using
     End Sub

@@ -39,7 +39,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         DataGridViewCellStyle18 = New System.Windows.Forms.DataGridViewCellStyle()
         DataGridViewCellStyle19 = New System.Windows.Forms.DataGridViewCellStyle()
         DataGridViewCellStyle20 = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.ResetButton = New System.Windows.Forms.Button()
+        Me.ExcelExportButton = New System.Windows.Forms.Button()
         Me.ConfirmButton = New System.Windows.Forms.Button()
         Me.OptionComboBox = New System.Windows.Forms.ComboBox()
         Me.CategoryComboBox = New System.Windows.Forms.ComboBox()
@@ -63,9 +63,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.DetailGrid = New System.Windows.Forms.DataGridView()
         Me.AmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.NameLabel = New System.Windows.Forms.Label()
-        Me.HelpButton = New System.Windows.Forms.Button()
+        Me.ShowAllButton = New System.Windows.Forms.Button()
         Me.GetEnabledCheckBox = New System.Windows.Forms.CheckBox()
-        Me.ExportButton = New System.Windows.Forms.Button()
+        Me.SettingsSearchButton = New System.Windows.Forms.Button()
         Me.GetMemoTextBox = New System.Windows.Forms.TextBox()
         Me.SearchTextBox = New System.Windows.Forms.TextBox()
         Me.GetErrorLabel = New System.Windows.Forms.Label()
@@ -120,7 +120,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetDateLabel = New System.Windows.Forms.Label()
         Me.GetTypeComboBox = New System.Windows.Forms.ComboBox()
         Me.GetMonthComboBox = New System.Windows.Forms.ComboBox()
-        Me.GetResetButton = New System.Windows.Forms.Button()
+        Me.GetDayCountButton = New System.Windows.Forms.Button()
         Me.GetRateInput = New NumberInputControl.NumberInput()
         Me.GetDateMaskBox = New System.Windows.Forms.MaskedTextBox()
         Me.GetAccountMaskBox = New System.Windows.Forms.MaskedTextBox()
@@ -189,16 +189,16 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetFooterPanel.SuspendLayout()
         Me.SuspendLayout()
         '
-        'ResetButton
+        'ExcelExportButton
         '
-        Me.ResetButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ResetButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(230, Byte), Integer))
-        Me.ResetButton.Location = New System.Drawing.Point(808, 16)
-        Me.ResetButton.Name = "블럭만들기"
-        Me.ResetButton.Size = New System.Drawing.Size(130, 32)
-        Me.ResetButton.TabIndex = 405
-        Me.ResetButton.Text = "매출목록 블럭화"
-        Me.ResetButton.UseVisualStyleBackColor = False
+        Me.ExcelExportButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ExcelExportButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(230, Byte), Integer))
+        Me.ExcelExportButton.Location = New System.Drawing.Point(808, 16)
+        Me.ExcelExportButton.Name = "블럭만들기"
+        Me.ExcelExportButton.Size = New System.Drawing.Size(130, 32)
+        Me.ExcelExportButton.TabIndex = 405
+        Me.ExcelExportButton.Text = "매출목록 블럭화"
+        Me.ExcelExportButton.UseVisualStyleBackColor = False
         '
         'ConfirmButton
         '
@@ -288,7 +288,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.ContentPanel.Controls.Add(Me.GetStatusLabel2)
         Me.ContentPanel.Controls.Add(Me.GetButtonPanel)
         Me.ContentPanel.Controls.Add(Me.GetEnabledCheckBox)
-        Me.ContentPanel.Controls.Add(Me.ExportButton)
+        Me.ContentPanel.Controls.Add(Me.SettingsSearchButton)
         Me.ContentPanel.Controls.Add(Me.GetMemoTextBox)
         Me.ContentPanel.Controls.Add(Me.SearchTextBox)
         Me.ContentPanel.Controls.Add(Me.GetErrorLabel)
@@ -309,7 +309,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.ContentPanel.Controls.Add(Me.HeaderPanel2)
         Me.ContentPanel.Controls.Add(Me.FooterPanel2)
         Me.ContentPanel.Controls.Add(Me.GetOptionsPanel)
-        Me.ContentPanel.Controls.Add(Me.GetResetButton)
+        Me.ContentPanel.Controls.Add(Me.GetDayCountButton)
         Me.ContentPanel.Controls.Add(Me.GetRateInput)
         Me.ContentPanel.Controls.Add(Me.GetDateMaskBox)
         Me.ContentPanel.Controls.Add(Me.GetAccountMaskBox)
@@ -449,7 +449,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetButtonPanel.Controls.Add(Me.GetNoteBox)
         Me.GetButtonPanel.Controls.Add(Me.DetailGrid)
         Me.GetButtonPanel.Controls.Add(Me.NameLabel)
-        Me.GetButtonPanel.Controls.Add(Me.HelpButton)
+        Me.GetButtonPanel.Controls.Add(Me.ShowAllButton)
         Me.GetButtonPanel.ForeColor = System.Drawing.Color.Black
         Me.GetButtonPanel.Location = New System.Drawing.Point(1127, 38)
         Me.GetButtonPanel.Name = StringTable.StringTable.GetResourceString(235624)
@@ -521,16 +521,16 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.NameLabel.Text = "장비명"
         Me.NameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'HelpButton
+        'ShowAllButton
         '
-        Me.HelpButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.HelpButton.ForeColor = System.Drawing.Color.Black
-        Me.HelpButton.Location = New System.Drawing.Point(206, 5)
-        Me.HelpButton.Name = "Button15"
-        Me.HelpButton.Size = New System.Drawing.Size(48, 25)
-        Me.HelpButton.TabIndex = 523
-        Me.HelpButton.Text = "추가"
-        Me.HelpButton.UseVisualStyleBackColor = False
+        Me.ShowAllButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ShowAllButton.ForeColor = System.Drawing.Color.Black
+        Me.ShowAllButton.Location = New System.Drawing.Point(206, 5)
+        Me.ShowAllButton.Name = "Button15"
+        Me.ShowAllButton.Size = New System.Drawing.Size(48, 25)
+        Me.ShowAllButton.TabIndex = 523
+        Me.ShowAllButton.Text = "추가"
+        Me.ShowAllButton.UseVisualStyleBackColor = False
         '
         'GetEnabledCheckBox
         '
@@ -545,15 +545,15 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetEnabledCheckBox.Text = "경유 저장 / 연료 취득 시 자동 생성"
         Me.GetEnabledCheckBox.UseVisualStyleBackColor = True
         '
-        'ExportButton
+        'SettingsSearchButton
         '
-        Me.ExportButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ExportButton.Location = New System.Drawing.Point(1047, 5)
-        Me.ExportButton.Name = "exBtnDEL"
-        Me.ExportButton.Size = New System.Drawing.Size(268, 28)
-        Me.ExportButton.TabIndex = 527
-        Me.ExportButton.Text = "사업자 및 사업장코드 DB삭제"
-        Me.ExportButton.UseVisualStyleBackColor = False
+        Me.SettingsSearchButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.SettingsSearchButton.Location = New System.Drawing.Point(1047, 5)
+        Me.SettingsSearchButton.Name = "exBtnDEL"
+        Me.SettingsSearchButton.Size = New System.Drawing.Size(268, 28)
+        Me.SettingsSearchButton.TabIndex = 527
+        Me.SettingsSearchButton.Text = "사업자 및 사업장코드 DB삭제"
+        Me.SettingsSearchButton.UseVisualStyleBackColor = False
         '
         'GetMemoTextBox
         '
@@ -1352,16 +1352,16 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetMonthComboBox.Size = New System.Drawing.Size(186, 23)
         Me.GetMonthComboBox.TabIndex = 455
         '
-        'GetResetButton
+        'GetDayCountButton
         '
-        Me.GetResetButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.GetResetButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.GetResetButton.Location = New System.Drawing.Point(408, 593)
-        Me.GetResetButton.Name = StringTable.StringTable.GetResourceString(237846)
-        Me.GetResetButton.Size = New System.Drawing.Size(73, 26)
-        Me.GetResetButton.TabIndex = 511
-        Me.GetResetButton.Text = StringTable.StringTable.GetResourceString(237872)
-        Me.GetResetButton.UseVisualStyleBackColor = False
+        Me.GetDayCountButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GetDayCountButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.GetDayCountButton.Location = New System.Drawing.Point(408, 593)
+        Me.GetDayCountButton.Name = StringTable.StringTable.GetResourceString(237846)
+        Me.GetDayCountButton.Size = New System.Drawing.Size(73, 26)
+        Me.GetDayCountButton.TabIndex = 511
+        Me.GetDayCountButton.Text = StringTable.StringTable.GetResourceString(237872)
+        Me.GetDayCountButton.UseVisualStyleBackColor = False
         '
         'GetRateInput
         '
@@ -1556,7 +1556,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.InputPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.InputPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.InputPanel.Controls.Add(Me.ResetButton)
+        Me.InputPanel.Controls.Add(Me.ExcelExportButton)
         Me.InputPanel.Controls.Add(Me.SaveButton)
         Me.InputPanel.Controls.Add(Me.CurrencyComboBox)
         Me.InputPanel.Controls.Add(Me.DateLabel)

@@ -23,7 +23,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend WithEvents NoteTextBox As System.Windows.Forms.TextBox
     Friend WithEvents OptionsGrid As System.Windows.Forms.DataGridView
     Friend WithEvents SaveButton As System.Windows.Forms.Button
-    Friend WithEvents ResetButton As System.Windows.Forms.Button
+    Friend WithEvents ExcelExportButton As System.Windows.Forms.Button
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents BrowseButton As System.Windows.Forms.Button
     Friend WithEvents PeriodComboBox As System.Windows.Forms.ComboBox
@@ -32,9 +32,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend WithEvents FooterPanel As System.Windows.Forms.Panel
     Friend WithEvents HintLabel As System.Windows.Forms.Label
     Friend WithEvents ContentPanel As System.Windows.Forms.Panel
-    Friend WithEvents ExportButton As System.Windows.Forms.Button
+    Friend WithEvents SettingsSearchButton As System.Windows.Forms.Button
     Friend WithEvents SearchTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ErrorLabel As System.Windows.Forms.Label
-    Friend WithEvents HelpButton As System.Windows.Forms.Button
+    Friend WithEvents ShowAllButton As System.Windows.Forms.Button
 End Class
 End Namespace

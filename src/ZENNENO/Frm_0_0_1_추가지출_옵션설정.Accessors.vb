@@ -60,7 +60,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend Property GetRateInput As NumberInputControl.NumberInput
     Friend Property GetRateLabel As System.Windows.Forms.Label
     Friend Property GetRemarkLabel As System.Windows.Forms.Label
-    Friend Property GetResetButton As System.Windows.Forms.Button
+    Friend Property GetDayCountButton As System.Windows.Forms.Button
     Friend Property GetSourceComboBox As System.Windows.Forms.ComboBox
     Friend Property GetStatusLabel As System.Windows.Forms.Label
     Friend Property GetStatusLabel2 As System.Windows.Forms.Label
@@ -216,9 +216,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
 
     ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
     ' The view creates its controls in the types of the first commit's fields (Frm_0_0_1_추가지출_옵션설정.vb), which
-    ' name them: ConfirmButton Btn_닫기, ExportButton Btn_설정검색 (ends the row of the filters that
-    ' 설정내용보기_202507 reads), HelpButton btn_전체보기_상점기사 (beside the search box over the list),
-    ' ResetButton btn_설정내용_엑셀출력, GetResetButton btn_A_일수_계산 (between the withdrawal period
+    ' name them: ConfirmButton Btn_닫기, SettingsSearchButton Btn_설정검색 (ends the row of the filters that
+    ' 설정내용보기_202507 reads), ShowAllButton btn_전체보기_상점기사 (beside the search box over the list),
+    ' ExcelExportButton btn_설정내용_엑셀출력, GetDayCountButton btn_A_일수_계산 (between the withdrawal period
     ' and the day count), PurchaseVendorButton and GetOkButton the target searches of the two twin panels.
     Private Sub WireHandlers()
         ' The deposit target label and the withdrawal percent input that the resets clear are the view's
@@ -230,12 +230,12 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         AddHandler CloseButton.Click, AddressOf OnCancelAndClose
         AddHandler ConfirmButton.Click, AddressOf btn_cancel_Click
         AddHandler CancelButton2.Click, AddressOf OnCancelClick2
-        AddHandler ResetButton.Click, AddressOf OnOpenFolderClick
-        AddHandler GetResetButton.Click, AddressOf OnCalcDaysClick
+        AddHandler ExcelExportButton.Click, AddressOf OnOpenFolderClick
+        AddHandler GetDayCountButton.Click, AddressOf OnCalcDaysClick
         AddHandler GetOkButton.Click, AddressOf OnResetClick2
         AddHandler PurchaseVendorButton.Click, AddressOf OnConfirmClick
-        AddHandler HelpButton.Click, AddressOf OnGenerateReport
-        AddHandler ExportButton.Click, AddressOf OnViewSettingsClick
+        AddHandler ShowAllButton.Click, AddressOf OnGenerateReport
+        AddHandler SettingsSearchButton.Click, AddressOf OnViewSettingsClick
         AddHandler SettingsTabs.SelectedIndexChanged, AddressOf OnTypeComboIndexChanged
         AddHandler PeriodComboBox.SelectedIndexChanged, AddressOf OnBranchSelectedChanged
         AddHandler CategoryComboBox.SelectedIndexChanged, AddressOf OnStoreSelectedChanged

@@ -68,13 +68,13 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     End Sub
 
     Private Sub OnTypeComboIndexChanged(e As Object, g As EventArgs)
-        ' Only the first tab shows the reset button. Other tab indices leave its visibility as it
+        ' Only the first tab shows the Excel export button. Other tab indices leave its visibility as it
         ' was.
         Select Case SettingsTabs().SelectedIndex
             Case 0
-                ResetButton().Visible = True
+                ExcelExportButton().Visible = True
             Case 1
-                ResetButton().Visible = False
+                ExcelExportButton().Visible = False
         End Select
     End Sub
 
