@@ -106,7 +106,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
             DetailGrid.EnableHeadersVisualStyles = False
 
             CurrentGridMode = ""
-            GetNoteBox().Text = "" : SearchKeyword = ""
+            GetSearchBox().Text = "" : SearchKeyword = ""
 
             If GetMonthComboBox().Text = "상점명칭" Then
 
@@ -175,7 +175,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
             DetailGrid.EnableHeadersVisualStyles = False
 
             CurrentGridMode = ""
-            GetNoteBox().Text = ""
+            GetSearchBox().Text = ""
             SearchKeyword = ""
 
             Select Case CategoryBox.Text

@@ -55,11 +55,11 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetPaymentComboBox = New System.Windows.Forms.ComboBox()
         Me.GetAgencyCombo = New System.Windows.Forms.ComboBox()
         Me.GetSourceComboBox = New System.Windows.Forms.ComboBox()
-        Me.GetPhoneMaskBox = New System.Windows.Forms.MaskedTextBox()
+        Me.GetSearchDateMaskBox = New System.Windows.Forms.MaskedTextBox()
         Me.GetUnitLabel = New System.Windows.Forms.Label()
         Me.GetStatusLabel2 = New System.Windows.Forms.Label()
         Me.GetButtonPanel = New System.Windows.Forms.Panel()
-        Me.GetNoteBox = New TextBoxHint()
+        Me.GetSearchBox = New TextBoxHint()
         Me.DetailGrid = New System.Windows.Forms.DataGridView()
         Me.AmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.NameLabel = New System.Windows.Forms.Label()
@@ -121,9 +121,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetTypeComboBox = New System.Windows.Forms.ComboBox()
         Me.GetMonthComboBox = New System.Windows.Forms.ComboBox()
         Me.GetDayCountButton = New System.Windows.Forms.Button()
-        Me.GetRateInput = New NumberInputControl.NumberInput()
-        Me.GetDateMaskBox = New System.Windows.Forms.MaskedTextBox()
-        Me.GetAccountMaskBox = New System.Windows.Forms.MaskedTextBox()
+        Me.GetDayCountInput = New NumberInputControl.NumberInput()
+        Me.GetStartDateMaskBox = New System.Windows.Forms.MaskedTextBox()
+        Me.GetEndDateMaskBox = New System.Windows.Forms.MaskedTextBox()
         Me.GetHintLabel = New System.Windows.Forms.Label()
         Me.GetNameTextBox = New System.Windows.Forms.TextBox()
         Me.GetCodeLabel = New System.Windows.Forms.Label()
@@ -283,7 +283,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.ContentPanel.Controls.Add(Me.GetDetailPanel2)
         Me.ContentPanel.Controls.Add(Me.GetAgencyCombo)
         Me.ContentPanel.Controls.Add(Me.GetSourceComboBox)
-        Me.ContentPanel.Controls.Add(Me.GetPhoneMaskBox)
+        Me.ContentPanel.Controls.Add(Me.GetSearchDateMaskBox)
         Me.ContentPanel.Controls.Add(Me.GetUnitLabel)
         Me.ContentPanel.Controls.Add(Me.GetStatusLabel2)
         Me.ContentPanel.Controls.Add(Me.GetButtonPanel)
@@ -310,9 +310,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.ContentPanel.Controls.Add(Me.FooterPanel2)
         Me.ContentPanel.Controls.Add(Me.GetOptionsPanel)
         Me.ContentPanel.Controls.Add(Me.GetDayCountButton)
-        Me.ContentPanel.Controls.Add(Me.GetRateInput)
-        Me.ContentPanel.Controls.Add(Me.GetDateMaskBox)
-        Me.ContentPanel.Controls.Add(Me.GetAccountMaskBox)
+        Me.ContentPanel.Controls.Add(Me.GetDayCountInput)
+        Me.ContentPanel.Controls.Add(Me.GetStartDateMaskBox)
+        Me.ContentPanel.Controls.Add(Me.GetEndDateMaskBox)
         Me.ContentPanel.Controls.Add(Me.GetHintLabel)
         Me.ContentPanel.Controls.Add(Me.GetNameTextBox)
         Me.ContentPanel.Controls.Add(Me.GetCodeLabel)
@@ -407,15 +407,15 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetSourceComboBox.Size = New System.Drawing.Size(163, 23)
         Me.GetSourceComboBox.TabIndex = 532
         '
-        'GetPhoneMaskBox
+        'GetSearchDateMaskBox
         '
-        Me.GetPhoneMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetPhoneMaskBox.Location = New System.Drawing.Point(85, 7)
-        Me.GetPhoneMaskBox.Mask = "999-99-99999"
-        Me.GetPhoneMaskBox.Name = "cb장비_업체명"
-        Me.GetPhoneMaskBox.Size = New System.Drawing.Size(92, 25)
-        Me.GetPhoneMaskBox.TabIndex = 531
-        Me.GetPhoneMaskBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetSearchDateMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetSearchDateMaskBox.Location = New System.Drawing.Point(85, 7)
+        Me.GetSearchDateMaskBox.Mask = "999-99-99999"
+        Me.GetSearchDateMaskBox.Name = "cb장비_업체명"
+        Me.GetSearchDateMaskBox.Size = New System.Drawing.Size(92, 25)
+        Me.GetSearchDateMaskBox.TabIndex = 531
+        Me.GetSearchDateMaskBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'GetUnitLabel
         '
@@ -446,7 +446,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.GetButtonPanel.BackColor = System.Drawing.Color.WhiteSmoke
         Me.GetButtonPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.GetButtonPanel.Controls.Add(Me.GetNoteBox)
+        Me.GetButtonPanel.Controls.Add(Me.GetSearchBox)
         Me.GetButtonPanel.Controls.Add(Me.DetailGrid)
         Me.GetButtonPanel.Controls.Add(Me.NameLabel)
         Me.GetButtonPanel.Controls.Add(Me.ShowAllButton)
@@ -456,15 +456,15 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetButtonPanel.Size = New System.Drawing.Size(268, 661)
         Me.GetButtonPanel.TabIndex = 529
         '
-        'GetNoteBox
+        'GetSearchBox
         '
-        Me.GetNoteBox.Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetNoteBox.HintDetails.HintText = "추가지출 명목 지정"
-        Me.GetNoteBox.ImeMode = System.Windows.Forms.ImeMode.HangulFull
-        Me.GetNoteBox.Location = New System.Drawing.Point(80, 7)
-        Me.GetNoteBox.Name = "TextBox35"
-        Me.GetNoteBox.Size = New System.Drawing.Size(122, 22)
-        Me.GetNoteBox.TabIndex = 524
+        Me.GetSearchBox.Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetSearchBox.HintDetails.HintText = "추가지출 명목 지정"
+        Me.GetSearchBox.ImeMode = System.Windows.Forms.ImeMode.HangulFull
+        Me.GetSearchBox.Location = New System.Drawing.Point(80, 7)
+        Me.GetSearchBox.Name = "TextBox35"
+        Me.GetSearchBox.Size = New System.Drawing.Size(122, 22)
+        Me.GetSearchBox.TabIndex = 524
         '
         'DetailGrid
         '
@@ -1363,47 +1363,47 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         Me.GetDayCountButton.Text = StringTable.StringTable.GetResourceString(237872)
         Me.GetDayCountButton.UseVisualStyleBackColor = False
         '
-        'GetRateInput
+        'GetDayCountInput
         '
-        Me.GetRateInput.AcceptsReturn = True
-        Me.GetRateInput.AcceptsTab = True
-        Me.GetRateInput.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.GetRateInput.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.GetRateInput.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(237886), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetRateInput.Location = New System.Drawing.Point(357, 593)
-        Me.GetRateInput.MaxLength = 12
-        Me.GetRateInput.Name = StringTable.StringTable.GetResourceString(237894)
-        Me.GetRateInput.Size = New System.Drawing.Size(50, 25)
-        Me.GetRateInput.TabIndex = 510
-        Me.GetRateInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.GetRateInput.TextNoComma = ""
-        Me.GetRateInput.Use1000Comma = True
-        Me.GetRateInput.UseEnterKey = True
-        Me.GetRateInput.UseFloatBelowZeroSize = 2
-        Me.GetRateInput.UseFloatInput = False
-        Me.GetRateInput.UseMinusInput = True
+        Me.GetDayCountInput.AcceptsReturn = True
+        Me.GetDayCountInput.AcceptsTab = True
+        Me.GetDayCountInput.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GetDayCountInput.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.GetDayCountInput.Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(237886), 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetDayCountInput.Location = New System.Drawing.Point(357, 593)
+        Me.GetDayCountInput.MaxLength = 12
+        Me.GetDayCountInput.Name = StringTable.StringTable.GetResourceString(237894)
+        Me.GetDayCountInput.Size = New System.Drawing.Size(50, 25)
+        Me.GetDayCountInput.TabIndex = 510
+        Me.GetDayCountInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.GetDayCountInput.TextNoComma = ""
+        Me.GetDayCountInput.Use1000Comma = True
+        Me.GetDayCountInput.UseEnterKey = True
+        Me.GetDayCountInput.UseFloatBelowZeroSize = 2
+        Me.GetDayCountInput.UseFloatInput = False
+        Me.GetDayCountInput.UseMinusInput = True
         '
-        'GetDateMaskBox
+        'GetStartDateMaskBox
         '
-        Me.GetDateMaskBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.GetDateMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetDateMaskBox.Location = New System.Drawing.Point(122, 594)
-        Me.GetDateMaskBox.Mask = "999-99-99999"
-        Me.GetDateMaskBox.Name = "MaskedTextBox9"
-        Me.GetDateMaskBox.Size = New System.Drawing.Size(95, 25)
-        Me.GetDateMaskBox.TabIndex = 505
-        Me.GetDateMaskBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.GetStartDateMaskBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GetStartDateMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetStartDateMaskBox.Location = New System.Drawing.Point(122, 594)
+        Me.GetStartDateMaskBox.Mask = "999-99-99999"
+        Me.GetStartDateMaskBox.Name = "MaskedTextBox9"
+        Me.GetStartDateMaskBox.Size = New System.Drawing.Size(95, 25)
+        Me.GetStartDateMaskBox.TabIndex = 505
+        Me.GetStartDateMaskBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'GetAccountMaskBox
+        'GetEndDateMaskBox
         '
-        Me.GetAccountMaskBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.GetAccountMaskBox.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.GetAccountMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetAccountMaskBox.Location = New System.Drawing.Point(253, 593)
-        Me.GetAccountMaskBox.Mask = "999-99-99999"
-        Me.GetAccountMaskBox.Name = "MaskedTextBox10"
-        Me.GetAccountMaskBox.Size = New System.Drawing.Size(101, 25)
-        Me.GetAccountMaskBox.TabIndex = 506
+        Me.GetEndDateMaskBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GetEndDateMaskBox.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GetEndDateMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetEndDateMaskBox.Location = New System.Drawing.Point(253, 593)
+        Me.GetEndDateMaskBox.Mask = "999-99-99999"
+        Me.GetEndDateMaskBox.Name = "MaskedTextBox10"
+        Me.GetEndDateMaskBox.Size = New System.Drawing.Size(101, 25)
+        Me.GetEndDateMaskBox.TabIndex = 506
         '
         'GetHintLabel
         '

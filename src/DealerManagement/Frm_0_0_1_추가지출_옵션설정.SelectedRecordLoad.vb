@@ -72,12 +72,12 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         _hasSelection = False
         _isDirty = False
 
-        GetDateMaskBox().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250040)).Value.ToString
-        GetAccountMaskBox().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250052)).Value.ToString
+        GetStartDateMaskBox().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250040)).Value.ToString
+        GetEndDateMaskBox().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250052)).Value.ToString
         GetPaymentComboBox().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250064)).Value.ToString
         GetNameTextBox().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250076)).Value.ToString
 
-        GetRateInput().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250084)).Value.ToString
+        GetDayCountInput().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250084)).Value.ToString
         get_LimitInput().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250096)).Value.ToString
         GetAmountInput().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250110)).Value.ToString
         get_TaxInput().Text = GetItemsGrid().Rows(i_re).Cells(StringTable.StringTable.GetResourceString(250122)).Value.ToString

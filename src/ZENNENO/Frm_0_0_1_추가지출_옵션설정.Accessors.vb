@@ -24,7 +24,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend SummaryGrid As System.Windows.Forms.DataGridView
     Friend TaxInput As NumberInputControl.NumberInput
     Friend TypeBox As System.Windows.Forms.ComboBox
-    Friend Property GetAccountMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend Property GetEndDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend Property GetAgencyCombo As System.Windows.Forms.ComboBox
     Friend Property GetAmountInput As NumberInputControl.NumberInput
     Friend Property GetAmountInput2 As NumberInputControl.NumberInput
@@ -35,7 +35,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend Property GetCodeLabel As System.Windows.Forms.Label
     Friend Property GetCurrencyLabel As System.Windows.Forms.Label
     Friend Property GetDateLabel As System.Windows.Forms.Label
-    Friend Property GetDateMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend Property GetStartDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend Property GetDescriptionLabel As System.Windows.Forms.Label
     Friend Property GetDetailPanel As System.Windows.Forms.Panel
     Friend Property GetDetailPanel2 As System.Windows.Forms.Panel
@@ -50,14 +50,14 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend Property GetMemoTextBox As System.Windows.Forms.TextBox
     Friend Property GetMonthComboBox As System.Windows.Forms.ComboBox
     Friend Property GetNameTextBox As System.Windows.Forms.TextBox
-    Friend Property GetNoteBox As TextBoxHint
+    Friend Property GetSearchBox As TextBoxHint
     Friend Property GetNoteLabel As System.Windows.Forms.Label
     Friend Property GetOkButton As System.Windows.Forms.Button
     Friend Property GetOptionsPanel As System.Windows.Forms.Panel
     Friend Property GetPaymentComboBox As System.Windows.Forms.ComboBox
     Friend Property GetPeriodLabel As System.Windows.Forms.Label
-    Friend Property GetPhoneMaskBox As System.Windows.Forms.MaskedTextBox
-    Friend Property GetRateInput As NumberInputControl.NumberInput
+    Friend Property GetSearchDateMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend Property GetDayCountInput As NumberInputControl.NumberInput
     Friend Property GetRateLabel As System.Windows.Forms.Label
     Friend Property GetRemarkLabel As System.Windows.Forms.Label
     Friend Property GetDayCountButton As System.Windows.Forms.Button
@@ -86,9 +86,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend WithEvents UnitLabel As System.Windows.Forms.Label
     Friend WithEvents ValueLabel As System.Windows.Forms.Label
 
-    Private ReadOnly Property AccountMaskBox As System.Windows.Forms.MaskedTextBox
+    Private ReadOnly Property EndDateMaskBox As System.Windows.Forms.MaskedTextBox
         Get
-            Return GetAccountMaskBox
+            Return GetEndDateMaskBox
         End Get
     End Property
 
@@ -104,9 +104,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         End Get
     End Property
 
-    Private ReadOnly Property DateMaskBox As System.Windows.Forms.MaskedTextBox
+    Private ReadOnly Property StartDateMaskBox As System.Windows.Forms.MaskedTextBox
         Get
-            Return GetDateMaskBox
+            Return GetStartDateMaskBox
         End Get
     End Property
 
@@ -178,9 +178,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         End Get
     End Property
 
-    Private ReadOnly Property NoteBox As TextBoxHint
+    Private ReadOnly Property SearchBox As TextBoxHint
         Get
-            Return GetNoteBox
+            Return GetSearchBox
         End Get
     End Property
 
@@ -190,9 +190,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         End Get
     End Property
 
-    Private ReadOnly Property PhoneMaskBox As System.Windows.Forms.MaskedTextBox
+    Private ReadOnly Property SearchDateMaskBox As System.Windows.Forms.MaskedTextBox
         Get
-            Return GetPhoneMaskBox
+            Return GetSearchDateMaskBox
         End Get
     End Property
 
@@ -245,12 +245,12 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         AddHandler GetTypeCombo.SelectedIndexChanged, AddressOf OnBranchSelected
         AddHandler GetMonthComboBox.SelectedIndexChanged, AddressOf OnSelectionChanged
         AddHandler GetCategoryComboBox.TextChanged, AddressOf ToggleVisibilityOnTextMatch
-        AddHandler GetNoteBox.KeyDown, AddressOf SearchTextKeyDown
+        AddHandler GetSearchBox.KeyDown, AddressOf SearchTextKeyDown
         AddHandler GetItemsGrid.CellMouseClick, AddressOf OnGridCellMouseClick
         AddHandler DetailGrid.CellClick, AddressOf OnGridCellClick2
         AddHandler DateMaskedBox.MouseDown, AddressOf OnFirstMaskedBoxMouseDown
         AddHandler TimeMaskedBox.MouseDown, AddressOf OnSecondMaskedBoxMouseDown
-        AddHandler GetPhoneMaskBox.MouseClick, AddressOf OnDateBoxMouseClick
+        AddHandler GetSearchDateMaskBox.MouseClick, AddressOf OnDateBoxMouseClick
         AddHandler EnableCheckBox.CheckedChanged, AddressOf OnToggleInputVisibility
         AddHandler CategoryBox.SelectedIndexChanged, AddressOf OnCodeTypeChanged
         AddHandler GetEnabledCheckBox.MouseClick, AddressOf SaveRecordAndHighlight

@@ -205,7 +205,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
 
                 CurrentGridMode = "기사"
 
-                GetNoteBox().Text = ""
+                GetSearchBox().Text = ""
 
                 SearchKeyword = ""
 
@@ -321,7 +321,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         End If
 
         Sql += StringTable.StringTable.GetResourceString(249314)
-        Sql = Sql & StringTable.StringTable.GetResourceString(249390) & GetPhoneMaskBox().Text & StringTable.StringTable.GetResourceString(249428) & GetPhoneMaskBox().Text & StringTable.StringTable.GetResourceString(249464)
+        Sql = Sql & StringTable.StringTable.GetResourceString(249390) & GetSearchDateMaskBox().Text & StringTable.StringTable.GetResourceString(249428) & GetSearchDateMaskBox().Text & StringTable.StringTable.GetResourceString(249464)
 
         If SearchTextBox().Text <> "" Then Sql = Sql & StringTable.StringTable.GetResourceString(249476) & SearchTextBox().Text.Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(249506)
         If GetMemoTextBox().Text <> "" Then Sql = Sql & StringTable.StringTable.GetResourceString(249514) & GetMemoTextBox().Text.Trim.Replace("'", "''") & StringTable.StringTable.GetResourceString(249544)

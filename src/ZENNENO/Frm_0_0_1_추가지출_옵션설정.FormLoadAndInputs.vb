@@ -130,9 +130,9 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         OptionComboBox().Text = GlobalState.G_상점명
         DateMaskedBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239522))
         TimeMaskedBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239546))
-        GetDateMaskBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239570))
-        GetAccountMaskBox().Text = StringTable.StringTable.GetResourceString(239594)
-        GetPhoneMaskBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239618))
+        GetStartDateMaskBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239570))
+        GetEndDateMaskBox().Text = StringTable.StringTable.GetResourceString(239594)
+        GetSearchDateMaskBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239618))
         ExpenseGrid.Rows.Clear()
         OptionGrid.Rows.Clear()
         HistoryGrid.Rows.Clear()
@@ -239,20 +239,20 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         Dim n_alaram_Value As Integer = 0
 
         If i_계산종류 = 0 Then
-            If GetAccountMaskBox().Text = StringTable.StringTable.GetResourceString(239676) Then
+            If GetEndDateMaskBox().Text = StringTable.StringTable.GetResourceString(239676) Then
                 Return
             End If
 
             ' The +1 counts both the start and the end, so equal dates give 1, not 0.
-            n_alaram_Value = DateDiff(StringTable.StringTable.GetResourceString(239700), GetDateMaskBox().Text, GetAccountMaskBox().Text) + 1
-            GetRateInput().Text = n_alaram_Value
+            n_alaram_Value = DateDiff(StringTable.StringTable.GetResourceString(239700), GetStartDateMaskBox().Text, GetEndDateMaskBox().Text) + 1
+            GetDayCountInput().Text = n_alaram_Value
 
         Else
-            If Val(GetRateInput().TextNoComma) > 0 Then
+            If Val(GetDayCountInput().TextNoComma) > 0 Then
                 ' This is the inverse of the count above: the end is the start plus (count - 1),
                 ' so a count of 1 gives an end equal to the start. A count of zero or less leaves
                 ' the end date unchanged.
-                GetAccountMaskBox().Text = Format(DateAdd(StringTable.StringTable.GetResourceString(239706), Val(GetRateInput().TextNoComma) - 1, GetDateMaskBox().Text), StringTable.StringTable.GetResourceString(239712))
+                GetEndDateMaskBox().Text = Format(DateAdd(StringTable.StringTable.GetResourceString(239706), Val(GetDayCountInput().TextNoComma) - 1, GetStartDateMaskBox().Text), StringTable.StringTable.GetResourceString(239712))
             Else
             End If
         End If
@@ -301,9 +301,9 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         StatusLabel().Text = ""
         CategoryBox.Text = ""
         lblDepositShopDriver().Text = ""
-        GetDateMaskBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239748))
-        GetAccountMaskBox().Text = StringTable.StringTable.GetResourceString(239772)
-        GetRateInput().Text = ""
+        GetStartDateMaskBox().Text = Format(Now, StringTable.StringTable.GetResourceString(239748))
+        GetEndDateMaskBox().Text = StringTable.StringTable.GetResourceString(239772)
+        GetDayCountInput().Text = ""
         GetLimitInput().Text = ""
         numWithdrawPercent().Text = StringTable.StringTable.GetResourceString(239796)
         EnableCheckBox.Checked = False

@@ -345,7 +345,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                         s_검색단어 = StringTable.StringTable.GetResourceString(241996)
                         _shopSearchWord = s_검색단어
                 End Select
-                If (EditMode > 10) AndAlso s_검색단어 <> s_입력단어 Then GetNoteBox().Text = s_검색단어
+                If (EditMode > 10) AndAlso s_검색단어 <> s_입력단어 Then GetSearchBox().Text = s_검색단어
                 Dim s_검색할자료 As String = UCase(s_상점기사명.Replace(" ", ""))
 
                 If PhoneticMatching.PhoneticMatcher.MatchesPhonetically(s_검색할자료, s_검색단어, 1) = True Then
@@ -370,7 +370,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                         s_검색단어 = StringTable.StringTable.GetResourceString(242066)
                         _articleSearchWord = s_검색단어
                 End Select
-                If (EditMode > 10) AndAlso s_검색단어 <> s_입력단어 Then GetNoteBox().Text = s_검색단어
+                If (EditMode > 10) AndAlso s_검색단어 <> s_입력단어 Then GetSearchBox().Text = s_검색단어
 
                 Dim s_검색할자료 As String = UCase(s_상점기사명.Replace(" ", ""))
                 If PhoneticMatching.PhoneticMatcher.MatchesPhonetically(s_검색할자료, s_검색단어, 1) = True Then
@@ -386,7 +386,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
 
     Private Sub OnResetClick2(sender As Object, e As EventArgs)
         CurrentGridMode = StringTable.StringTable.GetResourceString(242080)
-        GetNoteBox().Text = ""
+        GetSearchBox().Text = ""
         SearchKeyword = ""
         ' The month text chooses which source list is copied and sets EditMode to 22 or 21. Any
         ' other text leaves EditMode and the lists as they are, but the button panel is still

@@ -15,7 +15,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         ' SearchKeyword is cleared before the copy calls below, so they always receive an empty
         ' keyword.
         CurrentGridMode = StringTable.StringTable.GetResourceString(242120)
-        NoteBox.Text = ""
+        SearchBox.Text = ""
         SearchKeyword = ""
         If CategoryBox.Text = StringTable.StringTable.GetResourceString(242128) Then
             ' 22 marks a store copy and 21 a driver copy. OnGenerateReport uses 12 and 11 for the
@@ -167,7 +167,7 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
     End Sub
 
     Private Sub OnDateBoxMouseClick(sender As Object, e As MouseEventArgs)
-        DatePickerHelper.PickDateIntoMaskedBoxAlternate(PhoneMaskBox, StringTable.StringTable.GetResourceString(242472))
+        DatePickerHelper.PickDateIntoMaskedBoxAlternate(SearchDateMaskBox, StringTable.StringTable.GetResourceString(242472))
     End Sub
 
     Private Sub OnViewSettingsClick(sender As Object, e As EventArgs)
@@ -272,8 +272,8 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
         ' would swallow the user's next real choice.
         _hasSelection = False : _isDirty = False
 
-        DateMaskBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242832)).Value.ToString
-        AccountMaskBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242844)).Value.ToString
+        StartDateMaskBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242832)).Value.ToString
+        EndDateMaskBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242844)).Value.ToString
         PaymentComboBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242856)).Value.ToString
         NameTextBox.Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242868)).Value.ToString
         CType(RateInput, TextBox).Text = ItemsGrid.Rows(I_re).Cells(StringTable.StringTable.GetResourceString(242876)).Value.ToString

@@ -191,10 +191,10 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
             Exit Sub
         End If
 
-        SearchKeyword = Me.GetNoteBox().Text
+        SearchKeyword = Me.GetSearchBox().Text
         ' An empty search box reloads the whole unfiltered list for the current mode.
         If SearchKeyword = "" Then
-            Me.GetNoteBox().Text = ""
+            Me.GetSearchBox().Text = ""
             If CurrentGridMode = 공통_입금 Then
                 If Me.GetMonthComboBox().Text = 공통_상점 Then
                     Call 원본상점_복사하기_2025(SearchKeyword, 공통_입금)
@@ -345,9 +345,9 @@ Partial Public Class Frm_0_0_1_추가지출_옵션설정
                 MsgBox("in2 행설정에 문제가 발생 했습니다.", MsgBoxStyle.Critical)
                 Exit Sub
         End Select
-        OptionOneText = Me.GetDateMaskBox().Text
-        OptionTwoText = Me.GetAccountMaskBox().Text
-        OptionThreeValue = Me.GetRateInput().TextNoComma
+        OptionOneText = Me.GetStartDateMaskBox().Text
+        OptionTwoText = Me.GetEndDateMaskBox().Text
+        OptionThreeValue = Me.GetDayCountInput().TextNoComma
         OptionFourValue = Me.GetLimitInput().TextNoComma
         OptionFiveText = CType(Me.GetAmountInput2(), TextBox).Text
         OptionSixValue = Me.LimitInput.TextNoComma
