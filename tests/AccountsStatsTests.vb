@@ -542,7 +542,7 @@ Public Class StoreNoticeTests
         Try
             Using form As New ZENNENO.frm_상점위치및메세지보내기
                 Answering(DialogResult.OK, Sub() form.Show())
-                Assert.Equal("Shop " & company, form.CallCompanyLabel.Text)
+                Assert.Equal("Shop " & company, form.ShopNameLabel.Text)
                 Assert.StartsWith("031-123-4567", form.PhoneLabel.Text)
 
                 ' An empty notice is refused with a message and nothing is queued.

@@ -20,12 +20,12 @@ Partial Class frm_상점위치및메세지보내기
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.ShopNameCaption = New System.Windows.Forms.Label()
+        Me.PhoneCaption = New System.Windows.Forms.Label()
         Me.PhoneLabel = New System.Windows.Forms.Label()
-        Me.AddressLabel = New System.Windows.Forms.Label()
+        Me.ShopNameCaptionLabel = New System.Windows.Forms.Label()
         Me.CurrentTimeTimer = New System.Windows.Forms.Timer(Me.components)
         Me.FixedFeeTimer = New System.Windows.Forms.Timer(Me.components)
-        Me.CallCompanyLabel = New System.Windows.Forms.Label()
+        Me.ShopNameLabel = New System.Windows.Forms.Label()
         Me.DealerNoticeTimer = New System.Windows.Forms.Timer(Me.components)
         Me.DistanceFeeTimer = New System.Windows.Forms.Timer(Me.components)
         Me.NoticeTimer = New System.Windows.Forms.Timer(Me.components)
@@ -45,16 +45,16 @@ Partial Class frm_상점위치및메세지보내기
         Me.ContentContextMenu.SuspendLayout()
         Me.SuspendLayout()
         '
-        'ShopNameCaption
+        'PhoneCaption
         '
-        Me.ShopNameCaption.BackColor = System.Drawing.Color.FromArgb(255, 255, 220)
-        Me.ShopNameCaption.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ShopNameCaption.Location = New System.Drawing.Point(3, 25)
-        Me.ShopNameCaption.Name = "ShopNameCaption"
-        Me.ShopNameCaption.Size = New System.Drawing.Size(107, 23)
-        Me.ShopNameCaption.TabIndex = 216
-        Me.ShopNameCaption.Text = ""
-        Me.ShopNameCaption.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.PhoneCaption.BackColor = System.Drawing.Color.FromArgb(255, 255, 220)
+        Me.PhoneCaption.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PhoneCaption.Location = New System.Drawing.Point(3, 25)
+        Me.PhoneCaption.Name = "PhoneCaption"
+        Me.PhoneCaption.Size = New System.Drawing.Size(107, 23)
+        Me.PhoneCaption.TabIndex = 216
+        Me.PhoneCaption.Text = ""
+        Me.PhoneCaption.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'PhoneLabel
         '
@@ -66,17 +66,17 @@ Partial Class frm_상점위치및메세지보내기
         Me.PhoneLabel.TabIndex = 217
         Me.PhoneLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'AddressLabel
+        'ShopNameCaptionLabel
         '
-        Me.AddressLabel.BackColor = System.Drawing.Color.FromArgb(255, 255, 220)
-        Me.AddressLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.AddressLabel.Font = New System.Drawing.Font(Me.Font.FontFamily, 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.AddressLabel.Location = New System.Drawing.Point(3, 3)
-        Me.AddressLabel.Name = "AddressLabel"
-        Me.AddressLabel.Size = New System.Drawing.Size(107, 23)
-        Me.AddressLabel.TabIndex = 214
-        Me.AddressLabel.Text = ""
-        Me.AddressLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.ShopNameCaptionLabel.BackColor = System.Drawing.Color.FromArgb(255, 255, 220)
+        Me.ShopNameCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ShopNameCaptionLabel.Font = New System.Drawing.Font(Me.Font.FontFamily, 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.ShopNameCaptionLabel.Location = New System.Drawing.Point(3, 3)
+        Me.ShopNameCaptionLabel.Name = "ShopNameCaptionLabel"
+        Me.ShopNameCaptionLabel.Size = New System.Drawing.Size(107, 23)
+        Me.ShopNameCaptionLabel.TabIndex = 214
+        Me.ShopNameCaptionLabel.Text = ""
+        Me.ShopNameCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'CurrentTimeTimer
         '
@@ -87,16 +87,16 @@ Partial Class frm_상점위치및메세지보내기
         '
         Me.FixedFeeTimer.Interval = 5
         '
-        'CallCompanyLabel
+        'ShopNameLabel
         '
-        Me.CallCompanyLabel.BackColor = System.Drawing.Color.FromArgb(250, 250, 250)
-        Me.CallCompanyLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.CallCompanyLabel.Font = New System.Drawing.Font(Me.Font.FontFamily, 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.CallCompanyLabel.Location = New System.Drawing.Point(109, 3)
-        Me.CallCompanyLabel.Name = "CallCompanyLabel"
-        Me.CallCompanyLabel.Size = New System.Drawing.Size(235, 23)
-        Me.CallCompanyLabel.TabIndex = 215
-        Me.CallCompanyLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.ShopNameLabel.BackColor = System.Drawing.Color.FromArgb(250, 250, 250)
+        Me.ShopNameLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ShopNameLabel.Font = New System.Drawing.Font(Me.Font.FontFamily, 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.ShopNameLabel.Location = New System.Drawing.Point(109, 3)
+        Me.ShopNameLabel.Name = "ShopNameLabel"
+        Me.ShopNameLabel.Size = New System.Drawing.Size(235, 23)
+        Me.ShopNameLabel.TabIndex = 215
+        Me.ShopNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'DealerNoticeTimer
         '
@@ -202,11 +202,11 @@ Partial Class frm_상점위치및메세지보내기
         Me.ClientSize = New System.Drawing.Size(347, 455)
         Me.Controls.Add(Me.NoticeTextBox)
         Me.Controls.Add(Me.SendButton)
-        Me.Controls.Add(Me.ShopNameCaption)
+        Me.Controls.Add(Me.PhoneCaption)
         Me.Controls.Add(Me.PhoneLabel)
-        Me.Controls.Add(Me.AddressLabel)
+        Me.Controls.Add(Me.ShopNameCaptionLabel)
         Me.Controls.Add(Me.MapBrowser)
-        Me.Controls.Add(Me.CallCompanyLabel)
+        Me.Controls.Add(Me.ShopNameLabel)
         Me.Name = "frm_상점위치및메세지보내기"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = ""
@@ -215,12 +215,12 @@ Partial Class frm_상점위치및메세지보내기
 
     End Sub
 
-    Friend WithEvents ShopNameCaption As System.Windows.Forms.Label
+    Friend WithEvents PhoneCaption As System.Windows.Forms.Label
     Friend WithEvents PhoneLabel As System.Windows.Forms.Label
-    Friend WithEvents AddressLabel As System.Windows.Forms.Label
+    Friend WithEvents ShopNameCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents CurrentTimeTimer As System.Windows.Forms.Timer
     Friend WithEvents FixedFeeTimer As System.Windows.Forms.Timer
-    Friend WithEvents CallCompanyLabel As System.Windows.Forms.Label
+    Friend WithEvents ShopNameLabel As System.Windows.Forms.Label
     Friend WithEvents DealerNoticeTimer As System.Windows.Forms.Timer
     Friend WithEvents DistanceFeeTimer As System.Windows.Forms.Timer
     Friend WithEvents NoticeTimer As System.Windows.Forms.Timer

@@ -27,7 +27,7 @@ Public Class frm_상점위치및메세지보내기
         소속업체 = AppGlobals.GlobalState.gs_MainOrderIndex
         상점위도경도읽어오기()
 
-        CallCompanyLabel.Text = 상점
+        ShopNameLabel.Text = 상점
 
         Dim 전화번호1 As String
         Dim 전화번호2 As String
