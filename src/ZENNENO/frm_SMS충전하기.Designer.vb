@@ -47,7 +47,7 @@ Partial Class frm_SMS충전하기
         Me.BalanceLabel = New System.Windows.Forms.Label()
         Me.AgencyLabel = New System.Windows.Forms.Label()
         Me.CallTypeLabel = New System.Windows.Forms.Label()
-        Me.LeftActionButton = New System.Windows.Forms.Button()
+        Me.ResetButton = New System.Windows.Forms.Button()
         Me.BalanceTitleLabel = New System.Windows.Forms.Label()
         Me.AgencyGrid = New System.Windows.Forms.DataGridView()
         Me.InputPanel.SuspendLayout()
@@ -283,16 +283,16 @@ Partial Class frm_SMS충전하기
         Me.CallTypeLabel.Text = "포 인 트 내 역 명"
         Me.CallTypeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LeftActionButton
+        'ResetButton
         '
-        Me.LeftActionButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.LeftActionButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.LeftActionButton.Location = New System.Drawing.Point(9, 629)
-        Me.LeftActionButton.Name = "Button6"
-        Me.LeftActionButton.Size = New System.Drawing.Size(79, 25)
-        Me.LeftActionButton.TabIndex = 92
-        Me.LeftActionButton.Text = "초기화"
-        Me.LeftActionButton.UseVisualStyleBackColor = False
+        Me.ResetButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ResetButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ResetButton.Location = New System.Drawing.Point(9, 629)
+        Me.ResetButton.Name = "Button6"
+        Me.ResetButton.Size = New System.Drawing.Size(79, 25)
+        Me.ResetButton.TabIndex = 92
+        Me.ResetButton.Text = "초기화"
+        Me.ResetButton.UseVisualStyleBackColor = False
         '
         'BalanceTitleLabel
         '
@@ -338,7 +338,7 @@ Partial Class frm_SMS충전하기
         Me.Controls.Add(Me.BalanceLabel)
         Me.Controls.Add(Me.AgencyLabel)
         Me.Controls.Add(Me.CallTypeLabel)
-        Me.Controls.Add(Me.LeftActionButton)
+        Me.Controls.Add(Me.ResetButton)
         Me.Controls.Add(Me.BalanceTitleLabel)
         Me.Name = "frm_SMS충전하기"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -370,7 +370,7 @@ Partial Class frm_SMS충전하기
     Friend WithEvents BalanceLabel As System.Windows.Forms.Label
     Friend WithEvents AgencyLabel As System.Windows.Forms.Label
     Friend WithEvents CallTypeLabel As System.Windows.Forms.Label
-    Friend WithEvents LeftActionButton As System.Windows.Forms.Button
+    Friend WithEvents ResetButton As System.Windows.Forms.Button
     Friend WithEvents BalanceTitleLabel As System.Windows.Forms.Label
     Friend WithEvents AgencyGrid As System.Windows.Forms.DataGridView
 End Class
