@@ -1152,7 +1152,7 @@ Public Class MessageScreenTests
             Dim names As String() = form.ContactGrid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
             Assert.Equal({"Beta Chicken", "Alpha Pizza"}, names)
             Exec("delete from Tbl_Client_Message_Inbox where PCCode = @p0", "PC-" & agency)
-            Answering(DialogResult.OK, Sub() form.SendButton2.PerformClick())
+            Answering(DialogResult.OK, Sub() form.ReloadButton.PerformClick())
             Assert.Equal(0, form.ContactGrid.RowCount)
         Finally
             form.Dispose()

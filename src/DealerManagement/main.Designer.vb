@@ -32,7 +32,7 @@ Partial Class frm_1_메세지전송_240924
         Dim DataGridViewCellStyle22 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_1_메세지전송_240924))
         Me.StatusLabel2 = New System.Windows.Forms.Label
-        Me.SendButton2 = New System.Windows.Forms.Button
+        Me.ReloadButton = New System.Windows.Forms.Button
         Me.CancelButton2 = New System.Windows.Forms.Button
         Me.AutoScrollCheckBox = New System.Windows.Forms.CheckBox
         Me.NotifyCheckBox = New System.Windows.Forms.CheckBox
@@ -64,7 +64,7 @@ Partial Class frm_1_메세지전송_240924
         Me.ExportButton = New System.Windows.Forms.Button
         Me.SubjectTextBox = New System.Windows.Forms.TextBox
         Me.SubjectLabel = New System.Windows.Forms.Label
-        Me.ChatExportButton = New System.Windows.Forms.Button
+        Me.GroupOpenFolderButton = New System.Windows.Forms.Button
         Me.CloseButton = New System.Windows.Forms.Button
         Me.SendButton = New System.Windows.Forms.Button
         Me.ChatLog = New System.Windows.Forms.RichTextBox
@@ -102,8 +102,8 @@ Partial Class frm_1_메세지전송_240924
         Me.SizeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.LabelColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.FlagColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn
-        Me.RefreshButton = New System.Windows.Forms.Button
-        Me.ClearButton2 = New System.Windows.Forms.Button
+        Me.OpenFolderButton = New System.Windows.Forms.Button
+        Me.MessageSendButton = New System.Windows.Forms.Button
         Me.MessageInput = New System.Windows.Forms.RichTextBox
         Me.TitleLabel2 = New System.Windows.Forms.Label
         Me.PreviewBox2 = New System.Windows.Forms.RichTextBox
@@ -122,8 +122,8 @@ Partial Class frm_1_메세지전송_240924
         Me.TotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.IconList = New System.Windows.Forms.ImageList(Me._components)
         Me.SearchButton = New System.Windows.Forms.Button
-        Me.PhoneMaskBox = New System.Windows.Forms.MaskedTextBox
-        Me.DateMaskBox = New System.Windows.Forms.MaskedTextBox
+        Me.StartDateMaskBox = New System.Windows.Forms.MaskedTextBox
+        Me.EndDateMaskBox = New System.Windows.Forms.MaskedTextBox
         Me.CountLabel = New System.Windows.Forms.Label
         Me.SaveButton2 = New System.Windows.Forms.Button
         Me.RetryTimer = New System.Windows.Forms.Timer(Me._components)
@@ -163,16 +163,16 @@ Partial Class frm_1_메세지전송_240924
         Me.StatusLabel2.Text = "TALMETRA-Driver"
         Me.StatusLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.StatusLabel2.Visible = False
-        'SendButton2
-        Me.SendButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SendButton2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.SendButton2.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.SendButton2.Location = New System.Drawing.Point(732, 618)
-        Me.SendButton2.Name = "Button79"
-        Me.SendButton2.Size = New System.Drawing.Size(156, 40)
-        Me.SendButton2.TabIndex = 2
-        Me.SendButton2.Text = "설비 조건 변경"
-        Me.SendButton2.UseVisualStyleBackColor = False
+        'ReloadButton
+        Me.ReloadButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ReloadButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ReloadButton.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.ReloadButton.Location = New System.Drawing.Point(732, 618)
+        Me.ReloadButton.Name = "Button79"
+        Me.ReloadButton.Size = New System.Drawing.Size(156, 40)
+        Me.ReloadButton.TabIndex = 2
+        Me.ReloadButton.Text = "설비 조건 변경"
+        Me.ReloadButton.UseVisualStyleBackColor = False
         'CancelButton2
         Me.CancelButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CancelButton2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
@@ -425,7 +425,7 @@ Partial Class frm_1_메세지전송_240924
         Me.ChatTab.Controls.Add(Me.ExportButton)
         Me.ChatTab.Controls.Add(Me.SubjectTextBox)
         Me.ChatTab.Controls.Add(Me.SubjectLabel)
-        Me.ChatTab.Controls.Add(Me.ChatExportButton)
+        Me.ChatTab.Controls.Add(Me.GroupOpenFolderButton)
         Me.ChatTab.Controls.Add(Me.CloseButton)
         Me.ChatTab.Controls.Add(Me.SendButton)
         Me.ChatTab.Controls.Add(Me.ChatLog)
@@ -473,14 +473,14 @@ Partial Class frm_1_메세지전송_240924
         Me.SubjectLabel.TabIndex = 143
         Me.SubjectLabel.Text = "FABAF0140A1"
         Me.SubjectLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        'ChatExportButton
-        Me.ChatExportButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ChatExportButton.Location = New System.Drawing.Point(961, 142)
-        Me.ChatExportButton.Name = "Button24"
-        Me.ChatExportButton.Size = New System.Drawing.Size(98, 25)
-        Me.ChatExportButton.TabIndex = 124
-        Me.ChatExportButton.Text = "파일 열기"
-        Me.ChatExportButton.UseVisualStyleBackColor = True
+        'GroupOpenFolderButton
+        Me.GroupOpenFolderButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupOpenFolderButton.Location = New System.Drawing.Point(961, 142)
+        Me.GroupOpenFolderButton.Name = "Button24"
+        Me.GroupOpenFolderButton.Size = New System.Drawing.Size(98, 25)
+        Me.GroupOpenFolderButton.TabIndex = 124
+        Me.GroupOpenFolderButton.Text = "파일 열기"
+        Me.GroupOpenFolderButton.UseVisualStyleBackColor = True
         'CloseButton
         Me.CloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CloseButton.BackColor = System.Drawing.Color.White
@@ -616,8 +616,8 @@ Partial Class frm_1_메세지전송_240924
         Me.SettingsTab.Controls.Add(Me.MessageGrid)
         Me.SettingsTab.Controls.Add(Me.ToolPanel)
         Me.SettingsTab.Controls.Add(Me.TemplateGrid)
-        Me.SettingsTab.Controls.Add(Me.RefreshButton)
-        Me.SettingsTab.Controls.Add(Me.ClearButton2)
+        Me.SettingsTab.Controls.Add(Me.OpenFolderButton)
+        Me.SettingsTab.Controls.Add(Me.MessageSendButton)
         Me.SettingsTab.Controls.Add(Me.MessageInput)
         Me.SettingsTab.Controls.Add(Me.TitleLabel2)
         Me.SettingsTab.Controls.Add(Me.PreviewBox2)
@@ -973,24 +973,24 @@ Partial Class frm_1_메세지전송_240924
         Me.FlagColumn.HeaderText = "수신시간2"
         Me.FlagColumn.Name = "Tgua8ymA4FR"
         Me.FlagColumn.Visible = False
-        'RefreshButton
-        Me.RefreshButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.RefreshButton.Location = New System.Drawing.Point(960, 143)
-        Me.RefreshButton.Name = "Button67"
-        Me.RefreshButton.Size = New System.Drawing.Size(98, 25)
-        Me.RefreshButton.TabIndex = 63
-        Me.RefreshButton.Text = "파일 열기"
-        Me.RefreshButton.UseVisualStyleBackColor = True
-        'ClearButton2
-        Me.ClearButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ClearButton2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ClearButton2.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.ClearButton2.Location = New System.Drawing.Point(996, 6)
-        Me.ClearButton2.Name = "Button68"
-        Me.ClearButton2.Size = New System.Drawing.Size(69, 128)
-        Me.ClearButton2.TabIndex = 56
-        Me.ClearButton2.Text = "업로드"
-        Me.ClearButton2.UseVisualStyleBackColor = False
+        'OpenFolderButton
+        Me.OpenFolderButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.OpenFolderButton.Location = New System.Drawing.Point(960, 143)
+        Me.OpenFolderButton.Name = "Button67"
+        Me.OpenFolderButton.Size = New System.Drawing.Size(98, 25)
+        Me.OpenFolderButton.TabIndex = 63
+        Me.OpenFolderButton.Text = "파일 열기"
+        Me.OpenFolderButton.UseVisualStyleBackColor = True
+        'MessageSendButton
+        Me.MessageSendButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MessageSendButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.MessageSendButton.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.MessageSendButton.Location = New System.Drawing.Point(996, 6)
+        Me.MessageSendButton.Name = "Button68"
+        Me.MessageSendButton.Size = New System.Drawing.Size(69, 128)
+        Me.MessageSendButton.TabIndex = 56
+        Me.MessageSendButton.Text = "업로드"
+        Me.MessageSendButton.UseVisualStyleBackColor = False
         'MessageInput
         Me.MessageInput.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -1138,20 +1138,20 @@ Partial Class frm_1_메세지전송_240924
         Me.SearchButton.TabIndex = 134
         Me.SearchButton.Text = "2014-07-02"
         Me.SearchButton.UseVisualStyleBackColor = False
-        'PhoneMaskBox
-        Me.PhoneMaskBox.BackColor = System.Drawing.Color.White
-        Me.PhoneMaskBox.Location = New System.Drawing.Point(8, 13)
-        Me.PhoneMaskBox.Mask = "90:00:00"
-        Me.PhoneMaskBox.Name = "TextBox1"
-        Me.PhoneMaskBox.Size = New System.Drawing.Size(70, 21)
-        Me.PhoneMaskBox.TabIndex = 132
-        'DateMaskBox
-        Me.DateMaskBox.BackColor = System.Drawing.Color.White
-        Me.DateMaskBox.Location = New System.Drawing.Point(119, 13)
-        Me.DateMaskBox.Mask = "90:00:00"
-        Me.DateMaskBox.Name = "TextBox2"
-        Me.DateMaskBox.Size = New System.Drawing.Size(73, 21)
-        Me.DateMaskBox.TabIndex = 131
+        'StartDateMaskBox
+        Me.StartDateMaskBox.BackColor = System.Drawing.Color.White
+        Me.StartDateMaskBox.Location = New System.Drawing.Point(8, 13)
+        Me.StartDateMaskBox.Mask = "90:00:00"
+        Me.StartDateMaskBox.Name = "TextBox1"
+        Me.StartDateMaskBox.Size = New System.Drawing.Size(70, 21)
+        Me.StartDateMaskBox.TabIndex = 132
+        'EndDateMaskBox
+        Me.EndDateMaskBox.BackColor = System.Drawing.Color.White
+        Me.EndDateMaskBox.Location = New System.Drawing.Point(119, 13)
+        Me.EndDateMaskBox.Mask = "90:00:00"
+        Me.EndDateMaskBox.Name = "TextBox2"
+        Me.EndDateMaskBox.Size = New System.Drawing.Size(73, 21)
+        Me.EndDateMaskBox.TabIndex = 131
         'CountLabel
         Me.CountLabel.AutoSize = True
         Me.CountLabel.ForeColor = System.Drawing.Color.White
@@ -1209,9 +1209,9 @@ Partial Class frm_1_메세지전송_240924
         Me.BackColor = System.Drawing.Color.DimGray
         Me.ClientSize = New System.Drawing.Size(1080, 665)
         Me.Controls.Add(Me.SearchButton)
-        Me.Controls.Add(Me.PhoneMaskBox)
+        Me.Controls.Add(Me.StartDateMaskBox)
         Me.Controls.Add(Me.CountLabel)
-        Me.Controls.Add(Me.DateMaskBox)
+        Me.Controls.Add(Me.EndDateMaskBox)
         Me.Controls.Add(Me.StatusLabel3)
         Me.Controls.Add(Me.HintLabel)
         Me.Controls.Add(Me.SaveButton2)
@@ -1219,7 +1219,7 @@ Partial Class frm_1_메세지전송_240924
         Me.Controls.Add(Me.NotifyCheckBox)
         Me.Controls.Add(Me.AutoScrollCheckBox)
         Me.Controls.Add(Me.CancelButton2)
-        Me.Controls.Add(Me.SendButton2)
+        Me.Controls.Add(Me.ReloadButton)
         Me.Controls.Add(Me.StatusLabel2)
         Me.Controls.Add(Me.DeleteButton)
         Me.ForeColor = System.Drawing.Color.Black

@@ -6,7 +6,7 @@ Namespace ZENNENO
 Partial Public Class frm_1_메세지전송_240924
 
     Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
-    Friend WithEvents SendButton2 As System.Windows.Forms.Button
+    Friend WithEvents ReloadButton As System.Windows.Forms.Button
     Friend WithEvents CancelButton2 As System.Windows.Forms.Button
     Friend WithEvents AutoScrollCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents NotifyCheckBox As System.Windows.Forms.CheckBox
@@ -15,7 +15,7 @@ Partial Public Class frm_1_메세지전송_240924
     Friend WithEvents HistoryTab As System.Windows.Forms.TabPage
     Friend WithEvents ContactGrid3 As System.Windows.Forms.DataGridView
     Friend WithEvents ChatTab As System.Windows.Forms.TabPage
-    Friend WithEvents ChatExportButton As System.Windows.Forms.Button
+    Friend WithEvents GroupOpenFolderButton As System.Windows.Forms.Button
     Friend WithEvents ChatQueryButton As System.Windows.Forms.Button
     Friend WithEvents ForwardColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents AttachmentColumn As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -30,8 +30,8 @@ Partial Public Class frm_1_메세지전송_240924
     Friend WithEvents ToolPanel As System.Windows.Forms.Panel
     Friend WithEvents RecipientGrid2 As System.Windows.Forms.DataGridView
     Friend WithEvents TemplateGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents RefreshButton As System.Windows.Forms.Button
-    Friend WithEvents ClearButton2 As System.Windows.Forms.Button
+    Friend WithEvents OpenFolderButton As System.Windows.Forms.Button
+    Friend WithEvents MessageSendButton As System.Windows.Forms.Button
     Friend WithEvents MessageInput As System.Windows.Forms.RichTextBox
     Friend WithEvents TitleLabel2 As System.Windows.Forms.Label
     Friend WithEvents PreviewBox2 As System.Windows.Forms.RichTextBox
@@ -160,13 +160,13 @@ Partial Public Class frm_1_메세지전송_240924
     ' Hooks the handlers that nothing wired to the controls and events they serve.
     Private Sub WireHandlers()
         AddHandler Me.Load, AddressOf OnRereadClick
-        AddHandler SendButton2.Click, AddressOf OnRereadClick
+        AddHandler ReloadButton.Click, AddressOf OnRereadClick
         AddHandler RefreshTimer.Tick, AddressOf OnRefreshTick
         AddHandler RetryTimer.Tick, AddressOf OnPollTick
         AddHandler CancelButton2.Click, AddressOf OnCloseClick
-        AddHandler RefreshButton.Click, AddressOf OnOpenFolderClick
-        AddHandler ChatExportButton.Click, AddressOf OnOpenGroupFolderClick
-        AddHandler ClearButton2.Click, AddressOf OnSendClick
+        AddHandler OpenFolderButton.Click, AddressOf OnOpenFolderClick
+        AddHandler GroupOpenFolderButton.Click, AddressOf OnOpenGroupFolderClick
+        AddHandler MessageSendButton.Click, AddressOf OnSendClick
         AddHandler MessageInput.KeyPress, AddressOf OnInputKeyPress
         AddHandler MessageGrid.CellMouseDown, AddressOf OnMessageCellMouseDown
         AddHandler AttachmentGrid.CellMouseDown, AddressOf OnCheckColumnMouseDown
@@ -175,8 +175,8 @@ Partial Public Class frm_1_메세지전송_240924
         AddHandler SubjectTextBox.KeyUp, AddressOf OnArticleFilterKeyUp
         AddHandler NameTextBox.KeyUp, AddressOf OnStoreFilterKeyUp
         AddHandler SearchTextBox.KeyUp, AddressOf OnMessageFilterKeyUp
-        AddHandler PhoneMaskBox.MouseDown, AddressOf OnIdBoxMouseDown
-        AddHandler DateMaskBox.MouseDown, AddressOf OnDateBoxMouseDown
+        AddHandler StartDateMaskBox.MouseDown, AddressOf OnIdBoxMouseDown
+        AddHandler EndDateMaskBox.MouseDown, AddressOf OnDateBoxMouseDown
         AddHandler ContactGrid3.CellMouseClick, AddressOf OnModeGridCellMouseClick
         AddHandler RecipientGrid.CellMouseClick, AddressOf 읽은_거래처_목록_기사_MouseClick
     End Sub

@@ -285,11 +285,11 @@ Partial Public Class frm_1_메세지전송_240924
         SQLC = ""
         Dim msg_time_before As String
         If Hour(Now) >= 0 And Hour(Now) <= 7 Then
-            msg_time_before = PhoneMaskBox.Text + " 07:00:00"
+            msg_time_before = StartDateMaskBox.Text + " 07:00:00"
         Else
-            msg_time_before = PhoneMaskBox.Text + " 00:00:00"
+            msg_time_before = StartDateMaskBox.Text + " 00:00:00"
         End If
-        Dim msg_time_next As String = DateAdd("d", 1, DateMaskBox.Text) + " 09:00:00"
+        Dim msg_time_next As String = DateAdd("d", 1, EndDateMaskBox.Text) + " 09:00:00"
 
         On Error Resume Next
         SQLC = "SELECT  current_message_time [Message_Time]  , senders_id, sender_name    " + vbCrLf
@@ -347,11 +347,11 @@ Partial Public Class frm_1_메세지전송_240924
         SQLC = ""
         Dim msg_time_before As String
         If Hour(Now) >= 0 And Hour(Now) <= 7 Then
-            msg_time_before = PhoneMaskBox.Text + " 07:00:00"
+            msg_time_before = StartDateMaskBox.Text + " 07:00:00"
         Else
-            msg_time_before = PhoneMaskBox.Text + " 00:00:00"
+            msg_time_before = StartDateMaskBox.Text + " 00:00:00"
         End If
-        Dim msg_time_next As String = DateAdd("d", 1, DateMaskBox.Text) + " 09:00:00"
+        Dim msg_time_next As String = DateAdd("d", 1, EndDateMaskBox.Text) + " 09:00:00"
 
         On Error Resume Next
         _lastQuery = ""

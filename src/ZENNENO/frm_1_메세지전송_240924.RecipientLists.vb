@@ -80,19 +80,19 @@ Partial Public Class frm_1_메세지전송_240924
         '' 끝단어를 정한다
         Dim Where_str As String
         If Hour(Now) >= 0 And Hour(Now) <= 7 Then
-            Where_str = Replace(PhoneMaskBox.Text, "'", "''") & " 00:00:00"
+            Where_str = Replace(StartDateMaskBox.Text, "'", "''") & " 00:00:00"
         Else
-            Where_str = Replace(PhoneMaskBox.Text, "'", "''") & " 00:00:00"
+            Where_str = Replace(StartDateMaskBox.Text, "'", "''") & " 00:00:00"
         End If
 
-        If Not IsDate(DateMaskBox.Text) Then
+        If Not IsDate(EndDateMaskBox.Text) Then
             MessageBox.Show("날짜 형식이 올바르지 않습니다.")
             Exit Sub
         End If
 
-        ' The end bound is midnight after the DateMaskBox day, so that whole day falls inside the
+        ' The end bound is midnight after the EndDateMaskBox day, so that whole day falls inside the
         ' range.
-        Dim Where_str_end As String = CDate(DateAdd("d", 1, DateMaskBox.Text)) & " 00:00:00"
+        Dim Where_str_end As String = CDate(DateAdd("d", 1, EndDateMaskBox.Text)) & " 00:00:00"
 
         On Error Resume Next
 
@@ -378,16 +378,16 @@ Partial Public Class frm_1_메세지전송_240924
 
 
     Private Sub OnIdBoxMouseDown(sender As Object, e As MouseEventArgs)
-        Dim maskNum_cc As MaskedTextBox = PhoneMaskBox
+        Dim maskNum_cc As MaskedTextBox = StartDateMaskBox
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(maskNum_cc, Chr(51312) & Chr(54924) & Chr(51068))
-        PhoneMaskBox = maskNum_cc
+        StartDateMaskBox = maskNum_cc
     End Sub
 
     Private Sub OnDateBoxMouseDown(sender As Object, e As MouseEventArgs)
 
-        Dim maskNum_cc As MaskedTextBox = DateMaskBox
+        Dim maskNum_cc As MaskedTextBox = EndDateMaskBox
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(maskNum_cc, Chr(51312) & Chr(54924) & Chr(51068))
-        DateMaskBox = maskNum_cc
+        EndDateMaskBox = maskNum_cc
 
     End Sub
 

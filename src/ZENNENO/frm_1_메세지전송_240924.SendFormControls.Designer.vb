@@ -15,8 +15,8 @@ Partial Class frm_1_메세지전송_240924
     Friend WithEvents MessageTextBox As System.Windows.Forms.RichTextBox
     Friend WithEvents RecipientLabel As System.Windows.Forms.Label
     Friend WithEvents SearchButton As System.Windows.Forms.Button
-    Friend WithEvents PhoneMaskBox As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents DateMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents StartDateMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents EndDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents CountLabel As System.Windows.Forms.Label
     Friend WithEvents PreviewBox As System.Windows.Forms.RichTextBox
     Friend WithEvents HistoryGrid As System.Windows.Forms.DataGridView
