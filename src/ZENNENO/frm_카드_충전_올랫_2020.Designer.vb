@@ -29,14 +29,14 @@ Partial Class frm_카드_충전_올랫_2020
         Me.VanTabPage = New System.Windows.Forms.TabPage
         Me.ShopNameLabel = New System.Windows.Forms.Label
         Me.ReceiptCheckBox = New System.Windows.Forms.CheckBox
-        Me.CardTypeLabel = New System.Windows.Forms.Label
+        Me.RepresentativeNameLabel = New System.Windows.Forms.Label
         Me.TaxableCheckBox = New System.Windows.Forms.CheckBox
         Me.BusinessTypeBox = New System.Windows.Forms.TextBox
-        Me.MailLabel = New System.Windows.Forms.Label
+        Me.ManagerNameLabel2 = New System.Windows.Forms.Label
         Me.MailBox = New System.Windows.Forms.TextBox
-        Me.AddressLabel = New System.Windows.Forms.Label
+        Me.BusinessPhoneLabel = New System.Windows.Forms.Label
         Me.BusinessCategoryBox = New System.Windows.Forms.TextBox
-        Me.CardNameLabel = New System.Windows.Forms.Label
+        Me.ManagerNameLabel = New System.Windows.Forms.Label
         Me.CorporateCheckBox = New System.Windows.Forms.CheckBox
         Me.ResidentCheckBox = New System.Windows.Forms.CheckBox
         Me.CorporateRequiredMark = New System.Windows.Forms.Label
@@ -58,10 +58,10 @@ Partial Class frm_카드_충전_올랫_2020
         Me.PhonePart1Box = New System.Windows.Forms.TextBox
         Me.TaxIdPart1Box = New System.Windows.Forms.TextBox
         Me.AgreeCheckBox = New System.Windows.Forms.CheckBox
-        Me.AgreeLabel = New System.Windows.Forms.Label
+        Me.ContractorNameLabel = New System.Windows.Forms.Label
         Me.AgreementPanel = New System.Windows.Forms.Panel
         Me.CardInfoNoteLabel = New System.Windows.Forms.Label
-        Me.CardLimitNoteLabel = New System.Windows.Forms.Label
+        Me.ContractNoticeLabel = New System.Windows.Forms.Label
         Me.Consent2Text = New System.Windows.Forms.RichTextBox
         Me.Consent1Text = New System.Windows.Forms.RichTextBox
         Me.StoreNameLabel = New System.Windows.Forms.Label
@@ -69,7 +69,7 @@ Partial Class frm_카드_충전_올랫_2020
         Me.SubmitButton = New System.Windows.Forms.Button
         Me.ResidentInputHintLabel = New System.Windows.Forms.Label
         Me.CorporateHintLabel = New System.Windows.Forms.Label
-        Me.BizNumberHintLabel = New System.Windows.Forms.Label
+        Me.RequiredDocumentsHintLabel = New System.Windows.Forms.Label
         Me.OwnerNameBox = New System.Windows.Forms.TextBox
         Me.AddressBox = New System.Windows.Forms.TextBox
         Me.BusinessNameBox = New System.Windows.Forms.TextBox
@@ -77,7 +77,7 @@ Partial Class frm_카드_충전_올랫_2020
         Me.BusinessTypeLabel = New System.Windows.Forms.Label
         Me.BusinessItemLabel = New System.Windows.Forms.Label
         Me.EmailLabel = New System.Windows.Forms.Label
-        Me.TaxTypeLabel = New System.Windows.Forms.Label
+        Me.PickupNumberLabel = New System.Windows.Forms.Label
         Me.CompanyNameLabel = New System.Windows.Forms.Label
         Me.OwnerLabel = New System.Windows.Forms.Label
         Me.StoreLabel = New System.Windows.Forms.Label
@@ -90,8 +90,8 @@ Partial Class frm_카드_충전_올랫_2020
         Me.CardNumberPart3Box = New System.Windows.Forms.TextBox
         Me.CardNumberPart2Box = New System.Windows.Forms.TextBox
         Me.CardNumberPart1Box = New System.Windows.Forms.TextBox
-        Me.CardWarningLabel = New System.Windows.Forms.Label
-        Me.CardHolderLabel = New System.Windows.Forms.Label
+        Me.ContractCategoryLabel = New System.Windows.Forms.Label
+        Me.ContractCategoryValueLabel = New System.Windows.Forms.Label
         Me.CardExpiryBox = New System.Windows.Forms.TextBox
         Me.CardNumberDashLabel = New System.Windows.Forms.Label
         Me.CardNumberPart4Box = New System.Windows.Forms.TextBox
@@ -119,14 +119,14 @@ Partial Class frm_카드_충전_올랫_2020
         Me.VanTabPage.Controls.Add(Me.UserInfoPanel)
         Me.VanTabPage.Controls.Add(Me.ShopNameLabel)
         Me.VanTabPage.Controls.Add(Me.ReceiptCheckBox)
-        Me.VanTabPage.Controls.Add(Me.CardTypeLabel)
+        Me.VanTabPage.Controls.Add(Me.RepresentativeNameLabel)
         Me.VanTabPage.Controls.Add(Me.TaxableCheckBox)
         Me.VanTabPage.Controls.Add(Me.BusinessTypeBox)
-        Me.VanTabPage.Controls.Add(Me.MailLabel)
+        Me.VanTabPage.Controls.Add(Me.ManagerNameLabel2)
         Me.VanTabPage.Controls.Add(Me.MailBox)
-        Me.VanTabPage.Controls.Add(Me.AddressLabel)
+        Me.VanTabPage.Controls.Add(Me.BusinessPhoneLabel)
         Me.VanTabPage.Controls.Add(Me.BusinessCategoryBox)
-        Me.VanTabPage.Controls.Add(Me.CardNameLabel)
+        Me.VanTabPage.Controls.Add(Me.ManagerNameLabel)
         Me.VanTabPage.Controls.Add(Me.CorporateCheckBox)
         Me.VanTabPage.Controls.Add(Me.ResidentCheckBox)
         Me.VanTabPage.Controls.Add(Me.CorporateRequiredMark)
@@ -148,14 +148,14 @@ Partial Class frm_카드_충전_올랫_2020
         Me.VanTabPage.Controls.Add(Me.PhonePart1Box)
         Me.VanTabPage.Controls.Add(Me.TaxIdPart1Box)
         Me.VanTabPage.Controls.Add(Me.AgreeCheckBox)
-        Me.VanTabPage.Controls.Add(Me.AgreeLabel)
+        Me.VanTabPage.Controls.Add(Me.ContractorNameLabel)
         Me.VanTabPage.Controls.Add(Me.AgreementPanel)
         Me.VanTabPage.Controls.Add(Me.StoreNameLabel)
         Me.VanTabPage.Controls.Add(Me.ExitButton)
         Me.VanTabPage.Controls.Add(Me.SubmitButton)
         Me.VanTabPage.Controls.Add(Me.ResidentInputHintLabel)
         Me.VanTabPage.Controls.Add(Me.CorporateHintLabel)
-        Me.VanTabPage.Controls.Add(Me.BizNumberHintLabel)
+        Me.VanTabPage.Controls.Add(Me.RequiredDocumentsHintLabel)
         Me.VanTabPage.Controls.Add(Me.OwnerNameBox)
         Me.VanTabPage.Controls.Add(Me.AddressBox)
         Me.VanTabPage.Controls.Add(Me.BusinessNameBox)
@@ -163,7 +163,7 @@ Partial Class frm_카드_충전_올랫_2020
         Me.VanTabPage.Controls.Add(Me.BusinessTypeLabel)
         Me.VanTabPage.Controls.Add(Me.BusinessItemLabel)
         Me.VanTabPage.Controls.Add(Me.EmailLabel)
-        Me.VanTabPage.Controls.Add(Me.TaxTypeLabel)
+        Me.VanTabPage.Controls.Add(Me.PickupNumberLabel)
         Me.VanTabPage.Controls.Add(Me.CompanyNameLabel)
         Me.VanTabPage.Controls.Add(Me.OwnerLabel)
         Me.VanTabPage.Controls.Add(Me.StoreLabel)
@@ -195,15 +195,15 @@ Partial Class frm_카드_충전_올랫_2020
         Me.ReceiptCheckBox.Text = "주민번호"
         Me.ReceiptCheckBox.UseVisualStyleBackColor = True
         '
-        'CardTypeLabel
+        'RepresentativeNameLabel
         '
-        Me.CardTypeLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.CardTypeLabel.Location = New System.Drawing.Point(404, 112)
-        Me.CardTypeLabel.Name = "Label4"
-        Me.CardTypeLabel.Size = New System.Drawing.Size(115, 23)
-        Me.CardTypeLabel.TabIndex = 80
-        Me.CardTypeLabel.Text = "* 대표자성명"
-        Me.CardTypeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.RepresentativeNameLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.RepresentativeNameLabel.Location = New System.Drawing.Point(404, 112)
+        Me.RepresentativeNameLabel.Name = "Label4"
+        Me.RepresentativeNameLabel.Size = New System.Drawing.Size(115, 23)
+        Me.RepresentativeNameLabel.TabIndex = 80
+        Me.RepresentativeNameLabel.Text = "* 대표자성명"
+        Me.RepresentativeNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'TaxableCheckBox
         '
@@ -223,15 +223,15 @@ Partial Class frm_카드_충전_올랫_2020
         Me.BusinessTypeBox.Size = New System.Drawing.Size(258, 21)
         Me.BusinessTypeBox.TabIndex = 16
         '
-        'MailLabel
+        'ManagerNameLabel2
         '
-        Me.MailLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.MailLabel.Location = New System.Drawing.Point(402, 253)
-        Me.MailLabel.Name = "Label3"
-        Me.MailLabel.Size = New System.Drawing.Size(117, 23)
-        Me.MailLabel.TabIndex = 78
-        Me.MailLabel.Text = "* 담당자성명"
-        Me.MailLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.ManagerNameLabel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ManagerNameLabel2.Location = New System.Drawing.Point(402, 253)
+        Me.ManagerNameLabel2.Name = "Label3"
+        Me.ManagerNameLabel2.Size = New System.Drawing.Size(117, 23)
+        Me.ManagerNameLabel2.TabIndex = 78
+        Me.ManagerNameLabel2.Text = "* 담당자성명"
+        Me.ManagerNameLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'MailBox
         '
@@ -241,15 +241,15 @@ Partial Class frm_카드_충전_올랫_2020
         Me.MailBox.Size = New System.Drawing.Size(254, 21)
         Me.MailBox.TabIndex = 17
         '
-        'AddressLabel
+        'BusinessPhoneLabel
         '
-        Me.AddressLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.AddressLabel.Location = New System.Drawing.Point(9, 280)
-        Me.AddressLabel.Name = "Label2"
-        Me.AddressLabel.Size = New System.Drawing.Size(119, 23)
-        Me.AddressLabel.TabIndex = 76
-        Me.AddressLabel.Text = "사업장 전화번호"
-        Me.AddressLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.BusinessPhoneLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.BusinessPhoneLabel.Location = New System.Drawing.Point(9, 280)
+        Me.BusinessPhoneLabel.Name = "Label2"
+        Me.BusinessPhoneLabel.Size = New System.Drawing.Size(119, 23)
+        Me.BusinessPhoneLabel.TabIndex = 76
+        Me.BusinessPhoneLabel.Text = "사업장 전화번호"
+        Me.BusinessPhoneLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BusinessCategoryBox
         '
@@ -259,15 +259,15 @@ Partial Class frm_카드_충전_올랫_2020
         Me.BusinessCategoryBox.Size = New System.Drawing.Size(255, 21)
         Me.BusinessCategoryBox.TabIndex = 15
         '
-        'CardNameLabel
+        'ManagerNameLabel
         '
-        Me.CardNameLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.CardNameLabel.Location = New System.Drawing.Point(9, 251)
-        Me.CardNameLabel.Name = "Label1"
-        Me.CardNameLabel.Size = New System.Drawing.Size(118, 23)
-        Me.CardNameLabel.TabIndex = 74
-        Me.CardNameLabel.Text = "담당자성명"
-        Me.CardNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.ManagerNameLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ManagerNameLabel.Location = New System.Drawing.Point(9, 251)
+        Me.ManagerNameLabel.Name = "Label1"
+        Me.ManagerNameLabel.Size = New System.Drawing.Size(118, 23)
+        Me.ManagerNameLabel.TabIndex = 74
+        Me.ManagerNameLabel.Text = "담당자성명"
+        Me.ManagerNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'CorporateCheckBox
         '
@@ -458,21 +458,21 @@ Partial Class frm_카드_충전_올랫_2020
         Me.AgreeCheckBox.Text = "약관에 동의하시면 체크하십시오"
         Me.AgreeCheckBox.UseVisualStyleBackColor = True
         '
-        'AgreeLabel
+        'ContractorNameLabel
         '
-        Me.AgreeLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.AgreeLabel.Location = New System.Drawing.Point(9, 55)
-        Me.AgreeLabel.Name = "Label1_V"
-        Me.AgreeLabel.Size = New System.Drawing.Size(117, 23)
-        Me.AgreeLabel.TabIndex = 53
-        Me.AgreeLabel.Text = "* 계약자명"
-        Me.AgreeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.ContractorNameLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ContractorNameLabel.Location = New System.Drawing.Point(9, 55)
+        Me.ContractorNameLabel.Name = "Label1_V"
+        Me.ContractorNameLabel.Size = New System.Drawing.Size(117, 23)
+        Me.ContractorNameLabel.TabIndex = 53
+        Me.ContractorNameLabel.Text = "* 계약자명"
+        Me.ContractorNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'AgreementPanel
         '
         Me.AgreementPanel.BackColor = System.Drawing.Color.White
         Me.AgreementPanel.Controls.Add(Me.CardInfoNoteLabel)
-        Me.AgreementPanel.Controls.Add(Me.CardLimitNoteLabel)
+        Me.AgreementPanel.Controls.Add(Me.ContractNoticeLabel)
         Me.AgreementPanel.Controls.Add(Me.Consent2Text)
         Me.AgreementPanel.Controls.Add(Me.Consent1Text)
         Me.AgreementPanel.Location = New System.Drawing.Point(4, 373)
@@ -492,17 +492,17 @@ Partial Class frm_카드_충전_올랫_2020
         Me.CardInfoNoteLabel.Text = "TALMETRA Direct Contract Program"
         Me.CardInfoNoteLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'CardLimitNoteLabel
+        'ContractNoticeLabel
         '
-        Me.CardLimitNoteLabel.AutoSize = True
-        Me.CardLimitNoteLabel.Font = New System.Drawing.Font("굴림", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.CardLimitNoteLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.CardLimitNoteLabel.Location = New System.Drawing.Point(325, 5)
-        Me.CardLimitNoteLabel.Name = "Label33"
-        Me.CardLimitNoteLabel.Size = New System.Drawing.Size(132, 13)
-        Me.CardLimitNoteLabel.TabIndex = 1
-        Me.CardLimitNoteLabel.Text = "계약서확인 및 내용고지"
-        Me.CardLimitNoteLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.ContractNoticeLabel.AutoSize = True
+        Me.ContractNoticeLabel.Font = New System.Drawing.Font("굴림", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.ContractNoticeLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ContractNoticeLabel.Location = New System.Drawing.Point(325, 5)
+        Me.ContractNoticeLabel.Name = "Label33"
+        Me.ContractNoticeLabel.Size = New System.Drawing.Size(132, 13)
+        Me.ContractNoticeLabel.TabIndex = 1
+        Me.ContractNoticeLabel.Text = "계약서확인 및 내용고지"
+        Me.ContractNoticeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Consent2Text
         '
@@ -579,15 +579,15 @@ Partial Class frm_카드_충전_올랫_2020
         Me.CorporateHintLabel.TabIndex = 51
         Me.CorporateHintLabel.Text = " * 전산세금계산서 발송 국세청 등록용 계정"
         '
-        'BizNumberHintLabel
+        'RequiredDocumentsHintLabel
         '
-        Me.BizNumberHintLabel.AutoSize = True
-        Me.BizNumberHintLabel.ForeColor = System.Drawing.Color.Red
-        Me.BizNumberHintLabel.Location = New System.Drawing.Point(391, 90)
-        Me.BizNumberHintLabel.Name = "Label37"
-        Me.BizNumberHintLabel.Size = New System.Drawing.Size(173, 12)
-        Me.BizNumberHintLabel.TabIndex = 50
-        Me.BizNumberHintLabel.Text = "* 동의서와 통장사본은 필수 사항"
+        Me.RequiredDocumentsHintLabel.AutoSize = True
+        Me.RequiredDocumentsHintLabel.ForeColor = System.Drawing.Color.Red
+        Me.RequiredDocumentsHintLabel.Location = New System.Drawing.Point(391, 90)
+        Me.RequiredDocumentsHintLabel.Name = "Label37"
+        Me.RequiredDocumentsHintLabel.Size = New System.Drawing.Size(173, 12)
+        Me.RequiredDocumentsHintLabel.TabIndex = 50
+        Me.RequiredDocumentsHintLabel.Text = "* 동의서와 통장사본은 필수 사항"
         '
         'OwnerNameBox
         '
@@ -653,15 +653,15 @@ Partial Class frm_카드_충전_올랫_2020
         Me.EmailLabel.Text = ""
         Me.EmailLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'TaxTypeLabel
+        'PickupNumberLabel
         '
-        Me.TaxTypeLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TaxTypeLabel.Location = New System.Drawing.Point(402, 167)
-        Me.TaxTypeLabel.Name = "Label41"
-        Me.TaxTypeLabel.Size = New System.Drawing.Size(117, 23)
-        Me.TaxTypeLabel.TabIndex = 58
-        Me.TaxTypeLabel.Text = "* 방문수령번호"
-        Me.TaxTypeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.PickupNumberLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PickupNumberLabel.Location = New System.Drawing.Point(402, 167)
+        Me.PickupNumberLabel.Name = "Label41"
+        Me.PickupNumberLabel.Size = New System.Drawing.Size(117, 23)
+        Me.PickupNumberLabel.TabIndex = 58
+        Me.PickupNumberLabel.Text = "* 방문수령번호"
+        Me.PickupNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'CompanyNameLabel
         '
@@ -730,8 +730,8 @@ Partial Class frm_카드_충전_올랫_2020
         Me.UserInfoPanel.Controls.Add(Me.CardNumberPart2Box)
         Me.UserInfoPanel.Controls.Add(Me.CardExpiryBox)
         Me.UserInfoPanel.Controls.Add(Me.CardNumberPart1Box)
-        Me.UserInfoPanel.Controls.Add(Me.CardHolderLabel)
-        Me.UserInfoPanel.Controls.Add(Me.CardWarningLabel)
+        Me.UserInfoPanel.Controls.Add(Me.ContractCategoryValueLabel)
+        Me.UserInfoPanel.Controls.Add(Me.ContractCategoryLabel)
         Me.UserInfoPanel.Location = New System.Drawing.Point(5, 307)
         Me.UserInfoPanel.Name = "P_사용자정보"
         Me.UserInfoPanel.Size = New System.Drawing.Size(777, 60)
@@ -779,27 +779,27 @@ Partial Class frm_카드_충전_올랫_2020
         Me.CardNumberPart1Box.TabIndex = 69
         Me.CardNumberPart1Box.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'CardWarningLabel
+        'ContractCategoryLabel
         '
-        Me.CardWarningLabel.BackColor = System.Drawing.Color.Ivory
-        Me.CardWarningLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.CardWarningLabel.Location = New System.Drawing.Point(6, 5)
-        Me.CardWarningLabel.Name = "Label8"
-        Me.CardWarningLabel.Size = New System.Drawing.Size(117, 23)
-        Me.CardWarningLabel.TabIndex = 72
-        Me.CardWarningLabel.Text = "* 계약대분류"
-        Me.CardWarningLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.ContractCategoryLabel.BackColor = System.Drawing.Color.Ivory
+        Me.ContractCategoryLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ContractCategoryLabel.Location = New System.Drawing.Point(6, 5)
+        Me.ContractCategoryLabel.Name = "Label8"
+        Me.ContractCategoryLabel.Size = New System.Drawing.Size(117, 23)
+        Me.ContractCategoryLabel.TabIndex = 72
+        Me.ContractCategoryLabel.Text = "* 계약대분류"
+        Me.ContractCategoryLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'CardHolderLabel
+        'ContractCategoryValueLabel
         '
-        Me.CardHolderLabel.BackColor = System.Drawing.Color.Ivory
-        Me.CardHolderLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.CardHolderLabel.Location = New System.Drawing.Point(6, 31)
-        Me.CardHolderLabel.Name = "Label9"
-        Me.CardHolderLabel.Size = New System.Drawing.Size(117, 23)
-        Me.CardHolderLabel.TabIndex = 72
-        Me.CardHolderLabel.Text = "계약대분류 값"
-        Me.CardHolderLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.ContractCategoryValueLabel.BackColor = System.Drawing.Color.Ivory
+        Me.ContractCategoryValueLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ContractCategoryValueLabel.Location = New System.Drawing.Point(6, 31)
+        Me.ContractCategoryValueLabel.Name = "Label9"
+        Me.ContractCategoryValueLabel.Size = New System.Drawing.Size(117, 23)
+        Me.ContractCategoryValueLabel.TabIndex = 72
+        Me.ContractCategoryValueLabel.Text = "계약대분류 값"
+        Me.ContractCategoryValueLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'CardExpiryBox
         '
@@ -877,10 +877,10 @@ Partial Class frm_카드_충전_올랫_2020
     Friend WithEvents PhonePart1Box As System.Windows.Forms.TextBox
     Friend WithEvents TaxIdPart1Box As System.Windows.Forms.TextBox
     Friend WithEvents AgreeCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents AgreeLabel As System.Windows.Forms.Label
+    Friend WithEvents ContractorNameLabel As System.Windows.Forms.Label
     Friend WithEvents AgreementPanel As System.Windows.Forms.Panel
     Friend WithEvents CardInfoNoteLabel As System.Windows.Forms.Label
-    Friend WithEvents CardLimitNoteLabel As System.Windows.Forms.Label
+    Friend WithEvents ContractNoticeLabel As System.Windows.Forms.Label
     Friend WithEvents Consent2Text As System.Windows.Forms.RichTextBox
     Friend WithEvents Consent1Text As System.Windows.Forms.RichTextBox
     Friend WithEvents StoreNameLabel As System.Windows.Forms.Label
@@ -888,7 +888,7 @@ Partial Class frm_카드_충전_올랫_2020
     Friend WithEvents SubmitButton As System.Windows.Forms.Button
     Friend WithEvents ResidentInputHintLabel As System.Windows.Forms.Label
     Friend WithEvents CorporateHintLabel As System.Windows.Forms.Label
-    Friend WithEvents BizNumberHintLabel As System.Windows.Forms.Label
+    Friend WithEvents RequiredDocumentsHintLabel As System.Windows.Forms.Label
     Friend WithEvents OwnerNameBox As System.Windows.Forms.TextBox
     Friend WithEvents AddressBox As System.Windows.Forms.TextBox
     Friend WithEvents BusinessNameBox As System.Windows.Forms.TextBox
@@ -896,7 +896,7 @@ Partial Class frm_카드_충전_올랫_2020
     Friend WithEvents BusinessTypeLabel As System.Windows.Forms.Label
     Friend WithEvents BusinessItemLabel As System.Windows.Forms.Label
     Friend WithEvents EmailLabel As System.Windows.Forms.Label
-    Friend WithEvents TaxTypeLabel As System.Windows.Forms.Label
+    Friend WithEvents PickupNumberLabel As System.Windows.Forms.Label
     Friend WithEvents CompanyNameLabel As System.Windows.Forms.Label
     Friend WithEvents OwnerLabel As System.Windows.Forms.Label
     Friend WithEvents StoreLabel As System.Windows.Forms.Label
@@ -906,13 +906,13 @@ Partial Class frm_카드_충전_올랫_2020
     Friend WithEvents CorporateNumberBackBox As System.Windows.Forms.TextBox
     Friend WithEvents CorporateLabel As System.Windows.Forms.Label
     Friend WithEvents BusinessCategoryBox As System.Windows.Forms.TextBox
-    Friend WithEvents CardNameLabel As System.Windows.Forms.Label
-    Friend WithEvents CardTypeLabel As System.Windows.Forms.Label
+    Friend WithEvents ManagerNameLabel As System.Windows.Forms.Label
+    Friend WithEvents RepresentativeNameLabel As System.Windows.Forms.Label
     Friend WithEvents TaxableCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents BusinessTypeBox As System.Windows.Forms.TextBox
-    Friend WithEvents MailLabel As System.Windows.Forms.Label
+    Friend WithEvents ManagerNameLabel2 As System.Windows.Forms.Label
     Friend WithEvents MailBox As System.Windows.Forms.TextBox
-    Friend WithEvents AddressLabel As System.Windows.Forms.Label
+    Friend WithEvents BusinessPhoneLabel As System.Windows.Forms.Label
     Friend WithEvents ShopNameLabel As System.Windows.Forms.Label
     Friend WithEvents ReceiptCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents CardChargePanel As System.Windows.Forms.Panel
@@ -922,11 +922,11 @@ Partial Class frm_카드_충전_올랫_2020
     Friend WithEvents CardNumberPart3Box As System.Windows.Forms.TextBox
     Friend WithEvents CardNumberPart2Box As System.Windows.Forms.TextBox
     Friend WithEvents CardNumberPart1Box As System.Windows.Forms.TextBox
-    Friend WithEvents CardWarningLabel As System.Windows.Forms.Label
+    Friend WithEvents ContractCategoryLabel As System.Windows.Forms.Label
     Friend WithEvents CardInfoWarningLabel As System.Windows.Forms.Label
     Friend WithEvents CardNumberDashLabel As System.Windows.Forms.Label
     Friend WithEvents CardNumberPart4Box As System.Windows.Forms.TextBox
     Friend WithEvents CardExpiryBox As System.Windows.Forms.TextBox
-    Friend WithEvents CardHolderLabel As System.Windows.Forms.Label
+    Friend WithEvents ContractCategoryValueLabel As System.Windows.Forms.Label
 End Class
 End Namespace
