@@ -39,13 +39,13 @@ Partial Class frm_카드_충전_올랫_2020
         Me.ManagerNameLabel = New System.Windows.Forms.Label
         Me.CorporateCheckBox = New System.Windows.Forms.CheckBox
         Me.ResidentCheckBox = New System.Windows.Forms.CheckBox
-        Me.CorporateRequiredMark = New System.Windows.Forms.Label
-        Me.CardRequiredMarkA = New System.Windows.Forms.Label
-        Me.ResidentRequiredMark = New System.Windows.Forms.Label
-        Me.PhoneRequiredMark = New System.Windows.Forms.Label
+        Me.TaxIdSeparatorMark2 = New System.Windows.Forms.Label
+        Me.PhoneSeparatorMark2 = New System.Windows.Forms.Label
+        Me.MobileSeparatorMark2 = New System.Windows.Forms.Label
+        Me.MobileSeparatorMark1 = New System.Windows.Forms.Label
         Me.CorporateLabel = New System.Windows.Forms.Label
-        Me.CardRequiredMarkB = New System.Windows.Forms.Label
-        Me.OwnerRequiredMark = New System.Windows.Forms.Label
+        Me.PhoneSeparatorMark1 = New System.Windows.Forms.Label
+        Me.TaxIdSeparatorMark1 = New System.Windows.Forms.Label
         Me.TaxIdPart3Box = New System.Windows.Forms.TextBox
         Me.TaxIdPart2Box = New System.Windows.Forms.TextBox
         Me.MobilePart3Box = New System.Windows.Forms.TextBox
@@ -85,8 +85,8 @@ Partial Class frm_카드_충전_올랫_2020
         Me.CardRegistrationPanel = New System.Windows.Forms.Panel
         Me.CardChargePanel = New System.Windows.Forms.Panel
         Me.UserInfoPanel = New System.Windows.Forms.Panel
-        Me.ResidentDashLabel = New System.Windows.Forms.Label
-        Me.PhoneDashLabel = New System.Windows.Forms.Label
+        Me.CardNumberDashLabel2 = New System.Windows.Forms.Label
+        Me.CardNumberDashLabel1 = New System.Windows.Forms.Label
         Me.CardNumberPart3Box = New System.Windows.Forms.TextBox
         Me.CardNumberPart2Box = New System.Windows.Forms.TextBox
         Me.CardNumberPart1Box = New System.Windows.Forms.TextBox
@@ -129,13 +129,13 @@ Partial Class frm_카드_충전_올랫_2020
         Me.VanTabPage.Controls.Add(Me.ManagerNameLabel)
         Me.VanTabPage.Controls.Add(Me.CorporateCheckBox)
         Me.VanTabPage.Controls.Add(Me.ResidentCheckBox)
-        Me.VanTabPage.Controls.Add(Me.CorporateRequiredMark)
-        Me.VanTabPage.Controls.Add(Me.CardRequiredMarkA)
-        Me.VanTabPage.Controls.Add(Me.ResidentRequiredMark)
-        Me.VanTabPage.Controls.Add(Me.PhoneRequiredMark)
+        Me.VanTabPage.Controls.Add(Me.TaxIdSeparatorMark2)
+        Me.VanTabPage.Controls.Add(Me.PhoneSeparatorMark2)
+        Me.VanTabPage.Controls.Add(Me.MobileSeparatorMark2)
+        Me.VanTabPage.Controls.Add(Me.MobileSeparatorMark1)
         Me.VanTabPage.Controls.Add(Me.CorporateLabel)
-        Me.VanTabPage.Controls.Add(Me.CardRequiredMarkB)
-        Me.VanTabPage.Controls.Add(Me.OwnerRequiredMark)
+        Me.VanTabPage.Controls.Add(Me.PhoneSeparatorMark1)
+        Me.VanTabPage.Controls.Add(Me.TaxIdSeparatorMark1)
         Me.VanTabPage.Controls.Add(Me.TaxIdPart3Box)
         Me.VanTabPage.Controls.Add(Me.TaxIdPart2Box)
         Me.VanTabPage.Controls.Add(Me.MobilePart3Box)
@@ -291,41 +291,41 @@ Partial Class frm_카드_충전_올랫_2020
         Me.ResidentCheckBox.Text = "방문수령"
         Me.ResidentCheckBox.UseVisualStyleBackColor = True
         '
-        'CorporateRequiredMark
+        'TaxIdSeparatorMark2
         '
-        Me.CorporateRequiredMark.AutoSize = True
-        Me.CorporateRequiredMark.Location = New System.Drawing.Point(237, 117)
-        Me.CorporateRequiredMark.Name = "Label26"
-        Me.CorporateRequiredMark.Size = New System.Drawing.Size(11, 12)
-        Me.CorporateRequiredMark.TabIndex = 64
-        Me.CorporateRequiredMark.Text = "/"
+        Me.TaxIdSeparatorMark2.AutoSize = True
+        Me.TaxIdSeparatorMark2.Location = New System.Drawing.Point(237, 117)
+        Me.TaxIdSeparatorMark2.Name = "Label26"
+        Me.TaxIdSeparatorMark2.Size = New System.Drawing.Size(11, 12)
+        Me.TaxIdSeparatorMark2.TabIndex = 64
+        Me.TaxIdSeparatorMark2.Text = "/"
         '
-        'CardRequiredMarkA
+        'PhoneSeparatorMark2
         '
-        Me.CardRequiredMarkA.AutoSize = True
-        Me.CardRequiredMarkA.Location = New System.Drawing.Point(276, 174)
-        Me.CardRequiredMarkA.Name = "Label27"
-        Me.CardRequiredMarkA.Size = New System.Drawing.Size(11, 12)
-        Me.CardRequiredMarkA.TabIndex = 68
-        Me.CardRequiredMarkA.Text = "-"
+        Me.PhoneSeparatorMark2.AutoSize = True
+        Me.PhoneSeparatorMark2.Location = New System.Drawing.Point(276, 174)
+        Me.PhoneSeparatorMark2.Name = "Label27"
+        Me.PhoneSeparatorMark2.Size = New System.Drawing.Size(11, 12)
+        Me.PhoneSeparatorMark2.TabIndex = 68
+        Me.PhoneSeparatorMark2.Text = "-"
         '
-        'ResidentRequiredMark
+        'MobileSeparatorMark2
         '
-        Me.ResidentRequiredMark.AutoSize = True
-        Me.ResidentRequiredMark.Location = New System.Drawing.Point(670, 175)
-        Me.ResidentRequiredMark.Name = "Label28"
-        Me.ResidentRequiredMark.Size = New System.Drawing.Size(11, 12)
-        Me.ResidentRequiredMark.TabIndex = 69
-        Me.ResidentRequiredMark.Text = ""
+        Me.MobileSeparatorMark2.AutoSize = True
+        Me.MobileSeparatorMark2.Location = New System.Drawing.Point(670, 175)
+        Me.MobileSeparatorMark2.Name = "Label28"
+        Me.MobileSeparatorMark2.Size = New System.Drawing.Size(11, 12)
+        Me.MobileSeparatorMark2.TabIndex = 69
+        Me.MobileSeparatorMark2.Text = ""
         '
-        'PhoneRequiredMark
+        'MobileSeparatorMark1
         '
-        Me.PhoneRequiredMark.AutoSize = True
-        Me.PhoneRequiredMark.Location = New System.Drawing.Point(579, 175)
-        Me.PhoneRequiredMark.Name = "Label29"
-        Me.PhoneRequiredMark.Size = New System.Drawing.Size(11, 12)
-        Me.PhoneRequiredMark.TabIndex = 70
-        Me.PhoneRequiredMark.Text = ""
+        Me.MobileSeparatorMark1.AutoSize = True
+        Me.MobileSeparatorMark1.Location = New System.Drawing.Point(579, 175)
+        Me.MobileSeparatorMark1.Name = "Label29"
+        Me.MobileSeparatorMark1.Size = New System.Drawing.Size(11, 12)
+        Me.MobileSeparatorMark1.TabIndex = 70
+        Me.MobileSeparatorMark1.Text = ""
         '
         'CorporateLabel
         '
@@ -337,23 +337,23 @@ Partial Class frm_카드_충전_올랫_2020
         Me.CorporateLabel.Text = ""
         Me.CorporateLabel.Visible = False
         '
-        'CardRequiredMarkB
+        'PhoneSeparatorMark1
         '
-        Me.CardRequiredMarkB.AutoSize = True
-        Me.CardRequiredMarkB.Location = New System.Drawing.Point(185, 174)
-        Me.CardRequiredMarkB.Name = "Label30"
-        Me.CardRequiredMarkB.Size = New System.Drawing.Size(11, 12)
-        Me.CardRequiredMarkB.TabIndex = 65
-        Me.CardRequiredMarkB.Text = ""
+        Me.PhoneSeparatorMark1.AutoSize = True
+        Me.PhoneSeparatorMark1.Location = New System.Drawing.Point(185, 174)
+        Me.PhoneSeparatorMark1.Name = "Label30"
+        Me.PhoneSeparatorMark1.Size = New System.Drawing.Size(11, 12)
+        Me.PhoneSeparatorMark1.TabIndex = 65
+        Me.PhoneSeparatorMark1.Text = ""
         '
-        'OwnerRequiredMark
+        'TaxIdSeparatorMark1
         '
-        Me.OwnerRequiredMark.AutoSize = True
-        Me.OwnerRequiredMark.Location = New System.Drawing.Point(174, 117)
-        Me.OwnerRequiredMark.Name = "Label31"
-        Me.OwnerRequiredMark.Size = New System.Drawing.Size(11, 12)
-        Me.OwnerRequiredMark.TabIndex = 66
-        Me.OwnerRequiredMark.Text = ""
+        Me.TaxIdSeparatorMark1.AutoSize = True
+        Me.TaxIdSeparatorMark1.Location = New System.Drawing.Point(174, 117)
+        Me.TaxIdSeparatorMark1.Name = "Label31"
+        Me.TaxIdSeparatorMark1.Size = New System.Drawing.Size(11, 12)
+        Me.TaxIdSeparatorMark1.TabIndex = 66
+        Me.TaxIdSeparatorMark1.Text = ""
         '
         'TaxIdPart3Box
         '
@@ -724,8 +724,8 @@ Partial Class frm_카드_충전_올랫_2020
         Me.UserInfoPanel.Controls.Add(Me.CardInfoWarningLabel)
         Me.UserInfoPanel.Controls.Add(Me.CardNumberDashLabel)
         Me.UserInfoPanel.Controls.Add(Me.CardNumberPart4Box)
-        Me.UserInfoPanel.Controls.Add(Me.ResidentDashLabel)
-        Me.UserInfoPanel.Controls.Add(Me.PhoneDashLabel)
+        Me.UserInfoPanel.Controls.Add(Me.CardNumberDashLabel2)
+        Me.UserInfoPanel.Controls.Add(Me.CardNumberDashLabel1)
         Me.UserInfoPanel.Controls.Add(Me.CardNumberPart3Box)
         Me.UserInfoPanel.Controls.Add(Me.CardNumberPart2Box)
         Me.UserInfoPanel.Controls.Add(Me.CardExpiryBox)
@@ -737,23 +737,23 @@ Partial Class frm_카드_충전_올랫_2020
         Me.UserInfoPanel.Size = New System.Drawing.Size(777, 60)
         Me.UserInfoPanel.TabIndex = 83
         '
-        'ResidentDashLabel
+        'CardNumberDashLabel2
         '
-        Me.ResidentDashLabel.AutoSize = True
-        Me.ResidentDashLabel.Location = New System.Drawing.Point(259, 12)
-        Me.ResidentDashLabel.Name = "Label6"
-        Me.ResidentDashLabel.Size = New System.Drawing.Size(11, 12)
-        Me.ResidentDashLabel.TabIndex = 74
-        Me.ResidentDashLabel.Text = "-"
+        Me.CardNumberDashLabel2.AutoSize = True
+        Me.CardNumberDashLabel2.Location = New System.Drawing.Point(259, 12)
+        Me.CardNumberDashLabel2.Name = "Label6"
+        Me.CardNumberDashLabel2.Size = New System.Drawing.Size(11, 12)
+        Me.CardNumberDashLabel2.TabIndex = 74
+        Me.CardNumberDashLabel2.Text = "-"
         '
-        'PhoneDashLabel
+        'CardNumberDashLabel1
         '
-        Me.PhoneDashLabel.AutoSize = True
-        Me.PhoneDashLabel.Location = New System.Drawing.Point(182, 12)
-        Me.PhoneDashLabel.Name = "Label7"
-        Me.PhoneDashLabel.Size = New System.Drawing.Size(11, 12)
-        Me.PhoneDashLabel.TabIndex = 73
-        Me.PhoneDashLabel.Text = "-"
+        Me.CardNumberDashLabel1.AutoSize = True
+        Me.CardNumberDashLabel1.Location = New System.Drawing.Point(182, 12)
+        Me.CardNumberDashLabel1.Name = "Label7"
+        Me.CardNumberDashLabel1.Size = New System.Drawing.Size(11, 12)
+        Me.CardNumberDashLabel1.TabIndex = 73
+        Me.CardNumberDashLabel1.Text = "-"
         '
         'CardNumberPart3Box
         '
@@ -860,12 +860,12 @@ Partial Class frm_카드_충전_올랫_2020
     Friend WithEvents ChargeTabs As System.Windows.Forms.TabControl
     Friend WithEvents IconList As System.Windows.Forms.ImageList
     Friend WithEvents VanTabPage As System.Windows.Forms.TabPage
-    Friend WithEvents CorporateRequiredMark As System.Windows.Forms.Label
-    Friend WithEvents CardRequiredMarkA As System.Windows.Forms.Label
-    Friend WithEvents ResidentRequiredMark As System.Windows.Forms.Label
-    Friend WithEvents PhoneRequiredMark As System.Windows.Forms.Label
-    Friend WithEvents CardRequiredMarkB As System.Windows.Forms.Label
-    Friend WithEvents OwnerRequiredMark As System.Windows.Forms.Label
+    Friend WithEvents TaxIdSeparatorMark2 As System.Windows.Forms.Label
+    Friend WithEvents PhoneSeparatorMark2 As System.Windows.Forms.Label
+    Friend WithEvents MobileSeparatorMark2 As System.Windows.Forms.Label
+    Friend WithEvents MobileSeparatorMark1 As System.Windows.Forms.Label
+    Friend WithEvents PhoneSeparatorMark1 As System.Windows.Forms.Label
+    Friend WithEvents TaxIdSeparatorMark1 As System.Windows.Forms.Label
     Friend WithEvents TaxIdPart3Box As System.Windows.Forms.TextBox
     Friend WithEvents TaxIdPart2Box As System.Windows.Forms.TextBox
     Friend WithEvents MobilePart3Box As System.Windows.Forms.TextBox
@@ -917,8 +917,8 @@ Partial Class frm_카드_충전_올랫_2020
     Friend WithEvents ReceiptCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents CardChargePanel As System.Windows.Forms.Panel
     Friend WithEvents UserInfoPanel As System.Windows.Forms.Panel
-    Friend WithEvents ResidentDashLabel As System.Windows.Forms.Label
-    Friend WithEvents PhoneDashLabel As System.Windows.Forms.Label
+    Friend WithEvents CardNumberDashLabel2 As System.Windows.Forms.Label
+    Friend WithEvents CardNumberDashLabel1 As System.Windows.Forms.Label
     Friend WithEvents CardNumberPart3Box As System.Windows.Forms.TextBox
     Friend WithEvents CardNumberPart2Box As System.Windows.Forms.TextBox
     Friend WithEvents CardNumberPart1Box As System.Windows.Forms.TextBox
