@@ -41,34 +41,34 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
     Friend WithEvents batchLabel6 As Label
     Friend WithEvents secondLabel As Label
 
-    Friend Function GetCheckBox1() As CheckBox
+    Friend Function GetPaymentAutoChargeCheckBox() As CheckBox
         Return A_HK_결제액기사상점자동충전사용개별
     End Function
-    Friend Sub SetCheckBox1(value As CheckBox)
+    Friend Sub SetPaymentAutoChargeCheckBox(value As CheckBox)
         A_HK_결제액기사상점자동충전사용개별 = value
     End Sub
-    Friend Function GetCheckBox2() As CheckBox
+    Friend Function GetNaviFarePlanCheckBox() As CheckBox
         Return A_CHK_상점_내비요금제사용
     End Function
-    Friend Sub SetCheckBox2(value As CheckBox)
+    Friend Sub SetNaviFarePlanCheckBox(value As CheckBox)
         A_CHK_상점_내비요금제사용 = value
     End Sub
-    Friend Function GetCheckBox3() As CheckBox
+    Friend Function GetExpenseEvidenceCheckBox() As CheckBox
         Return A_CHK_지출증빙
     End Function
-    Friend Sub SetCheckBox3(value As CheckBox)
+    Friend Sub SetExpenseEvidenceCheckBox(value As CheckBox)
         A_CHK_지출증빙 = value
     End Sub
-    Friend Function GetCheckBox4() As CheckBox
+    Friend Function GetPaymentAmountRequiredCheckBox() As CheckBox
         Return A_CHK_상점_호출시_결제금액입력필수
     End Function
-    Friend Sub SetCheckBox4(value As CheckBox)
+    Friend Sub SetPaymentAmountRequiredCheckBox(value As CheckBox)
         A_CHK_상점_호출시_결제금액입력필수 = value
     End Sub
-    Friend Function GetCheckBox5() As CheckBox
+    Friend Function GetPrepaidAmountRequiredCheckBox() As CheckBox
         Return A_chk_상점_선결제금액입력의무사용
     End Function
-    Friend Sub SetCheckBox5(value As CheckBox)
+    Friend Sub SetPrepaidAmountRequiredCheckBox(value As CheckBox)
         A_chk_상점_선결제금액입력의무사용 = value
     End Sub
     Friend Function GetLabel1() As Label
@@ -101,16 +101,16 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
     Friend Sub SetLabel5(value As Label)
         L_목적지변경 = value
     End Sub
-    Friend Function GetComboBox1() As ComboBox
+    Friend Function GetStoreDestinationChangeComboBox() As ComboBox
         Return A_CMB_상점_전표_배정이외_목적지변경_가능여부
     End Function
-    Friend Sub SetComboBox1(value As ComboBox)
+    Friend Sub SetStoreDestinationChangeComboBox(value As ComboBox)
         A_CMB_상점_전표_배정이외_목적지변경_가능여부 = value
     End Sub
-    Friend Function GetComboBox2() As ComboBox
+    Friend Function GetStoreTimeChangeComboBox() As ComboBox
         Return A_CMB_상점시간변경가능여부
     End Function
-    Friend Sub SetComboBox2(value As ComboBox)
+    Friend Sub SetStoreTimeChangeComboBox(value As ComboBox)
         A_CMB_상점시간변경가능여부 = value
     End Sub
     Friend Function GetLabel6() As Label
@@ -191,10 +191,10 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
     Friend Sub SetLabel12(value As Label)
         btn_기사_사용유무 = value
     End Sub
-    Friend Function GetComboBox3() As ComboBox
+    Friend Function GetDriverUsageComboBox() As ComboBox
         Return CMB_기사_사용유무
     End Function
-    Friend Sub SetComboBox3(value As ComboBox)
+    Friend Sub SetDriverUsageComboBox(value As ComboBox)
         CMB_기사_사용유무 = value
     End Sub
     Friend Function GetTextBox1() As TextBox
@@ -209,16 +209,16 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
     Friend Sub SetTextBox2(value As TextBox)
         B_txt_기사_퀵심부름차감금액 = value
     End Sub
-    Friend Function GetComboBox4() As ComboBox
+    Friend Function GetDriverCardPaymentComboBox() As ComboBox
         Return cmb_기사_카드결제여부
     End Function
-    Friend Sub SetComboBox4(value As ComboBox)
+    Friend Sub SetDriverCardPaymentComboBox(value As ComboBox)
         cmb_기사_카드결제여부 = value
     End Sub
-    Friend Function GetComboBox5() As ComboBox
+    Friend Function GetDriverPenaltyComboBox() As ComboBox
         Return B_cmb_기사_Penalty
     End Function
-    Friend Sub SetComboBox5(value As ComboBox)
+    Friend Sub SetDriverPenaltyComboBox(value As ComboBox)
         B_cmb_기사_Penalty = value
     End Sub
     Friend Function GetLabel13() As Label
@@ -233,16 +233,16 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
     Friend Sub SetLabel14(value As Label)
         Lab_기사_el13 = value
     End Sub
-    Friend Function GetComboBox6() As ComboBox
+    Friend Function GetDriverCallCountComboBox() As ComboBox
         Return B_기사_콜갯수
     End Function
-    Friend Sub SetComboBox6(value As ComboBox)
+    Friend Sub SetDriverCallCountComboBox(value As ComboBox)
         B_기사_콜갯수 = value
     End Sub
-    Friend Function GetNumberInput1() As NumberInputControl.NumberInput
+    Friend Function GetCallShareDelaySecondsNumberInput() As NumberInputControl.NumberInput
         Return B_num_기사_초지연시간공유
     End Function
-    Friend Sub SetNumberInput1(value As NumberInputControl.NumberInput)
+    Friend Sub SetCallShareDelaySecondsNumberInput(value As NumberInputControl.NumberInput)
         B_num_기사_초지연시간공유 = value
     End Sub
     Friend Function GetRejectShopButton() As Button

@@ -43,19 +43,19 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.Label16 = New System.Windows.Forms.Label()
         Me.CheckBox3 = New System.Windows.Forms.CheckBox()
         Me.CheckBox4 = New System.Windows.Forms.CheckBox()
-        Me.SetCheckBox1(New System.Windows.Forms.CheckBox())
-        Me.SetCheckBox2(New System.Windows.Forms.CheckBox())
-        Me.SetCheckBox3(New System.Windows.Forms.CheckBox())
-        Me.SetCheckBox4(New System.Windows.Forms.CheckBox())
-        Me.SetCheckBox5(New System.Windows.Forms.CheckBox())
+        Me.SetPaymentAutoChargeCheckBox(New System.Windows.Forms.CheckBox())
+        Me.SetNaviFarePlanCheckBox(New System.Windows.Forms.CheckBox())
+        Me.SetExpenseEvidenceCheckBox(New System.Windows.Forms.CheckBox())
+        Me.SetPaymentAmountRequiredCheckBox(New System.Windows.Forms.CheckBox())
+        Me.SetPrepaidAmountRequiredCheckBox(New System.Windows.Forms.CheckBox())
         Me.CheckBox5 = New System.Windows.Forms.CheckBox()
         Me.SetLabel1(New System.Windows.Forms.Label())
         Me.SetLabel2(New System.Windows.Forms.Label())
         Me.SetLabel3(New System.Windows.Forms.Label())
         Me.SetLabel4(New System.Windows.Forms.Label())
         Me.SetLabel5(New System.Windows.Forms.Label())
-        Me.SetComboBox1(New System.Windows.Forms.ComboBox())
-        Me.SetComboBox2(New System.Windows.Forms.ComboBox())
+        Me.SetStoreDestinationChangeComboBox(New System.Windows.Forms.ComboBox())
+        Me.SetStoreTimeChangeComboBox(New System.Windows.Forms.ComboBox())
         Me.SetLabel6(New System.Windows.Forms.Label())
         Me.SetButton1(New System.Windows.Forms.Button())
         Me.SetButton2(New System.Windows.Forms.Button())
@@ -69,15 +69,15 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.SetCheckBox6(New System.Windows.Forms.CheckBox())
         Me.SetButton3(New System.Windows.Forms.Button())
         Me.SetLabel12(New System.Windows.Forms.Label())
-        Me.SetComboBox3(New System.Windows.Forms.ComboBox())
+        Me.SetDriverUsageComboBox(New System.Windows.Forms.ComboBox())
         Me.SetTextBox1(New System.Windows.Forms.TextBox())
         Me.SetTextBox2(New System.Windows.Forms.TextBox())
-        Me.SetComboBox4(New System.Windows.Forms.ComboBox())
-        Me.SetComboBox5(New System.Windows.Forms.ComboBox())
+        Me.SetDriverCardPaymentComboBox(New System.Windows.Forms.ComboBox())
+        Me.SetDriverPenaltyComboBox(New System.Windows.Forms.ComboBox())
         Me.SetLabel13(New System.Windows.Forms.Label())
         Me.SetLabel14(New System.Windows.Forms.Label())
-        Me.SetComboBox6(New System.Windows.Forms.ComboBox())
-        Me.SetNumberInput1(New NumberInputControl.NumberInput())
+        Me.SetDriverCallCountComboBox(New System.Windows.Forms.ComboBox())
+        Me.SetCallShareDelaySecondsNumberInput(New NumberInputControl.NumberInput())
         Me.SetRejectShopButton(New System.Windows.Forms.Button())
         Me.SetPenaltyButton(New System.Windows.Forms.Button())
         Me.SetEl12Label(New System.Windows.Forms.Label())
@@ -529,55 +529,55 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.CheckBox5.Text = StringTable.StringTable.GetResourceString(877338)
         Me.CheckBox5.UseVisualStyleBackColor = True
         '
-        'GetCheckBox1
+        'GetPaymentAutoChargeCheckBox
         '
-        Me.GetCheckBox1().AutoSize = True
-        Me.GetCheckBox1().Location = New System.Drawing.Point(374, 268)
-        Me.GetCheckBox1().Name = StringTable.StringTable.GetResourceString(877396)
-        Me.GetCheckBox1().Size = New System.Drawing.Size(112, 16)
-        Me.GetCheckBox1().TabIndex = 1364
-        Me.GetCheckBox1().Text = StringTable.StringTable.GetResourceString(877432)
-        Me.GetCheckBox1().UseVisualStyleBackColor = True
+        Me.GetPaymentAutoChargeCheckBox().AutoSize = True
+        Me.GetPaymentAutoChargeCheckBox().Location = New System.Drawing.Point(374, 268)
+        Me.GetPaymentAutoChargeCheckBox().Name = StringTable.StringTable.GetResourceString(877396)
+        Me.GetPaymentAutoChargeCheckBox().Size = New System.Drawing.Size(112, 16)
+        Me.GetPaymentAutoChargeCheckBox().TabIndex = 1364
+        Me.GetPaymentAutoChargeCheckBox().Text = StringTable.StringTable.GetResourceString(877432)
+        Me.GetPaymentAutoChargeCheckBox().UseVisualStyleBackColor = True
         '
-        'GetCheckBox2
+        'GetNaviFarePlanCheckBox
         '
-        Me.GetCheckBox2().AutoSize = True
-        Me.GetCheckBox2().Location = New System.Drawing.Point(94, 268)
-        Me.GetCheckBox2().Name = StringTable.StringTable.GetResourceString(877452)
-        Me.GetCheckBox2().Size = New System.Drawing.Size(132, 16)
-        Me.GetCheckBox2().TabIndex = 1367
-        Me.GetCheckBox2().Text = StringTable.StringTable.GetResourceString(877476)
-        Me.GetCheckBox2().UseVisualStyleBackColor = True
+        Me.GetNaviFarePlanCheckBox().AutoSize = True
+        Me.GetNaviFarePlanCheckBox().Location = New System.Drawing.Point(94, 268)
+        Me.GetNaviFarePlanCheckBox().Name = StringTable.StringTable.GetResourceString(877452)
+        Me.GetNaviFarePlanCheckBox().Size = New System.Drawing.Size(132, 16)
+        Me.GetNaviFarePlanCheckBox().TabIndex = 1367
+        Me.GetNaviFarePlanCheckBox().Text = StringTable.StringTable.GetResourceString(877476)
+        Me.GetNaviFarePlanCheckBox().UseVisualStyleBackColor = True
         '
-        'GetCheckBox3
+        'GetExpenseEvidenceCheckBox
         '
-        Me.GetCheckBox3().AutoSize = True
-        Me.GetCheckBox3().Location = New System.Drawing.Point(374, 246)
-        Me.GetCheckBox3().Name = StringTable.StringTable.GetResourceString(877502)
-        Me.GetCheckBox3().Size = New System.Drawing.Size(196, 16)
-        Me.GetCheckBox3().TabIndex = 1366
-        Me.GetCheckBox3().Text = StringTable.StringTable.GetResourceString(877548)
-        Me.GetCheckBox3().UseVisualStyleBackColor = True
+        Me.GetExpenseEvidenceCheckBox().AutoSize = True
+        Me.GetExpenseEvidenceCheckBox().Location = New System.Drawing.Point(374, 246)
+        Me.GetExpenseEvidenceCheckBox().Name = StringTable.StringTable.GetResourceString(877502)
+        Me.GetExpenseEvidenceCheckBox().Size = New System.Drawing.Size(196, 16)
+        Me.GetExpenseEvidenceCheckBox().TabIndex = 1366
+        Me.GetExpenseEvidenceCheckBox().Text = StringTable.StringTable.GetResourceString(877548)
+        Me.GetExpenseEvidenceCheckBox().UseVisualStyleBackColor = True
         '
-        'GetCheckBox4
+        'GetPaymentAmountRequiredCheckBox
         '
-        Me.GetCheckBox4().AutoSize = True
-        Me.GetCheckBox4().Location = New System.Drawing.Point(374, 226)
-        Me.GetCheckBox4().Name = StringTable.StringTable.GetResourceString(877586)
-        Me.GetCheckBox4().Size = New System.Drawing.Size(164, 16)
-        Me.GetCheckBox4().TabIndex = 1356
-        Me.GetCheckBox4().Text = StringTable.StringTable.GetResourceString(877630)
-        Me.GetCheckBox4().UseVisualStyleBackColor = True
+        Me.GetPaymentAmountRequiredCheckBox().AutoSize = True
+        Me.GetPaymentAmountRequiredCheckBox().Location = New System.Drawing.Point(374, 226)
+        Me.GetPaymentAmountRequiredCheckBox().Name = StringTable.StringTable.GetResourceString(877586)
+        Me.GetPaymentAmountRequiredCheckBox().Size = New System.Drawing.Size(164, 16)
+        Me.GetPaymentAmountRequiredCheckBox().TabIndex = 1356
+        Me.GetPaymentAmountRequiredCheckBox().Text = StringTable.StringTable.GetResourceString(877630)
+        Me.GetPaymentAmountRequiredCheckBox().UseVisualStyleBackColor = True
         '
-        'GetCheckBox5
+        'GetPrepaidAmountRequiredCheckBox
         '
-        Me.GetCheckBox5().AutoSize = True
-        Me.GetCheckBox5().Location = New System.Drawing.Point(94, 225)
-        Me.GetCheckBox5().Name = StringTable.StringTable.GetResourceString(877660)
-        Me.GetCheckBox5().Size = New System.Drawing.Size(176, 16)
-        Me.GetCheckBox5().TabIndex = 1355
-        Me.GetCheckBox5().Text = StringTable.StringTable.GetResourceString(877704)
-        Me.GetCheckBox5().UseVisualStyleBackColor = True
+        Me.GetPrepaidAmountRequiredCheckBox().AutoSize = True
+        Me.GetPrepaidAmountRequiredCheckBox().Location = New System.Drawing.Point(94, 225)
+        Me.GetPrepaidAmountRequiredCheckBox().Name = StringTable.StringTable.GetResourceString(877660)
+        Me.GetPrepaidAmountRequiredCheckBox().Size = New System.Drawing.Size(176, 16)
+        Me.GetPrepaidAmountRequiredCheckBox().TabIndex = 1355
+        Me.GetPrepaidAmountRequiredCheckBox().Text = StringTable.StringTable.GetResourceString(877704)
+        Me.GetPrepaidAmountRequiredCheckBox().UseVisualStyleBackColor = True
         '
         'GetLabel1
         '
@@ -634,26 +634,26 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.GetLabel5().Text = StringTable.StringTable.GetResourceString(877870)
         Me.GetLabel5().TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'GetComboBox1
+        'GetStoreDestinationChangeComboBox
         '
-        Me.GetComboBox1().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetComboBox1().FormattingEnabled = True
-        Me.GetComboBox1().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(877884), StringTable.StringTable.GetResourceString(877908)})
-        Me.GetComboBox1().Location = New System.Drawing.Point(86, 176)
-        Me.GetComboBox1().Name = StringTable.StringTable.GetResourceString(877932)
-        Me.GetComboBox1().Size = New System.Drawing.Size(124, 20)
-        Me.GetComboBox1().TabIndex = 1368
+        Me.GetStoreDestinationChangeComboBox().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.GetStoreDestinationChangeComboBox().FormattingEnabled = True
+        Me.GetStoreDestinationChangeComboBox().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(877884), StringTable.StringTable.GetResourceString(877908)})
+        Me.GetStoreDestinationChangeComboBox().Location = New System.Drawing.Point(86, 176)
+        Me.GetStoreDestinationChangeComboBox().Name = StringTable.StringTable.GetResourceString(877932)
+        Me.GetStoreDestinationChangeComboBox().Size = New System.Drawing.Size(124, 20)
+        Me.GetStoreDestinationChangeComboBox().TabIndex = 1368
         '
-        'GetComboBox2
+        'GetStoreTimeChangeComboBox
         '
-        Me.GetComboBox2().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetComboBox2().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(877990), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetComboBox2().FormattingEnabled = True
-        Me.GetComboBox2().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(877998), StringTable.StringTable.GetResourceString(878012)})
-        Me.GetComboBox2().Location = New System.Drawing.Point(86, 199)
-        Me.GetComboBox2().Name = StringTable.StringTable.GetResourceString(878026)
-        Me.GetComboBox2().Size = New System.Drawing.Size(162, 20)
-        Me.GetComboBox2().TabIndex = 1354
+        Me.GetStoreTimeChangeComboBox().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.GetStoreTimeChangeComboBox().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(877990), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetStoreTimeChangeComboBox().FormattingEnabled = True
+        Me.GetStoreTimeChangeComboBox().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(877998), StringTable.StringTable.GetResourceString(878012)})
+        Me.GetStoreTimeChangeComboBox().Location = New System.Drawing.Point(86, 199)
+        Me.GetStoreTimeChangeComboBox().Name = StringTable.StringTable.GetResourceString(878026)
+        Me.GetStoreTimeChangeComboBox().Size = New System.Drawing.Size(162, 20)
+        Me.GetStoreTimeChangeComboBox().TabIndex = 1354
         '
         'GetLabel6
         '
@@ -796,16 +796,16 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.GetLabel12().Text = StringTable.StringTable.GetResourceString(878698)
         Me.GetLabel12().TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'GetComboBox3
+        'GetDriverUsageComboBox
         '
-        Me.GetComboBox3().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetComboBox3().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(878710), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetComboBox3().FormattingEnabled = True
-        Me.GetComboBox3().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(878718), StringTable.StringTable.GetResourceString(878728)})
-        Me.GetComboBox3().Location = New System.Drawing.Point(402, 429)
-        Me.GetComboBox3().Name = StringTable.StringTable.GetResourceString(878740)
-        Me.GetComboBox3().Size = New System.Drawing.Size(182, 21)
-        Me.GetComboBox3().TabIndex = 1391
+        Me.GetDriverUsageComboBox().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.GetDriverUsageComboBox().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(878710), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetDriverUsageComboBox().FormattingEnabled = True
+        Me.GetDriverUsageComboBox().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(878718), StringTable.StringTable.GetResourceString(878728)})
+        Me.GetDriverUsageComboBox().Location = New System.Drawing.Point(402, 429)
+        Me.GetDriverUsageComboBox().Name = StringTable.StringTable.GetResourceString(878740)
+        Me.GetDriverUsageComboBox().Size = New System.Drawing.Size(182, 21)
+        Me.GetDriverUsageComboBox().TabIndex = 1391
         '
         'GetTextBox1
         '
@@ -832,27 +832,27 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.GetTextBox2().Text = StringTable.StringTable.GetResourceString(878878)
         Me.GetTextBox2().TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetComboBox4
+        'GetDriverCardPaymentComboBox
         '
-        Me.GetComboBox4().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetComboBox4().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(878884), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetComboBox4().FormattingEnabled = True
-        Me.GetComboBox4().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(878892), StringTable.StringTable.GetResourceString(878902)})
-        Me.GetComboBox4().Location = New System.Drawing.Point(402, 405)
-        Me.GetComboBox4().Name = StringTable.StringTable.GetResourceString(878914)
-        Me.GetComboBox4().Size = New System.Drawing.Size(182, 21)
-        Me.GetComboBox4().TabIndex = 1380
+        Me.GetDriverCardPaymentComboBox().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.GetDriverCardPaymentComboBox().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(878884), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetDriverCardPaymentComboBox().FormattingEnabled = True
+        Me.GetDriverCardPaymentComboBox().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(878892), StringTable.StringTable.GetResourceString(878902)})
+        Me.GetDriverCardPaymentComboBox().Location = New System.Drawing.Point(402, 405)
+        Me.GetDriverCardPaymentComboBox().Name = StringTable.StringTable.GetResourceString(878914)
+        Me.GetDriverCardPaymentComboBox().Size = New System.Drawing.Size(182, 21)
+        Me.GetDriverCardPaymentComboBox().TabIndex = 1380
         '
-        'GetComboBox5
+        'GetDriverPenaltyComboBox
         '
-        Me.GetComboBox5().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetComboBox5().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(878944), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetComboBox5().FormattingEnabled = True
-        Me.GetComboBox5().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(878952), StringTable.StringTable.GetResourceString(878964)})
-        Me.GetComboBox5().Location = New System.Drawing.Point(144, 595)
-        Me.GetComboBox5().Name = StringTable.StringTable.GetResourceString(878978)
-        Me.GetComboBox5().Size = New System.Drawing.Size(176, 21)
-        Me.GetComboBox5().TabIndex = 1381
+        Me.GetDriverPenaltyComboBox().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.GetDriverPenaltyComboBox().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(878944), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetDriverPenaltyComboBox().FormattingEnabled = True
+        Me.GetDriverPenaltyComboBox().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(878952), StringTable.StringTable.GetResourceString(878964)})
+        Me.GetDriverPenaltyComboBox().Location = New System.Drawing.Point(144, 595)
+        Me.GetDriverPenaltyComboBox().Name = StringTable.StringTable.GetResourceString(878978)
+        Me.GetDriverPenaltyComboBox().Size = New System.Drawing.Size(176, 21)
+        Me.GetDriverPenaltyComboBox().TabIndex = 1381
         '
         'GetLabel13
         '
@@ -876,34 +876,34 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.GetLabel14().Text = StringTable.StringTable.GetResourceString(879088)
         Me.GetLabel14().TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'GetComboBox6
+        'GetDriverCallCountComboBox
         '
-        Me.GetComboBox6().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetComboBox6().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(879104), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetComboBox6().FormattingEnabled = True
-        Me.GetComboBox6().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(879112), StringTable.StringTable.GetResourceString(879126), StringTable.StringTable.GetResourceString(879138), StringTable.StringTable.GetResourceString(879150), StringTable.StringTable.GetResourceString(879162), StringTable.StringTable.GetResourceString(879174), StringTable.StringTable.GetResourceString(879186), StringTable.StringTable.GetResourceString(879198), StringTable.StringTable.GetResourceString(879210), StringTable.StringTable.GetResourceString(879222), StringTable.StringTable.GetResourceString(879234)})
-        Me.GetComboBox6().Location = New System.Drawing.Point(144, 618)
-        Me.GetComboBox6().Name = StringTable.StringTable.GetResourceString(879248)
-        Me.GetComboBox6().Size = New System.Drawing.Size(176, 21)
-        Me.GetComboBox6().TabIndex = 1383
+        Me.GetDriverCallCountComboBox().DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.GetDriverCallCountComboBox().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(879104), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetDriverCallCountComboBox().FormattingEnabled = True
+        Me.GetDriverCallCountComboBox().Items.AddRange(New Object() {StringTable.StringTable.GetResourceString(879112), StringTable.StringTable.GetResourceString(879126), StringTable.StringTable.GetResourceString(879138), StringTable.StringTable.GetResourceString(879150), StringTable.StringTable.GetResourceString(879162), StringTable.StringTable.GetResourceString(879174), StringTable.StringTable.GetResourceString(879186), StringTable.StringTable.GetResourceString(879198), StringTable.StringTable.GetResourceString(879210), StringTable.StringTable.GetResourceString(879222), StringTable.StringTable.GetResourceString(879234)})
+        Me.GetDriverCallCountComboBox().Location = New System.Drawing.Point(144, 618)
+        Me.GetDriverCallCountComboBox().Name = StringTable.StringTable.GetResourceString(879248)
+        Me.GetDriverCallCountComboBox().Size = New System.Drawing.Size(176, 21)
+        Me.GetDriverCallCountComboBox().TabIndex = 1383
         '
-        'GetNumberInput1
+        'GetCallShareDelaySecondsNumberInput
         '
-        Me.GetNumberInput1().AcceptsReturn = True
-        Me.GetNumberInput1().AcceptsTab = True
-        Me.GetNumberInput1().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(879268), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GetNumberInput1().Location = New System.Drawing.Point(246, 641)
-        Me.GetNumberInput1().MaxLength = 3
-        Me.GetNumberInput1().Name = StringTable.StringTable.GetResourceString(879276)
-        Me.GetNumberInput1().Size = New System.Drawing.Size(41, 22)
-        Me.GetNumberInput1().TabIndex = 1394
-        Me.GetNumberInput1().TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.GetNumberInput1().TextNoComma = ""
-        Me.GetNumberInput1().Use1000Comma = True
-        Me.GetNumberInput1().UseEnterKey = False
-        Me.GetNumberInput1().UseFloatBelowZeroSize = 2
-        Me.GetNumberInput1().UseFloatInput = False
-        Me.GetNumberInput1().UseMinusInput = True
+        Me.GetCallShareDelaySecondsNumberInput().AcceptsReturn = True
+        Me.GetCallShareDelaySecondsNumberInput().AcceptsTab = True
+        Me.GetCallShareDelaySecondsNumberInput().Font = New System.Drawing.Font(StringTable.StringTable.GetResourceString(879268), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.GetCallShareDelaySecondsNumberInput().Location = New System.Drawing.Point(246, 641)
+        Me.GetCallShareDelaySecondsNumberInput().MaxLength = 3
+        Me.GetCallShareDelaySecondsNumberInput().Name = StringTable.StringTable.GetResourceString(879276)
+        Me.GetCallShareDelaySecondsNumberInput().Size = New System.Drawing.Size(41, 22)
+        Me.GetCallShareDelaySecondsNumberInput().TabIndex = 1394
+        Me.GetCallShareDelaySecondsNumberInput().TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.GetCallShareDelaySecondsNumberInput().TextNoComma = ""
+        Me.GetCallShareDelaySecondsNumberInput().Use1000Comma = True
+        Me.GetCallShareDelaySecondsNumberInput().UseEnterKey = False
+        Me.GetCallShareDelaySecondsNumberInput().UseFloatBelowZeroSize = 2
+        Me.GetCallShareDelaySecondsNumberInput().UseFloatInput = False
+        Me.GetCallShareDelaySecondsNumberInput().UseMinusInput = True
         '
         'GetRejectShopButton
         '
@@ -1173,15 +1173,15 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.Controls.Add(Me.GetDeductionTypeLabel())
         Me.Controls.Add(Me.GetButton3())
         Me.Controls.Add(Me.GetLabel12())
-        Me.Controls.Add(Me.GetComboBox3())
+        Me.Controls.Add(Me.GetDriverUsageComboBox())
         Me.Controls.Add(Me.GetTextBox1())
         Me.Controls.Add(Me.GetTextBox2())
-        Me.Controls.Add(Me.GetComboBox4())
-        Me.Controls.Add(Me.GetComboBox5())
+        Me.Controls.Add(Me.GetDriverCardPaymentComboBox())
+        Me.Controls.Add(Me.GetDriverPenaltyComboBox())
         Me.Controls.Add(Me.GetLabel13())
         Me.Controls.Add(Me.GetLabel14())
-        Me.Controls.Add(Me.GetComboBox6())
-        Me.Controls.Add(Me.GetNumberInput1())
+        Me.Controls.Add(Me.GetDriverCallCountComboBox())
+        Me.Controls.Add(Me.GetCallShareDelaySecondsNumberInput())
         Me.Controls.Add(Me.GetRejectShopButton())
         Me.Controls.Add(Me.GetPenaltyButton())
         Me.Controls.Add(Me.GetEl12Label())
@@ -1198,11 +1198,11 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.Controls.Add(Me.CheckBox3)
         Me.Controls.Add(Me.CheckBox4)
         Me.Controls.Add(Me.CheckBox5)
-        Me.Controls.Add(Me.GetCheckBox1())
-        Me.Controls.Add(Me.GetCheckBox2())
-        Me.Controls.Add(Me.GetCheckBox3())
-        Me.Controls.Add(Me.GetCheckBox4())
-        Me.Controls.Add(Me.GetCheckBox5())
+        Me.Controls.Add(Me.GetPaymentAutoChargeCheckBox())
+        Me.Controls.Add(Me.GetNaviFarePlanCheckBox())
+        Me.Controls.Add(Me.GetExpenseEvidenceCheckBox())
+        Me.Controls.Add(Me.GetPaymentAmountRequiredCheckBox())
+        Me.Controls.Add(Me.GetPrepaidAmountRequiredCheckBox())
         Me.Controls.Add(Me.GetLabel1())
         Me.Controls.Add(Me.GetLabel11())
         Me.Controls.Add(Me.GetLabel2())
@@ -1213,8 +1213,8 @@ Partial Class Frm_0_설정_대리점_상점관리_일괄설정
         Me.Controls.Add(Me.GetLabel7())
         Me.Controls.Add(Me.GetLabel4())
         Me.Controls.Add(Me.GetLabel5())
-        Me.Controls.Add(Me.GetComboBox1())
-        Me.Controls.Add(Me.GetComboBox2())
+        Me.Controls.Add(Me.GetStoreDestinationChangeComboBox())
+        Me.Controls.Add(Me.GetStoreTimeChangeComboBox())
         Me.Controls.Add(Me.Label15)
         Me.Controls.Add(Me.ComboBox8)
         Me.Controls.Add(Me.Label16)
