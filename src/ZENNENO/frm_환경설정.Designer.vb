@@ -61,23 +61,23 @@ Partial Class frm_환경설정
         Me.AccountNumberTextBox = New System.Windows.Forms.TextBox()
         Me.DepositHolderTextBox = New System.Windows.Forms.TextBox()
         Me.BankNameTextBox = New System.Windows.Forms.TextBox()
-        Me.FirstInfoLabel = New System.Windows.Forms.Label()
         Me.AccountNumberLabel = New System.Windows.Forms.Label()
         Me.DepositHolderLabel = New System.Windows.Forms.Label()
         Me.BankNameLabel = New System.Windows.Forms.Label()
+        Me.AgencyPhoneLabel = New System.Windows.Forms.Label()
         Me.ShowAccountCheckBox = New System.Windows.Forms.CheckBox()
         Me.SecondInfoLabel = New System.Windows.Forms.Label()
         Me.VirtualBankNameLabel = New System.Windows.Forms.Label()
         Me.HeaderLabel = New System.Windows.Forms.Label()
         Me.VirtualAccountPanel = New System.Windows.Forms.Panel()
         Me.VirtualAccountTitleLabel = New System.Windows.Forms.Label()
-        Me.VirtualDepositorLabel = New System.Windows.Forms.Label()
-        Me.VirtualBankLabel = New System.Windows.Forms.Label()
-        Me.WithdrawDepositorLabel = New System.Windows.Forms.Label()
-        Me.WithdrawAccountLabel = New System.Windows.Forms.Label()
+        Me.WithdrawDepositorCaptionLabel = New System.Windows.Forms.Label()
+        Me.VirtualAccountUsageCaptionLabel = New System.Windows.Forms.Label()
         Me.VirtualAccountNumberLabel = New System.Windows.Forms.Label()
+        Me.WithdrawAccountLabel = New System.Windows.Forms.Label()
+        Me.VirtualAccountUsageLabel = New System.Windows.Forms.Label()
         Me.WithdrawBankLabel = New System.Windows.Forms.Label()
-        Me.WithdrawHolderLabel = New System.Windows.Forms.Label()
+        Me.WithdrawBankCaptionLabel = New System.Windows.Forms.Label()
         Me.BankSettingsPanel = New System.Windows.Forms.Panel()
         Me.AgencyContactTextBox = New System.Windows.Forms.TextBox()
         Me.AgencyContactLabel = New System.Windows.Forms.Label()
@@ -482,44 +482,44 @@ Partial Class frm_환경설정
         Me.BankNameTextBox.Size = New System.Drawing.Size(136, 21)
         Me.BankNameTextBox.TabIndex = 2
         '
-        'FirstInfoLabel
-        '
-        Me.FirstInfoLabel.Location = New System.Drawing.Point(16, 124)
-        Me.FirstInfoLabel.Name = "lab은행1"
-        Me.FirstInfoLabel.Size = New System.Drawing.Size(110, 21)
-        Me.FirstInfoLabel.TabIndex = 1
-        Me.FirstInfoLabel.Text = "계좌번호"
-        Me.FirstInfoLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
         'AccountNumberLabel
         '
-        Me.AccountNumberLabel.Enabled = False
-        Me.AccountNumberLabel.Location = New System.Drawing.Point(16, 96)
-        Me.AccountNumberLabel.Name = "txt계좌번호"
+        Me.AccountNumberLabel.Location = New System.Drawing.Point(16, 124)
+        Me.AccountNumberLabel.Name = "lab은행1"
         Me.AccountNumberLabel.Size = New System.Drawing.Size(110, 21)
         Me.AccountNumberLabel.TabIndex = 1
-        Me.AccountNumberLabel.Text = "예금주"
+        Me.AccountNumberLabel.Text = "계좌번호"
         Me.AccountNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'DepositHolderLabel
         '
         Me.DepositHolderLabel.Enabled = False
-        Me.DepositHolderLabel.Location = New System.Drawing.Point(16, 69)
-        Me.DepositHolderLabel.Name = "txt얘금주"
+        Me.DepositHolderLabel.Location = New System.Drawing.Point(16, 96)
+        Me.DepositHolderLabel.Name = "txt계좌번호"
         Me.DepositHolderLabel.Size = New System.Drawing.Size(110, 21)
         Me.DepositHolderLabel.TabIndex = 1
-        Me.DepositHolderLabel.Text = "은행명"
+        Me.DepositHolderLabel.Text = "예금주"
         Me.DepositHolderLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BankNameLabel
         '
         Me.BankNameLabel.Enabled = False
-        Me.BankNameLabel.Location = New System.Drawing.Point(16, 42)
-        Me.BankNameLabel.Name = "txt_대리점전화번호"
+        Me.BankNameLabel.Location = New System.Drawing.Point(16, 69)
+        Me.BankNameLabel.Name = "txt얘금주"
         Me.BankNameLabel.Size = New System.Drawing.Size(110, 21)
         Me.BankNameLabel.TabIndex = 1
-        Me.BankNameLabel.Text = "대리점전화번호"
+        Me.BankNameLabel.Text = "은행명"
         Me.BankNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'AgencyPhoneLabel
+        '
+        Me.AgencyPhoneLabel.Enabled = False
+        Me.AgencyPhoneLabel.Location = New System.Drawing.Point(16, 42)
+        Me.AgencyPhoneLabel.Name = "txt_대리점전화번호"
+        Me.AgencyPhoneLabel.Size = New System.Drawing.Size(110, 21)
+        Me.AgencyPhoneLabel.TabIndex = 1
+        Me.AgencyPhoneLabel.Text = "대리점전화번호"
+        Me.AgencyPhoneLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'ShowAccountCheckBox
         '
@@ -571,14 +571,14 @@ Partial Class frm_환경설정
         Me.VirtualAccountPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.VirtualAccountPanel.Controls.Add(Me.HeaderLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.VirtualAccountTitleLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.VirtualDepositorLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.VirtualBankLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawDepositorLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawAccountLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawDepositorCaptionLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.VirtualAccountUsageCaptionLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.VirtualAccountNumberLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawAccountLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.VirtualAccountUsageLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.WithdrawBankLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.VirtualBankNameLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawHolderLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawBankCaptionLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.SecondInfoLabel)
         Me.VirtualAccountPanel.Location = New System.Drawing.Point(5, 193)
         Me.VirtualAccountPanel.Name = "P_가상계좌정보"
@@ -596,38 +596,38 @@ Partial Class frm_환경설정
         Me.VirtualAccountTitleLabel.Text = "가상계좌번호"
         Me.VirtualAccountTitleLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'VirtualDepositorLabel
+        'WithdrawDepositorCaptionLabel
         '
-        Me.VirtualDepositorLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
-        Me.VirtualDepositorLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.VirtualDepositorLabel.Location = New System.Drawing.Point(13, 114)
-        Me.VirtualDepositorLabel.Name = "lab_출금예금주"
-        Me.VirtualDepositorLabel.Size = New System.Drawing.Size(81, 26)
-        Me.VirtualDepositorLabel.TabIndex = 0
-        Me.VirtualDepositorLabel.Text = "출금예금주"
-        Me.VirtualDepositorLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.WithdrawDepositorCaptionLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.WithdrawDepositorCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.WithdrawDepositorCaptionLabel.Location = New System.Drawing.Point(13, 114)
+        Me.WithdrawDepositorCaptionLabel.Name = "lab_출금예금주"
+        Me.WithdrawDepositorCaptionLabel.Size = New System.Drawing.Size(81, 26)
+        Me.WithdrawDepositorCaptionLabel.TabIndex = 0
+        Me.WithdrawDepositorCaptionLabel.Text = "출금예금주"
+        Me.WithdrawDepositorCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'VirtualBankLabel
+        'VirtualAccountUsageCaptionLabel
         '
-        Me.VirtualBankLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.VirtualBankLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.VirtualBankLabel.Location = New System.Drawing.Point(13, 57)
-        Me.VirtualBankLabel.Name = "lab_출금계좌번호"
-        Me.VirtualBankLabel.Size = New System.Drawing.Size(81, 26)
-        Me.VirtualBankLabel.TabIndex = 0
-        Me.VirtualBankLabel.Text = "사용여부"
-        Me.VirtualBankLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.VirtualAccountUsageCaptionLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.VirtualAccountUsageCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.VirtualAccountUsageCaptionLabel.Location = New System.Drawing.Point(13, 57)
+        Me.VirtualAccountUsageCaptionLabel.Name = "lab_출금계좌번호"
+        Me.VirtualAccountUsageCaptionLabel.Size = New System.Drawing.Size(81, 26)
+        Me.VirtualAccountUsageCaptionLabel.TabIndex = 0
+        Me.VirtualAccountUsageCaptionLabel.Text = "사용여부"
+        Me.VirtualAccountUsageCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'WithdrawDepositorLabel
+        'VirtualAccountNumberLabel
         '
-        Me.WithdrawDepositorLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
-        Me.WithdrawDepositorLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.WithdrawDepositorLabel.Location = New System.Drawing.Point(93, 139)
-        Me.WithdrawDepositorLabel.Name = "Lab_가상계좌_계좌번호"
-        Me.WithdrawDepositorLabel.Size = New System.Drawing.Size(213, 26)
-        Me.WithdrawDepositorLabel.TabIndex = 0
-        Me.WithdrawDepositorLabel.Text = ""
-        Me.WithdrawDepositorLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.VirtualAccountNumberLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.VirtualAccountNumberLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.VirtualAccountNumberLabel.Location = New System.Drawing.Point(93, 139)
+        Me.VirtualAccountNumberLabel.Name = "Lab_가상계좌_계좌번호"
+        Me.VirtualAccountNumberLabel.Size = New System.Drawing.Size(213, 26)
+        Me.VirtualAccountNumberLabel.TabIndex = 0
+        Me.VirtualAccountNumberLabel.Text = ""
+        Me.VirtualAccountNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'WithdrawAccountLabel
         '
@@ -640,16 +640,16 @@ Partial Class frm_환경설정
         Me.WithdrawAccountLabel.Text = "출금계좌번호"
         Me.WithdrawAccountLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'VirtualAccountNumberLabel
+        'VirtualAccountUsageLabel
         '
-        Me.VirtualAccountNumberLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.VirtualAccountNumberLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.VirtualAccountNumberLabel.Location = New System.Drawing.Point(93, 57)
-        Me.VirtualAccountNumberLabel.Name = "Label10"
-        Me.VirtualAccountNumberLabel.Size = New System.Drawing.Size(213, 26)
-        Me.VirtualAccountNumberLabel.TabIndex = 0
-        Me.VirtualAccountNumberLabel.Text = "사용여부설정 : 가상계좌 사용 사용안함"
-        Me.VirtualAccountNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.VirtualAccountUsageLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.VirtualAccountUsageLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.VirtualAccountUsageLabel.Location = New System.Drawing.Point(93, 57)
+        Me.VirtualAccountUsageLabel.Name = "Label10"
+        Me.VirtualAccountUsageLabel.Size = New System.Drawing.Size(213, 26)
+        Me.VirtualAccountUsageLabel.TabIndex = 0
+        Me.VirtualAccountUsageLabel.Text = "사용여부설정 : 가상계좌 사용 사용안함"
+        Me.VirtualAccountUsageLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'WithdrawBankLabel
         '
@@ -662,29 +662,29 @@ Partial Class frm_환경설정
         Me.WithdrawBankLabel.Text = "출금은행"
         Me.WithdrawBankLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'WithdrawHolderLabel
+        'WithdrawBankCaptionLabel
         '
-        Me.WithdrawHolderLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
-        Me.WithdrawHolderLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.WithdrawHolderLabel.Location = New System.Drawing.Point(13, 89)
-        Me.WithdrawHolderLabel.Name = "Label5"
-        Me.WithdrawHolderLabel.Size = New System.Drawing.Size(81, 26)
-        Me.WithdrawHolderLabel.TabIndex = 0
-        Me.WithdrawHolderLabel.Text = "출금은행"
-        Me.WithdrawHolderLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.WithdrawBankCaptionLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.WithdrawBankCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.WithdrawBankCaptionLabel.Location = New System.Drawing.Point(13, 89)
+        Me.WithdrawBankCaptionLabel.Name = "Label5"
+        Me.WithdrawBankCaptionLabel.Size = New System.Drawing.Size(81, 26)
+        Me.WithdrawBankCaptionLabel.TabIndex = 0
+        Me.WithdrawBankCaptionLabel.Text = "출금은행"
+        Me.WithdrawBankCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BankSettingsPanel
         '
         Me.BankSettingsPanel.Controls.Add(Me.BankLabel1)
         Me.BankSettingsPanel.Controls.Add(Me.ShowAccountCheckBox)
         Me.BankSettingsPanel.Controls.Add(Me.AgencyPhoneTextBox)
-        Me.BankSettingsPanel.Controls.Add(Me.BankNameLabel)
+        Me.BankSettingsPanel.Controls.Add(Me.AgencyPhoneLabel)
         Me.BankSettingsPanel.Controls.Add(Me.AccountNumberTextBox)
-        Me.BankSettingsPanel.Controls.Add(Me.DepositHolderLabel)
+        Me.BankSettingsPanel.Controls.Add(Me.BankNameLabel)
         Me.BankSettingsPanel.Controls.Add(Me.DepositHolderTextBox)
-        Me.BankSettingsPanel.Controls.Add(Me.AccountNumberLabel)
+        Me.BankSettingsPanel.Controls.Add(Me.DepositHolderLabel)
         Me.BankSettingsPanel.Controls.Add(Me.BankNameTextBox)
-        Me.BankSettingsPanel.Controls.Add(Me.FirstInfoLabel)
+        Me.BankSettingsPanel.Controls.Add(Me.AccountNumberLabel)
         Me.BankSettingsPanel.Location = New System.Drawing.Point(333, 159)
         Me.BankSettingsPanel.Name = "GP은행설정"
         Me.BankSettingsPanel.Size = New System.Drawing.Size(318, 208)
@@ -794,27 +794,27 @@ Partial Class frm_환경설정
     Friend WithEvents ServerTypeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents CallTimeSyncCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents BankNameTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents AccountNumberLabel As System.Windows.Forms.Label
     Friend WithEvents DepositHolderLabel As System.Windows.Forms.Label
     Friend WithEvents BankNameLabel As System.Windows.Forms.Label
+    Friend WithEvents AgencyPhoneLabel As System.Windows.Forms.Label
     Friend WithEvents ShowAccountCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents BankLabel1 As System.Windows.Forms.Label
     Friend WithEvents AccountNumberTextBox As System.Windows.Forms.TextBox
     Friend WithEvents DepositHolderTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AgencyPhoneTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents FirstInfoLabel As System.Windows.Forms.Label
+    Friend WithEvents AccountNumberLabel As System.Windows.Forms.Label
     Friend WithEvents SecondInfoLabel As System.Windows.Forms.Label
     Friend WithEvents VirtualBankNameLabel As System.Windows.Forms.Label
     Friend WithEvents HeaderLabel As System.Windows.Forms.Label
     Friend WithEvents VirtualAccountPanel As System.Windows.Forms.Panel
-    Friend WithEvents VirtualBankLabel As System.Windows.Forms.Label
-    Friend WithEvents VirtualAccountNumberLabel As System.Windows.Forms.Label
-    Friend WithEvents VirtualDepositorLabel As System.Windows.Forms.Label
+    Friend WithEvents VirtualAccountUsageCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents VirtualAccountUsageLabel As System.Windows.Forms.Label
+    Friend WithEvents WithdrawDepositorCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents WithdrawAccountLabel As System.Windows.Forms.Label
     Friend WithEvents WithdrawBankLabel As System.Windows.Forms.Label
-    Friend WithEvents WithdrawHolderLabel As System.Windows.Forms.Label
+    Friend WithEvents WithdrawBankCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents VirtualAccountTitleLabel As System.Windows.Forms.Label
-    Friend WithEvents WithdrawDepositorLabel As System.Windows.Forms.Label
+    Friend WithEvents VirtualAccountNumberLabel As System.Windows.Forms.Label
     Friend WithEvents BankSettingsPanel As System.Windows.Forms.Panel
     Friend WithEvents AgencyContactTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AgencyContactLabel As System.Windows.Forms.Label

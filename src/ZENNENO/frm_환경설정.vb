@@ -285,10 +285,10 @@ Public Partial Class frm_환경설정
             AgencyContactTextBox.Visible = True
             If Defaults.RetryCount > 0 Then
                 VirtualBankNameLabel.Text = Defaults.VirtualBankName
-                VirtualAccountNumberLabel.Text = Defaults.VirtualAccountUsage
+                VirtualAccountUsageLabel.Text = Defaults.VirtualAccountUsage
                 WithdrawBankLabel.Text = Defaults.WithdrawBank
                 WithdrawAccountLabel.Text = Defaults.WithdrawAccountNumber
-                WithdrawDepositorLabel.Text = Defaults.VirtualAccountNumber
+                VirtualAccountNumberLabel.Text = Defaults.VirtualAccountNumber
             End If
         Else
             BankSettingsPanel.Top = 159
@@ -431,9 +431,9 @@ Public Partial Class frm_환경설정
             BankSettingsPanel.Visible = True
             If GlobalState.VirtualAccountEnabled = 1 Then
                 BankSettingsPanel.Visible = True
+                AgencyPhoneLabel.Enabled = True
                 BankNameLabel.Enabled = True
                 DepositHolderLabel.Enabled = True
-                AccountNumberLabel.Enabled = True
                 AccountNumberTextBox.Enabled = True
                 DepositHolderTextBox.Enabled = True
                 BankNameTextBox.Enabled = True
@@ -447,9 +447,9 @@ Public Partial Class frm_환경설정
 
                 ShowAccountCheckBox.Checked = True
             Else
+                AgencyPhoneLabel.Enabled = False
                 BankNameLabel.Enabled = False
                 DepositHolderLabel.Enabled = False
-                AccountNumberLabel.Enabled = False
                 AccountNumberTextBox.Enabled = False
                 DepositHolderTextBox.Enabled = False
                 BankNameTextBox.Enabled = False
