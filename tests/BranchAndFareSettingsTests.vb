@@ -294,11 +294,11 @@ Public Class NameAndUserDialogTests
         Using form As New ZENNENO.frm_환경설정
             form.Show()
             form.UserNameTextBox.Text = "operator"
-            form.EnteredPasswordTextBox.Text = "0212345678"
+            form.DefaultPhoneNumberTextBox.Text = "0212345678"
             form.RememberPasswordCheckBox.Checked = True
             form.SoundAlertCheckBox.Checked = True
             form.CallTimeSyncCheckBox.Checked = True
-            CountMessages(Sub() form.FourthButton.PerformClick())
+            CountMessages(Sub() form.SaveButton.PerformClick())
             Assert.True(form.IsDisposed)
         End Using
         Assert.Equal("operator", AppGlobals.GlobalState.CurrentUser)
@@ -310,10 +310,10 @@ Public Class NameAndUserDialogTests
         ' Without caller ID the typed number gives way to individual settings.
         Using form As New ZENNENO.frm_환경설정
             form.Show()
-            form.EnteredPasswordTextBox.Text = "0212345678"
+            form.DefaultPhoneNumberTextBox.Text = "0212345678"
             form.RememberPasswordCheckBox.Checked = False
             form.SilentCheckBox.Checked = True
-            CountMessages(Sub() form.FourthButton.PerformClick())
+            CountMessages(Sub() form.SaveButton.PerformClick())
         End Using
         Assert.Equal("개별설정", AppGlobals.GlobalState.DefaultPhoneNumber)
         Assert.Equal(0, AppGlobals.GlobalState.SoundOption)
@@ -325,8 +325,8 @@ Public Class NameAndUserDialogTests
         Using form As New ZENNENO.frm_환경설정
             form.Show()
             form.UserNameTextBox.Text = "after"
-            form.EnteredPasswordTextBox.Text = ""
-            Assert.Equal(1, CountMessages(Sub() form.FourthButton.PerformClick()))
+            form.DefaultPhoneNumberTextBox.Text = ""
+            Assert.Equal(1, CountMessages(Sub() form.SaveButton.PerformClick()))
             Assert.False(form.IsDisposed)
         End Using
         Assert.NotEqual("after", AppGlobals.GlobalState.CurrentUser)
@@ -350,8 +350,8 @@ Public Class NameAndUserDialogTests
                 form.StartHourNumeric.Value = 9
                 form.EndHourNumeric.Value = 22
                 form.EndMinuteNumeric.Value = 30
-                form.EnteredPasswordTextBox.Text = "0212345678"
-                CountMessages(Sub() form.FourthButton.PerformClick())
+                form.DefaultPhoneNumberTextBox.Text = "0212345678"
+                CountMessages(Sub() form.SaveButton.PerformClick())
             End Using
             Assert.Equal("1|9|22|30", Value(hours & client & "'"))
             Assert.Equal("0|7|5|59", Value(hours & other & "'"))

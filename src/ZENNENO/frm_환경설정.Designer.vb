@@ -29,16 +29,16 @@ Partial Class frm_환경설정
         Me.UserNameTextBox = New System.Windows.Forms.TextBox()
         Me.DbNameTextBox = New System.Windows.Forms.TextBox()
         Me.ServerIpComboBox = New System.Windows.Forms.ComboBox()
-        Me.FourthButton = New System.Windows.Forms.Button()
-        Me.FifthButton = New System.Windows.Forms.Button()
+        Me.SaveButton = New System.Windows.Forms.Button()
+        Me.ReloadButton = New System.Windows.Forms.Button()
         Me.RememberPasswordCheckBox = New System.Windows.Forms.CheckBox()
         Me.SixthButton = New System.Windows.Forms.Button()
-        Me.EnteredPasswordTextBox = New System.Windows.Forms.TextBox()
+        Me.DefaultPhoneNumberTextBox = New System.Windows.Forms.TextBox()
         Me.UserPathLabel = New System.Windows.Forms.Label()
         Me.SeventhButton = New System.Windows.Forms.Button()
         Me.TypeComboBox = New System.Windows.Forms.ComboBox()
         Me.CallStarCheckBox = New System.Windows.Forms.CheckBox()
-        Me.TimeSettingsGroupBox = New System.Windows.Forms.GroupBox()
+        Me.SoundGroupBox = New System.Windows.Forms.GroupBox()
         Me.SilentCheckBox = New System.Windows.Forms.CheckBox()
         Me.SoundAlertCheckBox = New System.Windows.Forms.CheckBox()
         Me.ShareAreaCheckBox = New System.Windows.Forms.CheckBox()
@@ -81,7 +81,7 @@ Partial Class frm_환경설정
         Me.BankSettingsPanel = New System.Windows.Forms.Panel()
         Me.AgencyContactTextBox = New System.Windows.Forms.TextBox()
         Me.AgencyContactLabel = New System.Windows.Forms.Label()
-        Me.TimeSettingsGroupBox.SuspendLayout()
+        Me.SoundGroupBox.SuspendLayout()
         Me.DeliveryOperationGroupBox.SuspendLayout()
         CType(Me.EndMinuteNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.StartMinuteNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -148,28 +148,28 @@ Partial Class frm_환경설정
         Me.ServerIpComboBox.TabIndex = 5
         Me.ServerIpComboBox.Visible = False
         '
-        'FourthButton
+        'SaveButton
         '
-        Me.FourthButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.FourthButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.FourthButton.Location = New System.Drawing.Point(12, 455)
-        Me.FourthButton.Name = "Button4"
-        Me.FourthButton.Size = New System.Drawing.Size(104, 27)
-        Me.FourthButton.TabIndex = 6
-        Me.FourthButton.Text = "서버 연결 설정"
-        Me.FourthButton.UseVisualStyleBackColor = False
+        Me.SaveButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.SaveButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.SaveButton.Location = New System.Drawing.Point(12, 455)
+        Me.SaveButton.Name = "Button4"
+        Me.SaveButton.Size = New System.Drawing.Size(104, 27)
+        Me.SaveButton.TabIndex = 6
+        Me.SaveButton.Text = "서버 연결 설정"
+        Me.SaveButton.UseVisualStyleBackColor = False
         '
-        'FifthButton
+        'ReloadButton
         '
-        Me.FifthButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.FifthButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.FifthButton.Location = New System.Drawing.Point(195, 455)
-        Me.FifthButton.Name = "Button5"
-        Me.FifthButton.Size = New System.Drawing.Size(106, 27)
-        Me.FifthButton.TabIndex = 7
-        Me.FifthButton.Text = "환경설정 저장"
-        Me.FifthButton.UseVisualStyleBackColor = False
-        Me.FifthButton.Visible = False
+        Me.ReloadButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ReloadButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ReloadButton.Location = New System.Drawing.Point(195, 455)
+        Me.ReloadButton.Name = "Button5"
+        Me.ReloadButton.Size = New System.Drawing.Size(106, 27)
+        Me.ReloadButton.TabIndex = 7
+        Me.ReloadButton.Text = "환경설정 저장"
+        Me.ReloadButton.UseVisualStyleBackColor = False
+        Me.ReloadButton.Visible = False
         '
         'RememberPasswordCheckBox
         '
@@ -193,13 +193,13 @@ Partial Class frm_환경설정
         Me.SixthButton.Text = "통합구분코드변경"
         Me.SixthButton.UseVisualStyleBackColor = True
         '
-        'EnteredPasswordTextBox
+        'DefaultPhoneNumberTextBox
         '
-        Me.EnteredPasswordTextBox.Location = New System.Drawing.Point(130, 80)
-        Me.EnteredPasswordTextBox.Name = "txt입력암호"
-        Me.EnteredPasswordTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
-        Me.EnteredPasswordTextBox.Size = New System.Drawing.Size(173, 21)
-        Me.EnteredPasswordTextBox.TabIndex = 10
+        Me.DefaultPhoneNumberTextBox.Location = New System.Drawing.Point(130, 80)
+        Me.DefaultPhoneNumberTextBox.Name = "txt입력암호"
+        Me.DefaultPhoneNumberTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.DefaultPhoneNumberTextBox.Size = New System.Drawing.Size(173, 21)
+        Me.DefaultPhoneNumberTextBox.TabIndex = 10
         '
         'UserPathLabel
         '
@@ -242,16 +242,16 @@ Partial Class frm_환경설정
         Me.CallStarCheckBox.UseVisualStyleBackColor = True
         Me.CallStarCheckBox.Visible = False
         '
-        'TimeSettingsGroupBox
+        'SoundGroupBox
         '
-        Me.TimeSettingsGroupBox.Controls.Add(Me.SilentCheckBox)
-        Me.TimeSettingsGroupBox.Controls.Add(Me.SoundAlertCheckBox)
-        Me.TimeSettingsGroupBox.Location = New System.Drawing.Point(5, 106)
-        Me.TimeSettingsGroupBox.Name = "GroupBox2"
-        Me.TimeSettingsGroupBox.Size = New System.Drawing.Size(322, 50)
-        Me.TimeSettingsGroupBox.TabIndex = 12
-        Me.TimeSettingsGroupBox.TabStop = False
-        Me.TimeSettingsGroupBox.Text = "사운드 "
+        Me.SoundGroupBox.Controls.Add(Me.SilentCheckBox)
+        Me.SoundGroupBox.Controls.Add(Me.SoundAlertCheckBox)
+        Me.SoundGroupBox.Location = New System.Drawing.Point(5, 106)
+        Me.SoundGroupBox.Name = "GroupBox2"
+        Me.SoundGroupBox.Size = New System.Drawing.Size(322, 50)
+        Me.SoundGroupBox.TabIndex = 12
+        Me.SoundGroupBox.TabStop = False
+        Me.SoundGroupBox.Text = "사운드 "
         '
         'SilentCheckBox
         '
@@ -718,14 +718,14 @@ Partial Class frm_환경설정
         Me.Controls.Add(Me.AgencyContactTextBox)
         Me.Controls.Add(Me.BankSettingsPanel)
         Me.Controls.Add(Me.VirtualAccountPanel)
-        Me.Controls.Add(Me.FifthButton)
-        Me.Controls.Add(Me.FourthButton)
+        Me.Controls.Add(Me.ReloadButton)
+        Me.Controls.Add(Me.SaveButton)
         Me.Controls.Add(Me.CallTimeSyncCheckBox)
         Me.Controls.Add(Me.DeliveryOperationGroupBox)
         Me.Controls.Add(Me.OrderTimeCheckBox)
-        Me.Controls.Add(Me.TimeSettingsGroupBox)
+        Me.Controls.Add(Me.SoundGroupBox)
         Me.Controls.Add(Me.UserPathLabel)
-        Me.Controls.Add(Me.EnteredPasswordTextBox)
+        Me.Controls.Add(Me.DefaultPhoneNumberTextBox)
         Me.Controls.Add(Me.SixthButton)
         Me.Controls.Add(Me.AgencyContactLabel)
         Me.Controls.Add(Me.CallStarCheckBox)
@@ -745,8 +745,8 @@ Partial Class frm_환경설정
         Me.Name = "WWOSettingSrv"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "서버 설정 "
-        Me.TimeSettingsGroupBox.ResumeLayout(False)
-        Me.TimeSettingsGroupBox.PerformLayout()
+        Me.SoundGroupBox.ResumeLayout(False)
+        Me.SoundGroupBox.PerformLayout()
         Me.DeliveryOperationGroupBox.ResumeLayout(False)
         Me.DeliveryOperationGroupBox.PerformLayout()
         CType(Me.EndMinuteNumeric, System.ComponentModel.ISupportInitialize).EndInit()
@@ -766,16 +766,16 @@ Partial Class frm_환경설정
     Friend WithEvents UserNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents DbNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ServerIpComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents FourthButton As System.Windows.Forms.Button
-    Friend WithEvents FifthButton As System.Windows.Forms.Button
+    Friend WithEvents SaveButton As System.Windows.Forms.Button
+    Friend WithEvents ReloadButton As System.Windows.Forms.Button
     Friend WithEvents RememberPasswordCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents SixthButton As System.Windows.Forms.Button
-    Friend WithEvents EnteredPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DefaultPhoneNumberTextBox As System.Windows.Forms.TextBox
     Friend WithEvents UserPathLabel As System.Windows.Forms.Label
     Friend WithEvents SeventhButton As System.Windows.Forms.Button
     Friend WithEvents TypeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents CallStarCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents TimeSettingsGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents SoundGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents SilentCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents SoundAlertCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ShareAreaCheckBox As System.Windows.Forms.CheckBox

@@ -24,9 +24,9 @@ Public Partial Class frm_환경설정
     ''' only when StoreId is above zero, and the form then closes. On Error Resume Next lets a
     ''' failed save or publish still reach Close.
     ''' </summary>
-    Private Sub FourthButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FourthButton.Click
+    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveButton.Click
         On Error Resume Next
-        If EnteredPasswordTextBox.Text = "" Then
+        If DefaultPhoneNumberTextBox.Text = "" Then
             MsgBox("기본 전화번호를 입력하세요.", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -320,7 +320,7 @@ Public Partial Class frm_환경설정
     ''' <summary>
     ''' Reloads from the file, which overwrites any unsaved edits on screen.
     ''' </summary>
-    Private Sub FifthButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FifthButton.Click
+    Private Sub ReloadButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ReloadButton.Click
         G_대리점_환경설정불러오기()
     End Sub
 
@@ -403,7 +403,7 @@ Public Partial Class frm_환경설정
 
     End Sub
 
-    Private Sub TimeSettingsGroupBox_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles TimeSettingsGroupBox.Enter
+    Private Sub SoundGroupBox_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles SoundGroupBox.Enter
 
     End Sub
 
@@ -474,7 +474,7 @@ Public Partial Class frm_환경설정
 
         GlobalState.CurrentUser = UserNameTextBox.Text
         GlobalState.StoreType = TypeComboBox.Text
-        GlobalState.DefaultPhoneNumber = EnteredPasswordTextBox.Text
+        GlobalState.DefaultPhoneNumber = DefaultPhoneNumberTextBox.Text
 
         If RememberPasswordCheckBox.Checked Then
             GlobalState.CallerIdEnabled = 1
