@@ -36,7 +36,7 @@ Partial Class Frm_가상계좌_입출내역
         Me.StartDateBox = New System.Windows.Forms.MaskedTextBox
         Me.EndDateBox = New System.Windows.Forms.MaskedTextBox
         Me.ShowStatsButton = New System.Windows.Forms.Button
-        Me.TitleLabel = New System.Windows.Forms.Label
+        Me.FromLabel = New System.Windows.Forms.Label
         Me.ReceiptGrid = New System.Windows.Forms.DataGridView
         Me.SequenceColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ResultColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -138,15 +138,15 @@ Partial Class Frm_가상계좌_입출내역
         Me.ShowStatsButton.Text = "통 계 보 기"
         Me.ShowStatsButton.UseVisualStyleBackColor = False
         '
-        'TitleLabel
+        'FromLabel
         '
-        Me.TitleLabel.AutoSize = True
-        Me.TitleLabel.BackColor = System.Drawing.Color.White
-        Me.TitleLabel.Location = New System.Drawing.Point(161, 13)
-        Me.TitleLabel.Name = "Label1"
-        Me.TitleLabel.Size = New System.Drawing.Size(29, 12)
-        Me.TitleLabel.TabIndex = 146
-        Me.TitleLabel.Text = "부터"
+        Me.FromLabel.AutoSize = True
+        Me.FromLabel.BackColor = System.Drawing.Color.White
+        Me.FromLabel.Location = New System.Drawing.Point(161, 13)
+        Me.FromLabel.Name = "Label1"
+        Me.FromLabel.Size = New System.Drawing.Size(29, 12)
+        Me.FromLabel.TabIndex = 146
+        Me.FromLabel.Text = "부터"
         '
         'ReceiptGrid
         '
@@ -616,7 +616,7 @@ Partial Class Frm_가상계좌_입출내역
         Me.Controls.Add(Me.StartDateBox)
         Me.Controls.Add(Me.EndDateBox)
         Me.Controls.Add(Me.ShowStatsButton)
-        Me.Controls.Add(Me.TitleLabel)
+        Me.Controls.Add(Me.FromLabel)
         Me.Name = "Frm_가상계좌_입출내역"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Frm_가상계좌_입출내역"
@@ -636,7 +636,7 @@ Partial Class Frm_가상계좌_입출내역
     Friend WithEvents StartDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents EndDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ShowStatsButton As System.Windows.Forms.Button
-    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents FromLabel As System.Windows.Forms.Label
     Friend WithEvents ReceiptGrid As System.Windows.Forms.DataGridView
     Friend WithEvents SequenceColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ResultColumn As System.Windows.Forms.DataGridViewTextBoxColumn
