@@ -1483,8 +1483,8 @@ Public Class VirtualAccountHistory2018Tests
             Answering(DialogResult.OK, Sub() form.Show())
             Assert.Contains("""-01""", left.Message)
             Dim month As String = Date.Today.ToString("yyyy-MM")
-            form.AccountCombo.Items.Add(month)
-            form.AccountCombo.Text = month
+            form.MonthCombo.Items.Add(month)
+            form.MonthCombo.Text = month
             form.가상계좌_통계_일별통계_한달일자_기본세팅하기()
             Assert.Equal({month & "-01", "0", "0", "0"}, GridText(form.PendingGrid).Last().Take(4).ToArray())
         Finally

@@ -2,9 +2,9 @@ Namespace ZENNENO
 Partial Class frm_통합가상계좌_입출내역보기2018
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents AccountMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents StartDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
-    Friend WithEvents SecondMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents EndDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents SearchButton2 As System.Windows.Forms.Button
     Friend WithEvents SummaryPanel As System.Windows.Forms.Panel
     Friend WithEvents MainTabs As System.Windows.Forms.TabControl
@@ -20,7 +20,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
     Friend WithEvents WithdrawalTab As System.Windows.Forms.TabPage
     Friend WithEvents PendingGrid As System.Windows.Forms.DataGridView
     Friend WithEvents CloseButton As System.Windows.Forms.Button
-    Friend WithEvents AccountCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents MonthCombo As System.Windows.Forms.ComboBox
     Friend WithEvents LogoBox As System.Windows.Forms.PictureBox
     Friend WithEvents InterestGrid As System.Windows.Forms.DataGridView
     Friend WithEvents FeeGrid As System.Windows.Forms.DataGridView

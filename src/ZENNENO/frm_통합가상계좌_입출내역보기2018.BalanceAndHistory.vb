@@ -96,8 +96,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         Dim D_종료일 As DateTime
         ' With On Error Resume Next in force, a date that fails to parse leaves the variable at
         ' its default DateTime instead of raising an error.
-        D_시작일 = CDate(AccountMaskBox.Text)
-        D_종료일 = CDate(SecondMaskBox.Text)
+        D_시작일 = CDate(StartDateMaskBox.Text)
+        D_종료일 = CDate(EndDateMaskBox.Text)
 
         Dim DiffDay As Integer
         ' Queries are limited to 31 days. For example, 1 March to 15 April is 45 days, so the end
@@ -107,7 +107,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
             MsgBox(StringTable.StringTable.GetResourceString(971592), vbCritical)
 
             D_종료일 = DateAdd("d", 1, D_시작일)
-            SecondMaskBox.Text = D_종료일
+            EndDateMaskBox.Text = D_종료일
         Else
 
         End If

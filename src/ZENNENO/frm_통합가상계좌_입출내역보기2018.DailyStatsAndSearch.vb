@@ -28,7 +28,7 @@ Namespace ZENNENO
             START_YMD = ""
             END_YMD = ""
 
-            변수_기본날짜 = AccountCombo().Text & "-01"
+            변수_기본날짜 = MonthCombo().Text & "-01"
             Dim S_일자 As String = Format(DateAdd(DateInterval.Day, 1, 변수_기본날짜), "yyyy-MM-dd")
             변수_종료날짜 = Format(DateAdd(DateInterval.Day, -1, CDate(S_일자)), "yyyy-MM-dd")
 
@@ -37,7 +37,7 @@ Namespace ZENNENO
 
             월 = 1
 
-            If 금일 = AccountCombo().Text.Trim() Then
+            If 금일 = MonthCombo().Text.Trim() Then
                 변수_오늘 = True
                 시작_일자 = 연도
             Else
@@ -55,7 +55,7 @@ Namespace ZENNENO
             ' K counts days upward but writes to row (count - 1 - K), so day 1 lands in the bottom
             ' row and the latest day sits at the top.
             For K = 0 To 시작_일자 - 1
-                대상_날짜 = AccountCombo().Text & "-" & Mid(Trim(Str(100 + K + 1)), 2, 2)
+                대상_날짜 = MonthCombo().Text & "-" & Mid(Trim(Str(100 + K + 1)), 2, 2)
                 PendingGrid().Rows(시작_일자 - 1 - K).Cells(0).Value = 대상_날짜
                 PendingGrid().Rows(시작_일자 - 1 - K).Cells(1).Value = 0
                 PendingGrid().Rows(시작_일자 - 1 - K).Cells(2).Value = 0
@@ -79,16 +79,16 @@ Namespace ZENNENO
             검색하기()
 
         End Sub
-        Private Sub OnStartDateValidated(sender As Object, e As EventArgs) Handles AccountMaskBox.Validated
-            Dim 날짜_입력칸 As MaskedTextBox = AccountMaskBox()
+        Private Sub OnStartDateValidated(sender As Object, e As EventArgs) Handles StartDateMaskBox.Validated
+            Dim 날짜_입력칸 As MaskedTextBox = StartDateMaskBox()
             DatePicking.DatePickerHelper.PickDateIntoMaskedBox(날짜_입력칸, StringTable.StringTable.GetResourceString(972732))
-            SetAccountMaskBox(날짜_입력칸)
+            SetStartDateMaskBox(날짜_입력칸)
         End Sub
 
-        Private Sub OnEndDateValidated(sender As Object, e As EventArgs) Handles SecondMaskBox.Validated
-            Dim 날짜_입력칸 As MaskedTextBox = SecondMaskBox()
+        Private Sub OnEndDateValidated(sender As Object, e As EventArgs) Handles EndDateMaskBox.Validated
+            Dim 날짜_입력칸 As MaskedTextBox = EndDateMaskBox()
             DatePicking.DatePickerHelper.PickDateIntoMaskedBox(날짜_입력칸, StringTable.StringTable.GetResourceString(972746))
-            SetSecondMaskBox(날짜_입력칸)
+            SetEndDateMaskBox(날짜_입력칸)
         End Sub
 
         ''' <summary>
@@ -100,8 +100,8 @@ Namespace ZENNENO
             Dim 변수_기본날짜, 변수_종료날짜 As Date
             Dim i_일수 As Integer
 
-            변수_기본날짜 = AccountMaskBox().Text
-            변수_종료날짜 = SecondMaskBox().Text
+            변수_기본날짜 = StartDateMaskBox().Text
+            변수_종료날짜 = EndDateMaskBox().Text
 
             i_일수 = DateDiff(DateInterval.Day, 변수_기본날짜, 변수_종료날짜)
 
@@ -111,14 +111,14 @@ Namespace ZENNENO
             If i_일수 > 31 Then
                 MsgBox("조회기간은 1개월을 넘을 수 없습니다. 조정합니다.", vbCritical)
                 변수_종료날짜 = DateAdd(DateInterval.Month, 1, 변수_기본날짜)
-                Me.SecondMaskBox().Text = 변수_종료날짜
+                Me.EndDateMaskBox().Text = 변수_종료날짜
             End If
             Dim START_YMD, END_YMD As String
 
-            START_YMD = AccountMaskBox().Text
-            END_YMD = SecondMaskBox().Text
+            START_YMD = StartDateMaskBox().Text
+            END_YMD = EndDateMaskBox().Text
 
-            App.Configuration.RecordLoader.BuildSuffixedPair(AccountMaskBox().Text, SecondMaskBox().Text, START_YMD, END_YMD)
+            App.Configuration.RecordLoader.BuildSuffixedPair(StartDateMaskBox().Text, EndDateMaskBox().Text, START_YMD, END_YMD)
 
             AppGlobals.GlobalState.SqlQuery = ""
 
@@ -235,16 +235,16 @@ Namespace ZENNENO
             EnableDoubleBuffering(PageGrid())
             Dim s_년월 As String
             Dim s_오늘 As String = ScriptTools.Helpers.FormatCurrentTimestamp().Substring(0, 10)
-            AccountMaskBox().Text = s_오늘
-            SecondMaskBox().Text = s_오늘
+            StartDateMaskBox().Text = s_오늘
+            EndDateMaskBox().Text = s_오늘
             s_년월 = ""
             s_년월 = Format(Now, StringTable.StringTable.GetResourceString(973234))
             ' The combo offers two months back, last month and the current month, and the current
             ' one is selected before the first search.
-            AccountCombo().Items.Add(Format(DateAdd(StringTable.StringTable.GetResourceString(973252), -2, s_년월), StringTable.StringTable.GetResourceString(973258)))
-            AccountCombo().Items.Add(Format(DateAdd(StringTable.StringTable.GetResourceString(973276), -1, s_년월), StringTable.StringTable.GetResourceString(973282)))
-            AccountCombo().Items.Add(s_년월)
-            AccountCombo().Text = s_년월
+            MonthCombo().Items.Add(Format(DateAdd(StringTable.StringTable.GetResourceString(973252), -2, s_년월), StringTable.StringTable.GetResourceString(973258)))
+            MonthCombo().Items.Add(Format(DateAdd(StringTable.StringTable.GetResourceString(973276), -1, s_년월), StringTable.StringTable.GetResourceString(973282)))
+            MonthCombo().Items.Add(s_년월)
+            MonthCombo().Text = s_년월
             검색하기()
             Application.DoEvents()
         End Sub
@@ -315,8 +315,8 @@ Namespace ZENNENO
         End Sub
 
         Public Sub 가상계좌_입출상세_내역보기_20190805()
-            Dim 변수_기본날짜 As Date = AccountMaskBox().Text
-            Dim 변수_종료날짜 As Date = SecondMaskBox().Text
+            Dim 변수_기본날짜 As Date = StartDateMaskBox().Text
+            Dim 변수_종료날짜 As Date = EndDateMaskBox().Text
             Dim i_일수 As Integer
             Dim s_쿼리 As String
             Dim START_YMD As String = 변수_기본날짜
@@ -328,7 +328,7 @@ Namespace ZENNENO
             If i_일수 > 7 Then
                 MsgBox(StringTable.StringTable.GetResourceString(973400), vbCritical)
                 변수_종료날짜 = DateAdd(StringTable.StringTable.GetResourceString(973448), 7, 변수_기본날짜)
-                SecondMaskBox().Text = 변수_종료날짜
+                EndDateMaskBox().Text = 변수_종료날짜
             End If
 
             s_쿼리 = ""

@@ -19,7 +19,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
         Dim s_일자, e_일자 As String
 
-        s_일자 = Me.AccountCombo.Text + StringTable.StringTable.GetResourceString(974200)
+        s_일자 = Me.MonthCombo.Text + StringTable.StringTable.GetResourceString(974200)
         e_일자 = Format(DateAdd(StringTable.StringTable.GetResourceString(974210), 1, s_일자), StringTable.StringTable.GetResourceString(974216))
 
 
@@ -197,8 +197,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         Dim dt_start, dt_end As Date
         Dim str_start, str_end As String
 
-        dt_start = Me.AccountMaskBox.Text
-        dt_end = Me.SecondMaskBox.Text
+        dt_start = Me.StartDateMaskBox.Text
+        dt_end = Me.EndDateMaskBox.Text
         '
         Dim overDay As Integer = DateDiff(DateInterval.Day, dt_start, dt_end)
         '
@@ -209,7 +209,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If overDay > 31 Then
             MsgBox(StringTable.StringTable.GetResourceString(976508), MsgBoxStyle.Critical)
 
-            dt_end = DateAdd(StringTable.StringTable.GetResourceString(976558), 1, dt_start) : Me.SecondMaskBox.Text = dt_end
+            dt_end = DateAdd(StringTable.StringTable.GetResourceString(976558), 1, dt_start) : Me.EndDateMaskBox.Text = dt_end
             str_end = dt_end
 
         End If

@@ -64,9 +64,9 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         DataGridViewCellStyle24 = New System.Windows.Forms.DataGridViewCellStyle()
         DataGridViewCellStyle25 = New System.Windows.Forms.DataGridViewCellStyle()
         DataGridViewCellStyle26 = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.AccountMaskBox = New System.Windows.Forms.MaskedTextBox()
+        Me.StartDateMaskBox = New System.Windows.Forms.MaskedTextBox()
         Me.StatusLabel = New System.Windows.Forms.Label()
-        Me.SecondMaskBox = New System.Windows.Forms.MaskedTextBox()
+        Me.EndDateMaskBox = New System.Windows.Forms.MaskedTextBox()
         Me.SearchButton2 = New System.Windows.Forms.Button()
         Me.SummaryPanel = New System.Windows.Forms.Panel()
         Me.GetDepositorTextBox = New System.Windows.Forms.TextBox()
@@ -127,7 +127,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.WithdrawalTab = New System.Windows.Forms.TabPage()
         Me.PrintButton = New System.Windows.Forms.Button()
         Me.CloseButton = New System.Windows.Forms.Button()
-        Me.AccountCombo = New System.Windows.Forms.ComboBox()
+        Me.MonthCombo = New System.Windows.Forms.ComboBox()
         Me.LogoBox = New System.Windows.Forms.PictureBox()
         Me.FeeGrid = New System.Windows.Forms.DataGridView()
         Me.InterestGrid = New System.Windows.Forms.DataGridView()
@@ -255,14 +255,14 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         DirectCast(Me.GetHistoryGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'AccountMaskBox
+        'StartDateMaskBox
         '
-        Me.AccountMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.AccountMaskBox.Location = New System.Drawing.Point(4, 6)
-        Me.AccountMaskBox.Mask = "##############"
-        Me.AccountMaskBox.Name = "txt_시작계좌"
-        Me.AccountMaskBox.Size = New System.Drawing.Size(95, 25)
-        Me.AccountMaskBox.TabIndex = 108
+        Me.StartDateMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.StartDateMaskBox.Location = New System.Drawing.Point(4, 6)
+        Me.StartDateMaskBox.Mask = "##############"
+        Me.StartDateMaskBox.Name = "txt_시작계좌"
+        Me.StartDateMaskBox.Size = New System.Drawing.Size(95, 25)
+        Me.StartDateMaskBox.TabIndex = 108
         '
         'StatusLabel
         '
@@ -273,14 +273,14 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.StatusLabel.TabIndex = 111
         Me.StatusLabel.Text = "About"
         '
-        'SecondMaskBox
+        'EndDateMaskBox
         '
-        Me.SecondMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.SecondMaskBox.Location = New System.Drawing.Point(132, 6)
-        Me.SecondMaskBox.Mask = "##############"
-        Me.SecondMaskBox.Name = "txt_종료계좌"
-        Me.SecondMaskBox.Size = New System.Drawing.Size(91, 25)
-        Me.SecondMaskBox.TabIndex = 110
+        Me.EndDateMaskBox.Font = New System.Drawing.Font("맑은 고딕", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.EndDateMaskBox.Location = New System.Drawing.Point(132, 6)
+        Me.EndDateMaskBox.Mask = "##############"
+        Me.EndDateMaskBox.Name = "txt_종료계좌"
+        Me.EndDateMaskBox.Size = New System.Drawing.Size(91, 25)
+        Me.EndDateMaskBox.TabIndex = 110
         '
         'SearchButton2
         '
@@ -298,8 +298,8 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.SummaryPanel.Controls.Add(Me.BalanceLabel2)
         Me.SummaryPanel.Controls.Add(Me.SearchButton2)
         Me.SummaryPanel.Controls.Add(Me.ExportButton2)
-        Me.SummaryPanel.Controls.Add(Me.AccountMaskBox)
-        Me.SummaryPanel.Controls.Add(Me.SecondMaskBox)
+        Me.SummaryPanel.Controls.Add(Me.StartDateMaskBox)
+        Me.SummaryPanel.Controls.Add(Me.EndDateMaskBox)
         Me.SummaryPanel.Controls.Add(Me.StatusLabel)
         Me.SummaryPanel.Location = New System.Drawing.Point(8, 4)
         Me.SummaryPanel.Name = "Panel8"
@@ -1013,7 +1013,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         '
         Me.WithdrawalTab.Controls.Add(Me.PrintButton)
         Me.WithdrawalTab.Controls.Add(Me.CloseButton)
-        Me.WithdrawalTab.Controls.Add(Me.AccountCombo)
+        Me.WithdrawalTab.Controls.Add(Me.MonthCombo)
         Me.WithdrawalTab.Controls.Add(Me.LogoBox)
         Me.WithdrawalTab.Controls.Add(Me.FeeGrid)
         Me.WithdrawalTab.Controls.Add(Me.InterestGrid)
@@ -1045,14 +1045,14 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.CloseButton.UseVisualStyleBackColor = True
         Me.CloseButton.Visible = False
         '
-        'AccountCombo
+        'MonthCombo
         '
-        Me.AccountCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.AccountCombo.FormattingEnabled = True
-        Me.AccountCombo.Location = New System.Drawing.Point(3, 7)
-        Me.AccountCombo.Name = "ComboBox5"
-        Me.AccountCombo.Size = New System.Drawing.Size(92, 20)
-        Me.AccountCombo.TabIndex = 60
+        Me.MonthCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.MonthCombo.FormattingEnabled = True
+        Me.MonthCombo.Location = New System.Drawing.Point(3, 7)
+        Me.MonthCombo.Name = "ComboBox5"
+        Me.MonthCombo.Size = New System.Drawing.Size(92, 20)
+        Me.MonthCombo.TabIndex = 60
         '
         'LogoBox
         '

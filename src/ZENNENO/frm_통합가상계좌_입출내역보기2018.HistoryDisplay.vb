@@ -140,8 +140,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         ' whatever state is left, including a bad date text or a failed query.
         On Error Resume Next
 
-        Dim 일자_시작 As DateTime = AccountMaskBox.Text
-        Dim 일자_마침 As DateTime = SecondMaskBox.Text
+        Dim 일자_시작 As DateTime = StartDateMaskBox.Text
+        Dim 일자_마침 As DateTime = EndDateMaskBox.Text
         Dim 일자_총일수 As Integer = CInt(DateDiff(DateInterval.Day, 일자_시작, 일자_마침))
 
         ' A range over 31 days is not rejected. After the warning the end becomes one day after
@@ -149,7 +149,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If 일자_총일수 > 31 Then
             MsgBox("1개월 이하로 선택하세요.", MsgBoxStyle.Critical)
             일자_마침 = DateAdd("d", 1, 일자_시작)
-            SecondMaskBox.Text = CStr(일자_마침)
+            EndDateMaskBox.Text = CStr(일자_마침)
         Else
 
         End If

@@ -35,8 +35,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         Dim str_date1 As String
         Dim str_date2 As String
 
-        str_date1 = AccountMaskBox.Text
-        str_date2 = SecondMaskBox.Text
+        str_date1 = StartDateMaskBox.Text
+        str_date2 = EndDateMaskBox.Text
 
         str_datePeriod = DateDiff(DateInterval.Day, CDate(str_date1), CDate(str_date2))
 
@@ -214,8 +214,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     End Sub
 
     Public Sub 가상계좌_분류별_내용보기()
-        Dim datetime1 As DateTime = CDate(AccountMaskBox.Text)
-        Dim datetime2 As DateTime = CDate(SecondMaskBox.Text)
+        Dim datetime1 As DateTime = CDate(StartDateMaskBox.Text)
+        Dim datetime2 As DateTime = CDate(EndDateMaskBox.Text)
         Dim str_date1 As String = CStr(datetime1)
         Dim str_date2 As String = CStr(datetime2)
         Dim tempDay As Integer = DateDiff(DateInterval.Day, datetime1, datetime2)
@@ -223,7 +223,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If tempDay > 366 Then
             MsgBox("기간이 너무 큽니다. 1년 이내로 설정해주세요.", MsgBoxStyle.Critical)
             datetime2 = DateAdd("d", 1, datetime1)
-            SecondMaskBox.Text = CStr(datetime2)
+            EndDateMaskBox.Text = CStr(datetime2)
             str_date2 = CStr(datetime2)
         Else
         End If
@@ -263,8 +263,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     Public Sub 항목별_DBG_입출내역_상세내역보기20240813()
         Dim s_SQL As String
 
-        Dim datetime1 As DateTime = CDate(AccountMaskBox.Text)
-        Dim datetime2 As DateTime = CDate(SecondMaskBox.Text)
+        Dim datetime1 As DateTime = CDate(StartDateMaskBox.Text)
+        Dim datetime2 As DateTime = CDate(EndDateMaskBox.Text)
         Dim str_date1 As String = CStr(datetime1)
         Dim str_date2 As String = CStr(datetime2)
         Dim str_datePeriod As Integer = DateDiff(DateInterval.Day, datetime1, datetime2)
@@ -272,7 +272,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If str_datePeriod > 31 Then
             MsgBox("기간이 너무 큽니다. 1달 이내로 설정해주세요.", MsgBoxStyle.Critical)
             datetime2 = DateAdd("d", 1, datetime1)
-            SecondMaskBox.Text = CStr(datetime2)
+            EndDateMaskBox.Text = CStr(datetime2)
             str_date2 = CStr(datetime2)
         Else
         End If

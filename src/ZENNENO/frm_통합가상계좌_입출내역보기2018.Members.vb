@@ -107,11 +107,11 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         End Get
     End Property
 
-    Private Sub SetAccountMaskBox(ByVal value As System.Windows.Forms.MaskedTextBox)
-        AccountMaskBox = value
+    Private Sub SetStartDateMaskBox(ByVal value As System.Windows.Forms.MaskedTextBox)
+        StartDateMaskBox = value
     End Sub
-    Private Sub SetSecondMaskBox(ByVal value As System.Windows.Forms.MaskedTextBox)
-        SecondMaskBox = value
+    Private Sub SetEndDateMaskBox(ByVal value As System.Windows.Forms.MaskedTextBox)
+        EndDateMaskBox = value
     End Sub
 
     ' The SQL buffer of 가상계좌_기사상점_입출_상세내역보기_20181010.

@@ -308,8 +308,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     ''' with CMS fees summed within each group.
     ''' </summary>
     Public Sub 항목별_가상계좌입출내역보기20190507_분류()
-        Dim DT_시작날짜 As Date = AccountMaskBox().Text
-        Dim DT_종료날짜 As Date = SecondMaskBox().Text
+        Dim DT_시작날짜 As Date = StartDateMaskBox().Text
+        Dim DT_종료날짜 As Date = EndDateMaskBox().Text
         Dim S_시작날짜 As String = CStr(DT_시작날짜)
         Dim S_종료날짜 As String = CStr(DT_종료날짜)
         Dim I_일자 As Integer = DateDiff(DateInterval.Day, DT_시작날짜, DT_종료날짜)
@@ -319,7 +319,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If I_일자 > 31 Then
             MsgBox("조회 가능한 날짜가 아닙니다. 기간을 한달 미만으로 설정해주시기 바랍니다", MsgBoxStyle.Critical)
             DT_종료날짜 = DateAdd("d", 1, DT_시작날짜)
-            SecondMaskBox().Text = DT_종료날짜
+            EndDateMaskBox().Text = DT_종료날짜
             S_종료날짜 = CStr(DT_종료날짜)
         Else
 

@@ -31,8 +31,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         Dim d_종료일자 As Date
 
         Dim nDiff As Integer
-        d_시작일자 = AccountMaskBox.Text
-        d_종료일자 = SecondMaskBox.Text
+        d_시작일자 = StartDateMaskBox.Text
+        d_종료일자 = EndDateMaskBox.Text
         nDiff = DateDiff(DateInterval.Day, d_시작일자, d_종료일자)
 
         ' A difference of exactly 31 is still accepted. For example, 1 Jan to 1 Feb gives 31 and
@@ -40,7 +40,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If nDiff > 31 Then
             MsgBox(sz_기간을_확인해주세요_조회가능한_기간은_최대_31일_입니다, MsgBoxStyle.Critical)
             d_종료일자 = DateAdd(sz_Day, 1, d_시작일자)
-            SecondMaskBox.Text = d_종료일자
+            EndDateMaskBox.Text = d_종료일자
             Exit Sub
         End If
         ' Both bounds start as the start date. What they hold after BuildSuffixedPair is what the
