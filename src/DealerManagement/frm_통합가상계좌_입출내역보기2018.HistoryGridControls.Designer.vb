@@ -7,21 +7,21 @@ Partial Class frm_통합가상계좌_입출내역보기2018
     Friend WithEvents HistoryTab As System.Windows.Forms.TabPage
     Friend WithEvents FilterPanel As System.Windows.Forms.Panel
     Friend WithEvents TotalLabel2 As System.Windows.Forms.Label
-    Friend WithEvents DetailGrid2 As System.Windows.Forms.DataGridView
-    Friend WithEvents SummaryGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents AgencySelectGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents DriverSelectGrid As System.Windows.Forms.DataGridView
     Friend WithEvents SelectColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents AmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents PendingGrid2 As System.Windows.Forms.DataGridView
+    Friend WithEvents StoreSelectGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ApproveColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents BalanceColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents PrintColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents MemoColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents SearchButton As Button
+    Friend WithEvents ClearDriverSelectionButton As Button
     Friend WithEvents ClearButton As Button
-    Friend WithEvents AccountNumberBox As System.Windows.Forms.TextBox
+    Friend WithEvents MemoSearchBox As System.Windows.Forms.TextBox
     Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
-    Friend WithEvents ExportButton As Button
-    Friend WithEvents CloseButton2 As Button
+    Friend WithEvents ClearStoreSelectionButton As Button
+    Friend WithEvents ClearAgencySelectionButton As Button
     Friend WithEvents AccountGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ReportGrid As System.Windows.Forms.DataGridView
     Friend WithEvents LogGrid As System.Windows.Forms.DataGridView

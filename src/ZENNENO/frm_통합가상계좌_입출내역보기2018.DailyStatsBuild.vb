@@ -243,16 +243,16 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
         '  갯수정리
         If (Me.LogGrid.RowCount > 0) Then
-            Me.PendingGrid2.RowCount = Me.LogGrid.RowCount
+            Me.StoreSelectGrid.RowCount = Me.LogGrid.RowCount
             For i = 0 To Me.LogGrid.RowCount - 1
-                Me.PendingGrid2.Rows(i).Cells(0).Value = False
-                Me.PendingGrid2.Rows(i).Cells(1).Value = Me.LogGrid.Rows(i).Cells(0).Value
+                Me.StoreSelectGrid.Rows(i).Cells(0).Value = False
+                Me.StoreSelectGrid.Rows(i).Cells(1).Value = Me.LogGrid.Rows(i).Cells(0).Value
             Next
         Else
-            Me.PendingGrid2.Rows.Clear()
+            Me.StoreSelectGrid.Rows.Clear()
         End If
 
-        Me.PendingGrid2.ClearSelection()
+        Me.StoreSelectGrid.ClearSelection()
         '
         '   2. 관리자 테이블에서  TARGET 으로 하는 자료 추출....
         '
@@ -286,18 +286,18 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         '
         '  갯수정리
         If (Me.ReportGrid.RowCount > 0) Then
-            Me.SummaryGrid.RowCount = Me.ReportGrid.RowCount
+            Me.DriverSelectGrid.RowCount = Me.ReportGrid.RowCount
             '
             For i As Integer = 0 To Me.ReportGrid.RowCount - 1
-                Me.SummaryGrid.Rows(i).Cells(0).Value = False
-                Me.SummaryGrid.Rows(i).Cells(1).Value = Me.ReportGrid.Rows(i).Cells(0).Value
+                Me.DriverSelectGrid.Rows(i).Cells(0).Value = False
+                Me.DriverSelectGrid.Rows(i).Cells(1).Value = Me.ReportGrid.Rows(i).Cells(0).Value
             Next
             '
         Else
-            Me.SummaryGrid.Rows.Clear()
+            Me.DriverSelectGrid.Rows.Clear()
         End If
 
-        Me.SummaryGrid.ClearSelection()
+        Me.DriverSelectGrid.ClearSelection()
     End Sub
 
 

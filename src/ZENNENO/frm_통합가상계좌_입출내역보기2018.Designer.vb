@@ -166,7 +166,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.ReportGrid = New System.Windows.Forms.DataGridView()
         Me.LogGrid = New System.Windows.Forms.DataGridView()
         Me.AccountGrid = New System.Windows.Forms.DataGridView()
-        Me.SearchButton = New System.Windows.Forms.Button()
+        Me.ClearDriverSelectionButton = New System.Windows.Forms.Button()
         Me.FilterPanel = New System.Windows.Forms.Panel()
         Me.StatusCombo = New System.Windows.Forms.ComboBox()
         Me.BalanceLabel = New System.Windows.Forms.Label()
@@ -177,18 +177,18 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.TypeCombo = New System.Windows.Forms.ComboBox()
         Me.PeriodLabel = New System.Windows.Forms.Label()
         Me.ClearButton = New System.Windows.Forms.Button()
-        Me.AccountNumberBox = New System.Windows.Forms.TextBox()
+        Me.MemoSearchBox = New System.Windows.Forms.TextBox()
         Me.StatusLabel2 = New System.Windows.Forms.Label()
         Me.TotalLabel2 = New System.Windows.Forms.Label()
-        Me.SummaryGrid = New System.Windows.Forms.DataGridView()
+        Me.DriverSelectGrid = New System.Windows.Forms.DataGridView()
         Me.SelectColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.AmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.ExportButton = New System.Windows.Forms.Button()
-        Me.CloseButton2 = New System.Windows.Forms.Button()
-        Me.PendingGrid2 = New System.Windows.Forms.DataGridView()
+        Me.ClearStoreSelectionButton = New System.Windows.Forms.Button()
+        Me.ClearAgencySelectionButton = New System.Windows.Forms.Button()
+        Me.StoreSelectGrid = New System.Windows.Forms.DataGridView()
         Me.ApproveColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.BalanceColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.DetailGrid2 = New System.Windows.Forms.DataGridView()
+        Me.AgencySelectGrid = New System.Windows.Forms.DataGridView()
         Me.PrintColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.MemoColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GetDetailTabPage = New System.Windows.Forms.TabPage()
@@ -244,9 +244,9 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         DirectCast(Me.LogGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         DirectCast(Me.AccountGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.FilterPanel.SuspendLayout()
-        DirectCast(Me.SummaryGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        DirectCast(Me.PendingGrid2, System.ComponentModel.ISupportInitialize).BeginInit()
-        DirectCast(Me.DetailGrid2, System.ComponentModel.ISupportInitialize).BeginInit()
+        DirectCast(Me.DriverSelectGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        DirectCast(Me.StoreSelectGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        DirectCast(Me.AgencySelectGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GetDetailTabPage.SuspendLayout()
         DirectCast(Me.GetWithdrawalGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         DirectCast(Me.GetDepositGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -1530,13 +1530,13 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.HistoryTab.Controls.Add(Me.ReportGrid)
         Me.HistoryTab.Controls.Add(Me.LogGrid)
         Me.HistoryTab.Controls.Add(Me.AccountGrid)
-        Me.HistoryTab.Controls.Add(Me.SearchButton)
+        Me.HistoryTab.Controls.Add(Me.ClearDriverSelectionButton)
         Me.HistoryTab.Controls.Add(Me.FilterPanel)
-        Me.HistoryTab.Controls.Add(Me.SummaryGrid)
-        Me.HistoryTab.Controls.Add(Me.ExportButton)
-        Me.HistoryTab.Controls.Add(Me.CloseButton2)
-        Me.HistoryTab.Controls.Add(Me.PendingGrid2)
-        Me.HistoryTab.Controls.Add(Me.DetailGrid2)
+        Me.HistoryTab.Controls.Add(Me.DriverSelectGrid)
+        Me.HistoryTab.Controls.Add(Me.ClearStoreSelectionButton)
+        Me.HistoryTab.Controls.Add(Me.ClearAgencySelectionButton)
+        Me.HistoryTab.Controls.Add(Me.StoreSelectGrid)
+        Me.HistoryTab.Controls.Add(Me.AgencySelectGrid)
         Me.HistoryTab.ImageIndex = 8
         Me.HistoryTab.Location = New System.Drawing.Point(4, 39)
         Me.HistoryTab.Name = StringTable.StringTable.GetResourceString(967838)
@@ -1626,15 +1626,15 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.AccountGrid.TabIndex = 1
         Me.AccountGrid.Visible = False
         '
-        'SearchButton
+        'ClearDriverSelectionButton
         '
-        Me.SearchButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.SearchButton.Location = New System.Drawing.Point(633, 68)
-        Me.SearchButton.Name = StringTable.StringTable.GetResourceString(967968)
-        Me.SearchButton.Size = New System.Drawing.Size(49, 26)
-        Me.SearchButton.TabIndex = 2
-        Me.SearchButton.Text = StringTable.StringTable.GetResourceString(967988)
-        Me.SearchButton.UseVisualStyleBackColor = False
+        Me.ClearDriverSelectionButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ClearDriverSelectionButton.Location = New System.Drawing.Point(633, 68)
+        Me.ClearDriverSelectionButton.Name = StringTable.StringTable.GetResourceString(967968)
+        Me.ClearDriverSelectionButton.Size = New System.Drawing.Size(49, 26)
+        Me.ClearDriverSelectionButton.TabIndex = 2
+        Me.ClearDriverSelectionButton.Text = StringTable.StringTable.GetResourceString(967988)
+        Me.ClearDriverSelectionButton.UseVisualStyleBackColor = False
         '
         'FilterPanel
         '
@@ -1651,7 +1651,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.FilterPanel.Controls.Add(Me.TypeCombo)
         Me.FilterPanel.Controls.Add(Me.PeriodLabel)
         Me.FilterPanel.Controls.Add(Me.ClearButton)
-        Me.FilterPanel.Controls.Add(Me.AccountNumberBox)
+        Me.FilterPanel.Controls.Add(Me.MemoSearchBox)
         Me.FilterPanel.Controls.Add(Me.StatusLabel2)
         Me.FilterPanel.Controls.Add(Me.TotalLabel2)
         Me.FilterPanel.Location = New System.Drawing.Point(0, 1)
@@ -1745,12 +1745,12 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.ClearButton.Text = "이용약관 변경"
         Me.ClearButton.UseVisualStyleBackColor = False
         '
-        'AccountNumberBox
+        'MemoSearchBox
         '
-        Me.AccountNumberBox.Location = New System.Drawing.Point(407, 5)
-        Me.AccountNumberBox.Name = "txt_fund_branch"
-        Me.AccountNumberBox.Size = New System.Drawing.Size(220, 21)
-        Me.AccountNumberBox.TabIndex = 2
+        Me.MemoSearchBox.Location = New System.Drawing.Point(407, 5)
+        Me.MemoSearchBox.Name = "txt_fund_branch"
+        Me.MemoSearchBox.Size = New System.Drawing.Size(220, 21)
+        Me.MemoSearchBox.TabIndex = 2
         '
         'StatusLabel2
         '
@@ -1770,13 +1770,13 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.TotalLabel2.TabIndex = 0
         Me.TotalLabel2.Text = "미완료건 / 여기에서는 완료건을 지울수 있습니다"
         '
-        'SummaryGrid
+        'DriverSelectGrid
         '
-        Me.SummaryGrid.AllowUserToAddRows = False
-        Me.SummaryGrid.AllowUserToResizeRows = False
-        Me.SummaryGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.DriverSelectGrid.AllowUserToAddRows = False
+        Me.DriverSelectGrid.AllowUserToResizeRows = False
+        Me.DriverSelectGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SummaryGrid.BackgroundColor = System.Drawing.Color.White
+        Me.DriverSelectGrid.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle20.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle20.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle20.Font = New System.Drawing.Font("맑은 고딕", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1784,17 +1784,17 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         DataGridViewCellStyle20.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle20.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle20.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.SummaryGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle20
-        Me.SummaryGrid.ColumnHeadersHeight = 28
-        Me.SummaryGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.SummaryGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SelectColumn, Me.AmountColumn})
-        Me.SummaryGrid.Location = New System.Drawing.Point(632, 66)
-        Me.SummaryGrid.Name = "DataGridView24"
-        Me.SummaryGrid.RowHeadersVisible = False
-        Me.SummaryGrid.RowTemplate.Height = 23
-        Me.SummaryGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
-        Me.SummaryGrid.Size = New System.Drawing.Size(291, 544)
-        Me.SummaryGrid.TabIndex = 2
+        Me.DriverSelectGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle20
+        Me.DriverSelectGrid.ColumnHeadersHeight = 28
+        Me.DriverSelectGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.DriverSelectGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SelectColumn, Me.AmountColumn})
+        Me.DriverSelectGrid.Location = New System.Drawing.Point(632, 66)
+        Me.DriverSelectGrid.Name = "DataGridView24"
+        Me.DriverSelectGrid.RowHeadersVisible = False
+        Me.DriverSelectGrid.RowTemplate.Height = 23
+        Me.DriverSelectGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.DriverSelectGrid.Size = New System.Drawing.Size(291, 544)
+        Me.DriverSelectGrid.TabIndex = 2
         '
         'SelectColumn
         '
@@ -1810,31 +1810,31 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.AmountColumn.Name = "Column6"
         Me.AmountColumn.Width = 240
         '
-        'ExportButton
+        'ClearStoreSelectionButton
         '
-        Me.ExportButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ExportButton.Location = New System.Drawing.Point(321, 68)
-        Me.ExportButton.Name = "Button43"
-        Me.ExportButton.Size = New System.Drawing.Size(50, 26)
-        Me.ExportButton.TabIndex = 2
-        Me.ExportButton.Text = "추출"
-        Me.ExportButton.UseVisualStyleBackColor = False
+        Me.ClearStoreSelectionButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ClearStoreSelectionButton.Location = New System.Drawing.Point(321, 68)
+        Me.ClearStoreSelectionButton.Name = "Button43"
+        Me.ClearStoreSelectionButton.Size = New System.Drawing.Size(50, 26)
+        Me.ClearStoreSelectionButton.TabIndex = 2
+        Me.ClearStoreSelectionButton.Text = "추출"
+        Me.ClearStoreSelectionButton.UseVisualStyleBackColor = False
         '
-        'CloseButton2
+        'ClearAgencySelectionButton
         '
-        Me.CloseButton2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.CloseButton2.Location = New System.Drawing.Point(4, 68)
-        Me.CloseButton2.Name = StringTable.StringTable.GetResourceString(969164)
-        Me.CloseButton2.Size = New System.Drawing.Size(50, 26)
-        Me.CloseButton2.TabIndex = 2
-        Me.CloseButton2.Text = StringTable.StringTable.GetResourceString(969186)
-        Me.CloseButton2.UseVisualStyleBackColor = False
+        Me.ClearAgencySelectionButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ClearAgencySelectionButton.Location = New System.Drawing.Point(4, 68)
+        Me.ClearAgencySelectionButton.Name = StringTable.StringTable.GetResourceString(969164)
+        Me.ClearAgencySelectionButton.Size = New System.Drawing.Size(50, 26)
+        Me.ClearAgencySelectionButton.TabIndex = 2
+        Me.ClearAgencySelectionButton.Text = StringTable.StringTable.GetResourceString(969186)
+        Me.ClearAgencySelectionButton.UseVisualStyleBackColor = False
         '
-        'PendingGrid2
+        'StoreSelectGrid
         '
-        Me.PendingGrid2.AllowUserToAddRows = False
-        Me.PendingGrid2.AllowUserToResizeRows = False
-        Me.PendingGrid2.BackgroundColor = System.Drawing.Color.White
+        Me.StoreSelectGrid.AllowUserToAddRows = False
+        Me.StoreSelectGrid.AllowUserToResizeRows = False
+        Me.StoreSelectGrid.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle21.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle21.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle21.Font = New System.Drawing.Font("맑은 고딕", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1842,17 +1842,17 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         DataGridViewCellStyle21.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle21.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle21.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.PendingGrid2.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle21
-        Me.PendingGrid2.ColumnHeadersHeight = 28
-        Me.PendingGrid2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.PendingGrid2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ApproveColumn, Me.BalanceColumn})
-        Me.PendingGrid2.Location = New System.Drawing.Point(320, 66)
-        Me.PendingGrid2.Name = "DataGridView20"
-        Me.PendingGrid2.RowHeadersVisible = False
-        Me.PendingGrid2.RowTemplate.Height = 23
-        Me.PendingGrid2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
-        Me.PendingGrid2.Size = New System.Drawing.Size(306, 544)
-        Me.PendingGrid2.TabIndex = 2
+        Me.StoreSelectGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle21
+        Me.StoreSelectGrid.ColumnHeadersHeight = 28
+        Me.StoreSelectGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.StoreSelectGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ApproveColumn, Me.BalanceColumn})
+        Me.StoreSelectGrid.Location = New System.Drawing.Point(320, 66)
+        Me.StoreSelectGrid.Name = "DataGridView20"
+        Me.StoreSelectGrid.RowHeadersVisible = False
+        Me.StoreSelectGrid.RowTemplate.Height = 23
+        Me.StoreSelectGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.StoreSelectGrid.Size = New System.Drawing.Size(306, 544)
+        Me.StoreSelectGrid.TabIndex = 2
         '
         'ApproveColumn
         '
@@ -1868,11 +1868,11 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.BalanceColumn.Name = "Column13"
         Me.BalanceColumn.Width = 240
         '
-        'DetailGrid2
+        'AgencySelectGrid
         '
-        Me.DetailGrid2.AllowUserToAddRows = False
-        Me.DetailGrid2.AllowUserToResizeRows = False
-        Me.DetailGrid2.BackgroundColor = System.Drawing.Color.White
+        Me.AgencySelectGrid.AllowUserToAddRows = False
+        Me.AgencySelectGrid.AllowUserToResizeRows = False
+        Me.AgencySelectGrid.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle22.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle22.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle22.Font = New System.Drawing.Font("맑은 고딕", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1880,17 +1880,17 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         DataGridViewCellStyle22.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle22.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle22.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.DetailGrid2.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle22
-        Me.DetailGrid2.ColumnHeadersHeight = 28
-        Me.DetailGrid2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.DetailGrid2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.PrintColumn, Me.MemoColumn})
-        Me.DetailGrid2.Location = New System.Drawing.Point(3, 66)
-        Me.DetailGrid2.Name = "DataGridView19"
-        Me.DetailGrid2.RowHeadersVisible = False
-        Me.DetailGrid2.RowTemplate.Height = 23
-        Me.DetailGrid2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
-        Me.DetailGrid2.Size = New System.Drawing.Size(311, 544)
-        Me.DetailGrid2.TabIndex = 2
+        Me.AgencySelectGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle22
+        Me.AgencySelectGrid.ColumnHeadersHeight = 28
+        Me.AgencySelectGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.AgencySelectGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.PrintColumn, Me.MemoColumn})
+        Me.AgencySelectGrid.Location = New System.Drawing.Point(3, 66)
+        Me.AgencySelectGrid.Name = "DataGridView19"
+        Me.AgencySelectGrid.RowHeadersVisible = False
+        Me.AgencySelectGrid.RowTemplate.Height = 23
+        Me.AgencySelectGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.AgencySelectGrid.Size = New System.Drawing.Size(311, 544)
+        Me.AgencySelectGrid.TabIndex = 2
         '
         'PrintColumn
         '
@@ -2156,9 +2156,9 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         CType(Me.AccountGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.FilterPanel.ResumeLayout(False)
         Me.FilterPanel.PerformLayout()
-        CType(Me.SummaryGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PendingGrid2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DetailGrid2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DriverSelectGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.StoreSelectGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AgencySelectGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GetDetailTabPage.ResumeLayout(False)
         CType(Me.GetWithdrawalGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetDepositGrid, System.ComponentModel.ISupportInitialize).EndInit()

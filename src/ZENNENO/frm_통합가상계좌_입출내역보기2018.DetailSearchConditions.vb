@@ -35,11 +35,11 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
         ' Every ticked row must hold a value in column 1. Calling ToString on an empty cell value
         ' throws, and that stops the whole routine.
-        For R = 0 To DetailGrid2.RowCount - 1
+        For R = 0 To AgencySelectGrid.RowCount - 1
 
-            If DetailGrid2.Rows(R).Cells(0).Value = True Then
+            If AgencySelectGrid.Rows(R).Cells(0).Value = True Then
 
-                _agencyFilter = _agencyFilter & AndPlus & DetailGrid2.Rows(R).Cells(1).Value.ToString.Trim
+                _agencyFilter = _agencyFilter & AndPlus & AgencySelectGrid.Rows(R).Cells(1).Value.ToString.Trim
 
                 ' The separator is assigned only after the first ticked value, so the joined text
                 ' never starts with one. For example, ticked rows A and C give "A" & separator &
@@ -68,11 +68,11 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
         ' This list follows the same tick-and-join rule as the previous one, but uses its own
         ' separator text.
-        For R = 0 To PendingGrid2.RowCount - 1
+        For R = 0 To StoreSelectGrid.RowCount - 1
 
-            If PendingGrid2.Rows(R).Cells(0).Value = True Then
+            If StoreSelectGrid.Rows(R).Cells(0).Value = True Then
 
-                _filterDriverName = _filterDriverName & AndPlus & PendingGrid2.Rows(R).Cells(1).Value.ToString.Trim
+                _filterDriverName = _filterDriverName & AndPlus & StoreSelectGrid.Rows(R).Cells(1).Value.ToString.Trim
 
                 AndPlus = StringTable.StringTable.GetResourceString(983854)
 
@@ -95,11 +95,11 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         SW_Change_Change_Condition12 = False
 
         ' This third list follows the same tick-and-join rule, again with its own separator.
-        For R = 0 To SummaryGrid.RowCount - 1
+        For R = 0 To DriverSelectGrid.RowCount - 1
 
-            If SummaryGrid.Rows(R).Cells(0).Value = True Then
+            If DriverSelectGrid.Rows(R).Cells(0).Value = True Then
 
-                _driverFilter = _driverFilter & AndPlus & SummaryGrid.Rows(R).Cells(1).Value.ToString.Trim
+                _driverFilter = _driverFilter & AndPlus & DriverSelectGrid.Rows(R).Cells(1).Value.ToString.Trim
 
                 AndPlus = StringTable.StringTable.GetResourceString(983864)
 
@@ -116,7 +116,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         _lastQuery = _filterEndDate
         ' The value is trimmed once here, so the comparison below is not affected by leading or
         ' trailing spaces.
-        _filterEndDate = AccountNumberBox.Text.Trim
+        _filterEndDate = MemoSearchBox.Text.Trim
         기간일자설정_On = False
         ' The flag is raised only when the box is non-empty and differs from the previous value.
         ' Clearing the box never raises it.

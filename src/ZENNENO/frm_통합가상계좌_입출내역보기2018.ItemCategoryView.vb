@@ -358,28 +358,28 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         ' checkbox는 전체 미선택 처리하기  
         '--------------------------------------------------------------------------------------------------------
         If AccountGrid.RowCount > 0 Then
-            DetailGrid2.RowCount = AccountGrid.RowCount
+            AgencySelectGrid.RowCount = AccountGrid.RowCount
             For i = 0 To AccountGrid.RowCount - 1
-                DetailGrid2.Rows(i).Cells(0).Value = False
-                DetailGrid2.Rows(i).Cells(1).Value = AccountGrid.Rows(i).Cells(0).Value
+                AgencySelectGrid.Rows(i).Cells(0).Value = False
+                AgencySelectGrid.Rows(i).Cells(1).Value = AccountGrid.Rows(i).Cells(0).Value
             Next
         Else
-            DetailGrid2.Rows.Clear()
+            AgencySelectGrid.Rows.Clear()
         End If
-        DetailGrid2.ClearSelection()
+        AgencySelectGrid.ClearSelection()
     End Sub
-    Private Sub OnClearDetailChecks(sender As Object, e As EventArgs) Handles CloseButton2.Click
-        If DetailGrid2.RowCount > 0 Then
-            For i As Integer = 0 To DetailGrid2.RowCount - 1
-                DetailGrid2.Rows(i).Cells(0).Value = False
+    Private Sub OnClearDetailChecks(sender As Object, e As EventArgs) Handles ClearAgencySelectionButton.Click
+        If AgencySelectGrid.RowCount > 0 Then
+            For i As Integer = 0 To AgencySelectGrid.RowCount - 1
+                AgencySelectGrid.Rows(i).Cells(0).Value = False
             Next
         Else
         End If
     End Sub
-    Private Sub OnClearPendingChecks(sender As Object, e As EventArgs) Handles ExportButton.Click
-        If PendingGrid2.RowCount > 0 Then
-            For i As Integer = 0 To PendingGrid2.RowCount - 1
-                PendingGrid2.Rows(i).Cells(0).Value = False
+    Private Sub OnClearPendingChecks(sender As Object, e As EventArgs) Handles ClearStoreSelectionButton.Click
+        If StoreSelectGrid.RowCount > 0 Then
+            For i As Integer = 0 To StoreSelectGrid.RowCount - 1
+                StoreSelectGrid.Rows(i).Cells(0).Value = False
             Next
         Else
         End If
