@@ -33,7 +33,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
     Friend WithEvents BalanceLabel As System.Windows.Forms.Label
     Friend WithEvents BankCombo As System.Windows.Forms.ComboBox
     Friend WithEvents InfoLabel13 As System.Windows.Forms.Label
-    Friend WithEvents PrintButton As Button
+    Friend WithEvents DailyStatsButton As Button
     Friend WithEvents IconList As System.Windows.Forms.ImageList
     Friend WithEvents ConfirmColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents NoteColumn As System.Windows.Forms.DataGridViewTextBoxColumn

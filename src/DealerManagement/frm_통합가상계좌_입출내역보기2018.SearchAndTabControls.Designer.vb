@@ -5,11 +5,11 @@ Partial Class frm_통합가상계좌_입출내역보기2018
     Friend WithEvents StartDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
     Friend WithEvents EndDateMaskBox As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents SearchButton2 As System.Windows.Forms.Button
+    Friend WithEvents ExcelButton As System.Windows.Forms.Button
     Friend WithEvents SummaryPanel As System.Windows.Forms.Panel
     Friend WithEvents MainTabs As System.Windows.Forms.TabControl
     Friend WithEvents DetailsTab As System.Windows.Forms.TabPage
-    Friend WithEvents ExportButton2 As System.Windows.Forms.Button
+    Friend WithEvents SearchButton As System.Windows.Forms.Button
     Friend WithEvents SummaryTab As System.Windows.Forms.TabPage
     Friend WithEvents TransactionGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DetailGrid As System.Windows.Forms.DataGridView
@@ -19,9 +19,9 @@ Partial Class frm_통합가상계좌_입출내역보기2018
     Friend WithEvents DepositGrid As System.Windows.Forms.DataGridView
     Friend WithEvents WithdrawalTab As System.Windows.Forms.TabPage
     Friend WithEvents PendingGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents CloseButton As System.Windows.Forms.Button
+    Friend WithEvents DailyDepositButton As System.Windows.Forms.Button
     Friend WithEvents MonthCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents LogoBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ExcelPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents InterestGrid As System.Windows.Forms.DataGridView
     Friend WithEvents FeeGrid As System.Windows.Forms.DataGridView
     Friend WithEvents AuxTab As System.Windows.Forms.TabPage

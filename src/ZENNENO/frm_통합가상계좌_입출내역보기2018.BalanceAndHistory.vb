@@ -235,7 +235,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     ''' The file is written to the application folder, named from the current time plus a suffix.
     ''' Tab 5 exports nothing.
     ''' </summary>
-    Private Sub OnExportButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton2.Click
+    Private Sub OnExportButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExcelButton.Click
         Dim g_print_name As String
         Dim i_sel_index As Integer
         i_sel_index = MainTabs.SelectedIndex

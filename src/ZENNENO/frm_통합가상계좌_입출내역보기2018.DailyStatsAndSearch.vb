@@ -156,7 +156,7 @@ Namespace ZENNENO
 
         End Sub
 
-        Private Sub OnSearchClick(sender As Object, e As EventArgs) Handles ExportButton2.Click
+        Private Sub OnSearchClick(sender As Object, e As EventArgs) Handles SearchButton.Click
 
             검색하기()
 
@@ -188,7 +188,7 @@ Namespace ZENNENO
 
         End Sub
 
-        Private Sub OnDailyDepositButtonClick(sender As Object, e As EventArgs) Handles CloseButton.Click
+        Private Sub OnDailyDepositButtonClick(sender As Object, e As EventArgs) Handles DailyDepositButton.Click
             가상계좌_대리점일별_입금내역보기()
 
         End Sub
@@ -362,7 +362,7 @@ Namespace ZENNENO
             GetHistoryGrid().ClearSelection()
         End Sub
 
-        Private Sub OnStatisticsButtonClick(sender As Object, e As EventArgs) Handles PrintButton.Click
+        Private Sub OnStatisticsButtonClick(sender As Object, e As EventArgs) Handles DailyStatsButton.Click
 
             가상계좌_통계_일별통계_한달일자_작성하기()
 

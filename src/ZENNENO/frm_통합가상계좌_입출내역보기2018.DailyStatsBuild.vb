@@ -178,7 +178,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     End Sub
 
     ' 엑셀파일 작성.....
-    Private Sub ExportToFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogoBox.Click
+    Private Sub ExportToFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExcelPictureBox.Click
         '
         Dim s_파일명 As String
         s_파일명 = Format(Now, StringTable.StringTable.GetResourceString(976456)) & StringTable.StringTable.GetResourceString(976476)

@@ -67,11 +67,11 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.StartDateMaskBox = New System.Windows.Forms.MaskedTextBox()
         Me.StatusLabel = New System.Windows.Forms.Label()
         Me.EndDateMaskBox = New System.Windows.Forms.MaskedTextBox()
-        Me.SearchButton2 = New System.Windows.Forms.Button()
+        Me.ExcelButton = New System.Windows.Forms.Button()
         Me.SummaryPanel = New System.Windows.Forms.Panel()
         Me.GetDepositorTextBox = New System.Windows.Forms.TextBox()
         Me.BalanceLabel2 = New System.Windows.Forms.Label()
-        Me.ExportButton2 = New System.Windows.Forms.Button()
+        Me.SearchButton = New System.Windows.Forms.Button()
         Me.MainTabs = New System.Windows.Forms.TabControl()
         Me.DetailsTab = New System.Windows.Forms.TabPage()
         Me.GetFilterPanel = New System.Windows.Forms.Panel()
@@ -125,10 +125,10 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.BalanceGrid = New System.Windows.Forms.DataGridView()
         Me.DetailGrid = New System.Windows.Forms.DataGridView()
         Me.WithdrawalTab = New System.Windows.Forms.TabPage()
-        Me.PrintButton = New System.Windows.Forms.Button()
-        Me.CloseButton = New System.Windows.Forms.Button()
+        Me.DailyStatsButton = New System.Windows.Forms.Button()
+        Me.DailyDepositButton = New System.Windows.Forms.Button()
         Me.MonthCombo = New System.Windows.Forms.ComboBox()
-        Me.LogoBox = New System.Windows.Forms.PictureBox()
+        Me.ExcelPictureBox = New System.Windows.Forms.PictureBox()
         Me.FeeGrid = New System.Windows.Forms.DataGridView()
         Me.InterestGrid = New System.Windows.Forms.DataGridView()
         Me.PendingGrid = New System.Windows.Forms.DataGridView()
@@ -223,7 +223,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         DirectCast(Me.BalanceGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         DirectCast(Me.DetailGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.WithdrawalTab.SuspendLayout()
-        DirectCast(Me.LogoBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        DirectCast(Me.ExcelPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         DirectCast(Me.FeeGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         DirectCast(Me.InterestGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         DirectCast(Me.PendingGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -282,22 +282,22 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.EndDateMaskBox.Size = New System.Drawing.Size(91, 25)
         Me.EndDateMaskBox.TabIndex = 110
         '
-        'SearchButton2
+        'ExcelButton
         '
-        Me.SearchButton2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.SearchButton2.Location = New System.Drawing.Point(880, 5)
-        Me.SearchButton2.Name = "btn_select"
-        Me.SearchButton2.Size = New System.Drawing.Size(98, 27)
-        Me.SearchButton2.TabIndex = 131
-        Me.SearchButton2.Text = "고객경로제한확인"
-        Me.SearchButton2.UseVisualStyleBackColor = False
+        Me.ExcelButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ExcelButton.Location = New System.Drawing.Point(880, 5)
+        Me.ExcelButton.Name = "btn_select"
+        Me.ExcelButton.Size = New System.Drawing.Size(98, 27)
+        Me.ExcelButton.TabIndex = 131
+        Me.ExcelButton.Text = "고객경로제한확인"
+        Me.ExcelButton.UseVisualStyleBackColor = False
         '
         'SummaryPanel
         '
         Me.SummaryPanel.Controls.Add(Me.GetDepositorTextBox)
         Me.SummaryPanel.Controls.Add(Me.BalanceLabel2)
-        Me.SummaryPanel.Controls.Add(Me.SearchButton2)
-        Me.SummaryPanel.Controls.Add(Me.ExportButton2)
+        Me.SummaryPanel.Controls.Add(Me.ExcelButton)
+        Me.SummaryPanel.Controls.Add(Me.SearchButton)
         Me.SummaryPanel.Controls.Add(Me.StartDateMaskBox)
         Me.SummaryPanel.Controls.Add(Me.EndDateMaskBox)
         Me.SummaryPanel.Controls.Add(Me.StatusLabel)
@@ -325,15 +325,15 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.BalanceLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.BalanceLabel2.Visible = False
         '
-        'ExportButton2
+        'SearchButton
         '
-        Me.ExportButton2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ExportButton2.Location = New System.Drawing.Point(229, 5)
-        Me.ExportButton2.Name = "Button46"
-        Me.ExportButton2.Size = New System.Drawing.Size(140, 27)
-        Me.ExportButton2.TabIndex = 116
-        Me.ExportButton2.Text = "쇼핑몰매출지표 일괄변경"
-        Me.ExportButton2.UseVisualStyleBackColor = False
+        Me.SearchButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.SearchButton.Location = New System.Drawing.Point(229, 5)
+        Me.SearchButton.Name = "Button46"
+        Me.SearchButton.Size = New System.Drawing.Size(140, 27)
+        Me.SearchButton.TabIndex = 116
+        Me.SearchButton.Text = "쇼핑몰매출지표 일괄변경"
+        Me.SearchButton.UseVisualStyleBackColor = False
         '
         'MainTabs
         '
@@ -1011,10 +1011,10 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         '
         'WithdrawalTab
         '
-        Me.WithdrawalTab.Controls.Add(Me.PrintButton)
-        Me.WithdrawalTab.Controls.Add(Me.CloseButton)
+        Me.WithdrawalTab.Controls.Add(Me.DailyStatsButton)
+        Me.WithdrawalTab.Controls.Add(Me.DailyDepositButton)
         Me.WithdrawalTab.Controls.Add(Me.MonthCombo)
-        Me.WithdrawalTab.Controls.Add(Me.LogoBox)
+        Me.WithdrawalTab.Controls.Add(Me.ExcelPictureBox)
         Me.WithdrawalTab.Controls.Add(Me.FeeGrid)
         Me.WithdrawalTab.Controls.Add(Me.InterestGrid)
         Me.WithdrawalTab.Controls.Add(Me.PendingGrid)
@@ -1025,25 +1025,25 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.WithdrawalTab.Text = "less건(현황)"
         Me.WithdrawalTab.UseVisualStyleBackColor = True
         '
-        'PrintButton
+        'DailyStatsButton
         '
-        Me.PrintButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.PrintButton.Location = New System.Drawing.Point(168, 5)
-        Me.PrintButton.Name = "Button37"
-        Me.PrintButton.Size = New System.Drawing.Size(90, 26)
-        Me.PrintButton.TabIndex = 63
-        Me.PrintButton.Text = "MQTT 연결"
-        Me.PrintButton.UseVisualStyleBackColor = False
+        Me.DailyStatsButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.DailyStatsButton.Location = New System.Drawing.Point(168, 5)
+        Me.DailyStatsButton.Name = "Button37"
+        Me.DailyStatsButton.Size = New System.Drawing.Size(90, 26)
+        Me.DailyStatsButton.TabIndex = 63
+        Me.DailyStatsButton.Text = "MQTT 연결"
+        Me.DailyStatsButton.UseVisualStyleBackColor = False
         '
-        'CloseButton
+        'DailyDepositButton
         '
-        Me.CloseButton.Location = New System.Drawing.Point(447, 6)
-        Me.CloseButton.Name = "Button36"
-        Me.CloseButton.Size = New System.Drawing.Size(109, 21)
-        Me.CloseButton.TabIndex = 62
-        Me.CloseButton.Text = "MQTT 연결"
-        Me.CloseButton.UseVisualStyleBackColor = True
-        Me.CloseButton.Visible = False
+        Me.DailyDepositButton.Location = New System.Drawing.Point(447, 6)
+        Me.DailyDepositButton.Name = "Button36"
+        Me.DailyDepositButton.Size = New System.Drawing.Size(109, 21)
+        Me.DailyDepositButton.TabIndex = 62
+        Me.DailyDepositButton.Text = "MQTT 연결"
+        Me.DailyDepositButton.UseVisualStyleBackColor = True
+        Me.DailyDepositButton.Visible = False
         '
         'MonthCombo
         '
@@ -1054,14 +1054,14 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.MonthCombo.Size = New System.Drawing.Size(92, 20)
         Me.MonthCombo.TabIndex = 60
         '
-        'LogoBox
+        'ExcelPictureBox
         '
-        Me.LogoBox.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.LogoBox.Location = New System.Drawing.Point(302, 4)
-        Me.LogoBox.Name = "PictureBox1"
-        Me.LogoBox.Size = New System.Drawing.Size(91, 27)
-        Me.LogoBox.TabIndex = 61
-        Me.LogoBox.TabStop = False
+        Me.ExcelPictureBox.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.ExcelPictureBox.Location = New System.Drawing.Point(302, 4)
+        Me.ExcelPictureBox.Name = "PictureBox1"
+        Me.ExcelPictureBox.Size = New System.Drawing.Size(91, 27)
+        Me.ExcelPictureBox.TabIndex = 61
+        Me.ExcelPictureBox.TabStop = False
         '
         'FeeGrid
         '
@@ -2133,7 +2133,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         CType(Me.BalanceGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DetailGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.WithdrawalTab.ResumeLayout(False)
-        CType(Me.LogoBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ExcelPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.FeeGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.InterestGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PendingGrid, System.ComponentModel.ISupportInitialize).EndInit()
