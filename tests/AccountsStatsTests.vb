@@ -1486,7 +1486,7 @@ Public Class VirtualAccountHistory2018Tests
             form.MonthCombo.Items.Add(month)
             form.MonthCombo.Text = month
             form.가상계좌_통계_일별통계_한달일자_기본세팅하기()
-            Assert.Equal({month & "-01", "0", "0", "0"}, GridText(form.PendingGrid).Last().Take(4).ToArray())
+            Assert.Equal({month & "-01", "0", "0", "0"}, GridText(form.DailyStatsGrid).Last().Take(4).ToArray())
         Finally
             RemoveHandler Application.ThreadException, handler
             form.Dispose()

@@ -18,7 +18,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
     Friend WithEvents LedgerGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DepositGrid As System.Windows.Forms.DataGridView
     Friend WithEvents WithdrawalTab As System.Windows.Forms.TabPage
-    Friend WithEvents PendingGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents DailyStatsGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DailyDepositButton As System.Windows.Forms.Button
     Friend WithEvents MonthCombo As System.Windows.Forms.ComboBox
     Friend WithEvents ExcelPictureBox As System.Windows.Forms.PictureBox

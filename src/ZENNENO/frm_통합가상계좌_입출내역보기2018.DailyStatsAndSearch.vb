@@ -12,7 +12,7 @@ Namespace ZENNENO
 
             ' Clearing first makes sure no rows or values from a previously shown month remain
             ' once the new row count is set.
-            PendingGrid().RowCount = 0
+            DailyStatsGrid().RowCount = 0
             Dim 연도, i列, 월, 주차, 일자, 증가_일자개수 As Integer
             Dim 전체_건수, 전체_금액 As Long
             Dim START_YMD, END_YMD As String
@@ -46,9 +46,9 @@ Namespace ZENNENO
             End If
 
             ' The rows have to exist before the loop below addresses them by index.
-            PendingGrid().RowCount = 시작_일자
+            DailyStatsGrid().RowCount = 시작_일자
 
-            PendingGrid().ClearSelection()
+            DailyStatsGrid().ClearSelection()
             Dim K As Integer
 
             Dim 대상_날짜 As String
@@ -56,17 +56,17 @@ Namespace ZENNENO
             ' row and the latest day sits at the top.
             For K = 0 To 시작_일자 - 1
                 대상_날짜 = MonthCombo().Text & "-" & Mid(Trim(Str(100 + K + 1)), 2, 2)
-                PendingGrid().Rows(시작_일자 - 1 - K).Cells(0).Value = 대상_날짜
-                PendingGrid().Rows(시작_일자 - 1 - K).Cells(1).Value = 0
-                PendingGrid().Rows(시작_일자 - 1 - K).Cells(2).Value = 0
-                PendingGrid().Rows(시작_일자 - 1 - K).Cells(3).Value = 0
+                DailyStatsGrid().Rows(시작_일자 - 1 - K).Cells(0).Value = 대상_날짜
+                DailyStatsGrid().Rows(시작_일자 - 1 - K).Cells(1).Value = 0
+                DailyStatsGrid().Rows(시작_일자 - 1 - K).Cells(2).Value = 0
+                DailyStatsGrid().Rows(시작_일자 - 1 - K).Cells(3).Value = 0
 
-                PendingGrid().Rows(시작_일자 - 1 - K).Cells(0).Style.BackColor = Color.White
-                PendingGrid().Rows(시작_일자 - 1 - K).Cells(1).Style.BackColor = Color.White
-                PendingGrid().Rows(시작_일자 - 1 - K).Cells(2).Style.BackColor = Color.White
+                DailyStatsGrid().Rows(시작_일자 - 1 - K).Cells(0).Style.BackColor = Color.White
+                DailyStatsGrid().Rows(시작_일자 - 1 - K).Cells(1).Style.BackColor = Color.White
+                DailyStatsGrid().Rows(시작_일자 - 1 - K).Cells(2).Style.BackColor = Color.White
                 ' The last column gets a different background so it stands apart from the three
                 ' zeroed value columns.
-                PendingGrid().Rows(시작_일자 - 1 - K).Cells(3).Style.BackColor = Color.WhiteSmoke
+                DailyStatsGrid().Rows(시작_일자 - 1 - K).Cells(3).Style.BackColor = Color.WhiteSmoke
             Next
 
 
@@ -193,13 +193,13 @@ Namespace ZENNENO
 
         End Sub
 
-        Private Sub OnDailyGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles PendingGrid.CellMouseDown
+        Private Sub OnDailyGridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DailyStatsGrid.CellMouseDown
 
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
-            PendingGrid().CurrentCell = PendingGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
+            DailyStatsGrid().CurrentCell = DailyStatsGrid().Rows(e.RowIndex).Cells(e.ColumnIndex)
 
             Dim s_기준_날짜 As String
-            s_기준_날짜 = PendingGrid().CurrentRow.Cells(0).Value.ToString.Trim
+            s_기준_날짜 = DailyStatsGrid().CurrentRow.Cells(0).Value.ToString.Trim
 
             가상계좌_일자별_기사상점_상세내역보기_20181010(s_기준_날짜)
         End Sub

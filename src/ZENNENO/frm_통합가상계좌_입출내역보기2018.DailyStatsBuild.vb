@@ -60,21 +60,21 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
             Me.FeeGrid.ClearSelection()
 
-            For i = 0 To Me.PendingGrid.RowCount - 1
+            For i = 0 To Me.DailyStatsGrid.RowCount - 1
                 For k = 0 To Me.FeeGrid.RowCount - 1
-                    If Me.PendingGrid.Rows(i).Cells(0).Value = Me.FeeGrid.Rows(k).Cells(0).Value Then
+                    If Me.DailyStatsGrid.Rows(i).Cells(0).Value = Me.FeeGrid.Rows(k).Cells(0).Value Then
 
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975442)).Value = Me.FeeGrid.Rows(k).Cells(1).Value
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975468)).Value = Me.FeeGrid.Rows(k).Cells(2).Value
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975494)).Value = Me.FeeGrid.Rows(k).Cells(3).Value
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975520)).Value = Me.FeeGrid.Rows(k).Cells(4).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975442)).Value = Me.FeeGrid.Rows(k).Cells(1).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975468)).Value = Me.FeeGrid.Rows(k).Cells(2).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975494)).Value = Me.FeeGrid.Rows(k).Cells(3).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975520)).Value = Me.FeeGrid.Rows(k).Cells(4).Value
 
                         y_결제총건수 = y_결제총건수 + Me.FeeGrid.Rows(k).Cells(1).Value
                         y_총금액 = y_총금액 + Me.FeeGrid.Rows(k).Cells(2).Value
                         y_입금액 = y_입금액 + Me.FeeGrid.Rows(k).Cells(3).Value
                         y_현금입금액 = y_현금입금액 + Me.FeeGrid.Rows(k).Cells(4).Value
 
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975544)).Value = Me.FeeGrid.Rows(k).Cells(2).Value + Me.FeeGrid.Rows(k).Cells(3).Value - Me.FeeGrid.Rows(k).Cells(1).Value - Me.FeeGrid.Rows(k).Cells(4).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975544)).Value = Me.FeeGrid.Rows(k).Cells(2).Value + Me.FeeGrid.Rows(k).Cells(3).Value - Me.FeeGrid.Rows(k).Cells(1).Value - Me.FeeGrid.Rows(k).Cells(4).Value
 
                         Exit For
                     End If
@@ -84,40 +84,40 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         End If
 
 
-        Me.PendingGrid.Rows.Insert(0, 1)
+        Me.DailyStatsGrid.Rows.Insert(0, 1)
 
-        Me.PendingGrid.Rows(0).Cells(0).Value = "총계"
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975578)).Value = y_결제총건수
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975604)).Value = y_총금액
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975630)).Value = y_입금액
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975656)).Value = y_현금입금액
+        Me.DailyStatsGrid.Rows(0).Cells(0).Value = "총계"
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975578)).Value = y_결제총건수
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975604)).Value = y_총금액
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975630)).Value = y_입금액
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975656)).Value = y_현금입금액
 
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975680)).Value = y_총금액 + y_입금액 - y_결제총건수 - y_현금입금액
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975680)).Value = y_총금액 + y_입금액 - y_결제총건수 - y_현금입금액
 
-
-        '---------------------------------------------------------------------------------
-        Me.PendingGrid.Rows(0).Cells(0).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(1).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(2).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(3).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(4).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(5).Style.BackColor = Color.FromArgb(255, 230, 230)
 
         '---------------------------------------------------------------------------------
+        Me.DailyStatsGrid.Rows(0).Cells(0).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(1).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(2).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(3).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(4).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(5).Style.BackColor = Color.FromArgb(255, 230, 230)
 
-        Me.PendingGrid.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Me.PendingGrid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Me.PendingGrid.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Me.PendingGrid.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Me.PendingGrid.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        '---------------------------------------------------------------------------------
 
-        Me.PendingGrid.Columns(1).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975706)
-        Me.PendingGrid.Columns(2).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975736)
-        Me.PendingGrid.Columns(3).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975766)
-        Me.PendingGrid.Columns(4).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975796)
-        Me.PendingGrid.Columns(5).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975826)
+        Me.DailyStatsGrid.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.DailyStatsGrid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.DailyStatsGrid.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.DailyStatsGrid.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.DailyStatsGrid.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-        Me.PendingGrid.ClearSelection()
+        Me.DailyStatsGrid.Columns(1).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975706)
+        Me.DailyStatsGrid.Columns(2).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975736)
+        Me.DailyStatsGrid.Columns(3).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975766)
+        Me.DailyStatsGrid.Columns(4).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975796)
+        Me.DailyStatsGrid.Columns(5).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975826)
+
+        Me.DailyStatsGrid.ClearSelection()
 
     End Sub
 

@@ -131,7 +131,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.ExcelPictureBox = New System.Windows.Forms.PictureBox()
         Me.FeeGrid = New System.Windows.Forms.DataGridView()
         Me.InterestGrid = New System.Windows.Forms.DataGridView()
-        Me.PendingGrid = New System.Windows.Forms.DataGridView()
+        Me.DailyStatsGrid = New System.Windows.Forms.DataGridView()
         Me.GetDateColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GetTimeColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GetAmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -226,7 +226,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         DirectCast(Me.ExcelPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         DirectCast(Me.FeeGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         DirectCast(Me.InterestGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        DirectCast(Me.PendingGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        DirectCast(Me.DailyStatsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.AuxTab.SuspendLayout()
         Me.GetDetailTabControl.SuspendLayout()
         Me.GetInquiryTabPage.SuspendLayout()
@@ -1017,7 +1017,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.WithdrawalTab.Controls.Add(Me.ExcelPictureBox)
         Me.WithdrawalTab.Controls.Add(Me.FeeGrid)
         Me.WithdrawalTab.Controls.Add(Me.InterestGrid)
-        Me.WithdrawalTab.Controls.Add(Me.PendingGrid)
+        Me.WithdrawalTab.Controls.Add(Me.DailyStatsGrid)
         Me.WithdrawalTab.Location = New System.Drawing.Point(4, 39)
         Me.WithdrawalTab.Name = "TabPage38"
         Me.WithdrawalTab.Size = New System.Drawing.Size(1318, 666)
@@ -1109,15 +1109,15 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         Me.InterestGrid.Size = New System.Drawing.Size(805, 624)
         Me.InterestGrid.TabIndex = 58
         '
-        'PendingGrid
+        'DailyStatsGrid
         '
-        Me.PendingGrid.AllowUserToAddRows = False
-        Me.PendingGrid.AllowUserToDeleteRows = False
-        Me.PendingGrid.AllowUserToResizeColumns = False
-        Me.PendingGrid.AllowUserToResizeRows = False
-        Me.PendingGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.DailyStatsGrid.AllowUserToAddRows = False
+        Me.DailyStatsGrid.AllowUserToDeleteRows = False
+        Me.DailyStatsGrid.AllowUserToResizeColumns = False
+        Me.DailyStatsGrid.AllowUserToResizeRows = False
+        Me.DailyStatsGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.PendingGrid.BackgroundColor = System.Drawing.Color.White
+        Me.DailyStatsGrid.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle5.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle5.Font = New System.Drawing.Font("맑은 고딕", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -1125,18 +1125,18 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         DataGridViewCellStyle5.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.PendingGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle5
-        Me.PendingGrid.ColumnHeadersHeight = 26
-        Me.PendingGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.PendingGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.GetDateColumn2, Me.GetTimeColumn2, Me.GetAmountColumn, Me.GetBalanceColumn3, Me.GetDescriptionColumn3, Me.GetReferenceColumn})
-        Me.PendingGrid.Location = New System.Drawing.Point(3, 33)
-        Me.PendingGrid.Name = "DataGridView29"
-        Me.PendingGrid.ReadOnly = True
-        Me.PendingGrid.RowHeadersVisible = False
-        Me.PendingGrid.RowTemplate.Height = 23
-        Me.PendingGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.PendingGrid.Size = New System.Drawing.Size(504, 625)
-        Me.PendingGrid.TabIndex = 55
+        Me.DailyStatsGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle5
+        Me.DailyStatsGrid.ColumnHeadersHeight = 26
+        Me.DailyStatsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.DailyStatsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.GetDateColumn2, Me.GetTimeColumn2, Me.GetAmountColumn, Me.GetBalanceColumn3, Me.GetDescriptionColumn3, Me.GetReferenceColumn})
+        Me.DailyStatsGrid.Location = New System.Drawing.Point(3, 33)
+        Me.DailyStatsGrid.Name = "DataGridView29"
+        Me.DailyStatsGrid.ReadOnly = True
+        Me.DailyStatsGrid.RowHeadersVisible = False
+        Me.DailyStatsGrid.RowTemplate.Height = 23
+        Me.DailyStatsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DailyStatsGrid.Size = New System.Drawing.Size(504, 625)
+        Me.DailyStatsGrid.TabIndex = 55
         '
         'GetDateColumn2
         '
@@ -2136,7 +2136,7 @@ Partial Class frm_통합가상계좌_입출내역보기2018
         CType(Me.ExcelPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.FeeGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.InterestGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PendingGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DailyStatsGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.AuxTab.ResumeLayout(False)
         Me.GetDetailTabControl.ResumeLayout(False)
         Me.GetInquiryTabPage.ResumeLayout(False)
