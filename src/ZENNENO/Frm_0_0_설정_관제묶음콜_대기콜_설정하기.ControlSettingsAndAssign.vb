@@ -37,8 +37,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         End If
 
         ' Fix drops any fraction, so an entry of 12.7 is stored as 12.
-        MaxCallCount = Fix(GetWaitTimeInput().TextNoComma)
-        SecondaryLimit = Fix(GetWaitLimitInput().TextNoComma)
+        MaxCallCount = Fix(GetMinDistanceSettingInput().TextNoComma)
+        SecondaryLimit = Fix(GetMaxDistanceSettingInput().TextNoComma)
 
         ' The wait-call checkbox is kept equal to this checkbox on every save.
         If GetManualCallCheckBox().Checked = True Then
@@ -50,8 +50,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         End If
 
         ' The group size is also copied into the distance input, so both show the same number.
-        GroupSize = Fix(GetGroupSizeInput().TextNoComma)
-        GetDistanceInput().Text = GroupSize
+        GroupSize = Fix(GetWaitingCallCountSettingInput().TextNoComma)
+        GetWaitingCallCountInput().Text = GroupSize
 
         If GetPriorityCheckBox().Checked = True Then
             AutoCloseEnabled = True
@@ -189,10 +189,10 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         End If
 
         ' Each of the two numbers fills two inputs at once.
-        GetMinCallsInput().Text = MaxCallCount
-        GetMaxCallsInput().Text = SecondaryLimit
-        GetWaitTimeInput().Text = MaxCallCount
-        GetWaitLimitInput().Text = SecondaryLimit
+        GetMinDistanceInput().Text = MaxCallCount
+        GetMaxDistanceInput().Text = SecondaryLimit
+        GetMinDistanceSettingInput().Text = MaxCallCount
+        GetMaxDistanceSettingInput().Text = SecondaryLimit
 
         GetGroupCallCheckBox().Checked = UseRangeFilter
 
@@ -204,7 +204,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             GetPriorityPanel().Enabled = False
         End If
 
-        GetGroupSizeInput().Text = GroupSize
+        GetWaitingCallCountSettingInput().Text = GroupSize
 
         GetPriorityCheckBox().Checked = AutoCloseEnabled
 

@@ -34,12 +34,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Friend WithEvents GroupCallCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents DistanceCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents SlipContentTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents DistanceInput As NumberInputControl.NumberInput
-    Friend WithEvents MinCallsInput As NumberInputControl.NumberInput
-    Friend WithEvents MaxCallsInput As NumberInputControl.NumberInput
-    Friend WithEvents WaitTimeInput As NumberInputControl.NumberInput
-    Friend WithEvents WaitLimitInput As NumberInputControl.NumberInput
-    Friend WithEvents GroupSizeInput As NumberInputControl.NumberInput
+    Friend WithEvents WaitingCallCountInput As NumberInputControl.NumberInput
+    Friend WithEvents MinDistanceInput As NumberInputControl.NumberInput
+    Friend WithEvents MaxDistanceInput As NumberInputControl.NumberInput
+    Friend WithEvents MinDistanceSettingInput As NumberInputControl.NumberInput
+    Friend WithEvents MaxDistanceSettingInput As NumberInputControl.NumberInput
+    Friend WithEvents WaitingCallCountSettingInput As NumberInputControl.NumberInput
     Friend WithEvents PriorityInput As NumberInputControl.NumberInput
     Friend WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Btn_UIStart_B2_콜묶음_설정_잡기 As System.Windows.Forms.ToolStripMenuItem
@@ -105,8 +105,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Return DistanceCheckBox
     End Function
 
-    Private Function GetDistanceInput() As NumberInputControl.NumberInput
-        Return DistanceInput
+    Private Function GetWaitingCallCountInput() As NumberInputControl.NumberInput
+        Return WaitingCallCountInput
     End Function
 
     Private Function GetEnableCheckBox() As System.Windows.Forms.CheckBox
@@ -121,8 +121,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Return GroupPanel
     End Function
 
-    Private Function GetGroupSizeInput() As NumberInputControl.NumberInput
-        Return GroupSizeInput
+    Private Function GetWaitingCallCountSettingInput() As NumberInputControl.NumberInput
+        Return WaitingCallCountSettingInput
     End Function
 
     Private Function GetHeaderLabel() As System.Windows.Forms.Label
@@ -137,8 +137,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Return MapBrowser
     End Function
 
-    Private Function GetMaxCallsInput() As NumberInputControl.NumberInput
-        Return MaxCallsInput
+    Private Function GetMaxDistanceInput() As NumberInputControl.NumberInput
+        Return MaxDistanceInput
     End Function
 
     Private Function GetMenuItemExport() As System.Windows.Forms.ToolStripMenuItem
@@ -161,8 +161,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Return SelectAllMenuItem
     End Function
 
-    Private Function GetMinCallsInput() As NumberInputControl.NumberInput
-        Return MinCallsInput
+    Private Function GetMinDistanceInput() As NumberInputControl.NumberInput
+        Return MinDistanceInput
     End Function
 
     Private Function GetModeLabel() As System.Windows.Forms.Label
@@ -257,12 +257,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Return StatusTimer
     End Function
 
-    Private Function GetWaitLimitInput() As NumberInputControl.NumberInput
-        Return WaitLimitInput
+    Private Function GetMaxDistanceSettingInput() As NumberInputControl.NumberInput
+        Return MaxDistanceSettingInput
     End Function
 
-    Private Function GetWaitTimeInput() As NumberInputControl.NumberInput
-        Return WaitTimeInput
+    Private Function GetMinDistanceSettingInput() As NumberInputControl.NumberInput
+        Return MinDistanceSettingInput
     End Function
 
     Private Function get_AutoAssignCheckBox() As System.Windows.Forms.CheckBox

@@ -80,10 +80,10 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             If GetEnableCheckBox().Checked = True Then
                 ' Both bounds at zero means no distance filter. Otherwise the range is inclusive,
                 ' e.g. min 3 and max 5 keep 3, 4 and 5.
-                If Fix(GetMinCallsInput().TextNoComma) = 0 And Fix(GetMaxCallsInput().TextNoComma) = 0 Then
+                If Fix(GetMinDistanceInput().TextNoComma) = 0 And Fix(GetMaxDistanceInput().TextNoComma) = 0 Then
                     행_검색됨 = True
                 Else
-                    If S_거리숫자 <= Fix(GetMaxCallsInput().TextNoComma) And S_거리숫자 >= Fix(GetMinCallsInput().TextNoComma) Then
+                    If S_거리숫자 <= Fix(GetMaxDistanceInput().TextNoComma) And S_거리숫자 >= Fix(GetMinDistanceInput().TextNoComma) Then
                         행_검색됨 = True
                     End If
                 End If
@@ -93,7 +93,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
             ' The inner loop runs once per group-call row, so the work grows as group rows times
             ' waiting rows.
-            If Me.GroupingEnabled = True And Fix(GetDistanceInput().TextNoComma) > 0 Then
+            If Me.GroupingEnabled = True And Fix(GetWaitingCallCountInput().TextNoComma) > 0 Then
 
                 S_시작GPS경도 = GroupCallGrid.Rows(줄번호).Cells("출-경도").Value.ToString.Trim
                 S_시작GPS위도 = GroupCallGrid.Rows(줄번호).Cells("출-위도").Value.ToString.Trim

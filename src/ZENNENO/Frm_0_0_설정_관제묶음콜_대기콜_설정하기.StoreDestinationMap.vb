@@ -194,7 +194,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         End If
 
         ' Fix truncates toward zero: 3.7 becomes 3, and -3.7 becomes -3.
-        i_현재_대기콜_건수 = Fix(GetDistanceInput().TextNoComma)
+        i_현재_대기콜_건수 = Fix(GetWaitingCallCountInput().TextNoComma)
 
         Dim S_대기콜XML As String = ""
         기사_전체기사_위치_지도표시하기_20250625__상점보기조건(S_대기콜XML)

@@ -57,15 +57,15 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.AutoClickCheckBox = New System.Windows.Forms.CheckBox()
         Me.CheckBoxWaitCall = New System.Windows.Forms.CheckBox()
         Me.GroupCallCheckBox = New System.Windows.Forms.CheckBox()
-        Me.WaitTimeInput = New NumberInputControl.NumberInput()
-        Me.WaitLimitInput = New NumberInputControl.NumberInput()
-        Me.MinCallsInput = New NumberInputControl.NumberInput()
-        Me.MaxCallsInput = New NumberInputControl.NumberInput()
+        Me.MinDistanceSettingInput = New NumberInputControl.NumberInput()
+        Me.MaxDistanceSettingInput = New NumberInputControl.NumberInput()
+        Me.MinDistanceInput = New NumberInputControl.NumberInput()
+        Me.MaxDistanceInput = New NumberInputControl.NumberInput()
         Me.PriorityCheckBox = New System.Windows.Forms.CheckBox()
         Me.DistanceCheckBox = New System.Windows.Forms.CheckBox()
         Me.PriorityInput = New NumberInputControl.NumberInput()
-        Me.DistanceInput = New NumberInputControl.NumberInput()
-        Me.GroupSizeInput = New NumberInputControl.NumberInput()
+        Me.WaitingCallCountInput = New NumberInputControl.NumberInput()
+        Me.WaitingCallCountSettingInput = New NumberInputControl.NumberInput()
         Me.ReserveCheckBox = New System.Windows.Forms.CheckBox()
         Me.HoldCheckBox = New System.Windows.Forms.CheckBox()
         Me.ShowAllCheckBox = New System.Windows.Forms.CheckBox()
@@ -479,33 +479,33 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.GroupCallCheckBox.Text = "GroupCallCheckBox"
         Me.SettingsPanel2.Controls.Add(Me.GroupCallCheckBox)
         '
-        ' WaitTimeInput
+        ' MinDistanceSettingInput
         '
-        Me.WaitTimeInput.Location = New System.Drawing.Point(8, 128)
-        Me.WaitTimeInput.Name = "WaitTimeInput"
-        Me.WaitTimeInput.Size = New System.Drawing.Size(90, 22)
-        Me.SettingsPanel2.Controls.Add(Me.WaitTimeInput)
+        Me.MinDistanceSettingInput.Location = New System.Drawing.Point(8, 128)
+        Me.MinDistanceSettingInput.Name = "MinDistanceSettingInput"
+        Me.MinDistanceSettingInput.Size = New System.Drawing.Size(90, 22)
+        Me.SettingsPanel2.Controls.Add(Me.MinDistanceSettingInput)
         '
-        ' WaitLimitInput
+        ' MaxDistanceSettingInput
         '
-        Me.WaitLimitInput.Location = New System.Drawing.Point(8, 158)
-        Me.WaitLimitInput.Name = "WaitLimitInput"
-        Me.WaitLimitInput.Size = New System.Drawing.Size(90, 22)
-        Me.SettingsPanel2.Controls.Add(Me.WaitLimitInput)
+        Me.MaxDistanceSettingInput.Location = New System.Drawing.Point(8, 158)
+        Me.MaxDistanceSettingInput.Name = "MaxDistanceSettingInput"
+        Me.MaxDistanceSettingInput.Size = New System.Drawing.Size(90, 22)
+        Me.SettingsPanel2.Controls.Add(Me.MaxDistanceSettingInput)
         '
-        ' MinCallsInput
+        ' MinDistanceInput
         '
-        Me.MinCallsInput.Location = New System.Drawing.Point(8, 188)
-        Me.MinCallsInput.Name = "MinCallsInput"
-        Me.MinCallsInput.Size = New System.Drawing.Size(90, 22)
-        Me.SettingsPanel2.Controls.Add(Me.MinCallsInput)
+        Me.MinDistanceInput.Location = New System.Drawing.Point(8, 188)
+        Me.MinDistanceInput.Name = "MinDistanceInput"
+        Me.MinDistanceInput.Size = New System.Drawing.Size(90, 22)
+        Me.SettingsPanel2.Controls.Add(Me.MinDistanceInput)
         '
-        ' MaxCallsInput
+        ' MaxDistanceInput
         '
-        Me.MaxCallsInput.Location = New System.Drawing.Point(8, 218)
-        Me.MaxCallsInput.Name = "MaxCallsInput"
-        Me.MaxCallsInput.Size = New System.Drawing.Size(90, 22)
-        Me.SettingsPanel2.Controls.Add(Me.MaxCallsInput)
+        Me.MaxDistanceInput.Location = New System.Drawing.Point(8, 218)
+        Me.MaxDistanceInput.Name = "MaxDistanceInput"
+        Me.MaxDistanceInput.Size = New System.Drawing.Size(90, 22)
+        Me.SettingsPanel2.Controls.Add(Me.MaxDistanceInput)
         '
         ' PriorityCheckBox
         '
@@ -530,19 +530,19 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.PriorityInput.Size = New System.Drawing.Size(90, 22)
         Me.PriorityPanel.Controls.Add(Me.PriorityInput)
         '
-        ' DistanceInput
+        ' WaitingCallCountInput
         '
-        Me.DistanceInput.Location = New System.Drawing.Point(8, 98)
-        Me.DistanceInput.Name = "DistanceInput"
-        Me.DistanceInput.Size = New System.Drawing.Size(90, 22)
-        Me.PriorityPanel.Controls.Add(Me.DistanceInput)
+        Me.WaitingCallCountInput.Location = New System.Drawing.Point(8, 98)
+        Me.WaitingCallCountInput.Name = "WaitingCallCountInput"
+        Me.WaitingCallCountInput.Size = New System.Drawing.Size(90, 22)
+        Me.PriorityPanel.Controls.Add(Me.WaitingCallCountInput)
         '
-        ' GroupSizeInput
+        ' WaitingCallCountSettingInput
         '
-        Me.GroupSizeInput.Location = New System.Drawing.Point(8, 128)
-        Me.GroupSizeInput.Name = "GroupSizeInput"
-        Me.GroupSizeInput.Size = New System.Drawing.Size(90, 22)
-        Me.PriorityPanel.Controls.Add(Me.GroupSizeInput)
+        Me.WaitingCallCountSettingInput.Location = New System.Drawing.Point(8, 128)
+        Me.WaitingCallCountSettingInput.Name = "WaitingCallCountSettingInput"
+        Me.WaitingCallCountSettingInput.Size = New System.Drawing.Size(90, 22)
+        Me.PriorityPanel.Controls.Add(Me.WaitingCallCountSettingInput)
         '
         ' ReserveCheckBox
         '
