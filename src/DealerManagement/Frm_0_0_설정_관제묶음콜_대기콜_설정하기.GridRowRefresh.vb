@@ -323,11 +323,11 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
                 ' These counts come from the full call list, except 현재배차차수 and 특이콜건수, which are
                 ' counted in the fill loop over every row.
-                GetModeLabel().Text = 현재배차차수
+                GetDispatchRoundLabel().Text = 현재배차차수
                 GetRangeLabel().Text = 십분전건수_AF
                 GetNoticeLabel().Text = 십분전건수_AD
                 GetCountLabel().Text = 십분후건수_AD
-                GetHeaderLabel().Text = 특이콜건수
+                GetSpecialCallCountLabel().Text = 특이콜건수
 
                 _isAdding = False
 

@@ -26,7 +26,7 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Friend WithEvents TextColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents CallGrid2 As System.Windows.Forms.DataGridView
+    Friend WithEvents AgencyMarkerGrid As System.Windows.Forms.DataGridView
     Friend WithEvents MenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SettingsTabs As System.Windows.Forms.TabControl
     Friend WithEvents FirstTabPage As System.Windows.Forms.TabPage

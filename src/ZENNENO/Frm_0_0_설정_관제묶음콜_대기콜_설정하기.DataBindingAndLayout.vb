@@ -42,13 +42,13 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 	Private Sub OnSearchTextChanged(sender As Object, e As EventArgs)
 		' The filter string is rebuilt only when the sort combo text differs from the last key
 		' used. The poll timer below is started on every change either way.
-		If _defaultDispatchKey <> SortComboBox.Text Then
-			If SortComboBox.Text = StringTable.StringTable.GetResourceString(471278) Then
+		If _defaultDispatchKey <> AgencyComboBox.Text Then
+			If AgencyComboBox.Text = StringTable.StringTable.GetResourceString(471278) Then
 				_filterText = _initialFilterText
 			Else
-				_filterText = StringTable.StringTable.GetResourceString(471290) & SortComboBox.Text & StringTable.StringTable.GetResourceString(471296)
+				_filterText = StringTable.StringTable.GetResourceString(471290) & AgencyComboBox.Text & StringTable.StringTable.GetResourceString(471296)
 			End If
-			_defaultDispatchKey = SortComboBox.Text
+			_defaultDispatchKey = AgencyComboBox.Text
 		End If
 		GetPollTimer().Start()
 	End Sub

@@ -152,7 +152,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             MI_숫자 = Frm_0_0대리점관리자용.CheckedListBox_대리점CODE_리스트.Items.Count
 
             If MI_숫자 > 0 Then
-                SortComboBox.Items.Clear()
+                AgencyComboBox.Items.Clear()
                 AgencyKeyList = ""
                 Dim s_쉼표 As String = ""
 
@@ -161,7 +161,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
                     Dim S_출발 As String = Frm_0_0대리점관리자용.CheckedListBox_대리점CODE_리스트.Items(i).ToString
 
-                    SortComboBox.Items.Add(S_출발)
+                    AgencyComboBox.Items.Add(S_출발)
 
                     ' "전체" stays in the combo box but is left out of the key list.
                     If S_출발 = "전체" Then Continue For
@@ -177,7 +177,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             End If
 
 
-            SortComboBox.Text = GlobalState.DatabaseName
+            AgencyComboBox.Text = GlobalState.DatabaseName
 
         Else
 
@@ -279,7 +279,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
                 Exit Sub
             End If
 
-            CallGrid2.DataSource = AgencyTable
+            AgencyMarkerGrid.DataSource = AgencyTable
 
         Catch ex As Exception
             ' After an exception, execution continues to the default icons below.
@@ -291,17 +291,17 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         ProgressIconName = ""   '기본 진행 마커 이미지URL
         WaitIconName = ""   '기본 대기 마커 이미지URL
 
-        If CallGrid2.RowCount > 0 Then
+        If AgencyMarkerGrid.RowCount > 0 Then
 
-            If CallGrid2.RowCount > 0 Then
+            If AgencyMarkerGrid.RowCount > 0 Then
 
                 ' The loop does not stop on a match, so the last matching row wins.
-                For i As Integer = 0 To CallGrid2.RowCount - 1
+                For i As Integer = 0 To AgencyMarkerGrid.RowCount - 1
 
-                    If CallGrid2.Rows(i).Cells("대리점명").Value.ToString.Trim = SelectedGroupName And CallGrid2.Rows(i).Cells("대리점명").Value.ToString.Trim = SelectedGroupName Then
+                    If AgencyMarkerGrid.Rows(i).Cells("대리점명").Value.ToString.Trim = SelectedGroupName And AgencyMarkerGrid.Rows(i).Cells("대리점명").Value.ToString.Trim = SelectedGroupName Then
 
-                        ProgressIconName = CallGrid2.Rows(i).Cells("대리점_진행아이콘").Value.ToString.Trim           '타사 마커 이미지  불러오기 
-                        WaitIconName = CallGrid2.Rows(i).Cells("대리점_대기아이콘").Value.ToString.Trim           '타사 마커 이미지 불러오기 
+                        ProgressIconName = AgencyMarkerGrid.Rows(i).Cells("대리점_진행아이콘").Value.ToString.Trim           '타사 마커 이미지  불러오기 
+                        WaitIconName = AgencyMarkerGrid.Rows(i).Cells("대리점_대기아이콘").Value.ToString.Trim           '타사 마커 이미지 불러오기 
 
                     End If
 
@@ -327,15 +327,15 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         PS_타사_대기아이콘 = ""
         PS_타사_진행아이콘 = ""
 
-        If CallGrid2.RowCount > 0 Then
+        If AgencyMarkerGrid.RowCount > 0 Then
 
-            For i As Integer = 0 To CallGrid2.RowCount - 1
+            For i As Integer = 0 To AgencyMarkerGrid.RowCount - 1
 
                 ' Unlike the icon load above, the first matching row wins here.
-                If CallGrid2.Rows(i).Cells("대리점명").Value.ToString.Trim = s_해당대리점 Then
+                If AgencyMarkerGrid.Rows(i).Cells("대리점명").Value.ToString.Trim = s_해당대리점 Then
 
-                    PS_타사_진행아이콘 = CallGrid2.Rows(i).Cells("대리점_진행아이콘").Value.ToString.Trim           '타사 마커 이미지  불러오기 
-                    PS_타사_대기아이콘 = CallGrid2.Rows(i).Cells("대리점_대기아이콘").Value.ToString.Trim          '타사 마커 이미지 불러오기 
+                    PS_타사_진행아이콘 = AgencyMarkerGrid.Rows(i).Cells("대리점_진행아이콘").Value.ToString.Trim           '타사 마커 이미지  불러오기 
+                    PS_타사_대기아이콘 = AgencyMarkerGrid.Rows(i).Cells("대리점_대기아이콘").Value.ToString.Trim          '타사 마커 이미지 불러오기 
                     Exit Sub
 
                 End If

@@ -44,10 +44,10 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Friend WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Btn_UIStart_B2_콜묶음_설정_잡기 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ButtonApply As System.Windows.Forms.Button
-    Friend WithEvents ModeLabel As System.Windows.Forms.Label
+    Friend WithEvents DispatchRoundLabel As System.Windows.Forms.Label
     Friend WithEvents RangeLabel As System.Windows.Forms.Label
     Friend WithEvents NoticeLabel As System.Windows.Forms.Label
-    Friend WithEvents HeaderLabel As System.Windows.Forms.Label
+    Friend WithEvents SpecialCallCountLabel As System.Windows.Forms.Label
 
     ' The map script runs through eval; the marker label follows the row number unless set.
     Private jsfunctionname As String = "eval"
@@ -125,8 +125,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Return WaitingCallCountSettingInput
     End Function
 
-    Private Function GetHeaderLabel() As System.Windows.Forms.Label
-        Return HeaderLabel
+    Private Function GetSpecialCallCountLabel() As System.Windows.Forms.Label
+        Return SpecialCallCountLabel
     End Function
 
     Private Function GetManualCallCheckBox() As System.Windows.Forms.CheckBox
@@ -165,8 +165,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Return MinDistanceInput
     End Function
 
-    Private Function GetModeLabel() As System.Windows.Forms.Label
-        Return ModeLabel
+    Private Function GetDispatchRoundLabel() As System.Windows.Forms.Label
+        Return DispatchRoundLabel
     End Function
 
     Private Function GetMovablePanelFirst() As MovablePanel

@@ -23,14 +23,14 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.SearchTextBox = New TextBoxHint()
         Me.NumberTextBox = New TextBoxHint()
         Me.FilterTextBox = New TextBoxHint()
-        Me.SortComboBox = New System.Windows.Forms.ComboBox()
+        Me.AgencyComboBox = New System.Windows.Forms.ComboBox()
         Me.ButtonPanel = New System.Windows.Forms.Panel()
         Me.StatusLabel = New System.Windows.Forms.Label()
-        Me.ModeLabel = New System.Windows.Forms.Label()
+        Me.DispatchRoundLabel = New System.Windows.Forms.Label()
         Me.RangeLabel = New System.Windows.Forms.Label()
         Me.NoticeLabel = New System.Windows.Forms.Label()
         Me._countLabel = New System.Windows.Forms.Label()
-        Me.HeaderLabel = New System.Windows.Forms.Label()
+        Me.SpecialCallCountLabel = New System.Windows.Forms.Label()
         Me.WaitingCallGrid = New System.Windows.Forms.DataGridView()
         Me.PanelWaitCall = New System.Windows.Forms.Panel()
         Me.MapBrowser = New System.Windows.Forms.WebBrowser()
@@ -70,7 +70,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.HoldCheckBox = New System.Windows.Forms.CheckBox()
         Me.ShowAllCheckBox = New System.Windows.Forms.CheckBox()
         Me.SlipContentTextBox = New System.Windows.Forms.TextBox()
-        Me.CallGrid2 = New System.Windows.Forms.DataGridView()
+        Me.AgencyMarkerGrid = New System.Windows.Forms.DataGridView()
         Me.HistoryGrid = New System.Windows.Forms.DataGridView()
         Me._components = New System.ComponentModel.Container()
         Me.RowContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
@@ -220,12 +220,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.FilterTextBox.Size = New System.Drawing.Size(150, 22)
         Me.PanelButtons.Controls.Add(Me.FilterTextBox)
         '
-        ' SortComboBox
+        ' AgencyComboBox
         '
-        Me.SortComboBox.Location = New System.Drawing.Point(166, 38)
-        Me.SortComboBox.Name = "SortComboBox"
-        Me.SortComboBox.Size = New System.Drawing.Size(150, 22)
-        Me.PanelButtons.Controls.Add(Me.SortComboBox)
+        Me.AgencyComboBox.Location = New System.Drawing.Point(166, 38)
+        Me.AgencyComboBox.Name = "AgencyComboBox"
+        Me.AgencyComboBox.Size = New System.Drawing.Size(150, 22)
+        Me.PanelButtons.Controls.Add(Me.AgencyComboBox)
         '
         ' ButtonPanel
         '
@@ -242,13 +242,13 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.StatusLabel.Text = "StatusLabel"
         Me.PanelButtons.Controls.Add(Me.StatusLabel)
         '
-        ' ModeLabel
+        ' DispatchRoundLabel
         '
-        Me.ModeLabel.Location = New System.Drawing.Point(186, 136)
-        Me.ModeLabel.Name = "ModeLabel"
-        Me.ModeLabel.Size = New System.Drawing.Size(170, 20)
-        Me.ModeLabel.Text = "ModeLabel"
-        Me.PanelButtons.Controls.Add(Me.ModeLabel)
+        Me.DispatchRoundLabel.Location = New System.Drawing.Point(186, 136)
+        Me.DispatchRoundLabel.Name = "DispatchRoundLabel"
+        Me.DispatchRoundLabel.Size = New System.Drawing.Size(170, 20)
+        Me.DispatchRoundLabel.Text = "ModeLabel"
+        Me.PanelButtons.Controls.Add(Me.DispatchRoundLabel)
         '
         ' RangeLabel
         '
@@ -274,13 +274,13 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me._countLabel.Text = "_countLabel"
         Me.PanelButtons.Controls.Add(Me._countLabel)
         '
-        ' HeaderLabel
+        ' SpecialCallCountLabel
         '
-        Me.HeaderLabel.Location = New System.Drawing.Point(186, 192)
-        Me.HeaderLabel.Name = "HeaderLabel"
-        Me.HeaderLabel.Size = New System.Drawing.Size(170, 20)
-        Me.HeaderLabel.Text = "HeaderLabel"
-        Me.PanelButtons.Controls.Add(Me.HeaderLabel)
+        Me.SpecialCallCountLabel.Location = New System.Drawing.Point(186, 192)
+        Me.SpecialCallCountLabel.Name = "SpecialCallCountLabel"
+        Me.SpecialCallCountLabel.Size = New System.Drawing.Size(170, 20)
+        Me.SpecialCallCountLabel.Text = "HeaderLabel"
+        Me.PanelButtons.Controls.Add(Me.SpecialCallCountLabel)
         '
         ' WaitingCallGrid
         '
@@ -575,12 +575,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.SlipContentTextBox.Size = New System.Drawing.Size(150, 22)
         Me.GroupPanel.Controls.Add(Me.SlipContentTextBox)
         '
-        ' CallGrid2
+        ' AgencyMarkerGrid
         '
-        Me.CallGrid2.Location = New System.Drawing.Point(8, 8)
-        Me.CallGrid2.Name = "CallGrid2"
-        Me.CallGrid2.Size = New System.Drawing.Size(400, 120)
-        Me.RightPanel.Controls.Add(Me.CallGrid2)
+        Me.AgencyMarkerGrid.Location = New System.Drawing.Point(8, 8)
+        Me.AgencyMarkerGrid.Name = "AgencyMarkerGrid"
+        Me.AgencyMarkerGrid.Size = New System.Drawing.Size(400, 120)
+        Me.RightPanel.Controls.Add(Me.AgencyMarkerGrid)
         '
         ' HistoryGrid
         '
@@ -746,7 +746,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         AddHandler SearchTextBox.KeyUp, AddressOf OnSearchKeyUp
         AddHandler NumberTextBox.KeyUp, AddressOf OnCallSearchKeyUp
         AddHandler FilterTextBox.KeyUp, AddressOf OnDriverSearchKeyUp
-        AddHandler SortComboBox.TextChanged, AddressOf OnSearchTextChanged
+        AddHandler AgencyComboBox.TextChanged, AddressOf OnSearchTextChanged
         AddHandler WaitingCallGrid.CellMouseDown, AddressOf OnCellMouseDownShowMenu
         AddHandler WaitingCallGrid.CurrentCellDirtyStateChanged, AddressOf OnCurrentCellDirtyStateChanged
         AddHandler WaitingCallGrid.CellClick, AddressOf OnGridCellClick
