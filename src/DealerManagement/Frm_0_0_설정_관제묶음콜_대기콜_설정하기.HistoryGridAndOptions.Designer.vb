@@ -25,7 +25,7 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
     Friend WithEvents AgencyComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents HistoryGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents ConfirmButton As System.Windows.Forms.Button
+    Friend WithEvents SendMessageButton As System.Windows.Forms.Button
     Friend LoadWorker As System.ComponentModel.BackgroundWorker
 End Class
 End Namespace

@@ -30,10 +30,10 @@ Partial Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Friend WithEvents MenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SettingsTabs As System.Windows.Forms.TabControl
     Friend WithEvents FirstTabPage As System.Windows.Forms.TabPage
-    Friend WithEvents OptionsPanel As System.Windows.Forms.Panel
+    Friend WithEvents MessagePanel As System.Windows.Forms.Panel
     Friend WithEvents SecondTabPage As System.Windows.Forms.TabPage
     Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents NoteBox As System.Windows.Forms.RichTextBox
+    Friend WithEvents MessageContentBox As System.Windows.Forms.RichTextBox
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents MenuItem3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox

@@ -75,10 +75,10 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
         ' The panel is moved onto the form and brought to the front so it draws above the movable
         ' panels.
-        OptionsPanel.Parent = Me
-        OptionsPanel.Top = 100
-        OptionsPanel.Left = 200
-        OptionsPanel.BringToFront()
+        MessagePanel.Parent = Me
+        MessagePanel.Top = 100
+        MessagePanel.Left = 200
+        MessagePanel.BringToFront()
 
         AddHandler GetMovablePanelThird.PanelMoved, AddressOf OnTopPanelMoved
         AddHandler GetMovablePanelFirst.PanelMoved, AddressOf OnTopPanelMoved

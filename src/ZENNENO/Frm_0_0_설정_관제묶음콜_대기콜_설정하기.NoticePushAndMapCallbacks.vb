@@ -9,8 +9,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
     Private Sub btn_삭제_Click(sender As Object, e As EventArgs)
         StatusLabel.Text = ""
-        NoteBox.Text = ""
-        OptionsPanel.Visible = False
+        MessageContentBox.Text = ""
+        MessagePanel.Visible = False
     End Sub
 
     Private Sub ShowSecondaryPanel(sender As Object, e As EventArgs)
@@ -18,8 +18,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         StatusLabel.Text = SecondaryCallId
         ' This places the panel from the third panel's position, for example Left 800 and Width
         ' 300 give 800 - 130 = 670.
-        OptionsPanel.Left = GetMovablePanelThird.Left - (430 - GetMovablePanelThird.Width)
-        OptionsPanel.Visible = True
+        MessagePanel.Left = GetMovablePanelThird.Left - (430 - GetMovablePanelThird.Width)
+        MessagePanel.Visible = True
     End Sub
 
     Public Sub 공지신규전송()
@@ -39,7 +39,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             ' Doubling single quotes keeps the text inside its T-SQL string literal.
             tmpSQL = tmpSQL & vbTab & "'" & Replace(SelectedCallGroup, "'", "''") & "'," & vbNewLine
             tmpSQL = tmpSQL & vbTab & "'" & Replace(Trim(SelectedCallId), "'", "''") & "'," & vbNewLine
-            tmpSQL = tmpSQL & vbTab & "'" & Replace(NoteBox.Text, "'", "''") & "'" & vbNewLine
+            tmpSQL = tmpSQL & vbTab & "'" & Replace(MessageContentBox.Text, "'", "''") & "'" & vbNewLine
 
             tmpSQL = tmpSQL & vbTab & " )" & vbNewLine
 
@@ -54,7 +54,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
             tmpSQL = tmpSQL & "VALUES ( '" & is_now & "'," & vbNewLine
             tmpSQL = tmpSQL & vbTab & " '" & Replace(ReceiptNo, "'", "''") & "'," & vbNewLine
             tmpSQL = tmpSQL & vbTab & " '" & Replace(Trim(SecondaryCallId), "'", "''") & "'," & vbNewLine
-            tmpSQL = tmpSQL & vbTab & " '" & Replace(NoteBox.Text, "'", "''") & "'" & vbNewLine
+            tmpSQL = tmpSQL & vbTab & " '" & Replace(MessageContentBox.Text, "'", "''") & "'" & vbNewLine
 
             tmpSQL = tmpSQL & vbTab & " )" & vbNewLine
 
@@ -127,21 +127,21 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
     Private Sub ShowPrimaryPanel(sender As Object, e As EventArgs)
         _dispatchMode = 1
         StatusLabel.Text = SelectedCallId
-        OptionsPanel.Left = GetMovablePanelFirst.Left + 250
-        OptionsPanel.Visible = True
+        MessagePanel.Left = GetMovablePanelFirst.Left + 250
+        MessagePanel.Visible = True
     End Sub
 
     Private Sub OnSubmitClick(sender As Object, e As EventArgs)
         ' Blank or whitespace-only text is rejected before anything is written.
-        If NoteBox.Text.Trim = "" Then
+        If MessageContentBox.Text.Trim = "" Then
             MsgBox("전송을 하실 메세지를 입력하여 주십시요 !!!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Call 공지신규전송()
 
         StatusLabel.Text = ""
-        NoteBox.Text = ""
-        OptionsPanel.Visible = False
+        MessageContentBox.Text = ""
+        MessagePanel.Visible = False
     End Sub
 
     Private Sub OnAssignRowClick(sender As Object, e As DataGridViewCellMouseEventArgs)

@@ -15,7 +15,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.PanelButtons = New System.Windows.Forms.Panel()
         Me.Panel_대기리스트작업_채움 = New System.Windows.Forms.Panel()
         Me.HostPanel = New System.Windows.Forms.Panel()
-        Me.OptionsPanel = New System.Windows.Forms.Panel()
+        Me.MessagePanel = New System.Windows.Forms.Panel()
         Me.DetailPanel = New System.Windows.Forms.Panel()
         Me.RightPanel = New System.Windows.Forms.Panel()
         Me.GroupCallGrid = New System.Windows.Forms.DataGridView()
@@ -37,10 +37,10 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.ChromiumBrowser = New CefSharp.WinForms.WebView("", New CefSharp.BrowserSettings())
         Me.CallListGrid = New System.Windows.Forms.DataGridView()
         Me.CallGrid = New System.Windows.Forms.DataGridView()
-        Me.NoteBox = New System.Windows.Forms.RichTextBox()
+        Me.MessageContentBox = New System.Windows.Forms.RichTextBox()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
-        Me.ConfirmButton = New System.Windows.Forms.Button()
+        Me.SendMessageButton = New System.Windows.Forms.Button()
         Me.ResetButton = New System.Windows.Forms.Button()
         Me.SettingsPanel = New System.Windows.Forms.Panel()
         Me.SettingsPanel2 = New System.Windows.Forms.Panel()
@@ -163,12 +163,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.HostPanel.Size = New System.Drawing.Size(400, 250)
         Me.Panel_관제아이콘_말풍선.Controls.Add(Me.HostPanel)
         '
-        ' OptionsPanel
+        ' MessagePanel
         '
-        Me.OptionsPanel.Location = New System.Drawing.Point(864, 296)
-        Me.OptionsPanel.Name = "OptionsPanel"
-        Me.OptionsPanel.Size = New System.Drawing.Size(420, 280)
-        Me.Controls.Add(Me.OptionsPanel)
+        Me.MessagePanel.Location = New System.Drawing.Point(864, 296)
+        Me.MessagePanel.Name = "MessagePanel"
+        Me.MessagePanel.Size = New System.Drawing.Size(420, 280)
+        Me.Controls.Add(Me.MessagePanel)
         '
         ' DetailPanel
         '
@@ -324,12 +324,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.CallGrid.Size = New System.Drawing.Size(400, 120)
         Me.MovablePanelFourth.Controls.Add(Me.CallGrid)
         '
-        ' NoteBox
+        ' MessageContentBox
         '
-        Me.NoteBox.Location = New System.Drawing.Point(8, 8)
-        Me.NoteBox.Name = "NoteBox"
-        Me.NoteBox.Size = New System.Drawing.Size(400, 120)
-        Me.OptionsPanel.Controls.Add(Me.NoteBox)
+        Me.MessageContentBox.Location = New System.Drawing.Point(8, 8)
+        Me.MessageContentBox.Name = "MessageContentBox"
+        Me.MessageContentBox.Size = New System.Drawing.Size(400, 120)
+        Me.MessagePanel.Controls.Add(Me.MessageContentBox)
         '
         ' CheckBox1
         '
@@ -337,7 +337,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(170, 22)
         Me.CheckBox1.Text = "CheckBox1"
-        Me.OptionsPanel.Controls.Add(Me.CheckBox1)
+        Me.MessagePanel.Controls.Add(Me.CheckBox1)
         '
         ' CheckBox2
         '
@@ -345,15 +345,15 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(170, 22)
         Me.CheckBox2.Text = "CheckBox2"
-        Me.OptionsPanel.Controls.Add(Me.CheckBox2)
+        Me.MessagePanel.Controls.Add(Me.CheckBox2)
         '
-        ' ConfirmButton
+        ' SendMessageButton
         '
-        Me.ConfirmButton.Location = New System.Drawing.Point(8, 166)
-        Me.ConfirmButton.Name = "ConfirmButton"
-        Me.ConfirmButton.Size = New System.Drawing.Size(110, 28)
-        Me.ConfirmButton.Text = "전송"
-        Me.OptionsPanel.Controls.Add(Me.ConfirmButton)
+        Me.SendMessageButton.Location = New System.Drawing.Point(8, 166)
+        Me.SendMessageButton.Name = "SendMessageButton"
+        Me.SendMessageButton.Size = New System.Drawing.Size(110, 28)
+        Me.SendMessageButton.Text = "전송"
+        Me.MessagePanel.Controls.Add(Me.SendMessageButton)
         '
         ' ResetButton
         '
@@ -361,7 +361,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.ResetButton.Name = "ResetButton"
         Me.ResetButton.Size = New System.Drawing.Size(110, 28)
         Me.ResetButton.Text = "삭제"
-        Me.OptionsPanel.Controls.Add(Me.ResetButton)
+        Me.MessagePanel.Controls.Add(Me.ResetButton)
         '
         ' SettingsPanel
         '
@@ -767,7 +767,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         AddHandler WaitingCallGrid.CellMouseClick, AddressOf OnAgencyGridCellClick
         AddHandler SaveButton.Click, AddressOf OnSaveSettingsClick
         AddHandler CloseButton.Click, AddressOf OnHideDetailPanel
-        AddHandler ConfirmButton.Click, AddressOf OnSubmitClick
+        AddHandler SendMessageButton.Click, AddressOf OnSubmitClick
         AddHandler ResetButton.Click, AddressOf btn_삭제_Click
         AddHandler WaitingCallMenuItem.Click, AddressOf HandleSubMenuClick
         AddHandler WaitingCallMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening
