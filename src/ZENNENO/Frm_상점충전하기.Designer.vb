@@ -47,12 +47,12 @@ Partial Class Frm_상점충전하기
         Me.SecondaryButton = New System.Windows.Forms.Button()
         Me.ChargeHistoryGrid = New System.Windows.Forms.DataGridView()
         Me.AgencyNameLabel = New System.Windows.Forms.Label()
-        Me.CloseButton = New System.Windows.Forms.Button()
+        Me.ReloadButton = New System.Windows.Forms.Button()
         Me.StartDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.DateRangeLabel = New System.Windows.Forms.Label()
         Me.EndDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.StoreBalanceLabel = New System.Windows.Forms.Label()
-        Me.HiddenBalanceLabel = New System.Windows.Forms.Label()
+        Me.AgencyNameTitleLabel = New System.Windows.Forms.Label()
         Me.AgencyTitleLabel = New System.Windows.Forms.Label()
         Me.StoreTitleLabel = New System.Windows.Forms.Label()
         Me.TotalBalanceLabel = New System.Windows.Forms.Label()
@@ -297,15 +297,15 @@ Partial Class Frm_상점충전하기
         Me.AgencyNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.AgencyNameLabel.Visible = False
         '
-        'CloseButton
+        'ReloadButton
         '
-        Me.CloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.CloseButton.Location = New System.Drawing.Point(539, 631)
-        Me.CloseButton.Name = "Button4"
-        Me.CloseButton.Size = New System.Drawing.Size(83, 27)
-        Me.CloseButton.TabIndex = 95
-        Me.CloseButton.Text = "Button4"
-        Me.CloseButton.UseVisualStyleBackColor = True
+        Me.ReloadButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ReloadButton.Location = New System.Drawing.Point(539, 631)
+        Me.ReloadButton.Name = "Button4"
+        Me.ReloadButton.Size = New System.Drawing.Size(83, 27)
+        Me.ReloadButton.TabIndex = 95
+        Me.ReloadButton.Text = "Button4"
+        Me.ReloadButton.UseVisualStyleBackColor = True
         '
         'StartDateBox
         '
@@ -347,17 +347,17 @@ Partial Class Frm_상점충전하기
         Me.StoreBalanceLabel.TabIndex = 88
         Me.StoreBalanceLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'HiddenBalanceLabel
+        'AgencyNameTitleLabel
         '
-        Me.HiddenBalanceLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.HiddenBalanceLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.HiddenBalanceLabel.Location = New System.Drawing.Point(606, 614)
-        Me.HiddenBalanceLabel.Name = "Label4"
-        Me.HiddenBalanceLabel.Size = New System.Drawing.Size(91, 21)
-        Me.HiddenBalanceLabel.TabIndex = 86
-        Me.HiddenBalanceLabel.Text = "대리점명"
-        Me.HiddenBalanceLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.HiddenBalanceLabel.Visible = False
+        Me.AgencyNameTitleLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.AgencyNameTitleLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.AgencyNameTitleLabel.Location = New System.Drawing.Point(606, 614)
+        Me.AgencyNameTitleLabel.Name = "Label4"
+        Me.AgencyNameTitleLabel.Size = New System.Drawing.Size(91, 21)
+        Me.AgencyNameTitleLabel.TabIndex = 86
+        Me.AgencyNameTitleLabel.Text = "대리점명"
+        Me.AgencyNameTitleLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.AgencyNameTitleLabel.Visible = False
         '
         'AgencyTitleLabel
         '
@@ -526,12 +526,12 @@ Partial Class Frm_상점충전하기
         Me.Controls.Add(Me.SecondaryButton)
         Me.Controls.Add(Me.ChargeHistoryGrid)
         Me.Controls.Add(Me.AgencyNameLabel)
-        Me.Controls.Add(Me.CloseButton)
+        Me.Controls.Add(Me.ReloadButton)
         Me.Controls.Add(Me.StartDateBox)
         Me.Controls.Add(Me.DateRangeLabel)
         Me.Controls.Add(Me.EndDateBox)
         Me.Controls.Add(Me.StoreBalanceLabel)
-        Me.Controls.Add(Me.HiddenBalanceLabel)
+        Me.Controls.Add(Me.AgencyNameTitleLabel)
         Me.Controls.Add(Me.AgencyTitleLabel)
         Me.Controls.Add(Me.StoreTitleLabel)
         Me.Name = "Frm_상점충전하기"
@@ -558,12 +558,12 @@ Partial Class Frm_상점충전하기
     Friend WithEvents SecondaryButton As System.Windows.Forms.Button
     Friend WithEvents ChargeHistoryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents AgencyNameLabel As System.Windows.Forms.Label
-    Friend WithEvents CloseButton As System.Windows.Forms.Button
+    Friend WithEvents ReloadButton As System.Windows.Forms.Button
     Friend WithEvents StartDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents DateRangeLabel As System.Windows.Forms.Label
     Friend WithEvents EndDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents StoreBalanceLabel As System.Windows.Forms.Label
-    Friend WithEvents HiddenBalanceLabel As System.Windows.Forms.Label
+    Friend WithEvents AgencyNameTitleLabel As System.Windows.Forms.Label
     Friend WithEvents AgencyTitleLabel As System.Windows.Forms.Label
     Friend WithEvents StoreTitleLabel As System.Windows.Forms.Label
     Friend WithEvents ChargeTypeLabel As System.Windows.Forms.Label

@@ -164,7 +164,7 @@ Public Class Frm_상점충전하기
     ''' <summary>
     ''' This handler reloads the data; it does not close the form.
     ''' </summary>
-    Private Sub CloseButton_Click(sender As Object, e As EventArgs) Handles CloseButton.Click
+    Private Sub ReloadButton_Click(sender As Object, e As EventArgs) Handles ReloadButton.Click
         기본내용읽기()
     End Sub
     Private Sub ChargeHistoryGrid_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles ChargeHistoryGrid.ColumnWidthChanged
