@@ -30,13 +30,13 @@ Partial Class frm_대리점_이름_변경
         Me.SubmitButton = New System.Windows.Forms.Button()
         Me.btn나가기 = New System.Windows.Forms.Button()
         Me.ConfirmPanel = New System.Windows.Forms.Panel()
-        Me.CancelButton = New System.Windows.Forms.Button()
+        Me.ConfirmCancelButton = New System.Windows.Forms.Button()
         Me.ConfirmButton = New System.Windows.Forms.Button()
         Me.ConfirmHeadingLabel = New System.Windows.Forms.Label()
         Me.NewNameLabel = New System.Windows.Forms.Label()
         Me.FootnoteLabel = New System.Windows.Forms.Label()
-        Me.SecondOptionCheckBox = New System.Windows.Forms.CheckBox()
-        Me.FirstOptionCheckBox = New System.Windows.Forms.CheckBox()
+        Me.RegionUseCheckBox = New System.Windows.Forms.CheckBox()
+        Me.NoRegionCheckBox = New System.Windows.Forms.CheckBox()
         Me.TopPanel.SuspendLayout()
         Me.ConfirmPanel.SuspendLayout()
         Me.SuspendLayout()
@@ -70,8 +70,8 @@ Partial Class frm_대리점_이름_변경
         Me.TopPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TopPanel.BackColor = System.Drawing.Color.White
-        Me.TopPanel.Controls.Add(Me.FirstOptionCheckBox)
-        Me.TopPanel.Controls.Add(Me.SecondOptionCheckBox)
+        Me.TopPanel.Controls.Add(Me.NoRegionCheckBox)
+        Me.TopPanel.Controls.Add(Me.RegionUseCheckBox)
         Me.TopPanel.Controls.Add(Me.FootnoteLabel)
         Me.TopPanel.Controls.Add(Me.NameTextBox)
         Me.TopPanel.Controls.Add(Me.PromptLabel)
@@ -124,7 +124,7 @@ Partial Class frm_대리점_이름_변경
         'ConfirmPanel
         '
         Me.ConfirmPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(230, Byte), Integer))
-        Me.ConfirmPanel.Controls.Add(Me.CancelButton)
+        Me.ConfirmPanel.Controls.Add(Me.ConfirmCancelButton)
         Me.ConfirmPanel.Controls.Add(Me.ConfirmButton)
         Me.ConfirmPanel.Controls.Add(Me.ConfirmHeadingLabel)
         Me.ConfirmPanel.Controls.Add(Me.NewNameLabel)
@@ -134,14 +134,14 @@ Partial Class frm_대리점_이름_변경
         Me.ConfirmPanel.TabIndex = 4
         Me.ConfirmPanel.Visible = False
         '
-        'CancelButton
+        'ConfirmCancelButton
         '
-        Me.CancelButton.Location = New System.Drawing.Point(201, 149)
-        Me.CancelButton.Name = "CancelButton"
-        Me.CancelButton.Size = New System.Drawing.Size(96, 41)
-        Me.CancelButton.TabIndex = 2
-        Me.CancelButton.Text = "취소"
-        Me.CancelButton.UseVisualStyleBackColor = True
+        Me.ConfirmCancelButton.Location = New System.Drawing.Point(201, 149)
+        Me.ConfirmCancelButton.Name = "ConfirmCancelButton"
+        Me.ConfirmCancelButton.Size = New System.Drawing.Size(96, 41)
+        Me.ConfirmCancelButton.TabIndex = 2
+        Me.ConfirmCancelButton.Text = "취소"
+        Me.ConfirmCancelButton.UseVisualStyleBackColor = True
         '
         'ConfirmButton
         '
@@ -183,27 +183,27 @@ Partial Class frm_대리점_이름_변경
         Me.FootnoteLabel.TabIndex = 57
         Me.FootnoteLabel.Text = "지역상관없이"
         '
-        'SecondOptionCheckBox
+        'RegionUseCheckBox
         '
-        Me.SecondOptionCheckBox.AutoSize = True
-        Me.SecondOptionCheckBox.Location = New System.Drawing.Point(95, 94)
-        Me.SecondOptionCheckBox.Name = "SecondOptionCheckBox"
-        Me.SecondOptionCheckBox.Size = New System.Drawing.Size(66, 16)
-        Me.SecondOptionCheckBox.TabIndex = 58
-        Me.SecondOptionCheckBox.Text = "지역상관"
-        Me.SecondOptionCheckBox.UseVisualStyleBackColor = True
+        Me.RegionUseCheckBox.AutoSize = True
+        Me.RegionUseCheckBox.Location = New System.Drawing.Point(95, 94)
+        Me.RegionUseCheckBox.Name = "RegionUseCheckBox"
+        Me.RegionUseCheckBox.Size = New System.Drawing.Size(66, 16)
+        Me.RegionUseCheckBox.TabIndex = 58
+        Me.RegionUseCheckBox.Text = "지역상관"
+        Me.RegionUseCheckBox.UseVisualStyleBackColor = True
         '
-        'FirstOptionCheckBox
+        'NoRegionCheckBox
         '
-        Me.FirstOptionCheckBox.AutoSize = True
-        Me.FirstOptionCheckBox.Checked = True
-        Me.FirstOptionCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.FirstOptionCheckBox.Location = New System.Drawing.Point(182, 94)
-        Me.FirstOptionCheckBox.Name = "FirstOptionCheckBox"
-        Me.FirstOptionCheckBox.Size = New System.Drawing.Size(66, 16)
-        Me.FirstOptionCheckBox.TabIndex = 58
-        Me.FirstOptionCheckBox.Text = "지역없음"
-        Me.FirstOptionCheckBox.UseVisualStyleBackColor = True
+        Me.NoRegionCheckBox.AutoSize = True
+        Me.NoRegionCheckBox.Checked = True
+        Me.NoRegionCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.NoRegionCheckBox.Location = New System.Drawing.Point(182, 94)
+        Me.NoRegionCheckBox.Name = "NoRegionCheckBox"
+        Me.NoRegionCheckBox.Size = New System.Drawing.Size(66, 16)
+        Me.NoRegionCheckBox.TabIndex = 58
+        Me.NoRegionCheckBox.Text = "지역없음"
+        Me.NoRegionCheckBox.UseVisualStyleBackColor = True
         '
         'frm_대리점_이름_변경
         '
@@ -236,11 +236,11 @@ Partial Class frm_대리점_이름_변경
     Friend WithEvents btn나가기 As System.Windows.Forms.Button
     Friend WithEvents ConfirmPanel As System.Windows.Forms.Panel
     Friend WithEvents ConfirmHeadingLabel As System.Windows.Forms.Label
-    Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents ConfirmCancelButton As System.Windows.Forms.Button
     Friend WithEvents ConfirmButton As System.Windows.Forms.Button
     Friend WithEvents NewNameLabel As System.Windows.Forms.Label
-    Friend WithEvents FirstOptionCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents SecondOptionCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents NoRegionCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents RegionUseCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents FootnoteLabel As System.Windows.Forms.Label
 End Class
 End Namespace

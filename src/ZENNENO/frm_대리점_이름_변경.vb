@@ -83,7 +83,7 @@ Public Class frm_대리점_이름_변경
 
     Private Sub ConfirmButton_Click(sender As Object, e As EventArgs) Handles ConfirmButton.Click
         Dim 지역사용 As String = "N"
-        If SecondOptionCheckBox.Checked = True Then
+        If RegionUseCheckBox.Checked = True Then
             지역사용 = "Y"
         Else
             지역사용 = "N"
@@ -104,7 +104,7 @@ Public Class frm_대리점_이름_변경
         ConfirmPanel.Visible = False
     End Sub
 
-    Private Sub CancelButton_Click(sender As Object, e As EventArgs) Handles CancelButton.Click
+    Private Sub ConfirmCancelButton_Click(sender As Object, e As EventArgs) Handles ConfirmCancelButton.Click
         ConfirmPanel.Visible = False
     End Sub
 
