@@ -588,7 +588,7 @@ Public Class FareAndDeliverySettingsTests
             Assert.Equal("차감기사" & recno, CStr(row.Cells(1).Value))
             Assert.Equal("300", CStr(row.Cells(2).Value))
             row.Cells(0).Value = True
-            form.DeliveryFeeInput.TextNoComma = "450"
+            form.PerCallDeductionInput.TextNoComma = "450"
             form.DailyDeductionInput.TextNoComma = "2000"
             form.DeductionTypeCombo.Text = "01 : 콜비2"
             Messages.Clear()

@@ -37,7 +37,7 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.DailyDeductionColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DeductionTypeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.RecordNumberColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.DeliveryFeeInput = New NumberInputControl.NumberInput()
+        Me.PerCallDeductionInput = New NumberInputControl.NumberInput()
         Me.SelectAllButton = New System.Windows.Forms.Button()
         Me.DeductionTypeCombo = New System.Windows.Forms.ComboBox()
         Me.FirstLabel = New System.Windows.Forms.Label()
@@ -159,24 +159,24 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.RecordNumberColumn.Name = "RECNO"
         Me.RecordNumberColumn.Visible = False
         '
-        'DeliveryFeeInput
+        'PerCallDeductionInput
         '
-        Me.DeliveryFeeInput.AcceptsReturn = True
-        Me.DeliveryFeeInput.AcceptsTab = True
-        Me.DeliveryFeeInput.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.DeliveryFeeInput.Font = New System.Drawing.Font("맑은 고딕", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.DeliveryFeeInput.Location = New System.Drawing.Point(221, 641)
-        Me.DeliveryFeeInput.MaxLength = 3
-        Me.DeliveryFeeInput.Name = "num_기사_전체기사_배달요금"
-        Me.DeliveryFeeInput.Size = New System.Drawing.Size(85, 26)
-        Me.DeliveryFeeInput.TabIndex = 391
-        Me.DeliveryFeeInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.DeliveryFeeInput.TextNoComma = ""
-        Me.DeliveryFeeInput.Use1000Comma = True
-        Me.DeliveryFeeInput.UseEnterKey = False
-        Me.DeliveryFeeInput.UseFloatBelowZeroSize = 2
-        Me.DeliveryFeeInput.UseFloatInput = False
-        Me.DeliveryFeeInput.UseMinusInput = True
+        Me.PerCallDeductionInput.AcceptsReturn = True
+        Me.PerCallDeductionInput.AcceptsTab = True
+        Me.PerCallDeductionInput.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PerCallDeductionInput.Font = New System.Drawing.Font("맑은 고딕", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.PerCallDeductionInput.Location = New System.Drawing.Point(221, 641)
+        Me.PerCallDeductionInput.MaxLength = 3
+        Me.PerCallDeductionInput.Name = "num_기사_전체기사_배달요금"
+        Me.PerCallDeductionInput.Size = New System.Drawing.Size(85, 26)
+        Me.PerCallDeductionInput.TabIndex = 391
+        Me.PerCallDeductionInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.PerCallDeductionInput.TextNoComma = ""
+        Me.PerCallDeductionInput.Use1000Comma = True
+        Me.PerCallDeductionInput.UseEnterKey = False
+        Me.PerCallDeductionInput.UseFloatBelowZeroSize = 2
+        Me.PerCallDeductionInput.UseFloatInput = False
+        Me.PerCallDeductionInput.UseMinusInput = True
         '
         'SelectAllButton
         '
@@ -260,7 +260,7 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.Controls.Add(Me.FirstLabel)
         Me.Controls.Add(Me.DeductionTypeCombo)
         Me.Controls.Add(Me.SelectAllButton)
-        Me.Controls.Add(Me.DeliveryFeeInput)
+        Me.Controls.Add(Me.PerCallDeductionInput)
         Me.Controls.Add(Me.ExitButton)
         Me.Controls.Add(Me.OriginalDriverGrid)
         Me.Controls.Add(Me.DriverGrid)
@@ -278,7 +278,7 @@ Partial Class Frm_0_설정_콜차감_일괄변경
     Friend WithEvents OriginalDriverGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ChangeButton As System.Windows.Forms.Button
     Friend WithEvents DriverGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents DeliveryFeeInput As NumberInputControl.NumberInput
+    Friend WithEvents PerCallDeductionInput As NumberInputControl.NumberInput
     Friend WithEvents SelectAllButton As System.Windows.Forms.Button
     Friend WithEvents DeductionTypeCombo As System.Windows.Forms.ComboBox
     Friend WithEvents FirstLabel As System.Windows.Forms.Label

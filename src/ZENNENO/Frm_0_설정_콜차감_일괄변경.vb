@@ -87,7 +87,7 @@ Public Class Frm_0_설정_콜차감_일괄변경
             Exit Sub
         End If
 
-        DeliveryFeeInput.Text = DriverGrid.Rows(e.RowIndex).Cells(2).Value.ToString()
+        PerCallDeductionInput.Text = DriverGrid.Rows(e.RowIndex).Cells(2).Value.ToString()
         DailyDeductionInput.Text = DriverGrid.Rows(e.RowIndex).Cells(3).Value.ToString()
 
         ' Any label other than "01 : 콜비2" selects the first type.
@@ -108,7 +108,7 @@ Public Class Frm_0_설정_콜차감_일괄변경
         ' Answering No returns before anything is logged or updated.
         If MsgBox( _
             "콜 차감금액을 일괄변경 합니다." & vbCrLf & _
-            "콜당차감 : " & DeliveryFeeInput.Text & vbCrLf & _
+            "콜당차감 : " & PerCallDeductionInput.Text & vbCrLf & _
             "일차감금액 : " & DailyDeductionInput.Text & vbCrLf & _
             "차감유형 : " & DeductionTypeCombo.Text & vbCrLf & _
             "", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -162,7 +162,7 @@ Public Class Frm_0_설정_콜차감_일괄변경
                     변경된콜비계산유형 = 0
                 End If
 
-                변경후내용 = "콜당차감(" & DeliveryFeeInput.Text & ") 일차감금액(" & DailyDeductionInput.Text & ") 차감유형(" & 변경된콜비계산유형 & ")"
+                변경후내용 = "콜당차감(" & PerCallDeductionInput.Text & ") 일차감금액(" & DailyDeductionInput.Text & ") 차감유형(" & 변경된콜비계산유형 & ")"
 
                 Call RecordLoader.InsertLogEntry(기사명, 변경전내용, 변경후내용, "콜차감 일괄변경", _
                                        차감기사코드, "기사정보")
@@ -172,7 +172,7 @@ Public Class Frm_0_설정_콜차감_일괄변경
                 SqlCmd = ""
                 SqlCmd = "Update 기사정보 Set "
                 ' Every chosen driver gets the same values; Val turns empty input into 0.
-                SqlCmd = SqlCmd & " 기사_콜비자동차감금액 =" & Val(DeliveryFeeInput.TextNoComma) & "," '여기서 전체로
+                SqlCmd = SqlCmd & " 기사_콜비자동차감금액 =" & Val(PerCallDeductionInput.TextNoComma) & "," '여기서 전체로
                 SqlCmd = SqlCmd & " 기사_콜비계산유형 = " & 변경된콜비계산유형 & ","
                 SqlCmd = SqlCmd & " 기사_일차감금액 = " & 변경된일차감금액 & ""
                 SqlCmd = SqlCmd & " where Recno = " & 차감기사코드
