@@ -50,11 +50,11 @@ Partial Class Frm_0_설정_그룹별_콜표시_지연시간설정
         Me.StoreDelayColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.StoreGroupColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.RecColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.InfoLabel = New System.Windows.Forms.Label()
+        Me.GroupCallDelayLabel = New System.Windows.Forms.Label()
         Me.DelaySettingGrid = New System.Windows.Forms.DataGridView()
-        Me.SelectAllDelayButton = New System.Windows.Forms.Button()
+        Me.SelectAllStoresButton = New System.Windows.Forms.Button()
         Me.StoreGroupChangeButton = New System.Windows.Forms.Button()
-        Me.NoticeLabel = New System.Windows.Forms.Label()
+        Me.GroupNameLabel = New System.Windows.Forms.Label()
         Me.GroupNameTextBox = New System.Windows.Forms.TextBox()
         Me.HiddenActionButton = New System.Windows.Forms.Button()
         Me.CallDelayUnitLabel = New System.Windows.Forms.Label()
@@ -294,14 +294,14 @@ Partial Class Frm_0_설정_그룹별_콜표시_지연시간설정
         Me.RecColumn.Name = "REC"
         Me.RecColumn.Visible = False
         '
-        'InfoLabel
+        'GroupCallDelayLabel
         '
-        Me.InfoLabel.Location = New System.Drawing.Point(2, 593)
-        Me.InfoLabel.Name = "Label1"
-        Me.InfoLabel.Size = New System.Drawing.Size(95, 23)
-        Me.InfoLabel.TabIndex = 440
-        Me.InfoLabel.Text = "그룹콜지연시간"
-        Me.InfoLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.GroupCallDelayLabel.Location = New System.Drawing.Point(2, 593)
+        Me.GroupCallDelayLabel.Name = "Label1"
+        Me.GroupCallDelayLabel.Size = New System.Drawing.Size(95, 23)
+        Me.GroupCallDelayLabel.TabIndex = 440
+        Me.GroupCallDelayLabel.Text = "그룹콜지연시간"
+        Me.GroupCallDelayLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'DelaySettingGrid
         '
@@ -314,15 +314,15 @@ Partial Class Frm_0_설정_그룹별_콜표시_지연시간설정
         Me.DelaySettingGrid.TabIndex = 389
         Me.DelaySettingGrid.Visible = False
         '
-        'SelectAllDelayButton
+        'SelectAllStoresButton
         '
-        Me.SelectAllDelayButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.SelectAllDelayButton.Location = New System.Drawing.Point(464, 14)
-        Me.SelectAllDelayButton.Name = "btn_전체선택2"
-        Me.SelectAllDelayButton.Size = New System.Drawing.Size(78, 38)
-        Me.SelectAllDelayButton.TabIndex = 393
-        Me.SelectAllDelayButton.Text = "전체선택"
-        Me.SelectAllDelayButton.UseVisualStyleBackColor = False
+        Me.SelectAllStoresButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.SelectAllStoresButton.Location = New System.Drawing.Point(464, 14)
+        Me.SelectAllStoresButton.Name = "btn_전체선택2"
+        Me.SelectAllStoresButton.Size = New System.Drawing.Size(78, 38)
+        Me.SelectAllStoresButton.TabIndex = 393
+        Me.SelectAllStoresButton.Text = "전체선택"
+        Me.SelectAllStoresButton.UseVisualStyleBackColor = False
         '
         'StoreGroupChangeButton
         '
@@ -335,15 +335,15 @@ Partial Class Frm_0_설정_그룹별_콜표시_지연시간설정
         Me.StoreGroupChangeButton.Text = "상점그룹변경"
         Me.StoreGroupChangeButton.UseVisualStyleBackColor = False
         '
-        'NoticeLabel
+        'GroupNameLabel
         '
-        Me.NoticeLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.NoticeLabel.Location = New System.Drawing.Point(493, 596)
-        Me.NoticeLabel.Name = "Label2"
-        Me.NoticeLabel.Size = New System.Drawing.Size(80, 23)
-        Me.NoticeLabel.TabIndex = 440
-        Me.NoticeLabel.Text = "그룹명칭"
-        Me.NoticeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.GroupNameLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GroupNameLabel.Location = New System.Drawing.Point(493, 596)
+        Me.GroupNameLabel.Name = "Label2"
+        Me.GroupNameLabel.Size = New System.Drawing.Size(80, 23)
+        Me.GroupNameLabel.TabIndex = 440
+        Me.GroupNameLabel.Text = "그룹명칭"
+        Me.GroupNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'GroupNameTextBox
         '
@@ -420,10 +420,10 @@ Partial Class Frm_0_설정_그룹별_콜표시_지연시간설정
         Me.Controls.Add(Me.CallDelayUnitLabel)
         Me.Controls.Add(Me.HiddenActionButton)
         Me.Controls.Add(Me.GroupNameTextBox)
-        Me.Controls.Add(Me.SelectAllDelayButton)
-        Me.Controls.Add(Me.NoticeLabel)
+        Me.Controls.Add(Me.SelectAllStoresButton)
+        Me.Controls.Add(Me.GroupNameLabel)
         Me.Controls.Add(Me.CallbackDelayLabel)
-        Me.Controls.Add(Me.InfoLabel)
+        Me.Controls.Add(Me.GroupCallDelayLabel)
         Me.Controls.Add(Me.GroupCallbackDelayInput)
         Me.Controls.Add(Me.StoreGrid)
         Me.Controls.Add(Me.GroupCallDelayInput)
@@ -454,11 +454,11 @@ Partial Class Frm_0_설정_그룹별_콜표시_지연시간설정
     Friend WithEvents GroupCallDelayInput As NumberInputControl.NumberInput
     Friend WithEvents GroupNameGrid As System.Windows.Forms.DataGridView
     Friend WithEvents StoreGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents InfoLabel As System.Windows.Forms.Label
+    Friend WithEvents GroupCallDelayLabel As System.Windows.Forms.Label
     Friend WithEvents DelaySettingGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents SelectAllDelayButton As System.Windows.Forms.Button
+    Friend WithEvents SelectAllStoresButton As System.Windows.Forms.Button
     Friend WithEvents StoreGroupChangeButton As System.Windows.Forms.Button
-    Friend WithEvents NoticeLabel As System.Windows.Forms.Label
+    Friend WithEvents GroupNameLabel As System.Windows.Forms.Label
     Friend WithEvents GroupNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents HiddenActionButton As System.Windows.Forms.Button
     Friend WithEvents CallDelayUnitLabel As System.Windows.Forms.Label

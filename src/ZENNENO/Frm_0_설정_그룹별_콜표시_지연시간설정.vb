@@ -251,7 +251,7 @@ Public Class Frm_0_설정_그룹별_콜표시_지연시간설정
         Next
     End Sub
 
-    Private Sub SelectAllDelayButton_Click(sender As System.Object, e As System.EventArgs) Handles SelectAllDelayButton.Click
+    Private Sub SelectAllStoresButton_Click(sender As System.Object, e As System.EventArgs) Handles SelectAllStoresButton.Click
         If Sel_상점명 = True Then
             Sel_상점명 = False
         Else
