@@ -35,10 +35,10 @@ Partial Class FRM_0_0_2_아이콘등록
         Me.IconDropDown = New System.Windows.Forms.ListBox()
         Me.PreviewPictureBox = New System.Windows.Forms.PictureBox()
         Me.PreviewListBox = New System.Windows.Forms.ListBox()
-        Me.DealerLabel = New System.Windows.Forms.Label()
+        Me.PreviewHintLabel = New System.Windows.Forms.Label()
         Me.CloseButton = New System.Windows.Forms.Button()
         Me.SaveAndExitButton = New System.Windows.Forms.Button()
-        Me.TitleLabel = New System.Windows.Forms.Label()
+        Me.DealerCaptionLabel = New System.Windows.Forms.Label()
         Me.DealerNameLabel = New System.Windows.Forms.Label()
         Me.SourceGrid = New System.Windows.Forms.DataGridView()
         Me.KeyColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -155,14 +155,14 @@ Partial Class FRM_0_0_2_아이콘등록
         Me.PreviewListBox.Size = New System.Drawing.Size(237, 112)
         Me.PreviewListBox.TabIndex = 0
         '
-        'DealerLabel
+        'PreviewHintLabel
         '
-        Me.DealerLabel.AutoSize = True
-        Me.DealerLabel.Location = New System.Drawing.Point(429, 9)
-        Me.DealerLabel.Name = "Label1"
-        Me.DealerLabel.Size = New System.Drawing.Size(97, 12)
-        Me.DealerLabel.TabIndex = 50
-        Me.DealerLabel.Text = "클릭해 선택하세요"
+        Me.PreviewHintLabel.AutoSize = True
+        Me.PreviewHintLabel.Location = New System.Drawing.Point(429, 9)
+        Me.PreviewHintLabel.Name = "Label1"
+        Me.PreviewHintLabel.Size = New System.Drawing.Size(97, 12)
+        Me.PreviewHintLabel.TabIndex = 50
+        Me.PreviewHintLabel.Text = "클릭해 선택하세요"
         '
         'CloseButton
         '
@@ -184,16 +184,16 @@ Partial Class FRM_0_0_2_아이콘등록
         Me.SaveAndExitButton.Text = "저장후_닫기"
         Me.SaveAndExitButton.UseVisualStyleBackColor = False
         '
-        'TitleLabel
+        'DealerCaptionLabel
         '
-        Me.TitleLabel.BackColor = System.Drawing.Color.White
-        Me.TitleLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TitleLabel.Location = New System.Drawing.Point(20, 88)
-        Me.TitleLabel.Name = "Label2"
-        Me.TitleLabel.Size = New System.Drawing.Size(113, 30)
-        Me.TitleLabel.TabIndex = 52
-        Me.TitleLabel.Text = "설정대리점"
-        Me.TitleLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.DealerCaptionLabel.BackColor = System.Drawing.Color.White
+        Me.DealerCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DealerCaptionLabel.Location = New System.Drawing.Point(20, 88)
+        Me.DealerCaptionLabel.Name = "Label2"
+        Me.DealerCaptionLabel.Size = New System.Drawing.Size(113, 30)
+        Me.DealerCaptionLabel.TabIndex = 52
+        Me.DealerCaptionLabel.Text = "설정대리점"
+        Me.DealerCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'DealerNameLabel
         '
@@ -278,10 +278,10 @@ Partial Class FRM_0_0_2_아이콘등록
         Me.ClientSize = New System.Drawing.Size(864, 830)
         Me.Controls.Add(Me.SourceGrid)
         Me.Controls.Add(Me.DealerNameLabel)
-        Me.Controls.Add(Me.TitleLabel)
+        Me.Controls.Add(Me.DealerCaptionLabel)
         Me.Controls.Add(Me.SaveAndExitButton)
         Me.Controls.Add(Me.CloseButton)
-        Me.Controls.Add(Me.DealerLabel)
+        Me.Controls.Add(Me.PreviewHintLabel)
         Me.Controls.Add(Me.IconDropDown)
         Me.Controls.Add(Me.PreviewListBox)
         Me.Controls.Add(Me.IconListBox)
@@ -304,10 +304,10 @@ Partial Class FRM_0_0_2_아이콘등록
     Friend WithEvents ImageGrid As System.Windows.Forms.DataGridView
     Friend WithEvents IconDropDown As System.Windows.Forms.ListBox
     Friend WithEvents PreviewListBox As System.Windows.Forms.ListBox
-    Friend WithEvents DealerLabel As System.Windows.Forms.Label
+    Friend WithEvents PreviewHintLabel As System.Windows.Forms.Label
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents SaveAndExitButton As System.Windows.Forms.Button
-    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents DealerCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents DealerNameLabel As System.Windows.Forms.Label
     Friend WithEvents SourceGrid As System.Windows.Forms.DataGridView
     Friend WithEvents KeyColumn As System.Windows.Forms.DataGridViewTextBoxColumn
