@@ -38,7 +38,7 @@ Partial Class frm_그룹관리
         Me.PasswordTextBox = New System.Windows.Forms.TextBox()
         Me.RegistrationDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.DefaultAgencyComboBox = New System.Windows.Forms.ComboBox()
-        Me.ShowAllButton = New System.Windows.Forms.Button()
+        Me.DealerButton = New System.Windows.Forms.Button()
         Me.FirstCaptionLabel = New System.Windows.Forms.Label()
         Me.SecondCaptionLabel = New System.Windows.Forms.Label()
         Me.ThirdCaptionLabel = New System.Windows.Forms.Label()
@@ -228,18 +228,18 @@ Partial Class frm_그룹관리
         Me.DefaultAgencyComboBox.Size = New System.Drawing.Size(441, 21)
         Me.DefaultAgencyComboBox.TabIndex = 213
         '
-        'ShowAllButton
+        'DealerButton
         '
-        Me.ShowAllButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.ShowAllButton.Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.ShowAllButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.ShowAllButton.Location = New System.Drawing.Point(2, 5)
-        Me.ShowAllButton.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.ShowAllButton.Name = "Button16"
-        Me.ShowAllButton.Size = New System.Drawing.Size(218, 25)
-        Me.ShowAllButton.TabIndex = 214
-        Me.ShowAllButton.Text = "대리점"
-        Me.ShowAllButton.UseVisualStyleBackColor = False
+        Me.DealerButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.DealerButton.Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.DealerButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.DealerButton.Location = New System.Drawing.Point(2, 5)
+        Me.DealerButton.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.DealerButton.Name = "Button16"
+        Me.DealerButton.Size = New System.Drawing.Size(218, 25)
+        Me.DealerButton.TabIndex = 214
+        Me.DealerButton.Text = "대리점"
+        Me.DealerButton.UseVisualStyleBackColor = False
         '
         'FirstCaptionLabel
         '
@@ -439,7 +439,7 @@ Partial Class frm_그룹관리
         Me.DetailPanel.Controls.Add(Me.MobileTextBox)
         Me.DetailPanel.Controls.Add(Me.MemoTextBox)
         Me.DetailPanel.Controls.Add(Me.RegistrationDateBox)
-        Me.DetailPanel.Controls.Add(Me.ShowAllButton)
+        Me.DetailPanel.Controls.Add(Me.DealerButton)
         Me.DetailPanel.Controls.Add(Me.DefaultAgencyComboBox)
         Me.DetailPanel.Controls.Add(Me.FirstCaptionLabel)
         Me.DetailPanel.Controls.Add(Me.FourthCaptionLabel)
@@ -532,7 +532,7 @@ Partial Class frm_그룹관리
     Friend WithEvents PasswordTextBox As System.Windows.Forms.TextBox
     Friend WithEvents RegistrationDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents DefaultAgencyComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents ShowAllButton As System.Windows.Forms.Button
+    Friend WithEvents DealerButton As System.Windows.Forms.Button
     Friend WithEvents FirstCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents SecondCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents ThirdCaptionLabel As System.Windows.Forms.Label

@@ -157,7 +157,7 @@ Public Class frm_그룹관리
 
     End Sub
 
-    Private Sub btn대리점_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowAllButton.Click
+    Private Sub btn대리점_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DealerButton.Click
         frm_0_설정_E_기사거부_대리점에서_등록.ShowDialog()
     End Sub
     Private Sub btn조회_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchButton.Click
