@@ -40,7 +40,7 @@ Partial Class frm_E_기사거부_지사에서_등록_2019
         Me.ShopStatusGrid = New System.Windows.Forms.DataGridView()
         Me.DriverAgencyCombo = New System.Windows.Forms.ComboBox()
         Me.ShopAgencyCombo = New System.Windows.Forms.ComboBox()
-        Me.BranchDriverGrid = New System.Windows.Forms.DataGridView()
+        Me.BranchAgencyGrid = New System.Windows.Forms.DataGridView()
         Me.DriverAgencyHeader = New System.Windows.Forms.Label()
         Me.ShopAgencyHeader = New System.Windows.Forms.Label()
         Me.RejectedDriverInfoLabel = New System.Windows.Forms.Label()
@@ -64,7 +64,7 @@ Partial Class frm_E_기사거부_지사에서_등록_2019
         Me.ShowAgencySettingsButton = New System.Windows.Forms.Button()
         CType(Me.DriverListGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ShopStatusGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.BranchDriverGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BranchAgencyGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RejectedShopGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.RejectMenu.SuspendLayout()
         Me.AddRejectMenu.SuspendLayout()
@@ -210,16 +210,16 @@ Partial Class frm_E_기사거부_지사에서_등록_2019
         Me.ShopAgencyCombo.Size = New System.Drawing.Size(254, 24)
         Me.ShopAgencyCombo.TabIndex = 7
         '
-        'BranchDriverGrid
+        'BranchAgencyGrid
         '
-        Me.BranchDriverGrid.AllowUserToAddRows = False
-        Me.BranchDriverGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.BranchDriverGrid.Location = New System.Drawing.Point(10, 577)
-        Me.BranchDriverGrid.Name = "GBD_지사소속대리점"
-        Me.BranchDriverGrid.RowTemplate.Height = 23
-        Me.BranchDriverGrid.Size = New System.Drawing.Size(176, 21)
-        Me.BranchDriverGrid.TabIndex = 8
-        Me.BranchDriverGrid.Visible = False
+        Me.BranchAgencyGrid.AllowUserToAddRows = False
+        Me.BranchAgencyGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.BranchAgencyGrid.Location = New System.Drawing.Point(10, 577)
+        Me.BranchAgencyGrid.Name = "GBD_지사소속대리점"
+        Me.BranchAgencyGrid.RowTemplate.Height = 23
+        Me.BranchAgencyGrid.Size = New System.Drawing.Size(176, 21)
+        Me.BranchAgencyGrid.TabIndex = 8
+        Me.BranchAgencyGrid.Visible = False
         '
         'DriverAgencyHeader
         '
@@ -475,7 +475,7 @@ Partial Class frm_E_기사거부_지사에서_등록_2019
         Me.Controls.Add(Me.RejectedDriverInfoLabel)
         Me.Controls.Add(Me.ShopAgencyHeader)
         Me.Controls.Add(Me.DriverAgencyHeader)
-        Me.Controls.Add(Me.BranchDriverGrid)
+        Me.Controls.Add(Me.BranchAgencyGrid)
         Me.Controls.Add(Me.ShopAgencyCombo)
         Me.Controls.Add(Me.DriverAgencyCombo)
         Me.Controls.Add(Me.ShopStatusGrid)
@@ -490,7 +490,7 @@ Partial Class frm_E_기사거부_지사에서_등록_2019
         Me.Text = "해당 기사별 거부상점 설정[지사760]"
         CType(Me.DriverListGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ShopStatusGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.BranchDriverGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BranchAgencyGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RejectedShopGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.RejectMenu.ResumeLayout(False)
         Me.AddRejectMenu.ResumeLayout(False)
@@ -510,7 +510,7 @@ Partial Class frm_E_기사거부_지사에서_등록_2019
     Friend WithEvents ShopStatusGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DriverAgencyCombo As System.Windows.Forms.ComboBox
     Friend WithEvents ShopAgencyCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents BranchDriverGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents BranchAgencyGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DriverAgencyHeader As System.Windows.Forms.Label
     Friend WithEvents ShopAgencyHeader As System.Windows.Forms.Label
     Friend WithEvents RejectedDriverInfoLabel As System.Windows.Forms.Label

@@ -128,17 +128,17 @@ Public Class frm_E_기사거부_지사에서_등록_2019
             Exit Sub
         End If
 
-        BranchDriverGrid.DataSource = Dt_지사대리점자료
-        Myidx = BranchDriverGrid.RowCount
+        BranchAgencyGrid.DataSource = Dt_지사대리점자료
+        Myidx = BranchAgencyGrid.RowCount
         ' An empty result still leaves one selectable item, the current database name.
         If Myidx < 1 Then
             DriverAgencyCombo.Items.Add(GlobalState.DatabaseName)
             ShopAgencyCombo.Items.Add(GlobalState.DatabaseName)
             Exit Sub
         End If
-        For i As Integer = 0 To BranchDriverGrid.RowCount - 1 Step 1
-            DriverAgencyCombo.Items.Add(BranchDriverGrid.Rows(i).Cells(1).Value.ToString.Trim)
-            ShopAgencyCombo.Items.Add(BranchDriverGrid.Rows(i).Cells(1).Value.ToString.Trim)
+        For i As Integer = 0 To BranchAgencyGrid.RowCount - 1 Step 1
+            DriverAgencyCombo.Items.Add(BranchAgencyGrid.Rows(i).Cells(1).Value.ToString.Trim)
+            ShopAgencyCombo.Items.Add(BranchAgencyGrid.Rows(i).Cells(1).Value.ToString.Trim)
         Next i
 
         ' Only when FailedCount = 1 or ItemTotal = 1 does the shop combo keep the full list;
