@@ -24,12 +24,12 @@ Partial Class frm_A_배달지역_설정_2025
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.SaveButton = New System.Windows.Forms.Button()
-        Me.CancelButton = New System.Windows.Forms.Button()
+        Me.BottomCloseButton = New System.Windows.Forms.Button()
+        Me.SearchButton = New System.Windows.Forms.Button()
         Me.SearchStartDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.StartDateLabel = New System.Windows.Forms.Label()
         Me.SearchEndDateBox = New System.Windows.Forms.MaskedTextBox()
-        Me.NoteButton = New System.Windows.Forms.Button()
+        Me.PeriodSelectButton = New System.Windows.Forms.Button()
         Me.RateMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.DeleteZoneMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddZoneMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -65,25 +65,25 @@ Partial Class frm_A_배달지역_설정_2025
         Me.ZoneRateMenu.SuspendLayout()
         Me.SuspendLayout()
         '
-        'SaveButton
+        'BottomCloseButton
         '
-        Me.SaveButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.SaveButton.Location = New System.Drawing.Point(893, 733)
-        Me.SaveButton.Name = "Button3"
-        Me.SaveButton.Size = New System.Drawing.Size(104, 27)
-        Me.SaveButton.TabIndex = 112
-        Me.SaveButton.Text = "닫기"
-        Me.SaveButton.UseVisualStyleBackColor = True
+        Me.BottomCloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.BottomCloseButton.Location = New System.Drawing.Point(893, 733)
+        Me.BottomCloseButton.Name = "Button3"
+        Me.BottomCloseButton.Size = New System.Drawing.Size(104, 27)
+        Me.BottomCloseButton.TabIndex = 112
+        Me.BottomCloseButton.Text = "닫기"
+        Me.BottomCloseButton.UseVisualStyleBackColor = True
         '
-        'CancelButton
+        'SearchButton
         '
-        Me.CancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.CancelButton.Location = New System.Drawing.Point(309, 734)
-        Me.CancelButton.Name = "Button4"
-        Me.CancelButton.Size = New System.Drawing.Size(83, 27)
-        Me.CancelButton.TabIndex = 110
-        Me.CancelButton.Text = "검색하기"
-        Me.CancelButton.UseVisualStyleBackColor = True
+        Me.SearchButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.SearchButton.Location = New System.Drawing.Point(309, 734)
+        Me.SearchButton.Name = "Button4"
+        Me.SearchButton.Size = New System.Drawing.Size(83, 27)
+        Me.SearchButton.TabIndex = 110
+        Me.SearchButton.Text = "검색하기"
+        Me.SearchButton.UseVisualStyleBackColor = True
         '
         'SearchStartDateBox
         '
@@ -115,16 +115,16 @@ Partial Class frm_A_배달지역_설정_2025
         Me.SearchEndDateBox.Size = New System.Drawing.Size(91, 25)
         Me.SearchEndDateBox.TabIndex = 108
         '
-        'NoteButton
+        'PeriodSelectButton
         '
-        Me.NoteButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.NoteButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.NoteButton.Location = New System.Drawing.Point(4, 735)
-        Me.NoteButton.Name = "Button6"
-        Me.NoteButton.Size = New System.Drawing.Size(79, 25)
-        Me.NoteButton.TabIndex = 107
-        Me.NoteButton.Text = "기간선택"
-        Me.NoteButton.UseVisualStyleBackColor = False
+        Me.PeriodSelectButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PeriodSelectButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.PeriodSelectButton.Location = New System.Drawing.Point(4, 735)
+        Me.PeriodSelectButton.Name = "Button6"
+        Me.PeriodSelectButton.Size = New System.Drawing.Size(79, 25)
+        Me.PeriodSelectButton.TabIndex = 107
+        Me.PeriodSelectButton.Text = "기간선택"
+        Me.PeriodSelectButton.UseVisualStyleBackColor = False
         '
         'RateMenu
         '
@@ -415,12 +415,12 @@ Partial Class frm_A_배달지역_설정_2025
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(955, 662)
         Me.Controls.Add(Me.MapPanel)
-        Me.Controls.Add(Me.SaveButton)
-        Me.Controls.Add(Me.CancelButton)
+        Me.Controls.Add(Me.BottomCloseButton)
+        Me.Controls.Add(Me.SearchButton)
         Me.Controls.Add(Me.SearchStartDateBox)
         Me.Controls.Add(Me.StartDateLabel)
         Me.Controls.Add(Me.SearchEndDateBox)
-        Me.Controls.Add(Me.NoteButton)
+        Me.Controls.Add(Me.PeriodSelectButton)
         Me.KeyPreview = True
         Me.Name = "frm_A_배달지역_설정_2025"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -437,12 +437,12 @@ Partial Class frm_A_배달지역_설정_2025
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents SaveButton As System.Windows.Forms.Button
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents BottomCloseButton As System.Windows.Forms.Button
+    Friend WithEvents SearchButton As System.Windows.Forms.Button
     Friend WithEvents SearchStartDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents StartDateLabel As System.Windows.Forms.Label
     Friend WithEvents SearchEndDateBox As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents NoteButton As System.Windows.Forms.Button
+    Friend WithEvents PeriodSelectButton As System.Windows.Forms.Button
     Friend WithEvents RateMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents DeleteZoneMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddZoneMenuItem As System.Windows.Forms.ToolStripMenuItem
