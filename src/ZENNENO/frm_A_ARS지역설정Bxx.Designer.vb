@@ -41,12 +41,12 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.FeeTextBox = New System.Windows.Forms.TextBox()
         Me.DestinationTextBox = New System.Windows.Forms.TextBox()
         Me.ClearRegionInputButton = New System.Windows.Forms.Button()
-        Me.RegionPanelCloseButton = New System.Windows.Forms.Button()
-        Me.RegionPanelEditButton = New System.Windows.Forms.Button()
+        Me.DestinationCaptionButton = New System.Windows.Forms.Button()
+        Me.CodeCaptionButton = New System.Windows.Forms.Button()
         Me.SelectionChangeButton = New System.Windows.Forms.Button()
         Me.RegionAddButton = New System.Windows.Forms.Button()
         Me.RegionGrid = New System.Windows.Forms.DataGridView()
-        Me.RegionBackButton = New System.Windows.Forms.Button()
+        Me.SaveAllAgenciesButton = New System.Windows.Forms.Button()
         Me.AddAllRegionsButton = New System.Windows.Forms.Button()
         Me.ShopRegionDeleteButton = New System.Windows.Forms.Button()
         Me.ShopFormCloseButton = New System.Windows.Forms.Button()
@@ -57,12 +57,12 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.ShopFeeTextBox = New System.Windows.Forms.TextBox()
         Me.ShopDestinationTextBox = New System.Windows.Forms.TextBox()
         Me.ShopClearInputButton = New System.Windows.Forms.Button()
-        Me.ShopPanelCloseButton = New System.Windows.Forms.Button()
-        Me.ShopPanelEditButton = New System.Windows.Forms.Button()
+        Me.ShopDestinationCaptionButton = New System.Windows.Forms.Button()
+        Me.ShopCodeCaptionButton = New System.Windows.Forms.Button()
         Me.ShopRegionSaveButton = New System.Windows.Forms.Button()
         Me.ShopRegionAddButton = New System.Windows.Forms.Button()
         Me.ShopRegionGrid = New System.Windows.Forms.DataGridView()
-        Me.ShopRegionBackButton = New System.Windows.Forms.Button()
+        Me.SaveAllShopsButton = New System.Windows.Forms.Button()
         Me.ReloadButton = New System.Windows.Forms.Button()
         Me.BulkUpdateButton = New System.Windows.Forms.Button()
         Me.AddToAllShopsButton = New System.Windows.Forms.Button()
@@ -119,8 +119,8 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.AddChangeGroupBox.Controls.Add(Me.FeeTextBox)
         Me.AddChangeGroupBox.Controls.Add(Me.DestinationTextBox)
         Me.AddChangeGroupBox.Controls.Add(Me.ClearRegionInputButton)
-        Me.AddChangeGroupBox.Controls.Add(Me.RegionPanelCloseButton)
-        Me.AddChangeGroupBox.Controls.Add(Me.RegionPanelEditButton)
+        Me.AddChangeGroupBox.Controls.Add(Me.DestinationCaptionButton)
+        Me.AddChangeGroupBox.Controls.Add(Me.CodeCaptionButton)
         Me.AddChangeGroupBox.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.AddChangeGroupBox.ForeColor = System.Drawing.Color.Navy
         Me.AddChangeGroupBox.Location = New System.Drawing.Point(6, 574)
@@ -179,23 +179,23 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.ClearRegionInputButton.Text = "신규추가자료"
         Me.ClearRegionInputButton.UseVisualStyleBackColor = True
         '
-        'RegionPanelCloseButton
+        'DestinationCaptionButton
         '
-        Me.RegionPanelCloseButton.Location = New System.Drawing.Point(6, 51)
-        Me.RegionPanelCloseButton.Name = "RegionPanelCloseButton"
-        Me.RegionPanelCloseButton.Size = New System.Drawing.Size(90, 27)
-        Me.RegionPanelCloseButton.TabIndex = 0
-        Me.RegionPanelCloseButton.Text = "목적지입력"
-        Me.RegionPanelCloseButton.UseVisualStyleBackColor = True
+        Me.DestinationCaptionButton.Location = New System.Drawing.Point(6, 51)
+        Me.DestinationCaptionButton.Name = "DestinationCaptionButton"
+        Me.DestinationCaptionButton.Size = New System.Drawing.Size(90, 27)
+        Me.DestinationCaptionButton.TabIndex = 0
+        Me.DestinationCaptionButton.Text = "목적지입력"
+        Me.DestinationCaptionButton.UseVisualStyleBackColor = True
         '
-        'RegionPanelEditButton
+        'CodeCaptionButton
         '
-        Me.RegionPanelEditButton.Location = New System.Drawing.Point(6, 20)
-        Me.RegionPanelEditButton.Name = "RegionPanelEditButton"
-        Me.RegionPanelEditButton.Size = New System.Drawing.Size(90, 27)
-        Me.RegionPanelEditButton.TabIndex = 0
-        Me.RegionPanelEditButton.Text = "코드입력"
-        Me.RegionPanelEditButton.UseVisualStyleBackColor = True
+        Me.CodeCaptionButton.Location = New System.Drawing.Point(6, 20)
+        Me.CodeCaptionButton.Name = "CodeCaptionButton"
+        Me.CodeCaptionButton.Size = New System.Drawing.Size(90, 27)
+        Me.CodeCaptionButton.TabIndex = 0
+        Me.CodeCaptionButton.Text = "코드입력"
+        Me.CodeCaptionButton.UseVisualStyleBackColor = True
         '
         'SelectionChangeButton
         '
@@ -266,15 +266,15 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.RegionGrid.Size = New System.Drawing.Size(408, 483)
         Me.RegionGrid.TabIndex = 17
         '
-        'RegionBackButton
+        'SaveAllAgenciesButton
         '
-        Me.RegionBackButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.RegionBackButton.Location = New System.Drawing.Point(12, 501)
-        Me.RegionBackButton.Name = "RegionBackButton"
-        Me.RegionBackButton.Size = New System.Drawing.Size(93, 29)
-        Me.RegionBackButton.TabIndex = 16
-        Me.RegionBackButton.Text = "전체대리점저장"
-        Me.RegionBackButton.UseVisualStyleBackColor = True
+        Me.SaveAllAgenciesButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.SaveAllAgenciesButton.Location = New System.Drawing.Point(12, 501)
+        Me.SaveAllAgenciesButton.Name = "SaveAllAgenciesButton"
+        Me.SaveAllAgenciesButton.Size = New System.Drawing.Size(93, 29)
+        Me.SaveAllAgenciesButton.TabIndex = 16
+        Me.SaveAllAgenciesButton.Text = "전체대리점저장"
+        Me.SaveAllAgenciesButton.UseVisualStyleBackColor = True
         '
         'AddAllRegionsButton
         '
@@ -330,8 +330,8 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.ShopAddGroupBox.Controls.Add(Me.ShopFeeTextBox)
         Me.ShopAddGroupBox.Controls.Add(Me.ShopDestinationTextBox)
         Me.ShopAddGroupBox.Controls.Add(Me.ShopClearInputButton)
-        Me.ShopAddGroupBox.Controls.Add(Me.ShopPanelCloseButton)
-        Me.ShopAddGroupBox.Controls.Add(Me.ShopPanelEditButton)
+        Me.ShopAddGroupBox.Controls.Add(Me.ShopDestinationCaptionButton)
+        Me.ShopAddGroupBox.Controls.Add(Me.ShopCodeCaptionButton)
         Me.ShopAddGroupBox.Controls.Add(Me.ShopRegionSaveButton)
         Me.ShopAddGroupBox.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.ShopAddGroupBox.ForeColor = System.Drawing.Color.Navy
@@ -390,23 +390,23 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.ShopClearInputButton.Text = "신규추가자료"
         Me.ShopClearInputButton.UseVisualStyleBackColor = True
         '
-        'ShopPanelCloseButton
+        'ShopDestinationCaptionButton
         '
-        Me.ShopPanelCloseButton.Location = New System.Drawing.Point(6, 51)
-        Me.ShopPanelCloseButton.Name = "ShopPanelCloseButton"
-        Me.ShopPanelCloseButton.Size = New System.Drawing.Size(90, 27)
-        Me.ShopPanelCloseButton.TabIndex = 5
-        Me.ShopPanelCloseButton.Text = "목적지입력"
-        Me.ShopPanelCloseButton.UseVisualStyleBackColor = True
+        Me.ShopDestinationCaptionButton.Location = New System.Drawing.Point(6, 51)
+        Me.ShopDestinationCaptionButton.Name = "ShopDestinationCaptionButton"
+        Me.ShopDestinationCaptionButton.Size = New System.Drawing.Size(90, 27)
+        Me.ShopDestinationCaptionButton.TabIndex = 5
+        Me.ShopDestinationCaptionButton.Text = "목적지입력"
+        Me.ShopDestinationCaptionButton.UseVisualStyleBackColor = True
         '
-        'ShopPanelEditButton
+        'ShopCodeCaptionButton
         '
-        Me.ShopPanelEditButton.Location = New System.Drawing.Point(6, 20)
-        Me.ShopPanelEditButton.Name = "ShopPanelEditButton"
-        Me.ShopPanelEditButton.Size = New System.Drawing.Size(90, 27)
-        Me.ShopPanelEditButton.TabIndex = 6
-        Me.ShopPanelEditButton.Text = "코드입력"
-        Me.ShopPanelEditButton.UseVisualStyleBackColor = True
+        Me.ShopCodeCaptionButton.Location = New System.Drawing.Point(6, 20)
+        Me.ShopCodeCaptionButton.Name = "ShopCodeCaptionButton"
+        Me.ShopCodeCaptionButton.Size = New System.Drawing.Size(90, 27)
+        Me.ShopCodeCaptionButton.TabIndex = 6
+        Me.ShopCodeCaptionButton.Text = "코드입력"
+        Me.ShopCodeCaptionButton.UseVisualStyleBackColor = True
         '
         'ShopRegionSaveButton
         '
@@ -475,15 +475,15 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.ShopRegionGrid.Size = New System.Drawing.Size(470, 484)
         Me.ShopRegionGrid.TabIndex = 27
         '
-        'ShopRegionBackButton
+        'SaveAllShopsButton
         '
-        Me.ShopRegionBackButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ShopRegionBackButton.Location = New System.Drawing.Point(470, 500)
-        Me.ShopRegionBackButton.Name = "ShopRegionBackButton"
-        Me.ShopRegionBackButton.Size = New System.Drawing.Size(77, 29)
-        Me.ShopRegionBackButton.TabIndex = 26
-        Me.ShopRegionBackButton.Text = "전체상점저장"
-        Me.ShopRegionBackButton.UseVisualStyleBackColor = True
+        Me.SaveAllShopsButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.SaveAllShopsButton.Location = New System.Drawing.Point(470, 500)
+        Me.SaveAllShopsButton.Name = "SaveAllShopsButton"
+        Me.SaveAllShopsButton.Size = New System.Drawing.Size(77, 29)
+        Me.SaveAllShopsButton.TabIndex = 26
+        Me.SaveAllShopsButton.Text = "전체상점저장"
+        Me.SaveAllShopsButton.UseVisualStyleBackColor = True
         '
         'ReloadButton
         '
@@ -543,7 +543,7 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.Controls.Add(Me.ShopAddGroupBox)
         Me.Controls.Add(Me.ShopRegionAddButton)
         Me.Controls.Add(Me.ShopRegionGrid)
-        Me.Controls.Add(Me.ShopRegionBackButton)
+        Me.Controls.Add(Me.SaveAllShopsButton)
         Me.Controls.Add(Me.AddAllRegionsButton)
         Me.Controls.Add(Me.AgencyRegionDeleteButton)
         Me.Controls.Add(Me.ExitButton)
@@ -552,7 +552,7 @@ Partial Class frm_A_ARS지역설정Bxx
         Me.Controls.Add(Me.SelectionChangeButton)
         Me.Controls.Add(Me.RegionAddButton)
         Me.Controls.Add(Me.RegionGrid)
-        Me.Controls.Add(Me.RegionBackButton)
+        Me.Controls.Add(Me.SaveAllAgenciesButton)
         Me.Name = "frm_A_ARS지역설정Bxx"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "ARS배달지역설정"
@@ -577,12 +577,12 @@ Partial Class frm_A_ARS지역설정Bxx
     Friend WithEvents FeeTextBox As System.Windows.Forms.TextBox
     Friend WithEvents DestinationTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ClearRegionInputButton As System.Windows.Forms.Button
-    Friend WithEvents RegionPanelCloseButton As System.Windows.Forms.Button
-    Friend WithEvents RegionPanelEditButton As System.Windows.Forms.Button
+    Friend WithEvents DestinationCaptionButton As System.Windows.Forms.Button
+    Friend WithEvents CodeCaptionButton As System.Windows.Forms.Button
     Friend WithEvents SelectionChangeButton As System.Windows.Forms.Button
     Friend WithEvents RegionAddButton As System.Windows.Forms.Button
     Friend WithEvents RegionGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents RegionBackButton As System.Windows.Forms.Button
+    Friend WithEvents SaveAllAgenciesButton As System.Windows.Forms.Button
     Friend WithEvents AddAllRegionsButton As System.Windows.Forms.Button
     Friend WithEvents ShopRegionDeleteButton As System.Windows.Forms.Button
     Friend WithEvents ShopFormCloseButton As System.Windows.Forms.Button
@@ -593,12 +593,12 @@ Partial Class frm_A_ARS지역설정Bxx
     Friend WithEvents ShopFeeTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ShopDestinationTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ShopClearInputButton As System.Windows.Forms.Button
-    Friend WithEvents ShopPanelCloseButton As System.Windows.Forms.Button
-    Friend WithEvents ShopPanelEditButton As System.Windows.Forms.Button
+    Friend WithEvents ShopDestinationCaptionButton As System.Windows.Forms.Button
+    Friend WithEvents ShopCodeCaptionButton As System.Windows.Forms.Button
     Friend WithEvents ShopRegionSaveButton As System.Windows.Forms.Button
     Friend WithEvents ShopRegionAddButton As System.Windows.Forms.Button
     Friend WithEvents ShopRegionGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents ShopRegionBackButton As System.Windows.Forms.Button
+    Friend WithEvents SaveAllShopsButton As System.Windows.Forms.Button
     Friend WithEvents ReloadButton As System.Windows.Forms.Button
     Friend WithEvents BulkUpdateButton As System.Windows.Forms.Button
     Friend WithEvents AddToAllShopsButton As System.Windows.Forms.Button
