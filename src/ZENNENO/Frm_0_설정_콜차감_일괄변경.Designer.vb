@@ -40,9 +40,9 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.PerCallDeductionInput = New NumberInputControl.NumberInput()
         Me.SelectAllButton = New System.Windows.Forms.Button()
         Me.DeductionTypeCombo = New System.Windows.Forms.ComboBox()
-        Me.FirstLabel = New System.Windows.Forms.Label()
-        Me.SecondLabel = New System.Windows.Forms.Label()
-        Me.ThirdLabel = New System.Windows.Forms.Label()
+        Me.DeductionTypeLabel = New System.Windows.Forms.Label()
+        Me.PerCallDeductionLabel = New System.Windows.Forms.Label()
+        Me.DailyDeductionLabel = New System.Windows.Forms.Label()
         Me.DailyDeductionInput = New NumberInputControl.NumberInput()
         CType(Me.OriginalDriverGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DriverGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -199,35 +199,35 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.DeductionTypeCombo.Size = New System.Drawing.Size(210, 20)
         Me.DeductionTypeCombo.TabIndex = 394
         '
-        'FirstLabel
+        'DeductionTypeLabel
         '
-        Me.FirstLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.FirstLabel.AutoSize = True
-        Me.FirstLabel.Location = New System.Drawing.Point(75, 625)
-        Me.FirstLabel.Name = "Label1"
-        Me.FirstLabel.Size = New System.Drawing.Size(85, 12)
-        Me.FirstLabel.TabIndex = 395
-        Me.FirstLabel.Text = "차감유형 변경"
+        Me.DeductionTypeLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DeductionTypeLabel.AutoSize = True
+        Me.DeductionTypeLabel.Location = New System.Drawing.Point(75, 625)
+        Me.DeductionTypeLabel.Name = "Label1"
+        Me.DeductionTypeLabel.Size = New System.Drawing.Size(85, 12)
+        Me.DeductionTypeLabel.TabIndex = 395
+        Me.DeductionTypeLabel.Text = "차감유형 변경"
         '
-        'SecondLabel
+        'PerCallDeductionLabel
         '
-        Me.SecondLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.SecondLabel.AutoSize = True
-        Me.SecondLabel.Location = New System.Drawing.Point(229, 625)
-        Me.SecondLabel.Name = "Label2"
-        Me.SecondLabel.Size = New System.Drawing.Size(57, 12)
-        Me.SecondLabel.TabIndex = 395
-        Me.SecondLabel.Text = "콜당차감"
+        Me.PerCallDeductionLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PerCallDeductionLabel.AutoSize = True
+        Me.PerCallDeductionLabel.Location = New System.Drawing.Point(229, 625)
+        Me.PerCallDeductionLabel.Name = "Label2"
+        Me.PerCallDeductionLabel.Size = New System.Drawing.Size(57, 12)
+        Me.PerCallDeductionLabel.TabIndex = 395
+        Me.PerCallDeductionLabel.Text = "콜당차감"
         '
-        'ThirdLabel
+        'DailyDeductionLabel
         '
-        Me.ThirdLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ThirdLabel.AutoSize = True
-        Me.ThirdLabel.Location = New System.Drawing.Point(319, 625)
-        Me.ThirdLabel.Name = "Label3"
-        Me.ThirdLabel.Size = New System.Drawing.Size(65, 12)
-        Me.ThirdLabel.TabIndex = 395
-        Me.ThirdLabel.Text = "일차감금액"
+        Me.DailyDeductionLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DailyDeductionLabel.AutoSize = True
+        Me.DailyDeductionLabel.Location = New System.Drawing.Point(319, 625)
+        Me.DailyDeductionLabel.Name = "Label3"
+        Me.DailyDeductionLabel.Size = New System.Drawing.Size(65, 12)
+        Me.DailyDeductionLabel.TabIndex = 395
+        Me.DailyDeductionLabel.Text = "일차감금액"
         '
         'DailyDeductionInput
         '
@@ -255,9 +255,9 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(581, 674)
         Me.Controls.Add(Me.DailyDeductionInput)
-        Me.Controls.Add(Me.ThirdLabel)
-        Me.Controls.Add(Me.SecondLabel)
-        Me.Controls.Add(Me.FirstLabel)
+        Me.Controls.Add(Me.DailyDeductionLabel)
+        Me.Controls.Add(Me.PerCallDeductionLabel)
+        Me.Controls.Add(Me.DeductionTypeLabel)
         Me.Controls.Add(Me.DeductionTypeCombo)
         Me.Controls.Add(Me.SelectAllButton)
         Me.Controls.Add(Me.PerCallDeductionInput)
@@ -281,9 +281,9 @@ Partial Class Frm_0_설정_콜차감_일괄변경
     Friend WithEvents PerCallDeductionInput As NumberInputControl.NumberInput
     Friend WithEvents SelectAllButton As System.Windows.Forms.Button
     Friend WithEvents DeductionTypeCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents FirstLabel As System.Windows.Forms.Label
-    Friend WithEvents SecondLabel As System.Windows.Forms.Label
-    Friend WithEvents ThirdLabel As System.Windows.Forms.Label
+    Friend WithEvents DeductionTypeLabel As System.Windows.Forms.Label
+    Friend WithEvents PerCallDeductionLabel As System.Windows.Forms.Label
+    Friend WithEvents DailyDeductionLabel As System.Windows.Forms.Label
     Friend WithEvents CallFeeColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents DriverNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents PerCallDeductionColumn As System.Windows.Forms.DataGridViewTextBoxColumn
