@@ -39,14 +39,14 @@ Partial Class frm_그룹관리
         Me.RegistrationDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.DefaultAgencyComboBox = New System.Windows.Forms.ComboBox()
         Me.DealerButton = New System.Windows.Forms.Button()
-        Me.FirstCaptionLabel = New System.Windows.Forms.Label()
-        Me.SecondCaptionLabel = New System.Windows.Forms.Label()
-        Me.ThirdCaptionLabel = New System.Windows.Forms.Label()
-        Me.FourthCaptionLabel = New System.Windows.Forms.Label()
-        Me.FifthCaptionLabel = New System.Windows.Forms.Label()
-        Me.SixthCaptionLabel = New System.Windows.Forms.Label()
-        Me.TenthCaptionLabel = New System.Windows.Forms.Label()
-        Me.NineteenthCaptionLabel = New System.Windows.Forms.Label()
+        Me.GroupNameCaptionLabel = New System.Windows.Forms.Label()
+        Me.MobileCaptionLabel = New System.Windows.Forms.Label()
+        Me.PhoneCaptionLabel = New System.Windows.Forms.Label()
+        Me.IdCaptionLabel = New System.Windows.Forms.Label()
+        Me.PasswordCaptionLabel = New System.Windows.Forms.Label()
+        Me.RegistrationDateCaptionLabel = New System.Windows.Forms.Label()
+        Me.MemoCaptionLabel = New System.Windows.Forms.Label()
+        Me.AdminInfoCaptionLabel = New System.Windows.Forms.Label()
         Me.DeleteButton = New System.Windows.Forms.Button()
         Me.SaveChangesButton = New System.Windows.Forms.Button()
         Me.ExcelExportButton = New System.Windows.Forms.Button()
@@ -241,95 +241,95 @@ Partial Class frm_그룹관리
         Me.DealerButton.Text = "대리점"
         Me.DealerButton.UseVisualStyleBackColor = False
         '
-        'FirstCaptionLabel
+        'GroupNameCaptionLabel
         '
-        Me.FirstCaptionLabel.BackColor = System.Drawing.Color.White
-        Me.FirstCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.FirstCaptionLabel.Location = New System.Drawing.Point(236, 34)
-        Me.FirstCaptionLabel.Name = "Label1"
-        Me.FirstCaptionLabel.Size = New System.Drawing.Size(67, 23)
-        Me.FirstCaptionLabel.TabIndex = 217
-        Me.FirstCaptionLabel.Text = "그룹성명"
-        Me.FirstCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.GroupNameCaptionLabel.BackColor = System.Drawing.Color.White
+        Me.GroupNameCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.GroupNameCaptionLabel.Location = New System.Drawing.Point(236, 34)
+        Me.GroupNameCaptionLabel.Name = "Label1"
+        Me.GroupNameCaptionLabel.Size = New System.Drawing.Size(67, 23)
+        Me.GroupNameCaptionLabel.TabIndex = 217
+        Me.GroupNameCaptionLabel.Text = "그룹성명"
+        Me.GroupNameCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'SecondCaptionLabel
+        'MobileCaptionLabel
         '
-        Me.SecondCaptionLabel.BackColor = System.Drawing.Color.White
-        Me.SecondCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SecondCaptionLabel.Location = New System.Drawing.Point(468, 34)
-        Me.SecondCaptionLabel.Name = "Label2"
-        Me.SecondCaptionLabel.Size = New System.Drawing.Size(67, 23)
-        Me.SecondCaptionLabel.TabIndex = 217
-        Me.SecondCaptionLabel.Text = "휴대전화"
-        Me.SecondCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.MobileCaptionLabel.BackColor = System.Drawing.Color.White
+        Me.MobileCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.MobileCaptionLabel.Location = New System.Drawing.Point(468, 34)
+        Me.MobileCaptionLabel.Name = "Label2"
+        Me.MobileCaptionLabel.Size = New System.Drawing.Size(67, 23)
+        Me.MobileCaptionLabel.TabIndex = 217
+        Me.MobileCaptionLabel.Text = "휴대전화"
+        Me.MobileCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'ThirdCaptionLabel
+        'PhoneCaptionLabel
         '
-        Me.ThirdCaptionLabel.BackColor = System.Drawing.Color.White
-        Me.ThirdCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ThirdCaptionLabel.Location = New System.Drawing.Point(811, 520)
-        Me.ThirdCaptionLabel.Name = "Label3"
-        Me.ThirdCaptionLabel.Size = New System.Drawing.Size(67, 23)
-        Me.ThirdCaptionLabel.TabIndex = 217
-        Me.ThirdCaptionLabel.Text = "전화"
-        Me.ThirdCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.ThirdCaptionLabel.Visible = False
+        Me.PhoneCaptionLabel.BackColor = System.Drawing.Color.White
+        Me.PhoneCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PhoneCaptionLabel.Location = New System.Drawing.Point(811, 520)
+        Me.PhoneCaptionLabel.Name = "Label3"
+        Me.PhoneCaptionLabel.Size = New System.Drawing.Size(67, 23)
+        Me.PhoneCaptionLabel.TabIndex = 217
+        Me.PhoneCaptionLabel.Text = "전화"
+        Me.PhoneCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.PhoneCaptionLabel.Visible = False
         '
-        'FourthCaptionLabel
+        'IdCaptionLabel
         '
-        Me.FourthCaptionLabel.BackColor = System.Drawing.Color.White
-        Me.FourthCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.FourthCaptionLabel.Location = New System.Drawing.Point(4, 63)
-        Me.FourthCaptionLabel.Name = "Label4"
-        Me.FourthCaptionLabel.Size = New System.Drawing.Size(67, 23)
-        Me.FourthCaptionLabel.TabIndex = 217
-        Me.FourthCaptionLabel.Text = "ID"
-        Me.FourthCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.IdCaptionLabel.BackColor = System.Drawing.Color.White
+        Me.IdCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.IdCaptionLabel.Location = New System.Drawing.Point(4, 63)
+        Me.IdCaptionLabel.Name = "Label4"
+        Me.IdCaptionLabel.Size = New System.Drawing.Size(67, 23)
+        Me.IdCaptionLabel.TabIndex = 217
+        Me.IdCaptionLabel.Text = "ID"
+        Me.IdCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FifthCaptionLabel
+        'PasswordCaptionLabel
         '
-        Me.FifthCaptionLabel.BackColor = System.Drawing.Color.White
-        Me.FifthCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.FifthCaptionLabel.Location = New System.Drawing.Point(236, 63)
-        Me.FifthCaptionLabel.Name = "Label5"
-        Me.FifthCaptionLabel.Size = New System.Drawing.Size(67, 23)
-        Me.FifthCaptionLabel.TabIndex = 217
-        Me.FifthCaptionLabel.Text = "비밀번호"
-        Me.FifthCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.PasswordCaptionLabel.BackColor = System.Drawing.Color.White
+        Me.PasswordCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PasswordCaptionLabel.Location = New System.Drawing.Point(236, 63)
+        Me.PasswordCaptionLabel.Name = "Label5"
+        Me.PasswordCaptionLabel.Size = New System.Drawing.Size(67, 23)
+        Me.PasswordCaptionLabel.TabIndex = 217
+        Me.PasswordCaptionLabel.Text = "비밀번호"
+        Me.PasswordCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'SixthCaptionLabel
+        'RegistrationDateCaptionLabel
         '
-        Me.SixthCaptionLabel.BackColor = System.Drawing.Color.White
-        Me.SixthCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SixthCaptionLabel.Location = New System.Drawing.Point(468, 63)
-        Me.SixthCaptionLabel.Name = "Label6"
-        Me.SixthCaptionLabel.Size = New System.Drawing.Size(67, 23)
-        Me.SixthCaptionLabel.TabIndex = 217
-        Me.SixthCaptionLabel.Text = "등록일자"
-        Me.SixthCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.RegistrationDateCaptionLabel.BackColor = System.Drawing.Color.White
+        Me.RegistrationDateCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.RegistrationDateCaptionLabel.Location = New System.Drawing.Point(468, 63)
+        Me.RegistrationDateCaptionLabel.Name = "Label6"
+        Me.RegistrationDateCaptionLabel.Size = New System.Drawing.Size(67, 23)
+        Me.RegistrationDateCaptionLabel.TabIndex = 217
+        Me.RegistrationDateCaptionLabel.Text = "등록일자"
+        Me.RegistrationDateCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'TenthCaptionLabel
+        'MemoCaptionLabel
         '
-        Me.TenthCaptionLabel.BackColor = System.Drawing.Color.White
-        Me.TenthCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TenthCaptionLabel.Location = New System.Drawing.Point(4, 91)
-        Me.TenthCaptionLabel.Name = "Label10"
-        Me.TenthCaptionLabel.Size = New System.Drawing.Size(67, 23)
-        Me.TenthCaptionLabel.TabIndex = 217
-        Me.TenthCaptionLabel.Text = "메모"
-        Me.TenthCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.MemoCaptionLabel.BackColor = System.Drawing.Color.White
+        Me.MemoCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.MemoCaptionLabel.Location = New System.Drawing.Point(4, 91)
+        Me.MemoCaptionLabel.Name = "Label10"
+        Me.MemoCaptionLabel.Size = New System.Drawing.Size(67, 23)
+        Me.MemoCaptionLabel.TabIndex = 217
+        Me.MemoCaptionLabel.Text = "메모"
+        Me.MemoCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'NineteenthCaptionLabel
+        'AdminInfoCaptionLabel
         '
-        Me.NineteenthCaptionLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.NineteenthCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.NineteenthCaptionLabel.Font = New System.Drawing.Font("맑은 고딕", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.NineteenthCaptionLabel.Location = New System.Drawing.Point(3, 78)
-        Me.NineteenthCaptionLabel.Name = "Label19"
-        Me.NineteenthCaptionLabel.Size = New System.Drawing.Size(887, 32)
-        Me.NineteenthCaptionLabel.TabIndex = 351
-        Me.NineteenthCaptionLabel.Text = "관리자 정보"
-        Me.NineteenthCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.AdminInfoCaptionLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.AdminInfoCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.AdminInfoCaptionLabel.Font = New System.Drawing.Font("맑은 고딕", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.AdminInfoCaptionLabel.Location = New System.Drawing.Point(3, 78)
+        Me.AdminInfoCaptionLabel.Name = "Label19"
+        Me.AdminInfoCaptionLabel.Size = New System.Drawing.Size(887, 32)
+        Me.AdminInfoCaptionLabel.TabIndex = 351
+        Me.AdminInfoCaptionLabel.Text = "관리자 정보"
+        Me.AdminInfoCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'DeleteButton
         '
@@ -441,12 +441,12 @@ Partial Class frm_그룹관리
         Me.DetailPanel.Controls.Add(Me.RegistrationDateBox)
         Me.DetailPanel.Controls.Add(Me.DealerButton)
         Me.DetailPanel.Controls.Add(Me.DefaultAgencyComboBox)
-        Me.DetailPanel.Controls.Add(Me.FirstCaptionLabel)
-        Me.DetailPanel.Controls.Add(Me.FourthCaptionLabel)
-        Me.DetailPanel.Controls.Add(Me.TenthCaptionLabel)
-        Me.DetailPanel.Controls.Add(Me.SecondCaptionLabel)
-        Me.DetailPanel.Controls.Add(Me.FifthCaptionLabel)
-        Me.DetailPanel.Controls.Add(Me.SixthCaptionLabel)
+        Me.DetailPanel.Controls.Add(Me.GroupNameCaptionLabel)
+        Me.DetailPanel.Controls.Add(Me.IdCaptionLabel)
+        Me.DetailPanel.Controls.Add(Me.MemoCaptionLabel)
+        Me.DetailPanel.Controls.Add(Me.MobileCaptionLabel)
+        Me.DetailPanel.Controls.Add(Me.PasswordCaptionLabel)
+        Me.DetailPanel.Controls.Add(Me.RegistrationDateCaptionLabel)
         Me.DetailPanel.Location = New System.Drawing.Point(4, 109)
         Me.DetailPanel.Name = "Panel1"
         Me.DetailPanel.Size = New System.Drawing.Size(886, 126)
@@ -503,8 +503,8 @@ Partial Class frm_그룹관리
         Me.Controls.Add(Me.SaveChangesButton)
         Me.Controls.Add(Me.ExcelExportButton)
         Me.Controls.Add(Me.NewEntryButton)
-        Me.Controls.Add(Me.NineteenthCaptionLabel)
-        Me.Controls.Add(Me.ThirdCaptionLabel)
+        Me.Controls.Add(Me.AdminInfoCaptionLabel)
+        Me.Controls.Add(Me.PhoneCaptionLabel)
         Me.Controls.Add(Me.AgencyComboBox)
         Me.Controls.Add(Me.GroupDataGrid)
         Me.Controls.Add(Me.ConfirmButton)
@@ -533,14 +533,14 @@ Partial Class frm_그룹관리
     Friend WithEvents RegistrationDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents DefaultAgencyComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents DealerButton As System.Windows.Forms.Button
-    Friend WithEvents FirstCaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents SecondCaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents ThirdCaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents FourthCaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents FifthCaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents SixthCaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents TenthCaptionLabel As System.Windows.Forms.Label
-    Friend WithEvents NineteenthCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents GroupNameCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents MobileCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents PhoneCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents IdCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents PasswordCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents RegistrationDateCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents MemoCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents AdminInfoCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents DeleteButton As System.Windows.Forms.Button
     Friend WithEvents SaveChangesButton As System.Windows.Forms.Button
     Friend WithEvents ExcelExportButton As System.Windows.Forms.Button
