@@ -41,38 +41,38 @@ Partial Class Frm_00_통계_기사_입출상세내역
         Me.ChargeEndBox = New System.Windows.Forms.MaskedTextBox()
         Me.ChargeHistoryButton = New System.Windows.Forms.Button()
         Me.RangeSeparatorLabel = New System.Windows.Forms.Label()
-        Me.ArticlePanel = New System.Windows.Forms.Panel()
+        Me.DriverHistoryPanel = New System.Windows.Forms.Panel()
         Me.ReferenceSelectPanel = New System.Windows.Forms.Panel()
         Me.ReferenceSelectConfirmButton = New System.Windows.Forms.Button()
         Me.ReferenceSelectGrid = New System.Windows.Forms.DataGridView()
         Me.SelectColumn = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.ReferenceTextColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.ArticleSearchGrid = New System.Windows.Forms.DataGridView()
-        Me.DelayedArticleLabel = New System.Windows.Forms.Label()
-        Me.ArticleSearchBox = New System.Windows.Forms.TextBox()
-        Me.ArticleOriginalGrid = New System.Windows.Forms.DataGridView()
+        Me.DriverSearchGrid = New System.Windows.Forms.DataGridView()
+        Me.LoadProgressLabel = New System.Windows.Forms.Label()
+        Me.DriverSearchBox = New System.Windows.Forms.TextBox()
+        Me.ReferenceSelectSourceGrid = New System.Windows.Forms.DataGridView()
         Me.LoadingPanel = New System.Windows.Forms.Panel()
         Me.LoadingLabel = New System.Windows.Forms.Label()
         Me.ChargeHistoryGrid = New System.Windows.Forms.DataGridView()
         Me.ReferenceToggleButton = New System.Windows.Forms.Button()
         Me.SearchResetButton = New System.Windows.Forms.Button()
         Me.ReferenceSearchBox = New System.Windows.Forms.TextBox()
-        Me.ArticleSearchLabel = New System.Windows.Forms.Label()
         Me.ReferenceSearchLabel = New System.Windows.Forms.Label()
+        Me.DriverSearchLabel = New System.Windows.Forms.Label()
         Me.TitleLabel = New System.Windows.Forms.Label()
         Me.ChargeDetailButton = New System.Windows.Forms.Button()
         Me.KeyInputTimer = New System.Windows.Forms.Timer(Me.components)
         Me.ExitButton = New System.Windows.Forms.Button()
-        Me.ArticleSummaryButton = New System.Windows.Forms.Button()
+        Me.DriverSummaryButton = New System.Windows.Forms.Button()
         Me.BranchPanel = New System.Windows.Forms.Panel()
         Me.BranchSetButton = New System.Windows.Forms.Button()
         Me.BranchComboBox = New System.Windows.Forms.ComboBox()
         Me.SearchDelayTimer = New System.Windows.Forms.Timer(Me.components)
-        Me.ArticlePanel.SuspendLayout()
+        Me.DriverHistoryPanel.SuspendLayout()
         Me.ReferenceSelectPanel.SuspendLayout()
         CType(Me.ReferenceSelectGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ArticleSearchGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ArticleOriginalGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DriverSearchGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ReferenceSelectSourceGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.LoadingPanel.SuspendLayout()
         CType(Me.ChargeHistoryGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BranchPanel.SuspendLayout()
@@ -123,27 +123,27 @@ Partial Class Frm_00_통계_기사_입출상세내역
         Me.RangeSeparatorLabel.TabIndex = 161
         Me.RangeSeparatorLabel.Text = "기간"
         '
-        'ArticlePanel
+        'DriverHistoryPanel
         '
-        Me.ArticlePanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.DriverHistoryPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ArticlePanel.Controls.Add(Me.ReferenceSelectPanel)
-        Me.ArticlePanel.Controls.Add(Me.ArticleSearchGrid)
-        Me.ArticlePanel.Controls.Add(Me.DelayedArticleLabel)
-        Me.ArticlePanel.Controls.Add(Me.ArticleSearchBox)
-        Me.ArticlePanel.Controls.Add(Me.ArticleOriginalGrid)
-        Me.ArticlePanel.Controls.Add(Me.LoadingPanel)
-        Me.ArticlePanel.Controls.Add(Me.ChargeHistoryGrid)
-        Me.ArticlePanel.Controls.Add(Me.ReferenceToggleButton)
-        Me.ArticlePanel.Controls.Add(Me.SearchResetButton)
-        Me.ArticlePanel.Controls.Add(Me.ReferenceSearchBox)
-        Me.ArticlePanel.Controls.Add(Me.ArticleSearchLabel)
-        Me.ArticlePanel.Controls.Add(Me.ReferenceSearchLabel)
-        Me.ArticlePanel.Controls.Add(Me.TitleLabel)
-        Me.ArticlePanel.Location = New System.Drawing.Point(7, 38)
-        Me.ArticlePanel.Name = "P_기사입출내역"
-        Me.ArticlePanel.Size = New System.Drawing.Size(1475, 1138)
-        Me.ArticlePanel.TabIndex = 298
+        Me.DriverHistoryPanel.Controls.Add(Me.ReferenceSelectPanel)
+        Me.DriverHistoryPanel.Controls.Add(Me.DriverSearchGrid)
+        Me.DriverHistoryPanel.Controls.Add(Me.LoadProgressLabel)
+        Me.DriverHistoryPanel.Controls.Add(Me.DriverSearchBox)
+        Me.DriverHistoryPanel.Controls.Add(Me.ReferenceSelectSourceGrid)
+        Me.DriverHistoryPanel.Controls.Add(Me.LoadingPanel)
+        Me.DriverHistoryPanel.Controls.Add(Me.ChargeHistoryGrid)
+        Me.DriverHistoryPanel.Controls.Add(Me.ReferenceToggleButton)
+        Me.DriverHistoryPanel.Controls.Add(Me.SearchResetButton)
+        Me.DriverHistoryPanel.Controls.Add(Me.ReferenceSearchBox)
+        Me.DriverHistoryPanel.Controls.Add(Me.ReferenceSearchLabel)
+        Me.DriverHistoryPanel.Controls.Add(Me.DriverSearchLabel)
+        Me.DriverHistoryPanel.Controls.Add(Me.TitleLabel)
+        Me.DriverHistoryPanel.Location = New System.Drawing.Point(7, 38)
+        Me.DriverHistoryPanel.Name = "P_기사입출내역"
+        Me.DriverHistoryPanel.Size = New System.Drawing.Size(1475, 1138)
+        Me.DriverHistoryPanel.TabIndex = 298
         '
         'ReferenceSelectPanel
         '
@@ -226,11 +226,11 @@ Partial Class Frm_00_통계_기사_입출상세내역
         Me.ReferenceTextColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.ReferenceTextColumn.Width = 150
         '
-        'ArticleSearchGrid
+        'DriverSearchGrid
         '
-        Me.ArticleSearchGrid.AllowUserToAddRows = False
-        Me.ArticleSearchGrid.AllowUserToResizeRows = False
-        Me.ArticleSearchGrid.BackgroundColor = System.Drawing.Color.White
+        Me.DriverSearchGrid.AllowUserToAddRows = False
+        Me.DriverSearchGrid.AllowUserToResizeRows = False
+        Me.DriverSearchGrid.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle4.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle4.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -238,8 +238,8 @@ Partial Class Frm_00_통계_기사_입출상세내역
         DataGridViewCellStyle4.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle4.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.ArticleSearchGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
-        Me.ArticleSearchGrid.ColumnHeadersHeight = 32
+        Me.DriverSearchGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
+        Me.DriverSearchGrid.ColumnHeadersHeight = 32
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle5.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle5.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -247,11 +247,11 @@ Partial Class Frm_00_통계_기사_입출상세내역
         DataGridViewCellStyle5.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.ArticleSearchGrid.DefaultCellStyle = DataGridViewCellStyle5
-        Me.ArticleSearchGrid.Location = New System.Drawing.Point(7, 94)
-        Me.ArticleSearchGrid.MultiSelect = False
-        Me.ArticleSearchGrid.Name = "DBG_기사검색"
-        Me.ArticleSearchGrid.ReadOnly = True
+        Me.DriverSearchGrid.DefaultCellStyle = DataGridViewCellStyle5
+        Me.DriverSearchGrid.Location = New System.Drawing.Point(7, 94)
+        Me.DriverSearchGrid.MultiSelect = False
+        Me.DriverSearchGrid.Name = "DBG_기사검색"
+        Me.DriverSearchGrid.ReadOnly = True
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle6.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle6.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -259,34 +259,34 @@ Partial Class Frm_00_통계_기사_입출상세내역
         DataGridViewCellStyle6.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle6.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.ArticleSearchGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle6
-        Me.ArticleSearchGrid.RowHeadersVisible = False
-        Me.ArticleSearchGrid.RowTemplate.Height = 23
-        Me.ArticleSearchGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.ArticleSearchGrid.Size = New System.Drawing.Size(445, 1039)
-        Me.ArticleSearchGrid.TabIndex = 310
+        Me.DriverSearchGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle6
+        Me.DriverSearchGrid.RowHeadersVisible = False
+        Me.DriverSearchGrid.RowTemplate.Height = 23
+        Me.DriverSearchGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DriverSearchGrid.Size = New System.Drawing.Size(445, 1039)
+        Me.DriverSearchGrid.TabIndex = 310
         '
-        'DelayedArticleLabel
+        'LoadProgressLabel
         '
-        Me.DelayedArticleLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.DelayedArticleLabel.Location = New System.Drawing.Point(5, 8)
-        Me.DelayedArticleLabel.Name = "L_지연기사"
-        Me.DelayedArticleLabel.Size = New System.Drawing.Size(96, 18)
-        Me.DelayedArticleLabel.TabIndex = 309
+        Me.LoadProgressLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.LoadProgressLabel.Location = New System.Drawing.Point(5, 8)
+        Me.LoadProgressLabel.Name = "L_지연기사"
+        Me.LoadProgressLabel.Size = New System.Drawing.Size(96, 18)
+        Me.LoadProgressLabel.TabIndex = 309
         '
-        'ArticleSearchBox
+        'DriverSearchBox
         '
-        Me.ArticleSearchBox.Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.ArticleSearchBox.Location = New System.Drawing.Point(108, 39)
-        Me.ArticleSearchBox.Name = "txt_기사_기사검색"
-        Me.ArticleSearchBox.Size = New System.Drawing.Size(141, 22)
-        Me.ArticleSearchBox.TabIndex = 308
+        Me.DriverSearchBox.Font = New System.Drawing.Font("맑은 고딕", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.DriverSearchBox.Location = New System.Drawing.Point(108, 39)
+        Me.DriverSearchBox.Name = "txt_기사_기사검색"
+        Me.DriverSearchBox.Size = New System.Drawing.Size(141, 22)
+        Me.DriverSearchBox.TabIndex = 308
         '
-        'ArticleOriginalGrid
+        'ReferenceSelectSourceGrid
         '
-        Me.ArticleOriginalGrid.AllowUserToAddRows = False
-        Me.ArticleOriginalGrid.AllowUserToResizeRows = False
-        Me.ArticleOriginalGrid.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ReferenceSelectSourceGrid.AllowUserToAddRows = False
+        Me.ReferenceSelectSourceGrid.AllowUserToResizeRows = False
+        Me.ReferenceSelectSourceGrid.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle7.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle7.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -294,7 +294,7 @@ Partial Class Frm_00_통계_기사_입출상세내역
         DataGridViewCellStyle7.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle7.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle7.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.ArticleOriginalGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle7
+        Me.ReferenceSelectSourceGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle7
         DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle8.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -302,9 +302,9 @@ Partial Class Frm_00_통계_기사_입출상세내역
         DataGridViewCellStyle8.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle8.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle8.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.ArticleOriginalGrid.DefaultCellStyle = DataGridViewCellStyle8
-        Me.ArticleOriginalGrid.Location = New System.Drawing.Point(670, 552)
-        Me.ArticleOriginalGrid.Name = "DBG_기사_적요선택_원본"
+        Me.ReferenceSelectSourceGrid.DefaultCellStyle = DataGridViewCellStyle8
+        Me.ReferenceSelectSourceGrid.Location = New System.Drawing.Point(670, 552)
+        Me.ReferenceSelectSourceGrid.Name = "DBG_기사_적요선택_원본"
         DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle9.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle9.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
@@ -312,13 +312,13 @@ Partial Class Frm_00_통계_기사_입출상세내역
         DataGridViewCellStyle9.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle9.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle9.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.ArticleOriginalGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle9
-        Me.ArticleOriginalGrid.RowHeadersVisible = False
-        Me.ArticleOriginalGrid.RowTemplate.Height = 23
-        Me.ArticleOriginalGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.ArticleOriginalGrid.Size = New System.Drawing.Size(135, 109)
-        Me.ArticleOriginalGrid.TabIndex = 307
-        Me.ArticleOriginalGrid.Visible = False
+        Me.ReferenceSelectSourceGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle9
+        Me.ReferenceSelectSourceGrid.RowHeadersVisible = False
+        Me.ReferenceSelectSourceGrid.RowTemplate.Height = 23
+        Me.ReferenceSelectSourceGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.ReferenceSelectSourceGrid.Size = New System.Drawing.Size(135, 109)
+        Me.ReferenceSelectSourceGrid.TabIndex = 307
+        Me.ReferenceSelectSourceGrid.Visible = False
         '
         'LoadingPanel
         '
@@ -410,25 +410,25 @@ Partial Class Frm_00_통계_기사_입출상세내역
         Me.ReferenceSearchBox.Size = New System.Drawing.Size(141, 22)
         Me.ReferenceSearchBox.TabIndex = 297
         '
-        'ArticleSearchLabel
-        '
-        Me.ArticleSearchLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ArticleSearchLabel.Location = New System.Drawing.Point(7, 63)
-        Me.ArticleSearchLabel.Name = "Label113"
-        Me.ArticleSearchLabel.Size = New System.Drawing.Size(100, 24)
-        Me.ArticleSearchLabel.TabIndex = 296
-        Me.ArticleSearchLabel.Text = "적요 검색"
-        Me.ArticleSearchLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
         'ReferenceSearchLabel
         '
         Me.ReferenceSearchLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ReferenceSearchLabel.Location = New System.Drawing.Point(7, 37)
-        Me.ReferenceSearchLabel.Name = "Label77"
+        Me.ReferenceSearchLabel.Location = New System.Drawing.Point(7, 63)
+        Me.ReferenceSearchLabel.Name = "Label113"
         Me.ReferenceSearchLabel.Size = New System.Drawing.Size(100, 24)
         Me.ReferenceSearchLabel.TabIndex = 296
-        Me.ReferenceSearchLabel.Text = "기사 검색"
+        Me.ReferenceSearchLabel.Text = "적요 검색"
         Me.ReferenceSearchLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'DriverSearchLabel
+        '
+        Me.DriverSearchLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DriverSearchLabel.Location = New System.Drawing.Point(7, 37)
+        Me.DriverSearchLabel.Name = "Label77"
+        Me.DriverSearchLabel.Size = New System.Drawing.Size(100, 24)
+        Me.DriverSearchLabel.TabIndex = 296
+        Me.DriverSearchLabel.Text = "기사 검색"
+        Me.DriverSearchLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'TitleLabel
         '
@@ -470,16 +470,16 @@ Partial Class Frm_00_통계_기사_입출상세내역
         Me.ExitButton.Text = "돌아가기"
         Me.ExitButton.UseVisualStyleBackColor = False
         '
-        'ArticleSummaryButton
+        'DriverSummaryButton
         '
-        Me.ArticleSummaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ArticleSummaryButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.ArticleSummaryButton.Location = New System.Drawing.Point(1026, 7)
-        Me.ArticleSummaryButton.Name = "Btn_기사합계내역"
-        Me.ArticleSummaryButton.Size = New System.Drawing.Size(147, 25)
-        Me.ArticleSummaryButton.TabIndex = 312
-        Me.ArticleSummaryButton.Text = "기사 합계 내역"
-        Me.ArticleSummaryButton.UseVisualStyleBackColor = False
+        Me.DriverSummaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DriverSummaryButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.DriverSummaryButton.Location = New System.Drawing.Point(1026, 7)
+        Me.DriverSummaryButton.Name = "Btn_기사합계내역"
+        Me.DriverSummaryButton.Size = New System.Drawing.Size(147, 25)
+        Me.DriverSummaryButton.TabIndex = 312
+        Me.DriverSummaryButton.Text = "기사 합계 내역"
+        Me.DriverSummaryButton.UseVisualStyleBackColor = False
         '
         'BranchPanel
         '
@@ -528,10 +528,10 @@ Partial Class Frm_00_통계_기사_입출상세내역
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(1488, 1177)
         Me.Controls.Add(Me.BranchPanel)
-        Me.Controls.Add(Me.ArticleSummaryButton)
+        Me.Controls.Add(Me.DriverSummaryButton)
         Me.Controls.Add(Me.ExitButton)
         Me.Controls.Add(Me.ChargeDetailButton)
-        Me.Controls.Add(Me.ArticlePanel)
+        Me.Controls.Add(Me.DriverHistoryPanel)
         Me.Controls.Add(Me.Button17)
         Me.Controls.Add(Me.ChargeStartBox)
         Me.Controls.Add(Me.ChargeEndBox)
@@ -539,12 +539,12 @@ Partial Class Frm_00_통계_기사_입출상세내역
         Me.Controls.Add(Me.RangeSeparatorLabel)
         Me.Name = "Frm_00_통계_기사_입출상세내역"
         Me.Text = "기사 입출 상세내역"
-        Me.ArticlePanel.ResumeLayout(False)
-        Me.ArticlePanel.PerformLayout()
+        Me.DriverHistoryPanel.ResumeLayout(False)
+        Me.DriverHistoryPanel.PerformLayout()
         Me.ReferenceSelectPanel.ResumeLayout(False)
         CType(Me.ReferenceSelectGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ArticleSearchGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ArticleOriginalGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DriverSearchGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ReferenceSelectSourceGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.LoadingPanel.ResumeLayout(False)
         CType(Me.ChargeHistoryGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.BranchPanel.ResumeLayout(False)
@@ -557,29 +557,29 @@ Partial Class Frm_00_통계_기사_입출상세내역
     Friend WithEvents ChargeEndBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ChargeHistoryButton As System.Windows.Forms.Button
     Friend WithEvents RangeSeparatorLabel As System.Windows.Forms.Label
-    Friend WithEvents ArticlePanel As System.Windows.Forms.Panel
-    Friend WithEvents DelayedArticleLabel As System.Windows.Forms.Label
+    Friend WithEvents DriverHistoryPanel As System.Windows.Forms.Panel
+    Friend WithEvents LoadProgressLabel As System.Windows.Forms.Label
     Friend WithEvents ReferenceSelectPanel As System.Windows.Forms.Panel
     Friend WithEvents ReferenceSelectConfirmButton As System.Windows.Forms.Button
     Friend WithEvents ReferenceSelectGrid As System.Windows.Forms.DataGridView
     Friend WithEvents SelectColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents ReferenceTextColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents ArticleSearchBox As System.Windows.Forms.TextBox
-    Friend WithEvents ArticleOriginalGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents DriverSearchBox As System.Windows.Forms.TextBox
+    Friend WithEvents ReferenceSelectSourceGrid As System.Windows.Forms.DataGridView
     Friend WithEvents LoadingPanel As System.Windows.Forms.Panel
     Friend WithEvents LoadingLabel As System.Windows.Forms.Label
     Friend WithEvents ChargeHistoryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ReferenceToggleButton As System.Windows.Forms.Button
     Friend WithEvents SearchResetButton As System.Windows.Forms.Button
     Friend WithEvents ReferenceSearchBox As System.Windows.Forms.TextBox
-    Friend WithEvents ArticleSearchLabel As System.Windows.Forms.Label
     Friend WithEvents ReferenceSearchLabel As System.Windows.Forms.Label
+    Friend WithEvents DriverSearchLabel As System.Windows.Forms.Label
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents ChargeDetailButton As System.Windows.Forms.Button
     Friend WithEvents KeyInputTimer As System.Windows.Forms.Timer
-    Friend WithEvents ArticleSearchGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents DriverSearchGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ExitButton As System.Windows.Forms.Button
-    Friend WithEvents ArticleSummaryButton As System.Windows.Forms.Button
+    Friend WithEvents DriverSummaryButton As System.Windows.Forms.Button
     Friend WithEvents BranchPanel As System.Windows.Forms.Panel
     Friend WithEvents BranchSetButton As System.Windows.Forms.Button
     Friend WithEvents BranchComboBox As System.Windows.Forms.ComboBox

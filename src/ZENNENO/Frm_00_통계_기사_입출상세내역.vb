@@ -182,14 +182,14 @@ Public Class Frm_00_통계_기사_입출상세내역
             strSearch_x_g_채널_한방향 = SQL_기사모음
 
             ServerRegistry.Server01.GetDatatable(strSearch_x_g_채널_한방향, dta_x_g_채널, dtb_x_g_채널)
-            ArticleOriginalGrid.DataSource = dtb_x_g_채널
+            ReferenceSelectSourceGrid.DataSource = dtb_x_g_채널
             ' Every checkbox starts unticked. The text column takes Cells(0) of
-            ' ArticleOriginalGrid, the first selected column, [순번].
-            If ArticleOriginalGrid.RowCount > 0 Then
-                ReferenceSelectGrid.RowCount = ArticleOriginalGrid.RowCount
-                For i As Integer = 0 To ArticleOriginalGrid.RowCount - 1 Step 1
+            ' ReferenceSelectSourceGrid, the first selected column, [순번].
+            If ReferenceSelectSourceGrid.RowCount > 0 Then
+                ReferenceSelectGrid.RowCount = ReferenceSelectSourceGrid.RowCount
+                For i As Integer = 0 To ReferenceSelectSourceGrid.RowCount - 1 Step 1
                     ReferenceSelectGrid.Rows(i).Cells(0).Value = False
-                    ReferenceSelectGrid.Rows(i).Cells(1).Value = ArticleOriginalGrid.Rows(i).Cells(0).Value
+                    ReferenceSelectGrid.Rows(i).Cells(1).Value = ReferenceSelectSourceGrid.Rows(i).Cells(0).Value
                 Next
             Else
                 ReferenceSelectGrid.RowCount = 0
@@ -216,7 +216,7 @@ Public Class Frm_00_통계_기사_입출상세내역
             ChargeHistoryGrid.Columns("구분").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         End If
 
-        DelayedArticleLabel.Text = Progress_dbg기사충전내역
+        LoadProgressLabel.Text = Progress_dbg기사충전내역
         ' -2 means the Server01 retry also failed, and 0 means it succeeded. The label above
         ' already shows the value from before the retry.
         If Progress_dbg기사충전내역 < 0 Then
@@ -272,22 +272,22 @@ Public Class Frm_00_통계_기사_입출상세내역
 
         ' If the query fails, the grid keeps its previous source.
         If ServerRegistry.Server01.GetDatatable(sqlList_txt, DaBase_dbg기사충전내역, DtaSource_dbg기사충전내역) = True Then
-            ArticleSearchGrid.DataSource = DtaSource_dbg기사충전내역
+            DriverSearchGrid.DataSource = DtaSource_dbg기사충전내역
         End If
-        ArticleSearchGrid.ClearSelection()
-        ArticleSearchGrid.Columns("기사번호").DefaultCellStyle.Format = "00-000"
-        ArticleSearchGrid.Columns("지사번호").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        ArticleSearchGrid.Columns("기사번역").Width = 100
-        ArticleSearchGrid.Columns("매장_지사소속_대리점명").DefaultCellStyle.Format = "@"
-        ArticleSearchGrid.Columns("매장_지사소속_대리점명").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        ArticleSearchGrid.Columns("회원수").Width = 80
-        ArticleSearchGrid.Columns("지사하위대리점명").DefaultCellStyle.Format = "@"
-        ArticleSearchGrid.Columns("지사하위대리점명").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        ArticleSearchGrid.Columns("경고1").Visible = False
-        ArticleSearchGrid.Columns("경고2").Visible = False
-        ArticleSearchGrid.Columns("경고3").Visible = False
-        ArticleSearchGrid.Columns("기사번호").Width = 200
-        ArticleSearchGrid.Columns("시작시간").Width = 70
+        DriverSearchGrid.ClearSelection()
+        DriverSearchGrid.Columns("기사번호").DefaultCellStyle.Format = "00-000"
+        DriverSearchGrid.Columns("지사번호").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DriverSearchGrid.Columns("기사번역").Width = 100
+        DriverSearchGrid.Columns("매장_지사소속_대리점명").DefaultCellStyle.Format = "@"
+        DriverSearchGrid.Columns("매장_지사소속_대리점명").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DriverSearchGrid.Columns("회원수").Width = 80
+        DriverSearchGrid.Columns("지사하위대리점명").DefaultCellStyle.Format = "@"
+        DriverSearchGrid.Columns("지사하위대리점명").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DriverSearchGrid.Columns("경고1").Visible = False
+        DriverSearchGrid.Columns("경고2").Visible = False
+        DriverSearchGrid.Columns("경고3").Visible = False
+        DriverSearchGrid.Columns("기사번호").Width = 200
+        DriverSearchGrid.Columns("시작시간").Width = 70
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
@@ -307,7 +307,7 @@ Public Class Frm_00_통계_기사_입출상세내역
     ''' <summary>
     ''' Each key restarts the one-second timer, so it counts from the last key pressed.
     ''' </summary>
-    Private Sub Txt_기사_기사검색_KeyDown(sender As Object, e As KeyEventArgs) Handles ArticleSearchBox.KeyDown
+    Private Sub Txt_기사_기사검색_KeyDown(sender As Object, e As KeyEventArgs) Handles DriverSearchBox.KeyDown
         bool_dgb기사검색_선택 = False
         str_키입력_중 = sender.Text
         k_기사키입력_기다림중 = False
@@ -315,19 +315,19 @@ Public Class Frm_00_통계_기사_입출상세내역
         KeyInputTimer.Start()
     End Sub
 
-    Private Sub Txt_기사_기사검색_KeyUp(sender As Object, e As KeyEventArgs) Handles ArticleSearchBox.KeyUp
+    Private Sub Txt_기사_기사검색_KeyUp(sender As Object, e As KeyEventArgs) Handles DriverSearchBox.KeyUp
         ' ProcessKey is reported while the IME is still composing a character, so half-composed
         ' Hangul text does not start a search.
         If e.KeyCode = Keys.ProcessKey Then Exit Sub
         ' Enter always searches. Otherwise the text must be longer than one character and differ
         ' from the last search, so repeated KeyUp events do not filter again.
         If e.KeyCode = Keys.Enter Then
-            str_기사_기사_검색_후 = ArticleSearchBox.Text.Trim
+            str_기사_기사_검색_후 = DriverSearchBox.Text.Trim
             기사충전_검색내역_옮기기()
-        ElseIf ArticleSearchBox.Text.Length > 1 Then
+        ElseIf DriverSearchBox.Text.Length > 1 Then
             If k_기사키입력_기다림중 = True Or e.KeyCode = Keys.Enter Then
-                If str_기사_기사_검색_후 <> ArticleSearchBox.Text.Trim Then
-                    str_기사_기사_검색_후 = ArticleSearchBox.Text.Trim
+                If str_기사_기사_검색_후 <> DriverSearchBox.Text.Trim Then
+                    str_기사_기사_검색_후 = DriverSearchBox.Text.Trim
                     기사충전_검색내역_옮기기()
                 End If
             End If
@@ -350,13 +350,13 @@ Public Class Frm_00_통계_기사_입출상세내역
 
         ' When nothing is entered or ticked, the filter string stays empty and the block at 929 is
         ' skipped, so BindingSource.Filter keeps whatever it held before.
-        If ArticleSearchBox.Text.Trim = "" And ReferenceSearchBox.Text.Trim = "" And Chk_기사_전체선택 = False Then
+        If DriverSearchBox.Text.Trim = "" And ReferenceSearchBox.Text.Trim = "" And Chk_기사_전체선택 = False Then
             sSQL_기사_전체 = ""
         Else
-            If ArticleSearchBox.Text.Trim <> "" Then
+            If DriverSearchBox.Text.Trim <> "" Then
                 ' Terms are joined with OR, so a row shows when it matches any one of them.
                 ' sql_key is empty before the first term and "OR" after it.
-                sSQL_기사_전체 = " [매장_지사소속_대리점명] like " & "'%" & Replace_SQL_Text(ArticleSearchBox.Text) & "%'"
+                sSQL_기사_전체 = " [매장_지사소속_대리점명] like " & "'%" & Replace_SQL_Text(DriverSearchBox.Text) & "%'"
                 sql_key = "OR"
             End If
 
@@ -432,7 +432,7 @@ Public Class Frm_00_통계_기사_입출상세내역
     End Sub
 
     Private Sub Btn_기사검색초기화_Click(sender As Object, e As EventArgs) Handles SearchResetButton.Click
-        ArticleSearchBox.Text = ""
+        DriverSearchBox.Text = ""
         ReferenceSearchBox.Text = ""
         Chk_기사_전체선택 = False
         If ReferenceSelectGrid.RowCount > 0 Then
@@ -501,7 +501,7 @@ Public Class Frm_00_통계_기사_입출상세내역
         DatePickerHelper.PickDateIntoMaskedBox(ChargeEndBox, "종료일")
     End Sub
 
-    Private Sub dgb기사검색_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles ArticleSearchGrid.CellContentClick
+    Private Sub dgb기사검색_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DriverSearchGrid.CellContentClick
 
     End Sub
 
@@ -509,8 +509,8 @@ Public Class Frm_00_통계_기사_입출상세내역
         Me.Close()
     End Sub
 
-    Private Sub Btn_엑셀체크_Click(sender As Object, e As EventArgs) Handles ArticleSummaryButton.Click
-        Call RecordLoader.ExportGridToExcel(ArticleSearchGrid, My.Application.Info.DirectoryPath & "\", True)
+    Private Sub Btn_엑셀체크_Click(sender As Object, e As EventArgs) Handles DriverSummaryButton.Click
+        Call RecordLoader.ExportGridToExcel(DriverSearchGrid, My.Application.Info.DirectoryPath & "\", True)
     End Sub
 
     Private Function Replace_SQL_Text(ByVal s As String) As String
@@ -579,7 +579,7 @@ Public Class Frm_00_통계_기사_입출상세내역
     ''' <summary>
     ''' Each keystroke restarts the 250 ms timer, and the filter applies once typing pauses.
     ''' </summary>
-    Private Sub txt_검색_TextChanged(sender As Object, e As EventArgs) Handles ArticleSearchBox.TextChanged, ReferenceSearchBox.TextChanged
+    Private Sub txt_검색_TextChanged(sender As Object, e As EventArgs) Handles DriverSearchBox.TextChanged, ReferenceSearchBox.TextChanged
         SearchDelayTimer.Stop()
         SearchDelayTimer.Start()
     End Sub
@@ -602,10 +602,10 @@ Public Class Frm_00_통계_기사_입출상세내역
 
         blnChk = False
 
-        strKey = Replace_SQL_Text(ArticleSearchBox.Text)
+        strKey = Replace_SQL_Text(DriverSearchBox.Text)
         sb2 = Replace_SQL_Text(ReferenceSearchBox.Text)
 
-        ' After a row is picked in ArticleSearchGrid, only the first box filters and the second is
+        ' After a row is picked in DriverSearchGrid, only the first box filters and the second is
         ' ignored. Terms are ANDed here, unlike the OR in 기사충전_검색내역_옮기기.
         If bool_dgb기사검색_선택 And str_선택기사.Trim <> "" Then
             If strKey <> "" Then
@@ -630,17 +630,17 @@ Public Class Frm_00_통계_기사_입출상세내역
 
     End Sub
 
-    Private Sub dgb기사검색_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles ArticleSearchGrid.CellMouseUp
+    Private Sub dgb기사검색_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DriverSearchGrid.CellMouseUp
 
         ' Ignores header clicks, buttons other than the left one, and empty cells.
         If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
         If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
 
-        If e.RowIndex >= ArticleSearchGrid.Rows.Count Then Exit Sub
+        If e.RowIndex >= DriverSearchGrid.Rows.Count Then Exit Sub
 
-        If ArticleSearchGrid.Columns.Count = 0 Then Exit Sub
+        If DriverSearchGrid.Columns.Count = 0 Then Exit Sub
 
-        Dim objValue As Object = ArticleSearchGrid.Rows(e.RowIndex).Cells(0).Value
+        Dim objValue As Object = DriverSearchGrid.Rows(e.RowIndex).Cells(0).Value
 
         If objValue Is Nothing OrElse IsDBNull(objValue) Then Exit Sub
 
@@ -649,10 +649,10 @@ Public Class Frm_00_통계_기사_입출상세내역
         If str_선택기사.Trim <> "" Then
             ' Text is set in code, so KeyDown does not run and bool_dgb기사검색_선택 stays True for the
             ' filter. TextChanged still restarts the 250 ms timer.
-            ArticleSearchBox.Text = str_선택기사
+            DriverSearchBox.Text = str_선택기사
             ReferenceSearchBox.Text = ""
         Else
-            ArticleSearchBox.Text = ""
+            DriverSearchBox.Text = ""
             ReferenceSearchBox.Text = ""
         End If
         기사읽기_검색()
