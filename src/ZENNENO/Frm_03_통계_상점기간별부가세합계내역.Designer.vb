@@ -39,7 +39,7 @@ Partial Class Frm_03_통계_상점기간별부가세합계내역
         Dim DataGridViewCellStyle13 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle14 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle15 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.TodayButton = New System.Windows.Forms.Button()
+        Me.QueryCaptionButton = New System.Windows.Forms.Button()
         Me.StartDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.EndDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.ViewHistoryButton = New System.Windows.Forms.Button()
@@ -62,7 +62,7 @@ Partial Class Frm_03_통계_상점기간별부가세합계내역
         Me.TitleLabel = New System.Windows.Forms.Label()
         Me.StoreSearchBox = New System.Windows.Forms.TextBox()
         Me.ResetSearchButton = New System.Windows.Forms.Button()
-        Me.AgencyLabel = New System.Windows.Forms.Label()
+        Me.StoreSelectLabel = New System.Windows.Forms.Label()
         Me.KeyInputTimer = New System.Windows.Forms.Timer(Me.components)
         Me.StoreDataWorker = New System.ComponentModel.BackgroundWorker()
         Me.StoreHistoryButton = New System.Windows.Forms.Button()
@@ -82,14 +82,14 @@ Partial Class Frm_03_통계_상점기간별부가세합계내역
         Me.AgencySelectPanel.SuspendLayout()
         Me.SuspendLayout()
         '
-        'TodayButton
+        'QueryCaptionButton
         '
-        Me.TodayButton.Location = New System.Drawing.Point(9, 10)
-        Me.TodayButton.Name = "Button17"
-        Me.TodayButton.Size = New System.Drawing.Size(71, 25)
-        Me.TodayButton.TabIndex = 155
-        Me.TodayButton.Text = "조회"
-        Me.TodayButton.UseVisualStyleBackColor = True
+        Me.QueryCaptionButton.Location = New System.Drawing.Point(9, 10)
+        Me.QueryCaptionButton.Name = "Button17"
+        Me.QueryCaptionButton.Size = New System.Drawing.Size(71, 25)
+        Me.QueryCaptionButton.TabIndex = 155
+        Me.QueryCaptionButton.Text = "조회"
+        Me.QueryCaptionButton.UseVisualStyleBackColor = True
         '
         'StartDateBox
         '
@@ -469,15 +469,15 @@ Partial Class Frm_03_통계_상점기간별부가세합계내역
         Me.ResetSearchButton.Text = "초기화"
         Me.ResetSearchButton.UseVisualStyleBackColor = False
         '
-        'AgencyLabel
+        'StoreSelectLabel
         '
-        Me.AgencyLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.AgencyLabel.Location = New System.Drawing.Point(406, 10)
-        Me.AgencyLabel.Name = "Label116"
-        Me.AgencyLabel.Size = New System.Drawing.Size(100, 24)
-        Me.AgencyLabel.TabIndex = 296
-        Me.AgencyLabel.Text = "상점선택"
-        Me.AgencyLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.StoreSelectLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.StoreSelectLabel.Location = New System.Drawing.Point(406, 10)
+        Me.StoreSelectLabel.Name = "Label116"
+        Me.StoreSelectLabel.Size = New System.Drawing.Size(100, 24)
+        Me.StoreSelectLabel.TabIndex = 296
+        Me.StoreSelectLabel.Text = "상점선택"
+        Me.StoreSelectLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'KeyInputTimer
         '
@@ -556,13 +556,13 @@ Partial Class Frm_03_통계_상점기간별부가세합계내역
         Me.Controls.Add(Me.StoreHistoryButton)
         Me.Controls.Add(Me.StoreSearchBox)
         Me.Controls.Add(Me.StoreTransactionPanel)
-        Me.Controls.Add(Me.TodayButton)
+        Me.Controls.Add(Me.QueryCaptionButton)
         Me.Controls.Add(Me.StartDateBox)
         Me.Controls.Add(Me.EndDateBox)
         Me.Controls.Add(Me.ViewHistoryButton)
         Me.Controls.Add(Me.PeriodLabel)
         Me.Controls.Add(Me.ResetSearchButton)
-        Me.Controls.Add(Me.AgencyLabel)
+        Me.Controls.Add(Me.StoreSelectLabel)
         Me.Name = "Frm_03_통계_상점기간별부가세합계내역"
         Me.Text = "▣ 통계관리 ▷ 개별상점별 부가세합계내역"
         Me.StoreTransactionPanel.ResumeLayout(False)
@@ -579,7 +579,7 @@ Partial Class Frm_03_통계_상점기간별부가세합계내역
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents TodayButton As System.Windows.Forms.Button
+    Friend WithEvents QueryCaptionButton As System.Windows.Forms.Button
     Friend WithEvents StartDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents EndDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ViewHistoryButton As System.Windows.Forms.Button
@@ -601,7 +601,7 @@ Partial Class Frm_03_통계_상점기간별부가세합계내역
     Friend WithEvents RemarkSelectButton As System.Windows.Forms.Button
     Friend WithEvents ResetSearchButton As System.Windows.Forms.Button
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
-    Friend WithEvents AgencyLabel As System.Windows.Forms.Label
+    Friend WithEvents StoreSelectLabel As System.Windows.Forms.Label
     Friend WithEvents KeyInputTimer As System.Windows.Forms.Timer
     Friend WithEvents StoreDataWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents StoreHistoryButton As System.Windows.Forms.Button
