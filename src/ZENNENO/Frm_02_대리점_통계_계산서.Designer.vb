@@ -27,7 +27,7 @@ Partial Class Frm_02_대리점_통계_계산서
         Me.StartDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.EndDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.CloseButton = New System.Windows.Forms.Button()
-        Me.TitleLabel = New System.Windows.Forms.Label()
+        Me.RangeSeparatorLabel = New System.Windows.Forms.Label()
         Me.DealerStatsGrid1 = New System.Windows.Forms.DataGridView()
         Me.DealerStatsGrid2 = New System.Windows.Forms.DataGridView()
         Me.DealerStatsGrid3 = New System.Windows.Forms.DataGridView()
@@ -119,14 +119,14 @@ Partial Class Frm_02_대리점_통계_계산서
         Me.CloseButton.Text = "종료"
         Me.CloseButton.UseVisualStyleBackColor = False
         '
-        'TitleLabel
+        'RangeSeparatorLabel
         '
-        Me.TitleLabel.AutoSize = True
-        Me.TitleLabel.Location = New System.Drawing.Point(76, 11)
-        Me.TitleLabel.Name = "Label1"
-        Me.TitleLabel.Size = New System.Drawing.Size(29, 12)
-        Me.TitleLabel.TabIndex = 78
-        Me.TitleLabel.Text = "~ ~"
+        Me.RangeSeparatorLabel.AutoSize = True
+        Me.RangeSeparatorLabel.Location = New System.Drawing.Point(76, 11)
+        Me.RangeSeparatorLabel.Name = "Label1"
+        Me.RangeSeparatorLabel.Size = New System.Drawing.Size(29, 12)
+        Me.RangeSeparatorLabel.TabIndex = 78
+        Me.RangeSeparatorLabel.Text = "~ ~"
         '
         'DealerStatsGrid1
         '
@@ -549,7 +549,7 @@ Partial Class Frm_02_대리점_통계_계산서
         Me.Controls.Add(Me.EndDateBox)
         Me.Controls.Add(Me.ExcelButton)
         Me.Controls.Add(Me.CloseButton)
-        Me.Controls.Add(Me.TitleLabel)
+        Me.Controls.Add(Me.RangeSeparatorLabel)
         Me.Controls.Add(Me.DealerStatisticsGrid)
         Me.Name = "Frm_02_대리점_통계_계산서"
         Me.Text = "대리점 통계 내역서"
@@ -589,7 +589,7 @@ Partial Class Frm_02_대리점_통계_계산서
     Friend WithEvents StartDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents EndDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents CloseButton As System.Windows.Forms.Button
-    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents RangeSeparatorLabel As System.Windows.Forms.Label
     Friend WithEvents DealerStatsGrid1 As System.Windows.Forms.DataGridView
     Friend WithEvents DealerStatsGrid2 As System.Windows.Forms.DataGridView
     Friend WithEvents DealerStatsGrid3 As System.Windows.Forms.DataGridView
