@@ -27,7 +27,7 @@ Partial Class Frm_02_통계_상점_통계_계산서
         Me.StartDateMask = New System.Windows.Forms.MaskedTextBox()
         Me.EndDateMask = New System.Windows.Forms.MaskedTextBox()
         Me.CloseButton = New System.Windows.Forms.Button()
-        Me.TitleLabel = New System.Windows.Forms.Label()
+        Me.RangeSeparatorLabel = New System.Windows.Forms.Label()
         Me.AgencyGridServer1 = New System.Windows.Forms.DataGridView()
         Me.AgencyGridServer2 = New System.Windows.Forms.DataGridView()
         Me.AgencyGridServer3 = New System.Windows.Forms.DataGridView()
@@ -103,14 +103,14 @@ Partial Class Frm_02_통계_상점_통계_계산서
         Me.CloseButton.Text = "종료"
         Me.CloseButton.UseVisualStyleBackColor = False
         '
-        'TitleLabel
+        'RangeSeparatorLabel
         '
-        Me.TitleLabel.AutoSize = True
-        Me.TitleLabel.Location = New System.Drawing.Point(76, 11)
-        Me.TitleLabel.Name = "Label1"
-        Me.TitleLabel.Size = New System.Drawing.Size(29, 12)
-        Me.TitleLabel.TabIndex = 78
-        Me.TitleLabel.Text = "~ "
+        Me.RangeSeparatorLabel.AutoSize = True
+        Me.RangeSeparatorLabel.Location = New System.Drawing.Point(76, 11)
+        Me.RangeSeparatorLabel.Name = "Label1"
+        Me.RangeSeparatorLabel.Size = New System.Drawing.Size(29, 12)
+        Me.RangeSeparatorLabel.TabIndex = 78
+        Me.RangeSeparatorLabel.Text = "~ "
         '
         'AgencyGridServer1
         '
@@ -421,7 +421,7 @@ Partial Class Frm_02_통계_상점_통계_계산서
         Me.Controls.Add(Me.EndDateMask)
         Me.Controls.Add(Me.ExcelButton)
         Me.Controls.Add(Me.CloseButton)
-        Me.Controls.Add(Me.TitleLabel)
+        Me.Controls.Add(Me.RangeSeparatorLabel)
         Me.Controls.Add(Me.AgencyStatsGrid)
         Me.Name = "Frm_02_통계_상점_통계_계산서"
         Me.Text = "Form1"
@@ -454,7 +454,7 @@ Partial Class Frm_02_통계_상점_통계_계산서
     Friend WithEvents StartDateMask As System.Windows.Forms.MaskedTextBox
     Friend WithEvents EndDateMask As System.Windows.Forms.MaskedTextBox
     Friend WithEvents CloseButton As System.Windows.Forms.Button
-    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents RangeSeparatorLabel As System.Windows.Forms.Label
     Friend WithEvents AgencyGridServer1 As System.Windows.Forms.DataGridView
     Friend WithEvents AgencyGridServer2 As System.Windows.Forms.DataGridView
     Friend WithEvents AgencyGridServer3 As System.Windows.Forms.DataGridView
