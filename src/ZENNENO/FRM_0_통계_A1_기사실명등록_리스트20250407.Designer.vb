@@ -45,7 +45,7 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
         Me.DriverTotalExcelButton = New System.Windows.Forms.Button()
         Me.SearchAllButton = New System.Windows.Forms.Button()
         Me.MainTabs = New System.Windows.Forms.TabControl()
-        Me.AgencyTab = New System.Windows.Forms.TabPage()
+        Me.StatisticsTab = New System.Windows.Forms.TabPage()
         Me.DriverDeliveryGrid = New System.Windows.Forms.DataGridView()
         Me.DriverDetailGrid = New System.Windows.Forms.DataGridView()
         Me.DriverGrid = New System.Windows.Forms.DataGridView()
@@ -59,7 +59,7 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
         Me.DailyCountGrid = New System.Windows.Forms.DataGridView()
         Me.InsuranceTab = New System.Windows.Forms.TabPage()
         Me.BaseRangeInput = New NumberInputControl.NumberInput()
-        Me.HintLabel = New System.Windows.Forms.Label()
+        Me.BaseRangeLabel = New System.Windows.Forms.Label()
         Me.RunSearchButton = New System.Windows.Forms.Button()
         Me.FullListExcelButton = New System.Windows.Forms.Button()
         Me.InsuranceListGrid = New System.Windows.Forms.DataGridView()
@@ -70,7 +70,7 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
         CType(Me.AgencyGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ServerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MainTabs.SuspendLayout()
-        Me.AgencyTab.SuspendLayout()
+        Me.StatisticsTab.SuspendLayout()
         CType(Me.DriverDeliveryGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DriverDetailGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DriverGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -234,7 +234,7 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
         Me.MainTabs.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.MainTabs.Controls.Add(Me.AgencyTab)
+        Me.MainTabs.Controls.Add(Me.StatisticsTab)
         Me.MainTabs.Controls.Add(Me.DriverTab)
         Me.MainTabs.Controls.Add(Me.DailyCountTab)
         Me.MainTabs.Controls.Add(Me.InsuranceTab)
@@ -245,20 +245,20 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
         Me.MainTabs.Size = New System.Drawing.Size(919, 816)
         Me.MainTabs.TabIndex = 445
         '
-        'AgencyTab
+        'StatisticsTab
         '
-        Me.AgencyTab.Controls.Add(Me.DateRangeLabel)
-        Me.AgencyTab.Controls.Add(Me.EndDateBox)
-        Me.AgencyTab.Controls.Add(Me.DriverDeliveryGrid)
-        Me.AgencyTab.Controls.Add(Me.DriverDetailGrid)
-        Me.AgencyTab.Controls.Add(Me.DriverGrid)
-        Me.AgencyTab.Location = New System.Drawing.Point(4, 39)
-        Me.AgencyTab.Name = "TabPage1"
-        Me.AgencyTab.Padding = New System.Windows.Forms.Padding(3)
-        Me.AgencyTab.Size = New System.Drawing.Size(911, 773)
-        Me.AgencyTab.TabIndex = 0
-        Me.AgencyTab.Text = "통계조회"
-        Me.AgencyTab.UseVisualStyleBackColor = True
+        Me.StatisticsTab.Controls.Add(Me.DateRangeLabel)
+        Me.StatisticsTab.Controls.Add(Me.EndDateBox)
+        Me.StatisticsTab.Controls.Add(Me.DriverDeliveryGrid)
+        Me.StatisticsTab.Controls.Add(Me.DriverDetailGrid)
+        Me.StatisticsTab.Controls.Add(Me.DriverGrid)
+        Me.StatisticsTab.Location = New System.Drawing.Point(4, 39)
+        Me.StatisticsTab.Name = "TabPage1"
+        Me.StatisticsTab.Padding = New System.Windows.Forms.Padding(3)
+        Me.StatisticsTab.Size = New System.Drawing.Size(911, 773)
+        Me.StatisticsTab.TabIndex = 0
+        Me.StatisticsTab.Text = "통계조회"
+        Me.StatisticsTab.UseVisualStyleBackColor = True
         '
         'DriverDeliveryGrid
         '
@@ -453,7 +453,7 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
         'InsuranceTab
         '
         Me.InsuranceTab.Controls.Add(Me.BaseRangeInput)
-        Me.InsuranceTab.Controls.Add(Me.HintLabel)
+        Me.InsuranceTab.Controls.Add(Me.BaseRangeLabel)
         Me.InsuranceTab.Controls.Add(Me.RunSearchButton)
         Me.InsuranceTab.Controls.Add(Me.FullListExcelButton)
         Me.InsuranceTab.Controls.Add(Me.InsuranceListGrid)
@@ -484,14 +484,14 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
         Me.BaseRangeInput.UseFloatInput = False
         Me.BaseRangeInput.UseMinusInput = True
         '
-        'HintLabel
+        'BaseRangeLabel
         '
-        Me.HintLabel.AutoSize = True
-        Me.HintLabel.Location = New System.Drawing.Point(414, 20)
-        Me.HintLabel.Name = "Label3"
-        Me.HintLabel.Size = New System.Drawing.Size(53, 12)
-        Me.HintLabel.TabIndex = 434
-        Me.HintLabel.Text = "기본구간"
+        Me.BaseRangeLabel.AutoSize = True
+        Me.BaseRangeLabel.Location = New System.Drawing.Point(414, 20)
+        Me.BaseRangeLabel.Name = "Label3"
+        Me.BaseRangeLabel.Size = New System.Drawing.Size(53, 12)
+        Me.BaseRangeLabel.TabIndex = 434
+        Me.BaseRangeLabel.Text = "기본구간"
         '
         'RunSearchButton
         '
@@ -606,8 +606,8 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
         CType(Me.AgencyGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ServerGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MainTabs.ResumeLayout(False)
-        Me.AgencyTab.ResumeLayout(False)
-        Me.AgencyTab.PerformLayout()
+        Me.StatisticsTab.ResumeLayout(False)
+        Me.StatisticsTab.PerformLayout()
         CType(Me.DriverDeliveryGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DriverDetailGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DriverGrid, System.ComponentModel.ISupportInitialize).EndInit()
@@ -635,7 +635,7 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
     Friend WithEvents DriverTotalExcelButton As System.Windows.Forms.Button
     Friend WithEvents SearchAllButton As System.Windows.Forms.Button
     Friend WithEvents MainTabs As System.Windows.Forms.TabControl
-    Friend WithEvents AgencyTab As System.Windows.Forms.TabPage
+    Friend WithEvents StatisticsTab As System.Windows.Forms.TabPage
     Friend WithEvents DriverTab As System.Windows.Forms.TabPage
     Friend WithEvents TabIcons As System.Windows.Forms.ImageList
     Friend WithEvents DriverGrid As System.Windows.Forms.DataGridView
@@ -655,7 +655,7 @@ Partial Class FRM_0_통계_A1_기사실명등록_리스트20250407
     Friend WithEvents InsuranceListGrid As DataGridView
     Friend WithEvents RunSearchButton As Button
     Friend WithEvents FullListExcelButton As Button
-    Friend WithEvents HintLabel As Label
+    Friend WithEvents BaseRangeLabel As Label
     Friend WithEvents BaseRangeInput As NumberInputControl.NumberInput
 End Class
 End Namespace

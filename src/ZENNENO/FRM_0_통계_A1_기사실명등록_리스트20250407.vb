@@ -273,7 +273,7 @@ Public Class FRM_0_통계_A1_기사실명등록_리스트20250407
         Call 해당_배달원읽어오기()
     End Sub
 
-    Private Sub TabPage1_Click(sender As Object, e As EventArgs) Handles AgencyTab.Click
+    Private Sub TabPage1_Click(sender As Object, e As EventArgs) Handles StatisticsTab.Click
 
     End Sub
 
