@@ -38,8 +38,8 @@ Partial Class Frm_0_통계_일자별_추가지출항목보기
         Me.EndDate = New System.Windows.Forms.MaskedTextBox()
         Me.Withdrawal = New System.Windows.Forms.DataGridView()
         Me.DeductionTarget = New System.Windows.Forms.ComboBox()
-        Me.DeductionType = New System.Windows.Forms.Label()
-        Me.Secondary = New System.Windows.Forms.Label()
+        Me.TotalAmount = New System.Windows.Forms.Label()
+        Me.DeductionTargetCaption = New System.Windows.Forms.Label()
         Me.Detail = New System.Windows.Forms.DataGridView()
         Me.SearchResult = New System.Windows.Forms.DataGridView()
         Me.DailyExcel = New System.Windows.Forms.Button()
@@ -169,27 +169,27 @@ Partial Class Frm_0_통계_일자별_추가지출항목보기
         Me.DeductionTarget.Size = New System.Drawing.Size(117, 24)
         Me.DeductionTarget.TabIndex = 419
         '
-        'DeductionType
+        'TotalAmount
         '
-        Me.DeductionType.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.DeductionType.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.DeductionType.Location = New System.Drawing.Point(3, 5)
-        Me.DeductionType.Name = "Lab_차감종류"
-        Me.DeductionType.Size = New System.Drawing.Size(259, 54)
-        Me.DeductionType.TabIndex = 420
-        Me.DeductionType.Text = "합계금액"
-        Me.DeductionType.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.TotalAmount.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.TotalAmount.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TotalAmount.Location = New System.Drawing.Point(3, 5)
+        Me.TotalAmount.Name = "Lab_차감종류"
+        Me.TotalAmount.Size = New System.Drawing.Size(259, 54)
+        Me.TotalAmount.TabIndex = 420
+        Me.TotalAmount.Text = "합계금액"
+        Me.TotalAmount.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Secondary
+        'DeductionTargetCaption
         '
-        Me.Secondary.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Secondary.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Secondary.Location = New System.Drawing.Point(265, 35)
-        Me.Secondary.Name = "Label2"
-        Me.Secondary.Size = New System.Drawing.Size(70, 24)
-        Me.Secondary.TabIndex = 420
-        Me.Secondary.Text = "차감대상"
-        Me.Secondary.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.DeductionTargetCaption.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.DeductionTargetCaption.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.DeductionTargetCaption.Location = New System.Drawing.Point(265, 35)
+        Me.DeductionTargetCaption.Name = "Label2"
+        Me.DeductionTargetCaption.Size = New System.Drawing.Size(70, 24)
+        Me.DeductionTargetCaption.TabIndex = 420
+        Me.DeductionTargetCaption.Text = "차감대상"
+        Me.DeductionTargetCaption.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Detail
         '
@@ -365,9 +365,9 @@ Partial Class Frm_0_통계_일자별_추가지출항목보기
         Me.Controls.Add(Me.SearchResult)
         Me.Controls.Add(Me.Detail)
         Me.Controls.Add(Me.AgencyPicker)
-        Me.Controls.Add(Me.Secondary)
+        Me.Controls.Add(Me.DeductionTargetCaption)
         Me.Controls.Add(Me.ServerType)
-        Me.Controls.Add(Me.DeductionType)
+        Me.Controls.Add(Me.TotalAmount)
         Me.Controls.Add(Me.DeductionTarget)
         Me.Controls.Add(Me.Search)
         Me.Controls.Add(Me.StartDate)
@@ -396,8 +396,8 @@ Partial Class Frm_0_통계_일자별_추가지출항목보기
     Friend WithEvents EndDate As System.Windows.Forms.MaskedTextBox
     Friend WithEvents Withdrawal As System.Windows.Forms.DataGridView
     Friend WithEvents DeductionTarget As System.Windows.Forms.ComboBox
-    Friend WithEvents DeductionType As System.Windows.Forms.Label
-    Friend WithEvents Secondary As System.Windows.Forms.Label
+    Friend WithEvents TotalAmount As System.Windows.Forms.Label
+    Friend WithEvents DeductionTargetCaption As System.Windows.Forms.Label
     Friend WithEvents Detail As System.Windows.Forms.DataGridView
     Friend WithEvents SearchResult As System.Windows.Forms.DataGridView
     Friend WithEvents DailyExcel As System.Windows.Forms.Button

@@ -840,7 +840,7 @@ FROM tbl_추가지출항목
 
             Next
         End If
-        DeductionType.Text = "합계금액 : " & Format(myAmount, "#,##0") & "-" & Format(myAmount2, "#,##0")
+        TotalAmount.Text = "합계금액 : " & Format(myAmount, "#,##0") & "-" & Format(myAmount2, "#,##0")
 
     End Sub
     Public Sub 대리점기준_검사()
