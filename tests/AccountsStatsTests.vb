@@ -474,7 +474,7 @@ End Class
 Public Class StorePgChargeStatisticsTests
 
     <Fact>
-    Public Sub ConfirmSumsTheDaysChargesOfTheBranchStoresPerStore()
+    Public Sub StoreListSumsTheDaysChargesOfTheBranchStoresPerStore()
         AfterLogin()
         Dim agency As String = Unique("AG")
         AppGlobals.GlobalState.DatabaseName = agency
@@ -492,7 +492,7 @@ Public Class StorePgChargeStatisticsTests
             Using form As New ZENNENO.Frm_07_통계_상점_PG충전내역
                 Answering(DialogResult.OK, Sub() form.Show())
                 Assert.False(form.AgencyPanel.Visible)
-                form.ConfirmButton.PerformClick()
+                form.StoreListButton.PerformClick()
                 Dim rows As List(Of String()) = GridText(form.StoreSummaryGrid)
                 Assert.Equal(1, rows.Count)
                 Assert.Equal("Store " & agency, rows(0)(0))
@@ -519,7 +519,7 @@ Public Class StorePgChargeStatisticsTests
         Using form As New ZENNENO.Frm_07_통계_상점_PG충전내역
             Answering(DialogResult.OK, Sub() form.Show())
             form.StartDateBox.Text = "2026-12"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick()))
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.StoreListButton.PerformClick()))
             Assert.Equal(Cursors.Default, form.Cursor)
         End Using
     End Sub

@@ -30,7 +30,7 @@ Partial Class Frm_07_통계_상점_PG충전내역
         Me.CloseButton = New System.Windows.Forms.Button()
         Me.CaptionLabel = New System.Windows.Forms.Label()
         Me.ExcelButton = New System.Windows.Forms.Button()
-        Me.ConfirmButton = New System.Windows.Forms.Button()
+        Me.StoreListButton = New System.Windows.Forms.Button()
         Me.StoreDetailGrid = New System.Windows.Forms.DataGridView()
         Me.StoreSummaryGrid = New System.Windows.Forms.DataGridView()
         Me.ShowAllButton = New System.Windows.Forms.Button()
@@ -87,15 +87,15 @@ Partial Class Frm_07_통계_상점_PG충전내역
         Me.ExcelButton.Text = "엑셀로 내보내기"
         Me.ExcelButton.UseVisualStyleBackColor = False
         '
-        'ConfirmButton
+        'StoreListButton
         '
-        Me.ConfirmButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.ConfirmButton.Location = New System.Drawing.Point(183, 4)
-        Me.ConfirmButton.Name = "Btn_통계확인"
-        Me.ConfirmButton.Size = New System.Drawing.Size(104, 29)
-        Me.ConfirmButton.TabIndex = 89
-        Me.ConfirmButton.Text = "상점별리스트 보기"
-        Me.ConfirmButton.UseVisualStyleBackColor = False
+        Me.StoreListButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.StoreListButton.Location = New System.Drawing.Point(183, 4)
+        Me.StoreListButton.Name = "Btn_통계확인"
+        Me.StoreListButton.Size = New System.Drawing.Size(104, 29)
+        Me.StoreListButton.TabIndex = 89
+        Me.StoreListButton.Text = "상점별리스트 보기"
+        Me.StoreListButton.UseVisualStyleBackColor = False
         '
         'StoreDetailGrid
         '
@@ -200,7 +200,7 @@ Partial Class Frm_07_통계_상점_PG충전내역
         Me.Controls.Add(Me.AgencyPanel)
         Me.Controls.Add(Me.ShowAllButton)
         Me.Controls.Add(Me.StoreSummaryGrid)
-        Me.Controls.Add(Me.ConfirmButton)
+        Me.Controls.Add(Me.StoreListButton)
         Me.Controls.Add(Me.StartDateBox)
         Me.Controls.Add(Me.EndDateBox)
         Me.Controls.Add(Me.ExcelButton)
@@ -222,7 +222,7 @@ Partial Class Frm_07_통계_상점_PG충전내역
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents CaptionLabel As System.Windows.Forms.Label
     Friend WithEvents ExcelButton As System.Windows.Forms.Button
-    Friend WithEvents ConfirmButton As System.Windows.Forms.Button
+    Friend WithEvents StoreListButton As System.Windows.Forms.Button
     Friend WithEvents StoreDetailGrid As System.Windows.Forms.DataGridView
     Friend WithEvents StoreSummaryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ShowAllButton As System.Windows.Forms.Button

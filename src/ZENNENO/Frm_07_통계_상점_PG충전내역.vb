@@ -301,7 +301,7 @@ Public Class Frm_07_통계_상점_PG충전내역
 
     End Sub
 
-    Private Sub ConfirmButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ConfirmButton.Click
+    Private Sub StoreListButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles StoreListButton.Click
 
         자료확인()
 
