@@ -28,7 +28,7 @@ Partial Class frm_0_통계_대리점충전내역보기
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.ToolbarButton = New System.Windows.Forms.Button()
+        Me.DateSelectCaptionButton = New System.Windows.Forms.Button()
         Me.StartDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.EndDateBox = New System.Windows.Forms.MaskedTextBox()
         Me.ViewHistoryButton = New System.Windows.Forms.Button()
@@ -50,14 +50,14 @@ Partial Class frm_0_통계_대리점충전내역보기
         CType(Me.Server3Grid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'ToolbarButton
+        'DateSelectCaptionButton
         '
-        Me.ToolbarButton.Location = New System.Drawing.Point(2, 3)
-        Me.ToolbarButton.Name = "Button17"
-        Me.ToolbarButton.Size = New System.Drawing.Size(64, 21)
-        Me.ToolbarButton.TabIndex = 151
-        Me.ToolbarButton.Text = "날짜선택"
-        Me.ToolbarButton.UseVisualStyleBackColor = True
+        Me.DateSelectCaptionButton.Location = New System.Drawing.Point(2, 3)
+        Me.DateSelectCaptionButton.Name = "Button17"
+        Me.DateSelectCaptionButton.Size = New System.Drawing.Size(64, 21)
+        Me.DateSelectCaptionButton.TabIndex = 151
+        Me.DateSelectCaptionButton.Text = "날짜선택"
+        Me.DateSelectCaptionButton.UseVisualStyleBackColor = True
         '
         'StartDateBox
         '
@@ -221,7 +221,7 @@ Partial Class frm_0_통계_대리점충전내역보기
         Me.Controls.Add(Me.Server3Grid)
         Me.Controls.Add(Me.Server2Grid)
         Me.Controls.Add(Me.Server1Grid)
-        Me.Controls.Add(Me.ToolbarButton)
+        Me.Controls.Add(Me.DateSelectCaptionButton)
         Me.Controls.Add(Me.StartDateBox)
         Me.Controls.Add(Me.EndDateBox)
         Me.Controls.Add(Me.ViewHistoryButton)
@@ -237,7 +237,7 @@ Partial Class frm_0_통계_대리점충전내역보기
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents ToolbarButton As System.Windows.Forms.Button
+    Friend WithEvents DateSelectCaptionButton As System.Windows.Forms.Button
     Friend WithEvents StartDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents EndDateBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ViewHistoryButton As System.Windows.Forms.Button
