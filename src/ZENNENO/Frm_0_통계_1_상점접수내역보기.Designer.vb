@@ -72,7 +72,7 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Me.DriverAgencyNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.CountLabel = New System.Windows.Forms.Label()
-        Me.ReplayButton = New System.Windows.Forms.Button()
+        Me.ReloadButton = New System.Windows.Forms.Button()
         Me.StoreSearchBox = New TextBoxHint()
         Me.OneMinuteTimer = New System.Windows.Forms.Timer(Me.components)
         Me.DataWorker = New System.ComponentModel.BackgroundWorker()
@@ -469,7 +469,7 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(235, Byte), Integer))
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel1.Controls.Add(Me.CountLabel)
-        Me.Panel1.Controls.Add(Me.ReplayButton)
+        Me.Panel1.Controls.Add(Me.ReloadButton)
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Controls.Add(Me.StoreSearchAllButton)
         Me.Panel1.Controls.Add(Me.StoreSearchBox)
@@ -487,16 +487,16 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Me.CountLabel.Text = "[2500호 출장수량(240]"
         Me.CountLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'ReplayButton
+        'ReloadButton
         '
-        Me.ReplayButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ReplayButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.ReplayButton.Location = New System.Drawing.Point(832, 0)
-        Me.ReplayButton.Name = "btn_다시보기"
-        Me.ReplayButton.Size = New System.Drawing.Size(159, 28)
-        Me.ReplayButton.TabIndex = 160
-        Me.ReplayButton.Text = " 다시 보기"
-        Me.ReplayButton.UseVisualStyleBackColor = False
+        Me.ReloadButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ReloadButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ReloadButton.Location = New System.Drawing.Point(832, 0)
+        Me.ReloadButton.Name = "btn_다시보기"
+        Me.ReloadButton.Size = New System.Drawing.Size(159, 28)
+        Me.ReloadButton.TabIndex = 160
+        Me.ReloadButton.Text = " 다시 보기"
+        Me.ReloadButton.UseVisualStyleBackColor = False
         '
         'StoreSearchBox
         '
@@ -582,7 +582,7 @@ Partial Class Frm_0_통계_1_상점접수내역보기
     Friend WithEvents DriverAgencyColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents StoreOrderSourceGrid As System.Windows.Forms.DataGridView
     Friend WithEvents StoreOrderGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents ReplayButton As System.Windows.Forms.Button
+    Friend WithEvents ReloadButton As System.Windows.Forms.Button
     Friend WithEvents DriverPanel As System.Windows.Forms.Panel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents OneMinuteTimer As System.Windows.Forms.Timer

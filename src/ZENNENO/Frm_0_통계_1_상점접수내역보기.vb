@@ -114,7 +114,7 @@ Public Class Frm_0_통계_1_상점접수내역보기
 
 #End Region
 
-    Private Sub ReplayButton_Click(sender As Object, e As EventArgs) Handles ReplayButton.Click
+    Private Sub ReloadButton_Click(sender As Object, e As EventArgs) Handles ReloadButton.Click
 
         접수내역_다시보기()
 
