@@ -41,11 +41,11 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Dim DataGridViewCellStyle19 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle25 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.StoreSearchAllButton = New System.Windows.Forms.Button()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.StoreNameLabel = New System.Windows.Forms.Label()
         Me.StoreReceiptPanel = New System.Windows.Forms.Panel()
         Me.DriverPanel = New System.Windows.Forms.Panel()
-        Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.Label42 = New System.Windows.Forms.Label()
+        Me.DriverSearchPanel = New System.Windows.Forms.Panel()
+        Me.DriverSearchLabel = New System.Windows.Forms.Label()
         Me.DriverSearchBox = New TextBoxHint()
         Me.DriverSearchAllButton = New System.Windows.Forms.Button()
         Me.DriverGrid = New System.Windows.Forms.DataGridView()
@@ -70,7 +70,7 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Me.OrderDetailColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.OrderNumberColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DriverAgencyNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.StoreSearchPanel = New System.Windows.Forms.Panel()
         Me.CountLabel = New System.Windows.Forms.Label()
         Me.ReloadButton = New System.Windows.Forms.Button()
         Me.StoreSearchBox = New TextBoxHint()
@@ -83,11 +83,11 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Me.CancelAssignMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StoreReceiptPanel.SuspendLayout()
         Me.DriverPanel.SuspendLayout()
-        Me.Panel3.SuspendLayout()
+        Me.DriverSearchPanel.SuspendLayout()
         CType(Me.DriverGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.StoreOrderSourceGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.StoreOrderGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.Panel1.SuspendLayout()
+        Me.StoreSearchPanel.SuspendLayout()
         Me.OrderContextMenu.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -101,16 +101,16 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Me.StoreSearchAllButton.Text = "전체보기"
         Me.StoreSearchAllButton.UseVisualStyleBackColor = False
         '
-        'Label1
+        'StoreNameLabel
         '
-        Me.Label1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(235, Byte), Integer))
-        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label1.Location = New System.Drawing.Point(5, 5)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(68, 20)
-        Me.Label1.TabIndex = 159
-        Me.Label1.Text = "상점명"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.StoreNameLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.StoreNameLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.StoreNameLabel.Location = New System.Drawing.Point(5, 5)
+        Me.StoreNameLabel.Name = "StoreNameLabel"
+        Me.StoreNameLabel.Size = New System.Drawing.Size(68, 20)
+        Me.StoreNameLabel.TabIndex = 159
+        Me.StoreNameLabel.Text = "상점명"
+        Me.StoreNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'StoreReceiptPanel
         '
@@ -121,7 +121,7 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Me.StoreReceiptPanel.Controls.Add(Me.DriverPanel)
         Me.StoreReceiptPanel.Controls.Add(Me.StoreOrderSourceGrid)
         Me.StoreReceiptPanel.Controls.Add(Me.StoreOrderGrid)
-        Me.StoreReceiptPanel.Controls.Add(Me.Panel1)
+        Me.StoreReceiptPanel.Controls.Add(Me.StoreSearchPanel)
         Me.StoreReceiptPanel.Location = New System.Drawing.Point(2, 0)
         Me.StoreReceiptPanel.Name = "P_상점접수보기"
         Me.StoreReceiptPanel.Size = New System.Drawing.Size(1002, 723)
@@ -131,35 +131,35 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         '
         Me.DriverPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DriverPanel.Controls.Add(Me.Panel3)
+        Me.DriverPanel.Controls.Add(Me.DriverSearchPanel)
         Me.DriverPanel.Controls.Add(Me.DriverGrid)
         Me.DriverPanel.Location = New System.Drawing.Point(751, 38)
         Me.DriverPanel.Name = "P_기사보기"
         Me.DriverPanel.Size = New System.Drawing.Size(251, 682)
         Me.DriverPanel.TabIndex = 168
         '
-        'Panel3
+        'DriverSearchPanel
         '
-        Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Panel3.Controls.Add(Me.Label42)
-        Me.Panel3.Controls.Add(Me.DriverSearchBox)
-        Me.Panel3.Controls.Add(Me.DriverSearchAllButton)
-        Me.Panel3.Location = New System.Drawing.Point(3, 1)
-        Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(247, 38)
-        Me.Panel3.TabIndex = 162
+        Me.DriverSearchPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.DriverSearchPanel.Controls.Add(Me.DriverSearchLabel)
+        Me.DriverSearchPanel.Controls.Add(Me.DriverSearchBox)
+        Me.DriverSearchPanel.Controls.Add(Me.DriverSearchAllButton)
+        Me.DriverSearchPanel.Location = New System.Drawing.Point(3, 1)
+        Me.DriverSearchPanel.Name = "DriverSearchPanel"
+        Me.DriverSearchPanel.Size = New System.Drawing.Size(247, 38)
+        Me.DriverSearchPanel.TabIndex = 162
         '
-        'Label42
+        'DriverSearchLabel
         '
-        Me.Label42.AutoSize = True
-        Me.Label42.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Label42.Font = New System.Drawing.Font("맑은 고딕", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Label42.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Label42.Location = New System.Drawing.Point(3, 15)
-        Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(57, 12)
-        Me.Label42.TabIndex = 165
-        Me.Label42.Text = "기사검색:"
+        Me.DriverSearchLabel.AutoSize = True
+        Me.DriverSearchLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.DriverSearchLabel.Font = New System.Drawing.Font("맑은 고딕", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.DriverSearchLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.DriverSearchLabel.Location = New System.Drawing.Point(3, 15)
+        Me.DriverSearchLabel.Name = "DriverSearchLabel"
+        Me.DriverSearchLabel.Size = New System.Drawing.Size(57, 12)
+        Me.DriverSearchLabel.TabIndex = 165
+        Me.DriverSearchLabel.Text = "기사검색:"
         '
         'DriverSearchBox
         '
@@ -462,21 +462,21 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Me.DriverAgencyNameColumn.ReadOnly = True
         Me.DriverAgencyNameColumn.Visible = False
         '
-        'Panel1
+        'StoreSearchPanel
         '
-        Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.StoreSearchPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(235, Byte), Integer))
-        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel1.Controls.Add(Me.CountLabel)
-        Me.Panel1.Controls.Add(Me.ReloadButton)
-        Me.Panel1.Controls.Add(Me.Label1)
-        Me.Panel1.Controls.Add(Me.StoreSearchAllButton)
-        Me.Panel1.Controls.Add(Me.StoreSearchBox)
-        Me.Panel1.Location = New System.Drawing.Point(2, 4)
-        Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(996, 31)
-        Me.Panel1.TabIndex = 160
+        Me.StoreSearchPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.StoreSearchPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.StoreSearchPanel.Controls.Add(Me.CountLabel)
+        Me.StoreSearchPanel.Controls.Add(Me.ReloadButton)
+        Me.StoreSearchPanel.Controls.Add(Me.StoreNameLabel)
+        Me.StoreSearchPanel.Controls.Add(Me.StoreSearchAllButton)
+        Me.StoreSearchPanel.Controls.Add(Me.StoreSearchBox)
+        Me.StoreSearchPanel.Location = New System.Drawing.Point(2, 4)
+        Me.StoreSearchPanel.Name = "StoreSearchPanel"
+        Me.StoreSearchPanel.Size = New System.Drawing.Size(996, 31)
+        Me.StoreSearchPanel.TabIndex = 160
         '
         'CountLabel
         '
@@ -554,23 +554,23 @@ Partial Class Frm_0_통계_1_상점접수내역보기
         Me.Text = "접수내역_보기"
         Me.StoreReceiptPanel.ResumeLayout(False)
         Me.DriverPanel.ResumeLayout(False)
-        Me.Panel3.ResumeLayout(False)
-        Me.Panel3.PerformLayout()
+        Me.DriverSearchPanel.ResumeLayout(False)
+        Me.DriverSearchPanel.PerformLayout()
         CType(Me.DriverGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.StoreOrderSourceGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.StoreOrderGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.Panel1.ResumeLayout(False)
-        Me.Panel1.PerformLayout()
+        Me.StoreSearchPanel.ResumeLayout(False)
+        Me.StoreSearchPanel.PerformLayout()
         Me.OrderContextMenu.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents StoreSearchAllButton As System.Windows.Forms.Button
     Friend WithEvents StoreSearchBox As TextBoxHint
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents StoreNameLabel As System.Windows.Forms.Label
     Friend WithEvents StoreReceiptPanel As System.Windows.Forms.Panel
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents StoreSearchPanel As System.Windows.Forms.Panel
+    Friend WithEvents DriverSearchLabel As System.Windows.Forms.Label
     Friend WithEvents DriverSearchAllButton As System.Windows.Forms.Button
     Friend WithEvents DriverSearchBox As TextBoxHint
     Friend WithEvents DriverGrid As System.Windows.Forms.DataGridView
@@ -584,7 +584,7 @@ Partial Class Frm_0_통계_1_상점접수내역보기
     Friend WithEvents StoreOrderGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ReloadButton As System.Windows.Forms.Button
     Friend WithEvents DriverPanel As System.Windows.Forms.Panel
-    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents DriverSearchPanel As System.Windows.Forms.Panel
     Friend WithEvents OneMinuteTimer As System.Windows.Forms.Timer
     Friend WithEvents DataWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents OrderContextMenu As System.Windows.Forms.ContextMenuStrip
