@@ -474,7 +474,7 @@ End Class
 Public Class StorePgChargeStatisticsTests
 
     <Fact>
-    Public Sub ConfirmSumsTheDaysChargesOfTheBranchStoresPerStore()
+    Public Sub StoreListSumsTheDaysChargesOfTheBranchStoresPerStore()
         AfterLogin()
         Dim agency As String = Unique("AG")
         AppGlobals.GlobalState.DatabaseName = agency
@@ -492,7 +492,7 @@ Public Class StorePgChargeStatisticsTests
             Using form As New ZENNENO.Frm_07_통계_상점_PG충전내역
                 Answering(DialogResult.OK, Sub() form.Show())
                 Assert.False(form.AgencyPanel.Visible)
-                form.ConfirmButton.PerformClick()
+                form.StoreListButton.PerformClick()
                 Dim rows As List(Of String()) = GridText(form.StoreSummaryGrid)
                 Assert.Equal(1, rows.Count)
                 Assert.Equal("Store " & agency, rows(0)(0))
@@ -519,7 +519,7 @@ Public Class StorePgChargeStatisticsTests
         Using form As New ZENNENO.Frm_07_통계_상점_PG충전내역
             Answering(DialogResult.OK, Sub() form.Show())
             form.StartDateBox.Text = "2026-12"
-            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.ConfirmButton.PerformClick()))
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.StoreListButton.PerformClick()))
             Assert.Equal(Cursors.Default, form.Cursor)
         End Using
     End Sub
@@ -542,7 +542,7 @@ Public Class StoreNoticeTests
         Try
             Using form As New ZENNENO.frm_상점위치및메세지보내기
                 Answering(DialogResult.OK, Sub() form.Show())
-                Assert.Equal("Shop " & company, form.CallCompanyLabel.Text)
+                Assert.Equal("Shop " & company, form.ShopNameLabel.Text)
                 Assert.StartsWith("031-123-4567", form.PhoneLabel.Text)
 
                 ' An empty notice is refused with a message and nothing is queued.
@@ -1152,7 +1152,7 @@ Public Class MessageScreenTests
             Dim names As String() = form.ContactGrid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
             Assert.Equal({"Beta Chicken", "Alpha Pizza"}, names)
             Exec("delete from Tbl_Client_Message_Inbox where PCCode = @p0", "PC-" & agency)
-            Answering(DialogResult.OK, Sub() form.SendButton2.PerformClick())
+            Answering(DialogResult.OK, Sub() form.ReloadButton.PerformClick())
             Assert.Equal(0, form.ContactGrid.RowCount)
         Finally
             form.Dispose()
@@ -1483,10 +1483,10 @@ Public Class VirtualAccountHistory2018Tests
             Answering(DialogResult.OK, Sub() form.Show())
             Assert.Contains("""-01""", left.Message)
             Dim month As String = Date.Today.ToString("yyyy-MM")
-            form.AccountCombo.Items.Add(month)
-            form.AccountCombo.Text = month
+            form.MonthCombo.Items.Add(month)
+            form.MonthCombo.Text = month
             form.가상계좌_통계_일별통계_한달일자_기본세팅하기()
-            Assert.Equal({month & "-01", "0", "0", "0"}, GridText(form.PendingGrid).Last().Take(4).ToArray())
+            Assert.Equal({month & "-01", "0", "0", "0"}, GridText(form.DailyStatsGrid).Last().Take(4).ToArray())
         Finally
             RemoveHandler Application.ThreadException, handler
             form.Dispose()

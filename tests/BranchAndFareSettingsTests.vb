@@ -294,11 +294,11 @@ Public Class NameAndUserDialogTests
         Using form As New ZENNENO.frm_환경설정
             form.Show()
             form.UserNameTextBox.Text = "operator"
-            form.EnteredPasswordTextBox.Text = "0212345678"
+            form.DefaultPhoneNumberTextBox.Text = "0212345678"
             form.RememberPasswordCheckBox.Checked = True
             form.SoundAlertCheckBox.Checked = True
             form.CallTimeSyncCheckBox.Checked = True
-            CountMessages(Sub() form.FourthButton.PerformClick())
+            CountMessages(Sub() form.SaveButton.PerformClick())
             Assert.True(form.IsDisposed)
         End Using
         Assert.Equal("operator", AppGlobals.GlobalState.CurrentUser)
@@ -310,10 +310,10 @@ Public Class NameAndUserDialogTests
         ' Without caller ID the typed number gives way to individual settings.
         Using form As New ZENNENO.frm_환경설정
             form.Show()
-            form.EnteredPasswordTextBox.Text = "0212345678"
+            form.DefaultPhoneNumberTextBox.Text = "0212345678"
             form.RememberPasswordCheckBox.Checked = False
             form.SilentCheckBox.Checked = True
-            CountMessages(Sub() form.FourthButton.PerformClick())
+            CountMessages(Sub() form.SaveButton.PerformClick())
         End Using
         Assert.Equal("개별설정", AppGlobals.GlobalState.DefaultPhoneNumber)
         Assert.Equal(0, AppGlobals.GlobalState.SoundOption)
@@ -325,8 +325,8 @@ Public Class NameAndUserDialogTests
         Using form As New ZENNENO.frm_환경설정
             form.Show()
             form.UserNameTextBox.Text = "after"
-            form.EnteredPasswordTextBox.Text = ""
-            Assert.Equal(1, CountMessages(Sub() form.FourthButton.PerformClick()))
+            form.DefaultPhoneNumberTextBox.Text = ""
+            Assert.Equal(1, CountMessages(Sub() form.SaveButton.PerformClick()))
             Assert.False(form.IsDisposed)
         End Using
         Assert.NotEqual("after", AppGlobals.GlobalState.CurrentUser)
@@ -350,8 +350,8 @@ Public Class NameAndUserDialogTests
                 form.StartHourNumeric.Value = 9
                 form.EndHourNumeric.Value = 22
                 form.EndMinuteNumeric.Value = 30
-                form.EnteredPasswordTextBox.Text = "0212345678"
-                CountMessages(Sub() form.FourthButton.PerformClick())
+                form.DefaultPhoneNumberTextBox.Text = "0212345678"
+                CountMessages(Sub() form.SaveButton.PerformClick())
             End Using
             Assert.Equal("1|9|22|30", Value(hours & client & "'"))
             Assert.Equal("0|7|5|59", Value(hours & other & "'"))
@@ -588,7 +588,7 @@ Public Class FareAndDeliverySettingsTests
             Assert.Equal("차감기사" & recno, CStr(row.Cells(1).Value))
             Assert.Equal("300", CStr(row.Cells(2).Value))
             row.Cells(0).Value = True
-            form.DeliveryFeeInput.TextNoComma = "450"
+            form.PerCallDeductionInput.TextNoComma = "450"
             form.DailyDeductionInput.TextNoComma = "2000"
             form.DeductionTypeCombo.Text = "01 : 콜비2"
             Messages.Clear()
@@ -780,12 +780,12 @@ Public Class BranchAndFareScreenJobTests
             form.Show()
             Dim ticked = Function() form.대리점리스트표시().Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CBool(r.Cells(0).Value)).ToArray()
             Assert.Equal(New Boolean() {True, True}, ticked())
-            form.ButtonSave.PerformClick()
+            form.ButtonSelectAll.PerformClick()
             Assert.Equal(New Boolean() {False, False}, ticked())
             Dim onCellClick = GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             onCellClick.Invoke(form.대리점리스트표시(), New Object() {New System.Windows.Forms.DataGridViewCellEventArgs(0, 1)})
             Assert.Equal(New Boolean() {False, True}, ticked())
-            form.ButtonApply.PerformClick()
+            form.ButtonClose.PerformClick()
             Assert.False(form.Visible)
         Finally
             form.Dispose()
@@ -1138,7 +1138,7 @@ Public Class BranchAndFareScreenJobTests
             stores.Rows.Add("가게둘")
             form.ExpenseGrid.DataSource = stores
             System.Windows.Forms.Application.DoEvents()
-            CountMessages(Sub() form.HelpButton.PerformClick())
+            CountMessages(Sub() form.ShowAllButton.PerformClick())
             Assert.Equal(New String() {"가게하나", "가게둘"},
                          form.DetailGrid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
         End Using
@@ -1157,10 +1157,10 @@ Public Class BranchAndFareScreenJobTests
             stores.Rows.Add("가게하나")
             form.ExpenseGrid.DataSource = stores
             System.Windows.Forms.Application.DoEvents()
-            CountMessages(Sub() form.HelpButton.PerformClick())
+            CountMessages(Sub() form.ShowAllButton.PerformClick())
             form.ExpenseGrid.DataSource = stores.Clone()
             System.Windows.Forms.Application.DoEvents()
-            CountMessages(Sub() form.HelpButton.PerformClick())
+            CountMessages(Sub() form.ShowAllButton.PerformClick())
             Assert.Equal(0, form.DetailGrid.RowCount)
         End Using
     End Sub

@@ -24,7 +24,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend SummaryGrid As System.Windows.Forms.DataGridView
     Friend TaxInput As NumberInputControl.NumberInput
     Friend TypeBox As System.Windows.Forms.ComboBox
-    Friend Property GetAccountMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend Property GetEndDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend Property GetAgencyCombo As System.Windows.Forms.ComboBox
     Friend Property GetAmountInput As NumberInputControl.NumberInput
     Friend Property GetAmountInput2 As NumberInputControl.NumberInput
@@ -35,7 +35,7 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend Property GetCodeLabel As System.Windows.Forms.Label
     Friend Property GetCurrencyLabel As System.Windows.Forms.Label
     Friend Property GetDateLabel As System.Windows.Forms.Label
-    Friend Property GetDateMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend Property GetStartDateMaskBox As System.Windows.Forms.MaskedTextBox
     Friend Property GetDescriptionLabel As System.Windows.Forms.Label
     Friend Property GetDetailPanel As System.Windows.Forms.Panel
     Friend Property GetDetailPanel2 As System.Windows.Forms.Panel
@@ -50,17 +50,17 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend Property GetMemoTextBox As System.Windows.Forms.TextBox
     Friend Property GetMonthComboBox As System.Windows.Forms.ComboBox
     Friend Property GetNameTextBox As System.Windows.Forms.TextBox
-    Friend Property GetNoteBox As TextBoxHint
+    Friend Property GetSearchBox As TextBoxHint
     Friend Property GetNoteLabel As System.Windows.Forms.Label
     Friend Property GetOkButton As System.Windows.Forms.Button
     Friend Property GetOptionsPanel As System.Windows.Forms.Panel
     Friend Property GetPaymentComboBox As System.Windows.Forms.ComboBox
     Friend Property GetPeriodLabel As System.Windows.Forms.Label
-    Friend Property GetPhoneMaskBox As System.Windows.Forms.MaskedTextBox
-    Friend Property GetRateInput As NumberInputControl.NumberInput
+    Friend Property GetSearchDateMaskBox As System.Windows.Forms.MaskedTextBox
+    Friend Property GetDayCountInput As NumberInputControl.NumberInput
     Friend Property GetRateLabel As System.Windows.Forms.Label
     Friend Property GetRemarkLabel As System.Windows.Forms.Label
-    Friend Property GetResetButton As System.Windows.Forms.Button
+    Friend Property GetDayCountButton As System.Windows.Forms.Button
     Friend Property GetSourceComboBox As System.Windows.Forms.ComboBox
     Friend Property GetStatusLabel As System.Windows.Forms.Label
     Friend Property GetStatusLabel2 As System.Windows.Forms.Label
@@ -86,9 +86,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
     Friend WithEvents UnitLabel As System.Windows.Forms.Label
     Friend WithEvents ValueLabel As System.Windows.Forms.Label
 
-    Private ReadOnly Property AccountMaskBox As System.Windows.Forms.MaskedTextBox
+    Private ReadOnly Property EndDateMaskBox As System.Windows.Forms.MaskedTextBox
         Get
-            Return GetAccountMaskBox
+            Return GetEndDateMaskBox
         End Get
     End Property
 
@@ -104,9 +104,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         End Get
     End Property
 
-    Private ReadOnly Property DateMaskBox As System.Windows.Forms.MaskedTextBox
+    Private ReadOnly Property StartDateMaskBox As System.Windows.Forms.MaskedTextBox
         Get
-            Return GetDateMaskBox
+            Return GetStartDateMaskBox
         End Get
     End Property
 
@@ -178,9 +178,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         End Get
     End Property
 
-    Private ReadOnly Property NoteBox As TextBoxHint
+    Private ReadOnly Property SearchBox As TextBoxHint
         Get
-            Return GetNoteBox
+            Return GetSearchBox
         End Get
     End Property
 
@@ -190,9 +190,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         End Get
     End Property
 
-    Private ReadOnly Property PhoneMaskBox As System.Windows.Forms.MaskedTextBox
+    Private ReadOnly Property SearchDateMaskBox As System.Windows.Forms.MaskedTextBox
         Get
-            Return GetPhoneMaskBox
+            Return GetSearchDateMaskBox
         End Get
     End Property
 
@@ -216,9 +216,9 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
 
     ' Hooks the handlers that nothing wired to the controls and events their names and bodies serve.
     ' The view creates its controls in the types of the first commit's fields (Frm_0_0_1_추가지출_옵션설정.vb), which
-    ' name them: ConfirmButton Btn_닫기, ExportButton Btn_설정검색 (ends the row of the filters that
-    ' 설정내용보기_202507 reads), HelpButton btn_전체보기_상점기사 (beside the search box over the list),
-    ' ResetButton btn_설정내용_엑셀출력, GetResetButton btn_A_일수_계산 (between the withdrawal period
+    ' name them: ConfirmButton Btn_닫기, SettingsSearchButton Btn_설정검색 (ends the row of the filters that
+    ' 설정내용보기_202507 reads), ShowAllButton btn_전체보기_상점기사 (beside the search box over the list),
+    ' ExcelExportButton btn_설정내용_엑셀출력, GetDayCountButton btn_A_일수_계산 (between the withdrawal period
     ' and the day count), PurchaseVendorButton and GetOkButton the target searches of the two twin panels.
     Private Sub WireHandlers()
         ' The deposit target label and the withdrawal percent input that the resets clear are the view's
@@ -230,12 +230,12 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         AddHandler CloseButton.Click, AddressOf OnCancelAndClose
         AddHandler ConfirmButton.Click, AddressOf btn_cancel_Click
         AddHandler CancelButton2.Click, AddressOf OnCancelClick2
-        AddHandler ResetButton.Click, AddressOf OnOpenFolderClick
-        AddHandler GetResetButton.Click, AddressOf OnCalcDaysClick
+        AddHandler ExcelExportButton.Click, AddressOf OnOpenFolderClick
+        AddHandler GetDayCountButton.Click, AddressOf OnCalcDaysClick
         AddHandler GetOkButton.Click, AddressOf OnResetClick2
         AddHandler PurchaseVendorButton.Click, AddressOf OnConfirmClick
-        AddHandler HelpButton.Click, AddressOf OnGenerateReport
-        AddHandler ExportButton.Click, AddressOf OnViewSettingsClick
+        AddHandler ShowAllButton.Click, AddressOf OnGenerateReport
+        AddHandler SettingsSearchButton.Click, AddressOf OnViewSettingsClick
         AddHandler SettingsTabs.SelectedIndexChanged, AddressOf OnTypeComboIndexChanged
         AddHandler PeriodComboBox.SelectedIndexChanged, AddressOf OnBranchSelectedChanged
         AddHandler CategoryComboBox.SelectedIndexChanged, AddressOf OnStoreSelectedChanged
@@ -245,12 +245,12 @@ Partial Class Frm_0_0_1_추가지출_옵션설정
         AddHandler GetTypeCombo.SelectedIndexChanged, AddressOf OnBranchSelected
         AddHandler GetMonthComboBox.SelectedIndexChanged, AddressOf OnSelectionChanged
         AddHandler GetCategoryComboBox.TextChanged, AddressOf ToggleVisibilityOnTextMatch
-        AddHandler GetNoteBox.KeyDown, AddressOf SearchTextKeyDown
+        AddHandler GetSearchBox.KeyDown, AddressOf SearchTextKeyDown
         AddHandler GetItemsGrid.CellMouseClick, AddressOf OnGridCellMouseClick
         AddHandler DetailGrid.CellClick, AddressOf OnGridCellClick2
         AddHandler DateMaskedBox.MouseDown, AddressOf OnFirstMaskedBoxMouseDown
         AddHandler TimeMaskedBox.MouseDown, AddressOf OnSecondMaskedBoxMouseDown
-        AddHandler GetPhoneMaskBox.MouseClick, AddressOf OnDateBoxMouseClick
+        AddHandler GetSearchDateMaskBox.MouseClick, AddressOf OnDateBoxMouseClick
         AddHandler EnableCheckBox.CheckedChanged, AddressOf OnToggleInputVisibility
         AddHandler CategoryBox.SelectedIndexChanged, AddressOf OnCodeTypeChanged
         AddHandler GetEnabledCheckBox.MouseClick, AddressOf SaveRecordAndHighlight

@@ -15,7 +15,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.PanelButtons = New System.Windows.Forms.Panel()
         Me.Panel_대기리스트작업_채움 = New System.Windows.Forms.Panel()
         Me.HostPanel = New System.Windows.Forms.Panel()
-        Me.OptionsPanel = New System.Windows.Forms.Panel()
+        Me.MessagePanel = New System.Windows.Forms.Panel()
         Me.DetailPanel = New System.Windows.Forms.Panel()
         Me.RightPanel = New System.Windows.Forms.Panel()
         Me.GroupCallGrid = New System.Windows.Forms.DataGridView()
@@ -23,24 +23,24 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.SearchTextBox = New TextBoxHint()
         Me.NumberTextBox = New TextBoxHint()
         Me.FilterTextBox = New TextBoxHint()
-        Me.SortComboBox = New System.Windows.Forms.ComboBox()
+        Me.AgencyComboBox = New System.Windows.Forms.ComboBox()
         Me.ButtonPanel = New System.Windows.Forms.Panel()
         Me.StatusLabel = New System.Windows.Forms.Label()
-        Me.ModeLabel = New System.Windows.Forms.Label()
+        Me.DispatchRoundLabel = New System.Windows.Forms.Label()
         Me.RangeLabel = New System.Windows.Forms.Label()
         Me.NoticeLabel = New System.Windows.Forms.Label()
         Me._countLabel = New System.Windows.Forms.Label()
-        Me.HeaderLabel = New System.Windows.Forms.Label()
+        Me.SpecialCallCountLabel = New System.Windows.Forms.Label()
         Me.WaitingCallGrid = New System.Windows.Forms.DataGridView()
         Me.PanelWaitCall = New System.Windows.Forms.Panel()
         Me.MapBrowser = New System.Windows.Forms.WebBrowser()
         Me.ChromiumBrowser = New CefSharp.WinForms.WebView("", New CefSharp.BrowserSettings())
         Me.CallListGrid = New System.Windows.Forms.DataGridView()
         Me.CallGrid = New System.Windows.Forms.DataGridView()
-        Me.NoteBox = New System.Windows.Forms.RichTextBox()
+        Me.MessageContentBox = New System.Windows.Forms.RichTextBox()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
-        Me.ConfirmButton = New System.Windows.Forms.Button()
+        Me.SendMessageButton = New System.Windows.Forms.Button()
         Me.ResetButton = New System.Windows.Forms.Button()
         Me.SettingsPanel = New System.Windows.Forms.Panel()
         Me.SettingsPanel2 = New System.Windows.Forms.Panel()
@@ -57,20 +57,20 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.AutoClickCheckBox = New System.Windows.Forms.CheckBox()
         Me.CheckBoxWaitCall = New System.Windows.Forms.CheckBox()
         Me.GroupCallCheckBox = New System.Windows.Forms.CheckBox()
-        Me.WaitTimeInput = New NumberInputControl.NumberInput()
-        Me.WaitLimitInput = New NumberInputControl.NumberInput()
-        Me.MinCallsInput = New NumberInputControl.NumberInput()
-        Me.MaxCallsInput = New NumberInputControl.NumberInput()
+        Me.MinDistanceSettingInput = New NumberInputControl.NumberInput()
+        Me.MaxDistanceSettingInput = New NumberInputControl.NumberInput()
+        Me.MinDistanceInput = New NumberInputControl.NumberInput()
+        Me.MaxDistanceInput = New NumberInputControl.NumberInput()
         Me.PriorityCheckBox = New System.Windows.Forms.CheckBox()
         Me.DistanceCheckBox = New System.Windows.Forms.CheckBox()
         Me.PriorityInput = New NumberInputControl.NumberInput()
-        Me.DistanceInput = New NumberInputControl.NumberInput()
-        Me.GroupSizeInput = New NumberInputControl.NumberInput()
+        Me.WaitingCallCountInput = New NumberInputControl.NumberInput()
+        Me.WaitingCallCountSettingInput = New NumberInputControl.NumberInput()
         Me.ReserveCheckBox = New System.Windows.Forms.CheckBox()
         Me.HoldCheckBox = New System.Windows.Forms.CheckBox()
         Me.ShowAllCheckBox = New System.Windows.Forms.CheckBox()
         Me.SlipContentTextBox = New System.Windows.Forms.TextBox()
-        Me.CallGrid2 = New System.Windows.Forms.DataGridView()
+        Me.AgencyMarkerGrid = New System.Windows.Forms.DataGridView()
         Me.HistoryGrid = New System.Windows.Forms.DataGridView()
         Me._components = New System.ComponentModel.Container()
         Me.RowContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
@@ -163,12 +163,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.HostPanel.Size = New System.Drawing.Size(400, 250)
         Me.Panel_관제아이콘_말풍선.Controls.Add(Me.HostPanel)
         '
-        ' OptionsPanel
+        ' MessagePanel
         '
-        Me.OptionsPanel.Location = New System.Drawing.Point(864, 296)
-        Me.OptionsPanel.Name = "OptionsPanel"
-        Me.OptionsPanel.Size = New System.Drawing.Size(420, 280)
-        Me.Controls.Add(Me.OptionsPanel)
+        Me.MessagePanel.Location = New System.Drawing.Point(864, 296)
+        Me.MessagePanel.Name = "MessagePanel"
+        Me.MessagePanel.Size = New System.Drawing.Size(420, 280)
+        Me.Controls.Add(Me.MessagePanel)
         '
         ' DetailPanel
         '
@@ -220,12 +220,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.FilterTextBox.Size = New System.Drawing.Size(150, 22)
         Me.PanelButtons.Controls.Add(Me.FilterTextBox)
         '
-        ' SortComboBox
+        ' AgencyComboBox
         '
-        Me.SortComboBox.Location = New System.Drawing.Point(166, 38)
-        Me.SortComboBox.Name = "SortComboBox"
-        Me.SortComboBox.Size = New System.Drawing.Size(150, 22)
-        Me.PanelButtons.Controls.Add(Me.SortComboBox)
+        Me.AgencyComboBox.Location = New System.Drawing.Point(166, 38)
+        Me.AgencyComboBox.Name = "AgencyComboBox"
+        Me.AgencyComboBox.Size = New System.Drawing.Size(150, 22)
+        Me.PanelButtons.Controls.Add(Me.AgencyComboBox)
         '
         ' ButtonPanel
         '
@@ -242,13 +242,13 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.StatusLabel.Text = "StatusLabel"
         Me.PanelButtons.Controls.Add(Me.StatusLabel)
         '
-        ' ModeLabel
+        ' DispatchRoundLabel
         '
-        Me.ModeLabel.Location = New System.Drawing.Point(186, 136)
-        Me.ModeLabel.Name = "ModeLabel"
-        Me.ModeLabel.Size = New System.Drawing.Size(170, 20)
-        Me.ModeLabel.Text = "ModeLabel"
-        Me.PanelButtons.Controls.Add(Me.ModeLabel)
+        Me.DispatchRoundLabel.Location = New System.Drawing.Point(186, 136)
+        Me.DispatchRoundLabel.Name = "DispatchRoundLabel"
+        Me.DispatchRoundLabel.Size = New System.Drawing.Size(170, 20)
+        Me.DispatchRoundLabel.Text = "ModeLabel"
+        Me.PanelButtons.Controls.Add(Me.DispatchRoundLabel)
         '
         ' RangeLabel
         '
@@ -274,13 +274,13 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me._countLabel.Text = "_countLabel"
         Me.PanelButtons.Controls.Add(Me._countLabel)
         '
-        ' HeaderLabel
+        ' SpecialCallCountLabel
         '
-        Me.HeaderLabel.Location = New System.Drawing.Point(186, 192)
-        Me.HeaderLabel.Name = "HeaderLabel"
-        Me.HeaderLabel.Size = New System.Drawing.Size(170, 20)
-        Me.HeaderLabel.Text = "HeaderLabel"
-        Me.PanelButtons.Controls.Add(Me.HeaderLabel)
+        Me.SpecialCallCountLabel.Location = New System.Drawing.Point(186, 192)
+        Me.SpecialCallCountLabel.Name = "SpecialCallCountLabel"
+        Me.SpecialCallCountLabel.Size = New System.Drawing.Size(170, 20)
+        Me.SpecialCallCountLabel.Text = "HeaderLabel"
+        Me.PanelButtons.Controls.Add(Me.SpecialCallCountLabel)
         '
         ' WaitingCallGrid
         '
@@ -324,12 +324,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.CallGrid.Size = New System.Drawing.Size(400, 120)
         Me.MovablePanelFourth.Controls.Add(Me.CallGrid)
         '
-        ' NoteBox
+        ' MessageContentBox
         '
-        Me.NoteBox.Location = New System.Drawing.Point(8, 8)
-        Me.NoteBox.Name = "NoteBox"
-        Me.NoteBox.Size = New System.Drawing.Size(400, 120)
-        Me.OptionsPanel.Controls.Add(Me.NoteBox)
+        Me.MessageContentBox.Location = New System.Drawing.Point(8, 8)
+        Me.MessageContentBox.Name = "MessageContentBox"
+        Me.MessageContentBox.Size = New System.Drawing.Size(400, 120)
+        Me.MessagePanel.Controls.Add(Me.MessageContentBox)
         '
         ' CheckBox1
         '
@@ -337,7 +337,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(170, 22)
         Me.CheckBox1.Text = "CheckBox1"
-        Me.OptionsPanel.Controls.Add(Me.CheckBox1)
+        Me.MessagePanel.Controls.Add(Me.CheckBox1)
         '
         ' CheckBox2
         '
@@ -345,15 +345,15 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(170, 22)
         Me.CheckBox2.Text = "CheckBox2"
-        Me.OptionsPanel.Controls.Add(Me.CheckBox2)
+        Me.MessagePanel.Controls.Add(Me.CheckBox2)
         '
-        ' ConfirmButton
+        ' SendMessageButton
         '
-        Me.ConfirmButton.Location = New System.Drawing.Point(8, 166)
-        Me.ConfirmButton.Name = "ConfirmButton"
-        Me.ConfirmButton.Size = New System.Drawing.Size(110, 28)
-        Me.ConfirmButton.Text = "전송"
-        Me.OptionsPanel.Controls.Add(Me.ConfirmButton)
+        Me.SendMessageButton.Location = New System.Drawing.Point(8, 166)
+        Me.SendMessageButton.Name = "SendMessageButton"
+        Me.SendMessageButton.Size = New System.Drawing.Size(110, 28)
+        Me.SendMessageButton.Text = "전송"
+        Me.MessagePanel.Controls.Add(Me.SendMessageButton)
         '
         ' ResetButton
         '
@@ -361,7 +361,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.ResetButton.Name = "ResetButton"
         Me.ResetButton.Size = New System.Drawing.Size(110, 28)
         Me.ResetButton.Text = "삭제"
-        Me.OptionsPanel.Controls.Add(Me.ResetButton)
+        Me.MessagePanel.Controls.Add(Me.ResetButton)
         '
         ' SettingsPanel
         '
@@ -479,33 +479,33 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.GroupCallCheckBox.Text = "GroupCallCheckBox"
         Me.SettingsPanel2.Controls.Add(Me.GroupCallCheckBox)
         '
-        ' WaitTimeInput
+        ' MinDistanceSettingInput
         '
-        Me.WaitTimeInput.Location = New System.Drawing.Point(8, 128)
-        Me.WaitTimeInput.Name = "WaitTimeInput"
-        Me.WaitTimeInput.Size = New System.Drawing.Size(90, 22)
-        Me.SettingsPanel2.Controls.Add(Me.WaitTimeInput)
+        Me.MinDistanceSettingInput.Location = New System.Drawing.Point(8, 128)
+        Me.MinDistanceSettingInput.Name = "MinDistanceSettingInput"
+        Me.MinDistanceSettingInput.Size = New System.Drawing.Size(90, 22)
+        Me.SettingsPanel2.Controls.Add(Me.MinDistanceSettingInput)
         '
-        ' WaitLimitInput
+        ' MaxDistanceSettingInput
         '
-        Me.WaitLimitInput.Location = New System.Drawing.Point(8, 158)
-        Me.WaitLimitInput.Name = "WaitLimitInput"
-        Me.WaitLimitInput.Size = New System.Drawing.Size(90, 22)
-        Me.SettingsPanel2.Controls.Add(Me.WaitLimitInput)
+        Me.MaxDistanceSettingInput.Location = New System.Drawing.Point(8, 158)
+        Me.MaxDistanceSettingInput.Name = "MaxDistanceSettingInput"
+        Me.MaxDistanceSettingInput.Size = New System.Drawing.Size(90, 22)
+        Me.SettingsPanel2.Controls.Add(Me.MaxDistanceSettingInput)
         '
-        ' MinCallsInput
+        ' MinDistanceInput
         '
-        Me.MinCallsInput.Location = New System.Drawing.Point(8, 188)
-        Me.MinCallsInput.Name = "MinCallsInput"
-        Me.MinCallsInput.Size = New System.Drawing.Size(90, 22)
-        Me.SettingsPanel2.Controls.Add(Me.MinCallsInput)
+        Me.MinDistanceInput.Location = New System.Drawing.Point(8, 188)
+        Me.MinDistanceInput.Name = "MinDistanceInput"
+        Me.MinDistanceInput.Size = New System.Drawing.Size(90, 22)
+        Me.SettingsPanel2.Controls.Add(Me.MinDistanceInput)
         '
-        ' MaxCallsInput
+        ' MaxDistanceInput
         '
-        Me.MaxCallsInput.Location = New System.Drawing.Point(8, 218)
-        Me.MaxCallsInput.Name = "MaxCallsInput"
-        Me.MaxCallsInput.Size = New System.Drawing.Size(90, 22)
-        Me.SettingsPanel2.Controls.Add(Me.MaxCallsInput)
+        Me.MaxDistanceInput.Location = New System.Drawing.Point(8, 218)
+        Me.MaxDistanceInput.Name = "MaxDistanceInput"
+        Me.MaxDistanceInput.Size = New System.Drawing.Size(90, 22)
+        Me.SettingsPanel2.Controls.Add(Me.MaxDistanceInput)
         '
         ' PriorityCheckBox
         '
@@ -530,19 +530,19 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.PriorityInput.Size = New System.Drawing.Size(90, 22)
         Me.PriorityPanel.Controls.Add(Me.PriorityInput)
         '
-        ' DistanceInput
+        ' WaitingCallCountInput
         '
-        Me.DistanceInput.Location = New System.Drawing.Point(8, 98)
-        Me.DistanceInput.Name = "DistanceInput"
-        Me.DistanceInput.Size = New System.Drawing.Size(90, 22)
-        Me.PriorityPanel.Controls.Add(Me.DistanceInput)
+        Me.WaitingCallCountInput.Location = New System.Drawing.Point(8, 98)
+        Me.WaitingCallCountInput.Name = "WaitingCallCountInput"
+        Me.WaitingCallCountInput.Size = New System.Drawing.Size(90, 22)
+        Me.PriorityPanel.Controls.Add(Me.WaitingCallCountInput)
         '
-        ' GroupSizeInput
+        ' WaitingCallCountSettingInput
         '
-        Me.GroupSizeInput.Location = New System.Drawing.Point(8, 128)
-        Me.GroupSizeInput.Name = "GroupSizeInput"
-        Me.GroupSizeInput.Size = New System.Drawing.Size(90, 22)
-        Me.PriorityPanel.Controls.Add(Me.GroupSizeInput)
+        Me.WaitingCallCountSettingInput.Location = New System.Drawing.Point(8, 128)
+        Me.WaitingCallCountSettingInput.Name = "WaitingCallCountSettingInput"
+        Me.WaitingCallCountSettingInput.Size = New System.Drawing.Size(90, 22)
+        Me.PriorityPanel.Controls.Add(Me.WaitingCallCountSettingInput)
         '
         ' ReserveCheckBox
         '
@@ -575,12 +575,12 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Me.SlipContentTextBox.Size = New System.Drawing.Size(150, 22)
         Me.GroupPanel.Controls.Add(Me.SlipContentTextBox)
         '
-        ' CallGrid2
+        ' AgencyMarkerGrid
         '
-        Me.CallGrid2.Location = New System.Drawing.Point(8, 8)
-        Me.CallGrid2.Name = "CallGrid2"
-        Me.CallGrid2.Size = New System.Drawing.Size(400, 120)
-        Me.RightPanel.Controls.Add(Me.CallGrid2)
+        Me.AgencyMarkerGrid.Location = New System.Drawing.Point(8, 8)
+        Me.AgencyMarkerGrid.Name = "AgencyMarkerGrid"
+        Me.AgencyMarkerGrid.Size = New System.Drawing.Size(400, 120)
+        Me.RightPanel.Controls.Add(Me.AgencyMarkerGrid)
         '
         ' HistoryGrid
         '
@@ -746,7 +746,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         AddHandler SearchTextBox.KeyUp, AddressOf OnSearchKeyUp
         AddHandler NumberTextBox.KeyUp, AddressOf OnCallSearchKeyUp
         AddHandler FilterTextBox.KeyUp, AddressOf OnDriverSearchKeyUp
-        AddHandler SortComboBox.TextChanged, AddressOf OnSearchTextChanged
+        AddHandler AgencyComboBox.TextChanged, AddressOf OnSearchTextChanged
         AddHandler WaitingCallGrid.CellMouseDown, AddressOf OnCellMouseDownShowMenu
         AddHandler WaitingCallGrid.CurrentCellDirtyStateChanged, AddressOf OnCurrentCellDirtyStateChanged
         AddHandler WaitingCallGrid.CellClick, AddressOf OnGridCellClick
@@ -767,7 +767,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         AddHandler WaitingCallGrid.CellMouseClick, AddressOf OnAgencyGridCellClick
         AddHandler SaveButton.Click, AddressOf OnSaveSettingsClick
         AddHandler CloseButton.Click, AddressOf OnHideDetailPanel
-        AddHandler ConfirmButton.Click, AddressOf OnSubmitClick
+        AddHandler SendMessageButton.Click, AddressOf OnSubmitClick
         AddHandler ResetButton.Click, AddressOf btn_삭제_Click
         AddHandler WaitingCallMenuItem.Click, AddressOf HandleSubMenuClick
         AddHandler WaitingCallMenuItem.DropDownOpening, AddressOf SortMenuItem_DropDownOpening

@@ -37,12 +37,12 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.DailyDeductionColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DeductionTypeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.RecordNumberColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.DeliveryFeeInput = New NumberInputControl.NumberInput()
+        Me.PerCallDeductionInput = New NumberInputControl.NumberInput()
         Me.SelectAllButton = New System.Windows.Forms.Button()
         Me.DeductionTypeCombo = New System.Windows.Forms.ComboBox()
-        Me.FirstLabel = New System.Windows.Forms.Label()
-        Me.SecondLabel = New System.Windows.Forms.Label()
-        Me.ThirdLabel = New System.Windows.Forms.Label()
+        Me.DeductionTypeLabel = New System.Windows.Forms.Label()
+        Me.PerCallDeductionLabel = New System.Windows.Forms.Label()
+        Me.DailyDeductionLabel = New System.Windows.Forms.Label()
         Me.DailyDeductionInput = New NumberInputControl.NumberInput()
         CType(Me.OriginalDriverGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DriverGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -159,24 +159,24 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.RecordNumberColumn.Name = "RECNO"
         Me.RecordNumberColumn.Visible = False
         '
-        'DeliveryFeeInput
+        'PerCallDeductionInput
         '
-        Me.DeliveryFeeInput.AcceptsReturn = True
-        Me.DeliveryFeeInput.AcceptsTab = True
-        Me.DeliveryFeeInput.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.DeliveryFeeInput.Font = New System.Drawing.Font("맑은 고딕", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.DeliveryFeeInput.Location = New System.Drawing.Point(221, 641)
-        Me.DeliveryFeeInput.MaxLength = 3
-        Me.DeliveryFeeInput.Name = "num_기사_전체기사_배달요금"
-        Me.DeliveryFeeInput.Size = New System.Drawing.Size(85, 26)
-        Me.DeliveryFeeInput.TabIndex = 391
-        Me.DeliveryFeeInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.DeliveryFeeInput.TextNoComma = ""
-        Me.DeliveryFeeInput.Use1000Comma = True
-        Me.DeliveryFeeInput.UseEnterKey = False
-        Me.DeliveryFeeInput.UseFloatBelowZeroSize = 2
-        Me.DeliveryFeeInput.UseFloatInput = False
-        Me.DeliveryFeeInput.UseMinusInput = True
+        Me.PerCallDeductionInput.AcceptsReturn = True
+        Me.PerCallDeductionInput.AcceptsTab = True
+        Me.PerCallDeductionInput.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PerCallDeductionInput.Font = New System.Drawing.Font("맑은 고딕", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.PerCallDeductionInput.Location = New System.Drawing.Point(221, 641)
+        Me.PerCallDeductionInput.MaxLength = 3
+        Me.PerCallDeductionInput.Name = "num_기사_전체기사_배달요금"
+        Me.PerCallDeductionInput.Size = New System.Drawing.Size(85, 26)
+        Me.PerCallDeductionInput.TabIndex = 391
+        Me.PerCallDeductionInput.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.PerCallDeductionInput.TextNoComma = ""
+        Me.PerCallDeductionInput.Use1000Comma = True
+        Me.PerCallDeductionInput.UseEnterKey = False
+        Me.PerCallDeductionInput.UseFloatBelowZeroSize = 2
+        Me.PerCallDeductionInput.UseFloatInput = False
+        Me.PerCallDeductionInput.UseMinusInput = True
         '
         'SelectAllButton
         '
@@ -199,35 +199,35 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.DeductionTypeCombo.Size = New System.Drawing.Size(210, 20)
         Me.DeductionTypeCombo.TabIndex = 394
         '
-        'FirstLabel
+        'DeductionTypeLabel
         '
-        Me.FirstLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.FirstLabel.AutoSize = True
-        Me.FirstLabel.Location = New System.Drawing.Point(75, 625)
-        Me.FirstLabel.Name = "Label1"
-        Me.FirstLabel.Size = New System.Drawing.Size(85, 12)
-        Me.FirstLabel.TabIndex = 395
-        Me.FirstLabel.Text = "차감유형 변경"
+        Me.DeductionTypeLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DeductionTypeLabel.AutoSize = True
+        Me.DeductionTypeLabel.Location = New System.Drawing.Point(75, 625)
+        Me.DeductionTypeLabel.Name = "Label1"
+        Me.DeductionTypeLabel.Size = New System.Drawing.Size(85, 12)
+        Me.DeductionTypeLabel.TabIndex = 395
+        Me.DeductionTypeLabel.Text = "차감유형 변경"
         '
-        'SecondLabel
+        'PerCallDeductionLabel
         '
-        Me.SecondLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.SecondLabel.AutoSize = True
-        Me.SecondLabel.Location = New System.Drawing.Point(229, 625)
-        Me.SecondLabel.Name = "Label2"
-        Me.SecondLabel.Size = New System.Drawing.Size(57, 12)
-        Me.SecondLabel.TabIndex = 395
-        Me.SecondLabel.Text = "콜당차감"
+        Me.PerCallDeductionLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PerCallDeductionLabel.AutoSize = True
+        Me.PerCallDeductionLabel.Location = New System.Drawing.Point(229, 625)
+        Me.PerCallDeductionLabel.Name = "Label2"
+        Me.PerCallDeductionLabel.Size = New System.Drawing.Size(57, 12)
+        Me.PerCallDeductionLabel.TabIndex = 395
+        Me.PerCallDeductionLabel.Text = "콜당차감"
         '
-        'ThirdLabel
+        'DailyDeductionLabel
         '
-        Me.ThirdLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ThirdLabel.AutoSize = True
-        Me.ThirdLabel.Location = New System.Drawing.Point(319, 625)
-        Me.ThirdLabel.Name = "Label3"
-        Me.ThirdLabel.Size = New System.Drawing.Size(65, 12)
-        Me.ThirdLabel.TabIndex = 395
-        Me.ThirdLabel.Text = "일차감금액"
+        Me.DailyDeductionLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DailyDeductionLabel.AutoSize = True
+        Me.DailyDeductionLabel.Location = New System.Drawing.Point(319, 625)
+        Me.DailyDeductionLabel.Name = "Label3"
+        Me.DailyDeductionLabel.Size = New System.Drawing.Size(65, 12)
+        Me.DailyDeductionLabel.TabIndex = 395
+        Me.DailyDeductionLabel.Text = "일차감금액"
         '
         'DailyDeductionInput
         '
@@ -255,12 +255,12 @@ Partial Class Frm_0_설정_콜차감_일괄변경
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(581, 674)
         Me.Controls.Add(Me.DailyDeductionInput)
-        Me.Controls.Add(Me.ThirdLabel)
-        Me.Controls.Add(Me.SecondLabel)
-        Me.Controls.Add(Me.FirstLabel)
+        Me.Controls.Add(Me.DailyDeductionLabel)
+        Me.Controls.Add(Me.PerCallDeductionLabel)
+        Me.Controls.Add(Me.DeductionTypeLabel)
         Me.Controls.Add(Me.DeductionTypeCombo)
         Me.Controls.Add(Me.SelectAllButton)
-        Me.Controls.Add(Me.DeliveryFeeInput)
+        Me.Controls.Add(Me.PerCallDeductionInput)
         Me.Controls.Add(Me.ExitButton)
         Me.Controls.Add(Me.OriginalDriverGrid)
         Me.Controls.Add(Me.DriverGrid)
@@ -278,12 +278,12 @@ Partial Class Frm_0_설정_콜차감_일괄변경
     Friend WithEvents OriginalDriverGrid As System.Windows.Forms.DataGridView
     Friend WithEvents ChangeButton As System.Windows.Forms.Button
     Friend WithEvents DriverGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents DeliveryFeeInput As NumberInputControl.NumberInput
+    Friend WithEvents PerCallDeductionInput As NumberInputControl.NumberInput
     Friend WithEvents SelectAllButton As System.Windows.Forms.Button
     Friend WithEvents DeductionTypeCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents FirstLabel As System.Windows.Forms.Label
-    Friend WithEvents SecondLabel As System.Windows.Forms.Label
-    Friend WithEvents ThirdLabel As System.Windows.Forms.Label
+    Friend WithEvents DeductionTypeLabel As System.Windows.Forms.Label
+    Friend WithEvents PerCallDeductionLabel As System.Windows.Forms.Label
+    Friend WithEvents DailyDeductionLabel As System.Windows.Forms.Label
     Friend WithEvents CallFeeColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents DriverNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents PerCallDeductionColumn As System.Windows.Forms.DataGridViewTextBoxColumn

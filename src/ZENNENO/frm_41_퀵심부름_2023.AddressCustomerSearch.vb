@@ -9,15 +9,15 @@ Partial Public Class frm_41_퀵심부름_2023
     Public Sub 심부름_출발지_검색초기화()
 
         Dim 주소 As String = ""
-        GetPreviewBrowser2.BringToFront()
+        GetSenderMapBrowser.BringToFront()
 
-        GetPreviewBrowser2.ScrollBarsEnabled = False
+        GetSenderMapBrowser.ScrollBarsEnabled = False
         ' Encoding.Default is the system ANSI code page, so the map page has to decode the address
         ' in that same code page. The address is always empty here, so the map opens with no
         ' query. WIDTH and HEIGHT pass the browser's pixel size so the page can fit it.
-        GetPreviewBrowser2.Navigate("https://maps.example/kakaoMapApi/getAddress.html?address=" & System.Web.HttpUtility.UrlEncode(주소.Trim, System.Text.Encoding.Default) & "&WIDTH=" & GetPreviewBrowser2.Width & "&HEIGHT=" & GetPreviewBrowser2.Height)
-        GetPreviewBrowser2.Visible = True
-        GetDocumentBrowser.Visible = False
+        GetSenderMapBrowser.Navigate("https://maps.example/kakaoMapApi/getAddress.html?address=" & System.Web.HttpUtility.UrlEncode(주소.Trim, System.Text.Encoding.Default) & "&WIDTH=" & GetSenderMapBrowser.Width & "&HEIGHT=" & GetSenderMapBrowser.Height)
+        GetSenderMapBrowser.Visible = True
+        GetPickupLocationBrowser.Visible = False
         Exit Sub
     End Sub
 
@@ -31,7 +31,7 @@ Partial Public Class frm_41_퀵심부름_2023
 
         GetPreviewBrowser.Navigate("https://maps.example/kakaoMapApi/getAddress.html?address=" & System.Web.HttpUtility.UrlEncode(주소.Trim, System.Text.Encoding.Default) & "&WIDTH=" & GetPreviewBrowser.Width & "&HEIGHT=" & GetPreviewBrowser.Height)
         GetPreviewBrowser.Visible = True
-        GetReportBrowser.Visible = False
+        GetDestinationLocationBrowser.Visible = False
         Exit Sub
     End Sub
 
@@ -59,26 +59,26 @@ Partial Public Class frm_41_퀵심부름_2023
     Private Sub RecalculateTotal(sender As Object, e As KeyEventArgs)
 
         '심부름접수 비용합산
-        Dim 합계금액 As Long = CLng(Val(Me.CountInput.TextNoComma) + Val(Me.QuantityInput2.TextNoComma) + Val(Me.WeightInput2.TextNoComma))
+        Dim 합계금액 As Long = CLng(Val(Me.GetDistanceSurchargeInput.TextNoComma) + Val(Me.GetWaitingSurchargeInput.TextNoComma) + Val(Me.GetOtherSurchargeInput.TextNoComma))
         ChargeAmount = 합계금액
         ExtraFilterText = ""
-        Me.StatusLabel2.Text = Format(합계금액, "#,##0")
-        If Val(Me.CountInput.TextNoComma) + Val(Me.QuantityInput2.TextNoComma) + Val(Me.WeightInput2.TextNoComma) > 0 Then
+        Me.TotalAmountLabel.Text = Format(합계금액, "#,##0")
+        If Val(Me.GetDistanceSurchargeInput.TextNoComma) + Val(Me.GetWaitingSurchargeInput.TextNoComma) + Val(Me.GetOtherSurchargeInput.TextNoComma) > 0 Then
             ' The breakdown lists only charges above zero. For the example above it reads "합산:
             ' 4,500   거리할증: 3,000원   기타할증: 1,500원".
-            ExtraFilterText = "합산: " & Format(Val(Me.CountInput.TextNoComma) + Val(Me.QuantityInput2.TextNoComma) + Val(Me.WeightInput2.TextNoComma), "#,##0")
+            ExtraFilterText = "합산: " & Format(Val(Me.GetDistanceSurchargeInput.TextNoComma) + Val(Me.GetWaitingSurchargeInput.TextNoComma) + Val(Me.GetOtherSurchargeInput.TextNoComma), "#,##0")
 
         End If
-        If Val(Me.CountInput.TextNoComma) > 0 Then
-            ExtraFilterText = ExtraFilterText + "   거리할증: " + Format(Val(Me.CountInput.TextNoComma), "#,##0") + "원"
+        If Val(Me.GetDistanceSurchargeInput.TextNoComma) > 0 Then
+            ExtraFilterText = ExtraFilterText + "   거리할증: " + Format(Val(Me.GetDistanceSurchargeInput.TextNoComma), "#,##0") + "원"
 
         End If
-        If Val(Me.QuantityInput2.TextNoComma) > 0 Then
-            ExtraFilterText = ExtraFilterText + "   대기할증: " + Format(Val(Me.QuantityInput2.TextNoComma), "#,##0") + "원"
+        If Val(Me.GetWaitingSurchargeInput.TextNoComma) > 0 Then
+            ExtraFilterText = ExtraFilterText + "   대기할증: " + Format(Val(Me.GetWaitingSurchargeInput.TextNoComma), "#,##0") + "원"
 
         End If
-        If Val(Me.WeightInput2.TextNoComma) > 0 Then
-            ExtraFilterText = ExtraFilterText + "   기타할증: " + Format(Val(Me.WeightInput2.TextNoComma), "#,##0") + "원"
+        If Val(Me.GetOtherSurchargeInput.TextNoComma) > 0 Then
+            ExtraFilterText = ExtraFilterText + "   기타할증: " + Format(Val(Me.GetOtherSurchargeInput.TextNoComma), "#,##0") + "원"
 
         End If
 

@@ -19,7 +19,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
         Dim s_일자, e_일자 As String
 
-        s_일자 = Me.AccountCombo.Text + StringTable.StringTable.GetResourceString(974200)
+        s_일자 = Me.MonthCombo.Text + StringTable.StringTable.GetResourceString(974200)
         e_일자 = Format(DateAdd(StringTable.StringTable.GetResourceString(974210), 1, s_일자), StringTable.StringTable.GetResourceString(974216))
 
 
@@ -60,21 +60,21 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
             Me.FeeGrid.ClearSelection()
 
-            For i = 0 To Me.PendingGrid.RowCount - 1
+            For i = 0 To Me.DailyStatsGrid.RowCount - 1
                 For k = 0 To Me.FeeGrid.RowCount - 1
-                    If Me.PendingGrid.Rows(i).Cells(0).Value = Me.FeeGrid.Rows(k).Cells(0).Value Then
+                    If Me.DailyStatsGrid.Rows(i).Cells(0).Value = Me.FeeGrid.Rows(k).Cells(0).Value Then
 
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975442)).Value = Me.FeeGrid.Rows(k).Cells(1).Value
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975468)).Value = Me.FeeGrid.Rows(k).Cells(2).Value
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975494)).Value = Me.FeeGrid.Rows(k).Cells(3).Value
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975520)).Value = Me.FeeGrid.Rows(k).Cells(4).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975442)).Value = Me.FeeGrid.Rows(k).Cells(1).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975468)).Value = Me.FeeGrid.Rows(k).Cells(2).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975494)).Value = Me.FeeGrid.Rows(k).Cells(3).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975520)).Value = Me.FeeGrid.Rows(k).Cells(4).Value
 
                         y_결제총건수 = y_결제총건수 + Me.FeeGrid.Rows(k).Cells(1).Value
                         y_총금액 = y_총금액 + Me.FeeGrid.Rows(k).Cells(2).Value
                         y_입금액 = y_입금액 + Me.FeeGrid.Rows(k).Cells(3).Value
                         y_현금입금액 = y_현금입금액 + Me.FeeGrid.Rows(k).Cells(4).Value
 
-                        Me.PendingGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975544)).Value = Me.FeeGrid.Rows(k).Cells(2).Value + Me.FeeGrid.Rows(k).Cells(3).Value - Me.FeeGrid.Rows(k).Cells(1).Value - Me.FeeGrid.Rows(k).Cells(4).Value
+                        Me.DailyStatsGrid.Rows(i).Cells(StringTable.StringTable.GetResourceString(975544)).Value = Me.FeeGrid.Rows(k).Cells(2).Value + Me.FeeGrid.Rows(k).Cells(3).Value - Me.FeeGrid.Rows(k).Cells(1).Value - Me.FeeGrid.Rows(k).Cells(4).Value
 
                         Exit For
                     End If
@@ -84,40 +84,40 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         End If
 
 
-        Me.PendingGrid.Rows.Insert(0, 1)
+        Me.DailyStatsGrid.Rows.Insert(0, 1)
 
-        Me.PendingGrid.Rows(0).Cells(0).Value = "총계"
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975578)).Value = y_결제총건수
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975604)).Value = y_총금액
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975630)).Value = y_입금액
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975656)).Value = y_현금입금액
+        Me.DailyStatsGrid.Rows(0).Cells(0).Value = "총계"
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975578)).Value = y_결제총건수
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975604)).Value = y_총금액
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975630)).Value = y_입금액
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975656)).Value = y_현금입금액
 
-        Me.PendingGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975680)).Value = y_총금액 + y_입금액 - y_결제총건수 - y_현금입금액
+        Me.DailyStatsGrid.Rows(0).Cells(StringTable.StringTable.GetResourceString(975680)).Value = y_총금액 + y_입금액 - y_결제총건수 - y_현금입금액
 
-
-        '---------------------------------------------------------------------------------
-        Me.PendingGrid.Rows(0).Cells(0).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(1).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(2).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(3).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(4).Style.BackColor = Color.FromArgb(255, 230, 230)
-        Me.PendingGrid.Rows(0).Cells(5).Style.BackColor = Color.FromArgb(255, 230, 230)
 
         '---------------------------------------------------------------------------------
+        Me.DailyStatsGrid.Rows(0).Cells(0).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(1).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(2).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(3).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(4).Style.BackColor = Color.FromArgb(255, 230, 230)
+        Me.DailyStatsGrid.Rows(0).Cells(5).Style.BackColor = Color.FromArgb(255, 230, 230)
 
-        Me.PendingGrid.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Me.PendingGrid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Me.PendingGrid.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Me.PendingGrid.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Me.PendingGrid.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        '---------------------------------------------------------------------------------
 
-        Me.PendingGrid.Columns(1).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975706)
-        Me.PendingGrid.Columns(2).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975736)
-        Me.PendingGrid.Columns(3).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975766)
-        Me.PendingGrid.Columns(4).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975796)
-        Me.PendingGrid.Columns(5).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975826)
+        Me.DailyStatsGrid.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.DailyStatsGrid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.DailyStatsGrid.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.DailyStatsGrid.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.DailyStatsGrid.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-        Me.PendingGrid.ClearSelection()
+        Me.DailyStatsGrid.Columns(1).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975706)
+        Me.DailyStatsGrid.Columns(2).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975736)
+        Me.DailyStatsGrid.Columns(3).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975766)
+        Me.DailyStatsGrid.Columns(4).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975796)
+        Me.DailyStatsGrid.Columns(5).DefaultCellStyle.Format = StringTable.StringTable.GetResourceString(975826)
+
+        Me.DailyStatsGrid.ClearSelection()
 
     End Sub
 
@@ -178,7 +178,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     End Sub
 
     ' 엑셀파일 작성.....
-    Private Sub ExportToFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogoBox.Click
+    Private Sub ExportToFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExcelPictureBox.Click
         '
         Dim s_파일명 As String
         s_파일명 = Format(Now, StringTable.StringTable.GetResourceString(976456)) & StringTable.StringTable.GetResourceString(976476)
@@ -197,8 +197,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         Dim dt_start, dt_end As Date
         Dim str_start, str_end As String
 
-        dt_start = Me.AccountMaskBox.Text
-        dt_end = Me.SecondMaskBox.Text
+        dt_start = Me.StartDateMaskBox.Text
+        dt_end = Me.EndDateMaskBox.Text
         '
         Dim overDay As Integer = DateDiff(DateInterval.Day, dt_start, dt_end)
         '
@@ -209,7 +209,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If overDay > 31 Then
             MsgBox(StringTable.StringTable.GetResourceString(976508), MsgBoxStyle.Critical)
 
-            dt_end = DateAdd(StringTable.StringTable.GetResourceString(976558), 1, dt_start) : Me.SecondMaskBox.Text = dt_end
+            dt_end = DateAdd(StringTable.StringTable.GetResourceString(976558), 1, dt_start) : Me.EndDateMaskBox.Text = dt_end
             str_end = dt_end
 
         End If
@@ -243,16 +243,16 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
 
         '  갯수정리
         If (Me.LogGrid.RowCount > 0) Then
-            Me.PendingGrid2.RowCount = Me.LogGrid.RowCount
+            Me.StoreSelectGrid.RowCount = Me.LogGrid.RowCount
             For i = 0 To Me.LogGrid.RowCount - 1
-                Me.PendingGrid2.Rows(i).Cells(0).Value = False
-                Me.PendingGrid2.Rows(i).Cells(1).Value = Me.LogGrid.Rows(i).Cells(0).Value
+                Me.StoreSelectGrid.Rows(i).Cells(0).Value = False
+                Me.StoreSelectGrid.Rows(i).Cells(1).Value = Me.LogGrid.Rows(i).Cells(0).Value
             Next
         Else
-            Me.PendingGrid2.Rows.Clear()
+            Me.StoreSelectGrid.Rows.Clear()
         End If
 
-        Me.PendingGrid2.ClearSelection()
+        Me.StoreSelectGrid.ClearSelection()
         '
         '   2. 관리자 테이블에서  TARGET 으로 하는 자료 추출....
         '
@@ -286,18 +286,18 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         '
         '  갯수정리
         If (Me.ReportGrid.RowCount > 0) Then
-            Me.SummaryGrid.RowCount = Me.ReportGrid.RowCount
+            Me.DriverSelectGrid.RowCount = Me.ReportGrid.RowCount
             '
             For i As Integer = 0 To Me.ReportGrid.RowCount - 1
-                Me.SummaryGrid.Rows(i).Cells(0).Value = False
-                Me.SummaryGrid.Rows(i).Cells(1).Value = Me.ReportGrid.Rows(i).Cells(0).Value
+                Me.DriverSelectGrid.Rows(i).Cells(0).Value = False
+                Me.DriverSelectGrid.Rows(i).Cells(1).Value = Me.ReportGrid.Rows(i).Cells(0).Value
             Next
             '
         Else
-            Me.SummaryGrid.Rows.Clear()
+            Me.DriverSelectGrid.Rows.Clear()
         End If
 
-        Me.SummaryGrid.ClearSelection()
+        Me.DriverSelectGrid.ClearSelection()
     End Sub
 
 

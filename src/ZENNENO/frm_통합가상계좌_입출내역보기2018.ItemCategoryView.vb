@@ -35,8 +35,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         Dim str_date1 As String
         Dim str_date2 As String
 
-        str_date1 = AccountMaskBox.Text
-        str_date2 = SecondMaskBox.Text
+        str_date1 = StartDateMaskBox.Text
+        str_date2 = EndDateMaskBox.Text
 
         str_datePeriod = DateDiff(DateInterval.Day, CDate(str_date1), CDate(str_date2))
 
@@ -214,8 +214,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     End Sub
 
     Public Sub 가상계좌_분류별_내용보기()
-        Dim datetime1 As DateTime = CDate(AccountMaskBox.Text)
-        Dim datetime2 As DateTime = CDate(SecondMaskBox.Text)
+        Dim datetime1 As DateTime = CDate(StartDateMaskBox.Text)
+        Dim datetime2 As DateTime = CDate(EndDateMaskBox.Text)
         Dim str_date1 As String = CStr(datetime1)
         Dim str_date2 As String = CStr(datetime2)
         Dim tempDay As Integer = DateDiff(DateInterval.Day, datetime1, datetime2)
@@ -223,7 +223,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If tempDay > 366 Then
             MsgBox("기간이 너무 큽니다. 1년 이내로 설정해주세요.", MsgBoxStyle.Critical)
             datetime2 = DateAdd("d", 1, datetime1)
-            SecondMaskBox.Text = CStr(datetime2)
+            EndDateMaskBox.Text = CStr(datetime2)
             str_date2 = CStr(datetime2)
         Else
         End If
@@ -263,8 +263,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     Public Sub 항목별_DBG_입출내역_상세내역보기20240813()
         Dim s_SQL As String
 
-        Dim datetime1 As DateTime = CDate(AccountMaskBox.Text)
-        Dim datetime2 As DateTime = CDate(SecondMaskBox.Text)
+        Dim datetime1 As DateTime = CDate(StartDateMaskBox.Text)
+        Dim datetime2 As DateTime = CDate(EndDateMaskBox.Text)
         Dim str_date1 As String = CStr(datetime1)
         Dim str_date2 As String = CStr(datetime2)
         Dim str_datePeriod As Integer = DateDiff(DateInterval.Day, datetime1, datetime2)
@@ -272,7 +272,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         If str_datePeriod > 31 Then
             MsgBox("기간이 너무 큽니다. 1달 이내로 설정해주세요.", MsgBoxStyle.Critical)
             datetime2 = DateAdd("d", 1, datetime1)
-            SecondMaskBox.Text = CStr(datetime2)
+            EndDateMaskBox.Text = CStr(datetime2)
             str_date2 = CStr(datetime2)
         Else
         End If
@@ -358,28 +358,28 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
         ' checkbox는 전체 미선택 처리하기  
         '--------------------------------------------------------------------------------------------------------
         If AccountGrid.RowCount > 0 Then
-            DetailGrid2.RowCount = AccountGrid.RowCount
+            AgencySelectGrid.RowCount = AccountGrid.RowCount
             For i = 0 To AccountGrid.RowCount - 1
-                DetailGrid2.Rows(i).Cells(0).Value = False
-                DetailGrid2.Rows(i).Cells(1).Value = AccountGrid.Rows(i).Cells(0).Value
+                AgencySelectGrid.Rows(i).Cells(0).Value = False
+                AgencySelectGrid.Rows(i).Cells(1).Value = AccountGrid.Rows(i).Cells(0).Value
             Next
         Else
-            DetailGrid2.Rows.Clear()
+            AgencySelectGrid.Rows.Clear()
         End If
-        DetailGrid2.ClearSelection()
+        AgencySelectGrid.ClearSelection()
     End Sub
-    Private Sub OnClearDetailChecks(sender As Object, e As EventArgs) Handles CloseButton2.Click
-        If DetailGrid2.RowCount > 0 Then
-            For i As Integer = 0 To DetailGrid2.RowCount - 1
-                DetailGrid2.Rows(i).Cells(0).Value = False
+    Private Sub OnClearDetailChecks(sender As Object, e As EventArgs) Handles ClearAgencySelectionButton.Click
+        If AgencySelectGrid.RowCount > 0 Then
+            For i As Integer = 0 To AgencySelectGrid.RowCount - 1
+                AgencySelectGrid.Rows(i).Cells(0).Value = False
             Next
         Else
         End If
     End Sub
-    Private Sub OnClearPendingChecks(sender As Object, e As EventArgs) Handles ExportButton.Click
-        If PendingGrid2.RowCount > 0 Then
-            For i As Integer = 0 To PendingGrid2.RowCount - 1
-                PendingGrid2.Rows(i).Cells(0).Value = False
+    Private Sub OnClearPendingChecks(sender As Object, e As EventArgs) Handles ClearStoreSelectionButton.Click
+        If StoreSelectGrid.RowCount > 0 Then
+            For i As Integer = 0 To StoreSelectGrid.RowCount - 1
+                StoreSelectGrid.Rows(i).Cells(0).Value = False
             Next
         Else
         End If

@@ -29,16 +29,16 @@ Partial Class frm_환경설정
         Me.UserNameTextBox = New System.Windows.Forms.TextBox()
         Me.DbNameTextBox = New System.Windows.Forms.TextBox()
         Me.ServerIpComboBox = New System.Windows.Forms.ComboBox()
-        Me.FourthButton = New System.Windows.Forms.Button()
-        Me.FifthButton = New System.Windows.Forms.Button()
+        Me.SaveButton = New System.Windows.Forms.Button()
+        Me.ReloadButton = New System.Windows.Forms.Button()
         Me.RememberPasswordCheckBox = New System.Windows.Forms.CheckBox()
         Me.SixthButton = New System.Windows.Forms.Button()
-        Me.EnteredPasswordTextBox = New System.Windows.Forms.TextBox()
+        Me.DefaultPhoneNumberTextBox = New System.Windows.Forms.TextBox()
         Me.UserPathLabel = New System.Windows.Forms.Label()
         Me.SeventhButton = New System.Windows.Forms.Button()
         Me.TypeComboBox = New System.Windows.Forms.ComboBox()
         Me.CallStarCheckBox = New System.Windows.Forms.CheckBox()
-        Me.TimeSettingsGroupBox = New System.Windows.Forms.GroupBox()
+        Me.SoundGroupBox = New System.Windows.Forms.GroupBox()
         Me.SilentCheckBox = New System.Windows.Forms.CheckBox()
         Me.SoundAlertCheckBox = New System.Windows.Forms.CheckBox()
         Me.ShareAreaCheckBox = New System.Windows.Forms.CheckBox()
@@ -61,27 +61,27 @@ Partial Class frm_환경설정
         Me.AccountNumberTextBox = New System.Windows.Forms.TextBox()
         Me.DepositHolderTextBox = New System.Windows.Forms.TextBox()
         Me.BankNameTextBox = New System.Windows.Forms.TextBox()
-        Me.FirstInfoLabel = New System.Windows.Forms.Label()
         Me.AccountNumberLabel = New System.Windows.Forms.Label()
         Me.DepositHolderLabel = New System.Windows.Forms.Label()
         Me.BankNameLabel = New System.Windows.Forms.Label()
+        Me.AgencyPhoneLabel = New System.Windows.Forms.Label()
         Me.ShowAccountCheckBox = New System.Windows.Forms.CheckBox()
         Me.SecondInfoLabel = New System.Windows.Forms.Label()
         Me.VirtualBankNameLabel = New System.Windows.Forms.Label()
         Me.HeaderLabel = New System.Windows.Forms.Label()
         Me.VirtualAccountPanel = New System.Windows.Forms.Panel()
         Me.VirtualAccountTitleLabel = New System.Windows.Forms.Label()
-        Me.VirtualDepositorLabel = New System.Windows.Forms.Label()
-        Me.VirtualBankLabel = New System.Windows.Forms.Label()
-        Me.WithdrawDepositorLabel = New System.Windows.Forms.Label()
-        Me.WithdrawAccountLabel = New System.Windows.Forms.Label()
+        Me.WithdrawDepositorCaptionLabel = New System.Windows.Forms.Label()
+        Me.VirtualAccountUsageCaptionLabel = New System.Windows.Forms.Label()
         Me.VirtualAccountNumberLabel = New System.Windows.Forms.Label()
+        Me.WithdrawAccountLabel = New System.Windows.Forms.Label()
+        Me.VirtualAccountUsageLabel = New System.Windows.Forms.Label()
         Me.WithdrawBankLabel = New System.Windows.Forms.Label()
-        Me.WithdrawHolderLabel = New System.Windows.Forms.Label()
+        Me.WithdrawBankCaptionLabel = New System.Windows.Forms.Label()
         Me.BankSettingsPanel = New System.Windows.Forms.Panel()
         Me.AgencyContactTextBox = New System.Windows.Forms.TextBox()
         Me.AgencyContactLabel = New System.Windows.Forms.Label()
-        Me.TimeSettingsGroupBox.SuspendLayout()
+        Me.SoundGroupBox.SuspendLayout()
         Me.DeliveryOperationGroupBox.SuspendLayout()
         CType(Me.EndMinuteNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.StartMinuteNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -148,28 +148,28 @@ Partial Class frm_환경설정
         Me.ServerIpComboBox.TabIndex = 5
         Me.ServerIpComboBox.Visible = False
         '
-        'FourthButton
+        'SaveButton
         '
-        Me.FourthButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.FourthButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.FourthButton.Location = New System.Drawing.Point(12, 455)
-        Me.FourthButton.Name = "Button4"
-        Me.FourthButton.Size = New System.Drawing.Size(104, 27)
-        Me.FourthButton.TabIndex = 6
-        Me.FourthButton.Text = "서버 연결 설정"
-        Me.FourthButton.UseVisualStyleBackColor = False
+        Me.SaveButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.SaveButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.SaveButton.Location = New System.Drawing.Point(12, 455)
+        Me.SaveButton.Name = "Button4"
+        Me.SaveButton.Size = New System.Drawing.Size(104, 27)
+        Me.SaveButton.TabIndex = 6
+        Me.SaveButton.Text = "서버 연결 설정"
+        Me.SaveButton.UseVisualStyleBackColor = False
         '
-        'FifthButton
+        'ReloadButton
         '
-        Me.FifthButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.FifthButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.FifthButton.Location = New System.Drawing.Point(195, 455)
-        Me.FifthButton.Name = "Button5"
-        Me.FifthButton.Size = New System.Drawing.Size(106, 27)
-        Me.FifthButton.TabIndex = 7
-        Me.FifthButton.Text = "환경설정 저장"
-        Me.FifthButton.UseVisualStyleBackColor = False
-        Me.FifthButton.Visible = False
+        Me.ReloadButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ReloadButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ReloadButton.Location = New System.Drawing.Point(195, 455)
+        Me.ReloadButton.Name = "Button5"
+        Me.ReloadButton.Size = New System.Drawing.Size(106, 27)
+        Me.ReloadButton.TabIndex = 7
+        Me.ReloadButton.Text = "환경설정 저장"
+        Me.ReloadButton.UseVisualStyleBackColor = False
+        Me.ReloadButton.Visible = False
         '
         'RememberPasswordCheckBox
         '
@@ -193,13 +193,13 @@ Partial Class frm_환경설정
         Me.SixthButton.Text = "통합구분코드변경"
         Me.SixthButton.UseVisualStyleBackColor = True
         '
-        'EnteredPasswordTextBox
+        'DefaultPhoneNumberTextBox
         '
-        Me.EnteredPasswordTextBox.Location = New System.Drawing.Point(130, 80)
-        Me.EnteredPasswordTextBox.Name = "txt입력암호"
-        Me.EnteredPasswordTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
-        Me.EnteredPasswordTextBox.Size = New System.Drawing.Size(173, 21)
-        Me.EnteredPasswordTextBox.TabIndex = 10
+        Me.DefaultPhoneNumberTextBox.Location = New System.Drawing.Point(130, 80)
+        Me.DefaultPhoneNumberTextBox.Name = "txt입력암호"
+        Me.DefaultPhoneNumberTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.DefaultPhoneNumberTextBox.Size = New System.Drawing.Size(173, 21)
+        Me.DefaultPhoneNumberTextBox.TabIndex = 10
         '
         'UserPathLabel
         '
@@ -242,16 +242,16 @@ Partial Class frm_환경설정
         Me.CallStarCheckBox.UseVisualStyleBackColor = True
         Me.CallStarCheckBox.Visible = False
         '
-        'TimeSettingsGroupBox
+        'SoundGroupBox
         '
-        Me.TimeSettingsGroupBox.Controls.Add(Me.SilentCheckBox)
-        Me.TimeSettingsGroupBox.Controls.Add(Me.SoundAlertCheckBox)
-        Me.TimeSettingsGroupBox.Location = New System.Drawing.Point(5, 106)
-        Me.TimeSettingsGroupBox.Name = "GroupBox2"
-        Me.TimeSettingsGroupBox.Size = New System.Drawing.Size(322, 50)
-        Me.TimeSettingsGroupBox.TabIndex = 12
-        Me.TimeSettingsGroupBox.TabStop = False
-        Me.TimeSettingsGroupBox.Text = "사운드 "
+        Me.SoundGroupBox.Controls.Add(Me.SilentCheckBox)
+        Me.SoundGroupBox.Controls.Add(Me.SoundAlertCheckBox)
+        Me.SoundGroupBox.Location = New System.Drawing.Point(5, 106)
+        Me.SoundGroupBox.Name = "GroupBox2"
+        Me.SoundGroupBox.Size = New System.Drawing.Size(322, 50)
+        Me.SoundGroupBox.TabIndex = 12
+        Me.SoundGroupBox.TabStop = False
+        Me.SoundGroupBox.Text = "사운드 "
         '
         'SilentCheckBox
         '
@@ -482,44 +482,44 @@ Partial Class frm_환경설정
         Me.BankNameTextBox.Size = New System.Drawing.Size(136, 21)
         Me.BankNameTextBox.TabIndex = 2
         '
-        'FirstInfoLabel
-        '
-        Me.FirstInfoLabel.Location = New System.Drawing.Point(16, 124)
-        Me.FirstInfoLabel.Name = "lab은행1"
-        Me.FirstInfoLabel.Size = New System.Drawing.Size(110, 21)
-        Me.FirstInfoLabel.TabIndex = 1
-        Me.FirstInfoLabel.Text = "계좌번호"
-        Me.FirstInfoLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
         'AccountNumberLabel
         '
-        Me.AccountNumberLabel.Enabled = False
-        Me.AccountNumberLabel.Location = New System.Drawing.Point(16, 96)
-        Me.AccountNumberLabel.Name = "txt계좌번호"
+        Me.AccountNumberLabel.Location = New System.Drawing.Point(16, 124)
+        Me.AccountNumberLabel.Name = "lab은행1"
         Me.AccountNumberLabel.Size = New System.Drawing.Size(110, 21)
         Me.AccountNumberLabel.TabIndex = 1
-        Me.AccountNumberLabel.Text = "예금주"
+        Me.AccountNumberLabel.Text = "계좌번호"
         Me.AccountNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'DepositHolderLabel
         '
         Me.DepositHolderLabel.Enabled = False
-        Me.DepositHolderLabel.Location = New System.Drawing.Point(16, 69)
-        Me.DepositHolderLabel.Name = "txt얘금주"
+        Me.DepositHolderLabel.Location = New System.Drawing.Point(16, 96)
+        Me.DepositHolderLabel.Name = "txt계좌번호"
         Me.DepositHolderLabel.Size = New System.Drawing.Size(110, 21)
         Me.DepositHolderLabel.TabIndex = 1
-        Me.DepositHolderLabel.Text = "은행명"
+        Me.DepositHolderLabel.Text = "예금주"
         Me.DepositHolderLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BankNameLabel
         '
         Me.BankNameLabel.Enabled = False
-        Me.BankNameLabel.Location = New System.Drawing.Point(16, 42)
-        Me.BankNameLabel.Name = "txt_대리점전화번호"
+        Me.BankNameLabel.Location = New System.Drawing.Point(16, 69)
+        Me.BankNameLabel.Name = "txt얘금주"
         Me.BankNameLabel.Size = New System.Drawing.Size(110, 21)
         Me.BankNameLabel.TabIndex = 1
-        Me.BankNameLabel.Text = "대리점전화번호"
+        Me.BankNameLabel.Text = "은행명"
         Me.BankNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'AgencyPhoneLabel
+        '
+        Me.AgencyPhoneLabel.Enabled = False
+        Me.AgencyPhoneLabel.Location = New System.Drawing.Point(16, 42)
+        Me.AgencyPhoneLabel.Name = "txt_대리점전화번호"
+        Me.AgencyPhoneLabel.Size = New System.Drawing.Size(110, 21)
+        Me.AgencyPhoneLabel.TabIndex = 1
+        Me.AgencyPhoneLabel.Text = "대리점전화번호"
+        Me.AgencyPhoneLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'ShowAccountCheckBox
         '
@@ -571,14 +571,14 @@ Partial Class frm_환경설정
         Me.VirtualAccountPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.VirtualAccountPanel.Controls.Add(Me.HeaderLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.VirtualAccountTitleLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.VirtualDepositorLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.VirtualBankLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawDepositorLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawAccountLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawDepositorCaptionLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.VirtualAccountUsageCaptionLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.VirtualAccountNumberLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawAccountLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.VirtualAccountUsageLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.WithdrawBankLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.VirtualBankNameLabel)
-        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawHolderLabel)
+        Me.VirtualAccountPanel.Controls.Add(Me.WithdrawBankCaptionLabel)
         Me.VirtualAccountPanel.Controls.Add(Me.SecondInfoLabel)
         Me.VirtualAccountPanel.Location = New System.Drawing.Point(5, 193)
         Me.VirtualAccountPanel.Name = "P_가상계좌정보"
@@ -596,38 +596,38 @@ Partial Class frm_환경설정
         Me.VirtualAccountTitleLabel.Text = "가상계좌번호"
         Me.VirtualAccountTitleLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'VirtualDepositorLabel
+        'WithdrawDepositorCaptionLabel
         '
-        Me.VirtualDepositorLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
-        Me.VirtualDepositorLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.VirtualDepositorLabel.Location = New System.Drawing.Point(13, 114)
-        Me.VirtualDepositorLabel.Name = "lab_출금예금주"
-        Me.VirtualDepositorLabel.Size = New System.Drawing.Size(81, 26)
-        Me.VirtualDepositorLabel.TabIndex = 0
-        Me.VirtualDepositorLabel.Text = "출금예금주"
-        Me.VirtualDepositorLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.WithdrawDepositorCaptionLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.WithdrawDepositorCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.WithdrawDepositorCaptionLabel.Location = New System.Drawing.Point(13, 114)
+        Me.WithdrawDepositorCaptionLabel.Name = "lab_출금예금주"
+        Me.WithdrawDepositorCaptionLabel.Size = New System.Drawing.Size(81, 26)
+        Me.WithdrawDepositorCaptionLabel.TabIndex = 0
+        Me.WithdrawDepositorCaptionLabel.Text = "출금예금주"
+        Me.WithdrawDepositorCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'VirtualBankLabel
+        'VirtualAccountUsageCaptionLabel
         '
-        Me.VirtualBankLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.VirtualBankLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.VirtualBankLabel.Location = New System.Drawing.Point(13, 57)
-        Me.VirtualBankLabel.Name = "lab_출금계좌번호"
-        Me.VirtualBankLabel.Size = New System.Drawing.Size(81, 26)
-        Me.VirtualBankLabel.TabIndex = 0
-        Me.VirtualBankLabel.Text = "사용여부"
-        Me.VirtualBankLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.VirtualAccountUsageCaptionLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.VirtualAccountUsageCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.VirtualAccountUsageCaptionLabel.Location = New System.Drawing.Point(13, 57)
+        Me.VirtualAccountUsageCaptionLabel.Name = "lab_출금계좌번호"
+        Me.VirtualAccountUsageCaptionLabel.Size = New System.Drawing.Size(81, 26)
+        Me.VirtualAccountUsageCaptionLabel.TabIndex = 0
+        Me.VirtualAccountUsageCaptionLabel.Text = "사용여부"
+        Me.VirtualAccountUsageCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'WithdrawDepositorLabel
+        'VirtualAccountNumberLabel
         '
-        Me.WithdrawDepositorLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
-        Me.WithdrawDepositorLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.WithdrawDepositorLabel.Location = New System.Drawing.Point(93, 139)
-        Me.WithdrawDepositorLabel.Name = "Lab_가상계좌_계좌번호"
-        Me.WithdrawDepositorLabel.Size = New System.Drawing.Size(213, 26)
-        Me.WithdrawDepositorLabel.TabIndex = 0
-        Me.WithdrawDepositorLabel.Text = ""
-        Me.WithdrawDepositorLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.VirtualAccountNumberLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.VirtualAccountNumberLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.VirtualAccountNumberLabel.Location = New System.Drawing.Point(93, 139)
+        Me.VirtualAccountNumberLabel.Name = "Lab_가상계좌_계좌번호"
+        Me.VirtualAccountNumberLabel.Size = New System.Drawing.Size(213, 26)
+        Me.VirtualAccountNumberLabel.TabIndex = 0
+        Me.VirtualAccountNumberLabel.Text = ""
+        Me.VirtualAccountNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'WithdrawAccountLabel
         '
@@ -640,16 +640,16 @@ Partial Class frm_환경설정
         Me.WithdrawAccountLabel.Text = "출금계좌번호"
         Me.WithdrawAccountLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'VirtualAccountNumberLabel
+        'VirtualAccountUsageLabel
         '
-        Me.VirtualAccountNumberLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.VirtualAccountNumberLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.VirtualAccountNumberLabel.Location = New System.Drawing.Point(93, 57)
-        Me.VirtualAccountNumberLabel.Name = "Label10"
-        Me.VirtualAccountNumberLabel.Size = New System.Drawing.Size(213, 26)
-        Me.VirtualAccountNumberLabel.TabIndex = 0
-        Me.VirtualAccountNumberLabel.Text = "사용여부설정 : 가상계좌 사용 사용안함"
-        Me.VirtualAccountNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.VirtualAccountUsageLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.VirtualAccountUsageLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.VirtualAccountUsageLabel.Location = New System.Drawing.Point(93, 57)
+        Me.VirtualAccountUsageLabel.Name = "Label10"
+        Me.VirtualAccountUsageLabel.Size = New System.Drawing.Size(213, 26)
+        Me.VirtualAccountUsageLabel.TabIndex = 0
+        Me.VirtualAccountUsageLabel.Text = "사용여부설정 : 가상계좌 사용 사용안함"
+        Me.VirtualAccountUsageLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'WithdrawBankLabel
         '
@@ -662,29 +662,29 @@ Partial Class frm_환경설정
         Me.WithdrawBankLabel.Text = "출금은행"
         Me.WithdrawBankLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'WithdrawHolderLabel
+        'WithdrawBankCaptionLabel
         '
-        Me.WithdrawHolderLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
-        Me.WithdrawHolderLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.WithdrawHolderLabel.Location = New System.Drawing.Point(13, 89)
-        Me.WithdrawHolderLabel.Name = "Label5"
-        Me.WithdrawHolderLabel.Size = New System.Drawing.Size(81, 26)
-        Me.WithdrawHolderLabel.TabIndex = 0
-        Me.WithdrawHolderLabel.Text = "출금은행"
-        Me.WithdrawHolderLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.WithdrawBankCaptionLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.WithdrawBankCaptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.WithdrawBankCaptionLabel.Location = New System.Drawing.Point(13, 89)
+        Me.WithdrawBankCaptionLabel.Name = "Label5"
+        Me.WithdrawBankCaptionLabel.Size = New System.Drawing.Size(81, 26)
+        Me.WithdrawBankCaptionLabel.TabIndex = 0
+        Me.WithdrawBankCaptionLabel.Text = "출금은행"
+        Me.WithdrawBankCaptionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BankSettingsPanel
         '
         Me.BankSettingsPanel.Controls.Add(Me.BankLabel1)
         Me.BankSettingsPanel.Controls.Add(Me.ShowAccountCheckBox)
         Me.BankSettingsPanel.Controls.Add(Me.AgencyPhoneTextBox)
-        Me.BankSettingsPanel.Controls.Add(Me.BankNameLabel)
+        Me.BankSettingsPanel.Controls.Add(Me.AgencyPhoneLabel)
         Me.BankSettingsPanel.Controls.Add(Me.AccountNumberTextBox)
-        Me.BankSettingsPanel.Controls.Add(Me.DepositHolderLabel)
+        Me.BankSettingsPanel.Controls.Add(Me.BankNameLabel)
         Me.BankSettingsPanel.Controls.Add(Me.DepositHolderTextBox)
-        Me.BankSettingsPanel.Controls.Add(Me.AccountNumberLabel)
+        Me.BankSettingsPanel.Controls.Add(Me.DepositHolderLabel)
         Me.BankSettingsPanel.Controls.Add(Me.BankNameTextBox)
-        Me.BankSettingsPanel.Controls.Add(Me.FirstInfoLabel)
+        Me.BankSettingsPanel.Controls.Add(Me.AccountNumberLabel)
         Me.BankSettingsPanel.Location = New System.Drawing.Point(333, 159)
         Me.BankSettingsPanel.Name = "GP은행설정"
         Me.BankSettingsPanel.Size = New System.Drawing.Size(318, 208)
@@ -718,14 +718,14 @@ Partial Class frm_환경설정
         Me.Controls.Add(Me.AgencyContactTextBox)
         Me.Controls.Add(Me.BankSettingsPanel)
         Me.Controls.Add(Me.VirtualAccountPanel)
-        Me.Controls.Add(Me.FifthButton)
-        Me.Controls.Add(Me.FourthButton)
+        Me.Controls.Add(Me.ReloadButton)
+        Me.Controls.Add(Me.SaveButton)
         Me.Controls.Add(Me.CallTimeSyncCheckBox)
         Me.Controls.Add(Me.DeliveryOperationGroupBox)
         Me.Controls.Add(Me.OrderTimeCheckBox)
-        Me.Controls.Add(Me.TimeSettingsGroupBox)
+        Me.Controls.Add(Me.SoundGroupBox)
         Me.Controls.Add(Me.UserPathLabel)
-        Me.Controls.Add(Me.EnteredPasswordTextBox)
+        Me.Controls.Add(Me.DefaultPhoneNumberTextBox)
         Me.Controls.Add(Me.SixthButton)
         Me.Controls.Add(Me.AgencyContactLabel)
         Me.Controls.Add(Me.CallStarCheckBox)
@@ -745,8 +745,8 @@ Partial Class frm_환경설정
         Me.Name = "WWOSettingSrv"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "서버 설정 "
-        Me.TimeSettingsGroupBox.ResumeLayout(False)
-        Me.TimeSettingsGroupBox.PerformLayout()
+        Me.SoundGroupBox.ResumeLayout(False)
+        Me.SoundGroupBox.PerformLayout()
         Me.DeliveryOperationGroupBox.ResumeLayout(False)
         Me.DeliveryOperationGroupBox.PerformLayout()
         CType(Me.EndMinuteNumeric, System.ComponentModel.ISupportInitialize).EndInit()
@@ -766,16 +766,16 @@ Partial Class frm_환경설정
     Friend WithEvents UserNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents DbNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ServerIpComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents FourthButton As System.Windows.Forms.Button
-    Friend WithEvents FifthButton As System.Windows.Forms.Button
+    Friend WithEvents SaveButton As System.Windows.Forms.Button
+    Friend WithEvents ReloadButton As System.Windows.Forms.Button
     Friend WithEvents RememberPasswordCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents SixthButton As System.Windows.Forms.Button
-    Friend WithEvents EnteredPasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DefaultPhoneNumberTextBox As System.Windows.Forms.TextBox
     Friend WithEvents UserPathLabel As System.Windows.Forms.Label
     Friend WithEvents SeventhButton As System.Windows.Forms.Button
     Friend WithEvents TypeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents CallStarCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents TimeSettingsGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents SoundGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents SilentCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents SoundAlertCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ShareAreaCheckBox As System.Windows.Forms.CheckBox
@@ -794,27 +794,27 @@ Partial Class frm_환경설정
     Friend WithEvents ServerTypeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents CallTimeSyncCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents BankNameTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents AccountNumberLabel As System.Windows.Forms.Label
     Friend WithEvents DepositHolderLabel As System.Windows.Forms.Label
     Friend WithEvents BankNameLabel As System.Windows.Forms.Label
+    Friend WithEvents AgencyPhoneLabel As System.Windows.Forms.Label
     Friend WithEvents ShowAccountCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents BankLabel1 As System.Windows.Forms.Label
     Friend WithEvents AccountNumberTextBox As System.Windows.Forms.TextBox
     Friend WithEvents DepositHolderTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AgencyPhoneTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents FirstInfoLabel As System.Windows.Forms.Label
+    Friend WithEvents AccountNumberLabel As System.Windows.Forms.Label
     Friend WithEvents SecondInfoLabel As System.Windows.Forms.Label
     Friend WithEvents VirtualBankNameLabel As System.Windows.Forms.Label
     Friend WithEvents HeaderLabel As System.Windows.Forms.Label
     Friend WithEvents VirtualAccountPanel As System.Windows.Forms.Panel
-    Friend WithEvents VirtualBankLabel As System.Windows.Forms.Label
-    Friend WithEvents VirtualAccountNumberLabel As System.Windows.Forms.Label
-    Friend WithEvents VirtualDepositorLabel As System.Windows.Forms.Label
+    Friend WithEvents VirtualAccountUsageCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents VirtualAccountUsageLabel As System.Windows.Forms.Label
+    Friend WithEvents WithdrawDepositorCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents WithdrawAccountLabel As System.Windows.Forms.Label
     Friend WithEvents WithdrawBankLabel As System.Windows.Forms.Label
-    Friend WithEvents WithdrawHolderLabel As System.Windows.Forms.Label
+    Friend WithEvents WithdrawBankCaptionLabel As System.Windows.Forms.Label
     Friend WithEvents VirtualAccountTitleLabel As System.Windows.Forms.Label
-    Friend WithEvents WithdrawDepositorLabel As System.Windows.Forms.Label
+    Friend WithEvents VirtualAccountNumberLabel As System.Windows.Forms.Label
     Friend WithEvents BankSettingsPanel As System.Windows.Forms.Panel
     Friend WithEvents AgencyContactTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AgencyContactLabel As System.Windows.Forms.Label
