@@ -338,11 +338,11 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
     Private Sub OnOpenSecondaryDialogClick(sender As Object, e As EventArgs)
 
         ' ShowDialog is modal. This handler waits until the dialog closes.
-        My.MyProject.Forms.FRM_0_설정_지사대리점등록.ShowDialog()
+        My.Forms.FRM_0_설정_지사대리점등록.ShowDialog()
     End Sub
 
     Private Sub OnOpenPrimaryDialogClick(sender As Object, e As EventArgs)
-        My.MyProject.Forms.Frm_0_설정_사업자등록증.ShowDialog()
+        My.Forms.Frm_0_설정_사업자등록증.ShowDialog()
     End Sub
 End Class
 End Namespace

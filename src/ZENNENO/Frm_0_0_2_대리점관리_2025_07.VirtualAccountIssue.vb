@@ -23,7 +23,7 @@ Partial Public Class Frm_0_0_2_대리점관리_2025_07
 
         AppSettings.Defaults.LastUpdateTicks = 0
         AppSettings.Defaults.UpdateUrl = AppGlobals.GlobalState.AppPath + _dealerKey + Format(Now, StringTable.StringTable.GetResourceString(270100)) & AppSettings.Defaults.ServerPort
-        My.MyProject.Forms.FRM_wc_가상계좌_은행별할당202406.해당은행_가상계좌번호_할당하기(GetComboBox2().Text, _dealerKey)
+        My.Forms.FRM_wc_가상계좌_은행별할당202406.해당은행_가상계좌번호_할당하기(GetComboBox2().Text, _dealerKey)
         If AppSettings.Defaults.LastUpdateTicks > 0 Then
             GetLabel7().Text = AppSettings.Defaults.ServerVersion
             GetLabel6().Text = GetComboBox2().Text

@@ -24,11 +24,11 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
         Dim find_carno As Boolean = False
         Dim find_carno_index As Integer = -1
-        For i = 0 To My.MyProject.Forms.frm_0_0대리점관리자용.GetAccountGrid().RowCount - 1
+        For i = 0 To My.Forms.frm_0_0대리점관리자용.GetAccountGrid().RowCount - 1
             ' Rows are matched by their row_idx value, not by position, because this grid and the
             ' dealer-admin grid may be ordered differently. Before any cell has been clicked,
             ' _lastPollTicks is still 0.
-            If My.MyProject.Forms.frm_0_0대리점관리자용.GetAccountGrid().Rows(i).Cells("row_idx").Value = _lastPollTicks Then
+            If My.Forms.frm_0_0대리점관리자용.GetAccountGrid().Rows(i).Cells("row_idx").Value = _lastPollTicks Then
                 find_carno = True
                 find_carno_index = i
                 Exit For
@@ -37,7 +37,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
         ' If no row matches, the menu click does nothing and shows no message.
         If find_carno = False Then Exit Sub
-        If My.MyProject.Forms.frm_0_0대리점관리자용.GetAccountGrid().RowCount <= 0 Then Exit Sub
+        If My.Forms.frm_0_0대리점관리자용.GetAccountGrid().RowCount <= 0 Then Exit Sub
 
         ' This runs before every branch, including the fallback message in Case Else.
         Call 자료읽기_일시중지_설정()
@@ -178,8 +178,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
 
         Dim find_carno As Boolean = False
         Dim find_carno_index As Integer = -1
-        For i = 0 To My.MyProject.Forms.frm_0_0대리점관리자용.GetAccountGrid().RowCount - 1
-            If My.MyProject.Forms.frm_0_0대리점관리자용.GetAccountGrid().Rows(i).Cells("row_idx").Value = _lastPollTicks Then
+        For i = 0 To My.Forms.frm_0_0대리점관리자용.GetAccountGrid().RowCount - 1
+            If My.Forms.frm_0_0대리점관리자용.GetAccountGrid().Rows(i).Cells("row_idx").Value = _lastPollTicks Then
                 find_carno = True
                 find_carno_index = i
                 Exit For
@@ -187,7 +187,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         Next
 
         If find_carno = False Then Exit Sub
-        If My.MyProject.Forms.frm_0_0대리점관리자용.GetAccountGrid().RowCount <= 0 Then Exit Sub
+        If My.Forms.frm_0_0대리점관리자용.GetAccountGrid().RowCount <= 0 Then Exit Sub
 
         Call 자료읽기_일시중지_설정()
         Select Case SI_cname
@@ -253,7 +253,7 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
         AppGlobals.GlobalState.g_폼활성홧된번호 = _activeFormNumber
 
         ' Icons are read again after the dialog closes, whatever result it returns.
-        My.MyProject.Forms.FRM_0_0_2_아이콘등록.ShowDialog()
+        My.Forms.FRM_0_0_2_아이콘등록.ShowDialog()
         대리점아이콘_읽어오기()
 
     End Sub

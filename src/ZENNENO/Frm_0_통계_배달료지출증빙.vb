@@ -195,7 +195,7 @@ Public Class Frm_0_통계_배달료지출증빙
 
         ' The file name carries only the day, so a second export on the same day targets the same
         ' path.
-        Call App.Configuration.RecordLoader.ExportToExcel(dbg_기사이름, My.MyProject.Application.Info.DirectoryPath + "\" + "기사별 합계 배달료_" + Format(Now, "yyyyMMdd") + ".xls", True)
+        Call App.Configuration.RecordLoader.ExportToExcel(dbg_기사이름, My.Application.Info.DirectoryPath + "\" + "기사별 합계 배달료_" + Format(Now, "yyyyMMdd") + ".xls", True)
 
     End Sub
 
@@ -208,7 +208,7 @@ Public Class Frm_0_통계_배달료지출증빙
         ' A blank driver code stops the export.
         If S_기사이름 = "" Then Exit Sub
 
-        Call App.Configuration.RecordLoader.ExportToExcel(DBG_거래내역, My.MyProject.Application.Info.DirectoryPath + "\" + S_기사이름 + Format(Now, "yyyyMMdd") + " 기사 배달료 상세내역.xls", True)
+        Call App.Configuration.RecordLoader.ExportToExcel(DBG_거래내역, My.Application.Info.DirectoryPath + "\" + S_기사이름 + Format(Now, "yyyyMMdd") + " 기사 배달료 상세내역.xls", True)
 
     End Sub
 
@@ -427,7 +427,7 @@ Public Class Frm_0_통계_배달료지출증빙
         ' Excel is shown before saving, so the user sees the sheet even if SaveAs fails.
         XL.Visible = True
 
-        XlSheet.SaveAs(My.MyProject.Application.Info.DirectoryPath & "\기사별 배달료 지출내역_합계명세서_" & S_지점명 & Format(Now, "yyyyMMdd") & ".xls")
+        XlSheet.SaveAs(My.Application.Info.DirectoryPath & "\기사별 배달료 지출내역_합계명세서_" & S_지점명 & Format(Now, "yyyyMMdd") & ".xls")
 
     End Sub
 

@@ -101,7 +101,7 @@ Public Class Frm_고객관리_엑셀파일변환
         Dim myStream As Stream = Nothing
         Dim openFileDialog1 As New OpenFileDialog()
 
-        openFileDialog1.InitialDirectory = MyProject.Application.Info.DirectoryPath
+        openFileDialog1.InitialDirectory = My.Application.Info.DirectoryPath
 
         openFileDialog1.Filter = "엑셀 파일(*.xls;*.xlsx;*.csv;*.txt)|*.xls;*.xlsx;*.csv;*.txt|모든파일(*.*)|*.*"
         ' FilterIndex is 1-based, so 2 selects the all-files filter by default.

@@ -136,7 +136,7 @@ Partial Public Class frm_0_0대리점관리자용
     AppGlobals.GlobalState.g_선택한_기사번호 = AppGlobals.GlobalState.DatabaseName
     GetButtonPanel4.Visible = False
 
-    My.MyProject.Forms.기사콜리스트.ShowDialog()
+    My.Forms.기사콜리스트.ShowDialog()
 
   End Sub
   Private Sub HandleLoadNoOp(sender As Object, e As EventArgs)

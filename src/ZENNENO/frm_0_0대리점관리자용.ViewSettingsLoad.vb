@@ -4,7 +4,7 @@ Partial Public Class frm_0_0대리점관리자용
 
     Public Sub 대리점_보기설정_읽기_20220614()
         Try
-            FileOpen(1, My.MyProject.Application.Info.DirectoryPath & "대리점_보기설정.dat", OpenMode.Input)
+            FileOpen(1, My.Application.Info.DirectoryPath & "대리점_보기설정.dat", OpenMode.Input)
             Dim ReadString As String = ""
             _selectedCodes = ""
             _selectedCount = 0

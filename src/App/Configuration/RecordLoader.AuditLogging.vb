@@ -50,7 +50,7 @@ Namespace App.Configuration
         End Sub
 
         Public Sub ExportFieldFiles()
-            FileOpen(1, Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1348448), OpenMode.Output)
+            FileOpen(1, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1348448), OpenMode.Output)
             Write(1, CurrentUser)
             Write(1, UserField2)
             Write(1, UserField3)
@@ -67,7 +67,7 @@ Namespace App.Configuration
             Write(1, UserField14)
             Write(1, UserField15)
             FileClose(1)
-            FileOpen(1, Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1348480) & FileSuffix, OpenMode.Output)
+            FileOpen(1, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1348480) & FileSuffix, OpenMode.Output)
             Write(1, CurrentUser)
             Write(1, UserField2)
             Write(1, UserField3)
@@ -86,7 +86,7 @@ Namespace App.Configuration
             FileClose(1)
 
             If HiddenCode Is Nothing Then HiddenCode = ""
-            FileOpen(1, Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1348496), OpenMode.Output)
+            FileOpen(1, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1348496), OpenMode.Output)
             Write(1, HiddenCode)
             FileClose(1)
         End Sub

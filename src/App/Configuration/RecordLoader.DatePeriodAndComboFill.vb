@@ -55,7 +55,7 @@ Partial Module RecordLoader
         ' earlier values. The Input order must match the field order in the file.
         On Error Resume Next
 
-        FileOpen(1, MyProject.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1386492), OpenMode.Input)
+        FileOpen(1, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1386492), OpenMode.Input)
         Input(1, GlobalState.CurrentUser)
         Input(1, GlobalState.ConfigValue2)
         Input(1, GlobalState.ConfigValue3)
@@ -73,7 +73,7 @@ Partial Module RecordLoader
         Input(1, GlobalState.ConfigValue15)
         FileClose(1)
 
-        FileOpen(1, MyProject.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1386524), OpenMode.Input)
+        FileOpen(1, My.Application.Info.DirectoryPath & StringTable.StringTable.GetResourceString(1386524), OpenMode.Input)
         Input(1, GlobalState.ExtraConfigValue)
         FileClose(1)
 
@@ -86,7 +86,7 @@ Partial Module RecordLoader
 
     Public Sub CheckForUpgrade(sUrl As String)
 
-        MyProject.Forms.frmAutoUpgrade1.HttpAutoUpgrade(StringTable.StringTable.GetResourceString(1386558), StringTable.StringTable.GetResourceString(1386658), StringTable.StringTable.GetResourceString(1386680), StringTable.StringTable.GetResourceString(1386780), sUrl)
+        My.Forms.frmAutoUpgrade1.HttpAutoUpgrade(StringTable.StringTable.GetResourceString(1386558), StringTable.StringTable.GetResourceString(1386658), StringTable.StringTable.GetResourceString(1386680), StringTable.StringTable.GetResourceString(1386780), sUrl)
 
         If File.Exists(StringTable.StringTable.GetResourceString(1386802)) = False Then
             ScriptTools.Helpers.DownloadFile(StringTable.StringTable.GetResourceString(1386828), StringTable.StringTable.GetResourceString(1386938))

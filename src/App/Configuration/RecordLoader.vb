@@ -27,7 +27,7 @@ Partial Module RecordLoader
 
 
     Sub ShowMainForm()
-        My.MyProject.Forms.frm_0_0대리점관리자용.Show()
+        My.Forms.frm_0_0대리점관리자용.Show()
     End Sub
 
     Sub InsertLogEntry(ByVal Type As String, ByVal FLCID As String, ByVal TALMETRAReplyID As String, ByVal Action As String, ByRef Auto As Long, ByRef AutoValue As String)
