@@ -1057,6 +1057,20 @@ Public Class BranchAndFareScreenJobTests
         End Using
     End Sub
 
+    ' A dealer whose reflect option is on keeps it through a save and a second save of the same
+    ' texts, as a reload of the saved row gives them back.
+    <Fact>
+    Public Sub TheBranchManagementKeepsTheReflectOptionThroughASecondSave()
+        Using form As New ZENNENO.Frm_0_0_2_대리점관리_2025_07
+            Dim texts = CType(form.GetType().GetField("ButtonTexts", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), String())
+            texts(21) = "반영"
+            form.FirstNumberInput.Text = "0" : form.SecondNumberInput.Text = "0"
+            form.변수내용_text자료를변수로옮기기()
+            form.변수내용_text자료를변수로옮기기()
+            Assert.Equal("반영", texts(21))
+        End Using
+    End Sub
+
     ' The bundled-call settings empty their group call list once no loaded call is left.
     <Fact>
     Public Sub TheBundledCallSettingsEmptyTheGroupCallListWhenNoCallIsLeft()

@@ -268,7 +268,7 @@ Partial Class Frm_0_0_2_대리점관리_2025_07
         ButtonTexts(20) = GetDealerNameTextBox().Text
         If ButtonTexts(21) = "반영" Then
             해당버턴_설정하기("X금액", 1)
-            ButtonTexts(21) = "반영금액"
+            ButtonTexts(21) = "반영"
         Else
             ButtonTexts(21) = "반영하지않음"
             해당버턴_설정하기("X금액", 0)
