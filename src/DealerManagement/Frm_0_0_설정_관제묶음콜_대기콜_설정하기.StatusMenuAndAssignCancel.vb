@@ -140,7 +140,8 @@ Partial Public Class Frm_0_0_설정_관제묶음콜_대기콜_설정하기
                 Dim oRow = _resultTable.Rows(0)
                 S_현재상태 = oRow("상태").ToString().Trim()
                 S_기사아이디는 = oRow("기사아이디").ToString().Trim()
-                L_기사고유번호는 = oRow("기사고유번호")
+                ' A call with no driver, or one already cancelled, has NULL here, which reads as 0.
+                L_기사고유번호는 = Val(oRow("기사고유번호").ToString())
                 oRow = Nothing
             Else
             End If
