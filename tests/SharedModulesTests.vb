@@ -87,6 +87,45 @@ Public Class SharedModulesTests
         End Try
     End Sub
 
+    ' A meeting schedule found by its number and serial (the meeting LoadSettings) is read whole:
+    ' the schedule's settings are filled and the serial is handed back.
+    <Fact>
+    Public Sub AMeetingScheduleFoundByItsNumberAndSerialIsReadWhole()
+        ServerLauncher.ServerSetup.Configure()
+        Dim saved As Object() = {GlobalState.DatabaseName, GlobalState.UserName, GlobalState.SlipDate, GlobalState.BaseDelayLevel, GlobalState.PrepaidMode, AppSession.CommissionState.ProcessMode}
+        Dim text As String = " nvarchar(50) NULL, "
+        ServerRegistry.Database.ExecuteSQL("create table MTG_SCH (MTG_NO" & text & "CS_SN" & text & "START_DT" & text & "START_TM" & text & "SPK" & text & "DUR" & text &
+            "P_PRIVACY_FG" & text & "REC_STATUS" & text & "AUTO_EXTEND" & text & "AUTO_EXTEND_DUR" & text & "AUTO_EXTEND_TM1" & text & "AUTO_EXTEND_TM2" & text &
+            "FROM_APP_FG int NULL, CF_DESC" & text & "CF_ENABLE" & text & "EVT_FR int NULL, INPUT_TY int NULL, CF_END" & text & "CF_T2 int NULL, LOCAL_EV int NULL, " &
+            "EVT_BU int NULL, EVT_OWN" & text & "SKYPE int NULL, CF_ROOM int NULL, CF_T2_UNIT int NULL, EMAIL_WEEK int NULL, USERNAME" & text & "TIMEZONE" & text &
+            "TMP_SERVER_ID" & text & "TMP_MTG_ID" & text & "RELEASE_EV int NULL, EVT_SHOW_REQ_BTN int NULL, CONFIRM_BK int NULL, HEADER_DISPLAY int NULL, " &
+            "ALERT_TO int NULL, ROOM_UPDATE_TO int NULL, CSV_TO int NULL, EMAIL_SETTING int NULL, UNLOCK_EXTERNAL int NULL, SHOW_INVITELINK int NULL, " &
+            "CONF_CALL int NULL, NOTI_SCH int NULL, PRIVACY_STATUS int NULL, EVT_COLOR nvarchar(50) NULL)")
+        ServerRegistry.Database.ExecuteSQL("create table MTG_SCH_RM (MTG_NO nvarchar(50) NULL, RM_STATUS nvarchar(50) NULL)")
+        Try
+            Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL("insert into MTG_SCH (MTG_NO, CS_SN, START_DT, START_TM, REC_STATUS, AUTO_EXTEND_DUR, AUTO_EXTEND_TM1, AUTO_EXTEND_TM2, " &
+                "INPUT_TY, CF_END, USERNAME, TIMEZONE, TMP_SERVER_ID, TMP_MTG_ID, CSV_TO, PRIVACY_STATUS, EVT_COLOR) " &
+                "values ('M100', '7', '2024-05-01', '09:30', 'R', '30', 'WEEKLY', '0', 0, '', '회의실', 'KST', 'S1', 'T1', 15, 1, 'blue')"))
+            Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL("insert into MTG_SCH_RM (MTG_NO, RM_STATUS) values ('M100', 'OPEN')"))
+            Dim key As String = ""
+            RecordLoader.LoadSettings(key, "M100", "7")
+            Assert.Equal("FOUND", GlobalState.LookupStatus)
+            Assert.Equal("7", key)
+            Assert.Equal("09:30", GlobalState.StartTime)
+            Assert.True(GlobalState.IsWeekly)
+            Assert.True(GlobalState.IsActive)
+            Assert.Equal("KST", GlobalState.TimeZone)
+            Assert.Equal(15, GlobalState.CsvTimeout)
+            Assert.False(GlobalState.SkipForDay)
+            Assert.Equal("blue", GlobalState.EventColor)
+        Finally
+            ServerRegistry.Database.ExecuteSQL("drop table MTG_SCH")
+            ServerRegistry.Database.ExecuteSQL("drop table MTG_SCH_RM")
+            GlobalState.DatabaseName = saved(0) : GlobalState.UserName = saved(1) : GlobalState.SlipDate = saved(2)
+            GlobalState.BaseDelayLevel = saved(3) : GlobalState.PrepaidMode = saved(4) : AppSession.CommissionState.ProcessMode = saved(5)
+        End Try
+    End Sub
+
     ' The combo fillers: an empty code leaves the list as it was; a code empties the list before it
     ' is read again, and a failed read is shown to the user.
     <Fact>
