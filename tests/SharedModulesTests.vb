@@ -126,6 +126,27 @@ Public Class SharedModulesTests
         End Try
     End Sub
 
+    ' The delayed command of an item (SubmitDelayedCommand) deletes only that item's rows of the
+    ' unit's detail table, the sda_barang_id its update names; the delete goes out as the topic.
+    <Fact>
+    Public Sub TheDelayedCommandDeletesOnlyTheItemsDetailRows()
+        Dim item As String = "물품" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim savedUnit = GlobalState.ServiceUnitId
+        GlobalState.ServiceUnitId = 12
+        Dim topic As String = "DELETE sda_fktk_pemdajaan_detil_12 WHERE sda_barang_id='" & item & "'"
+        Dim start As New Diagnostics.ProcessStartInfo("mosquitto_sub", "-h 127.0.0.1 -p 1883 -C 1 -W 5 -F %t -t """ & topic & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Try
+            Using subscriber As Diagnostics.Process = Diagnostics.Process.Start(start)
+                Threading.Thread.Sleep(1000)   ' until it has subscribed
+                RecordLoader.SubmitDelayedCommand(item, 1, 2)
+                Assert.True(subscriber.WaitForExit(10000))
+                Assert.Equal(topic, subscriber.StandardOutput.ReadToEnd().Trim())
+            End Using
+        Finally
+            GlobalState.ServiceUnitId = savedUnit
+        End Try
+    End Sub
+
     ' The combo fillers: an empty code leaves the list as it was; a code empties the list before it
     ' is read again, and a failed read is shown to the user.
     <Fact>

@@ -100,7 +100,9 @@ Partial Module RecordLoader
         primaryCode = Mid(Str(10000 + primaryNumber).Trim, 2, 4)
         ' Only three digits remain after the leading "1", e.g. 7 gives "1007", then "007".
         secondaryCode = Mid(Str(1000 + secondaryNumber).Trim, 2, 4)
-        deleteSql = "DELETE sda_fktk_pemdajaan_detil_" & serviceUnitText
+        ' Only the item's rows, the same sda_barang_id the update below names; on one line, as it
+        ' goes out as the topic.
+        deleteSql = "DELETE sda_fktk_pemdajaan_detil_" & serviceUnitText & " WHERE sda_barang_id='" & Replace(itemId, "'", "''") & "'"
         updateSql = "UPDATE  sda_fktk_pemdajaan_detil_" & serviceUnitText & " SET" & vbCrLf
         updateSql = updateSql & " is_aktif=0," & vbCrLf
         updateSql = updateSql & " tgl_akhir=" & AppGlobals.GlobalState.DocumentCategoryId & vbCrLf
