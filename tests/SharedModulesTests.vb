@@ -147,9 +147,10 @@ Public Class SharedModulesTests
         End Try
     End Sub
 
-    ' The statements of the agency-funded charge (ReportBuilder's BuildAndRunQuery2 and
-    ' BuildAndRunSummary) take the memo with the typed text, the codes and the date as parameters:
-    ' a memo with an apostrophe is not pasted into the statement's text.
+    ' The statements of the agency-funded charge (ReportBuilder's BuildAndRunQuery2,
+    ' BuildAndRunSummary, BuildAndRunQuery and BuildAndRunStatement) take the memo with the typed
+    ' text, the codes and the date as parameters: a memo with an apostrophe is not pasted into the
+    ' statement's text.
     <Fact>
     Public Sub TheChargeStatementsTakeTheEnteredMemoAsAParameter()
         ServerLauncher.ServerSetup.Configure()
@@ -158,6 +159,10 @@ Public Class SharedModulesTests
         App.DataAccess.ReportBuilder.BuildAndRunQuery2(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
         Assert.DoesNotContain("O'Neil", statement)
         App.DataAccess.ReportBuilder.BuildAndRunSummary(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
+        Assert.DoesNotContain("O'Neil", statement)
+        App.DataAccess.ReportBuilder.BuildAndRunQuery(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
+        Assert.DoesNotContain("O'Neil", statement)
+        App.DataAccess.ReportBuilder.BuildAndRunStatement(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
         Assert.DoesNotContain("O'Neil", statement)
     End Sub
 
