@@ -1332,6 +1332,45 @@ Public Class StatisticsPeriodTests
         OpensOnTodayAndRefusesAYearAndMore(form, form.ChargeStartBox, form.ChargeEndBox, form.BranchPanel, form.ChargeHistoryButton, "시간범위는 1년까지만")
     End Sub
 
+    ' After a load, what is typed in the two search boxes narrows the loaded drivers when typing
+    ' pauses: the first box by the branch name, the second by the sub-agency name.
+    <Fact>
+    Public Sub DriverHistoryTypedSearchNarrowsTheLoadedDrivers()
+        AfterLogin()
+        Dim branch As String = Unique("BR")
+        AppGlobals.GlobalState.DatabaseName = branch
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        AppSettings.Defaults.RetryCount = 1
+        Exec("insert into TB_기사정보 (기사번호, 등급, 작업변경일, 지사하위대리점명, 매장_지사소속_대리점명) values ('1001', 1, @p1, 'Sub One', @p0), ('1002', 1, @p1, 'Sub Two', @p0)", branch, Date.Today.AddHours(12))
+        ' The screen writes its dates in the machine's culture and compares them with the server's
+        ' yyyy-mm-dd text, as on the Korean machines it runs on.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
+        Try
+            Using form As New ZENNENO.Frm_00_통계_기사_입출상세내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.ChargeEndBox.Text = Date.Today.AddDays(1).ToString("yyyy-MM-dd")
+                Answering(DialogResult.OK, Sub() form.ChargeHistoryButton.PerformClick())
+                ' The grid shows what its BindingSource passes (this Mono grid makes no columns
+                ' for a source swapped under it, so the source is read).
+                Dim shown As BindingSource = CType(form.ChargeHistoryGrid.DataSource, BindingSource)
+                Dim pause As MethodInfo = form.GetType().GetMethod("tmrFilter_Tick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(Object), GetType(EventArgs)}, Nothing)
+                Assert.Equal(2, shown.Count)
+                form.ReferenceSearchBox.Text = "Two"
+                pause.Invoke(form, New Object() {form.SearchDelayTimer, EventArgs.Empty})
+                Assert.Equal({"1002"}, shown.Cast(Of DataRowView)().Select(Function(row) CStr(row("기사번호"))).ToArray())
+                form.ReferenceSearchBox.Text = ""
+                form.DriverSearchBox.Text = branch.Substring(2)
+                pause.Invoke(form, New Object() {form.SearchDelayTimer, EventArgs.Empty})
+                Assert.Equal(2, shown.Count)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            AppSettings.Defaults.RetryCount = 0
+            Exec("delete from TB_기사정보 where 매장_지사소속_대리점명 = @p0", branch)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StoreTaxTotals()
         Dim form As New ZENNENO.Frm_03_통계_상점기간별부가세합계내역

@@ -609,17 +609,17 @@ Public Class Frm_00_통계_기사_입출상세내역
         ' ignored. Terms are ANDed here, unlike the OR in 기사충전_검색내역_옮기기.
         If bool_dgb기사검색_선택 And str_선택기사.Trim <> "" Then
             If strKey <> "" Then
-                sb.AppendFormat("[{0}] like '%{1}%'", "대리점이름", strKey)
+                sb.AppendFormat("[{0}] like '%{1}%'", "매장_지사소속_대리점명", strKey)
                 blnChk = True
             End If
         Else
             If strKey <> "" Then
-                sb.AppendFormat("[{0}] like '%{1}%'", "대리점이름", strKey)
+                sb.AppendFormat("[{0}] like '%{1}%'", "매장_지사소속_대리점명", strKey)
                 blnChk = True
             End If
             If sb2 <> "" Then
                 If blnChk Then sb.Append(" and ")
-                sb.AppendFormat("[{0}] like '%{1}%'", "대리점빈", sb2)
+                sb.AppendFormat("[{0}] like '%{1}%'", "지사하위대리점명", sb2)
                 blnChk = True
             End If
 
