@@ -580,7 +580,7 @@ Public Class Frm_01_통계_대리점_입출상세내역
         st_date = CDate(Mid(dbg대리점충전내역.Rows(e.RowIndex).Cells(0).Value.ToString & "충전", 1, 10))
 
         ' The detail query and the detail grid's date column both use the day before the charge.
-        Dim str_이전일자 As String = Format(DateAdd("D", -1, st_date), "0000-00-00")
+        Dim str_이전일자 As String = Format(DateAdd("D", -1, st_date), "yyyy-MM-dd")
 
         Dim qry As String
         qry = "<상세내역_조회쿼리_1>"
