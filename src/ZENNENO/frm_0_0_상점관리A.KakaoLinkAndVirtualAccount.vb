@@ -298,8 +298,8 @@ Partial Public Class frm_0_0_상점관리A
         Dim obj_DB4 As Object = "01"
         GlobalState.pub_db서버DB = obj_DB1 & obj_DB2 & obj_DB3 & obj_DB4
 
-        GlobalState.pub_db서버접속아이디 = "DB_USER"
-        GlobalState.pub_db서버접속비밀 = "DB_PASSWORD"
+        GlobalState.pub_db서버접속아이디 = System.Configuration.ConfigurationManager.AppSettings("VirtualAccountDatabaseUser")
+        GlobalState.pub_db서버접속비밀 = System.Configuration.ConfigurationManager.AppSettings("VirtualAccountDatabasePassword")
 
         ServerRegistry.Server07.SetServer(GlobalState.pub_db서버IP, GlobalState.pub_db서버DB, GlobalState.pub_db서버접속아이디, GlobalState.pub_db서버접속비밀, GlobalState.pub_db서버포트)
 
