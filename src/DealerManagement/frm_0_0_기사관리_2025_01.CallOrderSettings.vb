@@ -91,6 +91,8 @@ Partial Public Class frm_0_0_기사관리_2025_01
 
                 AppGlobals.GlobalState.taxSetting = taxValue
                 AppGlobals.GlobalState.hoursSetting = hoursValue
+                AppGlobals.GlobalState.hoursSetting2 = hoursValue2
+                AppGlobals.GlobalState.rateSetting = rateValue
                 AppGlobals.GlobalState.discountSetting = discountValue
                 AppGlobals.GlobalState.countSetting = countValue
                 ' CInt rounds half to even, so an entry of 2.5 is stored as 2 and 3.5 as 4, while the
