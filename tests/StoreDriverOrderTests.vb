@@ -424,6 +424,26 @@ Public Class DriverManagementTests
         End Using
     End Sub
 
+    ' The driver settings save (SaveDriverSettings, which no control calls) in a session whose
+    ' hours settings were never saved compares the hours entered with the empty stored text as a
+    ' number, goes on to the write and, when the write is refused (its statement is hidden, so the
+    ' server refuses it), says so and keeps the stored rate.
+    <Fact>
+    Public Sub SavingDriverSettings_BeforeAnyHoursWereSaved_ReachesTheWriteAndSaysWhenItFails()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            run.Messages.Clear()
+            Dim rate As Integer = AppGlobals.GlobalState.rateSetting
+            form.GetRateInput.Text = CStr(rate + 5)
+
+            GetType(ZENNENO.frm_0_0_기사관리_2025_01).GetMethod("SaveDriverSettings", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
+
+            Assert.Contains("기사 설정을 저장하지 못했습니다.", run.Messages)
+            Assert.Equal(rate, AppGlobals.GlobalState.rateSetting)
+        End Using
+    End Sub
+
     ' The one-touch call save: a No puts back the saved "not in use" box; a yes whose write is
     ' refused (its statement is hidden, so the server refuses it) says so and tells no terminal.
     <Fact>

@@ -42,12 +42,12 @@ Partial Public Class frm_0_0_기사관리_2025_01
             changed = True
         End If
 
-        If Not hoursValue = AppGlobals.GlobalState.hoursSetting Then
+        If Not hoursValue = Val(AppGlobals.GlobalState.hoursSetting) Then
             Call App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(348280), CStr(AppGlobals.GlobalState.hoursSetting), CStr(hoursValue), StringTable.StringTable.GetResourceString(348304), 0, StringTable.StringTable.GetResourceString(348320))
             changed = True
         End If
 
-        If Not hoursValue2 = AppGlobals.GlobalState.hoursSetting2 Then
+        If Not hoursValue2 = Val(AppGlobals.GlobalState.hoursSetting2) Then
             Call App.Configuration.RecordLoader.InsertLogEntry(StringTable.StringTable.GetResourceString(348344), CStr(AppGlobals.GlobalState.hoursSetting2), CStr(hoursValue2), StringTable.StringTable.GetResourceString(348370), 0, StringTable.StringTable.GetResourceString(348388))
             changed = True
         End If
