@@ -960,6 +960,24 @@ Public Class QuickErrandTests
         End Using
     End Sub
 
+    ' The pickup's existing-customer search shows the customer search, marks the pickup choice
+    ' and reads the store's customer list; an empty list leaves nothing to go through (the list
+    ' offers no row for adding) and nothing fails.
+    <Fact>
+    Public Sub PickupExistingCustomerSearch_WithAnEmptyCustomerList_ReadsItWithoutFailing()
+        Using run As New ScreenRun
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("delete from 고객리스트")
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+
+            form.PickupExistingCustomerSearchButton.PerformClick()
+
+            Assert.True(form.PickupRadio.Checked)
+            Assert.NotNull(form.HistoryGrid.DataSource)
+            Assert.Equal(0, form.HistoryGrid.RowCount)
+        End Using
+    End Sub
+
     ' The swap button exchanges pickup and drop-off (name, phone, address and the search text);
     ' "same as pickup" copies the pickup onto the drop-off.
     <Fact>

@@ -1068,6 +1068,7 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.UrgentRadio.Location = New System.Drawing.Point(118, 2344)
         Me.ErrandPanel.Controls.Add(Me.UrgentRadio)
         Me.HistoryGrid.Name = "HistoryGrid"
+        Me.HistoryGrid.AllowUserToAddRows = False
         Me.HistoryGrid.Size = New System.Drawing.Size(480, 220)
         Me.HistoryGrid.Location = New System.Drawing.Point(232, 2344)
         Me.ErrandPanel.Controls.Add(Me.HistoryGrid)
