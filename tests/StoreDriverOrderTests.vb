@@ -978,6 +978,24 @@ Public Class QuickErrandTests
         End Using
     End Sub
 
+    ' On the pickup customers (the search's start), ticking the drop-off customers reads the
+    ' customer list and lists it for drop-offs (mode 1).
+    <Fact>
+    Public Sub TickingDropoffCustomers_FromThePickupCustomers_ListsForDropoffs()
+        Using run As New ScreenRun
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("delete from 고객리스트")
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            Dim mode = GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("IndexValue13", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.Equal(0, mode.GetValue(form))
+
+            form.DropoffCustomerRadio.Checked = True
+
+            Assert.NotNull(form.HistoryGrid.DataSource)
+            Assert.Equal(1, mode.GetValue(form))
+        End Using
+    End Sub
+
     ' The swap button exchanges pickup and drop-off (name, phone, address and the search text);
     ' "same as pickup" copies the pickup onto the drop-off.
     <Fact>
