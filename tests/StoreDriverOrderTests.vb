@@ -960,6 +960,22 @@ Public Class QuickErrandTests
         End Using
     End Sub
 
+    ' A store whose customer table holds no customer: the screen opens with an empty customer
+    ' list (it offers no row for adding) and its load leaves no exception.
+    <Fact>
+    Public Sub OpeningQuickErrands_ForAStoreWithoutCustomers_ListsNoneAndLeavesNoException()
+        Using run As New ScreenRun, handlerErrors As New HandlerExceptionLog()
+            CreateCustomerTable()
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("delete from " & ScreenRun.LoginStore)
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+
+            Assert.True(form.Visible)
+            Assert.Empty(handlerErrors.Exceptions)
+            Assert.Equal(0, form.ErrandGrid.RowCount)
+        End Using
+    End Sub
+
     ' The pickup's existing-customer search shows the customer search, marks the pickup choice
     ' and reads the store's customer list; an empty list leaves nothing to go through (the list
     ' offers no row for adding) and nothing fails.

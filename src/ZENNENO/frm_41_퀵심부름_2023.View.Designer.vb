@@ -999,6 +999,7 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.CountLabel2.Location = New System.Drawing.Point(445, 1752)
         Me.ErrandPanel.Controls.Add(Me.CountLabel2)
         Me.ErrandGrid.Name = "ErrandGrid"
+        Me.ErrandGrid.AllowUserToAddRows = False
         Me.ErrandGrid.Size = New System.Drawing.Size(480, 220)
         Me.ErrandGrid.Location = New System.Drawing.Point(549, 1752)
         Me.ErrandPanel.Controls.Add(Me.ErrandGrid)
