@@ -430,8 +430,10 @@ Namespace RouteDistance
                 End If
             Next
             If Not needDownload Then Return
-            DownloadFile(StringTable.StringTable.GetResourceString(18902), StringTable.StringTable.GetResourceString(19026))
+            Dim downloaded As Boolean = DownloadFile(StringTable.StringTable.GetResourceString(18902), StringTable.StringTable.GetResourceString(19026))
             Try
+                ' A failed download is reported as a failed setup, so no missing or partial file is run.
+                If Not downloaded Then Throw New System.IO.IOException()
                 Dim setupProcess As Process = Process.Start(StringTable.StringTable.GetResourceString(19058), "")
                 setupProcess.WaitForInputIdle()
                 setupProcess.WaitForExit(120000)
