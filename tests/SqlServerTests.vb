@@ -80,6 +80,19 @@ Public Class SqlServerTests
         db.LockFree(again)
     End Sub
 
+    ' A lock row left behind longer than the timeout is purged when a request for its keyword times out.
+    <Xunit.Fact>
+    Public Sub LockRequest_TakesAKeywordWhoseLockWasLeftPastTheTimeout()
+        Dim db As Global.ZENNENO.DBClass = NewServer()
+        Dim keyword As String = "order-" & Guid.NewGuid().ToString()
+        Dim serverTime As DateTime = DateTime.ParseExact(db.GetSqlDateTime(), "yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+        Exec("insert into Tbl_ConcurrentControl (LockUserKey, LockKey, LockTime) values (@p0, @p1, @p2)", "left-" & Guid.NewGuid().ToString("N"), keyword, serverTime.AddMinutes(-1))
+
+        Dim taken As String = db.LockRequest(1, keyword, "")
+        Xunit.Assert.NotEqual("", taken)
+        db.LockFree(taken)
+    End Sub
+
     <Xunit.Fact>
     Public Sub FailingStatement_ComesBackAsDBClassFailure()
         Dim db As Global.ZENNENO.DBClass = NewServer()

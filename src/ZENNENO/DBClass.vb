@@ -613,8 +613,9 @@ Public Class DBClass
         l_sSQL = ""
 
         ' Only rows older than the limit are deleted, so locks held by requests still running
-        ' remain.
-        l_sSQL = "Delete Tbl_ConcurrentControl Where DATEDIFF(ss, LockTime, dbo.GetDate()) > cLockTimeoutSeconds + 1"
+        ' remain. The limit is the program's constant, written into the statement as a number.
+        Const cLockTimeoutSeconds As Integer = 6
+        l_sSQL = "Delete Tbl_ConcurrentControl Where DATEDIFF(ss, LockTime, dbo.GetDate()) > " & (cLockTimeoutSeconds + 1)
         l_sSQL = l_sSQL & ";select getdate()"
 
         '2010/6/27:如果没有数据删除，则ExecuteSQL返回0
