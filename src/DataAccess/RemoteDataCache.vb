@@ -288,15 +288,16 @@ Module RemoteDataCache
         Dim limitText As String = ""
 
         ' The limit is capped at 200000. A zero or negative limit, or either point empty, sends an
-        ' empty limit text.
+        ' empty limit text and its own mode.
         If 200000 < limit Then limit = 200000
         limitText = limit.ToString()
         mode = StringTable.StringTable.GetResourceString(12376)
         If (firstPoint.Equals("") Or secondPoint.Equals("") Or limit <= 0) Then
             limitText = ""
             mode = StringTable.StringTable.GetResourceString(12396)
+        Else
+            mode = StringTable.StringTable.GetResourceString(12416)
         End If
-        mode = StringTable.StringTable.GetResourceString(12416)
 
         ' Packed 25-character points are expanded before they go into the URL. Other values pass
         ' through as they are.
