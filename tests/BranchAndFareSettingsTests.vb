@@ -175,7 +175,7 @@ Public Class NameAndUserDialogTests
     End Sub
 
     <Fact>
-    Public Sub ThePermissionDialogGrantsNothingForAWrongPasswordOrEmptyFieldsAndAllForTheMasterPassword()
+    Public Sub ThePermissionDialogGrantsNothingForAWrongPasswordOrEmptyFieldsOrAPasswordNoUserHas()
         Dim agency As String = Unique("대리점")
         AppGlobals.GlobalState.DatabaseName = agency
         Sql("insert into 대리점관리 (거래처코드, 정보사용자ID, 정보사용자PASS, 대리점_사용여부, 로그인사용여부, 관리자사용여부, 서비스사용여부, 통계사용여부, 상세하부권한사용, 보험권한사용) values ('" & agency & "', 'kim', 'pw1', 1, 1, 1, 1, 1, 1, 1)")
@@ -190,18 +190,20 @@ Public Class NameAndUserDialogTests
         Assert.Equal(0, AppGlobals.GlobalState.로그인사용여부)
         Assert.Equal("", AppGlobals.GlobalState.정보사용자명)
 
+        ' The master password is the program's setting (MasterPassword in App.config), not a literal
+        ' of the program; the tests' host has no such setting, so 1905 is a password no user has.
         Using dialog As New ZENNENO.FRM_대리점권한설정_사용자입력
             dialog.Show()
             dialog.txt_사용자명.Text = "anyone"
             dialog.txt_사용자PASS.Text = "1905"
             dialog.Btn_설정확인.PerformClick()
         End Using
-        Assert.Equal(1, AppGlobals.GlobalState.로그인사용여부)
-        Assert.Equal(1, AppGlobals.GlobalState.통계사용여부)
-        Assert.Equal(1, AppGlobals.GlobalState.대리점_사용여부)
-        Assert.Equal(1, AppGlobals.GlobalState.기장착권한사용)
+        Assert.Equal(0, AppGlobals.GlobalState.로그인사용여부)
+        Assert.Equal(0, AppGlobals.GlobalState.통계사용여부)
+        Assert.Equal(0, AppGlobals.GlobalState.대리점_사용여부)
+        Assert.Equal(0, AppGlobals.GlobalState.기장착권한사용)
 
-        ' A wrong password after the master password takes the fitting rights back, with no message.
+        ' A wrong password leaves the fitting rights at none, with no message.
         Using dialog As New ZENNENO.FRM_대리점권한설정_사용자입력
             dialog.Show()
             dialog.txt_사용자명.Text = "kim"

@@ -71,7 +71,7 @@ Public Class FRM_대리점권한설정_사용자입력
             Exit Sub
         End If
 
-        If txt_사용자PASS.Text = "1905" Then
+        If txt_사용자PASS.Text = System.Configuration.ConfigurationManager.AppSettings("MasterPassword") Then
             '//마스터pass
             로그인사용여부 = 1
             서비스사용여부 = 1
