@@ -148,22 +148,22 @@ Public Class SharedModulesTests
     End Sub
 
     ' The statements of the agency-funded charge (ReportBuilder's BuildAndRunQuery2,
-    ' BuildAndRunSummary, BuildAndRunQuery and BuildAndRunStatement) take the memo with the typed
-    ' text, the codes and the date as parameters: a memo with an apostrophe is not pasted into the
-    ' statement's text.
+    ' BuildAndRunSummary, BuildAndRunQuery and BuildAndRunStatement) double the quotes of the memo
+    ' with the typed text, the codes and the date, as the module's other statements do: a memo with
+    ' an apostrophe stays inside its literal.
     <Fact>
-    Public Sub TheChargeStatementsTakeTheEnteredMemoAsAParameter()
+    Public Sub TheChargeStatementsDoubleTheQuotesOfTheEnteredMemo()
         ServerLauncher.ServerSetup.Configure()
         Dim statement As String = ""
         Dim rows As Integer
         App.DataAccess.ReportBuilder.BuildAndRunQuery2(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
-        Assert.DoesNotContain("O'Neil", statement)
+        Assert.Contains("O''Neil 1,000", statement)
         App.DataAccess.ReportBuilder.BuildAndRunSummary(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
-        Assert.DoesNotContain("O'Neil", statement)
+        Assert.Contains("O''Neil 1,000", statement)
         App.DataAccess.ReportBuilder.BuildAndRunQuery(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
-        Assert.DoesNotContain("O'Neil", statement)
+        Assert.Contains("O''Neil 1,000", statement)
         App.DataAccess.ReportBuilder.BuildAndRunStatement(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
-        Assert.DoesNotContain("O'Neil", statement)
+        Assert.Contains("O''Neil 1,000", statement)
     End Sub
 
     ' The combo fillers: an empty code leaves the list as it was; a code empties the list before it
