@@ -6,12 +6,11 @@
 CREATE VIEW Tbl_WorkRecord AS SELECT CONVERT(varchar(19), GETDATE(), 120) AS ComputerDateTime;
 
 -- DBClass: LockRequest/LockFree. One row per held keyword (LockKey) under the request's key
--- (LockUserKey); rows older than cLockTimeoutSeconds + 1 seconds are purged by UnLockTimeoutLocks.
+-- (LockUserKey); rows older than UnLockTimeoutLocks' cLockTimeoutSeconds + 1 seconds are purged by it.
 CREATE TABLE Tbl_ConcurrentControl (
     LockKey nvarchar(400) NOT NULL PRIMARY KEY,
     LockUserKey nvarchar(100) NOT NULL,
-    LockTime datetime NOT NULL DEFAULT (getdate()),
-    cLockTimeoutSeconds int NOT NULL DEFAULT (6)
+    LockTime datetime NOT NULL DEFAULT (getdate())
 );
 
 -- Login form (Frm_0_대리점암호입력): accounts that used this server.
