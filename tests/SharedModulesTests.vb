@@ -87,6 +87,85 @@ Public Class SharedModulesTests
         End Try
     End Sub
 
+    ' A meeting schedule found by its number and serial (the meeting LoadSettings) is read whole:
+    ' the schedule's settings are filled and the serial is handed back.
+    <Fact>
+    Public Sub AMeetingScheduleFoundByItsNumberAndSerialIsReadWhole()
+        ServerLauncher.ServerSetup.Configure()
+        Dim saved As Object() = {GlobalState.DatabaseName, GlobalState.UserName, GlobalState.SlipDate, GlobalState.BaseDelayLevel, GlobalState.PrepaidMode, AppSession.CommissionState.ProcessMode}
+        Dim text As String = " nvarchar(50) NULL, "
+        ServerRegistry.Database.ExecuteSQL("create table MTG_SCH (MTG_NO" & text & "CS_SN" & text & "START_DT" & text & "START_TM" & text & "SPK" & text & "DUR" & text &
+            "P_PRIVACY_FG" & text & "REC_STATUS" & text & "AUTO_EXTEND" & text & "AUTO_EXTEND_DUR" & text & "AUTO_EXTEND_TM1" & text & "AUTO_EXTEND_TM2" & text &
+            "FROM_APP_FG int NULL, CF_DESC" & text & "CF_ENABLE" & text & "EVT_FR int NULL, INPUT_TY int NULL, CF_END" & text & "CF_T2 int NULL, LOCAL_EV int NULL, " &
+            "EVT_BU int NULL, EVT_OWN" & text & "SKYPE int NULL, CF_ROOM int NULL, CF_T2_UNIT int NULL, EMAIL_WEEK int NULL, USERNAME" & text & "TIMEZONE" & text &
+            "TMP_SERVER_ID" & text & "TMP_MTG_ID" & text & "RELEASE_EV int NULL, EVT_SHOW_REQ_BTN int NULL, CONFIRM_BK int NULL, HEADER_DISPLAY int NULL, " &
+            "ALERT_TO int NULL, ROOM_UPDATE_TO int NULL, CSV_TO int NULL, EMAIL_SETTING int NULL, UNLOCK_EXTERNAL int NULL, SHOW_INVITELINK int NULL, " &
+            "CONF_CALL int NULL, NOTI_SCH int NULL, PRIVACY_STATUS int NULL, EVT_COLOR nvarchar(50) NULL)")
+        ServerRegistry.Database.ExecuteSQL("create table MTG_SCH_RM (MTG_NO nvarchar(50) NULL, RM_STATUS nvarchar(50) NULL)")
+        Try
+            Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL("insert into MTG_SCH (MTG_NO, CS_SN, START_DT, START_TM, REC_STATUS, AUTO_EXTEND_DUR, AUTO_EXTEND_TM1, AUTO_EXTEND_TM2, " &
+                "INPUT_TY, CF_END, USERNAME, TIMEZONE, TMP_SERVER_ID, TMP_MTG_ID, CSV_TO, PRIVACY_STATUS, EVT_COLOR) " &
+                "values ('M100', '7', '2024-05-01', '09:30', 'R', '30', 'WEEKLY', '0', 0, '', '회의실', 'KST', 'S1', 'T1', 15, 1, 'blue')"))
+            Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL("insert into MTG_SCH_RM (MTG_NO, RM_STATUS) values ('M100', 'OPEN')"))
+            Dim key As String = ""
+            RecordLoader.LoadSettings(key, "M100", "7")
+            Assert.Equal("FOUND", GlobalState.LookupStatus)
+            Assert.Equal("7", key)
+            Assert.Equal("09:30", GlobalState.StartTime)
+            Assert.True(GlobalState.IsWeekly)
+            Assert.True(GlobalState.IsActive)
+            Assert.Equal("KST", GlobalState.TimeZone)
+            Assert.Equal(15, GlobalState.CsvTimeout)
+            Assert.False(GlobalState.SkipForDay)
+            Assert.Equal("blue", GlobalState.EventColor)
+        Finally
+            ServerRegistry.Database.ExecuteSQL("drop table MTG_SCH")
+            ServerRegistry.Database.ExecuteSQL("drop table MTG_SCH_RM")
+            GlobalState.DatabaseName = saved(0) : GlobalState.UserName = saved(1) : GlobalState.SlipDate = saved(2)
+            GlobalState.BaseDelayLevel = saved(3) : GlobalState.PrepaidMode = saved(4) : AppSession.CommissionState.ProcessMode = saved(5)
+        End Try
+    End Sub
+
+    ' The delayed command of an item (SubmitDelayedCommand) deletes only that item's rows of the
+    ' unit's detail table, the sda_barang_id its update names; the delete goes out as the topic.
+    <Fact>
+    Public Sub TheDelayedCommandDeletesOnlyTheItemsDetailRows()
+        Dim item As String = "물품" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim savedUnit = GlobalState.ServiceUnitId
+        GlobalState.ServiceUnitId = 12
+        Dim topic As String = "DELETE sda_fktk_pemdajaan_detil_12 WHERE sda_barang_id='" & item & "'"
+        Dim start As New Diagnostics.ProcessStartInfo("mosquitto_sub", "-h 127.0.0.1 -p 1883 -C 1 -W 5 -F %t -t """ & topic & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Try
+            Using subscriber As Diagnostics.Process = Diagnostics.Process.Start(start)
+                Threading.Thread.Sleep(1000)   ' until it has subscribed
+                RecordLoader.SubmitDelayedCommand(item, 1, 2)
+                Assert.True(subscriber.WaitForExit(10000))
+                Assert.Equal(topic, subscriber.StandardOutput.ReadToEnd().Trim())
+            End Using
+        Finally
+            GlobalState.ServiceUnitId = savedUnit
+        End Try
+    End Sub
+
+    ' The statements of the agency-funded charge (ReportBuilder's BuildAndRunQuery2,
+    ' BuildAndRunSummary, BuildAndRunQuery and BuildAndRunStatement) double the quotes of the memo
+    ' with the typed text, the codes and the date, as the module's other statements do: a memo with
+    ' an apostrophe stays inside its literal.
+    <Fact>
+    Public Sub TheChargeStatementsDoubleTheQuotesOfTheEnteredMemo()
+        ServerLauncher.ServerSetup.Configure()
+        Dim statement As String = ""
+        Dim rows As Integer
+        App.DataAccess.ReportBuilder.BuildAndRunQuery2(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
+        Assert.Contains("O''Neil 1,000", statement)
+        App.DataAccess.ReportBuilder.BuildAndRunSummary(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
+        Assert.Contains("O''Neil 1,000", statement)
+        App.DataAccess.ReportBuilder.BuildAndRunQuery(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
+        Assert.Contains("O''Neil 1,000", statement)
+        App.DataAccess.ReportBuilder.BuildAndRunStatement(1000, "1", 7, "O'Neil 1,000", "A01", "대리점", "20240501", 1000, 1000, 1000, statement, rows)
+        Assert.Contains("O''Neil 1,000", statement)
+    End Sub
+
     ' The combo fillers: an empty code leaves the list as it was; a code empties the list before it
     ' is read again, and a failed read is shown to the user.
     <Fact>

@@ -424,6 +424,26 @@ Public Class DriverManagementTests
         End Using
     End Sub
 
+    ' The driver settings save (SaveDriverSettings, which no control calls) in a session whose
+    ' hours settings were never saved compares the hours entered with the empty stored text as a
+    ' number, goes on to the write and, when the write is refused (its statement is hidden, so the
+    ' server refuses it), says so and keeps the stored rate.
+    <Fact>
+    Public Sub SavingDriverSettings_BeforeAnyHoursWereSaved_ReachesTheWriteAndSaysWhenItFails()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_기사관리_2025_01
+            run.Open(form)
+            run.Messages.Clear()
+            Dim rate As Integer = AppGlobals.GlobalState.rateSetting
+            form.GetRateInput.Text = CStr(rate + 5)
+
+            GetType(ZENNENO.frm_0_0_기사관리_2025_01).GetMethod("SaveDriverSettings", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
+
+            Assert.Contains("기사 설정을 저장하지 못했습니다.", run.Messages)
+            Assert.Equal(rate, AppGlobals.GlobalState.rateSetting)
+        End Using
+    End Sub
+
     ' The one-touch call save: a No puts back the saved "not in use" box; a yes whose write is
     ' refused (its statement is hidden, so the server refuses it) says so and tells no terminal.
     <Fact>
@@ -937,6 +957,58 @@ Public Class QuickErrandTests
             Assert.Equal(2, form.ErrandGrid.Rows.Cast(Of DataGridViewRow)().Count(Function(row) Not row.IsNewRow))
             Assert.Equal("이심부름", CStr(form.ErrandGrid.Rows(0).Cells(1).Value))
             Assert.Empty(run.Messages)
+        End Using
+    End Sub
+
+    ' A store whose customer table holds no customer: the screen opens with an empty customer
+    ' list (it offers no row for adding) and its load leaves no exception.
+    <Fact>
+    Public Sub OpeningQuickErrands_ForAStoreWithoutCustomers_ListsNoneAndLeavesNoException()
+        Using run As New ScreenRun, handlerErrors As New HandlerExceptionLog()
+            CreateCustomerTable()
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("delete from " & ScreenRun.LoginStore)
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+
+            Assert.True(form.Visible)
+            Assert.Empty(handlerErrors.Exceptions)
+            Assert.Equal(0, form.ErrandGrid.RowCount)
+        End Using
+    End Sub
+
+    ' The pickup's existing-customer search shows the customer search, marks the pickup choice
+    ' and reads the store's customer list; an empty list leaves nothing to go through (the list
+    ' offers no row for adding) and nothing fails.
+    <Fact>
+    Public Sub PickupExistingCustomerSearch_WithAnEmptyCustomerList_ReadsItWithoutFailing()
+        Using run As New ScreenRun
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("delete from 고객리스트")
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+
+            form.PickupExistingCustomerSearchButton.PerformClick()
+
+            Assert.True(form.PickupRadio.Checked)
+            Assert.NotNull(form.HistoryGrid.DataSource)
+            Assert.Equal(0, form.HistoryGrid.RowCount)
+        End Using
+    End Sub
+
+    ' On the pickup customers (the search's start), ticking the drop-off customers reads the
+    ' customer list and lists it for drop-offs (mode 1).
+    <Fact>
+    Public Sub TickingDropoffCustomers_FromThePickupCustomers_ListsForDropoffs()
+        Using run As New ScreenRun
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("delete from 고객리스트")
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            Dim mode = GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("IndexValue13", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.Equal(0, mode.GetValue(form))
+
+            form.DropoffCustomerRadio.Checked = True
+
+            Assert.NotNull(form.HistoryGrid.DataSource)
+            Assert.Equal(1, mode.GetValue(form))
         End Using
     End Sub
 

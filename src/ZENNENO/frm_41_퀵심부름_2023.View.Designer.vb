@@ -999,6 +999,7 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.CountLabel2.Location = New System.Drawing.Point(445, 1752)
         Me.ErrandPanel.Controls.Add(Me.CountLabel2)
         Me.ErrandGrid.Name = "ErrandGrid"
+        Me.ErrandGrid.AllowUserToAddRows = False
         Me.ErrandGrid.Size = New System.Drawing.Size(480, 220)
         Me.ErrandGrid.Location = New System.Drawing.Point(549, 1752)
         Me.ErrandPanel.Controls.Add(Me.ErrandGrid)
@@ -1068,6 +1069,7 @@ Partial Public Class frm_41_퀵심부름_2023
         Me.UrgentRadio.Location = New System.Drawing.Point(118, 2344)
         Me.ErrandPanel.Controls.Add(Me.UrgentRadio)
         Me.HistoryGrid.Name = "HistoryGrid"
+        Me.HistoryGrid.AllowUserToAddRows = False
         Me.HistoryGrid.Size = New System.Drawing.Size(480, 220)
         Me.HistoryGrid.Location = New System.Drawing.Point(232, 2344)
         Me.ErrandPanel.Controls.Add(Me.HistoryGrid)
