@@ -136,7 +136,7 @@ Public Class NameAndUserDialogTests
     <Fact>
     Public Sub TheBranchNameDialogAsksForANameAndLeavingSaysNoChange()
         AppGlobals.GlobalState.ApprovalState = 0
-        AppGlobals.GlobalState.대리점명 = "본점"
+        AppGlobals.GlobalState.RenameDealerName = "본점"
         Using dialog As New ZENNENO.frm_대리점_이름_변경
             dialog.Show()
             Assert.Equal("본점", dialog.DealerNameLabel.Text)

@@ -1701,7 +1701,6 @@ Module GlobalState
     Public 본사아이디 As String = ""
     Public ProgramMode As Integer = 0
     Public RenameDealerCode As String = ""
-    Public RenameDealerName As String = ""
     Public HostNumber As String = ""
     Public BranchOfficeName As String = ""
     Public StatusFlag As Integer = 0
@@ -2781,7 +2780,7 @@ Module GlobalState
     End Property
     ''' <summary>
     ''' The rename dialogs (frm_기사_이름_변경, frm_대리점_이름_변경) and the login's settings read hand their
-    ''' results to the callers under these names: one value each.
+    ''' results to the callers, and the dealer rename dialog gets the dealer's name, under these names: one value each.
     ''' </summary>
     Public Property G_기사_변경여부 As Boolean
         Get
@@ -2813,6 +2812,14 @@ Module GlobalState
         End Get
         Set(ByVal value As Boolean)
             NameChanged = value
+        End Set
+    End Property
+    Public Property RenameDealerName As String
+        Get
+            Return 대리점명
+        End Get
+        Set(ByVal value As String)
+            대리점명 = value
         End Set
     End Property
     Public Property ApprovalState As Integer
