@@ -62,7 +62,6 @@ Partial Public Class frm_0_0_상점관리A
                     GlobalState.Query = GlobalState.Query & StringTable.StringTable.GetResourceString(418352) & SqlText(Defaults.ProxyUser) & StringTable.StringTable.GetResourceString(418380)
                     GlobalState.Query = GlobalState.Query & StringTable.StringTable.GetResourceString(418390)
                 Case 3
-                    Exit Sub
                 Case Else
                     Exit Sub
             End Select
