@@ -1148,6 +1148,26 @@ Public Class QuickErrandTests
         End Using
     End Sub
 
+    ' Registering a call whose drop-off customer is not stored yet saves that customer with the
+    ' call's drop-off company, as it saves the pickup customer.
+    <Fact>
+    Public Sub RegisteringACall_SavesTheNewDropoffCustomerWithTheCallsDropoffCompany()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            db.ExecuteSQL("delete from t_심부름퀵고객DB")
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("DeliveryTime", flags).SetValue(form, "도착고객")
+            GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("DeliveryLocation", flags).SetValue(form, "01033334444")
+            GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("DropoffCompany", flags).SetValue(form, "한빛상사")
+
+            form.Q_콜_신규등록_2023()
+
+            Assert.Equal("한빛상사", db.GetOneValue("select 회사일반 from t_심부름퀵고객DB where 출발지 = N'도착고객'"))
+        End Using
+    End Sub
+
     ' The cargo, dispatch, trip-kind and confirmation choices each light only the button chosen
     ' in their group.
     <Fact>

@@ -81,9 +81,6 @@ Namespace ZENNENO
                     '도착지고객 저장하기 20230314-- 추가하기 //위도 경도 저장하기
 
                     Dim s_도착지_입력문 As String = ""
-                    ' This assigns the shared field, not a local. From here on in this method the
-                    ' value stays in place of whatever the pickup row used.
-                    DropoffCompany = "lanrino (성화동)"
 
                     s_도착지_입력문 = "insert into t_심부름퀵고객DB ("
                     s_도착지_입력문 = s_도착지_입력문 & " 출발지, 전화, DB_구분, 전화내선, 지역구분, 위도, 경도, 담당자, 개인회사, 주소, 회사일반, 상태표시, 이메일, 등록일, 홈페이지, 최근자"
