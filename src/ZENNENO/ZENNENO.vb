@@ -25,9 +25,9 @@ Namespace ZENNENO
                     '출발지고객 저장하기 20230314-- 추가하기 //위도 경도 저장하기
 
                     s_한콜정보_입력문 = "insert into t_심부름퀵고객DB ("
-                    ' The value list below is positional and must keep the same 16 entries in this
+                    ' The value list below is positional and must keep the same 17 entries in this
                     ' column order.
-                    s_한콜정보_입력문 = s_한콜정보_입력문 & " 출발지, 전화, DB_구분, 전화내선, 지역구분, 위도, 경도, 담당자, 개인회사, 주소, 회사일반, 상태표시, 이메일, 등록일, 홈페이지, 최근자"
+                    s_한콜정보_입력문 = s_한콜정보_입력문 & " 출발지, 전화, DB_구분, 전화내선, 지역구분, 위도, 경도, 담당자, 개인회사, 주소, 회사일반, 상태표시, 이메일, 등록일, 홈페이지, 최근자, 구분"
                     s_한콜정보_입력문 = s_한콜정보_입력문 & ") values("
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(ClientName) & "', "
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(CargoWeight) & "', "
@@ -44,7 +44,7 @@ Namespace ZENNENO
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(FeeSummary) & "', "
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(RegistrationDate) & "', "
                     s_한콜정보_입력문 = s_한콜정보_입력문 & "'', "
-                    s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(AppGlobals.GlobalState.CurrentUser) & "'"
+                    s_한콜정보_입력문 = s_한콜정보_입력문 & "'" & Q_SQL문자열(AppGlobals.GlobalState.CurrentUser) & "', '출발지'"
                     s_한콜정보_입력문 = s_한콜정보_입력문 & ")"
 
                     ' Only -1 is treated as failure. Any other count is accepted silently and the
@@ -83,7 +83,7 @@ Namespace ZENNENO
                     Dim s_도착지_입력문 As String = ""
 
                     s_도착지_입력문 = "insert into t_심부름퀵고객DB ("
-                    s_도착지_입력문 = s_도착지_입력문 & " 출발지, 전화, DB_구분, 전화내선, 지역구분, 위도, 경도, 담당자, 개인회사, 주소, 회사일반, 상태표시, 이메일, 등록일, 홈페이지, 최근자"
+                    s_도착지_입력문 = s_도착지_입력문 & " 출발지, 전화, DB_구분, 전화내선, 지역구분, 위도, 경도, 담당자, 개인회사, 주소, 회사일반, 상태표시, 이메일, 등록일, 홈페이지, 최근자, 구분"
                     s_도착지_입력문 = s_도착지_입력문 & ") values("
                     s_도착지_입력문 = s_도착지_입력문 & "'" & Q_SQL문자열(DeliveryTime) & "', "
                     s_도착지_입력문 = s_도착지_입력문 & "'" & Q_SQL문자열(DeliveryLocation) & "', "
@@ -100,7 +100,7 @@ Namespace ZENNENO
                     s_도착지_입력문 = s_도착지_입력문 & "'" & Q_SQL문자열(FeeSummary) & "', "
                     s_도착지_입력문 = s_도착지_입력문 & "'" & Q_SQL문자열(RegistrationDate) & "', "
                     s_도착지_입력문 = s_도착지_입력문 & "'', "
-                    s_도착지_입력문 = s_도착지_입력문 & "'" & Q_SQL문자열(AppGlobals.GlobalState.CurrentUser) & "'"
+                    s_도착지_입력문 = s_도착지_입력문 & "'" & Q_SQL문자열(AppGlobals.GlobalState.CurrentUser) & "', '도착지'"
                     s_도착지_입력문 = s_도착지_입력문 & ")"
 
                     If (DataAccess2.ServerRegistry.Database.ExecuteSQL(s_도착지_입력문) <> -1) Then
