@@ -8,6 +8,33 @@ Imports System.Windows.Forms
 <Collection("Screens")>
 Public Class RateMapFormTests
 
+    ' Changing an agency (대리점내용변경) or a store (상점내용변경) writes the row of the chosen
+    ' manager code and leaves the other rows as they were.
+    <Fact>
+    Public Sub ChangingAnAgencyOrAStoreWritesOnlyItsOwnRow()
+        AfterLogin()
+        Dim code As Long = New Random().Next(100000, 900000000)
+        Exec("insert into 대리점_테이블 (대리점사업자명, 대리점분류코드, 관리담당자코드) values ('가', 1, @p0), ('나', 1, @p1)", code, code + 1)
+        Exec("insert into 상점_테이블 (상점코드, 대리점분류코드, 관리담당자코드) values ('가', 1, @p0), ('나', 1, @p1)", code, code + 1)
+        Try
+            Using form As New ZENNENO.frm_0_설정_지정요금제_지도_2015
+                Dim field = Function(name As String) GetType(ZENNENO.frm_0_설정_지정요금제_지도_2015).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                field("_agencyId").SetValue(form, 7L)
+                field("_deleteId").SetValue(form, code)
+                field("_editingRateId").SetValue(form, code)
+                form.postalCodeTextBox.Text = "새대리점"
+                form.nameBox.Text = "새상점"
+                form.대리점내용변경()
+                form.상점내용변경()
+            End Using
+            Assert.Equal({"새대리점|7", "나|1"}, ScreenKit.Rows("select 대리점사업자명 + '|' + cast(대리점분류코드 as varchar(10)) from 대리점_테이블 where 관리담당자코드 in (@p0, @p1) order by 관리담당자코드", code, code + 1).Rows.Cast(Of Data.DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+            Assert.Equal({"새상점|7", "나|1"}, ScreenKit.Rows("select 상점코드 + '|' + cast(대리점분류코드 as varchar(10)) from 상점_테이블 where 관리담당자코드 in (@p0, @p1) order by 관리담당자코드", code, code + 1).Rows.Cast(Of Data.DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+        Finally
+            Exec("delete from 대리점_테이블 where 관리담당자코드 in (@p0, @p1)", code, code + 1)
+            Exec("delete from 상점_테이블 where 관리담당자코드 in (@p0, @p1)", code, code + 1)
+        End Try
+    End Sub
+
     ' Picking a region in the region list reads the agencies' map addresses that contain it
     ' (대리점별지역읽기) into the agency region grid, ordered by address, the manager code hidden;
     ' switching the map mode saves it (지도설정_설정저장하기).

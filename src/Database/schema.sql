@@ -821,6 +821,19 @@ CREATE TABLE 상점지정_테이블 (
     관리담당자코드 nvarchar(50) NULL
 );
 
+-- frm_0_설정_지정요금제_지도_2015: the agency and store rows that 대리점내용변경 and 상점내용변경 change,
+-- by 관리담당자코드.
+CREATE TABLE 대리점_테이블 (
+    대리점사업자명 nvarchar(100) NULL,
+    대리점분류코드 bigint NULL,
+    관리담당자코드 bigint NULL
+);
+CREATE TABLE 상점_테이블 (
+    상점코드 nvarchar(100) NULL,
+    대리점분류코드 bigint NULL,
+    관리담당자코드 bigint NULL
+);
+
 -- Frm_01_가상계좌_대리점_상점_기사충전하기: the distributor (S_회사_대리점 '총판') and its code, its
 -- agencies (by 총판명 or 부대리점부호), their stores and drivers, the distributor's control row, the
 -- unprocessed-deposit recount and the arbitrary charge with its account.

@@ -107,7 +107,7 @@ Namespace ZENNENO
         End Sub
 
         Private Sub ClearNewRegionInput(ByVal sender As System.Object, ByVal e As System.EventArgs)
-            ' Zero is the value 대리점내용변경 later writes as 관리담당자코드.
+            ' Zero makes SaveAgency insert a new agency instead of changing one (대리점내용변경).
             _deleteId = 0
             GetPostalCodeTextBox().Text = ""
             GetPostalCodeTextBox().Focus()
@@ -118,8 +118,8 @@ Namespace ZENNENO
             GlobalState.Sql문자열 = ""
             GlobalState.Sql문자열 = "UPDATE 대리점_테이블 "
             GlobalState.Sql문자열 = GlobalState.Sql문자열 & "SET 대리점사업자명 = '" & Replace(GetPostalCodeTextBox().Text, "'", "''") & "', "
-            GlobalState.Sql문자열 = GlobalState.Sql문자열 & "대리점분류코드 = " & _agencyId & ", "
-            GlobalState.Sql문자열 = GlobalState.Sql문자열 & "관리담당자코드 = " & _deleteId
+            GlobalState.Sql문자열 = GlobalState.Sql문자열 & "대리점분류코드 = " & _agencyId & " "
+            GlobalState.Sql문자열 = GlobalState.Sql문자열 & "WHERE 관리담당자코드 = " & _deleteId
 
             ' ExecuteSQL returns -1 on failure.
             If Database.ExecuteSQL(GlobalState.Sql문자열) = -1 Then
@@ -135,8 +135,8 @@ Namespace ZENNENO
             GlobalState.Sql문자열 = ""
             GlobalState.Sql문자열 = "UPDATE 상점_테이블 "
             GlobalState.Sql문자열 = GlobalState.Sql문자열 & "SET 상점코드 = '" & Replace(GetNameBox().Text, "'", "''") & "', "
-            GlobalState.Sql문자열 = GlobalState.Sql문자열 & "대리점분류코드 = " & _agencyId & ", "
-            GlobalState.Sql문자열 = GlobalState.Sql문자열 & "관리담당자코드 = " & _editingRateId
+            GlobalState.Sql문자열 = GlobalState.Sql문자열 & "대리점분류코드 = " & _agencyId & " "
+            GlobalState.Sql문자열 = GlobalState.Sql문자열 & "WHERE 관리담당자코드 = " & _editingRateId
 
             If Database.ExecuteSQL(GlobalState.Sql문자열) = -1 Then
                 MsgBox("상점 내용 변경 Error", MsgBoxStyle.Critical)
