@@ -526,6 +526,35 @@ Public Class StorePgChargeStatisticsTests
 
 End Class
 
+' The daily extra-expense item statistics (Frm_0_통계_일자별_추가지출항목보기).
+<Collection("Screens")>
+Public Class ExtraExpenseStatisticsTests
+
+    ' Searching with the branch item statistics entry picked runs the branch item statistics over
+    ' the whole period (no day chosen) rather than asking for a center.
+    <Fact>
+    Public Sub SearchingWithTheBranchItemEntryRunsTheBranchItemStatistics()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        App.DataAccess.ReportBuilder.ItemName = agency
+        Try
+            Using form As New ZENNENO.Frm_0_통계_일자별_추가지출항목보기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim day As FieldInfo = form.GetType().GetField("선택일자", BindingFlags.Instance Or BindingFlags.NonPublic)
+                day.SetValue(form, "03-01")
+                form.DeductionTarget.SelectedItem = "지사 항목 통계"
+                Answering(DialogResult.OK, Sub() form.Search.PerformClick())
+                Assert.DoesNotContain(Shown, Function(t) t.StartsWith("센터명을 선택"))
+                Assert.Equal("", CStr(day.GetValue(form)))
+            End Using
+        Finally
+            App.DataAccess.ReportBuilder.ItemName = ""
+        End Try
+    End Sub
+
+End Class
+
 ' The main screen's order grid (menu case 6, frm_0_0대리점관리자용.SlipGridCellActions.vb) hands the store and its company
 ' through GlobalState.gs_MainOrderNo / gs_MainOrderIndex and opens the store notice screen.
 <Collection("Screens")>

@@ -1022,7 +1022,7 @@ FROM tbl_추가지출항목
     End Sub
 
     Private Sub Search_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Search.Click
-        If GlobalState.서버구분 = "지사 항목 통계" Then
+        If DeductionTarget.Text.Trim() = "지사 항목 통계" Then
             선택일자 = ""
             지사항목통계()
             Exit Sub
