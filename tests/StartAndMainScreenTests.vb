@@ -207,6 +207,25 @@ Public Class StartAndMainScreenTests
         End Try
     End Sub
 
+    ' The driver Wi-Fi box: ticking it and confirming refuses the drivers' Wi-Fi, so the refusal
+    ' column is set to 1; clearing it and confirming writes 0. (The statement itself fails on this
+    ' database, so the text is read back.)
+    <Fact>
+    Public Sub TheWifiRefusalBoxWritesTheRefusalAsChosen()
+        AfterLogin()
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        main.ActiveCheck = New CheckBox()
+        main.CheckBoxTwelve = New CheckBox With {.Checked = True}
+        Dim changed As Reflection.MethodInfo = MainScreenHandler("HandleWifiCheckChanged")
+
+        Answering(DialogResult.Yes, Sub() changed.Invoke(main, New Object() {main.CheckBoxTwelve, EventArgs.Empty}))
+        Assert.Contains("기사와이파이사용거부 = 1", AppGlobals.GlobalState.TC_SQL_D)
+
+        main.CheckBoxTwelve.Checked = False
+        Answering(DialogResult.Yes, Sub() changed.Invoke(main, New Object() {main.CheckBoxTwelve, EventArgs.Empty}))
+        Assert.Contains("기사와이파이사용거부 = 0", AppGlobals.GlobalState.TC_SQL_D)
+    End Sub
+
     ' The assignment time limit prompt: a limit saved with the box ticked (stored with 1000 added)
     ' is what the box shows again when the prompt is later answered No, without the 1000, and an
     ' empty box does not stop the prompt. The update fails here (no such column), so the save ends

@@ -123,12 +123,13 @@ Partial Public Class frm_0_0대리점관리자용
 
         Dim S_기사와이파이허용여부 As String
 
-        ' Only exactly 1 writes 1. Every other value, including negatives, writes 0.
+        ' The column holds the refusal: only exactly 1 (allowed) writes 0. Every other value,
+        ' including negatives, writes 1.
         If I_기사와이파이허용여부 = 1 Then
-            GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & " , 기사와이파이사용거부 = 1  "
+            GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & " , 기사와이파이사용거부 = 0  "
             S_기사와이파이허용여부 = "1"
         Else
-            GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & " , 기사와이파이사용거부 = 0 "
+            GlobalState.TC_SQL_D = GlobalState.TC_SQL_D & " , 기사와이파이사용거부 = 1 "
             S_기사와이파이허용여부 = "0"
         End If
 
