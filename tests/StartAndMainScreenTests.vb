@@ -207,6 +207,36 @@ Public Class StartAndMainScreenTests
         End Try
     End Sub
 
+    ' The store statistics: a store's row of another agency (총량권구분) counts as a transfer, on the
+    ' store's line and on the totals line.
+    <Fact>
+    Public Sub TheStoreStatisticsCountTheRowsOfAnotherAgencyAsTransfers()
+        Dim agency As String = AppGlobals.GlobalState.DatabaseName
+        AppGlobals.GlobalState.DatabaseName = "AG1"
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        Try
+            main.FilterTextBox = New TextBox()
+            main.summaryGrid = New DataGridView With {.AllowUserToAddRows = False}
+            main.ItemGrid = New DataGridView With {.AllowUserToAddRows = False}
+            For Each name As String In {"진행률", "평균기사", "총금액", "완료건수", "c4", "c5", "c6", "c7", "c8", "c9"}
+                main.ItemGrid.Columns.Add(name, name)
+            Next
+            main.dealerGrid = New DataGridView With {.AllowUserToAddRows = False}
+            For Each name As String In {"상점명", "총량권구분", "지점", "일자", "총량권금액", "건수", "완료건수", "미이관건수"}
+                main.dealerGrid.Columns.Add(name, name)
+            Next
+            main.dealerGrid.Rows.Add("S1", "AG1", "B1", "1", "1000", "2", 1, 0)
+            main.dealerGrid.Rows.Add("S1", "AG2", "B1", "1", "2000", "3", 1, 0)
+
+            main.상점통계_20160426()
+            Assert.Equal(2, main.ItemGrid.RowCount)
+            Assert.Equal(1, CInt(main.ItemGrid.Rows(0).Cells(5).Value))
+            Assert.Equal(1, CInt(main.ItemGrid.Rows(1).Cells(5).Value))
+        Finally
+            AppGlobals.GlobalState.DatabaseName = agency
+        End Try
+    End Sub
+
     ' The driver Wi-Fi box: ticking it and confirming refuses the drivers' Wi-Fi, so the refusal
     ' column is set to 1; clearing it and confirming writes 0. (The statement itself fails on this
     ' database, so the text is read back.)

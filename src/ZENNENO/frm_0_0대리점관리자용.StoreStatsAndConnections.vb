@@ -54,8 +54,6 @@ Partial Public Class frm_0_0대리점관리자용
             End If
 
             If b상점명만족조건 = False Then
-                ' Only rows whose 총량권구분 equals GlobalState.DatabaseName are counted.
-                If GetDealerGrid().Rows(i).Cells("총량권구분").Value.ToString().Trim() = GlobalState.DatabaseName Then
                     ' The 지점 filter is a trimmed, case-insensitive substring match, and an empty
                     ' filter accepts every row. b_점검 decides whether a row may start a new
                     ' group and whether the counters below include it.
@@ -114,6 +112,7 @@ Partial Public Class frm_0_0대리점관리자용
                         n이관접수 = n이관접수 + GetDealerGrid().Rows(i).Cells("완료건수").Value
                         n이관총건수 = n이관총건수 + GetDealerGrid().Rows(i).Cells("미이관건수").Value
 
+                        ' Rows of another 총량권구분 than GlobalState.DatabaseName count as transfers.
                         If GetDealerGrid().Rows(i).Cells("총량권구분").Value.ToString().Trim() = GlobalState.DatabaseName Then
                             'pass
                         Else
@@ -124,7 +123,6 @@ Partial Public Class frm_0_0대리점관리자용
                         'pass
                     End If
                     End If
-                End If
             End If
         Next
 
