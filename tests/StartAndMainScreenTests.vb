@@ -237,6 +237,32 @@ Public Class StartAndMainScreenTests
         End Try
     End Sub
 
+    ' A selected slip line whose cell is empty leaves that value empty, not at the value of the line
+    ' read before it (the multi-select dispatch reads the lines one after another).
+    <Fact>
+    Public Sub ASelectedLineWithAnEmptyCellDoesNotKeepThePreviousLinesValue()
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        Dim values(34) As String
+        GetType(ZENNENO.frm_0_0대리점관리자용).GetField("_rowValues", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(main, values)
+        main.RowCopyValues = New String(34) {}
+        main.accountGrid = New DataGridView With {.AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        For i As Integer = 0 To 34
+            main.accountGrid.Columns.Add("c" & i, "")
+        Next
+        main.accountGrid.Rows.Add(Enumerable.Range(0, 35).Select(Function(i) CObj("A" & i)).ToArray())
+        main.accountGrid.Rows.Add(Enumerable.Range(0, 35).Select(Function(i) If(i = 5, Nothing, CObj("B" & i))).ToArray())
+
+        main.accountGrid.Rows(0).Selected = True
+        main.선택라인자료_변수로_옮기기_20150526(0)
+        Assert.Equal("A5", main.RowCopyValues(5))
+
+        main.accountGrid.Rows(0).Selected = False
+        main.accountGrid.Rows(1).Selected = True
+        main.선택라인자료_변수로_옮기기_20150526(0)
+        Assert.Equal("B4", main.RowCopyValues(4))
+        Assert.Equal("", main.RowCopyValues(5))
+    End Sub
+
     ' The driver Wi-Fi box: ticking it and confirming refuses the drivers' Wi-Fi, so the refusal
     ' column is set to 1; clearing it and confirming writes 0. (The statement itself fails on this
     ' database, so the text is read back.)

@@ -9,12 +9,16 @@ Partial Public Class frm_0_0대리점관리자용
     Public Sub 선택라인자료_변수로_옮기기_20150526(ByVal I_다중선택순서 As Integer)
         Dim i As Integer
         ' Any failing read below (missing column, empty cell, index outside SelectedRows) is
-        ' skipped and the target keeps its earlier value, so a stale value from a previous row can
-        ' survive.
+        ' skipped. The targets are emptied first, so such a target is left at 0 or "" rather than
+        ' at a previous row's value.
         On Error Resume Next
+        _commissionRate = 0 : _slipNumber = 0 : RowLongValue = 0 : RowIntValueFive = 0 : RowIntValueThree = 0 : RowIntValueTwo = 0 : RowIntValueOne = 0 : PaymentType = 0 : AppGlobals.GlobalState.reservedQuantity = 0
+        AppGlobals.GlobalState.SlipDate = "" : AppGlobals.GlobalState.branchName = "" : AppGlobals.GlobalState.shipDateText = "" : AppGlobals.GlobalState.originalSlipNo = "" : _lastCheckDate = "" : DriverCount = "" : RowGuidText = ""
+        AppGlobals.GlobalState.extraText1 = "" : AppGlobals.GlobalState.extraText2 = "" : AppGlobals.GlobalState.extraText3 = "" : RowCodeText = "" : AppGlobals.GlobalState.currentSlipNo = ""
         ' Cells 0 to 34 are read by position, so inserting or reordering grid columns shifts every
         ' slot.
         For i = 0 To 34
+            _rowValues(i) = ""
             _rowValues(i) = GetAccountGrid().SelectedRows(I_다중선택순서).Cells(i).Value.ToString
             RowCopyValues(i) = _rowValues(i)
         Next
@@ -39,7 +43,7 @@ Partial Public Class frm_0_0대리점관리자용
 
         AppGlobals.GlobalState.SlipDate = Replace(GetAccountGrid().SelectedRows(I_다중선택순서).Cells(StringTable.StringTable.GetResourceString(689826)).Value.ToString, StringTable.StringTable.GetResourceString(689840), "")
         ' These assignments convert the cell value implicitly. A value that cannot be converted
-        ' raises an error, which is skipped, and the field keeps its earlier value.
+        ' raises an error, which is skipped, and the field stays emptied.
         RowLongValue = GetAccountGrid().SelectedRows(I_다중선택순서).Cells(StringTable.StringTable.GetResourceString(689850)).Value
         RowLongCopy = RowLongValue
         RowIntValueFive = GetAccountGrid().SelectedRows(I_다중선택순서).Cells(StringTable.StringTable.GetResourceString(689866)).Value
