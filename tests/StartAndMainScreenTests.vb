@@ -263,6 +263,26 @@ Public Class StartAndMainScreenTests
         Assert.Equal("", main.RowCopyValues(5))
     End Sub
 
+    ' The store-charge box answered No: the box goes back unticked after the one question, and the
+    ' change back asks nothing. (The handler is wired to the box's change as the screen wires it;
+    ' the wiring stops after three changes so that a repeated question cannot go on for ever.)
+    <Fact>
+    Public Sub TheStoreChargeBoxAnsweredNoGoesBackWithoutAskingAgain()
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        main.CheckBox2 = New CheckBox()
+        Dim changed As Reflection.MethodInfo = MainScreenHandler("OnStoreChargeCheckChanged")
+        Dim calls As Integer = 0
+        AddHandler main.CheckBox2.CheckedChanged,
+            Sub(sender, e)
+                calls += 1
+                If calls <= 3 Then changed.Invoke(main, New Object() {sender, e})
+            End Sub
+
+        Answering(DialogResult.No, Sub() main.CheckBox2.Checked = True)
+        Assert.Equal({"상점충전 사용이 체크되었습니다.  이 자료를 저장할까요?"}, Shown.ToArray())
+        Assert.False(main.CheckBox2.Checked)
+    End Sub
+
     ' The driver Wi-Fi box: ticking it and confirming refuses the drivers' Wi-Fi, so the refusal
     ' column is set to 1; clearing it and confirming writes 0. (The statement itself fails on this
     ' database, so the text is read back.)

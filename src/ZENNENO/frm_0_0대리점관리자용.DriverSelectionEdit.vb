@@ -165,8 +165,12 @@ Partial Public Class frm_0_0대리점관리자용
 
     End Sub
 
+    ' Set while a No answer puts CheckBox2 back, so the change that this raises asks nothing.
+    Private _isRevertingStoreCharge As Boolean = False
+
     Private Sub OnStoreChargeCheckChanged(sender As Object, e As System.EventArgs)
         Dim YN As Boolean
+        If _isRevertingStoreCharge = True Then Exit Sub
         If (CheckBox2.Checked = True) Then
             ' Only a Yes answer saves. A No puts the checkbox and g_상점충전사용 back to their previous
             ' state.
@@ -178,7 +182,9 @@ Partial Public Class frm_0_0대리점관리자용
                 기사_상점충전여부_저장하기(1)
 
             Else
+                _isRevertingStoreCharge = True
                 CheckBox2.Checked = False
+                _isRevertingStoreCharge = False
                 g_상점충전사용 = 0
             End If
         Else
@@ -190,7 +196,9 @@ Partial Public Class frm_0_0대리점관리자용
                 기사_상점충전여부_저장하기(0)
 
             Else
+                _isRevertingStoreCharge = True
                 CheckBox2.Checked = True
+                _isRevertingStoreCharge = False
                 g_상점충전사용 = 1
             End If
 
