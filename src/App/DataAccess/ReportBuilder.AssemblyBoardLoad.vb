@@ -28,9 +28,9 @@ Partial Module ReportBuilder
 
         Try
             ServerRegistry.Server01.GetReader(cn, strSQL, SQLDr3)
-            ' Each row overwrites the shared fields, so with HW_Rev DESC the last row read, the
-            ' lowest HW_Rev, is the one that remains.
-            Do While SQLDr3.Read
+            ' Only the first row is read, so with HW_Rev DESC the highest HW_Rev fills the shared
+            ' fields.
+            If SQLDr3.Read Then
                 ItemName = SQLDr3("Uphn_ID")
                 ' Val with the "&H" prefix reads the column as hex, so "10" gives 16; empty or
                 ' non-hex text gives 0.
@@ -48,7 +48,7 @@ Partial Module ReportBuilder
                 Else
                     ItemRemark = ""
                 End If
-            Loop
+            End If
             ServerRegistry.Server01.CloseReader(cn, SQLDr3)
         Catch ex As Exception
             ' The reader is closed before logging; FailedCount and ItemName go back to their reset
