@@ -905,6 +905,26 @@ Public Class DriverChargingTests
         End Try
     End Sub
 
+    ' A charge whose statement fails (its text is hidden, so the server refuses it) is told, and
+    ' the driver is not sent a notice of it.
+    <Fact>
+    Public Sub AFailedChargeIsToldAndNoNoticeGoesOut()
+        AfterLogin()
+        Dim retryCount As Integer = AppSettings.Defaults.RetryCount
+        Dim form As ZENNENO.frm_기사충전하기_2016 = DefaultInstance(Of ZENNENO.frm_기사충전하기_2016)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            AppSettings.Defaults.RetryCount = 1
+            AppGlobals.GlobalState.NotifyFlag = 0
+            form.AmountInput.Text = "5000"
+            Assert.Equal(1, Answering(DialogResult.OK, Sub() form.기사금액충전하기_201608()))
+            Assert.Equal(0, AppGlobals.GlobalState.NotifyFlag)
+        Finally
+            AppSettings.Defaults.RetryCount = retryCount
+            form.Dispose()
+        End Try
+    End Sub
+
     ' The group charging (frm_그룹충전하기) lists the agency's groups and shows a chosen group's
     ' balance, the newest of its point history.
     <Fact>

@@ -21,9 +21,9 @@ Partial Public Class frm_기사충전하기_2016
         If AppSettings.Defaults.RetryCount = 1 Then
             Dim 회원당지급적립금 As Long = 0
             App.DataAccess.ReportBuilder.BuildErrorReport(충전금액, StringTable.StringTable.GetResourceString(1251282), Return_Value, 충전사유, AppGlobals.GlobalState.DatabaseName, _lastFilterText, StringTable.StringTable.GetResourceString(1251288), 0, 0, Result_Message, 회원당지급적립금)
-            ' Only a result of -1 lets the flow continue; anything else reports Return_Value and
-            ' exits before the driver is notified.
-            If DataAccess2.ServerRegistry.Server01.ExecuteSQL(Result_Message) = -1 Then
+            ' A result of -1 means the charge failed: it reports Return_Value and exits before the
+            ' driver is notified; any other result lets the flow continue.
+            If DataAccess2.ServerRegistry.Server01.ExecuteSQL(Result_Message) <> -1 Then
             Else
                 MsgBox(StringTable.StringTable.GetResourceString(1251304) & Return_Value & StringTable.StringTable.GetResourceString(1251366), MsgBoxStyle.Critical)
                 Exit Sub
