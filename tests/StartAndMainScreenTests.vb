@@ -207,6 +207,101 @@ Public Class StartAndMainScreenTests
         End Try
     End Sub
 
+    ' The store statistics: a store's row of another agency (총량권구분) counts as a transfer, on the
+    ' store's line and on the totals line.
+    <Fact>
+    Public Sub TheStoreStatisticsCountTheRowsOfAnotherAgencyAsTransfers()
+        Dim agency As String = AppGlobals.GlobalState.DatabaseName
+        AppGlobals.GlobalState.DatabaseName = "AG1"
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        Try
+            main.FilterTextBox = New TextBox()
+            main.summaryGrid = New DataGridView With {.AllowUserToAddRows = False}
+            main.ItemGrid = New DataGridView With {.AllowUserToAddRows = False}
+            For Each name As String In {"진행률", "평균기사", "총금액", "완료건수", "c4", "c5", "c6", "c7", "c8", "c9"}
+                main.ItemGrid.Columns.Add(name, name)
+            Next
+            main.dealerGrid = New DataGridView With {.AllowUserToAddRows = False}
+            For Each name As String In {"상점명", "총량권구분", "지점", "일자", "총량권금액", "건수", "완료건수", "미이관건수"}
+                main.dealerGrid.Columns.Add(name, name)
+            Next
+            main.dealerGrid.Rows.Add("S1", "AG1", "B1", "1", "1000", "2", 1, 0)
+            main.dealerGrid.Rows.Add("S1", "AG2", "B1", "1", "2000", "3", 1, 0)
+
+            main.상점통계_20160426()
+            Assert.Equal(2, main.ItemGrid.RowCount)
+            Assert.Equal(1, CInt(main.ItemGrid.Rows(0).Cells(5).Value))
+            Assert.Equal(1, CInt(main.ItemGrid.Rows(1).Cells(5).Value))
+        Finally
+            AppGlobals.GlobalState.DatabaseName = agency
+        End Try
+    End Sub
+
+    ' A selected slip line whose cell is empty leaves that value empty, not at the value of the line
+    ' read before it (the multi-select dispatch reads the lines one after another).
+    <Fact>
+    Public Sub ASelectedLineWithAnEmptyCellDoesNotKeepThePreviousLinesValue()
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        Dim values(34) As String
+        GetType(ZENNENO.frm_0_0대리점관리자용).GetField("_rowValues", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(main, values)
+        main.RowCopyValues = New String(34) {}
+        main.accountGrid = New DataGridView With {.AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        For i As Integer = 0 To 34
+            main.accountGrid.Columns.Add("c" & i, "")
+        Next
+        main.accountGrid.Rows.Add(Enumerable.Range(0, 35).Select(Function(i) CObj("A" & i)).ToArray())
+        main.accountGrid.Rows.Add(Enumerable.Range(0, 35).Select(Function(i) If(i = 5, Nothing, CObj("B" & i))).ToArray())
+
+        main.accountGrid.Rows(0).Selected = True
+        main.선택라인자료_변수로_옮기기_20150526(0)
+        Assert.Equal("A5", main.RowCopyValues(5))
+
+        main.accountGrid.Rows(0).Selected = False
+        main.accountGrid.Rows(1).Selected = True
+        main.선택라인자료_변수로_옮기기_20150526(0)
+        Assert.Equal("B4", main.RowCopyValues(4))
+        Assert.Equal("", main.RowCopyValues(5))
+    End Sub
+
+    ' The store-charge box answered No: the box goes back unticked after the one question, and the
+    ' change back asks nothing. (The handler is wired to the box's change as the screen wires it;
+    ' the wiring stops after three changes so that a repeated question cannot go on for ever.)
+    <Fact>
+    Public Sub TheStoreChargeBoxAnsweredNoGoesBackWithoutAskingAgain()
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        main.CheckBox2 = New CheckBox()
+        Dim changed As Reflection.MethodInfo = MainScreenHandler("OnStoreChargeCheckChanged")
+        Dim calls As Integer = 0
+        AddHandler main.CheckBox2.CheckedChanged,
+            Sub(sender, e)
+                calls += 1
+                If calls <= 3 Then changed.Invoke(main, New Object() {sender, e})
+            End Sub
+
+        Answering(DialogResult.No, Sub() main.CheckBox2.Checked = True)
+        Assert.Equal({"상점충전 사용이 체크되었습니다.  이 자료를 저장할까요?"}, Shown.ToArray())
+        Assert.False(main.CheckBox2.Checked)
+    End Sub
+
+    ' The driver Wi-Fi box: ticking it and confirming refuses the drivers' Wi-Fi, so the refusal
+    ' column is set to 1; clearing it and confirming writes 0. (The statement itself fails on this
+    ' database, so the text is read back.)
+    <Fact>
+    Public Sub TheWifiRefusalBoxWritesTheRefusalAsChosen()
+        AfterLogin()
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        main.ActiveCheck = New CheckBox()
+        main.CheckBoxTwelve = New CheckBox With {.Checked = True}
+        Dim changed As Reflection.MethodInfo = MainScreenHandler("HandleWifiCheckChanged")
+
+        Answering(DialogResult.Yes, Sub() changed.Invoke(main, New Object() {main.CheckBoxTwelve, EventArgs.Empty}))
+        Assert.Contains("기사와이파이사용거부 = 1", AppGlobals.GlobalState.TC_SQL_D)
+
+        main.CheckBoxTwelve.Checked = False
+        Answering(DialogResult.Yes, Sub() changed.Invoke(main, New Object() {main.CheckBoxTwelve, EventArgs.Empty}))
+        Assert.Contains("기사와이파이사용거부 = 0", AppGlobals.GlobalState.TC_SQL_D)
+    End Sub
+
     ' The assignment time limit prompt: a limit saved with the box ticked (stored with 1000 added)
     ' is what the box shows again when the prompt is later answered No, without the 1000, and an
     ' empty box does not stop the prompt. The update fails here (no such column), so the save ends
