@@ -1148,44 +1148,28 @@ Public Class QuickErrandTests
         End Using
     End Sub
 
-    ' Registering a call whose drop-off customer is not stored yet saves that customer with the
-    ' call's drop-off company, as it saves the pickup customer.
+    ' Registering a call whose customers are not stored yet saves them, the drop-off customer with
+    ' the call's drop-off company; a second call with the same customers finds both saved rows and
+    ' updates them instead of saving the customers again.
     <Fact>
-    Public Sub RegisteringACall_SavesTheNewDropoffCustomerWithTheCallsDropoffCompany()
+    Public Sub RegisteringCalls_SavesNewCustomersOnceWithTheCallsDropoffCompany()
         Using run As New ScreenRun
             Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
             db.ExecuteSQL("delete from t_심부름퀵고객DB")
             Dim form As New ZENNENO.frm_41_퀵심부름_2023
             run.Open(form)
             Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("ClientName", flags).SetValue(form, "출발상점")
             GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("DeliveryTime", flags).SetValue(form, "도착고객")
             GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("DeliveryLocation", flags).SetValue(form, "01033334444")
             GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("DropoffCompany", flags).SetValue(form, "한빛상사")
-
-            form.Q_콜_신규등록_2023()
-
-            Assert.Equal("한빛상사", db.GetOneValue("select 회사일반 from t_심부름퀵고객DB where 출발지 = N'도착고객'"))
-        End Using
-    End Sub
-
-    ' A second call with the same pickup and drop-off customers finds both saved rows and updates
-    ' them instead of saving the customers again.
-    <Fact>
-    Public Sub RegisteringASecondCall_FindsTheSavedCustomersInsteadOfSavingThemAgain()
-        Using run As New ScreenRun
-            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
-            db.ExecuteSQL("delete from t_심부름퀵고객DB")
-            Dim form As New ZENNENO.frm_41_퀵심부름_2023
-            run.Open(form)
-            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
             For Each callKey As String In {"첫콜", "둘째콜"}
-                GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("ClientName", flags).SetValue(form, "출발상점")
-                GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("DeliveryTime", flags).SetValue(form, "도착고객")
                 GetType(ZENNENO.frm_41_퀵심부름_2023).GetField("CallRecordKey", flags).SetValue(form, callKey)
                 form.Q_콜_신규등록_2023()
             Next
 
             Assert.Equal("2", db.GetOneValue("select count(*) from t_심부름퀵고객DB"))
+            Assert.Equal("한빛상사", db.GetOneValue("select 회사일반 from t_심부름퀵고객DB where 출발지 = N'도착고객'"))
             Assert.Equal("둘째콜", db.GetOneValue("select 상태표시 from t_심부름퀵고객DB where 출발지 = N'도착고객' and 구분 = N'도착지'"))
         End Using
     End Sub
