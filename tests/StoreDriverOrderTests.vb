@@ -1012,6 +1012,25 @@ Public Class QuickErrandTests
         End Using
     End Sub
 
+    ' On the drop-off customers, ticking the pickup customers goes on to read and list the
+    ' customers again: the drop-off list shown is not kept (the customer list is empty here, so
+    ' the new list is empty).
+    <Fact>
+    Public Sub TickingPickupCustomers_FromTheDropoffCustomers_ListsThemAgain()
+        Using run As New ScreenRun
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("delete from 고객리스트")
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            form.DropoffCustomerRadio.Checked = True
+            form.PickupDropoffAllGrid.Columns.Add("c0", "c0")
+            form.PickupDropoffAllGrid.Rows.Add("drop-off customer")
+
+            form.PickupCustomerRadio.Checked = True
+
+            Assert.Equal(0, form.PickupDropoffAllGrid.Rows.Cast(Of DataGridViewRow)().Count(Function(row) Not row.IsNewRow))
+        End Using
+    End Sub
+
     ' The swap button exchanges pickup and drop-off (name, phone, address and the search text);
     ' "same as pickup" copies the pickup onto the drop-off.
     <Fact>

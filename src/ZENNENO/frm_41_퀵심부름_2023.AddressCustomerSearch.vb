@@ -157,7 +157,7 @@ Partial Public Class frm_41_퀵심부름_2023
     End Sub
 
     Private Sub OnDepartureTabChecked(sender As Object, e As EventArgs)
-        If IndexValue13 = 1 Then Exit Sub
+        If IndexValue13 = 0 Then Exit Sub
         IndexValue13 = 0
         Q_출발도착지_고객DB_읽어오기()
         Q_읽은출발도착자료에서_검색자료추출하기_출발0_도착1_전체2_20230605()
