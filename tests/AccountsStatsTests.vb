@@ -274,6 +274,32 @@ Public Class CardAmountEntryTests
         End Try
     End Sub
 
+    ' When the dialog opens again with "immediate" left checked, the saved delay takes its option;
+    ' the chosen and default delays stay as the order has them.
+    <Fact>
+    Public Sub ReopeningOnASavedDelay_KeepsTheChosenAndDefaultDelay()
+        Prepare(0)
+        Try
+            Using form As New ZENNENO.frm_카드결제금액입력
+                form.ImmediateDelayRadio.Checked = True
+                AppGlobals.GlobalState.InitialMode = 2
+                AppGlobals.GlobalState.SavedDelay = 10
+                AppGlobals.GlobalState.SelectedDelay = 10
+                AppGlobals.GlobalState.DefaultDelay = 10
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.True(form.Delay10Radio.Checked)
+                Assert.Equal(10, AppGlobals.GlobalState.SelectedDelay)
+                Assert.Equal(10, AppGlobals.GlobalState.DefaultDelay)
+            End Using
+        Finally
+            AppGlobals.GlobalState.InitialMode = 1
+            AppGlobals.GlobalState.SavedDelay = 0
+            AppGlobals.GlobalState.SelectedDelay = 0
+            AppGlobals.GlobalState.DefaultDelay = 0
+            AppGlobals.GlobalState.DelayChanged = False
+        End Try
+    End Sub
+
 End Class
 
 ' The card-terminal registration screens that store management opens (frm_0_0_상점관리A.

@@ -301,10 +301,11 @@ Public Class frm_카드결제금액입력
 
     ''' <summary>
     ''' This runs on CheckedChanged, so it also fires when set from code and when another option
-    ''' unchecks it. A minute option's Click handler runs after that and writes its own values over
-    ''' these. Unlike the minute options, it does not notify the order form.
+    ''' unchecks it; an uncheck writes nothing. Unlike the minute options, it does not notify the
+    ''' order form.
     ''' </summary>
     Private Sub ImmediateDelayRadio_CheckedChanged(sender As Object, e As EventArgs) Handles ImmediateDelayRadio.CheckedChanged
+        If ImmediateDelayRadio.Checked = False Then Exit Sub
         selectedDelayMinutes = 1
         지연시간표시하기()
         selectedDelayMinutes = 1
