@@ -296,6 +296,24 @@ Public Class StoreManagementTests
             AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A = 0
         End Using
     End Sub
+
+    ' A No to the map-stores question keeps the option off, and its button shows it off again,
+    ' with the send setting that goes with it.
+    <Fact>
+    Public Sub ANoToTheMapStoresQuestion_ShowsTheOptionOffAgain()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.g_sales_Sw_GPRS = 0
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A = 0
+            run.Answer = DialogResult.No
+
+            form.해당버턴_표시하기_상점_2025("SMS발송")
+
+            Assert.Equal(0, AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A)
+            Assert.Equal(0, AppGlobals.GlobalState.SmsSendSetting)
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>

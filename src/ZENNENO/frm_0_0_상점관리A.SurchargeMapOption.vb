@@ -3,8 +3,8 @@ Partial Public Class frm_0_0_상점관리A
     Inherits Form
 
     ''' <summary>
-    ''' Each call flips the stored choice after a Yes/No prompt. A No answer only updates the field
-    ''' and label and returns before the global setting or the database changes.
+    ''' Each call flips the stored choice after a Yes/No prompt. A No answer puts the field back,
+    ''' shows its button again and returns before the global setting or the database changes.
     ''' </summary>
     Public Sub 할증영역_지도표시_상점보기여부20220407()
 
@@ -14,7 +14,7 @@ Partial Public Class frm_0_0_상점관리A
 
             Else
                 _checkSixState = 0
-                해당버턴_설정된내용_표시하기_상점_2025("할증영역 : 지도 표시 상점 불러오기[해제]")
+                해당버턴_설정된내용_표시하기_상점_2025("SMS발송")
                 ' Leaving here skips the UPDATE below, so the database keeps its previous value.
                 Exit Sub
 
@@ -27,7 +27,7 @@ Partial Public Class frm_0_0_상점관리A
 
             Else
                 _checkSixState = 1
-                해당버턴_설정된내용_표시하기_상점_2025("할증영역 : 지도 표시 상점 불러오기[적용]")
+                해당버턴_설정된내용_표시하기_상점_2025("SMS발송")
                 Exit Sub
             End If
             AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A = 0
