@@ -314,6 +314,25 @@ Public Class StoreManagementTests
             Assert.Equal(0, AppGlobals.GlobalState.SmsSendSetting)
         End Using
     End Sub
+
+    ' Ticking only the pickup-van support and saving writes its deduction row, which is not
+    ' marked as a VAT deduction.
+    <Fact>
+    Public Sub TickingPickupVanSupport_WritesADeductionRowNotMarkedAsVat()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            db.ExecuteSQL("delete from TBL_Sangcha_Temp")
+            form.GetPaidCheck.Checked = False
+            form.GetTaxableCheck.Checked = True
+
+            form.해당상점_부가세차감_내용기록()
+
+            Assert.Equal("N", db.GetOneValue("select 부가세 from TBL_Sangcha_Temp"))
+            db.ExecuteSQL("delete from TBL_Sangcha_Temp")
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>

@@ -73,7 +73,7 @@ Partial Public Class frm_0_0_상점관리A
         End If
 
         ' Same pattern as the VAT flag. The audit row records '픽업봉고여부' as the changed column and
-        ' uses error code 45814.
+        ' uses error code 45814; the deduction row is not marked as VAT (부가세 'N').
         If AddFeeFlag <> _secondVatDeductionOriginal Then          '과거값과 변경된 자료가 다를 경우
             QRY = "INSERT INTO TBL_SangCha_Temp_2 ( "
             QRY = QRY & vbCrLf & " UID , 수정자 , 수정일시, 변경칼럼 ) "
@@ -99,7 +99,7 @@ Partial Public Class frm_0_0_상점관리A
                 QRY = QRY & vbCrLf & " , 0, '0'       "
                 QRY = QRY & vbCrLf & " , 'Y'                                     "
                 QRY = QRY & vbCrLf & " , '" & Replace(GlobalState.CurrentUser, "'", "''") & "', GETDATE()        "
-                QRY = QRY & vbCrLf & " , 'Y' ) "
+                QRY = QRY & vbCrLf & " , 'N' ) "
 
                 If ServerRegistry.Server01.ExecuteSQL(QRY) <> -1 Then
                 Else
