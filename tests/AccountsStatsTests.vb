@@ -981,7 +981,7 @@ Public Class StoreHistoryStatisticsTests
 
 End Class
 
-' The main screen opens the store banner notices (main.vb: My.Forms.
+'' The main screen opens the store banner notices (main.vb: My.Forms.
 ' frm_0_설정_E_상점_배너광고만들기_20240811.ShowDialog()).
 <Collection("Screens")>
 Public Class StoreBannerTests
@@ -1059,6 +1059,22 @@ Public Class StoreBannerTests
             End Using
         Finally
             Exec("delete from A_상점 where s_조 = @p0", agency)
+        End Try
+    End Sub
+
+    ' Opening lists the groups of the agency's stores, each once, with a blank entry last.
+    <Fact>
+    Public Sub OpeningListsTheGroupsOfTheAgencysStores()
+        Dim agency As String = Unique("AG")
+        Exec("insert into A_상점 (s_상점명, s_대리점, s_상점그룹) values ('Alpha Pizza', @p0, 'G1')", agency)
+        Exec("insert into A_상점 (s_상점명, s_대리점, s_상점그룹) values ('Beta Chicken', @p0, 'G1')", agency)
+        Exec("insert into A_상점 (s_상점명, s_대리점, s_상점그룹) values ('Other Shop', @p0, 'G9')", "X" & agency)
+        Try
+            Using form As ZENNENO.frm_0_설정_E_상점_배너광고만들기_20240811 = Open(agency)
+                Assert.Equal({"G1", ""}, form.TXT_상점그룹.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray())
+            End Using
+        Finally
+            Exec("delete from A_상점 where s_대리점 in (@p0, @p1)", agency, "X" & agency)
         End Try
     End Sub
 

@@ -131,7 +131,7 @@ Public Class frm_0_설정_E_상점_배너광고만들기_20240811
         Dim Dsql As String = ""
 
         strTemp = "select s_상점그룹 from a_상점"
-        strTemp = strTemp & "대리점" & AppGlobals.GlobalState.DatabaseName & ")"
+        strTemp = strTemp & " where s_대리점 = '" & SQL문자열(AppGlobals.GlobalState.DatabaseName) & "'"
         strTemp = strTemp & " group by s_상점그룹"
 
         TXT_상점그룹.Items.Clear()
