@@ -1123,6 +1123,27 @@ Public Class DriverRefusalTests
         End Try
     End Sub
 
+    ' A refusal of a store of another agency is deleted from the agency's list like any other.
+    <Fact>
+    Public Sub DeletingARefusalOfAnotherAgencysStoreRemovesIt()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into lorneren_기사거부처리 (기사거부_상점소속, 기사거부_상점명, 거부기사_성명, 기사거부_기사소속, 관리코드) values (@p0, 'Alpha Pizza', 'Driver Kim', @p1, '대리점')", "S" & agency, agency)
+        Try
+            Using form As New ZENNENO.frm_E_기사거부_지사에서_등록_2019
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.ShowAgencySettingsButton.PerformClick()
+                Assert.Equal(1, form.RejectedShopGrid.RowCount)
+                form.RejectedShopGrid.Rows(0).Selected = True
+                Answering(DialogResult.OK, Sub() form.DeleteRejectMenuItem.PerformClick())
+                Assert.Equal(0, Rows("select * from lorneren_기사거부처리 where 기사거부_기사소속 = @p0", agency).Rows.Count)
+            End Using
+        Finally
+            Exec("delete from lorneren_기사거부처리 where 기사거부_기사소속 = @p0 or 기사거부_상점소속 = @p0", agency)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AddingWithNoDriverSelectedAsksForOneAndWritesNothing()
         AfterLogin()

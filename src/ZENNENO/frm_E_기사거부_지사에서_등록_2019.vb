@@ -407,8 +407,8 @@ Public Class frm_E_기사거부_지사에서_등록_2019
                     ' supplies its value here.
                     Str_선택상호 = RejectedShopGrid.Rows(I).Cells("거부상호명").Value.ToString.Trim
                     Str_기사성명 = RejectedShopGrid.Rows(I).Cells("거부기사_성명").Value.ToString.Trim
-                    Str_Panans_Gongjyuhanan = RejectedShopGrid.Rows(I).Cells("거부기사소속").Value.ToString.Trim
-                    Str_SelectedtSangho = RejectedShopGrid.Rows(I).Cells("거부상점소속").Value.ToString.Trim
+                    Str_Panans_Gongjyuhanan = RejectedShopGrid.Rows(I).Cells("거부상점소속").Value.ToString.Trim
+                    Str_SelectedtSangho = RejectedShopGrid.Rows(I).Cells("거부기사소속").Value.ToString.Trim
                     Dim Bl_삭제_해당거래처 As Boolean = False
                     If ReportBuilder.FailedCount = 1 Then
                         Bl_삭제_해당거래처 = True
