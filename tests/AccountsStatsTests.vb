@@ -981,7 +981,37 @@ Public Class StoreHistoryStatisticsTests
 
 End Class
 
-'' The main screen opens the store banner notices (main.vb: My.Forms.
+'' The store receipt history (Frm_0_통계_1_상점접수내역보기) lists the day's recent delivery orders as
+' it opens; seen from the office, it leaves the drivers out.
+<Collection("Screens")>
+Public Class StoreReceiptHistoryTests
+
+    <Fact>
+    Public Sub OpeningListsTheDaysOrders()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        AppGlobals.GlobalState.B_사무실에서보기 = True
+        Dim order As String = Unique("O")
+        Exec("insert into view_최근배달주문 (주문번호, 주문일시) values (@p0, @p1)", order, Date.Today.ToString("yyyy-MM-dd") & " 10:00:00")
+        Try
+            Using form As New ZENNENO.Frm_0_통계_1_상점접수내역보기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim until As DateTime = DateTime.Now.AddSeconds(5)
+                Do While form.DataWorker.IsBusy AndAlso DateTime.Now < until
+                    Pump(50)
+                Loop
+                Pump(100)
+                Assert.Contains(GridText(form.StoreOrderSourceGrid), Function(r) r(0) = order)
+            End Using
+        Finally
+            AppGlobals.GlobalState.B_사무실에서보기 = False
+            Exec("delete from view_최근배달주문 where 주문번호 = @p0", order)
+        End Try
+    End Sub
+
+End Class
+
+' The main screen opens the store banner notices (main.vb: My.Forms.
 ' frm_0_설정_E_상점_배너광고만들기_20240811.ShowDialog()).
 <Collection("Screens")>
 Public Class StoreBannerTests

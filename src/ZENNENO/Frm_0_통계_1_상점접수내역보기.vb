@@ -88,9 +88,8 @@ Public Class Frm_0_통계_1_상점접수내역보기
             DriverPanel.Visible = True
         End If
 
-        ' Single quotes in the database name are doubled before the text is joined onto the date
-        ' condition.
-        S_추가쿼리 = "님 접수[" & GlobalState.DatabaseName.Replace("'", "''") & "]"
+        ' The title names the database; S_추가쿼리 stays empty, so only the date condition is used.
+        Me.Text = "님 접수[" & GlobalState.DatabaseName & "]"
 
         If GlobalState.B_사무실에서보기 = True Then
 
