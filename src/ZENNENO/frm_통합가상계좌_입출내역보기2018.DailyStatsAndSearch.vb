@@ -324,11 +324,12 @@ Namespace ZENNENO
 
             i_일수 = DateDiff(DateInterval.Day, 변수_기본날짜, 변수_종료날짜)
 
-            ' This view allows at most 7 days, and the end box is rewritten to start plus 7.
+            ' This view allows at most 7 days; the end box and the query's end are set to start plus 7.
             If i_일수 > 7 Then
                 MsgBox(StringTable.StringTable.GetResourceString(973400), vbCritical)
                 변수_종료날짜 = DateAdd(StringTable.StringTable.GetResourceString(973448), 7, 변수_기본날짜)
                 EndDateMaskBox().Text = 변수_종료날짜
+                END_YMD = 변수_종료날짜
             End If
 
             s_쿼리 = ""
