@@ -263,6 +263,33 @@ Public Class StartAndMainScreenTests
         Assert.Equal("", main.RowCopyValues(5))
     End Sub
 
+    ' The balance settings save takes each amount from its own box: the fourth amount is the fourth
+    ' box's, not the third's. The stored settings start at 0 (the text ones are empty until set,
+    ' and an empty one cannot be compared with a number). The hidden strings are empty here, so the
+    ' batch it sends fails.
+    <Fact>
+    Public Sub TheBalanceSettingsSaveTakesTheFourthAmountFromTheFourthBox()
+        AfterLogin()
+        AppGlobals.GlobalState.AmountSetting3 = "0"
+        AppGlobals.GlobalState.AmountSetting4 = "0"
+        AppGlobals.GlobalState.QuantitySetting = "0"
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        main.AmountInput1 = New NumberInputControl.NumberInput()
+        main.AmountInput2 = New NumberInputControl.NumberInput()
+        main.AmountInput3 = New NumberInputControl.NumberInput With {.Text = "300"}
+        main.AmountInput4 = New NumberInputControl.NumberInput With {.Text = "400"}
+        main.quantityInput2 = New NumberInputControl.NumberInput()
+        main.BalanceInput = New NumberInputControl.NumberInput()
+        main.TotalInput = New NumberInputControl.NumberInput()
+        main.DiscountInput2 = New NumberInputControl.NumberInput()
+        main.ActiveCheck = New CheckBox()
+        Dim save As Reflection.MethodInfo = MainScreenHandler("SaveSettingsClick")
+
+        Answering(DialogResult.OK, Sub() save.Invoke(main, New Object() {Nothing, EventArgs.Empty}))
+        Assert.Equal("300", AppGlobals.GlobalState.AmountSetting3)
+        Assert.Equal("400", AppGlobals.GlobalState.AmountSetting4)
+    End Sub
+
     ' The store-charge box answered No: the box goes back unticked after the one question, and the
     ' change back asks nothing. (The handler is wired to the box's change as the screen wires it;
     ' the wiring stops after three changes so that a repeated question cannot go on for ever.)

@@ -20,7 +20,7 @@ Partial Public Class frm_0_0대리점관리자용
         Dim amount2 As Integer = CInt(Val(StringTable.StringTable.GetResourceString(796664) & AmountInput2().TextNoComma))
         amount1 = CInt(Val(AmountInput1().TextNoComma))
         amount3 = CInt(Val(StringTable.StringTable.GetResourceString(796670) & AmountInput3().TextNoComma))
-        amount4 = CInt(Val(StringTable.StringTable.GetResourceString(796676) & AmountInput3().TextNoComma))
+        amount4 = CInt(Val(StringTable.StringTable.GetResourceString(796676) & AmountInput4().TextNoComma))
         quantity = CInt(Val(StringTable.StringTable.GetResourceString(796682) & GetQuantityInput6().TextNoComma))
         ' These stay Double for the comparison below. A typed 10.4 against a stored 10 counts as a
         ' change, and CInt later stores 10.
