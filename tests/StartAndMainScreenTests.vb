@@ -290,6 +290,31 @@ Public Class StartAndMainScreenTests
         Assert.Equal("400", AppGlobals.GlobalState.AmountSetting4)
     End Sub
 
+    ' The mouse down on the slip grid with several lines selected keeps the count in slot 0 and
+    ' each selected line's key after it, the first line's too.
+    <Fact>
+    Public Sub TheMouseDownOnSeveralLinesKeepsEveryLinesKeyAfterTheCount()
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        Dim fields As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim keys(100) As Integer
+        GetType(ZENNENO.frm_0_0대리점관리자용).GetField("_keyColumnIndexes", fields).SetValue(main, keys)
+        GetType(ZENNENO.frm_0_0대리점관리자용).GetField("_selectedStatusCode", fields).SetValue(main, 1)
+        main.gridContextMenu = New ContextMenuStrip()
+        main.accountGrid = New DataGridView With {.AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = True}
+        main.accountGrid.Columns.Add("교육센타번호", "")
+        For Each key As String In {"11", "22", "33"}
+            main.accountGrid.Rows.Add(key)
+        Next
+        For Each row As DataGridViewRow In main.accountGrid.Rows
+            row.Selected = True
+        Next
+        Dim mouseDown As Reflection.MethodInfo = MainScreenHandler("HandleGridMouseDown")
+
+        mouseDown.Invoke(main, New Object() {main.accountGrid, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+        Assert.Equal(3, keys(0))
+        Assert.Equal({11, 22, 33}, keys.Skip(1).Take(3).OrderBy(Function(k) k).ToArray())
+    End Sub
+
     ' The store-charge box answered No: the box goes back unticked after the one question, and the
     ' change back asks nothing. (The handler is wired to the box's change as the screen wires it;
     ' the wiring stops after three changes so that a repeated question cannot go on for ever.)

@@ -186,9 +186,9 @@ Partial Public Class frm_0_0대리점관리자용
                 Next
             Next
 
-            ' _keyColumnIndexes must be at least as long as the remaining selection.
+            ' _keyColumnIndexes must be longer than the remaining selection.
             For i = 0 To GetAccountGrid().SelectedRows.Count - 1
-                _keyColumnIndexes(i) = GetAccountGrid().SelectedRows(i).Cells("교육센타번호").Value
+                _keyColumnIndexes(i + 1) = GetAccountGrid().SelectedRows(i).Cells("교육센타번호").Value
             Next
 
             ' Slot 0 is overwritten with the row count (3 rows gives 3). Values from the rows
