@@ -39,7 +39,7 @@ Public Class frm_SMS충전하기
         On Error Resume Next
         Call 대리점리스트읽어오기()
         Call 대리점잔액읽어오기()
-        AppGlobals.GlobalState.DatabaseName = AgencyGrid.CurrentRow.Cells(5).Value.ToString
+        AppGlobals.GlobalState.DatabaseName = AgencyGrid.CurrentRow.Cells(0).Value.ToString
         Call 포인트내역보기()
     End Sub
 
