@@ -128,3 +128,12 @@ Public Class LeafDialogTests
         End Using
     End Sub
 End Class
+
+' The script helpers' parsing: a tag's value is the quoted text after tag=.
+Public Class ScriptHelpersTests
+    <Fact>
+    Public Sub TheTagValueIsTheTextBetweenTheQuotesAfterTheTag()
+        Assert.Equal("1.2.3", ScriptTools.Helpers.ExtractTagValue("<item version=""1.2.3"" file=""a.exe""/>", "version"))
+        Assert.Equal("a.exe", ScriptTools.Helpers.ExtractTagValue("<item version=""1.2.3"" file=""a.exe""/>", "file"))
+    End Sub
+End Class

@@ -798,13 +798,13 @@ Module Helpers
         start = strSource.IndexOf(strTag & "=""")
         If start < 0 Then Return ""
 
-        [end] = strSource.IndexOf("""", start)
+        [end] = strSource.IndexOf("""", start + strTag.Length + 2)
         If [end] < 0 Then Return ""
 
         Dim strResult As String
         Dim StartOffset As Integer
 
-        StartOffset = start + strTag.Length + 1
+        StartOffset = start + strTag.Length + 2
         strResult = strSource.Substring(StartOffset, [end] - StartOffset)
 
         Return strResult
