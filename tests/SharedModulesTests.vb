@@ -196,6 +196,48 @@ Public Class SharedModulesTests
         Assert.True(ZENNENO.FormAliases.LastLoginForm.SaveLastLoginWhenDiffernt("서버2", agency, ""))
     End Sub
 
+    ' The upgrade moves the program aside before it downloads the new one, and moves it back when
+    ' that download fails. The program's path ends in "\AutoUpgrade.exe", as on Windows; a local
+    ' server answers a newer version and has no program to give.
+    <Fact>
+    Public Sub AFailedUpgradeDownloadLeavesTheProgramInPlace()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Dim exe As String = folder & "/app\AutoUpgrade.exe"
+        IO.File.WriteAllText(exe, "old")
+        Dim port As Integer = New Random().Next(20000, 30000)
+        Using listener As New Net.HttpListener()
+            listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            listener.Start()
+            Threading.Tasks.Task.Run(Sub()
+                                                       While listener.IsListening
+                                                           Dim context As Net.HttpListenerContext
+                                                           Try
+                                                               context = listener.GetContext()
+                                                           Catch
+                                                               Exit While
+                                                           End Try
+                                                           If context.Request.Url.AbsolutePath = "/version" Then
+                                                               Dim body As Byte() = Text.Encoding.ASCII.GetBytes("2.0")
+                                                               context.Response.OutputStream.Write(body, 0, body.Length)
+                                                           Else
+                                                               context.Response.StatusCode = 404
+                                                           End If
+                                                           context.Response.Close()
+                                                       End While
+                                                   End Sub)
+            Using form As New ZENNENO.frmAutoUpgrade1(), closer As New OpenDialogCloser()
+                Dim upgrade = GetType(ZENNENO.frmAutoUpgrade1).GetMethod("_HttpCopyUpgradeExeFilesAndExecUpgrade", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Dim url As String = "http://127.0.0.1:" & port & "/"
+                Assert.False(CBool(upgrade.Invoke(form, {url & "version", IO.Path.Combine(folder, "version.lst"), url & "program", exe, "1.0"})))
+                Assert.Equal({"FLC를 새 프로그램으로 바꾸는데 실패하였습니다."}, closer.Messages.ToArray())
+            End Using
+            listener.Stop()
+        End Using
+        Assert.Equal("old", IO.File.ReadAllText(exe))
+        IO.Directory.Delete(folder, True)
+    End Sub
+
     ' The password dialog hands the typed text on, and each caller reads it under its own name.
     <Fact>
     Public Sub ThePasswordDialogHandsTheTypedTextToEveryCallersName()

@@ -258,7 +258,7 @@ Public Class frmAutoUpgrade1
         Try
             sBakFileName = sLocalExeFilePath
 
-            sVersionBakFileName = sLocalExeFilePath.Replace("\\AutoUpgrade.exe", "\AutoUpgrade_Ver.LST")
+            sVersionBakFileName = sLocalExeFilePath.Replace("\AutoUpgrade.exe", "\AutoUpgrade_Ver.LST")
 
             bRet = ScriptTools.Helpers.DownloadFile(sUpgradeVersionFileHttpPath, sLocalVersionFilePath)
             If (bRet = False) Then
@@ -433,7 +433,7 @@ Public Class frmAutoUpgrade1
         Try
             sBakFileName = sLocalExeFilePath
 
-            sVersionBakFileName = sLocalExeFilePath.Replace("\\AutoUpgrade.exe", "\AutoUpgrade_Ver.LST")
+            sVersionBakFileName = sLocalExeFilePath.Replace("\AutoUpgrade.exe", "\AutoUpgrade_Ver.LST")
 
             m_sServerNmaeInLastInfo = StringTable.StringTable.GetResourceString(1319340)
 
