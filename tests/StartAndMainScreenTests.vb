@@ -264,15 +264,10 @@ Public Class StartAndMainScreenTests
     End Sub
 
     ' The balance settings save takes each amount from its own box: the fourth amount is the fourth
-    ' box's, not the third's. The stored settings start at 0 (the text ones are empty until set,
-    ' and an empty one cannot be compared with a number). The hidden strings are empty here, so the
-    ' batch it sends fails.
+    ' box's, not the third's. The hidden strings are empty here, so the batch it sends fails.
     <Fact>
     Public Sub TheBalanceSettingsSaveTakesTheFourthAmountFromTheFourthBox()
         AfterLogin()
-        AppGlobals.GlobalState.AmountSetting3 = "0"
-        AppGlobals.GlobalState.AmountSetting4 = "0"
-        AppGlobals.GlobalState.QuantitySetting = "0"
         Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
         main.AmountInput1 = New NumberInputControl.NumberInput()
         main.AmountInput2 = New NumberInputControl.NumberInput()
@@ -286,8 +281,8 @@ Public Class StartAndMainScreenTests
         Dim save As Reflection.MethodInfo = MainScreenHandler("SaveSettingsClick")
 
         Answering(DialogResult.OK, Sub() save.Invoke(main, New Object() {Nothing, EventArgs.Empty}))
-        Assert.Equal("300", AppGlobals.GlobalState.AmountSetting3)
-        Assert.Equal("400", AppGlobals.GlobalState.AmountSetting4)
+        Assert.Equal(300, AppGlobals.GlobalState.AmountSetting3)
+        Assert.Equal(400, AppGlobals.GlobalState.AmountSetting4)
     End Sub
 
     ' The mouse down on the slip grid with several lines selected keeps the count in slot 0 and

@@ -918,7 +918,7 @@ Module GlobalState
     Public strSQL_Log As String = ""
     Public g_선택된주소 As String = ""
     Public UserGroupCode As String = ""
-    Public AmountSetting3 As String = ""
+    Public AmountSetting3 As Integer = 0
     Public gsSQL As String = ""
     Public ShareCode As String = ""
     Public sqlconnect_address As String = ""
@@ -1167,8 +1167,8 @@ Module GlobalState
     Public I_차감방법 As Integer = 0
     Public I_지번검색횟수 As Integer = 0
     Public ExtraFilterCode As String = ""
-    Public AmountSetting4 As String = ""
-    Public QuantitySetting As String = ""
+    Public AmountSetting4 As Integer = 0
+    Public QuantitySetting As Integer = 0
     Public SortMode As Integer = 0
     Public gb_15종차이리스트_첫번째_팝업화면_여부 As Boolean = False
     Public g_업체명 As String = ""
