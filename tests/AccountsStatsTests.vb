@@ -981,7 +981,7 @@ Public Class StoreHistoryStatisticsTests
 
 End Class
 
-'' The store receipt history (Frm_0_통계_1_상점접수내역보기) lists the day's recent delivery orders as
+' The store receipt history (Frm_0_통계_1_상점접수내역보기) lists the day's recent delivery orders as
 ' it opens; seen from the office, it leaves the drivers out.
 <Collection("Screens")>
 Public Class StoreReceiptHistoryTests
