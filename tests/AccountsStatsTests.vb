@@ -274,6 +274,32 @@ Public Class CardAmountEntryTests
         End Try
     End Sub
 
+    ' When the dialog opens again with "immediate" left checked, the saved delay takes its option;
+    ' the chosen and default delays stay as the order has them.
+    <Fact>
+    Public Sub ReopeningOnASavedDelay_KeepsTheChosenAndDefaultDelay()
+        Prepare(0)
+        Try
+            Using form As New ZENNENO.frm_카드결제금액입력
+                form.ImmediateDelayRadio.Checked = True
+                AppGlobals.GlobalState.InitialMode = 2
+                AppGlobals.GlobalState.SavedDelay = 10
+                AppGlobals.GlobalState.SelectedDelay = 10
+                AppGlobals.GlobalState.DefaultDelay = 10
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.True(form.Delay10Radio.Checked)
+                Assert.Equal(10, AppGlobals.GlobalState.SelectedDelay)
+                Assert.Equal(10, AppGlobals.GlobalState.DefaultDelay)
+            End Using
+        Finally
+            AppGlobals.GlobalState.InitialMode = 1
+            AppGlobals.GlobalState.SavedDelay = 0
+            AppGlobals.GlobalState.SelectedDelay = 0
+            AppGlobals.GlobalState.DefaultDelay = 0
+            AppGlobals.GlobalState.DelayChanged = False
+        End Try
+    End Sub
+
 End Class
 
 ' The card-terminal registration screens that store management opens (frm_0_0_상점관리A.
@@ -955,6 +981,36 @@ Public Class StoreHistoryStatisticsTests
 
 End Class
 
+' The store receipt history (Frm_0_통계_1_상점접수내역보기) lists the day's recent delivery orders as
+' it opens; seen from the office, it leaves the drivers out.
+<Collection("Screens")>
+Public Class StoreReceiptHistoryTests
+
+    <Fact>
+    Public Sub OpeningListsTheDaysOrders()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        AppGlobals.GlobalState.B_사무실에서보기 = True
+        Dim order As String = Unique("O")
+        Exec("insert into view_최근배달주문 (주문번호, 주문일시) values (@p0, @p1)", order, Date.Today.ToString("yyyy-MM-dd") & " 10:00:00")
+        Try
+            Using form As New ZENNENO.Frm_0_통계_1_상점접수내역보기
+                Answering(DialogResult.OK, Sub() form.Show())
+                Dim until As DateTime = DateTime.Now.AddSeconds(5)
+                Do While form.DataWorker.IsBusy AndAlso DateTime.Now < until
+                    Pump(50)
+                Loop
+                Pump(100)
+                Assert.Contains(GridText(form.StoreOrderSourceGrid), Function(r) r(0) = order)
+            End Using
+        Finally
+            AppGlobals.GlobalState.B_사무실에서보기 = False
+            Exec("delete from view_최근배달주문 where 주문번호 = @p0", order)
+        End Try
+    End Sub
+
+End Class
+
 ' The main screen opens the store banner notices (main.vb: My.Forms.
 ' frm_0_설정_E_상점_배너광고만들기_20240811.ShowDialog()).
 <Collection("Screens")>
@@ -1036,6 +1092,22 @@ Public Class StoreBannerTests
         End Try
     End Sub
 
+    ' Opening lists the groups of the agency's stores, each once, with a blank entry last.
+    <Fact>
+    Public Sub OpeningListsTheGroupsOfTheAgencysStores()
+        Dim agency As String = Unique("AG")
+        Exec("insert into A_상점 (s_상점명, s_대리점, s_상점그룹) values ('Alpha Pizza', @p0, 'G1')", agency)
+        Exec("insert into A_상점 (s_상점명, s_대리점, s_상점그룹) values ('Beta Chicken', @p0, 'G1')", agency)
+        Exec("insert into A_상점 (s_상점명, s_대리점, s_상점그룹) values ('Other Shop', @p0, 'G9')", "X" & agency)
+        Try
+            Using form As ZENNENO.frm_0_설정_E_상점_배너광고만들기_20240811 = Open(agency)
+                Assert.Equal({"G1", ""}, form.TXT_상점그룹.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray())
+            End Using
+        Finally
+            Exec("delete from A_상점 where s_대리점 in (@p0, @p1)", agency, "X" & agency)
+        End Try
+    End Sub
+
 End Class
 
 ' The main screen's settings open the branch's driver refusals (frm_0_0대리점관리자용.MenuButtonAndSlipActions.vb:
@@ -1078,6 +1150,27 @@ Public Class DriverRefusalTests
             Exec("delete from lorneren_기사거부처리 where 기사거부_기사소속 = @p0 or 기사거부_상점소속 = @p0", agency)
             Exec("delete from lorneren_기사명단 where 기사_소속대리점 = @p0", agency)
             Exec("delete from STORE where AD_LICENSE = @p0", agency)
+        End Try
+    End Sub
+
+    ' A refusal of a store of another agency is deleted from the agency's list like any other.
+    <Fact>
+    Public Sub DeletingARefusalOfAnotherAgencysStoreRemovesIt()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into lorneren_기사거부처리 (기사거부_상점소속, 기사거부_상점명, 거부기사_성명, 기사거부_기사소속, 관리코드) values (@p0, 'Alpha Pizza', 'Driver Kim', @p1, '대리점')", "S" & agency, agency)
+        Try
+            Using form As New ZENNENO.frm_E_기사거부_지사에서_등록_2019
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.ShowAgencySettingsButton.PerformClick()
+                Assert.Equal(1, form.RejectedShopGrid.RowCount)
+                form.RejectedShopGrid.Rows(0).Selected = True
+                Answering(DialogResult.OK, Sub() form.DeleteRejectMenuItem.PerformClick())
+                Assert.Equal(0, Rows("select * from lorneren_기사거부처리 where 기사거부_기사소속 = @p0", agency).Rows.Count)
+            End Using
+        Finally
+            Exec("delete from lorneren_기사거부처리 where 기사거부_기사소속 = @p0 or 기사거부_상점소속 = @p0", agency)
         End Try
     End Sub
 

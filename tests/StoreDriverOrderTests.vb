@@ -296,6 +296,43 @@ Public Class StoreManagementTests
             AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A = 0
         End Using
     End Sub
+
+    ' A No to the map-stores question keeps the option off, and its button shows it off again,
+    ' with the send setting that goes with it.
+    <Fact>
+    Public Sub ANoToTheMapStoresQuestion_ShowsTheOptionOffAgain()
+        Using run As New ScreenRun
+            AppGlobals.GlobalState.g_sales_Sw_GPRS = 0
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A = 0
+            run.Answer = DialogResult.No
+
+            form.해당버턴_표시하기_상점_2025("SMS발송")
+
+            Assert.Equal(0, AppGlobals.GlobalState.g_Admin할증영역_Set_1지도불러옴_01미정_상점관리A)
+            Assert.Equal(0, AppGlobals.GlobalState.SmsSendSetting)
+        End Using
+    End Sub
+
+    ' Ticking only the pickup-van support and saving writes its deduction row, which is not
+    ' marked as a VAT deduction.
+    <Fact>
+    Public Sub TickingPickupVanSupport_WritesADeductionRowNotMarkedAsVat()
+        Using run As New ScreenRun
+            Dim db As ZENNENO.DBClass = DataAccess2.ServerRegistry.Server01
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            db.ExecuteSQL("delete from TBL_Sangcha_Temp")
+            form.GetPaidCheck.Checked = False
+            form.GetTaxableCheck.Checked = True
+
+            form.해당상점_부가세차감_내용기록()
+
+            Assert.Equal("N", db.GetOneValue("select 부가세 from TBL_Sangcha_Temp"))
+            db.ExecuteSQL("delete from TBL_Sangcha_Temp")
+        End Using
+    End Sub
 End Class
 
 <Collection("Core screens")>
@@ -1009,6 +1046,25 @@ Public Class QuickErrandTests
 
             Assert.NotNull(form.HistoryGrid.DataSource)
             Assert.Equal(1, mode.GetValue(form))
+        End Using
+    End Sub
+
+    ' On the drop-off customers, ticking the pickup customers goes on to read and list the
+    ' customers again: the drop-off list shown is not kept (the customer list is empty here, so
+    ' the new list is empty).
+    <Fact>
+    Public Sub TickingPickupCustomers_FromTheDropoffCustomers_ListsThemAgain()
+        Using run As New ScreenRun
+            DataAccess2.ServerRegistry.Server01.ExecuteSQL("delete from 고객리스트")
+            Dim form As New ZENNENO.frm_41_퀵심부름_2023
+            run.Open(form)
+            form.DropoffCustomerRadio.Checked = True
+            form.PickupDropoffAllGrid.Columns.Add("c0", "c0")
+            form.PickupDropoffAllGrid.Rows.Add("drop-off customer")
+
+            form.PickupCustomerRadio.Checked = True
+
+            Assert.Equal(0, form.PickupDropoffAllGrid.Rows.Cast(Of DataGridViewRow)().Count(Function(row) Not row.IsNewRow))
         End Using
     End Sub
 
