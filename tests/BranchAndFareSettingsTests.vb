@@ -857,7 +857,8 @@ Public Class BranchAndFareScreenJobTests
                         onClick.Invoke(form.CloseButton, New Object() {EventArgs.Empty})
                     End Try
                 End Sub
-            timer.Start()
+            ' The clicks wait for the dialog to be shown: its load pumps messages (DoEvents).
+            AddHandler form.Shown, Sub() timer.Start()
             CountMessages(Sub() form.시작("옵션대리점", 2))
         End Using
         form.Dispose()
