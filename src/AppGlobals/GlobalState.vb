@@ -2780,7 +2780,8 @@ Module GlobalState
     End Property
     ''' <summary>
     ''' The rename dialogs (frm_기사_이름_변경, frm_대리점_이름_변경) and the login's settings read hand their
-    ''' results to the callers, and the dealer rename dialog gets the dealer's name, under these names: one value each.
+    ''' results to the callers, and the dealer rename dialog gets the dealer's name, under these
+    ''' names: one value each.
     ''' </summary>
     Public Property G_기사_변경여부 As Boolean
         Get
