@@ -136,4 +136,11 @@ Public Class ScriptHelpersTests
         Assert.Equal("1.2.3", ScriptTools.Helpers.ExtractTagValue("<item version=""1.2.3"" file=""a.exe""/>", "version"))
         Assert.Equal("a.exe", ScriptTools.Helpers.ExtractTagValue("<item version=""1.2.3"" file=""a.exe""/>", "file"))
     End Sub
+
+    ' A syllable composed of an initial, a vowel and a final is the syllable they make.
+    <Fact>
+    Public Sub ComposingJamoGivesTheirSyllable()
+        Assert.Equal("나", ScriptTools.Helpers.ComposeSyllable("ㄴ", "ㅏ", ""))
+        Assert.Equal("히", ScriptTools.Helpers.ComposeSyllable("ㅎ", "ㅣ", ""))
+    End Sub
 End Class
