@@ -142,5 +142,7 @@ Public Class ScriptHelpersTests
     Public Sub ComposingJamoGivesTheirSyllable()
         Assert.Equal("나", ScriptTools.Helpers.ComposeSyllable("ㄴ", "ㅏ", ""))
         Assert.Equal("히", ScriptTools.Helpers.ComposeSyllable("ㅎ", "ㅣ", ""))
+        Assert.Equal("각", ScriptTools.Helpers.ComposeSyllable("ㄱ", "ㅏ", "ㄱ"))
+        Assert.Equal("힣", ScriptTools.Helpers.ComposeSyllable("ㅎ", "ㅣ", "ㅎ"))
     End Sub
 End Class

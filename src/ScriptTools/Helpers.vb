@@ -159,7 +159,7 @@ Module Helpers
 
         ChoCode = ChoseongJamo.IndexOf(Cho) * 588
         JungCode = JungseongJamo.IndexOf(Jung) * 28
-        JongCode = JongseongJamo.IndexOf(Jong)
+        If Jong <> "" Then JongCode = JongseongJamo.IndexOf(Jong) + 1
 
         BaseCode = 44032
         ResultHangul = ChrW(BaseCode + ChoCode + JungCode + JongCode).ToString
