@@ -147,6 +147,31 @@ Public Class SharedModulesTests
         End Try
     End Sub
 
+    ' The update the delayed command sends ends the item's active rows: run on the unit's detail
+    ' table, it clears is_aktif and gives tgl_akhir the day of the change.
+    <Fact>
+    Public Sub TheDelayedCommandsUpdateEndsTheItemsRowsToday()
+        ServerLauncher.ServerSetup.Configure()
+        Dim item As String = "물품" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim savedUnit = GlobalState.ServiceUnitId
+        GlobalState.ServiceUnitId = 13
+        Dim start As New Diagnostics.ProcessStartInfo("mosquitto_sub", "-h 127.0.0.1 -p 1883 -C 1 -W 5 -F %p -t ""DELETE sda_fktk_pemdajaan_detil_13 WHERE sda_barang_id='" & item & "'""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        ServerRegistry.Database.ExecuteSQL("create table sda_fktk_pemdajaan_detil_13 (sda_barang_id nvarchar(50) NULL, is_aktif int NULL, tgl_akhir datetime NULL)")
+        Try
+            ServerRegistry.Database.ExecuteSQL("insert into sda_fktk_pemdajaan_detil_13 (sda_barang_id, is_aktif) values ('" & item & "', 1)")
+            Using subscriber As Diagnostics.Process = Diagnostics.Process.Start(start)
+                Threading.Thread.Sleep(1000)   ' until it has subscribed
+                RecordLoader.SubmitDelayedCommand(item, 1, 2)
+                Assert.True(subscriber.WaitForExit(10000))
+                Assert.Equal(1L, ServerRegistry.Database.ExecuteSQL(subscriber.StandardOutput.ReadToEnd()))
+            End Using
+            Assert.Equal(Today, CDate(ServerRegistry.Database.GetOneValue("select tgl_akhir from sda_fktk_pemdajaan_detil_13 where is_aktif = 0")).Date)
+        Finally
+            ServerRegistry.Database.ExecuteSQL("drop table sda_fktk_pemdajaan_detil_13")
+            GlobalState.ServiceUnitId = savedUnit
+        End Try
+    End Sub
+
     ' The statements of the agency-funded charge (ReportBuilder's BuildAndRunQuery2,
     ' BuildAndRunSummary, BuildAndRunQuery and BuildAndRunStatement) double the quotes of the memo
     ' with the typed text, the codes and the date, as the module's other statements do: a memo with

@@ -105,7 +105,7 @@ Partial Module RecordLoader
         deleteSql = "DELETE sda_fktk_pemdajaan_detil_" & serviceUnitText & " WHERE sda_barang_id='" & Replace(itemId, "'", "''") & "'"
         updateSql = "UPDATE  sda_fktk_pemdajaan_detil_" & serviceUnitText & " SET" & vbCrLf
         updateSql = updateSql & " is_aktif=0," & vbCrLf
-        updateSql = updateSql & " tgl_akhir=" & AppGlobals.GlobalState.DocumentCategoryId & vbCrLf
+        updateSql = updateSql & " tgl_akhir=GETDATE()" & vbCrLf
         updateSql = updateSql & "WHERE sda_barang_id='" & Replace(itemId, "'", "''") & "' AND is_aktif=1" & vbCrLf
         Mqtt.Bridge.MqttService.SendCommands(deleteSql, updateSql)
         DataAccess2.ServerRegistry.Database.CloseReader(connection, reader)
