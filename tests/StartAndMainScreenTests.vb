@@ -376,4 +376,32 @@ Public Class StartAndMainScreenTests
         End Try
     End Sub
 
+    ' The agency charge history lists the charges between the start and the end date the user
+    ' entered: a charge of January is not added to the March total. (The screen's table is made
+    ' here for the test.)
+    <Fact>
+    Public Sub TheAgencyChargeHistoryListsTheEnteredDatesOnly()
+        AfterLogin()
+        Dim agency As String = AppGlobals.GlobalState.DatabaseName
+        AppGlobals.GlobalState.DatabaseName = "7001"
+        Exec("create table cing2140t (mbrn111 int NULL, mbrn112 nvarchar(50) NULL, cing214 nvarchar(10) NULL, cing212 int NULL, cing211 int NULL, regdate datetime NULL, cing215 nvarchar(50) NULL)")
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        Try
+            Exec("insert into cing2140t values (7001, 'A1', '1', 100, 1, '2024-03-03 10:00', ''), (7001, 'A1', '1', 900, 9, '2024-01-10 10:00', '')")
+            main.SelectionLabel = New Label()
+            main.statusLabel10 = New Label()
+            main.activeCheckBox5 = New CheckBox()
+            main.dgvTOPUP_SOLD = New DataGridView With {.AllowUserToAddRows = False, .BindingContext = New BindingContext()}
+            main.FourthMaskedTextBox = New MaskedTextBox With {.Text = "2024-03-01"}
+            main.FifthMaskedTextBox = New MaskedTextBox With {.Text = "2024-03-05"}
+
+            main.대리점충전내역보기20160520()
+            Assert.Equal(1, main.dgvTOPUP_SOLD.RowCount)
+            Assert.Equal(100, CInt(main.dgvTOPUP_SOLD.Rows(0).Cells("충전금액").Value))
+        Finally
+            Exec("drop table cing2140t")
+            AppGlobals.GlobalState.DatabaseName = agency
+        End Try
+    End Sub
+
 End Class

@@ -217,6 +217,7 @@ Partial Public Class frm_0_0대리점관리자용
                             & " from cing2140t " _
                             & " WHERE mbrn111 = " & AppGlobals.GlobalState.DatabaseName & " " _
                             & ls금액종류 _
+                            & " AND regdate >= '" & SqlQuote(lskd충전시작) & "' AND regdate <= '" & SqlQuote(lksk충전종료) & "'" _
                             & " group by mbrn111,mbrn112,cing215,RIGHT(cing214,1)" _
                             & " order by mbrn112 ,max( regdate) desc"
 
@@ -278,6 +279,7 @@ Partial Public Class frm_0_0대리점관리자용
                             & " from cing2140t " _
                             & " WHERE mbrn111 = " & AppGlobals.GlobalState.DatabaseName & " " _
                             & ls금액종류 _
+                            & " AND regdate >= '" & SqlQuote(lskd충전시작) & "' AND regdate <= '" & SqlQuote(lksk충전종료) & "'" _
                             & " group by mbrn111,mbrn112,RIGHT(cing214,1),cing215" _
                             & " order by mbrn112 ,max( regdate) desc"
 
