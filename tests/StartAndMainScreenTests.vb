@@ -404,4 +404,32 @@ Public Class StartAndMainScreenTests
         End Try
     End Sub
 
+    ' Reading the selected rider into the fields: a rider whose option cells are empty gets those
+    ' options off, not the options of the rider read before.
+    <Fact>
+    Public Sub ARiderWithEmptyOptionCellsDoesNotKeepThePreviousRidersOptions()
+        Dim main As ZENNENO.frm_0_0대리점관리자용 = MainScreenWithoutConstructor()
+        main.gridResults = New DataGridView With {.AllowUserToAddRows = False}
+        For i As Integer = 0 To 23
+            main.gridResults.Columns.Add("c" & i, "")
+        Next
+        Dim options As String() = {"블루_심야운영요금제옵션사용_20211213", "우천_요금제할증옵션대상_20220203", "주간하이킥사용설정2024", "우천하이킥사용설정2024"}
+        For Each name As String In options
+            main.gridResults.Columns.Add(name, name)
+        Next
+        main.gridResults.Rows.Add(Enumerable.Range(0, 28).Select(Function(i) CObj(If(i < 24, "A", "1"))).ToArray())
+        main.gridResults.Rows.Add(Enumerable.Range(0, 28).Select(Function(i) If(i < 24, CObj("B"), DBNull.Value)).ToArray())
+        Dim read As Func(Of Integer, Integer()) =
+            Function(row)
+                main.gridResults.CurrentCell = main.gridResults.Rows(row).Cells(0)
+                Using New OpenDialogCloser()
+                    main.기사_선택된_배달원자료_읽어오기()
+                End Using
+                Return {main.MaxFare, main.ConfirmFlag, main.AgFlag, main.BonusPoints}
+            End Function
+
+        Assert.Equal({1, 1, 1, 1}, read(0))
+        Assert.Equal({0, 0, 0, 0}, read(1))
+    End Sub
+
 End Class

@@ -245,9 +245,11 @@ Partial Public Class frm_0_0대리점관리자용
 
     Public Sub 기사_선택된_배달원자료_읽어오기()
         ' Any failing step is skipped and execution continues, for example a missing column, a
-        ' null cell or CInt on a non-number. The target of that step keeps its value from the
-        ' previously selected rider.
+        ' null cell or CInt on a non-number. The zone, certification, region, option flags and memo
+        ' are emptied first, so such a cell leaves them at 0 or "" rather than at the previously
+        ' selected rider's value; any other target of a failing step keeps its earlier value.
         On Error Resume Next
+        CurrentZone = 0 : AppGlobals.GlobalState.기사인증여부 = 0 : CurrentRegion = 0 : MaxFare = 0 : ConfirmFlag = 0 : SourcePath = "" : AgFlag = 0 : BonusPoints = 0
 
         ApplyButton().Visible = True  '20240620
 
