@@ -1092,6 +1092,36 @@ Public Class StoreBannerTests
         End Try
     End Sub
 
+    ' Editing a clicked notice and saving changes that notice's row (its A_번호), not a store
+    ' whose id reads the same as the notice's number.
+    <Fact>
+    Public Sub SavingAnEditedNoticeChangesThatNoticesRow()
+        Dim agency As String = Unique("AG")
+        Dim number As Integer = New Random().Next(100000, 999999)
+        Dim later As String = Date.Today.AddDays(5).ToString("yyyy-MM-dd")
+        Exec("insert into A_상점 (A_번호, s_조, s_상점명, a_시작일자, a_종료일자) values (@p0, @p1, 'Alpha Pizza', '2020-01-01', @p2)", number, agency, later)
+        Exec("insert into A_상점 (s_상점아이디, a_상점아이디, s_대리점, s_상점명) values (@p0, @p0, @p1, 'Beta Chicken')", CStr(number), agency)
+        Try
+            Using form As ZENNENO.frm_0_설정_E_상점_배너광고만들기_20240811 = Open(agency)
+                ' The row as the click reads it.
+                Dim clicked As New DataTable
+                For Each name As String In {"배너표시순서", "a_시작일자", "a_종료일자", "s_현재상점", "s_대리점", "A_번호", "a_상점상태"}
+                    clicked.Columns.Add(name)
+                Next
+                clicked.Rows.Add("Old text", "2020-01-01", later, "Alpha Pizza", agency, number, 1)
+                form.DBG_배너공지.DataSource = clicked
+                MouseUpOnCell(form.DBG_배너공지, 0, 0)
+                form.RTxt_공지내용.Text = "New text"
+                Answering(DialogResult.OK, Sub() form.Btn_저장하기.PerformClick())
+
+                Assert.Equal("변경", Rows("select b_작업 from A_상점 where A_번호 = @p0", number).Rows(0)(0).ToString())
+                Assert.Equal("", Rows("select b_작업 from A_상점 where a_상점아이디 = @p0", CStr(number)).Rows(0)(0).ToString())
+            End Using
+        Finally
+            Exec("delete from A_상점 where s_조 = @p0 or s_대리점 = @p0", agency)
+        End Try
+    End Sub
+
     ' Opening lists the groups of the agency's stores, each once, with a blank entry last.
     <Fact>
     Public Sub OpeningListsTheGroupsOfTheAgencysStores()

@@ -379,7 +379,7 @@ Public Class frm_0_설정_E_상점_배너광고만들기_20240811
 
         ssql명령문 = ssql명령문 & ssql_전송내용 & "b_작업 = '" & "변경" & "'"
 
-        ssql명령문 = ssql명령문 & " where a_상점아이디 = " & "'" & P_선택배너순번 & "'"
+        ssql명령문 = ssql명령문 & " where A_번호 = " & P_선택배너순번
 
         ' Only a return of -1 counts as failure. The push below runs either way.
         If Not DataAccess2.ServerRegistry.Database.ExecuteSQL(ssql명령문) = -1 Then
