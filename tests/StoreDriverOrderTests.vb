@@ -315,6 +315,21 @@ Public Class StoreManagementTests
         End Using
     End Sub
 
+    ' Picking a date in the address box leaves the second barcode box in its place: what the
+    ' save reads as field 29 is still that box's text.
+    <Fact>
+    Public Sub PickingADateInTheAddressBox_KeepsTheSecondBarcodeBox()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            Dim barcodeBox2 = form.GetBarcodeBox2
+
+            ScreenRun.Raise(form.AddressBox, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+
+            Assert.Same(barcodeBox2, form.GetBarcodeBox2)
+        End Using
+    End Sub
+
     ' Ticking only the pickup-van support and saving writes its deduction row, which is not
     ' marked as a VAT deduction.
     <Fact>

@@ -354,7 +354,6 @@ Partial Public Class frm_0_0_상점관리A
     Private Sub AddressBox_MouseClick(sender As Object, e As MouseEventArgs)
         Dim box As MaskedTextBox = Me.GetAddressBox()
         DatePicking.DatePickerHelper.PickDateIntoMaskedBox(box, StringTable.StringTable.GetResourceString(429774))
-        Me.SetBarcodeBox2(box)
     End Sub
 
 #Region "중요_선택된_상점자료_외에_현재의_text자료를_다른인덱스에_기록"
