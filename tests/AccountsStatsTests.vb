@@ -256,6 +256,27 @@ Public Class CardAmountEntryTests
         End Try
     End Sub
 
+    ' A level sum of 6 to 10 starts on the 10-minute option, so that option stays open; only
+    ' the immediate and 5-minute options are ruled out.
+    <Fact>
+    Public Sub ALevelSumOfSixToTenKeepsTheTenMinuteOptionOpen()
+        Prepare(0)
+        AppGlobals.GlobalState.DelayEnabled = True
+        AppGlobals.GlobalState.DelayLevel = 3
+        AppGlobals.GlobalState.BaseDelayLevel = 5
+        Try
+            Using form As New ZENNENO.frm_카드결제금액입력
+                Answering(DialogResult.OK, Sub() form.Show())
+                Assert.False(form.ImmediateDelayRadio.Enabled)
+                Assert.False(form.Delay5Radio.Enabled)
+                Assert.True(form.Delay10Radio.Enabled)
+            End Using
+        Finally
+            AppGlobals.GlobalState.DelayLevel = 0
+            AppGlobals.GlobalState.BaseDelayLevel = 0
+        End Try
+    End Sub
+
     ' InitialMode 2 puts the saved delivery time back on its option.
     <Fact>
     Public Sub ASavedFiveMinuteDelayChecksTheFiveMinuteOption()

@@ -140,7 +140,6 @@ Public Class frm_카드결제금액입력
                 Case 6 To 10
                     ImmediateDelayRadio.Enabled = False
                     Delay5Radio.Enabled = False
-                    Delay10Radio.Enabled = False
 
                 Case 11 To 15
                     ImmediateDelayRadio.Enabled = False
