@@ -741,6 +741,28 @@ Public Class OrderEntryTests
         End Using
     End Sub
 
+    ' A delivery time of 6 to 10 minutes starts on the 10-minute choice (초기배달시간선택), so it
+    ' rules out only the immediate and 5-minute choices.
+    <Fact>
+    Public Sub ADeliveryTimeOfSixToTenKeepsTheTenMinuteChoiceOpen()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(form)
+            AppGlobals.GlobalState.DelayLevel = 3
+            AppGlobals.GlobalState.BaseDelayLevel = 5
+            Try
+                ' Clicking a store row unlocks the tabs before its delay choices are shown.
+                form.GetMainTabControl.Enabled = True
+                form.지연시간표시하기()
+                Assert.False(form.GetDelay5Radio.Enabled)
+                Assert.True(form.GetDelay10Radio.Enabled)
+            Finally
+                AppGlobals.GlobalState.DelayLevel = 0
+                AppGlobals.GlobalState.BaseDelayLevel = 0
+            End Try
+        End Using
+    End Sub
+
     ' "Tax included" and "discount allowed" exclude each other: ticking one unticks the other.
     <Fact>
     Public Sub TaxIncludedAndDiscountAllowed_ExcludeEachOther()

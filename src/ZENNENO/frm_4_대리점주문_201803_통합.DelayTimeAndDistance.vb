@@ -47,7 +47,6 @@ Partial Public Class frm_4_대리점주문_201803_통합
 
             Case 6 To 10
                 GetDelayImmediateRadio().Enabled = False
-                GetDelay10Radio().Enabled = False
                 GetDelay5Radio().Enabled = False
 
             Case 11 To 15
