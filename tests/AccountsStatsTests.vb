@@ -1544,6 +1544,40 @@ Public Class StatisticsPeriodTests
         End Try
     End Sub
 
+    ' Ticking a reference item in the picker and confirming shows the driver that item belongs to.
+    <Fact>
+    Public Sub DriverHistoryTickedReferenceShowsItsDriver()
+        AfterLogin()
+        Dim branch As String = Unique("BR")
+        AppGlobals.GlobalState.DatabaseName = branch
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        AppSettings.Defaults.RetryCount = 1
+        Exec("insert into TB_기사정보 (기사번호, 등급, 작업변경일, 지사하위대리점명, 매장_지사소속_대리점명) values ('1001', 1, @p1, 'Sub One', @p0), ('1002', 1, @p1, 'Sub Two', @p0)", branch, Date.Today.AddHours(12))
+        Exec("insert into TB_기사적요선택 (기사번호, 적요, 작업변경일, 매장_지사소속_대리점명) values ('1002', 'Late', @p1, @p0)", branch, Date.Today.AddHours(12))
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
+        Try
+            Using form As New ZENNENO.Frm_00_통계_기사_입출상세내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.ChargeEndBox.Text = Date.Today.AddDays(1).ToString("yyyy-MM-dd")
+                Answering(DialogResult.OK, Sub() form.ChargeHistoryButton.PerformClick())
+                ' This Mono grid makes no columns for a source swapped under it; binding it again does.
+                Dim shown As BindingSource = CType(form.ChargeHistoryGrid.DataSource, BindingSource)
+                form.ChargeHistoryGrid.DataSource = Nothing
+                form.ChargeHistoryGrid.DataSource = shown
+                form.ReferenceToggleButton.PerformClick()
+                form.ReferenceSelectGrid.Rows(0).Cells(0).Value = True
+                form.ReferenceSelectConfirmButton.PerformClick()
+                Assert.Equal({"1002"}, shown.Cast(Of DataRowView)().Select(Function(row) CStr(row("기사번호"))).ToArray())
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            AppSettings.Defaults.RetryCount = 0
+            Exec("delete from TB_기사정보 where 매장_지사소속_대리점명 = @p0", branch)
+            Exec("delete from TB_기사적요선택 where 매장_지사소속_대리점명 = @p0", branch)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StoreTaxTotals()
         Dim form As New ZENNENO.Frm_03_통계_상점기간별부가세합계내역

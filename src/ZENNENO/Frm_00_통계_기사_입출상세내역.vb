@@ -372,7 +372,7 @@ Public Class Frm_00_통계_기사_입출상세내역
                     If ReferenceSelectGrid.Rows(ij_기사번호).Cells(0).Value = True Then
                         ' Ticked items become a comma-separated quoted list, for example 'a','b',
                         ' placed inside IN (...).
-                        sterT1y = sterT1y & sSQL_기사_전체2 & "'" & ReferenceSelectGrid.Rows(ij_기사번호).Cells(1).Value.ToString.Trim & "'"
+                        sterT1y = sterT1y & sSQL_기사_전체2 & "'" & ReferenceSelectSourceGrid.Rows(ij_기사번호).Cells("기사번호").Value.ToString.Trim & "'"
                         sSQL_기사_전체2 = ","
                     End If
                 Next
