@@ -1544,9 +1544,10 @@ Public Class StatisticsPeriodTests
         End Try
     End Sub
 
-    ' Ticking a reference item in the picker and confirming shows the driver that item belongs to.
+    ' Ticking a reference item in the picker and confirming shows the driver that item belongs to;
+    ' the reset button shows every loaded driver again.
     <Fact>
-    Public Sub DriverHistoryTickedReferenceShowsItsDriver()
+    Public Sub DriverHistoryTickedReferenceShowsItsDriverUntilReset()
         AfterLogin()
         Dim branch As String = Unique("BR")
         AppGlobals.GlobalState.DatabaseName = branch
@@ -1569,6 +1570,8 @@ Public Class StatisticsPeriodTests
                 form.ReferenceSelectGrid.Rows(0).Cells(0).Value = True
                 form.ReferenceSelectConfirmButton.PerformClick()
                 Assert.Equal({"1002"}, shown.Cast(Of DataRowView)().Select(Function(row) CStr(row("기사번호"))).ToArray())
+                form.SearchResetButton.PerformClick()
+                Assert.Equal(2, shown.Count)
             End Using
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = culture

@@ -348,8 +348,8 @@ Public Class Frm_00_통계_기사_입출상세내역
         Dim sterT1y As String
         Dim ij_기사번호 As Integer
 
-        ' When nothing is entered or ticked, the filter string stays empty and the block at 929 is
-        ' skipped, so BindingSource.Filter keeps whatever it held before.
+        ' When nothing is entered or ticked, the filter string stays empty and the filter is
+        ' cleared below, so every loaded row shows again.
         If DriverSearchBox.Text.Trim = "" And ReferenceSearchBox.Text.Trim = "" And Chk_기사_전체선택 = False Then
             sSQL_기사_전체 = ""
         Else
@@ -396,6 +396,8 @@ Public Class Frm_00_통계_기사_입출상세내역
             ChargeHistoryGrid.Columns(4).DefaultCellStyle.Format = "\" & ","
 
             ChargeHistoryGrid.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Else
+            BiS2_dbg기사충전내역.Filter = ""
         End If
         LoadingPanel.Visible = False
 
