@@ -1505,6 +1505,25 @@ Public Class StatisticsPeriodTests
         OpensOnTodayAndRefusesAYearAndMore(form, form.ChargeStartBox, form.ChargeEndBox, form.BranchPanel, form.ChargeHistoryButton, "시간범위는 1년까지만")
     End Sub
 
+    ' A date that is no date (the 30th of February) is refused with a message on both history screens.
+    <Fact>
+    Public Sub HistoriesRefuseADateThatIsNoDate()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        AppSettings.Defaults.RetryCount = 0
+        Dim agency As New ZENNENO.Frm_01_통계_대리점_입출상세내역
+        Dim driver As New ZENNENO.Frm_00_통계_기사_입출상세내역
+        For Each screen As Tuple(Of Form, Control, Button) In {Tuple.Create(Of Form, Control, Button)(agency, agency.msk충전종료, agency.btn충전내역보기), Tuple.Create(Of Form, Control, Button)(driver, driver.ChargeEndBox, driver.ChargeHistoryButton)}
+            Using screen.Item1
+                Answering(DialogResult.OK, Sub() screen.Item1.Show())
+                screen.Item2.Text = Date.Today.Year & "-02-30"
+                Answering(DialogResult.OK, Sub() screen.Item3.PerformClick())
+                Assert.Contains("조회 날짜를 확인하세요.", Shown)
+            End Using
+        Next
+    End Sub
+
     ' After a load, what is typed in the two search boxes narrows the loaded drivers when typing
     ' pauses: the first box by the branch name, the second by the sub-agency name.
     <Fact>

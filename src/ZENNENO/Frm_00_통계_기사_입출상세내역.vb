@@ -42,9 +42,14 @@ Public Class Frm_00_통계_기사_입출상세내역
     End Sub
 
     Public Sub 충전내역읽어오기()
-        ' Every failing statement in this method is skipped and the next one runs, so an
-        ' unparsable date, a failed query or a column name that does not exist leaves the grids as
-        ' they were, with no message.
+        If Not IsDate(ChargeStartBox.Text) OrElse Not IsDate(ChargeEndBox.Text) Then
+            MsgBox("조회 날짜를 확인하세요.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+
+        ' Every failing statement in this method is skipped and the next one runs, so a failed
+        ' query or a column name that does not exist leaves the grids as they were, with no
+        ' message.
         On Error Resume Next
 
         Dim Startdate, enddate As Date

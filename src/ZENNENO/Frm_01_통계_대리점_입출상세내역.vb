@@ -49,8 +49,13 @@ Public Class Frm_01_통계_대리점_입출상세내역
     End Sub
 
     Public Sub 충전내역읽어오기()
-        ' Any failing statement, such as an unparsable masked date, does not stop the load.
-        ' Execution resumes at the next line, and the variable keeps the value it had.
+        If Not IsDate(msk충전시작.Text) OrElse Not IsDate(msk충전종료.Text) Then
+            MsgBox("조회 날짜를 확인하세요.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
+        ' Any failing statement does not stop the load. Execution resumes at the next line, and
+        ' the variable keeps the value it had.
         On Error Resume Next
         On Error Resume Next
         Dim st_date As Date
