@@ -84,6 +84,7 @@ Partial Class FRM_wc_가상계좌_은행별할당202406
         Me.ShinhanButton.Name = "Btn_신한"
         Me.ShinhanButton.Size = New System.Drawing.Size(165, 34)
         Me.ShinhanButton.TabIndex = 1
+        Me.ShinhanButton.Tag = "신한은행"
         Me.ShinhanButton.Text = "Button1"
         Me.ShinhanButton.UseVisualStyleBackColor = False
         '

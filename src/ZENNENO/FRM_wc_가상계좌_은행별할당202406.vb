@@ -161,11 +161,11 @@ Public Class FRM_wc_가상계좌_은행별할당202406
             ' the customer, dealer and status.
             Select Case Defaults.ServerPort
                 Case 1
-                    GlobalState.ComSqlA = GlobalState.ComSqlA & ", 은행명='신한은행'"
+                    GlobalState.ComSqlA = GlobalState.ComSqlA & ", 은행명='" & SqlText(S_선택은행) & "'"
                     GlobalState.ComSqlA = GlobalState.ComSqlA & ", 은행번호=1"
                     GlobalState.ComSqlA = GlobalState.ComSqlA & ", 변경일시=GETDATE()"
                 Case 2
-                    GlobalState.ComSqlA = GlobalState.ComSqlA & ", 은행명='" & SqlText(Defaults.ProxyUser) & "'"
+                    GlobalState.ComSqlA = GlobalState.ComSqlA & ", 은행명='" & SqlText(S_선택은행) & "'"
                     GlobalState.ComSqlA = GlobalState.ComSqlA & ", 은행번호=2"
                     GlobalState.ComSqlA = GlobalState.ComSqlA & ", 변경일시=GETDATE()"
             End Select
