@@ -1761,6 +1761,31 @@ Public Class VirtualAccountHistory2018Tests
         End Try
     End Sub
 
+    ' The fee total over the chosen days sums every account's fees (received code 01 adds, received
+    ' code 04 takes off). The card log is not in the schema, so the case makes it.
+    <Fact>
+    Public Sub TheFeeTotalSumsTheFeesOfEveryAccount()
+        AfterLogin()
+        Dim databaseName As String = AppGlobals.GlobalState.DatabaseName
+        AppGlobals.GlobalState.DatabaseName = "test"
+        Exec("create table tbl_CARD_TRANS_LOG (가상계좌번호 nvarchar(50) NULL, 차량번호 nvarchar(50) NULL, 거래코드 nvarchar(10) NULL, 수령여부 nvarchar(10) NULL, 정산여부 nvarchar(10) NULL, 수수료 int NULL, 거래일시 datetime NULL)")
+        Try
+            Exec("insert into tbl_CARD_TRANS_LOG values ('1001', 'C1', '01', '1', '0', 300, getdate())")
+            Exec("insert into tbl_CARD_TRANS_LOG values ('1001', 'C1', '04', '1', '0', 100, getdate())")
+            Exec("insert into tbl_CARD_TRANS_LOG values ('2002', 'C2', '01', '1', '0', 200, getdate())")
+            Using form As New ZENNENO.frm_통합가상계좌_입출내역보기2018
+                form.StartDateMaskBox.Text = Date.Today.ToString("yyyy-MM-dd")
+                form.EndDateMaskBox.Text = Date.Today.ToString("yyyy-MM-dd")
+                Dim total As Long = -1
+                form.가상계좌_수수료합계(total)
+                Assert.Equal(400L, total)
+            End Using
+        Finally
+            Exec("drop table tbl_CARD_TRANS_LOG")
+            AppGlobals.GlobalState.DatabaseName = databaseName
+        End Try
+    End Sub
+
 End Class
 
 ' Form1 is a trial window for the tray notices: each click pops one up.

@@ -122,7 +122,7 @@ Namespace ZENNENO
 
             AppGlobals.GlobalState.SqlQuery = ""
 
-            AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " SELECT 가상계좌번호,  "
+            AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " SELECT SUM(수수료) FROM ( SELECT 가상계좌번호,  "
             AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " 차량번호,  "
 
             L_수수료합계 = 0
@@ -142,7 +142,7 @@ Namespace ZENNENO
 
             AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & "  AND (거래코드='04' OR 거래코드='01'  OR    거래코드='09'  )"
 
-            AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " GROUP BY 가상계좌번호, 차량번호 "
+            AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " GROUP BY 가상계좌번호, 차량번호 ) AS 계좌별 "
 
             ' Prefixing "0" lets an empty result parse as 0 instead of failing.
             L_수수료합계 = Long.Parse("0" & DataAccess2.ServerRegistry.Server01.GetOneValue(AppGlobals.GlobalState.SqlQuery))
