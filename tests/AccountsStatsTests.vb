@@ -1786,6 +1786,31 @@ Public Class VirtualAccountHistory2018Tests
         End Try
     End Sub
 
+    ' The daily fee totals list the chosen days only. The transfer table is not in the schema, so
+    ' the case makes it.
+    <Fact>
+    Public Sub TheDailyFeeTotalsListTheChosenDaysOnly()
+        AfterLogin()
+        Dim databaseName As String = AppGlobals.GlobalState.DatabaseName
+        AppGlobals.GlobalState.DatabaseName = "test"
+        Exec("create table Talmetra_ADT_TBL (Agent_DateSendADT nvarchar(30) NULL, DateSend_ADT nvarchar(30) NULL, DepositFee int NULL, DepositCMS int NULL, SC_MoneyType nvarchar(50) NULL, Agent_Payerid nvarchar(50) NULL, PayeeName nvarchar(50) NULL)")
+        Try
+            Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+            Dim earlier As String = Date.Today.AddDays(-40).ToString("yyyy-MM-dd")
+            Exec("insert into Talmetra_ADT_TBL values (@p0, @p0, 500, 300, '중요', '', '')", today & " 10:00:00")
+            Exec("insert into Talmetra_ADT_TBL values (@p0, @p0, 500, 200, '중요', '', '')", earlier & " 10:00:00")
+            Using form As New ZENNENO.frm_통합가상계좌_입출내역보기2018
+                form.StartDateMaskBox.Text = today
+                form.EndDateMaskBox.Text = today
+                form.항목별_가상계좌입출내역보기20190507_분류()
+                Assert.Equal({today, "500", "300"}, GridText(form.RowGrid).Single())
+            End Using
+        Finally
+            Exec("drop table Talmetra_ADT_TBL")
+            AppGlobals.GlobalState.DatabaseName = databaseName
+        End Try
+    End Sub
+
 End Class
 
 ' Form1 is a trial window for the tray notices: each click pops one up.

@@ -310,8 +310,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
     Public Sub 항목별_가상계좌입출내역보기20190507_분류()
         Dim DT_시작날짜 As Date = StartDateMaskBox().Text
         Dim DT_종료날짜 As Date = EndDateMaskBox().Text
-        Dim S_시작날짜 As String = CStr(DT_시작날짜)
-        Dim S_종료날짜 As String = CStr(DT_종료날짜)
+        Dim S_시작날짜 As String = Format(DT_시작날짜, "yyyy-MM-dd")
+        Dim S_종료날짜 As String = Format(DT_종료날짜, "yyyy-MM-dd")
         Dim I_일자 As Integer = DateDiff(DateInterval.Day, DT_시작날짜, DT_종료날짜)
 
         ' The limit is a difference above 31 days, so a 31-day span passes. A 35-day span is
@@ -320,7 +320,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
             MsgBox("조회 가능한 날짜가 아닙니다. 기간을 한달 미만으로 설정해주시기 바랍니다", MsgBoxStyle.Critical)
             DT_종료날짜 = DateAdd("d", 1, DT_시작날짜)
             EndDateMaskBox().Text = DT_종료날짜
-            S_종료날짜 = CStr(DT_종료날짜)
+            S_종료날짜 = Format(DT_종료날짜, "yyyy-MM-dd")
         Else
 
 
@@ -342,7 +342,7 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
             S_QR_전체내역_검색 = S_QR_전체내역_검색 & " and PayeeName = '" & Replace(StatusFilter, "'", "''") & "' "
         End If
 
-        S_QR_전체내역_검색 = S_QR_전체내역_검색 & " and substring(DateSend_ADT,1,6) between '" & S_시작날짜 & "' and '" & S_종료날짜 & "'   "
+        S_QR_전체내역_검색 = S_QR_전체내역_검색 & " and substring(Agent_DateSendADT,1,4)+'-'+substring(Agent_DateSendADT,6,2)+'-'+substring(Agent_DateSendADT,9,2) between '" & S_시작날짜 & "' and '" & S_종료날짜 & "'   "
         ' The grouped day is built as yyyy-MM-dd from characters 1–4, 6–7 and 9–10 of
         ' Agent_DateSendADT.
         S_QR_전체내역_검색 = S_QR_전체내역_검색 & "group by substring(Agent_DateSendADT,1,4)+'-'+substring(Agent_DateSendADT,6,2)+'-'+substring(Agent_DateSendADT,9,2) ,DepositFee"
