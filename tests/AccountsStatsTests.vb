@@ -1786,8 +1786,8 @@ Public Class VirtualAccountHistory2018Tests
         End Try
     End Sub
 
-    ' The daily fee totals list the chosen days only. The transfer table is not in the schema, so
-    ' the case makes it.
+    ' The daily fee totals list the chosen days only, and none for a day without transfers. The
+    ' transfer table is not in the schema, so the case makes it.
     <Fact>
     Public Sub TheDailyFeeTotalsListTheChosenDaysOnly()
         AfterLogin()
@@ -1804,6 +1804,11 @@ Public Class VirtualAccountHistory2018Tests
                 form.EndDateMaskBox.Text = today
                 form.항목별_가상계좌입출내역보기20190507_분류()
                 Assert.Equal({today, "500", "300"}, GridText(form.RowGrid).Single())
+                ' A day without transfers lists nothing.
+                form.StartDateMaskBox.Text = Date.Today.AddDays(-1).ToString("yyyy-MM-dd")
+                form.EndDateMaskBox.Text = Date.Today.AddDays(-1).ToString("yyyy-MM-dd")
+                form.항목별_가상계좌입출내역보기20190507_분류()
+                Assert.Empty(GridText(form.RowGrid))
             End Using
         Finally
             Exec("drop table Talmetra_ADT_TBL")

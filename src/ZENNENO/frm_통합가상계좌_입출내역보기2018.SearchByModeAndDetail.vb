@@ -355,7 +355,8 @@ Partial Public Class frm_통합가상계좌_입출내역보기2018
             RowGrid().DataSource = DT_검색항목
         End If
 
-        If RowGrid().RowCount < 1 Then
+        ' A bound grid refuses a row count; bound to an empty table it already shows no rows.
+        If RowGrid().RowCount < 1 AndAlso RowGrid().DataSource Is Nothing Then
             RowGrid().RowCount = 0
         Else
 
