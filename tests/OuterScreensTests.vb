@@ -975,6 +975,30 @@ Public Class DriverChargingTests
         End Try
     End Sub
 
+    ' A group without history in the range shows none in either history grid, not the rows of the
+    ' group chosen before it.
+    <Fact>
+    Public Sub AGroupWithoutHistoryShowsNoneOfThePreviousGroups()
+        AfterLogin()
+        Dim agency As String = Unique("AG")
+        AppGlobals.GlobalState.DatabaseName = agency
+        Exec("insert into 포인트이력 (대리점, 입력자, 최종잔액, 입력시간) values (@p0, @p1, 1000, getdate())", agency, "그룹A")
+        Dim form As ZENNENO.frm_그룹충전하기 = DefaultInstance(Of ZENNENO.frm_그룹충전하기)()
+        Try
+            Answering(DialogResult.OK, Sub() form.Show())
+            form.cmb그룹명.Text = "그룹A"
+            form.포인트내역보기()
+            Assert.Single(GridText(form.Dbg_가불내역))
+            form.cmb그룹명.Text = "그룹B"
+            form.포인트내역보기()
+            Assert.Empty(GridText(form.dbg충전내역))
+            Assert.Empty(GridText(form.Dbg_가불내역))
+        Finally
+            form.Dispose()
+            Exec("delete from 포인트이력 where 대리점 = @p0", agency)
+        End Try
+    End Sub
+
 End Class
 
 ' The main screen's delay button shows the delay settings' panel (frm_0_0대리점관리자용.DelaySettingsAndNotices.vb:85:

@@ -215,9 +215,9 @@ Public Class frm_그룹충전하기
 
         dbg충전내역.DataSource = DT_B
         cnt = dbg충전내역.RowCount
-        ' With no rows in the range, the advance grid below is not reloaded and keeps its previous
-        ' contents.
-        If cnt < 1 Then Exit Sub
+        ' With no rows in the range, the advance grid below, read with the same query, is emptied
+        ' too rather than left with the previous group's rows.
+        If cnt < 1 Then Dbg_가불내역.DataSource = Nothing : Exit Sub
 
         dbg충전내역size조정()
 
