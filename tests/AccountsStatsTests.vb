@@ -1761,6 +1761,18 @@ Public Class VirtualAccountHistory2018Tests
         End Try
     End Sub
 
+    ' The daily view of a month has a row for each of its days, the last day on top.
+    <Fact>
+    Public Sub TheDailyViewHasARowForEachDayOfTheMonth()
+        Using form As New ZENNENO.frm_통합가상계좌_입출내역보기2018
+            form.MonthCombo.Items.Add("2024-02")
+            form.MonthCombo.Text = "2024-02"
+            form.가상계좌_통계_일별통계_한달일자_기본세팅하기()
+            Assert.Equal(29, form.DailyStatsGrid.RowCount)
+            Assert.Equal("2024-02-29", form.DailyStatsGrid.Rows(0).Cells(0).Value)
+        End Using
+    End Sub
+
     ' The fee total over the chosen days sums every account's fees (received code 01 adds, received
     ' code 04 takes off). The card log is not in the schema, so the case makes it.
     <Fact>

@@ -29,7 +29,7 @@ Namespace ZENNENO
             END_YMD = ""
 
             변수_기본날짜 = MonthCombo().Text & "-01"
-            Dim S_일자 As String = Format(DateAdd(DateInterval.Day, 1, 변수_기본날짜), "yyyy-MM-dd")
+            Dim S_일자 As String = Format(DateAdd(DateInterval.Month, 1, 변수_기본날짜), "yyyy-MM-dd")
             변수_종료날짜 = Format(DateAdd(DateInterval.Day, -1, CDate(S_일자)), "yyyy-MM-dd")
 
             START_YMD = Format(변수_기본날짜, "yyyy-MM-dd") & " 00:00:00"
