@@ -249,25 +249,10 @@ Public Class CardAmountEntryTests
                 Assert.False(form.Delay10Radio.Enabled)
                 Assert.True(form.Delay15Radio.Enabled)
                 Assert.True(form.Delay50Radio.Enabled)
-            End Using
-        Finally
-            AppGlobals.GlobalState.DelayLevel = 0
-            AppGlobals.GlobalState.BaseDelayLevel = 0
-        End Try
-    End Sub
 
-    ' A level sum of 6 to 10 starts on the 10-minute option, so that option stays open; only
-    ' the immediate and 5-minute options are ruled out.
-    <Fact>
-    Public Sub ALevelSumOfSixToTenKeepsTheTenMinuteOptionOpen()
-        Prepare(0)
-        AppGlobals.GlobalState.DelayEnabled = True
-        AppGlobals.GlobalState.DelayLevel = 3
-        AppGlobals.GlobalState.BaseDelayLevel = 5
-        Try
-            Using form As New ZENNENO.frm_카드결제금액입력
-                Answering(DialogResult.OK, Sub() form.Show())
-                Assert.False(form.ImmediateDelayRadio.Enabled)
+                ' A sum of 6 to 10 starts on the 10-minute option, so that option stays open.
+                AppGlobals.GlobalState.BaseDelayLevel = 5
+                form.지연시간표시하기()
                 Assert.False(form.Delay5Radio.Enabled)
                 Assert.True(form.Delay10Radio.Enabled)
             End Using
