@@ -249,6 +249,12 @@ Public Class CardAmountEntryTests
                 Assert.False(form.Delay10Radio.Enabled)
                 Assert.True(form.Delay15Radio.Enabled)
                 Assert.True(form.Delay50Radio.Enabled)
+
+                ' A sum of 6 to 10 starts on the 10-minute option, so that option stays open.
+                AppGlobals.GlobalState.BaseDelayLevel = 5
+                form.지연시간표시하기()
+                Assert.False(form.Delay5Radio.Enabled)
+                Assert.True(form.Delay10Radio.Enabled)
             End Using
         Finally
             AppGlobals.GlobalState.DelayLevel = 0
@@ -1092,6 +1098,36 @@ Public Class StoreBannerTests
         End Try
     End Sub
 
+    ' Editing a clicked notice and saving changes that notice's row (its A_번호), not a store
+    ' whose id reads the same as the notice's number.
+    <Fact>
+    Public Sub SavingAnEditedNoticeChangesThatNoticesRow()
+        Dim agency As String = Unique("AG")
+        Dim number As Integer = New Random().Next(100000, 999999)
+        Dim later As String = Date.Today.AddDays(5).ToString("yyyy-MM-dd")
+        Exec("insert into A_상점 (A_번호, s_조, s_상점명, a_시작일자, a_종료일자) values (@p0, @p1, 'Alpha Pizza', '2020-01-01', @p2)", number, agency, later)
+        Exec("insert into A_상점 (s_상점아이디, a_상점아이디, s_대리점, s_상점명) values (@p0, @p0, @p1, 'Beta Chicken')", CStr(number), agency)
+        Try
+            Using form As ZENNENO.frm_0_설정_E_상점_배너광고만들기_20240811 = Open(agency)
+                ' The row as the click reads it.
+                Dim clicked As New DataTable
+                For Each name As String In {"배너표시순서", "a_시작일자", "a_종료일자", "s_현재상점", "s_대리점", "A_번호", "a_상점상태"}
+                    clicked.Columns.Add(name)
+                Next
+                clicked.Rows.Add("Old text", "2020-01-01", later, "Alpha Pizza", agency, number, 1)
+                form.DBG_배너공지.DataSource = clicked
+                MouseUpOnCell(form.DBG_배너공지, 0, 0)
+                form.RTxt_공지내용.Text = "New text"
+                Answering(DialogResult.OK, Sub() form.Btn_저장하기.PerformClick())
+
+                Assert.Equal("변경", Rows("select b_작업 from A_상점 where A_번호 = @p0", number).Rows(0)(0).ToString())
+                Assert.Equal("", Rows("select b_작업 from A_상점 where a_상점아이디 = @p0", CStr(number)).Rows(0)(0).ToString())
+            End Using
+        Finally
+            Exec("delete from A_상점 where s_조 = @p0 or s_대리점 = @p0", agency)
+        End Try
+    End Sub
+
     ' Opening lists the groups of the agency's stores, each once, with a blank entry last.
     <Fact>
     Public Sub OpeningListsTheGroupsOfTheAgencysStores()
@@ -1454,6 +1490,25 @@ Public Class StatisticsPeriodTests
         OpensOnTodayAndRefusesAYearAndMore(form, form.ChargeStartBox, form.ChargeEndBox, form.BranchPanel, form.ChargeHistoryButton, "시간범위는 1년까지만")
     End Sub
 
+    ' A date that is no date (the 30th of February) is refused with a message on both history screens.
+    <Fact>
+    Public Sub HistoriesRefuseADateThatIsNoDate()
+        AfterLogin()
+        AppGlobals.GlobalState.DatabaseName = Unique("AG")
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        AppSettings.Defaults.RetryCount = 0
+        Dim agency As New ZENNENO.Frm_01_통계_대리점_입출상세내역
+        Dim driver As New ZENNENO.Frm_00_통계_기사_입출상세내역
+        For Each screen As Tuple(Of Form, Control, Button) In {Tuple.Create(Of Form, Control, Button)(agency, agency.msk충전종료, agency.btn충전내역보기), Tuple.Create(Of Form, Control, Button)(driver, driver.ChargeEndBox, driver.ChargeHistoryButton)}
+            Using screen.Item1
+                Answering(DialogResult.OK, Sub() screen.Item1.Show())
+                screen.Item2.Text = Date.Today.Year & "-02-30"
+                Answering(DialogResult.OK, Sub() screen.Item3.PerformClick())
+                Assert.Contains("조회 날짜를 확인하세요.", Shown)
+            End Using
+        Next
+    End Sub
+
     ' After a load, what is typed in the two search boxes narrows the loaded drivers when typing
     ' pauses: the first box by the branch name, the second by the sub-agency name.
     <Fact>
@@ -1490,6 +1545,43 @@ Public Class StatisticsPeriodTests
             Threading.Thread.CurrentThread.CurrentCulture = culture
             AppSettings.Defaults.RetryCount = 0
             Exec("delete from TB_기사정보 where 매장_지사소속_대리점명 = @p0", branch)
+        End Try
+    End Sub
+
+    ' Ticking a reference item in the picker and confirming shows the driver that item belongs to;
+    ' the reset button shows every loaded driver again.
+    <Fact>
+    Public Sub DriverHistoryTickedReferenceShowsItsDriverUntilReset()
+        AfterLogin()
+        Dim branch As String = Unique("BR")
+        AppGlobals.GlobalState.DatabaseName = branch
+        App.DataAccess.ReportBuilder.FailedCount = 0
+        AppSettings.Defaults.RetryCount = 1
+        Exec("insert into TB_기사정보 (기사번호, 등급, 작업변경일, 지사하위대리점명, 매장_지사소속_대리점명) values ('1001', 1, @p1, 'Sub One', @p0), ('1002', 1, @p1, 'Sub Two', @p0)", branch, Date.Today.AddHours(12))
+        Exec("insert into TB_기사적요선택 (기사번호, 적요, 작업변경일, 매장_지사소속_대리점명) values ('1002', 'Late', @p1, @p0)", branch, Date.Today.AddHours(12))
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
+        Try
+            Using form As New ZENNENO.Frm_00_통계_기사_입출상세내역
+                Answering(DialogResult.OK, Sub() form.Show())
+                form.ChargeEndBox.Text = Date.Today.AddDays(1).ToString("yyyy-MM-dd")
+                Answering(DialogResult.OK, Sub() form.ChargeHistoryButton.PerformClick())
+                ' This Mono grid makes no columns for a source swapped under it; binding it again does.
+                Dim shown As BindingSource = CType(form.ChargeHistoryGrid.DataSource, BindingSource)
+                form.ChargeHistoryGrid.DataSource = Nothing
+                form.ChargeHistoryGrid.DataSource = shown
+                form.ReferenceToggleButton.PerformClick()
+                form.ReferenceSelectGrid.Rows(0).Cells(0).Value = True
+                form.ReferenceSelectConfirmButton.PerformClick()
+                Assert.Equal({"1002"}, shown.Cast(Of DataRowView)().Select(Function(row) CStr(row("기사번호"))).ToArray())
+                form.SearchResetButton.PerformClick()
+                Assert.Equal(2, shown.Count)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            AppSettings.Defaults.RetryCount = 0
+            Exec("delete from TB_기사정보 where 매장_지사소속_대리점명 = @p0", branch)
+            Exec("delete from TB_기사적요선택 where 매장_지사소속_대리점명 = @p0", branch)
         End Try
     End Sub
 
@@ -1651,6 +1743,73 @@ Public Class VirtualAccountHistory2018Tests
         Finally
             RemoveHandler Application.ThreadException, handler
             form.Dispose()
+        End Try
+    End Sub
+
+    ' The daily view of a month has a row for each of its days, the last day on top.
+    <Fact>
+    Public Sub TheDailyViewHasARowForEachDayOfTheMonth()
+        Using form As New ZENNENO.frm_통합가상계좌_입출내역보기2018
+            form.MonthCombo.Items.Add("2024-02")
+            form.MonthCombo.Text = "2024-02"
+            form.가상계좌_통계_일별통계_한달일자_기본세팅하기()
+            Assert.Equal(29, form.DailyStatsGrid.RowCount)
+            Assert.Equal("2024-02-29", form.DailyStatsGrid.Rows(0).Cells(0).Value)
+        End Using
+    End Sub
+
+    ' The fee total over the chosen days sums every account's fees (received code 01 adds, received
+    ' code 04 takes off). The card log is not in the schema, so the case makes it.
+    <Fact>
+    Public Sub TheFeeTotalSumsTheFeesOfEveryAccount()
+        AfterLogin()
+        Dim databaseName As String = AppGlobals.GlobalState.DatabaseName
+        AppGlobals.GlobalState.DatabaseName = "test"
+        Exec("create table tbl_CARD_TRANS_LOG (가상계좌번호 nvarchar(50) NULL, 차량번호 nvarchar(50) NULL, 거래코드 nvarchar(10) NULL, 수령여부 nvarchar(10) NULL, 정산여부 nvarchar(10) NULL, 수수료 int NULL, 거래일시 datetime NULL)")
+        Try
+            Exec("insert into tbl_CARD_TRANS_LOG values ('1001', 'C1', '01', '1', '0', 300, getdate())")
+            Exec("insert into tbl_CARD_TRANS_LOG values ('1001', 'C1', '04', '1', '0', 100, getdate())")
+            Exec("insert into tbl_CARD_TRANS_LOG values ('2002', 'C2', '01', '1', '0', 200, getdate())")
+            Using form As New ZENNENO.frm_통합가상계좌_입출내역보기2018
+                form.StartDateMaskBox.Text = Date.Today.ToString("yyyy-MM-dd")
+                form.EndDateMaskBox.Text = Date.Today.ToString("yyyy-MM-dd")
+                Dim total As Long = -1
+                form.가상계좌_수수료합계(total)
+                Assert.Equal(400L, total)
+            End Using
+        Finally
+            Exec("drop table tbl_CARD_TRANS_LOG")
+            AppGlobals.GlobalState.DatabaseName = databaseName
+        End Try
+    End Sub
+
+    ' The daily fee totals list the chosen days only, and none for a day without transfers. The
+    ' transfer table is not in the schema, so the case makes it.
+    <Fact>
+    Public Sub TheDailyFeeTotalsListTheChosenDaysOnly()
+        AfterLogin()
+        Dim databaseName As String = AppGlobals.GlobalState.DatabaseName
+        AppGlobals.GlobalState.DatabaseName = "test"
+        Exec("create table Talmetra_ADT_TBL (Agent_DateSendADT nvarchar(30) NULL, DateSend_ADT nvarchar(30) NULL, DepositFee int NULL, DepositCMS int NULL, SC_MoneyType nvarchar(50) NULL, Agent_Payerid nvarchar(50) NULL, PayeeName nvarchar(50) NULL)")
+        Try
+            Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+            Dim earlier As String = Date.Today.AddDays(-40).ToString("yyyy-MM-dd")
+            Exec("insert into Talmetra_ADT_TBL values (@p0, @p0, 500, 300, '중요', '', '')", today & " 10:00:00")
+            Exec("insert into Talmetra_ADT_TBL values (@p0, @p0, 500, 200, '중요', '', '')", earlier & " 10:00:00")
+            Using form As New ZENNENO.frm_통합가상계좌_입출내역보기2018
+                form.StartDateMaskBox.Text = today
+                form.EndDateMaskBox.Text = today
+                form.항목별_가상계좌입출내역보기20190507_분류()
+                Assert.Equal({today, "500", "300"}, GridText(form.RowGrid).Single())
+                ' A day without transfers lists nothing.
+                form.StartDateMaskBox.Text = Date.Today.AddDays(-1).ToString("yyyy-MM-dd")
+                form.EndDateMaskBox.Text = Date.Today.AddDays(-1).ToString("yyyy-MM-dd")
+                form.항목별_가상계좌입출내역보기20190507_분류()
+                Assert.Empty(GridText(form.RowGrid))
+            End Using
+        Finally
+            Exec("drop table Talmetra_ADT_TBL")
+            AppGlobals.GlobalState.DatabaseName = databaseName
         End Try
     End Sub
 

@@ -315,6 +315,21 @@ Public Class StoreManagementTests
         End Using
     End Sub
 
+    ' Picking a date in the address box leaves the second barcode box in its place: what the
+    ' save reads as field 29 is still that box's text.
+    <Fact>
+    Public Sub PickingADateInTheAddressBox_KeepsTheSecondBarcodeBox()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_0_0_상점관리A
+            run.Open(form)
+            Dim barcodeBox2 = form.GetBarcodeBox2
+
+            ScreenRun.Raise(form.AddressBox, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+
+            Assert.Same(barcodeBox2, form.GetBarcodeBox2)
+        End Using
+    End Sub
+
     ' Ticking only the pickup-van support and saving writes its deduction row, which is not
     ' marked as a VAT deduction.
     <Fact>
@@ -723,6 +738,28 @@ Public Class OrderEntryTests
             Assert.Equal(20, AppGlobals.GlobalState.SelectedDelay)
             Assert.True(order.R지연20.Checked)
             Assert.False(order.R지연10.Checked)
+        End Using
+    End Sub
+
+    ' A delivery time of 6 to 10 minutes starts on the 10-minute choice (초기배달시간선택), so it
+    ' rules out only the immediate and 5-minute choices.
+    <Fact>
+    Public Sub ADeliveryTimeOfSixToTenKeepsTheTenMinuteChoiceOpen()
+        Using run As New ScreenRun
+            Dim form = My.Forms.frm_4_대리점주문_201803_통합
+            run.Open(form)
+            AppGlobals.GlobalState.DelayLevel = 3
+            AppGlobals.GlobalState.BaseDelayLevel = 5
+            Try
+                ' Clicking a store row unlocks the tabs before its delay choices are shown.
+                form.GetMainTabControl.Enabled = True
+                form.지연시간표시하기()
+                Assert.False(form.GetDelay5Radio.Enabled)
+                Assert.True(form.GetDelay10Radio.Enabled)
+            Finally
+                AppGlobals.GlobalState.DelayLevel = 0
+                AppGlobals.GlobalState.BaseDelayLevel = 0
+            End Try
         End Using
     End Sub
 

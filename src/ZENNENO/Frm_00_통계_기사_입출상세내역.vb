@@ -42,9 +42,14 @@ Public Class Frm_00_통계_기사_입출상세내역
     End Sub
 
     Public Sub 충전내역읽어오기()
-        ' Every failing statement in this method is skipped and the next one runs, so an
-        ' unparsable date, a failed query or a column name that does not exist leaves the grids as
-        ' they were, with no message.
+        If Not IsDate(ChargeStartBox.Text) OrElse Not IsDate(ChargeEndBox.Text) Then
+            MsgBox("조회 날짜를 확인하세요.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+
+        ' Every failing statement in this method is skipped and the next one runs, so a failed
+        ' query or a column name that does not exist leaves the grids as they were, with no
+        ' message.
         On Error Resume Next
 
         Dim Startdate, enddate As Date
@@ -348,8 +353,8 @@ Public Class Frm_00_통계_기사_입출상세내역
         Dim sterT1y As String
         Dim ij_기사번호 As Integer
 
-        ' When nothing is entered or ticked, the filter string stays empty and the block at 929 is
-        ' skipped, so BindingSource.Filter keeps whatever it held before.
+        ' When nothing is entered or ticked, the filter string stays empty and the filter is
+        ' cleared below, so every loaded row shows again.
         If DriverSearchBox.Text.Trim = "" And ReferenceSearchBox.Text.Trim = "" And Chk_기사_전체선택 = False Then
             sSQL_기사_전체 = ""
         Else
@@ -372,7 +377,7 @@ Public Class Frm_00_통계_기사_입출상세내역
                     If ReferenceSelectGrid.Rows(ij_기사번호).Cells(0).Value = True Then
                         ' Ticked items become a comma-separated quoted list, for example 'a','b',
                         ' placed inside IN (...).
-                        sterT1y = sterT1y & sSQL_기사_전체2 & "'" & ReferenceSelectGrid.Rows(ij_기사번호).Cells(1).Value.ToString.Trim & "'"
+                        sterT1y = sterT1y & sSQL_기사_전체2 & "'" & ReferenceSelectSourceGrid.Rows(ij_기사번호).Cells("기사번호").Value.ToString.Trim & "'"
                         sSQL_기사_전체2 = ","
                     End If
                 Next
@@ -396,6 +401,8 @@ Public Class Frm_00_통계_기사_입출상세내역
             ChargeHistoryGrid.Columns(4).DefaultCellStyle.Format = "\" & ","
 
             ChargeHistoryGrid.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Else
+            BiS2_dbg기사충전내역.Filter = ""
         End If
         LoadingPanel.Visible = False
 

@@ -29,7 +29,7 @@ Namespace ZENNENO
             END_YMD = ""
 
             변수_기본날짜 = MonthCombo().Text & "-01"
-            Dim S_일자 As String = Format(DateAdd(DateInterval.Day, 1, 변수_기본날짜), "yyyy-MM-dd")
+            Dim S_일자 As String = Format(DateAdd(DateInterval.Month, 1, 변수_기본날짜), "yyyy-MM-dd")
             변수_종료날짜 = Format(DateAdd(DateInterval.Day, -1, CDate(S_일자)), "yyyy-MM-dd")
 
             START_YMD = Format(변수_기본날짜, "yyyy-MM-dd") & " 00:00:00"
@@ -122,7 +122,7 @@ Namespace ZENNENO
 
             AppGlobals.GlobalState.SqlQuery = ""
 
-            AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " SELECT 가상계좌번호,  "
+            AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " SELECT SUM(수수료) FROM ( SELECT 가상계좌번호,  "
             AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " 차량번호,  "
 
             L_수수료합계 = 0
@@ -142,7 +142,7 @@ Namespace ZENNENO
 
             AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & "  AND (거래코드='04' OR 거래코드='01'  OR    거래코드='09'  )"
 
-            AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " GROUP BY 가상계좌번호, 차량번호 "
+            AppGlobals.GlobalState.SqlQuery = AppGlobals.GlobalState.SqlQuery & " GROUP BY 가상계좌번호, 차량번호 ) AS 계좌별 "
 
             ' Prefixing "0" lets an empty result parse as 0 instead of failing.
             L_수수료합계 = Long.Parse("0" & DataAccess2.ServerRegistry.Server01.GetOneValue(AppGlobals.GlobalState.SqlQuery))
