@@ -1510,7 +1510,8 @@ Public Class StatisticsPeriodTests
     End Sub
 
     ' After a load, what is typed in the two search boxes narrows the loaded drivers when typing
-    ' pauses: the first box by the branch name, the second by the sub-agency name.
+    ' pauses: the first box by the branch name, the second by the sub-agency name. A reference item
+    ' ticked in the picker shows the driver it belongs to, until the reset shows every driver again.
     <Fact>
     Public Sub DriverHistoryTypedSearchNarrowsTheLoadedDrivers()
         AfterLogin()
@@ -1519,6 +1520,7 @@ Public Class StatisticsPeriodTests
         App.DataAccess.ReportBuilder.FailedCount = 0
         AppSettings.Defaults.RetryCount = 1
         Exec("insert into TB_기사정보 (기사번호, 등급, 작업변경일, 지사하위대리점명, 매장_지사소속_대리점명) values ('1001', 1, @p1, 'Sub One', @p0), ('1002', 1, @p1, 'Sub Two', @p0)", branch, Date.Today.AddHours(12))
+        Exec("insert into TB_기사적요선택 (기사번호, 적요, 작업변경일, 매장_지사소속_대리점명) values ('1002', 'Late', @p1, @p0)", branch, Date.Today.AddHours(12))
         ' The screen writes its dates in the machine's culture and compares them with the server's
         ' yyyy-mm-dd text, as on the Korean machines it runs on.
         Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
@@ -1540,34 +1542,9 @@ Public Class StatisticsPeriodTests
                 form.DriverSearchBox.Text = branch.Substring(2)
                 pause.Invoke(form, New Object() {form.SearchDelayTimer, EventArgs.Empty})
                 Assert.Equal(2, shown.Count)
-            End Using
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-            AppSettings.Defaults.RetryCount = 0
-            Exec("delete from TB_기사정보 where 매장_지사소속_대리점명 = @p0", branch)
-        End Try
-    End Sub
 
-    ' Ticking a reference item in the picker and confirming shows the driver that item belongs to;
-    ' the reset button shows every loaded driver again.
-    <Fact>
-    Public Sub DriverHistoryTickedReferenceShowsItsDriverUntilReset()
-        AfterLogin()
-        Dim branch As String = Unique("BR")
-        AppGlobals.GlobalState.DatabaseName = branch
-        App.DataAccess.ReportBuilder.FailedCount = 0
-        AppSettings.Defaults.RetryCount = 1
-        Exec("insert into TB_기사정보 (기사번호, 등급, 작업변경일, 지사하위대리점명, 매장_지사소속_대리점명) values ('1001', 1, @p1, 'Sub One', @p0), ('1002', 1, @p1, 'Sub Two', @p0)", branch, Date.Today.AddHours(12))
-        Exec("insert into TB_기사적요선택 (기사번호, 적요, 작업변경일, 매장_지사소속_대리점명) values ('1002', 'Late', @p1, @p0)", branch, Date.Today.AddHours(12))
-        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
-        Try
-            Using form As New ZENNENO.Frm_00_통계_기사_입출상세내역
-                Answering(DialogResult.OK, Sub() form.Show())
-                form.ChargeEndBox.Text = Date.Today.AddDays(1).ToString("yyyy-MM-dd")
-                Answering(DialogResult.OK, Sub() form.ChargeHistoryButton.PerformClick())
-                ' This Mono grid makes no columns for a source swapped under it; binding it again does.
-                Dim shown As BindingSource = CType(form.ChargeHistoryGrid.DataSource, BindingSource)
+                form.DriverSearchBox.Text = ""
+                ' Binding the source again makes the columns that the picker's confirm formats.
                 form.ChargeHistoryGrid.DataSource = Nothing
                 form.ChargeHistoryGrid.DataSource = shown
                 form.ReferenceToggleButton.PerformClick()
